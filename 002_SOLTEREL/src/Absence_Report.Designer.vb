@@ -1,0 +1,272 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class Absence_Report
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'NOTE: The following procedure is required by the ActiveReports Designer
+    'It can be modified using the ActiveReports Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Absence_Report))
+        Me.Detail1 = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.surname = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Given = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.SubReport1 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.Line1 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Alpha_label = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.ReportHeader1 = New GrapeCity.ActiveReports.SectionReportModel.ReportHeader()
+        Me.Title = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Report_Name = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Logo = New GrapeCity.ActiveReports.SectionReportModel.Picture()
+        Me.Header_line = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.ReportFooter1 = New GrapeCity.ActiveReports.SectionReportModel.ReportFooter()
+        Me.PageHeader1 = New GrapeCity.ActiveReports.SectionReportModel.PageHeader()
+        Me.PageFooter1 = New GrapeCity.ActiveReports.SectionReportModel.PageFooter()
+        Me.Page_Number = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.thin_line = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.thick_line = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Footer_vision = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        CType(Me.surname, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Given, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Alpha_label, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Title, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Report_Name, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Page_Number, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Footer_vision, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail1
+        '
+        Me.Detail1.CanShrink = true
+        Me.Detail1.ColumnSpacing = 0!
+        Me.Detail1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.surname, Me.Given, Me.SubReport1, Me.Line1, Me.Alpha_label})
+        Me.Detail1.Height = 2.0!
+        Me.Detail1.Name = "Detail1"
+        '
+        'surname
+        '
+        Me.surname.CanShrink = true
+        Me.surname.Height = 0.1968504!
+        Me.surname.Left = 0!
+        Me.surname.Name = "surname"
+        Me.surname.Style = "font-size: 9.75pt; font-weight: bold"
+        Me.surname.Text = "Surname"
+        Me.surname.Top = 1.396984E-09!
+        Me.surname.Width = 1.535433!
+        '
+        'Given
+        '
+        Me.Given.Height = 0.1968504!
+        Me.Given.Left = 1.574803!
+        Me.Given.Name = "Given"
+        Me.Given.Style = "font-size: 9.75pt; font-weight: bold"
+        Me.Given.Text = "Given"
+        Me.Given.Top = 0!
+        Me.Given.Width = 1.811024!
+        '
+        'SubReport1
+        '
+        Me.SubReport1.CloseBorder = false
+        Me.SubReport1.Height = 0.1968504!
+        Me.SubReport1.Left = 0!
+        Me.SubReport1.Name = "SubReport1"
+        Me.SubReport1.Report = Nothing
+        Me.SubReport1.ReportName = "SubReport1"
+        Me.SubReport1.Top = 0.2047244!
+        Me.SubReport1.Width = 7.761812!
+        '
+        'Line1
+        '
+        Me.Line1.Height = 0.0!
+        Me.Line1.Left = 0!
+        Me.Line1.LineWeight = 1.0!
+        Me.Line1.Name = "Line1"
+        Me.Line1.Top = 0.4173228!
+        Me.Line1.Width = 7.795275!
+        Me.Line1.X1 = 0!
+        Me.Line1.X2 = 7.795275!
+        Me.Line1.Y1 = 0.4173228!
+        Me.Line1.Y2 = 0.4173228!
+        '
+        'Alpha_label
+        '
+        Me.Alpha_label.Height = 0.1786418!
+        Me.Alpha_label.Left = 0.3149607!
+        Me.Alpha_label.Name = "Alpha_label"
+        Me.Alpha_label.Text = "alpha label"
+        Me.Alpha_label.Top = 0.5905512!
+        Me.Alpha_label.Visible = false
+        Me.Alpha_label.Width = 1.46875!
+        '
+        'ReportHeader1
+        '
+        Me.ReportHeader1.CanShrink = true
+        Me.ReportHeader1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Title, Me.Report_Name, Me.Logo, Me.Header_line})
+        Me.ReportHeader1.Height = 1.5625!
+        Me.ReportHeader1.Name = "ReportHeader1"
+        '
+        'Title
+        '
+        Me.Title.CanShrink = true
+        Me.Title.Height = 0.1968504!
+        Me.Title.Left = 0!
+        Me.Title.Name = "Title"
+        Me.Title.Style = "font-size: 9.75pt; font-style: normal"
+        Me.Title.Text = "Title"
+        Me.Title.Top = 0.3003937!
+        Me.Title.Width = 5.619291!
+        '
+        'Report_Name
+        '
+        Me.Report_Name.CanShrink = true
+        Me.Report_Name.Height = 0.2594488!
+        Me.Report_Name.Left = 0!
+        Me.Report_Name.Name = "Report_Name"
+        Me.Report_Name.Style = "font-size: 15.75pt; font-style: normal"
+        Me.Report_Name.Text = "Roster Absence Report"
+        Me.Report_Name.Top = 0!
+        Me.Report_Name.Width = 5.619291!
+        '
+        'Logo
+        '
+        Me.Logo.Height = 0.4972441!
+        Me.Logo.HyperLink = Nothing
+        Me.Logo.ImageData = Nothing
+        Me.Logo.Left = 6.181104!
+        Me.Logo.Name = "Logo"
+        Me.Logo.SizeMode = GrapeCity.ActiveReports.SectionReportModel.SizeModes.Zoom
+        Me.Logo.Top = 0!
+        Me.Logo.Width = 1.580709!
+        '
+        'Header_line
+        '
+        Me.Header_line.Height = 0.0!
+        Me.Header_line.Left = 0!
+        Me.Header_line.LineWeight = 1.0!
+        Me.Header_line.Name = "Header_line"
+        Me.Header_line.Top = 0.5511812!
+        Me.Header_line.Width = 7.795278!
+        Me.Header_line.X1 = 0!
+        Me.Header_line.X2 = 7.795278!
+        Me.Header_line.Y1 = 0.5511812!
+        Me.Header_line.Y2 = 0.5511812!
+        '
+        'ReportFooter1
+        '
+        Me.ReportFooter1.CanShrink = true
+        Me.ReportFooter1.Height = 0.0!
+        Me.ReportFooter1.Name = "ReportFooter1"
+        '
+        'PageHeader1
+        '
+        Me.PageHeader1.CanShrink = true
+        Me.PageHeader1.Height = 0.0!
+        Me.PageHeader1.Name = "PageHeader1"
+        '
+        'PageFooter1
+        '
+        Me.PageFooter1.CanShrink = true
+        Me.PageFooter1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Page_Number, Me.thin_line, Me.thick_line, Me.Footer_vision})
+        Me.PageFooter1.Height = 0.4791667!
+        Me.PageFooter1.Name = "PageFooter1"
+        '
+        'Page_Number
+        '
+        Me.Page_Number.Height = 0.1979167!
+        Me.Page_Number.HyperLink = Nothing
+        Me.Page_Number.Left = 7.180709!
+        Me.Page_Number.Name = "Page_Number"
+        Me.Page_Number.Style = "font-size: 8.25pt; text-align: right"
+        Me.Page_Number.Text = "Page:"
+        Me.Page_Number.Top = 0.06298399!
+        Me.Page_Number.Width = 0.5811024!
+        '
+        'thin_line
+        '
+        Me.thin_line.Height = 0.0!
+        Me.thin_line.Left = 0!
+        Me.thin_line.LineWeight = 1.0!
+        Me.thin_line.Name = "thin_line"
+        Me.thin_line.Top = 0!
+        Me.thin_line.Width = 7.795278!
+        Me.thin_line.X1 = 0!
+        Me.thin_line.X2 = 7.795278!
+        Me.thin_line.Y1 = 0!
+        Me.thin_line.Y2 = 0!
+        '
+        'thick_line
+        '
+        Me.thick_line.Height = 0.0!
+        Me.thick_line.Left = 0!
+        Me.thick_line.LineWeight = 3.0!
+        Me.thick_line.Name = "thick_line"
+        Me.thick_line.Top = 0.03937009!
+        Me.thick_line.Width = 7.795278!
+        Me.thick_line.X1 = 0!
+        Me.thick_line.X2 = 7.795278!
+        Me.thick_line.Y1 = 0.03937009!
+        Me.thick_line.Y2 = 0.03937009!
+        '
+        'Footer_vision
+        '
+        Me.Footer_vision.CanShrink = true
+        Me.Footer_vision.Height = 0.1968504!
+        Me.Footer_vision.Left = 0!
+        Me.Footer_vision.Name = "Footer_vision"
+        Me.Footer_vision.Style = "font-size: 9.75pt; font-style: normal"
+        Me.Footer_vision.Text = "Vision"
+        Me.Footer_vision.Top = 0.07125991!
+        Me.Footer_vision.Width = 6.702363!
+        '
+        'Absence_Report
+        '
+        Me.MasterReport = false
+        Me.PageSettings.PaperHeight = 11!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 7.795275!
+        Me.Sections.Add(Me.ReportHeader1)
+        Me.Sections.Add(Me.PageHeader1)
+        Me.Sections.Add(Me.Detail1)
+        Me.Sections.Add(Me.PageFooter1)
+        Me.Sections.Add(Me.ReportFooter1)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Arial; font-style: normal; text-decoration: none; font-weight: nor"& _
+                    "mal; font-size: 10pt; color: Black; ddo-char-set: 204", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-size: 14pt; font-weight: bold; font-style: ita"& _
+                    "lic", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
+        CType(Me.surname, System.ComponentModel.ISupportInitialize).EndInit
+        CType(Me.Given, System.ComponentModel.ISupportInitialize).EndInit
+        CType(Me.Alpha_label, System.ComponentModel.ISupportInitialize).EndInit
+        CType(Me.Title, System.ComponentModel.ISupportInitialize).EndInit
+        CType(Me.Report_Name, System.ComponentModel.ISupportInitialize).EndInit
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).EndInit
+        CType(Me.Page_Number, System.ComponentModel.ISupportInitialize).EndInit
+        CType(Me.Footer_vision, System.ComponentModel.ISupportInitialize).EndInit
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit
+
+    End Sub
+    Private WithEvents Detail1 As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Private WithEvents surname As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Given As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents SubReport1 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Private WithEvents Line1 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents ReportHeader1 As GrapeCity.ActiveReports.SectionReportModel.ReportHeader
+    Private WithEvents ReportFooter1 As GrapeCity.ActiveReports.SectionReportModel.ReportFooter
+    Private WithEvents Title As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Report_Name As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Logo As GrapeCity.ActiveReports.SectionReportModel.Picture
+    Private WithEvents Header_line As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents PageHeader1 As GrapeCity.ActiveReports.SectionReportModel.PageHeader
+    Private WithEvents PageFooter1 As GrapeCity.ActiveReports.SectionReportModel.PageFooter
+    Private WithEvents Page_Number As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents thin_line As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents thick_line As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Footer_vision As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Alpha_label As GrapeCity.ActiveReports.SectionReportModel.TextBox
+End Class

@@ -1,0 +1,631 @@
+Imports GrapeCity.ActiveReports
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Public Class Analysis_Flexi_Field
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    ''' <summary>
+    ''' Cursor into the Group_ arrays. FetchData advances it before each detail row, and it is -1
+    ''' when no row is current.
+    ''' </summary>
+    Dim pos As Integer = -1
+    ''' <summary>
+    ''' Group_Name, Group_ID and Group_Count are parallel arrays. They are always grown together, so
+    ''' the same index refers to the same flexi field in all three.
+    ''' </summary>
+    Dim Group_Name() As String
+    Dim Group_ID() As Integer
+    Dim Group_Count() As Integer
+    Dim Total_Found As Integer
+    ''' <summary>
+    ''' One flag per Master_Table row, set to 1 once that person has any counted field. Each person
+    ''' is therefore counted once in the header, however many fields they hold.
+    ''' </summary>
+    Dim Individual_Group_Active() As Integer
+    Dim People_without_group As Integer
+    Dim People_with_group As Integer
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'NOTE: The following procedure is required by the ActiveReports Designer
+    'It can be modified using the ActiveReports Designer.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Analysis_Flexi_Field))
+        Me.Detail1 = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.Group_Active = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Total = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Alpha_Label = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Percentage = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.ReportHeader1 = New GrapeCity.ActiveReports.SectionReportModel.ReportHeader()
+        Me.Title = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Report_Name = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Logo = New GrapeCity.ActiveReports.SectionReportModel.Picture()
+        Me.Header_line = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Label1 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label2 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label3 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.R_Total = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.r_With = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.R_Without = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line2 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.ReportFooter1 = New GrapeCity.ActiveReports.SectionReportModel.ReportFooter()
+        Me.PageHeader1 = New GrapeCity.ActiveReports.SectionReportModel.PageHeader()
+        Me.Label4 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label5 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label6 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label7 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line3 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Label8 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.PageFooter1 = New GrapeCity.ActiveReports.SectionReportModel.PageFooter()
+        Me.Page_Number = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.thin_line = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.thick_line = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Footer_vision = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        CType(Me.Group_Active, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Total, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Alpha_Label, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Percentage, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Title, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Report_Name, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.R_Total, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.r_With, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.R_Without, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Page_Number, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Footer_vision, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail1
+        '
+        Me.Detail1.CanShrink = True
+        Me.Detail1.ColumnCount = 2
+        Me.Detail1.ColumnSpacing = 0.07874016!
+        Me.Detail1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Group_Active, Me.Total, Me.Alpha_Label, Me.Percentage})
+        Me.Detail1.Height = 1.052083!
+        Me.Detail1.Name = "Detail1"
+        '
+        'Group_Active
+        '
+        Me.Group_Active.Height = 0.1968504!
+        Me.Group_Active.Left = 0!
+        Me.Group_Active.Name = "Group_Active"
+        Me.Group_Active.Text = "Group Active"
+        Me.Group_Active.Top = 0.003937008!
+        Me.Group_Active.Width = 2.379528!
+        '
+        'Total
+        '
+        Me.Total.CanShrink = True
+        Me.Total.Height = 0.1968504!
+        Me.Total.Left = 2.448032!
+        Me.Total.Name = "Total"
+        Me.Total.Style = "text-align: right"
+        Me.Total.Text = "Total"
+        Me.Total.Top = 0.003937008!
+        Me.Total.Width = 0.598032!
+        '
+        'Alpha_Label
+        '
+        Me.Alpha_Label.Height = 0.1968504!
+        Me.Alpha_Label.Left = 0.0452756!
+        Me.Alpha_Label.Name = "Alpha_Label"
+        Me.Alpha_Label.Text = "Alpha_Label_hidden"
+        Me.Alpha_Label.Top = 0.4374016!
+        Me.Alpha_Label.Visible = False
+        Me.Alpha_Label.Width = 2.202363!
+        '
+        'Percentage
+        '
+        Me.Percentage.CanShrink = True
+        Me.Percentage.Height = 0.1968504!
+        Me.Percentage.Left = 3.083465!
+        Me.Percentage.Name = "Percentage"
+        Me.Percentage.Style = "text-align: right"
+        Me.Percentage.Text = "Percentage"
+        Me.Percentage.Top = 0!
+        Me.Percentage.Width = 0.598032!
+        '
+        'ReportHeader1
+        '
+        Me.ReportHeader1.CanShrink = True
+        Me.ReportHeader1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Title, Me.Report_Name, Me.Logo, Me.Header_line, Me.Label1, Me.Label2, Me.Label3, Me.R_Total, Me.r_With, Me.R_Without, Me.Line2})
+        Me.ReportHeader1.Height = 1.302083!
+        Me.ReportHeader1.Name = "ReportHeader1"
+        '
+        'Title
+        '
+        Me.Title.CanShrink = True
+        Me.Title.Height = 0.1968504!
+        Me.Title.Left = 0!
+        Me.Title.Name = "Title"
+        Me.Title.Style = "font-size: 9.75pt; font-style: normal"
+        Me.Title.Text = "Title"
+        Me.Title.Top = 0.3003937!
+        Me.Title.Width = 6.150394!
+        '
+        'Report_Name
+        '
+        Me.Report_Name.CanShrink = True
+        Me.Report_Name.Height = 0.2594488!
+        Me.Report_Name.Left = 0!
+        Me.Report_Name.Name = "Report_Name"
+        Me.Report_Name.Style = "font-size: 15.75pt; font-style: normal"
+        Me.Report_Name.Text = "Flexi Field Analysis"
+        Me.Report_Name.Top = 0!
+        Me.Report_Name.Width = 6.150394!
+        '
+        'Logo
+        '
+        Me.Logo.Height = 0.4972441!
+        Me.Logo.HyperLink = Nothing
+        Me.Logo.ImageData = Nothing
+        Me.Logo.Left = 6.214567!
+        Me.Logo.Name = "Logo"
+        Me.Logo.SizeMode = GrapeCity.ActiveReports.SectionReportModel.SizeModes.Zoom
+        Me.Logo.Top = 0!
+        Me.Logo.Width = 1.580709!
+        '
+        'Header_line
+        '
+        Me.Header_line.Height = 0.0!
+        Me.Header_line.Left = 0!
+        Me.Header_line.LineWeight = 1.0!
+        Me.Header_line.Name = "Header_line"
+        Me.Header_line.Top = 0.5511811!
+        Me.Header_line.Width = 7.795275!
+        Me.Header_line.X1 = 0!
+        Me.Header_line.X2 = 7.795275!
+        Me.Header_line.Y1 = 0.5511811!
+        Me.Header_line.Y2 = 0.5511811!
+        '
+        'Label1
+        '
+        Me.Label1.Height = 0.1771654!
+        Me.Label1.HyperLink = Nothing
+        Me.Label1.Left = 0!
+        Me.Label1.Name = "Label1"
+        Me.Label1.Style = "text-align: right"
+        Me.Label1.Text = "Total People Found:"
+        Me.Label1.Top = 0.6031497!
+        Me.Label1.Width = 1.301968!
+        '
+        'Label2
+        '
+        Me.Label2.Height = 0.1771653!
+        Me.Label2.HyperLink = Nothing
+        Me.Label2.Left = 2.247638!
+        Me.Label2.Name = "Label2"
+        Me.Label2.Style = "text-align: right"
+        Me.Label2.Text = "People with Flexi Field:"
+        Me.Label2.Top = 0.6031497!
+        Me.Label2.Width = 1.575198!
+        '
+        'Label3
+        '
+        Me.Label3.Height = 0.1771653!
+        Me.Label3.HyperLink = Nothing
+        Me.Label3.Left = 4.968898!
+        Me.Label3.Name = "Label3"
+        Me.Label3.Style = "text-align: right"
+        Me.Label3.Text = "People without Flexi Field:"
+        Me.Label3.Top = 0.6031497!
+        Me.Label3.Width = 1.739371!
+        '
+        'R_Total
+        '
+        Me.R_Total.Height = 0.1771653!
+        Me.R_Total.HyperLink = Nothing
+        Me.R_Total.Left = 1.371653!
+        Me.R_Total.Name = "R_Total"
+        Me.R_Total.Style = ""
+        Me.R_Total.Text = "Total"
+        Me.R_Total.Top = 0.6031497!
+        Me.R_Total.Width = 0.7578743!
+        '
+        'r_With
+        '
+        Me.r_With.Height = 0.1771653!
+        Me.r_With.HyperLink = Nothing
+        Me.r_With.Left = 3.874803!
+        Me.r_With.Name = "r_With"
+        Me.r_With.Style = ""
+        Me.r_With.Text = "Total"
+        Me.r_With.Top = 0.6031497!
+        Me.r_With.Width = 1.018504!
+        '
+        'R_Without
+        '
+        Me.R_Without.Height = 0.1771653!
+        Me.R_Without.HyperLink = Nothing
+        Me.R_Without.Left = 6.770866!
+        Me.R_Without.Name = "R_Without"
+        Me.R_Without.Style = ""
+        Me.R_Without.Text = "Total"
+        Me.R_Without.Top = 0.6031497!
+        Me.R_Without.Width = 0.9204726!
+        '
+        'Line2
+        '
+        Me.Line2.Height = 0.0!
+        Me.Line2.Left = 0!
+        Me.Line2.LineWeight = 1.0!
+        Me.Line2.Name = "Line2"
+        Me.Line2.Top = 0.780315!
+        Me.Line2.Width = 7.795278!
+        Me.Line2.X1 = 0!
+        Me.Line2.X2 = 7.795278!
+        Me.Line2.Y1 = 0.780315!
+        Me.Line2.Y2 = 0.780315!
+        '
+        'ReportFooter1
+        '
+        Me.ReportFooter1.CanShrink = True
+        Me.ReportFooter1.Height = 0.0!
+        Me.ReportFooter1.Name = "ReportFooter1"
+        '
+        'PageHeader1
+        '
+        Me.PageHeader1.CanShrink = True
+        Me.PageHeader1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Label4, Me.Label5, Me.Label6, Me.Label7, Me.Line3, Me.Label8})
+        Me.PageHeader1.Height = 0.4375!
+        Me.PageHeader1.Name = "PageHeader1"
+        '
+        'Label4
+        '
+        Me.Label4.Height = 0.1771653!
+        Me.Label4.HyperLink = Nothing
+        Me.Label4.Left = 2.634646!
+        Me.Label4.Name = "Label4"
+        Me.Label4.Style = "text-align: right"
+        Me.Label4.Text = "Amount"
+        Me.Label4.Top = 0.0!
+        Me.Label4.Width = 0.5204728!
+        '
+        'Label5
+        '
+        Me.Label5.Height = 0.1771653!
+        Me.Label5.HyperLink = Nothing
+        Me.Label5.Left = 3.453544!
+        Me.Label5.Name = "Label5"
+        Me.Label5.Style = "text-align: right"
+        Me.Label5.Text = "%"
+        Me.Label5.Top = 0.0!
+        Me.Label5.Width = 0.1972444!
+        '
+        'Label6
+        '
+        Me.Label6.Height = 0.1771653!
+        Me.Label6.HyperLink = Nothing
+        Me.Label6.Left = 6.583071!
+        Me.Label6.Name = "Label6"
+        Me.Label6.Style = "text-align: right"
+        Me.Label6.Text = "Amount"
+        Me.Label6.Top = 0.0!
+        Me.Label6.Width = 0.5204728!
+        '
+        'Label7
+        '
+        Me.Label7.Height = 0.1771653!
+        Me.Label7.HyperLink = Nothing
+        Me.Label7.Left = 7.433072!
+        Me.Label7.Name = "Label7"
+        Me.Label7.Style = "text-align: right"
+        Me.Label7.Text = "%"
+        Me.Label7.Top = 0.0!
+        Me.Label7.Width = 0.166142!
+        '
+        'Line3
+        '
+        Me.Line3.Height = 0.0!
+        Me.Line3.Left = 0!
+        Me.Line3.LineWeight = 1.0!
+        Me.Line3.Name = "Line3"
+        Me.Line3.Top = 0.2047244!
+        Me.Line3.Width = 7.795278!
+        Me.Line3.X1 = 0!
+        Me.Line3.X2 = 7.795278!
+        Me.Line3.Y1 = 0.2047244!
+        Me.Line3.Y2 = 0.2047244!
+        '
+        'Label8
+        '
+        Me.Label8.Height = 0.1771653!
+        Me.Label8.HyperLink = Nothing
+        Me.Label8.Left = 0.01023622!
+        Me.Label8.Name = "Label8"
+        Me.Label8.Style = "text-align: left"
+        Me.Label8.Text = "Flexi Field"
+        Me.Label8.Top = 0.0!
+        Me.Label8.Width = 1.541339!
+        '
+        'PageFooter1
+        '
+        Me.PageFooter1.CanShrink = True
+        Me.PageFooter1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Page_Number, Me.thin_line, Me.thick_line, Me.Footer_vision})
+        Me.PageFooter1.Height = 0.59375!
+        Me.PageFooter1.Name = "PageFooter1"
+        '
+        'Page_Number
+        '
+        Me.Page_Number.Height = 0.1979167!
+        Me.Page_Number.HyperLink = Nothing
+        Me.Page_Number.Left = 7.214174!
+        Me.Page_Number.Name = "Page_Number"
+        Me.Page_Number.Style = "font-size: 8.25pt; text-align: right"
+        Me.Page_Number.Text = "Page:"
+        Me.Page_Number.Top = 0.03937008!
+        Me.Page_Number.Width = 0.5811024!
+        '
+        'thin_line
+        '
+        Me.thin_line.Height = 0.0!
+        Me.thin_line.Left = 0!
+        Me.thin_line.LineWeight = 1.0!
+        Me.thin_line.Name = "thin_line"
+        Me.thin_line.Top = 0.0!
+        Me.thin_line.Width = 7.795275!
+        Me.thin_line.X1 = 0!
+        Me.thin_line.X2 = 7.795275!
+        Me.thin_line.Y1 = 0!
+        Me.thin_line.Y2 = 0!
+        '
+        'thick_line
+        '
+        Me.thick_line.Height = 0.0!
+        Me.thick_line.Left = 0!
+        Me.thick_line.LineWeight = 3.0!
+        Me.thick_line.Name = "thick_line"
+        Me.thick_line.Top = 0.03937008!
+        Me.thick_line.Width = 7.795275!
+        Me.thick_line.X1 = 0!
+        Me.thick_line.X2 = 7.795275!
+        Me.thick_line.Y1 = 0.03937008!
+        Me.thick_line.Y2 = 0.03937008!
+        '
+        'Footer_vision
+        '
+        Me.Footer_vision.CanShrink = True
+        Me.Footer_vision.Height = 0.1968504!
+        Me.Footer_vision.Left = 0!
+        Me.Footer_vision.Name = "Footer_vision"
+        Me.Footer_vision.Style = "font-size: 9.75pt; font-style: normal"
+        Me.Footer_vision.Text = "Vision"
+        Me.Footer_vision.Top = 0.07125985!
+        Me.Footer_vision.Width = 7.214174!
+        '
+        'Analysis_Flexi_Field
+        '
+        Me.MasterReport = False
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 7.795278!
+        Me.Script = "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
+            Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
+        Me.ScriptLanguage = "VB.NET"
+        Me.Sections.Add(Me.ReportHeader1)
+        Me.Sections.Add(Me.PageHeader1)
+        Me.Sections.Add(Me.Detail1)
+        Me.Sections.Add(Me.PageFooter1)
+        Me.Sections.Add(Me.ReportFooter1)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Arial; font-style: normal; text-decoration: none; font-weight: normal; fo" &
+            "nt-size: 10pt; color: Black; ddo-char-set: 204", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-size: 14pt; font-weight: bold; font-style: ita" &
+            "lic", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
+        CType(Me.Group_Active, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Total, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Alpha_Label, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Percentage, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Title, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Report_Name, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.R_Total, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.r_With, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.R_Without, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Page_Number, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Footer_vision, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+    Private WithEvents Detail1 As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Private WithEvents Group_Active As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Total As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents ReportHeader1 As GrapeCity.ActiveReports.SectionReportModel.ReportHeader
+    Private WithEvents Title As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Report_Name As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Header_line As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Logo As GrapeCity.ActiveReports.SectionReportModel.Picture
+    Private WithEvents ReportFooter1 As GrapeCity.ActiveReports.SectionReportModel.ReportFooter
+    Private WithEvents PageHeader1 As GrapeCity.ActiveReports.SectionReportModel.PageHeader
+    Private WithEvents PageFooter1 As GrapeCity.ActiveReports.SectionReportModel.PageFooter
+    Private WithEvents Page_Number As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents thin_line As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents thick_line As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Footer_vision As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Alpha_Label As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Percentage As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Label1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label2 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label3 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents R_Total As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents r_With As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents R_Without As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Line2 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Label4 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label5 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label6 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label7 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Line3 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Label8 As GrapeCity.ActiveReports.SectionReportModel.Label
+
+    Private Sub PC_Analysis_Report_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+        Dim flexi_id As Integer
+        Dim sv_row As Integer
+        Dim matched As Integer
+        Dim person_id As Integer
+        Dim found As Integer
+        Dim i As Integer
+        Dim j As Integer
+        Dim col() As String
+        Dim tag() As String
+
+        ' An upper bound of -1 makes the arrays empty, so the UBound loops below run zero times
+        ' until the first field is added.
+        ReDim Group_Name(-1)
+        ReDim Group_ID(-1)
+        ReDim Group_Count(-1)
+
+        Call Setup_Report(Me, 0, 0, Title, Logo, Header_line, thin_line, thick_line, Footer_vision, _
+                Detail1, ReportHeader1, PageFooter1, Report_Name, Alpha_Label, 0)
+
+        ' Fields are appended in the order these rows arrive, so this choice sets the row order of
+        ' the report.
+        If pass3 = -1 Then
+          Call OpenSV("qry_flexi_list")
+        Else
+          Call OpenSV("SELECT * FROM qry_flexi_list ORDER BY flexi;")
+        End If
+
+        ReDim col(0)
+        ReDim tag(0)
+        col(0) = "qry_flexi_all"
+        ' This tag must match the "XX" passed to Family_Table_Data below.
+        tag(0) = "XX"
+        Call Report_DB(col, tag)
+        Total_Found = Master_Table.Rows.Count
+        ' Sized from the row count, so every Master_Table row index i has a slot.
+        ReDim Individual_Group_Active(Total_Found)
+
+        For sv_row = 0 To MaxRowSV
+            flexi_id = ViewSV("flexi_id", sv_row)
+            If Suppress_flexi_check(flexi_id) = False Then
+                matched = False
+                ' Every row for this field is visited, so one person can add to several fields'
+                ' counts.
+                For Each row As DataRow In Family_Table_Data("XX", "flexi_id=" & flexi_id)
+                    person_id = mrow(row, "person_id")
+                    For i = 0 To Master_Table.Rows.Count - 1
+                        ' Column 3 of Master_Table is compared with person_id, so this depends on
+                        ' the query's column order.
+                        If Master_Table.Rows(i)(3) = person_id Then
+                            ' This runs for every match, so a person with several fields is queued
+                            ' once per field.
+                            Call Add_To_Email_SMS_Transfer_List(500, i)
+                            found = False
+                            For j = 0 To UBound(Group_ID)
+                                If Group_ID(j) = flexi_id Then
+                                    Individual_Group_Active(i) = 1
+                                    Group_Count(j) = Group_Count(j) + 1
+                                    found = True
+                                    Exit For
+                                End If
+                            Next
+                            ' Only the first Master_Table row with this person_id is counted. This
+                            ' Exit For leaves the i loop.
+                            If found Then Exit For
+                            ReDim Preserve Group_ID(UBound(Group_ID) + 1)
+                            ReDim Preserve Group_Name(UBound(Group_Name) + 1)
+                            ReDim Preserve Group_Count(UBound(Group_Count) + 1)
+                            Group_ID(Group_ID.GetUpperBound(0)) = flexi_id
+                            Group_Name(Group_Name.GetUpperBound(0)) = ViewSV("flexi", sv_row)
+                            Group_Count(Group_Count.GetUpperBound(0)) = 1
+                            Individual_Group_Active(i) = 1
+                            Exit For
+                        End If
+                    Next i
+                Next row
+                ' If no matched person created an entry for this field above, it is added here
+                ' with a count of 0. Every field that is not suppressed still gets a report row.
+                If matched = False Then
+                    found = False
+                    For j = 0 To UBound(Group_ID)
+                        If Group_ID(j) = flexi_id Then
+                            found = True
+                            Exit For
+                        End If
+                    Next
+                    If found = False Then
+                        ReDim Preserve Group_ID(UBound(Group_ID) + 1)
+                        ReDim Preserve Group_Name(UBound(Group_Name) + 1)
+                        ReDim Preserve Group_Count(UBound(Group_Count) + 1)
+                        Group_ID(Group_ID.GetUpperBound(0)) = flexi_id
+                        Group_Name(Group_Name.GetUpperBound(0)) = ViewSV("flexi", sv_row)
+                    End If
+                End If
+            End If
+        Next sv_row
+        For i = 0 To Master_Table.Rows.Count - 1
+            If Individual_Group_Active(i) = 1 Then
+                People_with_group = People_with_group + 1
+            End If
+        Next i
+        ' For example, 48 found with 30 flagged gives 18 without. Field counts can sum to more
+        ' than 30, because one person may hold several fields.
+        People_without_group = Total_Found - People_with_group
+    End Sub
+
+    Private Sub PC_Analysis_Report_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
+        pos = pos + 1
+        If pos > UBound(Group_ID) Then
+            eArgs.EOF = True
+            ' The reset lets a second run of the report start again from the first field.
+            pos = -1
+            Exit Sub
+        End If
+        eArgs.EOF = False
+    End Sub
+
+    Private Sub PageFooter1_Format_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter1.Format
+        Call Report_Page_Number(Page_Number, Me)
+    End Sub
+
+    Private Sub ReportHeader1_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportHeader1.BeforePrint
+        Call Setup_Report_Header(Title, Logo, Header_line)
+    End Sub
+
+    Private Sub Detail1_Format(ByVal sender As Object, ByVal e As EventArgs) Handles Detail1.Format
+        If pos > -1 Then
+            Total.Text = Group_Count(pos)
+            Group_Active.Text = Group_Name(pos)
+            ' The share is taken over everyone found, not only people with a field, so the rows
+            ' need not add up to 100%.
+            Percentage.Text = Percentage_Calc(Group_Count(pos), Total_Found)
+        Else
+            Total.Text = ""
+            Group_Active.Text = ""
+            Percentage.Text = ""
+        End If
+
+    End Sub
+
+    Private Sub ReportHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportHeader1.Format
+        R_Total.Text = Total_Found
+        r_With.Text = People_with_group & " (" & Percentage_Calc(People_with_group, Total_Found) & "%)"
+        R_Without.Text = People_without_group & " (" & Percentage_Calc(People_without_group, Total_Found) & "%)"
+    End Sub
+ 
+End Class

@@ -1,0 +1,54 @@
+Partial Class B_Flexible_Sms_Control
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents manual_group As System.Windows.Forms.GroupBox
+    Friend WithEvents Other_Surname As System.Windows.Forms.CheckBox
+    Friend WithEvents Hidden_Sms As System.Windows.Forms.CheckBox
+    Friend WithEvents btn_down As System.Windows.Forms.Button
+    Friend WithEvents btn_up As System.Windows.Forms.Button
+    Friend WithEvents Order As System.Windows.Forms.CheckedListBox
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents btn_edit As System.Windows.Forms.Button
+    Private WithEvents Sms_List As System.Windows.Forms.DataGridView
+    Friend WithEvents Tag_Amount As System.Windows.Forms.Label
+    Friend WithEvents Tag_label As System.Windows.Forms.Label
+    Friend WithEvents Sms_Text As TXTextControl.TextControl
+    Friend WithEvents Item_list As System.Windows.Forms.ListBox
+    Friend WithEvents ToolStrip3 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton_Given As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Surname As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton1_Clear As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Error_Label As System.Windows.Forms.Label
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents btn_List As System.Windows.Forms.Button
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton_Close As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton_Load As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents Create_and_Send As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Create_only As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton1_tracking As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton_Queue As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton_Help As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Return_Id As System.Windows.Forms.TextBox
+    Friend WithEvents Schedule_Pick_Date As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Schedule_Pick_Time As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btn_Daylight As System.Windows.Forms.Button
+    Friend WithEvents Schedule As System.Windows.Forms.CheckBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Label_Label_Characters As System.Windows.Forms.Label
+    Friend WithEvents label_label_Txt As System.Windows.Forms.Label
+    Friend WithEvents label_Total_Cost As System.Windows.Forms.Label
+    Friend WithEvents label_Txt As System.Windows.Forms.Label
+    Friend WithEvents Label_Characters As System.Windows.Forms.Label
+    Friend WithEvents label_Tagged_txt As System.Windows.Forms.Label
+    Friend WithEvents label_Tracking_txt As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,283 @@
+Imports System.ComponentModel
+Imports System.IO
+
+Partial Public Class B_Flexible_Sms_Control
+    Inherits System.Windows.Forms.Form
+
+    Private Sub btn_account_Click(sender As Object, e As EventArgs) Handles btn_account.Click
+        Try
+            CursorBusy()
+            Process.Start("https://www.smsglobal.com/?aff=YOUR_AFFILIATE_ID")
+            CursorFree()
+
+        Catch ex As Exception
+            Dim msg As String
+            msg = "Unable to load your Web Browser program, you may not have a web browser installed on your computer if you do then manually run the Browser yourself and enter the SMSGlobal Internet address. (https://www.smsglobal.com)"
+            Call err("Smsglobal Account Creation", ex, msg, 0)
+
+        End Try
+    End Sub
+    Private Sub ToolStripButton1_achive_Click(sender As Object, e As EventArgs) Handles ToolStripButton1_achive.Click
+        If Sms_List.CurrentRow IsNot Nothing AndAlso Sms_List.CurrentRow.Index > -1 Then
+            If (family_group = -1) Then
+                PassB = Sms_List.Item(3, Sms_List.CurrentRow.Index).Value 'Cell No
+            Else
+                PassB = Sms_List.Item(4, Sms_List.CurrentRow.Index).Value 'Cell No
+            End If
+
+            ' Len returns 0 for Nothing as well as for an empty string, so an empty cell of either
+            ' kind gives the message below instead of the dialog.
+            If Len(PassB) = 0 Then
+                MsgBox("Currently no phone number exists for this person to find records on", 64, Pc)
+            Else
+                SMS_Archive.ShowDialog()
+            End If
+        Else
+            MsgBox("Please choose which person who you would like to view the archive of messages sent", 64, Pc)
+        End If
+    End Sub
+    Private Sub B_Flexible_Sms_Control_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    End Sub
+
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
+        Dim balance_available As Integer
+        Dim balance_text As String
+        Dim amount_exists As Single
+        Dim msg As String
+
+        Try
+            timer_count += 1
+            balance_available = 0
+            balance_text = ""
+            Call SMS_Find_Balance(balance_available, balance_text, amount_exists, Sms_Name, Sms_Password, Sms_International_Area, Sms_Cost)
+            ' The new balance counts as a change only when its text differs from the label. The
+            ' first such difference stops polling, so only one update message is shown.
+            If balance_text <> Label_Available_Credit.Text Then
+                Sms_Credit_Available = amount_exists
+                Label_Available_Credit.Text = balance_text
+                Label_Txt_available.Text = balance_available
+
+                Timer2.Enabled = False
+                MsgBox("The SMS account has just been updated with a new account balance of " & balance_text & " since sending the last messages", 64, Pc)
+            End If
+
+            ' Unless a change turns up first, polling stops for good after 30 ticks.
+            If timer_count = 30 Then
+                Timer2.Enabled = False
+            End If
+
+        Catch ex As Exception
+            msg = ""
+            Call err("SMS Timer 2 getting new balance", ex, msg, 0)
+
+        End Try
+    End Sub
+
+    Private Sub ToolStrip1_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles ToolStrip1.ItemClicked
+
+    End Sub
+
+    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2_retrieve.Click
+        Try
+            Sms_Retrieve.ShowDialog()
+            If pass1 = -1 Then Exit Sub
+            Dim file_name As String = Sms_Path & PassA & ".Src"
+            Dim reader As New StreamReader(file_name)
+            Dim text As String
+            'This is the source text
+            text = reader.ReadLine()
+            text = text.Replace("!%#", vbCrLf) 'Retrieve the text from the harddrive with carriage returns
+            Sms_Text.Text = text 'Display text from hard drive with carriage returns
+            reader.Close()
+            reader.Dispose()
+
+            ToolStripButton1_save.Enabled = True
+            ' Recording the name makes a later Save overwrite this template without asking for a
+            ' name.
+            saved_name = PassA
+
+            Call Work_Out_Txt_Costs()
+
+        Catch ex As Exception
+            Dim msg As String
+            msg = ""
+            Call err("Load SMS", ex, msg, 0)
+        End Try
+    End Sub
+
+    Private Sub Speller_Switch_Click(sender As Object, e As EventArgs) Handles Speller_Switch.Click
+        Call Spelling_Setup(Sms_Text, Speller_Switch, 1)
+    End Sub
+
+    Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
+        Startup_Background.TxSpellChecker1.OptionsDialog()
+    End Sub
+
+    Private Sub EditUserDictionaryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditUserDictionaryToolStripMenuItem.Click
+        Spelling_User_Edit.ShowDialog()
+        Call Redo_spelling_check(Sms_Text)
+    End Sub
+
+    Private Sub TabControl_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl.SelectedIndexChanged
+    End Sub
+
+    Private Sub Tool_Save_Record_Click(sender As Object, e As EventArgs) Handles Tool_Save_Record.Click
+        ' After the name dialog closes, a pass1 of -1 means it was cancelled and nothing is saved.
+        pass1 = 0
+        Dim name_doesnt_exist As Integer
+
+        name_doesnt_exist = 0
+        ' Once a template has a name, from a load or an earlier save, Save reuses it without
+        ' showing the dialog.
+        If Len(saved_name) > 0 Then
+            name_doesnt_exist = -1
+        End If
+
+        If name_doesnt_exist = 0 Then
+            ' The dialog keeps reopening while the name is taken and the user asks for a different
+            ' one. Answering No saves over the existing template.
+            Do
+                Sms_Save.ShowDialog()
+                If pass1 = -1 Then Exit Sub
+            Loop While File.Exists(Sms_Path & PassA & ".Erc") AndAlso MsgBox("The entered name '" & PassA & "' already exists." & Carriage_R_D & "Save under a different name?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Pc) = MsgBoxResult.Yes
+        Else
+            PassA = saved_name
+        End If
+
+        Call save_SMS()
+    End Sub
+
+
+    Private Sub Tool_Save_As_Click(sender As Object, e As EventArgs) Handles Tool_Save_As.Click
+        Dim file_name As String
+        Dim name_doesnt_exist As Integer
+        Do
+            Sms_Save.ShowDialog()
+            If pass1 = -1 Then Exit Sub
+            name_doesnt_exist = 0
+            file_name = Sms_Path & PassA
+            If File.Exists(file_name & ".Erc") Then
+                ' Answering No overwrites the existing template. Yes sets the flag that shows the
+                ' dialog again.
+                If MsgBox("The entered name '" & PassA & "' already exists." & Carriage_R_D & "Save under a different name?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Pc) = MsgBoxResult.No Then
+                    Call save_SMS()
+                Else
+                    name_doesnt_exist = -1
+                End If
+            Else
+                Call save_SMS()
+            End If
+
+
+        Loop While name_doesnt_exist = -1
+    End Sub
+    Private Sub save_SMS()
+        Dim text_output As String
+        Dim file_name As String
+        Dim writer As StreamWriter
+
+        Try
+            ' The cloud template update runs before the local file is replaced.
+            Call Cloud_SMS_Template_Change_Update()
+            If File.Exists(Sms_Path & PassA & ".Src") Then Kill(Sms_Path & PassA & ".Src")
+
+            file_name = Sms_Path & PassA & ".Src"
+            writer = New StreamWriter(file_name)
+            ' The text is trimmed, then each CRLF becomes "!%#" so the file holds one line that
+            ' ReadLine can restore. For example, "Hi" & vbCrLf & "Bye" is written as "Hi!%#Bye".
+            text_output = Trim(Sms_Text.Text).Replace(vbCrLf, "!%#")
+            writer.Write(text_output)
+            writer.Close()
+            writer.Dispose()
+
+            saved_name = PassA
+
+
+        Catch ex As Exception
+            Dim msg As String
+            msg = ""
+            Call err("Save SMS", ex, msg, 0)
+
+        End Try
+    End Sub
+    Private Sub ContextMenu_Objects_Opening(sender As Object, e As CancelEventArgs) Handles ContextMenu_Clipboard.Opening
+        ' Cut depends on CanCopy, so both need a selection.
+        Context_Cut.Enabled = Sms_Text.CanCopy
+        Context_Copy.Enabled = Sms_Text.CanCopy
+        Context_Paste.Enabled = Sms_Text.CanPaste
+        Context_Undo.Enabled = Sms_Text.CanUndo
+        Context_Redo.Enabled = Sms_Text.CanRedo
+        If Len(Sms_Text.Text) > 0 Then
+            Context_Search.Enabled = True
+        Else
+            Context_Search.Enabled = False
+        End If
+        Context_Undo.Text = "Undo " & Sms_Text.UndoActionName
+        Context_Redo.Text = "Redo " & Sms_Text.RedoActionName
+    End Sub
+
+    Private Sub Context_Cut_Click(sender As Object, e As EventArgs) Handles Context_Cut.Click
+        Sms_Text.Cut()
+    End Sub
+
+    Private Sub Context_Copy_Click(sender As Object, e As EventArgs) Handles Context_Copy.Click
+        Sms_Text.Copy()
+    End Sub
+
+    Private Sub Context_Paste_Click(sender As Object, e As EventArgs) Handles Context_Paste.Click
+        ' The control gets focus before the paste so the text goes in at its caret.
+        Sms_Text.Focus()
+        Sms_Text.Paste()
+    End Sub
+
+    Private Sub Context_Undo_Click(sender As Object, e As EventArgs) Handles Context_Undo.Click
+        Sms_Text.Undo()
+    End Sub
+
+    Private Sub Context_Redo_Click(sender As Object, e As EventArgs) Handles Context_Redo.Click
+        Sms_Text.Redo()
+    End Sub
+
+    Private Sub Context_Search_Click(sender As Object, e As EventArgs) Handles Context_Search.Click
+        Sms_Text.Find()
+    End Sub
+
+    Private Sub Sms_List_Sorted(sender As Object, e As EventArgs) Handles Sms_List.Sorted
+        ' While the messages queued by the sort are processed, sorting_list_manually reads -1. It
+        ' goes back to 0 afterwards.
+        sorting_list_manually = -1
+        Application.DoEvents()
+        sorting_list_manually = 0
+    End Sub
+
+    Private Sub btn_Duty_tag_Click(sender As Object, e As EventArgs) Handles btn_tag.Click
+        Dim amount_tagged As Integer
+
+        amount_tagged = 0
+        For i As Integer = 0 To Sms_List.RowCount - 1
+            ' Only rows with a number in column 1 are ticked. Rows without one keep their current
+            ' tick, and the count covers only the rows ticked in this pass.
+            If Len(Sms_List.Item(1, i).Value) > 0 Then 'If phone number exists then tag.
+                Sms_List.Item(0, i).Value = True
+                amount_tagged += 1
+            End If
+        Next
+        Tag_Amount.Text = amount_tagged
+        Call Work_Out_Txt_Costs()
+    End Sub
+
+    Private Sub btn_duty_Untag_Click(sender As Object, e As EventArgs) Handles btn_untag.Click
+        Dim amount_tagged As Integer
+
+        amount_tagged = 0
+        For i As Integer = 0 To Sms_List.RowCount - 1
+            Sms_List.Item(0, i).Value = False
+        Next
+
+        ' After untagging every row, the count shown is always 0, and the cost is worked out
+        ' again.
+        Tag_Amount.Text = amount_tagged
+        Call Work_Out_Txt_Costs()
+    End Sub
+
+End Class

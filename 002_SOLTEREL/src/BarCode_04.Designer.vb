@@ -1,0 +1,280 @@
+Imports System.ComponentModel
+Imports GrapeCity.ActiveReports
+Imports GrapeCity.ActiveReports.Document.Section
+Imports GrapeCity.ActiveReports.Document
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Public Class BarCode_04
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'NOTE: The following procedure is required by the report designer
+    'You can modify it in the designer.
+    'Do not modify it in the code editor.
+    Private WithEvents Detail1 As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Private WithEvents surname As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents ReportHeader1 As GrapeCity.ActiveReports.SectionReportModel.ReportHeader
+    Private WithEvents Title As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Report_Name As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Header_line As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Logo As GrapeCity.ActiveReports.SectionReportModel.Picture
+    Private WithEvents ReportFooter1 As GrapeCity.ActiveReports.SectionReportModel.ReportFooter
+    Private WithEvents PageHeader1 As GrapeCity.ActiveReports.SectionReportModel.PageHeader
+    Private WithEvents PageFooter1 As GrapeCity.ActiveReports.SectionReportModel.PageFooter
+    Private WithEvents Page_Number As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents thin_line As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents thick_line As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Footer_vision As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Alpha_Label As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Barcode1 As GrapeCity.ActiveReports.SectionReportModel.Barcode
+    Private WithEvents adult_name As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Shape1 As GrapeCity.ActiveReports.SectionReportModel.Shape
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(BarCode_04))
+        Me.Detail1 = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.Shape1 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.surname = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Alpha_Label = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Barcode1 = New GrapeCity.ActiveReports.SectionReportModel.Barcode()
+        Me.adult_name = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.ReportHeader1 = New GrapeCity.ActiveReports.SectionReportModel.ReportHeader()
+        Me.Title = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Report_Name = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Header_line = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Logo = New GrapeCity.ActiveReports.SectionReportModel.Picture()
+        Me.ReportFooter1 = New GrapeCity.ActiveReports.SectionReportModel.ReportFooter()
+        Me.PageHeader1 = New GrapeCity.ActiveReports.SectionReportModel.PageHeader()
+        Me.PageFooter1 = New GrapeCity.ActiveReports.SectionReportModel.PageFooter()
+        Me.Page_Number = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.thin_line = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.thick_line = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Footer_vision = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        CType(Me.surname, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Alpha_Label, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.adult_name, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Title, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Report_Name, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Page_Number, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Footer_vision, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail1
+        '
+        Me.Detail1.ColumnCount = 3
+        Me.Detail1.ColumnSpacing = 0.0!
+        Me.Detail1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Shape1, Me.surname, Me.Alpha_Label, Me.Barcode1, Me.adult_name})
+        Me.Detail1.Height = 1.135728!
+        Me.Detail1.Name = "Detail1"
+        '
+        'Shape1
+        '
+        Me.Shape1.Height = 1.062599!
+        Me.Shape1.Left = 0.02047244!
+        Me.Shape1.Name = "Shape1"
+        Me.Shape1.RoundingRadius = 9.999999!
+        Me.Shape1.Top = 0.003937008!
+        Me.Shape1.Width = 2.479134!
+        '
+        'surname
+        '
+        Me.surname.Height = 0.1968504!
+        Me.surname.Left = 0.1814961!
+        Me.surname.Name = "surname"
+        Me.surname.Style = "font-size: 9.75pt; font-weight: bold; text-align: justify"
+        Me.surname.Text = "Surname"
+        Me.surname.Top = 0.5275591!
+        Me.surname.Width = 2.218898!
+        '
+        'Alpha_Label
+        '
+        Me.Alpha_Label.CanShrink = True
+        Me.Alpha_Label.Height = 0.003937008!
+        Me.Alpha_Label.Left = 0.0!
+        Me.Alpha_Label.Name = "Alpha_Label"
+        Me.Alpha_Label.Style = "font-size: 12pt"
+        Me.Alpha_Label.Text = Nothing
+        Me.Alpha_Label.Top = 0.0!
+        Me.Alpha_Label.Width = 7.283465!
+        '
+        'Barcode1
+        '
+        Me.Barcode1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Barcode1.Height = 0.364567!
+        Me.Barcode1.Left = 0.1712599!
+        Me.Barcode1.Name = "Barcode1"
+        Me.Barcode1.NarrowBarWidth = 1.0!
+        Me.Barcode1.QuietZoneBottom = 0.0!
+        Me.Barcode1.QuietZoneLeft = 0.0!
+        Me.Barcode1.QuietZoneRight = 0.0!
+        Me.Barcode1.QuietZoneTop = 0.0!
+        Me.Barcode1.Text = "Barcode1"
+        Me.Barcode1.Top = 0.08228347!
+        Me.Barcode1.Width = 2.218898!
+        '
+        'adult_name
+        '
+        Me.adult_name.Height = 0.1968504!
+        Me.adult_name.Left = 0.1814961!
+        Me.adult_name.Name = "adult_name"
+        Me.adult_name.Style = "text-align: left"
+        Me.adult_name.Text = "adult_name"
+        Me.adult_name.Top = 0.7870079!
+        Me.adult_name.Width = 2.218898!
+        '
+        'ReportHeader1
+        '
+        Me.ReportHeader1.CanShrink = True
+        Me.ReportHeader1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Title, Me.Report_Name, Me.Header_line, Me.Logo})
+        Me.ReportHeader1.Height = 0.8958333!
+        Me.ReportHeader1.Name = "ReportHeader1"
+        '
+        'Title
+        '
+        Me.Title.CanShrink = True
+        Me.Title.Height = 0.1968504!
+        Me.Title.Left = 0!
+        Me.Title.Name = "Title"
+        Me.Title.Style = "font-size: 9.75pt; font-style: normal"
+        Me.Title.Text = "Title"
+        Me.Title.Top = 0.3003937!
+        Me.Title.Width = 6.150394!
+        '
+        'Report_Name
+        '
+        Me.Report_Name.CanShrink = True
+        Me.Report_Name.Height = 0.2594488!
+        Me.Report_Name.Left = 0!
+        Me.Report_Name.Name = "Report_Name"
+        Me.Report_Name.Style = "font-size: 15.75pt; font-style: normal"
+        Me.Report_Name.Text = "Barcode 4"
+        Me.Report_Name.Top = 0!
+        Me.Report_Name.Width = 6.150394!
+        '
+        'Header_line
+        '
+        Me.Header_line.Height = 0!
+        Me.Header_line.Left = 0.02047244!
+        Me.Header_line.LineWeight = 1.0!
+        Me.Header_line.Name = "Header_line"
+        Me.Header_line.Top = 0.5511811!
+        Me.Header_line.Width = 7.795276!
+        Me.Header_line.X1 = 0.02047244!
+        Me.Header_line.X2 = 7.815748!
+        Me.Header_line.Y1 = 0.5511811!
+        Me.Header_line.Y2 = 0.5511811!
+        '
+        'Logo
+        '
+        Me.Logo.Height = 0.4972441!
+        Me.Logo.HyperLink = Nothing
+        Me.Logo.ImageData = Nothing
+        Me.Logo.Left = 6.181497!
+        Me.Logo.Name = "Logo"
+        Me.Logo.SizeMode = GrapeCity.ActiveReports.SectionReportModel.SizeModes.Zoom
+        Me.Logo.Top = 0!
+        Me.Logo.Width = 1.61378!
+        '
+        'ReportFooter1
+        '
+        Me.ReportFooter1.CanShrink = True
+        Me.ReportFooter1.Height = 0.0!
+        Me.ReportFooter1.Name = "ReportFooter1"
+        '
+        'PageHeader1
+        '
+        Me.PageHeader1.CanShrink = True
+        Me.PageHeader1.Height = 0.0!
+        Me.PageHeader1.Name = "PageHeader1"
+        '
+        'PageFooter1
+        '
+        Me.PageFooter1.CanShrink = True
+        Me.PageFooter1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Page_Number, Me.thin_line, Me.thick_line, Me.Footer_vision})
+        Me.PageFooter1.Height = 0.8542159!
+        Me.PageFooter1.Name = "PageFooter1"
+        '
+        'Page_Number
+        '
+        Me.Page_Number.Height = 0.1979167!
+        Me.Page_Number.HyperLink = Nothing
+        Me.Page_Number.Left = 7.18819!
+        Me.Page_Number.Name = "Page_Number"
+        Me.Page_Number.Style = "font-size: 8.25pt; text-align: right"
+        Me.Page_Number.Text = "Page:"
+        Me.Page_Number.Top = 0.03937008!
+        Me.Page_Number.Width = 0.5811024!
+        '
+        'thin_line
+        '
+        Me.thin_line.Height = 0.0!
+        Me.thin_line.Left = 0.0!
+        Me.thin_line.LineWeight = 1.0!
+        Me.thin_line.Name = "thin_line"
+        Me.thin_line.Top = 0!
+        Me.thin_line.Width = 7.795275!
+        Me.thin_line.X1 = 0!
+        Me.thin_line.X2 = 7.795275!
+        Me.thin_line.Y1 = 0!
+        Me.thin_line.Y2 = 0!
+        '
+        'thick_line
+        '
+        Me.thick_line.Height = 0.0!
+        Me.thick_line.Left = 0.0!
+        Me.thick_line.LineWeight = 3.0!
+        Me.thick_line.Name = "thick_line"
+        Me.thick_line.Top = 0.03937008!
+        Me.thick_line.Width = 7.795275!
+        Me.thick_line.X1 = 0!
+        Me.thick_line.X2 = 7.795275!
+        Me.thick_line.Y1 = 0.03937008!
+        Me.thick_line.Y2 = 0.03937008!
+        '
+        'Footer_vision
+        '
+        Me.Footer_vision.CanShrink = True
+        Me.Footer_vision.Height = 0.1968504!
+        Me.Footer_vision.Left = 0!
+        Me.Footer_vision.Name = "Footer_vision"
+        Me.Footer_vision.Style = "font-size: 9.75pt; font-style: normal"
+        Me.Footer_vision.Text = "Vision"
+        Me.Footer_vision.Top = 0.07125985!
+        Me.Footer_vision.Width = 7.161024!
+        '
+        'BarCode_04
+        '
+        Me.MasterReport = False
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 7.795275!
+        Me.Script = "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
+        Me.ScriptLanguage = "VB.NET"
+        Me.Sections.Add(Me.ReportHeader1)
+        Me.Sections.Add(Me.PageHeader1)
+        Me.Sections.Add(Me.Detail1)
+        Me.Sections.Add(Me.PageFooter1)
+        Me.Sections.Add(Me.ReportFooter1)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Arial; font-style: normal; text-decoration: none; font-weight: normal; fo" &
+                "nt-size: 10pt; color: Black; ddo-char-set: 204", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-size: 14pt; font-weight: bold; font-style: italic", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
+        CType(Me.surname, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Alpha_Label, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.adult_name, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Title, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Report_Name, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Page_Number, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Footer_vision, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+
+End Class

@@ -1,0 +1,419 @@
+Imports System.ComponentModel
+Imports GrapeCity
+Imports GrapeCity.ActiveReports
+Imports GrapeCity.ActiveReports.Document
+Imports GrapeCity.ActiveReports.SectionReportModel
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Public Class BarCode_05
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    Private WithEvents Detail1 As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Private WithEvents surname As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents ReportHeader1 As GrapeCity.ActiveReports.SectionReportModel.ReportHeader
+    Private WithEvents Title As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Report_Name As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Header_line As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Logo As GrapeCity.ActiveReports.SectionReportModel.Picture
+    Private WithEvents ReportFooter1 As GrapeCity.ActiveReports.SectionReportModel.ReportFooter
+    Private WithEvents PageHeader1 As GrapeCity.ActiveReports.SectionReportModel.PageHeader
+    Private WithEvents PageFooter1 As GrapeCity.ActiveReports.SectionReportModel.PageFooter
+    Private WithEvents Page_Number As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents thin_line As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents thick_line As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Footer_vision As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Alpha_Label As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Adult_name As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Line2 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Barcode1 As GrapeCity.ActiveReports.SectionReportModel.Barcode
+    Private WithEvents CrossSectionLine1 As GrapeCity.ActiveReports.SectionReportModel.CrossSectionLine
+    Private WithEvents Line1 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents CrossSectionLine2 As GrapeCity.ActiveReports.SectionReportModel.CrossSectionLine
+    Private WithEvents CrossSectionLine3 As GrapeCity.ActiveReports.SectionReportModel.CrossSectionLine
+    Private WithEvents CrossSectionLine4 As GrapeCity.ActiveReports.SectionReportModel.CrossSectionLine
+    Private WithEvents CrossSectionLine5 As GrapeCity.ActiveReports.SectionReportModel.CrossSectionLine
+    Private WithEvents CrossSectionLine6 As GrapeCity.ActiveReports.SectionReportModel.CrossSectionLine
+
+    ''' <summary>
+    ''' Row cursor kept between FetchData calls and handed to both retrieval helpers; it starts at
+    ''' -1 before any row is read.
+    ''' </summary>
+    Dim pos As Integer = -1
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        MyBase.Dispose(disposing)
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(BarCode_05))
+        Me.Detail1 = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.surname = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Alpha_Label = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Adult_name = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Line2 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Barcode1 = New GrapeCity.ActiveReports.SectionReportModel.Barcode()
+        Me.ReportHeader1 = New GrapeCity.ActiveReports.SectionReportModel.ReportHeader()
+        Me.Title = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Report_Name = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Header_line = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Logo = New GrapeCity.ActiveReports.SectionReportModel.Picture()
+        Me.ReportFooter1 = New GrapeCity.ActiveReports.SectionReportModel.ReportFooter()
+        Me.PageHeader1 = New GrapeCity.ActiveReports.SectionReportModel.PageHeader()
+        Me.CrossSectionLine1 = New GrapeCity.ActiveReports.SectionReportModel.CrossSectionLine()
+        Me.Line1 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.CrossSectionLine2 = New GrapeCity.ActiveReports.SectionReportModel.CrossSectionLine()
+        Me.CrossSectionLine3 = New GrapeCity.ActiveReports.SectionReportModel.CrossSectionLine()
+        Me.CrossSectionLine4 = New GrapeCity.ActiveReports.SectionReportModel.CrossSectionLine()
+        Me.CrossSectionLine5 = New GrapeCity.ActiveReports.SectionReportModel.CrossSectionLine()
+        Me.CrossSectionLine6 = New GrapeCity.ActiveReports.SectionReportModel.CrossSectionLine()
+        Me.PageFooter1 = New GrapeCity.ActiveReports.SectionReportModel.PageFooter()
+        Me.Page_Number = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.thin_line = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.thick_line = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Footer_vision = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        CType(Me.surname, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Alpha_Label, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Adult_name, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Title, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Report_Name, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Page_Number, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Footer_vision, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail1
+        '
+        Me.Detail1.CanShrink = True
+        Me.Detail1.ColumnSpacing = 0!
+        Me.Detail1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.surname, Me.Alpha_Label, Me.Adult_name, Me.Line2, Me.Barcode1})
+        Me.Detail1.Height = 0.6809384!
+        Me.Detail1.Name = "Detail1"
+        '
+        'surname
+        '
+        Me.surname.Height = 0.1968504!
+        Me.surname.Left = 0.0937008!
+        Me.surname.Name = "surname"
+        Me.surname.Text = "Surname"
+        Me.surname.Top = 0.1043307!
+        Me.surname.Width = 1.587402!
+        '
+        'Alpha_Label
+        '
+        Me.Alpha_Label.CanShrink = True
+        Me.Alpha_Label.Height = 0.003937008!
+        Me.Alpha_Label.Left = 0!
+        Me.Alpha_Label.Name = "Alpha_Label"
+        Me.Alpha_Label.Style = "font-size: 12pt"
+        Me.Alpha_Label.Text = Nothing
+        Me.Alpha_Label.Top = 0!
+        Me.Alpha_Label.Width = 7.283465!
+        '
+        'Adult_name
+        '
+        Me.Adult_name.Height = 0.1968504!
+        Me.Adult_name.Left = 1.754331!
+        Me.Adult_name.Name = "Adult_name"
+        Me.Adult_name.Text = "Adult Name"
+        Me.Adult_name.Top = 0.1043307!
+        Me.Adult_name.Width = 1.514567!
+        '
+        'Line2
+        '
+        Me.Line2.Height = 0!
+        Me.Line2.Left = 0!
+        Me.Line2.LineWeight = 1.0!
+        Me.Line2.Name = "Line2"
+        Me.Line2.Top = 0.4622048!
+        Me.Line2.Width = 7.795275!
+        Me.Line2.X1 = 0!
+        Me.Line2.X2 = 7.795275!
+        Me.Line2.Y1 = 0.4622048!
+        Me.Line2.Y2 = 0.4622048!
+        '
+        'Barcode1
+        '
+        Me.Barcode1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Barcode1.Height = 0.364567!
+        Me.Barcode1.Left = 3.366142!
+        Me.Barcode1.Name = "Barcode1"
+        Me.Barcode1.NarrowBarWidth = 1.0!
+        Me.Barcode1.QuietZoneBottom = 0!
+        Me.Barcode1.QuietZoneLeft = 0!
+        Me.Barcode1.QuietZoneRight = 0!
+        Me.Barcode1.QuietZoneTop = 0!
+        Me.Barcode1.Text = "Barcode1"
+        Me.Barcode1.Top = 0.03464567!
+        Me.Barcode1.Width = 2.375197!
+        '
+        'ReportHeader1
+        '
+        Me.ReportHeader1.CanShrink = True
+        Me.ReportHeader1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Title, Me.Report_Name, Me.Header_line, Me.Logo})
+        Me.ReportHeader1.Height = 0.6354166!
+        Me.ReportHeader1.Name = "ReportHeader1"
+        '
+        'Title
+        '
+        Me.Title.CanShrink = True
+        Me.Title.Height = 0.1968504!
+        Me.Title.Left = 0!
+        Me.Title.Name = "Title"
+        Me.Title.Style = "font-size: 9.75pt; font-style: normal"
+        Me.Title.Text = "Title"
+        Me.Title.Top = 0.3003937!
+        Me.Title.Width = 6.150394!
+        '
+        'Report_Name
+        '
+        Me.Report_Name.CanShrink = True
+        Me.Report_Name.Height = 0.2594488!
+        Me.Report_Name.Left = 0!
+        Me.Report_Name.Name = "Report_Name"
+        Me.Report_Name.Style = "font-size: 15.75pt; font-style: normal"
+        Me.Report_Name.Text = "Barcode 5"
+        Me.Report_Name.Top = 0!
+        Me.Report_Name.Width = 6.150394!
+        '
+        'Header_line
+        '
+        Me.Header_line.Height = 0!
+        Me.Header_line.Left = 0!
+        Me.Header_line.LineWeight = 1.0!
+        Me.Header_line.Name = "Header_line"
+        Me.Header_line.Top = 0.5511811!
+        Me.Header_line.Width = 7.795275!
+        Me.Header_line.X1 = 0!
+        Me.Header_line.X2 = 7.795275!
+        Me.Header_line.Y1 = 0.5511811!
+        Me.Header_line.Y2 = 0.5511811!
+        '
+        'Logo
+        '
+        Me.Logo.Height = 0.4972441!
+        Me.Logo.HyperLink = Nothing
+        Me.Logo.ImageData = Nothing
+        Me.Logo.Left = 6.181497!
+        Me.Logo.Name = "Logo"
+        Me.Logo.SizeMode = GrapeCity.ActiveReports.SectionReportModel.SizeModes.Zoom
+        Me.Logo.Top = 0!
+        Me.Logo.Width = 1.61378!
+        '
+        'ReportFooter1
+        '
+        Me.ReportFooter1.CanShrink = True
+        Me.ReportFooter1.Height = 0!
+        Me.ReportFooter1.Name = "ReportFooter1"
+        '
+        'PageHeader1
+        '
+        Me.PageHeader1.CanShrink = True
+        Me.PageHeader1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.CrossSectionLine1, Me.Line1, Me.CrossSectionLine2, Me.CrossSectionLine3, Me.CrossSectionLine4, Me.CrossSectionLine5, Me.CrossSectionLine6})
+        Me.PageHeader1.Height = 0.4479167!
+        Me.PageHeader1.Name = "PageHeader1"
+        '
+        'CrossSectionLine1
+        '
+        Me.CrossSectionLine1.Bottom = 6.576255E-05!
+        Me.CrossSectionLine1.Left = 6.615355!
+        Me.CrossSectionLine1.LineWeight = 1.0!
+        Me.CrossSectionLine1.Name = "CrossSectionLine1"
+        Me.CrossSectionLine1.Top = 3.576279E-07!
+        '
+        'Line1
+        '
+        Me.Line1.Height = 0!
+        Me.Line1.Left = 0!
+        Me.Line1.LineWeight = 1.0!
+        Me.Line1.Name = "Line1"
+        Me.Line1.Top = 0.3854167!
+        Me.Line1.Width = 7.795275!
+        Me.Line1.X1 = 0!
+        Me.Line1.X2 = 7.795275!
+        Me.Line1.Y1 = 0.3854167!
+        Me.Line1.Y2 = 0.3854167!
+        '
+        'CrossSectionLine2
+        '
+        Me.CrossSectionLine2.Bottom = 0!
+        Me.CrossSectionLine2.Left = 7.018898!
+        Me.CrossSectionLine2.LineWeight = 1.0!
+        Me.CrossSectionLine2.Name = "CrossSectionLine2"
+        Me.CrossSectionLine2.Top = 0!
+        '
+        'CrossSectionLine3
+        '
+        Me.CrossSectionLine3.Bottom = 0!
+        Me.CrossSectionLine3.Left = 6.210237!
+        Me.CrossSectionLine3.LineWeight = 1.0!
+        Me.CrossSectionLine3.Name = "CrossSectionLine3"
+        Me.CrossSectionLine3.Top = 0!
+        '
+        'CrossSectionLine4
+        '
+        Me.CrossSectionLine4.Bottom = 0!
+        Me.CrossSectionLine4.Left = 7.418111!
+        Me.CrossSectionLine4.LineWeight = 1.0!
+        Me.CrossSectionLine4.Name = "CrossSectionLine4"
+        Me.CrossSectionLine4.Top = 0!
+        '
+        'CrossSectionLine5
+        '
+        Me.CrossSectionLine5.Bottom = 0!
+        Me.CrossSectionLine5.Left = 7.795275!
+        Me.CrossSectionLine5.LineWeight = 1.0!
+        Me.CrossSectionLine5.Name = "CrossSectionLine5"
+        Me.CrossSectionLine5.Top = 0!
+        '
+        'CrossSectionLine6
+        '
+        Me.CrossSectionLine6.Bottom = 0!
+        Me.CrossSectionLine6.Left = 5.841733!
+        Me.CrossSectionLine6.LineWeight = 1.0!
+        Me.CrossSectionLine6.Name = "CrossSectionLine6"
+        Me.CrossSectionLine6.Top = 0!
+        '
+        'PageFooter1
+        '
+        Me.PageFooter1.CanShrink = True
+        Me.PageFooter1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Page_Number, Me.thin_line, Me.thick_line, Me.Footer_vision})
+        Me.PageFooter1.Height = 0.9062992!
+        Me.PageFooter1.Name = "PageFooter1"
+        '
+        'Page_Number
+        '
+        Me.Page_Number.Height = 0.1979167!
+        Me.Page_Number.HyperLink = Nothing
+        Me.Page_Number.Left = 7.18819!
+        Me.Page_Number.Name = "Page_Number"
+        Me.Page_Number.Style = "font-size: 8.25pt; text-align: right"
+        Me.Page_Number.Text = "Page:"
+        Me.Page_Number.Top = 0.03937008!
+        Me.Page_Number.Width = 0.5811024!
+        '
+        'thin_line
+        '
+        Me.thin_line.Height = 0!
+        Me.thin_line.Left = 0!
+        Me.thin_line.LineWeight = 1.0!
+        Me.thin_line.Name = "thin_line"
+        Me.thin_line.Top = 0!
+        Me.thin_line.Width = 7.795275!
+        Me.thin_line.X1 = 0!
+        Me.thin_line.X2 = 7.795275!
+        Me.thin_line.Y1 = 0!
+        Me.thin_line.Y2 = 0!
+        '
+        'thick_line
+        '
+        Me.thick_line.Height = 0!
+        Me.thick_line.Left = 0!
+        Me.thick_line.LineWeight = 3.0!
+        Me.thick_line.Name = "thick_line"
+        Me.thick_line.Top = 0.03937008!
+        Me.thick_line.Width = 7.795275!
+        Me.thick_line.X1 = 0!
+        Me.thick_line.X2 = 7.795275!
+        Me.thick_line.Y1 = 0.03937008!
+        Me.thick_line.Y2 = 0.03937008!
+        '
+        'Footer_vision
+        '
+        Me.Footer_vision.CanShrink = True
+        Me.Footer_vision.Height = 0.1968504!
+        Me.Footer_vision.Left = 0!
+        Me.Footer_vision.Name = "Footer_vision"
+        Me.Footer_vision.Style = "font-size: 9.75pt; font-style: normal"
+        Me.Footer_vision.Text = "Vision"
+        Me.Footer_vision.Top = 0.08149607!
+        Me.Footer_vision.Width = 7.161024!
+        '
+        'BarCode_05
+        '
+        Me.MasterReport = False
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 7.795275!
+        Me.Script = vbCrLf & vbCrLf & vbCrLf & vbCrLf
+        Me.ScriptLanguage = "VB.NET"
+        Me.Sections.Add(Me.ReportHeader1)
+        Me.Sections.Add(Me.PageHeader1)
+        Me.Sections.Add(Me.Detail1)
+        Me.Sections.Add(Me.PageFooter1)
+        Me.Sections.Add(Me.ReportFooter1)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Arial; font-style: normal; text-decoration: none; font-weight: normal; font-size: 10pt; color: Black; ddo-char-set: 204", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-size: 14pt; font-weight: bold; font-style: italic", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
+        CType(Me.surname, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Alpha_Label, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Adult_name, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Title, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Report_Name, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Page_Number, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Footer_vision, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+    End Sub
+
+    ''' <summary>
+    ''' ReportStart is raised once, before the first FetchData, so the shared layout and data tables
+    ''' are set up before any row is read.
+    ''' </summary>
+    Private Sub PC_Report_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+
+        '     Report specific setup in this section
+
+        Call Setup_Report(Me, 0, 0, Title, Logo, Header_line, thin_line, thick_line, Footer_vision, Detail1, ReportHeader1, PageFooter1, Report_Name, Alpha_Label, 0)
+        Call Setup_Report_Data_Tables()
+
+    End Sub
+
+
+    ''' <summary>
+    ''' eArgs goes only to Retrieve_Report_End, so only that call can end the data.
+    ''' </summary>
+    Private Sub PC_Report_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
+
+        Retrieve_Report_Names2(Nothing, Nothing, pos, 2, surname, Detail1, Alpha_Label, Adult_name, Nothing)
+        ' Follows the names call so it sees pos as that call left it.
+        Call Retrieve_Report_End(pos, eArgs)
+
+        ' Runs on every fetch, so the transfer list grows row by row as the report reads them.
+        Add_To_Email_SMS_Transfer_List(500, -1)  'table , item not used 
+
+    End Sub
+
+    ''' <summary>
+    ''' Footer Format runs on every page, so the number is refreshed per page.
+    ''' </summary>
+    Private Sub PageFooter1_Format_1(sender As Object, e As EventArgs) Handles PageFooter1.Format
+        Call Report_Page_Number(Page_Number, Me)
+
+    End Sub
+
+    ''' <summary>
+    ''' The report header prints once, so this setup runs once per report run.
+    ''' </summary>
+    Private Sub ReportHeader1_BeforePrint(sender As Object, e As EventArgs) Handles ReportHeader1.BeforePrint
+        ' this sets up the report header
+        Call Setup_Report_Header(Title, Logo, Header_line)
+
+    End Sub
+
+    Private Sub Detail1_Format(sender As Object, e As EventArgs) Handles Detail1.Format
+        ' Detail Format follows FetchData for the same row, so this reads the identifier just
+        ' fetched; an identifier of 1234 prints as the barcode "1234P".
+        Barcode1.Text = CStr(Report_person_id(0)) & "P"
+
+    End Sub
+
+    Private Sub PageHeader1_Format(sender As Object, e As EventArgs) Handles PageHeader1.Format
+
+    End Sub
+
+End Class

@@ -1,0 +1,38 @@
+Imports GrapeCity.ActiveReports
+
+Public Class Check_List_06
+
+    ''' <summary>
+    ''' Row cursor kept between FetchData calls; starts at -1 and is passed to both fetch helpers.
+    ''' </summary>
+    Private pos As Integer = -1
+
+    Private Sub PC_Report_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
+        Report_Setup.Setup_Report(Me, 0, 0, Title, Logo, Header_line, thin_line, thick_line, Footer_vision,
+                                  Detail1, ReportHeader1, PageFooter1, Report_Name, Alpha_Label, 0)
+        Report_Setup.Setup_Report_Data_Tables()
+    End Sub
+
+    Private Sub PC_Report_FetchData(ByVal sender As Object, ByVal eArgs As FetchEventArgs) Handles Me.FetchData
+        Report_Names.Retrieve_Report_Names2(0, 0, pos, 2, surname, Detail1, Alpha_Label, Adult_name, Nothing)
+        ' Keep this after the name retrieval, since both calls read pos in this order.
+        Reports_Common.Retrieve_Report_End(pos, eArgs)
+        ' Runs on every FetchData call, including the one that reaches the end.
+        Sms_Email_Gathering.Add_To_Email_SMS_Transfer_List(500, -1)
+
+
+    End Sub
+
+    Private Sub PageFooter1_Format_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter1.Format
+        Report_Setup.Report_Page_Number(Page_Number, Me)
+    End Sub
+
+    Private Sub ReportHeader1_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportHeader1.BeforePrint
+        Report_Setup.Setup_Report_Header(Title, Logo, Header_line)
+
+    End Sub
+
+    Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
+
+    End Sub
+End Class

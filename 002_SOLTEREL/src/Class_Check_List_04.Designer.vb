@@ -1,0 +1,405 @@
+Imports GrapeCity.ActiveReports
+Imports GrapeCity.ActiveReports.Document.Section
+Imports GrapeCity.ActiveReports.SectionReportModel
+Imports System.ComponentModel
+''' <summary>
+''' Summary description for Class_Check_List_04.
+''' </summary>
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Public Class Class_Check_List_04
+    Inherits SectionReport
+    Private WithEvents Detail1 As Detail
+    Public Sub New()
+        MyBase.New()
+        '
+        ' Note: This call is required by the ActiveReports Designer.
+        '
+        InitializeComponent()
+    End Sub
+    Protected Overloads Overrides Sub Dispose(disposing As Boolean)
+        ' do not remove: put clean up code in Document_Close event
+        MyBase.Dispose(disposing)
+    End Sub
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Class_Check_List_04))
+        Me.Detail1 = New Detail()
+        Me.surname = New TextBox()
+        Me.Alpha_Label = New TextBox()
+        Me.Adult_name = New TextBox()
+        Me.Line2 = New Line()
+        Me.ReportHeader1 = New ReportHeader()
+        Me.Title = New TextBox()
+        Me.Report_Name = New TextBox()
+        Me.Header_line = New Line()
+        Me.Logo = New Picture()
+        Me.ReportFooter1 = New ReportFooter()
+        Me.PageHeader1 = New PageHeader()
+        Me.Line1 = New Line()
+        Me.CrossSectionLine2 = New CrossSectionLine()
+        Me.CrossSectionLine4 = New CrossSectionLine()
+        Me.CrossSectionLine6 = New CrossSectionLine()
+        Me.CrossSectionLine8 = New CrossSectionLine()
+        Me.CrossSectionLine10 = New CrossSectionLine()
+        Me.CrossSectionLine12 = New CrossSectionLine()
+        Me.CrossSectionLine14 = New CrossSectionLine()
+        Me.CrossSectionLine16 = New CrossSectionLine()
+        Me.CrossSectionLine18 = New CrossSectionLine()
+        Me.CrossSectionLine20 = New CrossSectionLine()
+        Me.CrossSectionLine22 = New CrossSectionLine()
+        Me.CrossSectionLine1 = New CrossSectionLine()
+        Me.PageFooter1 = New PageFooter()
+        Me.Page_Number = New Label()
+        Me.thin_line = New Line()
+        Me.thick_line = New Line()
+        Me.Footer_vision = New TextBox()
+        CType(Me.surname, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Alpha_Label, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Adult_name, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Title, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Report_Name, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Page_Number, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Footer_vision, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail1
+        '
+        Me.Detail1.CanShrink = True
+        Me.Detail1.ColumnSpacing = 0!
+        Me.Detail1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.surname, Me.Alpha_Label, Me.Adult_name, Me.Line2})
+        Me.Detail1.Height = 0.7499999!
+        Me.Detail1.Name = "Detail1"
+        '
+        'surname
+        '
+        Me.surname.Height = 0.1968504!
+        Me.surname.Left = 0!
+        Me.surname.Name = "surname"
+        Me.surname.Text = "Surname"
+        Me.surname.Top = 0.003937008!
+        Me.surname.Width = 1.743701!
+        '
+        'Alpha_Label
+        '
+        Me.Alpha_Label.CanShrink = True
+        Me.Alpha_Label.Height = 0.003937008!
+        Me.Alpha_Label.Left = 0!
+        Me.Alpha_Label.Name = "Alpha_Label"
+        Me.Alpha_Label.Style = "font-size: 12pt"
+        Me.Alpha_Label.Text = Nothing
+        Me.Alpha_Label.Top = 0!
+        Me.Alpha_Label.Width = 7.283465!
+        '
+        'Adult_name
+        '
+        Me.Adult_name.CanShrink = True
+        Me.Adult_name.Height = 0.1968504!
+        Me.Adult_name.Left = 1.743701!
+        Me.Adult_name.Name = "Adult_name"
+        Me.Adult_name.Text = "Adult Name"
+        Me.Adult_name.Top = 0.003937008!
+        Me.Adult_name.Width = 1.702362!
+        '
+        'Line2
+        '
+        Me.Line2.Height = 0!
+        Me.Line2.Left = 0!
+        Me.Line2.LineWeight = 1!
+        Me.Line2.Name = "Line2"
+        Me.Line2.Top = 0.3913386!
+        Me.Line2.Width = 7.795275!
+        Me.Line2.X1 = 0!
+        Me.Line2.X2 = 7.795275!
+        Me.Line2.Y1 = 0.3913386!
+        Me.Line2.Y2 = 0.3913386!
+        '
+        'ReportHeader1
+        '
+        Me.ReportHeader1.CanShrink = True
+        Me.ReportHeader1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Title, Me.Report_Name, Me.Header_line, Me.Logo})
+        Me.ReportHeader1.Height = 0.6354166!
+        Me.ReportHeader1.Name = "ReportHeader1"
+        '
+        'Title
+        '
+        Me.Title.CanShrink = True
+        Me.Title.Height = 0.1968504!
+        Me.Title.Left = 0!
+        Me.Title.Name = "Title"
+        Me.Title.Style = "font-size: 9.75pt; font-style: normal"
+        Me.Title.Text = "Title"
+        Me.Title.Top = 0.3003937!
+        Me.Title.Width = 6.139764!
+        '
+        'Report_Name
+        '
+        Me.Report_Name.CanShrink = True
+        Me.Report_Name.Height = 0.2594488!
+        Me.Report_Name.Left = 0!
+        Me.Report_Name.Name = "Report_Name"
+        Me.Report_Name.Style = "font-size: 15.75pt; font-style: normal"
+        Me.Report_Name.Text = "Check List 4"
+        Me.Report_Name.Top = 0!
+        Me.Report_Name.Width = 6.139764!
+        '
+        'Header_line
+        '
+        Me.Header_line.Height = 0!
+        Me.Header_line.Left = 0!
+        Me.Header_line.LineWeight = 1!
+        Me.Header_line.Name = "Header_line"
+        Me.Header_line.Top = 0.5511811!
+        Me.Header_line.Width = 7.795275!
+        Me.Header_line.X1 = 0!
+        Me.Header_line.X2 = 7.795275!
+        Me.Header_line.Y1 = 0.5511811!
+        Me.Header_line.Y2 = 0.5511811!
+        '
+        'Logo
+        '
+        Me.Logo.Height = 0.4972441!
+        Me.Logo.HyperLink = Nothing
+        Me.Logo.ImageData = Nothing
+        Me.Logo.Left = 6.183071!
+        Me.Logo.Name = "Logo"
+        Me.Logo.SizeMode = SizeModes.Zoom
+        Me.Logo.Top = 0!
+        Me.Logo.Width = 1.580709!
+        '
+        'ReportFooter1
+        '
+        Me.ReportFooter1.CanShrink = True
+        Me.ReportFooter1.Height = 0!
+        Me.ReportFooter1.Name = "ReportFooter1"
+        '
+        'PageHeader1
+        '
+        Me.PageHeader1.CanShrink = True
+        Me.PageHeader1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Line1, Me.CrossSectionLine2, Me.CrossSectionLine4, Me.CrossSectionLine6, Me.CrossSectionLine8, Me.CrossSectionLine10, Me.CrossSectionLine12, Me.CrossSectionLine14, Me.CrossSectionLine16, Me.CrossSectionLine18, Me.CrossSectionLine20, Me.CrossSectionLine22, Me.CrossSectionLine1})
+        Me.PageHeader1.Height = 0.4375!
+        Me.PageHeader1.Name = "PageHeader1"
+        '
+        'Line1
+        '
+        Me.Line1.Height = 0!
+        Me.Line1.Left = 0!
+        Me.Line1.LineWeight = 1!
+        Me.Line1.Name = "Line1"
+        Me.Line1.Top = 0.4!
+        Me.Line1.Width = 7.795275!
+        Me.Line1.X1 = 0!
+        Me.Line1.X2 = 7.795275!
+        Me.Line1.Y1 = 0.4!
+        Me.Line1.Y2 = 0.4!
+        '
+        'CrossSectionLine2
+        '
+        Me.CrossSectionLine2.Bottom = 0!
+        Me.CrossSectionLine2.Left = 3.480709!
+        Me.CrossSectionLine2.LineWeight = 1!
+        Me.CrossSectionLine2.Name = "CrossSectionLine2"
+        Me.CrossSectionLine2.Top = 0!
+        '
+        'CrossSectionLine4
+        '
+        Me.CrossSectionLine4.Bottom = 0!
+        Me.CrossSectionLine4.Left = 3.865749!
+        Me.CrossSectionLine4.LineWeight = 1!
+        Me.CrossSectionLine4.Name = "CrossSectionLine4"
+        Me.CrossSectionLine4.Top = 0!
+        '
+        'CrossSectionLine6
+        '
+        Me.CrossSectionLine6.Bottom = 9.841472E-05!
+        Me.CrossSectionLine6.Left = 4.262205!
+        Me.CrossSectionLine6.LineWeight = 1!
+        Me.CrossSectionLine6.Name = "CrossSectionLine6"
+        Me.CrossSectionLine6.Top = 0!
+        '
+        'CrossSectionLine8
+        '
+        Me.CrossSectionLine8.Bottom = 0!
+        Me.CrossSectionLine8.Left = 4.657875!
+        Me.CrossSectionLine8.LineWeight = 1!
+        Me.CrossSectionLine8.Name = "CrossSectionLine8"
+        Me.CrossSectionLine8.Top = 0!
+        '
+        'CrossSectionLine10
+        '
+        Me.CrossSectionLine10.Bottom = 0!
+        Me.CrossSectionLine10.Left = 5.053544!
+        Me.CrossSectionLine10.LineWeight = 1!
+        Me.CrossSectionLine10.Name = "CrossSectionLine10"
+        Me.CrossSectionLine10.Top = 0!
+        '
+        'CrossSectionLine12
+        '
+        Me.CrossSectionLine12.Bottom = 0!
+        Me.CrossSectionLine12.Left = 5.449213!
+        Me.CrossSectionLine12.LineWeight = 1!
+        Me.CrossSectionLine12.Name = "CrossSectionLine12"
+        Me.CrossSectionLine12.Top = 0!
+        '
+        'CrossSectionLine14
+        '
+        Me.CrossSectionLine14.Bottom = 0!
+        Me.CrossSectionLine14.Left = 5.834647!
+        Me.CrossSectionLine14.LineWeight = 1!
+        Me.CrossSectionLine14.Name = "CrossSectionLine14"
+        Me.CrossSectionLine14.Top = 0!
+        '
+        'CrossSectionLine16
+        '
+        Me.CrossSectionLine16.Bottom = 0!
+        Me.CrossSectionLine16.Left = 6.230709!
+        Me.CrossSectionLine16.LineWeight = 1!
+        Me.CrossSectionLine16.Name = "CrossSectionLine16"
+        Me.CrossSectionLine16.Top = 0!
+        '
+        'CrossSectionLine18
+        '
+        Me.CrossSectionLine18.Bottom = 0!
+        Me.CrossSectionLine18.Left = 6.626379!
+        Me.CrossSectionLine18.LineWeight = 1!
+        Me.CrossSectionLine18.Name = "CrossSectionLine18"
+        Me.CrossSectionLine18.Top = 0!
+        '
+        'CrossSectionLine20
+        '
+        Me.CrossSectionLine20.Bottom = 0!
+        Me.CrossSectionLine20.Left = 7.022097!
+        Me.CrossSectionLine20.LineWeight = 1!
+        Me.CrossSectionLine20.Name = "CrossSectionLine20"
+        Me.CrossSectionLine20.Top = 0!
+        '
+        'CrossSectionLine22
+        '
+        Me.CrossSectionLine22.Bottom = 0!
+        Me.CrossSectionLine22.Left = 7.41793!
+        Me.CrossSectionLine22.LineWeight = 1!
+        Me.CrossSectionLine22.Name = "CrossSectionLine22"
+        Me.CrossSectionLine22.Top = 0!
+        '
+        'CrossSectionLine1
+        '
+        Me.CrossSectionLine1.Bottom = 0!
+        Me.CrossSectionLine1.Left = 7.795275!
+        Me.CrossSectionLine1.LineWeight = 1!
+        Me.CrossSectionLine1.Name = "CrossSectionLine1"
+        Me.CrossSectionLine1.Top = 0!
+        '
+        'PageFooter1
+        '
+        Me.PageFooter1.CanShrink = True
+        Me.PageFooter1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Page_Number, Me.thin_line, Me.thick_line, Me.Footer_vision})
+        Me.PageFooter1.Height = 0.59375!
+        Me.PageFooter1.Name = "PageFooter1"
+        '
+        'Page_Number
+        '
+        Me.Page_Number.Height = 0.1979167!
+        Me.Page_Number.HyperLink = Nothing
+        Me.Page_Number.Left = 7.201575!
+        Me.Page_Number.Name = "Page_Number"
+        Me.Page_Number.Style = "font-size: 8.25pt; text-align: right"
+        Me.Page_Number.Text = "Page:"
+        Me.Page_Number.Top = 0.03937008!
+        Me.Page_Number.Width = 0.5811024!
+        '
+        'thin_line
+        '
+        Me.thin_line.Height = 0!
+        Me.thin_line.Left = 0!
+        Me.thin_line.LineWeight = 1!
+        Me.thin_line.Name = "thin_line"
+        Me.thin_line.Top = 0!
+        Me.thin_line.Width = 7.795275!
+        Me.thin_line.X1 = 0!
+        Me.thin_line.X2 = 7.795275!
+        Me.thin_line.Y1 = 0!
+        Me.thin_line.Y2 = 0!
+        '
+        'thick_line
+        '
+        Me.thick_line.Height = 0!
+        Me.thick_line.Left = 0!
+        Me.thick_line.LineWeight = 3!
+        Me.thick_line.Name = "thick_line"
+        Me.thick_line.Top = 0.03937008!
+        Me.thick_line.Width = 7.795275!
+        Me.thick_line.X1 = 0!
+        Me.thick_line.X2 = 7.795275!
+        Me.thick_line.Y1 = 0.03937008!
+        Me.thick_line.Y2 = 0.03937008!
+        '
+        'Footer_vision
+        '
+        Me.Footer_vision.CanShrink = True
+        Me.Footer_vision.Height = 0.1968504!
+        Me.Footer_vision.Left = 0!
+        Me.Footer_vision.Name = "Footer_vision"
+        Me.Footer_vision.Style = "font-size: 9.75pt; font-style: normal"
+        Me.Footer_vision.Text = "Vision"
+        Me.Footer_vision.Top = 0.07125985!
+        Me.Footer_vision.Width = 7.192126!
+        '
+        'Class_Check_List_04
+        '
+        Me.MasterReport = False
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 7.795275!
+        Me.Script = vbCrLf & vbCrLf & vbCrLf & vbCrLf
+        Me.ScriptLanguage = "VB.NET"
+        Me.Sections.Add(Me.ReportHeader1)
+        Me.Sections.Add(Me.PageHeader1)
+        Me.Sections.Add(Me.Detail1)
+        Me.Sections.Add(Me.PageFooter1)
+        Me.Sections.Add(Me.ReportFooter1)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Arial; font-style: normal; text-decoration: none; font-weight: normal; " &
+            "font-size: 10pt; color: Black; ddo-char-set: 204", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-size: 14pt; font-weight: bold; font-style: italic", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
+        CType(Me.surname, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Alpha_Label, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Adult_name, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Title, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Report_Name, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Page_Number, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Footer_vision, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+    Private WithEvents surname As TextBox
+    Private WithEvents ReportHeader1 As ReportHeader
+    Private WithEvents Title As TextBox
+    Private WithEvents Report_Name As TextBox
+    Private WithEvents Header_line As Line
+    Private WithEvents Logo As Picture
+    Private WithEvents ReportFooter1 As ReportFooter
+    Private WithEvents PageHeader1 As PageHeader
+    Private WithEvents PageFooter1 As PageFooter
+    Private WithEvents Page_Number As Label
+    Private WithEvents thin_line As Line
+    Private WithEvents thick_line As Line
+    Private WithEvents Footer_vision As TextBox
+    Private WithEvents Alpha_Label As TextBox
+    Private WithEvents Adult_name As TextBox
+    Private WithEvents Line1 As Line
+    Private WithEvents CrossSectionLine2 As CrossSectionLine
+    Private WithEvents CrossSectionLine4 As CrossSectionLine
+    Private WithEvents CrossSectionLine6 As CrossSectionLine
+    Private WithEvents CrossSectionLine8 As CrossSectionLine
+    Private WithEvents CrossSectionLine10 As CrossSectionLine
+    Private WithEvents CrossSectionLine12 As CrossSectionLine
+    Private WithEvents CrossSectionLine14 As CrossSectionLine
+    Private WithEvents CrossSectionLine16 As CrossSectionLine
+    Private WithEvents CrossSectionLine18 As CrossSectionLine
+    Private WithEvents CrossSectionLine20 As CrossSectionLine
+    Private WithEvents CrossSectionLine22 As CrossSectionLine
+    Private WithEvents Line2 As Line
+    Private WithEvents CrossSectionLine1 As CrossSectionLine
+End Class

@@ -1,0 +1,80 @@
+Imports System.IO
+
+Module Cloud_Common
+
+    ''' <summary>
+    ''' Appends one line, creating the file if it is absent. Write errors go to Cloud_Error_Message
+    ''' and are not rethrown.
+    ''' </summary>
+    Public Sub Create_Cloud_People_Record(Cloud_Data As String)
+        Dim FILE_NAME As String
+
+        Try
+            FILE_NAME = Cloud_File_Class_People()
+            Dim objWriter As New System.IO.StreamWriter(FILE_NAME, True)
+            objWriter.WriteLine(Cloud_Data)
+            objWriter.Close()
+            objWriter.Dispose()
+        Catch ex As Exception
+            Cloud_Error_Message()
+        End Try
+
+    End Sub
+
+    Public Function Cloud_File_Class_People() As String
+        Return Startup_Shutdown.Drop_Box_Guest_Session_Folder & Cloud_church_pos & "_" & Cloud_File_Id & "_" & Startup_Shutdown.Cloud_User_ID & ".CSO"
+    End Function
+
+    Public Function Prepare_Comments_For_Cloud(Notes As String) As String
+        ' Keeps a note to a single comma-free field, e.g. "a,b" + CRLF + "c" becomes "a$@#b!%#c".
+        Prepare_Comments_For_Cloud = Trim(Notes.Replace(vbCrLf, "!%#")).Replace(",", "$@#")
+    End Function
+
+    Public Sub Find_Next_File_Number(ByRef id_position As String)
+
+        ' Setting the flag lets Update_Class_Id_Number save the new number; 42 is formatted as
+        ' "00042".
+        Class_Room_Cloud_Id_Active = -1      ' Mark file in use
+        Class_Room_Cloud_Id_number += 1      ' Add one
+        id_position = String.Format("{0:00000}", Class_Room_Cloud_Id_number)
+
+    End Sub
+
+    Public Sub Update_Class_Id_Number()
+
+        ' Saves only when a number was taken since the last save, overwriting the previous value.
+        If Cloud_Active = -1 Then
+            If Class_Room_Cloud_Id_Active = -1 Then
+                Class_Room_Cloud_Id_Active = 0
+                Dim objWriter As New System.IO.StreamWriter(local_setting_path & "Cloud_Update_Id.Dat")
+                objWriter.Write(Class_Room_Cloud_Id_number)
+                objWriter.Close()
+                objWriter.Dispose()
+            End If
+        End If
+
+    End Sub
+
+    Public Sub Activate_Class_Id_Number()
+
+        If Cloud_Active = -1 Then
+            Class_Room_Cloud_Id_Active = 0
+            If File.Exists(local_setting_path & "Cloud_Update_Id.Dat") Then
+                Dim objReader As New System.IO.StreamReader(local_setting_path & "Cloud_Update_Id.Dat")
+                Dim id_number As Integer
+                id_number = objReader.ReadLine
+                id_number += 1
+                ' Wraps to keep five digits: a saved 99998 becomes 99999, which is over the limit,
+                ' so it restarts at 1.
+                If id_number > 99998 Then id_number = 1
+                Class_Room_Cloud_Id_number = id_number
+                objReader.Close()
+                objReader.Dispose()
+            Else
+                Class_Room_Cloud_Id_number = 1
+            End If
+        End If
+
+    End Sub
+
+End Module

@@ -1,0 +1,4 @@
+Partial Class DS_Single_Family_View
+
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class Dashboard
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CarePlus_Project As System.Windows.Forms.ComboBox
+    Public WithEvents CarePlus_Procedure As System.Windows.Forms.DataGridView
+    Public WithEvents CarePlus_Status As System.Windows.Forms.DataGridView
+    Public WithEvents CarePlus_Risk As System.Windows.Forms.DataGridView
+    Public WithEvents CarePlus_Review As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn95 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn96 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn98 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn102 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn103 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn104 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn105 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn106 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn107 As DataGridViewTextBoxColumn
+    Public WithEvents CarePlus_Comment As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn114 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn115 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn116 As DataGridViewTextBoxColumn
+    Public WithEvents CarePlus_Event As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn111 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn112 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn113 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn108 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn109 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn110 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn50 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn51 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn52 As DataGridViewTextBoxColumn
+    Friend WithEvents Column7 As DataGridViewTextBoxColumn
+    Friend WithEvents GroupBox20 As GroupBox
+    Friend WithEvents Label58 As Label
+    Public WithEvents CarePlus_Alert_Displays As System.Windows.Forms.DataGridView
+    Public WithEvents Date_Alert_Displays As System.Windows.Forms.DataGridView
+    Friend WithEvents Btn_Family_Visitation As Button
+    Friend WithEvents btn_group_email As Button
+    Friend WithEvents btn_group_sms As Button
+    Friend WithEvents btn_group_report As Button
+    Public WithEvents Alert_Names As DataGridView
+    Friend WithEvents Alert_panel As Panel
+    Friend WithEvents Label59 As Label
+    Friend WithEvents CarePlus_Cover As Panel
+    Friend WithEvents Label60 As Label
+    Friend WithEvents GroupBox21 As GroupBox
+    Friend WithEvents Label61 As Label
+    Private WithEvents Booking_Type_Grid As DataGridView
+    Private WithEvents Room_Grid As DataGridView
+    Friend WithEvents Label62 As Label
+End Class

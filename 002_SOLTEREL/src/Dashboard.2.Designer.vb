@@ -1,0 +1,915 @@
+Partial Class Dashboard
+    Inherits System.Windows.Forms.Form
+
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart3()
+        Dim DataGridViewCellStyle37 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle38 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle39 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle40 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle41 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle42 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle43 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.Column4.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.Column4.Visible = False
+        Me.GroupBox7.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox7.Location = New System.Drawing.Point(8, 141)
+        Me.GroupBox7.Name = "GroupBox7"
+        Me.GroupBox7.Size = New System.Drawing.Size(889, 2)
+        Me.GroupBox7.TabIndex = 363
+        Me.GroupBox7.TabStop = False
+        Me.Highest.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Highest.Location = New System.Drawing.Point(690, 109)
+        Me.Highest.Name = "Highest"
+        Me.Highest.Size = New System.Drawing.Size(81, 16)
+        Me.Highest.TabIndex = 362
+        Me.Highest.Text = "0"
+        Me.lowest.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lowest.Location = New System.Drawing.Point(690, 86)
+        Me.lowest.Name = "lowest"
+        Me.lowest.Size = New System.Drawing.Size(81, 16)
+        Me.lowest.TabIndex = 361
+        Me.lowest.Text = "0"
+        Me.Average_received.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Average_received.Location = New System.Drawing.Point(344, 109)
+        Me.Average_received.Name = "Average_received"
+        Me.Average_received.Size = New System.Drawing.Size(81, 16)
+        Me.Average_received.TabIndex = 360
+        Me.Average_received.Text = "0"
+        Me.Total_received.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Total_received.Location = New System.Drawing.Point(344, 86)
+        Me.Total_received.Name = "Total_received"
+        Me.Total_received.Size = New System.Drawing.Size(81, 16)
+        Me.Total_received.TabIndex = 359
+        Me.Total_received.Text = "0"
+        Me.Label31.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label31.Location = New System.Drawing.Point(511, 109)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(173, 16)
+        Me.Label31.TabIndex = 358
+        Me.Label31.Text = "Highest Amount Received:"
+        Me.Label31.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label30.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label30.Location = New System.Drawing.Point(460, 86)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(224, 16)
+        Me.Label30.TabIndex = 357
+        Me.Label30.Text = "Lowest Non Zero Amount Received:"
+        Me.Label30.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label29.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label29.Location = New System.Drawing.Point(141, 109)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(197, 16)
+        Me.Label29.TabIndex = 356
+        Me.Label29.Text = "Average Amount Received:"
+        Me.Label29.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label28.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label28.Location = New System.Drawing.Point(138, 86)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(200, 16)
+        Me.Label28.TabIndex = 355
+        Me.Label28.Text = "Total Amount Received:"
+        Me.Label28.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.A_To.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.A_To.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.A_To.FormattingEnabled = True
+        Me.A_To.Location = New System.Drawing.Point(631, 34)
+        Me.A_To.Name = "A_To"
+        Me.A_To.Size = New System.Drawing.Size(111, 24)
+        Me.A_To.TabIndex = 27
+        Me.Label27.AutoSize = True
+        Me.Label27.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label27.Location = New System.Drawing.Point(607, 37)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(25, 16)
+        Me.Label27.TabIndex = 353
+        Me.Label27.Text = "To"
+        Me.a_From.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.a_From.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.a_From.FormattingEnabled = True
+        Me.a_From.Location = New System.Drawing.Point(496, 34)
+        Me.a_From.Name = "a_From"
+        Me.a_From.Size = New System.Drawing.Size(111, 24)
+        Me.a_From.TabIndex = 26
+        Me.Label21.AutoSize = True
+        Me.Label21.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label21.Location = New System.Drawing.Point(493, 15)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(37, 16)
+        Me.Label21.TabIndex = 350
+        Me.Label21.Text = "Date"
+        Me.Label25.AutoSize = True
+        Me.Label25.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label25.Location = New System.Drawing.Point(251, 15)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(101, 16)
+        Me.Label25.TabIndex = 349
+        Me.Label25.Text = "Finance Project"
+        Me.Finance_project.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Finance_project.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Finance_project.FormattingEnabled = True
+        Me.Finance_project.Location = New System.Drawing.Point(254, 34)
+        Me.Finance_project.Name = "Finance_project"
+        Me.Finance_project.Size = New System.Drawing.Size(227, 24)
+        Me.Finance_project.TabIndex = 25
+        Me.TabPage5.Controls.Add(Me.GroupBox13)
+        Me.TabPage5.Controls.Add(Me.Label23)
+        Me.TabPage5.Controls.Add(Me.dummy_grid)
+        Me.TabPage5.Controls.Add(Me.Att_Cat)
+        Me.TabPage5.Controls.Add(Me.Finance_Cat)
+        Me.TabPage5.Controls.Add(Me.Weekly_to)
+        Me.TabPage5.Controls.Add(Me.Label34)
+        Me.TabPage5.Controls.Add(Me.Weekly_from)
+        Me.TabPage5.Controls.Add(Me.Label35)
+        Me.TabPage5.Controls.Add(Me.Label36)
+        Me.TabPage5.Controls.Add(Me.Weekly_Project)
+        Me.TabPage5.Controls.Add(Me.Button4)
+        Me.TabPage5.ImageIndex = 4
+        Me.TabPage5.Location = New System.Drawing.Point(4, 28)
+        Me.TabPage5.Name = "TabPage5"
+        Me.TabPage5.Size = New System.Drawing.Size(878, 635)
+        Me.TabPage5.TabIndex = 4
+        Me.TabPage5.Text = "Weekly"
+        Me.TabPage5.UseVisualStyleBackColor = True
+        Me.GroupBox13.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox13.Location = New System.Drawing.Point(7, 69)
+        Me.GroupBox13.Name = "GroupBox13"
+        Me.GroupBox13.Size = New System.Drawing.Size(889, 2)
+        Me.GroupBox13.TabIndex = 421
+        Me.GroupBox13.TabStop = False
+        Me.Label23.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label23.ForeColor = System.Drawing.Color.Navy
+        Me.Label23.Location = New System.Drawing.Point(8, 26)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(189, 36)
+        Me.Label23.TabIndex = 420
+        Me.Label23.Text = "Weekly Analysis"
+        Me.Label23.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.dummy_grid.AllowUserToAddRows = False
+        Me.dummy_grid.AllowUserToDeleteRows = False
+        Me.dummy_grid.AllowUserToResizeColumns = False
+        Me.dummy_grid.AllowUserToResizeRows = False
+        Me.dummy_grid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.dummy_grid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dummy_grid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn53, Me.DataGridViewTextBoxColumn54})
+        Me.dummy_grid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.dummy_grid.ImeMode = System.Windows.Forms.ImeMode.Close
+        Me.dummy_grid.Location = New System.Drawing.Point(838, 129)
+        Me.dummy_grid.MultiSelect = False
+        Me.dummy_grid.Name = "dummy_grid"
+        Me.dummy_grid.ReadOnly = True
+        Me.dummy_grid.RowHeadersVisible = False
+        Me.dummy_grid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.dummy_grid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dummy_grid.Size = New System.Drawing.Size(108, 93)
+        Me.dummy_grid.TabIndex = 418
+        Me.dummy_grid.Visible = False
+        Me.DataGridViewTextBoxColumn53.HeaderText = "Date"
+        Me.DataGridViewTextBoxColumn53.Name = "DataGridViewTextBoxColumn53"
+        Me.DataGridViewTextBoxColumn53.ReadOnly = True
+        Me.DataGridViewTextBoxColumn53.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn53.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DataGridViewTextBoxColumn54.HeaderText = "Event"
+        Me.DataGridViewTextBoxColumn54.Name = "DataGridViewTextBoxColumn54"
+        Me.DataGridViewTextBoxColumn54.ReadOnly = True
+        Me.DataGridViewTextBoxColumn54.Width = 300
+        Me.Att_Cat.AllowUserToAddRows = False
+        Me.Att_Cat.AllowUserToDeleteRows = False
+        Me.Att_Cat.AllowUserToResizeColumns = False
+        Me.Att_Cat.AllowUserToResizeRows = False
+        Me.Att_Cat.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Att_Cat.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Att_Cat.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn40, Me.DataGridViewTextBoxColumn42, Me.DataGridViewTextBoxColumn43, Me.DataGridViewTextBoxColumn44, Me.DataGridViewTextBoxColumn45, Me.DataGridViewTextBoxColumn46})
+        Me.Att_Cat.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.Att_Cat.ImeMode = System.Windows.Forms.ImeMode.Close
+        Me.Att_Cat.Location = New System.Drawing.Point(96, 353)
+        Me.Att_Cat.MultiSelect = False
+        Me.Att_Cat.Name = "Att_Cat"
+        Me.Att_Cat.ReadOnly = True
+        Me.Att_Cat.RowHeadersVisible = False
+        Me.Att_Cat.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.Att_Cat.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.Att_Cat.Size = New System.Drawing.Size(683, 254)
+        Me.Att_Cat.TabIndex = 375
+        Me.DataGridViewTextBoxColumn40.DataPropertyName = "backup_date"
+        DataGridViewCellStyle37.Format = "f"
+        DataGridViewCellStyle37.NullValue = Nothing
+        Me.DataGridViewTextBoxColumn40.DefaultCellStyle = DataGridViewCellStyle37
+        Me.DataGridViewTextBoxColumn40.HeaderText = "Attendance Category"
+        Me.DataGridViewTextBoxColumn40.Name = "DataGridViewTextBoxColumn40"
+        Me.DataGridViewTextBoxColumn40.ReadOnly = True
+        Me.DataGridViewTextBoxColumn40.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn40.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DataGridViewTextBoxColumn40.Width = 260
+        Me.DataGridViewTextBoxColumn42.DataPropertyName = "backup_where"
+        Me.DataGridViewTextBoxColumn42.HeaderText = "Total"
+        Me.DataGridViewTextBoxColumn42.Name = "DataGridViewTextBoxColumn42"
+        Me.DataGridViewTextBoxColumn42.ReadOnly = True
+        Me.DataGridViewTextBoxColumn42.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn42.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DataGridViewTextBoxColumn43.HeaderText = "Average"
+        Me.DataGridViewTextBoxColumn43.Name = "DataGridViewTextBoxColumn43"
+        Me.DataGridViewTextBoxColumn43.ReadOnly = True
+        Me.DataGridViewTextBoxColumn43.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn43.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DataGridViewTextBoxColumn44.HeaderText = "Highest"
+        Me.DataGridViewTextBoxColumn44.Name = "DataGridViewTextBoxColumn44"
+        Me.DataGridViewTextBoxColumn44.ReadOnly = True
+        Me.DataGridViewTextBoxColumn44.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn44.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DataGridViewTextBoxColumn45.HeaderText = "Lowest"
+        Me.DataGridViewTextBoxColumn45.Name = "DataGridViewTextBoxColumn45"
+        Me.DataGridViewTextBoxColumn45.ReadOnly = True
+        Me.DataGridViewTextBoxColumn45.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn46.HeaderText = "Id_type"
+        Me.DataGridViewTextBoxColumn46.Name = "DataGridViewTextBoxColumn46"
+        Me.DataGridViewTextBoxColumn46.ReadOnly = True
+        Me.DataGridViewTextBoxColumn46.Visible = False
+        Me.Finance_Cat.AllowUserToAddRows = False
+        Me.Finance_Cat.AllowUserToDeleteRows = False
+        Me.Finance_Cat.AllowUserToResizeColumns = False
+        Me.Finance_Cat.AllowUserToResizeRows = False
+        Me.Finance_Cat.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Finance_Cat.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Finance_Cat.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn37, Me.DataGridViewTextBoxColumn38, Me.DataGridViewTextBoxColumn39, Me.Column15, Me.Column16, Me.DataGridViewTextBoxColumn41})
+        Me.Finance_Cat.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.Finance_Cat.ImeMode = System.Windows.Forms.ImeMode.Close
+        Me.Finance_Cat.Location = New System.Drawing.Point(96, 86)
+        Me.Finance_Cat.MultiSelect = False
+        Me.Finance_Cat.Name = "Finance_Cat"
+        Me.Finance_Cat.ReadOnly = True
+        Me.Finance_Cat.RowHeadersVisible = False
+        Me.Finance_Cat.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.Finance_Cat.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.Finance_Cat.Size = New System.Drawing.Size(683, 254)
+        Me.Finance_Cat.TabIndex = 374
+        Me.DataGridViewTextBoxColumn37.DataPropertyName = "backup_date"
+        DataGridViewCellStyle38.Format = "f"
+        DataGridViewCellStyle38.NullValue = Nothing
+        Me.DataGridViewTextBoxColumn37.DefaultCellStyle = DataGridViewCellStyle38
+        Me.DataGridViewTextBoxColumn37.HeaderText = "Finance Category"
+        Me.DataGridViewTextBoxColumn37.Name = "DataGridViewTextBoxColumn37"
+        Me.DataGridViewTextBoxColumn37.ReadOnly = True
+        Me.DataGridViewTextBoxColumn37.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn37.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DataGridViewTextBoxColumn37.Width = 260
+        Me.DataGridViewTextBoxColumn38.DataPropertyName = "backup_where"
+        Me.DataGridViewTextBoxColumn38.HeaderText = "Total"
+        Me.DataGridViewTextBoxColumn38.Name = "DataGridViewTextBoxColumn38"
+        Me.DataGridViewTextBoxColumn38.ReadOnly = True
+        Me.DataGridViewTextBoxColumn38.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn38.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DataGridViewTextBoxColumn39.HeaderText = "Average"
+        Me.DataGridViewTextBoxColumn39.Name = "DataGridViewTextBoxColumn39"
+        Me.DataGridViewTextBoxColumn39.ReadOnly = True
+        Me.DataGridViewTextBoxColumn39.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn39.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.Column15.HeaderText = "Highest"
+        Me.Column15.Name = "Column15"
+        Me.Column15.ReadOnly = True
+        Me.Column15.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.Column15.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.Column16.HeaderText = "Lowest"
+        Me.Column16.Name = "Column16"
+        Me.Column16.ReadOnly = True
+        Me.Column16.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn41.HeaderText = "Id_type"
+        Me.DataGridViewTextBoxColumn41.Name = "DataGridViewTextBoxColumn41"
+        Me.DataGridViewTextBoxColumn41.ReadOnly = True
+        Me.DataGridViewTextBoxColumn41.Visible = False
+        Me.Weekly_to.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Weekly_to.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Weekly_to.FormattingEnabled = True
+        Me.Weekly_to.Location = New System.Drawing.Point(631, 34)
+        Me.Weekly_to.Name = "Weekly_to"
+        Me.Weekly_to.Size = New System.Drawing.Size(111, 24)
+        Me.Weekly_to.TabIndex = 31
+        Me.Label34.AutoSize = True
+        Me.Label34.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label34.Location = New System.Drawing.Point(607, 37)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(25, 16)
+        Me.Label34.TabIndex = 371
+        Me.Label34.Text = "To"
+        Me.Weekly_from.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Weekly_from.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Weekly_from.FormattingEnabled = True
+        Me.Weekly_from.Location = New System.Drawing.Point(496, 34)
+        Me.Weekly_from.Name = "Weekly_from"
+        Me.Weekly_from.Size = New System.Drawing.Size(111, 24)
+        Me.Weekly_from.TabIndex = 30
+        Me.Label35.AutoSize = True
+        Me.Label35.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label35.Location = New System.Drawing.Point(493, 15)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Size = New System.Drawing.Size(37, 16)
+        Me.Label35.TabIndex = 368
+        Me.Label35.Text = "Date"
+        Me.Label36.AutoSize = True
+        Me.Label36.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label36.Location = New System.Drawing.Point(251, 15)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(99, 16)
+        Me.Label36.TabIndex = 367
+        Me.Label36.Text = "Weekly Project"
+        Me.Weekly_Project.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Weekly_Project.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!)
+        Me.Weekly_Project.FormattingEnabled = True
+        Me.Weekly_Project.Location = New System.Drawing.Point(254, 34)
+        Me.Weekly_Project.Name = "Weekly_Project"
+        Me.Weekly_Project.Size = New System.Drawing.Size(227, 24)
+        Me.Weekly_Project.TabIndex = 29
+        Me.TabPage6.Controls.Add(Me.GroupBox12)
+        Me.TabPage6.Controls.Add(Me.Label32)
+        Me.TabPage6.Controls.Add(Me.individual_surnames)
+        Me.TabPage6.Controls.Add(Me.Roster_Start_date)
+        Me.TabPage6.Controls.Add(Me.Label45)
+        Me.TabPage6.Controls.Add(Me.Roster_To_date)
+        Me.TabPage6.Controls.Add(Me.r_event)
+        Me.TabPage6.Controls.Add(Me.duty)
+        Me.TabPage6.Controls.Add(Me.attend)
+        Me.TabPage6.Controls.Add(Me.Label44)
+        Me.TabPage6.Controls.Add(Me.Label43)
+        Me.TabPage6.Controls.Add(Me.Stats)
+        Me.TabPage6.Controls.Add(Me.GroupBox10)
+        Me.TabPage6.Controls.Add(Me.Label42)
+        Me.TabPage6.Controls.Add(Me.roster_Project)
+        Me.TabPage6.Controls.Add(Me.Btn_Date_Notes)
+        Me.TabPage6.Controls.Add(Me.selected_Teams)
+        Me.TabPage6.Controls.Add(Me.Label38)
+        Me.TabPage6.Controls.Add(Me.Label39)
+        Me.TabPage6.Controls.Add(Me.selected_people)
+        Me.TabPage6.Controls.Add(Me.Select_duty)
+        Me.TabPage6.Controls.Add(Me.Label40)
+        Me.TabPage6.Controls.Add(Me.Label41)
+        Me.TabPage6.Controls.Add(Me.Select_date)
+        Me.TabPage6.ImageIndex = 5
+        Me.TabPage6.Location = New System.Drawing.Point(4, 28)
+        Me.TabPage6.Name = "TabPage6"
+        Me.TabPage6.Size = New System.Drawing.Size(878, 635)
+        Me.TabPage6.TabIndex = 5
+        Me.TabPage6.Text = "Rosters"
+        Me.TabPage6.UseVisualStyleBackColor = True
+        Me.GroupBox12.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox12.Location = New System.Drawing.Point(7, 69)
+        Me.GroupBox12.Name = "GroupBox12"
+        Me.GroupBox12.Size = New System.Drawing.Size(889, 2)
+        Me.GroupBox12.TabIndex = 395
+        Me.GroupBox12.TabStop = False
+        Me.Label32.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label32.ForeColor = System.Drawing.Color.Navy
+        Me.Label32.Location = New System.Drawing.Point(8, 26)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Size = New System.Drawing.Size(183, 36)
+        Me.Label32.TabIndex = 394
+        Me.Label32.Text = "Roster Analysis"
+        Me.Label32.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.individual_surnames.AutoSize = True
+        Me.individual_surnames.Checked = True
+        Me.individual_surnames.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.individual_surnames.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.individual_surnames.Location = New System.Drawing.Point(553, 36)
+        Me.individual_surnames.Name = "individual_surnames"
+        Me.individual_surnames.Size = New System.Drawing.Size(194, 20)
+        Me.individual_surnames.TabIndex = 33
+        Me.individual_surnames.Text = "Enable Individual Surnames"
+        Me.individual_surnames.UseVisualStyleBackColor = True
+        Me.Roster_Start_date.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Roster_Start_date.Enabled = False
+        Me.Roster_Start_date.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Roster_Start_date.FormattingEnabled = True
+        Me.Roster_Start_date.ItemHeight = 16
+        Me.Roster_Start_date.Location = New System.Drawing.Point(775, 82)
+        Me.Roster_Start_date.Name = "Roster_Start_date"
+        Me.Roster_Start_date.Size = New System.Drawing.Size(94, 24)
+        Me.Roster_Start_date.TabIndex = 393
+        Me.Label45.AutoSize = True
+        Me.Label45.Enabled = False
+        Me.Label45.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label45.Location = New System.Drawing.Point(739, 85)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Size = New System.Drawing.Size(25, 16)
+        Me.Label45.TabIndex = 391
+        Me.Label45.Text = "To"
+        Me.Roster_To_date.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Roster_To_date.Enabled = False
+        Me.Roster_To_date.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Roster_To_date.FormattingEnabled = True
+        Me.Roster_To_date.ItemHeight = 16
+        Me.Roster_To_date.Location = New System.Drawing.Point(637, 82)
+        Me.Roster_To_date.Name = "Roster_To_date"
+        Me.Roster_To_date.Size = New System.Drawing.Size(94, 24)
+        Me.Roster_To_date.TabIndex = 390
+        Me.r_event.FormattingEnabled = True
+        Me.r_event.ItemHeight = 16
+        Me.r_event.Location = New System.Drawing.Point(538, 198)
+        Me.r_event.Name = "r_event"
+        Me.r_event.Size = New System.Drawing.Size(87, 68)
+        Me.r_event.TabIndex = 389
+        Me.r_event.Visible = False
+        Me.duty.FormattingEnabled = True
+        Me.duty.ItemHeight = 16
+        Me.duty.Location = New System.Drawing.Point(666, 198)
+        Me.duty.Name = "duty"
+        Me.duty.Size = New System.Drawing.Size(87, 68)
+        Me.duty.TabIndex = 388
+        Me.duty.Visible = False
+        Me.attend.AllowUserToAddRows = False
+        Me.attend.AllowUserToDeleteRows = False
+        Me.attend.AllowUserToResizeRows = False
+        Me.attend.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.attend.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.attend.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn50, Me.DataGridViewTextBoxColumn51, Me.DataGridViewTextBoxColumn52, Me.Column7})
+        Me.attend.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.attend.Enabled = False
+        Me.attend.ImeMode = System.Windows.Forms.ImeMode.Close
+        Me.attend.Location = New System.Drawing.Point(478, 317)
+        Me.attend.MultiSelect = False
+        Me.attend.Name = "attend"
+        Me.attend.RowHeadersVisible = False
+        Me.attend.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.attend.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.attend.Size = New System.Drawing.Size(392, 279)
+        Me.attend.TabIndex = 40
+        Me.DataGridViewTextBoxColumn50.DataPropertyName = "backup_date"
+        Me.DataGridViewTextBoxColumn50.HeaderText = "Date"
+        Me.DataGridViewTextBoxColumn50.MaxInputLength = 10
+        Me.DataGridViewTextBoxColumn50.Name = "DataGridViewTextBoxColumn50"
+        Me.DataGridViewTextBoxColumn50.ReadOnly = True
+        Me.DataGridViewTextBoxColumn50.Width = 90
+        Me.DataGridViewTextBoxColumn51.HeaderText = "Event"
+        Me.DataGridViewTextBoxColumn51.Name = "DataGridViewTextBoxColumn51"
+        Me.DataGridViewTextBoxColumn51.ReadOnly = True
+        Me.DataGridViewTextBoxColumn51.Width = 145
+        DataGridViewCellStyle39.Format = "f"
+        Me.DataGridViewTextBoxColumn52.DefaultCellStyle = DataGridViewCellStyle39
+        Me.DataGridViewTextBoxColumn52.HeaderText = "Duty"
+        Me.DataGridViewTextBoxColumn52.MaxInputLength = 40
+        Me.DataGridViewTextBoxColumn52.Name = "DataGridViewTextBoxColumn52"
+        Me.DataGridViewTextBoxColumn52.ReadOnly = True
+        Me.DataGridViewTextBoxColumn52.Width = 149
+        Me.Column7.HeaderText = "Column7"
+        Me.Column7.Name = "Column7"
+        Me.Column7.Visible = False
+        Me.Label44.AutoSize = True
+        Me.Label44.Enabled = False
+        Me.Label44.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label44.Location = New System.Drawing.Point(475, 296)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Size = New System.Drawing.Size(125, 16)
+        Me.Label44.TabIndex = 386
+        Me.Label44.Text = "Rostered On Duties"
+        Me.Label43.AutoSize = True
+        Me.Label43.Enabled = False
+        Me.Label43.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label43.Location = New System.Drawing.Point(476, 93)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(140, 16)
+        Me.Label43.TabIndex = 385
+        Me.Label43.Text = "Rostered On Statistics"
+        Me.Stats.AllowUserToAddRows = False
+        Me.Stats.AllowUserToDeleteRows = False
+        Me.Stats.AllowUserToResizeRows = False
+        Me.Stats.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Stats.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Stats.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn47, Me.DataGridViewTextBoxColumn48, Me.DataGridViewTextBoxColumn49, Me.Column5, Me.Column6})
+        Me.Stats.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.Stats.Enabled = False
+        Me.Stats.ImeMode = System.Windows.Forms.ImeMode.Close
+        Me.Stats.Location = New System.Drawing.Point(478, 112)
+        Me.Stats.MultiSelect = False
+        Me.Stats.Name = "Stats"
+        Me.Stats.RowHeadersVisible = False
+        Me.Stats.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.Stats.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.Stats.Size = New System.Drawing.Size(392, 167)
+        Me.Stats.TabIndex = 39
+        Me.DataGridViewTextBoxColumn47.DataPropertyName = "backup_date"
+        Me.DataGridViewTextBoxColumn47.HeaderText = "Amount"
+        Me.DataGridViewTextBoxColumn47.MaxInputLength = 10
+        Me.DataGridViewTextBoxColumn47.Name = "DataGridViewTextBoxColumn47"
+        Me.DataGridViewTextBoxColumn47.ReadOnly = True
+        Me.DataGridViewTextBoxColumn47.Width = 80
+        Me.DataGridViewTextBoxColumn48.HeaderText = "Event"
+        Me.DataGridViewTextBoxColumn48.Name = "DataGridViewTextBoxColumn48"
+        Me.DataGridViewTextBoxColumn48.ReadOnly = True
+        Me.DataGridViewTextBoxColumn48.Width = 150
+        DataGridViewCellStyle40.Format = "f"
+        Me.DataGridViewTextBoxColumn49.DefaultCellStyle = DataGridViewCellStyle40
+        Me.DataGridViewTextBoxColumn49.HeaderText = "Duty"
+        Me.DataGridViewTextBoxColumn49.MaxInputLength = 40
+        Me.DataGridViewTextBoxColumn49.Name = "DataGridViewTextBoxColumn49"
+        Me.DataGridViewTextBoxColumn49.ReadOnly = True
+        Me.DataGridViewTextBoxColumn49.Width = 150
+        Me.Column5.HeaderText = "Column5"
+        Me.Column5.Name = "Column5"
+        Me.Column5.Visible = False
+        Me.Column6.HeaderText = "Column6"
+        Me.Column6.Name = "Column6"
+        Me.Column6.Visible = False
+        Me.GroupBox10.Location = New System.Drawing.Point(467, 108)
+        Me.GroupBox10.Name = "GroupBox10"
+        Me.GroupBox10.Size = New System.Drawing.Size(2, 490)
+        Me.GroupBox10.TabIndex = 383
+        Me.GroupBox10.TabStop = False
+        Me.Label42.AutoSize = True
+        Me.Label42.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label42.Location = New System.Drawing.Point(251, 15)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(85, 16)
+        Me.Label42.TabIndex = 379
+        Me.Label42.Text = "Roster Event"
+        Me.roster_Project.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.roster_Project.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.roster_Project.FormattingEnabled = True
+        Me.roster_Project.Location = New System.Drawing.Point(254, 34)
+        Me.roster_Project.Name = "roster_Project"
+        Me.roster_Project.Size = New System.Drawing.Size(227, 24)
+        Me.roster_Project.TabIndex = 32
+        Me.selected_Teams.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.selected_Teams.FormattingEnabled = True
+        Me.selected_Teams.ItemHeight = 16
+        Me.selected_Teams.Location = New System.Drawing.Point(272, 495)
+        Me.selected_Teams.Name = "selected_Teams"
+        Me.selected_Teams.Size = New System.Drawing.Size(189, 100)
+        Me.selected_Teams.TabIndex = 38
+        Me.Label38.AutoSize = True
+        Me.Label38.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label38.Location = New System.Drawing.Point(269, 475)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Size = New System.Drawing.Size(133, 16)
+        Me.Label38.TabIndex = 377
+        Me.Label38.Text = "Teams Rostered On "
+        Me.Label39.AutoSize = True
+        Me.Label39.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label39.Location = New System.Drawing.Point(268, 93)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Size = New System.Drawing.Size(151, 16)
+        Me.Label39.TabIndex = 376
+        Me.Label39.Text = "Individuals Rostered On"
+        Me.selected_people.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.selected_people.FormattingEnabled = True
+        Me.selected_people.ItemHeight = 16
+        Me.selected_people.Location = New System.Drawing.Point(271, 112)
+        Me.selected_people.Name = "selected_people"
+        Me.selected_people.Size = New System.Drawing.Size(189, 356)
+        Me.selected_people.TabIndex = 37
+        Me.Select_duty.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Select_duty.FormattingEnabled = True
+        Me.Select_duty.ItemHeight = 16
+        Me.Select_duty.Location = New System.Drawing.Point(110, 112)
+        Me.Select_duty.Name = "Select_duty"
+        Me.Select_duty.Size = New System.Drawing.Size(152, 484)
+        Me.Select_duty.TabIndex = 36
+        Me.Label40.AutoSize = True
+        Me.Label40.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label40.Location = New System.Drawing.Point(107, 93)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(46, 16)
+        Me.Label40.TabIndex = 375
+        Me.Label40.Text = "Duties"
+        Me.Label41.AutoSize = True
+        Me.Label41.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label41.Location = New System.Drawing.Point(10, 90)
+        Me.Label41.Name = "Label41"
+        Me.Label41.Size = New System.Drawing.Size(37, 16)
+        Me.Label41.TabIndex = 374
+        Me.Label41.Text = "Date"
+        Me.Select_date.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Select_date.FormattingEnabled = True
+        Me.Select_date.ItemHeight = 16
+        Me.Select_date.Location = New System.Drawing.Point(7, 112)
+        Me.Select_date.Name = "Select_date"
+        Me.Select_date.Size = New System.Drawing.Size(96, 436)
+        Me.Select_date.TabIndex = 34
+        Me.TabPage8.Controls.Add(Me.Label49)
+        Me.TabPage8.Controls.Add(Me.Label37)
+        Me.TabPage8.Controls.Add(Me.GroupBox9)
+        Me.TabPage8.Controls.Add(Me.Label8)
+        Me.TabPage8.Controls.Add(Me.Label33)
+        Me.TabPage8.Controls.Add(Me.Library_Project)
+        Me.TabPage8.Controls.Add(Me.Loan_Current)
+        Me.TabPage8.Controls.Add(Me.Loan_OverDue)
+        Me.TabPage8.Location = New System.Drawing.Point(4, 28)
+        Me.TabPage8.Name = "TabPage8"
+        Me.TabPage8.Size = New System.Drawing.Size(878, 635)
+        Me.TabPage8.TabIndex = 7
+        Me.TabPage8.Text = "Library"
+        Me.TabPage8.UseVisualStyleBackColor = True
+        Me.Label49.AutoSize = True
+        Me.Label49.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label49.Location = New System.Drawing.Point(8, 316)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Size = New System.Drawing.Size(67, 16)
+        Me.Label49.TabIndex = 403
+        Me.Label49.Text = "On Loan..."
+        Me.Label37.AutoSize = True
+        Me.Label37.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label37.Location = New System.Drawing.Point(8, 79)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Size = New System.Drawing.Size(167, 16)
+        Me.Label37.TabIndex = 402
+        Me.Label37.Text = "Over Due Loaned Assets..."
+        Me.GroupBox9.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox9.Location = New System.Drawing.Point(7, 69)
+        Me.GroupBox9.Name = "GroupBox9"
+        Me.GroupBox9.Size = New System.Drawing.Size(889, 2)
+        Me.GroupBox9.TabIndex = 400
+        Me.GroupBox9.TabStop = False
+        Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label8.ForeColor = System.Drawing.Color.Navy
+        Me.Label8.Location = New System.Drawing.Point(8, 26)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(183, 36)
+        Me.Label8.TabIndex = 399
+        Me.Label8.Text = "Library"
+        Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Label33.AutoSize = True
+        Me.Label33.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label33.Location = New System.Drawing.Point(251, 15)
+        Me.Label33.Name = "Label33"
+        Me.Label33.Size = New System.Drawing.Size(49, 16)
+        Me.Label33.TabIndex = 398
+        Me.Label33.Text = "Library"
+        Me.Library_Project.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Library_Project.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Library_Project.FormattingEnabled = True
+        Me.Library_Project.Location = New System.Drawing.Point(254, 34)
+        Me.Library_Project.Name = "Library_Project"
+        Me.Library_Project.Size = New System.Drawing.Size(227, 24)
+        Me.Library_Project.TabIndex = 397
+        Me.Loan_Current.AllowUserToAddRows = False
+        Me.Loan_Current.AllowUserToDeleteRows = False
+        Me.Loan_Current.AllowUserToResizeRows = False
+        Me.Loan_Current.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Loan_Current.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Loan_Current.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Loan_Current.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn63, Me.DataGridViewTextBoxColumn64, Me.DataGridViewTextBoxColumn65, Me.DataGridViewTextBoxColumn66, Me.DataGridViewTextBoxColumn67, Me.DataGridViewTextBoxColumn68, Me.DataGridViewTextBoxColumn69, Me.DataGridViewTextBoxColumn70})
+        Me.Loan_Current.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.Loan_Current.ImeMode = System.Windows.Forms.ImeMode.Close
+        Me.Loan_Current.Location = New System.Drawing.Point(11, 335)
+        Me.Loan_Current.MultiSelect = False
+        Me.Loan_Current.Name = "Loan_Current"
+        Me.Loan_Current.RowHeadersVisible = False
+        Me.Loan_Current.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.Loan_Current.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.Loan_Current.Size = New System.Drawing.Size(859, 269)
+        Me.Loan_Current.TabIndex = 3
+        Me.DataGridViewTextBoxColumn63.DataPropertyName = "backup_date"
+        Me.DataGridViewTextBoxColumn63.HeaderText = "ID"
+        Me.DataGridViewTextBoxColumn63.MaxInputLength = 10
+        Me.DataGridViewTextBoxColumn63.Name = "DataGridViewTextBoxColumn63"
+        Me.DataGridViewTextBoxColumn63.ReadOnly = True
+        Me.DataGridViewTextBoxColumn63.Width = 50
+        Me.DataGridViewTextBoxColumn64.HeaderText = "ISBN"
+        Me.DataGridViewTextBoxColumn64.Name = "DataGridViewTextBoxColumn64"
+        Me.DataGridViewTextBoxColumn64.ReadOnly = True
+        Me.DataGridViewTextBoxColumn64.Width = 130
+        Me.DataGridViewTextBoxColumn65.HeaderText = "Title"
+        Me.DataGridViewTextBoxColumn65.Name = "DataGridViewTextBoxColumn65"
+        Me.DataGridViewTextBoxColumn65.ReadOnly = True
+        Me.DataGridViewTextBoxColumn65.Width = 300
+        DataGridViewCellStyle41.Format = "f"
+        Me.DataGridViewTextBoxColumn66.DefaultCellStyle = DataGridViewCellStyle41
+        Me.DataGridViewTextBoxColumn66.HeaderText = "Borrowed"
+        Me.DataGridViewTextBoxColumn66.MaxInputLength = 40
+        Me.DataGridViewTextBoxColumn66.Name = "DataGridViewTextBoxColumn66"
+        Me.DataGridViewTextBoxColumn66.ReadOnly = True
+        Me.DataGridViewTextBoxColumn67.HeaderText = "Due Back"
+        Me.DataGridViewTextBoxColumn67.Name = "DataGridViewTextBoxColumn67"
+        Me.DataGridViewTextBoxColumn67.ReadOnly = True
+        Me.DataGridViewTextBoxColumn68.HeaderText = "Borrowed By"
+        Me.DataGridViewTextBoxColumn68.Name = "DataGridViewTextBoxColumn68"
+        Me.DataGridViewTextBoxColumn68.ReadOnly = True
+        Me.DataGridViewTextBoxColumn68.Width = 260
+        Me.DataGridViewTextBoxColumn69.HeaderText = "person_id"
+        Me.DataGridViewTextBoxColumn69.Name = "DataGridViewTextBoxColumn69"
+        Me.DataGridViewTextBoxColumn69.Visible = False
+        Me.DataGridViewTextBoxColumn70.HeaderText = "surname_id"
+        Me.DataGridViewTextBoxColumn70.Name = "DataGridViewTextBoxColumn70"
+        Me.DataGridViewTextBoxColumn70.Visible = False
+        Me.Loan_OverDue.AllowUserToAddRows = False
+        Me.Loan_OverDue.AllowUserToDeleteRows = False
+        Me.Loan_OverDue.AllowUserToResizeRows = False
+        Me.Loan_OverDue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Loan_OverDue.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Loan_OverDue.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Loan_OverDue.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn55, Me.DataGridViewTextBoxColumn56, Me.DataGridViewTextBoxColumn57, Me.DataGridViewTextBoxColumn58, Me.DataGridViewTextBoxColumn59, Me.DataGridViewTextBoxColumn60, Me.DataGridViewTextBoxColumn61, Me.DataGridViewTextBoxColumn62})
+        Me.Loan_OverDue.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.Loan_OverDue.ImeMode = System.Windows.Forms.ImeMode.Close
+        Me.Loan_OverDue.Location = New System.Drawing.Point(11, 98)
+        Me.Loan_OverDue.MultiSelect = False
+        Me.Loan_OverDue.Name = "Loan_OverDue"
+        Me.Loan_OverDue.RowHeadersVisible = False
+        Me.Loan_OverDue.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.Loan_OverDue.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.Loan_OverDue.Size = New System.Drawing.Size(859, 194)
+        Me.Loan_OverDue.TabIndex = 2
+        Me.DataGridViewTextBoxColumn55.DataPropertyName = "backup_date"
+        Me.DataGridViewTextBoxColumn55.HeaderText = "ID"
+        Me.DataGridViewTextBoxColumn55.MaxInputLength = 10
+        Me.DataGridViewTextBoxColumn55.Name = "DataGridViewTextBoxColumn55"
+        Me.DataGridViewTextBoxColumn55.ReadOnly = True
+        Me.DataGridViewTextBoxColumn55.Width = 50
+        Me.DataGridViewTextBoxColumn56.HeaderText = "ISBN"
+        Me.DataGridViewTextBoxColumn56.Name = "DataGridViewTextBoxColumn56"
+        Me.DataGridViewTextBoxColumn56.ReadOnly = True
+        Me.DataGridViewTextBoxColumn56.Width = 130
+        Me.DataGridViewTextBoxColumn57.HeaderText = "Title"
+        Me.DataGridViewTextBoxColumn57.Name = "DataGridViewTextBoxColumn57"
+        Me.DataGridViewTextBoxColumn57.ReadOnly = True
+        Me.DataGridViewTextBoxColumn57.Width = 300
+        DataGridViewCellStyle42.Format = "f"
+        Me.DataGridViewTextBoxColumn58.DefaultCellStyle = DataGridViewCellStyle42
+        Me.DataGridViewTextBoxColumn58.HeaderText = "Borrowed"
+        Me.DataGridViewTextBoxColumn58.MaxInputLength = 40
+        Me.DataGridViewTextBoxColumn58.Name = "DataGridViewTextBoxColumn58"
+        Me.DataGridViewTextBoxColumn58.ReadOnly = True
+        Me.DataGridViewTextBoxColumn59.HeaderText = "Due Back"
+        Me.DataGridViewTextBoxColumn59.Name = "DataGridViewTextBoxColumn59"
+        Me.DataGridViewTextBoxColumn59.ReadOnly = True
+        Me.DataGridViewTextBoxColumn60.HeaderText = "Borrowed By"
+        Me.DataGridViewTextBoxColumn60.Name = "DataGridViewTextBoxColumn60"
+        Me.DataGridViewTextBoxColumn60.ReadOnly = True
+        Me.DataGridViewTextBoxColumn60.Width = 260
+        Me.DataGridViewTextBoxColumn61.HeaderText = "person_id"
+        Me.DataGridViewTextBoxColumn61.Name = "DataGridViewTextBoxColumn61"
+        Me.DataGridViewTextBoxColumn61.Visible = False
+        Me.DataGridViewTextBoxColumn62.HeaderText = "surname_id"
+        Me.DataGridViewTextBoxColumn62.Name = "DataGridViewTextBoxColumn62"
+        Me.DataGridViewTextBoxColumn62.Visible = False
+        Me.TabPage9.Controls.Add(Me.M_Date)
+        Me.TabPage9.Controls.Add(Me.Label55)
+        Me.TabPage9.Controls.Add(Me.Registry_Date_to)
+        Me.TabPage9.Controls.Add(Me.Registry_Date_From)
+        Me.TabPage9.Controls.Add(Me.M_Year_record)
+        Me.TabPage9.Controls.Add(Me.F_Year)
+        Me.TabPage9.Controls.Add(Me.Label54)
+        Me.TabPage9.Controls.Add(Me.Label53)
+        Me.TabPage9.Controls.Add(Me.Label52)
+        Me.TabPage9.Controls.Add(Me.GroupBox18)
+        Me.TabPage9.Controls.Add(Me.GroupBox17)
+        Me.TabPage9.Controls.Add(Me.Registry_Funeral_Directors)
+        Me.TabPage9.Controls.Add(Me.Registry_Funeral_Officiating)
+        Me.TabPage9.Controls.Add(Me.Registry_Funeral_Location)
+        Me.TabPage9.Controls.Add(Me.Registry_Marriage_Officiating)
+        Me.TabPage9.Controls.Add(Me.Registry_Marriage_Location)
+        Me.TabPage9.Controls.Add(Me.GroupBox16)
+        Me.TabPage9.Controls.Add(Me.Label51)
+        Me.TabPage9.Controls.Add(Me.Registry_Commitment_officiating)
+        Me.TabPage9.Controls.Add(Me.Registry_Commitment_locations)
+        Me.TabPage9.Controls.Add(Me.Registry_Commitment_type)
+        Me.TabPage9.Location = New System.Drawing.Point(4, 28)
+        Me.TabPage9.Name = "TabPage9"
+        Me.TabPage9.Size = New System.Drawing.Size(878, 635)
+        Me.TabPage9.TabIndex = 8
+        Me.TabPage9.Text = "Registry"
+        Me.TabPage9.UseVisualStyleBackColor = True
+        Me.M_Date.AutoSize = True
+        Me.M_Date.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.M_Date.Location = New System.Drawing.Point(508, 28)
+        Me.M_Date.Name = "M_Date"
+        Me.M_Date.Size = New System.Drawing.Size(105, 20)
+        Me.M_Date.TabIndex = 10
+        Me.M_Date.Text = "Filter by Date"
+        Me.M_Date.UseVisualStyleBackColor = True
+        Me.Label55.AutoSize = True
+        Me.Label55.Enabled = False
+        Me.Label55.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label55.Location = New System.Drawing.Point(728, 30)
+        Me.Label55.Name = "Label55"
+        Me.Label55.Size = New System.Drawing.Size(25, 16)
+        Me.Label55.TabIndex = 572
+        Me.Label55.Text = "To"
+        Me.Registry_Date_to.Enabled = False
+        Me.Registry_Date_to.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Registry_Date_to.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.Registry_Date_to.Location = New System.Drawing.Point(759, 27)
+        Me.Registry_Date_to.Name = "Registry_Date_to"
+        Me.Registry_Date_to.Size = New System.Drawing.Size(105, 22)
+        Me.Registry_Date_to.TabIndex = 12
+        Me.Registry_Date_From.Enabled = False
+        Me.Registry_Date_From.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Registry_Date_From.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.Registry_Date_From.Location = New System.Drawing.Point(617, 27)
+        Me.Registry_Date_From.Name = "Registry_Date_From"
+        Me.Registry_Date_From.Size = New System.Drawing.Size(105, 22)
+        Me.Registry_Date_From.TabIndex = 11
+        Me.M_Year_record.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.M_Year_record.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.M_Year_record.FormattingEnabled = True
+        Me.M_Year_record.Location = New System.Drawing.Point(378, 26)
+        Me.M_Year_record.Name = "M_Year_record"
+        Me.M_Year_record.Size = New System.Drawing.Size(103, 24)
+        Me.M_Year_record.TabIndex = 9
+        Me.F_Year.AutoSize = True
+        Me.F_Year.Checked = True
+        Me.F_Year.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.F_Year.Location = New System.Drawing.Point(267, 28)
+        Me.F_Year.Name = "F_Year"
+        Me.F_Year.Size = New System.Drawing.Size(105, 20)
+        Me.F_Year.TabIndex = 8
+        Me.F_Year.TabStop = True
+        Me.F_Year.Text = "Filter by Year"
+        Me.F_Year.UseVisualStyleBackColor = True
+        Me.Label54.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label54.ForeColor = System.Drawing.Color.Navy
+        Me.Label54.Location = New System.Drawing.Point(597, 79)
+        Me.Label54.Name = "Label54"
+        Me.Label54.Size = New System.Drawing.Size(165, 24)
+        Me.Label54.TabIndex = 436
+        Me.Label54.Text = "Funerals"
+        Me.Label54.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Label53.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label53.ForeColor = System.Drawing.Color.Navy
+        Me.Label53.Location = New System.Drawing.Point(303, 79)
+        Me.Label53.Name = "Label53"
+        Me.Label53.Size = New System.Drawing.Size(165, 24)
+        Me.Label53.TabIndex = 435
+        Me.Label53.Text = "Weddings"
+        Me.Label53.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Label52.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label52.ForeColor = System.Drawing.Color.Navy
+        Me.Label52.Location = New System.Drawing.Point(7, 79)
+        Me.Label52.Name = "Label52"
+        Me.Label52.Size = New System.Drawing.Size(165, 24)
+        Me.Label52.TabIndex = 434
+        Me.Label52.Text = "Commitment"
+        Me.Label52.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.GroupBox18.Location = New System.Drawing.Point(589, 77)
+        Me.GroupBox18.Name = "GroupBox18"
+        Me.GroupBox18.Size = New System.Drawing.Size(2, 527)
+        Me.GroupBox18.TabIndex = 433
+        Me.GroupBox18.TabStop = False
+        Me.GroupBox17.Location = New System.Drawing.Point(295, 77)
+        Me.GroupBox17.Name = "GroupBox17"
+        Me.GroupBox17.Size = New System.Drawing.Size(2, 527)
+        Me.GroupBox17.TabIndex = 432
+        Me.GroupBox17.TabStop = False
+        Me.Registry_Funeral_Directors.AllowUserToAddRows = False
+        Me.Registry_Funeral_Directors.AllowUserToDeleteRows = False
+        Me.Registry_Funeral_Directors.AllowUserToResizeColumns = False
+        Me.Registry_Funeral_Directors.AllowUserToResizeRows = False
+        Me.Registry_Funeral_Directors.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Registry_Funeral_Directors.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Registry_Funeral_Directors.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn86, Me.DataGridViewTextBoxColumn87, Me.DataGridViewTextBoxColumn88, Me.DataGridViewTextBoxColumn101})
+        Me.Registry_Funeral_Directors.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.Registry_Funeral_Directors.ImeMode = System.Windows.Forms.ImeMode.Close
+        Me.Registry_Funeral_Directors.Location = New System.Drawing.Point(598, 444)
+        Me.Registry_Funeral_Directors.MultiSelect = False
+        Me.Registry_Funeral_Directors.Name = "Registry_Funeral_Directors"
+        Me.Registry_Funeral_Directors.ReadOnly = True
+        Me.Registry_Funeral_Directors.RowHeadersVisible = False
+        Me.Registry_Funeral_Directors.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.Registry_Funeral_Directors.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.Registry_Funeral_Directors.Size = New System.Drawing.Size(276, 162)
+        Me.Registry_Funeral_Directors.TabIndex = 7
+        Me.DataGridViewTextBoxColumn86.DataPropertyName = "backup_date"
+        DataGridViewCellStyle43.Format = "f"
+        DataGridViewCellStyle43.NullValue = Nothing
+        Me.DataGridViewTextBoxColumn86.DefaultCellStyle = DataGridViewCellStyle43
+        Me.DataGridViewTextBoxColumn86.HeaderText = "Funeral Directors"
+        Me.DataGridViewTextBoxColumn86.Name = "DataGridViewTextBoxColumn86"
+        Me.DataGridViewTextBoxColumn86.ReadOnly = True
+        Me.DataGridViewTextBoxColumn86.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn86.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DataGridViewTextBoxColumn86.Width = 200
+        Me.DataGridViewTextBoxColumn87.DataPropertyName = "backup_where"
+        Me.DataGridViewTextBoxColumn87.HeaderText = "Total"
+        Me.DataGridViewTextBoxColumn87.Name = "DataGridViewTextBoxColumn87"
+        Me.DataGridViewTextBoxColumn87.ReadOnly = True
+        Me.DataGridViewTextBoxColumn87.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn87.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DataGridViewTextBoxColumn87.Width = 50
+        Me.DataGridViewTextBoxColumn88.HeaderText = "Group_id"
+        Me.DataGridViewTextBoxColumn88.Name = "DataGridViewTextBoxColumn88"
+        Me.DataGridViewTextBoxColumn88.ReadOnly = True
+        Me.DataGridViewTextBoxColumn88.Visible = False
+        Me.DataGridViewTextBoxColumn101.HeaderText = "Record_Id"
+        Me.DataGridViewTextBoxColumn101.Name = "DataGridViewTextBoxColumn101"
+        Me.DataGridViewTextBoxColumn101.ReadOnly = True
+        Me.DataGridViewTextBoxColumn101.Visible = False
+        Me.Registry_Funeral_Officiating.AllowUserToAddRows = False
+        Me.Registry_Funeral_Officiating.AllowUserToDeleteRows = False
+        Me.Registry_Funeral_Officiating.AllowUserToResizeColumns = False
+        Me.Registry_Funeral_Officiating.AllowUserToResizeRows = False
+        Me.Registry_Funeral_Officiating.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Registry_Funeral_Officiating.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Registry_Funeral_Officiating.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn89, Me.DataGridViewTextBoxColumn90, Me.DataGridViewTextBoxColumn91, Me.DataGridViewTextBoxColumn100})
+        Me.Registry_Funeral_Officiating.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.Registry_Funeral_Officiating.ImeMode = System.Windows.Forms.ImeMode.Close
+        Me.Registry_Funeral_Officiating.Location = New System.Drawing.Point(598, 275)
+        Me.Registry_Funeral_Officiating.MultiSelect = False
+        Me.Registry_Funeral_Officiating.Name = "Registry_Funeral_Officiating"
+        Me.Registry_Funeral_Officiating.ReadOnly = True
+    End Sub
+
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class Dashboard
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents dates_unknown As System.Windows.Forms.DataGridView
+    Public WithEvents In_date As System.Windows.Forms.DataGridView
+    Friend WithEvents In_group As System.Windows.Forms.ListBox
+    Friend WithEvents fam_group As System.Windows.Forms.ListBox
+    Public WithEvents fam_date As System.Windows.Forms.DataGridView
+    Friend WithEvents in_average As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents fam_average As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Group_Choice As System.Windows.Forms.ListBox
+    Public WithEvents Group_Grid As System.Windows.Forms.DataGridView
+    Public WithEvents group_total_grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Order_alpha As System.Windows.Forms.RadioButton
+    Friend WithEvents By_enter As System.Windows.Forms.RadioButton
+    Friend WithEvents Roll_Project As System.Windows.Forms.ComboBox
+    Friend WithEvents Roll_Date As System.Windows.Forms.ComboBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Private WithEvents Roll_Day_Event As System.Windows.Forms.DataGridView
+    Private WithEvents Roll_Day_Other As System.Windows.Forms.DataGridView
+    Private WithEvents Roll_Day_Absent As System.Windows.Forms.DataGridView
+    Public WithEvents Roll_Analysis As System.Windows.Forms.DataGridView
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents lookback As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Day_Label As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents attendance As System.Windows.Forms.CheckedListBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Average_Label As System.Windows.Forms.Label
+    Friend WithEvents Roll_Analysis_to As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Roll_Analysis_from As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn31 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn32 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Given_id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Adult_Age_Begins_at As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Todays_Date_field As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Date_Tab_Todays_Date As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DataGridViewTextBoxColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,52 @@
+Partial Class Editor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip_created_date As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStrip_Edit_Date As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents School_year As System.Windows.Forms.TextBox
+    Friend WithEvents Visitation_date_Filter As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripStatus_Notes As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatus_Portrait As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatus_Library As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents btn_Play_audio_Note As System.Windows.Forms.Button
+    Friend WithEvents Details_Tab As System.Windows.Forms.TabControl
+    Friend WithEvents Tab_Portrait As System.Windows.Forms.TabPage
+    Friend WithEvents Family_Portrait As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_FileMemo As System.Windows.Forms.TabPage
+    Friend WithEvents File_Memo As System.Windows.Forms.TextBox
+    Friend WithEvents Portrait_listbox As System.Windows.Forms.ListBox
+    Friend WithEvents Portrait_up As System.Windows.Forms.Button
+    Friend WithEvents Portrait_down As System.Windows.Forms.Button
+    Friend WithEvents portrait_name_label As System.Windows.Forms.Label
+    Friend WithEvents Portrait_box As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Btn_Family_move As System.Windows.Forms.Button
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Private WithEvents Grid_Master_Menu As System.Windows.Forms.DataGridView
+    Private WithEvents User_Family_Members As System.Windows.Forms.DataGridView
+    Friend WithEvents Btn_Transfer As System.Windows.Forms.Button
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btn_home As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Family_selection_grid As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BirthDate_cover As System.Windows.Forms.Label
+    Friend WithEvents Import_progress As System.Windows.Forms.ProgressBar
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpContentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpIndexToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FenviVioManualToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AboutFenviVioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Post_Visit_Note As System.Windows.Forms.TextBox
+    Friend WithEvents Pre_Visit_Note As System.Windows.Forms.TextBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class Editor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabPage13 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage14 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage15 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage16 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage17 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Description As System.Windows.Forms.Label
+    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Btn_Family_Audio_Note As System.Windows.Forms.Button
+    Friend WithEvents Btn_Family_Delete As System.Windows.Forms.Button
+    Friend WithEvents Btn_Family_down As System.Windows.Forms.Button
+    Friend WithEvents Btn_Family_up As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Enter_Name As System.Windows.Forms.TextBox
+    Friend WithEvents Child_list As System.Windows.Forms.ListBox
+    Friend WithEvents Adult_list As System.Windows.Forms.ListBox
+    Friend WithEvents Btn_Family_Add As System.Windows.Forms.Button
+    Friend WithEvents Status_list As System.Windows.Forms.ListBox
+    Friend WithEvents Btn_Family_Edit As System.Windows.Forms.Button
+    Friend WithEvents Available_Status As System.Windows.Forms.ListBox
+    Friend WithEvents Status_Panel As System.Windows.Forms.Panel
+    Friend WithEvents btn_Status_add As System.Windows.Forms.Button
+    Friend WithEvents Btn_Status_Delete As System.Windows.Forms.Button
+    Friend WithEvents btn_Status_down As System.Windows.Forms.Button
+    Friend WithEvents btn_Status_up As System.Windows.Forms.Button
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents In_Group_Panel As System.Windows.Forms.Panel
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents btn_In_group_add As System.Windows.Forms.Button
+    Friend WithEvents Btn_In_group_Delete As System.Windows.Forms.Button
+    Friend WithEvents btn_In_Group_down As System.Windows.Forms.Button
+    Friend WithEvents btn_In_group_up As System.Windows.Forms.Button
+    Friend WithEvents Available_In_Group As System.Windows.Forms.ListBox
+    Friend WithEvents group_list As System.Windows.Forms.ListBox
+    Friend WithEvents Ministry_Panel As System.Windows.Forms.Panel
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents btn_ministry_add As System.Windows.Forms.Button
+    Friend WithEvents btn_ministry_delete As System.Windows.Forms.Button
+    Friend WithEvents btn_ministry_down As System.Windows.Forms.Button
+    Friend WithEvents btn_ministry_up As System.Windows.Forms.Button
+    Friend WithEvents Available_Ministry As System.Windows.Forms.ListBox
+End Class

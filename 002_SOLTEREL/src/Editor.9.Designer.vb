@@ -1,0 +1,52 @@
+Partial Class Editor
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents Flexi_List As System.Windows.Forms.DataGridView
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Btn_flexi_add As System.Windows.Forms.Button
+    Friend WithEvents Btn_flexi_Delete As System.Windows.Forms.Button
+    Friend WithEvents Available_Flexi_list As ListBox
+    Friend WithEvents Flexi_Predefined As ListBox
+    Friend WithEvents Label28 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Predefined_label As Label
+    Friend WithEvents btn_add_predefined As Button
+    Friend WithEvents btn_Group_Edit As Button
+    Friend WithEvents btn_Group_History As Button
+    Friend WithEvents btn_status_members As Button
+    Friend WithEvents btn_in_group_members As Button
+    Friend WithEvents btn_ministry_members As Button
+    Friend WithEvents btn_medical_members As Button
+    Friend WithEvents btn_relationship_members As Button
+    Friend WithEvents btn_in_date_members As Button
+    Friend WithEvents btn_flexi_members As Button
+    Friend WithEvents Sms_panel As Panel
+    Friend WithEvents Btn_Sms_members As Button
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Btn_Sms_add As Button
+    Friend WithEvents Btn_Sms_delete As Button
+    Friend WithEvents Available_sms As ListBox
+    Friend WithEvents Sms_list As ListBox
+    Friend WithEvents Email_panel As Panel
+    Friend WithEvents Btn_email_members As Button
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Btn_email_add As Button
+    Friend WithEvents Btn_email_delete As Button
+    Friend WithEvents Available_email As ListBox
+    Friend WithEvents Email_list As ListBox
+    Friend WithEvents Detail_panel As Panel
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents Label43 As Label
+    Friend WithEvents Label44 As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Label37 As Label
+    Friend WithEvents Label38 As Label
+    Friend WithEvents Label39 As Label
+    Friend WithEvents Label34 As Label
+    Friend WithEvents Middle_Name As TextBox
+    Friend WithEvents Pin As TextBox
+End Class

@@ -1,0 +1,59 @@
+Partial Class Format_Page
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents page_display As System.Windows.Forms.CheckBox
+    Friend WithEvents Include_data As System.Windows.Forms.CheckBox
+    Friend WithEvents Include_tag As System.Windows.Forms.CheckBox
+    Friend WithEvents include_more As System.Windows.Forms.CheckBox
+    Friend WithEvents include_conditions As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents new_title As System.Windows.Forms.TextBox
+    Friend WithEvents Replace_header_title As System.Windows.Forms.CheckBox
+    Friend WithEvents suppress_page_numbering As System.Windows.Forms.CheckBox
+    Friend WithEvents force_break_between_records As System.Windows.Forms.CheckBox
+    Friend WithEvents after_alpha As System.Windows.Forms.RadioButton
+    Friend WithEvents After_record As System.Windows.Forms.RadioButton
+    Friend WithEvents hide_header As System.Windows.Forms.CheckBox
+    Friend WithEvents Hide_footer As System.Windows.Forms.CheckBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Add_Alphabetical As System.Windows.Forms.CheckBox
+    Friend WithEvents alpha_font As System.Windows.Forms.ComboBox
+    Friend WithEvents alpha_panel As System.Windows.Forms.Panel
+    Friend WithEvents alpha_middle As System.Windows.Forms.RadioButton
+    Friend WithEvents alpha_right As System.Windows.Forms.RadioButton
+    Friend WithEvents alpha_left As System.Windows.Forms.RadioButton
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents alpha_bold As System.Windows.Forms.CheckBox
+    Friend WithEvents object_font_panel As System.Windows.Forms.Panel
+    Friend WithEvents object_bold As System.Windows.Forms.CheckBox
+    Friend WithEvents object_font As System.Windows.Forms.ComboBox
+    Friend WithEvents Change_object_font As System.Windows.Forms.CheckBox
+    Friend WithEvents hide_title As System.Windows.Forms.CheckBox
+    Friend WithEvents Font_Display As System.Windows.Forms.ComboBox
+    Friend WithEvents Vision_font_display As System.Windows.Forms.ComboBox
+    Friend WithEvents Object_font_name As System.Windows.Forms.ComboBox
+    Friend WithEvents Alpha_underline As System.Windows.Forms.CheckBox
+    Friend WithEvents Alpha_Italic As System.Windows.Forms.CheckBox
+    Friend WithEvents object_underline As System.Windows.Forms.CheckBox
+    Friend WithEvents Object_italic As System.Windows.Forms.CheckBox
+    Friend WithEvents vision_underline As System.Windows.Forms.CheckBox
+    Friend WithEvents Vision_italic As System.Windows.Forms.CheckBox
+    Friend WithEvents Vision_bold As System.Windows.Forms.CheckBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Vision_format_colour As System.Windows.Forms.ComboBox
+    Friend WithEvents Object_colour As System.Windows.Forms.ComboBox
+    Friend WithEvents Alpha_colour As System.Windows.Forms.ComboBox
+    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Fontsss As System.Windows.Forms.Label
+    Friend WithEvents water_color As System.Windows.Forms.ComboBox
+    Friend WithEvents water_font As System.Windows.Forms.ComboBox
+    Friend WithEvents water_font_size As System.Windows.Forms.ComboBox
+    Friend WithEvents Include_text_water As System.Windows.Forms.CheckBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents water_angle As System.Windows.Forms.ComboBox
+    Friend WithEvents Water_text As System.Windows.Forms.TextBox
+    Friend WithEvents water_panel As System.Windows.Forms.Panel
+
+End Class

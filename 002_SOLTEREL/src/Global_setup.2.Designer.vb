@@ -1,0 +1,53 @@
+Partial Class Global_setup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Church5 As TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Church4 As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Church3 As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Church2 As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Church1 As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Btn_Delete As Button
+    Friend WithEvents btn_down As Button
+    Friend WithEvents btn_up As Button
+    Friend WithEvents Option1 As RadioButton
+    Friend WithEvents Label14 As Label
+    Friend WithEvents sms_name As TextBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Option3 As RadioButton
+    Friend WithEvents Option2 As RadioButton
+    Friend WithEvents btn_test_sms As Button
+    Friend WithEvents btn_sms_setup As Button
+    Friend WithEvents low_amount As TextBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents First_digits As TextBox
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Local_Area As TextBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Area_code As TextBox
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Cost As TextBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Sms_address As TextBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents sms_password As TextBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents btn_sms_account As Button
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Sms_btn_Delete As Button
+    Friend WithEvents Sms_btn_down As Button
+    Friend WithEvents SMS_btn_up As Button
+    Friend WithEvents TabPage11 As TabPage
+    Friend WithEvents Audio_Notes As ListBox
+    Friend WithEvents Btn_audio_delete As Button
+    Friend WithEvents Btn_audio_down As Button
+    Friend WithEvents Btn_Audio_up As Button
+End Class

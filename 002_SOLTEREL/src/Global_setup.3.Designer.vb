@@ -1,0 +1,49 @@
+Partial Class Global_setup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Btn_Play As Button
+    Friend WithEvents btn_Make_Recording As Button
+    Friend WithEvents Audio_note_Active As CheckBox
+    Friend WithEvents Audio_in As TextBox
+    Private WithEvents Mapping_landmark As DataGridView
+    Friend WithEvents btn_mapping_new As Button
+    Friend WithEvents btn_mapping_delete As Button
+    Friend WithEvents btn_mapping_down As Button
+    Friend WithEvents btn_mapping_up As Button
+    Friend WithEvents Other_contacts_label As Label
+    Friend WithEvents bypass_n As RadioButton
+    Friend WithEvents bypass_y As RadioButton
+    Friend WithEvents map_side As TextBox
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents map_top As TextBox
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Label28 As Label
+    Friend WithEvents map_km As TextBox
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Alpha_Side As RadioButton
+    Friend WithEvents Alpha_top As RadioButton
+    Friend WithEvents DataGridViewTextBoxColumn9 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As DataGridViewTextBoxColumn
+    Friend WithEvents Ref As DataGridViewTextBoxColumn
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents mapping_event_Filter As TextBox
+    Friend WithEvents btn_map As Button
+    Friend WithEvents NewZealand As RadioButton
+    Friend WithEvents Aussy As RadioButton
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents compact_A As TextBox
+    Friend WithEvents Label34 As Label
+    Friend WithEvents TabPage12 As TabPage
+    Friend WithEvents l_text_in As TextBox
+    Friend WithEvents Labels As ListBox
+    Friend WithEvents l_left_margin As TextBox
+    Friend WithEvents l_top_margin As TextBox
+    Friend WithEvents l_gap_Across As TextBox
+    Friend WithEvents l_gap_Down As TextBox
+    Friend WithEvents l_Label_Top_Margin As TextBox
+    Friend WithEvents l_label_Left_Margin As TextBox
+End Class

@@ -1,0 +1,60 @@
+Partial Class Global_setup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents l_Width As System.Windows.Forms.TextBox
+    Friend WithEvents l_height As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents l_Across2 As System.Windows.Forms.RadioButton
+    Friend WithEvents L_Across3 As System.Windows.Forms.RadioButton
+    Friend WithEvents L_Across1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents l_delete As System.Windows.Forms.Button
+    Friend WithEvents l_down As System.Windows.Forms.Button
+    Friend WithEvents l_up As System.Windows.Forms.Button
+    Friend WithEvents l_plus As System.Windows.Forms.Button
+    Friend WithEvents L_font As System.Windows.Forms.ComboBox
+    Friend WithEvents l_underline As System.Windows.Forms.CheckBox
+    Friend WithEvents l_Italic As System.Windows.Forms.CheckBox
+    Friend WithEvents l_Bold As System.Windows.Forms.CheckBox
+    Friend WithEvents l_Font_Size As System.Windows.Forms.ComboBox
+    Friend WithEvents l_address As System.Windows.Forms.CheckBox
+    Friend WithEvents l_initial_only As System.Windows.Forms.CheckBox
+    Friend WithEvents l_Check_and_family As System.Windows.Forms.CheckBox
+    Friend WithEvents l_check_first_person_name As System.Windows.Forms.CheckBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents l_colour As System.Windows.Forms.ComboBox
+    Friend WithEvents t_surname_underline As System.Windows.Forms.CheckBox
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents t_surname_colour As System.Windows.Forms.ComboBox
+    Friend WithEvents t_surname_font_size As System.Windows.Forms.ComboBox
+    Friend WithEvents t_surname_italic As System.Windows.Forms.CheckBox
+    Friend WithEvents T_surname_bold As System.Windows.Forms.CheckBox
+    Friend WithEvents t_surname_font As System.Windows.Forms.ComboBox
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents t_check_border As System.Windows.Forms.CheckBox
+    Friend WithEvents t_Check_left_to_right As System.Windows.Forms.CheckBox
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+
+End Class

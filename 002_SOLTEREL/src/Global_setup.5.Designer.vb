@@ -1,0 +1,54 @@
+Partial Class Global_setup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents t_given_colour As System.Windows.Forms.ComboBox
+    Friend WithEvents t_given_font_size As System.Windows.Forms.ComboBox
+    Friend WithEvents t_given_underline As System.Windows.Forms.CheckBox
+    Friend WithEvents t_given_italic As System.Windows.Forms.CheckBox
+    Friend WithEvents t_given_bold As System.Windows.Forms.CheckBox
+    Friend WithEvents t_given_font As System.Windows.Forms.ComboBox
+    Friend WithEvents t_left_Margin As System.Windows.Forms.TextBox
+    Friend WithEvents t_Top_Margin As System.Windows.Forms.TextBox
+    Friend WithEvents t_Gap_across As System.Windows.Forms.TextBox
+    Friend WithEvents t_Gap_Down As System.Windows.Forms.TextBox
+    Friend WithEvents T_Label_Top_Margin As System.Windows.Forms.TextBox
+    Friend WithEvents t_label_left_margin As System.Windows.Forms.TextBox
+    Friend WithEvents t_width As System.Windows.Forms.TextBox
+    Friend WithEvents t_height As System.Windows.Forms.TextBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents T_across2 As System.Windows.Forms.RadioButton
+    Friend WithEvents t_across3 As System.Windows.Forms.RadioButton
+    Friend WithEvents t_across1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents t_delete As System.Windows.Forms.Button
+    Friend WithEvents t_down As System.Windows.Forms.Button
+    Friend WithEvents t_up As System.Windows.Forms.Button
+    Friend WithEvents t_plus As System.Windows.Forms.Button
+    Friend WithEvents t_text_in As System.Windows.Forms.TextBox
+    Friend WithEvents NameTag As System.Windows.Forms.ListBox
+    Friend WithEvents btn_Logo As System.Windows.Forms.Button
+    Friend WithEvents Label_Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label_panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label_panel3 As System.Windows.Forms.Panel
+    Friend WithEvents tag_panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Tag_Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Tag_panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Include_Title As System.Windows.Forms.CheckBox
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Ln_colour As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class Global_setup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ln_font_size As ComboBox
+    Friend WithEvents ln_underline As CheckBox
+    Friend WithEvents ln_italic As CheckBox
+    Friend WithEvents ln_bold As CheckBox
+    Friend WithEvents Ln_Font As ComboBox
+    Friend WithEvents FolderBrowserDialog1 As FolderBrowserDialog
+    Friend WithEvents Export_Path As Label
+    Friend WithEvents Export_folder As Button
+    Friend WithEvents Default_Export As CheckBox
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents F_Individual As RadioButton
+    Friend WithEvents F_Family As RadioButton
+    Friend WithEvents Label82 As Label
+    Friend WithEvents Label83 As Label
+    Friend WithEvents Active_colour As ComboBox
+    Friend WithEvents Splash_Transition As CheckBox
+    Friend WithEvents btn_import As Button
+    Friend WithEvents Disable_portrait As CheckBox
+    Friend WithEvents btn_Email_tracking_new As Button
+    Private WithEvents Email_tracking As DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn4 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As DataGridViewTextBoxColumn
+    Friend WithEvents Email_Tag_input As DataGridViewCheckBoxColumn
+    Friend WithEvents Btn_New_Sms_tracking As Button
+    Friend WithEvents sms_number_filter As TextBox
+    Private WithEvents SMS_Tracking As DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewCheckBoxColumn2 As DataGridViewCheckBoxColumn
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents audio_panel As Panel
+    Friend WithEvents btn_Label_Preview As Button
+    Friend WithEvents Btn_Name_Tag_Preview As Button
+    Friend WithEvents Label1 As Label
+    Friend WithEvents btn_region As Button
+    Friend WithEvents no_printer As CheckBox
+    Friend WithEvents Enable_Sender As CheckBox
+    Friend WithEvents t_check_top_to_bottom_logo As CheckBox
+    Friend WithEvents t_check_top_to_bottom As CheckBox
+    Friend WithEvents Label_in_surname As CheckBox
+    Friend WithEvents Address_book_option As CheckBox
+    Friend WithEvents smtp As TextBox
+    Friend WithEvents Btn_Common As Button
+End Class

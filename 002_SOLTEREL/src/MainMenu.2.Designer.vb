@@ -1,0 +1,4 @@
+Partial Class MainMenu
+    Inherits System.Windows.Forms.Form
+
+End Class

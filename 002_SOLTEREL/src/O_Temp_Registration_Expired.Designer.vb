@@ -1,0 +1,227 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class O_Temp_Registration_Expired
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(O_Temp_Registration_Expired))
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.btn_Enter = New System.Windows.Forms.Button()
+        Me.btn_Post = New System.Windows.Forms.Button()
+        Me.btn_web = New System.Windows.Forms.Button()
+        Me.btn_Online = New System.Windows.Forms.Button()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.temp_l = New System.Windows.Forms.Label()
+        Me.church_l = New System.Windows.Forms.Label()
+        Me.serial_l = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Label2
+        '
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(12, 19)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(857, 58)
+        Me.Label2.TabIndex = 13
+        Me.Label2.Text = resources.GetString("Label2.Text")
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(12, 77)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(857, 46)
+        Me.Label1.TabIndex = 14
+        Me.Label1.Text = resources.GetString("Label1.Text")
+        '
+        'Label3
+        '
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(12, 123)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(857, 46)
+        Me.Label3.TabIndex = 16
+        Me.Label3.Text = resources.GetString("Label3.Text")
+        '
+        'btn_Enter
+        '
+        Me.btn_Enter.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_Enter.Image = CType(resources.GetObject("btn_Enter.Image"), System.Drawing.Image)
+        Me.btn_Enter.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_Enter.Location = New System.Drawing.Point(669, 311)
+        Me.btn_Enter.Name = "btn_Enter"
+        Me.btn_Enter.Size = New System.Drawing.Size(213, 58)
+        Me.btn_Enter.TabIndex = 3
+        Me.btn_Enter.Text = "Enter Pastoral Care"
+        Me.btn_Enter.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_Enter.UseVisualStyleBackColor = True
+        '
+        'btn_Post
+        '
+        Me.btn_Post.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_Post.Image = CType(resources.GetObject("btn_Post.Image"), System.Drawing.Image)
+        Me.btn_Post.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_Post.Location = New System.Drawing.Point(450, 311)
+        Me.btn_Post.Name = "btn_Post"
+        Me.btn_Post.Size = New System.Drawing.Size(213, 58)
+        Me.btn_Post.TabIndex = 2
+        Me.btn_Post.Text = "Post Registration"
+        Me.btn_Post.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_Post.UseVisualStyleBackColor = True
+        '
+        'btn_web
+        '
+        Me.btn_web.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_web.Image = CType(resources.GetObject("btn_web.Image"), System.Drawing.Image)
+        Me.btn_web.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_web.Location = New System.Drawing.Point(231, 311)
+        Me.btn_web.Name = "btn_web"
+        Me.btn_web.Size = New System.Drawing.Size(213, 58)
+        Me.btn_web.TabIndex = 1
+        Me.btn_web.Text = "Web Registration"
+        Me.btn_web.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_web.UseVisualStyleBackColor = True
+        '
+        'btn_Online
+        '
+        Me.btn_Online.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_Online.Image = CType(resources.GetObject("btn_Online.Image"), System.Drawing.Image)
+        Me.btn_Online.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_Online.Location = New System.Drawing.Point(12, 311)
+        Me.btn_Online.Name = "btn_Online"
+        Me.btn_Online.Size = New System.Drawing.Size(213, 58)
+        Me.btn_Online.TabIndex = 0
+        Me.btn_Online.Text = "Online Registration"
+        Me.btn_Online.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_Online.UseVisualStyleBackColor = True
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.temp_l)
+        Me.GroupBox1.Controls.Add(Me.church_l)
+        Me.GroupBox1.Controls.Add(Me.serial_l)
+        Me.GroupBox1.Controls.Add(Me.Label7)
+        Me.GroupBox1.Controls.Add(Me.Label6)
+        Me.GroupBox1.Controls.Add(Me.Label5)
+        Me.GroupBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox1.Location = New System.Drawing.Point(80, 189)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(739, 94)
+        Me.GroupBox1.TabIndex = 23
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Registration Details"
+        '
+        'temp_l
+        '
+        Me.temp_l.Location = New System.Drawing.Point(210, 67)
+        Me.temp_l.Name = "temp_l"
+        Me.temp_l.Size = New System.Drawing.Size(485, 16)
+        Me.temp_l.TabIndex = 5
+        Me.temp_l.Text = "          "
+        '
+        'church_l
+        '
+        Me.church_l.Location = New System.Drawing.Point(210, 44)
+        Me.church_l.Name = "church_l"
+        Me.church_l.Size = New System.Drawing.Size(502, 16)
+        Me.church_l.TabIndex = 4
+        Me.church_l.Text = "      "
+        '
+        'serial_l
+        '
+        Me.serial_l.Location = New System.Drawing.Point(210, 22)
+        Me.serial_l.Name = "serial_l"
+        Me.serial_l.Size = New System.Drawing.Size(496, 19)
+        Me.serial_l.TabIndex = 3
+        Me.serial_l.Text = "       "
+        '
+        'Label7
+        '
+        Me.Label7.Location = New System.Drawing.Point(6, 64)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(196, 23)
+        Me.Label7.TabIndex = 2
+        Me.Label7.Text = "Temporary Registration Key :"
+        Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label6
+        '
+        Me.Label6.Location = New System.Drawing.Point(42, 41)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(160, 23)
+        Me.Label6.TabIndex = 1
+        Me.Label6.Text = "Church Engraved Name :"
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label5
+        '
+        Me.Label5.Location = New System.Drawing.Point(42, 18)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(160, 23)
+        Me.Label5.TabIndex = 0
+        Me.Label5.Text = "Serial Number :"
+        Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'O_Temp_Registration_Expired
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(897, 381)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.btn_Enter)
+        Me.Controls.Add(Me.btn_Post)
+        Me.Controls.Add(Me.btn_web)
+        Me.Controls.Add(Me.btn_Online)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label2)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "O_Temp_Registration_Expired"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Registration Information"
+        Me.GroupBox1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents btn_Enter As Button
+    Friend WithEvents btn_Post As Button
+    Friend WithEvents btn_web As Button
+    Friend WithEvents btn_Online As Button
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents temp_l As Label
+    Friend WithEvents church_l As Label
+    Friend WithEvents serial_l As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label5 As Label
+End Class

@@ -1,0 +1,4 @@
+Partial Class Pastoral_Visitation
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,161 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Public Class Portrait_details7
+
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private WithEvents Detail1 As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Private WithEvents Surname As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Address As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents F_Phone As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents F_email As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents f_mobile As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents f_fax As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents children_Name As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Adult_name As GrapeCity.ActiveReports.SectionReportModel.TextBox
+
+    'NOTE: The following procedure is required by the ActiveReports Designer
+    'It can be modified using the ActiveReports Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Portrait_details7))
+        Me.Detail1 = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.children_Name = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Surname = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Adult_name = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Address = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.F_Phone = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.F_email = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.f_mobile = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.f_fax = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        CType(Me.children_Name, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Surname, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Adult_name, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Address, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.F_Phone, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.F_email, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.f_mobile, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.f_fax, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail1
+        '
+        Me.Detail1.CanShrink = True
+        Me.Detail1.ColumnSpacing = 0.0!
+        Me.Detail1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.children_Name, Me.Surname, Me.Adult_name, Me.Address, Me.F_Phone, Me.F_email, Me.f_mobile, Me.f_fax})
+        Me.Detail1.Height = 3.4375!
+        Me.Detail1.Name = "Detail1"
+        '
+        'children_Name
+        '
+        Me.children_Name.CanShrink = True
+        Me.children_Name.Height = 0.1448819!
+        Me.children_Name.Left = 1.609325E-06!
+        Me.children_Name.Name = "children_Name"
+        Me.children_Name.Style = "font-size: 8.25pt; vertical-align: top; ddo-font-vertical: none"
+        Me.children_Name.Text = "Children Name"
+        Me.children_Name.Top = 0.3720473!
+        Me.children_Name.Width = 2.375589!
+        '
+        'Surname
+        '
+        Me.Surname.Height = 0.176378!
+        Me.Surname.Left = 1.639128E-06!
+        Me.Surname.Name = "Surname"
+        Me.Surname.Style = "font-size: 9.75pt"
+        Me.Surname.Text = "Surname"
+        Me.Surname.Top = 0.0!
+        Me.Surname.Width = 2.202363!
+        '
+        'Adult_name
+        '
+        Me.Adult_name.CanShrink = True
+        Me.Adult_name.Height = 0.1657479!
+        Me.Adult_name.Left = 0.0!
+        Me.Adult_name.Name = "Adult_name"
+        Me.Adult_name.Style = "font-size: 9.75pt; vertical-align: top"
+        Me.Adult_name.Text = "Adult Name"
+        Me.Adult_name.Top = 0.1866143!
+        Me.Adult_name.Width = 2.375591!
+        '
+        'Address
+        '
+        Me.Address.CanShrink = True
+        Me.Address.Height = 0.1559055!
+        Me.Address.Left = 1.609325E-06!
+        Me.Address.Name = "Address"
+        Me.Address.Style = "font-family: Microsoft Sans Serif; font-size: 8.25pt; vertical-align: top; ddo-char-set: 0"
+        Me.Address.Text = "Address"
+        Me.Address.Top = 0.5240157!
+        Me.Address.Width = 2.375589!
+        '
+        'F_Phone
+        '
+        Me.F_Phone.CanShrink = True
+        Me.F_Phone.Height = 0.1559055!
+        Me.F_Phone.Left = 1.609325E-06!
+        Me.F_Phone.Name = "F_Phone"
+        Me.F_Phone.Style = "font-family: Microsoft Sans Serif; font-size: 8.25pt; text-align: left; ddo-char-set: 0"
+        Me.F_Phone.Text = "Phone"
+        Me.F_Phone.Top = 0.6913386!
+        Me.F_Phone.Width = 2.375589!
+        '
+        'F_email
+        '
+        Me.F_email.CanShrink = True
+        Me.F_email.Height = 0.1559055!
+        Me.F_email.Left = 1.609325E-06!
+        Me.F_email.Name = "F_email"
+        Me.F_email.Style = "font-family: Microsoft Sans Serif; font-size: 8.25pt; text-align: left; ddo-char-set: 0"
+        Me.F_email.Text = "email"
+        Me.F_email.Top = 1.024803!
+        Me.F_email.Width = 2.375589!
+        '
+        'f_mobile
+        '
+        Me.f_mobile.CanShrink = True
+        Me.f_mobile.Height = 0.1559055!
+        Me.f_mobile.Left = 1.609325E-06!
+        Me.f_mobile.Name = "f_mobile"
+        Me.f_mobile.Style = "font-family: Microsoft Sans Serif; font-size: 8.25pt; text-align: left; ddo-char-set: 0"
+        Me.f_mobile.Text = "mobile"
+        Me.f_mobile.Top = 0.8574803!
+        Me.f_mobile.Width = 2.375589!
+        '
+        'f_fax
+        '
+        Me.f_fax.CanShrink = True
+        Me.f_fax.Height = 0.1559055!
+        Me.f_fax.Left = 1.609325E-06!
+        Me.f_fax.Name = "f_fax"
+        Me.f_fax.Style = "font-family: Microsoft Sans Serif; font-size: 8.25pt; text-align: left; ddo-char-set: 0"
+        Me.f_fax.Text = "fax"
+        Me.f_fax.Top = 1.191732!
+        Me.f_fax.Width = 2.375589!
+        '
+        'Portrait_details7
+        '
+        Me.MasterReport = False
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.Sections.Add(Me.Detail1)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Arial; font-style: normal; text-decoration: none; font-weight: normal; font-size: 10pt; color: Black; ddo-char-set: 204", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-size: 14pt; font-weight: bold; font-style: italic", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
+        CType(Me.children_Name, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Surname, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Adult_name, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Address, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.F_Phone, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.F_email, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.f_mobile, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.f_fax, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+End Class

@@ -1,0 +1,142 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Pre_Flight_History2
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Pre_Flight_History2))
+        Me.Btn_Cancel = New System.Windows.Forms.Button()
+        Me.Btn_ok = New System.Windows.Forms.Button()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Date_To = New System.Windows.Forms.DateTimePicker()
+        Me.Date_From = New System.Windows.Forms.DateTimePicker()
+        Me.Date_filtering = New System.Windows.Forms.CheckBox()
+        Me.Page_Break = New System.Windows.Forms.CheckBox()
+        Me.SuspendLayout()
+        '
+        'Btn_Cancel
+        '
+        Me.Btn_Cancel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Cancel.Image = CType(resources.GetObject("Btn_Cancel.Image"), System.Drawing.Image)
+        Me.Btn_Cancel.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Btn_Cancel.Location = New System.Drawing.Point(168, 190)
+        Me.Btn_Cancel.Name = "Btn_Cancel"
+        Me.Btn_Cancel.Size = New System.Drawing.Size(110, 42)
+        Me.Btn_Cancel.TabIndex = 5
+        Me.Btn_Cancel.Text = "C&ancel"
+        Me.Btn_Cancel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Btn_Cancel.UseVisualStyleBackColor = True
+        '
+        'Btn_ok
+        '
+        Me.Btn_ok.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_ok.Image = CType(resources.GetObject("Btn_ok.Image"), System.Drawing.Image)
+        Me.Btn_ok.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Btn_ok.Location = New System.Drawing.Point(284, 190)
+        Me.Btn_ok.Name = "Btn_ok"
+        Me.Btn_ok.Size = New System.Drawing.Size(110, 42)
+        Me.Btn_ok.TabIndex = 4
+        Me.Btn_ok.Text = "Con&tinue"
+        Me.Btn_ok.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Btn_ok.UseVisualStyleBackColor = True
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Enabled = False
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(166, 78)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(25, 16)
+        Me.Label2.TabIndex = 22
+        Me.Label2.Text = "To"
+        '
+        'Date_To
+        '
+        Me.Date_To.Enabled = False
+        Me.Date_To.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Date_To.Location = New System.Drawing.Point(68, 97)
+        Me.Date_To.Name = "Date_To"
+        Me.Date_To.Size = New System.Drawing.Size(242, 22)
+        Me.Date_To.TabIndex = 2
+        '
+        'Date_From
+        '
+        Me.Date_From.Enabled = False
+        Me.Date_From.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Date_From.Location = New System.Drawing.Point(68, 53)
+        Me.Date_From.Name = "Date_From"
+        Me.Date_From.Size = New System.Drawing.Size(242, 22)
+        Me.Date_From.TabIndex = 1
+        '
+        'Date_filtering
+        '
+        Me.Date_filtering.AutoSize = True
+        Me.Date_filtering.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Date_filtering.Location = New System.Drawing.Point(47, 27)
+        Me.Date_filtering.Name = "Date_filtering"
+        Me.Date_filtering.Size = New System.Drawing.Size(157, 20)
+        Me.Date_filtering.TabIndex = 0
+        Me.Date_filtering.Text = "Activate Date Filtering"
+        Me.Date_filtering.UseVisualStyleBackColor = True
+        '
+        'Page_Break
+        '
+        Me.Page_Break.AutoSize = True
+        Me.Page_Break.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Page_Break.Location = New System.Drawing.Point(47, 144)
+        Me.Page_Break.Name = "Page_Break"
+        Me.Page_Break.Size = New System.Drawing.Size(250, 20)
+        Me.Page_Break.TabIndex = 3
+        Me.Page_Break.Text = "Include page break after each person"
+        Me.Page_Break.UseVisualStyleBackColor = True
+        '
+        'Pre_Flight_History2
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(406, 244)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Page_Break)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Date_To)
+        Me.Controls.Add(Me.Date_From)
+        Me.Controls.Add(Me.Date_filtering)
+        Me.Controls.Add(Me.Btn_Cancel)
+        Me.Controls.Add(Me.Btn_ok)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "Pre_Flight_History2"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Report Options"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Btn_Cancel As System.Windows.Forms.Button
+    Friend WithEvents Btn_ok As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Date_To As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Date_From As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Date_filtering As System.Windows.Forms.CheckBox
+    Friend WithEvents Page_Break As System.Windows.Forms.CheckBox
+End Class

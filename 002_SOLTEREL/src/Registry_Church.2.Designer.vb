@@ -1,0 +1,52 @@
+Partial Class Registry_Church
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents commitment_postcode As System.Windows.Forms.TextBox
+    Friend WithEvents Comm_street2 As System.Windows.Forms.TextBox
+    Friend WithEvents Comm_street1 As System.Windows.Forms.TextBox
+    Friend WithEvents Commitment_state As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Commitment_suburb_add As System.Windows.Forms.Button
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Comm_sponsor2 As System.Windows.Forms.TextBox
+    Friend WithEvents Sponsor2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Comm_sponsor1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Sponsor1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents comm_email As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Comm_mobile As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Comm_phone As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Comm_notes As System.Windows.Forms.TextBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents btn_Commitment As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_Marriage As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_Funeral As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_Report As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Tool_New As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButton_Save As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tool_Delete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Tool_Previous As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tool_Find As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tool_Next As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Groom_Phone As System.Windows.Forms.TextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Groom_suburb_add As System.Windows.Forms.Button
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Groom_State As System.Windows.Forms.ComboBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class Registry_Church
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,49 @@
+Partial Class Registry_Church
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Funeral_Relationship_State As System.Windows.Forms.ComboBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Funeral_relationship_suburb As System.Windows.Forms.ComboBox
+    Friend WithEvents Funeral_Relationship_Postcode As System.Windows.Forms.TextBox
+    Friend WithEvents Funeral_Relationship_Street2 As System.Windows.Forms.TextBox
+    Friend WithEvents Funeral_Relationship_Street1 As System.Windows.Forms.TextBox
+    Friend WithEvents Funeral_Date As System.Windows.Forms.TextBox
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Funeral_Birthdate As System.Windows.Forms.TextBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents btn_Funeral_Link As System.Windows.Forms.Button
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Funeral_Surname As System.Windows.Forms.TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Funeral_Officiating As System.Windows.Forms.ComboBox
+    Friend WithEvents Funeral_Location As System.Windows.Forms.ComboBox
+    Friend WithEvents funeral_Given As System.Windows.Forms.TextBox
+    Friend WithEvents Comm_Birthplace As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Groom_mother_Country As System.Windows.Forms.TextBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Groom_Father_Country As System.Windows.Forms.TextBox
+    Friend WithEvents Groom_Conjugal As System.Windows.Forms.ComboBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Groom_Mother As System.Windows.Forms.TextBox
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Groom_Father As System.Windows.Forms.TextBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Groom_Birth_Place As System.Windows.Forms.TextBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Radio_Cremated As System.Windows.Forms.RadioButton
+    Friend WithEvents Radio_Burial As System.Windows.Forms.RadioButton
+    Friend WithEvents Marriage_Tab As System.Windows.Forms.TabControl
+    Friend WithEvents Tab_Groom As System.Windows.Forms.TabPage
+    Friend WithEvents Tab_Bride As System.Windows.Forms.TabPage
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Bride_Given As System.Windows.Forms.TextBox
+End Class

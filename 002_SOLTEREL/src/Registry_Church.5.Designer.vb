@@ -1,0 +1,50 @@
+Partial Class Registry_Church
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Bride_Mother_country As System.Windows.Forms.TextBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Bride_Surname As System.Windows.Forms.TextBox
+    Friend WithEvents Bride_Father_Country As System.Windows.Forms.TextBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Bride_Conjugal As System.Windows.Forms.ComboBox
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Bride_Birthdate As System.Windows.Forms.TextBox
+    Friend WithEvents Bride_Mother As System.Windows.Forms.TextBox
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Bride_Birth_Place As System.Windows.Forms.TextBox
+    Friend WithEvents Bride_Father As System.Windows.Forms.TextBox
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Marriage_Notes As System.Windows.Forms.TextBox
+    Friend WithEvents Comm_Other As System.Windows.Forms.TextBox
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Groom_Other As System.Windows.Forms.TextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Bride_Other As System.Windows.Forms.TextBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Funeral_Other As System.Windows.Forms.TextBox
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Funeral_Relationship As System.Windows.Forms.TextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Commitment_suburb As System.Windows.Forms.ComboBox
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Bride_mobile As System.Windows.Forms.TextBox
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Bride_Phone As System.Windows.Forms.TextBox
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Bride_Occupation As System.Windows.Forms.ComboBox
+    Friend WithEvents btn_Groom_Occupation_build As System.Windows.Forms.Button
+    Friend WithEvents Groom_Occupation As System.Windows.Forms.ComboBox
+    Friend WithEvents Btn_Bride_Occupation As System.Windows.Forms.Button
+    Friend WithEvents Death_Calc As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Groom_Marriage As System.Windows.Forms.ComboBox
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Groom_Residenance_Period As System.Windows.Forms.TextBox
+    Friend WithEvents Bride_Marriage As System.Windows.Forms.ComboBox
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class Registry_Church
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Bride_Residenance_Period As System.Windows.Forms.TextBox
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents Bride_State As System.Windows.Forms.ComboBox
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Bride_Postcode As System.Windows.Forms.TextBox
+    Friend WithEvents Bride_suburb_add As System.Windows.Forms.Button
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Bride_Suburb As System.Windows.Forms.ComboBox
+    Friend WithEvents Bride_Street2 As System.Windows.Forms.TextBox
+    Friend WithEvents Bride_Street1 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Btn_Bride_Link As System.Windows.Forms.Button
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Bride_Email As System.Windows.Forms.TextBox
+    Friend WithEvents Groom_Mobile As System.Windows.Forms.TextBox
+    Friend WithEvents Groom_Email As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Funeral_Interment As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Groom_age As System.Windows.Forms.Label
+    Friend WithEvents Bride_Age As System.Windows.Forms.Label
+    Friend WithEvents Com_age As System.Windows.Forms.Label
+    Friend WithEvents Tab_Notes As System.Windows.Forms.TabPage
+    Friend WithEvents Btn_Comm_Add As System.Windows.Forms.Button
+    Friend WithEvents Btn_Sponsor_Add As System.Windows.Forms.Button
+    Friend WithEvents Btn_Sponsor2_Add As System.Windows.Forms.Button
+    Friend WithEvents Btn_Comm_Location As System.Windows.Forms.Button
+    Friend WithEvents Btn_Marriage_Location As System.Windows.Forms.Button
+    Friend WithEvents Btn_Funeral_Location As System.Windows.Forms.Button
+    Friend WithEvents btn_Comm_Officiating As System.Windows.Forms.Button
+    Friend WithEvents btn_Marriage_Officating As System.Windows.Forms.Button
+    Friend WithEvents btn_Funeral_Officating As System.Windows.Forms.Button
+    Friend WithEvents btn_Funeral_Interment_Add As System.Windows.Forms.Button
+    Friend WithEvents btn_Funeral_Directors_Add As System.Windows.Forms.Button
+    Friend WithEvents Btn_Comm_Break_Link As System.Windows.Forms.Button
+    Friend WithEvents Btn_Commitment_Link As System.Windows.Forms.Button
+    Friend WithEvents comm_link As System.Windows.Forms.Label
+    Friend WithEvents Comm_Family_Link As System.Windows.Forms.Label
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents Comm_Preffered_Given As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents btn_Comm_View_all_Links As Button
+    Friend WithEvents Btn_Groom_Break_Link As Button
+    Friend WithEvents Groom_Family_Link As Label
+End Class

@@ -1,0 +1,4 @@
+Partial Class Registry_Find
+    Inherits System.Windows.Forms.Form
+
+End Class

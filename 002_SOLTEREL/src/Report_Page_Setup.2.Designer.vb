@@ -1,0 +1,57 @@
+Partial Class Report_Page_Setup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents m_left As System.Windows.Forms.TextBox
+    Friend WithEvents m_top As System.Windows.Forms.TextBox
+    Friend WithEvents m_bottom As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Btn_Close As System.Windows.Forms.Button
+    Friend WithEvents alpha_panel As System.Windows.Forms.Panel
+    Friend WithEvents alpha_bold As System.Windows.Forms.CheckBox
+    Friend WithEvents alpha_middle As System.Windows.Forms.RadioButton
+    Friend WithEvents alpha_right As System.Windows.Forms.RadioButton
+    Friend WithEvents alpha_font As System.Windows.Forms.ComboBox
+    Friend WithEvents alpha_left As System.Windows.Forms.RadioButton
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Add_Alphabetical As System.Windows.Forms.CheckBox
+    Friend WithEvents after_alpha As System.Windows.Forms.RadioButton
+    Friend WithEvents After_record As System.Windows.Forms.RadioButton
+    Friend WithEvents force_break_between_records As System.Windows.Forms.CheckBox
+    Friend WithEvents Include_page_break As System.Windows.Forms.CheckBox
+    Friend WithEvents Include_Title As System.Windows.Forms.CheckBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents grid_lines As System.Windows.Forms.RadioButton
+    Friend WithEvents grid_dots As System.Windows.Forms.RadioButton
+    Friend WithEvents grid_none As System.Windows.Forms.RadioButton
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents grid_spacing As System.Windows.Forms.ComboBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Font_Display As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents columns As System.Windows.Forms.ComboBox
+    Friend WithEvents Alignment_bars As System.Windows.Forms.CheckBox
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Colour_Alpha As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TabControl As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents Title As System.Windows.Forms.Label
+    Friend WithEvents ShapeContainer2 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape3 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Item_list As System.Windows.Forms.ListBox
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents Page_size As System.Windows.Forms.ComboBox
+    Friend WithEvents Landscape As System.Windows.Forms.RadioButton
+End Class

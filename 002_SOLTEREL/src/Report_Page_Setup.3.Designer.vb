@@ -1,0 +1,56 @@
+Partial Class Report_Page_Setup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Portrait As Windows.Forms.RadioButton
+    Friend WithEvents custom_panel As Windows.Forms.Panel
+    Friend WithEvents custom_height As Windows.Forms.TextBox
+    Friend WithEvents custom_width As Windows.Forms.TextBox
+    Friend WithEvents Label15 As Windows.Forms.Label
+    Friend WithEvents Label3 As Windows.Forms.Label
+    Friend WithEvents label As Windows.Forms.Label
+    Friend WithEvents Label16 As Windows.Forms.Label
+    Friend WithEvents m_right As Windows.Forms.TextBox
+    Friend WithEvents ShapeContainer1 As PowerPacks.ShapeContainer
+    Friend WithEvents LineShape1 As PowerPacks.LineShape
+    Friend WithEvents Column_spacing As Windows.Forms.TextBox
+    Friend WithEvents Label19 As Windows.Forms.Label
+    Friend WithEvents Label20 As Windows.Forms.Label
+    Friend WithEvents Label18 As Windows.Forms.Label
+    Friend WithEvents Label17 As Windows.Forms.Label
+    Friend WithEvents LineShape2 As PowerPacks.LineShape
+    Friend WithEvents LineShape4 As PowerPacks.LineShape
+    Friend WithEvents Gutter As Windows.Forms.TextBox
+    Friend WithEvents Label23 As Windows.Forms.Label
+    Friend WithEvents Label24 As Windows.Forms.Label
+    Friend WithEvents Mirror_Margins As Windows.Forms.CheckBox
+    Friend WithEvents Spacing_panel As Windows.Forms.Panel
+    Friend WithEvents activate_page_numbering As Windows.Forms.CheckBox
+    Friend WithEvents numbering_panel As Windows.Forms.Panel
+    Friend WithEvents number_font As Windows.Forms.ComboBox
+    Friend WithEvents number_location_middle As Windows.Forms.RadioButton
+    Friend WithEvents number_location_right As Windows.Forms.RadioButton
+    Friend WithEvents number_font_size As Windows.Forms.ComboBox
+    Friend WithEvents number_location_left As Windows.Forms.RadioButton
+    Friend WithEvents Label14 As Windows.Forms.Label
+    Friend WithEvents number_colour As Windows.Forms.ComboBox
+    Friend WithEvents number_alternate As Windows.Forms.CheckBox
+    Friend WithEvents number_underline As Windows.Forms.CheckBox
+    Friend WithEvents Number_italic As Windows.Forms.CheckBox
+    Friend WithEvents number_bold As Windows.Forms.CheckBox
+    Friend WithEvents Alpha_Underline As Windows.Forms.CheckBox
+    Friend WithEvents Alpha_Italic As Windows.Forms.CheckBox
+    Friend WithEvents Alpha_Background_colour As Windows.Forms.ComboBox
+    Friend WithEvents Label26 As Windows.Forms.Label
+    Friend WithEvents Label25 As Windows.Forms.Label
+    Friend WithEvents Individual_mode As Windows.Forms.CheckBox
+    Friend WithEvents Family_mode As Windows.Forms.CheckBox
+    Friend WithEvents line_page As Windows.Forms.CheckBox
+    Friend WithEvents line_records As Windows.Forms.CheckBox
+    Friend WithEvents NotifyIcon1 As Windows.Forms.NotifyIcon
+    Friend WithEvents Sample As Windows.Forms.Label
+    Friend WithEvents Panel1 As Windows.Forms.Panel
+    Friend WithEvents ShapeContainer3 As PowerPacks.ShapeContainer
+    Friend WithEvents line_sample1 As PowerPacks.LineShape
+    Friend WithEvents Label1 As Windows.Forms.Label
+    Friend WithEvents line_records_colour As Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,49 @@
+Partial Class Rosters
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Select_date As System.Windows.Forms.ListBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Project As System.Windows.Forms.ComboBox
+    Friend WithEvents TabPage2 As Windows.Forms.TabPage
+    Friend WithEvents Preview_cover As Windows.Forms.Panel
+    Friend WithEvents PictureBox1 As Windows.Forms.PictureBox
+    Friend WithEvents Report_tree As Windows.Forms.TreeView
+    Friend WithEvents Preview_Report As Windows.Forms.PictureBox
+    Friend WithEvents Preview_Background As Windows.Forms.PictureBox
+    Friend WithEvents ToolStripDropDownButton_Roster As Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItem_View As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Auto_Build As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13_Rules As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripDropDownButton_participants As Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItem_Add_Participants As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Add_Teams As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditDutiesToolStripMenuItem_Edit_Duty As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Set_Absences As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Set_Associations As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyDutiesToolStripMenuItem_Copy_Duties As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BuildRosterDatesToolStripMenuItem_Build_Dates As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Btn_Date_Notes As Windows.Forms.Button
+    Friend WithEvents duty_label As Windows.Forms.Label
+    Friend WithEvents individual_surnames As Windows.Forms.CheckBox
+    Friend WithEvents auto_analysis As Windows.Forms.CheckBox
+    Friend WithEvents ToolStripButton_history As Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents btn_add_team As Windows.Forms.Button
+    Friend WithEvents btn_remove_team As Windows.Forms.Button
+    Friend WithEvents btn_add_people As Windows.Forms.Button
+    Friend WithEvents btn_remove_people As Windows.Forms.Button
+    Friend WithEvents ImageList1 As Windows.Forms.ImageList
+    Friend WithEvents ToolStripButton_Filters As Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator8 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator11 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripDropDownButton1_Contact As Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItem_Send_SMS As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Send_Email As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmailPersonalRosterToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton_format As Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator14 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator15 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents DutyPropertiesToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class SMS_Reminder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip1 As ToolStrip
+    Friend WithEvents ToolStripButton_Close As ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents ToolStripDropDownButton1 As ToolStripDropDownButton
+    Friend WithEvents Create_and_Send As ToolStripMenuItem
+    Friend WithEvents Create_only As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
+    Friend WithEvents ToolStripButton1_tracking As ToolStripButton
+    Friend WithEvents ToolStripButton_Queue As ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents ToolStripButton_Help As ToolStripButton
+    Friend WithEvents ImageList1 As ImageList
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents ToolStripDropDownButton2 As ToolStripDropDownButton
+    Friend WithEvents Speller_Switch As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents EditUserDictionaryToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As ToolStripSeparator
+    Friend WithEvents Sms_Text As TXTextControl.TextControl
+    Friend WithEvents GroupBox5 As GroupBox
+    Friend WithEvents Return_Id As TextBox
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents connection_established As Label
+    Friend WithEvents No_Connection As Label
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents Label_cost_per_txt As Label
+    Friend WithEvents Label_Txt_available As Label
+    Friend WithEvents Label_Available_Credit As Label
+    Friend WithEvents Label_label_cost As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Project As CheckedListBox
+    Friend WithEvents date_label As Label
+    Friend WithEvents start As ListBox
+    Friend WithEvents Duty As CheckedListBox
+    Friend WithEvents Duty_label As Label
+    Friend WithEvents Label5 As Label
+    Private WithEvents Send_SMS As DataGridView
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Label2 As Label
+    Friend WithEvents btn_Rostered As Button
+    Friend WithEvents btn_Surname As Button
+    Friend WithEvents btn_Given As Button
+    Private WithEvents No_Mobile As DataGridView
+    Friend WithEvents Hidden_Mobile As CheckBox
+    Friend WithEvents label_Txt As Label
+    Friend WithEvents label_label_Txt As Label
+    Friend WithEvents Label_Characters As Label
+    Friend WithEvents Label_Label_Characters As Label
+End Class

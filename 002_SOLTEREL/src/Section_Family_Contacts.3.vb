@@ -1,0 +1,435 @@
+Imports TXTextControl.Tools.FieldsTools.User
+Imports GrapeCity.ActiveReports
+Imports GrapeCity.ActiveReports.Document
+
+Partial Public Class Section_Family_Contacts
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+#Region "Setup Objects"
+    ''' <summary>
+    ''' Applies the saved settings of the current sub section, picked by Active_Sub, to each report
+    ''' object. It then sets the stacking order. Each call pairs an object with its saved index,
+    ''' always index = N - 1 for ObjectsN. Index 0 is not set up here.
+    ''' </summary>
+    Public Sub Setup_Objects()
+        Try
+
+            ' Text objects Objects2 to Objects30 use indices 1 to 29.
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects2, 1, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects3, 2, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects4, 3, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects5, 4, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects6, 5, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects7, 6, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects8, 7, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects9, 8, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects10, 9, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects11, 10, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects12, 11, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects13, 12, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects14, 13, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects15, 14, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects16, 15, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects17, 16, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects18, 17, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects19, 18, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects20, 19, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects21, 20, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects22, 21, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects23, 22, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects24, 23, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects25, 24, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects26, 25, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects27, 26, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects28, 27, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects29, 28, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects30, 29, Sub_Report_Compensation)
+            ' Horizontal lines Objects66 to Objects70 use indices 65 to 69. Each object kind has
+            ' its own setup routine, so an index must be passed to the routine that matches the
+            ' object's kind.
+            Call Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects66, 65, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects67, 66, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects68, 67, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects69, 68, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects70, 69, Sub_Report_Compensation)
+            ' Vertical lines Objects71 to Objects81 use indices 70 to 80.
+            Call Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects71, 70, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects72, 71, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects73, 72, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects74, 73, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects75, 74, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects76, 75, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects77, 76, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects78, 77, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects79, 78, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects80, 79, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects81, 80, Sub_Report_Compensation)
+            ' Frames Objects61 to Objects65 use indices 60 to 64.
+            Call Custom_Section_sub.Setup_SectionSub_Frame_Objects(Active_Sub, Objects61, 60, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Frame_Objects(Active_Sub, Objects62, 61, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Frame_Objects(Active_Sub, Objects63, 62, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Frame_Objects(Active_Sub, Objects64, 63, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Frame_Objects(Active_Sub, Objects65, 64, Sub_Report_Compensation)
+            ' Labels Objects31 to Objects60 use indices 30 to 59.
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects31, 30, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects32, 31, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects33, 32, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects34, 33, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects35, 34, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects36, 35, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects37, 36, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects38, 37, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects39, 38, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects40, 39, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects41, 40, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects42, 41, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects43, 42, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects44, 43, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects45, 44, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects46, 45, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects47, 46, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects48, 47, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects49, 48, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects50, 49, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects51, 50, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects52, 51, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects53, 52, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects54, 53, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects55, 54, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects56, 55, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects57, 56, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects58, 57, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects59, 58, Sub_Report_Compensation)
+            Call Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects60, 59, Sub_Report_Compensation)
+
+            ' Runs after every object is set up. If any call above throws, control jumps to the
+            ' handler, so the remaining objects keep their previous settings and the stacking
+            ' order is not applied.
+            Call Setup_SectionSub_Detail_Z_Order()
+        Catch ex As Exception
+            ' Every failure in this method goes to the shared handler instead of propagating, so
+            ' the caller cannot tell whether setup finished.
+            err("Custom Report - Section Sub build objects", ex, "", 0)
+        End Try
+    End Sub
+
+#End Region
+
+
+#Region "Setup Sub Z Order"
+
+    ''' <summary>
+    ''' Restacks the active objects of the current sub section from their saved order values. Only
+    ''' entries whose status is True are touched. Each BringToFront lifts an object above all
+    ''' others, so every active object ends above every inactive one, whatever the design-time order
+    ''' was.
+    ''' </summary>
+    Public Sub Setup_SectionSub_Detail_Z_Order()
+        Dim highest As Integer, int As Integer
+
+        Try
+
+            ' Starts below any valid order value. If no entry is active, highest stays -1 and the
+            ' descending loop below runs zero times, so nothing is reordered.
+            highest = -1
+
+            ' Finds the highest order value among active entries. This bounds the descending pass
+            ' below, so an order value above it is never looked at.
+            For int = 0 To UBound(Sub_Objects) - 1
+                If Sub_Objects(Active_Sub, int).status = True Then
+
+                    ' Only active entries count toward the highest value, so an inactive entry
+                    ' with a large order value does not add empty passes.
+                    If highest < Sub_Objects(Active_Sub, int).Zorder Then highest = Sub_Objects(Active_Sub, int).Zorder
+
+                End If
+
+            Next
+
+            ' Walks saved order values from the highest down to 0 and brings each match to the
+            ' front, so whatever is brought forward last ends on top. A value of 0 therefore draws
+            ' above everything, and larger values sit further back. For example, with one text
+            ' object at 2 and a label at 0, the text object is raised first, then the label is
+            ' raised over it. Negative values are never reached, so those objects are not
+            ' reordered.
+            For hr = highest To 0 Step -1
+                ' The inner scan repeats for every order level, so the work grows with both the
+                ' highest order value and the number of entries.
+                For int = 0 To UBound(Sub_Objects) - 1
+
+                    If Sub_Objects(Active_Sub, int).status = True Then
+
+                        ' Entries that share an order value are raised in index order, so the
+                        ' higher index ends above the lower one among equals.
+                        If Sub_Objects(Active_Sub, int).Zorder = hr Then
+
+
+                            ' Maps a saved index to its object as ObjectsN = index + 1, the same
+                            ' offset used in Setup_Objects. Both must change together, or the
+                            ' wrong object is raised. Index 0 has no case, so Objects1 is never
+                            ' restacked even if its entry is active and has a matching order
+                            ' value.
+                            Select Case int
+
+                                Case 1
+                                    Objects2.BringToFront()
+
+                                Case 2
+                                    Objects3.BringToFront()
+
+                                Case 3
+                                    Objects4.BringToFront()
+
+                                Case 4
+                                    Objects5.BringToFront()
+
+                                Case 5
+                                    Objects6.BringToFront()
+
+                                Case 6
+                                    Objects7.BringToFront()
+
+                                Case 7
+                                    Objects8.BringToFront()
+
+                                Case 8
+                                    Objects9.BringToFront()
+
+                                Case 9
+                                    Objects10.BringToFront()
+
+                                Case 10
+                                    Objects11.BringToFront()
+
+                                Case 11
+                                    Objects12.BringToFront()
+
+                                Case 12
+                                    Objects13.BringToFront()
+
+                                Case 13
+                                    Objects14.BringToFront()
+
+                                Case 14
+                                    Objects15.BringToFront()
+
+                                Case 15
+                                    Objects16.BringToFront()
+
+                                Case 16
+                                    Objects17.BringToFront()
+
+                                Case 17
+                                    Objects18.BringToFront()
+
+                                Case 18
+                                    Objects19.BringToFront()
+
+                                Case 19
+                                    Objects20.BringToFront()
+
+                                Case 20
+                                    Objects21.BringToFront()
+
+                                Case 21
+                                    Objects22.BringToFront()
+
+                                Case 22
+                                    Objects23.BringToFront()
+
+                                Case 23
+                                    Objects24.BringToFront()
+
+                                Case 24
+                                    Objects25.BringToFront()
+
+                                Case 25
+                                    Objects26.BringToFront()
+
+                                Case 26
+                                    Objects27.BringToFront()
+
+                                Case 27
+                                    Objects28.BringToFront()
+
+                                Case 28
+                                    Objects29.BringToFront()
+
+                                Case 29
+                                    Objects30.BringToFront()
+
+                                Case 30
+                                    Objects31.BringToFront()
+
+                                Case 31
+                                    Objects32.BringToFront()
+
+                                Case 32
+                                    Objects33.BringToFront()
+
+                                Case 33
+                                    Objects34.BringToFront()
+
+                                Case 34
+                                    Objects35.BringToFront()
+
+                                Case 35
+                                    Objects36.BringToFront()
+
+                                Case 36
+                                    Objects37.BringToFront()
+
+                                Case 37
+                                    Objects38.BringToFront()
+
+                                Case 38
+                                    Objects39.BringToFront()
+
+                                Case 39
+                                    Objects40.BringToFront()
+
+                                Case 40
+                                    Objects41.BringToFront()
+
+                                Case 41
+                                    Objects42.BringToFront()
+
+                                Case 42
+                                    Objects43.BringToFront()
+
+                                Case 43
+                                    Objects44.BringToFront()
+
+                                Case 44
+                                    Objects45.BringToFront()
+
+                                Case 45
+                                    Objects46.BringToFront()
+
+                                Case 46
+                                    Objects47.BringToFront()
+
+                                Case 47
+                                    Objects48.BringToFront()
+
+                                Case 48
+                                    Objects49.BringToFront()
+
+                                Case 49
+                                    Objects50.BringToFront()
+
+                                Case 50
+                                    Objects51.BringToFront()
+
+                                Case 51
+                                    Objects52.BringToFront()
+
+                                Case 52
+                                    Objects53.BringToFront()
+
+                                Case 53
+                                    Objects54.BringToFront()
+
+                                Case 54
+                                    Objects55.BringToFront()
+
+                                Case 55
+                                    Objects56.BringToFront()
+
+                                Case 56
+                                    Objects57.BringToFront()
+
+                                Case 57
+                                    Objects58.BringToFront()
+
+                                Case 58
+                                    Objects59.BringToFront()
+
+                                Case 59
+                                    Objects60.BringToFront()
+
+                                Case 60
+                                    Objects61.BringToFront()
+
+                                Case 61
+                                    Objects62.BringToFront()
+
+                                Case 62
+                                    Objects63.BringToFront()
+
+                                Case 63
+                                    Objects64.BringToFront()
+
+                                Case 64
+                                    Objects65.BringToFront()
+
+                                Case 65
+                                    Objects66.BringToFront()
+
+                                Case 66
+                                    Objects67.BringToFront()
+
+                                Case 67
+                                    Objects68.BringToFront()
+
+                                Case 68
+                                    Objects69.BringToFront()
+
+                                Case 69
+                                    Objects70.BringToFront()
+
+                                Case 70
+                                    Objects71.BringToFront()
+
+                                Case 71
+                                    Objects72.BringToFront()
+
+                                Case 72
+                                    Objects73.BringToFront()
+
+                                Case 73
+                                    Objects74.BringToFront()
+
+                                Case 74
+                                    Objects75.BringToFront()
+
+                                Case 75
+                                    Objects76.BringToFront()
+
+                                Case 76
+                                    Objects77.BringToFront()
+
+                                Case 77
+                                    Objects78.BringToFront()
+
+                                Case 78
+                                    Objects79.BringToFront()
+
+                                Case 79
+                                    Objects80.BringToFront()
+
+                                Case 80
+                                    Objects81.BringToFront()
+
+                            End Select
+
+                        End If
+                    End If
+                Next
+
+            Next
+
+        Catch ex As Exception
+            ' A failure partway through the restacking stops it and leaves the order only partly
+            ' applied. The error is reported through the shared handler and not rethrown.
+            err("Custom Report - Section Sub Detail Z Order", ex, "", 0)
+        End Try
+
+    End Sub
+
+
+#End Region
+
+
+
+End Class

@@ -1,0 +1,80 @@
+Imports GrapeCity.ActiveReports
+Imports GrapeCity.ActiveReports.SectionReportModel
+
+Partial Public Class Section_Family_Events
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    Private WithEvents GroupHeader1 As GroupHeader
+    Private WithEvents GroupFooter1 As GroupFooter
+    Private WithEvents Objects2 As TextBox
+    Private WithEvents Objects3 As TextBox
+    Private WithEvents Objects31 As TextBox
+    Private WithEvents Objects47 As TextBox
+    Private WithEvents Objects48 As TextBox
+    Private WithEvents Objects49 As TextBox
+    Private WithEvents Objects50 As TextBox
+    Private WithEvents Objects51 As TextBox
+    Private WithEvents Objects32 As TextBox
+    Private WithEvents Objects33 As TextBox
+    Private WithEvents Objects34 As TextBox
+    Private WithEvents Objects35 As TextBox
+    Private WithEvents Objects36 As TextBox
+    Private WithEvents Objects37 As TextBox
+    Private WithEvents Objects38 As TextBox
+    Private WithEvents Objects39 As TextBox
+    Private WithEvents Objects40 As TextBox
+    Private WithEvents Objects41 As TextBox
+    Private WithEvents Objects42 As TextBox
+    Private WithEvents Objects43 As TextBox
+    Private WithEvents Objects44 As TextBox
+    Private WithEvents Objects45 As TextBox
+    Private WithEvents Objects46 As TextBox
+    Private WithEvents Objects52 As TextBox
+    Private WithEvents Objects53 As TextBox
+    Private WithEvents Objects54 As TextBox
+    Private WithEvents Objects55 As TextBox
+    Private WithEvents Objects66 As Line
+    Private WithEvents Objects67 As Line
+    Private WithEvents Objects68 As Line
+    Private WithEvents Objects69 As Line
+    Private WithEvents Objects70 As Line
+    Private WithEvents Objects71 As Line
+    Private WithEvents Objects72 As Line
+    Private WithEvents Objects74 As Line
+    Private WithEvents Objects75 As Line
+    Private WithEvents Objects76 As Line
+    Private WithEvents Objects77 As Line
+    Private WithEvents Objects78 As Line
+    Private WithEvents Objects79 As Line
+    Private WithEvents Objects80 As Line
+    Private WithEvents Objects73 As Line
+    Private WithEvents Objects81 As Line
+    Private WithEvents Objects61 As Shape
+    Private WithEvents Objects63 As Shape
+    Private WithEvents Objects62 As Shape
+    Private WithEvents Objects64 As Shape
+    Private WithEvents Objects65 As Shape
+    Private WithEvents Objects4 As TextBox
+    Private WithEvents Objects5 As TextBox
+    Private WithEvents Objects7 As TextBox
+    Private WithEvents Objects6 As TextBox
+    Private WithEvents Objects9 As TextBox
+    Private WithEvents Objects8 As TextBox
+    Private WithEvents Objects11 As TextBox
+    Private WithEvents Objects10 As TextBox
+    Private WithEvents Objects13 As TextBox
+    Private WithEvents Objects12 As TextBox
+    Private WithEvents Objects15 As TextBox
+    Private WithEvents Objects14 As TextBox
+    Private WithEvents Objects17 As TextBox
+    Private WithEvents Objects16 As TextBox
+    Private WithEvents Objects19 As TextBox
+    Private WithEvents Objects18 As TextBox
+    Private WithEvents Objects21 As TextBox
+    Private WithEvents Objects20 As TextBox
+    Private WithEvents Objects23 As TextBox
+    Private WithEvents Objects22 As TextBox
+    Private WithEvents Objects25 As TextBox
+    Private WithEvents Objects24 As TextBox
+    Private WithEvents Header1 As TextBox
+End Class

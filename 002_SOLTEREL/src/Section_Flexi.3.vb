@@ -1,0 +1,339 @@
+Partial Public Class Section_Flexi
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+#Region "Function Setup_Objects"
+    ''' <summary>
+    ''' Places every stored control of the active subreport, one call per slot, then restacks them.
+    ''' The slot index is the control's number minus one, so Objects2 is slot 1 and Objects81 is
+    ''' slot 80. The z-order step maps slots back to controls by the same offset, so a new control
+    ''' must keep that offset in both places.
+    ''' </summary>
+    Public Sub Setup_Objects()
+        Try
+
+            ' Slot 0 gets no setup call here, and the z-order step leaves slot 0 untouched as
+            ' well.
+            Setup_SectionSub_Objects(Active_Sub, Objects2, 1, Sub_Report_Compensation)
+            ' Slot 2 goes through the nested-subreport routine with SubSubFloating, not the plain
+            ' routine used by the other text slots.
+            Setup_SectionSub_Sub_Objects(Active_Sub, SubSubFloating, 2, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects4, 3, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects5, 4, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects6, 5, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects7, 6, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects8, 7, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects9, 8, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects10, 9, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects11, 10, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects12, 11, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects13, 12, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects14, 13, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects15, 14, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects16, 15, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects17, 16, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects18, 17, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects19, 18, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects20, 19, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects21, 20, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects22, 21, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects23, 22, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects24, 23, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects25, 24, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects26, 25, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects27, 26, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects28, 27, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects29, 28, Sub_Report_Compensation)
+            Setup_SectionSub_Objects(Active_Sub, Objects30, 29, Sub_Report_Compensation)
+
+            ' Horizontal lines take slots 65 to 69 and vertical lines take slots 70 to 80. The
+            ' order of these calls does not decide layering for active slots, because the z-order
+            ' pass at the end restacks them.
+            Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects66, 65, Sub_Report_Compensation)
+            Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects67, 66, Sub_Report_Compensation)
+            Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects68, 67, Sub_Report_Compensation)
+            Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects69, 68, Sub_Report_Compensation)
+            Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects70, 69, Sub_Report_Compensation)
+
+            Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects71, 70, Sub_Report_Compensation)
+            Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects72, 71, Sub_Report_Compensation)
+            Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects73, 72, Sub_Report_Compensation)
+            Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects74, 73, Sub_Report_Compensation)
+            Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects75, 74, Sub_Report_Compensation)
+            Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects76, 75, Sub_Report_Compensation)
+            Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects77, 76, Sub_Report_Compensation)
+            Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects78, 77, Sub_Report_Compensation)
+            Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects79, 78, Sub_Report_Compensation)
+            Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects80, 79, Sub_Report_Compensation)
+            Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects81, 80, Sub_Report_Compensation)
+
+            ' Frames take slots 60 to 64. They are set up after the lines but before the labels.
+            Setup_SectionSub_Frame_Objects(Active_Sub, Objects61, 60, Sub_Report_Compensation)
+            Setup_SectionSub_Frame_Objects(Active_Sub, Objects62, 61, Sub_Report_Compensation)
+            Setup_SectionSub_Frame_Objects(Active_Sub, Objects63, 62, Sub_Report_Compensation)
+            Setup_SectionSub_Frame_Objects(Active_Sub, Objects64, 63, Sub_Report_Compensation)
+            Setup_SectionSub_Frame_Objects(Active_Sub, Objects65, 64, Sub_Report_Compensation)
+
+            ' Labels take slots 30 to 59, between the text slots and the frame slots.
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects31, 30, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects32, 31, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects33, 32, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects34, 33, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects35, 34, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects36, 35, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects37, 36, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects38, 37, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects39, 38, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects40, 39, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects41, 40, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects42, 41, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects43, 42, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects44, 43, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects45, 44, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects46, 45, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects47, 46, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects48, 47, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects49, 48, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects50, 49, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects51, 50, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects52, 51, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects53, 52, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects54, 53, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects55, 54, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects56, 55, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects57, 56, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects58, 57, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects59, 58, Sub_Report_Compensation)
+            Setup_SectionSub_Label_Objects(Active_Sub, Objects60, 59, Sub_Report_Compensation)
+
+            ' This must run after every slot has been placed, so that restacking is the last
+            ' change made to the section's control order.
+            Setup_SectionSub_Detail_Z_Order()
+        Catch ex As Exception
+            ' An exception stops the sequence at the failing slot. Later slots keep their previous
+            ' setup and the z-order pass is skipped.
+            err("Custom Report - Section Sub build objects", ex, "", 0)
+        End Try
+    End Sub
+#End Region
+
+#Region "Function Setup_SectionSub_Detail_Z_Order"
+    ''' <summary>
+    ''' Restacks the active slots of the current subreport by their stored Zorder. Each control
+    ''' brought to the front lands above all the others, so the last one moved ends up on top.
+    ''' Because the walk goes from the highest value down to 0, the lowest Zorder finishes
+    ''' frontmost. For example, with Zorder 2 and Zorder 0, the 2 is brought forward first and the 0
+    ''' then lands above it.
+    ''' </summary>
+    Public Sub Setup_SectionSub_Detail_Z_Order()
+        Try
+            'Z order must also be set for the related objects outside the subreport 
+            'this will bring the related object to the front in relation to other objects in the section not within the subreport
+
+            Dim Highest_Z_Order As Integer = -1
+            ' The start value of -1 means that when no slot is active, the downward loop below
+            ' runs zero times and nothing is moved.
+            For Object_Index As Integer = 0 To UBound(Sub_Objects, 1) - 1
+                If Sub_Objects(Active_Sub, Object_Index).status = True Then
+                    If Highest_Z_Order < Sub_Objects(Active_Sub, Object_Index).Zorder Then
+                        Highest_Z_Order = Sub_Objects(Active_Sub, Object_Index).Zorder
+                    End If
+                End If
+            Next
+            ' A descending walk is what puts lower Zorder values in front. Reversing it would
+            ' invert the saved layering. Slots with equal Zorder are handled in index order, so
+            ' the higher slot index ends in front. Negative Zorder values are never reached, so
+            ' those controls are never moved.
+            For Z_Level As Integer = Highest_Z_Order To 0 Step -1
+                For Object_Index As Integer = 0 To UBound(Sub_Objects, 1) - 1
+                    ' Only slots whose status is True are moved. Inactive slots keep whatever
+                    ' position they already had in the section.
+                    If Sub_Objects(Active_Sub, Object_Index).status = True Then
+                        If Sub_Objects(Active_Sub, Object_Index).Zorder = Z_Level Then
+
+
+                            'Z order must also be set for the related objects outside the subreport 
+                            'this will bring the related object to the front in relation to other objects in the section not within the subreport
+                            Select Case Object_Index
+
+                                ' Slot 0 has no control to move.
+                                Case 0
+
+                                ' Each case brings forward the control numbered one above the
+                                ' slot, matching the slot mapping in Setup_Objects. The controls
+                                ' sit in the section outside the subreport, so this orders them
+                                ' against the other section objects too.
+                                Case 1
+                                    Objects2.BringToFront()
+                                Case 2
+                                    Objects3.BringToFront()
+                                Case 3
+                                    Objects4.BringToFront()
+                                Case 4
+                                    Objects5.BringToFront()
+                                Case 5
+                                    Objects6.BringToFront()
+                                Case 6
+                                    Objects7.BringToFront()
+                                Case 7
+                                    Objects8.BringToFront()
+                                Case 8
+                                    Objects9.BringToFront()
+                                Case 9
+                                    Objects10.BringToFront()
+                                Case 10
+                                    Objects11.BringToFront()
+                                Case 11
+                                    Objects12.BringToFront()
+                                Case 12
+                                    Objects13.BringToFront()
+                                Case 13
+                                    Objects14.BringToFront()
+                                Case 14
+                                    Objects15.BringToFront()
+                                Case 15
+                                    Objects16.BringToFront()
+                                Case 16
+                                    Objects17.BringToFront()
+                                Case 17
+                                    Objects18.BringToFront()
+                                Case 18
+                                    Objects19.BringToFront()
+                                Case 19
+                                    Objects20.BringToFront()
+                                Case 20
+                                    Objects21.BringToFront()
+                                Case 21
+                                    Objects22.BringToFront()
+                                Case 22
+                                    Objects23.BringToFront()
+                                Case 23
+                                    Objects24.BringToFront()
+                                Case 24
+                                    Objects25.BringToFront()
+                                Case 25
+                                    Objects26.BringToFront()
+                                Case 26
+                                    Objects27.BringToFront()
+                                Case 27
+                                    Objects28.BringToFront()
+                                Case 28
+                                    Objects29.BringToFront()
+                                Case 29
+                                    Objects30.BringToFront()
+                                Case 30
+                                    Objects31.BringToFront()
+                                Case 31
+                                    Objects32.BringToFront()
+                                Case 32
+                                    Objects33.BringToFront()
+                                Case 33
+                                    Objects34.BringToFront()
+                                Case 34
+                                    Objects35.BringToFront()
+                                Case 35
+                                    Objects36.BringToFront()
+                                Case 36
+                                    Objects37.BringToFront()
+                                Case 37
+                                    Objects38.BringToFront()
+                                Case 38
+                                    Objects39.BringToFront()
+                                Case 39
+                                    Objects40.BringToFront()
+                                Case 40
+                                    Objects41.BringToFront()
+                                Case 41
+                                    Objects42.BringToFront()
+                                Case 42
+                                    Objects43.BringToFront()
+                                Case 43
+                                    Objects44.BringToFront()
+                                Case 44
+                                    Objects45.BringToFront()
+                                Case 45
+                                    Objects46.BringToFront()
+                                Case 46
+                                    Objects47.BringToFront()
+                                Case 47
+                                    Objects48.BringToFront()
+                                Case 48
+                                    Objects49.BringToFront()
+                                Case 49
+                                    Objects50.BringToFront()
+                                Case 50
+                                    Objects51.BringToFront()
+                                Case 51
+                                    Objects52.BringToFront()
+                                Case 52
+                                    Objects53.BringToFront()
+                                Case 53
+                                    Objects54.BringToFront()
+                                Case 54
+                                    Objects55.BringToFront()
+                                Case 55
+                                    Objects56.BringToFront()
+                                Case 56
+                                    Objects57.BringToFront()
+                                Case 57
+                                    Objects58.BringToFront()
+                                Case 58
+                                    Objects59.BringToFront()
+                                Case 59
+                                    Objects60.BringToFront()
+                                Case 60
+                                    Objects61.BringToFront()
+                                Case 61
+                                    Objects62.BringToFront()
+                                Case 62
+                                    Objects63.BringToFront()
+                                Case 63
+                                    Objects64.BringToFront()
+                                Case 64
+                                    Objects65.BringToFront()
+                                Case 65
+                                    Objects66.BringToFront()
+                                Case 66
+                                    Objects67.BringToFront()
+                                Case 67
+                                    Objects68.BringToFront()
+                                Case 68
+                                    Objects69.BringToFront()
+                                Case 69
+                                    Objects70.BringToFront()
+                                Case 70
+                                    Objects71.BringToFront()
+                                Case 71
+                                    Objects72.BringToFront()
+                                Case 72
+                                    Objects73.BringToFront()
+                                Case 73
+                                    Objects74.BringToFront()
+                                Case 74
+                                    Objects75.BringToFront()
+                                Case 75
+                                    Objects76.BringToFront()
+                                Case 76
+                                    Objects77.BringToFront()
+                                Case 77
+                                    Objects78.BringToFront()
+                                Case 78
+                                    Objects79.BringToFront()
+                                Case 79
+                                    Objects80.BringToFront()
+                                Case 80
+                                    Objects81.BringToFront()
+                            End Select
+
+                        End If
+                    End If
+                Next
+            Next
+        Catch ex As Exception
+            ' An exception stops restacking partway. Slots already handled stay moved, while the
+            ' rest keep their earlier order.
+            err("Custom Report - Section Sub Detail Z Order", ex, "", 0)
+        End Try
+    End Sub
+#End Region
+
+End Class

@@ -1,0 +1,73 @@
+Imports GrapeCity.ActiveReports.SectionReportModel
+
+Partial Public Class Security_Report_Display2
+    Inherits Global.GrapeCity.ActiveReports.SectionReport
+
+    Private WithEvents ReportHeader1 As ReportHeader
+    Private WithEvents ReportFooter1 As ReportFooter
+    Private WithEvents Church_Name As TextBox
+    Private WithEvents Report_Name As TextBox
+    Private WithEvents PageHeader1 As PageHeader
+    Private WithEvents PageFooter1 As PageFooter
+    Private WithEvents Generated_date As TextBox
+    Private WithEvents Label1 As Label
+    Private WithEvents Label2 As Label
+    Private WithEvents CrossSectionLine1 As CrossSectionLine
+    Private WithEvents CrossSectionLine2 As CrossSectionLine
+    Private WithEvents CrossSectionLine3 As CrossSectionLine
+    Private WithEvents Line1 As Line
+    Private WithEvents Line2 As Line
+    Private WithEvents CrossSectionLine4 As CrossSectionLine
+    Private WithEvents Label3 As Label
+    Private WithEvents Line3 As Line
+    Private WithEvents CrossSectionLine5 As CrossSectionLine
+    Private WithEvents CrossSectionLine6 As CrossSectionLine
+    Private WithEvents Barcode1 As Barcode
+    Private WithEvents Barcode2 As Barcode
+    Private WithEvents Barcode3 As Barcode
+    Private WithEvents Barcode4 As Barcode
+    Private WithEvents CrossSectionLine7 As CrossSectionLine
+    Private WithEvents Barcode5 As Barcode
+    Private WithEvents Barcode6 As Barcode
+    Private WithEvents CrossSectionLine8 As CrossSectionLine
+    Private WithEvents CrossSectionLine9 As CrossSectionLine
+    Private WithEvents Barcode7 As Barcode
+    Private WithEvents CrossSectionLine10 As CrossSectionLine
+    Private WithEvents TextBox10 As TextBox
+    Private WithEvents CrossSectionLine11 As CrossSectionLine
+    Private WithEvents CrossSectionLine12 As CrossSectionLine
+    Private WithEvents CrossSectionLine13 As CrossSectionLine
+    Private WithEvents CrossSectionLine14 As CrossSectionLine
+    Private WithEvents CrossSectionLine15 As CrossSectionLine
+    Private WithEvents CrossSectionLine16 As CrossSectionLine
+    Private WithEvents CrossSectionLine17 As CrossSectionLine
+    Private WithEvents CrossSectionLine18 As CrossSectionLine
+    Private WithEvents CrossSectionLine19 As CrossSectionLine
+    Private WithEvents CrossSectionLine20 As CrossSectionLine
+    Private WithEvents CrossSectionLine21 As CrossSectionLine
+    Private WithEvents CrossSectionLine22 As CrossSectionLine
+    Private WithEvents CrossSectionLine23 As CrossSectionLine
+    Private WithEvents CrossSectionLine24 As CrossSectionLine
+    Private WithEvents CrossSectionLine25 As CrossSectionLine
+    Private WithEvents CrossSectionLine26 As CrossSectionLine
+    Private WithEvents CrossSectionLine27 As CrossSectionLine
+    Private WithEvents CrossSectionLine28 As CrossSectionLine
+    Private WithEvents CrossSectionLine29 As CrossSectionLine
+    Private WithEvents CrossSectionLine30 As CrossSectionLine
+    Private WithEvents CrossSectionLine31 As CrossSectionLine
+    Private WithEvents CrossSectionLine32 As CrossSectionLine
+    Private WithEvents CrossSectionLine33 As CrossSectionLine
+    Private WithEvents CrossSectionLine34 As CrossSectionLine
+    Private WithEvents CrossSectionLine35 As CrossSectionLine
+    Private WithEvents CrossSectionLine36 As CrossSectionLine
+    Private WithEvents CrossSectionLine37 As CrossSectionLine
+    Private WithEvents CrossSectionLine38 As CrossSectionLine
+    Private WithEvents CrossSectionLine39 As CrossSectionLine
+    Private WithEvents CrossSectionLine40 As CrossSectionLine
+    Private WithEvents CrossSectionLine41 As CrossSectionLine
+    Private WithEvents CrossSectionLine42 As CrossSectionLine
+    Private WithEvents CrossSectionLine43 As CrossSectionLine
+    Private WithEvents CrossSectionLine44 As CrossSectionLine
+    Private WithEvents CrossSectionLine45 As CrossSectionLine
+    Private WithEvents CrossSectionLine46 As CrossSectionLine
+End Class

@@ -1,0 +1,49 @@
+Public Class Students_Status_3
+    ''' <summary>
+    ''' Starts at -1 so the first fetch reads row 0; it keeps its value between FetchData calls.
+    ''' </summary>
+    Dim pos As Integer = -1
+
+    Private Sub Detail1_Format(sender As Object, e As EventArgs) Handles Detail1.Format
+
+    End Sub
+
+    Private Sub Directory_family_details_FetchData(sender As Object, eArgs As FetchEventArgs) Handles Me.FetchData
+
+        Do
+            Me.Students.Text = ""
+
+            pos = pos + 1
+            ' Once past the last row, setting EOF ends the report.
+            If pos > Master_Table.Rows.Count - 1 Then
+                eArgs.EOF = True
+                Exit Sub
+            End If
+
+            eArgs.EOF = False
+
+        Loop Until Master_Table.Rows(pos).Item("Activity") = 3
+
+        Me.Students.Text = CStr(Master_Table.Rows(pos).Item("Output_Name"))
+
+    End Sub
+
+    Private Sub Directory_family_details_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+
+        Dim i, total As Integer
+        total = 0
+        For i = 0 To Master_Table.Rows.Count - 1
+            ' This uses the same Activity test as FetchData, so the header total matches the rows
+            ' printed.
+            If Master_Table.Rows(i).Item("Activity") = 3 Then
+                total = total + 1
+            End If
+        Next i
+        Me.Label_Total.Text = "Total = " & total
+
+    End Sub
+
+    Private Sub ReportFooter1_Format(sender As Object, e As EventArgs) Handles ReportFooter1.Format
+
+    End Sub
+End Class

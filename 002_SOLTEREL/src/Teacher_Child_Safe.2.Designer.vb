@@ -1,0 +1,64 @@
+Partial Class Teacher_Child_Safe
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Compliance_tab As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents event_label As System.Windows.Forms.Label
+    Private WithEvents CarePlus_comment As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents columnid As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents CarePlus_event As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents datatgrid_id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Procedure As System.Windows.Forms.CheckedListBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Risk_label As System.Windows.Forms.Label
+    Friend WithEvents Review As System.Windows.Forms.ComboBox
+    Friend WithEvents Status As System.Windows.Forms.ComboBox
+    Friend WithEvents Risk As System.Windows.Forms.ComboBox
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents Notes_Panel As System.Windows.Forms.Panel
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Notes As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents Application_panel As System.Windows.Forms.Panel
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Approval As System.Windows.Forms.TextBox
+    Friend WithEvents Btn_New_application As System.Windows.Forms.Button
+    Friend WithEvents Application_records As System.Windows.Forms.ListBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents app_notes As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents application_approved_by As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents btn_Edit_Application As System.Windows.Forms.Button
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents referee_panel As System.Windows.Forms.Panel
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents referee_address As System.Windows.Forms.TextBox
+    Friend WithEvents referee_phone As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents referee_surname As System.Windows.Forms.TextBox
+    Friend WithEvents btn_New_Referee As System.Windows.Forms.Button
+    Friend WithEvents referee_records As System.Windows.Forms.ListBox
+    Friend WithEvents referee_note As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents referee_given As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents btn_Edit_Referee As System.Windows.Forms.Button
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents Incident_Panel As System.Windows.Forms.Panel
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents incident_status_combo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,49 @@
+Partial Class Editor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Postal_Hidden As System.Windows.Forms.CheckBox
+    Friend WithEvents Postal_suburb_add As System.Windows.Forms.Button
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Residential_Hidden As System.Windows.Forms.CheckBox
+    Friend WithEvents Family_mobile_hidden As System.Windows.Forms.CheckBox
+    Friend WithEvents Family_email_hidden As System.Windows.Forms.CheckBox
+    Friend WithEvents Family_fax_hidden As System.Windows.Forms.CheckBox
+    Friend WithEvents Family_Mobile As System.Windows.Forms.TextBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Family_email_description As System.Windows.Forms.TextBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Family_email As System.Windows.Forms.TextBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Family_fax As System.Windows.Forms.TextBox
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Postal_country As System.Windows.Forms.ComboBox
+    Friend WithEvents Postal_state As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Postal_suburb As System.Windows.Forms.ComboBox
+    Friend WithEvents Postal_postcode As System.Windows.Forms.TextBox
+    Friend WithEvents Postal_street2 As System.Windows.Forms.TextBox
+    Friend WithEvents Postal_street As System.Windows.Forms.TextBox
+    Friend WithEvents Residential_suburb_add As System.Windows.Forms.Button
+    Friend WithEvents Residential_country As System.Windows.Forms.ComboBox
+    Friend WithEvents Residential_state As System.Windows.Forms.ComboBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Residential_ref As System.Windows.Forms.TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Residential_map As System.Windows.Forms.TextBox
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Residential_suburb As System.Windows.Forms.ComboBox
+    Friend WithEvents Residential_postcode As System.Windows.Forms.TextBox
+    Friend WithEvents Residential_street2 As System.Windows.Forms.TextBox
+    Friend WithEvents Residential_street As System.Windows.Forms.TextBox
+    Friend WithEvents Load_File_events As System.Windows.Forms.Label
+End Class
