@@ -1,0 +1,68 @@
+' Stand-in for the TX Text Control word-processing control: its enumerations and event argument types.
+Namespace TXTextControl
+
+    Public Enum StreamType
+        InternalFormat = 1
+        RichTextFormat = 2
+        HTMLFormat = 4
+        PlainText = 8
+        InternalUnicodeFormat = 16
+    End Enum
+
+    Public Enum StringStreamType
+        InternalFormat = 1
+        RichTextFormat = 2
+        HTMLFormat = 4
+        PlainText = 8
+        InternalUnicodeFormat = 16
+    End Enum
+
+    Public Enum TableAddPosition
+        Before = 0
+        After = 1
+    End Enum
+
+    Public Enum HorizontalAlignment
+        Left = 0
+        Center = 1
+        Right = 2
+    End Enum
+
+    Public Enum ImageInsertionMode
+        AsCharacter = 0
+        Anchor = 1
+        FixedOnPage = 2
+    End Enum
+
+    Public Enum ImageSaveMode
+        SaveToDocument = 0
+        SaveAsFileReference = 1
+        SaveAsData = 2
+    End Enum
+
+    Public Enum FontUnderlineStyle
+        None = 0
+        [Single] = 1
+        [Double] = 2
+    End Enum
+
+    Public Class HypertextLinkEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property HypertextLink As HypertextLink
+        Public Sub New(link As HypertextLink)
+            HypertextLink = link
+        End Sub
+    End Class
+
+    Public Class ImageEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property Image As Image
+        Public Sub New(image As Image)
+            Me.Image = image
+        End Sub
+    End Class
+
+    Public Delegate Sub HypertextLinkEventHandler(sender As Object, e As HypertextLinkEventArgs)
+    Public Delegate Sub ImageEventHandler(sender As Object, e As ImageEventArgs)
+
+End Namespace
