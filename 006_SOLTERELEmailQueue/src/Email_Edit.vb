@@ -54,7 +54,7 @@ Public Class Email_Edit
 
     Private Sub Email_Edit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
 
-        LoadHelpKey(e, Me, Me.Tag)
+        LoadHelpKey(e, Me.Tag)
     End Sub
     Private Sub Email_Edit_Leave(sender As Object, e As EventArgs) Handles Me.Leave
 
@@ -220,7 +220,7 @@ Public Class Email_Edit
             For Each Attch As MailBee.Mime.Attachment In smtp.Message.Attachments
                 internal_img = 0
 
-                Dim attName As String = Path.GetFileName(Attch.Filename)
+                Dim attName As String = IO.Path.GetFileName(Attch.Filename)
 
                 ' Names containing INTERNAL_IMAGE_, in any letter case, are kept out of the
                 ' attachment list, so save_email does not re-attach them. internal_img holds True

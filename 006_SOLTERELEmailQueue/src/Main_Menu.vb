@@ -60,7 +60,7 @@ Public Class Main_Menu
 #End Region
 
     Private Sub Main_Menu_KeyDown(ByVal sender As System.Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
-        Call LoadHelpKey(e, Me, Me.Tag)
+        Call LoadHelpKey(e, Me.Tag)
 
     End Sub
 
@@ -507,7 +507,7 @@ Public Class Main_Menu
                         Call CursorBusy()
                         If Help_Shown = False Then
                             Help_Shown = True
-                            Dim help As New Help_Background
+                            Dim help As New Startup_Background
                             help.Show()
                             help.Hide()
                         End If
