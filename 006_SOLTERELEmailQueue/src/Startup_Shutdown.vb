@@ -223,7 +223,7 @@ Module Startup_Shutdown
         local_Data_Saving_Folder = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\"
         ' The first three characters of the system folder, e.g. "C:\Windows\system32" gives
         ' "C:\Pastoral_Care_Data\".
-        default_drive = System.Environment.SystemDirectory.Substring(0, 3) & "Pastoral_Care_Data\"
+        default_drive = Microsoft.VisualBasic.Left(System.Environment.SystemDirectory, 3) & "Pastoral_Care_Data\"
         local_file = Windows.Forms.Application.StartupPath & "\USB_Deployment.Dat"
         If System.IO.File.Exists(local_file) = True Then
             found_drive = False
