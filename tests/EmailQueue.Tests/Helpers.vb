@@ -1,0 +1,231 @@
+' Helpers for the Email Queue tests: a data folder with the email settings, queued emails, the program's
+' default forms on a UI thread of their own, an answerer for its dialogs, and an SMTP listener on 127.0.0.1.
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading
+Imports SOLTEREL_Email_Queue
+
+''' <summary>
+''' A data folder for one test, named by local_data_drive.dat beside the running executable, where the program's
+''' start (find_local_drive) reads it; with the email settings the main program hands over (Email_Setup.dat).
+''' </summary>
+Public Class QueueFolder
+    Implements IDisposable
+    Public ReadOnly Root As String = IO.Path.Combine(IO.Path.GetTempPath(), "q006-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Data As String
+    Public ReadOnly SendFolder As String
+    Public ReadOnly ErrorFolder As String
+    Public ReadOnly FailedLog As String
+    Private ReadOnly _driveFile As String = IO.Path.Combine(Application.StartupPath, "local_data_drive.dat")
+
+    Public Sub New(smtpPort As Integer)
+        Data = IO.Path.Combine(Root, "Pastoral_Care_14_Data", "Local_settings", "Email_Queue")
+        SendFolder = IO.Path.Combine(Data, "Email_To_Send")
+        ErrorFolder = IO.Path.Combine(Data, "Email_Error_Send")
+        FailedLog = IO.Path.Combine(Data, "Email_Log", "Email_Failed")
+        For Each d In {SendFolder, ErrorFolder, FailedLog, IO.Path.Combine(Data, "Email_Log", "Email_Connection"), IO.Path.Combine(Data, "Email_Queue_Edit"),
+                       IO.Path.Combine(Root, "Pastoral_Care_14_Data", "Error_Log")}
+            Directory.CreateDirectory(d)
+        Next
+        File.WriteAllText(_driveFile, Root & "/")
+        ' Server, no authentication, port, no SSL, sender, no delay, no automatic send.
+        File.WriteAllLines(IO.Path.Combine(Data, "Email_Setup.dat"), {"127.0.0.1", "0", "", "", "0", "0", "0", "0", "0", smtpPort.ToString(), "0",
+                           "queue@example.org", "Queue Tester", "0", "0", "0", "0", "0", "0", "", "0", "0"})
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        File.Delete(_driveFile)
+        Directory.Delete(Root, True)
+    End Sub
+
+    ''' <summary>Writes a queued email as the main program does.</summary>
+    Public Function AddEmail(folder As String, name As String, subject As String, body As String, ParamArray recipients() As String) As String
+        Dim m As New MailBee.Mime.MailMessage
+        m.From.AsString = "Church Office <office@example.org>"
+        For Each r In recipients
+            m.To.AddFromString(r)
+        Next
+        m.Subject = subject
+        m.BodyHtmlText = "<html><body><p>" & body & "</p></body></html>"
+        m.SaveMessage(IO.Path.Combine(folder, name))
+        Return IO.Path.Combine(folder, name)
+    End Function
+End Class
+
+Public Module Ui
+    ''' <summary>Runs body on a new STA thread: the program's default forms (My.Forms) are made anew on each thread.</summary>
+    Public Sub OnUiThread(body As Action)
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Try
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                Finally
+                                    For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                        f.Dispose()
+                                    Next
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>The program's default instance of a form (My.Forms), as its own code reaches it.</summary>
+    Public Function DefaultForm(Of T As Form)() As T
+        Dim myProject = GetType(Main_Menu).Assembly.GetType("SOLTEREL_Email_Queue.My.MyProject")
+        Dim forms = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing)
+        Return CType(forms.GetType().GetProperty(GetType(T).Name).GetValue(forms), T)
+    End Function
+
+    ''' <summary>Starts the program's main window as its start does, and lets its Shown event load the queue.</summary>
+    Public Function StartMainMenu() As Main_Menu
+        Dim menu = DefaultForm(Of Main_Menu)()
+        menu.Show()
+        Pump(1000)
+        Return menu
+    End Function
+
+    Public Sub Pump(milliseconds As Integer)
+        Dim until = Date.Now.AddMilliseconds(milliseconds)
+        Do While Date.Now < until
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+    End Sub
+
+    ''' <summary>The main menu's list of emails (Email_List).</summary>
+    Public Function Grid(menu As Main_Menu) As DataGridView
+        Return CType(menu.Controls.Find("Email_List", True)(0), DataGridView)
+    End Function
+
+    Public Function Column(menu As Main_Menu, index As Integer) As List(Of String)
+        Dim g = Grid(menu)
+        Return Enumerable.Range(0, g.RowCount).Select(Function(r) CStr(g.Item(index, r).Value)).ToList()
+    End Function
+End Module
+
+''' <summary>
+''' Answers the program's message boxes (Yes, or OK) and records their text; runs a test's steps on a form
+''' when it is shown modally; records the error dialogs (General_Error) and closes them.
+''' </summary>
+Public Class Dialogs
+    Implements IDisposable
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Errors As New List(Of String)
+    Public Answer As DialogResult = DialogResult.Yes
+    Private ReadOnly _steps As New Dictionary(Of String, Action(Of Form))
+    Private ReadOnly _done As New HashSet(Of Form)
+    Private WithEvents _timer As New Windows.Forms.Timer With {.Interval = 100}
+
+    Public Sub New()
+        _timer.Start()
+    End Sub
+
+    Public Sub OnShown(formName As String, steps As Action(Of Form))
+        _steps(formName) = steps
+    End Sub
+
+    Private Sub Tick(sender As Object, e As EventArgs) Handles _timer.Tick
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Visible OrElse _done.Contains(f) Then Continue For
+            Dim name = f.GetType().Name
+            If name = "MessageBoxForm" Then
+                _done.Add(f)
+                Messages.Add(String.Join(" ", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
+                    Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
+                f.DialogResult = Answer
+            ElseIf name = "General_Error" Then
+                _done.Add(f)
+                Errors.Add(PassA & ": " & PassB)
+                f.Close()
+            ElseIf _steps.ContainsKey(name) Then
+                _done.Add(f)
+                _steps(name)(f)
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Dispose()
+    End Sub
+End Class
+
+''' <summary>A small SMTP server on 127.0.0.1 that keeps what it receives; with Reject set it refuses every recipient.</summary>
+Public Class SmtpListener
+    Implements IDisposable
+    Private ReadOnly _listener As New TcpListener(IPAddress.Loopback, 0)
+    Public ReadOnly Recipients As New List(Of String)
+    Public ReadOnly Messages As New List(Of String)
+    Public Reject As Boolean
+
+    Public Sub New()
+        _listener.Start()
+        Dim t As New Thread(AddressOf Serve) With {.IsBackground = True}
+        t.Start()
+    End Sub
+
+    Public ReadOnly Property Port As Integer
+        Get
+            Return CType(_listener.LocalEndpoint, IPEndPoint).Port
+        End Get
+    End Property
+
+    Private Sub Serve()
+        Do
+            Dim client As TcpClient
+            Try
+                client = _listener.AcceptTcpClient()
+            Catch ex As Exception
+                Exit Sub
+            End Try
+            Using client
+                Dim stream = client.GetStream()
+                Dim reader As New StreamReader(stream, Text.Encoding.ASCII)
+                Dim writer As New StreamWriter(stream, Text.Encoding.ASCII) With {.NewLine = vbCrLf, .AutoFlush = True}
+                writer.WriteLine("220 localhost ready")
+                Do
+                    Dim line = reader.ReadLine()
+                    If line Is Nothing Then Exit Do
+                    Dim command = line.ToUpperInvariant()
+                    If command.StartsWith("RCPT") Then
+                        If Reject Then
+                            writer.WriteLine("550 5.1.1 Mailbox unavailable")
+                        Else
+                            SyncLock Recipients
+                                Recipients.Add(line.Substring(line.IndexOf("<"c) + 1).Split(">"c)(0))
+                            End SyncLock
+                            writer.WriteLine("250 OK")
+                        End If
+                    ElseIf command = "DATA" Then
+                        writer.WriteLine("354 End data with <CR><LF>.<CR><LF>")
+                        Dim data As New Text.StringBuilder
+                        Do
+                            Dim d = reader.ReadLine()
+                            If d Is Nothing OrElse d = "." Then Exit Do
+                            data.AppendLine(d)
+                        Loop
+                        SyncLock Messages
+                            Messages.Add(data.ToString())
+                        End SyncLock
+                        writer.WriteLine("250 OK queued")
+                    ElseIf command.StartsWith("QUIT") Then
+                        writer.WriteLine("221 Bye")
+                        Exit Do
+                    ElseIf command.StartsWith("EHLO") OrElse command.StartsWith("HELO") Then
+                        writer.WriteLine("250 localhost")
+                    Else
+                        writer.WriteLine("250 OK")
+                    End If
+                Loop
+            End Using
+        Loop
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _listener.Stop()
+    End Sub
+End Class
