@@ -2,8 +2,8 @@ Public Class Email_Edit_Error_Report
 
     Private Sub Email_Edit_Error_Report_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
-
-        Dispose()
+        ' Disposed once ShowDialog has returned: Mono's modal loop still uses the form's handle after closing.
+        BeginInvoke(New MethodInvoker(AddressOf Dispose))
 
 
     End Sub

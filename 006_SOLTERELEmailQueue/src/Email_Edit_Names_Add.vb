@@ -7,7 +7,8 @@ Public Class Email_Edit_Names_Add
     Private Sub Email_Edit_Names_Add_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing the dialog in any way also closes the shared database connection opened in Load.
         Email_Edit_Names_DB.Close_Database()
-        Dispose()
+        ' Disposed once ShowDialog has returned: Mono's modal loop still uses the form's handle after closing.
+        BeginInvoke(New MethodInvoker(AddressOf Dispose))
     End Sub
 
     Private Sub Email_Edit_Names_Add_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown

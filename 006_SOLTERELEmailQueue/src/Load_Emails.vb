@@ -2,7 +2,7 @@
 ''' Reads the email queue folders into Global_Table for the main menu's list: each *.Qml file in the
 ''' send folder is 'Ready' and tagged for sending, each one in the error folder is 'Error'. The columns
 ''' are Send, Status, Created, Subject, From, To and the queue file name. Email_Count is the number
-''' tagged. The dialog closes itself once the table is built.
+''' tagged. Each time the dialog is shown it reads the folders anew, then closes itself.
 ''' </summary>
 Public Class Load_Emails
     Inherits System.Windows.Forms.Form
@@ -33,7 +33,11 @@ Public Class Load_Emails
         Me.ResumeLayout(False)
     End Sub
 
-    Private Sub Load_Emails_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub Load_Emails_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Me.Visible Then Me.BeginInvoke(New MethodInvoker(AddressOf Load_And_Close))
+    End Sub
+
+    Private Sub Load_And_Close()
         Try
             Application.DoEvents()
             Call Load_Queue()

@@ -411,8 +411,10 @@ Public Class Send_Email
                 Main_Menu.WindowState = FormWindowState.Normal
             End If
             ' The whole run happens inside Shown, so the dialog closes itself once the summary has
-            ' been shown.
-            MyBase.Dispose()
+            ' been shown, and is disposed once ShowDialog has returned (Mono's modal loop still uses
+            ' the form's handle after closing).
+            MyBase.BeginInvoke(New MethodInvoker(AddressOf MyBase.Dispose))
+            MyBase.Close()
             '
         Catch ex As Exception
             Dim err_no As String = ""

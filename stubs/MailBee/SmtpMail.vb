@@ -146,7 +146,7 @@ Namespace MailBee.SmtpMail
         Public Sub Abort()
             _aborted = True
             Dim c = _client
-            If c IsNot Nothing Then c.SendAsyncCancel()
+            If c IsNot Nothing Then c.Dispose()
         End Sub
 
         Public Function Send() As Boolean
@@ -155,10 +155,11 @@ Namespace MailBee.SmtpMail
             Dim port = If(server.Port > 0, server.Port, 25)
             _aborted = False
             Log.WriteLine("Connecting to " & server.Name & ":" & port)
-            Dim msg = ToNetMessage()
+            Dim msg As Mail.MailMessage = Nothing
             Dim total = MessageSize()
             RaiseEvent MessageDataChunkSent(Me, New SmtpMessageDataChunkSentEventArgs(0, total))
             Try
+                msg = ToNetMessage()
                 Using client As New Mail.SmtpClient(server.Name, port)
                     _client = client
                     client.EnableSsl = server.UseTls
@@ -166,55 +167,61 @@ Namespace MailBee.SmtpMail
                         client.Credentials = New NetworkCredential(server.AccountName, server.Password)
                     End If
                     If server.SslProtocol <> Security.SecurityProtocol.Auto Then ServicePointManager.SecurityProtocol = CType(server.SslProtocol, SecurityProtocolType)
-                    Dim done As New Threading.ManualResetEvent(False)
-                    Dim failure As Exception = Nothing
-                    Dim cancelled As Boolean
-                    AddHandler client.SendCompleted, Sub(s, e)
-                                                         failure = e.Error
-                                                         cancelled = e.Cancelled
-                                                         done.Set()
-                                                     End Sub
                     If _aborted Then Throw New MailBeeException("The send was aborted.", 5)
-                    client.SendAsync(msg, Nothing)
-                    ' The caller runs on the UI thread: keep it answering (for Abort) while the message goes out.
-                    Do Until done.WaitOne(20)
+                    ' The caller runs on the UI thread: the message goes out on another thread while this one keeps answering (for Abort).
+                    Dim failure As Exception = Nothing
+                    Dim worker As New Threading.Thread(Sub()
+                                                           Try
+                                                               client.Send(msg)
+                                                           Catch e As Exception
+                                                               failure = e
+                                                           End Try
+                                                       End Sub) With {.IsBackground = True}
+                    worker.Start()
+                    Do Until worker.Join(20)
                         Windows.Forms.Application.DoEvents()
                     Loop
-                    If cancelled OrElse _aborted Then Throw New MailBeeException("The send was aborted.", 5)
+                    If _aborted Then Throw New MailBeeException("The send was aborted.", 5)
                     If failure IsNot Nothing Then Throw failure
                 End Using
             Catch ex As Mail.SmtpException
                 Log.WriteLine("Error: " & ex.Message)
                 Throw Translate(ex, server.Name, port)
+            Catch ex As Exception When Not TypeOf ex Is MailBeeException
+                ' Such as an address that can't be read.
+                Log.WriteLine("Error: " & ex.Message)
+                Throw New MailBeeException(ex.Message, 1, ex)
             Finally
                 _client = Nothing
-                msg.Dispose()
+                If msg IsNot Nothing Then msg.Dispose()
             End Try
             Log.WriteLine("Message sent to " & Message.To.AsString)
             RaiseEvent MessageDataChunkSent(Me, New SmtpMessageDataChunkSentEventArgs(total, total))
             Return True
         End Function
 
+        ''' <summary>An error reply of the server (4xx, 5xx) becomes a negative response; a failed connection ErrorCode 50, a timeout 52.</summary>
         Private Function Translate(ex As Mail.SmtpException, host As String, port As Integer) As Exception
+            Dim code = CInt(ex.StatusCode)
+            Dim failed = TryCast(ex, Mail.SmtpFailedRecipientsException)
+            If failed IsNot Nothing AndAlso failed.InnerExceptions IsNot Nothing AndAlso failed.InnerExceptions.Length > 0 Then code = CInt(failed.InnerExceptions(0).StatusCode)
+            If code >= 400 Then
+                Dim remote As IPEndPoint
+                Try
+                    remote = New IPEndPoint(Dns.GetHostAddresses(host)(0), port)
+                Catch e As Exception
+                    remote = New IPEndPoint(IPAddress.None, port)
+                End Try
+                Return New MailBeeSmtpNegativeResponseException("The server replied with an error: " & code & " " & ex.Message, code, code & " " & ex.Message, remote, ex)
+            End If
             Dim inner = ex.InnerException
             Do While inner IsNot Nothing
                 If TypeOf inner Is TimeoutException OrElse (TypeOf inner Is SocketException AndAlso CType(inner, SocketException).SocketErrorCode = SocketError.TimedOut) Then
                     Return New MailBeeException("The server did not answer in time. " & ex.Message, 52, ex)
                 End If
-                If TypeOf inner Is SocketException OrElse TypeOf inner Is IOException OrElse TypeOf inner Is WebException Then
-                    Return New MailBeeException("Unable to connect to the server " & host & ":" & port & ". " & inner.Message, 50, ex)
-                End If
                 inner = inner.InnerException
             Loop
-            Dim code = CInt(ex.StatusCode)
-            If code < 400 Then Return New MailBeeException("Unable to connect to the server " & host & ":" & port & ". " & ex.Message, 50, ex)
-            Dim remote As IPEndPoint
-            Try
-                remote = New IPEndPoint(Dns.GetHostAddresses(host)(0), port)
-            Catch e As Exception
-                remote = New IPEndPoint(IPAddress.None, port)
-            End Try
-            Return New MailBeeSmtpNegativeResponseException(ex.Message, code, code & " " & ex.Message, remote, ex)
+            Return New MailBeeException("Unable to connect to the server " & host & ":" & port & ". " & ex.Message & If(ex.InnerException Is Nothing, "", " " & ex.InnerException.Message), 50, ex)
         End Function
 
         Private Function MessageSize() As Long

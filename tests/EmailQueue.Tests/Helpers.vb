@@ -130,8 +130,9 @@ Public Class Dialogs
     End Sub
 
     Private Sub Tick(sender As Object, e As EventArgs) Handles _timer.Tick
-        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Visible OrElse _done.Contains(f) Then Continue For
+        Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
+        For Each f In open
+            If _done.Contains(f) Then Continue For
             Dim name = f.GetType().Name
             If name = "MessageBoxForm" Then
                 _done.Add(f)
@@ -142,16 +143,31 @@ Public Class Dialogs
                 _done.Add(f)
                 Errors.Add(PassA & ": " & PassB)
                 f.Close()
-            ElseIf _steps.ContainsKey(name) Then
+            ElseIf _steps.ContainsKey(name) AndAlso f Is open.Last() AndAlso Settled(f) Then
                 _done.Add(f)
-                _steps(name)(f)
+                Try
+                    _steps(name)(f)
+                Catch ex As Exception
+                    If _failure Is Nothing Then _failure = ex
+                    f.Close()
+                End Try
             End If
         Next
     End Sub
 
+    ''' <summary>A failure in a test's steps on a dialog is thrown here, at the end of the test.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         _timer.Dispose()
+        If _failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(_failure).Throw()
     End Sub
+    Private _failure As Exception
+    Private ReadOnly _seen As New Dictionary(Of Form, Date)
+
+    ''' <summary>A form's steps wait until it is the last one open and has been shown for a moment, so that its own Shown handler has run.</summary>
+    Private Function Settled(f As Form) As Boolean
+        If Not _seen.ContainsKey(f) Then _seen(f) = Date.Now
+        Return Date.Now > _seen(f).AddMilliseconds(400)
+    End Function
 End Class
 
 ''' <summary>A small SMTP server on 127.0.0.1 that keeps what it receives; with Reject set it refuses every recipient.</summary>
