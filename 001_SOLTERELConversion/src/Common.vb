@@ -16,7 +16,7 @@ Module Common
         ' REM So that timer difference does not equal the previous difference.
 
     End Function
-    Public Sub CopyFiles(from As String, Destination As String, Filter As String)
+    Public Function CopyFiles(from As String, Destination As String, Filter As String) As Integer
 
         ' Becomes -1 once any file copies; stays 0 if the folder cannot be read or nothing copies.
         extra_resources = 0
@@ -31,7 +31,7 @@ Module Common
 
         Catch ex As Exception
 
-            Exit Sub
+            Exit Function
         End Try
 
         Dim dir As New System.IO.DirectoryInfo(from & "\")
@@ -51,7 +51,8 @@ Module Common
 
             End Try
         Next fls
-    End Sub
+        Return extra_resources
+    End Function
     Public Sub RemoveFiles(path_r As String, filter_r As String)
         Try
             ' Listing and delete errors are swallowed, so files that cannot be deleted stay.
