@@ -1032,7 +1032,9 @@ Public Class Upgrade_DB
             ' Loaded stops the conversion from starting a second time if Shown is raised again.
             If Loaded = 0 Then
                 Loaded = -1
-                upgrade_now()
+                ' Queued, so that it runs once ShowDialog's loop is going: upgrade_now ends with Dispose, and Mono raises
+                ' Shown before that loop starts and then fails on the disposed form.
+                BeginInvoke(New MethodInvoker(AddressOf upgrade_now))
             End If
         Catch ex As Exception
             Dim Description As String = "It is suggested that you reboot your computer and try again. If this fails contact Pastoral Care via its web site and we will at no cost convert your database. The problem could have been caused by some corrupted data within your Database."

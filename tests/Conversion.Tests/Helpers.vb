@@ -1,0 +1,134 @@
+' Helpers for the conversion tests: old-layout databases made through the Jet stand-in, and a driver that answers the
+' program's dialogs (message boxes, the church choice) as a user would, recording what they said.
+Imports System.Reflection
+Imports SOLTEREL_Conversion
+
+Module Helpers
+
+    Function NewFolder() As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "conv_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    ''' <summary>An old-layout database: each entry is "CREATE TABLE ..." or an INSERT, run through the stand-in.</summary>
+    Sub MakeOldDatabase(file As String, ParamArray statements As String())
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+        Mono.Data.Sqlite.SqliteConnection.CreateFile(file)
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
+            con.Open()
+            For Each sql As String In statements
+                Using cmd As New OleDb.OleDbCommand(sql, con)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>The same old file under a second spelling: the program looks for PC13_Family.pas in one place and opens
+    ''' PC13_family.pas in another, which a case-sensitive file system tells apart.</summary>
+    Sub AlsoAs(file As String, otherName As String)
+        IO.File.Copy(file, IO.Path.Combine(IO.Path.GetDirectoryName(file), otherName))
+    End Sub
+
+    Function Query(file As String, sql As String) As DataTable
+        Dim table As New DataTable
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
+            con.Open()
+            Using adapter As New OleDb.OleDbDataAdapter(sql, con)
+                adapter.Fill(table)
+            End Using
+        End Using
+        Return table
+    End Function
+
+    ''' <summary>Opens 001's start form with its data folder at dataFolder, as MainMenu's start and Load leave it.</summary>
+    Function StartMainMenu(dataFolder As String, driver As DialogDriver) As MainMenu
+        Dim menu As New MainMenu
+        ' main() found the data folder from local_data_drive.dat beside the runner; point it at this test's folder
+        ' and the program folder (Master\) at the tests' output.
+        SetGlobal("root_path", AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c) & "\")
+        SetGlobal("path", dataFolder)
+        SetGlobal("Local_Path", dataFolder & "\")
+        SetGlobal("local_setting_path", dataFolder & "\Local_settings\")
+        SetGlobal("Error_Log_Path", dataFolder & "\Error_Log\")
+        SetGlobal("network_mode", 0)
+        driver.Start()
+        menu.Show()
+        Pump(1)
+        Return menu
+    End Function
+
+    ''' <summary>001's shared state (its module Startup_Shutdown, Friend to its assembly).</summary>
+    Function Shared_Value(name As String) As Object
+        Return StartupModule.GetField(name, BindingFlags.Public Or BindingFlags.Static Or BindingFlags.IgnoreCase).GetValue(Nothing)
+    End Function
+
+    Sub SetGlobal(name As String, value As Object)
+        Dim field As FieldInfo = StartupModule.GetField(name, BindingFlags.Public Or BindingFlags.Static Or BindingFlags.IgnoreCase)
+        field.SetValue(Nothing, Convert.ChangeType(value, field.FieldType))
+    End Sub
+
+    Private ReadOnly Property StartupModule As Type
+        Get
+            Return GetType(MainMenu).Assembly.GetType("SOLTEREL_Conversion.Startup_Shutdown")
+        End Get
+    End Property
+
+    Sub Pump(seconds As Double)
+        Dim until As Date = Now.AddSeconds(seconds)
+        Do While Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    Function Control(form As Form, name As String) As Control
+        Return form.Controls.Find(name, True)(0)
+    End Function
+
+End Module
+
+''' <summary>Answers the dialogs that open while a job runs: message boxes with Yes (else OK), the church choice
+''' (DB_Convert) with ChurchIndex, the error dialogs by closing them. Messages holds every text shown.</summary>
+Public Class DialogDriver
+    Implements IDisposable
+
+    Public ReadOnly Messages As New List(Of String)
+    Public ChurchIndex As Integer = 0
+    Private ReadOnly activated As New List(Of Form)
+    Private WithEvents ticker As New Timer With {.Interval = 100}
+
+    Public Sub Start()
+        ticker.Start()
+    End Sub
+
+    Private Sub Tick(sender As Object, e As EventArgs) Handles ticker.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            Dim box As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If box IsNot Nothing Then
+                Messages.Add(CStr(box.GetValue(f)))
+                Dim buttons = CType(f.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button())
+                Dim answer = buttons.Where(Function(b) b IsNot Nothing AndAlso b.DialogResult = DialogResult.Yes).FirstOrDefault()
+                If answer Is Nothing Then answer = buttons.First(Function(b) b IsNot Nothing)
+                answer.PerformClick()
+            ElseIf TypeOf f Is SOLTEREL_Conversion.DB_Convert AndAlso f.Visible Then
+                CType(Control(f, "Church_Load"), ListBox).SelectedIndex = ChurchIndex
+                CType(Control(f, "btn_convert"), Button).PerformClick()
+            ElseIf TypeOf f Is SOLTEREL_Conversion.Edition_Search AndAlso f.Visible AndAlso Not activated.Contains(f) Then
+                ' No window manager here to activate a window that opens: do it as the user's click would.
+                activated.Add(f)
+                f.GetType().GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+            ElseIf TypeOf f Is SOLTEREL_Conversion.General_Error OrElse TypeOf f Is SOLTEREL_Conversion.Exception_Error Then
+                Messages.Add("error dialog: " & String.Join(" | ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                f.Dispose()
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ticker.Stop()
+        ticker.Dispose()
+    End Sub
+
+End Class
