@@ -1,7 +1,8 @@
 -- SOLTEREL_Family.Pas: schema of the family database, worked out from the tables and saved queries (qry_..., as views)
 -- that the SQL strings of 002/003 name and the columns their callers read. Plain SQLite DDL run through the Jet stand-in.
 -- Every table has the autonumber key Dummy_Key that the command builder and the callers use; Number and Yes/No
--- columns default to 0, as Access gives them.
+-- columns default to 0, as Access gives them. Where callers spell a column two ways, each spelling is a column of
+-- its own (the fullest use); a note above a table names any such pair within it.
 
 CREATE TABLE [tbl_address] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2858,7 +2859,7 @@ CREATE TABLE [tbl_weekly_project] (
     [Weekly_project] TEXT
 );
 
--- The settings row that the programs read and the conversion writes into (row 0 of tbl_startup).
+-- The settings rows that the programs read at row 0 (and the conversion writes into).
 INSERT INTO [tbl_startup] DEFAULT VALUES;
 
 CREATE VIEW [qry_alert_asset_load] AS

@@ -1,7 +1,8 @@
 -- SOLTEREL_Global.Pas: schema of the global database, worked out from the tables and saved queries (qry_..., as views)
 -- that the SQL strings of 002/003 name and the columns their callers read. Plain SQLite DDL run through the Jet stand-in.
 -- Every table has the autonumber key Dummy_Key that the command builder and the callers use; Number and Yes/No
--- columns default to 0, as Access gives them.
+-- columns default to 0, as Access gives them. Where callers spell a column two ways, each spelling is a column of
+-- its own (the fullest use); a note above a table names any such pair within it.
 
 CREATE TABLE [church_db_names] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -256,8 +257,12 @@ CREATE TABLE [tbl_tag_master_list] (
     [tag_Name] TEXT
 );
 
--- The settings row that the programs read and the conversion writes into (row 0 of tbl_startup).
+-- The settings rows that the programs read at row 0 (and the conversion writes into).
 INSERT INTO [tbl_startup] DEFAULT VALUES;
+INSERT INTO [church_db_names] ([Church1], [Church2], [Church3], [Church4], [Church5], [Church6], [Church7]) VALUES ('Church 1', 'Church 2', 'Church 3', 'Church 4', 'Church 5', 'Church 6', 'Church 7');
+INSERT INTO [tbl_email_setup] DEFAULT VALUES;
+INSERT INTO [tbl_sms_setup] DEFAULT VALUES;
+INSERT INTO [tbl_map_config] DEFAULT VALUES;
 
 CREATE VIEW [qry_load_label] AS
     SELECT t0.[ID] AS [ID],
