@@ -393,7 +393,7 @@ Module Common_All
         Try
             Dim di As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(FolderPath)
             Dim diar1 As System.IO.FileInfo()
-            diar1 = di.GetFiles(filter_c, SearchOption.TopDirectoryOnly)
+            diar1 = di.GetFiles(filter_c, IO.SearchOption.TopDirectoryOnly)
             FileCount = diar1.Length
         Catch ex As Exception
             FileCount = 0
@@ -681,4 +681,16 @@ Module Common_All
             Return Value
         End If
     End Function
+    ''' <summary>A list or combo item: Description is shown, Value1 is read back (List_Controls).</summary>
+    Public Class ItemData
+        Public Value1 As Integer
+        Public Description As String
+        Public Sub New(ByVal NewItem As String, ByVal First_Integer As Object)
+            Value1 = First_Integer
+            Description = NewItem
+        End Sub
+        Public Overrides Function ToString() As String
+            Return Description
+        End Function
+    End Class
 End Module

@@ -33,7 +33,7 @@ lbl_1:
 
 lbl_gg:
 
-        rr = err(Erl, Err, "") '<----------------Very Important - records all General Errors    
+        err("Dropbox Download", Information.Err.GetException()) '<----------------Very Important - records all General Errors    
 
         GoTo lbl_1
 

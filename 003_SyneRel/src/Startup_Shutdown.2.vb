@@ -6,7 +6,7 @@ Imports Xceed.Zip
 ''' Process-wide settings, file lists and ID renumbering tables. They are shared by all areas for
 ''' the life of the host.
 ''' </summary>
-Public Module Startup_Shutdown
+Partial Public Module Startup_Shutdown
     ' Ersgbn possible zip import settings
     ' 1 Roster
     ' 2  Roll
@@ -222,7 +222,6 @@ Public Module Startup_Shutdown
     Public C_Pastor_Year_Report_File_Name() As String
     Public C_Pastor_Year_Report_File_HD As String
         ' setup files alpahbeical
-        Public Current_Unpacked_file As String        'temp_unpack_file
         Public Compare_File_Profile() As String        'temp_unpack_file
         Public Compress_File_Zip() As String        'temp_unpack_file
         Public File_Template_List() As String
@@ -237,291 +236,87 @@ Public Module Startup_Shutdown
     ''' Integer New_ID array for one record type. All of them are Nothing until Redim_ID_Swaps first
     ''' runs, so taking UBound before that call throws.
     ''' </summary>
-    Public New_ID_Person_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Person_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Person_File() As Integer ' ID RENUMBER OF PERSON FILE
-
-    Public New_ID_Family_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Family_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Family_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Roster_Person_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Roster_Person_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Roster_Person_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Roster_Date_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Roster_Date_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Roster_Date_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Roster_Team_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Roster_Team_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Roster_Team_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Roster_Project_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Roster_Project_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Roster_Project_File() As Integer ' ID RENUMBER OF PERSON FILE
 
 
-    Public New_ID_Roster_Duty_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Roster_Duty_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Roster_Duty_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Roster_Master_Duty_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Roster_Master_Duty_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Roster_Master_Duty_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Visitation_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Visitation_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Visitation_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Finance_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Finance_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Finance_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Roll_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Roll_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Roll_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Weekly_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Weekly_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Weekly_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Weekly_Sub_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Weekly_Sub_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Weekly_Sub_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Careplus_Application_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Careplus_Application_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Careplus_Application_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Careplus_Incident_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Careplus_Incident_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Careplus_Incident_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Careplus_Referee_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Careplus_Referee_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Careplus_Referee_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Careplus_Security_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Careplus_Security_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Careplus_Security_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Careplus_Compliance_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Careplus_Compliance_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Careplus_Compliance_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Careplus_Risk_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Careplus_Risk_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Careplus_Risk_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Careplus_Status_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Careplus_Status_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Careplus_Status_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Careplus_Review_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Careplus_Review_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Careplus_Review_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Careplus_Procedure_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Careplus_Procedure_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Careplus_Procedure_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Careplus_Event_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Careplus_Event_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Careplus_Event_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Careplus_Comment_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Careplus_Comment_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Careplus_Comment_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Careplus_Incident_Field_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Careplus_Incident_Field_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Careplus_Incident_Field_File() As Integer ' ID RENUMBER OF PERSON FILE
-        Public New_ID_Commitment_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-        Public Old_ID_Commitment_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-        Public New_ID_Commitment_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
 
-    Public New_ID_Commitment_List_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Commitment_List_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Commitment_List_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
 
-    Public New_ID_Sponsor_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Sponsor_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Sponsor_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Location_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Location_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Location_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
 
-    Public New_ID_Officiating_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Officiating_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Officiating_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Director_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Director_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Director_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Interment_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Interment_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Interment_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
 
-    Public New_ID_Suburb_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Suburb_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Suburb_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Marriage_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Marriage_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Marriage_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Funeral_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Funeral_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Funeral_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Occupation_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Occupation_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Occupation_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Status_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Status_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Status_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Groups_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Groups_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Groups_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Ministry_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Ministry_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Ministry_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
 
-    Public New_ID_In_Date_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_In_Date_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_In_Date_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Flexi_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Flexi_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Flexi_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
 
-    Public New_ID_Family_Group_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Family_Group_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Family_Group_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Family_Date_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Family_Date_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Family_Date_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Medical_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Medical_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Medical_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
 
-    Public New_ID_Relationship_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Relationship_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Relationship_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_List_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_List_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_List_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Relationship_Match_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Relationship_Match() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Relationship_Match() As Integer ' ID RENUMBER OF PERSON FILE
 
 
-    Public New_ID_Venue_Booking_Match_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Venue_Booking_Match() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Venue_Booking_Match() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Booking_Room_Match_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Booking_Room_Match() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Booking_Room_Match() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Booking_Venue_Match_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Booking_Venue_Match() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Booking_Venue_Match() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Booking_Admin_Match_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Booking_Admin_Match() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Booking_Admin_Match() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Booking_Event_Match_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Booking_Event_Match() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Booking_Event_Match() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Library_Project_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Library_Project() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Library_Project() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Library_Asset_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Library_Asset() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Library_Asset() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Library_Catagory_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Library_Catagory() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Library_Catagory() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Library_Resource_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Library_Resource() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Library_Resource() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Library_History_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Library_History() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Library_History() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Filters_Sort_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Filters_Sort() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Filters_Sort() As Integer ' ID RENUMBER OF PERSON FILE
 
 
-    Public New_ID_Filters_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Filters() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Filters() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Asset_Category_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Asset_Category() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Asset_Category() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Asset_Status_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Asset_Status() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Asset_Status() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Asset_Location_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Asset_Location() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Asset_Location() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Department_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Department() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Department() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Class_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Class() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Class() As Integer ' ID RENUMBER OF PERSON FILE
 
 
-    Public New_ID_Asset_Record_File_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Asset_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Asset_Record_File() As Integer ' ID RENUMBER OF PERSON FILE
+
 
 
     ''' <summary>
     ''' Class students, adults and teachers each have their own renumbering group. The single
     ''' ID_Class_Person_File_ID array above is not part of any of these groups.
     ''' </summary>
-    Public New_ID_Class_Student_id_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Class_Student_id() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Class_Student_id() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Class_Adult_id_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Class_Adult_id() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Class_Adult_id() As Integer ' ID RENUMBER OF PERSON FILE
 
-    Public New_ID_Class_Teacher_id_Mac() As String ' ID RENUMBER OF PERSON FILE
-    Public Old_ID_Class_Teacher_id() As Integer ' ID RENUMBER OF PERSON FILE
-    Public New_ID_Class_Teacher_id() As Integer ' ID RENUMBER OF PERSON FILE
 
 End Module

@@ -1567,4 +1567,21 @@ err_local_drive:
     Public MaxRowUnique As Integer
     Public UniqueNewRow As DataRow
     Public Dtset_Unique As New DataSet
+    Public Const NegativeOne As Integer = -1
+    Public Pre_Release As Integer
+    ''' <summary>The id tables of get_unique_id that the update code names (Update_Get_Unique_Id).</summary>
+    Public Enum Uid
+        Group_history = 22
+        Relationship = 62
+    End Enum
+    ''' <summary>
+    ''' Puts Cloud_Host_Auto_Startup.lnk, naming this program, in the user's Startup folder (Cloud_Setup
+    ''' removes the same file when auto start is turned off).
+    ''' </summary>
+    Public Sub Create_Auto_Start_ShortCut()
+        Dim folder As String = ListFolder(Environment.SpecialFolder.Startup)
+        If folder = "" Then Exit Sub
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(folder & "\Cloud_Host_Auto_Startup.lnk", Application.ExecutablePath)
+    End Sub
 End Module

@@ -1132,9 +1132,9 @@ Module Update_File_Family
             ' Appending "x" and taking the directory gives the unpack folder itself. This relies
             ' on Update_Unpack_Folder ending with a separator, as it does wherever it is joined
             ' straight to a file name here; without one, base would be the parent folder.
-            Dim base As String = Path.GetDirectoryName(Path.GetFullPath(Update_Unpack_Folder & "x"))
-            If Not base.EndsWith(Path.DirectorySeparatorChar.ToString()) Then base &= Path.DirectorySeparatorChar
-            Dim full As String = Path.GetFullPath(Update_Unpack_Folder & name)
+            Dim base As String = IO.Path.GetDirectoryName(IO.Path.GetFullPath(Update_Unpack_Folder & "x"))
+            If Not base.EndsWith(IO.Path.DirectorySeparatorChar.ToString()) Then base &= IO.Path.DirectorySeparatorChar
+            Dim full As String = IO.Path.GetFullPath(Update_Unpack_Folder & name)
             ' Example: with Update_Unpack_Folder "C:\Up\", "p.jpg" gives "C:\Up\p.jpg" and is
             ' returned, while "..\p.jpg" gives "C:\p.jpg" and is rejected. The length test rejects
             ' names that resolve to the folder itself. Case is ignored in the prefix test.

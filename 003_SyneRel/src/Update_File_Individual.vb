@@ -12,9 +12,9 @@ Module Update_File_Individual
     ''' </summary>
     Private Function Unpack_File_Path(name As String) As String
         Try
-            Dim base_dir As String = Path.GetDirectoryName(Path.GetFullPath(Update_Unpack_Folder & "x"))
-            If Not base_dir.EndsWith(Path.DirectorySeparatorChar) Then base_dir &= Path.DirectorySeparatorChar
-            Dim full As String = Path.GetFullPath(Update_Unpack_Folder & name)
+            Dim base_dir As String = IO.Path.GetDirectoryName(IO.Path.GetFullPath(Update_Unpack_Folder & "x"))
+            If Not base_dir.EndsWith(IO.Path.DirectorySeparatorChar) Then base_dir &= IO.Path.DirectorySeparatorChar
+            Dim full As String = IO.Path.GetFullPath(Update_Unpack_Folder & name)
             ' GetFullPath has already collapsed any ".." segments, so a name that climbs out of
             ' the folder, or is rooted elsewhere, fails here. The comparison ignores case, as
             ' Windows paths do.

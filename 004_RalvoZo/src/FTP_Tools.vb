@@ -7,7 +7,7 @@ Imports MailBee
 Imports MailBee.Mime
 Module FTP_Tools
     Private m_localFolder As AbstractFolder = New DiskFolder(".")
-    Private WithEvents m_client As New FtpClient()
+    Public WithEvents m_client As New FtpClient()
     Private m_method As AuthenticationMethod = Nothing
     Private m_debug As Boolean = True
     Private m_prompt As Boolean = True
@@ -92,7 +92,6 @@ failed:
     End Sub
     Public Sub ChangeLocalFolder(folderName As String)
 
-        On Error GoTo fail_
 
         If (Left(folderName, 2) = "\\") Then
             ' If a full UNC path to a network directory is specified,
@@ -118,7 +117,6 @@ fail_:
 
     End Sub
     Public Sub SendFile(fileName As String, append As Boolean)
-        On Error GoTo failed
 
         Dim afLocal As AbstractFile = Nothing
 

@@ -97,6 +97,10 @@ Namespace Xceed.FileSystem
 
         Public MustOverride Function GetFile(name As String) As AbstractFile
 
+        Public Overridable Function GetFolder(name As String) As AbstractFolder
+            Throw New NotSupportedException("No subfolders here.")
+        End Function
+
         Public Function GetFiles(recursive As Boolean, ParamArray filters() As Object) As AbstractFile()
             Return Select_Files(recursive, filters).ConvertAll(Function(p) p.Value).ToArray()
         End Function
@@ -236,6 +240,9 @@ Namespace Xceed.FileSystem
         End Sub
         Public Overrides Function GetFile(name As String) As AbstractFile
             Return New DiskFile(Path.Combine(m_path, name))
+        End Function
+        Public Overrides Function GetFolder(name As String) As AbstractFolder
+            Return New DiskFolder(Path.Combine(m_path, name))
         End Function
 
         Protected Friend Overrides Function ListFiles(recursive As Boolean) As List(Of KeyValuePair(Of String, AbstractFile))
