@@ -1,14 +1,59 @@
 ''' <summary>
-''' Painted in its own transparency key, so nothing of it shows.
+''' Painted in its own transparency key, so nothing of it shows. Its tray icon opens the host's
+''' windows, its timer runs the monitor check and the update of the records, and Cloud_Log keeps
+''' what was processed (date, text; newest first) for the monitor's email.
 ''' </summary>
 Public Class Startup_Background
+    Friend WithEvents Tray As New NotifyIcon
+    Friend WithEvents Tray_Menu As New ContextMenuStrip
+    Friend WithEvents Monitor_Timer As New Timer With {.Interval = 60000}
+    Friend Cloud_Log As New DataGridView
 
     Public Sub New()
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-
+        Cloud_Log.Columns.Add("Date", "Date")
+        Cloud_Log.Columns.Add("Process", "Process")
+        Cloud_Log.AllowUserToAddRows = False
+        For Each item As (String, Func(Of Form)) In {
+                ("Update Records Now", Function() New Update_Records_Progress), ("Update Cloud Files Now", Function() New Update_Cloud_Progress),
+                ("Cloud Setup", Function() New Cloud_Setup), ("Conflicts", Function() New Conflict_Display),
+                ("Conflict Setup", Function() New Conflicts_Setup), ("Internet Monitoring", Function() New Internet_Monitoring),
+                ("Monitor", Function() New Monitor), ("Errors", Function() New Error_View), ("History", Function() New History_Records),
+                ("Activate", Function() New Activate_Registration), ("Purchase", Function() New Host_Purchase), ("About", Function() New About)}
+            Dim open As Func(Of Form) = item.Item2
+            Tray_Menu.Items.Add(item.Item1, Nothing, Sub() Open_Window(open()))
+        Next
+        Tray_Menu.Items.Add("Exit", Nothing, Sub() Close())
+        Tray.Text = Pc
+        Tray.Icon = Icon
+        Tray.ContextMenuStrip = Tray_Menu
+        Tray.Visible = True
+        Monitor_Timer.Start()
     End Sub
 
+    Private Sub Open_Window(window As Form)
+        window.ShowDialog()
+        Log_Processes()
+    End Sub
+
+    ''' <summary>Moves the processes recorded so far (Process_Records) to the top of Cloud_Log.</summary>
+    Public Sub Log_Processes()
+        For i As Integer = 0 To Process_postion - 1
+            Cloud_Log.Rows.Insert(0, Now, Process_Records(i))
+        Next
+        Array.Clear(Process_Records, 0, Process_Records.Length)
+        Process_postion = 0
+    End Sub
+
+    Private Sub Monitor_Timer_Tick(sender As Object, e As EventArgs) Handles Monitor_Timer.Tick
+        Monitoring_Check(Cloud_Log, Monitor_Timer)
+    End Sub
+
+    Private Sub Startup_Background_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Tray.Visible = False
+        End_Program()
+    End Sub
 End Class

@@ -410,6 +410,9 @@ Module Startup_Shutdown
                     Application.DoEvents()
                 Loop
             End If
+            ' The background window holds the host's controls and keeps the program running.
+            open_background_window_to_load_controls()
+            Application.Run(Startup_Background)
         Catch ex As Exception
             ' An exception not handled inside a step abandons all remaining startup steps.
             Error_Record(11, ex)
@@ -1153,7 +1156,7 @@ Module Startup_Shutdown
     Public updated_extra() As Integer
     Public Data_Folder As String
     Public Force_Refresh As Integer
-    Public Process_Records() As String
+    Public Process_Records(5000) As String
     Public Process_postion As Integer
     Public Forced_Date_Format As String
     Public Drop_Box_folder As String
@@ -1175,7 +1178,7 @@ Module Startup_Shutdown
         Dim Working_Path As String
         ' The first three characters of the system directory are the system drive root, for
         ' example "C:\", plus "Pastoral_Care_Data\".
-        local_data_folder = System.Environment.SystemDirectory.Substring(0, 3) & "Pastoral_Care_Data\"
+        local_data_folder = Left(System.Environment.SystemDirectory, 3) & "Pastoral_Care_Data\"
         file_location = Application.StartupPath & "\USB_Deployment.Dat"
         ' A USB_Deployment.Dat beside the executable makes the parent of the startup folder the
         ' data drive, and no other source is read.
