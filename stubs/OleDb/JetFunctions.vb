@@ -1,5 +1,6 @@
-' Part of the Jet OLE DB stand-in (see OleDb.vb): the Jet functions that the suite's SQL calls (Month, Day, Year,
-' IIf, IsNull, DateDiff, Format), registered with SQLite under their Jet names and worked by Visual Basic's own.
+' Part of the Jet OLE DB stand-in (see OleDb.vb): the Jet functions that the suite's SQL calls (Month, Day, IIf,
+' IsNull, DateDiff, Format), registered with SQLite under their Jet names (IsNull as Jet_IsNull, ISNULL being an
+' operator word in SQLite) and worked by Visual Basic's own.
 Imports Mono.Data.Sqlite
 
 Friend Module JetFunctions
@@ -9,7 +10,7 @@ Friend Module JetFunctions
     ''' <summary>Registers the functions once; SQLite binds them to each connection opened after.</summary>
     Friend Sub Register()
         If _registered Then Return
-        For Each t As Type In {GetType(JetMonth), GetType(JetDay), GetType(JetYear), GetType(JetIIf), GetType(JetIsNull), GetType(JetDateDiff), GetType(JetFormat)}
+        For Each t As Type In {GetType(JetMonth), GetType(JetDay), GetType(JetIIf), GetType(JetIsNull), GetType(JetDateDiff), GetType(JetFormat)}
             SqliteFunction.RegisterFunction(t)
         Next
         _registered = True
@@ -44,15 +45,6 @@ Friend Module JetFunctions
         End Function
     End Class
 
-    <SqliteFunction(Name:="Year", Arguments:=1, FuncType:=FunctionType.Scalar)>
-    Private Class JetYear
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args As Object()) As Object
-            If IsNull(args(0)) Then Return DBNull.Value
-            Return CLng(JetValues.ToDate(args(0)).Year)
-        End Function
-    End Class
-
     <SqliteFunction(Name:="IIf", Arguments:=3, FuncType:=FunctionType.Scalar)>
     Private Class JetIIf
         Inherits SqliteFunction
@@ -62,7 +54,7 @@ Friend Module JetFunctions
         End Function
     End Class
 
-    <SqliteFunction(Name:="IsNull", Arguments:=1, FuncType:=FunctionType.Scalar)>
+    <SqliteFunction(Name:="Jet_IsNull", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Private Class JetIsNull
         Inherits SqliteFunction
         Public Overrides Function Invoke(args As Object()) As Object

@@ -1,6 +1,6 @@
 ' Part of the Jet OLE DB stand-in (see OleDb.vb): the Jet SQL that the suite sends, in the form SQLite reads.
 ' #date# literals become the files' date text, True/False Jet's -1/0, "text" a 'text' literal, & the || operator,
-' and the ? markers (bound by position) @p1, @p2...; the Jet functions the SQL calls are in JetFunctions.vb.
+' and the ? markers (bound by position) @p1, @p2...; the Jet functions that the SQL calls are in JetFunctions.vb.
 Imports System.Text
 
 Friend Module JetSql
@@ -59,6 +59,9 @@ Friend Module JetSql
                             sb.Append("-1")
                         ElseIf Not afterDot AndAlso String.Equals(word, "False", StringComparison.OrdinalIgnoreCase) Then
                             sb.Append("0")
+                        ElseIf String.Equals(word, "IsNull", StringComparison.OrdinalIgnoreCase) AndAlso sql.Substring(j).TrimStart().StartsWith("(") Then
+                            ' ISNULL is an operator word in SQLite; Jet's IsNull() is registered under another name.
+                            sb.Append("Jet_IsNull")
                         Else
                             sb.Append(word)
                         End If

@@ -30,14 +30,12 @@ Public Module OleDb
             End Set
         End Property
 
-        ''' <summary>The Data Source of the connection string, as given (a Windows-style path).</summary>
+        ''' <summary>The Data Source of the connection string, as given (a Windows-style path). Read by hand, as the
+        ''' password beside it may hold any character.</summary>
         Public Overrides ReadOnly Property DataSource As String
             Get
-                Dim b As New DbConnectionStringBuilder()
-                b.ConnectionString = _connectionString
-                Dim v As Object = Nothing
-                If b.TryGetValue("Data Source", v) Then Return CStr(v)
-                Return ""
+                Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(_connectionString, "(^|;)\s*Data Source\s*=\s*([^;]*)", Text.RegularExpressions.RegexOptions.IgnoreCase)
+                Return If(m.Success, m.Groups(2).Value.Trim(), "")
             End Get
         End Property
 
