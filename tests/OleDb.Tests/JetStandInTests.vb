@@ -56,10 +56,11 @@ Public Class JetStandInTests
             t.Rows.Add(added)
             adapter.Update(ds, "QRY_1")
 
-            Dim again As DataTable = Fill(con, "SELECT surname, roll_date, present FROM Tbl_roll ORDER BY roll_id")
+            Dim again As DataTable = Fill(con, "SELECT surname FROM Tbl_roll ORDER BY roll_id")
             Assert.Equal({"Smyth", "Jones", "Green"}, again.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("surname"))))
-            Assert.True(CBool(again.Rows(1)("present")))
-            Assert.Equal(#12/20/2026#, CDate(again.Rows(2)("roll_date")))
+            ' What the builder wrote answers Jet's True and #date# as the parts send them.
+            Assert.Equal(2, Fill(con, "SELECT * FROM Tbl_roll WHERE [present] = True").Rows.Count)
+            Assert.Equal("Green", Fill(con, "SELECT surname FROM Tbl_roll WHERE [roll_date] = #12/20/2026#").Rows(0)(0))
         End Using
     End Sub
 
