@@ -78,7 +78,7 @@ Public Class JetStandInTests
         End Using
     End Sub
 
-    ''' <summary>Decrypt_Database and Crypt_Database (006 Email_Edit_Names_DB.vb, 002 SEND_Functions1.vb, 003...)
+    ''' <summary>Decrypt_Database and Crypt_Database (006 Email_Edit_Names_DB.vb, 002 SEND_Functions1.vb, 003 DB_Central_Control_Family.vb)
     ''' write these bytes, also while the database is open; the writes are repeated here as the routine makes them,
     ''' since no part compiles yet on this branch to call it.</summary>
     Private Sub WriteHeader(first As String, second As String)
