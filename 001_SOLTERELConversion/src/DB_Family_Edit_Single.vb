@@ -7,7 +7,7 @@ Module DB_Family_Edit_Single
     Public Sub OpenSE(ByVal Table_Name As String)
         'Opens a familly table allowing it to be edited by vba not adodc methods
         Dtset_S_E = Get_Family_DB_Single_Edit_Table(Table_Name, "QRY_1")
-        Dim L_builder1 As New System.Data.OleDb.OleDbCommandBuilder(dataAdapterE)
+        Dim L_builder1 As New OleDb.OleDbCommandBuilder(dataAdapterE)
     End Sub
 
     Public Function Get_Family_DB_Single_Edit_Table(ByVal Sql1 As String, ByVal Ds_name As String) As DataSet
@@ -16,7 +16,7 @@ Module DB_Family_Edit_Single
         Try
             ' The check is case-sensitive, and a bare name T becomes "SELECT * FROM T;".
             If Left(Sql1, 6) <> "SELECT" Then Sql1 = "SELECT * FROM " & Sql1 & ";"
-            dataAdapterE = New System.Data.OleDb.OleDbDataAdapter(Sql1, adoconnection)
+            dataAdapterE = New OleDb.OleDbDataAdapter(Sql1, adoconnection)
             dataAdapterE.Fill(L_Dataset, Ds_name)
             ' This is the last valid row index, so an empty table gives -1.
             MaxRowSE = L_Dataset.Tables(Ds_name).Rows.Count - 1

@@ -68,9 +68,9 @@ Module Cloud_Visitation
             ' Integer range.
             cloud_rand = Random_Object.Next(1, 199999999)
             ' OleDb binds ? placeholders by position, not by the parameter name.
-            Dim command As New System.Data.OleDb.OleDbCommand("SELECT * FROM [Tbl_visitation_request] WHERE [Cloud_ID]=?;", adoconnection)
+            Dim command As New OleDb.OleDbCommand("SELECT * FROM [Tbl_visitation_request] WHERE [Cloud_ID]=?;", adoconnection)
             command.Parameters.AddWithValue("@Cloud_ID", cloud_rand)
-            dataAdapterV = New System.Data.OleDb.OleDbDataAdapter(command)
+            dataAdapterV = New OleDb.OleDbDataAdapter(command)
             dataAdapterV.Fill(ds1, "QRY_1")
         Loop While ds1.Tables("QRY_1").Rows.Count - 1 > 0 ' check if random number already used
         Return cloud_rand
@@ -84,9 +84,9 @@ Module Cloud_Visitation
         Dim cloud_rand As Integer
         Do
             cloud_rand = Random_Object.Next(1, 199999999)
-            Dim command As New System.Data.OleDb.OleDbCommand("SELECT * FROM [Tbl_visitation_History] WHERE [Cloud_ID]=?;", adoconnection)
+            Dim command As New OleDb.OleDbCommand("SELECT * FROM [Tbl_visitation_History] WHERE [Cloud_ID]=?;", adoconnection)
             command.Parameters.AddWithValue("@Cloud_ID", cloud_rand)
-            dataAdapterV = New System.Data.OleDb.OleDbDataAdapter(command)
+            dataAdapterV = New OleDb.OleDbDataAdapter(command)
             dataAdapterV.Fill(ds2, "QRY_1")
         Loop While ds2.Tables("QRY_1").Rows.Count - 1 > 0 ' check if random number already used
         Return cloud_rand

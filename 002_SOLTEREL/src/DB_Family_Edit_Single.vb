@@ -60,7 +60,7 @@ Module DB_Family_Edit_Single
                 Sql1 = "SELECT * FROM " & Sql1 & ";"
             End If
 
-            dataAdapterE = New System.Data.OleDb.OleDbDataAdapter(Sql1, adoconnection)
+            dataAdapterE = New OleDb.OleDbDataAdapter(Sql1, adoconnection)
             dataAdapterE.Fill(ds, Ds_name)
             ' This is the last valid row index, so an empty table gives -1.
             MaxRowSE = ds.Tables(Ds_name).Rows.Count - 1

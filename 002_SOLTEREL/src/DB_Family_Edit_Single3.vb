@@ -18,7 +18,7 @@ Module DB_Family_Edit_Single3
         Dtset_S_E3 = Get_Family_DB_Single_Edit_Table3(Table_Name, "QRY_1")
         ' The builder supplies the insert, update and delete commands that SaveSE3 relies on. It
         ' must follow creation of dataAdapterE3.
-        Dim cb As New System.Data.OleDb.OleDbCommandBuilder(dataAdapterE3)
+        Dim cb As New OleDb.OleDbCommandBuilder(dataAdapterE3)
 
         If Wifi_Active = -1 Then Close_Family_Database()
 
@@ -33,7 +33,7 @@ Module DB_Family_Edit_Single3
 
             ' Anything not starting with SELECT is treated as a table name.
             If Left(Sql1, 6) <> "SELECT" Then Sql1 = "SELECT * FROM " & Sql1 & ";"
-            dataAdapterE3 = New System.Data.OleDb.OleDbDataAdapter(Sql1, adoconnection)
+            dataAdapterE3 = New OleDb.OleDbDataAdapter(Sql1, adoconnection)
             dataAdapterE3.Fill(Family_DataSet, Ds_name)
             ' This is the last row index, so an empty table gives -1.
             MaxRowSE3 = Family_DataSet.Tables(Ds_name).Rows.Count - 1

@@ -43,7 +43,7 @@ Module DB_Family_View_Multiple
             End If
             ' There is no error handling in this loop. A failing query raises to the caller before
             ' the Wifi close below runs.
-            dataAdapterV = New System.Data.OleDb.OleDbDataAdapter(ST1, adoconnection)
+            dataAdapterV = New OleDb.OleDbDataAdapter(ST1, adoconnection)
             ' The integer is passed as the table name, so table i is named with its number, e.g.
             ' "2". Reading by position still matches, because each Fill appends one new table.
             dataAdapterV.Fill(ds, Counter)
@@ -75,7 +75,7 @@ Module DB_Family_View_Multiple
                 Sql1 = "SELECT * FROM " & Sql1 & ";"
             End If
 
-            dataAdapterV = New System.Data.OleDb.OleDbDataAdapter(Sql1, adoconnection)
+            dataAdapterV = New OleDb.OleDbDataAdapter(Sql1, adoconnection)
             dataAdapterV.Fill(ds, Ds_name)
             ' pos must lie within the bounds that OpenMV gave MaxRowMV.
             MaxRowMV(pos) = ds.Tables(Ds_name).Rows.Count - 1

@@ -48,7 +48,7 @@ Module DB_Family_View_Single
                 Sql1 = "SELECT * FROM " & Sql1 & ";"
             End If
 
-            dataAdapterV = New System.Data.OleDb.OleDbDataAdapter(Sql1, adoconnection)
+            dataAdapterV = New OleDb.OleDbDataAdapter(Sql1, adoconnection)
             dataAdapterV.Fill(ds, Ds_name)
             ' This is the last valid row index, so an empty table gives -1.
             MaxRowSV = ds.Tables(Ds_name).Rows.Count - 1

@@ -11,7 +11,7 @@ Module DB_Global2_Edit_Single
         Dim rebuild_Cmb
         ' Creating the builder attaches it to dataAdapter_Global2 so that SaveGSE2's Update has
         ' insert, update and delete commands.
-        rebuild_Cmb = New System.Data.OleDb.OleDbCommandBuilder(dataAdapter_Global2)
+        rebuild_Cmb = New OleDb.OleDbCommandBuilder(dataAdapter_Global2)
         Global_adoconnection.Close()
         Close_Global_Data_Base()
 

@@ -33,7 +33,7 @@ Module DB_Global_Edit_Single
                 Sql1 = "SELECT * FROM " & Sql1 & ";"
             End If
 
-            dataAdapter_Global = New System.Data.OleDb.OleDbDataAdapter(Sql1, Global_adoconnection)
+            dataAdapter_Global = New OleDb.OleDbDataAdapter(Sql1, Global_adoconnection)
             dataAdapter_Global.Fill(ds, Ds_name)
             MaxrowsGSE = ds.Tables(Ds_name).Rows.Count - 1
             Return (ds)

@@ -24,7 +24,7 @@ Module DB_Global_View_Single
                 Sql1 = "SELECT * FROM " & Sql1 & ";"
             End If
 
-            dataAdapter_Global = New System.Data.OleDb.OleDbDataAdapter(Sql1, Global_adoconnection)
+            dataAdapter_Global = New OleDb.OleDbDataAdapter(Sql1, Global_adoconnection)
             dataAdapter_Global.Fill(ds, Ds_name)
             MaxrowsGSV = ds.Tables(Ds_name).Rows.Count - 1
             ' dataAdapter_Global is replaced and disposed here, so SaveGSE depends on OpenGSE
