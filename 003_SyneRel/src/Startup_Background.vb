@@ -17,21 +17,30 @@ Public Class Startup_Background
         Cloud_Log.Columns.Add("Date", "Date")
         Cloud_Log.Columns.Add("Process", "Process")
         Cloud_Log.AllowUserToAddRows = False
-        For Each item As (String, Func(Of Form)) In {
-                ("Update Records Now", Function() New Update_Records_Progress), ("Update Cloud Files Now", Function() New Update_Cloud_Progress),
-                ("Cloud Setup", Function() New Cloud_Setup), ("Conflicts", Function() New Conflict_Display),
-                ("Conflict Setup", Function() New Conflicts_Setup), ("Internet Monitoring", Function() New Internet_Monitoring),
-                ("Monitor", Function() New Monitor), ("Errors", Function() New Error_View), ("History", Function() New History_Records),
-                ("Activate", Function() New Activate_Registration), ("Purchase", Function() New Host_Purchase), ("About", Function() New About)}
-            Dim open As Func(Of Form) = item.Item2
-            Tray_Menu.Items.Add(item.Item1, Nothing, Sub() Open_Window(open()))
-        Next
+        Add_Window("Update Records Now", Function() New Update_Records_Progress)
+        Add_Window("Update Cloud Files Now", Function() New Update_Cloud_Progress)
+        Add_Window("Cloud Setup", Function() New Cloud_Setup)
+        Add_Window("Conflicts", Function() New Conflict_Display)
+        Add_Window("Conflict Setup", Function() New Conflicts_Setup)
+        Add_Window("Internet Monitoring", Function() New Internet_Monitoring)
+        Add_Window("Monitor", Function() New Monitor)
+        Add_Window("Errors", Function() New Error_View)
+        Add_Window("History", Function() New History_Records)
+        Add_Window("Activate", Function() New Activate_Registration)
+        Add_Window("Purchase", Function() New Host_Purchase)
+        Add_Window("About", Function() New About)
         Tray_Menu.Items.Add("Exit", Nothing, Sub() Close())
         Tray.Text = Pc
-        Tray.Icon = Icon
+        Tray.Icon = If(Icon, SystemIcons.Application)
         Tray.ContextMenuStrip = Tray_Menu
         Tray.Visible = True
         Monitor_Timer.Start()
+        ' The start is done: the splash fades out.
+        unload_Splash = -1
+    End Sub
+
+    Private Sub Add_Window(text As String, make As Func(Of Form))
+        Tray_Menu.Items.Add(text, Nothing, Sub() Open_Window(make()))
     End Sub
 
     Private Sub Open_Window(window As Form)

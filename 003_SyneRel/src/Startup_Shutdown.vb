@@ -655,7 +655,7 @@ Module Startup_Shutdown
         root_path = Application.StartupPath & "\"
         Working_Path = Application.StartupPath
         For i = Len(Working_Path) To 1 Step -1
-            If Mid(Working_Path, i, 1) = "\" Then
+            If Mid(Working_Path, i, 1) = "\" OrElse Mid(Working_Path, i, 1) = "/" Then
                 ' The parent of the startup folder plus PC_Master_Program. A startup path
                 ' "C:\Apps\Host" gives "C:\Apps\" & PC_Master_Program.
                 DB_path = Left(Working_Path, i) & PC_Master_Program
@@ -1343,7 +1343,7 @@ err_local_drive:
                     End
                 Else
                     Try
-                        File.Copy(DB_path & "master\" & Global_db, Global_Path & Global_db)
+                        File.Copy(DB_path & "Master\" & Global_db, Global_Path & Global_db)
                     Catch ex As Exception
                         ' A failed copy is only logged. Test_if_activated then ends the program if
                         ' the file is still missing.
