@@ -1,0 +1,202 @@
+Imports SyneRel
+
+''' <summary>
+''' The Cloud Host's jobs (issue 5), each run through the host's own code on a host folder made by
+''' the test, and read back from the files and databases it writes.
+''' </summary>
+<Collection("host")>
+Public Class Host_Jobs_Tests
+
+    Private Const Church_Names_Table As String = "CREATE TABLE Church_DB_Names (id INTEGER PRIMARY KEY, Church1 TEXT, Church2 TEXT, Church3 TEXT, Church4 TEXT, Church5 TEXT, Church6 TEXT, Church7 TEXT)"
+
+    <Fact>
+    Public Sub Start_installs_the_global_database_from_master_and_runs_to_the_background_window()
+        Using host As New Host_Folder()
+            Directory.CreateDirectory(host.Root & "Master")
+            host.Database(host.Root & "Master/SOLTEREL_Global.Pas", Church_Names_Table, "INSERT INTO Church_DB_Names (id, Church1) VALUES (1, 'St Test')")
+            Dim app As String = host.Root & "app/"
+            Directory.CreateDirectory(app)
+            For Each f In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.Contains("SyneRel.exe"))
+                File.Copy(f, app & IO.Path.GetFileName(f))
+            Next
+            Dim start As New ProcessStartInfo("mono", """" & app & "SyneRel.exe""") With {.UseShellExecute = False, .WorkingDirectory = app}
+            start.EnvironmentVariables("MONO_IOMAP") = "all"
+            Using program As Process = Process.Start(start)
+                Dim version_file As String = host.Data & "Cloud_Host/Cloud_Host_Version.dat"
+                Dim waited As Integer = 0
+                Do Until File.Exists(version_file) OrElse program.HasExited OrElse waited > 90
+                    Threading.Thread.Sleep(1000)
+                    waited += 1
+                Loop
+                Threading.Thread.Sleep(4000)
+                Dim running As Boolean = Not program.HasExited
+                If running Then program.Kill()
+                Assert.True(File.Exists(host.Data & "Global/SOLTEREL_Global.Pas"), "global database installed from Master")
+                Assert.True(File.Exists(version_file), "start reached save_version_number")
+                Assert.True(running, "the background window keeps the program running")
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Registration_check_stays_in_force_evaluation_starts_and_a_made_up_key_is_refused()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            edition_mode = 0
+            Setup_Registration_Status()
+            Assert.Equal(1, edition_mode) ' a new installation runs as the evaluation
+
+            Using permanent As New Host_Folder(Function() Edition_Permanent)
+                permanent.Set_Paths()
+                File.WriteAllLines(PC_local_Settings_path & "Church_Serial.dat", {"St Test", "Ann", "555", "CHURCHCODE"})
+                File.WriteAllLines(PC_local_Settings_path & "Cloud_Host_Key.dat", {"1234ABCD"})
+                edition_mode = 0
+                registration_key = ""
+                Setup_Registration_Status()
+                Assert.Equal(3, edition_mode) ' not 0: the host stays unregistered
+                Assert.Equal("", registration_key)
+                Using activate As New Activate_Registration
+                    activate.Show()
+                    Assert.False(activate.User_Label.Visible) ' no licence is shown
+                End Using
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Update_hands_out_unique_ids_stamps_the_family_area_and_applies_an_update_file()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            host.Database(DB_name_path,
+                          "CREATE TABLE tbl_id_person (Id_found INTEGER PRIMARY KEY)", "INSERT INTO tbl_id_person (Id_found) VALUES (41)",
+                          "CREATE TABLE tbl_Cloud_Family_Area (id INTEGER PRIMARY KEY, surname_id INTEGER, Location INTEGER, Time_Stamp DATETIME)",
+                          "INSERT INTO tbl_Cloud_Family_Area (id, surname_id, Location) VALUES (1, 7, 3)",
+                          "CREATE TABLE tbl_format_default (id INTEGER PRIMARY KEY, vision TEXT)", "INSERT INTO tbl_format_default (id, vision) VALUES (1, 'old')")
+            Open_Database()
+            Dim id As Integer
+            Assert.Equal(-1, get_unique_id(id, 2))
+            Assert.Equal(42, id)
+            Surname_Id = 7
+            Update_Family_Time_Stamp(3)
+            File.WriteAllText(Update_Unpack_Folder & "vision.CLO", "Serving the city" & vbCrLf)
+            Process_postion = 0
+            Vision_Statment.Check_Vision_Setup("Ann", "vision.CLO")
+            Close_Database()
+
+            Assert.Equal({41, 42}, host.Query(DB_name_path, "SELECT Id_found FROM tbl_id_person ORDER BY Id_found").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
+            Assert.False(IsDBNull(host.Query(DB_name_path, "SELECT Time_Stamp FROM tbl_Cloud_Family_Area").Rows(0)(0)))
+            Assert.Equal("Serving the city", CStr(host.Query(DB_name_path, "SELECT vision FROM tbl_format_default").Rows(0)(0)))
+            Assert.Equal("Vision Statement Added - Updated by Ann", Process_Records(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cloud_updates_in_the_folder_the_settings_name_are_unpacked_into_the_queue()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            Dim cloud As String = host.Root & "Dropbox/"
+            Dim upload As String = cloud & PC_Cloud_Folder & "/Upload/"
+            Directory.CreateDirectory(upload)
+            Dim source As String = host.Root & "sent/"
+            Directory.CreateDirectory(source)
+            File.WriteAllText(source & "0001.CLF", "family change")
+            Dim archive As New Xceed.Zip.ZipArchive(New Xceed.FileSystem.DiskFile(upload & "Ann_0001.CLT"))
+            archive.DefaultEncryptionPassword = "ZIP_PASSWORD_PLACEHOLDER"
+            Call New Xceed.FileSystem.DiskFolder(source).CopyFilesTo(archive, False, True, "*.*")
+            File.WriteAllLines(local_setting_path.Replace("\", "/") & "Cloud_Host.dat",
+                               {cloud, "30"}.Concat(Enumerable.Repeat("0,0,0", 7)).Concat({"0", "0", "0", "0", "0", "secret", "0", "0", "0"}))
+
+            Load_In_Setups()
+            Unpack_Cload_Update_Files()
+
+            Assert.Equal(cloud & PC_Cloud_Folder & "\Upload\", Drop_Box_Upload_folder)
+            Assert.Equal("family change", File.ReadAllText(host.Data & "Cloud_Host/Cloud_Host_Update/Queue/0001.CLF"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Monitor_check_emails_the_days_log_to_the_listener_and_records_the_day()
+        Using host As New Host_Folder()
+            Dim smtp As New Smtp_Listener
+            host.Set_Paths()
+            host.Database(Global_Path & Global_DB,
+                          "CREATE TABLE Tbl_Email_Setup (id INTEGER PRIMARY KEY, SMTP TEXT, Server_Authentication INTEGER, UserName TEXT, PassWord1 TEXT, Mail_Authentication INTEGER, Mode INTEGER, Auto_Port_SSL INTEGER, Enable_SSL INTEGER, SSL_Mode INTEGER, Port INTEGER, Chunking INTEGER, Email_Address TEXT, Your_Name TEXT, Email_Delay INTEGER, Delay_After TEXT, Delay_Time TEXT, Email_Restriction INTEGER, Email_Restriction_Amount INTEGER)",
+                          "INSERT INTO Tbl_Email_Setup (id, SMTP, Server_Authentication, Mail_Authentication, Auto_Port_SSL, Enable_SSL, Port, Email_Address) VALUES (1, '127.0.0.1', 0, 0, 0, 0, " & smtp.Port & ", 'host@church.test')")
+            Open_Global_Database_first_Time()
+            File.WriteAllLines(local_setting_path.Replace("\", "/") & "Host_Monitor.dat", {"office@church.test", "", "", "", "00:00"})
+            Retrieve_Monitor()
+            Last_Monitor_Update = Now.AddDays(-1)
+            Dim log As New Windows.Forms.DataGridView
+            log.Columns.Add("Date", "Date")
+            log.Columns.Add("Process", "Process")
+            log.AllowUserToAddRows = False
+            log.Rows.Add(Now.AddMinutes(-5), "St Test - Smith - Updated by Ann")
+            Dim timer As New Windows.Forms.Timer With {.Enabled = True}
+
+            Monitoring_Check(log, timer)
+
+            Dim mail As String = smtp.Wait()
+            Assert.Contains("Pastoral Care Cloud Host Monitoring Email", mail)
+            Assert.Contains("St Test - Smith - Updated by Ann", mail)
+            Assert.Contains("office@church.test", mail)
+            Assert.Equal(Now.Date, CDate(File.ReadAllLines(local_setting_path.Replace("\", "/") & "Last_Monitor_Time.dat")(0)).Date)
+            Assert.True(timer.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Backup_packs_the_data_into_an_encrypted_cloud_archive_that_restores()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            cloud_password = "secret"
+            Dim data As String = host.Root & "data/"
+            Directory.CreateDirectory(data)
+            File.WriteAllText(data & "Roster.CSR", "roster rows")
+            File.WriteAllText(data & "Skip.TXT", "not backed up")
+            Process_postion = 0
+            Using progress As New Update_Cloud_Progress
+                progress.Backup_Files(data, "Rosters", "Rosters.Bak", "*.CSR", data & "Rosters.chk")
+            End Using
+
+            Dim packed As Byte() = File.ReadAllBytes(host.Data & "Cloud_Host/Cloud_Host_Compile/Rosters.Bak")
+            Assert.Equal(AscW("M"c), CInt(packed(2))) ' the header byte the host scrambles
+            packed(2) = 3 ' as the reading side puts it back
+            File.WriteAllBytes(host.Root & "restore.zip", packed)
+            Dim archive As New Xceed.Zip.ZipArchive(New Xceed.FileSystem.DiskFile(host.Root & "restore.zip"))
+            archive.DefaultDecryptionPassword = "SECRET"
+            archive.CopyFilesTo(New Xceed.FileSystem.DiskFolder(host.Root & "restored"), True, True, "*.*")
+            Assert.Equal("roster rows", File.ReadAllText(host.Root & "restored/Roster.CSR"))
+            Assert.False(File.Exists(host.Root & "restored/Skip.TXT"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Error_and_history_windows_show_what_was_recorded()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            Try
+                Throw New IOException("Family file locked")
+            Catch ex As Exception
+                Error_Record(31, ex)
+            End Try
+            File.WriteAllText(History_Folder.Replace("\", "/") & "0001_902B345ED7BD.His", "history")
+            Load_in_Users()
+            Using errors As New Error_View
+                errors.Show()
+                Assert.Equal("31", CStr(Grid(errors).Rows(0).Cells(0).Value))
+                Assert.Equal("Family file locked", CStr(Grid(errors).Rows(0).Cells(2).Value))
+            End Using
+            Using history As New History_Records
+                history.Show()
+                Assert.Equal("Jordan Ellis", CStr(Grid(history).Rows(0).Cells(0).Value))
+                Assert.Equal("0001_902B345ED7BD.His", CStr(Grid(history).Rows(0).Cells(1).Value))
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Grid(window As Windows.Forms.Form) As Windows.Forms.DataGridView
+        Return CType(window.Controls.Find("Log", True)(0), Windows.Forms.DataGridView)
+    End Function
+
+End Class
