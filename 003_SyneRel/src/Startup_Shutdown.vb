@@ -1037,9 +1037,6 @@ Module Startup_Shutdown
             Conflict_Decision_Global_How = 1
             Conflict_Decision_Global_Append = 1
         End If
-        Conflict_Decision_Global = 0
-        Conflict_Decision_Global_How = 1
-        Conflict_Decision_Global_Append = 1
     End Sub
 
     ''' <summary>

@@ -184,19 +184,49 @@ Public Class Host_Jobs_Tests
             Load_in_Users()
             Using errors As New Error_View
                 errors.Show()
-                Assert.Equal("31", CStr(Grid(errors).Rows(0).Cells(0).Value))
-                Assert.Equal("Family file locked", CStr(Grid(errors).Rows(0).Cells(2).Value))
+                Assert.Equal("31", CStr(Grid(errors, "Log").Rows(0).Cells(0).Value))
+                Assert.Equal("Family file locked", CStr(Grid(errors, "Log").Rows(0).Cells(2).Value))
             End Using
             Using history As New History_Records
                 history.Show()
-                Assert.Equal("Jordan Ellis", CStr(Grid(history).Rows(0).Cells(0).Value))
-                Assert.Equal("0001_902B345ED7BD.His", CStr(Grid(history).Rows(0).Cells(1).Value))
+                Assert.Equal("Jordan Ellis", CStr(Grid(history, "Log").Rows(0).Cells(0).Value))
+                Assert.Equal("0001_902B345ED7BD.His", CStr(Grid(history, "Log").Rows(0).Cells(1).Value))
             End Using
         End Using
     End Sub
 
-    Private Shared Function Grid(window As Windows.Forms.Form) As Windows.Forms.DataGridView
-        Return CType(window.Controls.Find("Log", True)(0), Windows.Forms.DataGridView)
+    <Fact>
+    Public Sub Conflict_setup_is_saved_and_read_back_and_the_conflict_window_lists_the_family()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            Using setup As New Conflicts_Setup
+                setup.Show()
+                setup.RadioButton2.Checked = True
+                setup.R_Delete.Checked = True
+                setup.Close()
+            End Using
+            Conflict_Decision_Global = 0
+            Conflict_Decision_Global_How = 0
+            Load_In_Setups()
+            Assert.Equal(1, Conflict_Decision_Global)
+            Assert.Equal(2, Conflict_Decision_Global_How)
+
+            Directory.CreateDirectory(host.Data & "Church1")
+            host.Database(host.Data & "Church1/SOLTEREL_Family.Pas",
+                          "CREATE TABLE qry_Pastoral_address_book_include_decease (person_id INTEGER PRIMARY KEY, surname_id INTEGER, position1 INTEGER, Surname TEXT, Name TEXT, preferred_name TEXT, Preferred_Name_hidden INTEGER)",
+                          "INSERT INTO qry_Pastoral_address_book_include_decease VALUES (1, 7, 1, 'Smith', 'John', '', 0)",
+                          "INSERT INTO qry_Pastoral_address_book_include_decease VALUES (2, 7, 2, 'Smith', 'Mary', '', 0)")
+            File.WriteAllText(History_Folder.Replace("\", "/") & "1_Ann_7.His", "conflict")
+            Using conflicts As New Conflict_Display
+                conflicts.Show()
+                Assert.Equal("Smith John & Mary", CStr(Grid(conflicts, "Conflict_list").Rows(0).Cells(1).Value))
+                Assert.Equal("1_Ann_7.His", CStr(Grid(conflicts, "Conflict_list").Rows(0).Cells(2).Value))
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Grid(window As Windows.Forms.Form, name As String) As Windows.Forms.DataGridView
+        Return CType(window.Controls.Find(name, True)(0), Windows.Forms.DataGridView)
     End Function
 
 End Class
