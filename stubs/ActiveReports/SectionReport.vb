@@ -1,0 +1,343 @@
+' Stand-in for GrapeCity.ActiveReports.SectionReport, the section-report engine (which can't be had). Run() goes
+' through the report's event cycle: ReportStart, DataInitialize, then FetchData per record until its EOF (a report
+' with no FetchData handler prints its Detail once), with Format, BeforePrint and AfterPrint for every section it
+' prints: report header, group headers before the first record, Detail per record (in columns where ColumnCount
+' says so), group footers after the last, report footer, and PageStart, page header, page footer, PageEnd around
+' every page, breaking pages where the next section does not fit. A SubReport runs its own report each time its
+' section prints. Each printed control's text and place is recorded in Document's pages; no drawing engine.
+Imports System.ComponentModel
+Imports GrapeCity.ActiveReports.Document
+Imports GrapeCity.ActiveReports.Document.Section
+Imports GrapeCity.ActiveReports.SectionReportModel
+
+Namespace GrapeCity.ActiveReports
+
+    ''' <summary>Paper size and margins of a report, in inches.</summary>
+    Public Class PageSettings
+        Public Property PaperWidth As Single = 8.5
+        Public Property PaperHeight As Single = 11
+        Public Property PaperKind As System.Drawing.Printing.PaperKind = System.Drawing.Printing.PaperKind.Letter
+        Public Property PaperSize As System.Drawing.Printing.PaperSize
+        Public Property Orientation As PageOrientation
+        Public Property MirrorMargins As Boolean
+        Public Property Gutter As Single
+        Public ReadOnly Property Margins As New Margins()
+    End Class
+
+    Public Class Margins
+        Public Property Left As Single = 1
+        Public Property Right As Single = 1
+        Public Property Top As Single = 1
+        Public Property Bottom As Single = 1
+    End Class
+
+    ''' <summary>Thrown when a report's data cannot be read.</summary>
+    Public Class ReportDataException
+        Inherits Exception
+        Public Sub New(message As String)
+            MyBase.New(message)
+        End Sub
+    End Class
+
+    Public Class SectionReport
+        Inherits Component
+        Implements ISupportInitialize
+
+        Public Enum ReportState
+            Ready
+            InProgress
+            Completed
+        End Enum
+
+        Public Class FetchEventArgs
+            Inherits EventArgs
+            ''' <summary>True ends the run: no record is printed for this call.</summary>
+            Public Property EOF As Boolean
+        End Class
+
+        Public Delegate Sub FetchEventHandler(sender As Object, eArgs As FetchEventArgs)
+
+        Public Event ReportStart As EventHandler
+        Public Event DataInitialize As EventHandler
+        Public Event FetchData As FetchEventHandler
+        Public Event PageStart As EventHandler
+        Public Event PageEnd As EventHandler
+        Public Event ReportEnd As EventHandler
+
+        Public Property Name As String = ""
+        Public Property PrintWidth As Single = 6.5
+        Public Property MasterReport As Boolean
+        Public Property Script As String = ""
+        Public Property UserData As Object
+        Public ReadOnly Property Sections As New SectionCollection()
+        Public ReadOnly Property PageSettings As New PageSettings()
+        Public ReadOnly Property StyleSheet As New DDCssLib.StyleSheet()
+        Public ReadOnly Property State As ReportState = ReportState.Ready
+        Public ReadOnly Property PageNumber As Integer
+        Public Property Document As New SectionDocument()
+
+        Private _cancelled As Boolean
+        Private _page As Page
+        Private _y As Single
+        Private _embedded As Boolean
+        Private _printingPageFooter As Boolean
+
+        ''' <summary>Runs the report into Document.</summary>
+        Public Sub Run()
+            Run(True)
+        End Sub
+
+        Public Sub Run(syncDocument As Boolean)
+            _embedded = False
+            RunCycle()
+        End Sub
+
+        ''' <summary>Stops a run after the record being printed.</summary>
+        Public Sub Cancel()
+            _cancelled = True
+        End Sub
+
+        Public Sub [Stop]()
+            _cancelled = True
+        End Sub
+
+        ''' <summary>Clears the document so the next Run starts over.</summary>
+        Public Sub Restart()
+            _Document = New SectionDocument()
+            _State = ReportState.Ready
+        End Sub
+
+        Private Sub RunCycle()
+            _cancelled = False
+            _Document = New SectionDocument() With {.Name = Name}
+            _State = ReportState.InProgress
+            _PageNumber = 0
+            _page = Nothing
+            Try
+                RaiseEvent ReportStart(Me, EventArgs.Empty)
+                RaiseEvent DataInitialize(Me, EventArgs.Empty)
+                StartPage()
+                For Each s In Sections.OfType(Of ReportHeader)()
+                    PrintSection(s)
+                Next
+                Dim details = Sections.OfType(Of Detail)().FirstOrDefault()
+                Dim records = 0
+                Do Until _cancelled
+                    Dim e As New FetchEventArgs With {.EOF = True}
+                    If FetchDataEvent Is Nothing Then e.EOF = records > 0
+                    RaiseEvent FetchData(Me, e)
+                    If e.EOF Then Exit Do
+                    If records = 0 Then
+                        For Each s In Sections.OfType(Of GroupHeader)()
+                            PrintSection(s)
+                        Next
+                    End If
+                    records += 1
+                    If details IsNot Nothing Then PrintDetail(details)
+                Loop
+                _column = 0
+                If records > 0 Then
+                    For Each s In Sections.OfType(Of GroupFooter)()
+                        PrintSection(s)
+                    Next
+                End If
+                For Each s In Sections.OfType(Of ReportFooter)()
+                    PrintSection(s)
+                Next
+                EndPage()
+                RaiseEvent ReportEnd(Me, EventArgs.Empty)
+            Finally
+                _State = ReportState.Completed
+            End Try
+        End Sub
+
+        ''' <summary>Runs the report inside a parent's SubReport control and returns what it printed and its height.</summary>
+        Friend Function RunEmbedded(width As Single) As Page
+            _embedded = True
+            PageSettings.PaperHeight = Single.MaxValue / 4
+            PageSettings.Margins.Top = 0 : PageSettings.Margins.Bottom = 0 : PageSettings.Margins.Left = 0 : PageSettings.Margins.Right = 0
+            RunCycle()
+            Dim p = If(Document.Pages.Count > 0, Document.Pages(0), New Page())
+            p.WidthInches = width
+            p.HeightInches = _y
+            Return p
+        End Function
+
+        Private ReadOnly Property Bottom As Single
+            Get
+                Dim footer = 0.0!
+                If Not _printingPageFooter Then
+                    For Each s In Sections.OfType(Of PageFooter)()
+                        If s.Visible Then footer += s.Height
+                    Next
+                End If
+                Return PageSettings.PaperHeight - PageSettings.Margins.Bottom - footer
+            End Get
+        End Property
+
+        Private ReadOnly Property PaperSize As SizeF
+            Get
+                If PageSettings.Orientation = PageOrientation.Landscape AndAlso PageSettings.PaperHeight > PageSettings.PaperWidth Then
+                    Return New SizeF(PageSettings.PaperHeight, PageSettings.PaperWidth)
+                End If
+                Return New SizeF(PageSettings.PaperWidth, PageSettings.PaperHeight)
+            End Get
+        End Property
+
+        Private _topOfDetails As Single
+        Private _column As Integer
+
+        Private Sub StartPage()
+            _PageNumber += 1
+            Dim size = PaperSize
+            _page = New Page() With {.WidthInches = size.Width, .HeightInches = size.Height}
+            Document.Pages.Add(_page)
+            _y = PageSettings.Margins.Top
+            RaiseEvent PageStart(Me, EventArgs.Empty)
+            If Not _embedded Then
+                For Each s In Sections.OfType(Of PageHeader)()
+                    PrintSection(s)
+                Next
+            End If
+            _topOfDetails = _y
+        End Sub
+
+        Private Sub EndPage()
+            If _page Is Nothing Then Return
+            If Not _embedded Then
+                Dim footers = Sections.OfType(Of PageFooter)().ToList()
+                _printingPageFooter = True
+                _y = Bottom - footers.Where(Function(s) s.Visible).Sum(Function(s) s.Height)
+                For Each s In footers
+                    PrintSection(s)
+                Next
+                _printingPageFooter = False
+            End If
+            RaiseEvent PageEnd(Me, EventArgs.Empty)
+        End Sub
+
+        Private Sub NewPage()
+            Dim y = _y
+            EndPage()
+            StartPage()
+        End Sub
+
+        ''' <summary>Prints the Detail of one record, across or down its columns.</summary>
+        Private Sub PrintDetail(d As Detail)
+            If d.ColumnCount <= 1 Then
+                PrintSection(d)
+                Return
+            End If
+            Dim colWidth = (PrintWidth - d.ColumnSpacing * (d.ColumnCount - 1)) / d.ColumnCount
+            Dim x = _column * (colWidth + d.ColumnSpacing)
+            Dim top = _y
+            Dim h = PrintSection(d, x)
+            If h < 0 Then Return
+            If d.ColumnDirection = ColumnDirection.AcrossDown Then
+                _column += 1
+                If _column < d.ColumnCount Then _y = top Else _column = 0
+            ElseIf _y + h > Bottom Then
+                _column += 1
+                If _column < d.ColumnCount Then _y = _topOfDetails Else _column = 0 : NewPage()
+            End If
+        End Sub
+
+        ''' <summary>Formats and prints one section at the current place, returning its height (-1 when hidden).</summary>
+        Private Function PrintSection(s As Section, Optional x As Single = 0) As Single
+            s.OnFormat()
+            If Not s.Visible Then Return -1
+            If (s.NewPage = SectionReportModel.NewPage.Before OrElse s.NewPage = SectionReportModel.NewPage.BeforeAfter) AndAlso _y > _topOfDetails Then NewPage()
+            Dim subPages As New Dictionary(Of SubReport, Page)
+            For Each c In s.Controls.OfType(Of SubReport)()
+                If c.Visible AndAlso c.Report IsNot Nothing Then subPages(c) = c.Report.RunEmbedded(c.Width)
+            Next
+            Dim h = SectionHeight(s, subPages)
+            s.OnBeforePrint()
+            Dim isPageBand = TypeOf s Is PageHeader OrElse TypeOf s Is PageFooter
+            If Not isPageBand AndAlso _y + h > Bottom AndAlso _y > _topOfDetails AndAlso (_column = 0 OrElse Not TypeOf s Is Detail) Then
+                NewPage()
+            End If
+            Dim left = PageSettings.Margins.Left + x
+            For Each c In s.Controls
+                If Not c.Visible OrElse TypeOf c Is PageBreak Then Continue For
+                Dim page As Page = Nothing
+                If TypeOf c Is SubReport AndAlso subPages.TryGetValue(DirectCast(c, SubReport), page) Then
+                    For Each it In page.Items
+                        _page.Items.Add(New PageItem With {.Kind = it.Kind, .Name = it.Name, .Text = it.Text, .Left = left + c.Left + it.Left,
+                                        .Top = _y + c.Top + it.Top, .Width = it.Width, .Height = it.Height, .FontSize = it.FontSize, .Alignment = it.Alignment})
+                    Next
+                    Continue For
+                End If
+                _page.Items.Add(ItemOf(c, left, _y))
+            Next
+            _y += h
+            s.OnAfterPrint()
+            If (s.NewPage = SectionReportModel.NewPage.After OrElse s.NewPage = SectionReportModel.NewPage.BeforeAfter OrElse
+                s.Controls.OfType(Of PageBreak)().Any(Function(b) b.Visible AndAlso b.Enabled)) AndAlso Not isPageBand Then NewPage()
+            Return h
+        End Function
+
+        Private Shared Function ItemOf(c As ARControl, left As Single, top As Single) As PageItem
+            Dim it As New PageItem With {.Kind = c.GetType().Name, .Name = c.Name, .Text = c.PrintedText, .Left = left + c.Left, .Top = top + c.Top,
+                                         .Width = c.Width, .Height = GrownHeight(c)}
+            Dim line = TryCast(c, SectionReportModel.Line)
+            If line IsNot Nothing Then
+                it.Left = left + line.X1 : it.Top = top + line.Y1 : it.Width = line.X2 - line.X1 : it.Height = line.Y2 - line.Y1
+            End If
+            Dim cross = TryCast(c, CrossSectionLine)
+            If cross IsNot Nothing Then it.Height = Math.Max(0, cross.Bottom - cross.Top)
+            Dim t = TryCast(c, TextControl)
+            If t IsNot Nothing Then it.FontSize = t.Font.SizeInPoints : it.Alignment = t.Alignment
+            Return it
+        End Function
+
+        ''' <summary>The height a control takes once its text is laid out (for CanGrow/CanShrink text controls).</summary>
+        Private Shared Function GrownHeight(c As ARControl) As Single
+            Dim t = TryCast(c, TextControl)
+            Dim text As String = Nothing, size = 10.0!, canGrow = False, canShrink = False
+            If t IsNot Nothing Then
+                text = t.Text : size = t.Font.SizeInPoints : canGrow = t.CanGrow : canShrink = t.CanShrink
+            ElseIf TypeOf c Is SectionReportModel.RichTextBox Then
+                Dim r = DirectCast(c, SectionReportModel.RichTextBox)
+                text = r.Text : If r.Font IsNot Nothing Then size = r.Font.SizeInPoints
+                canGrow = r.CanGrow : canShrink = r.CanShrink
+            Else
+                Return c.Height
+            End If
+            Dim lineHeight = size * 1.2! / 72
+            Dim charsPerLine = Math.Max(1, CInt(Math.Floor(c.Width / (size * 0.5! / 72))))
+            Dim lines = 0
+            For Each para In text.Replace(vbCrLf, vbLf).Split(ChrW(10))
+                lines += Math.Max(1, CInt(Math.Ceiling(para.Length / charsPerLine)))
+            Next
+            If text = "" Then lines = 0
+            Dim needed = lines * lineHeight
+            If needed > c.Height AndAlso canGrow Then Return needed
+            If needed < c.Height AndAlso canShrink Then Return needed
+            Return c.Height
+        End Function
+
+        Private Shared Function SectionHeight(s As Section, subPages As Dictionary(Of SubReport, Page)) As Single
+            Dim bottom = 0.0!
+            For Each c In s.Controls
+                If Not c.Visible Then Continue For
+                Dim h = GrownHeight(c)
+                Dim page As Page = Nothing
+                If TypeOf c Is SubReport AndAlso subPages.TryGetValue(DirectCast(c, SubReport), page) Then h = page.HeightInches
+                Dim line = TryCast(c, SectionReportModel.Line)
+                If line IsNot Nothing Then h = Math.Max(line.Y1, line.Y2) - c.Top
+                bottom = Math.Max(bottom, c.Top + h)
+            Next
+            If bottom > s.Height AndAlso s.CanGrow Then Return bottom
+            If bottom < s.Height AndAlso s.CanShrink Then Return bottom
+            Return s.Height
+        End Function
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+End Namespace
