@@ -11,6 +11,14 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
         Zoom
     End Enum
 
+    Public Enum PictureAlignment
+        TopLeft
+        TopRight
+        Center
+        BottomLeft
+        BottomRight
+    End Enum
+
     Public Enum Rotation
         None
         Rotate90Degrees
@@ -110,7 +118,7 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
     End Class
 
     ''' <summary>A control that prints text in a font (TextBox, Label and the like).</summary>
-    Public MustInherit Class TextControl
+    Public MustInherit Class TextualControl
         Inherits ARControl
 
         Private _text As String = ""
@@ -173,7 +181,7 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
     End Class
 
     Public Class TextBox
-        Inherits TextControl
+        Inherits TextualControl
         Private _value As Object
 
         Public Property OutputFormat As String = ""
@@ -210,11 +218,11 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
     End Class
 
     Public Class Label
-        Inherits TextControl
+        Inherits TextualControl
     End Class
 
     Public Class CheckBox
-        Inherits TextControl
+        Inherits TextualControl
         Public Property Checked As Boolean
 
         Friend Overrides ReadOnly Property PrintedText As String
@@ -289,6 +297,8 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
         Public Property QuietZoneLeft As Single
         Public Property QuietZoneRight As Single
         Public Property QuietZoneTop As Single
+        Public Property Alignment As StringAlignment
+        Public Property AutoSize As Boolean = True
         Public ReadOnly Property QRCode As New QRCodeOptions()
 
         Friend Overrides ReadOnly Property PrintedText As String
@@ -362,6 +372,14 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
                 Text = _text.Substring(0, start) & value & _text.Substring(start + len)
             End Set
         End Property
+
+        Public Sub Clear()
+            Text = ""
+        End Sub
+
+        Public Sub Load(stream As System.IO.Stream)
+            Load(stream, RichTextType.Rtf)
+        End Sub
 
         Public Sub Load(stream As System.IO.Stream, type As RichTextType)
             Using reader As New System.IO.StreamReader(stream)

@@ -69,6 +69,10 @@ Namespace GrapeCity.ActiveReports
         Public Property MasterReport As Boolean
         Public Property Script As String = ""
         Public Property UserData As Object
+        Public Property Watermark As Image
+        Public Property WatermarkAlignment As PictureAlignment
+        Public Property WatermarkSizeMode As SizeModes
+        Public Property WatermarkPrintOnPages As String = ""
         Public ReadOnly Property Sections As New SectionCollection()
         Public ReadOnly Property PageSettings As New PageSettings()
         Public ReadOnly Property StyleSheet As New DDCssLib.StyleSheet()
@@ -286,14 +290,14 @@ Namespace GrapeCity.ActiveReports
             End If
             Dim cross = TryCast(c, CrossSectionLine)
             If cross IsNot Nothing Then it.Height = Math.Max(0, cross.Bottom - cross.Top)
-            Dim t = TryCast(c, TextControl)
+            Dim t = TryCast(c, TextualControl)
             If t IsNot Nothing Then it.FontSize = t.Font.SizeInPoints : it.Alignment = t.Alignment
             Return it
         End Function
 
         ''' <summary>The height a control takes once its text is laid out (for CanGrow/CanShrink text controls).</summary>
         Private Shared Function GrownHeight(c As ARControl) As Single
-            Dim t = TryCast(c, TextControl)
+            Dim t = TryCast(c, TextualControl)
             Dim text As String = Nothing, size = 10.0!, canGrow = False, canShrink = False
             If t IsNot Nothing Then
                 text = t.Text : size = t.Font.SizeInPoints : canGrow = t.CanGrow : canShrink = t.CanShrink
