@@ -1,7 +1,7 @@
 ' Stand-in for the exports of GrapeCity.ActiveReports.Export (PDF, HTML, Excel, RTF, text, TIFF): each writes the
 ' run document's pages, the text of every printed item at its place, in the file format named (a plain PDF with
 ' Helvetica text and lines, an HTML page per report, an HTML table that Excel opens, RTF paragraphs, plain text,
-' and TIFF images drawn by Page.Draw).
+' and a TIFF image of the pages drawn by Page.Draw).
 Imports System.IO
 Imports System.Text
 Imports GrapeCity.ActiveReports.Document
@@ -194,37 +194,19 @@ End Namespace
 Namespace GrapeCity.ActiveReports.Export.Image.Tiff.Section
 
     Public Class TiffExport
-        ''' <summary>Draws every page at 96 dpi into one multi-page TIFF.</summary>
+        ''' <summary>Draws the pages at 96 dpi one below the other into one TIFF image.</summary>
         Public Sub Export(document As SectionDocument, fileName As String)
-            Dim codec = Drawing.Imaging.ImageCodecInfo.GetImageEncoders().First(Function(c) c.MimeType = "image/tiff")
-            Dim first As Bitmap = Nothing
-            Try
+            Dim width = CInt(document.Pages.Select(Function(p) p.WidthInches).DefaultIfEmpty(8.5!).Max() * 96)
+            Dim height = Math.Max(1, CInt(document.Pages.Sum(Function(p) p.HeightInches) * 96))
+            Using bmp As New Bitmap(width, height), g = Graphics.FromImage(bmp)
+                g.Clear(Color.White)
+                Dim top = 0.0!
                 For Each p In document.Pages
-                    Dim bmp As New Bitmap(CInt(p.WidthInches * 96), CInt(p.HeightInches * 96))
-                    Using g = Graphics.FromImage(bmp)
-                        p.Draw(g, New RectangleF(0, 0, bmp.Width, bmp.Height))
-                    End Using
-                    Using args As New Drawing.Imaging.EncoderParameters(1)
-                        If first Is Nothing Then
-                            first = bmp
-                            args.Param(0) = New Drawing.Imaging.EncoderParameter(Drawing.Imaging.Encoder.SaveFlag, CLng(Drawing.Imaging.EncoderValue.MultiFrame))
-                            first.Save(fileName, codec, args)
-                        Else
-                            args.Param(0) = New Drawing.Imaging.EncoderParameter(Drawing.Imaging.Encoder.SaveFlag, CLng(Drawing.Imaging.EncoderValue.FrameDimensionPage))
-                            first.SaveAdd(bmp, args)
-                            bmp.Dispose()
-                        End If
-                    End Using
+                    p.Draw(g, New RectangleF(0, top, p.WidthInches * 96, p.HeightInches * 96))
+                    top += p.HeightInches * 96
                 Next
-                If first IsNot Nothing Then
-                    Using args As New Drawing.Imaging.EncoderParameters(1)
-                        args.Param(0) = New Drawing.Imaging.EncoderParameter(Drawing.Imaging.Encoder.SaveFlag, CLng(Drawing.Imaging.EncoderValue.Flush))
-                        first.SaveAdd(args)
-                    End Using
-                End If
-            Finally
-                If first IsNot Nothing Then first.Dispose()
-            End Try
+                bmp.Save(fileName, Drawing.Imaging.ImageFormat.Tiff)
+            End Using
         End Sub
     End Class
 
