@@ -120,10 +120,13 @@ Namespace GrapeCity.ActiveReports
             Try
                 RaiseEvent ReportStart(Me, EventArgs.Empty)
                 RaiseEvent DataInitialize(Me, EventArgs.Empty)
+                _inReportHeader = True
                 StartPage()
                 For Each s In Sections.OfType(Of ReportHeader)()
                     PrintSection(s)
                 Next
+                _inReportHeader = False
+                PrintPageHeader()
                 Dim details = Sections.OfType(Of Detail)().FirstOrDefault()
                 Dim records = 0
                 Do Until _cancelled
@@ -139,6 +142,7 @@ Namespace GrapeCity.ActiveReports
                     records += 1
                     If details IsNot Nothing Then PrintDetail(details)
                 Loop
+                If _column > 0 AndAlso details.ColumnDirection = ColumnDirection.AcrossDown Then _y += _lastDetailHeight
                 _column = 0
                 If records > 0 Then
                     For Each s In Sections.OfType(Of GroupFooter)()
@@ -190,6 +194,9 @@ Namespace GrapeCity.ActiveReports
 
         Private _topOfDetails As Single
         Private _column As Integer
+        Private _lastDetailHeight As Single
+        Private _inReportHeader As Boolean
+        Private _pageHeaderDone As Boolean
 
         Private Sub StartPage()
             _PageNumber += 1
@@ -197,7 +204,16 @@ Namespace GrapeCity.ActiveReports
             _page = New Page() With {.WidthInches = size.Width, .HeightInches = size.Height}
             Document.Pages.Add(_page)
             _y = PageSettings.Margins.Top
+            _pageHeaderDone = False
+            _topOfDetails = _y
             RaiseEvent PageStart(Me, EventArgs.Empty)
+            If Not _inReportHeader Then PrintPageHeader()
+        End Sub
+
+        ''' <summary>Prints the page header once per page: at the top, or on the first page below the report header.</summary>
+        Private Sub PrintPageHeader()
+            If _pageHeaderDone Then Return
+            _pageHeaderDone = True
             If Not _embedded Then
                 For Each s In Sections.OfType(Of PageHeader)()
                     PrintSection(s)
@@ -221,7 +237,6 @@ Namespace GrapeCity.ActiveReports
         End Sub
 
         Private Sub NewPage()
-            Dim y = _y
             EndPage()
             StartPage()
         End Sub
@@ -237,6 +252,7 @@ Namespace GrapeCity.ActiveReports
             Dim top = _y
             Dim h = PrintSection(d, x)
             If h < 0 Then Return
+            _lastDetailHeight = h
             If d.ColumnDirection = ColumnDirection.AcrossDown Then
                 _column += 1
                 If _column < d.ColumnCount Then _y = top Else _column = 0
@@ -262,19 +278,31 @@ Namespace GrapeCity.ActiveReports
                 NewPage()
             End If
             Dim left = PageSettings.Margins.Left + x
+            Dim top = _y
             For Each c In s.Controls
-                If Not c.Visible OrElse TypeOf c Is PageBreak Then Continue For
-                Dim page As Page = Nothing
-                If TypeOf c Is SubReport AndAlso subPages.TryGetValue(DirectCast(c, SubReport), page) Then
-                    For Each it In page.Items
-                        _page.Items.Add(New PageItem With {.Kind = it.Kind, .Name = it.Name, .Text = it.Text, .Left = left + c.Left + it.Left,
-                                        .Top = _y + c.Top + it.Top, .Width = it.Width, .Height = it.Height, .FontSize = it.FontSize, .Alignment = it.Alignment})
-                    Next
-                    Continue For
+                If c.Visible AndAlso Not TypeOf c Is PageBreak AndAlso Not (TypeOf c Is SubReport AndAlso subPages.ContainsKey(DirectCast(c, SubReport))) Then
+                    _page.Items.Add(ItemOf(c, left, top))
                 End If
-                _page.Items.Add(ItemOf(c, left, _y))
             Next
-            _y += h
+            ' A sub report's items go below one another; one that does not fit starts a new page, and the rest of
+            ' the section moves down with it.
+            Dim shift = 0.0!, moved = False, subBottom = 0.0!
+            For Each pair In subPages.OrderBy(Function(kv) kv.Key.Top)
+                Dim c = pair.Key
+                For Each it In pair.Value.Items.OrderBy(Function(i) i.Top)
+                    Dim y = top + shift + c.Top + it.Top
+                    If y + Math.Max(0, it.Height) > Bottom AndAlso y > _topOfDetails AndAlso Not isPageBand Then
+                        NewPage()
+                        shift += _y - y
+                        y = _y
+                        moved = True
+                    End If
+                    _page.Items.Add(New PageItem With {.Kind = it.Kind, .Name = it.Name, .Text = it.Text, .Left = left + c.Left + it.Left,
+                                    .Top = y, .Width = it.Width, .Height = it.Height, .FontSize = it.FontSize, .Alignment = it.Alignment})
+                Next
+                subBottom = Math.Max(subBottom, c.Top + pair.Value.HeightInches)
+            Next
+            _y = If(moved, top + shift + Math.Max(h, subBottom), top + h)
             s.OnAfterPrint()
             If (s.NewPage = SectionReportModel.NewPage.After OrElse s.NewPage = SectionReportModel.NewPage.BeforeAfter OrElse
                 s.Controls.OfType(Of PageBreak)().Any(Function(b) b.Visible AndAlso b.Enabled)) AndAlso Not isPageBand Then NewPage()
