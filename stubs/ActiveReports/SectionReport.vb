@@ -1,10 +1,11 @@
 ' Stand-in for GrapeCity.ActiveReports.SectionReport, the section-report engine (which can't be had). Run() goes
-' through the report's event cycle: ReportStart, DataInitialize, then FetchData per record until its EOF (a report
-' with no FetchData handler prints its Detail once), with Format, BeforePrint and AfterPrint for every section it
-' prints: report header, group headers before the first record, Detail per record (in columns where ColumnCount
-' says so), group footers after the last, report footer, and PageStart, page header, page footer, PageEnd around
-' every page, breaking pages where the next section does not fit. A SubReport runs its own report each time its
-' section prints. Each printed control's text and place is recorded in Document's pages; no drawing engine.
+' through the report's event cycle: ReportStart, DataInitialize, then FetchData per record until its EOF (EOF starts
+' True on each call; when the first call leaves it True, or there is no FetchData handler, the Detail prints once
+' with what its controls hold), with Format, BeforePrint and AfterPrint for every section it prints: report header
+' (above the first page header), group headers before the first record, Detail per record (in columns where
+' ColumnCount says so), group footers after the last, report footer, and PageStart, page header, page footer,
+' PageEnd around every page, breaking pages where the next section does not fit. A SubReport runs its own report
+' each time its section prints. Each printed control's text and place is recorded in Document's pages; no drawing.
 Imports System.ComponentModel
 Imports GrapeCity.ActiveReports.Document
 Imports GrapeCity.ActiveReports.Document.Section
@@ -131,9 +132,8 @@ Namespace GrapeCity.ActiveReports
                 Dim records = 0
                 Do Until _cancelled
                     Dim e As New FetchEventArgs With {.EOF = True}
-                    If FetchDataEvent Is Nothing Then e.EOF = records > 0
                     RaiseEvent FetchData(Me, e)
-                    If e.EOF Then Exit Do
+                    If e.EOF AndAlso records > 0 Then Exit Do
                     If records = 0 Then
                         For Each s In Sections.OfType(Of GroupHeader)()
                             PrintSection(s)
@@ -141,6 +141,7 @@ Namespace GrapeCity.ActiveReports
                     End If
                     records += 1
                     If details IsNot Nothing Then PrintDetail(details)
+                    If e.EOF Then Exit Do
                 Loop
                 If _column > 0 AndAlso details.ColumnDirection = ColumnDirection.AcrossDown Then _y += _lastDetailHeight
                 _column = 0

@@ -41,10 +41,6 @@ Public Class ReportRunTests
 
         report.Run()
         Assert.Equal({"2 X"}, Printed(report, "Count_text"))
-
-        LoadStats()
-        report.Run()
-        Assert.Empty(Printed(report, "Count_text"))
     End Sub
 
     Private Shared Sub LoadReferees(personId As Integer)
