@@ -43,8 +43,12 @@ Public Class Startup_Background
         Tray_Menu.Items.Add(text, Nothing, Sub() Open_Window(make()))
     End Sub
 
-    Private Sub Open_Window(window As Form)
-        window.ShowDialog()
+    Public Sub Open_Window(window As Form)
+        Try
+            window.ShowDialog()
+        Catch ex As ObjectDisposedException
+            ' The update windows dispose themselves once their work is done; Mono's ShowDialog then says so.
+        End Try
         Log_Processes()
     End Sub
 

@@ -64,54 +64,59 @@ Public Class Host_Jobs_Tests
     End Sub
 
     <Fact>
-    Public Sub Update_hands_out_unique_ids_stamps_the_family_area_and_applies_an_update_file()
+    Public Sub Update_hands_out_unique_ids_and_stamps_the_family_area()
         Using host As New Host_Folder()
             host.Set_Paths()
             DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
             host.Database(DB_name_path,
                           "CREATE TABLE tbl_id_person (Id_found INTEGER PRIMARY KEY)", "INSERT INTO tbl_id_person (Id_found) VALUES (41)",
                           "CREATE TABLE tbl_Cloud_Family_Area (id INTEGER PRIMARY KEY, surname_id INTEGER, Location INTEGER, Time_Stamp DATETIME)",
-                          "INSERT INTO tbl_Cloud_Family_Area (id, surname_id, Location) VALUES (1, 7, 3)",
-                          "CREATE TABLE tbl_format_default (id INTEGER PRIMARY KEY, vision TEXT)", "INSERT INTO tbl_format_default (id, vision) VALUES (1, 'old')")
+                          "INSERT INTO tbl_Cloud_Family_Area (id, surname_id, Location) VALUES (1, 7, 3)")
             Open_Database()
             Dim id As Integer
             Assert.Equal(-1, get_unique_id(id, 2))
             Assert.Equal(42, id)
             Surname_Id = 7
             Update_Family_Time_Stamp(3)
-            File.WriteAllText(Update_Unpack_Folder & "vision.CLO", "Serving the city" & vbCrLf)
-            Process_postion = 0
-            Vision_Statment.Check_Vision_Setup("Ann", "vision.CLO")
             Close_Database()
 
             Assert.Equal({41, 42}, host.Query(DB_name_path, "SELECT Id_found FROM tbl_id_person ORDER BY Id_found").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
             Assert.False(IsDBNull(host.Query(DB_name_path, "SELECT Time_Stamp FROM tbl_Cloud_Family_Area").Rows(0)(0)))
-            Assert.Equal("Serving the city", CStr(host.Query(DB_name_path, "SELECT vision FROM tbl_format_default").Rows(0)(0)))
-            Assert.Equal("Vision Statement Added - Updated by Ann", Process_Records(0))
         End Using
     End Sub
 
     <Fact>
-    Public Sub Cloud_updates_in_the_folder_the_settings_name_are_unpacked_into_the_queue()
+    Public Sub Cloud_update_in_the_folder_the_settings_name_is_applied_to_the_family_file_by_the_update_window()
         Using host As New Host_Folder()
             host.Set_Paths()
+            host.Database(Global_Path & Global_DB, Church_Names_Table, "INSERT INTO Church_DB_Names (id, Church1) VALUES (1, 'St Test')")
+            Open_Global_Database_first_Time()
+            load_Church_Names()
+            Directory.CreateDirectory(host.Data & "Church1")
+            Dim family As String = host.Data & "Church1/SOLTEREL_Family.Pas"
+            host.Database(family, "CREATE TABLE tbl_format_default (id INTEGER PRIMARY KEY, vision TEXT)", "INSERT INTO tbl_format_default (id, vision) VALUES (1, 'old')")
+            ' A vision statement sent by the user with id 902B345ED7BD for church 1, edition 14, packed as the senders pack it.
             Dim cloud As String = host.Root & "Dropbox/"
             Dim upload As String = cloud & PC_Cloud_Folder & "/Upload/"
             Directory.CreateDirectory(upload)
-            Dim source As String = host.Root & "sent/"
-            Directory.CreateDirectory(source)
-            File.WriteAllText(source & "0001.CLF", "family change")
-            Dim archive As New Xceed.Zip.ZipArchive(New Xceed.FileSystem.DiskFile(upload & "Ann_0001.CLT"))
+            Directory.CreateDirectory(host.Root & "sent")
+            File.WriteAllText(host.Root & "sent/1_14_902B345ED7BD_1.VSI", "Serving the city" & vbCrLf)
+            Dim archive As New Xceed.Zip.ZipArchive(New Xceed.FileSystem.DiskFile(upload & "902B345ED7BD_0001.CLT"))
             archive.DefaultEncryptionPassword = "ZIP_PASSWORD_PLACEHOLDER"
-            Call New Xceed.FileSystem.DiskFolder(source).CopyFilesTo(archive, False, True, "*.*")
+            Call New Xceed.FileSystem.DiskFolder(host.Root & "sent").CopyFilesTo(archive, False, True, "*.*")
             File.WriteAllLines(local_setting_path.Replace("\", "/") & "Cloud_Host.dat",
                                {cloud, "30"}.Concat(Enumerable.Repeat("0,0,0", 7)).Concat({"0", "0", "0", "0", "0", "secret", "0", "0", "0"}))
-
             Load_In_Setups()
-            Unpack_Cload_Update_Files()
+            Process_postion = 0
+
+            Using background As New Startup_Background
+                background.Open_Window(New Update_Records_Progress)
+                Assert.Equal("Vision Statement Added - Updated by Jordan Ellis", CStr(background.Cloud_Log.Rows(0).Cells(1).Value))
+            End Using
 
             Assert.Equal(cloud & PC_Cloud_Folder & "\Upload\", Drop_Box_Upload_folder)
-            Assert.Equal("family change", File.ReadAllText(host.Data & "Cloud_Host/Cloud_Host_Update/Queue/0001.CLF"))
+            Assert.Equal("Serving the city", CStr(host.Query(family, "SELECT vision FROM tbl_format_default").Rows(0)(0)))
+            Assert.Empty(Directory.GetFiles(upload, "*.CLT"))
         End Using
     End Sub
 
