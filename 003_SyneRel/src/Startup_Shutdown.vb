@@ -1334,13 +1334,13 @@ err_local_drive:
             End If
             If File.Exists(Global_Path & Global_db) = False Then
                 ' Without the master copy nothing can be restored, so the process ends.
-                If File.Exists(DB_path & "Master\" & Global_db) = False Then
+                If File.Exists(DB_path & "master\" & Global_db) = False Then
                     unload_Splash = -1
                     MsgBox("Unable to access your global master database file because it is missing from your system, this could be because either Pastoral Care has not been installed yet or it has not been activated for the first time.", MsgBoxStyle.Information, Pc)
                     End
                 Else
                     Try
-                        File.Copy(DB_path & "Master\" & Global_db, Global_Path & Global_db)
+                        File.Copy(DB_path & "master\" & Global_db, Global_Path & Global_db)
                     Catch ex As Exception
                         ' A failed copy is only logged. Test_if_activated then ends the program if
                         ' the file is still missing.

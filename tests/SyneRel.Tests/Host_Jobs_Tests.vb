@@ -12,8 +12,8 @@ Public Class Host_Jobs_Tests
     <Fact>
     Public Sub Start_installs_the_global_database_from_master_and_runs_to_the_background_window()
         Using host As New Host_Folder()
-            Directory.CreateDirectory(host.Root & "Master")
-            host.Database(host.Root & "Master/SOLTEREL_Global.Pas", Church_Names_Table, "INSERT INTO Church_DB_Names (id, Church1) VALUES (1, 'St Test')")
+            Directory.CreateDirectory(host.Root & "master")
+            host.Database(host.Root & "master/SOLTEREL_Global.Pas", Church_Names_Table, "INSERT INTO Church_DB_Names (id, Church1) VALUES (1, 'St Test')")
             Dim app As String = host.Root & "app/"
             Directory.CreateDirectory(app)
             For Each f In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.Contains("SyneRel.exe"))
@@ -31,7 +31,7 @@ Public Class Host_Jobs_Tests
                 Threading.Thread.Sleep(4000)
                 Dim running As Boolean = Not program.HasExited
                 If running Then program.Kill()
-                Assert.True(File.Exists(host.Data & "Global/SOLTEREL_Global.Pas"), "global database installed from Master")
+                Assert.True(File.Exists(host.Data & "Global/SOLTEREL_Global.Pas"), "global database installed from master")
                 Assert.True(File.Exists(version_file), "start reached save_version_number")
                 Assert.True(running, "the background window keeps the program running")
             End Using
