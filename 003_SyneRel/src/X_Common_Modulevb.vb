@@ -11,10 +11,10 @@ Module X_Common_Modulevb
          Error_Watch_Display = -1
 
          Dim Built_Data As String = "", Built_Data2 As String = "", Temp_Error As String, Temp_Error2 As String
-         ' Line breaks are swapped for "#$%^" so each error stays on one line of the log, with its
+         ' Line breaks (CR LF, or LF alone as Mono writes them) are swapped for "#$%^" so each error stays on one line of the log, with its
          ' fields split by "☺".
-         Temp_Error = Error_message.Message.Replace(Carriage_R, "#$%^")
-         Temp_Error2 = Error_message.StackTrace.Replace(Carriage_R, "#$%^")
+         Temp_Error = Error_message.Message.Replace(Carriage_R, "#$%^").Replace(vbLf, "#$%^")
+         Temp_Error2 = Error_message.StackTrace.Replace(Carriage_R, "#$%^").Replace(vbLf, "#$%^")
          Try
             ' Once the log passes 20000 bytes it is deleted and started again.
             If CType(My.Computer.FileSystem.GetFileInfo(local_setting_path & "Error_Record.dat"), System.IO.FileInfo).Length > 20000 Then

@@ -180,17 +180,33 @@ Public Class Host_Jobs_Tests
     Public Sub Error_and_history_windows_show_what_was_recorded()
         Using host As New Host_Folder()
             host.Set_Paths()
-            Try
-                Throw New IOException("Family file locked")
-            Catch ex As Exception
-                Error_Record(31, ex)
-            End Try
+            For Each message In {"Queue folder missing", "Family file locked"}
+                Try
+                    Dim fail As Action = Sub() Throw New IOException(message)
+                    fail() ' two frames: the stack trace spans lines
+                Catch ex As Exception
+                    Error_Record(31, ex)
+                End Try
+            Next
             File.WriteAllText(History_Folder.Replace("\", "/") & "0001_902B345ED7BD.His", "history")
             Load_in_Users()
             Using errors As New Error_View
                 errors.Show()
                 Assert.Equal("31", CStr(Grid(errors, "Log").Rows(0).Cells(0).Value))
                 Assert.Equal("Family file locked", CStr(Grid(errors, "Log").Rows(0).Cells(2).Value))
+                Assert.Equal(2, Grid(errors, "Log").Rows.Count)
+                Dim detail As String = Nothing
+                Dim close_detail As New Windows.Forms.Timer With {.Interval = 300}
+                AddHandler close_detail.Tick, Sub()
+                                                  For Each window In Windows.Forms.Application.OpenForms.OfType(Of Error_Detail).ToList()
+                                                      detail = window.E_message.Text
+                                                      window.Close()
+                                                  Next
+                                              End Sub
+                close_detail.Start()
+                errors.Btn_Delete.PerformClick()
+                close_detail.Stop()
+                Assert.Equal("Family file locked", detail)
             End Using
             Using history As New History_Records
                 history.Show()
