@@ -246,6 +246,30 @@ Public Class Host_Jobs_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Roster_setup_sent_with_new_ids_is_added_under_ids_made_here_and_removed_by_them()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            host.Database(DB_name_path,
+                          "CREATE TABLE tbl_id_roster_project (Id_found INTEGER PRIMARY KEY)", "INSERT INTO tbl_id_roster_project (Id_found) VALUES (10)",
+                          "CREATE TABLE tbl_roster_project (roster_project_id INTEGER PRIMARY KEY, roster_project TEXT, position1 INTEGER)")
+            Open_Database()
+            Mac_address = "902B345ED7BD"
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "roster.RSU",
+                               {"47" & ChrW(9786) & "3#4" & ChrW(9786) & "Morning" & Chr(179) & "Evening" & ChrW(9786) & "1#2",
+                                "46" & ChrW(9786) & "3"})
+            A_Roster_Control.Manage_Roster_Records("Ann", "roster.RSU")
+            Close_Database()
+
+            Dim rows = host.Query(DB_name_path, "SELECT roster_project_id, roster_project, position1 FROM tbl_roster_project").Rows.Cast(Of DataRow).ToList()
+            Assert.Single(rows)
+            Assert.Equal(12, CInt(rows(0)(0))) ' 3 became 11 here and was removed by its old id; 4 became 12
+            Assert.Equal("Evening", CStr(rows(0)(1)))
+            Assert.Equal(2, CInt(rows(0)(2)))
+        End Using
+    End Sub
+
     Private Shared Function Grid(window As Windows.Forms.Form, name As String) As Windows.Forms.DataGridView
         Return CType(window.Controls.Find(name, True)(0), Windows.Forms.DataGridView)
     End Function
