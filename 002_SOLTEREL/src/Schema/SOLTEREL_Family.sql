@@ -2,7 +2,8 @@
 -- that the SQL strings of 002/003 name and the columns their callers read. Plain SQLite DDL run through the Jet stand-in.
 -- Every table has the autonumber key Dummy_Key that the command builder and the callers use; Number and Yes/No
 -- columns default to 0, as Access gives them. Where callers spell a column two ways, each spelling is a column of
--- its own (the fullest use); a note above a table names any such pair within it.
+-- its own (the fullest use); a note above a table names any such pair within it. Each view carries the Dummy_Key
+-- of its first table, so that the command builder can edit, add and delete rows of a one-table view.
 
 CREATE TABLE [tbl_address] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -34,7 +35,12 @@ CREATE TABLE [tbl_address] (
 
 CREATE TABLE [tbl_alert_venue] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Venue_Project_Id] LONG DEFAULT 0
+    [Person_id] LONG DEFAULT 0,
+    [Surname_id] LONG DEFAULT 0,
+    [Venue_Project_Id] LONG DEFAULT 0,
+    [Birthdate] DATETIME,
+    [Name] TEXT,
+    [surname] TEXT
 );
 
 CREATE TABLE [tbl_alerts_asset] (
@@ -89,6 +95,7 @@ CREATE TABLE [tbl_alerts_family_date] (
 CREATE TABLE [tbl_alerts_in_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [in_date_id] DATETIME,
+    [person_id] LONG DEFAULT 0,
     [days] LONG DEFAULT 0,
     [Fam_Active] LONG DEFAULT 0,
     [Fam_Archive] LONG DEFAULT 0,
@@ -97,6 +104,7 @@ CREATE TABLE [tbl_alerts_in_date] (
     [In_Active] LONG DEFAULT 0,
     [In_Archive] LONG DEFAULT 0,
     [In_Contacts] LONG DEFAULT 0,
+    [in_date_tagged] YESNO DEFAULT 0,
     [In_Deceased] LONG DEFAULT 0,
     [In_Privacy] LONG DEFAULT 0,
     [In_Prospect] LONG DEFAULT 0,
@@ -106,6 +114,7 @@ CREATE TABLE [tbl_alerts_in_date] (
 CREATE TABLE [tbl_asset] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Asset_Id] LONG DEFAULT 0,
+    [Category_id] LONG DEFAULT 0,
     [Location_id] LONG DEFAULT 0,
     [Status_id] LONG DEFAULT 0,
     [Acquisition] TEXT,
@@ -113,7 +122,7 @@ CREATE TABLE [tbl_asset] (
     [Asset] TEXT,
     [Asset_Tag] TEXT,
     [Asset_Value] CURRENCY DEFAULT 0,
-    [Location] TEXT,
+    [compliance] DATETIME,
     [Notes] MEMO,
     [Quanity] LONG DEFAULT 0,
     [Serial] TEXT,
@@ -125,7 +134,15 @@ CREATE TABLE [tbl_asset] (
 CREATE TABLE [tbl_asset_category_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Asset_Category_Id] LONG DEFAULT 0,
-    [Asset_Category] TEXT
+    [Category_id] LONG DEFAULT 0,
+    [Asset] TEXT,
+    [Asset_Category] TEXT,
+    [Asset_Tag] TEXT,
+    [Asset_Value] CURRENCY DEFAULT 0,
+    [Category] TEXT,
+    [compliance] TEXT,
+    [Serial] TEXT,
+    [Used_by] TEXT
 );
 
 CREATE TABLE [tbl_asset_compliance] (
@@ -138,7 +155,16 @@ CREATE TABLE [tbl_asset_compliance] (
 CREATE TABLE [tbl_asset_location_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Asset_Location_Id] LONG DEFAULT 0,
-    [Asset_Location] TEXT
+    [Location_id] LONG DEFAULT 0,
+    [Asset] TEXT,
+    [Asset_Location] TEXT,
+    [Asset_Tag] TEXT,
+    [Asset_Value] CURRENCY DEFAULT 0,
+    [compliance] TEXT,
+    [Location] TEXT,
+    [Position1] LONG DEFAULT 0,
+    [Serial] TEXT,
+    [Used_by] TEXT
 );
 
 CREATE TABLE [tbl_asset_locked_area] (
@@ -149,7 +175,15 @@ CREATE TABLE [tbl_asset_locked_area] (
 CREATE TABLE [tbl_asset_status_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Asset_Status_Id] LONG DEFAULT 0,
-    [Asset_Status] TEXT
+    [Status_id] LONG DEFAULT 0,
+    [Asset] TEXT,
+    [Asset_Status] TEXT,
+    [Asset_Tag] TEXT,
+    [Asset_Value] CURRENCY DEFAULT 0,
+    [compliance] TEXT,
+    [Serial] TEXT,
+    [Status] TEXT,
+    [Used_by] TEXT
 );
 
 CREATE TABLE [tbl_asset_stock] (
@@ -163,6 +197,12 @@ CREATE TABLE [tbl_asset_stock_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [stock_date_Id] DATETIME,
     [Stock_Date] DATETIME
+);
+
+CREATE TABLE [tbl_audio_note] (
+    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
+    [Description] TEXT,
+    [File_Name] TEXT
 );
 
 CREATE TABLE [tbl_backup_archive] (
@@ -290,7 +330,9 @@ CREATE TABLE [tbl_careplus_incident_records] (
 
 CREATE TABLE [tbl_careplus_locked] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [CarePlus_locked] LONG DEFAULT 0
+    [compliance_id] LONG DEFAULT 0,
+    [CarePlus_locked] LONG DEFAULT 0,
+    [compliance] TEXT
 );
 
 CREATE TABLE [tbl_careplus_procedure] (
@@ -481,7 +523,13 @@ CREATE TABLE [tbl_country] (
 
 CREATE TABLE [tbl_custom_letter_lock] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Letter] MEMO
+    [person_id] LONG DEFAULT 0,
+    [Surname_id] LONG DEFAULT 0,
+    [decease] YESNO DEFAULT 0,
+    [Letter] MEMO,
+    [Name] TEXT,
+    [position1] LONG DEFAULT 0,
+    [Surname] TEXT
 );
 
 CREATE TABLE [tbl_custom_report_lock] (
@@ -489,31 +537,21 @@ CREATE TABLE [tbl_custom_report_lock] (
     [report] TEXT
 );
 
-CREATE TABLE [tbl_email_memory] (
+CREATE TABLE [tbl_email_history] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [user_id] LONG DEFAULT 0
+    [email_history_id] LONG DEFAULT 0,
+    [history_id] LONG DEFAULT 0,
+    [print_history_id] LONG DEFAULT 0,
+    [Record] TEXT
 );
 
-CREATE TABLE [tbl_email_setup] (
+CREATE TABLE [tbl_email_memory] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Auto_Port_SSL] TEXT,
-    [Chunking] TEXT,
-    [Delay_After] LONG DEFAULT 0,
-    [Delay_Time] LONG DEFAULT 0,
-    [Email_Address] TEXT,
-    [Email_Delay] TEXT,
-    [Email_Restriction] TEXT,
-    [Email_Restriction_Amount] CURRENCY DEFAULT 0,
-    [Enable_SSL] YESNO DEFAULT 0,
-    [Mail_Authentication] TEXT,
-    [Mode] TEXT,
-    [PassWord1] TEXT,
-    [Port] LONG DEFAULT 0,
-    [Server_Authentication] TEXT,
-    [SMTP] TEXT,
-    [SSL_Mode] TEXT,
-    [UserName] TEXT,
-    [Your_Name] TEXT
+    [person_id] LONG DEFAULT 0,
+    [user_id] LONG DEFAULT 0,
+    [business_email] TEXT,
+    [family_email] TEXT,
+    [personal_email] TEXT
 );
 
 CREATE TABLE [tbl_embedding_memory] (
@@ -579,6 +617,7 @@ CREATE TABLE [tbl_file_memo] (
 CREATE TABLE [tbl_finance_data] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [finance_date_id] DATETIME,
+    [finance_project_id] LONG DEFAULT 0,
     [person_id] LONG DEFAULT 0,
     [Data] MEMO
 );
@@ -593,12 +632,16 @@ CREATE TABLE [tbl_finance_date] (
 
 CREATE TABLE [tbl_finance_locked] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [finance_locked] LONG DEFAULT 0
+    [finance_project_id] LONG DEFAULT 0,
+    [finance_locked] LONG DEFAULT 0,
+    [finance_project] TEXT
 );
 
 CREATE TABLE [tbl_finance_memo] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Finance_date_id] DATETIME,
+    [Finance_project_id] LONG DEFAULT 0,
+    [finance_date] DATETIME,
     [Notes] MEMO
 );
 
@@ -613,6 +656,7 @@ CREATE TABLE [tbl_flexi] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [flexi_id] LONG DEFAULT 0,
     [Person_ID] LONG DEFAULT 0,
+    [flexi] TEXT,
     [Flexi_Field] TEXT,
     [Flexi_tagged] LONG DEFAULT 0
 );
@@ -785,7 +829,10 @@ CREATE TABLE [tbl_group] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Group_ID] LONG DEFAULT 0,
     [Person_ID] LONG DEFAULT 0,
-    [g_position] LONG DEFAULT 0
+    [surname_id] LONG DEFAULT 0,
+    [g_position] LONG DEFAULT 0,
+    [Group1] TEXT,
+    [position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_group_details] (
@@ -937,10 +984,7 @@ CREATE TABLE [tbl_id_careplus_template] (
 
 CREATE TABLE [tbl_id_email_history] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [email_history_id] LONG DEFAULT 0,
-    [history_id] LONG DEFAULT 0,
-    [Id_found] LONG DEFAULT 0,
-    [Record] TEXT
+    [Id_found] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_id_email_history_record] (
@@ -950,7 +994,6 @@ CREATE TABLE [tbl_id_email_history_record] (
 
 CREATE TABLE [tbl_id_family_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [person_id] LONG DEFAULT 0,
     [Id_found] LONG DEFAULT 0
 );
 
@@ -1051,15 +1094,11 @@ CREATE TABLE [tbl_id_person] (
 
 CREATE TABLE [tbl_id_print_history] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [print_history_id] LONG DEFAULT 0,
-    [Id_found] LONG DEFAULT 0,
-    [Record] TEXT
+    [Id_found] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_id_registry_comittment_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Commitment_id] LONG DEFAULT 0,
-    [Commitment] TEXT,
     [Id_found] LONG DEFAULT 0
 );
 
@@ -1135,10 +1174,7 @@ CREATE TABLE [tbl_id_roster_duty] (
 
 CREATE TABLE [tbl_id_roster_duty_people] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Id_found] LONG DEFAULT 0,
-    [Position1] LONG DEFAULT 0,
-    [primary_name] TEXT,
-    [Surname] TEXT
+    [Id_found] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_id_roster_group] (
@@ -1285,6 +1321,7 @@ CREATE TABLE [tbl_individual_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [in_date_id] DATETIME,
     [Person_ID] LONG DEFAULT 0,
+    [Date_Description] MEMO,
     [In_Date] DATETIME,
     [In_Date_Tagged] LONG DEFAULT 0
 );
@@ -1293,45 +1330,6 @@ CREATE TABLE [tbl_individual_date_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Individual_Date_Id] LONG DEFAULT 0,
     [Individual_Date] DATETIME
-);
-
-CREATE TABLE [tbl_label_data] (
-    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [And_Family] TEXT,
-    [bold] YESNO DEFAULT 0,
-    [Colour_Name] TEXT,
-    [first_person_name] TEXT,
-    [Font_Name] TEXT,
-    [font_size] LONG DEFAULT 0,
-    [Gap_Across] TEXT,
-    [Gap_down] TEXT,
-    [Height] LONG DEFAULT 0,
-    [ID] LONG DEFAULT 0,
-    [Include_Address] YESNO DEFAULT 0,
-    [Include_Title] YESNO DEFAULT 0,
-    [Initial_only] TEXT,
-    [Italic] YESNO DEFAULT 0,
-    [Label_amount] CURRENCY DEFAULT 0,
-    [Left_Margin] LONG DEFAULT 0,
-    [N_bold] YESNO DEFAULT 0,
-    [N_Colour_Name] TEXT,
-    [N_Font_Name] TEXT,
-    [N_font_size] LONG DEFAULT 0,
-    [N_Italic] YESNO DEFAULT 0,
-    [N_Underline] YESNO DEFAULT 0,
-    [Page_Left] LONG DEFAULT 0,
-    [Page_Top] LONG DEFAULT 0,
-    [spare1] TEXT,
-    [Top_Margin] LONG DEFAULT 0,
-    [Underline] YESNO DEFAULT 0,
-    [width] LONG DEFAULT 0
-);
-
-CREATE TABLE [tbl_label_master_list] (
-    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [ID] LONG DEFAULT 0,
-    [Label_Name] TEXT,
-    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_last_portrait] (
@@ -1361,7 +1359,18 @@ CREATE TABLE [tbl_library_asset_catagory] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [asset_id] LONG DEFAULT 0,
     [catagory_id] LONG DEFAULT 0,
-    [borrowed_amount] CURRENCY DEFAULT 0
+    [Library_id] LONG DEFAULT 0,
+    [resource_id] LONG DEFAULT 0,
+    [Author] TEXT,
+    [borrowed_amount] CURRENCY DEFAULT 0,
+    [catagory] TEXT,
+    [Comment] MEMO,
+    [Date1] DATETIME,
+    [edition] TEXT,
+    [ISBN] TEXT,
+    [Loan_days] LONG DEFAULT 0,
+    [status] TEXT,
+    [title] TEXT
 );
 
 CREATE TABLE [tbl_library_catagory] (
@@ -1402,7 +1411,9 @@ CREATE TABLE [tbl_library_loan] (
 
 CREATE TABLE [tbl_library_locked] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [library_locked] LONG DEFAULT 0
+    [library_id] LONG DEFAULT 0,
+    [library_locked] LONG DEFAULT 0,
+    [library_name] TEXT
 );
 
 CREATE TABLE [tbl_library_name] (
@@ -1417,12 +1428,13 @@ CREATE TABLE [tbl_library_on_hold] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [asset_id] LONG DEFAULT 0,
     [Person_id] LONG DEFAULT 0,
+    [surname_id] LONG DEFAULT 0,
     [email_sent] DATETIME,
-    [family_mobile] TEXT,
+    [name] TEXT,
     [on_hold_date] DATETIME,
-    [phone] TEXT,
     [phone_call] DATETIME,
-    [sms_sent] DATETIME
+    [sms_sent] DATETIME,
+    [surname] TEXT
 );
 
 CREATE TABLE [tbl_library_resource] (
@@ -1438,8 +1450,10 @@ CREATE TABLE [tbl_list_groups] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [List_id] LONG DEFAULT 0,
     [Person_ID] LONG DEFAULT 0,
+    [surname_id] LONG DEFAULT 0,
     [forced_list] LONG DEFAULT 0,
-    [forced_person] LONG DEFAULT 0
+    [forced_person] LONG DEFAULT 0,
+    [surname] TEXT
 );
 
 CREATE TABLE [tbl_list_name] (
@@ -1461,7 +1475,9 @@ CREATE TABLE [tbl_locked_area] (
 
 CREATE TABLE [tbl_locked_family_files] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [surname_id] LONG DEFAULT 0
+    [surname_id] LONG DEFAULT 0,
+    [primary_name] TEXT,
+    [surname] TEXT
 );
 
 CREATE TABLE [tbl_locked_group_edit] (
@@ -1483,21 +1499,12 @@ CREATE TABLE [tbl_locked_visitation_request] (
     [visit_locked] LONG DEFAULT 0
 );
 
-CREATE TABLE [tbl_map_landmark] (
-    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [birthdate] DATETIME,
-    [Landmark] TEXT,
-    [Map] TEXT,
-    [position1] LONG DEFAULT 0,
-    [Ref] TEXT,
-    [res_map] TEXT
-);
-
 CREATE TABLE [tbl_medical] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Medical_ID] LONG DEFAULT 0,
     [Person_ID] LONG DEFAULT 0,
     [M_position] LONG DEFAULT 0,
+    [Medical] TEXT,
     [Medical_Notes] MEMO
 );
 
@@ -1512,6 +1519,7 @@ CREATE TABLE [tbl_ministry] (
     [Ministry_ID] LONG DEFAULT 0,
     [Person_ID] LONG DEFAULT 0,
     [m_position] LONG DEFAULT 0,
+    [ministry] TEXT,
     [Ministry_Type] LONG DEFAULT 0
 );
 
@@ -1668,6 +1676,7 @@ CREATE TABLE [tbl_registry_family_link] (
     [Marriage_id] LONG DEFAULT 0,
     [Marriage_Person_id] LONG DEFAULT 0,
     [Surname_id] LONG DEFAULT 0,
+    [Commitment] TEXT,
     [Marriage_pos] LONG DEFAULT 0,
     [Record_Date] TEXT
 );
@@ -1844,7 +1853,9 @@ CREATE TABLE [tbl_roll_attendance] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [person_id] LONG DEFAULT 0,
     [roll_date_id] DATETIME,
-    [Attendance] TEXT
+    [roll_project_id] LONG DEFAULT 0,
+    [Attendance] TEXT,
+    [roll_date] DATETIME
 );
 
 CREATE TABLE [tbl_roll_date] (
@@ -1857,13 +1868,17 @@ CREATE TABLE [tbl_roll_date] (
 
 CREATE TABLE [tbl_roll_locked] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [roll_locked] LONG DEFAULT 0
+    [roll_project_id] LONG DEFAULT 0,
+    [roll_locked] LONG DEFAULT 0,
+    [roll_project] TEXT
 );
 
 CREATE TABLE [tbl_roll_memo] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Roll_date_id] DATETIME,
-    [Notes] MEMO
+    [Roll_project_id] LONG DEFAULT 0,
+    [Notes] MEMO,
+    [roll_date] DATETIME
 );
 
 CREATE TABLE [tbl_roll_pre_programmed_buttons] (
@@ -1963,6 +1978,7 @@ CREATE TABLE [tbl_roll_visitors] (
 
 CREATE TABLE [tbl_roster_absence] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
+    [person_id] LONG DEFAULT 0,
     [Roster_people_id] LONG DEFAULT 0,
     [absent_from] DATETIME,
     [absent_to] DATETIME
@@ -1971,7 +1987,15 @@ CREATE TABLE [tbl_roster_absence] (
 CREATE TABLE [tbl_roster_build] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Date_id] DATETIME,
+    [duty_id] LONG DEFAULT 0,
     [Roster_people_id] LONG DEFAULT 0,
+    [add_family] TEXT,
+    [Archive] YESNO DEFAULT 0,
+    [Condition] TEXT,
+    [contact] YESNO DEFAULT 0,
+    [Decease] YESNO DEFAULT 0,
+    [Prospect] YESNO DEFAULT 0,
+    [team_memory] TEXT,
     [team_memory1] TEXT,
     [team_memory2] TEXT,
     [team_memory3] TEXT,
@@ -2002,7 +2026,9 @@ CREATE TABLE [tbl_roster_duty] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Duty_Id] LONG DEFAULT 0,
     [master_duty_id] LONG DEFAULT 0,
+    [person_id] LONG DEFAULT 0,
     [Roster_Project_id] LONG DEFAULT 0,
+    [add_family] TEXT,
     [duty] TEXT,
     [five] LONG DEFAULT 0,
     [four] LONG DEFAULT 0,
@@ -2014,6 +2040,8 @@ CREATE TABLE [tbl_roster_duty] (
     [p_day] LONG DEFAULT 0,
     [pattern_pos] LONG DEFAULT 0,
     [position1] LONG DEFAULT 0,
+    [primary_name] TEXT,
+    [Surname] TEXT,
     [three] LONG DEFAULT 0,
     [two] LONG DEFAULT 0
 );
@@ -2028,6 +2056,10 @@ CREATE TABLE [tbl_roster_duty_dont_do] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [duty_id] LONG DEFAULT 0,
     [duty_dont_do] LONG DEFAULT 0
+);
+
+CREATE TABLE [tbl_roster_grid_footer] (
+    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT
 );
 
 CREATE TABLE [tbl_roster_group] (
@@ -2123,7 +2155,9 @@ CREATE TABLE [tbl_roster_group_team] (
 
 CREATE TABLE [tbl_roster_locked] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Roster_locked] LONG DEFAULT 0
+    [roster_project_id] LONG DEFAULT 0,
+    [Roster_locked] LONG DEFAULT 0,
+    [roster_project] TEXT
 );
 
 CREATE TABLE [tbl_roster_master_duty] (
@@ -2142,6 +2176,8 @@ CREATE TABLE [tbl_roster_max_table] (
 CREATE TABLE [tbl_roster_memo] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [date_id] DATETIME,
+    [Roster_project_id] LONG DEFAULT 0,
+    [date1] DATETIME,
     [Notes] MEMO
 );
 
@@ -2155,9 +2191,18 @@ CREATE TABLE [tbl_roster_memory_list] (
 
 CREATE TABLE [tbl_roster_not_connected] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
+    [person_id] LONG DEFAULT 0,
     [roster_people_id] LONG DEFAULT 0,
-    [Date1] DATETIME,
-    [not_to_be_connected] LONG DEFAULT 0
+    [date1] DATETIME,
+    [duty] TEXT,
+    [not_to_be_connected] LONG DEFAULT 0,
+    [roster_project] TEXT
+);
+
+CREATE TABLE [tbl_roster_output_setup] (
+    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
+    [Roster_Output_Id] LONG DEFAULT 0,
+    [Roster_Output] TEXT
 );
 
 CREATE TABLE [tbl_roster_people] (
@@ -2235,10 +2280,11 @@ CREATE TABLE [tbl_roster_sort_list] (
 CREATE TABLE [tbl_roster_team] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [duty_id] LONG DEFAULT 0,
+    [person_id] LONG DEFAULT 0,
     [team_id] LONG DEFAULT 0,
     [date1] DATETIME,
     [info] MEMO,
-    [name] TEXT,
+    [Name] TEXT,
     [position1] LONG DEFAULT 0,
     [surname] TEXT,
     [team] TEXT,
@@ -2301,12 +2347,15 @@ CREATE TABLE [tbl_security_archive] (
     [User_person] TEXT
 );
 
+CREATE TABLE [tbl_security_backdoor] (
+    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT
+);
+
 CREATE TABLE [tbl_sign_class] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Class_id] LONG DEFAULT 0,
     [Department_id] LONG DEFAULT 0,
     [Class_G] TEXT,
-    [Dept_Position] LONG DEFAULT 0,
     [lock] YESNO DEFAULT 0,
     [Position1] LONG DEFAULT 0
 );
@@ -2333,6 +2382,7 @@ CREATE TABLE [tbl_sign_department] (
 CREATE TABLE [tbl_sign_link_class1] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Class_Id] LONG DEFAULT 0,
+    [Department_ID] LONG DEFAULT 0,
     [Student_ID] LONG DEFAULT 0
 );
 
@@ -2463,21 +2513,24 @@ CREATE TABLE [tbl_sign_teacher] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Contact_Email_Person_ID] LONG DEFAULT 0,
     [Contact_Mobile_Person_ID] LONG DEFAULT 0,
-    [Department_ID] LONG DEFAULT 0,
     [person_id] LONG DEFAULT 0,
+    [surname_id] LONG DEFAULT 0,
     [Teacher_Id] LONG DEFAULT 0,
     [Alternative_Email] TEXT,
     [Alternative_Mobile] TEXT,
     [Contact_Email_Option] TEXT,
     [Contact_Mobile_Option] TEXT,
+    [Name] TEXT,
     [Notes] MEMO,
+    [Surname] TEXT,
     [Time_Stamp] DATETIME
 );
 
 CREATE TABLE [tbl_sign_teacher_class] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Class_Id] LONG DEFAULT 0,
-    [Teacher_Id] LONG DEFAULT 0
+    [Teacher_Id] LONG DEFAULT 0,
+    [Dept_Position] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_smartphone_groups] (
@@ -2490,23 +2543,21 @@ CREATE TABLE [tbl_smartphone_last_group] (
     [Last_Group_Used] TEXT
 );
 
+CREATE TABLE [tbl_sms_history] (
+    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
+    [history_id] LONG DEFAULT 0,
+    [list_id] LONG DEFAULT 0,
+    [Person_ID] LONG DEFAULT 0,
+    [surname_ID] LONG DEFAULT 0,
+    [Decease] YESNO DEFAULT 0,
+    [Name] TEXT,
+    [Record] TEXT,
+    [Surname] TEXT
+);
+
 CREATE TABLE [tbl_sms_roster_memory] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [user_id] LONG DEFAULT 0
-);
-
-CREATE TABLE [tbl_sms_setup] (
-    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [SMS_Area] TEXT,
-    [SMS_Cost] TEXT,
-    [SMS_Daylight_Saving] TEXT,
-    [SMS_First_Digits] TEXT,
-    [SMS_Local_Area] TEXT,
-    [SMS_Low_Amount] TEXT,
-    [SMS_Name] TEXT,
-    [SMS_option] TEXT,
-    [SMS_Password] TEXT,
-    [SMS_Return_Number] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_startup] (
@@ -2559,7 +2610,8 @@ CREATE TABLE [tbl_status] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Person_ID] LONG DEFAULT 0,
     [Status_ID] LONG DEFAULT 0,
-    [S_position] LONG DEFAULT 0
+    [S_position] LONG DEFAULT 0,
+    [status] TEXT
 );
 
 CREATE TABLE [tbl_status_setup] (
@@ -2573,6 +2625,7 @@ CREATE TABLE [tbl_suburb] (
     [Suburb_ID] LONG DEFAULT 0,
     [Surname_ID] LONG DEFAULT 0,
     [postcode_var] TEXT,
+    [suburb] TEXT,
     [Type] LONG DEFAULT 0
 );
 
@@ -2593,59 +2646,6 @@ CREATE TABLE [tbl_surname] (
     [Last_Edit] DATETIME,
     [Primary_Name] TEXT,
     [Surname] TEXT
-);
-
-CREATE TABLE [tbl_tag_data] (
-    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [bold] YESNO DEFAULT 0,
-    [check_border] LONG DEFAULT 0,
-    [Gap_Across] TEXT,
-    [Gap_down] TEXT,
-    [given_bold] YESNO DEFAULT 0,
-    [given_colour] TEXT,
-    [given_font] TEXT,
-    [given_font_size] LONG DEFAULT 0,
-    [given_italic] YESNO DEFAULT 0,
-    [given_underline] YESNO DEFAULT 0,
-    [Height] LONG DEFAULT 0,
-    [ID] LONG DEFAULT 0,
-    [include_logo_image] YESNO DEFAULT 0,
-    [include_logo_text] YESNO DEFAULT 0,
-    [italic] YESNO DEFAULT 0,
-    [Label_amount] CURRENCY DEFAULT 0,
-    [Left_Margin] LONG DEFAULT 0,
-    [Left_to_right] TEXT,
-    [logo_colour] TEXT,
-    [Logo_File_Name] TEXT,
-    [logo_font] TEXT,
-    [logo_height] LONG DEFAULT 0,
-    [logo_left] LONG DEFAULT 0,
-    [logo_text] TEXT,
-    [logo_top] LONG DEFAULT 0,
-    [logo_width] LONG DEFAULT 0,
-    [Page_Left] LONG DEFAULT 0,
-    [Page_Top] LONG DEFAULT 0,
-    [spare1] TEXT,
-    [surname_bold] YESNO DEFAULT 0,
-    [surname_colour] TEXT,
-    [surname_font] TEXT,
-    [surname_font_size] LONG DEFAULT 0,
-    [surname_italic] YESNO DEFAULT 0,
-    [surname_underline] YESNO DEFAULT 0,
-    [text_logo_font_size] LONG DEFAULT 0,
-    [text_logo_left] LONG DEFAULT 0,
-    [text_logo_top] LONG DEFAULT 0,
-    [Top_Margin] LONG DEFAULT 0,
-    [top_to_bottom] TEXT,
-    [underline] YESNO DEFAULT 0,
-    [width] LONG DEFAULT 0
-);
-
-CREATE TABLE [tbl_tag_master_list] (
-    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [ID] LONG DEFAULT 0,
-    [Position1] LONG DEFAULT 0,
-    [tag_Name] TEXT
 );
 
 CREATE TABLE [tbl_title] (
@@ -2750,7 +2750,9 @@ CREATE TABLE [tbl_venue_event_setup] (
 );
 
 CREATE TABLE [tbl_venue_locked] (
-    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT
+    [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
+    [Venue_Project_Id] LONG DEFAULT 0,
+    [Venue_Project_Name] TEXT
 );
 
 CREATE TABLE [tbl_venue_project_setup] (
@@ -2793,9 +2795,11 @@ CREATE TABLE [tbl_visitation_request] (
     [surname_id] LONG DEFAULT 0,
     [team_id] LONG DEFAULT 0,
     [email] LONG DEFAULT 0,
+    [name] TEXT,
     [Pre_notes] TEXT,
     [Request_Date] DATETIME,
-    [Requested_by] TEXT
+    [Requested_by] TEXT,
+    [surname] TEXT
 );
 
 CREATE TABLE [tbl_visitation_setup] (
@@ -2814,8 +2818,12 @@ CREATE TABLE [tbl_visitation_target] (
 CREATE TABLE [tbl_visitation_team_members] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Person_id] LONG DEFAULT 0,
+    [surname_id] LONG DEFAULT 0,
     [team_id] LONG DEFAULT 0,
-    [position1] LONG DEFAULT 0
+    [Name] TEXT,
+    [position1] LONG DEFAULT 0,
+    [Surname] TEXT,
+    [Team] TEXT
 );
 
 CREATE TABLE [tbl_weekly_amount] (
@@ -2844,12 +2852,16 @@ CREATE TABLE [tbl_weekly_group] (
 
 CREATE TABLE [tbl_weekly_locked] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [weekly_locked] LONG DEFAULT 0
+    [weekly_project_id] LONG DEFAULT 0,
+    [weekly_locked] LONG DEFAULT 0,
+    [weekly_project] TEXT
 );
 
 CREATE TABLE [tbl_weekly_memo] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Weekly_date_id] DATETIME
+    [Weekly_date_id] DATETIME,
+    [Weekly_project_id] LONG DEFAULT 0,
+    [weekly_date] DATETIME
 );
 
 CREATE TABLE [tbl_weekly_project] (
@@ -2863,37 +2875,41 @@ CREATE TABLE [tbl_weekly_project] (
 INSERT INTO [tbl_startup] DEFAULT VALUES;
 
 CREATE VIEW [qry_alert_asset_load] AS
-    SELECT t0.[Alert_Days] AS [Alert_Days],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Alert_Days] AS [Alert_Days],
         t0.[category] AS [category],
         t0.[Category_id] AS [Category_id]
     FROM [tbl_alerts_asset] AS t0;
 
 CREATE VIEW [qry_alert_birthdate] AS
-    SELECT t0.[Birthdate] AS [Birthdate],
-        t1.[Name] AS [Name],
-        t0.[Person_ID] AS [Person_ID],
-        t0.[Surname] AS [Surname],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Birthdate] AS [Birthdate],
+        t0.[Name] AS [Name],
+        t0.[Person_id] AS [Person_id],
+        t0.[surname] AS [surname],
         t0.[Surname_id] AS [Surname_id]
-    FROM ([tbl_personal_details] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
+    FROM [tbl_alert_venue] AS t0;
 
 CREATE VIEW [qry_alert_careplus] AS
-    SELECT t0.[Archive] AS [Archive],
-        t3.[compliance] AS [compliance],
-        t1.[compliance_id] AS [compliance_id],
-        t2.[Condition] AS [Condition],
-        t0.[Decease] AS [Decease],
-        t4.[event] AS [event],
-        t1.[event_date] AS [event_date],
-        t1.[event_id] AS [event_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Archive] AS [Archive],
+        t4.[compliance] AS [compliance],
+        t2.[compliance_id] AS [compliance_id],
+        t3.[Condition] AS [Condition],
+        t1.[Decease] AS [Decease],
+        t5.[event] AS [event],
+        t2.[event_date] AS [event_date],
+        t2.[event_id] AS [event_id],
         t0.[Name] AS [Name],
-        t0.[Person_ID] AS [Person_ID],
-        t0.[Prospect] AS [Prospect],
-        t2.[Surname] AS [Surname],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM (((([tbl_people] AS t0 LEFT JOIN [tbl_careplus_store_event] AS t1 ON t0.[Person_ID] = t1.[person_id]) LEFT JOIN [tbl_surname] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID]) LEFT JOIN [tbl_careplus_compliance] AS t3 ON t1.[compliance_id] = t3.[compliance_id]) LEFT JOIN [tbl_careplus_event] AS t4 ON t1.[event_id] = t4.[event_id]);
+        t0.[Person_id] AS [Person_id],
+        t1.[Prospect] AS [Prospect],
+        t0.[surname] AS [surname],
+        t0.[Surname_id] AS [Surname_id]
+    FROM ((((([tbl_alert_venue] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_careplus_store_event] AS t2 ON t0.[Person_id] = t2.[person_id]) LEFT JOIN [tbl_surname] AS t3 ON t0.[Surname_id] = t3.[Surname_ID]) LEFT JOIN [tbl_careplus_compliance] AS t4 ON t2.[compliance_id] = t4.[compliance_id]) LEFT JOIN [tbl_careplus_event] AS t5 ON t2.[event_id] = t5.[event_id]);
 
 CREATE VIEW [qry_alert_careplus_load] AS
-    SELECT t0.[Alert_Days] AS [Alert_Days],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Alert_Days] AS [Alert_Days],
         t1.[compliance] AS [compliance],
         t0.[Compliance_id] AS [Compliance_id],
         t0.[Display_Alert] AS [Display_Alert],
@@ -2902,7 +2918,8 @@ CREATE VIEW [qry_alert_careplus_load] AS
     FROM (([tbl_alerts_careplus] AS t0 LEFT JOIN [tbl_careplus_compliance] AS t1 ON t0.[Compliance_id] = t1.[compliance_id]) LEFT JOIN [tbl_careplus_event] AS t2 ON t0.[Compliance_id] = t2.[compliance_id]);
 
 CREATE VIEW [qry_alert_family_date] AS
-    SELECT t0.[Date_Description] AS [Date_Description],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Date_Description] AS [Date_Description],
         t0.[Family_date] AS [Family_date],
         t0.[family_date_ID] AS [family_date_ID],
         t2.[Name] AS [Name],
@@ -2912,17 +2929,19 @@ CREATE VIEW [qry_alert_family_date] AS
     FROM (([tbl_family_date] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_alert_individual_date] AS
-    SELECT t1.[Date_Description] AS [Date_Description],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t3.[Date_Description] AS [Date_Description],
         t0.[In_Date] AS [In_Date],
         t0.[in_date_id] AS [in_date_id],
-        t3.[Name] AS [Name],
+        t2.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
-        t2.[Surname] AS [Surname],
-        t1.[Surname_ID] AS [Surname_ID]
-    FROM ((([tbl_individual_date] AS t0 LEFT JOIN [tbl_family_date] AS t1 ON t0.[Person_ID] = t1.[person_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_people] AS t3 ON t0.[Person_ID] = t3.[Person_ID]);
+        t1.[Surname] AS [Surname],
+        t1.[Surname_id] AS [Surname_id]
+    FROM ((([tbl_individual_date] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_family_date] AS t3 ON t0.[Person_ID] = t3.[person_id]);
 
 CREATE VIEW [qry_analysis_condition] AS
-    SELECT t0.[Active] AS [Active],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
         t0.[Archive] AS [Archive],
         t1.[Condition] AS [Condition],
         t0.[Contact] AS [Contact],
@@ -2932,48 +2951,54 @@ CREATE VIEW [qry_analysis_condition] AS
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_analysis_map] AS
-    SELECT t0.[birthdate] AS [birthdate],
-        t0.[position1] AS [position1],
-        t0.[res_map] AS [res_map]
-    FROM [tbl_map_landmark] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t2.[Birthdate] AS [Birthdate],
+        t0.[Position1] AS [Position1],
+        t1.[res_map] AS [res_map]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[Surname_ID] = t1.[surname_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_analysis_people] AS
-    SELECT t1.[Birthdate] AS [Birthdate],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Birthdate] AS [Birthdate],
         t1.[Gender] AS [Gender],
         t0.[Marital] AS [Marital],
         t0.[Position1] AS [Position1]
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
 CREATE VIEW [qry_asset_alert_find] AS
-    SELECT t0.[category] AS [category],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[category] AS [category],
         t0.[Category_id] AS [Category_id],
         t1.[Compliance] AS [Compliance]
     FROM ([tbl_alerts_asset] AS t0 LEFT JOIN [tbl_asset_compliance] AS t1 ON t0.[Category_id] = t1.[Category_id]);
 
 CREATE VIEW [qry_asset_auto] AS
-    SELECT t0.[Asset_Tag] AS [Asset_Tag]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Asset_Tag] AS [Asset_Tag]
     FROM [tbl_asset] AS t0;
 
 CREATE VIEW [qry_asset_category_list] AS
-    SELECT t0.[Asset] AS [Asset],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Asset] AS [Asset],
         t0.[Asset_Tag] AS [Asset_Tag],
         t0.[Asset_Value] AS [Asset_Value],
-        t2.[category] AS [category],
-        t1.[Category_id] AS [Category_id],
-        t1.[Compliance] AS [Compliance],
+        t0.[Category] AS [Category],
+        t0.[Category_id] AS [Category_id],
+        t0.[compliance] AS [compliance],
         t0.[Serial] AS [Serial],
-        t0.[Used_BY] AS [Used_BY]
-    FROM (([tbl_asset] AS t0 LEFT JOIN [tbl_asset_compliance] AS t1 ON t0.[Asset_Id] = t1.[asset_id]) LEFT JOIN [tbl_alerts_asset] AS t2 ON t1.[Category_id] = t2.[Category_id]);
+        t0.[Used_by] AS [Used_by]
+    FROM [tbl_asset_category_setup] AS t0;
 
 CREATE VIEW [qry_asset_load] AS
-    SELECT t0.[Acquisition] AS [Acquisition],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Acquisition] AS [Acquisition],
         t0.[added] AS [added],
         t0.[Asset] AS [Asset],
         t0.[Asset_Id] AS [Asset_Id],
         t0.[Asset_Tag] AS [Asset_Tag],
         t0.[Asset_Value] AS [Asset_Value],
-        t1.[Category_id] AS [Category_id],
-        t1.[Compliance] AS [Compliance],
+        t0.[Category_id] AS [Category_id],
+        t0.[compliance] AS [compliance],
         t0.[Location_id] AS [Location_id],
         t0.[Notes] AS [Notes],
         t0.[Quanity] AS [Quanity],
@@ -2981,38 +3006,42 @@ CREATE VIEW [qry_asset_load] AS
         t0.[Status_id] AS [Status_id],
         t0.[Used_BY] AS [Used_BY],
         t0.[Warranty] AS [Warranty]
-    FROM ([tbl_asset] AS t0 LEFT JOIN [tbl_asset_compliance] AS t1 ON t0.[Asset_Id] = t1.[asset_id]);
+    FROM [tbl_asset] AS t0;
 
 CREATE VIEW [qry_asset_location_list] AS
-    SELECT t0.[Asset] AS [Asset],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Asset] AS [Asset],
         t0.[Asset_Tag] AS [Asset_Tag],
         t0.[Asset_Value] AS [Asset_Value],
-        t1.[Compliance] AS [Compliance],
+        t0.[compliance] AS [compliance],
         t0.[Location] AS [Location],
         t0.[Location_id] AS [Location_id],
-        t2.[Position1] AS [Position1],
+        t0.[Position1] AS [Position1],
         t0.[Serial] AS [Serial],
-        t0.[Used_BY] AS [Used_BY]
-    FROM (([tbl_asset] AS t0 LEFT JOIN [tbl_asset_compliance] AS t1 ON t0.[Asset_Id] = t1.[asset_id]) LEFT JOIN [tbl_careplus_status] AS t2 ON t0.[Status_id] = t2.[status_id]);
+        t0.[Used_by] AS [Used_by]
+    FROM [tbl_asset_location_setup] AS t0;
 
 CREATE VIEW [qry_asset_status_list] AS
-    SELECT t0.[Asset] AS [Asset],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Asset] AS [Asset],
         t0.[Asset_Tag] AS [Asset_Tag],
         t0.[Asset_Value] AS [Asset_Value],
-        t2.[Compliance] AS [Compliance],
+        t0.[compliance] AS [compliance],
         t0.[Serial] AS [Serial],
-        t1.[Status] AS [Status],
+        t0.[Status] AS [Status],
         t0.[Status_id] AS [Status_id],
-        t0.[Used_BY] AS [Used_BY]
-    FROM (([tbl_asset] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[Asset_Id] = t1.[Asset_id]) LEFT JOIN [tbl_asset_compliance] AS t2 ON t0.[Asset_Id] = t2.[asset_id]);
+        t0.[Used_by] AS [Used_by]
+    FROM [tbl_asset_status_setup] AS t0;
 
 CREATE VIEW [qry_asset_stocktake_load_dates] AS
-    SELECT t0.[Stock_Date] AS [Stock_Date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Stock_Date] AS [Stock_Date],
         t0.[stock_date_Id] AS [stock_date_Id]
     FROM [tbl_asset_stock_date] AS t0;
 
 CREATE VIEW [qry_asset_used_by] AS
-    SELECT t0.[Used_BY] AS [Used_BY]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Used_BY] AS [Used_BY]
     FROM [tbl_asset] AS t0;
 
 CREATE VIEW [qry_birthdate_report] AS
@@ -3020,18 +3049,21 @@ CREATE VIEW [qry_birthdate_report] AS
     FROM [tbl_pin] AS t0;
 
 CREATE VIEW [qry_careplus_application_records] AS
-    SELECT t0.[Application_date] AS [Application_date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Application_date] AS [Application_date],
         t0.[Application_id] AS [Application_id],
         t0.[compliance_id] AS [compliance_id],
         t0.[person_id] AS [person_id]
     FROM [tbl_careplus_application_records] AS t0;
 
 CREATE VIEW [qry_careplus_application_report_data] AS
-    SELECT t0.[compliance_id] AS [compliance_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id]
     FROM [tbl_careplus_application_records] AS t0;
 
 CREATE VIEW [qry_careplus_audit_incident] AS
-    SELECT t0.[audit_id] AS [audit_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[audit_id] AS [audit_id],
         t0.[compliance_id] AS [compliance_id],
         t0.[date1] AS [date1],
         t0.[Incident_date] AS [Incident_date],
@@ -3041,7 +3073,8 @@ CREATE VIEW [qry_careplus_audit_incident] AS
     FROM [tbl_careplus_audit_incident] AS t0;
 
 CREATE VIEW [qry_careplus_audit_review] AS
-    SELECT t0.[audit_id] AS [audit_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[audit_id] AS [audit_id],
         t0.[compliance_id] AS [compliance_id],
         t0.[date1] AS [date1],
         t0.[person_id] AS [person_id],
@@ -3050,7 +3083,8 @@ CREATE VIEW [qry_careplus_audit_review] AS
     FROM [tbl_careplus_audit_review] AS t0;
 
 CREATE VIEW [qry_careplus_audit_risk] AS
-    SELECT t0.[audit_id] AS [audit_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[audit_id] AS [audit_id],
         t0.[compliance_id] AS [compliance_id],
         t0.[date1] AS [date1],
         t0.[person_id] AS [person_id],
@@ -3059,7 +3093,8 @@ CREATE VIEW [qry_careplus_audit_risk] AS
     FROM [tbl_careplus_audit_risk] AS t0;
 
 CREATE VIEW [qry_careplus_audit_status] AS
-    SELECT t0.[audit_id] AS [audit_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[audit_id] AS [audit_id],
         t0.[compliance_id] AS [compliance_id],
         t0.[date1] AS [date1],
         t0.[person_id] AS [person_id],
@@ -3068,19 +3103,23 @@ CREATE VIEW [qry_careplus_audit_status] AS
     FROM [tbl_careplus_audit_status] AS t0;
 
 CREATE VIEW [qry_careplus_custom_reviews] AS
-    SELECT t0.[compliance_id] AS [compliance_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id]
     FROM [tbl_careplus_reviews] AS t0;
 
 CREATE VIEW [qry_careplus_custom_risk] AS
-    SELECT t0.[compliance_id] AS [compliance_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id]
     FROM [tbl_careplus_risk] AS t0;
 
 CREATE VIEW [qry_careplus_custom_status] AS
-    SELECT t0.[compliance_id] AS [compliance_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id]
     FROM [tbl_careplus_status] AS t0;
 
 CREATE VIEW [qry_careplus_dashboard_comment] AS
-    SELECT t0.[comment_id] AS [comment_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[comment_id] AS [comment_id],
         t0.[compliance_id] AS [compliance_id],
         t0.[description] AS [description],
         t2.[Name] AS [Name],
@@ -3090,7 +3129,8 @@ CREATE VIEW [qry_careplus_dashboard_comment] AS
     FROM (([tbl_careplus_store_comment] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_careplus_dashboard_event] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t0.[event_date] AS [event_date],
         t0.[event_id] AS [event_id],
         t2.[Name] AS [Name],
@@ -3100,7 +3140,8 @@ CREATE VIEW [qry_careplus_dashboard_event] AS
     FROM (([tbl_careplus_store_event] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_careplus_dashboard_procedure] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
         t0.[procedure_id] AS [procedure_id],
@@ -3109,7 +3150,8 @@ CREATE VIEW [qry_careplus_dashboard_procedure] AS
     FROM (([tbl_careplus_store_procedure] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_careplus_dashboard_reviews] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
         t0.[reviews_id] AS [reviews_id],
@@ -3118,7 +3160,8 @@ CREATE VIEW [qry_careplus_dashboard_reviews] AS
     FROM (([tbl_careplus_store_reviews] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_careplus_dashboard_risk] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
         t0.[risk_id] AS [risk_id],
@@ -3127,7 +3170,8 @@ CREATE VIEW [qry_careplus_dashboard_risk] AS
     FROM (([tbl_careplus_audit_risk] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_careplus_dashboard_status] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
         t0.[status_id] AS [status_id],
@@ -3136,7 +3180,8 @@ CREATE VIEW [qry_careplus_dashboard_status] AS
     FROM (([tbl_careplus_store_status] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_careplus_document_all_view] AS
-    SELECT t0.[added_by] AS [added_by],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[added_by] AS [added_by],
         t0.[added_time] AS [added_time],
         t0.[compliance_id] AS [compliance_id],
         t0.[Document_id] AS [Document_id],
@@ -3146,170 +3191,197 @@ CREATE VIEW [qry_careplus_document_all_view] AS
     FROM [tbl_careplus_store_document] AS t0;
 
 CREATE VIEW [qry_careplus_incident_export] AS
-    SELECT t0.[compliance_id] AS [compliance_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id]
     FROM [tbl_careplus_incident] AS t0;
 
 CREATE VIEW [qry_careplus_incident_filters] AS
-    SELECT t0.[compliance_id] AS [compliance_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id]
     FROM [tbl_careplus_incident] AS t0;
 
 CREATE VIEW [qry_careplus_incident_records] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t0.[Incident_date] AS [Incident_date],
         t0.[incident_id_in] AS [incident_id_in],
         t0.[person_id] AS [person_id]
     FROM [tbl_careplus_incident_records] AS t0;
 
 CREATE VIEW [qry_careplus_incident_report_data] AS
-    SELECT t0.[compliance_id] AS [compliance_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id]
     FROM [tbl_careplus_incident] AS t0;
 
 CREATE VIEW [qry_careplus_incident_statistics] AS
-    SELECT t0.[compliance_id] AS [compliance_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id]
     FROM [tbl_careplus_incident] AS t0;
 
 CREATE VIEW [qry_careplus_load_comment] AS
-    SELECT t0.[comment] AS [comment],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[comment] AS [comment],
         t0.[comment_id] AS [comment_id],
         t0.[compliance_id] AS [compliance_id]
     FROM [tbl_careplus_comment] AS t0;
 
 CREATE VIEW [qry_careplus_load_compliance] AS
-    SELECT t0.[compliance] AS [compliance],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance] AS [compliance],
         t0.[compliance_id] AS [compliance_id]
     FROM [tbl_careplus_compliance] AS t0;
 
 CREATE VIEW [qry_careplus_load_event] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t0.[event] AS [event],
         t0.[event_id] AS [event_id]
     FROM [tbl_careplus_event] AS t0;
 
 CREATE VIEW [qry_careplus_load_incident] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t0.[Incident] AS [Incident],
         t0.[Incident_Id] AS [Incident_Id]
     FROM [tbl_careplus_incident] AS t0;
 
 CREATE VIEW [qry_careplus_load_procedure] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t0.[procedure1] AS [procedure1],
         t0.[procedure_id] AS [procedure_id]
     FROM [tbl_careplus_procedure] AS t0;
 
 CREATE VIEW [qry_careplus_load_reviews] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t0.[reviews] AS [reviews],
         t0.[reviews_id] AS [reviews_id]
     FROM [tbl_careplus_reviews] AS t0;
 
 CREATE VIEW [qry_careplus_load_risk] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t0.[Risk] AS [Risk],
         t0.[Risk_id] AS [Risk_id]
     FROM [tbl_careplus_risk] AS t0;
 
 CREATE VIEW [qry_careplus_load_status] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t0.[status] AS [status],
         t0.[status_id] AS [status_id]
     FROM [tbl_careplus_status] AS t0;
 
 CREATE VIEW [qry_careplus_referee_records] AS
-    SELECT t0.[compliance_id] AS [compliance_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id],
         t0.[person_id] AS [person_id],
         t0.[referee_date] AS [referee_date],
         t0.[referee_id] AS [referee_id]
     FROM [tbl_careplus_referee_records] AS t0;
 
 CREATE VIEW [qry_careplus_referee_report_data] AS
-    SELECT t0.[compliance_id] AS [compliance_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance_id] AS [compliance_id]
     FROM [tbl_careplus_referee_records] AS t0;
 
 CREATE VIEW [qry_custom_preview] AS
-    SELECT t0.[Decease] AS [Decease],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[decease] AS [decease],
         t0.[Name] AS [Name],
-        t0.[Person_ID] AS [Person_ID],
-        t0.[Position1] AS [Position1],
-        t1.[Surname] AS [Surname],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
+        t0.[person_id] AS [person_id],
+        t0.[position1] AS [position1],
+        t0.[Surname] AS [Surname],
+        t0.[Surname_id] AS [Surname_id]
+    FROM [tbl_custom_letter_lock] AS t0;
 
 CREATE VIEW [qry_email_edit_family_details] AS
-    SELECT t1.[Family_email] AS [Family_email],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Family_email] AS [Family_email],
         t0.[Surname_ID] AS [Surname_ID]
     FROM ([tbl_family_date] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[Surname_ID] = t1.[surname_id]);
 
 CREATE VIEW [qry_email_history] AS
-    SELECT t0.[history_id] AS [history_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[history_id] AS [history_id],
         t0.[Record] AS [Record]
-    FROM [tbl_id_email_history] AS t0;
+    FROM [tbl_email_history] AS t0;
 
 CREATE VIEW [qry_email_list_edit_individual_details] AS
-    SELECT t1.[Business_Email] AS [Business_Email],
-        t0.[Name] AS [Name],
-        t0.[Person_ID] AS [Person_ID],
-        t1.[Personal_Email] AS [Personal_Email],
-        t0.[Position1] AS [Position1],
-        t0.[preferred_name] AS [preferred_name],
-        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
-
-CREATE VIEW [qry_email_main_menu_group] AS
-    SELECT t0.[Business_Email] AS [Business_Email],
-        t0.[Bussiness_email_hidden] AS [Bussiness_email_hidden],
-        t0.[Email_hidden] AS [Email_hidden],
-        t1.[Family_email] AS [Family_email],
-        t1.[family_email_description] AS [family_email_description],
-        t1.[Family_email_hidden] AS [Family_email_hidden],
-        t2.[Name] AS [Name],
-        t0.[other_surname] AS [other_surname],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Business_Email] AS [Business_Email],
+        t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
         t0.[Personal_Email] AS [Personal_Email],
-        t2.[Position1] AS [Position1],
-        t0.[Surname] AS [Surname],
-        t0.[surname_hidden] AS [surname_hidden],
+        t1.[Position1] AS [Position1],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Surname_id] AS [Surname_id]
-    FROM (([tbl_personal_details] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[Surname_id] = t1.[surname_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+    FROM ([tbl_personal_details] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
+
+CREATE VIEW [qry_email_main_menu_group] AS
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Business_Email] AS [Business_Email],
+        t1.[Bussiness_email_hidden] AS [Bussiness_email_hidden],
+        t1.[Email_hidden] AS [Email_hidden],
+        t2.[Family_email] AS [Family_email],
+        t2.[family_email_description] AS [family_email_description],
+        t2.[Family_email_hidden] AS [Family_email_hidden],
+        t3.[Name] AS [Name],
+        t1.[other_surname] AS [other_surname],
+        t0.[Person_ID] AS [Person_ID],
+        t1.[Personal_Email] AS [Personal_Email],
+        t3.[Position1] AS [Position1],
+        t1.[Surname] AS [Surname],
+        t1.[surname_hidden] AS [surname_hidden],
+        t1.[Surname_id] AS [Surname_id]
+    FROM ((([tbl_group] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t1.[Surname_id] = t2.[surname_id]) LEFT JOIN [tbl_people] AS t3 ON t0.[Person_ID] = t3.[Person_ID]);
 
 CREATE VIEW [qry_email_search] AS
-    SELECT t0.[Business_Email] AS [Business_Email],
-        t1.[Family_email] AS [Family_email],
-        t0.[Person_ID] AS [Person_ID],
-        t0.[Personal_Email] AS [Personal_Email]
-    FROM ([tbl_personal_details] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[Surname_id] = t1.[surname_id]);
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[business_email] AS [business_email],
+        t0.[family_email] AS [family_email],
+        t0.[person_id] AS [person_id],
+        t0.[personal_email] AS [personal_email]
+    FROM [tbl_email_memory] AS t0;
 
 CREATE VIEW [qry_family_all] AS
-    SELECT t0.[family_group_ID] AS [family_group_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[family_group_ID] AS [family_group_ID],
         t0.[Surname_ID] AS [Surname_ID]
     FROM [tbl_family_group] AS t0;
 
 CREATE VIEW [qry_family_date_all] AS
-    SELECT t0.[family_date_ID] AS [family_date_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[family_date_ID] AS [family_date_ID],
         t0.[Family_Date_tagged] AS [Family_Date_tagged],
         t0.[Surname_ID] AS [Surname_ID]
     FROM [tbl_family_date] AS t0;
 
 CREATE VIEW [qry_family_date_list] AS
-    SELECT t0.[Date_Description] AS [Date_Description],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Date_Description] AS [Date_Description],
         t0.[fam_date_id] AS [fam_date_id]
     FROM [tbl_family_date] AS t0;
 
 CREATE VIEW [qry_family_date_load] AS
-    SELECT t0.[Date_Description] AS [Date_Description],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Date_Description] AS [Date_Description],
         t0.[Family_date] AS [Family_date],
         t0.[family_date_ID] AS [family_date_ID],
         t0.[Surname_ID] AS [Surname_ID]
     FROM [tbl_family_date] AS t0;
 
 CREATE VIEW [qry_family_group_list] AS
-    SELECT t0.[family_group_ID] AS [family_group_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[family_group_ID] AS [family_group_ID],
         t0.[Group1] AS [Group1]
     FROM [tbl_family_group] AS t0;
 
 CREATE VIEW [qry_family_group_load] AS
-    SELECT t0.[family_group_ID] AS [family_group_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[family_group_ID] AS [family_group_ID],
         t0.[Group1] AS [Group1],
         t0.[Surname_ID] AS [Surname_ID]
     FROM [tbl_family_group] AS t0;
@@ -3335,7 +3407,8 @@ CREATE VIEW [qry_filter15_lists] AS
     FROM [tbl_pin] AS t0;
 
 CREATE VIEW [qry_filter1_all] AS
-    SELECT t0.[Active] AS [Active],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
         t0.[Archive] AS [Archive],
         t1.[Condition] AS [Condition],
         t0.[Contact] AS [Contact],
@@ -3398,78 +3471,91 @@ CREATE VIEW [qry_filter_everything_personal_date] AS
 
 CREATE VIEW [qry_filter_everything_personal_sort] AS
     SELECT t0.*
-    FROM [tbl_id_sort_fusion] AS t0;
+    FROM [tbl_personal_details] AS t0;
 
 CREATE VIEW [qry_finance_data] AS
-    SELECT t0.[finance_date_id] AS [finance_date_id],
-        t1.[Finance_project_id] AS [Finance_project_id]
-    FROM ([tbl_finance_data] AS t0 LEFT JOIN [tbl_finance_date] AS t1 ON t0.[finance_date_id] = t1.[Finance_date_id]);
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[finance_date_id] AS [finance_date_id],
+        t0.[finance_project_id] AS [finance_project_id]
+    FROM [tbl_finance_data] AS t0;
 
 CREATE VIEW [qry_finance_individual_analysis] AS
-    SELECT t0.[Data] AS [Data],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Data] AS [Data],
         t1.[finance_date] AS [finance_date],
-        t1.[Finance_project_id] AS [Finance_project_id],
+        t0.[finance_project_id] AS [finance_project_id],
         t0.[person_id] AS [person_id]
     FROM ([tbl_finance_data] AS t0 LEFT JOIN [tbl_finance_date] AS t1 ON t0.[finance_date_id] = t1.[Finance_date_id]);
 
 CREATE VIEW [qry_finance_load_dates] AS
-    SELECT t0.[finance_date] AS [finance_date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[finance_date] AS [finance_date],
         t0.[Finance_date_id] AS [Finance_date_id],
         t0.[Finance_project_id] AS [Finance_project_id]
     FROM [tbl_finance_date] AS t0;
 
 CREATE VIEW [qry_finance_load_project] AS
-    SELECT t0.[finance_project] AS [finance_project],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[finance_project] AS [finance_project],
         t0.[finance_project_id] AS [finance_project_id]
     FROM [tbl_finance_project] AS t0;
 
 CREATE VIEW [qry_finance_memo] AS
-    SELECT t0.[finance_date] AS [finance_date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[finance_date] AS [finance_date],
         t0.[Finance_date_id] AS [Finance_date_id],
         t0.[Finance_project_id] AS [Finance_project_id]
-    FROM [tbl_finance_date] AS t0;
+    FROM [tbl_finance_memo] AS t0;
 
 CREATE VIEW [qry_finance_pin_order] AS
-    SELECT t1.[Data] AS [Data],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Data] AS [Data],
         t0.[Person_id] AS [Person_id],
         t0.[personal_pin] AS [personal_pin]
     FROM ([tbl_pin] AS t0 LEFT JOIN [tbl_finance_data] AS t1 ON t0.[Person_id] = t1.[person_id]);
 
 CREATE VIEW [qry_flexi_all] AS
-    SELECT t0.[flexi_id] AS [flexi_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[flexi_id] AS [flexi_id],
         t0.[Flexi_tagged] AS [Flexi_tagged],
         t0.[Person_ID] AS [Person_ID]
     FROM [tbl_flexi] AS t0;
 
 CREATE VIEW [qry_flexi_description_list] AS
-    SELECT t0.[Flexi_Description] AS [Flexi_Description],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Flexi_Description] AS [Flexi_Description],
         t0.[Flexi_ID] AS [Flexi_ID]
     FROM [tbl_flexi_description] AS t0;
 
 CREATE VIEW [qry_flexi_list] AS
-    SELECT t0.[Flexi] AS [Flexi],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Flexi] AS [Flexi],
         t0.[Flexi_Id] AS [Flexi_Id]
     FROM [tbl_flexi_setup] AS t0;
 
 CREATE VIEW [qry_flexi_load] AS
-    SELECT t1.[Flexi] AS [Flexi],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[flexi] AS [flexi],
         t0.[flexi_id] AS [flexi_id],
         t0.[Person_ID] AS [Person_ID]
-    FROM ([tbl_flexi] AS t0 LEFT JOIN [tbl_flexi_setup] AS t1 ON t0.[flexi_id] = t1.[Flexi_Id]);
+    FROM [tbl_flexi] AS t0;
 
 CREATE VIEW [qry_group_all] AS
-    SELECT t0.[Group_ID] AS [Group_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Group_ID] AS [Group_ID],
         t0.[Person_ID] AS [Person_ID],
-        t1.[Position1] AS [Position1],
-        t1.[Surname_ID] AS [Surname_ID]
-    FROM ([tbl_group] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
+        t0.[position1] AS [position1],
+        t0.[surname_id] AS [surname_id]
+    FROM [tbl_group] AS t0;
 
 CREATE VIEW [qry_group_edit_load] AS
-    SELECT t0.[condition] AS [condition]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[condition] AS [condition]
     FROM [tbl_locked_group_edit] AS t0;
 
 CREATE VIEW [qry_group_edit_load2] AS
-    SELECT t0.[Archive] AS [Archive],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Archive] AS [Archive],
         t0.[Decease] AS [Decease],
         t0.[Prospect] AS [Prospect]
     FROM [tbl_locked_group_edit] AS t0;
@@ -3479,7 +3565,8 @@ CREATE VIEW [qry_group_edit_load_all] AS
     FROM [tbl_locked_group_edit] AS t0;
 
 CREATE VIEW [qry_group_edit_load_family_group] AS
-    SELECT t0.[family_group_ID] AS [family_group_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[family_group_ID] AS [family_group_ID],
         t1.[Name] AS [Name],
         t1.[Person_ID] AS [Person_ID],
         t1.[Position1] AS [Position1],
@@ -3488,7 +3575,8 @@ CREATE VIEW [qry_group_edit_load_family_group] AS
     FROM (([tbl_family_group] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_group_edit_load_family_group_with_decease] AS
-    SELECT t1.[Archive] AS [Archive],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Archive] AS [Archive],
         t1.[Decease] AS [Decease],
         t0.[family_group_ID] AS [family_group_ID],
         t1.[Name] AS [Name],
@@ -3498,7 +3586,8 @@ CREATE VIEW [qry_group_edit_load_family_group_with_decease] AS
     FROM (([tbl_family_group] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_group_history_group_records] AS
-    SELECT t0.[date_in] AS [date_in],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[date_in] AS [date_in],
         t0.[date_out] AS [date_out],
         t0.[group_id] AS [group_id],
         t0.[history_id] AS [history_id],
@@ -3507,7 +3596,8 @@ CREATE VIEW [qry_group_history_group_records] AS
     FROM (([tbl_group_history] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_group_history_records] AS
-    SELECT t0.[date_in] AS [date_in],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[date_in] AS [date_in],
         t0.[date_out] AS [date_out],
         t1.[group1] AS [group1],
         t0.[history_id] AS [history_id],
@@ -3515,64 +3605,74 @@ CREATE VIEW [qry_group_history_records] AS
     FROM ([tbl_group_history] AS t0 LEFT JOIN [tbl_weekly_group] AS t1 ON t0.[group_id] = t1.[group_id]);
 
 CREATE VIEW [qry_group_list] AS
-    SELECT t0.[group1] AS [group1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[group1] AS [group1],
         t0.[group_id] AS [group_id]
     FROM [tbl_weekly_group] AS t0;
 
 CREATE VIEW [qry_group_load] AS
-    SELECT t1.[group1] AS [group1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Group1] AS [Group1],
         t0.[Group_ID] AS [Group_ID],
         t0.[Person_ID] AS [Person_ID]
-    FROM ([tbl_group] AS t0 LEFT JOIN [tbl_weekly_group] AS t1 ON t0.[Group_ID] = t1.[group_id]);
+    FROM [tbl_group] AS t0;
 
 CREATE VIEW [qry_group_setup] AS
     SELECT t0.*
     FROM [tbl_group] AS t0;
 
 CREATE VIEW [qry_in_date_all] AS
-    SELECT t0.[in_date_id] AS [in_date_id],
-        t0.[In_Date_Tagged] AS [In_Date_Tagged],
-        t0.[Person_ID] AS [Person_ID]
-    FROM [tbl_individual_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[in_date_id] AS [in_date_id],
+        t0.[in_date_tagged] AS [in_date_tagged],
+        t0.[person_id] AS [person_id]
+    FROM [tbl_alerts_in_date] AS t0;
 
 CREATE VIEW [qry_individual_date_list] AS
-    SELECT t1.[Date_Description] AS [Date_Description],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Date_Description] AS [Date_Description],
         t0.[in_date_id] AS [in_date_id]
-    FROM ([tbl_individual_date] AS t0 LEFT JOIN [tbl_family_date] AS t1 ON t0.[Person_ID] = t1.[person_id]);
+    FROM [tbl_individual_date] AS t0;
 
 CREATE VIEW [qry_individual_date_load] AS
-    SELECT t1.[Date_Description] AS [Date_Description],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Date_Description] AS [Date_Description],
         t0.[In_Date] AS [In_Date],
         t0.[in_date_id] AS [in_date_id],
         t0.[Person_ID] AS [Person_ID]
-    FROM ([tbl_individual_date] AS t0 LEFT JOIN [tbl_family_date] AS t1 ON t0.[Person_ID] = t1.[person_id]);
+    FROM [tbl_individual_date] AS t0;
 
 CREATE VIEW [qry_legend_email_list] AS
-    SELECT t0.[Decease] AS [Decease],
-        t2.[List_id] AS [List_id],
-        t0.[Name] AS [Name],
-        t0.[Person_ID] AS [Person_ID],
-        t1.[Surname] AS [Surname],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_list_groups] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Decease] AS [Decease],
+        t3.[List_id] AS [List_id],
+        t1.[Name] AS [Name],
+        t0.[person_id] AS [person_id],
+        t2.[Surname] AS [Surname],
+        t1.[Surname_ID] AS [Surname_ID]
+    FROM ((([tbl_email_memory] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_list_groups] AS t3 ON t0.[person_id] = t3.[Person_ID]);
 
 CREATE VIEW [qry_legend_family] AS
-    SELECT t0.[family_group_ID] AS [family_group_ID]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[family_group_ID] AS [family_group_ID]
     FROM [tbl_family_group] AS t0;
 
 CREATE VIEW [qry_legend_family2] AS
-    SELECT t0.[family_group_ID] AS [family_group_ID]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[family_group_ID] AS [family_group_ID]
     FROM [tbl_family_group] AS t0;
 
 CREATE VIEW [qry_legend_family_date] AS
-    SELECT t0.[Family_date] AS [Family_date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Family_date] AS [Family_date],
         t0.[family_date_ID] AS [family_date_ID],
         t0.[Family_Date_tagged] AS [Family_Date_tagged],
         t0.[Surname_ID] AS [Surname_ID]
     FROM [tbl_family_date] AS t0;
 
 CREATE VIEW [qry_legend_flexi] AS
-    SELECT t1.[Decease] AS [Decease],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Decease] AS [Decease],
         t0.[Flexi_Field] AS [Flexi_Field],
         t0.[flexi_id] AS [flexi_id],
         t0.[Flexi_tagged] AS [Flexi_tagged],
@@ -3583,16 +3683,18 @@ CREATE VIEW [qry_legend_flexi] AS
     FROM (([tbl_flexi] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_legend_group] AS
-    SELECT t0.[Decease] AS [Decease],
-        t1.[group_id] AS [group_id],
-        t0.[Name] AS [Name],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Decease] AS [Decease],
+        t0.[Group_ID] AS [Group_ID],
+        t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
         t2.[Surname] AS [Surname],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_group_history] AS t1 ON t0.[Person_ID] = t1.[Person_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+        t0.[surname_id] AS [surname_id]
+    FROM (([tbl_group] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_legend_individual_dates] AS
-    SELECT t1.[Decease] AS [Decease],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Decease] AS [Decease],
         t0.[In_Date] AS [In_Date],
         t0.[in_date_id] AS [in_date_id],
         t0.[In_Date_Tagged] AS [In_Date_Tagged],
@@ -3603,7 +3705,8 @@ CREATE VIEW [qry_legend_individual_dates] AS
     FROM (([tbl_individual_date] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_legend_medical] AS
-    SELECT t1.[Decease] AS [Decease],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Decease] AS [Decease],
         t0.[Medical_ID] AS [Medical_ID],
         t0.[Medical_Notes] AS [Medical_Notes],
         t1.[Name] AS [Name],
@@ -3613,7 +3716,8 @@ CREATE VIEW [qry_legend_medical] AS
     FROM (([tbl_medical] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_legend_ministry] AS
-    SELECT t1.[Decease] AS [Decease],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Decease] AS [Decease],
         t0.[Ministry_ID] AS [Ministry_ID],
         t0.[Ministry_Type] AS [Ministry_Type],
         t1.[Name] AS [Name],
@@ -3623,38 +3727,43 @@ CREATE VIEW [qry_legend_ministry] AS
     FROM (([tbl_ministry] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_legend_occupation] AS
-    SELECT t0.[Occupation_id] AS [Occupation_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Occupation_id] AS [Occupation_id]
     FROM [tbl_occupation] AS t0;
 
 CREATE VIEW [qry_legend_relationship] AS
-    SELECT t0.[Decease] AS [Decease],
-        t0.[Name] AS [Name],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Decease] AS [Decease],
+        t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
-        t1.[Relationship_ID] AS [Relationship_ID],
+        t0.[Relationship_ID] AS [Relationship_ID],
         t2.[Surname] AS [Surname],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_relationship] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+        t1.[Surname_ID] AS [Surname_ID]
+    FROM (([tbl_relationship] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_legend_sms_list] AS
-    SELECT t0.[Decease] AS [Decease],
-        t2.[List_id] AS [List_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Decease] AS [Decease],
+        t0.[list_id] AS [list_id],
         t0.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
-        t1.[Surname] AS [Surname],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_list_groups] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+        t0.[Surname] AS [Surname],
+        t0.[surname_ID] AS [surname_ID]
+    FROM [tbl_sms_history] AS t0;
 
 CREATE VIEW [qry_legend_status] AS
-    SELECT t0.[Decease] AS [Decease],
-        t0.[Name] AS [Name],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Decease] AS [Decease],
+        t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
-        t1.[status_id] AS [status_id],
+        t0.[Status_ID] AS [Status_ID],
         t2.[Surname] AS [Surname],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_careplus_store_status] AS t1 ON t0.[Person_ID] = t1.[person_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+        t1.[Surname_ID] AS [Surname_ID]
+    FROM (([tbl_status] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_library_asset_catagory_find] AS
-    SELECT t0.[asset_id] AS [asset_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[asset_id] AS [asset_id],
         t0.[catagory_id] AS [catagory_id]
     FROM [tbl_library_asset_catagory] AS t0;
 
@@ -3665,19 +3774,20 @@ CREATE VIEW [qry_library_asset_history] AS
         t0.[Library_id] AS [Library_id],
         t1.[Loan_Date] AS [Loan_Date],
         t1.[Loan_Return] AS [Loan_Return],
-        t2.[name] AS [name],
+        t3.[Name] AS [Name],
         t1.[Person_id] AS [Person_id],
-        t2.[surname] AS [surname],
-        t3.[surname_id] AS [surname_id],
+        t2.[Surname] AS [Surname],
+        t2.[Surname_id] AS [Surname_id],
         t0.[Title] AS [Title]
-    FROM ((([tbl_library_asset] AS t0 LEFT JOIN [tbl_library_history] AS t1 ON t0.[Asset_id] = t1.[asset_id]) LEFT JOIN [tbl_library_duplicate] AS t2 ON t0.[Asset_id] = t2.[asset_id]) LEFT JOIN [tbl_visitation_history] AS t3 ON t1.[Person_id] = t3.[person_id]);
+    FROM ((([tbl_library_asset] AS t0 LEFT JOIN [tbl_library_history] AS t1 ON t0.[Asset_id] = t1.[asset_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_people] AS t3 ON t1.[Person_id] = t3.[Person_ID]);
 
 CREATE VIEW [qry_library_asset_history_report] AS
     SELECT t0.*
     FROM [tbl_library_asset] AS t0;
 
 CREATE VIEW [qry_library_asset_load] AS
-    SELECT t0.[Asset_id] AS [Asset_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Asset_id] AS [Asset_id],
         t0.[Author] AS [Author],
         t0.[Bar_Code_print] AS [Bar_Code_print],
         t0.[Comment] AS [Comment],
@@ -3692,263 +3802,300 @@ CREATE VIEW [qry_library_asset_load] AS
     FROM [tbl_library_asset] AS t0;
 
 CREATE VIEW [qry_library_asset_load_catagory] AS
-    SELECT t0.[Asset_id] AS [Asset_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[asset_id] AS [asset_id],
         t0.[Author] AS [Author],
-        t1.[catagory] AS [catagory],
+        t0.[catagory] AS [catagory],
         t0.[Comment] AS [Comment],
         t0.[Date1] AS [Date1],
         t0.[edition] AS [edition],
         t0.[ISBN] AS [ISBN],
         t0.[Library_id] AS [Library_id],
-        t0.[loan_days] AS [loan_days],
+        t0.[Loan_days] AS [Loan_days],
         t0.[resource_id] AS [resource_id],
-        t0.[Status] AS [Status],
-        t0.[Title] AS [Title]
-    FROM ([tbl_library_asset] AS t0 LEFT JOIN [tbl_library_catagory] AS t1 ON t0.[Library_id] = t1.[library_id]);
+        t0.[status] AS [status],
+        t0.[title] AS [title]
+    FROM [tbl_library_asset_catagory] AS t0;
 
 CREATE VIEW [qry_library_asset_loan_find] AS
     SELECT t0.*
     FROM [tbl_library_loan] AS t0;
 
 CREATE VIEW [qry_library_assets_on_hold] AS
-    SELECT t0.[asset_id] AS [asset_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[asset_id] AS [asset_id],
         t1.[Library_id] AS [Library_id],
         t2.[Loan_date] AS [Loan_date],
-        t1.[loan_days] AS [loan_days],
+        t1.[Loan_days] AS [Loan_days],
         t0.[Person_id] AS [Person_id],
-        t1.[Title] AS [Title]
-    FROM (([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_library_duplicate] AS t2 ON t0.[asset_id] = t2.[asset_id]);
+        t1.[title] AS [title]
+    FROM (([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]) LEFT JOIN [tbl_library_duplicate] AS t2 ON t0.[asset_id] = t2.[asset_id]);
 
 CREATE VIEW [qry_library_assets_on_loan] AS
-    SELECT t0.[asset_id] AS [asset_id],
-        t1.[Library_id] AS [Library_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[asset_id] AS [asset_id],
+        t2.[Library_id] AS [Library_id],
         t0.[person_id] AS [person_id],
         t1.[Title] AS [Title]
-    FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]);
+    FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_library_asset_catagory] AS t2 ON t0.[asset_id] = t2.[asset_id]);
 
 CREATE VIEW [qry_library_catagory_load] AS
-    SELECT t0.[catagory] AS [catagory],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[catagory] AS [catagory],
         t0.[catagory_id] AS [catagory_id],
         t0.[library_id] AS [library_id]
     FROM [tbl_library_catagory] AS t0;
 
 CREATE VIEW [qry_library_check_loan_amount] AS
-    SELECT t1.[Library_id] AS [Library_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Library_id] AS [Library_id],
         t0.[person_id] AS [person_id]
-    FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]);
+    FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]);
 
 CREATE VIEW [qry_library_loan_check] AS
-    SELECT t0.[asset_id] AS [asset_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[asset_id] AS [asset_id],
         t0.[Loan_Date] AS [Loan_Date],
         t0.[loan_days] AS [loan_days],
-        t1.[name] AS [name],
+        t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
-        t1.[surname] AS [surname]
-    FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_duplicate] AS t1 ON t0.[asset_id] = t1.[asset_id]);
+        t1.[Surname] AS [Surname]
+    FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_library_name_load] AS
-    SELECT t0.[borrow_amount] AS [borrow_amount],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[borrow_amount] AS [borrow_amount],
         t0.[library_ID] AS [library_ID],
         t0.[library_name] AS [library_name]
     FROM [tbl_library_name] AS t0;
 
 CREATE VIEW [qry_library_on_hold_load] AS
-    SELECT t0.[email_sent] AS [email_sent],
-        t1.[name] AS [name],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[email_sent] AS [email_sent],
+        t0.[name] AS [name],
         t0.[on_hold_date] AS [on_hold_date],
         t0.[Person_id] AS [Person_id],
         t0.[phone_call] AS [phone_call],
         t0.[sms_sent] AS [sms_sent],
-        t1.[surname] AS [surname],
-        t2.[Surname_id] AS [Surname_id]
-    FROM (([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_duplicate] AS t1 ON t0.[asset_id] = t1.[asset_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_id] = t2.[Person_ID]);
-
-CREATE VIEW [qry_library_on_hold_people_family_details] AS
-    SELECT t0.[family_mobile] AS [family_mobile],
-        t0.[Person_id] AS [Person_id],
-        t0.[phone] AS [phone]
+        t0.[surname] AS [surname],
+        t0.[surname_id] AS [surname_id]
     FROM [tbl_library_on_hold] AS t0;
 
+CREATE VIEW [qry_library_on_hold_people_family_details] AS
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[family_Mobile] AS [family_Mobile],
+        t0.[Person_id] AS [Person_id],
+        t1.[phone] AS [phone]
+    FROM ([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[surname_id] = t1.[surname_id]);
+
 CREATE VIEW [qry_library_on_hold_total] AS
-    SELECT t1.[Library_id] AS [Library_id]
-    FROM ([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]);
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Library_id] AS [Library_id]
+    FROM ([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]);
 
 CREATE VIEW [qry_library_on_loan] AS
-    SELECT t0.[asset_id] AS [asset_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[asset_id] AS [asset_id],
         t1.[ISBN] AS [ISBN],
         t1.[Library_id] AS [Library_id],
-        t0.[Loan_Date] AS [Loan_Date],
-        t0.[loan_days] AS [loan_days],
-        t2.[name] AS [name],
-        t0.[person_id] AS [person_id],
-        t2.[surname] AS [surname],
-        t3.[Surname_id] AS [Surname_id],
-        t1.[Title] AS [Title]
-    FROM ((([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_library_duplicate] AS t2 ON t0.[asset_id] = t2.[asset_id]) LEFT JOIN [tbl_personal_details] AS t3 ON t0.[person_id] = t3.[Person_ID]);
+        t2.[Loan_Date] AS [Loan_Date],
+        t1.[Loan_days] AS [Loan_days],
+        t0.[name] AS [name],
+        t0.[Person_id] AS [Person_id],
+        t0.[surname] AS [surname],
+        t0.[surname_id] AS [surname_id],
+        t1.[title] AS [title]
+    FROM (([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]) LEFT JOIN [tbl_library_loan] AS t2 ON t0.[asset_id] = t2.[asset_id]);
 
 CREATE VIEW [qry_library_on_loan_report] AS
     SELECT t0.*
     FROM [tbl_library_loan] AS t0;
 
 CREATE VIEW [qry_library_on_loan_total] AS
-    SELECT t1.[Library_id] AS [Library_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Library_id] AS [Library_id],
         t0.[Loan_Date] AS [Loan_Date],
         t0.[loan_days] AS [loan_days]
-    FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]);
+    FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]);
 
 CREATE VIEW [qry_library_reserve_report] AS
     SELECT t0.*
     FROM [tbl_library_name] AS t0;
 
 CREATE VIEW [qry_library_reserved_load] AS
-    SELECT t0.[asset_id] AS [asset_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[asset_id] AS [asset_id],
         t0.[email_sent] AS [email_sent],
         t1.[ISBN] AS [ISBN],
         t1.[Library_id] AS [Library_id],
-        t2.[name] AS [name],
+        t0.[name] AS [name],
         t0.[on_hold_date] AS [on_hold_date],
         t0.[Person_id] AS [Person_id],
         t0.[phone_call] AS [phone_call],
         t0.[sms_sent] AS [sms_sent],
-        t1.[Status] AS [Status],
-        t2.[surname] AS [surname],
-        t3.[Surname_id] AS [Surname_id],
-        t1.[Title] AS [Title]
-    FROM ((([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_library_duplicate] AS t2 ON t0.[asset_id] = t2.[asset_id]) LEFT JOIN [tbl_personal_details] AS t3 ON t0.[Person_id] = t3.[Person_ID]);
+        t1.[status] AS [status],
+        t0.[surname] AS [surname],
+        t0.[surname_id] AS [surname_id],
+        t1.[title] AS [title]
+    FROM ([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]);
 
 CREATE VIEW [qry_library_resource_load] AS
-    SELECT t0.[borrowing_period] AS [borrowing_period],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[borrowing_period] AS [borrowing_period],
         t0.[library_id] AS [library_id],
         t0.[resource] AS [resource],
         t0.[resource_id] AS [resource_id]
     FROM [tbl_library_resource] AS t0;
 
 CREATE VIEW [qry_library_who_borrowed] AS
-    SELECT t0.[Loan_Date] AS [Loan_Date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Loan_Date] AS [Loan_Date],
         t0.[loan_days] AS [loan_days]
     FROM [tbl_library_loan] AS t0;
 
 CREATE VIEW [qry_list_load] AS
-    SELECT t0.[forced_list] AS [forced_list],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[forced_list] AS [forced_list],
         t0.[forced_person] AS [forced_person],
         t0.[List_id] AS [List_id],
         t0.[Person_ID] AS [Person_ID],
-        t1.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM ([tbl_list_groups] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
+        t0.[surname] AS [surname],
+        t0.[surname_id] AS [surname_id]
+    FROM [tbl_list_groups] AS t0;
 
 CREATE VIEW [qry_list_quick_sms] AS
-    SELECT t2.[List_id] AS [List_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[list_id] AS [list_id],
         t0.[Name] AS [Name],
-        t0.[preferred_name] AS [preferred_name],
-        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t1.[Surname] AS [Surname],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_list_groups] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t0.[Surname] AS [Surname],
+        t0.[surname_ID] AS [surname_ID]
+    FROM ([tbl_sms_history] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
 CREATE VIEW [qry_lists_editor_load] AS
-    SELECT t0.[list_id] AS [list_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[list_id] AS [list_id],
         t0.[list_name] AS [list_name],
         t0.[list_type] AS [list_type],
         t1.[Person_ID] AS [Person_ID]
     FROM ([tbl_list_name] AS t0 LEFT JOIN [tbl_list_groups] AS t1 ON t0.[list_id] = t1.[List_id]);
 
 CREATE VIEW [qry_load_master_duty] AS
-    SELECT t0.[master_duty] AS [master_duty],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[master_duty] AS [master_duty],
         t0.[master_duty_id] AS [master_duty_id]
     FROM [tbl_roster_master_duty] AS t0;
 
 CREATE VIEW [qry_locked_careplus] AS
-    SELECT t0.[compliance] AS [compliance],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[compliance] AS [compliance],
         t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_compliance] AS t0;
+    FROM [tbl_careplus_locked] AS t0;
 
 CREATE VIEW [qry_locked_family_files] AS
-    SELECT t1.[Primary_Name] AS [Primary_Name],
-        t1.[Surname] AS [Surname],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[primary_name] AS [primary_name],
+        t0.[surname] AS [surname],
         t0.[surname_id] AS [surname_id]
-    FROM ([tbl_locked_family_files] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[surname_id] = t1.[Surname_ID]);
+    FROM [tbl_locked_family_files] AS t0;
 
 CREATE VIEW [qry_locked_family_personal_id_find] AS
-    SELECT t0.[person_id] AS [person_id]
-    FROM [tbl_id_family_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Person_ID] AS [Person_ID]
+    FROM ([tbl_locked_family_files] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[surname_id] = t1.[Surname_id]);
 
 CREATE VIEW [qry_locked_finance] AS
-    SELECT t0.[finance_project] AS [finance_project],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[finance_project] AS [finance_project],
         t0.[finance_project_id] AS [finance_project_id]
-    FROM [tbl_finance_project] AS t0;
+    FROM [tbl_finance_locked] AS t0;
 
 CREATE VIEW [qry_locked_library] AS
-    SELECT t0.[library_ID] AS [library_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[library_id] AS [library_id],
         t0.[library_name] AS [library_name]
-    FROM [tbl_library_name] AS t0;
+    FROM [tbl_library_locked] AS t0;
 
 CREATE VIEW [qry_locked_roll] AS
-    SELECT t0.[Roll_project] AS [Roll_project],
-        t0.[Roll_project_id] AS [Roll_project_id]
-    FROM [tbl_roll_project] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[roll_project] AS [roll_project],
+        t0.[roll_project_id] AS [roll_project_id]
+    FROM [tbl_roll_locked] AS t0;
 
 CREATE VIEW [qry_locked_roster] AS
-    SELECT t0.[Roster_Project] AS [Roster_Project],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[roster_project] AS [roster_project],
         t0.[roster_project_id] AS [roster_project_id]
-    FROM [tbl_roster_project] AS t0;
+    FROM [tbl_roster_locked] AS t0;
 
 CREATE VIEW [qry_locked_venue] AS
-    SELECT t0.[Venue_project_id] AS [Venue_project_id],
-        t0.[Venue_project_Name] AS [Venue_project_Name]
-    FROM [tbl_venue_project_setup] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Venue_Project_Id] AS [Venue_Project_Id],
+        t0.[Venue_Project_Name] AS [Venue_Project_Name]
+    FROM [tbl_venue_locked] AS t0;
 
 CREATE VIEW [qry_locked_weekly] AS
-    SELECT t0.[Weekly_project] AS [Weekly_project],
-        t0.[Weekly_project_id] AS [Weekly_project_id]
-    FROM [tbl_weekly_project] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[weekly_project] AS [weekly_project],
+        t0.[weekly_project_id] AS [weekly_project_id]
+    FROM [tbl_weekly_locked] AS t0;
 
 CREATE VIEW [qry_map_distance_denisity] AS
-    SELECT t0.[birthdate] AS [birthdate],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Birthdate] AS [Birthdate],
         t0.[position1] AS [position1]
-    FROM [tbl_map_landmark] AS t0;
+    FROM ([tbl_group] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
 CREATE VIEW [qry_medical_all] AS
-    SELECT t0.[Medical_ID] AS [Medical_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Medical_ID] AS [Medical_ID],
         t0.[Person_ID] AS [Person_ID]
     FROM [tbl_medical] AS t0;
 
 CREATE VIEW [qry_medical_list] AS
-    SELECT t0.[Medical] AS [Medical],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Medical] AS [Medical],
         t0.[Medical_Id] AS [Medical_Id]
     FROM [tbl_medical_setup] AS t0;
 
 CREATE VIEW [qry_medical_load] AS
-    SELECT t1.[Medical] AS [Medical],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Medical] AS [Medical],
         t0.[Medical_ID] AS [Medical_ID],
         t0.[Medical_Notes] AS [Medical_Notes],
         t0.[Person_ID] AS [Person_ID]
-    FROM ([tbl_medical] AS t0 LEFT JOIN [tbl_medical_setup] AS t1 ON t0.[Medical_ID] = t1.[Medical_Id]);
+    FROM [tbl_medical] AS t0;
 
 CREATE VIEW [qry_ministry_all] AS
-    SELECT t0.[Ministry_ID] AS [Ministry_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Ministry_ID] AS [Ministry_ID],
         t0.[Ministry_Type] AS [Ministry_Type],
         t0.[Person_ID] AS [Person_ID]
     FROM [tbl_ministry] AS t0;
 
 CREATE VIEW [qry_ministry_list] AS
-    SELECT t0.[Ministry] AS [Ministry],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Ministry] AS [Ministry],
         t0.[Ministry_Id] AS [Ministry_Id]
     FROM [tbl_ministry_setup] AS t0;
 
 CREATE VIEW [qry_ministry_load] AS
-    SELECT t1.[Ministry] AS [Ministry],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[ministry] AS [ministry],
         t0.[Ministry_ID] AS [Ministry_ID],
         t0.[Ministry_Type] AS [Ministry_Type],
         t0.[Person_ID] AS [Person_ID]
-    FROM ([tbl_ministry] AS t0 LEFT JOIN [tbl_ministry_setup] AS t1 ON t0.[Ministry_ID] = t1.[Ministry_Id]);
+    FROM [tbl_ministry] AS t0;
 
 CREATE VIEW [qry_move_up_down] AS
-    SELECT t0.[Condition] AS [Condition]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Condition] AS [Condition]
     FROM [tbl_surname] AS t0;
 
 CREATE VIEW [qry_occupation_list] AS
-    SELECT t0.[occupation] AS [occupation],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[occupation] AS [occupation],
         t0.[occupation_id] AS [occupation_id]
     FROM [tbl_occupation_setup] AS t0;
 
@@ -3961,43 +4108,48 @@ CREATE VIEW [qry_occupation_report] AS
     FROM [tbl_occupation] AS t0;
 
 CREATE VIEW [qry_pastoral_address_book] AS
-    SELECT t0.[Archive] AS [Archive],
-        t0.[condition] AS [condition],
-        t0.[Decease] AS [Decease],
-        t0.[Prospect] AS [Prospect]
-    FROM [tbl_locked_group_edit] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Archive] AS [Archive],
+        t2.[Condition] AS [Condition],
+        t1.[Decease] AS [Decease],
+        t1.[Prospect] AS [Prospect]
+    FROM (([tbl_address] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[surname_id] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[surname_id] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_pastoral_address_book_include_decease] AS
-    SELECT t0.[Archive] AS [Archive],
-        t0.[Decease] AS [Decease],
-        t0.[Name] AS [Name],
-        t0.[Position1] AS [Position1],
-        t0.[Prospect] AS [Prospect],
-        t1.[Surname] AS [Surname],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Archive] AS [Archive],
+        t1.[Decease] AS [Decease],
+        t1.[Name] AS [Name],
+        t1.[Position1] AS [Position1],
+        t1.[Prospect] AS [Prospect],
+        t2.[Surname] AS [Surname],
+        t0.[surname_id] AS [surname_id]
+    FROM (([tbl_address] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[surname_id] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_pin_look_up_pin] AS
-    SELECT t2.[Name] AS [Name],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t2.[Name] AS [Name],
         t0.[personal_pin] AS [personal_pin],
         t1.[Surname] AS [Surname]
     FROM (([tbl_pin] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_registry_comittment_list] AS
-    SELECT t0.[Commitment] AS [Commitment],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Commitment] AS [Commitment],
         t0.[Commitment_id] AS [Commitment_id]
-    FROM [tbl_id_registry_comittment_setup] AS t0;
+    FROM [tbl_registry_family_link] AS t0;
 
 CREATE VIEW [qry_registry_commitment_move_up_down] AS
     SELECT t0.*
-    FROM [tbl_registry_commitment_lock] AS t0;
+    FROM [tbl_registry_commitment_table] AS t0;
 
 CREATE VIEW [qry_registry_commitment_move_up_down_date] AS
     SELECT t0.*
-    FROM [tbl_registry_commitment_lock] AS t0;
+    FROM [tbl_registry_commitment_table] AS t0;
 
 CREATE VIEW [qry_registry_connect_people] AS
-    SELECT t0.[Decease] AS [Decease],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Decease] AS [Decease],
         t0.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
         t1.[Surname] AS [Surname],
@@ -4005,7 +4157,8 @@ CREATE VIEW [qry_registry_connect_people] AS
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
 CREATE VIEW [qry_registry_connect_people_details] AS
-    SELECT t0.[Birthdate] AS [Birthdate],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Birthdate] AS [Birthdate],
         t1.[Family_email] AS [Family_email],
         t1.[family_Mobile] AS [family_Mobile],
         t0.[middle_name] AS [middle_name],
@@ -4015,24 +4168,26 @@ CREATE VIEW [qry_registry_connect_people_details] AS
         t0.[Person_ID] AS [Person_ID],
         t0.[Personal_Email] AS [Personal_Email],
         t1.[phone] AS [phone],
-        t2.[postcode_var] AS [postcode_var],
-        t3.[preferred_name] AS [preferred_name],
+        t3.[postcode_var] AS [postcode_var],
+        t2.[preferred_name] AS [preferred_name],
         t1.[res_state] AS [res_state],
         t1.[res_street] AS [res_street],
         t1.[res_street2] AS [res_street2],
-        t2.[Suburb_ID] AS [Suburb_ID],
+        t3.[Suburb_ID] AS [Suburb_ID],
         t0.[Surname] AS [Surname],
         t0.[surname_hidden] AS [surname_hidden],
         t0.[Title] AS [Title]
-    FROM (((([tbl_personal_details] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[Surname_id] = t1.[surname_id]) LEFT JOIN [tbl_suburb] AS t2 ON t0.[Surname_id] = t2.[Surname_ID]) LEFT JOIN [tbl_people] AS t3 ON t0.[Person_ID] = t3.[Person_ID]) LEFT JOIN [tbl_occupation] AS t4 ON t0.[Person_ID] = t4.[Person_ID]);
+    FROM (((([tbl_personal_details] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[Surname_id] = t1.[surname_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_suburb] AS t3 ON t0.[Surname_id] = t3.[Surname_ID]) LEFT JOIN [tbl_occupation] AS t4 ON t0.[Person_ID] = t4.[Person_ID]);
 
 CREATE VIEW [qry_registry_director_list] AS
-    SELECT t0.[Director] AS [Director],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Director] AS [Director],
         t0.[Director_id] AS [Director_id]
     FROM [tbl_registry_director_setup] AS t0;
 
 CREATE VIEW [qry_registry_family_link] AS
-    SELECT t0.[Commitment_group_id] AS [Commitment_group_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Commitment_group_id] AS [Commitment_group_id],
         t0.[Commitment_id] AS [Commitment_id],
         t0.[Commitment_Person_id] AS [Commitment_Person_id],
         t0.[Funeral_id] AS [Funeral_id],
@@ -4045,7 +4200,8 @@ CREATE VIEW [qry_registry_family_link] AS
     FROM [tbl_registry_family_link] AS t0;
 
 CREATE VIEW [qry_registry_find_commitment_order_date1] AS
-    SELECT t0.[Commitment_Date] AS [Commitment_Date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Commitment_Date] AS [Commitment_Date],
         t0.[Commitment_Record_id] AS [Commitment_Record_id],
         t0.[Commitment_Type] AS [Commitment_Type],
         t0.[Given] AS [Given],
@@ -4056,18 +4212,19 @@ CREATE VIEW [qry_registry_find_commitment_order_date1] AS
 
 CREATE VIEW [qry_registry_find_commitment_order_date2] AS
     SELECT t0.*
-    FROM [tbl_registry_commitment_lock] AS t0;
+    FROM [tbl_registry_commitment_table] AS t0;
 
 CREATE VIEW [qry_registry_find_commitment_order_surname1] AS
     SELECT t0.*
-    FROM [tbl_registry_commitment_lock] AS t0;
+    FROM [tbl_registry_commitment_table] AS t0;
 
 CREATE VIEW [qry_registry_find_commitment_order_surname2] AS
     SELECT t0.*
-    FROM [tbl_registry_commitment_lock] AS t0;
+    FROM [tbl_registry_commitment_table] AS t0;
 
 CREATE VIEW [qry_registry_find_funeral_order_date1] AS
-    SELECT t0.[Funeral_Date] AS [Funeral_Date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Funeral_Date] AS [Funeral_Date],
         t0.[Funeral_Directors_Id] AS [Funeral_Directors_Id],
         t0.[Funeral_Record_id] AS [Funeral_Record_id],
         t0.[Given] AS [Given],
@@ -4078,18 +4235,19 @@ CREATE VIEW [qry_registry_find_funeral_order_date1] AS
 
 CREATE VIEW [qry_registry_find_funeral_order_date2] AS
     SELECT t0.*
-    FROM [tbl_registry_funeral_lock] AS t0;
+    FROM [tbl_registry_funeral_table] AS t0;
 
 CREATE VIEW [qry_registry_find_funeral_order_surname1] AS
     SELECT t0.*
-    FROM [tbl_registry_funeral_lock] AS t0;
+    FROM [tbl_registry_funeral_table] AS t0;
 
 CREATE VIEW [qry_registry_find_funeral_order_surname2] AS
     SELECT t0.*
-    FROM [tbl_registry_funeral_lock] AS t0;
+    FROM [tbl_registry_funeral_table] AS t0;
 
 CREATE VIEW [qry_registry_find_marriage_order_date1] AS
-    SELECT t0.[Bride_Given] AS [Bride_Given],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Bride_Given] AS [Bride_Given],
         t0.[Bride_Surname] AS [Bride_Surname],
         t0.[Groom_Given] AS [Groom_Given],
         t0.[Groom_Surname] AS [Groom_Surname],
@@ -4101,57 +4259,64 @@ CREATE VIEW [qry_registry_find_marriage_order_date1] AS
 
 CREATE VIEW [qry_registry_find_marriage_order_surname1] AS
     SELECT t0.*
-    FROM [tbl_registry_marriage_lock] AS t0;
+    FROM [tbl_registry_marriage_table] AS t0;
 
 CREATE VIEW [qry_registry_funeral_move_up_down] AS
     SELECT t0.*
-    FROM [tbl_registry_funeral_lock] AS t0;
+    FROM [tbl_registry_funeral_table] AS t0;
 
 CREATE VIEW [qry_registry_funeral_move_up_down_date] AS
     SELECT t0.*
-    FROM [tbl_registry_funeral_lock] AS t0;
+    FROM [tbl_registry_funeral_table] AS t0;
 
 CREATE VIEW [qry_registry_interment_list] AS
-    SELECT t0.[Interment] AS [Interment],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Interment] AS [Interment],
         t0.[Interment_id] AS [Interment_id],
         t0.[Position1] AS [Position1]
     FROM [tbl_registry_interment_setup] AS t0;
 
 CREATE VIEW [qry_registry_location_list] AS
-    SELECT t0.[Location] AS [Location],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Location] AS [Location],
         t0.[Location_id] AS [Location_id]
     FROM [tbl_registry_location_setup] AS t0;
 
 CREATE VIEW [qry_registry_marriage_move_up_down] AS
     SELECT t0.*
-    FROM [tbl_registry_marriage_lock] AS t0;
+    FROM [tbl_registry_marriage_table] AS t0;
 
 CREATE VIEW [qry_registry_marriage_move_up_down_date] AS
     SELECT t0.*
-    FROM [tbl_registry_marriage_lock] AS t0;
+    FROM [tbl_registry_marriage_table] AS t0;
 
 CREATE VIEW [qry_registry_officiating_list] AS
-    SELECT t0.[Officiating] AS [Officiating],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Officiating] AS [Officiating],
         t0.[Officiating_id] AS [Officiating_id]
     FROM [tbl_registry_officiating_setup] AS t0;
 
 CREATE VIEW [qry_registry_sponsor_list] AS
-    SELECT t0.[Sponsor] AS [Sponsor],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Sponsor] AS [Sponsor],
         t0.[Sponsor_id] AS [Sponsor_id]
     FROM [tbl_registry_sponsor_setup] AS t0;
 
 CREATE VIEW [qry_relationship_all] AS
-    SELECT t0.[Person_ID] AS [Person_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_ID],
         t0.[Relationship_ID] AS [Relationship_ID]
     FROM [tbl_relationship] AS t0;
 
 CREATE VIEW [qry_relationship_list] AS
-    SELECT t0.[relationship] AS [relationship],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[relationship] AS [relationship],
         t0.[Relationship_ID] AS [Relationship_ID]
     FROM [tbl_relationship] AS t0;
 
 CREATE VIEW [qry_relationship_load] AS
-    SELECT t0.[Person_ID] AS [Person_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_ID],
         t0.[relationship] AS [relationship],
         t0.[Relationship_ID] AS [Relationship_ID]
     FROM [tbl_relationship] AS t0;
@@ -4161,57 +4326,66 @@ CREATE VIEW [qry_relationship_load_connected_people] AS
     FROM [tbl_relationship_people] AS t0;
 
 CREATE VIEW [qry_relationship_people_view] AS
-    SELECT t0.[Name] AS [Name],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Name] AS [Name],
         t0.[Person_Connected_ID] AS [Person_Connected_ID],
         t0.[Relationship_Key_ID] AS [Relationship_Key_ID],
         t0.[Surname] AS [Surname]
     FROM [tbl_relationship_people] AS t0;
 
 CREATE VIEW [qry_roll_last_at_church] AS
-    SELECT t0.[roll_date] AS [roll_date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[roll_date] AS [roll_date],
         t0.[roll_project_id] AS [roll_project_id]
     FROM [tbl_roll_date] AS t0;
 
 CREATE VIEW [qry_roll_load_attendance] AS
-    SELECT t0.[Attendance] AS [Attendance],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Attendance] AS [Attendance],
         t0.[person_id] AS [person_id],
-        t1.[roll_date] AS [roll_date],
+        t0.[roll_date] AS [roll_date],
         t0.[roll_date_id] AS [roll_date_id],
-        t1.[roll_project_id] AS [roll_project_id]
-    FROM ([tbl_roll_attendance] AS t0 LEFT JOIN [tbl_roll_date] AS t1 ON t0.[roll_date_id] = t1.[Roll_date_id]);
+        t0.[roll_project_id] AS [roll_project_id]
+    FROM [tbl_roll_attendance] AS t0;
 
 CREATE VIEW [qry_roll_load_dates] AS
-    SELECT t0.[roll_date] AS [roll_date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[roll_date] AS [roll_date],
         t0.[Roll_date_id] AS [Roll_date_id],
         t0.[roll_project_id] AS [roll_project_id]
     FROM [tbl_roll_date] AS t0;
 
 CREATE VIEW [qry_roll_load_project] AS
-    SELECT t0.[Roll_project] AS [Roll_project],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Roll_project] AS [Roll_project],
         t0.[Roll_project_id] AS [Roll_project_id]
     FROM [tbl_roll_project] AS t0;
 
 CREATE VIEW [qry_roll_lookback_visitors] AS
-    SELECT t0.[roll_date_id] AS [roll_date_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[roll_date_id] AS [roll_date_id],
         t1.[roll_project_id] AS [roll_project_id],
         t0.[service_id] AS [service_id],
         t0.[visitors] AS [visitors]
     FROM ([tbl_roll_visitors] AS t0 LEFT JOIN [tbl_roll_date] AS t1 ON t0.[roll_date_id] = t1.[Roll_date_id]);
 
 CREATE VIEW [qry_roll_memo] AS
-    SELECT t0.[roll_date] AS [roll_date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[roll_date] AS [roll_date],
         t0.[Roll_date_id] AS [Roll_date_id],
-        t0.[roll_project_id] AS [roll_project_id]
-    FROM [tbl_roll_date] AS t0;
+        t0.[Roll_project_id] AS [Roll_project_id]
+    FROM [tbl_roll_memo] AS t0;
 
 CREATE VIEW [qry_roster_absence_report] AS
-    SELECT t0.[absent_from] AS [absent_from],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[absent_from] AS [absent_from],
         t0.[absent_to] AS [absent_to],
-        t1.[person_id] AS [person_id]
-    FROM ([tbl_roster_absence] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id]);
+        t0.[person_id] AS [person_id]
+    FROM [tbl_roster_absence] AS t0;
 
 CREATE VIEW [qry_roster_association_get_people1] AS
-    SELECT t0.[person_id] AS [person_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[person_id] AS [person_id],
         t1.[duty] AS [tbl_roster_duty.duty],
         t1.[duty] AS [tbl_roster_duty_1.duty],
         t2.[Roster_Project] AS [tbl_roster_project.roster_project],
@@ -4219,7 +4393,8 @@ CREATE VIEW [qry_roster_association_get_people1] AS
     FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]);
 
 CREATE VIEW [qry_roster_association_get_people2] AS
-    SELECT t0.[person_id] AS [person_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[person_id] AS [person_id],
         t1.[duty] AS [tbl_roster_duty.duty],
         t1.[duty] AS [tbl_roster_duty_1.duty],
         t2.[Roster_Project] AS [tbl_roster_project.roster_project],
@@ -4227,19 +4402,22 @@ CREATE VIEW [qry_roster_association_get_people2] AS
     FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]);
 
 CREATE VIEW [qry_roster_auto_build_associate] AS
-    SELECT t1.[Duty_Id] AS [Duty_Id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Duty_Id] AS [Duty_Id],
         t0.[Roster_people_id] AS [Roster_people_id],
         t2.[to_be_connected] AS [to_be_connected]
     FROM (([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_comment] AS t1 ON t0.[Date_id] = t1.[date_id]) LEFT JOIN [tbl_roster_to_connected] AS t2 ON t0.[Roster_people_id] = t2.[roster_people_id]);
 
 CREATE VIEW [qry_roster_auto_build_history] AS
-    SELECT t1.[Date1] AS [Date1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Date1] AS [Date1],
         t2.[Duty_Id] AS [Duty_Id],
         t0.[Roster_people_id] AS [Roster_people_id]
     FROM (([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_date] AS t1 ON t0.[Date_id] = t1.[Date_id]) LEFT JOIN [tbl_roster_comment] AS t2 ON t0.[Date_id] = t2.[date_id]);
 
 CREATE VIEW [qry_roster_auto_build_history_team] AS
-    SELECT t3.[Date1] AS [Date1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t3.[Date1] AS [Date1],
         t2.[duty_id] AS [duty_id],
         t1.[team_id] AS [team_id],
         t0.[team_memory1] AS [team_memory1],
@@ -4250,25 +4428,29 @@ CREATE VIEW [qry_roster_auto_build_history_team] AS
     FROM ((([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_team_setup] AS t1 ON t0.[Roster_people_id] = t1.[roster_people_id]) LEFT JOIN [tbl_roster_team] AS t2 ON t1.[team_id] = t2.[team_id]) LEFT JOIN [tbl_roster_date] AS t3 ON t0.[Date_id] = t3.[Date_id]);
 
 CREATE VIEW [qry_roster_availability_copy] AS
-    SELECT t0.[person_id] AS [person_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[person_id] AS [person_id],
         t0.[Roster_people_id] AS [Roster_people_id]
     FROM [tbl_roster_people] AS t0;
 
 CREATE VIEW [qry_roster_availability_family] AS
-    SELECT t0.[Duty_Id] AS [Duty_Id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Duty_Id] AS [Duty_Id],
         t1.[Roster_people_id] AS [Roster_people_id],
         t0.[Roster_Project_id] AS [Roster_Project_id],
-        t2.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Duty_Id] = t1.[duty_id]) LEFT JOIN [tbl_family_date] AS t2 ON t1.[person_id] = t2.[person_id]);
+        t2.[Surname_id] AS [Surname_id]
+    FROM (([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Duty_Id] = t1.[duty_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_roster_availability_function] AS
-    SELECT t0.[person_id] AS [person_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[person_id] AS [person_id],
         t0.[Roster_people_id] AS [Roster_people_id],
         t1.[Surname_id] AS [Surname_id]
     FROM ([tbl_roster_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]);
 
 CREATE VIEW [qry_roster_availability_report_person] AS
-    SELECT t0.[absent_1st] AS [absent_1st],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[absent_1st] AS [absent_1st],
         t0.[absent_2nd] AS [absent_2nd],
         t0.[absent_3rd] AS [absent_3rd],
         t0.[absent_4th] AS [absent_4th],
@@ -4290,7 +4472,8 @@ CREATE VIEW [qry_roster_availability_report_person] AS
     FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]);
 
 CREATE VIEW [qry_roster_build_clear] AS
-    SELECT t1.[Date1] AS [Date1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Date1] AS [Date1],
         t0.[Date_id] AS [Date_id],
         t2.[Duty_Id] AS [Duty_Id],
         t0.[Roster_people_id] AS [Roster_people_id],
@@ -4302,75 +4485,88 @@ CREATE VIEW [qry_roster_build_clear] AS
     FROM (([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_date] AS t1 ON t0.[Date_id] = t1.[Date_id]) LEFT JOIN [tbl_roster_comment] AS t2 ON t0.[Date_id] = t2.[date_id]);
 
 CREATE VIEW [qry_roster_build_find_date_id] AS
-    SELECT t0.[Date1] AS [Date1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Date1] AS [Date1],
         t0.[Date_id] AS [Date_id],
         t1.[Duty_Id] AS [Duty_Id]
     FROM ([tbl_roster_date] AS t0 LEFT JOIN [tbl_roster_comment] AS t1 ON t0.[Date_id] = t1.[date_id]);
 
 CREATE VIEW [qry_roster_build_priotity] AS
-    SELECT t0.[duty_id] AS [duty_id],
-        t0.[people_priority_frequency] AS [people_priority_frequency],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[duty_id] AS [duty_id],
+        t1.[people_priority_frequency] AS [people_priority_frequency],
         t0.[Roster_people_id] AS [Roster_people_id]
-    FROM [tbl_roster_people] AS t0;
+    FROM ([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id]);
 
 CREATE VIEW [qry_roster_build_team_availability] AS
-    SELECT t0.[date1] AS [date1]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[date1] AS [date1]
     FROM [tbl_roster_team] AS t0;
 
 CREATE VIEW [qry_roster_bulk_people_find] AS
-    SELECT t1.[date1] AS [date1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[date1] AS [date1],
         t0.[person_id] AS [person_id]
     FROM ([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[duty_id] = t1.[duty_id]);
 
 CREATE VIEW [qry_roster_check_status] AS
-    SELECT t0.[Archive] AS [Archive],
-        t2.[Condition] AS [Condition],
-        t0.[Contact] AS [Contact],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Archive] AS [Archive],
+        t0.[Condition] AS [Condition],
+        t0.[contact] AS [contact],
         t0.[Decease] AS [Decease],
         t0.[Prospect] AS [Prospect],
-        t1.[Roster_people_id] AS [Roster_people_id]
-    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Person_ID] = t1.[person_id]) LEFT JOIN [tbl_surname] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID]);
+        t0.[Roster_people_id] AS [Roster_people_id]
+    FROM [tbl_roster_build] AS t0;
 
 CREATE VIEW [qry_roster_comment_duty_find] AS
-    SELECT t0.[Duty_Id] AS [Duty_Id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Duty_Id] AS [Duty_Id],
         t0.[Roster_Project_id] AS [Roster_Project_id]
     FROM [tbl_roster_duty] AS t0;
 
 CREATE VIEW [qry_roster_comment_duty_find2] AS
-    SELECT t0.[date_id] AS [date_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[date_id] AS [date_id],
         t0.[Duty_Id] AS [Duty_Id]
     FROM [tbl_roster_comment] AS t0;
 
 CREATE VIEW [qry_roster_date_load] AS
-    SELECT t0.[Date1] AS [Date1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Date1] AS [Date1],
         t0.[Date_id] AS [Date_id],
         t0.[Roster_Project_Id] AS [Roster_Project_Id]
     FROM [tbl_roster_date] AS t0;
 
 CREATE VIEW [qry_roster_date_load_asscending] AS
-    SELECT t0.[Date1] AS [Date1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Date1] AS [Date1],
         t0.[Date_id] AS [Date_id],
         t0.[Roster_Project_Id] AS [Roster_Project_Id]
     FROM [tbl_roster_date] AS t0;
 
 CREATE VIEW [qry_roster_date_rebuild] AS
-    SELECT t0.[Date1] AS [Date1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Date1] AS [Date1],
         t0.[Date_id] AS [Date_id],
         t0.[Roster_Project_Id] AS [Roster_Project_Id]
     FROM [tbl_roster_date] AS t0;
 
 CREATE VIEW [qry_roster_date_sort] AS
-    SELECT t0.[date_sort] AS [date_sort]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[date_sort] AS [date_sort]
     FROM [tbl_roster_date_sort] AS t0;
 
 CREATE VIEW [qry_roster_display_duty] AS
-    SELECT t0.[Duty_Id] AS [Duty_Id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Duty_Id] AS [Duty_Id],
         t1.[master_duty] AS [master_duty],
         t0.[Roster_Project_id] AS [Roster_Project_id]
     FROM ([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_master_duty] AS t1 ON t0.[master_duty_id] = t1.[master_duty_id]);
 
 CREATE VIEW [qry_roster_display_people] AS
-    SELECT t2.[date_id] AS [date_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t2.[date_id] AS [date_id],
         t0.[duty_id] AS [duty_id],
         t0.[person_id] AS [person_id],
         t3.[Roster_Project_Id] AS [Roster_Project_Id],
@@ -4378,7 +4574,8 @@ CREATE VIEW [qry_roster_display_people] AS
     FROM ((([tbl_roster_people] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_roster_comment] AS t2 ON t0.[duty_id] = t2.[Duty_Id]) LEFT JOIN [tbl_roster_date] AS t3 ON t2.[date_id] = t3.[Date_id]);
 
 CREATE VIEW [qry_roster_duty_load] AS
-    SELECT t0.[duty] AS [duty],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[duty] AS [duty],
         t0.[Duty_Id] AS [Duty_Id],
         t0.[max_people] AS [max_people],
         t0.[max_team] AS [max_team],
@@ -4390,7 +4587,8 @@ CREATE VIEW [qry_roster_duty_report] AS
     FROM [tbl_roster_duty] AS t0;
 
 CREATE VIEW [qry_roster_duty_report_person] AS
-    SELECT t0.[duty] AS [duty],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[duty] AS [duty],
         t0.[Duty_Id] AS [Duty_Id],
         t2.[person_id] AS [person_id],
         t1.[Roster_Project] AS [Roster_Project]
@@ -4401,66 +4599,75 @@ CREATE VIEW [qry_roster_duty_setup] AS
     FROM [tbl_roster_duty] AS t0;
 
 CREATE VIEW [qry_roster_duty_setup2] AS
-    SELECT t1.[person_id] AS [person_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[person_id] AS [person_id],
         t0.[position1] AS [position1],
-        t3.[Primary_Name] AS [Primary_Name],
-        t2.[Surname] AS [Surname]
-    FROM ((([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Duty_Id] = t1.[duty_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_id] = t3.[Surname_ID]);
+        t0.[primary_name] AS [primary_name],
+        t0.[Surname] AS [Surname]
+    FROM [tbl_roster_duty] AS t0;
 
 CREATE VIEW [qry_roster_email_history] AS
-    SELECT t0.[email_history_id] AS [email_history_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[email_history_id] AS [email_history_id],
         t0.[Record] AS [Record]
-    FROM [tbl_id_email_history] AS t0;
+    FROM [tbl_email_history] AS t0;
 
 CREATE VIEW [qry_roster_find_not] AS
-    SELECT t3.[Date1] AS [Date1],
-        t2.[duty] AS [duty],
-        t1.[person_id] AS [person_id],
-        t4.[Roster_Project] AS [Roster_Project]
-    FROM (((([tbl_roster_not_connected] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[roster_people_id] = t1.[Roster_people_id]) LEFT JOIN [tbl_roster_duty] AS t2 ON t1.[duty_id] = t2.[Duty_Id]) LEFT JOIN [tbl_roster_date] AS t3 ON t2.[Roster_Project_id] = t3.[Roster_Project_Id]) LEFT JOIN [tbl_roster_project] AS t4 ON t2.[Roster_Project_id] = t4.[roster_project_id]);
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[date1] AS [date1],
+        t0.[duty] AS [duty],
+        t0.[person_id] AS [person_id],
+        t0.[roster_project] AS [roster_project]
+    FROM [tbl_roster_not_connected] AS t0;
 
 CREATE VIEW [qry_roster_find_not_people_id] AS
-    SELECT t0.[person_id] AS [person_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[person_id] AS [person_id],
         t0.[Roster_people_id] AS [Roster_people_id]
     FROM [tbl_roster_people] AS t0;
 
 CREATE VIEW [qry_roster_load_associate_people] AS
-    SELECT t0.[add_family] AS [add_family],
-        t2.[duty] AS [duty],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[add_family] AS [add_family],
+        t1.[duty] AS [duty],
         t0.[Roster_people_id] AS [Roster_people_id],
-        t3.[Roster_Project] AS [Roster_Project],
-        t1.[to_be_connected] AS [to_be_connected]
-    FROM ((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_to_connected] AS t1 ON t0.[Roster_people_id] = t1.[roster_people_id]) LEFT JOIN [tbl_roster_duty] AS t2 ON t0.[duty_id] = t2.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t3 ON t2.[Roster_Project_id] = t3.[roster_project_id]);
+        t1.[roster_project] AS [roster_project],
+        t2.[to_be_connected] AS [to_be_connected]
+    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]) LEFT JOIN [tbl_roster_to_connected] AS t2 ON t0.[Roster_people_id] = t2.[roster_people_id]);
 
 CREATE VIEW [qry_roster_load_build] AS
-    SELECT t1.[add_family] AS [add_family],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[add_family] AS [add_family],
         t0.[Date_id] AS [Date_id],
-        t1.[duty_id] AS [duty_id],
+        t0.[duty_id] AS [duty_id],
         t0.[Roster_people_id] AS [Roster_people_id],
         t0.[team_memory1] AS [team_memory1],
         t0.[team_memory2] AS [team_memory2],
         t0.[team_memory3] AS [team_memory3],
         t0.[team_memory4] AS [team_memory4],
         t0.[team_memory5] AS [team_memory5]
-    FROM ([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id]);
+    FROM [tbl_roster_build] AS t0;
 
 CREATE VIEW [qry_roster_load_not_associate_people] AS
-    SELECT t0.[add_family] AS [add_family],
-        t2.[duty] AS [duty],
-        t1.[not_to_be_connected] AS [not_to_be_connected],
-        t0.[Roster_people_id] AS [Roster_people_id],
-        t3.[Roster_Project] AS [Roster_Project]
-    FROM ((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[Roster_people_id] = t1.[roster_people_id]) LEFT JOIN [tbl_roster_duty] AS t2 ON t0.[duty_id] = t2.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t3 ON t2.[Roster_Project_id] = t3.[roster_project_id]);
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[add_family] AS [add_family],
+        t0.[duty] AS [duty],
+        t0.[not_to_be_connected] AS [not_to_be_connected],
+        t0.[roster_people_id] AS [roster_people_id],
+        t0.[roster_project] AS [roster_project]
+    FROM ([tbl_roster_not_connected] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[roster_people_id] = t1.[Roster_people_id]);
 
 CREATE VIEW [qry_roster_load_output_team] AS
-    SELECT t1.[duty] AS [duty],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[duty] AS [duty],
         t2.[Roster_Project] AS [Roster_Project],
         t0.[team] AS [team],
         t0.[team_id] AS [team_id]
     FROM (([tbl_roster_team] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]);
 
 CREATE VIEW [qry_roster_load_people] AS
-    SELECT t0.[add_family] AS [add_family],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[add_family] AS [add_family],
         t0.[Display] AS [Display],
         t0.[duty_id] AS [duty_id],
         t0.[people_max] AS [people_max],
@@ -4470,126 +4677,146 @@ CREATE VIEW [qry_roster_load_people] AS
     FROM [tbl_roster_people] AS t0;
 
 CREATE VIEW [qry_roster_load_people_a_z] AS
-    SELECT t0.[duty_id] AS [duty_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[duty_id] AS [duty_id]
     FROM [tbl_roster_people] AS t0;
 
 CREATE VIEW [qry_roster_load_people_association] AS
-    SELECT t0.[add_family] AS [add_family],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[add_family] AS [add_family],
         t1.[duty] AS [duty],
         t0.[Roster_people_id] AS [Roster_people_id],
-        t2.[Roster_Project] AS [Roster_Project],
-        t1.[Roster_Project_id] AS [Roster_Project_id]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]);
+        t1.[roster_project] AS [roster_project],
+        t2.[Roster_Project_id] AS [Roster_Project_id]
+    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]) LEFT JOIN [tbl_roster_duty] AS t2 ON t0.[duty_id] = t2.[Duty_Id]);
 
 CREATE VIEW [qry_roster_load_people_random] AS
-    SELECT t0.[duty_id] AS [duty_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[duty_id] AS [duty_id],
         t0.[Roster_people_id] AS [Roster_people_id]
     FROM [tbl_roster_people] AS t0;
 
 CREATE VIEW [qry_roster_load_people_team] AS
-    SELECT t0.[add_family] AS [add_family],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[add_family] AS [add_family],
         t0.[person_id] AS [person_id],
         t0.[Roster_people_id] AS [Roster_people_id],
         t1.[team_id] AS [team_id]
     FROM ([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[duty_id] = t1.[duty_id]);
 
 CREATE VIEW [qry_roster_load_people_z_a] AS
-    SELECT t0.[duty_id] AS [duty_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[duty_id] AS [duty_id]
     FROM [tbl_roster_people] AS t0;
 
 CREATE VIEW [qry_roster_load_project] AS
-    SELECT t0.[active_in_view] AS [active_in_view],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[active_in_view] AS [active_in_view],
         t0.[Roster_Project] AS [Roster_Project],
         t0.[roster_project_id] AS [roster_project_id]
     FROM [tbl_roster_project] AS t0;
 
 CREATE VIEW [qry_roster_load_team] AS
-    SELECT t0.[duty_id] AS [duty_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[duty_id] AS [duty_id],
         t0.[team] AS [team],
         t0.[team_id] AS [team_id]
     FROM [tbl_roster_team] AS t0;
 
 CREATE VIEW [qry_roster_load_team_a_z] AS
-    SELECT t0.[duty_id] AS [duty_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[duty_id] AS [duty_id]
     FROM [tbl_roster_team] AS t0;
 
 CREATE VIEW [qry_roster_load_team_priority] AS
-    SELECT t0.[duty_id] AS [duty_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[duty_id] AS [duty_id],
         t0.[team] AS [team],
         t0.[team_id] AS [team_id],
         t0.[team_priority_frequency] AS [team_priority_frequency]
     FROM [tbl_roster_team] AS t0;
 
 CREATE VIEW [qry_roster_load_team_random] AS
-    SELECT t0.[duty_id] AS [duty_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[duty_id] AS [duty_id],
         t0.[team] AS [team],
         t0.[team_id] AS [team_id]
     FROM [tbl_roster_team] AS t0;
 
 CREATE VIEW [qry_roster_load_team_z_a] AS
-    SELECT t0.[duty_id] AS [duty_id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[duty_id] AS [duty_id]
     FROM [tbl_roster_team] AS t0;
 
 CREATE VIEW [qry_roster_memo] AS
-    SELECT t0.[Date1] AS [Date1],
-        t0.[Date_id] AS [Date_id],
-        t0.[Roster_Project_Id] AS [Roster_Project_Id]
-    FROM [tbl_roster_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[date1] AS [date1],
+        t0.[date_id] AS [date_id],
+        t0.[Roster_project_id] AS [Roster_project_id]
+    FROM [tbl_roster_memo] AS t0;
 
 CREATE VIEW [qry_roster_non_participation] AS
     SELECT t0.*
     FROM [tbl_roster_date] AS t0;
 
 CREATE VIEW [qry_roster_not_allowed] AS
-    SELECT t0.[Date1] AS [Date1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[date1] AS [date1],
         t0.[roster_people_id] AS [roster_people_id]
     FROM [tbl_roster_not_connected] AS t0;
 
 CREATE VIEW [qry_roster_participation] AS
-    SELECT t0.[date1] AS [date1],
-        t1.[person_id] AS [person_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Date1] AS [Date1],
+        t0.[person_id] AS [person_id],
         t0.[position1] AS [position1],
-        t3.[Primary_Name] AS [Primary_Name],
-        t2.[Surname] AS [Surname]
-    FROM ((([tbl_roster_team] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[duty_id] = t1.[duty_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_id] = t3.[Surname_ID]);
+        t0.[primary_name] AS [primary_name],
+        t0.[Surname] AS [Surname]
+    FROM ([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_date] AS t1 ON t0.[Roster_Project_id] = t1.[Roster_Project_Id]);
 
 CREATE VIEW [qry_roster_participation_reminder] AS
-    SELECT t1.[Date1] AS [Date1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t2.[date1] AS [date1],
         t0.[duty] AS [duty],
-        t3.[person_id] AS [person_id],
+        t0.[person_id] AS [person_id],
         t0.[position1] AS [position1],
-        t5.[Primary_Name] AS [Primary_Name],
-        t2.[Roster_Project] AS [Roster_Project],
-        t4.[Surname] AS [Surname],
-        t4.[Surname_id] AS [Surname_id]
-    FROM ((((([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_date] AS t1 ON t0.[Roster_Project_id] = t1.[Roster_Project_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t0.[Roster_Project_id] = t2.[roster_project_id]) LEFT JOIN [tbl_roster_people] AS t3 ON t0.[Duty_Id] = t3.[duty_id]) LEFT JOIN [tbl_personal_details] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_surname] AS t5 ON t4.[Surname_id] = t5.[Surname_ID]);
+        t0.[primary_name] AS [primary_name],
+        t2.[roster_project] AS [roster_project],
+        t0.[Surname] AS [Surname],
+        t1.[Surname_id] AS [Surname_id]
+    FROM (([tbl_roster_duty] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_roster_not_connected] AS t2 ON t0.[person_id] = t2.[person_id]);
 
 CREATE VIEW [qry_roster_participation_sub] AS
-    SELECT t1.[Date1] AS [Date1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[date1] AS [date1],
         t0.[duty] AS [duty],
         t0.[Duty_Id] AS [Duty_Id],
-        t3.[person_id] AS [person_id],
-        t2.[Roster_Project] AS [Roster_Project],
+        t0.[person_id] AS [person_id],
+        t1.[roster_project] AS [roster_project],
         t0.[Roster_Project_id] AS [Roster_Project_id]
-    FROM ((([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_date] AS t1 ON t0.[Roster_Project_id] = t1.[Roster_Project_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t0.[Roster_Project_id] = t2.[roster_project_id]) LEFT JOIN [tbl_roster_people] AS t3 ON t0.[Duty_Id] = t3.[duty_id]);
+    FROM ([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]);
 
 CREATE VIEW [qry_roster_participation_sub_stats] AS
-    SELECT t0.[person_id] AS [person_id]
-    FROM [tbl_roster_people] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[person_id] AS [person_id]
+    FROM [tbl_roster_duty] AS t0;
 
 CREATE VIEW [qry_roster_print_history] AS
-    SELECT t0.[print_history_id] AS [print_history_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[print_history_id] AS [print_history_id],
         t0.[Record] AS [Record]
-    FROM [tbl_id_print_history] AS t0;
+    FROM [tbl_email_history] AS t0;
 
 CREATE VIEW [qry_roster_report_association_people] AS
-    SELECT t0.[position1] AS [position1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[position1] AS [position1],
         t2.[Primary_Name] AS [Primary_Name],
         t1.[Surname] AS [Surname]
     FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_id] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_roster_report_availability_people] AS
-    SELECT t0.[person_id] AS [person_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[person_id] AS [person_id],
         t0.[position1] AS [position1],
         t2.[Primary_Name] AS [Primary_Name],
         t0.[Roster_people_id] AS [Roster_people_id],
@@ -4597,47 +4824,53 @@ CREATE VIEW [qry_roster_report_availability_people] AS
     FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_id] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_roster_report_duty_load] AS
-    SELECT t0.[add_family] AS [add_family],
-        t0.[duty_id] AS [duty_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[add_family] AS [add_family],
+        t0.[Duty_Id] AS [Duty_Id],
         t0.[person_id] AS [person_id]
-    FROM [tbl_roster_people] AS t0;
+    FROM [tbl_roster_duty] AS t0;
 
 CREATE VIEW [qry_roster_report_duty_people] AS
-    SELECT t0.[Position1] AS [Position1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[position1] AS [position1],
         t0.[primary_name] AS [primary_name],
         t0.[Surname] AS [Surname]
-    FROM [tbl_id_roster_duty_people] AS t0;
+    FROM [tbl_roster_duty] AS t0;
 
 CREATE VIEW [qry_roster_report_output_team] AS
     SELECT t0.*
     FROM [tbl_roster_team] AS t0;
 
 CREATE VIEW [qry_roster_report_team_load] AS
-    SELECT t0.[info] AS [info],
-        t3.[Name] AS [Name],
-        t1.[person_id] AS [person_id],
-        t2.[Surname] AS [Surname],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[info] AS [info],
+        t0.[Name] AS [Name],
+        t0.[person_id] AS [person_id],
+        t0.[surname] AS [surname],
         t0.[team_id] AS [team_id],
         t0.[team_leader] AS [team_leader],
         t0.[team_leader_phone] AS [team_leader_phone]
-    FROM ((([tbl_roster_team] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[duty_id] = t1.[duty_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_people] AS t3 ON t1.[person_id] = t3.[Person_ID]);
+    FROM [tbl_roster_team] AS t0;
 
 CREATE VIEW [qry_roster_sort_list] AS
-    SELECT t0.[Count1] AS [Count1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Count1] AS [Count1],
         t0.[ItemData] AS [ItemData],
         t0.[List] AS [List],
         t0.[primary_sort_order] AS [primary_sort_order]
     FROM [tbl_roster_sort_list] AS t0;
 
 CREATE VIEW [qry_roster_team_leader_setup] AS
-    SELECT t3.[Name] AS [Name],
-        t1.[person_id] AS [person_id],
-        t2.[Surname] AS [Surname]
-    FROM ((([tbl_roster_team] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[duty_id] = t1.[duty_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_people] AS t3 ON t1.[person_id] = t3.[Person_ID]);
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Name] AS [Name],
+        t0.[person_id] AS [person_id],
+        t0.[surname] AS [surname]
+    FROM [tbl_roster_team] AS t0;
 
 CREATE VIEW [qry_roster_team_report] AS
-    SELECT t0.[info] AS [info],
-        t0.[name] AS [name],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[info] AS [info],
+        t0.[Name] AS [Name],
         t0.[surname] AS [surname],
         t0.[team] AS [team],
         t0.[team_id] AS [team_id],
@@ -4646,44 +4879,51 @@ CREATE VIEW [qry_roster_team_report] AS
     FROM [tbl_roster_team] AS t0;
 
 CREATE VIEW [qry_roster_team_report_person] AS
-    SELECT t1.[person_id] AS [person_id]
-    FROM ([tbl_roster_team] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[duty_id] = t1.[duty_id]);
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[person_id] AS [person_id]
+    FROM [tbl_roster_team] AS t0;
 
 CREATE VIEW [qry_roster_view_date_load] AS
-    SELECT t0.[Date1] AS [Date1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Date1] AS [Date1],
         t0.[Date_id] AS [Date_id],
         t0.[Roster_Project_Id] AS [Roster_Project_Id]
     FROM [tbl_roster_date] AS t0;
 
 CREATE VIEW [qry_search_all] AS
-    SELECT t0.[Person_ID] AS [Person_ID],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM [tbl_people] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[surname_id] AS [surname_id]
+    FROM [tbl_group] AS t0;
 
 CREATE VIEW [qry_search_names] AS
-    SELECT t0.[Name] AS [Name],
-        t0.[Person_ID] AS [Person_ID],
-        t1.[Surname] AS [Surname],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Name] AS [Name],
+        t0.[Person_id] AS [Person_id],
+        t0.[surname] AS [surname],
+        t0.[Surname_id] AS [Surname_id]
+    FROM [tbl_alert_venue] AS t0;
 
 CREATE VIEW [qry_sign_1_online_parent_pickup_online_students] AS
-    SELECT t0.[Adult_ID] AS [Adult_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Adult_ID] AS [Adult_ID],
         t2.[Name] AS [Name],
         t0.[Person_id] AS [Person_id],
-        t1.[student_id] AS [student_id],
+        t3.[student_id] AS [student_id],
         t1.[Surname] AS [Surname]
-    FROM (([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_sign_parent_offline] AS t1 ON t0.[Adult_ID] = t1.[Adult_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]);
+    FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_sign_parent_offline] AS t3 ON t0.[Adult_ID] = t3.[Adult_ID]);
 
 CREATE VIEW [qry_sign_2_online_parent_pickup_offline_students] AS
-    SELECT t0.[Adult_ID] AS [Adult_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Adult_ID] AS [Adult_ID],
         t0.[Given] AS [Given],
         t0.[student_id] AS [student_id],
         t0.[Surname] AS [Surname]
     FROM [tbl_sign_parent_offline] AS t0;
 
 CREATE VIEW [qry_sign_3_offline_parent_pickup_online_students] AS
-    SELECT t0.[Adult_ID] AS [Adult_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Adult_ID] AS [Adult_ID],
         t2.[Name] AS [Name],
         t1.[Person_id] AS [Person_id],
         t0.[student_id] AS [student_id],
@@ -4691,31 +4931,37 @@ CREATE VIEW [qry_sign_3_offline_parent_pickup_online_students] AS
     FROM (([tbl_sign_parent_offline] AS t0 LEFT JOIN [tbl_sign_parent_online] AS t1 ON t0.[Adult_ID] = t1.[Adult_ID]) LEFT JOIN [tbl_people] AS t2 ON t1.[Person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_sign_4_offline_parent_pickup_offline_students] AS
-    SELECT t0.[Adult_ID] AS [Adult_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Adult_ID] AS [Adult_ID],
         t0.[Given] AS [Given],
         t0.[student_id] AS [student_id],
         t0.[Surname] AS [Surname]
     FROM [tbl_sign_parent_offline] AS t0;
 
 CREATE VIEW [qry_sign_attendance_offline_records] AS
-    SELECT t0.[Sign_Date_ID] AS [Sign_Date_ID]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Sign_Date_ID] AS [Sign_Date_ID]
     FROM [tbl_sign_offline] AS t0;
 
 CREATE VIEW [qry_sign_attendance_online_records] AS
-    SELECT t0.[Sign_Date_ID] AS [Sign_Date_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Sign_Date_ID] AS [Sign_Date_ID],
         t0.[Student_ID] AS [Student_ID]
     FROM [tbl_sign_online] AS t0;
 
 CREATE VIEW [qry_sign_class_link1] AS
-    SELECT t1.[Department_id] AS [Department_id]
-    FROM ([tbl_sign_link_class1] AS t0 LEFT JOIN [tbl_sign_class] AS t1 ON t0.[Class_Id] = t1.[Class_id]);
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Department_ID] AS [Department_ID]
+    FROM [tbl_sign_link_class1] AS t0;
 
 CREATE VIEW [qry_sign_class_link2] AS
-    SELECT t1.[Department_id] AS [Department_id]
-    FROM ([tbl_sign_link_class1] AS t0 LEFT JOIN [tbl_sign_class] AS t1 ON t0.[Class_Id] = t1.[Class_id]);
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Department_ID] AS [Department_ID]
+    FROM [tbl_sign_link_class1] AS t0;
 
 CREATE VIEW [qry_sign_class_load] AS
-    SELECT t0.[Class_G] AS [Class_G],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Class_G] AS [Class_G],
         t0.[Class_id] AS [Class_id],
         t0.[Department_id] AS [Department_id]
     FROM [tbl_sign_class] AS t0;
@@ -4741,13 +4987,15 @@ CREATE VIEW [qry_sign_contact_student_offline] AS
     FROM [tbl_sign_student_offline] AS t0;
 
 CREATE VIEW [qry_sign_department_load] AS
-    SELECT t0.[Admin_password] AS [Admin_password],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Admin_password] AS [Admin_password],
         t0.[Department] AS [Department],
         t0.[Department_id] AS [Department_id]
     FROM [tbl_sign_department] AS t0;
 
 CREATE VIEW [qry_sign_find_online_pickup_surname_id] AS
-    SELECT t0.[Adult_ID] AS [Adult_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Adult_ID] AS [Adult_ID],
         t2.[Name] AS [Name],
         t0.[Notes] AS [Notes],
         t0.[Person_id] AS [Person_id],
@@ -4759,15 +5007,17 @@ CREATE VIEW [qry_sign_find_online_pickup_surname_id] AS
 
 CREATE VIEW [qry_sign_find_online_pickup_surname_id_with_notes] AS
     SELECT t0.*
-    FROM [tbl_id_surname] AS t0;
+    FROM [tbl_sign_online] AS t0;
 
 CREATE VIEW [qry_sign_find_student_class_offline] AS
-    SELECT t1.[Class_ID] AS [Class_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Class_ID] AS [Class_ID],
         t0.[Student_Id] AS [Student_Id]
     FROM ([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_offline] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
 
 CREATE VIEW [qry_sign_find_student_class_online] AS
-    SELECT t1.[Class_Id] AS [Class_Id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Class_Id] AS [Class_Id],
         t0.[person_id] AS [person_id],
         t0.[Student_Id] AS [Student_Id]
     FROM ([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_sign_online] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
@@ -4777,11 +5027,13 @@ CREATE VIEW [qry_sign_find_teacher_class_online] AS
     FROM [tbl_sign_teacher_class] AS t0;
 
 CREATE VIEW [qry_sign_link_teacher] AS
-    SELECT t0.[Department_ID] AS [Department_ID]
-    FROM [tbl_sign_teacher] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Department_ID] AS [Department_ID]
+    FROM [tbl_sign_link_class1] AS t0;
 
 CREATE VIEW [qry_sign_load_dates] AS
-    SELECT t0.[Sign_Date] AS [Sign_Date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Sign_Date] AS [Sign_Date],
         t0.[Sign_date_Id] AS [Sign_date_Id]
     FROM [tbl_sign_date] AS t0;
 
@@ -4794,11 +5046,13 @@ CREATE VIEW [qry_sign_load_link_class2] AS
     FROM [tbl_sign_link_class1] AS t0;
 
 CREATE VIEW [qry_sign_load_offline_in_out] AS
-    SELECT t0.[Sign_Date_ID] AS [Sign_Date_ID]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Sign_Date_ID] AS [Sign_Date_ID]
     FROM [tbl_sign_offline] AS t0;
 
 CREATE VIEW [qry_sign_load_offline_students_with_class] AS
-    SELECT t2.[Class_G] AS [Class_G],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t2.[Class_G] AS [Class_G],
         t1.[Class_ID] AS [Class_ID],
         t0.[Custody_Alert] AS [Custody_Alert],
         t0.[Family_Violence] AS [Family_Violence],
@@ -4815,11 +5069,13 @@ CREATE VIEW [qry_sign_load_offline_students_with_class] AS
     FROM ((((([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_offline] AS t1 ON t0.[Student_Id] = t1.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t2 ON t1.[Class_ID] = t2.[Class_id]) LEFT JOIN [tbl_sign_student_online] AS t3 ON t0.[Student_Id] = t3.[Student_Id]) LEFT JOIN [tbl_personal_details] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_people] AS t5 ON t3.[person_id] = t5.[Person_ID]);
 
 CREATE VIEW [qry_sign_load_online_in_out] AS
-    SELECT t0.[Sign_Date_ID] AS [Sign_Date_ID]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Sign_Date_ID] AS [Sign_Date_ID]
     FROM [tbl_sign_online] AS t0;
 
 CREATE VIEW [qry_sign_load_online_students] AS
-    SELECT t0.[Custody_Alert] AS [Custody_Alert],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Custody_Alert] AS [Custody_Alert],
         t0.[Family_Violence] AS [Family_Violence],
         t0.[Medical] AS [Medical],
         t2.[Name] AS [Name],
@@ -4832,7 +5088,8 @@ CREATE VIEW [qry_sign_load_online_students] AS
     FROM (([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_sign_load_online_students_with_class] AS
-    SELECT t0.[Class_G] AS [Class_G],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Class_G] AS [Class_G],
         t0.[Class_id] AS [Class_id],
         t3.[Name] AS [Name],
         t2.[person_id] AS [person_id],
@@ -4845,10 +5102,11 @@ CREATE VIEW [qry_sign_load_teacher_link] AS
     FROM [tbl_sign_teacher] AS t0;
 
 CREATE VIEW [qry_sign_main_menu_load_offline_students_with_class] AS
-    SELECT t2.[Class_G] AS [Class_G],
-        t1.[Class_ID] AS [Class_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t2.[Class_G] AS [Class_G],
+        t1.[Class_Id] AS [Class_Id],
         t0.[Custody_Alert] AS [Custody_Alert],
-        t2.[Department_id] AS [Department_id],
+        t1.[Department_ID] AS [Department_ID],
         t0.[Dept_Position] AS [Dept_Position],
         t0.[Family_Violence] AS [Family_Violence],
         t0.[Given] AS [Given],
@@ -4861,13 +5119,14 @@ CREATE VIEW [qry_sign_main_menu_load_offline_students_with_class] AS
         t0.[Student_Id] AS [Student_Id],
         t0.[Surname] AS [Surname],
         t4.[surname_hidden] AS [surname_hidden]
-    FROM ((((([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_offline] AS t1 ON t0.[Student_Id] = t1.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t2 ON t1.[Class_ID] = t2.[Class_id]) LEFT JOIN [tbl_sign_student_online] AS t3 ON t0.[Student_Id] = t3.[Student_Id]) LEFT JOIN [tbl_personal_details] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_people] AS t5 ON t3.[person_id] = t5.[Person_ID]);
+    FROM ((((([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_link_class1] AS t1 ON t0.[Student_Id] = t1.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t2 ON t1.[Class_Id] = t2.[Class_id]) LEFT JOIN [tbl_sign_student_online] AS t3 ON t0.[Student_Id] = t3.[Student_Id]) LEFT JOIN [tbl_personal_details] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_people] AS t5 ON t3.[person_id] = t5.[Person_ID]);
 
 CREATE VIEW [qry_sign_main_menu_load_online_students_with_class] AS
-    SELECT t3.[Class_G] AS [Class_G],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t3.[Class_G] AS [Class_G],
         t2.[Class_Id] AS [Class_Id],
         t0.[Custody_Alert] AS [Custody_Alert],
-        t3.[Department_id] AS [Department_id],
+        t2.[Department_ID] AS [Department_ID],
         t4.[Dept_Position] AS [Dept_Position],
         t0.[Family_Violence] AS [Family_Violence],
         t1.[Name] AS [Name],
@@ -4876,28 +5135,32 @@ CREATE VIEW [qry_sign_main_menu_load_online_students_with_class] AS
         t0.[Protection_Order] AS [Protection_Order],
         t0.[Student_Id] AS [Student_Id],
         t1.[Surname_ID] AS [Surname_ID]
-    FROM (((([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_sign_online] AS t2 ON t0.[Student_Id] = t2.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t3 ON t2.[Class_Id] = t3.[Class_id]) LEFT JOIN [tbl_sign_student_offline] AS t4 ON t0.[Student_Id] = t4.[Student_Id]);
+    FROM (((([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_sign_link_class1] AS t2 ON t0.[Student_Id] = t2.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t3 ON t2.[Class_Id] = t3.[Class_id]) LEFT JOIN [tbl_sign_student_offline] AS t4 ON t0.[Student_Id] = t4.[Student_Id]);
 
 CREATE VIEW [qry_sign_offline_date_filter] AS
     SELECT t0.*
     FROM [tbl_sign_date] AS t0;
 
 CREATE VIEW [qry_sign_offline_student_records_class_order] AS
-    SELECT t1.[Sign_Date_ID] AS [Sign_Date_ID]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Sign_Date_ID] AS [Sign_Date_ID]
     FROM ([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_offline] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
 
 CREATE VIEW [qry_sign_offline_student_records_date_order] AS
-    SELECT t1.[Sign_Date_ID] AS [Sign_Date_ID]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Sign_Date_ID] AS [Sign_Date_ID]
     FROM ([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_offline] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
 
 CREATE VIEW [qry_sign_offline_visitor_pickup_load_names] AS
-    SELECT t0.[Adult_ID] AS [Adult_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Adult_ID] AS [Adult_ID],
         t0.[Given] AS [Given],
         t0.[Surname] AS [Surname]
     FROM [tbl_sign_parent_offline] AS t0;
 
 CREATE VIEW [qry_sign_offline_visitor_student_load_names] AS
-    SELECT t0.[Given] AS [Given],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Given] AS [Given],
         t0.[Student_Id] AS [Student_Id],
         t0.[Surname] AS [Surname]
     FROM [tbl_sign_student_offline] AS t0;
@@ -4907,22 +5170,26 @@ CREATE VIEW [qry_sign_online_date_filter] AS
     FROM [tbl_sign_date] AS t0;
 
 CREATE VIEW [qry_sign_online_student_records_class_order] AS
-    SELECT t1.[Sign_Date_ID] AS [Sign_Date_ID]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Sign_Date_ID] AS [Sign_Date_ID]
     FROM ([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_sign_online] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
 
 CREATE VIEW [qry_sign_online_student_records_date_order] AS
-    SELECT t1.[Sign_Date_ID] AS [Sign_Date_ID]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Sign_Date_ID] AS [Sign_Date_ID]
     FROM ([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_sign_online] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
 
 CREATE VIEW [qry_sign_pickup_student_offline_parent_offline] AS
-    SELECT t0.[Adult_ID] AS [Adult_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Adult_ID] AS [Adult_ID],
         t0.[Given] AS [Given],
         t0.[student_id] AS [student_id],
         t0.[Surname] AS [Surname]
     FROM [tbl_sign_parent_offline] AS t0;
 
 CREATE VIEW [qry_sign_pickup_student_offline_parent_online] AS
-    SELECT t0.[Adult_ID] AS [Adult_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Adult_ID] AS [Adult_ID],
         t2.[Name] AS [Name],
         t1.[person_id] AS [person_id],
         t0.[student_id] AS [student_id],
@@ -4930,80 +5197,90 @@ CREATE VIEW [qry_sign_pickup_student_offline_parent_online] AS
     FROM (([tbl_sign_parent_offline] AS t0 LEFT JOIN [tbl_sign_student_online] AS t1 ON t0.[student_id] = t1.[Student_Id]) LEFT JOIN [tbl_people] AS t2 ON t1.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_sign_pickup_student_online_parent_offline] AS
-    SELECT t0.[Adult_ID] AS [Adult_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Adult_ID] AS [Adult_ID],
         t0.[Given] AS [Given],
         t0.[student_id] AS [student_id],
         t0.[Surname] AS [Surname]
     FROM [tbl_sign_parent_offline] AS t0;
 
 CREATE VIEW [qry_sign_pickup_student_online_parent_online] AS
-    SELECT t0.[Adult_ID] AS [Adult_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Adult_ID] AS [Adult_ID],
         t2.[Name] AS [Name],
         t0.[Person_id] AS [Person_id],
-        t1.[student_id] AS [student_id],
+        t3.[Student_Id] AS [Student_Id],
         t1.[Surname] AS [Surname]
-    FROM (([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_sign_parent_offline] AS t1 ON t0.[Adult_ID] = t1.[Adult_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]);
+    FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_sign_student_online] AS t3 ON t0.[Person_id] = t3.[person_id]);
 
 CREATE VIEW [qry_sign_sms_email_load] AS
     SELECT t0.*
     FROM [tbl_sign_date] AS t0;
 
 CREATE VIEW [qry_sign_teacher_load] AS
-    SELECT t2.[Name] AS [Name],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Name] AS [Name],
         t0.[person_id] AS [person_id],
-        t1.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id],
+        t0.[Surname] AS [Surname],
+        t0.[surname_id] AS [surname_id],
         t0.[Teacher_Id] AS [Teacher_Id]
-    FROM (([tbl_sign_teacher] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
+    FROM [tbl_sign_teacher] AS t0;
 
 CREATE VIEW [qry_sign_teacher_load_with_class] AS
-    SELECT t0.[Class_G] AS [Class_G],
-        t0.[Class_id] AS [Class_id],
-        t0.[Department_id] AS [Department_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t2.[Class_G] AS [Class_G],
+        t0.[Class_Id] AS [Class_Id],
+        t2.[Department_id] AS [Department_id],
         t0.[Dept_Position] AS [Dept_Position],
-        t2.[Name] AS [Name],
+        t1.[Name] AS [Name],
         t1.[person_id] AS [person_id],
-        t0.[Position1] AS [Position1],
-        t2.[Surname_ID] AS [Surname_ID],
-        t1.[Teacher_Id] AS [Teacher_Id]
-    FROM (([tbl_sign_class] AS t0 LEFT JOIN [tbl_sign_teacher] AS t1 ON t0.[Department_id] = t1.[Department_ID]) LEFT JOIN [tbl_people] AS t2 ON t1.[person_id] = t2.[Person_ID]);
+        t2.[Position1] AS [Position1],
+        t1.[surname_id] AS [surname_id],
+        t0.[Teacher_Id] AS [Teacher_Id]
+    FROM (([tbl_sign_teacher_class] AS t0 LEFT JOIN [tbl_sign_teacher] AS t1 ON t0.[Teacher_Id] = t1.[Teacher_Id]) LEFT JOIN [tbl_sign_class] AS t2 ON t0.[Class_Id] = t2.[Class_id]);
 
 CREATE VIEW [qry_sms_access_family] AS
-    SELECT t0.[person_id] AS [person_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[person_id] AS [person_id],
         t0.[Surname_ID] AS [Surname_ID]
     FROM [tbl_family_date] AS t0;
 
 CREATE VIEW [qry_sms_all] AS
-    SELECT t0.[List_id] AS [List_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[list_id] AS [list_id],
         t0.[Person_ID] AS [Person_ID]
-    FROM [tbl_list_groups] AS t0;
+    FROM [tbl_sms_history] AS t0;
 
 CREATE VIEW [qry_sms_history] AS
-    SELECT t0.[history_id] AS [history_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[history_id] AS [history_id],
         t0.[Record] AS [Record]
-    FROM [tbl_id_email_history] AS t0;
+    FROM [tbl_sms_history] AS t0;
 
 CREATE VIEW [qry_sms_list_edit] AS
-    SELECT t1.[forced_list] AS [forced_list],
-        t1.[forced_person] AS [forced_person],
-        t1.[List_id] AS [List_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t2.[forced_list] AS [forced_list],
+        t2.[forced_person] AS [forced_person],
+        t0.[list_id] AS [list_id],
         t0.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
-        t0.[preferred_name] AS [preferred_name],
-        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t2.[Surname] AS [Surname],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_list_groups] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t0.[Surname] AS [Surname],
+        t0.[surname_ID] AS [surname_ID]
+    FROM (([tbl_sms_history] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_list_groups] AS t2 ON t0.[list_id] = t2.[List_id]);
 
 CREATE VIEW [qry_sms_list_edit_family_details] AS
-    SELECT t0.[family_fax] AS [family_fax],
-        t0.[family_Mobile] AS [family_Mobile],
-        t0.[phone] AS [phone],
-        t0.[surname_id] AS [surname_id]
-    FROM [tbl_address] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[family_fax] AS [family_fax],
+        t1.[family_Mobile] AS [family_Mobile],
+        t1.[phone] AS [phone],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_family_date] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[Surname_ID] = t1.[surname_id]);
 
 CREATE VIEW [qry_sms_list_edit_individual_details] AS
-    SELECT t0.[business_fax] AS [business_fax],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[business_fax] AS [business_fax],
         t0.[Business_Phone] AS [Business_Phone],
         t0.[Mobile_Phone] AS [Mobile_Phone],
         t1.[Name] AS [Name],
@@ -5015,106 +5292,121 @@ CREATE VIEW [qry_sms_list_edit_individual_details] AS
     FROM ([tbl_personal_details] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
 CREATE VIEW [qry_sms_list_forced_name] AS
-    SELECT t0.[Name] AS [Name],
-        t0.[Position1] AS [Position1],
-        t0.[preferred_name] AS [preferred_name],
-        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM [tbl_people] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Name] AS [Name],
+        t1.[Position1] AS [Position1],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t0.[surname_ID] AS [surname_ID]
+    FROM ([tbl_sms_history] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
 CREATE VIEW [qry_sms_main_menu_group] AS
-    SELECT t0.[business_fax] AS [business_fax],
-        t0.[Business_Phone] AS [Business_Phone],
-        t0.[Bussiness_fax_hidden] AS [Bussiness_fax_hidden],
-        t0.[Bussiness_phone_hidden] AS [Bussiness_phone_hidden],
-        t1.[family_fax] AS [family_fax],
-        t1.[family_fax_hidden] AS [family_fax_hidden],
-        t1.[family_Mobile] AS [family_Mobile],
-        t1.[family_mobile_hidden] AS [family_mobile_hidden],
-        t0.[Mobile_hidden] AS [Mobile_hidden],
-        t0.[Mobile_Phone] AS [Mobile_Phone],
-        t2.[Name] AS [Name],
-        t0.[other_surname] AS [other_surname],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[business_fax] AS [business_fax],
+        t1.[Business_Phone] AS [Business_Phone],
+        t1.[Bussiness_fax_hidden] AS [Bussiness_fax_hidden],
+        t1.[Bussiness_phone_hidden] AS [Bussiness_phone_hidden],
+        t2.[family_fax] AS [family_fax],
+        t2.[family_fax_hidden] AS [family_fax_hidden],
+        t2.[family_Mobile] AS [family_Mobile],
+        t2.[family_mobile_hidden] AS [family_mobile_hidden],
+        t1.[Mobile_hidden] AS [Mobile_hidden],
+        t1.[Mobile_Phone] AS [Mobile_Phone],
+        t0.[Name] AS [Name],
+        t1.[other_surname] AS [other_surname],
         t0.[Person_ID] AS [Person_ID],
-        t1.[phone] AS [phone],
-        t1.[phone_hidden] AS [phone_hidden],
-        t2.[Position1] AS [Position1],
+        t2.[phone] AS [phone],
+        t2.[phone_hidden] AS [phone_hidden],
+        t3.[Position1] AS [Position1],
         t0.[Surname] AS [Surname],
-        t0.[surname_hidden] AS [surname_hidden],
-        t0.[Surname_id] AS [Surname_id]
-    FROM (([tbl_personal_details] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[Surname_id] = t1.[surname_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+        t1.[surname_hidden] AS [surname_hidden],
+        t0.[surname_ID] AS [surname_ID]
+    FROM ((([tbl_sms_history] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[surname_ID] = t2.[surname_id]) LEFT JOIN [tbl_people] AS t3 ON t0.[Person_ID] = t3.[Person_ID]);
 
 CREATE VIEW [qry_sms_report] AS
     SELECT t0.*
-    FROM [tbl_sms_setup] AS t0;
+    FROM [tbl_sms_history] AS t0;
 
 CREATE VIEW [qry_status_all] AS
-    SELECT t0.[Person_ID] AS [Person_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_ID],
         t0.[Status_ID] AS [Status_ID]
     FROM [tbl_status] AS t0;
 
 CREATE VIEW [qry_status_list] AS
-    SELECT t0.[Status] AS [Status],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Status] AS [Status],
         t0.[Status_Id] AS [Status_Id]
     FROM [tbl_status_setup] AS t0;
 
 CREATE VIEW [qry_status_load] AS
-    SELECT t0.[Person_ID] AS [Person_ID],
-        t1.[Status] AS [Status],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[status] AS [status],
         t0.[Status_ID] AS [Status_ID]
-    FROM ([tbl_status] AS t0 LEFT JOIN [tbl_status_setup] AS t1 ON t0.[Status_ID] = t1.[Status_Id]);
+    FROM [tbl_status] AS t0;
 
 CREATE VIEW [qry_suburb_list] AS
-    SELECT t0.[postcode] AS [postcode],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[postcode] AS [postcode],
         t0.[suburb] AS [suburb],
         t0.[suburb_id] AS [suburb_id]
     FROM [tbl_suburb_setup] AS t0;
 
 CREATE VIEW [qry_suburb_load] AS
-    SELECT t0.[postcode_var] AS [postcode_var],
-        t1.[suburb] AS [suburb],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[postcode_var] AS [postcode_var],
+        t0.[suburb] AS [suburb],
         t0.[Surname_ID] AS [Surname_ID]
-    FROM ([tbl_suburb] AS t0 LEFT JOIN [tbl_suburb_setup] AS t1 ON t0.[Suburb_ID] = t1.[suburb_id]);
+    FROM [tbl_suburb] AS t0;
 
 CREATE VIEW [qry_title_list] AS
-    SELECT t0.[Title] AS [Title],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Title] AS [Title],
         t0.[title_id] AS [title_id]
     FROM [tbl_title] AS t0;
 
 CREATE VIEW [qry_venue_booking_find_administrator_name] AS
-    SELECT t1.[Administrator_Name] AS [Administrator_Name],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Administrator_Name] AS [Administrator_Name],
         t0.[Booking_ID] AS [Booking_ID]
     FROM ([tbl_venue_booking_administrator] AS t0 LEFT JOIN [tbl_venue_administrator_setup] AS t1 ON t0.[Administrator_ID] = t1.[Administrator_Id]);
 
 CREATE VIEW [qry_venue_booking_find_room_name] AS
-    SELECT t0.[Booking_ID] AS [Booking_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Booking_ID] AS [Booking_ID],
         t1.[Room_Name] AS [Room_Name]
     FROM ([tbl_venue_booking_room] AS t0 LEFT JOIN [tbl_venue_room_setup] AS t1 ON t0.[Room_ID] = t1.[Room_Id]);
 
 CREATE VIEW [qry_venue_load_administrator] AS
-    SELECT t0.[Administrator_Id] AS [Administrator_Id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Administrator_Id] AS [Administrator_Id],
         t0.[Administrator_Name] AS [Administrator_Name],
         t0.[Venue_Project_Id] AS [Venue_Project_Id]
     FROM [tbl_venue_administrator_setup] AS t0;
 
 CREATE VIEW [qry_venue_load_event] AS
-    SELECT t0.[Event_Id] AS [Event_Id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Event_Id] AS [Event_Id],
         t0.[Event_Name] AS [Event_Name],
         t0.[Venue_Project_Id] AS [Venue_Project_Id]
     FROM [tbl_venue_event_setup] AS t0;
 
 CREATE VIEW [qry_venue_load_event_via_booking_id] AS
-    SELECT t0.[Booking_ID] AS [Booking_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Booking_ID] AS [Booking_ID],
         t0.[Event] AS [Event]
     FROM [tbl_venue_booking_details] AS t0;
 
 CREATE VIEW [qry_venue_load_project] AS
-    SELECT t0.[Venue_project_id] AS [Venue_project_id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Venue_project_id] AS [Venue_project_id],
         t0.[Venue_project_Name] AS [Venue_project_Name]
     FROM [tbl_venue_project_setup] AS t0;
 
 CREATE VIEW [qry_venue_load_records] AS
-    SELECT t2.[Administrator_Id] AS [Administrator_Id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t2.[Administrator_Id] AS [Administrator_Id],
         t0.[Alert_Reminder] AS [Alert_Reminder],
         t0.[Booking1_Date_To] AS [Booking1_Date_To],
         t0.[Booking_Finish] AS [Booking_Finish],
@@ -5144,17 +5436,20 @@ CREATE VIEW [qry_venue_load_records] AS
     FROM ((([tbl_venue_booking] AS t0 LEFT JOIN [tbl_venue_booking_details] AS t1 ON t0.[Booking_ID] = t1.[Booking_ID]) LEFT JOIN [tbl_venue_administrator_setup] AS t2 ON t0.[Venue_Project_Id] = t2.[Venue_Project_Id]) LEFT JOIN [tbl_venue_booking_room] AS t3 ON t0.[Booking_ID] = t3.[Booking_ID]);
 
 CREATE VIEW [qry_venue_load_records2] AS
-    SELECT t0.[Venue_Project_Id] AS [Venue_Project_Id]
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Venue_Project_Id] AS [Venue_Project_Id]
     FROM [tbl_alert_venue] AS t0;
 
 CREATE VIEW [qry_venue_load_records_room] AS
-    SELECT t1.[Booking_ID] AS [Booking_ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Booking_ID] AS [Booking_ID],
         t0.[Room_Name] AS [Room_Name],
         t0.[Venue_Project_Id] AS [Venue_Project_Id]
     FROM ([tbl_venue_room_setup] AS t0 LEFT JOIN [tbl_venue_booking_room] AS t1 ON t0.[Room_Id] = t1.[Room_ID]);
 
 CREATE VIEW [qry_venue_load_room] AS
-    SELECT t0.[Room_Id] AS [Room_Id],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Room_Id] AS [Room_Id],
         t0.[Room_Name] AS [Room_Name],
         t0.[Venue_Project_Id] AS [Venue_Project_Id]
     FROM [tbl_venue_room_setup] AS t0;
@@ -5162,63 +5457,71 @@ CREATE VIEW [qry_venue_load_room] AS
 CREATE VIEW [qry_visitation_request_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[email] AS [email],
-        t1.[name] AS [name],
+        t0.[name] AS [name],
         t0.[Person_id] AS [Person_id],
         t0.[Pre_notes] AS [Pre_notes],
         t0.[Request_Date] AS [Request_Date],
         t0.[Requested_by] AS [Requested_by],
-        t1.[surname] AS [surname],
+        t0.[surname] AS [surname],
         t0.[surname_id] AS [surname_id],
         t0.[team_id] AS [team_id]
-    FROM ([tbl_visitation_request] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[team_id] = t1.[team_id]);
+    FROM [tbl_visitation_request] AS t0;
 
 CREATE VIEW [qry_visitation_team_load] AS
-    SELECT t1.[team] AS [team],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Team] AS [Team],
         t0.[team_id] AS [team_id]
-    FROM ([tbl_visitation_team_members] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[team_id] = t1.[team_id]);
+    FROM [tbl_visitation_team_members] AS t0;
 
 CREATE VIEW [qry_visitation_team_members] AS
-    SELECT t1.[name] AS [name],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Name] AS [Name],
         t0.[Person_id] AS [Person_id],
         t0.[position1] AS [position1],
-        t1.[surname] AS [surname],
-        t2.[surname_id] AS [surname_id],
+        t0.[Surname] AS [Surname],
+        t0.[surname_id] AS [surname_id],
         t0.[team_id] AS [team_id]
-    FROM (([tbl_visitation_team_members] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[team_id] = t1.[team_id]) LEFT JOIN [tbl_visitation_request] AS t2 ON t0.[Person_id] = t2.[Person_id]);
+    FROM [tbl_visitation_team_members] AS t0;
 
 CREATE VIEW [qry_weekly_load] AS
-    SELECT t0.[group1] AS [group1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[group1] AS [group1],
         t0.[group_id] AS [group_id],
         t0.[group_type] AS [group_type],
         t0.[weekly_project_id] AS [weekly_project_id]
     FROM [tbl_weekly_group] AS t0;
 
 CREATE VIEW [qry_weekly_load_dates] AS
-    SELECT t0.[Weekly_date] AS [Weekly_date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Weekly_date] AS [Weekly_date],
         t0.[Weekly_date_id] AS [Weekly_date_id],
         t0.[Weekly_project_id] AS [Weekly_project_id]
     FROM [tbl_weekly_date] AS t0;
 
 CREATE VIEW [qry_weekly_load_groups] AS
-    SELECT t0.[group1] AS [group1],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[group1] AS [group1],
         t0.[group_id] AS [group_id],
         t0.[group_type] AS [group_type],
         t0.[weekly_project_id] AS [weekly_project_id]
     FROM [tbl_weekly_group] AS t0;
 
 CREATE VIEW [qry_weekly_load_project] AS
-    SELECT t0.[Weekly_project] AS [Weekly_project],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Weekly_project] AS [Weekly_project],
         t0.[Weekly_project_id] AS [Weekly_project_id]
     FROM [tbl_weekly_project] AS t0;
 
 CREATE VIEW [qry_weekly_memo] AS
-    SELECT t0.[Weekly_date] AS [Weekly_date],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[weekly_date] AS [weekly_date],
         t0.[Weekly_date_id] AS [Weekly_date_id],
         t0.[Weekly_project_id] AS [Weekly_project_id]
-    FROM [tbl_weekly_date] AS t0;
+    FROM [tbl_weekly_memo] AS t0;
 
 CREATE VIEW [qry_weekly_output_anlaysis] AS
-    SELECT t2.[amount] AS [amount],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t2.[amount] AS [amount],
         t1.[group_id] AS [group_id],
         t0.[Weekly_date] AS [Weekly_date],
         t0.[Weekly_project_id] AS [Weekly_project_id]

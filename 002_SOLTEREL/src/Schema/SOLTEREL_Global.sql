@@ -2,7 +2,8 @@
 -- that the SQL strings of 002/003 name and the columns their callers read. Plain SQLite DDL run through the Jet stand-in.
 -- Every table has the autonumber key Dummy_Key that the command builder and the callers use; Number and Yes/No
 -- columns default to 0, as Access gives them. Where callers spell a column two ways, each spelling is a column of
--- its own (the fullest use); a note above a table names any such pair within it.
+-- its own (the fullest use); a note above a table names any such pair within it. Each view carries the Dummy_Key
+-- of its first table, so that the command builder can edit, add and delete rows of a one-table view.
 
 CREATE TABLE [church_db_names] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -118,12 +119,9 @@ CREATE TABLE [tbl_map_config] (
 
 CREATE TABLE [tbl_map_landmark] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [birthdate] DATETIME,
     [Landmark] TEXT,
     [Map] TEXT,
-    [position1] LONG DEFAULT 0,
-    [Ref] TEXT,
-    [res_map] TEXT
+    [Ref] TEXT
 );
 
 CREATE TABLE [tbl_map_layout] (
@@ -265,11 +263,13 @@ INSERT INTO [tbl_sms_setup] DEFAULT VALUES;
 INSERT INTO [tbl_map_config] DEFAULT VALUES;
 
 CREATE VIEW [qry_load_label] AS
-    SELECT t0.[ID] AS [ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[ID] AS [ID],
         t0.[Label_Name] AS [Label_Name]
     FROM [tbl_label_master_list] AS t0;
 
 CREATE VIEW [qry_load_tag] AS
-    SELECT t0.[ID] AS [ID],
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[ID] AS [ID],
         t0.[tag_Name] AS [tag_Name]
     FROM [tbl_tag_master_list] AS t0;
