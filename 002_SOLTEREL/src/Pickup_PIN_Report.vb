@@ -36,7 +36,7 @@ Public Class Pickup_PIN_Report
 8:            eArgs.EOF = False
 9:            adult_id = Val(Master_Table.Rows(pos).Item("adult_Id"))
 10:           If Class_Room_Tagging_filter_find(adult_id) Then
-11:               If CInt(Master_Table.Rows(pos).Item("Mode")) = State.Pickup Then
+11:               If CInt(Master_Table.Rows(pos).Item("Mode")) = Enums.State.Pickup Then
 12:                   ourrows = DtsetMV0.Tables("P").Select("adult_id=" & Str(adult_id))
 13:               Else
 14:                   ourrows = DtsetMV0.Tables("I").Select("adult_id=" & Str(adult_id))
