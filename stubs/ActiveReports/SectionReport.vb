@@ -69,6 +69,7 @@ Namespace GrapeCity.ActiveReports
         Public Property PrintWidth As Single = 6.5
         Public Property MasterReport As Boolean
         Public Property Script As String = ""
+        Public Property ScriptLanguage As String = ""
         Public Property UserData As Object
         Public Property Watermark As Image
         Public Property WatermarkAlignment As PictureAlignment

@@ -1,0 +1,245 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Public Class Students_1_Details
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'NOTE: The following procedure is required by the ActiveReports Designer
+    'It can be modified using the ActiveReports Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.Detail1 = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.lb1 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Alerts = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.lb2 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Medical = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.lb3 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Pickups = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.lb4 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Address = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.lb5 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Class_L = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.lb6 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Notes = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.lb7 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Added = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        CType(Me.lb1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Alerts, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lb2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Medical, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lb3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Pickups, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lb4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Address, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lb5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Class_L, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lb6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Notes, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lb7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Added, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail1
+        '
+        Me.Detail1.CanShrink = True
+        Me.Detail1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lb1, Me.Alerts, Me.lb2, Me.Medical, Me.lb3, Me.Pickups, Me.lb4, Me.Address, Me.lb5, Me.Class_L, Me.lb6, Me.Notes, Me.lb7, Me.Added})
+        Me.Detail1.Height = 1.444882!
+        Me.Detail1.Name = "Detail1"
+        '
+        'lb1
+        '
+        Me.lb1.CanShrink = True
+        Me.lb1.Height = 0.19685!
+        Me.lb1.Left = 0!
+        Me.lb1.Name = "lb1"
+        Me.lb1.Style = "font-size: 9.75pt; font-weight: bold"
+        Me.lb1.Text = "lb1"
+        Me.lb1.Top = 0!
+        Me.lb1.Width = 0.885512!
+        '
+        'Alerts
+        '
+        Me.Alerts.CanShrink = True
+        Me.Alerts.Height = 0.19685!
+        Me.Alerts.Left = 0.905512!
+        Me.Alerts.Name = "Alerts"
+        Me.Alerts.Style = "font-size: 9.75pt"
+        Me.Alerts.Text = "Alerts"
+        Me.Alerts.Top = 0!
+        Me.Alerts.Width = 5.393701!
+        '
+        'lb2
+        '
+        Me.lb2.CanShrink = True
+        Me.lb2.Height = 0.19685!
+        Me.lb2.Left = 0!
+        Me.lb2.Name = "lb2"
+        Me.lb2.Style = "font-size: 9.75pt; font-weight: bold"
+        Me.lb2.Text = "lb2"
+        Me.lb2.Top = 0.200787!
+        Me.lb2.Width = 0.885512!
+        '
+        'Medical
+        '
+        Me.Medical.CanShrink = True
+        Me.Medical.Height = 0.19685!
+        Me.Medical.Left = 0.905512!
+        Me.Medical.Name = "Medical"
+        Me.Medical.Style = "font-size: 9.75pt"
+        Me.Medical.Text = "Medical"
+        Me.Medical.Top = 0.200787!
+        Me.Medical.Width = 5.393701!
+        '
+        'lb3
+        '
+        Me.lb3.CanShrink = True
+        Me.lb3.Height = 0.19685!
+        Me.lb3.Left = 0!
+        Me.lb3.Name = "lb3"
+        Me.lb3.Style = "font-size: 9.75pt; font-weight: bold"
+        Me.lb3.Text = "lb3"
+        Me.lb3.Top = 0.401575!
+        Me.lb3.Width = 0.885512!
+        '
+        'Pickups
+        '
+        Me.Pickups.CanShrink = True
+        Me.Pickups.Height = 0.19685!
+        Me.Pickups.Left = 0.905512!
+        Me.Pickups.Name = "Pickups"
+        Me.Pickups.Style = "font-size: 9.75pt"
+        Me.Pickups.Text = "Pickups"
+        Me.Pickups.Top = 0.401575!
+        Me.Pickups.Width = 5.393701!
+        '
+        'lb4
+        '
+        Me.lb4.CanShrink = True
+        Me.lb4.Height = 0.19685!
+        Me.lb4.Left = 0!
+        Me.lb4.Name = "lb4"
+        Me.lb4.Style = "font-size: 9.75pt; font-weight: bold"
+        Me.lb4.Text = "lb4"
+        Me.lb4.Top = 0.602362!
+        Me.lb4.Width = 0.885512!
+        '
+        'Address
+        '
+        Me.Address.CanShrink = True
+        Me.Address.Height = 0.19685!
+        Me.Address.Left = 0.905512!
+        Me.Address.Name = "Address"
+        Me.Address.Style = "font-size: 9.75pt"
+        Me.Address.Text = "Address"
+        Me.Address.Top = 0.602362!
+        Me.Address.Width = 5.393701!
+        '
+        'lb5
+        '
+        Me.lb5.CanShrink = True
+        Me.lb5.Height = 0.19685!
+        Me.lb5.Left = 0!
+        Me.lb5.Name = "lb5"
+        Me.lb5.Style = "font-size: 9.75pt; font-weight: bold"
+        Me.lb5.Text = "lb5"
+        Me.lb5.Top = 0.80315!
+        Me.lb5.Width = 0.885512!
+        '
+        'Class_L
+        '
+        Me.Class_L.CanShrink = True
+        Me.Class_L.Height = 0.19685!
+        Me.Class_L.Left = 0.905512!
+        Me.Class_L.Name = "Class_L"
+        Me.Class_L.Style = "font-size: 9.75pt"
+        Me.Class_L.Text = "Class_L"
+        Me.Class_L.Top = 0.80315!
+        Me.Class_L.Width = 5.393701!
+        '
+        'lb6
+        '
+        Me.lb6.CanShrink = True
+        Me.lb6.Height = 0.19685!
+        Me.lb6.Left = 0!
+        Me.lb6.Name = "lb6"
+        Me.lb6.Style = "font-size: 9.75pt; font-weight: bold"
+        Me.lb6.Text = "lb6"
+        Me.lb6.Top = 1.003937!
+        Me.lb6.Width = 0.885512!
+        '
+        'Notes
+        '
+        Me.Notes.CanShrink = True
+        Me.Notes.Height = 0.19685!
+        Me.Notes.Left = 0.905512!
+        Me.Notes.Name = "Notes"
+        Me.Notes.Style = "font-size: 9.75pt"
+        Me.Notes.Text = "Notes"
+        Me.Notes.Top = 1.003937!
+        Me.Notes.Width = 5.393701!
+        '
+        'lb7
+        '
+        Me.lb7.CanShrink = True
+        Me.lb7.Height = 0.19685!
+        Me.lb7.Left = 0!
+        Me.lb7.Name = "lb7"
+        Me.lb7.Style = "font-size: 9.75pt; font-weight: bold"
+        Me.lb7.Text = "lb7"
+        Me.lb7.Top = 1.204724!
+        Me.lb7.Width = 0.885512!
+        '
+        'Added
+        '
+        Me.Added.CanShrink = True
+        Me.Added.Height = 0.19685!
+        Me.Added.Left = 0.905512!
+        Me.Added.Name = "Added"
+        Me.Added.Style = "font-size: 9.75pt"
+        Me.Added.Text = "Added"
+        Me.Added.Top = 1.204724!
+        Me.Added.Width = 5.393701!
+        '
+        'Students_1_Details
+        '
+        Me.MasterReport = False
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 6.299213!
+        Me.Sections.Add(Me.Detail1)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Arial; font-style: normal; text-decoration: none; font-weight: normal; font-size: 10pt; color: Black", "Normal"))
+        CType(Me.lb1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Alerts, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lb2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Medical, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lb3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Pickups, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lb4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Address, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lb5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Class_L, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lb6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Notes, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lb7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Added, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+    End Sub
+    Private WithEvents Detail1 As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Private WithEvents lb1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Alerts As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents lb2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Medical As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents lb3 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Pickups As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents lb4 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Address As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents lb5 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Class_L As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents lb6 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Notes As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents lb7 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Added As GrapeCity.ActiveReports.SectionReportModel.TextBox
+End Class
