@@ -40,7 +40,7 @@ Public Class Analysis_Postal_Suburb
             For Each drow As DataRow In Family_Data_Reports.Family_Table_Data("XX", "suburb_id=" & suburb_id)
                 surname_id = Mrow(drow, "surname_id")
 
-                For ms = 0 To Master_Table.Rows.Count - 1
+                For ms As Integer = 0 To Master_Table.Rows.Count - 1
                     ' Column 2 of Master_Table is matched against surname_id, so every person row
                     ' of that surname adds one to this suburb's count.
                     If Master_Table.Rows(ms).Item(2) = surname_id Then
@@ -105,7 +105,7 @@ Public Class Analysis_Postal_Suburb
 
         Next
 
-        For ms = 0 To Master_Table.Rows.Count - 1
+        For ms As Integer = 0 To Master_Table.Rows.Count - 1
             If Individual_Group_Active(ms) = 1 Then People_with_group += 1
         Next
         ' Both totals share Total_Found as their base, so with and without always add up to it.

@@ -4,7 +4,7 @@ Public Class Finance_PIN_Check_List_1
     Private Sub PC_Report_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 
         ' fill in the basic information and graphics about the report
-        Setup_Report(Me, , , Title, Logo, Header_line, thin_line, thick_line, Footer_vision, Detail1, ReportHeader1, PageFooter1, Report_Name, Alpha_Label)
+        Setup_Report(Me, 0, 0, Title, Logo, Header_line, thin_line, thick_line, Footer_vision, Detail1, ReportHeader1, PageFooter1, Report_Name, Alpha_Label)
 
         Setup_Report_Data_Tables()
 
