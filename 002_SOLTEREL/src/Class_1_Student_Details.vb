@@ -1,8 +1,7 @@
 Imports GrapeCity.ActiveReports
 
 ''' <summary>
-''' The students of each class of Class_Detail_Report with their details: contacts as the
-''' student reports give them (pass3, pass4, pass14, pass25, pass26), alerts, pass12 address,
+''' The students of each class of Class_Detail_Report with their details: alerts, pass12 address,
 ''' pass16 classes, pass10 or pass11 notes, under the switches that load their tables there.
 ''' </summary>
 Public Class Class_1_Student_Details
@@ -33,11 +32,9 @@ Public Class Class_1_Student_Details
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As EventArgs) Handles Detail1.Format
         lb1.Text = "" : Alerts.Text = "" : lb2.Text = "" : Address.Text = "" : lb3.Text = "" : Class_L.Text = ""
         lb4.Text = "" : Notes.Text = ""
-        Dim Title As String = ""
         Student_Name.Text = ""
         If Pos = -1 Then Exit Sub
-        Dim Contact As String = Student_Details_Report_Contact_Details(Pos, Title)
-        Student_Name.Text = Master_Table.Rows(Pos).Item("Surname") & " " & Title & Master_Table.Rows(Pos).Item("Name") & Contact
+        Student_Name.Text = Master_Table.Rows(Pos).Item("Surname") & " " & Master_Table.Rows(Pos).Item("Name")
         Show_Item(lb1, "Alerts:", Alerts, Student_Details_Report_Alerts_Details(Pos, 1))
         If pass12 = -1 Then Show_Item(lb2, "Address:", Address, Student_Details_Report_Address_Details(Pos, 0))
         If pass16 = -1 Then Show_Item(lb3, "Class:", Class_L, Student_Details_Report_Class_Details(Pos, 0))

@@ -3,7 +3,8 @@ Imports GrapeCity.ActiveReports
 ''' <summary>
 ''' The details of the teacher on Master_Table's row Class_Room_Report_Position, beside that row
 ''' in Teachers_Detail_Report, each item under the switch that also loads its tables there:
-''' pass13 address, pass15 classes, pass10 the students of the teacher's classes, pass11 notes.
+''' pass13 address, pass15 classes (loaded in the class manager's report mode, 1, only), pass10 the
+''' students of the teacher's classes, pass11 notes.
 ''' </summary>
 Public Class Teachers_1_Details
 
@@ -12,7 +13,7 @@ Public Class Teachers_1_Details
         lb1.Text = "" : Address.Text = "" : lb2.Text = "" : Class_L.Text = "" : lb3.Text = "" : Students.Text = ""
         lb4.Text = "" : Notes.Text = ""
         If pass13 = -1 Then Show_Item(lb1, "Address:", Address, Teachers_Details_Report_Address_Details(Pos))
-        If pass15 = -1 Then Show_Item(lb2, "Class:", Class_L, Teacher_Details_Report_Class_Details(Pos))
+        If Class_Manager_Report_Mode = 1 AndAlso pass15 = -1 Then Show_Item(lb2, "Class:", Class_L, Teacher_Details_Report_Class_Details(Pos))
         If pass10 = -1 Then Show_Item(lb3, "Students:", Students, Teacher_Students_in_Class(Pos))
         If pass11 = -1 Then Show_Item(lb4, "Notes:", Notes, Class_Notes_Test(Teacher_Details_Report_Notes_Details(Pos)))
     End Sub
