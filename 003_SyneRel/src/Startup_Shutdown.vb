@@ -410,6 +410,9 @@ Module Startup_Shutdown
                     Application.DoEvents()
                 Loop
             End If
+            ' The background window holds the host's controls and keeps the program running.
+            open_background_window_to_load_controls()
+            Application.Run(Startup_Background)
         Catch ex As Exception
             ' An exception not handled inside a step abandons all remaining startup steps.
             Error_Record(11, ex)
@@ -652,7 +655,7 @@ Module Startup_Shutdown
         root_path = Application.StartupPath & "\"
         Working_Path = Application.StartupPath
         For i = Len(Working_Path) To 1 Step -1
-            If Mid(Working_Path, i, 1) = "\" Then
+            If Mid(Working_Path, i, 1) = "\" OrElse Mid(Working_Path, i, 1) = "/" Then
                 ' The parent of the startup folder plus PC_Master_Program. A startup path
                 ' "C:\Apps\Host" gives "C:\Apps\" & PC_Master_Program.
                 DB_path = Left(Working_Path, i) & PC_Master_Program
@@ -1034,9 +1037,6 @@ Module Startup_Shutdown
             Conflict_Decision_Global_How = 1
             Conflict_Decision_Global_Append = 1
         End If
-        Conflict_Decision_Global = 0
-        Conflict_Decision_Global_How = 1
-        Conflict_Decision_Global_Append = 1
     End Sub
 
     ''' <summary>
@@ -1153,7 +1153,7 @@ Module Startup_Shutdown
     Public updated_extra() As Integer
     Public Data_Folder As String
     Public Force_Refresh As Integer
-    Public Process_Records() As String
+    Public Process_Records(5000) As String
     Public Process_postion As Integer
     Public Forced_Date_Format As String
     Public Drop_Box_folder As String
@@ -1175,7 +1175,7 @@ Module Startup_Shutdown
         Dim Working_Path As String
         ' The first three characters of the system directory are the system drive root, for
         ' example "C:\", plus "Pastoral_Care_Data\".
-        local_data_folder = System.Environment.SystemDirectory.Substring(0, 3) & "Pastoral_Care_Data\"
+        local_data_folder = Left(System.Environment.SystemDirectory, 3) & "Pastoral_Care_Data\"
         file_location = Application.StartupPath & "\USB_Deployment.Dat"
         ' A USB_Deployment.Dat beside the executable makes the parent of the startup folder the
         ' data drive, and no other source is read.
@@ -1334,7 +1334,7 @@ err_local_drive:
             End If
             If File.Exists(Global_Path & Global_db) = False Then
                 ' Without the master copy nothing can be restored, so the process ends.
-                If File.Exists(DB_path & "Master\" & Global_db) = False Then
+                If File.Exists(DB_path & "master\" & Global_db) = False Then
                     unload_Splash = -1
                     MsgBox("Unable to access your global master database file because it is missing from your system, this could be because either Pastoral Care has not been installed yet or it has not been activated for the first time.", MsgBoxStyle.Information, Pc)
                     End
@@ -1567,4 +1567,21 @@ err_local_drive:
     Public MaxRowUnique As Integer
     Public UniqueNewRow As DataRow
     Public Dtset_Unique As New DataSet
+    Public Const NegativeOne As Integer = -1
+    Public Pre_Release As Integer
+    ''' <summary>The id tables of get_unique_id that the update code names (Update_Get_Unique_Id).</summary>
+    Public Enum Uid
+        Group_history = 22
+        Relationship = 62
+    End Enum
+    ''' <summary>
+    ''' Puts Cloud_Host_Auto_Startup.lnk, naming this program, in the user's Startup folder (Cloud_Setup
+    ''' removes the same file when auto start is turned off).
+    ''' </summary>
+    Public Sub Create_Auto_Start_ShortCut()
+        Dim folder As String = ListFolder(Environment.SpecialFolder.Startup)
+        If folder = "" Then Exit Sub
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(folder & "\Cloud_Host_Auto_Startup.lnk", Application.ExecutablePath)
+    End Sub
 End Module
