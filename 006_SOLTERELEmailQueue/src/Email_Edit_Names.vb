@@ -2,7 +2,8 @@ Public Class Email_Edit_Names
 
     Private Sub btn_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_close.Click
 
-        Me.Hide()
+        ' Hidden and not disposed, as Hide left it; Close because under Mono hiding a dialog does not end ShowDialog.
+        Me.Close()
     End Sub
 
     Private Sub Email_Edit_Names_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

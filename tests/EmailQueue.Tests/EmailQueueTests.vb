@@ -91,11 +91,25 @@ Public Class EmailQueueTests
 
     <Fact>
     Public Sub Edits_a_queued_email_and_saves_it_back()
-        Using q As New QueueFolder(25)
+        Dim database = QueueFolder.FamilyDatabase()
+        Using q As New QueueFolder(25, database)
             Dim file = q.AddEmail(q.SendFolder, "00001.Qml", "Roster", "Please come at <a href=""http://example.org/r"">nine</a>.", "Joe Smith <joe@example.org>")
             OnUiThread(Sub()
                            Using d As New Dialogs
                                Dim menu = StartMainMenu()
+                               ' The recipients: Add picks Ann Lee's business address from the church's database as a Cc.
+                               d.OnShown("Email_Edit_Names_Add", Sub(f)
+                                                                     Dim add = CType(f, Email_Edit_Names_Add)
+                                                                     Assert.Equal("Lee Ann", add.Available_Names.Text)
+                                                                     add.Email_address.SelectedIndex = 1
+                                                                     add.RadioButton3.Checked = True
+                                                                     add.Button2.PerformClick()
+                                                                 End Sub)
+                               d.OnShown("Email_Edit_Names", Sub(f)
+                                                                 Dim names = CType(f, Email_Edit_Names)
+                                                                 names.Button2.PerformClick()
+                                                                 names.btn_close.PerformClick()
+                                                             End Sub)
                                d.OnShown("Email_Edit", Sub(f)
                                                            Dim edit = CType(f, Email_Edit)
                                                            Assert.Equal("Roster", edit.Subject.Text)
@@ -104,21 +118,24 @@ Public Class EmailQueueTests
                                                            edit.Subject.Text = "Roster changed"
                                                            edit.Email_Text.Select(edit.Email_Text.TextLength, 0)
                                                            edit.Email_Text.SelectedText = " Bring a friend."
-                                                           ListBuild9(DefaultForm(Of Email_Edit_Names)().List_CC, "Ann Lee", "ann@example.org")
+                                                           edit.ToolStripButton1_recipient.PerformClick()
+                                                           Assert.Contains("ann@work.example", edit.label_cc.Text)
                                                            edit.ToolStripButton_Save.PerformClick()
                                                            edit.Close()
                                                        End Sub)
                                menu.ToolStripButton_Edit.PerformClick()
                                Assert.Equal({"Roster changed"}, Column(menu, 3))
+                               Assert.Empty(d.Errors)
                            End Using
                        End Sub)
             Dim saved As New MailBee.Mime.MailMessage
             saved.LoadMessage(file)
             Assert.Equal("Roster changed", saved.Subject)
             Assert.Equal("Joe Smith <joe@example.org>", saved.To.AsString)
-            Assert.Equal("Ann Lee <ann@example.org>", saved.Cc.AsString)
+            Assert.Equal("Ann Lee <ann@work.example>", saved.Cc.AsString)
             Assert.Contains("Please come at <a href=""http://example.org/r"">nine</a>. Bring a friend.", saved.BodyHtmlText)
         End Using
+        IO.File.Delete(database)
     End Sub
 
     <Fact>

@@ -19,7 +19,7 @@ Public Class QueueFolder
     Public ReadOnly FailedLog As String
     Private ReadOnly _driveFile As String = IO.Path.Combine(Application.StartupPath, "local_data_drive.dat")
 
-    Public Sub New(smtpPort As Integer)
+    Public Sub New(smtpPort As Integer, Optional database As String = "")
         Data = IO.Path.Combine(Root, "Pastoral_Care_14_Data", "Local_settings", "Email_Queue")
         SendFolder = IO.Path.Combine(Data, "Email_To_Send")
         ErrorFolder = IO.Path.Combine(Data, "Email_Error_Send")
@@ -29,15 +29,31 @@ Public Class QueueFolder
             Directory.CreateDirectory(d)
         Next
         File.WriteAllText(_driveFile, Root & "/")
-        ' Server, no authentication, port, no SSL, sender, no delay, no automatic send.
+        ' Server, no authentication, port, no SSL, sender, no delay, no automatic send, the family database.
         File.WriteAllLines(IO.Path.Combine(Data, "Email_Setup.dat"), {"127.0.0.1", "0", "", "", "0", "0", "0", "0", "0", smtpPort.ToString(), "0",
-                           "queue@example.org", "Queue Tester", "0", "0", "0", "0", "0", "0", "", "0", "0"})
+                           "queue@example.org", "Queue Tester", "0", "0", "0", "0", "0", "0", database, "0", "0"})
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         File.Delete(_driveFile)
         Directory.Delete(Root, True)
     End Sub
+
+    ''' <summary>A family database from the master one the build makes, holding one person with a personal and a business address.</summary>
+    Public Shared Function FamilyDatabase() As String
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "q006-" & Guid.NewGuid().ToString("N") & ".Pas")
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master", "SOLTEREL_Family.Pas"), file)
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
+            con.Open()
+            For Each statement In {"INSERT INTO tbl_people (Person_ID, Surname_ID, Name) VALUES (7, 3, 'Ann')",
+                             "INSERT INTO tbl_personal_details (Person_ID, Surname_id, Surname, Personal_Email, Business_Email) VALUES (7, 3, 'Lee', 'ann@home.example', 'ann@work.example')"}
+                Using c As New OleDb.OleDbCommand(statement, con)
+                    c.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+        Return file
+    End Function
 
     ''' <summary>Writes a queued email as the main program does.</summary>
     Public Function AddEmail(folder As String, name As String, subject As String, body As String, ParamArray recipients() As String) As String
@@ -145,12 +161,15 @@ Public Class Dialogs
                 f.Close()
             ElseIf _steps.ContainsKey(name) AndAlso f Is open.Last() AndAlso Settled(f) Then
                 _done.Add(f)
-                Try
-                    _steps(name)(f)
-                Catch ex As Exception
-                    If _failure Is Nothing Then _failure = ex
-                    f.Close()
-                End Try
+                ' Run from the message loop, not inside this tick, so the timer keeps ticking in the dialogs the steps open.
+                f.BeginInvoke(New MethodInvoker(Sub()
+                                                    Try
+                                                        _steps(name)(f)
+                                                    Catch ex As Exception
+                                                        If _failure Is Nothing Then _failure = ex
+                                                        f.Close()
+                                                    End Try
+                                                End Sub))
             End If
         Next
     End Sub

@@ -3338,6 +3338,18 @@ CREATE VIEW [qry_email_main_menu_group] AS
         t1.[Surname_id] AS [Surname_id]
     FROM ((([tbl_group] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t1.[Surname_id] = t2.[surname_id]) LEFT JOIN [tbl_people] AS t3 ON t0.[Person_ID] = t3.[Person_ID]);
 
+CREATE VIEW [qry_email_queue_load_names] AS
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Business_Email] AS [Business_email],
+        t2.[Family_email] AS [Family_email],
+        t1.[Name] AS [Name],
+        t0.[Personal_Email] AS [Personal_email],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t0.[Surname] AS [Surname]
+    FROM (([tbl_personal_details] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[Surname_id] = t2.[surname_id])
+    ORDER BY t0.[Surname], t1.[Name];
+
 CREATE VIEW [qry_email_search] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[business_email] AS [business_email],
