@@ -85,8 +85,10 @@ Public Module Ui
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
         t.Start()
-        t.Join()
+        ' A dialog that nothing closes would hold the thread: the test fails instead of waiting for ever.
+        If Not t.Join(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("A window of the program is still open after 60 seconds.")
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
