@@ -46,4 +46,228 @@ Partial Class Export_Pin_Memo
     Friend WithEvents Context_Search As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Context_Colour As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Context_Background As System.Windows.Forms.ToolStripMenuItem
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.Notes_Button_Bar = New TXTextControl.ButtonBar()
+        Me.ToolStrip3 = New System.Windows.Forms.ToolStrip()
+        Me.ToolStripButton_Close = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator11 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton_Print = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripDropDownButton2 = New System.Windows.Forms.ToolStripDropDownButton()
+        Me.Speller_Switch = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EditUserDictionaryToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripDropDownButton_colour = New System.Windows.Forms.ToolStripDropDownButton()
+        Me.TextColourToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TextBackgroundColourToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator14 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton_Help = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton3_Image = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton_Clear = New System.Windows.Forms.ToolStripButton()
+        Me.Text_notes = New TXTextControl.TextControl()
+        Me.ContextMenu_Clipboard = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.Context_Cut = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Copy = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Paste = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Context_Undo = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Redo = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Context_Search = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Colour = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Background = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStrip3.SuspendLayout()
+        Me.ContextMenu_Clipboard.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Notes_Button_Bar
+        '
+        Me.Notes_Button_Bar.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Notes_Button_Bar.Name = "Notes_Button_Bar"
+        '
+        'ToolStrip3
+        '
+        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Close, Me.ToolStripSeparator11, Me.ToolStripButton_Print, Me.ToolStripDropDownButton2, Me.ToolStripDropDownButton_colour, Me.ToolStripSeparator3, Me.ToolStripButton_Help, Me.ToolStripButton3_Image, Me.ToolStripButton_Clear})
+        Me.ToolStrip3.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip3.Size = New System.Drawing.Size(849, 54)
+        Me.ToolStrip3.Text = "ToolStrip3"
+        Me.ToolStrip3.Name = "ToolStrip3"
+        '
+        'ToolStripButton_Close
+        '
+        Me.ToolStripButton_Close.AutoSize = False
+        Me.ToolStripButton_Close.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripButton_Close.Text = "&Close"
+        Me.ToolStripButton_Close.Name = "ToolStripButton_Close"
+        '
+        'ToolStripSeparator11
+        '
+        Me.ToolStripSeparator11.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator11.Name = "ToolStripSeparator11"
+        '
+        'ToolStripButton_Print
+        '
+        Me.ToolStripButton_Print.AutoSize = False
+        Me.ToolStripButton_Print.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripButton_Print.Text = "P&rint"
+        Me.ToolStripButton_Print.Name = "ToolStripButton_Print"
+        '
+        'ToolStripDropDownButton2
+        '
+        Me.ToolStripDropDownButton2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Speller_Switch, Me.ToolStripMenuItem2, Me.EditUserDictionaryToolStripMenuItem})
+        Me.ToolStripDropDownButton2.AutoSize = False
+        Me.ToolStripDropDownButton2.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripDropDownButton2.Text = "Spe&ll"
+        Me.ToolStripDropDownButton2.Name = "ToolStripDropDownButton2"
+        '
+        'Speller_Switch
+        '
+        Me.Speller_Switch.Size = New System.Drawing.Size(182, 22)
+        Me.Speller_Switch.Text = "Turn Spell Check On"
+        Me.Speller_Switch.Name = "Speller_Switch"
+        '
+        'ToolStripMenuItem2
+        '
+        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(182, 22)
+        Me.ToolStripMenuItem2.Text = "Spell Options"
+        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
+        '
+        'EditUserDictionaryToolStripMenuItem
+        '
+        Me.EditUserDictionaryToolStripMenuItem.Size = New System.Drawing.Size(182, 22)
+        Me.EditUserDictionaryToolStripMenuItem.Text = "Edit User Dictionary"
+        Me.EditUserDictionaryToolStripMenuItem.Name = "EditUserDictionaryToolStripMenuItem"
+        '
+        'ToolStripDropDownButton_colour
+        '
+        Me.ToolStripDropDownButton_colour.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TextColourToolStripMenuItem, Me.TextBackgroundColourToolStripMenuItem, Me.ToolStripSeparator14})
+        Me.ToolStripDropDownButton_colour.Text = "ToolStripDropDownButton colour"
+        Me.ToolStripDropDownButton_colour.Name = "ToolStripDropDownButton_colour"
+        '
+        'TextColourToolStripMenuItem
+        '
+        Me.TextColourToolStripMenuItem.Text = "TextColourToolStripMenuItem"
+        Me.TextColourToolStripMenuItem.Name = "TextColourToolStripMenuItem"
+        '
+        'TextBackgroundColourToolStripMenuItem
+        '
+        Me.TextBackgroundColourToolStripMenuItem.Text = "TextBackgroundColourToolStripMenuItem"
+        Me.TextBackgroundColourToolStripMenuItem.Name = "TextBackgroundColourToolStripMenuItem"
+        '
+        'ToolStripSeparator14
+        '
+        Me.ToolStripSeparator14.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator14.Name = "ToolStripSeparator14"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        '
+        'ToolStripButton_Help
+        '
+        Me.ToolStripButton_Help.AutoSize = False
+        Me.ToolStripButton_Help.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripButton_Help.Text = "&Help"
+        Me.ToolStripButton_Help.Name = "ToolStripButton_Help"
+        '
+        'ToolStripButton3_Image
+        '
+        Me.ToolStripButton3_Image.Text = "ToolStripButton3 Image"
+        Me.ToolStripButton3_Image.Name = "ToolStripButton3_Image"
+        '
+        'ToolStripButton_Clear
+        '
+        Me.ToolStripButton_Clear.Text = "ToolStripButton Clear"
+        Me.ToolStripButton_Clear.Name = "ToolStripButton_Clear"
+        '
+        'Text_notes
+        '
+        Me.Text_notes.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Text_notes.Name = "Text_notes"
+        '
+        'ContextMenu_Clipboard
+        '
+        Me.ContextMenu_Clipboard.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Context_Cut, Me.Context_Copy, Me.Context_Paste, Me.ToolStripSeparator2, Me.Context_Undo, Me.Context_Redo, Me.ToolStripSeparator4, Me.Context_Search, Me.Context_Colour, Me.Context_Background})
+        '
+        'Context_Cut
+        '
+        Me.Context_Cut.Size = New System.Drawing.Size(109, 22)
+        Me.Context_Cut.Text = "Cut"
+        Me.Context_Cut.Name = "Context_Cut"
+        '
+        'Context_Copy
+        '
+        Me.Context_Copy.Size = New System.Drawing.Size(109, 22)
+        Me.Context_Copy.Text = "Copy"
+        Me.Context_Copy.Name = "Context_Copy"
+        '
+        'Context_Paste
+        '
+        Me.Context_Paste.Size = New System.Drawing.Size(109, 22)
+        Me.Context_Paste.Text = "Paste"
+        Me.Context_Paste.Name = "Context_Paste"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        '
+        'Context_Undo
+        '
+        Me.Context_Undo.Size = New System.Drawing.Size(109, 22)
+        Me.Context_Undo.Text = "Undo"
+        Me.Context_Undo.Name = "Context_Undo"
+        '
+        'Context_Redo
+        '
+        Me.Context_Redo.Size = New System.Drawing.Size(109, 22)
+        Me.Context_Redo.Text = "Redo"
+        Me.Context_Redo.Name = "Context_Redo"
+        '
+        'ToolStripSeparator4
+        '
+        Me.ToolStripSeparator4.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
+        '
+        'Context_Search
+        '
+        Me.Context_Search.Size = New System.Drawing.Size(109, 22)
+        Me.Context_Search.Text = "Search"
+        Me.Context_Search.Name = "Context_Search"
+        '
+        'Context_Colour
+        '
+        Me.Context_Colour.Text = "Context Colour"
+        Me.Context_Colour.Name = "Context_Colour"
+        '
+        'Context_Background
+        '
+        Me.Context_Background.Text = "Context Background"
+        Me.Context_Background.Name = "Context_Background"
+        '
+        'Export_Pin_Memo
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1000, 650)
+        Me.Controls.Add(Me.Text_notes)
+        Me.Controls.Add(Me.Notes_Button_Bar)
+        Me.Controls.Add(Me.ToolStrip3)
+        Me.Name = "Export_Pin_Memo"
+        Me.Text = "Export Pin Memo"
+        Me.ToolStrip3.ResumeLayout(False)
+        Me.ToolStrip3.PerformLayout()
+        Me.ContextMenu_Clipboard.ResumeLayout(False)
+        Me.ContextMenu_Clipboard.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
 End Class

@@ -235,4 +235,1752 @@ Partial Class MainMenu
     Friend WithEvents Btn_complete As Button
     Friend WithEvents Btn_Error_Report As Button
     Friend WithEvents Toolbar_Logedin As ToolStripStatusLabel
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.Email_List = New System.Windows.Forms.DataGridView()
+        Me.visitation_list = New DataGridView()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
+        Me.ToolStripButton_Exit = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton_Manual = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton_Registration = New System.Windows.Forms.ToolStripButton()
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
+        Me.TabPage5 = New System.Windows.Forms.TabPage()
+        Me.TabPage6 = New System.Windows.Forms.TabPage()
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.Program_Selection = New System.Windows.Forms.TabControl()
+        Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.menu_List0 = New System.Windows.Forms.ListBox()
+        Me.TabPage2 = New System.Windows.Forms.TabPage()
+        Me.TabPage3 = New System.Windows.Forms.TabPage()
+        Me.TabPage4 = New System.Windows.Forms.TabPage()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox()
+        Me.menu_List1 = New System.Windows.Forms.ListBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.PictureBox3 = New System.Windows.Forms.PictureBox()
+        Me.menu_List2 = New System.Windows.Forms.ListBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.PictureBox4 = New System.Windows.Forms.PictureBox()
+        Me.menu_List3 = New System.Windows.Forms.ListBox()
+        Me.StatusStrip = New System.Windows.Forms.StatusStrip()
+        Me.TabPage7 = New System.Windows.Forms.TabPage()
+        Me.Address_Book = New System.Windows.Forms.ListBox()
+        Me.TabPage8 = New System.Windows.Forms.TabPage()
+        Me.TabPage9 = New System.Windows.Forms.TabPage()
+        Me.Toolbar_date = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Toolbar_Vision = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Background_timer = New System.Windows.Forms.Timer(Me.components)
+        Me.Group_people = New System.Windows.Forms.ListBox()
+        Me.Group_List = New System.Windows.Forms.ListBox()
+        Me.Group_Choice = New System.Windows.Forms.ComboBox()
+        Me.Group_Total = New System.Windows.Forms.Label()
+        Me.TextControl = New TXTextControl.TextControl()
+        Me.ButtonBar1 = New TXTextControl.ButtonBar()
+        Me.Message_on_startup = New System.Windows.Forms.CheckBox()
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.btn_address_report = New System.Windows.Forms.Button()
+        Me.File_count = New System.Windows.Forms.Label()
+        Me.btn_address_map = New System.Windows.Forms.Button()
+        Me.btn_address_email = New System.Windows.Forms.Button()
+        Me.btn_address_sms = New System.Windows.Forms.Button()
+        Me.btn_address_open = New System.Windows.Forms.Button()
+        Me.Address_book_Filter1 = New System.Windows.Forms.ComboBox()
+        Me.Fast_Find = New System.Windows.Forms.TextBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.btn_address_edit = New System.Windows.Forms.Button()
+        Me.btn_group_map = New System.Windows.Forms.Button()
+        Me.btn_group_edit = New System.Windows.Forms.Button()
+        Me.btn_group_open = New System.Windows.Forms.Button()
+        Me.btn_group_email = New System.Windows.Forms.Button()
+        Me.btn_group_sms = New System.Windows.Forms.Button()
+        Me.btn_group_report = New System.Windows.Forms.Button()
+        Me.TabPage10 = New System.Windows.Forms.TabPage()
+        Me.address2 = New System.Windows.Forms.TextBox()
+        Me.address1 = New System.Windows.Forms.TextBox()
+        Me.Email_Text = New TXTextControl.TextControl()
+        Me.Subject = New System.Windows.Forms.TextBox()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Email_Button_Bar = New TXTextControl.ButtonBar()
+        Me.ToolStrip3 = New System.Windows.Forms.ToolStrip()
+        Me.ToolStripButton_Given = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton_Surname = New System.Windows.Forms.ToolStripButton()
+        Me.Email_List_Name = New System.Windows.Forms.ListBox()
+        Me.btn_send = New System.Windows.Forms.Button()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Dummy_checkbox = New System.Windows.Forms.CheckBox()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Sms_List_Name = New System.Windows.Forms.ListBox()
+        Me.Sms_Text = New TXTextControl.TextControl()
+        Me.ToolStrip2 = New System.Windows.Forms.ToolStrip()
+        Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton2 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator11 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton1_Clear = New System.Windows.Forms.ToolStripButton()
+        Me.Schedule_Pick_Time = New System.Windows.Forms.DateTimePicker()
+        Me.Schedule_Pick_Date = New System.Windows.Forms.DateTimePicker()
+        Me.Schedule = New System.Windows.Forms.CheckBox()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.label_Txt = New System.Windows.Forms.Label()
+        Me.label_label_Txt = New System.Windows.Forms.Label()
+        Me.Label_Characters = New System.Windows.Forms.Label()
+        Me.Label_Label_Characters = New System.Windows.Forms.Label()
+        Me.ToolStripDropDownButton2 = New System.Windows.Forms.ToolStripDropDownButton()
+        Me.Speller_Switch = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripDropDownButton1 = New System.Windows.Forms.ToolStripDropDownButton()
+        Me.speller_switch2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.spell_options = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Spell_Image = New System.Windows.Forms.ImageList(Me.components)
+        Me.EditUserDictionaryToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EditUserDictionaryToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Btn_Send_Sms = New System.Windows.Forms.Button()
+        Me.HelpContentsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HelpIndexToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FenviVioManualToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.AboutFenviVioToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Pre_Visit_Note = New System.Windows.Forms.TextBox()
+        Me.Btn_Delete = New System.Windows.Forms.Button()
+        Me.Btn_visit_note_save = New System.Windows.Forms.Button()
+        Me.DataGridViewTextBoxColumn7 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn8 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column7 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column6 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Dummy_key = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.email_panel = New System.Windows.Forms.Panel()
+        Me.sms_panel = New System.Windows.Forms.Panel()
+        Me.group_panel = New System.Windows.Forms.Panel()
+        Me.Setup_tab = New System.Windows.Forms.Button()
+        Me.Utilities_Tab = New System.Windows.Forms.Button()
+        Me.Explore_tab = New System.Windows.Forms.Button()
+        Me.Church_Tab = New System.Windows.Forms.Button()
+        Me.menu0_background = New System.Windows.Forms.Label()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.menu1_background = New System.Windows.Forms.Label()
+        Me.menu2_background = New System.Windows.Forms.Label()
+        Me.menu3_background = New System.Windows.Forms.Label()
+        Me.DB_Listbox = New System.Windows.Forms.ListBox()
+        Me.DB_Listbox_background = New System.Windows.Forms.Label()
+        Me.family_portrait = New System.Windows.Forms.PictureBox()
+        Me.Portrait_background = New System.Windows.Forms.PictureBox()
+        Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ImageList2 = New System.Windows.Forms.ImageList(Me.components)
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.Alert_timer = New System.Windows.Forms.Timer(Me.components)
+        Me.Getting_Started_Menu = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Status_Label = New System.Windows.Forms.Label()
+        Me.Church_Status = New System.Windows.Forms.Label()
+        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
+        Me.Cloud_DB = New System.Windows.Forms.ToolStripButton()
+        Me.syn_label = New System.Windows.Forms.Label()
+        Me.Cloud_items_sync = New System.Windows.Forms.Label()
+        Me.Cloud_Timer = New System.Windows.Forms.Timer(Me.components)
+        Me.ContextMenu_Clipboard1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.Context_Cut1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Copy1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Paste1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Context_Undo1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Redo1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Context_Search1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenu_Clipboard2 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.Context_Cut2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Copy2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Paste2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator9 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Context_Undo2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Redo2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator10 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Context_Search2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Colour2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Background2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenu_Clipboard3 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.Context_Cut3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Copy3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Paste3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator12 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Context_Undo3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Redo3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator13 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Context_Search3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Colour3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Context_Background3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Display_Full_Name = New System.Windows.Forms.RadioButton()
+        Me.Display_Initial = New System.Windows.Forms.RadioButton()
+        Me.Dashboard_btn = New System.Windows.Forms.ToolStripButton()
+        Me.Dashboard_separator = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripDropDownButton_Toolbox = New System.Windows.Forms.ToolStripDropDownButton()
+        Me.ToolStripMenuItem_Family = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem_Groups = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem_QuickDate = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripMenuItem_Scribble = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripMenuItem_Manual = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripMenuItem_Navigate = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem_Exit = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Btn_Alerts = New System.Windows.Forms.Button()
+        Me.Alerts_List = New System.Windows.Forms.ListBox()
+        Me.TxSpellChecker1 = New TXTextControl.Proofing.TXSpellChecker(Me.components)
+        Me.ToolStripDropDownButton_Help = New System.Windows.Forms.ToolStripDropDownButton()
+        Me.Btn_Help_File = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Btn_Help_Remote = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator14 = New System.Windows.Forms.ToolStripSeparator()
+        Me.GettingStartedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Cloud_Syn_Now = New ToolStripButton()
+        Me.ToolStripButton_Update = New ToolStripDropDownButton()
+        Me.ToolStripMenuItem1 = New ToolStripMenuItem()
+        Me.ToolStripSeparator15 = New ToolStripSeparator()
+        Me.ToolStripMenuItem3 = New ToolStripMenuItem()
+        Me.Venue_Btn = New ToolStripButton()
+        Me.ToolStripSeparator16 = New ToolStripSeparator()
+        Me.ToolStripMenuItem4 = New ToolStripMenuItem()
+        Me.ToolStripSeparator17 = New ToolStripSeparator()
+        Me.ToolStripMenuItem5 = New ToolStripMenuItem()
+        Me.Drop_Tool_About = New ToolStripMenuItem()
+        Me.ToolStripButton_Tutor = New ToolStripButton()
+        Me.ToolStripMenuItem6 = New ToolStripMenuItem()
+        Me.Btn_complete = New Button()
+        Me.Btn_Error_Report = New Button()
+        Me.Toolbar_Logedin = New ToolStripStatusLabel()
+        CType(Me.Email_List, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.visitation_list, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.family_portrait, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Portrait_background, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MenuStrip1.SuspendLayout()
+        Me.ToolStrip1.SuspendLayout()
+        Me.TabPage6.SuspendLayout()
+        Me.Program_Selection.SuspendLayout()
+        Me.TabPage1.SuspendLayout()
+        Me.TabPage2.SuspendLayout()
+        Me.StatusStrip.SuspendLayout()
+        Me.TabPage7.SuspendLayout()
+        Me.TabPage8.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.ToolStrip3.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.ContextMenu_Clipboard1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Email_List
+        '
+        Me.Email_List.Location = New System.Drawing.Point(12, 84)
+        Me.Email_List.ReadOnly = True
+        Me.Email_List.Size = New System.Drawing.Size(827, 242)
+        Me.Email_List.Name = "Email_List"
+        '
+        'visitation_list
+        '
+        Me.visitation_list.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.Column3, Me.Column7, Me.Column6, Me.Dummy_key})
+        Me.visitation_list.Location = New System.Drawing.Point(11, 12)
+        Me.visitation_list.Size = New System.Drawing.Size(780, 209)
+        Me.visitation_list.Name = "visitation_list"
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Size = New System.Drawing.Size(1008, 24)
+        Me.MenuStrip1.Text = "MenuStrip1"
+        Me.MenuStrip1.Name = "MenuStrip1"
+        '
+        'FileToolStripMenuItem
+        '
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
+        Me.FileToolStripMenuItem.Text = "File"
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        '
+        'HelpToolStripMenuItem
+        '
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem, Me.HelpContentsToolStripMenuItem, Me.HelpIndexToolStripMenuItem, Me.FenviVioManualToolStripMenuItem, Me.AboutFenviVioToolStripMenuItem, Me.Getting_Started_Menu, Me.ToolStripSeparator13, Me.Context_Search3, Me.Context_Colour3, Me.Context_Background3})
+        Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
+        Me.HelpToolStripMenuItem.Text = "Help"
+        Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Exit, Me.ToolStripButton_Manual, Me.ToolStripSeparator4, Me.ToolStripButton_Registration, Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripDropDownButton1, Me.ToolStripSeparator1, Me.ToolStripLabel1, Me.Cloud_DB, Me.ToolStripSeparator7, Me.Context_Undo1, Me.Context_Redo1, Me.Dashboard_btn, Me.Dashboard_separator, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripSeparator5, Me.ToolStripSeparator6, Me.ToolStripSeparator2, Me.ToolStripDropDownButton_Help, Me.ToolStripSeparator14, Me.GettingStartedToolStripMenuItem, Me.Cloud_Syn_Now, Me.ToolStripButton_Update, Me.Venue_Btn, Me.ToolStripSeparator16, Me.ToolStripButton_Tutor})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
+        Me.ToolStrip1.Size = New System.Drawing.Size(1008, 54)
+        Me.ToolStrip1.Text = "ToolStrip1"
+        Me.ToolStrip1.Name = "ToolStrip1"
+        '
+        'ToolStripButton_Exit
+        '
+        Me.ToolStripButton_Exit.Text = "ToolStripButton Exit"
+        Me.ToolStripButton_Exit.Name = "ToolStripButton_Exit"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        '
+        'ToolStripButton_Manual
+        '
+        Me.ToolStripButton_Manual.AutoSize = False
+        Me.ToolStripButton_Manual.Size = New System.Drawing.Size(50, 51)
+        Me.ToolStripButton_Manual.Text = "Portrait"
+        Me.ToolStripButton_Manual.Name = "ToolStripButton_Manual"
+        '
+        'ToolStripSeparator4
+        '
+        Me.ToolStripSeparator4.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
+        '
+        'ToolStripButton_Registration
+        '
+        Me.ToolStripButton_Registration.AutoSize = False
+        Me.ToolStripButton_Registration.Size = New System.Drawing.Size(74, 51)
+        Me.ToolStripButton_Registration.Text = "Library"
+        Me.ToolStripButton_Registration.Name = "ToolStripButton_Registration"
+        '
+        'TabControl1
+        '
+        Me.TabControl1.Location = New System.Drawing.Point(8, 103)
+        Me.TabControl1.Multiline = True
+        Me.TabControl1.Size = New System.Drawing.Size(755, 412)
+        Me.TabControl1.Name = "TabControl1"
+        '
+        'TabPage5
+        '
+        Me.TabPage5.Text = "TabPage5"
+        Me.TabPage5.Name = "TabPage5"
+        Me.TabPage5.UseVisualStyleBackColor = True
+        '
+        'TabPage6
+        '
+        Me.TabPage6.Controls.Add(Me.Label10)
+        Me.TabPage6.Text = "TabPage6"
+        Me.TabPage6.Name = "TabPage6"
+        Me.TabPage6.UseVisualStyleBackColor = True
+        '
+        'ImageList1
+        '
+        '
+        'Program_Selection
+        '
+        Me.Program_Selection.Controls.Add(Me.TabPage5)
+        Me.Program_Selection.Controls.Add(Me.TabPage6)
+        Me.Program_Selection.Controls.Add(Me.TabPage1)
+        Me.Program_Selection.Controls.Add(Me.TabPage2)
+        Me.Program_Selection.Controls.Add(Me.TabPage3)
+        Me.Program_Selection.Controls.Add(Me.TabPage4)
+        Me.Program_Selection.Controls.Add(Me.TabPage7)
+        Me.Program_Selection.Controls.Add(Me.TabPage8)
+        Me.Program_Selection.Controls.Add(Me.TabPage9)
+        Me.Program_Selection.Controls.Add(Me.TabPage10)
+        Me.Program_Selection.Multiline = True
+        Me.Program_Selection.Location = New System.Drawing.Point(12, 60)
+        Me.Program_Selection.Size = New System.Drawing.Size(180, 150)
+        Me.Program_Selection.Name = "Program_Selection"
+        '
+        'TabPage1
+        '
+        Me.TabPage1.Controls.Add(Me.Label1)
+        Me.TabPage1.Controls.Add(Me.Label2)
+        Me.TabPage1.Controls.Add(Me.Panel1)
+        Me.TabPage1.Controls.Add(Me.Label9)
+        Me.TabPage1.Controls.Add(Me.family_portrait)
+        Me.TabPage1.Controls.Add(Me.Portrait_background)
+        Me.TabPage1.Location = New System.Drawing.Point(4, 28)
+        Me.TabPage1.Size = New System.Drawing.Size(878, 635)
+        Me.TabPage1.Text = "Church"
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.UseVisualStyleBackColor = True
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Location = New System.Drawing.Point(22, 12)
+        Me.PictureBox1.Size = New System.Drawing.Size(129, 129)
+        Me.PictureBox1.Name = "PictureBox1"
+        '
+        'menu_List0
+        '
+        Me.menu_List0.Location = New System.Drawing.Point(202, 60)
+        Me.menu_List0.Size = New System.Drawing.Size(180, 150)
+        Me.menu_List0.Name = "menu_List0"
+        '
+        'TabPage2
+        '
+        Me.TabPage2.Controls.Add(Me.Sms_Text)
+        Me.TabPage2.Controls.Add(Me.label_Txt)
+        Me.TabPage2.Controls.Add(Me.label_label_Txt)
+        Me.TabPage2.Controls.Add(Me.Label_Characters)
+        Me.TabPage2.Controls.Add(Me.Label_Label_Characters)
+        Me.TabPage2.Controls.Add(Me.Btn_Delete)
+        Me.TabPage2.Controls.Add(Me.GroupBox1)
+        Me.TabPage2.Controls.Add(Me.ToolStrip3)
+        Me.TabPage2.Text = "TabPage2"
+        Me.TabPage2.Name = "TabPage2"
+        Me.TabPage2.UseVisualStyleBackColor = True
+        '
+        'TabPage3
+        '
+        Me.TabPage3.Text = "TabPage3"
+        Me.TabPage3.Name = "TabPage3"
+        Me.TabPage3.UseVisualStyleBackColor = True
+        '
+        'TabPage4
+        '
+        Me.TabPage4.Text = "TabPage4"
+        Me.TabPage4.Name = "TabPage4"
+        Me.TabPage4.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(9, 9)
+        Me.Label1.Size = New System.Drawing.Size(115, 16)
+        Me.Label1.Text = "Compliance Type"
+        Me.Label1.Name = "Label1"
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(367, 528)
+        Me.Label2.Size = New System.Drawing.Size(132, 20)
+        Me.Label2.Text = "Average Child Age ="
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label2.Name = "Label2"
+        '
+        'PictureBox2
+        '
+        Me.PictureBox2.Location = New System.Drawing.Point(12, 143)
+        Me.PictureBox2.Size = New System.Drawing.Size(225, 26)
+        Me.PictureBox2.Name = "PictureBox2"
+        '
+        'menu_List1
+        '
+        Me.menu_List1.Location = New System.Drawing.Point(392, 60)
+        Me.menu_List1.Size = New System.Drawing.Size(180, 150)
+        Me.menu_List1.Name = "menu_List1"
+        '
+        'Label3
+        '
+        Me.Label3.Location = New System.Drawing.Point(6, 92)
+        Me.Label3.Size = New System.Drawing.Size(83, 16)
+        Me.Label3.Text = "Tracking :"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label3.Name = "Label3"
+        '
+        'PictureBox3
+        '
+        Me.PictureBox3.Location = New System.Drawing.Point(12, 22)
+        Me.PictureBox3.Size = New System.Drawing.Size(544, 92)
+        Me.PictureBox3.Name = "PictureBox3"
+        '
+        'menu_List2
+        '
+        Me.menu_List2.Location = New System.Drawing.Point(582, 60)
+        Me.menu_List2.Size = New System.Drawing.Size(180, 150)
+        Me.menu_List2.Name = "menu_List2"
+        '
+        'Label4
+        '
+        Me.Label4.Location = New System.Drawing.Point(26, 65)
+        Me.Label4.Size = New System.Drawing.Size(63, 16)
+        Me.Label4.Text = "People  :"
+        Me.Label4.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label4.Name = "Label4"
+        '
+        'PictureBox4
+        '
+        Me.PictureBox4.Location = New System.Drawing.Point(12, 92)
+        Me.PictureBox4.Size = New System.Drawing.Size(180, 150)
+        Me.PictureBox4.Name = "PictureBox4"
+        '
+        'menu_List3
+        '
+        Me.menu_List3.Location = New System.Drawing.Point(202, 92)
+        Me.menu_List3.Size = New System.Drawing.Size(180, 150)
+        Me.menu_List3.Name = "menu_List3"
+        '
+        'StatusStrip
+        '
+        Me.StatusStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Toolbar_date, Me.Toolbar_Vision, Me.Toolbar_Logedin})
+        Me.StatusStrip.Name = "StatusStrip"
+        '
+        'TabPage7
+        '
+        Me.TabPage7.Controls.Add(Me.Label11)
+        Me.TabPage7.Controls.Add(Me.Label13)
+        Me.TabPage7.Text = "TabPage7"
+        Me.TabPage7.Name = "TabPage7"
+        Me.TabPage7.UseVisualStyleBackColor = True
+        '
+        'Address_Book
+        '
+        Me.Address_Book.Location = New System.Drawing.Point(392, 92)
+        Me.Address_Book.Size = New System.Drawing.Size(180, 150)
+        Me.Address_Book.Name = "Address_Book"
+        '
+        'TabPage8
+        '
+        Me.TabPage8.Controls.Add(Me.Pre_Visit_Note)
+        Me.TabPage8.Text = "TabPage8"
+        Me.TabPage8.Name = "TabPage8"
+        Me.TabPage8.UseVisualStyleBackColor = True
+        '
+        'TabPage9
+        '
+        Me.TabPage9.Text = "TabPage9"
+        Me.TabPage9.Name = "TabPage9"
+        Me.TabPage9.UseVisualStyleBackColor = True
+        '
+        'Toolbar_date
+        '
+        Me.Toolbar_date.Text = "Toolbar date"
+        Me.Toolbar_date.Name = "Toolbar_date"
+        '
+        'Toolbar_Vision
+        '
+        Me.Toolbar_Vision.Text = "Toolbar Vision"
+        Me.Toolbar_Vision.Name = "Toolbar_Vision"
+        '
+        'Background_timer
+        '
+        '
+        'Group_people
+        '
+        Me.Group_people.Location = New System.Drawing.Point(538, 27)
+        Me.Group_people.Size = New System.Drawing.Size(256, 420)
+        Me.Group_people.Name = "Group_people"
+        '
+        'Group_List
+        '
+        Me.Group_List.Location = New System.Drawing.Point(276, 27)
+        Me.Group_List.Size = New System.Drawing.Size(256, 564)
+        Me.Group_List.Name = "Group_List"
+        '
+        'Group_Choice
+        '
+        Me.Group_Choice.Location = New System.Drawing.Point(582, 92)
+        Me.Group_Choice.Size = New System.Drawing.Size(180, 23)
+        Me.Group_Choice.Name = "Group_Choice"
+        '
+        'Group_Total
+        '
+        Me.Group_Total.Location = New System.Drawing.Point(712, 8)
+        Me.Group_Total.Size = New System.Drawing.Size(91, 16)
+        Me.Group_Total.Text = "Total = 0"
+        Me.Group_Total.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Group_Total.Name = "Group_Total"
+        '
+        'TextControl
+        '
+        Me.TextControl.Location = New System.Drawing.Point(2, 0)
+        Me.TextControl.Size = New System.Drawing.Size(884, 508)
+        Me.TextControl.Name = "TextControl"
+        '
+        'ButtonBar1
+        '
+        Me.ButtonBar1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.ButtonBar1.Name = "ButtonBar1"
+        '
+        'Message_on_startup
+        '
+        Me.Message_on_startup.Location = New System.Drawing.Point(12, 124)
+        Me.Message_on_startup.AutoSize = True
+        Me.Message_on_startup.Text = "Message on startup"
+        Me.Message_on_startup.Name = "Message_on_startup"
+        '
+        'AboutToolStripMenuItem
+        '
+        Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(203, 22)
+        Me.AboutToolStripMenuItem.Text = "Help Context"
+        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.Schedule_Pick_Time)
+        Me.Panel1.Controls.Add(Me.Schedule_Pick_Date)
+        Me.Panel1.Controls.Add(Me.Schedule)
+        Me.Panel1.Location = New System.Drawing.Point(580, 435)
+        Me.Panel1.Size = New System.Drawing.Size(215, 72)
+        Me.Panel1.Name = "Panel1"
+        '
+        'btn_address_report
+        '
+        Me.btn_address_report.Location = New System.Drawing.Point(202, 124)
+        Me.btn_address_report.Size = New System.Drawing.Size(180, 23)
+        Me.btn_address_report.Text = "btn address report"
+        Me.btn_address_report.Name = "btn_address_report"
+        '
+        'File_count
+        '
+        Me.File_count.Location = New System.Drawing.Point(392, 124)
+        Me.File_count.AutoSize = True
+        Me.File_count.Text = "File count"
+        Me.File_count.Name = "File_count"
+        '
+        'btn_address_map
+        '
+        Me.btn_address_map.Location = New System.Drawing.Point(518, 621)
+        Me.btn_address_map.Size = New System.Drawing.Size(105, 43)
+        Me.btn_address_map.Text = "&Map"
+        Me.btn_address_map.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_address_map.Name = "btn_address_map"
+        '
+        'btn_address_email
+        '
+        Me.btn_address_email.Location = New System.Drawing.Point(407, 621)
+        Me.btn_address_email.Size = New System.Drawing.Size(105, 43)
+        Me.btn_address_email.Text = "&Email"
+        Me.btn_address_email.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_address_email.Name = "btn_address_email"
+        '
+        'btn_address_sms
+        '
+        Me.btn_address_sms.Location = New System.Drawing.Point(296, 621)
+        Me.btn_address_sms.Size = New System.Drawing.Size(105, 43)
+        Me.btn_address_sms.Text = "&SMS"
+        Me.btn_address_sms.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_address_sms.Name = "btn_address_sms"
+        '
+        'btn_address_open
+        '
+        Me.btn_address_open.Location = New System.Drawing.Point(745, 621)
+        Me.btn_address_open.Size = New System.Drawing.Size(107, 43)
+        Me.btn_address_open.Text = "&Open File"
+        Me.btn_address_open.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_address_open.Name = "btn_address_open"
+        '
+        'Address_book_Filter1
+        '
+        Me.Address_book_Filter1.Location = New System.Drawing.Point(582, 124)
+        Me.Address_book_Filter1.Size = New System.Drawing.Size(180, 23)
+        Me.Address_book_Filter1.Name = "Address_book_Filter1"
+        '
+        'Fast_Find
+        '
+        Me.Fast_Find.Location = New System.Drawing.Point(437, 40)
+        Me.Fast_Find.Size = New System.Drawing.Size(286, 22)
+        Me.Fast_Find.Name = "Fast_Find"
+        '
+        'Label5
+        '
+        Me.Label5.Location = New System.Drawing.Point(100, 37)
+        Me.Label5.Size = New System.Drawing.Size(66, 16)
+        Me.Label5.Text = "Tagged"
+        Me.Label5.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label5.Name = "Label5"
+        '
+        'btn_address_edit
+        '
+        Me.btn_address_edit.Location = New System.Drawing.Point(12, 156)
+        Me.btn_address_edit.Size = New System.Drawing.Size(180, 23)
+        Me.btn_address_edit.Text = "btn address edit"
+        Me.btn_address_edit.Name = "btn_address_edit"
+        '
+        'btn_group_map
+        '
+        Me.btn_group_map.Location = New System.Drawing.Point(812, 27)
+        Me.btn_group_map.Size = New System.Drawing.Size(110, 43)
+        Me.btn_group_map.Text = "Map"
+        Me.btn_group_map.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_group_map.Name = "btn_group_map"
+        '
+        'btn_group_edit
+        '
+        Me.btn_group_edit.Location = New System.Drawing.Point(812, 419)
+        Me.btn_group_edit.Size = New System.Drawing.Size(110, 43)
+        Me.btn_group_edit.Text = "Edit"
+        Me.btn_group_edit.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_group_edit.Name = "btn_group_edit"
+        '
+        'btn_group_open
+        '
+        Me.btn_group_open.Location = New System.Drawing.Point(202, 156)
+        Me.btn_group_open.Size = New System.Drawing.Size(180, 23)
+        Me.btn_group_open.Text = "btn group open"
+        Me.btn_group_open.Name = "btn_group_open"
+        '
+        'btn_group_email
+        '
+        Me.btn_group_email.Location = New System.Drawing.Point(812, 76)
+        Me.btn_group_email.Size = New System.Drawing.Size(110, 43)
+        Me.btn_group_email.Text = "Email"
+        Me.btn_group_email.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_group_email.Name = "btn_group_email"
+        '
+        'btn_group_sms
+        '
+        Me.btn_group_sms.Location = New System.Drawing.Point(812, 125)
+        Me.btn_group_sms.Size = New System.Drawing.Size(110, 43)
+        Me.btn_group_sms.Text = "SMS"
+        Me.btn_group_sms.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_group_sms.Name = "btn_group_sms"
+        '
+        'btn_group_report
+        '
+        Me.btn_group_report.Location = New System.Drawing.Point(812, 370)
+        Me.btn_group_report.Size = New System.Drawing.Size(110, 43)
+        Me.btn_group_report.Text = "Report"
+        Me.btn_group_report.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_group_report.Name = "btn_group_report"
+        '
+        'TabPage10
+        '
+        Me.TabPage10.Text = "TabPage10"
+        Me.TabPage10.Name = "TabPage10"
+        Me.TabPage10.UseVisualStyleBackColor = True
+        '
+        'address2
+        '
+        Me.address2.Location = New System.Drawing.Point(538, 453)
+        Me.address2.Multiline = True
+        Me.address2.ReadOnly = True
+        Me.address2.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.address2.Size = New System.Drawing.Size(256, 137)
+        Me.address2.Name = "address2"
+        '
+        'address1
+        '
+        Me.address1.Location = New System.Drawing.Point(233, 73)
+        Me.address1.Size = New System.Drawing.Size(420, 22)
+        Me.address1.Name = "address1"
+        '
+        'Email_Text
+        '
+        Me.Email_Text.Location = New System.Drawing.Point(12, 217)
+        Me.Email_Text.Size = New System.Drawing.Size(913, 407)
+        Me.Email_Text.Name = "Email_Text"
+        '
+        'Subject
+        '
+        Me.Subject.Location = New System.Drawing.Point(392, 156)
+        Me.Subject.Size = New System.Drawing.Size(180, 23)
+        Me.Subject.Name = "Subject"
+        '
+        'Label6
+        '
+        Me.Label6.Location = New System.Drawing.Point(206, 37)
+        Me.Label6.Size = New System.Drawing.Size(86, 16)
+        Me.Label6.Text = "Txt's to Send"
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label6.Name = "Label6"
+        '
+        'Email_Button_Bar
+        '
+        Me.Email_Button_Bar.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Email_Button_Bar.Name = "Email_Button_Bar"
+        '
+        'ToolStrip3
+        '
+        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator3, Me.ToolStripButton_Given, Me.ToolStripButton_Surname, Me.ToolStripSeparator11, Me.ToolStripButton1_Clear, Me.ToolStripDropDownButton2, Me.ToolStripSeparator8, Me.Context_Search1})
+        Me.ToolStrip3.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip3.Size = New System.Drawing.Size(1000, 54)
+        Me.ToolStrip3.Text = "ToolStrip3"
+        Me.ToolStrip3.Name = "ToolStrip3"
+        '
+        'ToolStripButton_Given
+        '
+        Me.ToolStripButton_Given.AutoSize = False
+        Me.ToolStripButton_Given.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripButton_Given.Text = "&Given"
+        Me.ToolStripButton_Given.Name = "ToolStripButton_Given"
+        '
+        'ToolStripButton_Surname
+        '
+        Me.ToolStripButton_Surname.AutoSize = False
+        Me.ToolStripButton_Surname.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripButton_Surname.Text = "Sur&name"
+        Me.ToolStripButton_Surname.Name = "ToolStripButton_Surname"
+        '
+        'Email_List_Name
+        '
+        Me.Email_List_Name.Location = New System.Drawing.Point(582, 156)
+        Me.Email_List_Name.Size = New System.Drawing.Size(180, 150)
+        Me.Email_List_Name.Name = "Email_List_Name"
+        '
+        'btn_send
+        '
+        Me.btn_send.Location = New System.Drawing.Point(12, 188)
+        Me.btn_send.Size = New System.Drawing.Size(180, 23)
+        Me.btn_send.Text = "btn send"
+        Me.btn_send.Name = "btn_send"
+        '
+        'Label7
+        '
+        Me.Label7.Location = New System.Drawing.Point(311, 37)
+        Me.Label7.Size = New System.Drawing.Size(54, 16)
+        Me.Label7.Text = "Cost"
+        Me.Label7.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label7.Name = "Label7"
+        '
+        'Label8
+        '
+        Me.Label8.Location = New System.Drawing.Point(6, 118)
+        Me.Label8.Size = New System.Drawing.Size(83, 16)
+        Me.Label8.Text = "Total :"
+        Me.Label8.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label8.Name = "Label8"
+        '
+        'Dummy_checkbox
+        '
+        Me.Dummy_checkbox.Location = New System.Drawing.Point(202, 188)
+        Me.Dummy_checkbox.AutoSize = True
+        Me.Dummy_checkbox.Text = "Dummy checkbox"
+        Me.Dummy_checkbox.Name = "Dummy_checkbox"
+        '
+        'Label9
+        '
+        Me.Label9.Location = New System.Drawing.Point(578, 373)
+        Me.Label9.Size = New System.Drawing.Size(288, 82)
+        Me.Label9.Text = "By default for the Condition analysis Filters ignore Prospect, Archived, Contacts " &
+        Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Label9.Name = "Label9"
+        '
+        'Sms_List_Name
+        '
+        Me.Sms_List_Name.Location = New System.Drawing.Point(392, 188)
+        Me.Sms_List_Name.Size = New System.Drawing.Size(180, 150)
+        Me.Sms_List_Name.Name = "Sms_List_Name"
+        '
+        'Sms_Text
+        '
+        Me.Sms_Text.Location = New System.Drawing.Point(2, 57)
+        Me.Sms_Text.Size = New System.Drawing.Size(998, 135)
+        Me.Sms_Text.Name = "Sms_Text"
+        '
+        'ToolStrip2
+        '
+        Me.ToolStrip2.Name = "ToolStrip2"
+        '
+        'ToolStripButton1
+        '
+        Me.ToolStripButton1.AutoSize = False
+        Me.ToolStripButton1.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripButton1.Text = "Birth&Date"
+        Me.ToolStripButton1.Name = "ToolStripButton1"
+        '
+        'ToolStripButton2
+        '
+        Me.ToolStripButton2.Size = New System.Drawing.Size(36, 51)
+        Me.ToolStripButton2.Text = "SMS"
+        Me.ToolStripButton2.Name = "ToolStripButton2"
+        '
+        'ToolStripSeparator11
+        '
+        Me.ToolStripSeparator11.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator11.Name = "ToolStripSeparator11"
+        '
+        'ToolStripButton1_Clear
+        '
+        Me.ToolStripButton1_Clear.AutoSize = False
+        Me.ToolStripButton1_Clear.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripButton1_Clear.Text = "Cl&ear"
+        Me.ToolStripButton1_Clear.Name = "ToolStripButton1_Clear"
+        '
+        'Schedule_Pick_Time
+        '
+        Me.Schedule_Pick_Time.Location = New System.Drawing.Point(621, 580)
+        Me.Schedule_Pick_Time.Size = New System.Drawing.Size(83, 22)
+        Me.Schedule_Pick_Time.Name = "Schedule_Pick_Time"
+        '
+        'Schedule_Pick_Date
+        '
+        Me.Schedule_Pick_Date.Location = New System.Drawing.Point(317, 580)
+        Me.Schedule_Pick_Date.Size = New System.Drawing.Size(261, 22)
+        Me.Schedule_Pick_Date.Name = "Schedule_Pick_Date"
+        '
+        'Schedule
+        '
+        Me.Schedule.AutoSize = True
+        Me.Schedule.Location = New System.Drawing.Point(124, 580)
+        Me.Schedule.Size = New System.Drawing.Size(172, 20)
+        Me.Schedule.Text = "Enable SMS Scheduling"
+        Me.Schedule.Name = "Schedule"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Location = New System.Drawing.Point(28, 9)
+        Me.Label10.Size = New System.Drawing.Size(99, 16)
+        Me.Label10.Text = "Received Date"
+        Me.Label10.Name = "Label10"
+        '
+        'label_Txt
+        '
+        Me.label_Txt.Location = New System.Drawing.Point(510, 31)
+        Me.label_Txt.Size = New System.Drawing.Size(50, 16)
+        Me.label_Txt.Text = "0"
+        Me.label_Txt.Name = "label_Txt"
+        '
+        'label_label_Txt
+        '
+        Me.label_label_Txt.Location = New System.Drawing.Point(404, 31)
+        Me.label_label_Txt.Size = New System.Drawing.Size(100, 16)
+        Me.label_label_Txt.Text = "Txt Messages :"
+        Me.label_label_Txt.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.label_label_Txt.Name = "label_label_Txt"
+        '
+        'Label_Characters
+        '
+        Me.Label_Characters.Location = New System.Drawing.Point(510, 9)
+        Me.Label_Characters.Size = New System.Drawing.Size(50, 16)
+        Me.Label_Characters.Text = "0"
+        Me.Label_Characters.Name = "Label_Characters"
+        '
+        'Label_Label_Characters
+        '
+        Me.Label_Label_Characters.Location = New System.Drawing.Point(401, 9)
+        Me.Label_Label_Characters.Size = New System.Drawing.Size(103, 16)
+        Me.Label_Label_Characters.Text = "Characters :"
+        Me.Label_Label_Characters.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label_Label_Characters.Name = "Label_Label_Characters"
+        '
+        'ToolStripDropDownButton2
+        '
+        Me.ToolStripDropDownButton2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Speller_Switch, Me.ToolStripMenuItem2, Me.EditUserDictionaryToolStripMenuItem, Me.EditUserDictionaryToolStripMenuItem1})
+        Me.ToolStripDropDownButton2.AutoSize = False
+        Me.ToolStripDropDownButton2.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripDropDownButton2.Text = "Spe&ll"
+        Me.ToolStripDropDownButton2.Name = "ToolStripDropDownButton2"
+        '
+        'Speller_Switch
+        '
+        Me.Speller_Switch.Size = New System.Drawing.Size(182, 22)
+        Me.Speller_Switch.Text = "Turn Spell Check On"
+        Me.Speller_Switch.Name = "Speller_Switch"
+        '
+        'ToolStripMenuItem2
+        '
+        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(182, 22)
+        Me.ToolStripMenuItem2.Text = "Spell Options"
+        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
+        '
+        'ToolStripDropDownButton1
+        '
+        Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.speller_switch2, Me.spell_options})
+        Me.ToolStripDropDownButton1.AutoSize = False
+        Me.ToolStripDropDownButton1.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripDropDownButton1.Text = "&Send"
+        Me.ToolStripDropDownButton1.Name = "ToolStripDropDownButton1"
+        '
+        'speller_switch2
+        '
+        Me.speller_switch2.Text = "speller switch2"
+        Me.speller_switch2.Name = "speller_switch2"
+        '
+        'spell_options
+        '
+        Me.spell_options.Text = "spell options"
+        Me.spell_options.Name = "spell_options"
+        '
+        'Spell_Image
+        '
+        '
+        'EditUserDictionaryToolStripMenuItem
+        '
+        Me.EditUserDictionaryToolStripMenuItem.Size = New System.Drawing.Size(182, 22)
+        Me.EditUserDictionaryToolStripMenuItem.Text = "Edit User Dictionary"
+        Me.EditUserDictionaryToolStripMenuItem.Name = "EditUserDictionaryToolStripMenuItem"
+        '
+        'EditUserDictionaryToolStripMenuItem1
+        '
+        Me.EditUserDictionaryToolStripMenuItem1.Text = "EditUserDictionaryToolStripMenuItem1"
+        Me.EditUserDictionaryToolStripMenuItem1.Name = "EditUserDictionaryToolStripMenuItem1"
+        '
+        'Btn_Send_Sms
+        '
+        Me.Btn_Send_Sms.Location = New System.Drawing.Point(582, 188)
+        Me.Btn_Send_Sms.Size = New System.Drawing.Size(180, 23)
+        Me.Btn_Send_Sms.Text = "Btn Send Sms"
+        Me.Btn_Send_Sms.Name = "Btn_Send_Sms"
+        '
+        'HelpContentsToolStripMenuItem
+        '
+        Me.HelpContentsToolStripMenuItem.Size = New System.Drawing.Size(203, 22)
+        Me.HelpContentsToolStripMenuItem.Text = "Help Contents"
+        Me.HelpContentsToolStripMenuItem.Name = "HelpContentsToolStripMenuItem"
+        '
+        'HelpIndexToolStripMenuItem
+        '
+        Me.HelpIndexToolStripMenuItem.Size = New System.Drawing.Size(203, 22)
+        Me.HelpIndexToolStripMenuItem.Text = "Help Index"
+        Me.HelpIndexToolStripMenuItem.Name = "HelpIndexToolStripMenuItem"
+        '
+        'FenviVioManualToolStripMenuItem
+        '
+        Me.FenviVioManualToolStripMenuItem.Size = New System.Drawing.Size(203, 22)
+        Me.FenviVioManualToolStripMenuItem.Text = "Pastoral Care User Guide"
+        Me.FenviVioManualToolStripMenuItem.Name = "FenviVioManualToolStripMenuItem"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        '
+        'AboutFenviVioToolStripMenuItem
+        '
+        Me.AboutFenviVioToolStripMenuItem.Size = New System.Drawing.Size(203, 22)
+        Me.AboutFenviVioToolStripMenuItem.Text = "About Pastoral Care..."
+        Me.AboutFenviVioToolStripMenuItem.Name = "AboutFenviVioToolStripMenuItem"
+        '
+        'Pre_Visit_Note
+        '
+        Me.Pre_Visit_Note.Location = New System.Drawing.Point(310, 29)
+        Me.Pre_Visit_Note.Multiline = True
+        Me.Pre_Visit_Note.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.Pre_Visit_Note.Size = New System.Drawing.Size(289, 192)
+        Me.Pre_Visit_Note.Name = "Pre_Visit_Note"
+        '
+        'Btn_Delete
+        '
+        Me.Btn_Delete.Location = New System.Drawing.Point(869, 371)
+        Me.Btn_Delete.Size = New System.Drawing.Size(110, 43)
+        Me.Btn_Delete.Text = "Delete"
+        Me.Btn_Delete.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Btn_Delete.Name = "Btn_Delete"
+        '
+        'Btn_visit_note_save
+        '
+        Me.Btn_visit_note_save.Location = New System.Drawing.Point(12, 220)
+        Me.Btn_visit_note_save.Size = New System.Drawing.Size(180, 23)
+        Me.Btn_visit_note_save.Text = "Btn visit note save"
+        Me.Btn_visit_note_save.Name = "Btn_visit_note_save"
+        '
+        'DataGridViewTextBoxColumn7
+        '
+        Me.DataGridViewTextBoxColumn7.HeaderText = "Date"
+        Me.DataGridViewTextBoxColumn7.ReadOnly = True
+        Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
+        '
+        'DataGridViewTextBoxColumn8
+        '
+        Me.DataGridViewTextBoxColumn8.HeaderText = "Visitation Assigned To..."
+        Me.DataGridViewTextBoxColumn8.ReadOnly = True
+        Me.DataGridViewTextBoxColumn8.Width = 228
+        Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
+        '
+        'Column3
+        '
+        Me.Column3.HeaderText = "Requested By..."
+        Me.Column3.ReadOnly = True
+        Me.Column3.Width = 228
+        Me.Column3.Name = "Column3"
+        '
+        'Column7
+        '
+        Me.Column7.HeaderText = "Pre Note"
+        Me.Column7.ReadOnly = True
+        Me.Column7.Name = "Column7"
+        '
+        'Column6
+        '
+        Me.Column6.HeaderText = "Pre_Notes_Hidden"
+        Me.Column6.Name = "Column6"
+        '
+        'Dummy_key
+        '
+        Me.Dummy_key.HeaderText = "dummy_key"
+        Me.Dummy_key.Name = "Dummy_key"
+        '
+        'Column1
+        '
+        Me.Column1.HeaderText = "Column1"
+        Me.Column1.Name = "Column1"
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Location = New System.Drawing.Point(83, 102)
+        Me.Label11.Size = New System.Drawing.Size(47, 16)
+        Me.Label11.Text = "Phone"
+        Me.Label11.Name = "Label11"
+        '
+        'email_panel
+        '
+        Me.email_panel.Location = New System.Drawing.Point(202, 220)
+        Me.email_panel.Size = New System.Drawing.Size(180, 150)
+        Me.email_panel.Name = "email_panel"
+        '
+        'sms_panel
+        '
+        Me.sms_panel.Location = New System.Drawing.Point(392, 220)
+        Me.sms_panel.Size = New System.Drawing.Size(180, 150)
+        Me.sms_panel.Name = "sms_panel"
+        '
+        'group_panel
+        '
+        Me.group_panel.Location = New System.Drawing.Point(582, 220)
+        Me.group_panel.Size = New System.Drawing.Size(180, 150)
+        Me.group_panel.Name = "group_panel"
+        '
+        'Setup_tab
+        '
+        Me.Setup_tab.Location = New System.Drawing.Point(12, 252)
+        Me.Setup_tab.Size = New System.Drawing.Size(180, 23)
+        Me.Setup_tab.Text = "Setup tab"
+        Me.Setup_tab.Name = "Setup_tab"
+        '
+        'Utilities_Tab
+        '
+        Me.Utilities_Tab.Location = New System.Drawing.Point(202, 252)
+        Me.Utilities_Tab.Size = New System.Drawing.Size(180, 23)
+        Me.Utilities_Tab.Text = "Utilities Tab"
+        Me.Utilities_Tab.Name = "Utilities_Tab"
+        '
+        'Explore_tab
+        '
+        Me.Explore_tab.Location = New System.Drawing.Point(392, 252)
+        Me.Explore_tab.Size = New System.Drawing.Size(180, 23)
+        Me.Explore_tab.Text = "Explore tab"
+        Me.Explore_tab.Name = "Explore_tab"
+        '
+        'Church_Tab
+        '
+        Me.Church_Tab.Location = New System.Drawing.Point(582, 252)
+        Me.Church_Tab.Size = New System.Drawing.Size(180, 23)
+        Me.Church_Tab.Text = "Church Tab"
+        Me.Church_Tab.Name = "Church_Tab"
+        '
+        'menu0_background
+        '
+        Me.menu0_background.Location = New System.Drawing.Point(12, 284)
+        Me.menu0_background.AutoSize = True
+        Me.menu0_background.Text = "menu0 background"
+        Me.menu0_background.Name = "menu0_background"
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Location = New System.Drawing.Point(353, 73)
+        Me.Label13.Size = New System.Drawing.Size(62, 16)
+        Me.Label13.Text = "Surname"
+        Me.Label13.Name = "Label13"
+        '
+        'menu1_background
+        '
+        Me.menu1_background.Location = New System.Drawing.Point(202, 284)
+        Me.menu1_background.AutoSize = True
+        Me.menu1_background.Text = "menu1 background"
+        Me.menu1_background.Name = "menu1_background"
+        '
+        'menu2_background
+        '
+        Me.menu2_background.Location = New System.Drawing.Point(392, 284)
+        Me.menu2_background.AutoSize = True
+        Me.menu2_background.Text = "menu2 background"
+        Me.menu2_background.Name = "menu2_background"
+        '
+        'menu3_background
+        '
+        Me.menu3_background.Location = New System.Drawing.Point(582, 284)
+        Me.menu3_background.AutoSize = True
+        Me.menu3_background.Text = "menu3 background"
+        Me.menu3_background.Name = "menu3_background"
+        '
+        'DB_Listbox
+        '
+        Me.DB_Listbox.Location = New System.Drawing.Point(12, 316)
+        Me.DB_Listbox.Size = New System.Drawing.Size(180, 150)
+        Me.DB_Listbox.Name = "DB_Listbox"
+        '
+        'DB_Listbox_background
+        '
+        Me.DB_Listbox_background.Location = New System.Drawing.Point(202, 316)
+        Me.DB_Listbox_background.AutoSize = True
+        Me.DB_Listbox_background.Text = "DB Listbox background"
+        Me.DB_Listbox_background.Name = "DB_Listbox_background"
+        '
+        'family_portrait
+        '
+        Me.family_portrait.Location = New System.Drawing.Point(11, 418)
+        Me.family_portrait.Size = New System.Drawing.Size(240, 141)
+        Me.family_portrait.Name = "family_portrait"
+        '
+        'Portrait_background
+        '
+        Me.Portrait_background.Location = New System.Drawing.Point(34, 479)
+        Me.Portrait_background.Size = New System.Drawing.Size(183, 141)
+        Me.Portrait_background.Name = "Portrait_background"
+        '
+        'ExitToolStripMenuItem
+        '
+        Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(92, 22)
+        Me.ExitToolStripMenuItem.Text = "Exit"
+        Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
+        '
+        'ImageList2
+        '
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.Label3)
+        Me.GroupBox1.Controls.Add(Me.Label4)
+        Me.GroupBox1.Controls.Add(Me.Label5)
+        Me.GroupBox1.Controls.Add(Me.Label6)
+        Me.GroupBox1.Controls.Add(Me.Label7)
+        Me.GroupBox1.Controls.Add(Me.Label8)
+        Me.GroupBox1.Location = New System.Drawing.Point(510, 358)
+        Me.GroupBox1.Size = New System.Drawing.Size(421, 164)
+        Me.GroupBox1.Text = "Current Message"
+        Me.GroupBox1.Name = "GroupBox1"
+        '
+        'Alert_timer
+        '
+        '
+        'Getting_Started_Menu
+        '
+        Me.Getting_Started_Menu.Size = New System.Drawing.Size(203, 22)
+        Me.Getting_Started_Menu.Text = "Getting Started"
+        Me.Getting_Started_Menu.Name = "Getting_Started_Menu"
+        '
+        'Status_Label
+        '
+        Me.Status_Label.Location = New System.Drawing.Point(392, 316)
+        Me.Status_Label.AutoSize = True
+        Me.Status_Label.Text = "Status Label"
+        Me.Status_Label.Name = "Status_Label"
+        '
+        'Church_Status
+        '
+        Me.Church_Status.Location = New System.Drawing.Point(582, 316)
+        Me.Church_Status.AutoSize = True
+        Me.Church_Status.Text = "Church Status"
+        Me.Church_Status.Name = "Church_Status"
+        '
+        'ToolStripLabel1
+        '
+        Me.ToolStripLabel1.AutoSize = False
+        Me.ToolStripLabel1.Size = New System.Drawing.Size(182, 51)
+        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Name = "ToolStripLabel1"
+        '
+        'Cloud_DB
+        '
+        Me.Cloud_DB.Text = "Cloud DB"
+        Me.Cloud_DB.Name = "Cloud_DB"
+        '
+        'syn_label
+        '
+        Me.syn_label.Location = New System.Drawing.Point(12, 348)
+        Me.syn_label.AutoSize = True
+        Me.syn_label.Text = "syn label"
+        Me.syn_label.Name = "syn_label"
+        '
+        'Cloud_items_sync
+        '
+        Me.Cloud_items_sync.Location = New System.Drawing.Point(202, 348)
+        Me.Cloud_items_sync.AutoSize = True
+        Me.Cloud_items_sync.Text = "Cloud items sync"
+        Me.Cloud_items_sync.Name = "Cloud_items_sync"
+        '
+        'Cloud_Timer
+        '
+        '
+        'ContextMenu_Clipboard1
+        '
+        Me.ContextMenu_Clipboard1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Context_Cut1, Me.Context_Copy1, Me.Context_Paste1, Me.Context_Cut2, Me.Context_Copy2, Me.Context_Paste2, Me.Context_Cut3, Me.Context_Copy3, Me.Context_Paste3})
+        '
+        'Context_Cut1
+        '
+        Me.Context_Cut1.Text = "Context Cut1"
+        Me.Context_Cut1.Name = "Context_Cut1"
+        '
+        'Context_Copy1
+        '
+        Me.Context_Copy1.Text = "Context Copy1"
+        Me.Context_Copy1.Name = "Context_Copy1"
+        '
+        'Context_Paste1
+        '
+        Me.Context_Paste1.Text = "Context Paste1"
+        Me.Context_Paste1.Name = "Context_Paste1"
+        '
+        'ToolStripSeparator7
+        '
+        Me.ToolStripSeparator7.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator7.Name = "ToolStripSeparator7"
+        '
+        'Context_Undo1
+        '
+        Me.Context_Undo1.Text = "Context Undo1"
+        Me.Context_Undo1.Name = "Context_Undo1"
+        '
+        'Context_Redo1
+        '
+        Me.Context_Redo1.Text = "Context Redo1"
+        Me.Context_Redo1.Name = "Context_Redo1"
+        '
+        'ToolStripSeparator8
+        '
+        Me.ToolStripSeparator8.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
+        '
+        'Context_Search1
+        '
+        Me.Context_Search1.Text = "Context Search1"
+        Me.Context_Search1.Name = "Context_Search1"
+        '
+        'ContextMenu_Clipboard2
+        '
+        '
+        'Context_Cut2
+        '
+        Me.Context_Cut2.Text = "Context Cut2"
+        Me.Context_Cut2.Name = "Context_Cut2"
+        '
+        'Context_Copy2
+        '
+        Me.Context_Copy2.Text = "Context Copy2"
+        Me.Context_Copy2.Name = "Context_Copy2"
+        '
+        'Context_Paste2
+        '
+        Me.Context_Paste2.Text = "Context Paste2"
+        Me.Context_Paste2.Name = "Context_Paste2"
+        '
+        'ToolStripSeparator9
+        '
+        Me.ToolStripSeparator9.Size = New System.Drawing.Size(200, 6)
+        Me.ToolStripSeparator9.Name = "ToolStripSeparator9"
+        '
+        'Context_Undo2
+        '
+        Me.Context_Undo2.Text = "Context Undo2"
+        Me.Context_Undo2.Name = "Context_Undo2"
+        '
+        'Context_Redo2
+        '
+        Me.Context_Redo2.Text = "Context Redo2"
+        Me.Context_Redo2.Name = "Context_Redo2"
+        '
+        'ToolStripSeparator10
+        '
+        Me.ToolStripSeparator10.Size = New System.Drawing.Size(200, 6)
+        Me.ToolStripSeparator10.Name = "ToolStripSeparator10"
+        '
+        'Context_Search2
+        '
+        Me.Context_Search2.Text = "Context Search2"
+        Me.Context_Search2.Name = "Context_Search2"
+        '
+        'Context_Colour2
+        '
+        Me.Context_Colour2.Text = "Context Colour2"
+        Me.Context_Colour2.Name = "Context_Colour2"
+        '
+        'Context_Background2
+        '
+        Me.Context_Background2.Text = "Context Background2"
+        Me.Context_Background2.Name = "Context_Background2"
+        '
+        'ContextMenu_Clipboard3
+        '
+        '
+        'Context_Cut3
+        '
+        Me.Context_Cut3.Text = "Context Cut3"
+        Me.Context_Cut3.Name = "Context_Cut3"
+        '
+        'Context_Copy3
+        '
+        Me.Context_Copy3.Text = "Context Copy3"
+        Me.Context_Copy3.Name = "Context_Copy3"
+        '
+        'Context_Paste3
+        '
+        Me.Context_Paste3.Text = "Context Paste3"
+        Me.Context_Paste3.Name = "Context_Paste3"
+        '
+        'ToolStripSeparator12
+        '
+        Me.ToolStripSeparator12.Size = New System.Drawing.Size(200, 6)
+        Me.ToolStripSeparator12.Name = "ToolStripSeparator12"
+        '
+        'Context_Undo3
+        '
+        Me.Context_Undo3.Text = "Context Undo3"
+        Me.Context_Undo3.Name = "Context_Undo3"
+        '
+        'Context_Redo3
+        '
+        Me.Context_Redo3.Text = "Context Redo3"
+        Me.Context_Redo3.Name = "Context_Redo3"
+        '
+        'ToolStripSeparator13
+        '
+        Me.ToolStripSeparator13.Size = New System.Drawing.Size(200, 6)
+        Me.ToolStripSeparator13.Name = "ToolStripSeparator13"
+        '
+        'Context_Search3
+        '
+        Me.Context_Search3.Text = "Context Search3"
+        Me.Context_Search3.Name = "Context_Search3"
+        '
+        'Context_Colour3
+        '
+        Me.Context_Colour3.Text = "Context Colour3"
+        Me.Context_Colour3.Name = "Context_Colour3"
+        '
+        'Context_Background3
+        '
+        Me.Context_Background3.Text = "Context Background3"
+        Me.Context_Background3.Name = "Context_Background3"
+        '
+        'Display_Full_Name
+        '
+        Me.Display_Full_Name.Location = New System.Drawing.Point(392, 348)
+        Me.Display_Full_Name.AutoSize = True
+        Me.Display_Full_Name.Text = "Display Full Name"
+        Me.Display_Full_Name.Name = "Display_Full_Name"
+        '
+        'Display_Initial
+        '
+        Me.Display_Initial.Location = New System.Drawing.Point(582, 348)
+        Me.Display_Initial.AutoSize = True
+        Me.Display_Initial.Text = "Display Initial"
+        Me.Display_Initial.Name = "Display_Initial"
+        '
+        'Dashboard_btn
+        '
+        Me.Dashboard_btn.Text = "Dashboard btn"
+        Me.Dashboard_btn.Name = "Dashboard_btn"
+        '
+        'Dashboard_separator
+        '
+        Me.Dashboard_separator.Name = "Dashboard_separator"
+        '
+        'ToolStripDropDownButton_Toolbox
+        '
+        Me.ToolStripDropDownButton_Toolbox.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator9, Me.Context_Undo2, Me.Context_Redo2, Me.ToolStripSeparator10, Me.Context_Search2, Me.Context_Colour2, Me.Context_Background2, Me.ToolStripSeparator12, Me.Context_Undo3, Me.Context_Redo3, Me.ToolStripMenuItem_Family, Me.ToolStripMenuItem_Groups, Me.ToolStripMenuItem_QuickDate, Me.ToolStripMenuItem_Scribble, Me.ToolStripMenuItem_Manual, Me.ToolStripMenuItem_Navigate, Me.ToolStripMenuItem_Exit, Me.ToolStripMenuItem1, Me.ToolStripSeparator15, Me.ToolStripMenuItem3, Me.ToolStripMenuItem4, Me.ToolStripSeparator17, Me.ToolStripMenuItem5, Me.Drop_Tool_About, Me.ToolStripMenuItem6})
+        Me.ToolStripDropDownButton_Toolbox.AutoSize = False
+        Me.ToolStripDropDownButton_Toolbox.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripDropDownButton_Toolbox.Text = "Tool&Box"
+        Me.ToolStripDropDownButton_Toolbox.Name = "ToolStripDropDownButton_Toolbox"
+        '
+        'ToolStripMenuItem_Family
+        '
+        Me.ToolStripMenuItem_Family.Size = New System.Drawing.Size(203, 22)
+        Me.ToolStripMenuItem_Family.Text = "Family "
+        Me.ToolStripMenuItem_Family.Name = "ToolStripMenuItem_Family"
+        '
+        'ToolStripMenuItem_Groups
+        '
+        Me.ToolStripMenuItem_Groups.Size = New System.Drawing.Size(203, 22)
+        Me.ToolStripMenuItem_Groups.Text = "Groups"
+        Me.ToolStripMenuItem_Groups.Name = "ToolStripMenuItem_Groups"
+        '
+        'ToolStripMenuItem_QuickDate
+        '
+        Me.ToolStripMenuItem_QuickDate.Size = New System.Drawing.Size(203, 22)
+        Me.ToolStripMenuItem_QuickDate.Text = "Quick Date"
+        Me.ToolStripMenuItem_QuickDate.Name = "ToolStripMenuItem_QuickDate"
+        '
+        'ToolStripSeparator5
+        '
+        Me.ToolStripSeparator5.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
+        '
+        'ToolStripMenuItem_Scribble
+        '
+        Me.ToolStripMenuItem_Scribble.Size = New System.Drawing.Size(203, 22)
+        Me.ToolStripMenuItem_Scribble.Text = "Scribble Pad"
+        Me.ToolStripMenuItem_Scribble.Name = "ToolStripMenuItem_Scribble"
+        '
+        'ToolStripSeparator6
+        '
+        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
+        '
+        'ToolStripMenuItem_Manual
+        '
+        Me.ToolStripMenuItem_Manual.Size = New System.Drawing.Size(203, 22)
+        Me.ToolStripMenuItem_Manual.Text = "Manual"
+        Me.ToolStripMenuItem_Manual.Name = "ToolStripMenuItem_Manual"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        '
+        'ToolStripMenuItem_Navigate
+        '
+        Me.ToolStripMenuItem_Navigate.Size = New System.Drawing.Size(203, 22)
+        Me.ToolStripMenuItem_Navigate.Text = "Navigate"
+        Me.ToolStripMenuItem_Navigate.Name = "ToolStripMenuItem_Navigate"
+        '
+        'ToolStripMenuItem_Exit
+        '
+        Me.ToolStripMenuItem_Exit.Size = New System.Drawing.Size(203, 22)
+        Me.ToolStripMenuItem_Exit.Text = "Exit Pastoral Care"
+        Me.ToolStripMenuItem_Exit.Name = "ToolStripMenuItem_Exit"
+        '
+        'Btn_Alerts
+        '
+        Me.Btn_Alerts.Location = New System.Drawing.Point(12, 380)
+        Me.Btn_Alerts.Size = New System.Drawing.Size(180, 23)
+        Me.Btn_Alerts.Text = "Btn Alerts"
+        Me.Btn_Alerts.Name = "Btn_Alerts"
+        '
+        'Alerts_List
+        '
+        Me.Alerts_List.Location = New System.Drawing.Point(202, 380)
+        Me.Alerts_List.Size = New System.Drawing.Size(180, 150)
+        Me.Alerts_List.Name = "Alerts_List"
+        '
+        'TxSpellChecker1
+        '
+        '
+        'ToolStripDropDownButton_Help
+        '
+        Me.ToolStripDropDownButton_Help.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Btn_Help_File, Me.Btn_Help_Remote})
+        Me.ToolStripDropDownButton_Help.Text = "ToolStripDropDownButton Help"
+        Me.ToolStripDropDownButton_Help.Name = "ToolStripDropDownButton_Help"
+        '
+        'Btn_Help_File
+        '
+        Me.Btn_Help_File.Text = "Btn Help File"
+        Me.Btn_Help_File.Name = "Btn_Help_File"
+        '
+        'Btn_Help_Remote
+        '
+        Me.Btn_Help_Remote.Text = "Btn Help Remote"
+        Me.Btn_Help_Remote.Name = "Btn_Help_Remote"
+        '
+        'ToolStripSeparator14
+        '
+        Me.ToolStripSeparator14.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator14.Name = "ToolStripSeparator14"
+        '
+        'GettingStartedToolStripMenuItem
+        '
+        Me.GettingStartedToolStripMenuItem.Text = "GettingStartedToolStripMenuItem"
+        Me.GettingStartedToolStripMenuItem.Name = "GettingStartedToolStripMenuItem"
+        '
+        'Cloud_Syn_Now
+        '
+        Me.Cloud_Syn_Now.Text = "Cloud Syn Now"
+        Me.Cloud_Syn_Now.Name = "Cloud_Syn_Now"
+        '
+        'ToolStripButton_Update
+        '
+        Me.ToolStripButton_Update.Text = "ToolStripButton Update"
+        Me.ToolStripButton_Update.Name = "ToolStripButton_Update"
+        '
+        'ToolStripMenuItem1
+        '
+        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(203, 22)
+        Me.ToolStripMenuItem1.Text = "Family "
+        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
+        '
+        'ToolStripSeparator15
+        '
+        Me.ToolStripSeparator15.Size = New System.Drawing.Size(106, 6)
+        Me.ToolStripSeparator15.Name = "ToolStripSeparator15"
+        '
+        'ToolStripMenuItem3
+        '
+        Me.ToolStripMenuItem3.Size = New System.Drawing.Size(215, 22)
+        Me.ToolStripMenuItem3.Text = " Teachers"
+        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
+        '
+        'Venue_Btn
+        '
+        Me.Venue_Btn.Text = "Venue Btn"
+        Me.Venue_Btn.Name = "Venue_Btn"
+        '
+        'ToolStripSeparator16
+        '
+        Me.ToolStripSeparator16.Size = New System.Drawing.Size(106, 6)
+        Me.ToolStripSeparator16.Name = "ToolStripSeparator16"
+        '
+        'ToolStripMenuItem4
+        '
+        Me.ToolStripMenuItem4.Size = New System.Drawing.Size(203, 22)
+        Me.ToolStripMenuItem4.Text = "Venue Booking Calendar"
+        Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
+        '
+        'ToolStripSeparator17
+        '
+        Me.ToolStripSeparator17.Size = New System.Drawing.Size(200, 6)
+        Me.ToolStripSeparator17.Name = "ToolStripSeparator17"
+        '
+        'ToolStripMenuItem5
+        '
+        Me.ToolStripMenuItem5.Size = New System.Drawing.Size(225, 22)
+        Me.ToolStripMenuItem5.Text = "Student / Class / Pickup Link"
+        Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
+        '
+        'Drop_Tool_About
+        '
+        Me.Drop_Tool_About.Size = New System.Drawing.Size(107, 22)
+        Me.Drop_Tool_About.Text = "About"
+        Me.Drop_Tool_About.Name = "Drop_Tool_About"
+        '
+        'ToolStripButton_Tutor
+        '
+        Me.ToolStripButton_Tutor.Text = "ToolStripButton Tutor"
+        Me.ToolStripButton_Tutor.Name = "ToolStripButton_Tutor"
+        '
+        'ToolStripMenuItem6
+        '
+        Me.ToolStripMenuItem6.Size = New System.Drawing.Size(203, 22)
+        Me.ToolStripMenuItem6.Text = "Tutor"
+        Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
+        '
+        'Btn_complete
+        '
+        Me.Btn_complete.Location = New System.Drawing.Point(392, 380)
+        Me.Btn_complete.Size = New System.Drawing.Size(180, 23)
+        Me.Btn_complete.Text = "Btn complete"
+        Me.Btn_complete.Name = "Btn_complete"
+        '
+        'Btn_Error_Report
+        '
+        Me.Btn_Error_Report.Location = New System.Drawing.Point(582, 380)
+        Me.Btn_Error_Report.Size = New System.Drawing.Size(180, 23)
+        Me.Btn_Error_Report.Text = "Btn Error Report"
+        Me.Btn_Error_Report.Name = "Btn_Error_Report"
+        '
+        'Toolbar_Logedin
+        '
+        Me.Toolbar_Logedin.Text = "Toolbar Logedin"
+        Me.Toolbar_Logedin.Name = "Toolbar_Logedin"
+        '
+        'MainMenu
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1000, 650)
+        Me.Controls.Add(Me.Email_List)
+        Me.Controls.Add(Me.visitation_list)
+        Me.Controls.Add(Me.TabControl1)
+        Me.Controls.Add(Me.Program_Selection)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.menu_List0)
+        Me.Controls.Add(Me.PictureBox2)
+        Me.Controls.Add(Me.menu_List1)
+        Me.Controls.Add(Me.PictureBox3)
+        Me.Controls.Add(Me.menu_List2)
+        Me.Controls.Add(Me.PictureBox4)
+        Me.Controls.Add(Me.menu_List3)
+        Me.Controls.Add(Me.Address_Book)
+        Me.Controls.Add(Me.Group_people)
+        Me.Controls.Add(Me.Group_List)
+        Me.Controls.Add(Me.Group_Choice)
+        Me.Controls.Add(Me.Group_Total)
+        Me.Controls.Add(Me.TextControl)
+        Me.Controls.Add(Me.Message_on_startup)
+        Me.Controls.Add(Me.btn_address_report)
+        Me.Controls.Add(Me.File_count)
+        Me.Controls.Add(Me.btn_address_map)
+        Me.Controls.Add(Me.btn_address_email)
+        Me.Controls.Add(Me.btn_address_sms)
+        Me.Controls.Add(Me.btn_address_open)
+        Me.Controls.Add(Me.Address_book_Filter1)
+        Me.Controls.Add(Me.Fast_Find)
+        Me.Controls.Add(Me.btn_address_edit)
+        Me.Controls.Add(Me.btn_group_map)
+        Me.Controls.Add(Me.btn_group_edit)
+        Me.Controls.Add(Me.btn_group_open)
+        Me.Controls.Add(Me.btn_group_email)
+        Me.Controls.Add(Me.btn_group_sms)
+        Me.Controls.Add(Me.btn_group_report)
+        Me.Controls.Add(Me.address2)
+        Me.Controls.Add(Me.address1)
+        Me.Controls.Add(Me.Email_Text)
+        Me.Controls.Add(Me.Subject)
+        Me.Controls.Add(Me.Email_List_Name)
+        Me.Controls.Add(Me.btn_send)
+        Me.Controls.Add(Me.Dummy_checkbox)
+        Me.Controls.Add(Me.Sms_List_Name)
+        Me.Controls.Add(Me.Btn_Send_Sms)
+        Me.Controls.Add(Me.Btn_visit_note_save)
+        Me.Controls.Add(Me.email_panel)
+        Me.Controls.Add(Me.sms_panel)
+        Me.Controls.Add(Me.group_panel)
+        Me.Controls.Add(Me.Setup_tab)
+        Me.Controls.Add(Me.Utilities_Tab)
+        Me.Controls.Add(Me.Explore_tab)
+        Me.Controls.Add(Me.Church_Tab)
+        Me.Controls.Add(Me.menu0_background)
+        Me.Controls.Add(Me.menu1_background)
+        Me.Controls.Add(Me.menu2_background)
+        Me.Controls.Add(Me.menu3_background)
+        Me.Controls.Add(Me.DB_Listbox)
+        Me.Controls.Add(Me.DB_Listbox_background)
+        Me.Controls.Add(Me.Status_Label)
+        Me.Controls.Add(Me.Church_Status)
+        Me.Controls.Add(Me.syn_label)
+        Me.Controls.Add(Me.Cloud_items_sync)
+        Me.Controls.Add(Me.Display_Full_Name)
+        Me.Controls.Add(Me.Display_Initial)
+        Me.Controls.Add(Me.Btn_Alerts)
+        Me.Controls.Add(Me.Alerts_List)
+        Me.Controls.Add(Me.Btn_complete)
+        Me.Controls.Add(Me.Btn_Error_Report)
+        Me.Controls.Add(Me.ButtonBar1)
+        Me.Controls.Add(Me.Email_Button_Bar)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Controls.Add(Me.StatusStrip)
+        Me.Controls.Add(Me.ToolStrip2)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.Name = "MainMenu"
+        Me.Text = "MainMenu"
+        CType(Me.Email_List, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.visitation_list, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.family_portrait, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Portrait_background, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        Me.TabPage6.ResumeLayout(False)
+        Me.TabPage6.PerformLayout()
+        Me.Program_Selection.ResumeLayout(False)
+        Me.Program_Selection.PerformLayout()
+        Me.TabPage1.ResumeLayout(False)
+        Me.TabPage1.PerformLayout()
+        Me.TabPage2.ResumeLayout(False)
+        Me.TabPage2.PerformLayout()
+        Me.StatusStrip.ResumeLayout(False)
+        Me.StatusStrip.PerformLayout()
+        Me.TabPage7.ResumeLayout(False)
+        Me.TabPage7.PerformLayout()
+        Me.TabPage8.ResumeLayout(False)
+        Me.TabPage8.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel1.PerformLayout()
+        Me.ToolStrip3.ResumeLayout(False)
+        Me.ToolStrip3.PerformLayout()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.ContextMenu_Clipboard1.ResumeLayout(False)
+        Me.ContextMenu_Clipboard1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
 End Class
