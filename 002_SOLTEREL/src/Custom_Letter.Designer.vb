@@ -369,7 +369,7 @@ Partial Class Custom_Letter
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem, Me.FirstSecondAdultNameSurnameToolStripMenuItem, Me.TitlesFirstDecondAdultNameSurnameToolStripMenuItem, Me.TitlesFirstSecondAdultInitialSurnameToolStripMenuItem, Me.FirstAdultToolStripMenuItem, Me.SecondaryAdultTitleToolStripMenuItem, Me.ChildrensNamesToolStripMenuItem, Me.StreetAddressToolStripMenuItem, Me.StreetAddressLine2ToolStripMenuItem, Me.SuburbPostCodeToolStripMenuItem, Me.FamilyToolStripMenuItem, Me.ComputerDateToolStripMenuItem, Me.mnuTable, Me.mnuTable_Insert, Me.mnuTable_Insert_Table, Me.mnuTable_Insert_ColumnToTheLeft, Me.mnuTable_Insert_ColumnToTheRight, Me.mnuTable_Insert_RowAbove, Me.mnuTable_Insert_RowBelow, Me.mnuTable_Delete, Me.mnuTable_Delete_Table, Me.mnuTable_Delete_Column, Me.mnuTable_Delete_Rows, Me.mnuTable_Delete_Cells, Me.mnuTable_Delete_Cells_shiftLeft, Me.mnuTable_Delete_Cells_entireRow, Me.mnuTable_Delete_Cells_entireColumn, Me.mnuTable_Select, Me.mnuTable_Select_Table, Me.mnuTable_Select_Row, Me.mnuTable_Select_Column, Me.mnuTable_Select_Cell, Me.mnuTable_Split, Me.mnuTable_Split_Above, Me.mnuTable_Split_Below})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem, Me.mnuTable, Me.mnuTable_Insert, Me.mnuTable_Insert_Table, Me.mnuTable_Insert_ColumnToTheLeft, Me.mnuTable_Insert_ColumnToTheRight, Me.mnuTable_Insert_RowAbove, Me.mnuTable_Insert_RowBelow, Me.mnuTable_Delete, Me.mnuTable_Delete_Table, Me.mnuTable_Delete_Column, Me.mnuTable_Delete_Rows, Me.mnuTable_Delete_Cells, Me.mnuTable_Delete_Cells_shiftLeft, Me.mnuTable_Delete_Cells_entireRow, Me.mnuTable_Delete_Cells_entireColumn, Me.mnuTable_Select, Me.mnuTable_Select_Table, Me.mnuTable_Select_Row, Me.mnuTable_Select_Column, Me.mnuTable_Select_Cell, Me.mnuTable_Split, Me.mnuTable_Split_Above, Me.mnuTable_Split_Below})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Size = New System.Drawing.Size(1008, 24)
         Me.MenuStrip1.Text = "MenuStrip1"
@@ -565,7 +565,7 @@ Partial Class Custom_Letter
         '
         'ContextMenu_Objects
         '
-        Me.ContextMenu_Objects.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContextMenu_Images_Cut, Me.ContextMenu_Images_Copy, Me.ContextMenu_Images_Paste, Me.ContextMenu_Images_FormatImage})
+        Me.ContextMenu_Objects.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContextMenu_Images_Cut, Me.ContextMenu_Images_Copy, Me.ContextMenu_Images_Paste, Me.ContextMenu_Images_FormatImage, Me.FirstSecondAdultNameSurnameToolStripMenuItem, Me.TitlesFirstDecondAdultNameSurnameToolStripMenuItem, Me.TitlesFirstSecondAdultInitialSurnameToolStripMenuItem, Me.FirstAdultToolStripMenuItem, Me.SecondaryAdultTitleToolStripMenuItem, Me.ChildrensNamesToolStripMenuItem, Me.StreetAddressToolStripMenuItem, Me.StreetAddressLine2ToolStripMenuItem, Me.SuburbPostCodeToolStripMenuItem, Me.FamilyToolStripMenuItem, Me.ComputerDateToolStripMenuItem})
         '
         'ContextMenu_Images_Cut
         '

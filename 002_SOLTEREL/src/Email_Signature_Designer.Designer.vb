@@ -218,7 +218,7 @@ Partial Class Email_Signature_Designer
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator7, Me.menuItem21, Me.menuItem24, Me.ToolStripSeparator6, Me.mnuTable_Properties, Me.ToolStripDropDownButton_colour, Me.ToolStripDropDownButton2, Me.ToolStripButton1_Clear, Me.ToolStripDropDown_HyperLink, Me.ToolStripButton3_Image, Me.ToolStripSeparator14, Me.ToolStripButton_Close, Me.ToolStripButton1_save, Me.ToolStripButton2_retrieve, Me.ToolStripSeparator1, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripButton_Help, Me.ToolStripButton1_new, Me.ToolStripSeparator2})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator7, Me.mnuTable, Me.mnuTable_Insert, Me.mnuTable_Insert_Table, Me.menuItem21, Me.mnuTable_Insert_ColumnToTheLeft, Me.mnuTable_Insert_ColumnToTheRight, Me.menuItem24, Me.mnuTable_Insert_RowAbove, Me.mnuTable_Insert_RowBelow, Me.mnuTable_Delete, Me.mnuTable_Delete_Table, Me.mnuTable_Delete_Column, Me.mnuTable_Delete_Rows, Me.mnuTable_Delete_Cells, Me.mnuTable_Delete_Cells_shiftLeft, Me.mnuTable_Delete_Cells_entireRow, Me.mnuTable_Delete_Cells_entireColumn, Me.mnuTable_Select, Me.mnuTable_Select_Table, Me.mnuTable_Select_Row, Me.mnuTable_Select_Column, Me.mnuTable_Select_Cell, Me.mnuTable_Split, Me.mnuTable_Split_Above, Me.mnuTable_Split_Below, Me.ToolStripSeparator6, Me.mnuTable_Properties, Me.ToolStripDropDownButton_colour, Me.ToolStripDropDownButton2, Me.ToolStripButton1_Clear, Me.ToolStripDropDown_HyperLink, Me.ToolStripButton3_Image, Me.ToolStripSeparator14, Me.ToolStripButton_Close, Me.ToolStripButton1_save, Me.ToolStripButton2_retrieve, Me.ToolStripSeparator1, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripButton_Help, Me.ToolStripButton1_new, Me.ToolStripSeparator2})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Size = New System.Drawing.Size(1008, 54)
         Me.ToolStrip1.Text = "ToolStrip1"
@@ -615,7 +615,7 @@ Partial Class Email_Signature_Designer
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable, Me.mnuTable_Insert, Me.mnuTable_Insert_Table, Me.mnuTable_Insert_ColumnToTheLeft, Me.mnuTable_Insert_ColumnToTheRight, Me.mnuTable_Insert_RowAbove, Me.mnuTable_Insert_RowBelow, Me.mnuTable_Delete, Me.mnuTable_Delete_Table, Me.mnuTable_Delete_Column, Me.mnuTable_Delete_Rows, Me.mnuTable_Delete_Cells, Me.mnuTable_Delete_Cells_shiftLeft, Me.mnuTable_Delete_Cells_entireRow, Me.mnuTable_Delete_Cells_entireColumn, Me.mnuTable_Select, Me.mnuTable_Select_Table, Me.mnuTable_Select_Row, Me.mnuTable_Select_Column, Me.mnuTable_Select_Cell, Me.mnuTable_Split, Me.mnuTable_Split_Above, Me.mnuTable_Split_Below, Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Size = New System.Drawing.Size(1008, 24)
         Me.MenuStrip1.Text = "MenuStrip1"

@@ -471,39 +471,49 @@ Partial Class MainMenu
         CType(Me.Portrait_background, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MenuStrip1.SuspendLayout()
         Me.ToolStrip1.SuspendLayout()
+        Me.TabControl1.SuspendLayout()
+        Me.TabPage5.SuspendLayout()
         Me.TabPage6.SuspendLayout()
         Me.Program_Selection.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         Me.TabPage2.SuspendLayout()
+        Me.TabPage3.SuspendLayout()
+        Me.TabPage4.SuspendLayout()
         Me.StatusStrip.SuspendLayout()
         Me.TabPage7.SuspendLayout()
         Me.TabPage8.SuspendLayout()
+        Me.TabPage9.SuspendLayout()
         Me.Panel1.SuspendLayout()
+        Me.TabPage10.SuspendLayout()
         Me.ToolStrip3.SuspendLayout()
+        Me.email_panel.SuspendLayout()
+        Me.sms_panel.SuspendLayout()
+        Me.group_panel.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         Me.ContextMenu_Clipboard1.SuspendLayout()
+        Me.ContextMenu_Clipboard2.SuspendLayout()
+        Me.ContextMenu_Clipboard3.SuspendLayout()
         Me.SuspendLayout()
         '
         'Email_List
         '
-        Me.Email_List.Location = New System.Drawing.Point(12, 84)
         Me.Email_List.ReadOnly = True
-        Me.Email_List.Size = New System.Drawing.Size(827, 242)
+        Me.Email_List.Location = New System.Drawing.Point(5, 335)
+        Me.Email_List.Size = New System.Drawing.Size(200, 200)
         Me.Email_List.Name = "Email_List"
         '
         'visitation_list
         '
         Me.visitation_list.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.Column3, Me.Column7, Me.Column6, Me.Dummy_key})
-        Me.visitation_list.Location = New System.Drawing.Point(11, 12)
-        Me.visitation_list.Size = New System.Drawing.Size(780, 209)
+        Me.visitation_list.Location = New System.Drawing.Point(8, 8)
+        Me.visitation_list.Size = New System.Drawing.Size(650, 380)
         Me.visitation_list.Name = "visitation_list"
         '
         'MenuStrip1
         '
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem})
-        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
-        Me.MenuStrip1.Size = New System.Drawing.Size(1008, 24)
         Me.MenuStrip1.Text = "MenuStrip1"
+        Me.MenuStrip1.Dock = System.Windows.Forms.DockStyle.Top
         Me.MenuStrip1.Name = "MenuStrip1"
         '
         'FileToolStripMenuItem
@@ -523,9 +533,8 @@ Partial Class MainMenu
         'ToolStrip1
         '
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Exit, Me.ToolStripButton_Manual, Me.ToolStripSeparator4, Me.ToolStripButton_Registration, Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripDropDownButton1, Me.ToolStripSeparator1, Me.ToolStripLabel1, Me.Cloud_DB, Me.ToolStripSeparator7, Me.Context_Undo1, Me.Context_Redo1, Me.Dashboard_btn, Me.Dashboard_separator, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripSeparator5, Me.ToolStripSeparator6, Me.ToolStripSeparator2, Me.ToolStripDropDownButton_Help, Me.ToolStripSeparator14, Me.GettingStartedToolStripMenuItem, Me.Cloud_Syn_Now, Me.ToolStripButton_Update, Me.Venue_Btn, Me.ToolStripSeparator16, Me.ToolStripButton_Tutor})
-        Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
-        Me.ToolStrip1.Size = New System.Drawing.Size(1008, 54)
         Me.ToolStrip1.Text = "ToolStrip1"
+        Me.ToolStrip1.Dock = System.Windows.Forms.DockStyle.Top
         Me.ToolStrip1.Name = "ToolStrip1"
         '
         'ToolStripButton_Exit
@@ -559,21 +568,46 @@ Partial Class MainMenu
         '
         'TabControl1
         '
-        Me.TabControl1.Location = New System.Drawing.Point(8, 103)
+        Me.TabControl1.Controls.Add(Me.TabPage5)
+        Me.TabControl1.Controls.Add(Me.TabPage6)
+        Me.TabControl1.Controls.Add(Me.TabPage7)
+        Me.TabControl1.Controls.Add(Me.TabPage8)
+        Me.TabControl1.Controls.Add(Me.TabPage9)
+        Me.TabControl1.Controls.Add(Me.TabPage10)
         Me.TabControl1.Multiline = True
-        Me.TabControl1.Size = New System.Drawing.Size(755, 412)
+        Me.TabControl1.Location = New System.Drawing.Point(512, 70)
+        Me.TabControl1.Size = New System.Drawing.Size(676, 640)
         Me.TabControl1.Name = "TabControl1"
         '
         'TabPage5
         '
-        Me.TabPage5.Text = "TabPage5"
+        Me.TabPage5.Controls.Add(Me.Address_Book)
+        Me.TabPage5.Controls.Add(Me.btn_address_report)
+        Me.TabPage5.Controls.Add(Me.File_count)
+        Me.TabPage5.Controls.Add(Me.btn_address_map)
+        Me.TabPage5.Controls.Add(Me.btn_address_email)
+        Me.TabPage5.Controls.Add(Me.btn_address_sms)
+        Me.TabPage5.Controls.Add(Me.btn_address_open)
+        Me.TabPage5.Controls.Add(Me.Address_book_Filter1)
+        Me.TabPage5.Controls.Add(Me.Fast_Find)
+        Me.TabPage5.Controls.Add(Me.Label5)
+        Me.TabPage5.Controls.Add(Me.btn_address_edit)
+        Me.TabPage5.Controls.Add(Me.family_portrait)
+        Me.TabPage5.Controls.Add(Me.Portrait_background)
+        Me.TabPage5.Controls.Add(Me.Display_Full_Name)
+        Me.TabPage5.Controls.Add(Me.Display_Initial)
+        Me.TabPage5.Text = "Address Book"
         Me.TabPage5.Name = "TabPage5"
         Me.TabPage5.UseVisualStyleBackColor = True
         '
         'TabPage6
         '
-        Me.TabPage6.Controls.Add(Me.Label10)
-        Me.TabPage6.Text = "TabPage6"
+        Me.TabPage6.Controls.Add(Me.Group_people)
+        Me.TabPage6.Controls.Add(Me.Group_List)
+        Me.TabPage6.Controls.Add(Me.Group_Choice)
+        Me.TabPage6.Controls.Add(Me.Group_Total)
+        Me.TabPage6.Controls.Add(Me.group_panel)
+        Me.TabPage6.Text = "Groups"
         Me.TabPage6.Name = "TabPage6"
         Me.TabPage6.UseVisualStyleBackColor = True
         '
@@ -582,29 +616,21 @@ Partial Class MainMenu
         '
         'Program_Selection
         '
-        Me.Program_Selection.Controls.Add(Me.TabPage5)
-        Me.Program_Selection.Controls.Add(Me.TabPage6)
         Me.Program_Selection.Controls.Add(Me.TabPage1)
         Me.Program_Selection.Controls.Add(Me.TabPage2)
         Me.Program_Selection.Controls.Add(Me.TabPage3)
         Me.Program_Selection.Controls.Add(Me.TabPage4)
-        Me.Program_Selection.Controls.Add(Me.TabPage7)
-        Me.Program_Selection.Controls.Add(Me.TabPage8)
-        Me.Program_Selection.Controls.Add(Me.TabPage9)
-        Me.Program_Selection.Controls.Add(Me.TabPage10)
         Me.Program_Selection.Multiline = True
-        Me.Program_Selection.Location = New System.Drawing.Point(12, 60)
-        Me.Program_Selection.Size = New System.Drawing.Size(180, 150)
+        Me.Program_Selection.Location = New System.Drawing.Point(172, 70)
+        Me.Program_Selection.Size = New System.Drawing.Size(330, 640)
         Me.Program_Selection.Name = "Program_Selection"
         '
         'TabPage1
         '
+        Me.TabPage1.Controls.Add(Me.PictureBox1)
+        Me.TabPage1.Controls.Add(Me.menu_List0)
         Me.TabPage1.Controls.Add(Me.Label1)
-        Me.TabPage1.Controls.Add(Me.Label2)
-        Me.TabPage1.Controls.Add(Me.Panel1)
-        Me.TabPage1.Controls.Add(Me.Label9)
-        Me.TabPage1.Controls.Add(Me.family_portrait)
-        Me.TabPage1.Controls.Add(Me.Portrait_background)
+        Me.TabPage1.Controls.Add(Me.menu0_background)
         Me.TabPage1.Location = New System.Drawing.Point(4, 28)
         Me.TabPage1.Size = New System.Drawing.Size(878, 635)
         Me.TabPage1.Text = "Church"
@@ -613,139 +639,150 @@ Partial Class MainMenu
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(22, 12)
-        Me.PictureBox1.Size = New System.Drawing.Size(129, 129)
+        Me.PictureBox1.Location = New System.Drawing.Point(10, 6)
+        Me.PictureBox1.Size = New System.Drawing.Size(40, 32)
         Me.PictureBox1.Name = "PictureBox1"
         '
         'menu_List0
         '
-        Me.menu_List0.Location = New System.Drawing.Point(202, 60)
-        Me.menu_List0.Size = New System.Drawing.Size(180, 150)
+        Me.menu_List0.Location = New System.Drawing.Point(10, 44)
+        Me.menu_List0.Size = New System.Drawing.Size(300, 540)
         Me.menu_List0.Name = "menu_List0"
         '
         'TabPage2
         '
-        Me.TabPage2.Controls.Add(Me.Sms_Text)
-        Me.TabPage2.Controls.Add(Me.label_Txt)
-        Me.TabPage2.Controls.Add(Me.label_label_Txt)
-        Me.TabPage2.Controls.Add(Me.Label_Characters)
-        Me.TabPage2.Controls.Add(Me.Label_Label_Characters)
-        Me.TabPage2.Controls.Add(Me.Btn_Delete)
-        Me.TabPage2.Controls.Add(Me.GroupBox1)
-        Me.TabPage2.Controls.Add(Me.ToolStrip3)
-        Me.TabPage2.Text = "TabPage2"
+        Me.TabPage2.Controls.Add(Me.Label2)
+        Me.TabPage2.Controls.Add(Me.PictureBox2)
+        Me.TabPage2.Controls.Add(Me.menu_List1)
+        Me.TabPage2.Controls.Add(Me.menu1_background)
+        Me.TabPage2.Text = "Explore"
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'TabPage3
         '
-        Me.TabPage3.Text = "TabPage3"
+        Me.TabPage3.Controls.Add(Me.Label3)
+        Me.TabPage3.Controls.Add(Me.PictureBox3)
+        Me.TabPage3.Controls.Add(Me.menu_List2)
+        Me.TabPage3.Controls.Add(Me.menu2_background)
+        Me.TabPage3.Text = "Utilities"
         Me.TabPage3.Name = "TabPage3"
         Me.TabPage3.UseVisualStyleBackColor = True
         '
         'TabPage4
         '
-        Me.TabPage4.Text = "TabPage4"
+        Me.TabPage4.Controls.Add(Me.Label4)
+        Me.TabPage4.Controls.Add(Me.PictureBox4)
+        Me.TabPage4.Controls.Add(Me.menu_List3)
+        Me.TabPage4.Controls.Add(Me.menu3_background)
+        Me.TabPage4.Text = "Setup"
         Me.TabPage4.Name = "TabPage4"
         Me.TabPage4.UseVisualStyleBackColor = True
         '
         'Label1
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(9, 9)
-        Me.Label1.Size = New System.Drawing.Size(115, 16)
-        Me.Label1.Text = "Compliance Type"
+        Me.Label1.Location = New System.Drawing.Point(60, 12)
+        Me.Label1.Size = New System.Drawing.Size(250, 20)
+        Me.Label1.AutoSize = False
+        Me.Label1.Text = "Church"
         Me.Label1.Name = "Label1"
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(367, 528)
-        Me.Label2.Size = New System.Drawing.Size(132, 20)
-        Me.Label2.Text = "Average Child Age ="
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label2.Location = New System.Drawing.Point(60, 12)
+        Me.Label2.Size = New System.Drawing.Size(250, 20)
+        Me.Label2.AutoSize = False
+        Me.Label2.Text = "Explore"
         Me.Label2.Name = "Label2"
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(12, 143)
-        Me.PictureBox2.Size = New System.Drawing.Size(225, 26)
+        Me.PictureBox2.Location = New System.Drawing.Point(10, 6)
+        Me.PictureBox2.Size = New System.Drawing.Size(40, 32)
         Me.PictureBox2.Name = "PictureBox2"
         '
         'menu_List1
         '
-        Me.menu_List1.Location = New System.Drawing.Point(392, 60)
-        Me.menu_List1.Size = New System.Drawing.Size(180, 150)
+        Me.menu_List1.Location = New System.Drawing.Point(10, 44)
+        Me.menu_List1.Size = New System.Drawing.Size(300, 540)
         Me.menu_List1.Name = "menu_List1"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(6, 92)
-        Me.Label3.Size = New System.Drawing.Size(83, 16)
-        Me.Label3.Text = "Tracking :"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label3.Location = New System.Drawing.Point(60, 12)
+        Me.Label3.Size = New System.Drawing.Size(250, 20)
+        Me.Label3.AutoSize = False
+        Me.Label3.Text = "Utilities"
         Me.Label3.Name = "Label3"
         '
         'PictureBox3
         '
-        Me.PictureBox3.Location = New System.Drawing.Point(12, 22)
-        Me.PictureBox3.Size = New System.Drawing.Size(544, 92)
+        Me.PictureBox3.Location = New System.Drawing.Point(10, 6)
+        Me.PictureBox3.Size = New System.Drawing.Size(40, 32)
         Me.PictureBox3.Name = "PictureBox3"
         '
         'menu_List2
         '
-        Me.menu_List2.Location = New System.Drawing.Point(582, 60)
-        Me.menu_List2.Size = New System.Drawing.Size(180, 150)
+        Me.menu_List2.Location = New System.Drawing.Point(10, 44)
+        Me.menu_List2.Size = New System.Drawing.Size(300, 540)
         Me.menu_List2.Name = "menu_List2"
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(26, 65)
-        Me.Label4.Size = New System.Drawing.Size(63, 16)
-        Me.Label4.Text = "People  :"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label4.Location = New System.Drawing.Point(60, 12)
+        Me.Label4.Size = New System.Drawing.Size(250, 20)
+        Me.Label4.AutoSize = False
+        Me.Label4.Text = "Setup"
         Me.Label4.Name = "Label4"
         '
         'PictureBox4
         '
-        Me.PictureBox4.Location = New System.Drawing.Point(12, 92)
-        Me.PictureBox4.Size = New System.Drawing.Size(180, 150)
+        Me.PictureBox4.Location = New System.Drawing.Point(10, 6)
+        Me.PictureBox4.Size = New System.Drawing.Size(40, 32)
         Me.PictureBox4.Name = "PictureBox4"
         '
         'menu_List3
         '
-        Me.menu_List3.Location = New System.Drawing.Point(202, 92)
-        Me.menu_List3.Size = New System.Drawing.Size(180, 150)
+        Me.menu_List3.Location = New System.Drawing.Point(10, 44)
+        Me.menu_List3.Size = New System.Drawing.Size(300, 540)
         Me.menu_List3.Name = "menu_List3"
         '
         'StatusStrip
         '
         Me.StatusStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Toolbar_date, Me.Toolbar_Vision, Me.Toolbar_Logedin})
+        Me.StatusStrip.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.StatusStrip.Name = "StatusStrip"
         '
         'TabPage7
         '
+        Me.TabPage7.Controls.Add(Me.visitation_list)
+        Me.TabPage7.Controls.Add(Me.Pre_Visit_Note)
+        Me.TabPage7.Controls.Add(Me.Btn_visit_note_save)
         Me.TabPage7.Controls.Add(Me.Label11)
-        Me.TabPage7.Controls.Add(Me.Label13)
-        Me.TabPage7.Text = "TabPage7"
+        Me.TabPage7.Text = "Visitation"
         Me.TabPage7.Name = "TabPage7"
         Me.TabPage7.UseVisualStyleBackColor = True
         '
         'Address_Book
         '
-        Me.Address_Book.Location = New System.Drawing.Point(392, 92)
-        Me.Address_Book.Size = New System.Drawing.Size(180, 150)
+        Me.Address_Book.Location = New System.Drawing.Point(8, 36)
+        Me.Address_Book.Size = New System.Drawing.Size(452, 520)
         Me.Address_Book.Name = "Address_Book"
         '
         'TabPage8
         '
-        Me.TabPage8.Controls.Add(Me.Pre_Visit_Note)
-        Me.TabPage8.Text = "TabPage8"
+        Me.TabPage8.Controls.Add(Me.sms_panel)
+        Me.TabPage8.Text = "Quick SMS"
         Me.TabPage8.Name = "TabPage8"
         Me.TabPage8.UseVisualStyleBackColor = True
         '
         'TabPage9
         '
-        Me.TabPage9.Text = "TabPage9"
+        Me.TabPage9.Controls.Add(Me.email_panel)
+        Me.TabPage9.Text = "Quick Email"
         Me.TabPage9.Name = "TabPage9"
         Me.TabPage9.UseVisualStyleBackColor = True
         '
@@ -764,34 +801,35 @@ Partial Class MainMenu
         '
         'Group_people
         '
-        Me.Group_people.Location = New System.Drawing.Point(538, 27)
-        Me.Group_people.Size = New System.Drawing.Size(256, 420)
+        Me.Group_people.Location = New System.Drawing.Point(236, 36)
+        Me.Group_people.Size = New System.Drawing.Size(224, 520)
         Me.Group_people.Name = "Group_people"
         '
         'Group_List
         '
-        Me.Group_List.Location = New System.Drawing.Point(276, 27)
-        Me.Group_List.Size = New System.Drawing.Size(256, 564)
+        Me.Group_List.Location = New System.Drawing.Point(8, 36)
+        Me.Group_List.Size = New System.Drawing.Size(220, 520)
         Me.Group_List.Name = "Group_List"
         '
         'Group_Choice
         '
-        Me.Group_Choice.Location = New System.Drawing.Point(582, 92)
-        Me.Group_Choice.Size = New System.Drawing.Size(180, 23)
+        Me.Group_Choice.Location = New System.Drawing.Point(8, 8)
+        Me.Group_Choice.Size = New System.Drawing.Size(300, 21)
         Me.Group_Choice.Name = "Group_Choice"
         '
         'Group_Total
         '
-        Me.Group_Total.Location = New System.Drawing.Point(712, 8)
-        Me.Group_Total.Size = New System.Drawing.Size(91, 16)
-        Me.Group_Total.Text = "Total = 0"
         Me.Group_Total.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Group_Total.Location = New System.Drawing.Point(320, 10)
+        Me.Group_Total.Size = New System.Drawing.Size(200, 20)
+        Me.Group_Total.AutoSize = False
+        Me.Group_Total.Text = ""
         Me.Group_Total.Name = "Group_Total"
         '
         'TextControl
         '
-        Me.TextControl.Location = New System.Drawing.Point(2, 0)
-        Me.TextControl.Size = New System.Drawing.Size(884, 508)
+        Me.TextControl.Location = New System.Drawing.Point(8, 40)
+        Me.TextControl.Size = New System.Drawing.Size(650, 520)
         Me.TextControl.Name = "TextControl"
         '
         'ButtonBar1
@@ -801,9 +839,9 @@ Partial Class MainMenu
         '
         'Message_on_startup
         '
-        Me.Message_on_startup.Location = New System.Drawing.Point(12, 124)
+        Me.Message_on_startup.Location = New System.Drawing.Point(8, 570)
+        Me.Message_on_startup.Text = "Show the message board on start-up"
         Me.Message_on_startup.AutoSize = True
-        Me.Message_on_startup.Text = "Message on startup"
         Me.Message_on_startup.Name = "Message_on_startup"
         '
         'AboutToolStripMenuItem
@@ -817,174 +855,180 @@ Partial Class MainMenu
         Me.Panel1.Controls.Add(Me.Schedule_Pick_Time)
         Me.Panel1.Controls.Add(Me.Schedule_Pick_Date)
         Me.Panel1.Controls.Add(Me.Schedule)
-        Me.Panel1.Location = New System.Drawing.Point(580, 435)
-        Me.Panel1.Size = New System.Drawing.Size(215, 72)
+        Me.Panel1.Location = New System.Drawing.Point(215, 290)
+        Me.Panel1.Size = New System.Drawing.Size(430, 70)
         Me.Panel1.Name = "Panel1"
         '
         'btn_address_report
         '
-        Me.btn_address_report.Location = New System.Drawing.Point(202, 124)
-        Me.btn_address_report.Size = New System.Drawing.Size(180, 23)
-        Me.btn_address_report.Text = "btn address report"
+        Me.btn_address_report.Location = New System.Drawing.Point(470, 196)
+        Me.btn_address_report.Size = New System.Drawing.Size(180, 28)
+        Me.btn_address_report.Text = "Report"
         Me.btn_address_report.Name = "btn_address_report"
         '
         'File_count
         '
-        Me.File_count.Location = New System.Drawing.Point(392, 124)
-        Me.File_count.AutoSize = True
-        Me.File_count.Text = "File count"
+        Me.File_count.Location = New System.Drawing.Point(8, 562)
+        Me.File_count.Size = New System.Drawing.Size(300, 20)
+        Me.File_count.AutoSize = False
+        Me.File_count.Text = ""
         Me.File_count.Name = "File_count"
         '
         'btn_address_map
         '
-        Me.btn_address_map.Location = New System.Drawing.Point(518, 621)
-        Me.btn_address_map.Size = New System.Drawing.Size(105, 43)
-        Me.btn_address_map.Text = "&Map"
         Me.btn_address_map.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_address_map.Location = New System.Drawing.Point(470, 164)
+        Me.btn_address_map.Size = New System.Drawing.Size(180, 28)
+        Me.btn_address_map.Text = "Map"
         Me.btn_address_map.Name = "btn_address_map"
         '
         'btn_address_email
         '
-        Me.btn_address_email.Location = New System.Drawing.Point(407, 621)
-        Me.btn_address_email.Size = New System.Drawing.Size(105, 43)
-        Me.btn_address_email.Text = "&Email"
         Me.btn_address_email.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_address_email.Location = New System.Drawing.Point(470, 100)
+        Me.btn_address_email.Size = New System.Drawing.Size(180, 28)
+        Me.btn_address_email.Text = "Email"
         Me.btn_address_email.Name = "btn_address_email"
         '
         'btn_address_sms
         '
-        Me.btn_address_sms.Location = New System.Drawing.Point(296, 621)
-        Me.btn_address_sms.Size = New System.Drawing.Size(105, 43)
-        Me.btn_address_sms.Text = "&SMS"
         Me.btn_address_sms.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_address_sms.Location = New System.Drawing.Point(470, 132)
+        Me.btn_address_sms.Size = New System.Drawing.Size(180, 28)
+        Me.btn_address_sms.Text = "SMS"
         Me.btn_address_sms.Name = "btn_address_sms"
         '
         'btn_address_open
         '
-        Me.btn_address_open.Location = New System.Drawing.Point(745, 621)
-        Me.btn_address_open.Size = New System.Drawing.Size(107, 43)
-        Me.btn_address_open.Text = "&Open File"
         Me.btn_address_open.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_address_open.Location = New System.Drawing.Point(470, 36)
+        Me.btn_address_open.Size = New System.Drawing.Size(180, 28)
+        Me.btn_address_open.Text = "Open"
         Me.btn_address_open.Name = "btn_address_open"
         '
         'Address_book_Filter1
         '
-        Me.Address_book_Filter1.Location = New System.Drawing.Point(582, 124)
-        Me.Address_book_Filter1.Size = New System.Drawing.Size(180, 23)
+        Me.Address_book_Filter1.Location = New System.Drawing.Point(260, 8)
+        Me.Address_book_Filter1.Size = New System.Drawing.Size(200, 21)
         Me.Address_book_Filter1.Name = "Address_book_Filter1"
         '
         'Fast_Find
         '
-        Me.Fast_Find.Location = New System.Drawing.Point(437, 40)
-        Me.Fast_Find.Size = New System.Drawing.Size(286, 22)
+        Me.Fast_Find.Location = New System.Drawing.Point(50, 8)
+        Me.Fast_Find.Size = New System.Drawing.Size(200, 20)
         Me.Fast_Find.Name = "Fast_Find"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(100, 37)
         Me.Label5.Size = New System.Drawing.Size(66, 16)
-        Me.Label5.Text = "Tagged"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label5.Location = New System.Drawing.Point(8, 10)
+        Me.Label5.Text = "Find"
         Me.Label5.Name = "Label5"
         '
         'btn_address_edit
         '
-        Me.btn_address_edit.Location = New System.Drawing.Point(12, 156)
-        Me.btn_address_edit.Size = New System.Drawing.Size(180, 23)
-        Me.btn_address_edit.Text = "btn address edit"
+        Me.btn_address_edit.Location = New System.Drawing.Point(470, 68)
+        Me.btn_address_edit.Size = New System.Drawing.Size(180, 28)
+        Me.btn_address_edit.Text = "Edit"
         Me.btn_address_edit.Name = "btn_address_edit"
         '
         'btn_group_map
         '
-        Me.btn_group_map.Location = New System.Drawing.Point(812, 27)
-        Me.btn_group_map.Size = New System.Drawing.Size(110, 43)
-        Me.btn_group_map.Text = "Map"
         Me.btn_group_map.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_group_map.Location = New System.Drawing.Point(5, 133)
+        Me.btn_group_map.Size = New System.Drawing.Size(180, 28)
+        Me.btn_group_map.Text = "Map"
         Me.btn_group_map.Name = "btn_group_map"
         '
         'btn_group_edit
         '
-        Me.btn_group_edit.Location = New System.Drawing.Point(812, 419)
-        Me.btn_group_edit.Size = New System.Drawing.Size(110, 43)
-        Me.btn_group_edit.Text = "Edit"
         Me.btn_group_edit.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_group_edit.Location = New System.Drawing.Point(5, 37)
+        Me.btn_group_edit.Size = New System.Drawing.Size(180, 28)
+        Me.btn_group_edit.Text = "Edit"
         Me.btn_group_edit.Name = "btn_group_edit"
         '
         'btn_group_open
         '
-        Me.btn_group_open.Location = New System.Drawing.Point(202, 156)
-        Me.btn_group_open.Size = New System.Drawing.Size(180, 23)
-        Me.btn_group_open.Text = "btn group open"
+        Me.btn_group_open.Location = New System.Drawing.Point(5, 5)
+        Me.btn_group_open.Size = New System.Drawing.Size(180, 28)
+        Me.btn_group_open.Text = "Open"
         Me.btn_group_open.Name = "btn_group_open"
         '
         'btn_group_email
         '
-        Me.btn_group_email.Location = New System.Drawing.Point(812, 76)
-        Me.btn_group_email.Size = New System.Drawing.Size(110, 43)
-        Me.btn_group_email.Text = "Email"
         Me.btn_group_email.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_group_email.Location = New System.Drawing.Point(5, 69)
+        Me.btn_group_email.Size = New System.Drawing.Size(180, 28)
+        Me.btn_group_email.Text = "Email"
         Me.btn_group_email.Name = "btn_group_email"
         '
         'btn_group_sms
         '
-        Me.btn_group_sms.Location = New System.Drawing.Point(812, 125)
-        Me.btn_group_sms.Size = New System.Drawing.Size(110, 43)
-        Me.btn_group_sms.Text = "SMS"
         Me.btn_group_sms.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_group_sms.Location = New System.Drawing.Point(5, 101)
+        Me.btn_group_sms.Size = New System.Drawing.Size(180, 28)
+        Me.btn_group_sms.Text = "SMS"
         Me.btn_group_sms.Name = "btn_group_sms"
         '
         'btn_group_report
         '
-        Me.btn_group_report.Location = New System.Drawing.Point(812, 370)
-        Me.btn_group_report.Size = New System.Drawing.Size(110, 43)
-        Me.btn_group_report.Text = "Report"
         Me.btn_group_report.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_group_report.Location = New System.Drawing.Point(5, 165)
+        Me.btn_group_report.Size = New System.Drawing.Size(180, 28)
+        Me.btn_group_report.Text = "Report"
         Me.btn_group_report.Name = "btn_group_report"
         '
         'TabPage10
         '
-        Me.TabPage10.Text = "TabPage10"
+        Me.TabPage10.Controls.Add(Me.TextControl)
+        Me.TabPage10.Controls.Add(Me.Message_on_startup)
+        Me.TabPage10.Controls.Add(Me.Label13)
+        Me.TabPage10.Controls.Add(Me.ButtonBar1)
+        Me.TabPage10.Text = "Message Board"
         Me.TabPage10.Name = "TabPage10"
         Me.TabPage10.UseVisualStyleBackColor = True
         '
         'address2
         '
-        Me.address2.Location = New System.Drawing.Point(538, 453)
         Me.address2.Multiline = True
         Me.address2.ReadOnly = True
         Me.address2.ScrollBars = System.Windows.Forms.ScrollBars.Both
-        Me.address2.Size = New System.Drawing.Size(256, 137)
+        Me.address2.Location = New System.Drawing.Point(435, 30)
+        Me.address2.Size = New System.Drawing.Size(210, 20)
         Me.address2.Name = "address2"
         '
         'address1
         '
-        Me.address1.Location = New System.Drawing.Point(233, 73)
-        Me.address1.Size = New System.Drawing.Size(420, 22)
+        Me.address1.Location = New System.Drawing.Point(215, 30)
+        Me.address1.Size = New System.Drawing.Size(210, 20)
         Me.address1.Name = "address1"
         '
         'Email_Text
         '
-        Me.Email_Text.Location = New System.Drawing.Point(12, 217)
-        Me.Email_Text.Size = New System.Drawing.Size(913, 407)
+        Me.Email_Text.Location = New System.Drawing.Point(215, 88)
+        Me.Email_Text.Size = New System.Drawing.Size(430, 420)
         Me.Email_Text.Name = "Email_Text"
         '
         'Subject
         '
-        Me.Subject.Location = New System.Drawing.Point(392, 156)
-        Me.Subject.Size = New System.Drawing.Size(180, 23)
+        Me.Subject.Location = New System.Drawing.Point(280, 5)
+        Me.Subject.Size = New System.Drawing.Size(365, 20)
         Me.Subject.Name = "Subject"
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(206, 37)
         Me.Label6.Size = New System.Drawing.Size(86, 16)
-        Me.Label6.Text = "Txt's to Send"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label6.Location = New System.Drawing.Point(215, 8)
+        Me.Label6.Text = "Subject"
         Me.Label6.Name = "Label6"
         '
         'Email_Button_Bar
         '
-        Me.Email_Button_Bar.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Email_Button_Bar.Location = New System.Drawing.Point(215, 56)
+        Me.Email_Button_Bar.Size = New System.Drawing.Size(430, 28)
         Me.Email_Button_Bar.Name = "Email_Button_Bar"
         '
         'ToolStrip3
@@ -1011,62 +1055,63 @@ Partial Class MainMenu
         '
         'Email_List_Name
         '
-        Me.Email_List_Name.Location = New System.Drawing.Point(582, 156)
-        Me.Email_List_Name.Size = New System.Drawing.Size(180, 150)
+        Me.Email_List_Name.Location = New System.Drawing.Point(5, 25)
+        Me.Email_List_Name.Size = New System.Drawing.Size(200, 300)
         Me.Email_List_Name.Name = "Email_List_Name"
         '
         'btn_send
         '
-        Me.btn_send.Location = New System.Drawing.Point(12, 188)
-        Me.btn_send.Size = New System.Drawing.Size(180, 23)
-        Me.btn_send.Text = "btn send"
+        Me.btn_send.Location = New System.Drawing.Point(215, 516)
+        Me.btn_send.Size = New System.Drawing.Size(120, 28)
+        Me.btn_send.Text = "Send Email"
         Me.btn_send.Name = "btn_send"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(311, 37)
         Me.Label7.Size = New System.Drawing.Size(54, 16)
-        Me.Label7.Text = "Cost"
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label7.Location = New System.Drawing.Point(10, 20)
+        Me.Label7.Text = ""
         Me.Label7.Name = "Label7"
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(6, 118)
         Me.Label8.Size = New System.Drawing.Size(83, 16)
-        Me.Label8.Text = "Total :"
         Me.Label8.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label8.Location = New System.Drawing.Point(220, 20)
+        Me.Label8.Text = ""
         Me.Label8.Name = "Label8"
         '
         'Dummy_checkbox
         '
-        Me.Dummy_checkbox.Location = New System.Drawing.Point(202, 188)
+        Me.Dummy_checkbox.Location = New System.Drawing.Point(345, 520)
+        Me.Dummy_checkbox.Text = ""
         Me.Dummy_checkbox.AutoSize = True
-        Me.Dummy_checkbox.Text = "Dummy checkbox"
         Me.Dummy_checkbox.Name = "Dummy_checkbox"
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(578, 373)
         Me.Label9.Size = New System.Drawing.Size(288, 82)
-        Me.Label9.Text = "By default for the Condition analysis Filters ignore Prospect, Archived, Contacts " &
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Label9.Location = New System.Drawing.Point(5, 5)
+        Me.Label9.Text = "Send to"
         Me.Label9.Name = "Label9"
         '
         'Sms_List_Name
         '
-        Me.Sms_List_Name.Location = New System.Drawing.Point(392, 188)
-        Me.Sms_List_Name.Size = New System.Drawing.Size(180, 150)
+        Me.Sms_List_Name.Location = New System.Drawing.Point(5, 25)
+        Me.Sms_List_Name.Size = New System.Drawing.Size(200, 300)
         Me.Sms_List_Name.Name = "Sms_List_Name"
         '
         'Sms_Text
         '
-        Me.Sms_Text.Location = New System.Drawing.Point(2, 57)
-        Me.Sms_Text.Size = New System.Drawing.Size(998, 135)
+        Me.Sms_Text.Location = New System.Drawing.Point(215, 30)
+        Me.Sms_Text.Size = New System.Drawing.Size(430, 200)
         Me.Sms_Text.Name = "Sms_Text"
         '
         'ToolStrip2
         '
+        Me.ToolStrip2.Dock = System.Windows.Forms.DockStyle.Top
         Me.ToolStrip2.Name = "ToolStrip2"
         '
         'ToolStripButton1
@@ -1096,60 +1141,60 @@ Partial Class MainMenu
         '
         'Schedule_Pick_Time
         '
-        Me.Schedule_Pick_Time.Location = New System.Drawing.Point(621, 580)
-        Me.Schedule_Pick_Time.Size = New System.Drawing.Size(83, 22)
+        Me.Schedule_Pick_Time.Location = New System.Drawing.Point(215, 32)
+        Me.Schedule_Pick_Time.Size = New System.Drawing.Size(120, 20)
         Me.Schedule_Pick_Time.Name = "Schedule_Pick_Time"
         '
         'Schedule_Pick_Date
         '
-        Me.Schedule_Pick_Date.Location = New System.Drawing.Point(317, 580)
-        Me.Schedule_Pick_Date.Size = New System.Drawing.Size(261, 22)
+        Me.Schedule_Pick_Date.Location = New System.Drawing.Point(5, 32)
+        Me.Schedule_Pick_Date.Size = New System.Drawing.Size(200, 20)
         Me.Schedule_Pick_Date.Name = "Schedule_Pick_Date"
         '
         'Schedule
         '
         Me.Schedule.AutoSize = True
-        Me.Schedule.Location = New System.Drawing.Point(124, 580)
         Me.Schedule.Size = New System.Drawing.Size(172, 20)
-        Me.Schedule.Text = "Enable SMS Scheduling"
+        Me.Schedule.Location = New System.Drawing.Point(5, 5)
+        Me.Schedule.Text = "Schedule"
         Me.Schedule.Name = "Schedule"
         '
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(28, 9)
         Me.Label10.Size = New System.Drawing.Size(99, 16)
-        Me.Label10.Text = "Received Date"
+        Me.Label10.Location = New System.Drawing.Point(5, 5)
+        Me.Label10.Text = "Send to"
         Me.Label10.Name = "Label10"
         '
         'label_Txt
         '
-        Me.label_Txt.Location = New System.Drawing.Point(510, 31)
         Me.label_Txt.Size = New System.Drawing.Size(50, 16)
+        Me.label_Txt.Location = New System.Drawing.Point(300, 240)
         Me.label_Txt.Text = "0"
         Me.label_Txt.Name = "label_Txt"
         '
         'label_label_Txt
         '
-        Me.label_label_Txt.Location = New System.Drawing.Point(404, 31)
         Me.label_label_Txt.Size = New System.Drawing.Size(100, 16)
-        Me.label_label_Txt.Text = "Txt Messages :"
         Me.label_label_Txt.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.label_label_Txt.Location = New System.Drawing.Point(215, 240)
+        Me.label_label_Txt.Text = "Messages:"
         Me.label_label_Txt.Name = "label_label_Txt"
         '
         'Label_Characters
         '
-        Me.Label_Characters.Location = New System.Drawing.Point(510, 9)
         Me.Label_Characters.Size = New System.Drawing.Size(50, 16)
+        Me.Label_Characters.Location = New System.Drawing.Point(300, 262)
         Me.Label_Characters.Text = "0"
         Me.Label_Characters.Name = "Label_Characters"
         '
         'Label_Label_Characters
         '
-        Me.Label_Label_Characters.Location = New System.Drawing.Point(401, 9)
         Me.Label_Label_Characters.Size = New System.Drawing.Size(103, 16)
-        Me.Label_Label_Characters.Text = "Characters :"
         Me.Label_Label_Characters.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label_Label_Characters.Location = New System.Drawing.Point(215, 262)
+        Me.Label_Label_Characters.Text = "Characters:"
         Me.Label_Label_Characters.Name = "Label_Label_Characters"
         '
         'ToolStripDropDownButton2
@@ -1206,9 +1251,9 @@ Partial Class MainMenu
         '
         'Btn_Send_Sms
         '
-        Me.Btn_Send_Sms.Location = New System.Drawing.Point(582, 188)
-        Me.Btn_Send_Sms.Size = New System.Drawing.Size(180, 23)
-        Me.Btn_Send_Sms.Text = "Btn Send Sms"
+        Me.Btn_Send_Sms.Location = New System.Drawing.Point(215, 500)
+        Me.Btn_Send_Sms.Size = New System.Drawing.Size(120, 28)
+        Me.Btn_Send_Sms.Text = "Send SMS"
         Me.Btn_Send_Sms.Name = "Btn_Send_Sms"
         '
         'HelpContentsToolStripMenuItem
@@ -1242,25 +1287,25 @@ Partial Class MainMenu
         '
         'Pre_Visit_Note
         '
-        Me.Pre_Visit_Note.Location = New System.Drawing.Point(310, 29)
-        Me.Pre_Visit_Note.Multiline = True
         Me.Pre_Visit_Note.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.Pre_Visit_Note.Size = New System.Drawing.Size(289, 192)
+        Me.Pre_Visit_Note.Location = New System.Drawing.Point(8, 416)
+        Me.Pre_Visit_Note.Size = New System.Drawing.Size(520, 140)
+        Me.Pre_Visit_Note.Multiline = True
         Me.Pre_Visit_Note.Name = "Pre_Visit_Note"
         '
         'Btn_Delete
         '
-        Me.Btn_Delete.Location = New System.Drawing.Point(869, 371)
-        Me.Btn_Delete.Size = New System.Drawing.Size(110, 43)
-        Me.Btn_Delete.Text = "Delete"
         Me.Btn_Delete.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Btn_Delete.Location = New System.Drawing.Point(345, 500)
+        Me.Btn_Delete.Size = New System.Drawing.Size(120, 28)
+        Me.Btn_Delete.Text = "Delete"
         Me.Btn_Delete.Name = "Btn_Delete"
         '
         'Btn_visit_note_save
         '
-        Me.Btn_visit_note_save.Location = New System.Drawing.Point(12, 220)
-        Me.Btn_visit_note_save.Size = New System.Drawing.Size(180, 23)
-        Me.Btn_visit_note_save.Text = "Btn visit note save"
+        Me.Btn_visit_note_save.Location = New System.Drawing.Point(536, 416)
+        Me.Btn_visit_note_save.Size = New System.Drawing.Size(120, 28)
+        Me.Btn_visit_note_save.Text = "Save note"
         Me.Btn_visit_note_save.Name = "Btn_visit_note_save"
         '
         'DataGridViewTextBoxColumn7
@@ -1307,116 +1352,149 @@ Partial Class MainMenu
         'Label11
         '
         Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(83, 102)
         Me.Label11.Size = New System.Drawing.Size(47, 16)
-        Me.Label11.Text = "Phone"
+        Me.Label11.Location = New System.Drawing.Point(8, 396)
+        Me.Label11.Text = "Pre-visit note"
         Me.Label11.Name = "Label11"
         '
         'email_panel
         '
-        Me.email_panel.Location = New System.Drawing.Point(202, 220)
-        Me.email_panel.Size = New System.Drawing.Size(180, 150)
+        Me.email_panel.Controls.Add(Me.Email_List)
+        Me.email_panel.Controls.Add(Me.address2)
+        Me.email_panel.Controls.Add(Me.address1)
+        Me.email_panel.Controls.Add(Me.Email_Text)
+        Me.email_panel.Controls.Add(Me.Subject)
+        Me.email_panel.Controls.Add(Me.Label6)
+        Me.email_panel.Controls.Add(Me.Email_Button_Bar)
+        Me.email_panel.Controls.Add(Me.Email_List_Name)
+        Me.email_panel.Controls.Add(Me.btn_send)
+        Me.email_panel.Controls.Add(Me.Dummy_checkbox)
+        Me.email_panel.Controls.Add(Me.Label10)
+        Me.email_panel.Location = New System.Drawing.Point(8, 8)
+        Me.email_panel.Size = New System.Drawing.Size(652, 600)
         Me.email_panel.Name = "email_panel"
         '
         'sms_panel
         '
-        Me.sms_panel.Location = New System.Drawing.Point(392, 220)
-        Me.sms_panel.Size = New System.Drawing.Size(180, 150)
+        Me.sms_panel.Controls.Add(Me.Panel1)
+        Me.sms_panel.Controls.Add(Me.Label9)
+        Me.sms_panel.Controls.Add(Me.Sms_List_Name)
+        Me.sms_panel.Controls.Add(Me.Sms_Text)
+        Me.sms_panel.Controls.Add(Me.label_Txt)
+        Me.sms_panel.Controls.Add(Me.label_label_Txt)
+        Me.sms_panel.Controls.Add(Me.Label_Characters)
+        Me.sms_panel.Controls.Add(Me.Label_Label_Characters)
+        Me.sms_panel.Controls.Add(Me.Btn_Send_Sms)
+        Me.sms_panel.Controls.Add(Me.Btn_Delete)
+        Me.sms_panel.Controls.Add(Me.GroupBox1)
+        Me.sms_panel.Controls.Add(Me.ToolStrip3)
+        Me.sms_panel.Location = New System.Drawing.Point(8, 8)
+        Me.sms_panel.Size = New System.Drawing.Size(652, 600)
         Me.sms_panel.Name = "sms_panel"
         '
         'group_panel
         '
-        Me.group_panel.Location = New System.Drawing.Point(582, 220)
-        Me.group_panel.Size = New System.Drawing.Size(180, 150)
+        Me.group_panel.Controls.Add(Me.btn_group_map)
+        Me.group_panel.Controls.Add(Me.btn_group_edit)
+        Me.group_panel.Controls.Add(Me.btn_group_open)
+        Me.group_panel.Controls.Add(Me.btn_group_email)
+        Me.group_panel.Controls.Add(Me.btn_group_sms)
+        Me.group_panel.Controls.Add(Me.btn_group_report)
+        Me.group_panel.Location = New System.Drawing.Point(470, 36)
+        Me.group_panel.Size = New System.Drawing.Size(190, 220)
         Me.group_panel.Name = "group_panel"
         '
         'Setup_tab
         '
-        Me.Setup_tab.Location = New System.Drawing.Point(12, 252)
-        Me.Setup_tab.Size = New System.Drawing.Size(180, 23)
-        Me.Setup_tab.Text = "Setup tab"
+        Me.Setup_tab.Location = New System.Drawing.Point(12, 192)
+        Me.Setup_tab.Size = New System.Drawing.Size(150, 30)
+        Me.Setup_tab.Text = "Setup"
         Me.Setup_tab.Name = "Setup_tab"
         '
         'Utilities_Tab
         '
-        Me.Utilities_Tab.Location = New System.Drawing.Point(202, 252)
-        Me.Utilities_Tab.Size = New System.Drawing.Size(180, 23)
-        Me.Utilities_Tab.Text = "Utilities Tab"
+        Me.Utilities_Tab.Location = New System.Drawing.Point(12, 158)
+        Me.Utilities_Tab.Size = New System.Drawing.Size(150, 30)
+        Me.Utilities_Tab.Text = "Utilities"
         Me.Utilities_Tab.Name = "Utilities_Tab"
         '
         'Explore_tab
         '
-        Me.Explore_tab.Location = New System.Drawing.Point(392, 252)
-        Me.Explore_tab.Size = New System.Drawing.Size(180, 23)
-        Me.Explore_tab.Text = "Explore tab"
+        Me.Explore_tab.Location = New System.Drawing.Point(12, 124)
+        Me.Explore_tab.Size = New System.Drawing.Size(150, 30)
+        Me.Explore_tab.Text = "Explore"
         Me.Explore_tab.Name = "Explore_tab"
         '
         'Church_Tab
         '
-        Me.Church_Tab.Location = New System.Drawing.Point(582, 252)
-        Me.Church_Tab.Size = New System.Drawing.Size(180, 23)
-        Me.Church_Tab.Text = "Church Tab"
+        Me.Church_Tab.Location = New System.Drawing.Point(12, 90)
+        Me.Church_Tab.Size = New System.Drawing.Size(150, 30)
+        Me.Church_Tab.Text = "Church"
         Me.Church_Tab.Name = "Church_Tab"
         '
         'menu0_background
         '
-        Me.menu0_background.Location = New System.Drawing.Point(12, 284)
-        Me.menu0_background.AutoSize = True
-        Me.menu0_background.Text = "menu0 background"
+        Me.menu0_background.Location = New System.Drawing.Point(15, 49)
+        Me.menu0_background.Size = New System.Drawing.Size(300, 540)
+        Me.menu0_background.AutoSize = False
+        Me.menu0_background.Text = ""
         Me.menu0_background.Name = "menu0_background"
         '
         'Label13
         '
         Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(353, 73)
         Me.Label13.Size = New System.Drawing.Size(62, 16)
-        Me.Label13.Text = "Surname"
+        Me.Label13.Location = New System.Drawing.Point(400, 572)
+        Me.Label13.Text = ""
         Me.Label13.Name = "Label13"
         '
         'menu1_background
         '
-        Me.menu1_background.Location = New System.Drawing.Point(202, 284)
-        Me.menu1_background.AutoSize = True
-        Me.menu1_background.Text = "menu1 background"
+        Me.menu1_background.Location = New System.Drawing.Point(15, 49)
+        Me.menu1_background.Size = New System.Drawing.Size(300, 540)
+        Me.menu1_background.AutoSize = False
+        Me.menu1_background.Text = ""
         Me.menu1_background.Name = "menu1_background"
         '
         'menu2_background
         '
-        Me.menu2_background.Location = New System.Drawing.Point(392, 284)
-        Me.menu2_background.AutoSize = True
-        Me.menu2_background.Text = "menu2 background"
+        Me.menu2_background.Location = New System.Drawing.Point(15, 49)
+        Me.menu2_background.Size = New System.Drawing.Size(300, 540)
+        Me.menu2_background.AutoSize = False
+        Me.menu2_background.Text = ""
         Me.menu2_background.Name = "menu2_background"
         '
         'menu3_background
         '
-        Me.menu3_background.Location = New System.Drawing.Point(582, 284)
-        Me.menu3_background.AutoSize = True
-        Me.menu3_background.Text = "menu3 background"
+        Me.menu3_background.Location = New System.Drawing.Point(15, 49)
+        Me.menu3_background.Size = New System.Drawing.Size(300, 540)
+        Me.menu3_background.AutoSize = False
+        Me.menu3_background.Text = ""
         Me.menu3_background.Name = "menu3_background"
         '
         'DB_Listbox
         '
-        Me.DB_Listbox.Location = New System.Drawing.Point(12, 316)
-        Me.DB_Listbox.Size = New System.Drawing.Size(180, 150)
+        Me.DB_Listbox.Location = New System.Drawing.Point(12, 240)
+        Me.DB_Listbox.Size = New System.Drawing.Size(150, 120)
         Me.DB_Listbox.Name = "DB_Listbox"
         '
         'DB_Listbox_background
         '
-        Me.DB_Listbox_background.Location = New System.Drawing.Point(202, 316)
-        Me.DB_Listbox_background.AutoSize = True
-        Me.DB_Listbox_background.Text = "DB Listbox background"
+        Me.DB_Listbox_background.Location = New System.Drawing.Point(17, 245)
+        Me.DB_Listbox_background.Size = New System.Drawing.Size(150, 120)
+        Me.DB_Listbox_background.Text = ""
         Me.DB_Listbox_background.Name = "DB_Listbox_background"
         '
         'family_portrait
         '
-        Me.family_portrait.Location = New System.Drawing.Point(11, 418)
-        Me.family_portrait.Size = New System.Drawing.Size(240, 141)
+        Me.family_portrait.Location = New System.Drawing.Point(475, 245)
+        Me.family_portrait.Size = New System.Drawing.Size(170, 190)
         Me.family_portrait.Name = "family_portrait"
         '
         'Portrait_background
         '
-        Me.Portrait_background.Location = New System.Drawing.Point(34, 479)
-        Me.Portrait_background.Size = New System.Drawing.Size(183, 141)
+        Me.Portrait_background.Location = New System.Drawing.Point(470, 240)
+        Me.Portrait_background.Size = New System.Drawing.Size(180, 200)
         Me.Portrait_background.Name = "Portrait_background"
         '
         'ExitToolStripMenuItem
@@ -1430,15 +1508,11 @@ Partial Class MainMenu
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Label3)
-        Me.GroupBox1.Controls.Add(Me.Label4)
-        Me.GroupBox1.Controls.Add(Me.Label5)
-        Me.GroupBox1.Controls.Add(Me.Label6)
         Me.GroupBox1.Controls.Add(Me.Label7)
         Me.GroupBox1.Controls.Add(Me.Label8)
-        Me.GroupBox1.Location = New System.Drawing.Point(510, 358)
-        Me.GroupBox1.Size = New System.Drawing.Size(421, 164)
-        Me.GroupBox1.Text = "Current Message"
+        Me.GroupBox1.Location = New System.Drawing.Point(215, 370)
+        Me.GroupBox1.Size = New System.Drawing.Size(430, 120)
+        Me.GroupBox1.Text = "Cost"
         Me.GroupBox1.Name = "GroupBox1"
         '
         'Alert_timer
@@ -1452,16 +1526,18 @@ Partial Class MainMenu
         '
         'Status_Label
         '
-        Me.Status_Label.Location = New System.Drawing.Point(392, 316)
-        Me.Status_Label.AutoSize = True
-        Me.Status_Label.Text = "Status Label"
+        Me.Status_Label.Location = New System.Drawing.Point(12, 618)
+        Me.Status_Label.Size = New System.Drawing.Size(150, 20)
+        Me.Status_Label.AutoSize = False
+        Me.Status_Label.Text = ""
         Me.Status_Label.Name = "Status_Label"
         '
         'Church_Status
         '
-        Me.Church_Status.Location = New System.Drawing.Point(582, 316)
-        Me.Church_Status.AutoSize = True
-        Me.Church_Status.Text = "Church Status"
+        Me.Church_Status.Location = New System.Drawing.Point(12, 595)
+        Me.Church_Status.Size = New System.Drawing.Size(150, 20)
+        Me.Church_Status.AutoSize = False
+        Me.Church_Status.Text = ""
         Me.Church_Status.Name = "Church_Status"
         '
         'ToolStripLabel1
@@ -1478,16 +1554,18 @@ Partial Class MainMenu
         '
         'syn_label
         '
-        Me.syn_label.Location = New System.Drawing.Point(12, 348)
-        Me.syn_label.AutoSize = True
-        Me.syn_label.Text = "syn label"
+        Me.syn_label.Location = New System.Drawing.Point(12, 641)
+        Me.syn_label.Size = New System.Drawing.Size(150, 20)
+        Me.syn_label.AutoSize = False
+        Me.syn_label.Text = "Cloud sync"
         Me.syn_label.Name = "syn_label"
         '
         'Cloud_items_sync
         '
-        Me.Cloud_items_sync.Location = New System.Drawing.Point(202, 348)
-        Me.Cloud_items_sync.AutoSize = True
-        Me.Cloud_items_sync.Text = "Cloud items sync"
+        Me.Cloud_items_sync.Location = New System.Drawing.Point(12, 664)
+        Me.Cloud_items_sync.Size = New System.Drawing.Size(150, 20)
+        Me.Cloud_items_sync.AutoSize = False
+        Me.Cloud_items_sync.Text = ""
         Me.Cloud_items_sync.Name = "Cloud_items_sync"
         '
         'Cloud_Timer
@@ -1495,7 +1573,7 @@ Partial Class MainMenu
         '
         'ContextMenu_Clipboard1
         '
-        Me.ContextMenu_Clipboard1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Context_Cut1, Me.Context_Copy1, Me.Context_Paste1, Me.Context_Cut2, Me.Context_Copy2, Me.Context_Paste2, Me.Context_Cut3, Me.Context_Copy3, Me.Context_Paste3})
+        Me.ContextMenu_Clipboard1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Context_Cut1, Me.Context_Copy1, Me.Context_Paste1})
         '
         'Context_Cut1
         '
@@ -1539,6 +1617,7 @@ Partial Class MainMenu
         '
         'ContextMenu_Clipboard2
         '
+        Me.ContextMenu_Clipboard2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Context_Cut2, Me.Context_Copy2, Me.Context_Paste2})
         '
         'Context_Cut2
         '
@@ -1592,6 +1671,7 @@ Partial Class MainMenu
         '
         'ContextMenu_Clipboard3
         '
+        Me.ContextMenu_Clipboard3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Context_Cut3, Me.Context_Copy3, Me.Context_Paste3})
         '
         'Context_Cut3
         '
@@ -1645,16 +1725,16 @@ Partial Class MainMenu
         '
         'Display_Full_Name
         '
-        Me.Display_Full_Name.Location = New System.Drawing.Point(392, 348)
+        Me.Display_Full_Name.Location = New System.Drawing.Point(470, 8)
+        Me.Display_Full_Name.Text = "Full name"
         Me.Display_Full_Name.AutoSize = True
-        Me.Display_Full_Name.Text = "Display Full Name"
         Me.Display_Full_Name.Name = "Display_Full_Name"
         '
         'Display_Initial
         '
-        Me.Display_Initial.Location = New System.Drawing.Point(582, 348)
+        Me.Display_Initial.Location = New System.Drawing.Point(560, 8)
+        Me.Display_Initial.Text = "Initial"
         Me.Display_Initial.AutoSize = True
-        Me.Display_Initial.Text = "Display Initial"
         Me.Display_Initial.Name = "Display_Initial"
         '
         'Dashboard_btn
@@ -1733,15 +1813,15 @@ Partial Class MainMenu
         '
         'Btn_Alerts
         '
-        Me.Btn_Alerts.Location = New System.Drawing.Point(12, 380)
-        Me.Btn_Alerts.Size = New System.Drawing.Size(180, 23)
-        Me.Btn_Alerts.Text = "Btn Alerts"
+        Me.Btn_Alerts.Location = New System.Drawing.Point(12, 375)
+        Me.Btn_Alerts.Size = New System.Drawing.Size(150, 26)
+        Me.Btn_Alerts.Text = "Alerts"
         Me.Btn_Alerts.Name = "Btn_Alerts"
         '
         'Alerts_List
         '
-        Me.Alerts_List.Location = New System.Drawing.Point(202, 380)
-        Me.Alerts_List.Size = New System.Drawing.Size(180, 150)
+        Me.Alerts_List.Location = New System.Drawing.Point(12, 405)
+        Me.Alerts_List.Size = New System.Drawing.Size(150, 150)
         Me.Alerts_List.Name = "Alerts_List"
         '
         'TxSpellChecker1
@@ -1846,16 +1926,16 @@ Partial Class MainMenu
         '
         'Btn_complete
         '
-        Me.Btn_complete.Location = New System.Drawing.Point(392, 380)
-        Me.Btn_complete.Size = New System.Drawing.Size(180, 23)
-        Me.Btn_complete.Text = "Btn complete"
+        Me.Btn_complete.Location = New System.Drawing.Point(12, 560)
+        Me.Btn_complete.Size = New System.Drawing.Size(73, 26)
+        Me.Btn_complete.Text = "Complete"
         Me.Btn_complete.Name = "Btn_complete"
         '
         'Btn_Error_Report
         '
-        Me.Btn_Error_Report.Location = New System.Drawing.Point(582, 380)
-        Me.Btn_Error_Report.Size = New System.Drawing.Size(180, 23)
-        Me.Btn_Error_Report.Text = "Btn Error Report"
+        Me.Btn_Error_Report.Location = New System.Drawing.Point(89, 560)
+        Me.Btn_Error_Report.Size = New System.Drawing.Size(73, 26)
+        Me.Btn_Error_Report.Text = "Report"
         Me.Btn_Error_Report.Name = "Btn_Error_Report"
         '
         'Toolbar_Logedin
@@ -1867,83 +1947,30 @@ Partial Class MainMenu
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 650)
-        Me.Controls.Add(Me.Email_List)
-        Me.Controls.Add(Me.visitation_list)
+        Me.ClientSize = New System.Drawing.Size(1200, 740)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.Program_Selection)
-        Me.Controls.Add(Me.PictureBox1)
-        Me.Controls.Add(Me.menu_List0)
-        Me.Controls.Add(Me.PictureBox2)
-        Me.Controls.Add(Me.menu_List1)
-        Me.Controls.Add(Me.PictureBox3)
-        Me.Controls.Add(Me.menu_List2)
-        Me.Controls.Add(Me.PictureBox4)
-        Me.Controls.Add(Me.menu_List3)
-        Me.Controls.Add(Me.Address_Book)
-        Me.Controls.Add(Me.Group_people)
-        Me.Controls.Add(Me.Group_List)
-        Me.Controls.Add(Me.Group_Choice)
-        Me.Controls.Add(Me.Group_Total)
-        Me.Controls.Add(Me.TextControl)
-        Me.Controls.Add(Me.Message_on_startup)
-        Me.Controls.Add(Me.btn_address_report)
-        Me.Controls.Add(Me.File_count)
-        Me.Controls.Add(Me.btn_address_map)
-        Me.Controls.Add(Me.btn_address_email)
-        Me.Controls.Add(Me.btn_address_sms)
-        Me.Controls.Add(Me.btn_address_open)
-        Me.Controls.Add(Me.Address_book_Filter1)
-        Me.Controls.Add(Me.Fast_Find)
-        Me.Controls.Add(Me.btn_address_edit)
-        Me.Controls.Add(Me.btn_group_map)
-        Me.Controls.Add(Me.btn_group_edit)
-        Me.Controls.Add(Me.btn_group_open)
-        Me.Controls.Add(Me.btn_group_email)
-        Me.Controls.Add(Me.btn_group_sms)
-        Me.Controls.Add(Me.btn_group_report)
-        Me.Controls.Add(Me.address2)
-        Me.Controls.Add(Me.address1)
-        Me.Controls.Add(Me.Email_Text)
-        Me.Controls.Add(Me.Subject)
-        Me.Controls.Add(Me.Email_List_Name)
-        Me.Controls.Add(Me.btn_send)
-        Me.Controls.Add(Me.Dummy_checkbox)
-        Me.Controls.Add(Me.Sms_List_Name)
-        Me.Controls.Add(Me.Btn_Send_Sms)
-        Me.Controls.Add(Me.Btn_visit_note_save)
-        Me.Controls.Add(Me.email_panel)
-        Me.Controls.Add(Me.sms_panel)
-        Me.Controls.Add(Me.group_panel)
         Me.Controls.Add(Me.Setup_tab)
         Me.Controls.Add(Me.Utilities_Tab)
         Me.Controls.Add(Me.Explore_tab)
         Me.Controls.Add(Me.Church_Tab)
-        Me.Controls.Add(Me.menu0_background)
-        Me.Controls.Add(Me.menu1_background)
-        Me.Controls.Add(Me.menu2_background)
-        Me.Controls.Add(Me.menu3_background)
         Me.Controls.Add(Me.DB_Listbox)
         Me.Controls.Add(Me.DB_Listbox_background)
         Me.Controls.Add(Me.Status_Label)
         Me.Controls.Add(Me.Church_Status)
         Me.Controls.Add(Me.syn_label)
         Me.Controls.Add(Me.Cloud_items_sync)
-        Me.Controls.Add(Me.Display_Full_Name)
-        Me.Controls.Add(Me.Display_Initial)
         Me.Controls.Add(Me.Btn_Alerts)
         Me.Controls.Add(Me.Alerts_List)
         Me.Controls.Add(Me.Btn_complete)
         Me.Controls.Add(Me.Btn_Error_Report)
-        Me.Controls.Add(Me.ButtonBar1)
-        Me.Controls.Add(Me.Email_Button_Bar)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Controls.Add(Me.StatusStrip)
         Me.Controls.Add(Me.ToolStrip2)
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "MainMenu"
-        Me.Text = "MainMenu"
+        Me.Text = "Main Menu"
         CType(Me.Email_List, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.visitation_list, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1956,6 +1983,10 @@ Partial Class MainMenu
         Me.MenuStrip1.PerformLayout()
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()
+        Me.TabControl1.ResumeLayout(False)
+        Me.TabControl1.PerformLayout()
+        Me.TabPage5.ResumeLayout(False)
+        Me.TabPage5.PerformLayout()
         Me.TabPage6.ResumeLayout(False)
         Me.TabPage6.PerformLayout()
         Me.Program_Selection.ResumeLayout(False)
@@ -1964,20 +1995,38 @@ Partial Class MainMenu
         Me.TabPage1.PerformLayout()
         Me.TabPage2.ResumeLayout(False)
         Me.TabPage2.PerformLayout()
+        Me.TabPage3.ResumeLayout(False)
+        Me.TabPage3.PerformLayout()
+        Me.TabPage4.ResumeLayout(False)
+        Me.TabPage4.PerformLayout()
         Me.StatusStrip.ResumeLayout(False)
         Me.StatusStrip.PerformLayout()
         Me.TabPage7.ResumeLayout(False)
         Me.TabPage7.PerformLayout()
         Me.TabPage8.ResumeLayout(False)
         Me.TabPage8.PerformLayout()
+        Me.TabPage9.ResumeLayout(False)
+        Me.TabPage9.PerformLayout()
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
+        Me.TabPage10.ResumeLayout(False)
+        Me.TabPage10.PerformLayout()
         Me.ToolStrip3.ResumeLayout(False)
         Me.ToolStrip3.PerformLayout()
+        Me.email_panel.ResumeLayout(False)
+        Me.email_panel.PerformLayout()
+        Me.sms_panel.ResumeLayout(False)
+        Me.sms_panel.PerformLayout()
+        Me.group_panel.ResumeLayout(False)
+        Me.group_panel.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.ContextMenu_Clipboard1.ResumeLayout(False)
         Me.ContextMenu_Clipboard1.PerformLayout()
+        Me.ContextMenu_Clipboard2.ResumeLayout(False)
+        Me.ContextMenu_Clipboard2.PerformLayout()
+        Me.ContextMenu_Clipboard3.ResumeLayout(False)
+        Me.ContextMenu_Clipboard3.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
