@@ -701,4 +701,218 @@ Partial Public Class Format_Page
         Portrait_Silouette_to_use = Blank_portrait.SelectedIndex
         Load_Portrait_Silouette(Portrait_Silouette_to_use, Portrait_on_display, Portrait_background)
     End Sub
+
+    ' Tag and untag buttons: tick or clear every entry of the list beside them.
+    Private Sub status_tag_Click(sender As Object, e As EventArgs) Handles status_tag.Click
+        tag_all(Status)
+    End Sub
+    Private Sub status_untag_Click(sender As Object, e As EventArgs) Handles status_untag.Click
+        untag_all(Status)
+    End Sub
+    Private Sub in_group_tag_Click(sender As Object, e As EventArgs) Handles in_group_tag.Click
+        tag_all(in_group)
+    End Sub
+    Private Sub in_group_untag_Click(sender As Object, e As EventArgs) Handles in_group_untag.Click
+        untag_all(in_group)
+    End Sub
+    Private Sub ministry_tag_Click(sender As Object, e As EventArgs) Handles ministry_tag.Click
+        tag_all(Ministry)
+    End Sub
+    Private Sub ministry_untag_Click(sender As Object, e As EventArgs) Handles ministry_untag.Click
+        untag_all(Ministry)
+    End Sub
+    Private Sub medical_tag_Click(sender As Object, e As EventArgs) Handles medical_tag.Click
+        tag_all(medical)
+    End Sub
+    Private Sub medical_untag_Click(sender As Object, e As EventArgs) Handles medical_untag.Click
+        untag_all(medical)
+    End Sub
+    Private Sub Relationship_tag_Click(sender As Object, e As EventArgs) Handles Relationship_tag.Click
+        tag_all(Relationship)
+    End Sub
+    Private Sub Relationship_untag_Click(sender As Object, e As EventArgs) Handles Relationship_untag.Click
+        untag_all(Relationship)
+    End Sub
+    Private Sub in_date_tag_Click(sender As Object, e As EventArgs) Handles in_date_tag.Click
+        tag_all(in_date)
+    End Sub
+    Private Sub in_date_untag_Click(sender As Object, e As EventArgs) Handles in_date_untag.Click
+        untag_all(in_date)
+    End Sub
+    Private Sub flexi_tag_Click(sender As Object, e As EventArgs) Handles flexi_tag.Click
+        tag_all(Flexi)
+    End Sub
+    Private Sub flexi_untag_Click(sender As Object, e As EventArgs) Handles flexi_untag.Click
+        untag_all(Flexi)
+    End Sub
+    Private Sub sms_list_tag_Click(sender As Object, e As EventArgs) Handles sms_list_tag.Click
+        tag_all(Sms_list)
+    End Sub
+    Private Sub sms_list_untag_Click(sender As Object, e As EventArgs) Handles sms_list_untag.Click
+        untag_all(Sms_list)
+    End Sub
+    Private Sub email_tag_Click(sender As Object, e As EventArgs) Handles email_tag.Click
+        tag_all(Email_List)
+    End Sub
+    Private Sub email_untag_Click(sender As Object, e As EventArgs) Handles email_untag.Click
+        untag_all(Email_List)
+    End Sub
+    Private Sub fm_group_tag_Click(sender As Object, e As EventArgs) Handles fm_group_tag.Click
+        tag_all(fm_Group)
+    End Sub
+    Private Sub fm_group_untag_Click(sender As Object, e As EventArgs) Handles fm_group_untag.Click
+        untag_all(fm_Group)
+    End Sub
+    Private Sub fm_date_tag_Click(sender As Object, e As EventArgs) Handles fm_date_tag.Click
+        tag_all(fm_date)
+    End Sub
+    Private Sub fm_date_untag_Click(sender As Object, e As EventArgs) Handles fm_date_untag.Click
+        untag_all(fm_date)
+    End Sub
+
+    ' Vision footer settings follow the controls once the form is loaded, as the alpha and object
+    ' colours do.
+    Private Sub Vision_format_colour_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Vision_format_colour.SelectedIndexChanged
+        If Form_Loaded Then
+            footer_vision_colour = Get_Color_Name(Vision_format_colour)
+        End If
+    End Sub
+    Private Sub Font_size_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Font_size.SelectedIndexChanged
+        If Form_Loaded Then
+            vision_font_size = ComboItemD(Font_size, Font_size.SelectedIndex)
+        End If
+    End Sub
+    Private Sub Vision_bold_CheckedChanged(sender As Object, e As EventArgs) Handles Vision_bold.CheckedChanged
+        If Form_Loaded Then
+            footer_vision_bold = Vision_bold.Checked
+        End If
+    End Sub
+    Private Sub alignment_left_CheckedChanged(sender As Object, e As EventArgs) Handles alignment_left.CheckedChanged
+        If Form_Loaded And alignment_left.Checked Then
+            footer_vision_alignment = 0
+        End If
+    End Sub
+
+    ' Title options.
+    Private Sub include_Date_CheckedChanged(sender As Object, e As EventArgs) Handles include_Date.CheckedChanged
+        If Form_Loaded Then
+            title_date_mode = IIf(include_Date.Checked, 1, 0)
+        End If
+    End Sub
+    Private Sub Include_data_CheckedChanged(sender As Object, e As EventArgs) Handles Include_data.CheckedChanged
+        If Form_Loaded Then
+            title_data_mode = IIf(Include_data.Checked, 1, 0)
+        End If
+    End Sub
+
+    ' A forced break goes after each record or after each letter of the alphabet.
+    Private Sub After_record_CheckedChanged(sender As Object, e As EventArgs) Handles After_record.CheckedChanged
+        If Form_Loaded And force_break_between_records.Checked Then
+            Format_forced_page_break_record = IIf(After_record.Checked, -1, 0)
+            Format_forced_page_break_alpha = IIf(After_record.Checked, 0, -1)
+        End If
+    End Sub
+
+    ' Portrait settings: nothing else writes these back; load_format_settings reads them from
+    ' tbl_format_default and setup_portrait shows them.
+    Private Sub Do_not_add_CheckedChanged(sender As Object, e As EventArgs) Handles Do_not_add.CheckedChanged
+        Portrait_do_not_add = IIf(Do_not_add.Checked, -1, 0)
+    End Sub
+    Private Sub Across_Columns_CheckedChanged(sender As Object, e As EventArgs) Handles Across_Columns.CheckedChanged
+        If Across_Columns.Checked Then Portrait_columns_mode = -1
+    End Sub
+    Private Sub Down_Columns_CheckedChanged(sender As Object, e As EventArgs) Handles Down_Columns.CheckedChanged
+        If Down_Columns.Checked Then Portrait_columns_mode = 0
+    End Sub
+
+    ''' <summary>
+    ''' Saves the page settings as the defaults: the settings are read from the controls as on
+    ''' Close, then written to row 0 of tbl_format_default under the columns
+    ''' load_format_settings reads.
+    ''' </summary>
+    Private Sub btn_save_default_Click(sender As Object, e As EventArgs) Handles btn_save_default.Click
+        Try
+            test_vision()
+            test_back_image()
+            test_logo()
+            test_title()
+            Test_Header()
+            test_misc()
+            update_portrait()
+
+            DB_Family_Edit_Single.OpenSE("tbl_format_default")
+            ' Row 0 holds the defaults; as in Vision_setup, nothing is written without it.
+            If MaxRowSE = -1 Then Exit Sub
+                ' The portrait flags are packed as digits 2 and 3 of a three-digit number.
+            DB_Family_Edit_Single.EditSE("If_Portrait_Dont_exist", 0, CInt("1" & IIf(Portrait_do_not_add = -1, "1", "0") & IIf(Portrait_columns_mode = -1, "1", "0")))
+            DB_Family_Edit_Single.EditSE("Silouetter", 0, Portrait_Silouette_to_use)
+            DB_Family_Edit_Single.EditSE("Portrait_1_position", 0, Portrait_1_position)
+            DB_Family_Edit_Single.EditSE("Portrait_1_active", 0, Portrait_1_Active)
+            DB_Family_Edit_Single.EditSE("Portrait_2_position", 0, Portrait_2_position)
+            DB_Family_Edit_Single.EditSE("Portrait_2_active", 0, Portrait_2_Active)
+            DB_Family_Edit_Single.EditSE("Portrait_3_position", 0, Portrait_3_position)
+            DB_Family_Edit_Single.EditSE("Portrait_3_active", 0, Portrait_3_Active)
+            DB_Family_Edit_Single.EditSE("Format_Title", 0, Format_include_Title)
+            DB_Family_Edit_Single.EditSE("Format_page_Break", 0, Report_Keep_together)
+            DB_Family_Edit_Single.EditSE("Format_force_break", 0, Format_Forced_page_break)
+            DB_Family_Edit_Single.EditSE("Format_After_record", 0, Format_forced_page_break_record)
+            DB_Family_Edit_Single.EditSE("Format_After_Alphabetical", 0, Format_forced_page_break_alpha)
+            DB_Family_Edit_Single.EditSE("Format_Hide_Header", 0, format_hide_header)
+            DB_Family_Edit_Single.EditSE("Format_page_Footer", 0, format_hide_footer)
+            DB_Family_Edit_Single.EditSE("Format_suppress_page_numbers", 0, format_suppress_page_numbering)
+            DB_Family_Edit_Single.EditSE("Format_Hide_report_name", 0, Format_hide_title)
+            DB_Family_Edit_Single.EditSE("Format_Replace_Name_With", 0, format_replace_header_title)
+                ' A trailing "^^^" stores the add-space option with the new name.
+            DB_Family_Edit_Single.EditSE("Format_New_Name", 0, format_header_title & IIf(Add_Space_String = " ", "^^^", ""))
+            DB_Family_Edit_Single.EditSE("Format_Alph", 0, format_add_alphabetical)
+            DB_Family_Edit_Single.EditSE("Format_Alph_Font", 0, format_add_alphabetical_font_name)
+            DB_Family_Edit_Single.EditSE("Format_Alpha_font_size", 0, format_add_alphabetical_font_size)
+            DB_Family_Edit_Single.EditSE("format_alpha_position", 0, format_add_alphabetical_position)
+            DB_Family_Edit_Single.EditSE("Format_Alpha_Bold", 0, format_add_alphabetical_bold)
+            DB_Family_Edit_Single.EditSE("Format_Alpha_Italic", 0, format_add_alphabetical_italic)
+            DB_Family_Edit_Single.EditSE("Format_Alpha_Underline", 0, format_add_alphabetical_underline)
+            DB_Family_Edit_Single.EditSE("Format_alpha_Colour", 0, alpha_format_colour)
+            DB_Family_Edit_Single.EditSE("Format_Object_Size", 0, format_add_object_font)
+            DB_Family_Edit_Single.EditSE("Format_Object_font", 0, format_add_object_font_name)
+            DB_Family_Edit_Single.EditSE("Format_Object_font_size", 0, format_add_object_font_size)
+            DB_Family_Edit_Single.EditSE("Format_Object_bold", 0, format_add_object_font_bold)
+            DB_Family_Edit_Single.EditSE("Format_object_Italic", 0, format_add_object_font_italic)
+            DB_Family_Edit_Single.EditSE("Format_Object_undeline", 0, format_add_object_font_underline)
+            DB_Family_Edit_Single.EditSE("Format_Object_Colour", 0, object_format_colour)
+            DB_Family_Edit_Single.EditSE("title_date", 0, title_date_mode)
+            DB_Family_Edit_Single.EditSE("title_church", 0, title_church_mode)
+            DB_Family_Edit_Single.EditSE("title_conditions", 0, title_Conditions_mode)
+            DB_Family_Edit_Single.EditSE("title_filters", 0, title_filter_mode)
+            DB_Family_Edit_Single.EditSE("title_more", 0, title_more_mode)
+            DB_Family_Edit_Single.EditSE("title_data", 0, title_data_mode)
+            DB_Family_Edit_Single.EditSE("title_tag", 0, title_tag_mode)
+            DB_Family_Edit_Single.EditSE("title_title", 0, Report_title)
+            DB_Family_Edit_Single.EditSE("Watermark_current_file", 0, Current_watermark_file)
+            DB_Family_Edit_Single.EditSE("Watermark_mode", 0, water_mode)
+            DB_Family_Edit_Single.EditSE("Watermark_make_transparent", 0, water_Transparent)
+            DB_Family_Edit_Single.EditSE("Watermark_All_pages", 0, water_all_pages)
+            DB_Family_Edit_Single.EditSE("Watermark_Position", 0, water_position)
+            DB_Family_Edit_Single.EditSE("Watermark_sizemode", 0, Water_sizemode)
+            DB_Family_Edit_Single.EditSE("Watermark_pageorder", 0, Water_pageorder)
+            DB_Family_Edit_Single.EditSE("title_logo", 0, title_logo_mode)
+            DB_Family_Edit_Single.EditSE("title_logo_size", 0, Logo_size)
+            DB_Family_Edit_Single.EditSE("Title_Logo_file", 0, Current_logo_file)
+            DB_Family_Edit_Single.EditSE("vision_font", 0, vision_font)
+            DB_Family_Edit_Single.EditSE("vision_font_size", 0, vision_font_size)
+            DB_Family_Edit_Single.EditSE("Include_vision_reports", 0, vision_reports)
+            DB_Family_Edit_Single.EditSE("include_vision_footer", 0, footer_vision_reports)
+            DB_Family_Edit_Single.EditSE("vision_bold", 0, footer_vision_bold)
+            DB_Family_Edit_Single.EditSE("vision_italic", 0, footer_vision_italic)
+            DB_Family_Edit_Single.EditSE("vision_underline", 0, footer_vision_underline)
+            DB_Family_Edit_Single.EditSE("vision_colour", 0, footer_vision_colour)
+            DB_Family_Edit_Single.EditSE("vision_alignment", 0, footer_vision_alignment)
+            DB_Family_Edit_Single.EditSE("vision_line", 0, footer_vision_line)
+            DB_Family_Edit_Single.EditSE("vision_thick_line", 0, footer_vision_thick_line)
+            DB_Family_Edit_Single.SaveSE()
+            MsgBox("These page settings are now the default for new reports.", MsgBoxStyle.Information, Pc)
+        Catch ex As Exception
+            err("Format Save Default", ex, "", 0)
+        End Try
+    End Sub
+
 End Class

@@ -195,4 +195,17 @@ Partial Public Class Registry_Find
         btn_address_sms.Enabled = False
         btn_address_email.Enabled = False
     End Sub
+
+    Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The filters and lists are filled by Load; once the form is on screen, changes are the
+    ''' user's.
+    ''' </summary>
+    Private Sub Registry_Find_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        loaded = -1
+    End Sub
+
 End Class
