@@ -656,4 +656,13 @@ add_child:
         End Try
     End Sub
 
+
+    ''' <summary>
+    ''' The family condition is saved with the family record (Condition column), so a change
+    ''' flags the family fields like the surname does.
+    ''' </summary>
+    Private Sub Family_Condition_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Family_Condition.SelectedIndexChanged
+        Alter_Change(20)
+    End Sub
+
 End Class

@@ -742,4 +742,249 @@ Partial Public Class Report_Section_Sub_Reports
     End Sub
 
 
+
+    ' The handlers below work as in Report_Sub_Reports, on this form's one sub-section
+    ' (Sub_Section_Objects).
+    Private Sub Available_subs_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles Available_subs.SelectedIndexChanged
+        If Available_subs.SelectedIndex > -1 Then
+            load_in_Header_object_setup()
+        End If
+    End Sub
+
+    Private Sub Refresh_button_Click(sender As System.Object, e As System.EventArgs) Handles Refresh_button.Click
+        ' Positions are recomputed only when the header object of the section is in use.
+        If Sub_Section_Objects(0).status = True Then
+            Work_out_Special_Objects_positions(2)
+        End If
+    End Sub
+
+    Private Sub If_Data_Exists_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles If_Data_Exists.CheckedChanged
+        ' Changes made before the form is shown are not flagged as custom changes.
+        If loaded <> 0 Then
+            Custom_Change = -1
+        End If
+    End Sub
+
+    Private Sub Ignore_Family_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Ignore_Family.CheckedChanged
+        If loaded <> 0 Then
+            Custom_Change = -1
+        End If
+    End Sub
+
+    Private Sub btn_properties_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_properties.Click
+        Try
+            Dim numb1 As Integer = Current_object()
+            If numb1 = -1 Then
+                MsgBox("Please select an object first", vbInformation + vbOKOnly, PC)
+                Return_Focus_To_object()
+                Exit Sub
+            End If
+            ' On sub-report 0, object 17 is the bar code and has no properties dialog.
+            If Current_Sub_Active = 0 And numb1 = 17 Then
+                MsgBox("No properties exist for the Bar Code object", vbInformation + vbOKOnly, PC)
+                Exit Sub
+            End If
+            ' On sub-report 16, every object except 0 shows RTF text, so it has no properties
+            ' dialog.
+            If Current_Sub_Active = 16 And numb1 > 0 Then
+                MsgBox("No properties exist for this object as the object displays RTF text which is formatted when the data is entered.", vbInformation + vbOKOnly, PC)
+                Exit Sub
+            End If
+            CommonSub.CursorBusy()
+            pass1 = 160 ' 160 HOLDS THE TEMPORARY VALUES FOR THE OBJECTS, SO THAT CHANGES ARE NOT AUTOMATICALLY SAVED
+            ' The property dialogs edit slot 160 rather than the sub object itself. The values are
+            ' then copied back whatever the dialog result. Only the colour memory and the text
+            ' formatting depend on pass2 being 0 afterwards.
+            Copy_object_values_to_160(numb1)
+            If ObjectArray(numb1).Tag.ToString = "VLINE" Then
+                ' pass2 tells the shared line dialog which orientation it is editing: 1 for
+                ' vertical, 2 for horizontal.
+                pass2 = 1
+                Dim lineForm As New Custom_Properties_Line
+                lineForm.ShowDialog()
+                Copy_object_values_back(numb1)
+                ' Lines remember their ForColor as the background colour memory, while frames,
+                ' labels and fields remember FillColor.
+                If pass2 = 0 Then Second_Level_Background_Colour_Memory(numb1) = Sub_Section_Objects(numb1).ForColor
+            ElseIf ObjectArray(numb1).Tag.ToString = "HLINE" Then
+                pass2 = 2
+                Dim lineForm As New Custom_Properties_Line
+                lineForm.ShowDialog()
+                Copy_object_values_back(numb1)
+                If pass2 = 0 Then Second_Level_Background_Colour_Memory(numb1) = Sub_Section_Objects(numb1).ForColor
+            ElseIf ObjectArray(numb1).Tag.ToString = "FRAME" Then
+                Dim frameForm As New Custom_Properties_Frame
+                frameForm.ShowDialog()
+                Copy_object_values_back(numb1)
+                If pass2 = 0 Then Second_Level_Background_Colour_Memory(numb1) = Sub_Section_Objects(numb1).FillColor
+            ElseIf ObjectArray(numb1).Tag.ToString = "LABEL" Then
+                pass3 = -1
+                ' Labels on sub-report 0 open with pass3 = 0 and Activate_sub_label_cancel set.
+                ' All other sub-reports use pass3 = -1.
+                If Current_Sub_Active = 0 Then
+                    pass3 = 0
+                    Activate_sub_label_cancel = 1
+                End If
+                Dim labelForm As New Custom_Properties_Label
+                labelForm.ShowDialog()
+                Copy_object_values_back(numb1)
+                ' The label text is refreshed every time the dialog closes, not only when pass2 is
+                ' 0.
+                ObjectArray(numb1).Text = Sub_Section_Objects(numb1).Label_text
+                If pass2 = 0 Then
+                    Reset_Sub_Text_Properties(numb1)
+                    Second_Level_Background_Colour_Memory(numb1) = Sub_Section_Objects(numb1).FillColor
+                End If
+            Else
+                ' Val of a non-numeric Tag is 0, so such an object opens no dialog here. Tag 1
+                ' opens the header form, and tags above 1 open the field properties dialog.
+                Dim xx As Integer = Val(ObjectArray(numb1).Tag.ToString)
+                If xx > 1 Then
+                    ' The comparison ignores case. Only a field whose text is exactly "Individual
+                    ' Name" sets Custom_individual_Name to 2.
+                    If UCase(ObjectArray(numb1).Text) = "INDIVIDUAL NAME" Then
+                        Custom_individual_Name = 2
+                    Else
+                        Custom_individual_Name = 0
+                    End If
+                    pass2 = 0
+                    Dim objectForm As New Custom_Properties_Object
+                    objectForm.ShowDialog()
+                    Copy_object_values_back(numb1)
+                    If pass2 = 0 Then
+                        Second_Level_Background_Colour_Memory(numb1) = Sub_Section_Objects(numb1).FillColor
+                        Reset_Sub_Text_Properties(numb1)
+                    End If
+                End If
+                If xx = 1 Then
+                    Dim headerForm As New Report_Section_Sub_Header
+                    headerForm.ShowDialog(Me)
+                End If
+            End If
+            Return_Focus_To_object()
+            ' Frees the temporary slot so that 160 is not left holding this object's status.
+            Objects(160).status = 0
+        Catch ex As Exception
+            Error_Control.err("Custom Report Section Sub Properties", ex, "", 0)
+        End Try
+    End Sub
+    Sub Copy_object_values_to_160(ByVal pos As Integer)
+        Objects(160).status = Sub_Section_Objects(pos).status
+        Objects(160).Height = Sub_Section_Objects(pos).Height
+        Objects(160).width = Sub_Section_Objects(pos).width
+        Objects(160).Top = Sub_Section_Objects(pos).Top
+        Objects(160).Left = Sub_Section_Objects(pos).Left
+        Objects(160).Zorder = Sub_Section_Objects(pos).Zorder
+        Objects(160).ForColor = Sub_Section_Objects(pos).ForColor
+        Objects(160).FillColor = Sub_Section_Objects(pos).FillColor
+        Objects(160).Font = Sub_Section_Objects(pos).Font
+        Objects(160).Font_Size = Sub_Section_Objects(pos).Font_Size
+        Objects(160).Font_Bold = Sub_Section_Objects(pos).Font_Bold
+        Objects(160).Font_Italic = Sub_Section_Objects(pos).Font_Italic
+        Objects(160).Font_Underline = Sub_Section_Objects(pos).Font_Underline
+        Objects(160).Font_Alignment = Sub_Section_Objects(pos).Font_Alignment
+        Objects(160).Line_weight = Sub_Section_Objects(pos).Line_weight
+        Objects(160).Label_text = Sub_Section_Objects(pos).Label_text
+        Objects(160).Label_Cancel = Sub_Section_Objects(pos).Label_Cancel
+        Objects(160).Label_Cancel_position = Sub_Section_Objects(pos).Label_Cancel_position
+        Objects(160).Can_Grow = Sub_Section_Objects(pos).Can_Grow
+        Objects(160).Can_Shrink = Sub_Section_Objects(pos).Can_Shrink
+    End Sub
+    Sub Copy_object_values_back(ByVal pos As Integer)
+        Sub_Section_Objects(pos).Height = Objects(160).Height
+        Sub_Section_Objects(pos).width = Objects(160).width
+        Sub_Section_Objects(pos).Top = Objects(160).Top
+        Sub_Section_Objects(pos).Left = Objects(160).Left
+        Sub_Section_Objects(pos).Zorder = Objects(160).Zorder
+        Sub_Section_Objects(pos).ForColor = Objects(160).ForColor
+        Sub_Section_Objects(pos).FillColor = Objects(160).FillColor
+        Sub_Section_Objects(pos).Font = Objects(160).Font
+        Sub_Section_Objects(pos).Font_Size = Objects(160).Font_Size
+        Sub_Section_Objects(pos).Font_Bold = Objects(160).Font_Bold
+        Sub_Section_Objects(pos).Font_Italic = Objects(160).Font_Italic
+        Sub_Section_Objects(pos).Font_Underline = Objects(160).Font_Underline
+        Sub_Section_Objects(pos).Font_Alignment = Objects(160).Font_Alignment
+        Sub_Section_Objects(pos).Line_weight = Objects(160).Line_weight
+        Sub_Section_Objects(pos).Label_text = Objects(160).Label_text
+        Sub_Section_Objects(pos).Label_Cancel = Objects(160).Label_Cancel
+        Sub_Section_Objects(pos).Label_Cancel_position = Objects(160).Label_Cancel_position
+        Sub_Section_Objects(pos).Can_Grow = Objects(160).Can_Grow
+        Sub_Section_Objects(pos).Can_Shrink = Objects(160).Can_Shrink
+    End Sub
+    Private Sub btn_up_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_up.Click
+        Try
+            Dim numb1 As Integer = Current_object()
+            If numb1 = -1 Then
+                MsgBox("Please Select an object first to be moved", vbInformation + vbOKOnly, PC)
+                Exit Sub
+            End If
+            Custom_Change = True
+            ' Each nudge moves the object one pixel, about 0.0265 cm, and stops at the top edge.
+            ObjectArray(numb1).Top = ObjectArray(numb1).Top - 1
+            If ObjectArray(numb1).Top < 0 Then ObjectArray(numb1).Top = 0
+            Work_out_Special_Objects_positions(2)
+            Get_coordiates(numb1)
+            Return_Focus_To_object()
+        Catch ex As Exception
+            Error_Control.err("Custom Report Section Sub Up", ex, "", 0)
+        End Try
+    End Sub
+    Private Sub Btn_right_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_right.Click
+        Try
+            Dim numb1 As Integer = Current_object()
+            If numb1 = -1 Then
+                MsgBox("Please Select an object first to be moved", vbInformation + vbOKOnly, PC)
+                Exit Sub
+            End If
+            Custom_Change = True
+            ObjectArray(numb1).Left = ObjectArray(numb1).Left + 1
+            ' Keeps the right edge inside Work_Area.
+            If ObjectArray(numb1).Left + ObjectArray(numb1).Width > Work_Area.Width Then
+                ObjectArray(numb1).Left = Work_Area.Width - ObjectArray(numb1).Width
+            End If
+            Work_out_Special_Objects_positions(2)
+            Get_coordiates(numb1)
+            Return_Focus_To_object()
+        Catch ex As Exception
+            Error_Control.err("Custom Report Section Sub Right", ex, "", 0)
+        End Try
+    End Sub
+    Private Sub Btn_down_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_down.Click
+        Try
+            Dim numb1 As Integer = Current_object()
+            If numb1 = -1 Then
+                MsgBox("Please Select an object first to be moved", vbInformation + vbOKOnly, PC)
+                Exit Sub
+            End If
+            Custom_Change = True
+            ObjectArray(numb1).Top = ObjectArray(numb1).Top + 1
+            ' Keeps the bottom edge inside Work_Area.
+            If ObjectArray(numb1).Top + ObjectArray(numb1).Height > Work_Area.Height Then
+                ObjectArray(numb1).Top = Work_Area.Height - ObjectArray(numb1).Height
+            End If
+            Work_out_Special_Objects_positions(2)
+            Get_coordiates(numb1)
+            Return_Focus_To_object()
+        Catch ex As Exception
+            Error_Control.err("Custom Report Section Sub Down", ex, "", 0)
+        End Try
+    End Sub
+    Private Sub Btn_left_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_left.Click
+        Try
+            Dim numb1 As Integer = Current_object()
+            If numb1 = -1 Then
+                MsgBox("Please Select an object first to be moved", vbInformation + vbOKOnly, PC)
+                Exit Sub
+            End If
+            Custom_Change = True
+            ObjectArray(numb1).Left = ObjectArray(numb1).Left - 1
+            If ObjectArray(numb1).Left < 0 Then ObjectArray(numb1).Left = 0
+            Work_out_Special_Objects_positions(2)
+            Get_coordiates(numb1)
+            Return_Focus_To_object()
+        Catch ex As Exception
+            Error_Control.err("Custom Report Section Sub Left", ex, "", 0)
+        End Try
+    End Sub
+
 End Class
