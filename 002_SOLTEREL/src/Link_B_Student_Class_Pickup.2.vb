@@ -96,11 +96,11 @@ Partial Public Class Link_B_Student_Class_Pickup
         LoadHelpKey(e, Me.Tag)
     End Sub
 
-    Private Sub Btn_help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_help.Click
         LoadHelpButton(Me.Tag)
     End Sub
 
-    Private Sub Btn_Close_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
         ' Change is an Integer and True converts to -1 here, so only a Change of -1 counts as
         ' unsaved.
         If Change = True Then
@@ -179,7 +179,7 @@ Partial Public Class Link_B_Student_Class_Pickup
 
     End Sub
 
-    Private Sub btn_filters_Parent_Click(sender As Object, e As EventArgs)
+    Private Sub btn_filters_Parent_Click(sender As Object, e As EventArgs) Handles btn_filters_Parent.Click
         Try
 
             Hide_Format_Filters_process = 55
@@ -229,7 +229,7 @@ Partial Public Class Link_B_Student_Class_Pickup
         End Try
     End Sub
 
-    Private Sub btn_Filter_Student_Click(sender As Object, e As EventArgs)
+    Private Sub btn_Filter_Student_Click(sender As Object, e As EventArgs) Handles btn_Filter_Student.Click
         Try
             If Change = True Then
                 If MsgBox("Do you wish to save the changes to the previous Student?", vbQuestion + vbYesNo, Pc) = vbYes Then
@@ -286,11 +286,109 @@ Partial Public Class Link_B_Student_Class_Pickup
     ''' <summary>
     ''' Double-clicking does the same as the properties button, so both go through one handler.
     ''' </summary>
-    Private Sub Student_DB_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Student_DB_DoubleClick(sender As Object, e As EventArgs) Handles Student_DB.DoubleClick
         btn_Student_Properties.PerformClick()
     End Sub
 
-    Private Sub Student_Visitor_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Student_Visitor_DoubleClick(sender As Object, e As EventArgs) Handles Student_Visitor.DoubleClick
         btn_Student_Visitor_Properties.PerformClick()
     End Sub
+
+    ''' <summary>
+    ''' A new department reloads the class list for it. Repeated events for the same department do
+    ''' nothing.
+    ''' </summary>
+    Private Sub Department_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Department.SelectedIndexChanged
+        If Department_Choice_memory <> Department.SelectedIndex Then
+            Department_Choice_memory = Department.SelectedIndex
+            Sign_Department_Id = ComboItemD10(Department, 1, -1)
+            load_Create_Class_List()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Filters for the student list: pass4 = -1 from the dialog keeps the current filters,
+    ''' otherwise pass1, pass2 and pass3 are the option, class and no-pickup filters.
+    ''' </summary>
+    Private Sub Btn_All_link_filter_Click(sender As Object, e As EventArgs) Handles Btn_All_link_filter.Click
+        pass3 = 0
+        pass4 = 0
+        Link_G_Student_Class_Pickup_Filters.ShowDialog()
+        If pass4 <> -1 Then
+            Student_load_Option = pass1
+            Student_load_Class_Filter = pass2
+            Student_load_No_pickups = pass3
+            Load_Link_Create_Students_Link(Link_files, Student_load_Option, Student_load_Class_Filter, Student_load_No_pickups)
+            Current_loaded_Student1_index = -1
+            Select Case Student_load_Option
+                Case 1
+                    Label_All_Student.Text = "Students in all Classes"
+                Case 2
+                    Label_All_Student.Text = "Students in a specific Class"
+                Case 3
+                    Label_All_Student.Text = "Students not in a Class"
+                Case 4
+                    Label_All_Student.Text = "All Students"
+            End Select
+            If Student_load_No_pickups = -1 Then
+                Label_no_pickup.Text = "No Pickup Person"
+            Else
+                Label_no_pickup.Text = ""
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Properties of the student highlighted in Link_files: column 3 = 1 is an online student,
+    ''' whose person id is looked up; any other value is a visiting student.
+    ''' </summary>
+    Private Sub Btn_All_Link_Filters_Click(sender As Object, e As EventArgs) Handles Btn_All_Link_Filters.Click
+        Try
+            If Link_files.SelectedIndex = -1 Then
+                MsgBox("Please highlight a student first before accessing the properties area", MsgBoxStyle.Information, Pc)
+                Exit Sub
+            End If
+            Dim SelectID2 As Integer = ListItemD4(Link_files, 3, -1)
+            Dim SelectID As Integer = ListItemD4(Link_files, 1, -1)
+            If SelectID2 = 1 Then
+                pass1 = Find_Student_Person_Id(SelectID)
+                PassA = Find_Person_Name_Online(pass1)
+                Change_Monitor.CRN_Activate_Change(0)
+                Property_Student_OnLine.ShowDialog()
+                Change_Monitor.CRN_Deactivate_Change(0)
+            Else
+                pass1 = SelectID
+                PassA = Find_Person_Name_Offline(SelectID)
+                pass2 = 0
+                pass3 = 0
+                Change_Monitor.CRN_Activate_Change(0)
+                Property_Student_OffLine.ShowDialog()
+                Change_Monitor.CRN_Deactivate_Change(0)
+            End If
+            If CRM_Student_Delete_Change = -1 Or CRM_Student_Offline_Name_Change = -1 Then
+                Load_Link_Create_Students_Link(Link_files, Student_load_Option, Student_load_Class_Filter, Student_load_No_pickups)
+            End If
+        Catch ex As Exception
+            Dim Frm As String = ""
+            err("Sign In/Out Link 2 Create Link All link filters", ex, Frm, 0)
+        End Try
+    End Sub
+
+    ' The teacher and student lists of the selected class open the shared properties dialogs.
+    Private Sub Btn_Teachers_properties_Click(sender As Object, e As EventArgs) Handles Btn_Teachers_properties.Click
+        Teacher_properties(Class_Teacher)
+    End Sub
+
+    Private Sub Class_Teacher_DoubleClick(sender As Object, e As EventArgs) Handles Class_Teacher.DoubleClick
+        Teacher_properties(Class_Teacher)
+    End Sub
+
+    Private Sub Class_Teacher_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Class_Teacher.SelectedIndexChanged
+        Btn_Teachers_properties.Enabled = Class_Teacher.SelectedIndex > -1
+    End Sub
+
+    Private Sub Btn_Class_Student_Properties_Click(sender As Object, e As EventArgs) Handles Btn_Class_Student_Properties.Click
+        Student_properties(Class_Students)
+    End Sub
+
 End Class

@@ -1,7 +1,7 @@
 Partial Public Class Link_B_Student_Class_Pickup
     Inherits System.Windows.Forms.Form
 
-    Private Sub Btn_Create_Link_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Create_Link_Click(sender As Object, e As EventArgs) Handles Btn_Create_Link.Click
         Dim Cloud_Record As String
         Dim Cound_R As String
         Dim Cound_W As String
@@ -390,7 +390,7 @@ Partial Public Class Link_B_Student_Class_Pickup
     ''' Handles a new Student_DB pick and offers to save unsaved changes to the previous student
     ''' first.
     ''' </summary>
-    Private Sub Student_DB_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Student_DB_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Student_DB.SelectedIndexChanged
         Dim ST2 As String
         Dim R As Integer
 

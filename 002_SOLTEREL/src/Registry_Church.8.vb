@@ -1,7 +1,7 @@
 Partial Public Class Registry_Church
     Inherits System.Windows.Forms.Form
 
-    Private Sub Btn_Bride_Sms_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Bride_Sms_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Bride_Sms.Click
         ' Trim$ makes a name of only spaces count as empty. Surname is checked before Given name,
         ' so only one message shows at a time.
         If Len(Trim$(Bride_Surname.Text)) = 0 Then
@@ -18,7 +18,7 @@ Partial Public Class Registry_Church
         C_Flexible_Sms_Control.ShowDialog(Me)
     End Sub
 
-    Private Sub Btn_Groom_SMS_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Groom_SMS_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Groom_SMS.Click
         If Len(Trim$(Groom_Surname.Text)) = 0 Then
             MsgBox("Please enter a Surname before attempting to send an SMS", MsgBoxStyle.Information, Pc)
             Return
@@ -31,7 +31,7 @@ Partial Public Class Registry_Church
         C_Flexible_Sms_Control.ShowDialog(Me)
     End Sub
 
-    Private Sub Btn_Funeral_Sms_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Funeral_Sms_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Funeral_Sms.Click
         If Len(Trim$(Funeral_Surname.Text)) = 0 Then
             MsgBox("Please enter a Surname before attempting to send an SMS", MsgBoxStyle.Information, Pc)
             Return
@@ -44,48 +44,48 @@ Partial Public Class Registry_Church
         C_Flexible_Sms_Control.ShowDialog(Me)
     End Sub
 
-    Private Sub Btn_Birthdate_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Birthdate_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Birthdate.Click
         ' The picker's result replaces the text, and focus then goes back to the field that was
         ' edited.
         Com_Birthdate.Text = Activate_Date_Picker(Com_Birthdate, Me)
         Com_Birthdate.Focus()
     End Sub
 
-    Private Sub Btn_Commit_Date_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Commit_Date_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Commit_Date.Click
         Commitment_date.Text = Activate_Date_Picker(Commitment_date, Me)
         Commitment_date.Focus()
     End Sub
 
-    Private Sub btn_Groom_Date_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_Groom_Date_Click(sender As System.Object, e As System.EventArgs) Handles btn_Groom_Date.Click
         Groom_Birthdate.Text = Activate_Date_Picker(Groom_Birthdate, Me)
         Groom_Birthdate.Focus()
     End Sub
 
-    Private Sub Btn_Bride_birth_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Bride_birth_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Bride_birth.Click
         Bride_Birthdate.Text = Activate_Date_Picker(Bride_Birthdate, Me)
         Bride_Birthdate.Focus()
     End Sub
 
-    Private Sub Btn_Funeral_Birthdate_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Funeral_Birthdate_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Funeral_Birthdate.Click
         Funeral_Birthdate.Text = Activate_Date_Picker(Funeral_Birthdate, Me)
         Funeral_Birthdate.Focus()
     End Sub
 
-    Private Sub Btn_Funeral_Passed_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Funeral_Passed_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Funeral_Passed.Click
         Funeral_PasseAway_date.Text = Activate_Date_Picker(Funeral_PasseAway_date, Me)
         Funeral_PasseAway_date.Focus()
     End Sub
 
-    Private Sub Btn_Funeral_date_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Funeral_date_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Funeral_date.Click
         Funeral_Date.Text = Activate_Date_Picker(Funeral_Date, Me)
         Funeral_Date.Focus()
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem4_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem4.Click
         Venue_Booking_Activate()
     End Sub
 
-    Private Sub ToolStripMenuItem6_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem6_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem6.Click
         ' Both location values are set before the help call.
         Tutor_Location(0) = 11
         Tutor_Location(1) = 0
