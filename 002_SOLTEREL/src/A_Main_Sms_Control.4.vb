@@ -383,4 +383,265 @@ bypass_S_M_S_save:
         Tutor_Location(1) = 3
         ToolBox_Help(Me.Tag, 7)
     End Sub
+
+    Private Sub ToolStripButton_Close_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Close.Click
+        Me.Close()
+    End Sub
+
+    Private Sub ToolStripButton_Help_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Help.Click
+        LoadHelpButton(CStr(Me.Tag))
+    End Sub
+
+    ' Only the message is cleared; the recipient list stays.
+    Private Sub ToolStripButton1_Clear_Click(sender As Object, e As EventArgs) Handles ToolStripButton1_Clear.Click
+        If MsgBox("Please confirm that you wish to clear this SMS", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Pc) = MsgBoxResult.Yes Then
+            Sms_Text.Text = ""
+            Sms_Text.Focus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Every edit of the message recounts its characters, messages and cost; save is offered
+    ''' only while the message holds text.
+    ''' </summary>
+    Private Sub Sms_Text_Changed(sender As Object, e As EventArgs) Handles Sms_Text.Changed
+        Work_Out_Txt_Costs()
+        ToolStripButton1_save.Enabled = Len(Trim(Sms_Text.Text)) > 0
+    End Sub
+
+    ''' <summary>
+    ''' Each entry opens its tab (the entry's value, or its position). The list tools work on
+    ''' the list tab, the message tools on the compose tab.
+    ''' </summary>
+    Private Sub Item_list_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Item_list.SelectedIndexChanged
+        If Item_list.SelectedIndex < 0 Then Exit Sub
+        Dim value As Integer = Item_list.SelectedIndex
+        If TypeOf Item_list.SelectedItem Is ItemData Then value = DirectCast(Item_list.SelectedItem, ItemData).Value1
+        If value < TabControl.TabCount Then TabControl.SelectedIndex = value
+        ToolStripButton_Load.Enabled = (value = 0)
+        ToolStripButton_Filters.Enabled = (value = 0)
+        If value = 1 Then
+            ToolStripButton2_retrieve.Enabled = True
+            ToolStripButton1_save.Enabled = Len(Trim(Sms_Text.Text)) > 0
+        Else
+            ToolStripButton2_retrieve.Enabled = False
+            ToolStripButton1_save.Enabled = False
+        End If
+    End Sub
+
+    ' Tagging works only on rows with a number (column 3 in the family layout, 4 in the
+    ' individual one, as Sms_Load_Progress builds them).
+    Private Sub Sms_List_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Sms_List.CellContentClick
+        If sorting_list_manually = -1 Then Exit Sub
+        If Sms_List.CurrentCell Is Nothing OrElse Sms_List.CurrentCell.ColumnIndex <> 0 Then Exit Sub
+        If Sms_List.CurrentRow.Index <= -1 Then Exit Sub
+        Dim phone_col As Integer = IIf(family_group = 0, 4, 3)
+        If phone_col < Sms_List.ColumnCount AndAlso Len(Sms_List.Item(phone_col, Sms_List.CurrentRow.Index).Value) > 0 Then
+            If Sms_List.Item(0, Sms_List.CurrentRow.Index).Value = False Then
+                Sms_List.Item(0, Sms_List.CurrentRow.Index).Value = True
+                Tag_Amount.Text = CStr(Val(Tag_Amount.Text) + 1)
+            Else
+                Sms_List.Item(0, Sms_List.CurrentRow.Index).Value = False
+                Tag_Amount.Text = CStr(Val(Tag_Amount.Text) - 1)
+            End If
+            Work_Out_Txt_Costs()
+        Else
+            MsgBox("Unable to Tag this person as a phone number is not available for them.", MsgBoxStyle.Information, Pc)
+        End If
+    End Sub
+
+    Private Sub Sms_List_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Sms_List.CellDoubleClick
+        If Sms_List.CurrentCell IsNot Nothing AndAlso Sms_List.CurrentCell.ColumnIndex > 0 AndAlso Sms_List.CurrentRow.Index > -1 Then
+            btn_edit_Click(sender, Dummy)
+        End If
+    End Sub
+
+    Private Sub btn_up_Click(sender As Object, e As EventArgs) Handles btn_up.Click
+        If Move_Up(Order) = True Then
+        End If
+    End Sub
+
+    Private Sub btn_down_Click(sender As Object, e As EventArgs) Handles btn_down.Click
+        If Move_Down(Order) = True Then
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Edits the number of the highlighted row through Sms_Edit_Address. The columns follow the
+    ''' layout Sms_Load_Progress builds: individual (Phone 4, Family ID 5, Forced List 7, Forced
+    ''' Person 8) or family (Phone 3, Family ID 4, Forced List 6, Forced Person 7).
+    ''' </summary>
+    Private Sub btn_edit_Click(sender As Object, e As EventArgs) Handles btn_edit.Click
+        Try
+            If Sms_List.CurrentRow Is Nothing OrElse Sms_List.CurrentRow.Index = -1 Then
+                MsgBox("Please select which phone number that you would like to edit first.", MsgBoxStyle.Information, Pc)
+                Exit Sub
+            End If
+            Dim r As Integer = Sms_List.CurrentRow.Index
+            If family_group = 0 Then
+                PassA = Sms_List.Item(4, r).Value
+                PassB = Sms_List.Item(3, r).Value & " " & Sms_List.Item(2, r).Value
+                pass2 = Val(Sms_List.Item(5, r).Value)
+            Else
+                PassA = Sms_List.Item(3, r).Value
+                PassB = Sms_List.Item(2, r).Value
+                pass2 = Val(Sms_List.Item(4, r).Value)
+            End If
+            If Len(PassA) = 0 Then PassA = "No phone number entered yet"
+            pass1 = 0
+            Sms_Edit_Address.ShowDialog()
+            If pass1 = -1 Then
+                If family_group = 0 Then
+                    Sms_List.Item(4, r).Value = PassA
+                    Sms_List.Item(1, r).Value = PassB
+                    Sms_List.Item(7, r).Value = pass2
+                    Sms_List.Item(8, r).Value = pass3
+                Else
+                    Sms_List.Item(3, r).Value = PassA
+                    Sms_List.Item(1, r).Value = PassB
+                    Sms_List.Item(6, r).Value = pass2
+                    Sms_List.Item(7, r).Value = pass3
+                End If
+            End If
+        Catch ex As Exception
+            err("Edit SMS number button", ex, "", 0)
+        End Try
+    End Sub
+
+    Function test_order() As Integer
+        For x = 0 To Order.Items.Count - 1
+            If Order.GetItemChecked(x) = True Then Return -1
+        Next
+        MsgBox("Unable to load in any numbers until you 'Check' at least one phone option to load in", MsgBoxStyle.Information, Pc)
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Loads the people with the phone options ticked in Order through Sms_Load_Progress (family
+    ''' or individual layout by family_group) and shows them for tagging.
+    ''' </summary>
+    Private Sub ToolStripButton_Load_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Load.Click
+        Try
+            CursorBusy()
+            If test_order() = 0 Then Exit Sub
+            ' A normal press rebuilds the master table first; a load started from a list does not.
+            If by_pass_reset = 0 Then
+                Text = Original_caption
+                Format_Progress_Run = 1
+                Build_Master_Table_Progress.ShowDialog()
+            End If
+            pass1 = family_group
+            Try
+                Global_Table.Columns.Clear()
+            Catch ex As Exception
+            End Try
+            Clear_Table()
+            Global_Checklist = Order
+            Global_Sms_Hidden_Checkbox = Hidden_Sms
+            Global_Sms_Surname_Checkbox = Other_Surname
+            Reveal_None_Data = No_Phone_number.Checked
+            Sms_Load_Progress.ShowDialog()
+            Sms_List.DataSource = Global_Table
+            Tag_Amount.Text = pass2
+            Dim loaded_rows As Boolean = Sms_List.RowCount > 0
+            If loaded_rows Then
+                Dim Yep As New DataGridViewCheckBoxColumn(False)
+                Sms_List.Columns(0).CellTemplate = Yep.CellTemplate
+                Sms_List.Columns(0).Width = 50
+                Sms_List.Columns(1).Width = 125
+                ' Only Send, Type, the name(s) and the number are shown.
+                Dim shown As Integer = IIf(family_group = 0, 4, 3)
+                For c As Integer = 2 To Sms_List.ColumnCount - 1
+                    Sms_List.Columns(c).Visible = c <= shown
+                Next
+            End If
+            btn_tag.Enabled = loaded_rows
+            btn_untag.Enabled = loaded_rows
+            btn_edit.Enabled = loaded_rows
+            Sms_List.Enabled = loaded_rows
+            Tag_Amount.Enabled = loaded_rows
+            Tag_label.Enabled = loaded_rows
+            Work_Out_Txt_Costs()
+            CursorFree()
+        Catch ex As Exception
+            CursorFree()
+            err("SMS Load", ex, "", 0)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sets the form up: caption, help, the phone options (as Load_List_Order names them), the
+    ''' two tabs (load the numbers, compose the SMS), the family layout of the list and the
+    ''' speller. Remembered settings are applied when the form is shown.
+    ''' </summary>
+    Private Sub A_Main_Sms_Control_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Try
+            Setup_Window_Size(Me)
+            Original_caption = Me.Text
+            LoadHelp(Me)
+            Check_for_Queue_files()
+            Spelling_Setup(Sms_Text, Speller_Switch, -1)
+            family_group = -1
+            Order.Items.Clear()
+            ListBuild(Order, "Family Mobile", 1)
+            ListBuild(Order, "Personal Mobile", 0)
+            Order.SetItemChecked(0, True)
+            Order.SetItemChecked(1, True)
+            Other_Surname.Enabled = False
+            Dim tabs() As String = New String() {"Load in Phone Numbers", "Compose SMS"}
+            Dim value() As Integer = New Integer() {0, 1}
+            Create_List(tabs, value, Item_list)
+            Prepare_Tab(TabControl, 0)
+            Change_To_Arial_10_Font(Sms_List)
+            Sms_List.Columns.Clear()
+            Sms_List.Columns.Add("send1", "Send")
+            Sms_List.Columns.Add("send2", "Type")
+            Sms_List.Columns.Add("send3", "Family")
+            Sms_List.Columns.Add("send4", "Phone Number")
+            Sms_List.Columns(0).Width = 50
+            Sms_List.Columns(1).Width = 125
+            Sms_List.Columns(2).Width = 250
+            Sms_List.Columns(3).Width = 540
+            ToolStripButton_Given.Enabled = False
+            btn_tag.Enabled = False
+            btn_untag.Enabled = False
+            btn_edit.Enabled = False
+            Tag_Amount.Text = "0"
+            Item_list.SelectedIndex = 0
+        Catch ex As Exception
+            err("SMS Load", ex, "", 0)
+        End Try
+    End Sub
+
+    ' Given and surname place-holders are filled in for each person when the messages are made.
+    Private Sub ToolStripButton_Given_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Given.Click
+        Sms_Text.Selection.Text = "[Given]"
+        Sms_Text.Focus()
+    End Sub
+
+    Private Sub ToolStripButton_Surname_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Surname.Click
+        Sms_Text.Selection.Text = "[Surname]"
+        Sms_Text.Focus()
+    End Sub
+
+    Private Sub ToolStripButton_Queue_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Queue.Click
+        ' The queue opens without sending at once.
+        Auto_Start_Send = 0
+        Activate_Sms_Queue(Auto_Start_Send, Sms_Option, Sms_Name, Sms_Password, Sms_Return_Mobile, Sms_International_Area, Sms_Cost, Sms_First_Digits, Sms_Local_Area, Sms_Low_Amount, Sms_Daylight_Saving)
+        Timer1.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Tracked messages ticked in the tracking list are added to the totals, as in the flexible
+    ''' SMS forms.
+    ''' </summary>
+    Private Sub ToolStripButton1_tracking_Click(sender As Object, e As EventArgs) Handles ToolStripButton1_tracking.Click
+        Sms_Tracking_Control.ShowDialog()
+        tracking_tag_total = 0
+        For i As Integer = 0 To Tracking_Datagridview_Global.Rows.Count - 1
+            If Tracking_Datagridview_Global.Rows(i).Cells(0).Value = True Then tracking_tag_total = tracking_tag_total + 1
+        Next
+        Work_Out_Txt_Costs()
+    End Sub
+
 End Class

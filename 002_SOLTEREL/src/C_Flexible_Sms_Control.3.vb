@@ -286,4 +286,48 @@ Partial Public Class C_Flexible_Sms_Control
         Work_Out_Txt_Costs()
     End Sub
 
+
+    Private Sub ToolStripButton_Close_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Close.Click
+        Me.Close()
+    End Sub
+
+    Private Sub ToolStripButton_Help_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Help.Click
+        LoadHelpButton(CStr(Me.Tag))
+    End Sub
+
+    ' Only the message is cleared; the recipient list stays.
+    Private Sub ToolStripButton1_Clear_Click(sender As Object, e As EventArgs) Handles ToolStripButton1_Clear.Click
+        If MsgBox("Please confirm that you wish to clear this SMS", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Pc) = MsgBoxResult.Yes Then
+            Sms_Text.Text = ""
+            Sms_Text.Focus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Every edit of the message recounts its characters, messages and cost; save is offered
+    ''' only while the message holds text.
+    ''' </summary>
+    Private Sub Sms_Text_Changed(sender As Object, e As EventArgs) Handles Sms_Text.Changed
+        Work_Out_Txt_Costs()
+        ToolStripButton1_save.Enabled = Len(Trim(Sms_Text.Text)) > 0
+    End Sub
+
+    ''' <summary>
+    ''' Each entry opens its tab (the entry's value, or its position). The list tools work on
+    ''' the list tab, the message tools on the compose tab.
+    ''' </summary>
+    Private Sub Item_list_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Item_list.SelectedIndexChanged
+        If Item_list.SelectedIndex < 0 Then Exit Sub
+        Dim value As Integer = Item_list.SelectedIndex
+        If TypeOf Item_list.SelectedItem Is ItemData Then value = DirectCast(Item_list.SelectedItem, ItemData).Value1
+        If value < TabControl.TabCount Then TabControl.SelectedIndex = value
+        If value = 1 Then
+            ToolStripButton2_retrieve.Enabled = True
+            ToolStripButton1_save.Enabled = Len(Trim(Sms_Text.Text)) > 0
+        Else
+            ToolStripButton2_retrieve.Enabled = False
+            ToolStripButton1_save.Enabled = False
+        End If
+    End Sub
+
 End Class
