@@ -464,4 +464,24 @@ Partial Public Class Weekly_Yearly_Total_Analysis
     Private Sub ReportHeader1_Format(sender As Object, e As EventArgs) Handles ReportHeader1.Format
 
     End Sub
+
+    ''' <summary>
+    ''' Lays the report out, works out the period (setup_values), reads the analysis groups and
+    ''' filters, then opens the weekly records of the project in that period for FetchData, as
+    ''' the weekly raw data reports do.
+    ''' </summary>
+    Private Sub PC_Report_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+        Try
+            Startup_Shutdown.Format_filters_in_use = ""
+            Call Report_Setup.Setup_Report(Me, 0, 0, Me.Title, Me.Logo, Me.Header_line, Me.thin_line, Me.thick_line, Me.Footer_vision, Me.Detail1, Me.ReportHeader1, Me.PageFooter1, Me.Report_Name, Me.Alpha_Label, 0)
+            Call Report_Setup.Setup_Report_Data_Tables()
+            setup_values()
+            Call Weekly_Monthly_Sub.Get_Weekly_Monthy_Filters(Analysis_item, Analysis_description, Analysis_type, flt, Wk_Graph_Active)
+            output_info = 0
+            Call DB_Family_View_Single.OpenSV("SELECT * FROM [Qry_weekly_output_anlaysis] WHERE ([weekly_project_id]=" & Weekly_Monthly_Sub.Weekly_Monthly_Project_ID & ") AND ([weekly_date]>= #" & date_start & "# AND [weekly_date]<=  #" & date_finish & "#) " & flt & ";")
+        Catch ex As Exception
+            err("Weekly Analysis Report Start", ex, "", 0)
+        End Try
+    End Sub
+
 End Class
