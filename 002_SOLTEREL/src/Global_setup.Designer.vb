@@ -2265,8 +2265,8 @@ Partial Class Global_setup
         '
         Me.Label9.Location = New System.Drawing.Point(578, 373)
         Me.Label9.Size = New System.Drawing.Size(288, 82)
-        Me.Label9.Text = "By default for the Condition analysis Filters ignore Prospect, Archived, Contacts " &
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Label9.Text = "Label9"
         Me.Label9.Name = "Label9"
         '
         'Email_Address

@@ -543,7 +543,7 @@ Partial Class Link_B_Student_Class_Pickup
         '
         Me.Label4.Location = New System.Drawing.Point(286, 56)
         Me.Label4.Size = New System.Drawing.Size(166, 91)
-        Me.Label4.Text = "Reviews is the current review taking place on a persons compliance, for example A" &
+        Me.Label4.Text = "Label4"
         Me.Label4.Name = "Label4"
         '
         'Label5
