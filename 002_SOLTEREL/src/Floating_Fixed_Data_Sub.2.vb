@@ -236,4 +236,65 @@ Partial Public Class Floating_Fixed_Data_Sub
             err("Custom Report - Floating Sub build objects", ex, "", 0)
         End Try
     End Sub
+
+    Private Sub Detail1_Format(sender As Object, e As System.EventArgs) Handles Detail1.Format
+    End Sub
+
+    ''' <summary>
+    ''' One detail row per family row collected in F_key by ReportStart, read from the family
+    ''' table Custom_Report_sub chose, with the same fields as the matching Section_Family_ sub
+    ''' reports (contacts, events, dates, visitation). pos goes back to -1 at the end, so a
+    ''' later run starts at the first key again.
+    ''' </summary>
+    Private Sub Floating_Status_Sub_FetchData(sender As Object, eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
+        Try
+            eArgs.EOF = False
+            pos = pos + 1
+            If pos > UBound(F_key) Or Custom_Floating_Deactive_Sub = -1 Then
+                eArgs.EOF = True
+                pos = -1
+                Exit Sub
+            End If
+            Objects2.Text = "" : Objects3.Text = "" : Objects4.Text = ""
+            Dim rows As Object
+            Select Case Custom_Report_sub
+                Case 10
+                    rows = DtsetMV0.Tables("S").Select("dummy_key =" & F_key(pos))
+                    If rows.length > 0 Then
+                        Objects2.Text = Vrow(rows(0)("contact"))
+                        Objects3.Text = Vrow(rows(0)("phone"))
+                    End If
+                Case 12
+                    rows = DtsetMV0.Tables("T").Select("dummy_key =" & F_key(pos))
+                    If rows.length > 0 Then
+                        Dim d As Date = Vrow(rows(0)("event_date"))
+                        If d.Year > 1 Then Objects2.Text = Date_Short_Time(d)
+                        Objects3.Text = Vrow(rows(0)("event"))
+                    End If
+                Case 13
+                    rows = DtsetMV0.Tables("U").Select("Dummy_Key =" & F_key(pos))
+                    If rows.length > 0 Then
+                        Objects2.Text = Date_Short_Time(Vrow(rows(0)("family_date")))
+                        Objects3.Text = Vrow(rows(0)("date_description"))
+                        If Vrow(rows(0)("family_date_tagged")) = True Then Objects4.Text = "X"
+                    End If
+                Case 14
+                    rows = DtsetMV0.Tables("V").Select("dummy_key =" & F_key(pos))
+                    If rows.length > 0 Then
+                        Dim d As Date = Vrow(rows(0).Item("date1"))
+                        If d.Year > 1 Then Objects2.Text = Date_Short_Time(d)
+                        Objects3.Text = Vrow(rows(0).Item("Requested_by"))
+                        Objects4.Text = Vrow(rows(0).Item("visitor"))
+                    End If
+            End Select
+            ' Years stored as 1800 stand for an unknown year, shown as XXXX as elsewhere.
+            If InStr(1, Objects2.Text, "1800") > 0 Then Objects2.Text = Left1(Objects2.Text, Len(Objects2.Text) - 4) & "XXXX"
+        Catch ex As Exception
+            err("Custom Report - Floating Sub Fetch Data", ex, "", 0)
+        End Try
+    End Sub
+
+    Private Sub Floating_Status_Sub_ReportEnd(sender As Object, e As EventArgs) Handles Me.ReportEnd
+    End Sub
+
 End Class
