@@ -429,7 +429,7 @@ Public Class Asset_Add
         Call Date_Only(0, e)
     End Sub
 
-    Private Sub Asset_Aquisition_Validating(sender As Object, e As ComponentModel.CancelEventArgs) Handles Asset_Aquisition.Validating
+    Private Sub Asset_Aquisition_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Asset_Aquisition.Validating
         ' Cancelling keeps focus in the box until date_Test accepts the text.
         If date_Test(Asset_Aquisition.Text, 0) = False Then
             e.Cancel = True
@@ -444,7 +444,7 @@ Public Class Asset_Add
         Call Date_Only(0, e)
     End Sub
 
-    Private Sub Asset_Warranty_Validating(sender As Object, e As ComponentModel.CancelEventArgs) Handles Asset_Warranty.Validating
+    Private Sub Asset_Warranty_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Asset_Warranty.Validating
         If date_Test(Asset_Warranty.Text, 0) = False Then
             e.Cancel = True
         End If
@@ -454,7 +454,7 @@ Public Class Asset_Add
         Call Move_Return_Esc(e, Me)
     End Sub
 
-    Private Sub Asset_Compliance_Validating(sender As Object, e As ComponentModel.CancelEventArgs) Handles Asset_Compliance.Validating
+    Private Sub Asset_Compliance_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Asset_Compliance.Validating
         If date_Test(Asset_Compliance.Text, 0) = False Then
             e.Cancel = True
         End If

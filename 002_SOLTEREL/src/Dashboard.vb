@@ -954,4 +954,8 @@ Partial Public Class Dashboard
         InitializeComponentPart6()
     End Sub
 
+    Friend WithEvents Library_Project As System.Windows.Forms.ComboBox
+    Friend WithEvents Loan_Current As System.Windows.Forms.DataGridView
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_History As System.Windows.Forms.Button
 End Class

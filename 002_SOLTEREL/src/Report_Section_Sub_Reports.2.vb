@@ -6,8 +6,8 @@ Partial Public Class Report_Section_Sub_Reports
     ''' <summary>
     ''' Each array declared with 80 has 81 slots, indexes 0 to 80.
     ''' </summary>
-    Dim Object_start(80) As Dimensions
-    Dim Object_original(80) As Dimensions
+    Dim Object_start(80) As Report_Section_Sub_Header.Dimensions
+    Dim Object_original(80) As Report_Section_Sub_Header.Dimensions
     Dim ObjectArray(80) As Label
 
     Public Sub New()
