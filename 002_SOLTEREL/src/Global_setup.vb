@@ -43,7 +43,7 @@ Partial Public Class Global_setup
     Dim Entering_tab As Integer
     Dim Email_track_first_show As Integer
     Dim Sms_track_first_show As Integer
-    Dim mapping_change As Integer
+    Friend mapping_change As Integer
     Dim Update_record As Integer
     ''' <summary>
     ''' Final_ref starts as Nothing, not as an empty string. In Visual Basic, Final_ref = "" is True

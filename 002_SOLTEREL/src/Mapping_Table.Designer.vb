@@ -1132,4 +1132,7 @@ Partial Class Mapping_Table
     Friend WithEvents TextBox67 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox68 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox69 As System.Windows.Forms.TextBox
+    Friend WithEvents Btn_Close As System.Windows.Forms.Button
+    Friend WithEvents Btn_help As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
 End Class

@@ -1,6 +1,16 @@
 Partial Public Class Mapping_Table
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>The change flag is Global_setup's, which saves map_pos on closing when it is -1.</summary>
+    Private Property mapping_change As Integer
+        Get
+            Return Global_setup.mapping_change
+        End Get
+        Set(value As Integer)
+            Global_setup.mapping_change = value
+        End Set
+    End Property
+
     ''' <summary>
     ''' Copies map_pos into the 99 boxes in row-major order. Row r, column c goes to TextBox(r * 11
     ''' + c + 1). For example, map_pos(3, 4) goes to 3 * 11 + 4 + 1 = 38, which is TextBox38. Both

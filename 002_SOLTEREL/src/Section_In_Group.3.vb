@@ -28,94 +28,94 @@ Partial Public Class Section_In_Group
             'SET UP INDIVIDUAL OBJECTS ON THE SUB SECTIONS - PU A HOLD OF ITEMS FOR SITING
 
             'SECTION SUB
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects2, 1, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects2, 1, Sub_Report_Compensation) 'TEXT BOX
             ' Entries 1 to 29 are text boxes. When adding or moving a call, keep the object number
             ' exactly one above the index. Otherwise the layering in
             ' Setup_SectionSub_Detail_Z_Order will move a different object than the one set up
             ' here.
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects3, 2, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects4, 3, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects5, 4, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects6, 5, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects7, 6, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects8, 7, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects9, 8, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects10, 9, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects11, 10, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects12, 11, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects13, 12, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects14, 13, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects15, 14, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects16, 15, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects17, 16, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects18, 17, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects19, 18, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects20, 19, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects21, 20, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects22, 21, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects23, 22, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects24, 23, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects25, 24, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects26, 25, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects27, 26, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects28, 27, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects29, 28, Sub_Report_Compensation) 'TEXT BOX
-            Custom_Section_sub.Setup_SectionSub_Objects(Global.SOLTEREL.Active_Sub, Objects30, 29, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects3, 2, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects4, 3, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects5, 4, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects6, 5, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects7, 6, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects8, 7, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects9, 8, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects10, 9, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects11, 10, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects12, 11, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects13, 12, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects14, 13, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects15, 14, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects16, 15, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects17, 16, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects18, 17, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects19, 18, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects20, 19, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects21, 20, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects22, 21, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects23, 22, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects24, 23, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects25, 24, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects26, 25, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects27, 26, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects28, 27, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects29, 28, Sub_Report_Compensation) 'TEXT BOX
+            Custom_Section_sub.Setup_SectionSub_Objects(Active_Sub, Objects30, 29, Sub_Report_Compensation) 'TEXT BOX
             ' Horizontal lines are entries 65 to 69 and vertical lines are 70 to 80. Frames (60 to
             ' 64) and labels (30 to 59) follow, so the calls are grouped by kind, not by index.
-            Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Global.SOLTEREL.Active_Sub, Objects66, 65, Sub_Report_Compensation) 'HORIZONTAL LINE
-            Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Global.SOLTEREL.Active_Sub, Objects67, 66, Sub_Report_Compensation) 'HORIZONTAL LINE
-            Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Global.SOLTEREL.Active_Sub, Objects68, 67, Sub_Report_Compensation) 'HORIZONTAL LINE
-            Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Global.SOLTEREL.Active_Sub, Objects69, 68, Sub_Report_Compensation) 'HORIZONTAL LINE
-            Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Global.SOLTEREL.Active_Sub, Objects70, 69, Sub_Report_Compensation) 'HORIZONTAL LINE
-            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Global.SOLTEREL.Active_Sub, Objects71, 70, Sub_Report_Compensation) 'VERTICAL LINE
-            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Global.SOLTEREL.Active_Sub, Objects72, 71, Sub_Report_Compensation) 'VERTICAL LINE
-            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Global.SOLTEREL.Active_Sub, Objects73, 72, Sub_Report_Compensation) 'VERTICAL LINE
-            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Global.SOLTEREL.Active_Sub, Objects74, 73, Sub_Report_Compensation) 'VERTICAL LINE
-            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Global.SOLTEREL.Active_Sub, Objects75, 74, Sub_Report_Compensation) 'VERTICAL LINE
-            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Global.SOLTEREL.Active_Sub, Objects76, 75, Sub_Report_Compensation) 'VERTICAL LINE
-            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Global.SOLTEREL.Active_Sub, Objects77, 76, Sub_Report_Compensation) 'VERTICAL LINE
-            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Global.SOLTEREL.Active_Sub, Objects78, 77, Sub_Report_Compensation) 'VERTICAL LINE
-            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Global.SOLTEREL.Active_Sub, Objects79, 78, Sub_Report_Compensation) 'VERTICAL LINE
-            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Global.SOLTEREL.Active_Sub, Objects80, 79, Sub_Report_Compensation) 'VERTICAL LINE
-            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Global.SOLTEREL.Active_Sub, Objects81, 80, Sub_Report_Compensation) 'VERTICAL LINE
-            Custom_Section_sub.Setup_SectionSub_Frame_Objects(Global.SOLTEREL.Active_Sub, Objects61, 60, Sub_Report_Compensation) 'FRAMES
-            Custom_Section_sub.Setup_SectionSub_Frame_Objects(Global.SOLTEREL.Active_Sub, Objects62, 61, Sub_Report_Compensation) 'FRAMES
-            Custom_Section_sub.Setup_SectionSub_Frame_Objects(Global.SOLTEREL.Active_Sub, Objects63, 62, Sub_Report_Compensation) 'FRAMES
-            Custom_Section_sub.Setup_SectionSub_Frame_Objects(Global.SOLTEREL.Active_Sub, Objects64, 63, Sub_Report_Compensation) 'FRAMES
-            Custom_Section_sub.Setup_SectionSub_Frame_Objects(Global.SOLTEREL.Active_Sub, Objects65, 64, Sub_Report_Compensation) 'FRAMES
+            Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects66, 65, Sub_Report_Compensation) 'HORIZONTAL LINE
+            Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects67, 66, Sub_Report_Compensation) 'HORIZONTAL LINE
+            Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects68, 67, Sub_Report_Compensation) 'HORIZONTAL LINE
+            Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects69, 68, Sub_Report_Compensation) 'HORIZONTAL LINE
+            Custom_Section_sub.Setup_SectionSub_Horizontal_Line_Objects(Active_Sub, Objects70, 69, Sub_Report_Compensation) 'HORIZONTAL LINE
+            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects71, 70, Sub_Report_Compensation) 'VERTICAL LINE
+            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects72, 71, Sub_Report_Compensation) 'VERTICAL LINE
+            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects73, 72, Sub_Report_Compensation) 'VERTICAL LINE
+            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects74, 73, Sub_Report_Compensation) 'VERTICAL LINE
+            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects75, 74, Sub_Report_Compensation) 'VERTICAL LINE
+            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects76, 75, Sub_Report_Compensation) 'VERTICAL LINE
+            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects77, 76, Sub_Report_Compensation) 'VERTICAL LINE
+            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects78, 77, Sub_Report_Compensation) 'VERTICAL LINE
+            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects79, 78, Sub_Report_Compensation) 'VERTICAL LINE
+            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects80, 79, Sub_Report_Compensation) 'VERTICAL LINE
+            Custom_Section_sub.Setup_SectionSub_Vertical_Line_Objects(Active_Sub, Objects81, 80, Sub_Report_Compensation) 'VERTICAL LINE
+            Custom_Section_sub.Setup_SectionSub_Frame_Objects(Active_Sub, Objects61, 60, Sub_Report_Compensation) 'FRAMES
+            Custom_Section_sub.Setup_SectionSub_Frame_Objects(Active_Sub, Objects62, 61, Sub_Report_Compensation) 'FRAMES
+            Custom_Section_sub.Setup_SectionSub_Frame_Objects(Active_Sub, Objects63, 62, Sub_Report_Compensation) 'FRAMES
+            Custom_Section_sub.Setup_SectionSub_Frame_Objects(Active_Sub, Objects64, 63, Sub_Report_Compensation) 'FRAMES
+            Custom_Section_sub.Setup_SectionSub_Frame_Objects(Active_Sub, Objects65, 64, Sub_Report_Compensation) 'FRAMES
             ' Labels take entries 30 to 59 and are set up last, after the frames, even though
             ' their indices come before them.
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects31, 30, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects32, 31, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects33, 32, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects34, 33, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects35, 34, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects36, 35, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects37, 36, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects38, 37, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects39, 38, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects40, 39, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects41, 40, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects42, 41, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects43, 42, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects44, 43, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects45, 44, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects46, 45, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects47, 46, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects48, 47, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects49, 48, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects50, 49, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects51, 50, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects52, 51, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects53, 52, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects54, 53, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects55, 54, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects56, 55, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects57, 56, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects58, 57, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects59, 58, Sub_Report_Compensation)
-            Custom_Section_sub.Setup_SectionSub_Label_Objects(Global.SOLTEREL.Active_Sub, Objects60, 59, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects31, 30, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects32, 31, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects33, 32, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects34, 33, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects35, 34, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects36, 35, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects37, 36, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects38, 37, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects39, 38, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects40, 39, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects41, 40, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects42, 41, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects43, 42, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects44, 43, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects45, 44, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects46, 45, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects47, 46, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects48, 47, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects49, 48, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects50, 49, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects51, 50, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects52, 51, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects53, 52, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects54, 53, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects55, 54, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects56, 55, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects57, 56, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects58, 57, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects59, 58, Sub_Report_Compensation)
+            Custom_Section_sub.Setup_SectionSub_Label_Objects(Active_Sub, Objects60, 59, Sub_Report_Compensation)
 
             'НОВИЙ КОД
             Setup_SectionSub_Detail_Z_Order()
@@ -144,7 +144,7 @@ Partial Public Class Section_In_Group
             ' has that status, the value stays -1 and the second pass runs zero times, so nothing
             ' is reordered.
             For n = 0 To UBound(Startup_Shutdown.Sub_Objects) - 1
-                With Startup_Shutdown.Sub_Objects(Global.SOLTEREL.Active_Sub, n)
+                With Startup_Shutdown.Sub_Objects(Active_Sub, n)
                     If .status = -1 Then
                         If top_zorder_value < .Zorder Then
                             top_zorder_value = .Zorder
@@ -164,7 +164,7 @@ Partial Public Class Section_In_Group
                 ' 1) times the list length. Where two entries share a value, the one with the
                 ' higher index is moved later and ends in front of the other.
                 For y = 0 To UBound(Startup_Shutdown.Sub_Objects) - 1
-                    With Startup_Shutdown.Sub_Objects(Global.SOLTEREL.Active_Sub, y)
+                    With Startup_Shutdown.Sub_Objects(Active_Sub, y)
                         ' Entries with another status, or with a negative Zorder, are never moved.
                         ' After the pass they sit behind every object that was moved.
                         If .status = -1 Then
