@@ -77,4 +77,26 @@ Module Cloud_Common
 
     End Sub
 
+
+    ''' <summary>A date as the cloud files hold it (the format of 003's Convert_Cloud_Date).</summary>
+    Public Function Convert_Date_For_Cloud(ByVal dt1 As Date) As String
+        Return dt1.ToString("dd/MM/yyyy HH:mm:ss")
+    End Function
+
+    ''' <summary>The time stamp of a record other than the database's own, in the cloud format.</summary>
+    Public Function Get_Cloud_Other_Date_Stamp(ByVal dt1 As Date) As String
+        Return Convert_Date_For_Cloud(dt1)
+    End Function
+
+    ''' <summary>A stored time stamp in the cloud format; an empty one stays empty (as 003's).</summary>
+    Public Function Get_Cloud_Date_Stamp(ByVal dt1 As String) As String
+        If Len(dt1) = 0 Then Return ""
+        Return Convert_Date_For_Cloud(CDate(dt1))
+    End Function
+
+    ''' <summary>Puts back the commas that the cloud files carry as "$@#" (as 003's).</summary>
+    Public Function Fix_Cloud_Comma(ByRef dt As String) As String
+        If Len(dt) > 0 Then Return dt.Replace("$@#", ",")
+        Return ""
+    End Function
 End Module

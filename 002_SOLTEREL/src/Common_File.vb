@@ -233,4 +233,11 @@ Module Common_File
         Return xvb
     End Function
 
+
+    ''' <summary>An image read from a file into memory, so that the file is not held open.</summary>
+    Public Function Gdip_GetImageFromFile(ByVal path As String) As Image
+        Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(fs)
+            Return New Bitmap(img)
+        End Using
+    End Function
 End Module

@@ -12,4 +12,9 @@ Module Common_Reports
         Report_Portrait_Image.Close() : Report_Portrait_Image.Dispose()
 
     End Sub
+
+    ''' <summary>Centimetres to the inches that report positions take.</summary>
+    Public Function CmToInch(ByVal cm As Single) As Single
+        Return cm / 2.54!
+    End Function
 End Module

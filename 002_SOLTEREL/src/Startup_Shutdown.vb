@@ -3620,4 +3620,20 @@ jump12:
         End If
 
     End Sub
+
+    ' Truth values as the files name them: -1 for yes/true, 0 for no/false.
+    Public Const YES As Integer = -1
+    Public Const NO As Integer = 0
+    Public Const true_value As Integer = -1
+    Public Const false_value As Integer = 0
+    Public Const cx_true As Integer = -1
+    Public Const cx_false As Integer = 0
+    Public Const zero As Integer = 0
+    ''' <summary>-1 for a serial number of the special edition (set by the registration forms).</summary>
+    Public Salvation_Army_Edition As Integer
+    ''' <summary>Set by Set_Startup_Values: the developer's build folders, and where USB deployment takes
+    ''' the program from when it runs from one of them.</summary>
+    Public Ralvinexs_devlopment_working_path1 As String = ""
+    Public Ralvinexs_devlopment_working_path2 As String = ""
+    Public Ralvinexs_redirect_path As String = ""
 End Module
