@@ -14,6 +14,7 @@ Namespace MailBee.Mime
 
     Public Enum VirtualMappingType
         NonVirtual = 0
+        None = 0
         StaticScript = 1
         DynamicScript = 2
     End Enum
@@ -30,6 +31,10 @@ Namespace MailBee.Mime
         None = 0
         Delete = 1
         ImportFromUris = 2
+        ' Also named by 002: files are imported once each and local paths are taken as given.
+        SkipExistingFiles = 4
+        EnableHtmlUrls = 8
+        DetectFromFileName = 16
     End Enum
 
     ''' <summary>One mailbox: "Display Name &lt;address&gt;".</summary>

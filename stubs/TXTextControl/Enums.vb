@@ -32,18 +32,35 @@ Namespace TXTextControl
         AsCharacter = 0
         Anchor = 1
         FixedOnPage = 2
+        ' The names 002 uses: in the text flow, or displacing the text around it.
+        Inline = 0
+        AsImage = 0
+        AsParagraph = 1
+        DisplaceText = 1
     End Enum
 
     Public Enum ImageSaveMode
         SaveToDocument = 0
         SaveAsFileReference = 1
         SaveAsData = 2
+        ' The names 002 uses: each keeps the image in the document.
+        SaveWithDocument = 0
+        EntireImage = 0
+        Compressed = 0
+        ConvertToJPEG = 0
+        RTF = 0
+        UseAlternativeText = 0
     End Enum
 
     Public Enum FontUnderlineStyle
         None = 0
         [Single] = 1
         [Double] = 2
+        ' The names 002 uses, drawn as the nearest RichTextBox underline.
+        NoUnderline = 0
+        WordsOnly = 1
+        DotDash = 1
+        DoubleUnderLine = 2
     End Enum
 
     Public Class HypertextLinkEventArgs
