@@ -248,6 +248,38 @@ Partial Public Class Editor
 		Btn_Status_Delete.Enabled = False
 	End Sub
 
+	''' <summary>What Alter_Change marks as changed; the callers also pass these numbers as they stand.</summary>
+	Public Enum Change_Type
+		Status = 1
+		Group = 2
+		Active_Ministry = 3
+		Potential_Ministry = 4
+		Medical = 5
+		Relationship_Board = 6
+		Individual_date = 7
+		Flexi_data = 8
+		Sms_change = 9
+		Email_change = 10
+		Details = 11
+		Family_Group = 12
+		Family_date = 13
+		Family_Event = 14
+		Other_Contact = 15
+		Visitation = 16
+		Address = 17
+		Date_edit_Create = 18
+		File_Memo = 19
+		Surname = 20
+		Family_Condition_Changed = 21
+		primary_name = 22
+		Date_Last_Edit = 23
+		Name = 24
+		Pin_number = 25
+		Occupation = 26
+		Visitation_Target = 27
+		Family_Makeup = 28
+	End Enum
+
 	''' <summary>
 	''' Raises the change flags so the record is saved. Nothing is flagged while
 	''' alter_Change_allowed is 0, while Loading_Setups is -1, or while records are being updated.

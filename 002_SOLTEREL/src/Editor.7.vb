@@ -1,5 +1,7 @@
 Partial Public Class Editor
     Inherits System.Windows.Forms.Form
+    ''' <summary>The answer of the last message box, where a handler keeps none of its own.</summary>
+    Private strResponse As Integer
 
 #Region " Occupation Codes "
 

@@ -21,7 +21,7 @@ Public Class Sms_Retrieve
 #Region "Load"
     Private Sub Email_Retrieve_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            Common_All.Load_File_Names(Available_Records, Sms_Path, "*.Src")
+            Load_File_Names(Available_Records, Sms_Path, "*.Src")
         Catch ex As Exception
             Error_Control.err("SMS Retrieve load event", ex)
         End Try
