@@ -96,16 +96,15 @@ Partial Public Class Class_Statisitics_Report
         sum = 0
         avg = 0.0#
 
-        With Startup_Shutdown
 
-            For DateI = 0 To .MaxRowSV2
+            For DateI = 0 To Startup_Shutdown.MaxRowSV2
 
 
                 x = 0
                 S_ID = ViewSV2("Sign_date_id", DateI)
 
 
-                For Each DayRow In .Dtset_S_V3.Tables(0).Select("Sign_Date_id=" + Str(S_ID) & " And Class_id=" & Str(Current_Class_Id))
+                For Each DayRow In Startup_Shutdown.Dtset_S_V3.Tables(0).Select("Sign_Date_id=" + Str(S_ID) & " And Class_id=" & Str(Current_Class_Id))
                     In_Time = Mrow(DayRow, "Sign_In")
 
                     ' Only sign-ins dated after the year 2000 count as attendance. Rows with
@@ -118,7 +117,7 @@ Partial Public Class Class_Statisitics_Report
 
                 ' Online and offline sign-ins for the same date and class add into the same daily
                 ' count.
-                For Each DayRow In .Dtset_S_V4.Tables(0).Select("Sign_Date_id=" + Str(S_ID) & " And Class_id=" & Str(Current_Class_Id))
+                For Each DayRow In Startup_Shutdown.Dtset_S_V4.Tables(0).Select("Sign_Date_id=" + Str(S_ID) & " And Class_id=" & Str(Current_Class_Id))
                     In_Time = Mrow(DayRow, "Sign_In")
 
                     If In_Time.Year > 2000 Then
@@ -138,7 +137,6 @@ Partial Public Class Class_Statisitics_Report
 
                 sum = sum + x
             Next
-        End With
 
         If sum > 0 Then
             ' The divisor includes dates with nobody signed in; for example, counts of 3, 0 and 5

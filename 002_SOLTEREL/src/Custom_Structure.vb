@@ -74,49 +74,12 @@ Namespace Global.Custom_Report
             Public Subs_Section_Activate_only_if_data As Integer
             Public Subs_Section_Ignore_Family_record As Integer
 
-            ' One slot per sub-report (0 to Sub_Count): made on first use, as a new page setup is a
-            ' zeroed structure that nothing sizes.
-            Public Const Sub_Count As Integer = 30
-            Private _subs_Active As Integer()
-            Private _subs_Position As Integer()
-            Private _subs_Number As Integer()
-            Private _subs_Activate_only_if_data As Integer()
-            Private _subs_Ignore_Family_record As Integer()
-
-            Public ReadOnly Property Subs_Active As Integer()
-                Get
-                    If _subs_Active Is Nothing Then _subs_Active = New Integer(Sub_Count) {}
-                    Return _subs_Active
-                End Get
-            End Property
-
-            Public ReadOnly Property Subs_Position As Integer()
-                Get
-                    If _subs_Position Is Nothing Then _subs_Position = New Integer(Sub_Count) {}
-                    Return _subs_Position
-                End Get
-            End Property
-
-            Public ReadOnly Property Subs_Number As Integer()
-                Get
-                    If _subs_Number Is Nothing Then _subs_Number = New Integer(Sub_Count) {}
-                    Return _subs_Number
-                End Get
-            End Property
-
-            Public ReadOnly Property Subs_Activate_only_if_data As Integer()
-                Get
-                    If _subs_Activate_only_if_data Is Nothing Then _subs_Activate_only_if_data = New Integer(Sub_Count) {}
-                    Return _subs_Activate_only_if_data
-                End Get
-            End Property
-
-            Public ReadOnly Property Subs_Ignore_Family_record As Integer()
-                Get
-                    If _subs_Ignore_Family_record Is Nothing Then _subs_Ignore_Family_record = New Integer(Sub_Count) {}
-                    Return _subs_Ignore_Family_record
-                End Get
-            End Property
+            ' One slot per sub-report, sized by Startup_Shutdown (ReDim ... (30)).
+            Public Subs_Active As Integer()
+            Public Subs_Position As Integer()
+            Public Subs_Number As Integer()
+            Public Subs_Activate_only_if_data As Integer()
+            Public Subs_Ignore_Family_record As Integer()
         End Structure
 
         ''' <summary>One object placed in a header area: its place, font, colours and text.</summary>
