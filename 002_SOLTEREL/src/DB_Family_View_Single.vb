@@ -76,7 +76,7 @@ Module DB_Family_View_Single
         End Try
 
     End Function
-    Function ViewSV(Column_Name As String, Row_position As Integer) 'As string
+    Function ViewSV(Column_Name As String, Optional Row_position As Integer = 0) 'As string
         ' The NAME column, in any letter case, is built by Given_Name instead of being read
         ' directly.
         If UCase(Column_Name) = "NAME" Then

@@ -90,7 +90,7 @@ Public Class Email_Duty_Participants
 
             OpenSV("Qry_roster_load_project")
             ' MaxRowSV is the last row index, so the loop is inclusive.
-            For Mrow = 0 To MaxRowSV
+            For Mrow As Integer = 0 To MaxRowSV
                 ListBuild(Project, ViewSV("roster_project", Mrow), ViewSV("roster_project_id", Mrow))
             Next
 
@@ -330,7 +330,7 @@ Public Class Email_Duty_Participants
                 OpenSV2("tbl_roster_project")
 
 
-                For Mrow = 0 To MaxRowSV
+                For Mrow As Integer = 0 To MaxRowSV
 
                     If found = -1 Then
                         Dim roster_pro As Integer
@@ -519,7 +519,7 @@ Public Class Email_Duty_Participants
             No_Email.Rows.Clear()
             Dim count = 0
 
-            For Mrow = 0 To MaxRowSV2
+            For Mrow As Integer = 0 To MaxRowSV2
 
                 Dim Person_ID As Integer
                 Person_ID = ViewSV2("Person_id", Mrow)

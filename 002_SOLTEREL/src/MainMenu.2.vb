@@ -179,7 +179,7 @@ Partial Public Class MainMenu
         btn_address_open.PerformClick()
     End Sub
     Private Sub Background_timer_Tick(sender As Object, e As EventArgs) Handles Background_timer.Tick
-        Toolbar_date.Text = Trim(Format(Now(), "ddd, dd MMM yyyy h:mm tt"))
+        Toolbar_date.Text = Trim(Strings.Format(Now(), "ddd, dd MMM yyyy h:mm tt"))
 
     End Sub
 

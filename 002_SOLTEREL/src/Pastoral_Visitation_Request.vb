@@ -143,7 +143,7 @@ Public Class Pastoral_Visitation_Request
                 Pre_Visit_Note.Enabled = False
             End If
         Catch ex As Exception
-            err(msgboxtitle:="visit request team selection", ex:=ex)
+            err("visit request team selection", ex)
         End Try
     End Sub
     ''' <summary>

@@ -271,7 +271,7 @@ neck:
         End If
     End Sub
 
-    Public Sub Toolbox_Close(ByRef cnl As Integer)
+    Public Sub Toolbox_Close(Optional ByRef cnl As Integer = 0)
 
         ' cnl comes back True (-1) if the user declines, and 0 otherwise.
         cnl = 0

@@ -414,7 +414,7 @@ Partial Public Class Weekly_Monthly_Variance_Analysis
                     If Weekly_Monthly_Sub.Weekly_Monthly_financial_Check() = -1 Then
                         financial_order = -1
                     End If
-                    For month = 0 To 11
+                    For month As Integer = 0 To 11
                         If financial_order = -1 Then
                             ' figures is in display order. In financial order January (month 0)
                             ' lands at index 6, under the "Jan" label that Setup_graph_legend puts

@@ -276,3 +276,24 @@ Namespace TXTextControl.Proofing
         End Sub
     End Class
 End Namespace
+
+Namespace TXTextControl
+    Partial Public Class TextControl
+        ''' <summary>True when the clipboard holds text or a picture that can be pasted.</summary>
+        Public Shadows ReadOnly Property CanPaste As Boolean
+            Get
+                Return Not [ReadOnly] AndAlso (Clipboard.ContainsText() OrElse Clipboard.ContainsImage())
+            End Get
+        End Property
+
+        ''' <summary>Asks for a text and selects its next occurrence after the input position, from the
+        ''' start again when there is none after it.</summary>
+        Public Overloads Sub Find()
+            Dim what As String = InputBox("Find what:", "Find", SelectedText)
+            If what = "" Then Return
+            Dim at As Integer = Find(what, Math.Min(TextLength, SelectionStart + SelectionLength), RichTextBoxFinds.None)
+            If at < 0 Then at = Find(what, 0, RichTextBoxFinds.None)
+            If at < 0 Then MessageBox.Show("""" & what & """ was not found.", "Find")
+        End Sub
+    End Class
+End Namespace
