@@ -108,12 +108,12 @@ Module Custom_Common
             End If
             ' Values outside 0 to 5 leave the alignment unchanged.
             Select Case text_alignment
-                Case 0 : Current_Object.TextAlign = SyneRel.TopLeft
-                Case 1 : Current_Object.TextAlign = SyneRel.TopCenter
-                Case 2 : Current_Object.TextAlign = SyneRel.TopRight
-                Case 3 : Current_Object.TextAlign = SyneRel.MiddleLeft
-                Case 4 : Current_Object.TextAlign = SyneRel.MiddleCenter
-                Case 5 : Current_Object.TextAlign = SyneRel.MiddleRight
+                Case 0 : Current_Object.TextAlign = ContentAlignment.TopLeft
+                Case 1 : Current_Object.TextAlign = ContentAlignment.TopCenter
+                Case 2 : Current_Object.TextAlign = ContentAlignment.TopRight
+                Case 3 : Current_Object.TextAlign = ContentAlignment.MiddleLeft
+                Case 4 : Current_Object.TextAlign = ContentAlignment.MiddleCenter
+                Case 5 : Current_Object.TextAlign = ContentAlignment.MiddleRight
             End Select
         Catch ex As Exception : Dim Process_name As String = "" : err("Custom Report Set Font", ex, Process_name, 0)
         End Try

@@ -86,6 +86,14 @@ Partial Public Class Registry_Church
     Dim No_Setup_Records As Integer
     Dim forced_saved As Integer
     Dim Test_Validating As Integer
+    ''' <summary>Runs the Validating of the control that has the focus, as the editor's does: -1 when a
+    ''' handler set Test_Validating to refuse the value, else 0.</summary>
+    Private Function Test_Validate() As Integer
+        Test_Validating = 0
+        Me.Validate()
+        If Test_Validating = -1 Then Return -1
+        Return 0
+    End Function
     Dim Commitment_Change As Integer
     Dim Marriage_Change As Integer
     Dim Funeral_Change As Integer
