@@ -27,7 +27,7 @@ Public Class Group_All_Details_with_Personal_Details2
     ''' same counter.
     ''' </summary>
     Dim pos As Integer = -1
-    Private groupSubReport As Sub_Group_address_details = Nothing
+    Private groupSubReport As Team_Members_With_Personal_Sub2 = Nothing
 
     Public Sub New()
         MyBase.New()
@@ -291,7 +291,7 @@ Public Class Group_All_Details_with_Personal_Details2
         Table_Switch(1) = -1
         Table_Switch(2) = -1
         Setup_Report_Data_Tables()
-        groupSubReport = New Sub_Group_address_details
+        groupSubReport = New Team_Members_With_Personal_Sub2
         ' The sub-report is attached before the group list opens, so every detail band reuses this
         ' single instance.
         Me.SubReport1.Report = groupSubReport

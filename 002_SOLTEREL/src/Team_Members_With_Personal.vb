@@ -3,7 +3,7 @@ Public Class Team_Members_With_Personal
     Inherits GrapeCity.ActiveReports.SectionReport
 
     Private pos As Integer = -1
-    Dim groupSubReport As Team_Members_With_Personal_Sub = Nothing
+    Dim groupSubReport As Team_Members_With_Personal_Sub2 = Nothing
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         MyBase.Dispose(disposing)
@@ -288,7 +288,7 @@ Public Class Team_Members_With_Personal
         Table_Switch(2) = -1
         Setup_Report_Data_Tables()
 
-        groupSubReport = New Team_Members_With_Personal_Sub
+        groupSubReport = New Team_Members_With_Personal_Sub2
         SubReport1.Report = groupSubReport
 
         OpenSV("Qry_Visitation_Team_Load")
