@@ -73,7 +73,7 @@ Partial Public Class Alert_Protection_Order
         Me.Label1.Left = 0.03937008!
         Me.Label1.Name = "Label1"
         Me.Label1.Style = "font-size: 9.75pt; font-weight: bold"
-        Me.Label1.Text = "Protection Order Alert"
+        Me.Label1.Text = "Child Protection Order"
         Me.Label1.Top = 0!
         Me.Label1.Width = 1.743931!
         '

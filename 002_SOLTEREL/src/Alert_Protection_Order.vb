@@ -13,7 +13,7 @@ Public Class Alert_Protection_Order
         Name_P.Text = ""
 
 
-        ' Skip rows outside the classroom selection or without the protection order flag; running past the
+        ' Skip rows outside the classroom selection or without the Protection flag; running past the
         ' last row ends the report.
         Do
             pos = pos + 1
