@@ -569,7 +569,7 @@ Partial Public Class ChildSafe
     Private Sub Compliance_tab_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles Compliance_tab.DrawItem
         Dim i As Integer
         i = 0
-        Dim g As Graphics = e.Graphics
+        Dim g As System.Drawing.Graphics = e.Graphics
         Dim t As TabPage = Compliance_tab.TabPages(e.Index)
         Dim br As Brush
 

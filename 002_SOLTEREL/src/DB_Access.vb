@@ -16,8 +16,7 @@ Module DB_Access
             If network_available() = False Then
                 Exit Sub
             Else
-                If Open_Family_Database() = True Then
-                End If
+                Open_Family_Database()
             End If
         End If
         If Connection_test = True Then
@@ -52,8 +51,7 @@ Module DB_Access
         End If
         ' Checks if the WIFI connection was used then closes it.
         If Wifi_Active = True Then
-            If Close_Family_Database() = True Then
-            End If
+            Close_Family_Database()
         End If
     End Sub
 

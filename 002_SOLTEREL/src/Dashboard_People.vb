@@ -741,7 +741,7 @@ Public Class Dashboard_People
                 ' ends the whole fill in Shown's handler.
                 Dim dtx As Date = sql
                 marker2 = -1
-                Dim case1 As Integer = DateDiff("d", dtx, tdate, 1) / 365
+                Dim case1 As Integer = DateDiff("d", dtx, tdate, FirstDayOfWeek.Sunday) / 365
                 ' Age is worked out against PassB, not today, so the bands follow the dashboard's
                 ' reference date.
                 age = Workout_Age(dtx, tdate)
@@ -1118,7 +1118,7 @@ a1:             Dim gender As Integer
                 End If
                 Dim dtx As Date = sql
                 marker2 = -1
-                Dim case1 As Integer = DateDiff("d", dtx, tdate, 1) / 365
+                Dim case1 As Integer = DateDiff("d", dtx, tdate, FirstDayOfWeek.Sunday) / 365
                 total_years = total_years + case1
                 age = Workout_Age(dtx, tdate)
                 If age <= 5 Then
@@ -1277,7 +1277,7 @@ a1:             Dim gender As Integer
                 End If
                 Dim dtx As Date = sql
                 marker2 = -1
-                Dim case1 As Integer = DateDiff("d", dtx, tdate, 1) / 365
+                Dim case1 As Integer = DateDiff("d", dtx, tdate, FirstDayOfWeek.Sunday) / 365
                 total_years = total_years + case1
                 age = Workout_Age(dtx, tdate)
                 If age <= 5 Then

@@ -25,7 +25,7 @@ Public Class Editor_Audio_Record
             resave_memory = 0
             ' A remembered file name marks a resave, so the earlier names are kept. Save clears
             ' mem_file_name, so the next Record after a save starts fresh.
-            If Len(Trim(mem_file_name)) > 0 Then
+            If Len(Strings.Trim(mem_file_name)) > 0 Then
                 resave_memory = -1
             End If
 
@@ -177,7 +177,7 @@ Public Class Editor_Audio_Record
             Dim File_Name As String = ""
             ' Trim rejects a blank or spaces-only description. The text box caps it at 40
             ' characters.
-            If Len(Trim(Audio_Description.Text)) = 0 Then
+            If Len(Strings.Trim(Audio_Description.Text)) = 0 Then
                 MsgBox("Please enter an audio description for this new recording, you are allowed up to 40 characters to describe the message", vbInformation, Pc)
                 Audio_Description.Focus()
                 Exit Sub
@@ -210,11 +210,11 @@ Public Class Editor_Audio_Record
                 OpenGSE("tbl_audio_note")
                 AddRowGSE()
                 RowDataGSE("File_Name", File_Name)
-                RowDataGSE("Description", Trim(Audio_Description.Text))
+                RowDataGSE("Description", Strings.Trim(Audio_Description.Text))
                 UpdateRowGSE()
                 SaveGSE()
                 Panel2.Enabled = False
-                MsgBox("Recording has been saved under the description " & Trim(Audio_Description.Text), vbInformation, Pc)
+                MsgBox("Recording has been saved under the description " & Strings.Trim(Audio_Description.Text), vbInformation, Pc)
                 pass1 = -1
                 Audio_Description.Text = ""
                 mem_file = ""

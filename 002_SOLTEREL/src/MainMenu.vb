@@ -143,10 +143,8 @@ Partial Public Class MainMenu
       On Error Resume Next ' make sure program closes normally
     End If
 
-    If Package_Up_Class_Portraits() = False Then
-    End If
-    If Package_Up_Asset_Portraits() = -1 Then
-    End If
+    Package_Up_Class_Portraits()
+    Package_Up_Asset_Portraits()
 
     ' Package up updates
     Update_Class_Id_Number()

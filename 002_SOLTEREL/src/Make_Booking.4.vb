@@ -27,19 +27,19 @@ Partial Public Class Make_Booking
             Dim date_Created_to As Date
             Dim date_created_finish As Date
             If Date_Book.Checked Then
-                date_created = New Date(Year(Booking_Date.Value), Month(Booking_Date.Value), Day(Booking_Date.Value), Hour(Booking_Time.Value),
+                date_created = New Date(Year(Booking_Date.Value), Month(Booking_Date.Value), DateAndTime.Day(Booking_Date.Value), Hour(Booking_Time.Value),
                         Minute(Booking_Time.Value), 0)
                 ' The to-date keeps only the day, at 00:00:59, so a time-of-day comparison still
                 ' falls within that day.
-                date_Created_to = New Date(Year(Booking_Date_to.Value), Month(Booking_Date_to.Value), Day(Booking_Date_to.Value), 0, 0, 59)
+                date_Created_to = New Date(Year(Booking_Date_to.Value), Month(Booking_Date_to.Value), DateAndTime.Day(Booking_Date_to.Value), 0, 0, 59)
                 ' For a single date, finish is the last day at the booking time plus the period.
                 ' From 3 Mar to 10 Mar at 18:30 for 02:15, this gives 10 Mar 20:45.
-                date_created_finish = New Date(Year(Booking_Date_to.Value), Month(Booking_Date_to.Value), Day(Booking_Date_to.Value), Hour(Booking_Time.Value), Minute(Booking_Time.Value), 0)
+                date_created_finish = New Date(Year(Booking_Date_to.Value), Month(Booking_Date_to.Value), DateAndTime.Day(Booking_Date_to.Value), Hour(Booking_Time.Value), Minute(Booking_Time.Value), 0)
             Else
                 ' In pattern mode only the time of day matters, so the date is fixed at 1 Jan
                 ' 2016. The to-date still carries the real last day.
                 date_created = New Date("2016", "1", "1", Hour(Booking_Time.Value), Minute(Booking_Time.Value), 0)
-                date_Created_to = New Date(Year(Booking_Date_to.Value), Month(Booking_Date_to.Value), Day(Booking_Date_to.Value), 0, 0, 59)
+                date_Created_to = New Date(Year(Booking_Date_to.Value), Month(Booking_Date_to.Value), DateAndTime.Day(Booking_Date_to.Value), 0, 0, 59)
                 date_created_finish = New Date("2016", "1", "1", Hour(Booking_Time.Value), Minute(Booking_Time.Value), 0)
             End If
             ' The period picker's hours and minutes are added as a duration. Start 18:30 plus
@@ -50,8 +50,8 @@ Partial Public Class Make_Booking
             date_created_finish = date_created_finish.AddHours(Hour(Booking_Period.Value))
             date_created_finish = date_created_finish.AddMinutes(Minute(Booking_Period.Value))
             ' Drops the time part so the pattern range holds whole days.
-            Dim patt2_sd As Date = New Date(Year(Pattern2_Start.Value), Month(Pattern2_Start.Value), Day(Pattern2_Start.Value))
-            Dim patt2_fd As Date = New Date(Year(Pattern2_Finish.Value), Month(Pattern2_Finish.Value), Day(Pattern2_Finish.Value))
+            Dim patt2_sd As Date = New Date(Year(Pattern2_Start.Value), Month(Pattern2_Start.Value), DateAndTime.Day(Pattern2_Start.Value))
+            Dim patt2_fd As Date = New Date(Year(Pattern2_Finish.Value), Month(Pattern2_Finish.Value), DateAndTime.Day(Pattern2_Finish.Value))
             ' Booking_Type is 1 for a single date, 2 for pattern 1 and 3 for pattern 2. If several
             ' modes are checked, the later test wins. The Bk boxes are cleared, so only type 2
             ' stores them.

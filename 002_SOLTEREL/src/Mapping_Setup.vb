@@ -64,18 +64,16 @@ Public Class Mapping_Setup
     End Sub
 
     Private Sub Mapping_Setup_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
-        With DB_Global_View_Single
-            .OpenGSV("Tbl_google_map")
+            DB_Global_View_Single.OpenGSV("Tbl_google_map")
 
             ' The boxes stay empty when the table has no rows.
             If MaxrowsGSV > -1 Then
                 Dim tmp1 As String, tmp2 As String
-                tmp1 = CStr(.ViewGSV("country", 0))
-                tmp2 = CStr(.ViewGSV("State", 0))
+                tmp1 = CStr(DB_Global_View_Single.ViewGSV("country", 0))
+                tmp2 = CStr(DB_Global_View_Single.ViewGSV("State", 0))
                 live_country.Text = tmp1
                 live_State.Text = tmp2
             End If
-        End With
 
         If pass1 = 456 Then
             ' 456 is cleared here, so the shorter Label1 layout applies to this opening only.

@@ -39,7 +39,7 @@ Public Class Pastoral_Visitation_Request
             Send_email.Checked = Visit_email_load_memory
             load_startup_Values()
         Catch ex As Exception
-            err(msgboxtitle:="visit request load event", ex:=ex)
+            err("visit request load event", ex)
         End Try
 
     End Sub
@@ -328,7 +328,7 @@ Public Class Pastoral_Visitation_Request
             Dim MSG As String = "A visitation request for '" & person_name & "' has been made to visit" & Carriage_R & current_name & Carriage_R_D & "Please note visitation requests will not show up in the family file until the visitation has been completed."
             MsgBox(MSG, MsgBoxStyle.Information, Pc)
         Catch ex As Exception
-            err(msgboxtitle:="visit request assign request", ex:=ex)
+            err("visit request assign request", ex)
         End Try
     End Sub
 
@@ -377,7 +377,7 @@ Public Class Pastoral_Visitation_Request
             End If
 
         Catch ex As Exception
-            err(msgboxtitle:="visit request complete request", ex:=ex)
+            err("visit request complete request", ex)
         End Try
     End Sub
 
@@ -417,7 +417,7 @@ Public Class Pastoral_Visitation_Request
             End If
 
         Catch ex As Exception
-            err(msgboxtitle:="visitation request view history", ex:=ex)
+            err("visitation request view history", ex)
         End Try
     End Sub
 
@@ -444,7 +444,7 @@ Public Class Pastoral_Visitation_Request
                 End If
             End If
         Catch ex As Exception
-            err(msgboxtitle:="visitation request view history", ex:=ex)
+            err("visitation request view history", ex)
         End Try
     End Sub
 

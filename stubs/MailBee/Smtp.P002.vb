@@ -1,4 +1,4 @@
-' Stand-in for the MailBee mail library: the message's subject and plain-text body as 002 sets them on the Smtp object.
+' Stand-in for the MailBee mail library: the members 002 calls beyond the others' (the subject and plain-text body set on Smtp, removing an attachment by name).
 Namespace MailBee.SmtpMail
     Partial Public Class Smtp
         Public Property Subject As String
@@ -18,5 +18,16 @@ Namespace MailBee.SmtpMail
                 Message.BodyPlainText = value
             End Set
         End Property
+    End Class
+End Namespace
+
+Namespace MailBee.Mime
+    Partial Public Class AttachmentCollection
+        ''' <summary>Removes the attachments with this file name (the name as attached, without its folder).</summary>
+        Public Overloads Sub Remove(fileName As String)
+            For i As Integer = Count - 1 To 0 Step -1
+                If String.Equals(Me(i).Filename, IO.Path.GetFileName(fileName), StringComparison.OrdinalIgnoreCase) Then RemoveAt(i)
+            Next
+        End Sub
     End Class
 End Namespace

@@ -12,6 +12,8 @@ Namespace MailBee.SmtpMail
         Failure = 2
         Delay = 4
         Always = 7
+        ' The name 002 uses for every condition.
+        All = 7
         Never = 8
     End Enum
 
