@@ -320,7 +320,7 @@ Partial Public Class A_Main_Email_control
 
             Dim Temp_Var As String = OpenFileDialog1.FileName
             Try
-                Email_Attachment_Path = Path.GetDirectoryName(Temp_Var)
+                Email_Attachment_Path = IO.Path.GetDirectoryName(Temp_Var)
 
                 If File.Exists(local_setting_path & "Email_Attachment.dat") Then
                     File.Delete(local_setting_path & "Email_Attachment.dat")

@@ -239,7 +239,7 @@ Partial Public Class Class_Room_Manager
                 ' stream is closed.
                 Dim fs As New FileStream(Preview_image, FileMode.Open, FileAccess.Read)
 
-                Preview_Report.Image = Image.FromStream(fs)
+                Preview_Report.Image = System.Drawing.Image.FromStream(fs)
 
                 fs.Close()
                 fs.Dispose()

@@ -222,6 +222,11 @@ Namespace Global.Custom_Report
 End Namespace
 
 Partial Public Class Custom_Report
+    ''' <summary>The close_program levels the section reports pass to err: a warning leaves the program running.</summary>
+    Public Enum ERROR_LEVEL
+        ERROR_WARNING = 0
+    End Enum
+
     ''' <summary>Custom_Report.Custom_Structure.* named from inside the program are the same types.</summary>
     Public Class Custom_Structure
         Inherits Global.Custom_Report.Custom_Structure

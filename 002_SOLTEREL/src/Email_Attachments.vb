@@ -39,7 +39,7 @@ Public Class Email_Attachments
             ' The folder is stored before the duplicate check, so it is remembered even when the
             ' file is refused; write errors are ignored and only the in-memory path is updated.
             Try
-                Email_Attachment_Path = Path.GetDirectoryName(filename)
+                Email_Attachment_Path = IO.Path.GetDirectoryName(filename)
                 If File.Exists(local_setting_path & "Email_Attachment.dat") Then File.Delete(local_setting_path & "Email_Attachment.dat")
                 Dim sw7x = New StreamWriter(local_setting_path & "Email_Attachment.dat")
                 sw7x.WriteLine(Email_Attachment_Path)

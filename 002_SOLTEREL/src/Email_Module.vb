@@ -344,7 +344,7 @@ Module Email_Module
 		Check_For_Previous_Version_Mail(pth & "Retreive.html")																		' checks for the previous version
 		Application.DoEvents()
 		For Each attach As MailBee.Mime.Attachment In emlRet.Message.Attachments
-			attach.Save(pth & Path.GetFileName(attach.Filename), True)												' save any attachments
+			attach.Save(pth & IO.Path.GetFileName(attach.Filename), True)												' save any attachments
 		Next
 		subjct = emlRet.Message.Subject
 		TX.Load(pth & "Retreive.html", StreamType.HTMLFormat)

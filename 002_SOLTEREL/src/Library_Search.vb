@@ -59,7 +59,7 @@ Public Class Library_Search
                     cell = CType(Owner, Library).Assets_for_loaning_n.Rows.Item(i).Cells(Selecting)
                     ' A normal search is a case-insensitive substring match.
                     If InStr(UCase(cell.Value), UCase(Search_input.Text)) > 0 Then
-                        Common_DataGrid.Row(CType(Owner, Library).Assets_for_loaning_n) = i
+                        Common_DataGrid.set_Row(CType(Owner, Library).Assets_for_loaning_n, i)
                         Btn_find.Text = "Next"
                         memr = i + 1 'this line will make the next search run from the next record
                         kill1 = -1
@@ -69,7 +69,7 @@ Public Class Library_Search
                     cell = CType(Owner, Library).Assets_for_loaning_n.Rows.Item(i).Cells(Selecting)
                     ' Barcode search needs the whole cell to equal the input, ignoring case.
                     If UCase(cell.Value) = UCase(Search_input.Text) Then
-                        Common_DataGrid.Row(CType(Owner, Library).Assets_for_loaning_n) = i
+                        Common_DataGrid.set_Row(CType(Owner, Library).Assets_for_loaning_n, i)
                         ' An exact hit does not continue, so the next click starts again from the
                         ' top.
                         memr = 0
@@ -123,7 +123,7 @@ Public Class Library_Search
                 If bar_serarch = 0 Then
                     cell = CType(Owner, Library).record.Rows.Item(i).Cells(Selecting)
                     If InStr(UCase(cell.Value), UCase(Search_input.Text)) > 0 Then
-                        Common_DataGrid.Row(CType(Owner, Library).record) = i
+                        Common_DataGrid.set_Row(CType(Owner, Library).record, i)
 
                         Btn_find.Text = "Next"
                         memr = i + 1 'this line will make the next search run from the next record
@@ -134,7 +134,7 @@ Public Class Library_Search
                 Else
                     cell = CType(Owner, Library).record.Rows.Item(i).Cells(Selecting)
                     If UCase(cell.Value) = UCase(Search_input.Text) Then
-                        Common_DataGrid.Row(CType(Owner, Library).record) = i
+                        Common_DataGrid.set_Row(CType(Owner, Library).record, i)
                         memr = 0
                         kill1 = -1
                         Exit For

@@ -110,4 +110,16 @@ Module Report_Address
         Dim p1, p2, ps, pp, pst, pc As String
         Retrieve_All_Address_Details(pos, Street, Street2, Suburb, Postcode, State, Country, Map, Ref, p1, p2, ps, pp, pst, pc)
     End Sub
+
+    ''' <summary>The family's address in one text box, for the custom reports.</summary>
+    Public Sub Custom_Address_in_one_object(ByVal pos As Integer, ByRef Address As GrapeCity.ActiveReports.SectionReportModel.TextBox)
+        Retrieve_Address_in_one_object(pos, Address)
+    End Sub
+
+    ''' <summary>The family's phone, mobile, email and fax, one to a line, for the custom reports.</summary>
+    Public Sub Custom_Family_Contact_in_one_object(ByVal pos As Integer, ByRef Contact As GrapeCity.ActiveReports.SectionReportModel.TextBox)
+        Dim phone, email, mobile, fax As String
+        Retrieve_family_contact(pos, phone, email, mobile, fax)
+        Contact.Text = String.Join(vbCrLf, {phone, mobile, email, fax}.Where(Function(l) Len(Trim(l)) > 0))
+    End Sub
 End Module

@@ -61,7 +61,7 @@ Module USB_Sub
                     Exit Sub
                 End If
 
-                destPath = Path.Combine(strDest, subDir.Name)
+                destPath = IO.Path.Combine(strDest, subDir.Name)
                 If TypeOf subDir Is FileInfo Then
                     If USB_Family_being_deployed = -1 Then 'this will stipulte out the files required for deploying Pastoral Care if its only wanted to be deployed.
                         File_processing = UCase(subDir.Name)

@@ -18,6 +18,7 @@ Namespace GrapeCity.ActiveReports.Chart.Graphics
     Public Enum GradientType
         Vertical
         Horizontal
+        LeftRightDiagonal
     End Enum
 
     Public Enum PicturePutStyle

@@ -24,6 +24,8 @@ Namespace MailBee.Mime
         CreateOnly = 1
         CreateAlways = 2
         DoNotCreate = 3
+        ' The name 002 uses: the folder is made when missing.
+        AppendBasePriorityNotAbsolute = 1
     End Enum
 
     <Flags>

@@ -7,6 +7,8 @@ Namespace TXTextControl
         HTMLFormat = 4
         PlainText = 8
         InternalUnicodeFormat = 16
+        ' The name 002 uses for the control's own format.
+        DevelopmentFormat = 1
     End Enum
 
     Public Enum StringStreamType
