@@ -94,9 +94,10 @@ Module Cloud_Common
         Return Convert_Date_For_Cloud(CDate(dt1))
     End Function
 
-    ''' <summary>Puts back the commas that the cloud files carry as "$@#" (as 003's).</summary>
+    ''' <summary>A value ready for a comma-separated cloud record: its commas as "$@#", which 003's
+    ''' Fix_Cloud_Comma turns back into commas when it reads the record.</summary>
     Public Function Fix_Cloud_Comma(ByRef dt As String) As String
-        If Len(dt) > 0 Then Return dt.Replace("$@#", ",")
+        If Len(dt) > 0 Then Return dt.Replace(",", "$@#")
         Return ""
     End Function
 End Module
