@@ -47,7 +47,7 @@ Public Class Asset_Analysis_Status
         Total_Value_Count = 0
         Total_Assets_Found = 0
         Compliance_Value_Count_Total = 0
-        Call Open_status_SV2("SELECT * FROM [Qry_Asset_Status_List];")
+        Call OpenSV2("SELECT * FROM [Qry_Asset_Status_List];")
         For x = 0 To MaxRowSV2
             Group_ID = ViewSV2("Status_id", x)
             Status_name = ViewSV2("Status", x)

@@ -240,4 +240,13 @@ Module Common_File
             Return New Bitmap(img)
         End Using
     End Function
+
+    ''' <summary>Removes a file left from an earlier run, so a new copy can take its place; a file that cannot
+    ''' be removed stays.</summary>
+    Public Sub flush_file(ByVal path As String)
+        Try
+            If File.Exists(path) Then File.Delete(path)
+        Catch ex As Exception
+        End Try
+    End Sub
 End Module

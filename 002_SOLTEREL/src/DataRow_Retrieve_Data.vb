@@ -146,4 +146,11 @@ Module DataRow_Retrieve_Data
         M_Table_Row = DtsetMV0.Tables(tbl_id).Select(sql)
     End Function
 
+
+    ''' <summary>A column as the row holds it: for "Name" the person's own given name, where Mrow gives the
+    ''' preferred name in its place.</summary>
+    Public Function View_True_Given_Name(ByVal Row As System.Data.DataRow, ByVal Column_Name As String) As String
+        If Row Is Nothing OrElse Not Row.Table.Columns.Contains(Column_Name) Then Return ""
+        Return CStr(Row(Column_Name) & "")
+    End Function
 End Module

@@ -42,7 +42,7 @@ Partial Public Class Roll
                         CursorBusy()
 
                         '****************** Open Roll details in SE *********************
-                        Open_SE("SELECT * FROM [tbl_roll_attendance] WHERE [roll_date_id]=" & Current_Date_id & ";")
+                        OpenSE("SELECT * FROM [tbl_roll_attendance] WHERE [roll_date_id]=" & Current_Date_id & ";")
 
                         '*********************** Loop through Roll array people *************************
                         For i = 0 To UBound(Personal_Info)
@@ -129,7 +129,7 @@ Partial Public Class Roll
 
                     If visitors_change = -1 Then
                         '****************** Open Roll details in SE *********************
-                        Open_SE("SELECT * FROM [tbl_roll_visitors] WHERE [roll_date_id]=" & Current_Date_id & ";")
+                        OpenSE("SELECT * FROM [tbl_roll_visitors] WHERE [roll_date_id]=" & Current_Date_id & ";")
 
                         ' All visitor rows for this date are deleted and then rebuilt from the
                         ' grid, so a service cleared in the grid loses its stored row on save.
