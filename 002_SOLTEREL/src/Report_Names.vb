@@ -217,6 +217,12 @@ Module Report_Names
             Return -1
         End If
     End Function
+    ''' <summary>Suppress_data_check kinds by the names callers give them: 21, the preferred name shown in
+    ''' place of the given name.</summary>
+    Public Enum report_ptr_c
+        Unavailable_Full_name = 21
+    End Enum
+
     ''' <summary>
     ''' Returns -1 when the field kind typ is to be hidden. Values outside 1–21 are never hidden.
     ''' </summary>
