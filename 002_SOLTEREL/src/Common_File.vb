@@ -233,4 +233,20 @@ Module Common_File
         Return xvb
     End Function
 
+
+    ''' <summary>An image read from a file into memory, so that the file is not held open.</summary>
+    Public Function Gdip_GetImageFromFile(ByVal path As String) As Image
+        Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(fs)
+            Return New Bitmap(img)
+        End Using
+    End Function
+
+    ''' <summary>Removes a file left from an earlier run, so a new copy can take its place; a file that cannot
+    ''' be removed stays.</summary>
+    Public Sub flush_file(ByVal path As String)
+        Try
+            If File.Exists(path) Then File.Delete(path)
+        Catch ex As Exception
+        End Try
+    End Sub
 End Module

@@ -428,4 +428,46 @@ Module Common_ListItem
         Return Nothing
     End Function
 
+
+
+
+    ''' <summary>A library project: name, id, the items of its asset and category lists and how many items one
+    ''' person may borrow.</summary>
+    Public Class Library_Setup_ItemData
+        Public Value1 As Integer
+        Public Value2 As Integer
+        Public Assets() As Object
+        Public Categories() As Object
+        Public Description As String
+        Public Sub New(ByVal NewItem As String, ByVal First_Integer As Object, ByVal Asset_List As ListBox, ByVal Category_List As ListBox, ByVal Borrow_Total As Integer)
+            Value1 = First_Integer
+            Value2 = Borrow_Total
+            Assets = Asset_List.Items.Cast(Of Object)().ToArray()
+            Categories = Category_List.Items.Cast(Of Object)().ToArray()
+            Description = NewItem
+        End Sub
+        Public Overrides Function ToString() As String
+            ToString = Description
+        End Function
+    End Class
+
+
+
+
+
+
+    ''' <summary>Fills list_box with the assets (Which = 1) or categories (2) of the library project at pos.</summary>
+    Public Sub Library_Project_Load_List(ByVal Library_Project As ListBox, ByVal list_box As ListBox, ByVal pos As Integer, ByVal Which As Integer)
+        Dim item As Library_Setup_ItemData = CType(Library_Project.Items(pos), Library_Setup_ItemData)
+        list_box.Items.Clear()
+        list_box.Items.AddRange(If(Which = 1, item.Assets, item.Categories))
+    End Sub
+
+    Public Sub Library_project_Load_id(ByVal Library_Project As ListBox, ByRef id As Integer, ByVal pos As Integer)
+        id = CType(Library_Project.Items(pos), Library_Setup_ItemData).Value1
+    End Sub
+
+    Public Sub Library_Borrow_Total(ByVal Library_Project As ListBox, ByRef total As Integer, ByVal pos As Integer)
+        total = CType(Library_Project.Items(pos), Library_Setup_ItemData).Value2
+    End Sub
 End Module
