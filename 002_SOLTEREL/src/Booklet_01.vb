@@ -1,0 +1,10 @@
+''' <summary>
+''' Directory booklet: each family with its details (Booklet_Details).
+''' </summary>
+Public Class Booklet_01
+    Inherits People_List_Report
+
+    Public Sub New()
+        MyBase.New(1, 1, New Integer() {0, 1, 2, 16}, Function() New Booklet_Details)
+    End Sub
+End Class

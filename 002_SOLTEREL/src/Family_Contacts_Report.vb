@@ -1,0 +1,10 @@
+''' <summary>
+''' The selected people, a family a row, with their family contacts (Family_Contacts_Sub).
+''' </summary>
+Public Class Family_Contacts_Report
+    Inherits People_List_Report
+
+    Public Sub New()
+        MyBase.New(1, 1, New Integer() {16}, Function() New Family_Contacts_Sub)
+    End Sub
+End Class

@@ -1,0 +1,10 @@
+''' <summary>
+''' Group history, a family a row, with each person's group history (Group_History_by_People_Sub).
+''' </summary>
+Public Class Group_History_By_Group
+    Inherits People_List_Report
+
+    Public Sub New()
+        MyBase.New(1, 1, New Integer() {6}, Function() New Group_History_by_People_Sub)
+    End Sub
+End Class

@@ -1,0 +1,10 @@
+''' <summary>
+''' The selected people, a family a row, with their ministries (Ministry_sub).
+''' </summary>
+Public Class Ministry_Report
+    Inherits People_List_Report
+
+    Public Sub New()
+        MyBase.New(1, 1, New Integer() {7}, Function() New Ministry_sub)
+    End Sub
+End Class

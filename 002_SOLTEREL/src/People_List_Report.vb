@@ -1,0 +1,112 @@
+Imports GrapeCity.ActiveReports
+Imports GrapeCity.ActiveReports.SectionReportModel
+
+''' <summary>
+''' The layout and run that the report launchers' list reports share, built as the reports beside them
+''' (Church_Directory_10, BarCode_01): a report header with the title, logo and report name, one detail row
+''' per family or person from Master_Table (Retrieve_Report_Names2 in the given mode, with the surname, adult
+''' and children names and the alphabetical label), the report's own sub reports below the names, and a page
+''' footer with the page number. The sub reports read the row's people from Report_person_id,
+''' Report_Given_Name and Report_surname_id, which Retrieve_Report_Names2 fills. Table_Switches names the
+''' data tables (Setup_Report_Data_Tables) that the sub reports read.
+''' </summary>
+Public Class People_List_Report
+    Inherits SectionReport
+
+    Protected WithEvents ReportHeader1 As New ReportHeader With {.Name = "ReportHeader1", .Height = 0.8!}
+    Protected WithEvents PageHeader1 As New PageHeader With {.Name = "PageHeader1", .Height = 0!}
+    Protected WithEvents Detail1 As New Detail With {.Name = "Detail1", .Height = 0.45!, .CanShrink = True}
+    Protected WithEvents PageFooter1 As New PageFooter With {.Name = "PageFooter1", .Height = 0.35!}
+    Protected WithEvents ReportFooter1 As New ReportFooter With {.Name = "ReportFooter1", .Height = 0!}
+
+    Protected Title As New TextBox With {.Name = "Title", .Top = 0.05!, .Width = 5.5!, .Height = 0.3!}
+    Protected Report_Name As New TextBox With {.Name = "Report_Name", .Top = 0.4!, .Width = 5.5!, .Height = 0.25!}
+    Protected Logo As New Picture With {.Name = "Logo", .Left = 5.6!, .Width = 1.5!, .Height = 0.7!}
+    Protected Header_line As New Line With {.Name = "Header_line", .Top = 0.75!, .Width = 7.2!, .X2 = 7.2!, .Y1 = 0.75!, .Y2 = 0.75!}
+    Protected Alpha_Label As New TextBox With {.Name = "Alpha_Label", .Width = 0.4!, .Height = 0.2!}
+    Protected surname As New TextBox With {.Name = "surname", .Left = 0.4!, .Width = 2.2!, .Height = 0.2!}
+    Protected Adult_name As New TextBox With {.Name = "Adult_name", .Left = 2.6!, .Width = 4.6!, .Height = 0.2!}
+    Protected children_Name As New TextBox With {.Name = "children_Name", .Left = 2.6!, .Top = 0.2!, .Width = 4.6!, .Height = 0.2!}
+    Protected Page_Number As New Label With {.Name = "Page_Number", .Left = 6.2!, .Top = 0.1!, .Width = 1!, .Height = 0.2!}
+    Protected thin_line As New Line With {.Name = "thin_line", .Width = 7.2!, .X2 = 7.2!}
+    Protected thick_line As New Line With {.Name = "thick_line", .Top = 0.03!, .Width = 7.2!, .X2 = 7.2!, .Y1 = 0.03!, .Y2 = 0.03!, .LineWeight = 3}
+    Protected Footer_vision As New TextBox With {.Name = "Footer_vision", .Top = 0.1!, .Width = 6!, .Height = 0.2!}
+
+    ''' <summary>Row index that Retrieve_Report_Names2 moves on; -1 before the first row.</summary>
+    Protected pos As Integer = -1
+    Protected Landscape As Integer
+    Protected Name_Mode As Integer
+    Protected Table_Switches As Integer()
+    Private ReadOnly Sub_Report_Makers As Func(Of SectionReport)()
+    Private ReadOnly Sub_Report_Controls As New List(Of SubReport)
+
+    ''' <param name="name_mode">Retrieve_Report_Names2's mode: 1 a family a row (adults, then children), 2 a person a row.</param>
+    ''' <param name="columns">Detail columns across the page.</param>
+    ''' <param name="table_switches">Table_Switch entries that the rows' sub reports read.</param>
+    ''' <param name="sub_reports">Each makes one of the sub reports that every row shows, in order.</param>
+    Public Sub New(name_mode As Integer, columns As Integer, table_switches As Integer(), ParamArray sub_reports As Func(Of SectionReport)())
+        MyBase.New()
+        Name_Mode = name_mode
+        Table_Switches = table_switches
+        Sub_Report_Makers = sub_reports
+        Detail1.ColumnCount = columns
+        Dim top As Single = 0.42!
+        For Each maker In sub_reports
+            Dim holder As New SubReport With {.Name = "SubReport" & (Sub_Report_Controls.Count + 1), .Left = 0.4!, .Top = top, .Width = 6.8!, .Height = 0.2!}
+            Sub_Report_Controls.Add(holder)
+            top += 0.22!
+        Next
+        If sub_reports.Length > 0 Then Detail1.Height = top
+        ReportHeader1.Controls.AddRange(New ARControl() {Title, Report_Name, Logo, Header_line})
+        Detail1.Controls.AddRange(New ARControl() {Alpha_Label, surname, Adult_name, children_Name})
+        Detail1.Controls.AddRange(Sub_Report_Controls.ToArray())
+        PageFooter1.Controls.AddRange(New ARControl() {thin_line, thick_line, Footer_vision, Page_Number})
+        Sections.Add(ReportHeader1)
+        Sections.Add(PageHeader1)
+        Sections.Add(Detail1)
+        Sections.Add(PageFooter1)
+        Sections.Add(ReportFooter1)
+    End Sub
+
+    Private Sub People_List_Report_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+        Setup_Report(Me, Landscape, 0, Title, Logo, Header_line, thin_line, thick_line, Footer_vision, Detail1, ReportHeader1, PageFooter1, Report_Name, Alpha_Label, 0)
+        Open_Tables()
+    End Sub
+
+    ''' <summary>Loads Master_Table and the tables that Table_Switches names.</summary>
+    Protected Overridable Sub Open_Tables()
+        For Each i In Table_Switches
+            Table_Switch(i) = -1
+        Next
+        Setup_Report_Data_Tables()
+    End Sub
+
+    ''' <summary>Fills the report's own fields of the row just retrieved (pos).</summary>
+    Protected Overridable Sub Fill_Row()
+    End Sub
+
+    Private Sub People_List_Report_FetchData(sender As Object, eArgs As SectionReport.FetchEventArgs) Handles Me.FetchData
+        If Retrieve_Report_Names2(0, 0, pos, Name_Mode, surname, Detail1, Alpha_Label, Adult_name, children_Name) = -1 Then
+            eArgs.EOF = True
+            Exit Sub
+        End If
+        eArgs.EOF = False
+        Fill_Row()
+        ' The sub reports that list people add each to the send list themselves.
+        If Sub_Report_Makers.Length = 0 Then Add_To_Email_SMS_Transfer_List(500, -1)
+    End Sub
+
+    Private Sub Detail1_Format(sender As Object, e As EventArgs) Handles Detail1.Format
+        For i = 0 To Sub_Report_Makers.Length - 1
+            Sub_Report_Controls(i).Report = Sub_Report_Makers(i)()
+        Next
+    End Sub
+
+    Private Sub ReportHeader1_BeforePrint(sender As Object, e As EventArgs) Handles ReportHeader1.BeforePrint
+        Setup_Report_Header(Title, Logo, Header_line)
+    End Sub
+
+    Private Sub PageFooter1_Format(sender As Object, e As EventArgs) Handles PageFooter1.Format
+        Report_Page_Number(Page_Number, Me)
+    End Sub
+End Class

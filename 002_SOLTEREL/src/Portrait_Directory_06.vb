@@ -1,0 +1,10 @@
+''' <summary>
+''' Portrait directory: each family with its portrait details (Portrait_details6).
+''' </summary>
+Public Class Portrait_Directory_06
+    Inherits People_List_Report
+
+    Public Sub New()
+        MyBase.New(1, 1, New Integer() {0, 1, 2, 16}, Function() New Portrait_details6)
+    End Sub
+End Class

@@ -1,0 +1,10 @@
+''' <summary>
+''' Venue_Alert_Brief_Landscape printed portrait.
+''' </summary>
+Public Class Venue_Alert_Brief_Portrait
+    Inherits Venue_Alert_Brief_Landscape
+
+    Private Sub Portrait_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+        PageSettings.Orientation = GrapeCity.ActiveReports.Document.Section.PageOrientation.Portrait
+    End Sub
+End Class
