@@ -81,12 +81,17 @@ Public Class People_List_Report
         Setup_Report_Data_Tables()
     End Sub
 
+    ''' <summary>Moves to the next family or person of Master_Table and shows its names; False past the last.</summary>
+    Protected Overridable Function Next_Row() As Boolean
+        Return Retrieve_Report_Names2(0, 0, pos, Name_Mode, surname, Detail1, Alpha_Label, Adult_name, children_Name) <> -1
+    End Function
+
     ''' <summary>Fills the report's own fields of the row just retrieved (pos).</summary>
     Protected Overridable Sub Fill_Row()
     End Sub
 
     Private Sub People_List_Report_FetchData(sender As Object, eArgs As SectionReport.FetchEventArgs) Handles Me.FetchData
-        If Retrieve_Report_Names2(0, 0, pos, Name_Mode, surname, Detail1, Alpha_Label, Adult_name, children_Name) = -1 Then
+        If Not Next_Row() Then
             eArgs.EOF = True
             Exit Sub
         End If

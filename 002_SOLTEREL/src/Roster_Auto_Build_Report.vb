@@ -14,9 +14,10 @@ Public Class Roster_Auto_Build_Report
     Protected Overrides Sub Open_Tables()
     End Sub
 
-    Private Sub Roster_Auto_Build_Report_FetchData(sender As Object, eArgs As FetchEventArgs) Handles Me.FetchData
-        ' One row: the sub report lists the whole roster.
-        eArgs.EOF = done
+    ''' <summary>One row: the sub report lists the whole roster.</summary>
+    Protected Overrides Function Next_Row() As Boolean
+        If done Then Return False
         done = True
-    End Sub
+        Return True
+    End Function
 End Class
