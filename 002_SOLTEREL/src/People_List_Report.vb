@@ -46,8 +46,8 @@ Public Class People_List_Report
     ''' <param name="sub_reports">Each makes one of the sub reports that every row shows, in order.</param>
     Public Sub New(name_mode As Integer, columns As Integer, table_switches As Integer(), ParamArray sub_reports As Func(Of SectionReport)())
         MyBase.New()
-        Name_Mode = name_mode
-        Table_Switches = table_switches
+        Me.Name_Mode = name_mode
+        Me.Table_Switches = table_switches
         Sub_Report_Makers = sub_reports
         Detail1.ColumnCount = columns
         Dim top As Single = 0.42!
