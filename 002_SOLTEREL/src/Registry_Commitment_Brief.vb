@@ -1,6 +1,18 @@
 ''' <summary>
-''' Brief commitment registry report: Registry_Commitment_Full, whose rows are the brief sub reports (Registry_Commitment_Brief_sub1 and 2).
+''' Brief commitment registry report: Registry_Commitment_Full, whose rows are the brief sub reports, without the
+''' records' notes.
 ''' </summary>
 Public Class Registry_Commitment_Brief
     Inherits Registry_Commitment_Full
+
+    Public Sub New()
+        MyBase.New()
+        AddHandler Sections("Detail1").Format, AddressOf Hide_Notes
+    End Sub
+
+    ''' <summary>Runs after Registry_Commitment_Full's own Detail1 format, which shows the notes.</summary>
+    Private Sub Hide_Notes(sender As Object, e As EventArgs)
+        Sections("Detail1").Controls("Notes_label").Visible = False
+        Sections("Detail1").Controls("Label15").Visible = False
+    End Sub
 End Class
