@@ -31,6 +31,8 @@ Public Class People_List_Report
     Protected thin_line As New Line With {.Name = "thin_line", .Width = 7.2!, .X2 = 7.2!}
     Protected thick_line As New Line With {.Name = "thick_line", .Top = 0.03!, .Width = 7.2!, .X2 = 7.2!, .Y1 = 0.03!, .Y2 = 0.03!, .LineWeight = 3}
     Protected Footer_vision As New TextBox With {.Name = "Footer_vision", .Top = 0.1!, .Width = 6!, .Height = 0.2!}
+    ''' <summary>What a report without sub reports shows of the row beneath its names (Fill_Row).</summary>
+    Protected Details As New TextBox With {.Name = "Details", .Left = 0.4!, .Top = 0.4!, .Width = 6.8!, .Height = 0.2!}
 
     ''' <summary>Row index that Retrieve_Report_Names2 moves on; -1 before the first row.</summary>
     Protected pos As Integer = -1
@@ -50,7 +52,7 @@ Public Class People_List_Report
         Me.Table_Switches = table_switches
         Sub_Report_Makers = sub_reports
         Detail1.ColumnCount = columns
-        Dim top As Single = 0.42!
+        Dim top As Single = 0.62!
         For Each maker In sub_reports
             Dim holder As New SubReport With {.Name = "SubReport" & (Sub_Report_Controls.Count + 1), .Left = 0.4!, .Top = top, .Width = 6.8!, .Height = 0.2!}
             Sub_Report_Controls.Add(holder)
@@ -58,7 +60,7 @@ Public Class People_List_Report
         Next
         If sub_reports.Length > 0 Then Detail1.Height = top
         ReportHeader1.Controls.AddRange(New ARControl() {Title, Report_Name, Logo, Header_line})
-        Detail1.Controls.AddRange(New ARControl() {Alpha_Label, surname, Adult_name, children_Name})
+        Detail1.Controls.AddRange(New ARControl() {Alpha_Label, surname, Adult_name, children_Name, Details})
         Detail1.Controls.AddRange(Sub_Report_Controls.ToArray())
         PageFooter1.Controls.AddRange(New ARControl() {thin_line, thick_line, Footer_vision, Page_Number})
         Sections.Add(ReportHeader1)
@@ -84,6 +86,28 @@ Public Class People_List_Report
     ''' <summary>Moves to the next family or person of Master_Table and shows its names; False past the last.</summary>
     Protected Overridable Function Next_Row() As Boolean
         Return Retrieve_Report_Names2(0, 0, pos, Name_Mode, surname, Detail1, Alpha_Label, Adult_name, children_Name) <> -1
+    End Function
+
+    Protected Delegate Sub Person_Retrieve(p_id As Integer, ByRef dat As String)
+
+    ''' <summary>The row's people a line each with what retrieve gives for them (Family_Data_Reports); those with nothing are left out.</summary>
+    Protected Function Person_Lines(retrieve As Person_Retrieve) As String
+        Dim lines As New List(Of String)
+        For i = 0 To UBound(Report_person_id)
+            Dim dat As String = ""
+            retrieve(Report_person_id(i), dat)
+            If Len(dat) > 0 Then lines.Add(Report_Given_Name(i) & ": " & dat)
+        Next
+        Return String.Join(vbCrLf, lines)
+    End Function
+
+    ''' <summary>The rows of a family table (alias) for the row's family, a line each from the given columns.</summary>
+    Protected Function Family_Lines(alias_name As String, ParamArray columns As String()) As String
+        Dim lines As New List(Of String)
+        For Each row As DataRow In Family_Table_Data(alias_name, "surname_id=" & Report_surname_id)
+            lines.Add(String.Join(" ", columns.Select(Function(c) CStr(Mrow(row, c)))))
+        Next
+        Return String.Join(vbCrLf, lines)
     End Function
 
     ''' <summary>Fills the report's own fields of the row just retrieved (pos).</summary>
