@@ -85,6 +85,14 @@ Public Class People_List_Report
 
     ''' <summary>Moves to the next family or person of Master_Table and shows its names; False past the last.</summary>
     Protected Overridable Function Next_Row() As Boolean
+        If Stat_Rows IsNot Nothing Then
+            pos += 1
+            If pos > Stat_Rows.Count - 1 Then Return False
+            surname.Text = Stat_Rows(pos)(0)
+            Adult_name.Text = Stat_Rows(pos)(1) & "    " & Stat_Rows(pos)(2)
+            children_Name.Text = ""
+            Return True
+        End If
         Return Retrieve_Report_Names2(0, 0, pos, Name_Mode, surname, Detail1, Alpha_Label, Adult_name, children_Name) <> -1
     End Function
 
@@ -110,6 +118,14 @@ Public Class People_List_Report
         Return String.Join(vbCrLf, lines)
     End Function
 
+    ''' <summary>For statistics reports: the rows to print (label, count, per cent of total) in place of Master_Table's.</summary>
+    Protected Stat_Rows As List(Of String())
+
+    ''' <summary>Adds a statistics row: the count and its share of total (Percentage_Calc).</summary>
+    Protected Sub Add_Stat(label As String, count As Integer, total As Integer)
+        Stat_Rows.Add(New String() {label, CStr(count), Percentage_Calc(count, total) & "%"})
+    End Sub
+
     ''' <summary>Fills the report's own fields of the row just retrieved (pos).</summary>
     Protected Overridable Sub Fill_Row()
     End Sub
@@ -122,7 +138,7 @@ Public Class People_List_Report
         eArgs.EOF = False
         Fill_Row()
         ' The sub reports that list people add each to the send list themselves.
-        If Sub_Report_Makers.Length = 0 Then Add_To_Email_SMS_Transfer_List(500, -1)
+        If Sub_Report_Makers.Length = 0 AndAlso Stat_Rows Is Nothing Then Add_To_Email_SMS_Transfer_List(500, -1)
     End Sub
 
     Private Sub Detail1_Format(sender As Object, e As EventArgs) Handles Detail1.Format
