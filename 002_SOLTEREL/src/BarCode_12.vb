@@ -1,6 +1,7 @@
 ''' <summary>
-''' Person bar codes laid out by the saved label format that Name_Tag_Id picks, as BarCode_10.
+''' Bar code reader test (30): BarCode_01's bar codes with the names under them, to scan and check against
+''' the printed names.
 ''' </summary>
 Public Class BarCode_12
-    Inherits BarCode_10
+    Inherits BarCode_01
 End Class

@@ -1,6 +1,10 @@
 ''' <summary>
-''' Class room bar codes laid out by the saved label format that Name_Tag_Id picks, as Class_BarCode_08 and _09.
+''' Class room bar codes 7 (1588, 1600): three across, compact rows (Class_BarCode_01's layout).
 ''' </summary>
 Public Class Class_BarCode_07
-    Inherits Class_BarCode_08
+    Inherits Class_BarCode_01
+
+    Public Sub New()
+        MyBase.New(3, 0.68!)
+    End Sub
 End Class

@@ -1,6 +1,10 @@
 ''' <summary>
-''' Class room bar codes laid out by the saved label format that Name_Tag_Id picks, as Class_BarCode_08 and _09.
+''' Class room bar code reader test (1593, 1605): one a row, to scan and check against the printed names (Class_BarCode_01's layout).
 ''' </summary>
 Public Class Class_BarCode_11
-    Inherits Class_BarCode_08
+    Inherits Class_BarCode_01
+
+    Public Sub New()
+        MyBase.New(1, 0.97!)
+    End Sub
 End Class

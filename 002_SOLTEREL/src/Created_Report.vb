@@ -1,5 +1,5 @@
 ''' <summary>
-''' The selected families with the date each family record was created (the surname table's Created).
+''' The selected families with when each family record was created and last edited (the surname table's Created and Last_Edit; the report tree's Family Edited &amp; Created).
 ''' </summary>
 Public Class Created_Report
     Inherits People_List_Report
@@ -9,6 +9,10 @@ Public Class Created_Report
     End Sub
 
     Protected Overrides Sub Fill_Row()
-        Details.Text = Family_Lines("A", "Created")
+        Dim lines As New List(Of String)
+        For Each row As DataRow In Family_Table_Data("A", "surname_id=" & Report_surname_id)
+            lines.Add("Created " & Mrow(row, "Created") & "    Edited " & Mrow(row, "Last_Edit"))
+        Next
+        Details.Text = String.Join(vbCrLf, lines)
     End Sub
 End Class

@@ -37,6 +37,8 @@ Public Class People_List_Report
     ''' <summary>Row index that Retrieve_Report_Names2 moves on; -1 before the first row.</summary>
     Protected pos As Integer = -1
     Protected Landscape As Integer
+    ''' <summary>Whether each row's people join the email/SMS send list (Retrieve_Report_Names2's rows do).</summary>
+    Protected Adds_To_Send_List As Boolean = True
     Protected Name_Mode As Integer
     Protected Table_Switches As Integer()
     Private ReadOnly Sub_Report_Makers As Func(Of SectionReport)()
@@ -91,6 +93,7 @@ Public Class People_List_Report
             surname.Text = Stat_Rows(pos)(0)
             Adult_name.Text = Stat_Rows(pos)(1) & "    " & Stat_Rows(pos)(2)
             children_Name.Text = ""
+            If Stat_Rows(pos).Length > 3 Then Details.Text = Stat_Rows(pos)(3)
             Return True
         End If
         Return Retrieve_Report_Names2(0, 0, pos, Name_Mode, surname, Detail1, Alpha_Label, Adult_name, children_Name) <> -1
@@ -126,6 +129,28 @@ Public Class People_List_Report
         Stat_Rows.Add(New String() {label, CStr(count), Percentage_Calc(count, total) & "%"})
     End Sub
 
+    ''' <summary>
+    ''' For the group member reports: a row per value of a data table (alias, value column) that the selection's
+    ''' people hold, by their person id or, with by_family, their family's surname id, with the count and their
+    ''' names; values whose type (id column) suppress does not pass (0) are left out, as the retrieves do.
+    ''' </summary>
+    Protected Sub Group_Members_By(alias_name As String, id_column As String, value_column As String, suppress As Func(Of Integer, Integer), Optional filter As String = "", Optional by_family As Boolean = False)
+        Dim members As New SortedDictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
+        For Each master As DataRow In Master_Table.Rows
+            Dim key As String = If(by_family, "surname_id=" & master.Item(2), "person_id=" & master.Item(3))
+            For Each row As DataRow In Family_Table_Data(alias_name, key & filter)
+                If suppress(Mrow(row, id_column)) <> 0 Then Continue For
+                Dim value As String = Trim(CStr(Mrow(row, value_column)))
+                If Not members.ContainsKey(value) Then members(value) = New List(Of String)
+                members(value).Add(Trim(master.Item(1) & " " & master.Item(0)))
+            Next
+        Next
+        Stat_Rows = New List(Of String())
+        For Each member In members
+            Stat_Rows.Add(New String() {member.Key, CStr(member.Value.Count), "", String.Join(", ", member.Value)})
+        Next
+    End Sub
+
     ''' <summary>Fills the report's own fields of the row just retrieved (pos).</summary>
     Protected Overridable Sub Fill_Row()
     End Sub
@@ -138,7 +163,7 @@ Public Class People_List_Report
         eArgs.EOF = False
         Fill_Row()
         ' The sub reports that list people add each to the send list themselves.
-        If Sub_Report_Makers.Length = 0 AndAlso Stat_Rows Is Nothing Then Add_To_Email_SMS_Transfer_List(500, -1)
+        If Sub_Report_Makers.Length = 0 AndAlso Stat_Rows Is Nothing AndAlso Adds_To_Send_List Then Add_To_Email_SMS_Transfer_List(500, -1)
     End Sub
 
     Private Sub Detail1_Format(sender As Object, e As EventArgs) Handles Detail1.Format

@@ -13,6 +13,7 @@ Public Class Registry_Weddings_Full
 
     Public Sub New()
         MyBase.New(2, 1, New Integer() {})
+        Adds_To_Send_List = False
     End Sub
 
     Protected Overrides Sub Open_Tables()
