@@ -1,10 +1,7 @@
 ''' <summary>
-''' Library borrowers, 1 across: a person a row (1023+1).
+''' Library borrowers' bar code report 1, one across (1024): the person bar codes of BarCode_01 (name and
+''' the person's id bar code).
 ''' </summary>
 Public Class Library_Person_Format_1
-    Inherits People_List_Report
-
-    Public Sub New()
-        MyBase.New(2, 1, New Integer() {})
-    End Sub
+    Inherits BarCode_01
 End Class

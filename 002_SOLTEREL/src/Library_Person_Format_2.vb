@@ -1,10 +1,7 @@
 ''' <summary>
-''' Library borrowers, 2 across: a person a row (1023+2).
+''' Library borrowers' bar code report 2, two across (1025): the person bar codes of BarCode_03 (name and
+''' the person's id bar code).
 ''' </summary>
 Public Class Library_Person_Format_2
-    Inherits People_List_Report
-
-    Public Sub New()
-        MyBase.New(2, 2, New Integer() {})
-    End Sub
+    Inherits BarCode_03
 End Class

@@ -1,10 +1,7 @@
 ''' <summary>
-''' Library borrowers, 3 across: a person a row (1023+3).
+''' Library borrowers' bar code report 3, three across (1026): the person bar codes of BarCode_04 (name and
+''' the person's id bar code).
 ''' </summary>
 Public Class Library_Person_Format_3
-    Inherits People_List_Report
-
-    Public Sub New()
-        MyBase.New(2, 3, New Integer() {})
-    End Sub
+    Inherits BarCode_04
 End Class
