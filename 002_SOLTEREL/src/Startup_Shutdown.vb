@@ -1215,8 +1215,8 @@ Module Startup_Shutdown
 
             ' Everything from path selection to both database opens sits inside this loop, so a
             ' repeat pass rebuilds it from the current Restart_Program and Cloud_Active values.
-            ' The loop ends only when Restart_in_evaluation_mode returns -1, and that call closes
-            ' both connections first.
+            ' The loop repeats when Restart_in_evaluation_mode returns -1 (evaluation chosen), and
+            ' that call closes both connections first.
             Do
                 Set_Path2()
                 setup_DropBox()
@@ -1233,7 +1233,7 @@ Module Startup_Shutdown
                 DB_Central_Control_Family.Open_Database()
                 CursorBusy()
                 Setup_Registration_Edition_Mode()
-            Loop Until Restart_in_evaluation_mode() = -1
+            Loop While Restart_in_evaluation_mode() = -1
             ' The upgrade check needs both databases open, so it runs after the startup loop.
             ' Update checks and backups run only after the databases match this edition.
             Check_if_Upgrade_is_Needed()
@@ -2727,7 +2727,7 @@ No_Update:
                 End If
             End If
             If File.Exists(Global_Path & Global_DB) = True Then Exit Sub
-            If File.Exists(root_path & "Master\" & Global_DB) = False Then
+            If File.Exists(root_path & "master\" & Global_DB) = False Then
                 MsgBox("Unable to access your global master database file because it is missing from your system, please reload " & Pc & " again from the installation CD to recover the master database file.", MsgBoxStyle.Information, Pc)
                 End
                 Exit Sub
@@ -2769,7 +2769,7 @@ No_Update:
                     Exit Sub
                 End If
             End If
-            If File.Exists(root_path & "Master\" & Family_DB) = False Then
+            If File.Exists(root_path & "master\" & Family_DB) = False Then
                 MsgBox("Unable to access your master database file because it is missing from your system, please reload " & Pc & " again from the installation CD to recover the master database file.", MsgBoxStyle.Information, Pc)
                 End
                 Exit Sub
@@ -2937,7 +2937,7 @@ No_Update:
         local_Data_Saving_Folder = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\"
         ' The default data folder is on the Windows system drive: "C:\Windows\system32" gives
         ' "C:\" plus the fixed folder name.
-        default_drive = System.Environment.SystemDirectory.Substring(0, 3) & "Pastoral_Care_Data\"
+        default_drive = Left(System.Environment.SystemDirectory, 3) & "Pastoral_Care_Data\"
 
         file_name = Application.StartupPath & "\USB_Deployment.Dat"
         If File.Exists(file_name) Then
