@@ -1,0 +1,22 @@
+#!/usr/bin/env bash
+# Starts Pastoral Care (002, SOLTEREL) under Mono and Xvfb as it starts on a computer where it has just been installed.
+# The program reads, beside SOLTEREL.exe, local_data_drive.dat (the data drive) and master/ (SOLTEREL_Family.Pas and
+# SOLTEREL_Global.Pas, made at build by MakeMaster from 002's schema); in the data folder, Pastoral_Care_14_Data with
+# Local_settings/Initial.Rec (the edition: here a new installation, so the start asks for Evaluation or Purchased) and
+# the folders it copies the databases into (Global, Church1, Training, Training/Global). The code spells the settings
+# folder Local_settings, Local_Settings and local_settings (one folder on Windows): the other two link to the first.
+# Usage, after `dotnet build Suite.slnx -c Release`: 002_SOLTEREL/start.sh [data folder, default /tmp/solterel/]
+set -eu
+root="$(cd "$(dirname "$0")/.." && pwd)"
+data="${1:-/tmp/solterel/}"
+cd "$root/002_SOLTEREL/src/bin/Release"
+for db in Family Global; do
+  [ -e master/SOLTEREL_$db.Pas ] || { mkdir -p master; mono "$root/002_SOLTEREL/tools/MakeMaster/bin/Release/MakeMaster.exe" \
+    "$root/002_SOLTEREL/src/Schema/SOLTEREL_$db.sql" master/SOLTEREL_$db.Pas; }
+done
+echo "$data" > local_data_drive.dat
+pc="$data/Pastoral_Care_14_Data"
+mkdir -p "$pc/Local_settings" "$pc/Global" "$pc/Church1" "$pc/Training/Global"
+for spelling in Local_Settings local_settings; do [ -e "$pc/$spelling" ] || ln -s Local_settings "$pc/$spelling"; done
+[ -e "$pc/Local_settings/Initial.Rec" ] || printf '\xb9\xd4\x73\x56' > "$pc/Local_settings/Initial.Rec"
+MONO_IOMAP=all exec xvfb-run -a mono SOLTEREL.exe
