@@ -2859,7 +2859,9 @@ CREATE TABLE [tbl_weekly_project] (
 );
 
 -- The settings row that the programs read and the conversion writes into (row 0 of tbl_startup).
-INSERT INTO [tbl_startup] DEFAULT VALUES;
+-- The master is at the program's family database edition (Family_DB_Edition), as the start's upgrade check reads it.
+INSERT INTO [tbl_startup] ([Version]) VALUES ('14.36');
+INSERT INTO [tbl_format_default] DEFAULT VALUES;
 
 CREATE VIEW [qry_alert_asset_load] AS
     SELECT t0.[Alert_Days] AS [Alert_Days],

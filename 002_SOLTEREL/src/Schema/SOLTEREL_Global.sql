@@ -258,6 +258,9 @@ CREATE TABLE [tbl_tag_master_list] (
 
 -- The settings row that the programs read and the conversion writes into (row 0 of tbl_startup).
 INSERT INTO [tbl_startup] DEFAULT VALUES;
+-- One record each, read at start: the church names and the map setup.
+INSERT INTO [church_db_names] DEFAULT VALUES;
+INSERT INTO [tbl_map_config] DEFAULT VALUES;
 
 CREATE VIEW [qry_load_label] AS
     SELECT t0.[ID] AS [ID],
