@@ -2727,7 +2727,7 @@ No_Update:
                 End If
             End If
             If File.Exists(Global_Path & Global_DB) = True Then Exit Sub
-            If File.Exists(root_path & "master\" & Global_DB) = False Then
+            If File.Exists(root_path & "Master\" & Global_DB) = False Then
                 MsgBox("Unable to access your global master database file because it is missing from your system, please reload " & Pc & " again from the installation CD to recover the master database file.", MsgBoxStyle.Information, Pc)
                 End
                 Exit Sub
@@ -2769,7 +2769,7 @@ No_Update:
                     Exit Sub
                 End If
             End If
-            If File.Exists(root_path & "master\" & Family_DB) = False Then
+            If File.Exists(root_path & "Master\" & Family_DB) = False Then
                 MsgBox("Unable to access your master database file because it is missing from your system, please reload " & Pc & " again from the installation CD to recover the master database file.", MsgBoxStyle.Information, Pc)
                 End
                 Exit Sub
