@@ -2872,7 +2872,7 @@ CREATE TABLE [tbl_weekly_project] (
 );
 
 -- The settings rows that the programs read at row 0 (and the conversion writes into). The master is at the program's
--- family database edition (Family_DB_Edition), as the start's upgrade check reads it.
+-- database edition (Family_DB_Edition, Global_DB_Edition), as the start's upgrade check reads it.
 INSERT INTO [tbl_startup] ([Version]) VALUES ('14.36');
 INSERT INTO [tbl_format_default] DEFAULT VALUES;
 

@@ -173,13 +173,10 @@ for db,label in (('F','SOLTEREL_Family'),('G','SOLTEREL_Global')):
        '-- its own (the fullest use); a note above a table names any such pair within it. Each view carries the Dummy_Key',
        '-- of its first table, so that the command builder can edit, add and delete rows of a one-table view.','']
     for t in sorted(dbt): s.append(table_ddl(t,dbt[t]))
-    s.append('-- The settings rows that the programs read at row 0 (and the conversion writes into).' + (" The master is at the program's" if db=='F' else ''))
-    if db=='F':
-        s.append("-- family database edition (Family_DB_Edition), as the start's upgrade check reads it.")
-        s.append("INSERT INTO [tbl_startup] ([Version]) VALUES ('14.36');")
-        s.append('INSERT INTO [tbl_format_default] DEFAULT VALUES;')
-    else:
-        s.append('INSERT INTO [tbl_startup] DEFAULT VALUES;')
+    s.append('-- The settings rows that the programs read at row 0 (and the conversion writes into). The master is at the program\'s')
+    s.append("-- database edition (Family_DB_Edition, Global_DB_Edition), as the start's upgrade check reads it.")
+    s.append("INSERT INTO [tbl_startup] ([Version]) VALUES ('%s');" % ('14.36' if db=='F' else '14.001'))
+    if db=='F': s.append('INSERT INTO [tbl_format_default] DEFAULT VALUES;')
     if db=='G':
         s.append("INSERT INTO [church_db_names] ([Church1], [Church2], [Church3], [Church4], [Church5], [Church6], [Church7]) VALUES ('Church 1', 'Church 2', 'Church 3', 'Church 4', 'Church 5', 'Church 6', 'Church 7');")
         for t in ('tbl_email_setup','tbl_sms_setup','tbl_map_config'): s.append('INSERT INTO [%s] DEFAULT VALUES;'%t)
