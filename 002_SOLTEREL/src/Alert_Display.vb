@@ -171,9 +171,10 @@ Public Class Alert_Display
         CenterToParent()
 
         CursorFree()
-        ' With no alerts, pass2 = 0 disposes the form here; pass2 = -1 leads to the message in
-        ' Shown instead.
-        If number_of_alerts = 0 And pass2 = 0 Then Call Me.Dispose()
+        ' With no alerts, pass2 = 0 closes the form (and so disposes it) as soon as its dialog runs:
+        ' Mono's ShowDialog fails on a form disposed in its own Load. pass2 = -1 leads to the message
+        ' in Shown instead.
+        If number_of_alerts = 0 And pass2 = 0 Then BeginInvoke(New MethodInvoker(AddressOf Close))
 
         ' Clears the selection the grids make while loading and greys out empty grids.
         Turn_Grid_Off()

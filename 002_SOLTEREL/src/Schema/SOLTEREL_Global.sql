@@ -257,7 +257,8 @@ CREATE TABLE [tbl_tag_master_list] (
 
 -- The settings rows that the programs read at row 0 (and the conversion writes into). The master is at the program's
 -- database edition (Family_DB_Edition, Global_DB_Edition), as the start's upgrade check reads it.
-INSERT INTO [tbl_startup] ([Version]) VALUES ('14.001');
+-- A compacting every 20 starts (Check_if_Upgrade_is_Needed asks once the start count passes compacting_Total).
+INSERT INTO [tbl_startup] ([Version], [compacting_Total]) VALUES ('14.001', 20);
 INSERT INTO [church_db_names] ([Church1], [Church2], [Church3], [Church4], [Church5], [Church6], [Church7]) VALUES ('Church 1', 'Church 2', 'Church 3', 'Church 4', 'Church 5', 'Church 6', 'Church 7');
 INSERT INTO [tbl_email_setup] DEFAULT VALUES;
 INSERT INTO [tbl_sms_setup] DEFAULT VALUES;

@@ -175,7 +175,9 @@ for db,label in (('F','SOLTEREL_Family'),('G','SOLTEREL_Global')):
     for t in sorted(dbt): s.append(table_ddl(t,dbt[t]))
     s.append('-- The settings rows that the programs read at row 0 (and the conversion writes into). The master is at the program\'s')
     s.append("-- database edition (Family_DB_Edition, Global_DB_Edition), as the start's upgrade check reads it.")
-    s.append("INSERT INTO [tbl_startup] ([Version]) VALUES ('%s');" % ('14.36' if db=='F' else '14.001'))
+    if db=='F': s.append("INSERT INTO [tbl_startup] ([Version]) VALUES ('14.36');")
+    else: s.append("-- A compacting every 20 starts (Check_if_Upgrade_is_Needed asks once the start count passes compacting_Total).")
+    if db=='G': s.append("INSERT INTO [tbl_startup] ([Version], [compacting_Total]) VALUES ('14.001', 20);")
     if db=='F': s.append('INSERT INTO [tbl_format_default] DEFAULT VALUES;')
     if db=='G':
         s.append("INSERT INTO [church_db_names] ([Church1], [Church2], [Church3], [Church4], [Church5], [Church6], [Church7]) VALUES ('Church 1', 'Church 2', 'Church 3', 'Church 4', 'Church 5', 'Church 6', 'Church 7');")
