@@ -1215,8 +1215,8 @@ Module Startup_Shutdown
 
             ' Everything from path selection to both database opens sits inside this loop, so a
             ' repeat pass rebuilds it from the current Restart_Program and Cloud_Active values.
-            ' The loop ends only when Restart_in_evaluation_mode returns -1, and that call closes
-            ' both connections first.
+            ' The loop repeats when Restart_in_evaluation_mode returns -1 (evaluation chosen), and
+            ' that call closes both connections first.
             Do
                 Set_Path2()
                 setup_DropBox()
@@ -1233,7 +1233,7 @@ Module Startup_Shutdown
                 DB_Central_Control_Family.Open_Database()
                 CursorBusy()
                 Setup_Registration_Edition_Mode()
-            Loop Until Restart_in_evaluation_mode() = -1
+            Loop While Restart_in_evaluation_mode() = -1
             ' The upgrade check needs both databases open, so it runs after the startup loop.
             ' Update checks and backups run only after the databases match this edition.
             Check_if_Upgrade_is_Needed()
@@ -2937,7 +2937,7 @@ No_Update:
         local_Data_Saving_Folder = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\"
         ' The default data folder is on the Windows system drive: "C:\Windows\system32" gives
         ' "C:\" plus the fixed folder name.
-        default_drive = System.Environment.SystemDirectory.Substring(0, 3) & "Pastoral_Care_Data\"
+        default_drive = Left(System.Environment.SystemDirectory, 3) & "Pastoral_Care_Data\"
 
         file_name = Application.StartupPath & "\USB_Deployment.Dat"
         If File.Exists(file_name) Then

@@ -2871,8 +2871,10 @@ CREATE TABLE [tbl_weekly_project] (
     [Weekly_project] TEXT
 );
 
--- The settings rows that the programs read at row 0 (and the conversion writes into).
-INSERT INTO [tbl_startup] DEFAULT VALUES;
+-- The settings rows that the programs read at row 0 (and the conversion writes into). The master is at the program's
+-- database edition (Family_DB_Edition, Global_DB_Edition), as the start's upgrade check reads it.
+INSERT INTO [tbl_startup] ([Version]) VALUES ('14.36');
+INSERT INTO [tbl_format_default] DEFAULT VALUES;
 
 CREATE VIEW [qry_alert_asset_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
