@@ -435,6 +435,45 @@ Partial Public Class Link_B_Student_Class_Pickup
     ''' <summary>
     ''' Only acts when the Student_DB tab (index 1) is showing.
     ''' </summary>
+    ' The link list (tab 0) and the visitor list (tab 2) take the selection as Student_DB_Change
+    ' does for tab 1: the other student lists are cleared and only their own panel is enabled.
+    Sub Link_Files_Change()
+        If Link_files.SelectedIndex > -1 And Student_Tab.SelectedIndex = 0 Then
+            Student_DB.SelectedIndex = -1
+            Student_Visitor.SelectedIndex = -1
+            Current_loaded_Student2_index = -1
+            Current_loaded_Student3_index = -1
+            Panel_Link_Files.Enabled = True
+            Panel_Student_DB.Enabled = False
+            Panel_Student_Visitor.Enabled = False
+        End If
+    End Sub
+    Sub Student_Visitor_Change()
+        If Student_Visitor.SelectedIndex > -1 And Student_Tab.SelectedIndex = 2 Then
+            Student_DB.SelectedIndex = -1
+            Link_files.SelectedIndex = -1
+            Current_loaded_Student1_index = -1
+            Current_loaded_Student2_index = -1
+            Panel_Link_Files.Enabled = False
+            Panel_Student_DB.Enabled = False
+            Panel_Student_Visitor.Enabled = True
+        End If
+    End Sub
+    ' Shows the first pickup tab that holds a tick (family, then all families, then visiting).
+    Sub Reset_Step3()
+        If Tab3_Select.Checked = False Then Exit Sub
+        If Pickup_Family_File.CheckedItems.Count > 0 Then
+            Pickup_Tab.SelectedIndex = 0
+        ElseIf Pickup_PC.CheckedItems.Count > 0 Then
+            Pickup_Tab.SelectedIndex = 1
+        ElseIf Pickup_Visitor.CheckedItems.Count > 0 Then
+            Pickup_Tab.SelectedIndex = 2
+        ElseIf Pickup_Family_File.Items.Count > 0 Then
+            Pickup_Tab.SelectedIndex = 0
+        Else
+            Pickup_Tab.SelectedIndex = 1
+        End If
+    End Sub
     Sub Student_DB_Change()
         Dim student_id As Integer
         Dim Student_Person_ID As Integer

@@ -233,4 +233,59 @@ Module Sign_In_Out_Module_Code
 
     End Function
 
+    ' The Classroom Manager's grid (Main_Menu_Load_Now's columns: 1 portrait, 6 custody, 7 protection
+    ' order, 8 family violence, 12 notes, 13 medical) refreshed after a properties dialog. Each
+    ' returns True (or -1) only when that dialog reported the change.
+    Public Function Update_Main_Menu_Alerts(Students As DataGridView, student_id As Integer, mode As Integer) As Boolean
+        If CRM_Student_Alert_Change <> True And CRM_Student_Notes_Change <> True Then Return False
+        If mode = 1 Then
+            OpenSV("SELECT * FROM [Tbl_Sign_Student_Online] Where [Student_Id]=" & student_id & ";")
+        Else
+            OpenSV("SELECT * FROM [Tbl_Sign_Student_Offline] Where [Student_Id]=" & student_id & ";")
+        End If
+        If MaxRowSV = -1 Then Return False
+        With Students.Rows(Students.CurrentRow.Index)
+            .Cells(6).Value = ViewSV("custody_Alert", 0)
+            .Cells(7).Value = ViewSV("Protection_Order", 0)
+            .Cells(8).Value = ViewSV("Family_Violence", 0)
+            .Cells(12).Value = ViewSV("Notes", 0)
+            .Cells(13).Value = ViewSV("Medical", 0)
+        End With
+        Return True
+    End Function
+    Public Function Update_Main_Menu_Images_OnLine(Students As DataGridView, person_id As Integer, Preview_image As PictureBox) As Boolean
+        Update_Sign_In_Out_Images_OnLine(Students, person_id, Preview_image, -3)
+        Return CRM_Student_Portrait_Change = True
+    End Function
+    Public Function Update_Main_Menu_Images_OffLine(Students As DataGridView, student_id As Integer, Preview_image As PictureBox) As Boolean
+        Update_Sign_In_Out_Images_OffLine(Students, student_id, Preview_image, -3)
+        Return CRM_Student_Portrait_Change = True
+    End Function
+    Public Function Update_Main_Menu_Class_Change() As Integer
+        If CRM_Student_Class_Change = True Or CRM_Student_Delete_Change = True Then Return -1
+        Return 0
+    End Function
+    Public Function Update_Main_Menu_Offline_Name_Change() As Integer
+        If CRM_Student_Offline_Name_Change = True Then Return -1
+        Return 0
+    End Function
+
+    ' Puts the student's name in PassA for the properties dialog's heading; 0 when the record is gone.
+    Public Function Obtain_Student_Online_Name(person_id As Integer) As Integer
+        PassA = Find_Person_Name_Online(person_id)
+        If PassA = "" Then
+            MsgBox("Unable to find this student's details.", vbInformation, Pc)
+            Return 0
+        End If
+        Return -1
+    End Function
+    Public Function Obtain_Student_Offline_Name(student_id As Integer) As Integer
+        PassA = Find_Person_Name_Offline(student_id)
+        If PassA = "" Then
+            MsgBox("Unable to find this student's details.", vbInformation, Pc)
+            Return 0
+        End If
+        Return -1
+    End Function
+
 End Module
