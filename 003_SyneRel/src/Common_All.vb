@@ -393,7 +393,7 @@ Module Common_All
         Try
             Dim di As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(FolderPath)
             Dim diar1 As System.IO.FileInfo()
-            diar1 = di.GetFiles(filter_c, SearchOption.TopDirectoryOnly)
+            diar1 = di.GetFiles(filter_c, IO.SearchOption.TopDirectoryOnly)
             FileCount = diar1.Length
         Catch ex As Exception
             FileCount = 0

@@ -493,12 +493,12 @@ Public Class Email_Main_Menu
     End Sub
 
     Private Sub TextColourToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TextColourToolStripMenuItem.Click
-        Set_TextControl_Colour(Email_Text, 0)
+        Email_common.Set_TextControl_Colour(Email_Text, 0)
         Email_Text.Focus()
     End Sub
 
     Private Sub TextBackgroundColourToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TextBackgroundColourToolStripMenuItem.Click
-        Set_TextControl_Colour(Email_Text, 1)
+        Email_common.Set_TextControl_Colour(Email_Text, 1)
         Email_Text.Focus()
     End Sub
 
@@ -1130,12 +1130,12 @@ lupe:
     End Sub
 
     Private Sub Context_Colour_Click(sender As Object, e As EventArgs) Handles Context_Colour.Click
-        Set_TextControl_Colour(Email_Text, 0)
+        Email_common.Set_TextControl_Colour(Email_Text, 0)
         Email_Text.Focus()
     End Sub
 
     Private Sub Context_Background_Click(sender As Object, e As EventArgs) Handles Context_Background.Click
-        Set_TextControl_Colour(Email_Text, 1)
+        Email_common.Set_TextControl_Colour(Email_Text, 1)
         Email_Text.Focus()
     End Sub
 

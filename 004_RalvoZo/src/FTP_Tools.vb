@@ -92,8 +92,6 @@ failed:
     End Sub
     Public Sub ChangeLocalFolder(folderName As String)
 
-        On Error GoTo fail_
-
         If (Left(folderName, 2) = "\\") Then
             ' If a full UNC path to a network directory is specified,
             ' use it directly to set the local working folder
@@ -118,7 +116,6 @@ fail_:
 
     End Sub
     Public Sub SendFile(fileName As String, append As Boolean)
-        On Error GoTo failed
 
         Dim afLocal As AbstractFile = Nothing
 

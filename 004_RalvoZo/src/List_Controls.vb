@@ -8,25 +8,25 @@ Module List_Controls
         If vl = -1 Then
             Combo_box.Items.Add(dt)
         Else
-            Combo_box.Items.Add(New Common_All.ItemData(CStr(dt), vl))
+            Combo_box.Items.Add(New ItemData(CStr(dt), vl))
         End If
     End Sub
 
     ''' <summary>
     ''' Returns Value1 of the item at pos, or of the selected item when pos is -1. Returns Nothing
-    ''' when nothing is selected. The item must be a Common_All.ItemData, so it must have been added
+    ''' when nothing is selected. The item must be a ItemData, so it must have been added
     ''' with a value.
     ''' </summary>
     Public Function ComboItemD(ByVal Combo_box As ComboBox, Optional ByVal pos As Integer = -1) As Object
         If pos = -1 Then
             If Combo_box.SelectedIndex > -1 Then
-                ComboItemD = (DirectCast(Combo_box.Items(Combo_box.SelectedIndex), Common_All.ItemData)).Value1
+                ComboItemD = (DirectCast(Combo_box.Items(Combo_box.SelectedIndex), ItemData)).Value1
             Else
                 ComboItemD = Nothing
             End If
 
         Else
-            ComboItemD = (DirectCast(Combo_box.Items(pos), Common_All.ItemData)).Value1
+            ComboItemD = (DirectCast(Combo_box.Items(pos), ItemData)).Value1
         End If
     End Function
 
@@ -34,7 +34,7 @@ Module List_Controls
         If vl = -1 Then
             list_box.Items.Add(dt)
         Else
-            list_box.Items.Add(New Common_All.ItemData(CStr(dt), vl))
+            list_box.Items.Add(New ItemData(CStr(dt), vl))
         End If
     End Sub
 
@@ -56,19 +56,19 @@ Module List_Controls
     End Function
 
     ''' <summary>
-    ''' Same rules as ComboItemD: the item must be a Common_All.ItemData, and the result is Nothing
+    ''' Same rules as ComboItemD: the item must be a ItemData, and the result is Nothing
     ''' when nothing is selected.
     ''' </summary>
     Public Function ListItemD(ByVal list_box As ListBox, Optional ByVal pos As Integer = -1) As Object
         If pos = -1 Then
             If list_box.SelectedIndex > -1 Then
-                ListItemD = (DirectCast(list_box.Items(list_box.SelectedIndex), Common_All.ItemData)).Value1
+                ListItemD = (DirectCast(list_box.Items(list_box.SelectedIndex), ItemData)).Value1
             Else
                 ListItemD = Nothing
             End If
 
         Else
-            ListItemD = (DirectCast(list_box.Items(pos), Common_All.ItemData)).Value1
+            ListItemD = (DirectCast(list_box.Items(pos), ItemData)).Value1
         End If
     End Function
     ''' <summary>
@@ -83,6 +83,23 @@ Module List_Controls
     ''' <summary>
     ''' A list entry that shows Description and carries one string, Value1.
     ''' </summary>
+    ''' <summary>
+    ''' A list entry that shows Description and carries one value.
+    ''' </summary>
+    Public Class ItemData
+        Public Value1 As Object
+        Public Description As String
+
+        Public Sub New(ByVal NewItem As String, ByVal First_Value As Object)
+            Value1 = First_Value
+            Description = NewItem
+        End Sub
+
+        Public Overrides Function ToString() As String
+            Return Description
+        End Function
+    End Class
+
     Public Class ItemData9
         Public Value1 As String
         Public Description As String

@@ -88,7 +88,7 @@ Public Class SMS_Contact
     End Sub
 
     Private Function SendSms() As String
-        Dim m_url As String = "https://api.smsglobal.com/http-api.php?action=sendsms&"
+        Dim m_url As String = Sms_Gateway_Address() & "http-api.php?action=sendsms&"
         Dim Request As Net.HttpWebRequest
         Dim Response As Net.WebResponse
         Dim ReqStream As IO.Stream

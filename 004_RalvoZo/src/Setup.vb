@@ -745,7 +745,7 @@ Public Class Setup
         If Len(Trim(Email_Address.Text)) > 0 Then
             ' An address that fails Test_Email_Format keeps the focus in the field. An empty
             ' address is allowed.
-            If Test_Email_Format(Trim(Email_Address.Text), 0) = 0 Then
+            If Email_common.Test_Email_Format(Trim(Email_Address.Text), 0) = 0 Then
                 e.Cancel = True
             End If
         End If
@@ -760,7 +760,7 @@ Public Class Setup
             If Len(sms_name1.Text) > 20 Then problem = True
             If InStr(sms_name1.Text, "@") > 0 Then problem = True
             If Len(Trim(sms_name1.Text)) > 0 Then
-                If Test_Email_Format(Trim(sms_name1.Text), -1) = -1 Then
+                If Email_common.Test_Email_Format(Trim(sms_name1.Text), -1) = -1 Then
                     problem = True
                 End If
             End If

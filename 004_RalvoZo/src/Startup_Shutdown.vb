@@ -219,6 +219,19 @@ Module Startup_Shutdown
     ''' </summary>
     Public Process1(11) As String
     Public Global_listbox As New ListBox
+    ' Read by the shared Common_All, Error_Control and Exception_Error modules
+    '---------------------------------------------------------------------
+    Public Error_Log_Path As String
+    Public History_Folder As String
+    Public PC_Cloud_Folder As String
+    Public Registered_Number As Integer
+    Public DB_Folder As String
+    Public New_Data() As String
+    Public Forced_Date_Format As String
+    Public Forced_Time_Format As String
+    Public Drop_Box_folder As String
+    Public Roster_Date_Ausy_USA As Integer
+    Public Sms_History_Path As String
     Public Sub main()
         ' Apply Scaling First
         Try
@@ -606,7 +619,9 @@ L1:
         ' Every data path is built from local_data_drive, so find_local_drive must have run first.
         path = local_data_drive & Pastoral_Care_Folder & local_PC_Data_Folder
         History_path = local_data_drive & Pastoral_Care_Folder & local_PC_Data_Folder & "History\" ' C;\Pastoral Communicator\Data
+        Sms_History_Path = History_path
         local_setting_path = local_data_drive & Pastoral_Care_Folder & "Local_settings" & "\"
+        Error_Log_Path = local_setting_path
         Update_Path = local_data_drive & Update_Path_Folder
         ' Specific communicator system Paths added for different Modules within Pastoral Care
         '----------------------------------------------------------------------------------------------
