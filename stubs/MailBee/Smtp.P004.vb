@@ -1,0 +1,30 @@
+' Stand-in for MailBee (members 004 RalvoZo calls beyond 006's): the Smtp object's own subject and plain-text body, and Dispose.
+Namespace MailBee.SmtpMail
+
+    Partial Public Class Smtp
+        Implements IDisposable
+
+        Public Property Subject As String
+            Get
+                Return Message.Subject
+            End Get
+            Set(value As String)
+                Message.Subject = value
+            End Set
+        End Property
+
+        Public Property BodyPlainText As String
+            Get
+                Return Message.BodyPlainText
+            End Get
+            Set(value As String)
+                Message.BodyPlainText = value
+            End Set
+        End Property
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Abort()
+        End Sub
+    End Class
+
+End Namespace
