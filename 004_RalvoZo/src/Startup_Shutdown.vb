@@ -578,7 +578,7 @@ Module Startup_Shutdown
         ' backslash kept.
         local_Data_Saving_Folder = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\"
         ' check software is on USB Delpoyment
-        Dim path_file As String = (String.Concat(System.Environment.SystemDirectory.Substring(0, 3), "Pastoral_Care_Data\"))
+        Dim path_file As String = (String.Concat(Left(System.Environment.SystemDirectory, 3), "Pastoral_Care_Data\"))
         Dim path1_file As String = Application.StartupPath & "\USB_Deployment.Dat"
         If File.Exists(path1_file) Then
             Dim test_path As String = Application.StartupPath
