@@ -7,7 +7,7 @@ Imports MailBee
 Imports MailBee.Mime
 Module FTP_Tools
     Private m_localFolder As AbstractFolder = New DiskFolder(".")
-    Private WithEvents m_client As New FtpClient()
+    Public WithEvents m_client As New FtpClient()
     Private m_method As AuthenticationMethod = Nothing
     Private m_debug As Boolean = True
     Private m_prompt As Boolean = True
@@ -91,6 +91,7 @@ fail_:
 failed:
     End Sub
     Public Sub ChangeLocalFolder(folderName As String)
+
 
         If (Left(folderName, 2) = "\\") Then
             ' If a full UNC path to a network directory is specified,

@@ -1,9 +1,7 @@
-' Stand-in for MailBee (members 004 RalvoZo calls beyond 006's): the Smtp object's own subject and plain-text body, and Dispose.
+' Stand-in for MailBee (members 004 RalvoZo calls beyond 006's): the Smtp object's own subject and plain-text body.
 Namespace MailBee.SmtpMail
 
     Partial Public Class Smtp
-        Implements IDisposable
-
         Public Property Subject As String
             Get
                 Return Message.Subject
@@ -21,10 +19,6 @@ Namespace MailBee.SmtpMail
                 Message.BodyPlainText = value
             End Set
         End Property
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Abort()
-        End Sub
     End Class
 
 End Namespace
