@@ -184,7 +184,7 @@ Public Class Update_Check
                 MsgBox("Unable to reach the update server, please check your Internet connection", MsgBoxStyle.Information, Pc)
             End If
         End If
-        Close()
+        BeginInvoke(New MethodInvoker(AddressOf Close))
     End Sub
 
     Private Sub Update_Check_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed

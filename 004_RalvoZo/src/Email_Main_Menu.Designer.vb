@@ -173,6 +173,7 @@ Partial Class Email_Main_Menu
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Email_Text, Me.TabControl1, Me.Available_list, Me.tag_label, Me.Include_Lists, Me.Include_Contacts, Me.Send_Method, Me.Email_Priotity, Me.ReadReceipt, Me.Subject, Me.focus_hidden, Me.Focus_Object, Me.ToolStrip1})
         Me.KeyPreview = True
         Me.Name = "Email_Main_Menu"
+        Me.Tag = "Email_Main_Menu"
         Me.Text = "Email"
         Me.ResumeLayout(False)
         Me.PerformLayout()

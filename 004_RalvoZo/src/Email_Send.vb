@@ -192,7 +192,7 @@ Public Class Email_Send
                 Loop
                 Send_Email_Now(mailer)
                 Application.DoEvents()
-                Me.Dispose()
+                Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
                 Exit Sub
             End If
 
@@ -405,13 +405,13 @@ Public Class Email_Send
             Do Until timer_length < timer()
                 Application.DoEvents()
             Loop
-            Me.Dispose()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
             CursorFree()
         Catch ex1 As Exception
             Dim tc As String
             tc = ""
             err("Email Send Window Shown", ex1, tc, 0)
-            Me.Dispose()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
             Exit Sub
         End Try
     End Sub
@@ -660,8 +660,8 @@ out1:
             If Dir(History_path & pos & ".eml") <> "" Then
                 Kill(History_path & pos & ".eml")
             End If
-            If IO.File.Exists(History_path & "Email_history_pos.dat") Then
-                Kill(History_path & "Email_history_pos.dat")
+            If IO.File.Exists(History_path & "Email_History_pos.dat") Then
+                Kill(History_path & "Email_History_pos.dat")
             End If
             Dim email_history_record As email_log_Date
             email_history_record.Date_Done = Now
@@ -672,7 +672,7 @@ out1:
             FileClose(1)
             Dim SW As IO.StreamWriter
 
-            SW = New IO.StreamWriter(History_path & "Email_history_pos.dat")
+            SW = New IO.StreamWriter(History_path & "Email_History_pos.dat")
             SW.WriteLine(pos)
             SW.Close()
             SW.Dispose()

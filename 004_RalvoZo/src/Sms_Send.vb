@@ -91,11 +91,11 @@ Public Class Sms_Send
                 Sms_Error_catch.error_box.Items.AddRange(Failed.ToArray)
                 Sms_Error_catch.ShowDialog()
             End If
-            Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose))
         Catch ex As Exception
             CursorFree()
             err("SMS send window shown", ex, "", 0)
-            Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose))
         End Try
     End Sub
 
