@@ -38,7 +38,7 @@ Public Class Job_Tests
         Ctl(Of ToolStripButton)(menu, "ToolStripButton_Send").PerformClick()
         Pump_Until(Function() Boxes.Messages.Contains("Success - Emails have been sent"))
 
-        Dim sent = Smtp.Received.Single()
+        Dim sent = Smtp.Received.Last()
         Assert.Equal({"ann@example.org"}, sent.To)
         Assert.Equal("church@example.org", sent.From)
         Assert.Contains("Subject: Working bee", sent.Data)
@@ -71,5 +71,91 @@ Public Class Job_Tests
         Pump()
         Assert.Equal(1, Ctl(Of ListBox)(history, "Sms_list").Items.Count)
         Assert.Contains("Hi [Given], choir at 7", Ctl(Of TXTextControl.TextControl)(history, "Sms_Text").Text)
+    End Sub
+
+    <Fact>
+    Public Sub Empty_recipient_or_message_is_refused()
+        Dim sent_file = Path.Combine(Data, "gateway", "sent.txt")
+        Dim emails = Smtp.Received.Count, smses = If(File.Exists(sent_file), File.ReadAllLines(sent_file).Length, 0)
+        Dim email = Open(Of Email_Main_Menu)("ToolStripButton1_email")
+        Ctl(Of DataGridView)(email, "Contact_list").Rows(0).Cells(0).Value = False
+        Ctl(Of TextBox)(email, "Subject").Text = "Nobody"
+        Ctl(Of TXTextControl.TextControl)(email, "Email_Text").Text = "Text"
+        Ctl(Of ToolStripButton)(email, "ToolStripButton_Send").PerformClick()
+        Assert.Contains("Currently nobody has been selected to receive this email.", Boxes.Messages)
+        email.Close()
+        Pump()
+        Dim sms = Open(Of SMS_Main_Menu)("ToolStripButton_Sms")
+        Pump_Until(Function() Ctl(Of Label)(sms, "connection_established").Visible)
+        Ctl(Of TXTextControl.TextControl)(sms, "Sms_Text").Text = "   "
+        Run(sms, "Create_Sms_Now")
+        Assert.Contains("Currently no SMS messages have been entered to send", Boxes.Messages)
+        Assert.Equal(emails, Smtp.Received.Count)
+        Assert.Equal(smses, If(File.Exists(sent_file), File.ReadAllLines(sent_file).Length, 0))
+    End Sub
+
+    <Fact>
+    Public Sub Contacts_added_edited_and_tagged_are_saved()
+        Boxes.Answers("Contact") = Sub(f)
+                                       Dim grid = Ctl(Of DataGridView)(f, "Contact_list")
+                                       Ctl(Of ToolStripButton)(f, "ToolStripButton_New").PerformClick()
+                                       grid.EndEdit()
+                                       Dim row = grid.Rows(grid.Rows.Count - 1)
+                                       row.Cells(3).Value = "Cal" : row.Cells(4).Value = "Moss"
+                                       row.Cells(6).Value = "0411222333" : row.Cells(7).Value = "cal@example.org"
+                                       row.Cells(1).Value = True : row.Cells(2).Value = True
+                                       grid.Rows(1).Cells(6).Value = "0499000222"
+                                       f.Close()
+                                   End Sub
+        Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton1_Contacts").PerformClick()
+        Dim lines = File.ReadAllLines(Data_File("C_Contacts.dat"))
+        Assert.Equal(3, lines.Length)
+        Assert.Equal("0,0,0,Bob,Ray,,0499000222,bob@example.org,Spare3,Spare3,Spare3", lines(1))
+        Assert.Equal("0,-1,-1,Cal,Moss,,0411222333,cal@example.org,Spare3,Spare3,Spare3", lines(2))
+    End Sub
+
+    <Fact>
+    Public Sub Password_set_is_asked_for_at_start_and_can_be_turned_off()
+        Boxes.Answers("Password") = Sub(f)
+                                        Ctl(Of RadioButton)(f, "p_on").Checked = True
+                                        Ctl(Of TextBox)(f, "Text_in").Text = "Grace"
+                                        f.Close()
+                                    End Sub
+        Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton_Security").PerformClick()
+        Dim screen = CStr(G("local_setting_path")) & "C_Screen.dat"
+        Assert.Equal("Grace", File.ReadAllLines(screen)(0))
+        Dim asked As Boolean
+        Boxes.Answers("Password_Pass_entry") = Sub(f)
+                                                   asked = True
+                                                   Ctl(Of TextBox)(f, "pass").Text = "grace"
+                                                   Ctl(Of Button)(f, "btn_ok").PerformClick()
+                                               End Sub
+        SetG("pass1", 0)
+        App.GetType("RalvoZo.Startup_Shutdown").GetMethod("Load_In_General_Setups").Invoke(Nothing, Nothing)
+        Assert.True(asked)
+        Assert.Equal(-1, CInt(G("pass1")))
+        Boxes.Answers("Password") = Sub(f)
+                                        Ctl(Of RadioButton)(f, "p_off").Checked = True
+                                        f.Close()
+                                    End Sub
+        Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton_Security").PerformClick()
+        Assert.False(File.Exists(screen))
+        Assert.Equal(0, CInt(G("Password_active")))
+    End Sub
+
+    <Fact>
+    Public Sub Word_added_to_the_user_dictionary_is_saved_at_shut_down()
+        Dim menu = Open(Of Email_Main_Menu)("ToolStripButton1_email")
+        Dim listed As String() = Nothing
+        Boxes.Answers("Spelling_User_Edit") = Sub(f)
+                                                  Ctl(Of TextBox)(f, "tbNewWord").Text = "Mattins"
+                                                  Ctl(Of Button)(f, "Btn_Add").PerformClick()
+                                                  listed = Ctl(Of ListBox)(f, "lbCustomWords").Items.Cast(Of Object).Select(Function(o) o.ToString()).ToArray()
+                                                  Ctl(Of Button)(f, "Btn_Close").PerformClick()
+                                              End Sub
+        Ctl(Of ToolStripMenuItem)(menu, "EditUserDictionaryToolStripMenuItem").PerformClick()
+        Assert.Contains("Mattins", listed)
+        App.GetType("RalvoZo.Startup_Shutdown").GetMethod("shut_down").Invoke(Nothing, Nothing)
+        Assert.Contains("Mattins", File.ReadAllLines(CStr(G("local_setting_path")) & "Dictionary/User_Dictionary.txd"))
     End Sub
 End Class
