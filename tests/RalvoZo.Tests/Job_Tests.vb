@@ -158,4 +158,40 @@ Public Class Job_Tests
         App.GetType("RalvoZo.Startup_Shutdown").GetMethod("shut_down").Invoke(Nothing, Nothing)
         Assert.Contains("Mattins", File.ReadAllLines(CStr(G("local_setting_path")) & "Dictionary/User_Dictionary.txd"))
     End Sub
+
+    ''' <summary>A list file as the church office exports it: fixed records of tag, family flag, type, given, surname, number.</summary>
+    Structure List_Record
+        Dim tag As Integer
+        Dim family_group As Integer
+        <VBFixedString(20)> Dim E_type As String
+        <VBFixedString(30)> Dim E_Name As String
+        <VBFixedString(30)> Dim E_Surname As String
+        <VBFixedString(80)> Dim E_Data As String
+    End Structure
+
+    <Fact>
+    Public Sub Import_file_installs_its_lists_for_the_SMS_window()
+        Dim source = Path.Combine(Data, "export")
+        Directory.CreateDirectory(source)
+        File.WriteAllText(Path.Combine(source, "RALVOZO_EXPORT.DAT"), "export")
+        Dim record As New List_Record With {.tag = -1, .E_type = "Mobile", .E_Name = "Dee", .E_Surname = "Finn", .E_Data = "0422333444"}
+        FileOpen(1, Path.Combine(source, "Youth.sms"), OpenMode.Random, OpenAccess.Write, , Len(record))
+        FilePut(1, record, 1)
+        FileClose(1)
+        Dim zip = Path.Combine(Data, "import.zip")
+        IO.Compression.ZipFile.CreateFromDirectory(source, zip)
+        ' The import button's own steps after its file chooser: check the package, unpack it, let Import_load install it.
+        Assert.Equal(0, Program.Main_Menu.Test_Zip(zip))
+        IO.Compression.ZipFile.ExtractToDirectory(zip, CStr(G("upload_path")).Replace("\", "/"))
+        Boxes.Answers("Import_load") = Sub(f) Ctl(Of Button)(f, "btn_load").PerformClick()
+        DefaultForm("Import_load").ShowDialog()
+        Assert.Equal(-1, CInt(G("pass1")))
+        Run(Program.Main_Menu, "Load_lists")
+        Assert.True(File.Exists(CStr(G("lists_path")) & "Youth.sms"))
+        Dim lists = Ctl(Of ListBox)(Program.Main_Menu, "Sms_List")
+        lists.SelectedIndex = lists.Items.Cast(Of Object).ToList().FindIndex(Function(o) o.ToString() = "Youth")
+        Dim sms = Open(Of SMS_Main_Menu)("ToolStripButton_Sms")
+        Dim row = Ctl(Of DataGridView)(sms, "Group_List").Rows(0)
+        Assert.Equal({"Finn", "Dee", "0422333444"}, {row.Cells(1).Value, row.Cells(2).Value, row.Cells(4).Value})
+    End Sub
 End Class
