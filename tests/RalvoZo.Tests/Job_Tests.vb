@@ -57,6 +57,7 @@ Public Class Job_Tests
     Public Sub Sms_goes_to_the_gateway_with_the_balance_read_first_and_into_the_history()
         Dim menu = Open(Of SMS_Main_Menu)("ToolStripButton_Sms")
         Assert.True(Pump_Until(Function() CSng(G("Sms_Credit_Available")) = 5.0F))
+        Ctl(Of CheckBox)(menu, "Include_Lists").Checked = False
         Ctl(Of TXTextControl.TextControl)(menu, "Sms_Text").Text = "Hi [Given], choir at 7"
         Run(menu, "Create_Sms_Now")
         Pump()
