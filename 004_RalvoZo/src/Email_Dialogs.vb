@@ -154,22 +154,14 @@ End Class
 
 ''' <summary>
 ''' The update check asked for from the main menu: it runs the start-up check at once, whatever
-''' the days since the last one, and says so when no newer version is found.
+''' the days since the last one, and says so when no newer version is found. It opens no window
+''' of its own, since under Mono a dialog that has Update_Window open and closed inside it never
+''' closes.
 ''' </summary>
 Public Class Update_Check
     Inherits System.Windows.Forms.Form
-    Friend WithEvents label_status As New Label With {.Text = "Checking for updates...", .AutoSize = False}
 
-    Public Sub New()
-        Text = "Check for Updates"
-        ClientSize = New Size(300, 60)
-        StartPosition = FormStartPosition.CenterParent
-        label_status.SetBounds(12, 20, 276, 20)
-        Controls.Add(label_status)
-    End Sub
-
-    Private Sub Update_Check_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        Application.DoEvents()
+    Public Shadows Function ShowDialog() As DialogResult
         Dim auto As Integer = Updates_Auto
         If File.Exists(path & "Update_Last_Check.dat") Then File.Delete(path & "Update_Last_Check.dat")
         If File.Exists(Update_Path & Update_File_Info) Then File.Delete(Update_Path & Update_File_Info)
@@ -184,12 +176,8 @@ Public Class Update_Check
                 MsgBox("Unable to reach the update server, please check your Internet connection", MsgBoxStyle.Information, Pc)
             End If
         End If
-        BeginInvoke(New MethodInvoker(AddressOf Close))
-    End Sub
-
-    Private Sub Update_Check_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        Dispose()
-    End Sub
+        Return DialogResult.OK
+    End Function
 End Class
 
 ''' <summary>

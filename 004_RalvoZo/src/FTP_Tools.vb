@@ -28,13 +28,26 @@ Module FTP_Tools
         Exit Sub
 Not_successful:
     End Sub
+    ''' <summary>
+    ''' Connects to the named records server, or to the one Update_Server.dat beside the program
+    ''' names as host or host:port, so a run can point it at this machine.
+    ''' </summary>
+    Private Sub Connect_Server(host As String)
+        Dim setting As String = root_path & "Update_Server.dat"
+        If System.IO.File.Exists(setting) Then
+            Dim parts() As String = Trim(System.IO.File.ReadAllLines(setting)(0)).Split(":"c)
+            m_client.Connect(parts(0), If(parts.Length > 1, CInt(parts(1)), 21))
+        Else
+            m_client.Connect(host)
+        End If
+    End Sub
     Public Sub Connect(provider As Integer)
         m_client.Timeout = 60
 
         'Connect to FTP Server
         If provider = 3 Then
             Try
-                m_client.Connect("ftp.records.example")
+                Connect_Server("ftp.records.example")
                 Dim username As String = "download@records.example"
                 Dim pass As String = "<download-password>"
                 m_client.Login(username, pass)
@@ -44,7 +57,7 @@ Not_successful:
 
         If provider = 4 Then
             Try
-                m_client.Connect("ftp.records.example")
+                Connect_Server("ftp.records.example")
                 Dim username As String = "upload@records.example"
                 Dim pass As String = "<upload-password>"
                 m_client.Login(username, pass)

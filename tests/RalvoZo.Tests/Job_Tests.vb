@@ -195,4 +195,23 @@ Public Class Job_Tests
         Dim row = Ctl(Of DataGridView)(sms, "Group_List").Rows(0)
         Assert.Equal({"Finn", "Dee", "0422333444"}, {row.Cells(1).Value, row.Cells(2).Value, row.Cells(4).Value})
     End Sub
+
+    <Fact>
+    Public Sub Update_check_offers_the_version_on_the_records_server()
+        Dim records = Path.Combine(Data, "records")
+        Directory.CreateDirectory(Path.Combine(records, "SOLTEREL"))
+        File.WriteAllLines(Path.Combine(records, "SOLTEREL", "SOLTEREL_Versions.dat"), {"SOLTEREL", "90", "COMMUNICATOR", "7"})
+        Dim server As New Ftp_Server(records)
+        File.WriteAllText(CStr(G("root_path")) & "Update_Server.dat", "127.0.0.1:" & server.Port)
+        Directory.CreateDirectory(CStr(G("Update_Path")).Replace("\", "/"))
+        Dim offered As String = Nothing
+        Boxes.Answers("Update_Window") = Sub(f)
+                                             offered = Ctl(Of Label)(f, "net_v").Text
+                                             Ctl(Of Button)(f, "btn_ask").PerformClick()
+                                         End Sub
+        Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton_Update").PerformClick()
+        Assert.Equal("4.0.0.007", offered)
+        Assert.Equal(2, CInt(G("pass1")))
+        Assert.True(File.Exists(Data_File("Update_Last_Check.dat")))
+    End Sub
 End Class

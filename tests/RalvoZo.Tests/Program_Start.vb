@@ -211,3 +211,75 @@ Public Class Smtp_Listener
         Loop
     End Sub
 End Class
+
+''' <summary>An FTP server on 127.0.0.1 serving a folder (passive mode, reading only): the records server of the update check.</summary>
+Public Class Ftp_Server
+    Public ReadOnly Port As Integer
+    Private ReadOnly Root As String
+    Private ReadOnly Listener As New TcpListener(IPAddress.Loopback, 0)
+
+    Public Sub New(root As String)
+        Me.Root = root
+        Listener.Start()
+        Port = CType(Listener.LocalEndpoint, IPEndPoint).Port
+        Dim t As New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
+        t.Start()
+    End Sub
+
+    Private Sub Serve()
+        Do
+            Dim client = Listener.AcceptTcpClient()
+            Dim t As New Threading.Thread(Sub() Session(client)) With {.IsBackground = True}
+            t.Start()
+        Loop
+    End Sub
+
+    Private Sub Session(client As TcpClient)
+        Using stream = client.GetStream()
+            Dim reader As New StreamReader(stream, Encoding.ASCII)
+            Dim writer As New StreamWriter(stream, Encoding.ASCII) With {.AutoFlush = True, .NewLine = vbCrLf}
+            Dim folder As String = "/"
+            Dim passive As TcpListener = Nothing
+            writer.WriteLine("220 ready")
+            Do
+                Dim line = reader.ReadLine()
+                If line Is Nothing Then Exit Do
+                Dim sp = line.IndexOf(" "c)
+                Dim cmd = If(sp < 0, line, line.Substring(0, sp)).ToUpperInvariant()
+                Dim arg = If(sp < 0, "", line.Substring(sp + 1))
+                Dim target = If(arg.StartsWith("/"), arg, folder.TrimEnd("/"c) & "/" & arg)
+                Dim local = Path.Combine(Root, target.TrimStart("/"c))
+                Select Case cmd
+                    Case "USER" : writer.WriteLine("331 password please")
+                    Case "PASS" : writer.WriteLine("230 logged in")
+                    Case "PWD" : writer.WriteLine("257 """ & folder & """")
+                    Case "CWD"
+                        If Directory.Exists(local) Then folder = target : writer.WriteLine("250 ok") Else writer.WriteLine("550 no such folder")
+                    Case "PASV"
+                        passive = New TcpListener(IPAddress.Loopback, 0)
+                        passive.Start()
+                        Dim p = CType(passive.LocalEndpoint, IPEndPoint).Port
+                        writer.WriteLine("227 Entering Passive Mode (127,0,0,1," & (p \ 256) & "," & (p Mod 256) & ")")
+                    Case "RETR", "NLST", "LIST"
+                        Dim data As Byte()
+                        If cmd = "RETR" Then
+                            If Not File.Exists(local) Then writer.WriteLine("550 no such file") : Continue Do
+                            data = File.ReadAllBytes(local)
+                        Else
+                            Dim dir = If(Directory.Exists(local), local, Path.Combine(Root, folder.TrimStart("/"c)))
+                            data = Encoding.ASCII.GetBytes(String.Join("", Directory.GetFiles(dir).Select(Function(f) Path.GetFileName(f) & vbCrLf)))
+                        End If
+                        writer.WriteLine("150 sending")
+                        Using d = passive.AcceptTcpClient(), ds = d.GetStream()
+                            ds.Write(data, 0, data.Length)
+                        End Using
+                        passive.Stop()
+                        writer.WriteLine("226 done")
+                    Case "QUIT" : writer.WriteLine("221 bye") : Exit Do
+                    Case Else : writer.WriteLine("200 ok")
+                End Select
+            Loop
+        End Using
+        client.Close()
+    End Sub
+End Class
