@@ -40,7 +40,7 @@ Public Class Job_Tests
 
         Dim sent = Smtp.Received.Last()
         Assert.Equal({"ann@example.org"}, sent.To)
-        Assert.Equal("church@example.org", sent.From)
+        Assert.Equal(CStr(G("Email_Address_D")), sent.From)
         Assert.Contains("Subject: Working bee", sent.Data)
         Assert.Contains("notice.txt", sent.Data)
         Assert.Contains("Dear Ann, see the notice.", sent.Data)
@@ -213,5 +213,40 @@ Public Class Job_Tests
         Assert.Equal("4.0.0.007", offered)
         Assert.Equal(2, CInt(G("pass1")))
         Assert.True(File.Exists(Data_File("Update_Last_Check.dat")))
+    End Sub
+
+    <Fact>
+    Public Sub Provider_setup_and_test_email_through_the_setup_window()
+        Dim provider As String = Nothing
+        Boxes.Answers("Email_Providers") = Sub(f)
+                                               Ctl(Of ListBox)(f, "Smtp").SelectedIndex = 1
+                                               Ctl(Of Button)(f, "Btn_Close").PerformClick()
+                                           End Sub
+        Boxes.Answers("Email_Test") = Sub(f)
+                                          Ctl(Of TextBox)(f, "Entry").Text = "pastor@example.org"
+                                          Ctl(Of Button)(f, "btn_OK").PerformClick()
+                                      End Sub
+        Boxes.Answers("Setup") = Sub(f)
+                                     Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 1
+                                     Ctl(Of Button)(f, "Btn_Common").PerformClick()
+                                     provider = Ctl(Of TextBox)(f, "SMTP").Text
+                                     Ctl(Of TextBox)(f, "SMTP").Text = "127.0.0.1"
+                                     Ctl(Of CheckBox)(f, "Auto_Port_SSL").Checked = False
+                                     Ctl(Of TextBox)(f, "Port").Text = Smtp.Port.ToString()
+                                     Ctl(Of TextBox)(f, "Email_Address").Text = "office@example.org"
+                                     Ctl(Of TextBox)(f, "Email_Name").Text = "Parish Office"
+                                     Ctl(Of Button)(f, "btn_Email_Test").PerformClick()
+                                     Ctl(Of Button)(f, "Btn_Close").PerformClick()
+                                 End Sub
+        Dim emails = Smtp.Received.Count
+        Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton_Setup").PerformClick()
+
+        Assert.Equal("mail.bigpond.com", provider)
+        Assert.Equal(emails + 1, Smtp.Received.Count)
+        Dim sent = Smtp.Received.Last()
+        Assert.Equal({"pastor@example.org"}, sent.To)
+        Assert.Contains("Subject: Test Email From Pastoral Care", sent.Data)
+        Dim setup = File.ReadAllLines(Data_File("Email_Setup.dat"))
+        Assert.Equal({"127.0.0.1", Smtp.Port.ToString(), "office@example.org", "Parish Office"}, {setup(0), setup(9), setup(11), setup(12)})
     End Sub
 End Class

@@ -140,7 +140,8 @@ Public Class Dialogs
             ElseIf Answers.ContainsKey(name) Then
                 Dim answer = Answers(name)
                 Answers.Remove(name)
-                answer(f)
+                ' Answered after this tick ends, so that the dialogs the answer opens get answered too.
+                f.BeginInvoke(New Action(Sub() answer(f)))
             End If
         Next
     End Sub
