@@ -62,11 +62,10 @@ Public Class Job_Tests
         Run(menu, "Create_Sms_Now")
         Pump()
 
-        Dim lines = File.ReadAllLines(Path.Combine(Data, "gateway", "sent.txt"))
-        Assert.Single(lines)
-        Assert.Equal({"1", "church", "0400000000", "0412345678", "", "Hi Ann, choir at 7"}, lines(0).Split(ControlChars.Tab))
+        Dim sent = File.ReadAllLines(Path.Combine(Data, "gateway", "sent.txt")).Last().Split(ControlChars.Tab)
+        Assert.Equal({"church", "0400000000", "0412345678", "", "Hi Ann, choir at 7"}, sent.Skip(1))
         Assert.Contains("SMS messages have been sent", Boxes.Messages)
-        Assert.Equal("4.90", Post("credit-api.php", "user=church&password=secret").Split(";"c)(0).Substring(8))
+        Assert.Equal(4.9D, Decimal.Parse(Post("credit-api.php", "user=church&password=secret").Split(";"c)(0).Substring(8), Globalization.CultureInfo.InvariantCulture) + 0.1D * (CInt(sent(0)) - 1))
         Dim history As New Sms_History
         history.Show()
         Pump()
@@ -248,5 +247,26 @@ Public Class Job_Tests
         Assert.Contains("Subject: Test Email From Pastoral Care", sent.Data)
         Dim setup = File.ReadAllLines(Data_File("Email_Setup.dat"))
         Assert.Equal({"127.0.0.1", Smtp.Port.ToString(), "office@example.org", "Parish Office"}, {setup(0), setup(9), setup(11), setup(12)})
+    End Sub
+
+    <Fact>
+    Public Sub Daylight_saving_setting_is_kept_and_a_scheduled_SMS_carries_its_send_time()
+        Dim menu = Open(Of SMS_Main_Menu)("ToolStripButton_Sms")
+        Pump_Until(Function() Ctl(Of Label)(menu, "connection_established").Visible)
+        Ctl(Of CheckBox)(menu, "Include_Lists").Checked = False
+        Ctl(Of CheckBox)(menu, "Schedule").Checked = True
+        Boxes.Answers("Sms_Daylightsaving") = Sub(f)
+                                                  Ctl(Of CheckBox)(f, "Compensate").Checked = True
+                                                  Ctl(Of Button)(f, "btn_Close").PerformClick()
+                                              End Sub
+        Run(menu, "btn_Daylight_Click", menu, EventArgs.Empty)
+        Assert.Equal("1", File.ReadAllLines(Data_File("Daylight_Saving.dat"))(0))
+        Assert.Equal(1, CInt(G("Sms_Daylight_Saving")))
+        Ctl(Of DateTimePicker)(menu, "Schedule_Pick_Date").Value = Today.AddDays(1)
+        Ctl(Of TXTextControl.TextControl)(menu, "Sms_Text").Text = "Choir tomorrow"
+        Run(menu, "Create_Sms_Now")
+        Dim sent = File.ReadAllLines(Path.Combine(Data, "gateway", "sent.txt")).Last().Split(ControlChars.Tab)
+        Assert.Equal("Choir tomorrow", sent(5))
+        Assert.Matches("^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d$", sent(4))
     End Sub
 End Class
