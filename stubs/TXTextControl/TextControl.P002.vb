@@ -11,6 +11,7 @@ Namespace TXTextControl
         Draft = 2
         PrintLayout = 3
         WebView = 4
+        NormalMultiPage = 5
     End Enum
 
     Public Enum EditMode
