@@ -84,7 +84,7 @@ Namespace MailBee.Mime
             Next
         End Sub
 
-        Public ReadOnly Property AsString As String
+        Public Property AsString As String
             Get
                 Dim parts As New List(Of String)
                 For Each a In Me
@@ -92,6 +92,10 @@ Namespace MailBee.Mime
                 Next
                 Return String.Join(", ", parts)
             End Get
+            Set(value As String)
+                Clear()
+                AddFromString(value)
+            End Set
         End Property
 
         Public Overrides Function ToString() As String
