@@ -1,18 +1,14 @@
 ''' <summary>
-''' Name tags, three across: a person a row, with Retrieve_Report_Names2 putting a bracketed note on a second line while Name_Tag_Active is set, as Class_Room_Name_Tag_Label does for the class room (report 48).
+''' Name tags (48): Class_Room_Name_Tag_Label's name tags, laid out by the saved name tag format the label
+''' pre-flight picked (Name_Tag_Id), over the people's Master_Table (its Surname and Name columns); the class
+''' room's medical alert and pickup id lines (pass34, pass35) are class options and stay off here.
 ''' </summary>
 Public Class Name_Tag_Label
-    Inherits People_List_Report
+    Inherits Class_Room_Name_Tag_Label
 
     Public Sub New()
-        MyBase.New(2, 3, New Integer() {})
-    End Sub
-
-    Private Sub Name_Tag_Label_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
-        Name_Tag_Active = -1
-    End Sub
-
-    Private Sub Name_Tag_Label_ReportEnd(sender As Object, e As EventArgs) Handles Me.ReportEnd
-        Name_Tag_Active = 0
+        MyBase.New()
+        pass34 = 0
+        pass35 = 0
     End Sub
 End Class
