@@ -8,7 +8,9 @@ Imports GrapeCity.ActiveReports.SectionReportModel
 ''' and children names and the alphabetical label), the report's own sub reports below the names, and a page
 ''' footer with the page number. The sub reports read the row's people from Report_person_id,
 ''' Report_Given_Name and Report_surname_id, which Retrieve_Report_Names2 fills. Table_Switches names the
-''' data tables (Setup_Report_Data_Tables) that the sub reports read.
+''' data tables (Setup_Report_Data_Tables) that the sub reports read. A report whose rows come from elsewhere
+''' (registry, asset, roster, class room records) overrides Open_Tables and Next_Row; a statistics or group
+''' members report fills Stat_Rows (Add_Stat, Group_Members_By) and prints a row each.
 ''' </summary>
 Public Class People_List_Report
     Inherits SectionReport
