@@ -149,13 +149,25 @@ Public Class Bulk_Pickup_Email
             End If
             CursorBusy()
 
-            Email_SMS_load_Class_Students(Send_Email_Grid, 2, chk_Duplicates.Checked, Pickups_Missing, missing_label, Name_Sort)
+            Load_Recipients()
             CursorFree()
 
         Catch ex As Exception
             err("Pickup Bulk Load Students", ex, "", 0)
         End Try
     End Sub
+
+    ' The recipients and their grid layout (Pickup_Adult_Send_option): the class students' pickup
+    ' people here; the student, teacher and single-person email forms built on this one load theirs.
+    Protected Overridable Sub Load_Recipients()
+        Email_SMS_load_Class_Students(Send_Email_Grid, 2, chk_Duplicates.Checked, Pickups_Missing, missing_label, Name_Sort)
+    End Sub
+
+    Protected Overridable ReadOnly Property Send_Option As Integer
+        Get
+            Return 1
+        End Get
+    End Property
 
     Private Sub Individual_Email_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' These dialogs keep the tracking rows, the attachment list and the CC list. Disposing
@@ -530,7 +542,7 @@ Public Class Bulk_Pickup_Email
             pass10 = 0
             ' Set to 1 only while the shared creation dialog is open and put back to 0 straight
             ' after, so other callers of that dialog see 0.
-            Pickup_Adult_Send_option = 1
+            Pickup_Adult_Send_option = Send_Option
             Pickup_Plus_Bulk_Email_Create.ShowDialog()
             Pickup_Adult_Send_option = 0
 

@@ -565,6 +565,62 @@ line35:
             Call err("Sign_load_Class_Students", ex, cc, 0)
         End Try
     End Sub
+    ' One student's pickup people (mode 1 online, 2 visiting) with their mobile (Sw 1) or email (Sw 2),
+    ' ticked, in the grid layout of Email_SMS_load_Class_Students; those without go to Pickups_Missing.
+    Public Sub Email_SMS_load_Student_Pickups(Grid As DataGridView, Sw As Integer, student_id As Integer, mode As Integer, student_name As String, Pickups_Missing As ListBox)
+        Dim CLA2 As New ListBox
+        Grid.Rows.Clear()
+        Pickups_Missing.Items.Clear()
+        DB_Family_View_Single3.OpenSV3("Qry_Sign_Contact_Parent_OnLine")
+        DB_Family_View_Single4.OpenSV4("Qry_Sign_SMS_Email_Load")
+        DB_Family_View_Single6.OpenSV6("Qry_Sign_Contact_Parent_OffLine")
+        DB_Family_Edit_Single.OpenSE("Qry_Sign_Contact_Student_OffLine")
+        Email_Sms_Switch = -1
+        Sign_load_Pickup_People(student_id, mode, CLA2, New Label, Email_Sms_Switch, 0)
+        Email_Sms_Switch = 0
+        For pk = 0 To CLA2.Items.Count - 1
+            Dim ID As Integer = ListItemD5(CLA2, 1, pk)
+            Dim Person_id As Integer = ListItemD5(CLA2, 2, pk)
+            Dim mode2 As Integer = ListItemD5(CLA2, 3, pk)
+            Dim givenname As String = ListItemD5(CLA2, 4, pk)
+            Dim surname As String = ListItemD5(CLA2, 5, pk)
+            Dim N As String = ""
+            Dim found As Integer
+            If Sw = 1 Then found = Find_Current_Mobile_Number(N, ID, Person_id, mode2) Else found = Find_Current_Email_Address(N, ID, Person_id, mode2)
+            If found = True Then
+                Grid.Rows.Add(True, student_name, surname & " " & givenname, N, givenname, surname, ID)
+            Else
+                ListBuild15(Pickups_Missing, surname & " " & givenname, ID, Person_id, mode2)
+            End If
+        Next
+    End Sub
+
+    ' One teacher (person_id) with their mobile (Sw 1) or email (Sw 2), ticked, in the grid layout of
+    ' Email_SMS_load_Class_Teacher; without one they go to Teachers_Missing.
+    Public Sub Email_SMS_load_Teacher(Grid As DataGridView, Sw As Integer, person_id As Integer, Teachers_Missing As ListBox)
+        Grid.Rows.Clear()
+        Teachers_Missing.Items.Clear()
+        DB_Family_View_Single.OpenSV("SELECT * FROM [Qry_Registry_Connect_People] Where [Person_ID]=" & person_id & ";")
+        If MaxRowSV = -1 Then Exit Sub
+        Dim given As String = ViewSV("Name", 0)
+        Dim surname As String = ViewSV("Surname", 0)
+        Dim n As String = ""
+        Dim found As Integer
+        DB_Family_View_Single3.OpenSV3("Qry_Sign_Contact_Parent_OnLine")
+        If Sw = 1 Then
+            DB_Family_View_Single4.OpenSV4("Qry_Sms_Main_Menu_Group")
+            found = Find_Current_Mobile_Number(n, -1, person_id, 1)
+        Else
+            DB_Family_View_Single4.OpenSV4("Qry_Email_Main_Menu_Group")
+            found = Find_Current_Email_Address(n, -1, person_id, 1)
+        End If
+        If found = True Then
+            Grid.Rows.Add(True, surname & " " & given, n, given, surname, person_id)
+        Else
+            ListBuild(Teachers_Missing, surname & " " & given, person_id)
+        End If
+    End Sub
+
     ''' <summary>
     ''' Builds the SMS (Sw = 1) or e-mail grid from each class student's pickup adults. Adults
     ''' without a number or address go to Pickups_Missing. The grid columns are: tick, student or
