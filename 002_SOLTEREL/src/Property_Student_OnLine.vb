@@ -18,10 +18,10 @@ Public Class Property_Student_OnLine
         Details_Label.Text = PassA & " Properties..."
         OpenSV("SELECT * FROM [Tbl_Sign_Student_Online] Where [person_id]=" & person_id & ";")
         If MaxRowSV > -1 Then
-            Medical.Checked = Val(ViewSV("Medical", 0)) <> 0
-            Custody_Alert.Checked = Val(ViewSV("Custody_Alert", 0)) <> 0
-            Protection.Checked = Val(ViewSV("Protection_Order", 0)) <> 0
-            Violence.Checked = Val(ViewSV("Family_Violence", 0)) <> 0
+            Medical.Checked = ViewSV("Medical", 0)
+            Custody_Alert.Checked = ViewSV("Custody_Alert", 0)
+            Protection.Checked = ViewSV("Protection_Order", 0)
+            Violence.Checked = ViewSV("Family_Violence", 0)
             Comments.Text = ViewSV("Notes", 0)
         End If
         If System.IO.File.Exists(Portrait_Path & person_id & ".jpg") Then load_Asset_Image(Preview_image, Portrait_Path & person_id & ".jpg")

@@ -244,12 +244,14 @@ Module Sign_In_Out_Module_Code
             OpenSV("SELECT * FROM [Tbl_Sign_Student_Offline] Where [Student_Id]=" & student_id & ";")
         End If
         If MaxRowSV = -1 Then Return False
+        ' The grid holds each alert as 1 or 0, as Main_Menu_Load_Now's integer columns turn them.
+        Dim flag = Function(c As String) If(IsDBNull(ViewSV(c, 0)), 0, Math.Abs(CInt(ViewSV(c, 0))))
         With Students.Rows(Students.CurrentRow.Index)
-            .Cells(6).Value = ViewSV("custody_Alert", 0)
-            .Cells(7).Value = ViewSV("Protection_Order", 0)
-            .Cells(8).Value = ViewSV("Family_Violence", 0)
-            .Cells(12).Value = ViewSV("Notes", 0)
-            .Cells(13).Value = ViewSV("Medical", 0)
+            .Cells(6).Value = flag("custody_Alert")
+            .Cells(7).Value = flag("Protection_Order")
+            .Cells(8).Value = flag("Family_Violence")
+            .Cells(12).Value = ViewSV("Notes", 0) & ""
+            .Cells(13).Value = flag("Medical")
         End With
         Return True
     End Function
