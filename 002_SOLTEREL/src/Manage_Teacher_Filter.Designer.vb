@@ -23,7 +23,6 @@ Partial Class Manage_Teacher_Filter
         Me.Missing_Portrait = New System.Windows.Forms.CheckBox()
         Me.Missing_Mobile = New System.Windows.Forms.CheckBox()
         Me.Missing_Email = New System.Windows.Forms.CheckBox()
-        Me.Department = New System.Windows.Forms.ComboBox()
         Me.All_Class = New System.Windows.Forms.CheckBox()
         Me.Class_Active = New System.Windows.Forms.ListBox()
         Me.Btn_Load = New System.Windows.Forms.Button()
@@ -79,30 +78,21 @@ Partial Class Manage_Teacher_Filter
         Me.Missing_Email.TabIndex = 5
         Me.Missing_Email.Text = "Missing Email Address"
         '
-        'Department
-        '
-        Me.Department.Location = New System.Drawing.Point(280, 14)
-        Me.Department.Name = "Department"
-        Me.Department.Size = New System.Drawing.Size(260, 24)
-        Me.Department.TabIndex = 6
-        Me.Department.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.Department.Enabled = False
-        '
         'All_Class
         '
-        Me.All_Class.Location = New System.Drawing.Point(280, 44)
+        Me.All_Class.Location = New System.Drawing.Point(280, 14)
         Me.All_Class.Name = "All_Class"
         Me.All_Class.Size = New System.Drawing.Size(200, 22)
-        Me.All_Class.TabIndex = 7
+        Me.All_Class.TabIndex = 6
         Me.All_Class.Text = "All Classes"
         Me.All_Class.Enabled = False
         '
         'Class_Active
         '
-        Me.Class_Active.Location = New System.Drawing.Point(280, 70)
+        Me.Class_Active.Location = New System.Drawing.Point(280, 40)
         Me.Class_Active.Name = "Class_Active"
-        Me.Class_Active.Size = New System.Drawing.Size(260, 200)
-        Me.Class_Active.TabIndex = 8
+        Me.Class_Active.Size = New System.Drawing.Size(260, 230)
+        Me.Class_Active.TabIndex = 7
         Me.Class_Active.Enabled = False
         '
         'Btn_Load
@@ -110,7 +100,7 @@ Partial Class Manage_Teacher_Filter
         Me.Btn_Load.Location = New System.Drawing.Point(361, 288)
         Me.Btn_Load.Name = "Btn_Load"
         Me.Btn_Load.Size = New System.Drawing.Size(85, 28)
-        Me.Btn_Load.TabIndex = 9
+        Me.Btn_Load.TabIndex = 8
         Me.Btn_Load.Text = "Load"
         '
         'btn_Cancel
@@ -118,7 +108,7 @@ Partial Class Manage_Teacher_Filter
         Me.btn_Cancel.Location = New System.Drawing.Point(455, 288)
         Me.btn_Cancel.Name = "btn_Cancel"
         Me.btn_Cancel.Size = New System.Drawing.Size(85, 28)
-        Me.btn_Cancel.TabIndex = 10
+        Me.btn_Cancel.TabIndex = 9
         Me.btn_Cancel.Text = "Cancel"
         '
         'Manage_Teacher_Filter
@@ -130,7 +120,6 @@ Partial Class Manage_Teacher_Filter
         Me.Controls.Add(Me.Missing_Portrait)
         Me.Controls.Add(Me.Missing_Mobile)
         Me.Controls.Add(Me.Missing_Email)
-        Me.Controls.Add(Me.Department)
         Me.Controls.Add(Me.All_Class)
         Me.Controls.Add(Me.Class_Active)
         Me.Controls.Add(Me.Btn_Load)
@@ -152,7 +141,6 @@ Partial Class Manage_Teacher_Filter
     Friend WithEvents Missing_Portrait As System.Windows.Forms.CheckBox
     Friend WithEvents Missing_Mobile As System.Windows.Forms.CheckBox
     Friend WithEvents Missing_Email As System.Windows.Forms.CheckBox
-    Friend WithEvents Department As System.Windows.Forms.ComboBox
     Friend WithEvents All_Class As System.Windows.Forms.CheckBox
     Friend WithEvents Class_Active As System.Windows.Forms.ListBox
     Friend WithEvents Btn_Load As System.Windows.Forms.Button

@@ -1,6 +1,6 @@
-' Chooses which teachers Manage_Teacher lists: pass5 0 no filter, 1 teachers in a class (the
-' department and class chosen here go to Sign_Department_Id and Sign_Class_Filter), 2 teachers not in
-' a class; pass6 to pass8 -1 for missing portrait, mobile and email; pass28 -1 when cancelled.
+' Chooses which teachers Manage_Teacher lists: pass5 0 no filter, 1 teachers in a class (all the
+' classes of Manage_Teacher's department, or the class chosen here as Sign_Class_Filter), 2 teachers
+' not in a class; pass6 to pass8 -1 for missing portrait, mobile and email; pass28 -1 when cancelled.
 Public Class Manage_Teacher_Filter
     Public Sub New()
         Scale_Mode_Auto_Set(Me)
@@ -8,17 +8,11 @@ Public Class Manage_Teacher_Filter
         Scale_Mode_Rescale_Set(Me)
     End Sub
 
-    Private Sub Manage_Teacher_Filter_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        load_Department(Department)
-    End Sub
-
-    Private Sub Department_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Department.SelectedIndexChanged
-        Sign_Department_Id = ComboItemD10(Department, 1, -1)
+    Private Sub Manage_Teacher_Filter_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         load_Department_Class(Class_Active, All_Class)
     End Sub
 
     Private Sub Filter_1_CheckedChanged(sender As Object, e As EventArgs) Handles Filter_1.CheckedChanged
-        Department.Enabled = Filter_1.Checked
         All_Class.Enabled = Filter_1.Checked
         Class_Active.Enabled = Filter_1.Checked And Not All_Class.Checked
     End Sub
