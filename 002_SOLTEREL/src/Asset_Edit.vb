@@ -5,7 +5,7 @@ Imports SOLTEREL.Cloud_Asset
 Imports SOLTEREL.Common_Code_Lookup_Table
 Imports SOLTEREL.DB_Family_Edit_Single
 Imports SOLTEREL.DB_Family_View_Single
-Imports SOLTEREL.X_Cloud_Module2
+Imports SOLTEREL.Cloud_Common
 
 ''' <summary>
 ''' Dialog that edits one asset row of the owning A_Assets grid. It reads the asset id from pass1

@@ -161,7 +161,7 @@ Module Cloud_Roll
                     EditSE("Time_Stamp", 0, Now())
                     SaveSE()
                 Else
-                    Cloud_Roll_Date_TimeStamp = X_Cloud_Module2.Get_Cloud_Other_Date_Stamp(Now())
+                    Cloud_Roll_Date_TimeStamp = Cloud_Common.Get_Cloud_Other_Date_Stamp(Now())
                     Exit Function
                 End If
             End If

@@ -7,6 +7,7 @@ Partial Public Class Dashboard
     ''' </summary>
     Dim Current_Compliance As Integer
     Dim tab2_first_time, tab3_first_time, tab4_first_time, tab5_first_time, tab6_first_time, tab7_first_time, tab8_first_time, tab9_first_time, tab10_first_time, tab12_first_time As Integer
+    Dim Careplus_Password_Active As Integer
     ''' <summary>Non-zero while the library combo is filled or set, so that it does not reload the loans.</summary>
     Dim library_dont_load As Integer
     Dim finance_startup As Integer

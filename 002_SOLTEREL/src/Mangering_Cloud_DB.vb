@@ -205,5 +205,76 @@ Module Mangering_Cloud_DB
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Restarts Pastoral Care into the church database it has open, so the new database the church
+    ''' office sent is loaded. Reboot_pc.dat carries the church (Return_DB_Open, its name and 1 when out
+    ''' of sync) to Get_Cloud_Startup_Values of the next start, which skips Cloud_Option.
+    ''' </summary>
+    Public Sub Cloud_Reboot_PC()
+        Try
+            Dim sw As New StreamWriter(Local_Path & "Cloud\Reboot_pc.dat")
+            sw.WriteLine(Cloud_church_pos)
+            sw.WriteLine(Cloud_church_name)
+            If Dont_Save_Cloud_Data_DB_Out_OF_Sync <> 0 Then sw.WriteLine(1) Else sw.WriteLine(0)
+            sw.Close()
+            sw.Dispose()
+        Catch ex As Exception
+            err("Cloud Reboot", ex, "", 0)
+            Exit Sub
+        End Try
+        Restart_PC()
+    End Sub
+
+    ''' <summary>
+    ''' Sync now (MainMenu, Cloud_Sync_Info): forces the check that Watch_IF_DBs_Out_Off_Sync makes at
+    ''' start, so a database waiting at the church office is offered at once.
+    ''' </summary>
+    Public Sub Forced_Refresh()
+        If Cloud_Active <> True Then
+            MsgBox("Syncing is only done while Pastoral Care is in the Cloud mode.", MsgBoxStyle.Information, Pc)
+            Exit Sub
+        End If
+        Cloud_Force_Update = True
+        Watch_IF_DBs_Out_Off_Sync()
+        Cloud_Force_Update = False
+    End Sub
+
+    ''' <summary>
+    ''' Remembers the time of the church database that the Cloud Host last put in Dropbox for church
+    ''' pos. Update_Check_Cloud waits until that file's time differs, that is until a new one arrives.
+    ''' </summary>
+    Public Sub Save_Cloud_DB_Date_Time_Stamp(pos As Integer)
+        If File.Exists(Drop_Box_folder & pos & "_Family_DB.Ntw") Then
+            Dropbox_memory_date_Time = File.GetLastWriteTime(Drop_Box_folder & pos & "_Family_DB.Ntw")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Once the church is chosen (pos, or -1 for the one already set): the time of the database this
+    ''' computer holds is the mark against which a newer one from the Cloud Host is seen.
+    ''' </summary>
+    Public Sub Check_For_Possible_Host_Update(pos As Integer)
+        If pos = -1 Then pos = Cloud_church_pos
+        If File.Exists(Local_Path & "Cloud\Church" & pos & "\Time_Stamp.dat") Then
+            Dropbox_memory_date_Time = Cloud_Module.Get_Time_Stamp(Local_Path & "Cloud\Church" & pos & "\Time_Stamp.dat")
+        Else
+            Save_Cloud_DB_Date_Time_Stamp(pos)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Sends the guest's Message Board start-up switch (1 on, 0 off) to the church office as a .MSG
+    ''' session file, which the Cloud Host writes to tbl_Startup.
+    ''' </summary>
+    Public Sub Create_Cloud_Message_Board(board_flag As Integer)
+        Try
+            Dim objWriter As New StreamWriter(Drop_Box_Guest_Session_Folder & Cloud_church_pos & "_" & Cloud_File_Id & "_" & Cloud_User_ID & ".MSG")
+            objWriter.WriteLine(board_flag)
+            objWriter.Close()
+            objWriter.Dispose()
+        Catch ex As Exception
+            Cloud_Error_Message()
+        End Try
+    End Sub
 
 End Module

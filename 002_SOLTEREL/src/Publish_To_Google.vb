@@ -135,7 +135,7 @@ Public Class Publish_To_Google
             Table_Switch(13) = -1
         End If
         If Notes_Data.email_list.Checked = True Then
-            Table_Switch(13) = -1
+            Table_Switch(14) = -1
         End If
         If Notes_Data.family_group.Checked = True Then
             Table_Switch(15) = -1
@@ -1336,5 +1336,289 @@ Public Class Publish_To_Google
 
     End Sub
 
+    ''' <summary>A retriever of one person's data for the notes (Family_Data_Reports' Retrieve_ subs).</summary>
+    Private Delegate Sub Retrieve_Person_Data(ByVal p_id As Integer, ByRef dat As String)
+
+    ''' <summary>
+    ''' One notes section over the members: in mode 1 each found value is headed with the member's
+    ''' given name, in mode 2 it stands alone. A section that finds nothing stays empty.
+    ''' </summary>
+    Private Sub Add_Person_Section(Publish_Individual_ID() As String, Publish_Given_Name() As String, ByRef out As String, mode As Integer, heading As String, Retrieve As Retrieve_Person_Data)
+        Dim dat As String = ""
+        out = ""
+        For row As Integer = 0 To UBound(Publish_Individual_ID)
+            Retrieve(Val(Publish_Individual_ID(row)), dat)
+            If Len(dat) > 0 Then
+                Publish_data_check = -1
+                If mode = 1 Then out = out & Publish_Given_Name(row) & "- " & dat & Carriage_R Else out = out & dat & Carriage_R
+            End If
+        Next
+        If Len(out) > 0 Then out = heading & "..." & Carriage_R & out & Carriage_R
+    End Sub
+
+    Public Sub Add_Status_Details(Publish_Individual_ID() As String, Publish_Given_Name() As String, ByRef out As String, mode As Integer)
+        If Notes_Data.Status.Checked = True Then Add_Person_Section(Publish_Individual_ID, Publish_Given_Name, out, mode, "Status", AddressOf Retrieve_Status)
+    End Sub
+
+    Public Sub Add_In_Group_Details(Publish_Individual_ID() As String, Publish_Given_Name() As String, ByRef out As String, mode As Integer)
+        If Notes_Data.in_group.Checked = True Then Add_Person_Section(Publish_Individual_ID, Publish_Given_Name, out, mode, "Groups", AddressOf Retrieve_in_group)
+    End Sub
+
+    Public Sub Add_Ministry_Details(Publish_Individual_ID() As String, Publish_Given_Name() As String, ByRef out As String, mode As Integer)
+        If Notes_Data.ministry.Checked = True Then Add_Person_Section(Publish_Individual_ID, Publish_Given_Name, out, mode, "Ministry", AddressOf Retrieve_ministry_active)
+    End Sub
+
+    Public Sub Add_Medical_Details(Publish_Individual_ID() As String, Publish_Given_Name() As String, ByRef out As String, mode As Integer)
+        If Notes_Data.medical.Checked = True Then Add_Person_Section(Publish_Individual_ID, Publish_Given_Name, out, mode, "Medical", AddressOf Retrieve_medical)
+    End Sub
+
+    Public Sub Add_Relationship_Details(Publish_Individual_ID() As String, Publish_Given_Name() As String, ByRef out As String, mode As Integer)
+        If Notes_Data.Relationship.Checked = True Then Add_Person_Section(Publish_Individual_ID, Publish_Given_Name, out, mode, "Relationships", AddressOf Retrieve_Relationship)
+    End Sub
+
+    Public Sub Add_Sms_Details(Publish_Individual_ID() As String, Publish_Given_Name() As String, ByRef out As String, mode As Integer)
+        If Notes_Data.sms_list.Checked = True Then Add_Person_Section(Publish_Individual_ID, Publish_Given_Name, out, mode, "SMS Lists", AddressOf Retrieve_Sms_list)
+    End Sub
+
+    Public Sub Add_Email_Details(Publish_Individual_ID() As String, Publish_Given_Name() As String, ByRef out As String, mode As Integer)
+        If Notes_Data.email_list.Checked = True Then Add_Person_Section(Publish_Individual_ID, Publish_Given_Name, out, mode, "Email Lists", AddressOf Retrieve_Email_list)
+    End Sub
+
+    ''' <summary>The individual dates of the kinds checked in Notes_Data, e.g. "Baptism- 12/05/1990".</summary>
+    Public Sub Add_Individual_Date_Details(Publish_Individual_ID() As String, Publish_Given_Name() As String, ByRef out As String, mode As Integer)
+        If Notes_Data.in_date.CheckedItems.Count > 0 Then Add_Person_Section(Publish_Individual_ID, Publish_Given_Name, out, mode, "Dates", AddressOf Retrieve_Individual_Dates)
+    End Sub
+
+    Private Sub Retrieve_Individual_Dates(ByVal p_id As Integer, ByRef dat As String)
+        dat = ""
+        For Each row As DataRow In Family_Table_Data("N", "person_id=" & p_id)
+            For Each item As Object In Notes_Data.in_date.CheckedItems
+                If CType(item, Common_ListItem.ItemData).Value1 = Val(Mrow(row, "in_date_id")) Then
+                    dat = dat & Mrow(row, "Date_Description") & " " & Date_Short_Time(Mrow(row, "in_date")) & ","
+                End If
+            Next
+        Next
+        If Len(dat) > 0 Then dat = Left1(dat, Len(dat) - 1)
+    End Sub
+
+    ''' <summary>The flexi fields checked in Notes_Data, named as the list names them.</summary>
+    Public Sub Add_Flexi_Details(Publish_Individual_ID() As String, Publish_Given_Name() As String, ByRef out As String, mode As Integer)
+        If Notes_Data.flexi.CheckedItems.Count > 0 Then Add_Person_Section(Publish_Individual_ID, Publish_Given_Name, out, mode, "Other Details", AddressOf Retrieve_Flexi)
+    End Sub
+
+    Private Sub Retrieve_Flexi(ByVal p_id As Integer, ByRef dat As String)
+        dat = ""
+        For Each row As DataRow In Family_Table_Data("O", "person_id=" & p_id)
+            For Each item As Object In Notes_Data.flexi.CheckedItems
+                If CType(item, Common_ListItem.ItemData).Value1 = Val(Mrow(row, "flexi_id")) AndAlso Len(Mrow(row, "flexi")) > 0 Then
+                    dat = dat & CType(item, Common_ListItem.ItemData).Description & " " & Mrow(row, "flexi") & ","
+                End If
+            Next
+        Next
+        If Len(dat) > 0 Then dat = Left1(dat, Len(dat) - 1)
+    End Sub
+
+    ''' <summary>A family section: heading and lines, or empty when there are none.</summary>
+    Private Sub Family_Section(ByRef out As String, heading As String, lines As String)
+        out = ""
+        If Len(lines) > 0 Then
+            Publish_data_check = -1
+            out = heading & "..." & Carriage_R & lines & Carriage_R
+        End If
+    End Sub
+
+    Public Sub Add_Family_Group_Details(ByRef out As String)
+        Dim dat As String = ""
+        If Notes_Data.family_group.Checked = True Then Retrieve_Family_Group(dat)
+        Family_Section(out, "Family Groups", dat)
+    End Sub
+
+    Public Sub Add_File_Memo_Details(ByRef out As String)
+        Dim dat As String = ""
+        If Notes_Data.opt_family_Memo.Checked = True Then Retrieve_Family_Memo(dat)
+        Family_Section(out, "File Memo", Trim(dat))
+    End Sub
+
+    Public Sub Add_Family_Contact_Details(ByRef out As String)
+        Dim dat As String = ""
+        If Notes_Data.Other_contact.Checked = True Then
+            For Each row As DataRow In Family_Table_Data("S", "surname_id=" & Report_surname_id)
+                If Len(Mrow(row, "phone")) > 0 Then dat = dat & Mrow(row, "phone") & Carriage_R
+            Next
+        End If
+        Family_Section(out, "Other Contacts", dat)
+    End Sub
+
+    Public Sub Add_Family_Events_Details(ByRef out As String)
+        Dim dat As String = ""
+        If Notes_Data.family_events.Checked = True Then
+            For Each row As DataRow In Family_Table_Data("T", "surname_id=" & Report_surname_id)
+                dat = dat & Date_Short_Time(Mrow(row, "event_date")) & " " & Mrow(row, "event") & Carriage_R
+            Next
+        End If
+        Family_Section(out, "Family Events", dat)
+    End Sub
+
+    ''' <summary>The family dates of the kinds checked in Notes_Data (matched by their description).</summary>
+    Public Sub Add_Family_Date_Details(ByRef out As String)
+        Dim dat As String = ""
+        For Each row As DataRow In Family_Table_Data("U", "surname_id=" & Report_surname_id)
+            For Each item As Object In Notes_Data.fm_date.CheckedItems
+                If UCase(CType(item, Common_ListItem.ItemData).Description) = UCase(Mrow(row, "Date_Description")) Then
+                    dat = dat & Mrow(row, "Date_Description") & "- " & Date_Short_Time(Mrow(row, "Family_date")) & Carriage_R
+                End If
+            Next
+        Next
+        Family_Section(out, "Family Dates", dat)
+    End Sub
+
+    ''' <summary>The visits, newest first; only the last one when Notes_Data's visit_last is checked,
+    ''' with its pre-visit notes (Pre) and its comments (post_notes) where those are checked.</summary>
+    Public Sub Add_Family_Visitation_Details(ByRef out As String)
+        Dim dat As String = ""
+        If Notes_Data.visitation.Checked = True Then
+            For Each row As DataRow In DtsetMV0.Tables("V").Select("surname_id=" & Report_surname_id, "Date1 DESC")
+                dat = dat & Date_Short_Time(Mrow(row, "Date1")) & " " & Mrow(row, "visitor") & Carriage_R
+                If Notes_Data.Pre.Checked = True AndAlso Len(Mrow(row, "Pre_comments")) > 0 Then dat = dat & Mrow(row, "Pre_comments") & Carriage_R
+                If Notes_Data.post_notes.Checked = True AndAlso Len(Mrow(row, "Comments")) > 0 Then dat = dat & Mrow(row, "Comments") & Carriage_R
+                If Notes_Data.visit_last.Checked = True Then Exit For
+            Next
+        End If
+        Family_Section(out, "Visitation", dat)
+    End Sub
+
+    ''' <summary>The additional comments typed in Notes_Data, with a blank line after them.</summary>
+    Public Sub Get_Comments(ByRef Comment As String)
+        Comment = ""
+        If Notes_Data_loaded = -1 AndAlso Len(Trim(Notes_Data.Additional_Comments.Text)) > 0 Then
+            Comment = Trim(Notes_Data.Additional_Comments.Text) & Carriage_R_D
+        End If
+    End Sub
+
+    ''' <summary>The family's condition, file creation and last edit as Notes_Data asks for them.</summary>
+    Public Sub Retrieve_Extra_Family_Data(ByRef Family_Details As String)
+        Family_Details = ""
+        If Notes_Data_loaded <> -1 Then Exit Sub
+        Dim cond As String = ""
+        For Each row As DataRow In Family_Table_Data("A", "surname_id=" & Report_surname_id)
+            If Notes_Data.Family_Condition.Checked = True Then
+                Select Case Val(Mrow(row, "Condition"))
+                    Case 0 : cond = "Active"
+                    Case 1 : cond = "Privacy Request"
+                    Case 2 : cond = "Prospect"
+                    Case 3 : cond = "Archive"
+                End Select
+                Family_Details = Family_Details & "Family Condition- " & cond & Carriage_R
+            End If
+            If Notes_Data.f_Created.Checked = True AndAlso Len(Mrow(row, "Created")) > 0 Then Family_Details = Family_Details & "File Created- " & Date_Short_Time(Mrow(row, "Created")) & Carriage_R
+            If Notes_Data.F_edited.Checked = True AndAlso Len(Mrow(row, "Last_Edit")) > 0 Then Family_Details = Family_Details & "Last Edited- " & Date_Short_Time(Mrow(row, "Last_Edit")) & Carriage_R
+        Next
+        If Len(Family_Details) > 0 Then
+            Publish_data_check = -1
+            Family_Details = Family_Details & Carriage_R
+        End If
+    End Sub
+
+    ''' <summary>True when a value may be published: its row flag is not hidden, or hidden data is published.</summary>
+    Private Function Publish_Shown(hidden As Integer, flag As Object) As Boolean
+        Return hidden = -1 OrElse Val(MNS(flag)) = 0
+    End Function
+
+    ''' <summary>
+    ''' The person's own details from the people (B), personal (C) and occupation (G) tables.
+    ''' found comes back -1 when the person has a personal row, 0 otherwise (all values then empty).
+    ''' </summary>
+    Public Sub Smartphone_Retrieve_Personal_Details(hidden As Integer, p_id As String, ByRef found As Integer, ByRef title As String, ByRef gender As String,
+                                                    ByRef condition As String, ByRef occupation As String, ByRef prefer As String, ByRef birth As String,
+                                                    ByRef other_surname As String, ByRef middle As String, ByRef email As String, ByRef mobile As String,
+                                                    ByRef buss_phone As String, ByRef buss_email As String, ByRef buss_fax As String, ByRef school As String)
+        found = 0 : title = "" : gender = "" : condition = "" : occupation = "" : prefer = "" : birth = "" : other_surname = ""
+        middle = "" : email = "" : mobile = "" : buss_phone = "" : buss_email = "" : buss_fax = "" : school = ""
+        Dim id As Integer = Val(p_id)
+        For Each row As DataRow In Family_Table_Data("B", "person_id=" & id)
+            If Publish_Shown(hidden, row("Preferred_Name_hidden")) Then prefer = MNS(row("preferred_name"))
+            If Val(MNS(row("Active"))) = 1 Then
+                condition = "Active"
+            ElseIf Val(MNS(row("Privacy"))) = 1 Then
+                condition = "Privacy Request"
+            ElseIf Val(MNS(row("Prospect"))) = 1 Then
+                condition = "Prospect"
+            ElseIf Val(MNS(row("Archive"))) = 1 Then
+                condition = "Archive"
+            ElseIf Val(MNS(row("Contact"))) = 1 Then
+                condition = "Contact"
+            ElseIf Val(MNS(row("Decease"))) = 1 Then
+                condition = "Deceased"
+            End If
+        Next
+        For Each row As DataRow In Family_Table_Data("G", "person_id=" & id)
+            If Publish_Shown(hidden, row("Bussiness_hidden")) Then occupation = MNS(row("occupation"))
+        Next
+        For Each row As DataRow In Family_Table_Data("C", "person_id=" & id)
+            found = -1
+            If Publish_Shown(hidden, row("Title_hidden")) Then title = MNS(row("Title"))
+            If Val(MNS(row("Gender"))) = 1 Then gender = "Male"
+            If Val(MNS(row("Gender"))) = 2 Then gender = "Female"
+            If Publish_Shown(hidden, row("birthdate_hidden")) AndAlso Len(MNS(row("Birthdate"))) > 0 Then birth = Date_Short_Time(MNS(row("Birthdate")))
+            If Publish_Shown(hidden, row("surname_hidden")) Then other_surname = MNS(row("other_surname"))
+            If Publish_Shown(hidden, row("middle_hidden")) Then middle = MNS(row("middle_name"))
+            If Publish_Shown(hidden, row("Email_hidden")) Then email = MNS(row("Personal_Email"))
+            If Publish_Shown(hidden, row("Mobile_hidden")) Then mobile = MNS(row("Mobile_Phone"))
+            If Publish_Shown(hidden, row("Bussiness_phone_hidden")) Then buss_phone = MNS(row("Business_Phone"))
+            If Publish_Shown(hidden, row("Bussiness_email_hidden")) Then buss_email = MNS(row("Business_Email"))
+            If Publish_Shown(hidden, row("Bussiness_fax_hidden")) Then buss_fax = MNS(row("business_fax"))
+            If Val(MNS(row("School_Year"))) <> 0 Then school = MNS(row("School_Year"))
+        Next
+    End Sub
+
+    ''' <summary>The family's phone, e-mail, mobile and fax (address table D), hidden ones left empty.</summary>
+    Public Sub Smartphone_Retrieve_family_contact(hidden As Integer, ByRef phone As String, ByRef email As String, ByRef mobile As String, ByRef fax As String)
+        phone = "" : email = "" : mobile = "" : fax = ""
+        For Each row As DataRow In Family_Table_Data("D", "surname_id=" & Report_surname_id)
+            If Publish_Shown(hidden, row("phone_hidden")) Then phone = MNS(row("phone"))
+            If Publish_Shown(hidden, row("Family_email_hidden")) Then email = MNS(row("Family_email"))
+            If Publish_Shown(hidden, row("family_mobile_hidden")) Then mobile = MNS(row("family_Mobile"))
+            If Publish_Shown(hidden, row("family_fax_hidden")) Then fax = MNS(row("family_fax"))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The family's residential and postal addresses (address table D, suburbs from E: Type 1
+    ''' residential, Type 2 postal). A hidden address comes back empty.
+    ''' </summary>
+    Public Sub Smartphone_All_Address_Details(hidden As Integer, ByRef res1 As String, ByRef res2 As String, ByRef res_suburb As String, ByRef res_postcode As String,
+                                              ByRef res_state As String, ByRef res_country As String, ByRef res_map As String, ByRef res_ref As String,
+                                              ByRef post1 As String, ByRef post2 As String, ByRef post_suburb As String, ByRef post_postcode As String,
+                                              ByRef post_state As String, ByRef post_country As String)
+        res1 = "" : res2 = "" : res_suburb = "" : res_postcode = "" : res_state = "" : res_country = "" : res_map = "" : res_ref = ""
+        post1 = "" : post2 = "" : post_suburb = "" : post_postcode = "" : post_state = "" : post_country = ""
+        For Each row As DataRow In Family_Table_Data("D", "surname_id=" & Report_surname_id)
+            If Publish_Shown(hidden, row("Res_hidden")) Then
+                res1 = Trim(MNS(row("res_street"))) : res2 = Trim(MNS(row("res_street2"))) : res_state = Trim(MNS(row("res_state")))
+                res_country = Trim(MNS(row("res_country"))) : res_map = Trim(MNS(row("res_map"))) : res_ref = Trim(MNS(row("res_ref")))
+                For Each sub_row As DataRow In Family_Table_Data("E", "surname_id=" & Report_surname_id & " AND Type = 1")
+                    res_suburb = Trim(MNS(sub_row("suburb"))) : res_postcode = Trim(MNS(sub_row("postcode_var")))
+                Next
+            End If
+            If Publish_Shown(hidden, row("post_hidden")) Then
+                post1 = Trim(MNS(row("post_street"))) : post2 = Trim(MNS(row("post_street2"))) : post_state = Trim(MNS(row("post_state")))
+                post_country = Trim(MNS(row("post_country")))
+                For Each sub_row As DataRow In Family_Table_Data("E", "surname_id=" & Report_surname_id & " AND Type = 2")
+                    post_suburb = Trim(MNS(sub_row("suburb"))) : post_postcode = Trim(MNS(sub_row("postcode_var")))
+                Next
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A birthday as Google Contacts reads it: yyyy-MM-dd, or --MM-dd where the year is unknown
+    ''' (stored as 1800). Text that is not a date gives an empty string.
+    ''' </summary>
+    Public Function Smartphone_date_format(Birth_date As String) As String
+        If IsDate(Birth_date) = False Then Return ""
+        Dim d As Date = CDate(Birth_date)
+        If d.Year = 1800 Then Return d.ToString("--MM-dd")
+        Return d.ToString("yyyy-MM-dd")
+    End Function
 
 End Class

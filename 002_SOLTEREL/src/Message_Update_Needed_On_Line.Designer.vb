@@ -1,0 +1,77 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Message_Update_Needed_On_Line
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Btn_Yes = New System.Windows.Forms.Button()
+        Me.Btn_No = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(20, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(520, 120)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "The church office has a newer database than the one on this computer and the Cloud Host program is On-Line." & vbCrLf & "" & vbCrLf & "Do you wish to restart Pastoral Care now to load the new database? Changes made before loading it will not be saved at the church office."
+        '
+        'Btn_Yes
+        '
+        Me.Btn_Yes.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Yes.Location = New System.Drawing.Point(310, 150)
+        Me.Btn_Yes.Name = "Btn_Yes"
+        Me.Btn_Yes.Size = New System.Drawing.Size(110, 35)
+        Me.Btn_Yes.TabIndex = 1
+        Me.Btn_Yes.Text = "&Restart"
+        Me.Btn_Yes.UseVisualStyleBackColor = True
+        '
+        'Btn_No
+        '
+        Me.Btn_No.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_No.Location = New System.Drawing.Point(430, 150)
+        Me.Btn_No.Name = "Btn_No"
+        Me.Btn_No.Size = New System.Drawing.Size(110, 35)
+        Me.Btn_No.TabIndex = 2
+        Me.Btn_No.Text = "&Not Now"
+        Me.Btn_No.UseVisualStyleBackColor = True
+        '
+        'Message_Update_Needed_On_Line
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(560, 200)
+        Me.Controls.Add(Me.Btn_No)
+        Me.Controls.Add(Me.Btn_Yes)
+        Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "Message_Update_Needed_On_Line"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Database Update Needed"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Btn_Yes As System.Windows.Forms.Button
+    Friend WithEvents Btn_No As System.Windows.Forms.Button
+End Class
