@@ -664,4 +664,138 @@ Partial Public Class Registry_Find
     End Sub
 #End Region
 
+    ' ---------------------------------------------------------------------------------------
+    ' Filter lists and the three searches. Each list starts with a blank entry: choosing it
+    ' clears that filter (see the SelectedIndexChanged handlers above).
+    ' ---------------------------------------------------------------------------------------
+    Private Sub Load_Filter_List(query As String, id_col As String, text_col As String, ParamArray lists() As ComboBox)
+        OpenSV(query)
+        For Each c As ComboBox In lists
+            c.Items.Clear()
+            ComboBuild(c, "", 0)
+            For i As Integer = 0 To MaxRowSV
+                ComboBuild(c, ViewSV(text_col, i), ViewSV(id_col, i))
+            Next
+        Next
+    End Sub
+    Sub Load_Commitment()
+        Load_Filter_List("Qry_Registry_Comittment_list", "Commitment_id", "Commitment", Commitment_Type)
+    End Sub
+    Sub Load_Location()
+        Load_Filter_List("Qry_Registry_Location_List", "Location_id", "Location", Commitment_Location, Marriage_Location, Funeral_Location)
+    End Sub
+    Sub Load_Officiating()
+        Load_Filter_List("Qry_Registry_Officiating_list", "Officiating_id", "Officiating", Comittment_Officiating, Marriage_Officiating, Funeral_Officiating)
+    End Sub
+    Sub Load_Sponsor()
+        Load_Filter_List("Qry_Registry_Sponsor_list", "Sponsor_id", "Sponsor", Sponsor_list)
+    End Sub
+    Sub Load_Director()
+        Load_Filter_List("Qry_Registry_Director_list", "Director_id", "Director", Directors)
+    End Sub
+    Sub Load_Interment()
+        Load_Filter_List("Qry_Registry_Interment_List", "Interment_id", "Interment", Funeral_Interment)
+    End Sub
+
+    ''' <summary>
+    ''' True when row x passes a tab's filters: each chosen list entry must equal its column
+    ''' (filters holds list, column pairs), the date must lie in the range (by date) or in the
+    ''' chosen year (by year, "All Years" passes), and the search text must be in one of the
+    ''' search columns.
+    ''' </summary>
+    Private Function Registry_Row_Fits(x As Integer, date_col As String, by_date As Boolean, d_from As Date, d_to As Date, year_list As ComboBox,
+                                       search As String, search_cols() As String, ParamArray filters() As Object) As Boolean
+        For f As Integer = 0 To filters.Length - 2 Step 2
+            Dim c As ComboBox = filters(f)
+            If c.SelectedIndex > 0 Then
+                Dim id As Integer = ComboItemD(c, -1)
+                Dim cols() As String = Split(filters(f + 1), "|")
+                If Array.FindIndex(cols, Function(col) Val(ViewSV(col, x) & "") = id) = -1 Then Return False
+            End If
+        Next
+        Dim d As Object = ViewSV(date_col, x)
+        If by_date Then
+            If Not IsDate(d) Then Return False
+            If CDate(d).Date < d_from.Date Or CDate(d).Date > d_to.Date Then Return False
+        ElseIf year_list.SelectedIndex > 0 Then
+            If Not IsDate(d) OrElse CDate(d).Year <> Val(year_list.Text) Then Return False
+        End If
+        If search = "" Then Return True
+        For Each col As String In search_cols
+            If InStr(UCase(ViewSV(col, x) & ""), search) > 0 Then Return True
+        Next
+        Return False
+    End Function
+
+    Sub load_Commitment_Records()
+        Try
+            Commitment_find.Rows.Clear()
+            text_search = UCase(Trim(Comm_Search.Text))
+            fnd_search = IIf(text_search = "", 0, -1)
+            OpenSV(IIf(Commitment_Order_Surname.Checked, "Qry_Registry_Find_Commitment_Order_Surname1", "Qry_Registry_Find_Commitment_Order_Date1"))
+            For I As Integer = 0 To MaxRowSV
+                If Not Registry_Row_Fits(I, "Commitment_Date", C_Date.Checked, Commitment_Date_From.Value, Commitment_Date_to.Value, c_Year_record, "", {},
+                                         Commitment_Type, "Commitment_Type", Commitment_Location, "Location_id", Comittment_Officiating, "Officating_id",
+                                         Sponsor_list, "Sponsor1_id|Sponsor2_id") Then Continue For
+                If Commitment_Text_Search(I) = 0 Then Continue For
+                Dim vRow As Integer = Commitment_find.Rows.Add
+                Commitment_find.Rows(vRow).Cells(1).Value = Date_Short_Time(ViewSV("Commitment_Date", I))
+                For p As Integer = 1 To Commitment_Type.Items.Count - 1
+                    If ComboItemD(Commitment_Type, p) = ViewSV("Commitment_Type", I) Then Commitment_find.Rows(vRow).Cells(2).Value = Commitment_Type.Items(p).ToString : Exit For
+                Next
+                Commitment_find.Rows(vRow).Cells(3).Value = ViewSV("Surname", I)
+                Commitment_find.Rows(vRow).Cells(4).Value = ViewSV("Given", I)
+                Commitment_find.Rows(vRow).Cells(5).Value = ViewSV("Commitment_Record_id", I)
+            Next
+            btn_Commitment_findagain.Enabled = False
+        Catch ex As Exception
+            err("Registry Find load Commitment", ex, "", 0)
+        End Try
+    End Sub
+
+    Sub load_Marriage_Records()
+        Try
+            Marriage_Find.Rows.Clear()
+            OpenSV(IIf(Marriage_Order_Surname.Checked, "Qry_Registry_Find_Marriage_Order_Surname1", "Qry_Registry_Find_Marriage_Order_Date1"))
+            For I As Integer = 0 To MaxRowSV
+                If Not Registry_Row_Fits(I, "Marriage_Date", M_Date.Checked, Marriage_Date_From.Value, Marriage_Date_to.Value, M_Year_record, UCase(Trim(Marriage_Search.Text)),
+                                         {"Groom_Surname", "Groom_Given", "Bride_Surname", "Bride_Given", "Certificate_Number", "Witness1", "Witness2"},
+                                         Marriage_Location, "Location_id", Marriage_Officiating, "Officating_id") Then Continue For
+                Dim vRow As Integer = Marriage_Find.Rows.Add
+                Marriage_Find.Rows(vRow).Cells(1).Value = Date_Short_Time(ViewSV("Marriage_Date", I))
+                Marriage_Find.Rows(vRow).Cells(2).Value = ViewSV("Groom_Surname", I)
+                Marriage_Find.Rows(vRow).Cells(3).Value = ViewSV("Groom_Given", I)
+                Marriage_Find.Rows(vRow).Cells(4).Value = ViewSV("Bride_Surname", I)
+                Marriage_Find.Rows(vRow).Cells(5).Value = ViewSV("Bride_Given", I)
+                Marriage_Find.Rows(vRow).Cells(6).Value = ViewSV("Marriage_Record_id", I)
+            Next
+            Btn_Marriage_Find_Again.Enabled = False
+        Catch ex As Exception
+            err("Registry Find load Wedding", ex, "", 0)
+        End Try
+    End Sub
+
+    Sub load_funeral_Records()
+        Try
+            Funeral_Find.Rows.Clear()
+            OpenSV(IIf(Funeral_Order_Surname.Checked, "Qry_Registry_Find_funeral_Order_Surname1", "Qry_Registry_Find_funeral_Order_Date1"))
+            For I As Integer = 0 To MaxRowSV
+                If Not Registry_Row_Fits(I, "Funeral_Date", F_Date.Checked, Funeral_Date_From.Value, Funeral_Date_to.Value, F_Year_record, UCase(Trim(Funeral_Search.Text)),
+                                         {"Surname", "Given", "Preffered_Name", "Certificate_Number", "Rel_Surname", "Rel_Given"},
+                                         Funeral_Location, "Location_id", Funeral_Officiating, "Officating_id", Directors, "Funeral_Directors_Id", Funeral_Interment, "Interment_id") Then Continue For
+                Dim vRow As Integer = Funeral_Find.Rows.Add
+                Funeral_Find.Rows(vRow).Cells(1).Value = Date_Short_Time(ViewSV("Funeral_Date", I))
+                Funeral_Find.Rows(vRow).Cells(2).Value = ViewSV("Surname", I)
+                Funeral_Find.Rows(vRow).Cells(3).Value = ViewSV("Given", I)
+                For p As Integer = 1 To Directors.Items.Count - 1
+                    If ComboItemD(Directors, p) = ViewSV("Funeral_Directors_Id", I) Then Funeral_Find.Rows(vRow).Cells(4).Value = Directors.Items(p).ToString : Exit For
+                Next
+                Funeral_Find.Rows(vRow).Cells(5).Value = ViewSV("Funeral_Record_id", I)
+            Next
+            Btn_Funeral_Find_Again.Enabled = False
+        Catch ex As Exception
+            err("Registry Find load Funerals", ex, "", 0)
+        End Try
+    End Sub
+
 End Class

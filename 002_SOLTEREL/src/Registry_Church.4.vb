@@ -564,4 +564,69 @@ Partial Public Class Registry_Church
         Sponsor_Change = 0
     End Sub
 
+    ''' <summary>
+    ''' Clears the wedding entry and both family links, as Reset_Commitment does for commitments.
+    ''' </summary>
+    Sub Reset_Marriage()
+        Break_link_active = -1
+        Btn_Groom_Break_Link.PerformClick()
+        Btn_Bride_Break_Link.PerformClick()
+        Break_link_active = 0
+        For Each c As ComboBox In {Marriage_Location, Marriage_Officiating, Groom_suburb, Bride_Suburb, Groom_Occupation, Bride_Occupation, Groom_Conjugal, Bride_Conjugal, Groom_Marriage, Bride_Marriage}
+            c.SelectedIndex = -1
+        Next
+        For Each t As Control In {Groom_Surname, Groom_Given, Groom_Preffered_Given, Groom_Other, Groom_Title, Groom_Birthdate, Groom_Birth_Place, Groom_Residenance_Period,
+                                  Groom_Street1, Groom_Street2, Groom_postcode, Groom_State, Groom_Phone, Groom_Mobile, Groom_Email, Groom_Father, Groom_Father_Country, Groom_Mother, Groom_mother_Country,
+                                  Bride_Surname, Bride_Given, Bride_Preffered_Given, Bride_Other, Bride_Title, Bride_Birthdate, Bride_Birth_Place, Bride_Residenance_Period,
+                                  Bride_Street1, Bride_Street2, Bride_Postcode, Bride_State, Bride_Phone, Bride_mobile, Bride_Email, Bride_Father, Bride_Father_Country, Bride_Mother, Bride_Mother_country,
+                                  Marriage_Cetificate, Marriage_date, Submission_date, Marriage_Witness1, Marriage_Witness2, Marriage_Notes, Groom_age, Bride_Age}
+            t.Text = ""
+        Next
+        Current_Marriage_Record = 0
+        Marriage_Change = 0
+    End Sub
+
+    ''' <summary>
+    ''' Clears the funeral entry and its family link, as Reset_Commitment does for commitments.
+    ''' </summary>
+    Sub Reset_Funeral()
+        Break_link_active = -1
+        Btn_Funeral_Break_Link.PerformClick()
+        Break_link_active = 0
+        For Each c As ComboBox In {Funeral_Location, Funeral_Officiating, Directors, Funeral_Interment, Funeral_relationship_suburb}
+            c.SelectedIndex = -1
+        Next
+        For Each t As Control In {Funeral_Surname, funeral_Given, Funeral_Preffered_Given, Funeral_Other, Funeral_Title, Funeral_Birthdate, Funeral_PasseAway_date, Funeral_Date,
+                                  Funeral_Cetificate, Funeral_Notes, Funeral_Relationship, Funeral_Relationship_Surname, Funeral_Relationship_Given, Relative_Title,
+                                  Funeral_Relationship_Street1, Funeral_Relationship_Street2, Funeral_Relationship_Postcode, Funeral_Relationship_State,
+                                  Funeral_Relationship_Phone, Funeral_Relationship_Mobile, funeral_Relationship_Email, Death_Calc}
+            t.Text = ""
+        Next
+        Current_Funeral_Record = 0
+        Funeral_Change = 0
+    End Sub
+
+    ''' <summary>
+    ''' Saves the tab on screen: mode 1 from the Save button, mode 2 before the form moves on (then
+    ''' only when the tab has changes). 0 stops the caller. The funeral tab is the one with a save
+    ''' routine (Save_Funeral: False when the user keeps an incomplete record open).
+    ''' </summary>
+    Function Save_Registry_Data(mode As Integer) As Integer
+        If Registry_Main_Tab.SelectedIndex = 2 AndAlso (mode = 1 Or Funeral_Change = -1) Then
+            If Not Save_Funeral() Then Return 0
+        End If
+        Return -1
+    End Function
+
+    ''' <summary>
+    ''' Rebuilds the commitment type list from Qry_Registry_Comittment_list, the list Registry_New_Item adds to.
+    ''' </summary>
+    Sub load_Commitment()
+        Commitment_Type.Items.Clear()
+        OpenSV("Qry_Registry_Comittment_list")
+        For i As Integer = 0 To MaxRowSV
+            ComboBuild(Commitment_Type, ViewSV("Commitment", i), ViewSV("Commitment_id", i))
+        Next
+    End Sub
+
 End Class

@@ -71,7 +71,7 @@ Partial Public Class Registry_Church
                     Edit_Row = 0
                 Else
                     ' If the stored id has no row, the record is added again under a new id from
-                    ' unique_id, which replaces Current_Funeral_Record.
+                    ' get_unique_id, which replaces Current_Funeral_Record.
                     Edit_Row = -1
                 End If
 
@@ -79,9 +79,9 @@ Partial Public Class Registry_Church
 
             If Edit_Row = -1 Then
 
-                ' A row is added only when unique_id returns -1. Otherwise no funeral row is
+                ' A row is added only when get_unique_id returns -1. Otherwise no funeral row is
                 ' written, but the link step below still runs with the current id.
-                If unique_id(Test_Value, 75) = -1 Then
+                If get_unique_id(Test_Value, 75) = -1 Then
                     Current_Funeral_Record = Test_Value
 
                     Call AddRowSE()
