@@ -187,6 +187,17 @@ Partial Public Class A_Main_Sms_Control
 
     End Sub
 
+    Public Sub Clear_Table()
+        On Error Resume Next
+        ' The grid is detached from its data source before Rows.Clear, as the e-mail form does.
+        Sms_List.DataBindings.Clear()
+        Sms_List.DataSource = Nothing
+        Sms_List.DataMember = Nothing
+        Sms_List.Rows.Clear()
+        Sms_List.Columns.Clear()
+        Global_Table.Columns.Clear()
+    End Sub
+
     Public Sub Check_for_Queue_files()
 
         Dim count As Integer

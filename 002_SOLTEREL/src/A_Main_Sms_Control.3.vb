@@ -140,6 +140,74 @@ Partial Public Class A_Main_Sms_Control
         Create_Sms(2)
     End Sub
 
+    ''' <summary>
+    ''' typ 1 sends at once by starting the queue with auto-send; typ 2 only creates the messages
+    ''' and leaves them in the queue marked 'Ready', as the flexible SMS forms do.
+    ''' </summary>
+    Private Sub Create_Sms(ByVal typ As Integer)
+        Dim i As Integer
+        Dim Schedule_Send As String = "", Schedule_Display As String = "", Schedule_Time_picker As String = "", Schedule_Date_picker As String = ""
+        Try
+            If Len(Trim(Sms_Name)) = 0 Or Len(Trim(Sms_Password)) = 0 Or Len(Trim(Sms_Cost)) = 0 Or Len(Trim(Sms_International_Area)) = 0 Then
+                MsgBox("You need to enter the SMS User Name, Password, cost per SMS and international area code in the SMS setup area before creating any SMS messages", MsgBoxStyle.Information, Pc)
+                Exit Sub
+            End If
+            If Sms_Option = "1" And Len(Trim(Sms_Local_Area)) = 0 Then
+                MsgBox("You need to enter your local area code for landline telephones in the SMS setup area before creating any SMS messages", MsgBoxStyle.Information, Pc)
+                Exit Sub
+            End If
+            If Len(Trim(Return_Id.Text)) = 0 Then
+                MsgBox("You need to enter a return mobile number or text for the 'Return ID' before creating any SMS messages", MsgBoxStyle.Information, Pc)
+                Exit Sub
+            End If
+            For i = 0 To Sms_List.RowCount - 1
+                If Sms_List.Item(0, i).Value = True Then Exit For
+            Next
+            If i >= Sms_List.RowCount Then
+                MsgBox("Currently nobody has been selected to receive any SMS messages.", MsgBoxStyle.Information, Pc)
+                Exit Sub
+            End If
+            If Len(Trim(Sms_Text.Text)) = 0 Then
+                MsgBox("Currently no SMS messages have been entered to send", MsgBoxStyle.Information, Pc)
+                Exit Sub
+            End If
+            ' Family mode disables the Given button: [Given] has no single person to fill it.
+            If ToolStripButton_Given.Enabled = False And InStr(Sms_Text.Text, "[Given]") > 0 Then
+                MsgBox("Please Note: Currently the people loaded have been loaded in 'Family' mode which means you are unable to use the [Given] replacement object in the text of the message. Please remove this object from from your message.", MsgBoxStyle.Information, Pc)
+                Exit Sub
+            End If
+            If typ = 1 Then
+                If MsgBox("Total Cost for sending tagged messages is " & label_Total_Cost.Text & Carriage_R_D & "Do you wish to send them now?", vbQuestion + vbYesNo, Pc) = vbNo Then Exit Sub
+                If Val(Right1(label_Total_Cost.Text, Len(label_Total_Cost.Text) - 1)) > Sms_Credit_Available Then
+                    If MsgBox("Unable to send these SMS messages as you do not have sufficient funds in your SMS account to send these messages." & Carriage_R_D & "Are you sure that you wish to continue with sending these messages?", vbQuestion + vbYesNo, Pc) = vbNo Then Exit Sub
+                End If
+            End If
+            Test_Schedule_time(Sms_Daylight_Saving, Schedule, Schedule_Pick_Date, Schedule_Pick_Time, Schedule_Send, Schedule_Display, Schedule_Time_picker, Schedule_Date_picker)
+            ' Sms_Create reads these shared values while it writes the queue files.
+            PassB = Trim(Return_Id.Text)
+            PassC = Schedule_Display
+            PassD = Schedule_Send
+            PassE = Schedule_Time_picker
+            PassF = Schedule_Date_picker
+            Sms_Message_Memory = Trim(Sms_Text.Text)
+            Datagridview_Global = Sms_List
+            CursorBusy()
+            Sms_Create.ShowDialog()
+            Individual_SMS_Sent = -1
+            If typ = 1 Then
+                Auto_Start_Send = 1
+                Activate_Sms_Queue(Auto_Start_Send, Sms_Option, Sms_Name, Sms_Password, Sms_Return_Mobile, Sms_International_Area, Sms_Cost, Sms_First_Digits, Sms_Local_Area, Sms_Low_Amount, Sms_Daylight_Saving)
+                Timer1.Enabled = True
+            Else
+                Check_for_Queue_files()
+                MsgBox("The SMS Messages have been created and sent to the SMS 'Queue' ready to be dispatched, they have been marked with a 'Ready' status." & Carriage_R_D & "To dispatch them press the 'Queue' button.", MsgBoxStyle.Information, Pc)
+            End If
+        Catch ex As Exception
+            Dim er As String = ""
+            err("SMS Create", ex, er, 0)
+        End Try
+    End Sub
+
     Private Sub Sms_Text_Click(sender As Object, e As EventArgs) Handles Sms_Text.Click
     End Sub
 

@@ -197,6 +197,15 @@ Partial Public Class C_Flexible_Sms_Control
 
     End Sub
 
+    Public Sub Check_for_Queue_files()
+        ' A .Qsm file in the send or the error folder shows the active queue image.
+        If CountFiles(Sms_To_Send_Path, "*.Qsm") + CountFiles(Sms_Error_Send_Path, "*.Qsm") > 0 Then
+            ToolStripButton_Queue.Image = My.Resources.Queue_Active
+        Else
+            ToolStripButton_Queue.Image = My.Resources.Queue_None
+        End If
+    End Sub
+
     Private Sub launch_Queue()
 
         Activate_Sms_Queue(Auto_Start_Send, Sms_Option, Sms_Name, Sms_Password, Sms_Return_Mobile, Sms_International_Area, Sms_Cost, Sms_First_Digits, Sms_Local_Area, Sms_Low_Amount, Sms_Daylight_Saving)

@@ -11,6 +11,8 @@ Partial Public Class Dashboard
     Public Analysis_item(200) As Integer
     Dim Rostered_Date_Memory As Integer = -1
     Dim Rostered_Duty_Memory As Integer = -1
+    Dim Format_Window_Activated As Integer
+    Dim First_Time_Alerts As Integer
 
     Private Sub individual_surnames_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles individual_surnames.CheckedChanged
         If individual_surnames.Checked = True Then
