@@ -59,6 +59,34 @@ Module Report_Personal_Details
         Details.Text = String.Join(Carriage_R, Detail_Lines(p_id, p_position).Select(Function(l) Add_Space_String & l))
     End Sub
 
+    ''' <summary>
+    ''' The Child Safe reports' version: only the details ticked in the report's personal details list,
+    ''' active_areas(5 to 16) as PreFlight_ChildSafe_Content numbers them (the family ones, 1 to 4, are
+    ''' on the family part), each shown unless the person hid it and the report hides hidden details.
+    ''' </summary>
+    Public Sub Retrieve_Personal_Details_in_one_object_For_CarePlus(ByVal p_id As Integer, ByVal p_position As Integer, ByRef Details As GrapeCity.ActiveReports.SectionReportModel.TextBox, ByVal active_areas() As Integer)
+        Dim lines As New List(Of String)
+        Dim people() As DataRow = Person_Rows("B", p_id)
+        Dim details_rows() As DataRow = Person_Rows("C", p_id)
+        If details_rows.Length > 0 Then
+            Dim r As DataRow = details_rows(0)
+            Dim wanted() As String = {"Birthdate", "Title", "middle_name", "Personal_email", "Mobile_phone", "business_phone", "business_email", "business_fax", "Occupation", "School_Year", "other_surname"}
+            Dim hidden() As String = {"birthdate_hidden", "title_hidden", "middle_hidden", "email_hidden", "mobile_hidden", "Bussiness_phone_hidden", "bussiness_email_hidden", "bussiness_fax_hidden", "", "", "surname_hidden"}
+            Dim show_hidden() As Integer = {Hidden_Birth, Hidden_Title, Hidden_middle, Hidden_personal_email, Hidden_personal_phone, Hidden_bussiness_phone, Hidden_Bussiness_email, Hidden_bussiness_fax, Hidden_occupation, 0, Hidden_Other_surname}
+            For k As Integer = 0 To wanted.Length - 1
+                If active_areas(k + 5) <> 0 AndAlso Shown(r, hidden(k), 0, show_hidden(k)) Then
+                    Dim value As String = Field(r, wanted(k))
+                    If k = 0 AndAlso Len(value) > 0 Then value = Date_Short_Time(value)
+                    If k = 9 Then value = If(Val(value) = 0, "", "Year: " & value)
+                    lines.Add(value)
+                End If
+            Next
+        End If
+        If active_areas(16) <> 0 AndAlso people.Length > 0 AndAlso Shown(people(0), "preferred_name_hidden", 0, Hidden_Prefer_Given) Then lines.Add(Field(people(0), "preferred_name"))
+        lines.RemoveAll(Function(l) Len(Trim(l)) = 0)
+        Details.Text = String.Join(Carriage_R, lines.Select(Function(l) Add_Space_String & l))
+    End Sub
+
     ''' <summary>The same for the custom reports.</summary>
     Public Sub Custom_Personal_Details_in_one_object(ByVal p_id As Integer, ByVal p_position As Integer, ByRef Details As GrapeCity.ActiveReports.SectionReportModel.TextBox)
         Retrieve_Personal_Details_in_one_object(p_id, p_position, Details)
