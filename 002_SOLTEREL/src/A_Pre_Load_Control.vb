@@ -503,5 +503,38 @@ Module A_Pre_Load_Control
         Return ""
     End Function
 
+    ''' <summary>
+    ''' The conditions of one of Format_Filters' four lists. Each item holds a filter type
+    ''' (ListItemD5 value 1) and the id picked (value 2); Format_Find_Table names the column and adds
+    ''' it to the query. Or plus: the person has any of the items; Or minus: none of them; And
+    ''' plus: every one; And minus: not every one. Empty when the list is empty.
+    ''' </summary>
+    Private Function List_Conditions(lst As ListBox, negate As Boolean, every As Boolean) As String
+        Dim parts As New List(Of String)
+        For i As Integer = 0 To lst.Items.Count - 1
+            Dim id As Integer = CommonClass.ListItemD5(lst, 2, i)
+            Dim col As String = Format_Find_Table(CommonClass.ListItemD5(lst, 1, i), id)
+            If Len(col) = 0 Then Continue For
+            If negate Or every Then
+                parts.Add("[person_id] IN (SELECT [person_id] FROM " & Query & " WHERE " & col & " = " & id & ")")
+            Else
+                parts.Add(col & " = " & id)
+            End If
+        Next
+        If parts.Count = 0 Then Return ""
+        Return IIf(negate, "NOT ", "") & "(" & String.Join(IIf(every, " AND ", " OR "), parts) & ")"
+    End Function
+    Public Sub Pre_Check_Or_Plus_Filters(ByRef Or_Plus As String)
+        Or_Plus = List_Conditions(Format_Filters.List_Or_Plus, False, False)
+    End Sub
+    Public Sub Pre_Check_Or_Minus_Filters(ByRef Or_Minus As String)
+        Or_Minus = List_Conditions(Format_Filters.List_Or_Minus, True, False)
+    End Sub
+    Public Sub Pre_Check_And_Plus_Filters(ByRef And_Plus As String)
+        And_Plus = List_Conditions(Format_Filters.List_And_Plus, False, True)
+    End Sub
+    Public Sub Pre_Check_And_Minus_Filters(ByRef And_Minus As String)
+        And_Minus = List_Conditions(Format_Filters.List_And_Minus, True, True)
+    End Sub
 
 End Module

@@ -51,9 +51,8 @@ Public Class Calendar_Venue_Pre_Flight
 
     ''' <summary>The first and last day the report covers.</summary>
     Protected Overridable Sub Report_Range(ByRef first As Date, ByRef last As Date)
-        first = Date_From.Value.Date
-        last = Date_To.Value.Date
-        If last < first Then Dim t As Date = first : first = last : last = t
+        first = IIf(Date_To.Value < Date_From.Value, Date_To.Value, Date_From.Value).Date
+        last = IIf(Date_To.Value < Date_From.Value, Date_From.Value, Date_To.Value).Date
     End Sub
 
     Private Sub btn_Process_Click(sender As Object, e As EventArgs) Handles btn_Process.Click
