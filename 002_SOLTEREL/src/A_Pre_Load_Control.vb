@@ -522,7 +522,7 @@ Module A_Pre_Load_Control
             End If
         Next
         If parts.Count = 0 Then Return ""
-        Return IIf(negate, "NOT ", "") & "(" & String.Join(IIf(every, " AND ", " OR "), parts) & ")"
+        Return If(negate, "NOT ", "") & "(" & String.Join(If(every, " AND ", " OR "), parts) & ")"
     End Function
     Public Sub Pre_Check_Or_Plus_Filters(ByRef Or_Plus As String)
         Or_Plus = List_Conditions(Format_Filters.List_Or_Plus, False, False)

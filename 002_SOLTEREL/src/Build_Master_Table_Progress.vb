@@ -154,4 +154,36 @@ MPD7:
     Private Sub ProgressBar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ProgressBar.Click
 
     End Sub
+
+    ''' <summary>
+    ''' Copies the people of the filter query just opened (OpenSV of SqlCall) into the master table
+    ''' in the layout Create_Table made for Format_Progress_Run: 1 and 3 surname, name, surname id,
+    ''' person id, position (3 into Dash_Master_Table); 2 surname, name, school year, person id,
+    ''' surname id. The query has a row per person and filter match, so each person is added once.
+    ''' </summary>
+    Sub Load_Records_Into_Table()
+        Dim table As DataTable = IIf(Format_Progress_Run = 3, Dash_Master_Table, Master_Table)
+        Dim seen As New HashSet(Of Integer)
+        ProgressBar.Maximum = Math.Max(MaxRowSV + 1, 1)
+        For i As Integer = 0 To MaxRowSV
+            Dim person As Integer = ViewSV("person_id", i)
+            If seen.Add(person) Then
+                If Format_Progress_Run = 2 Then
+                    table.Rows.Add(ViewSV("Surname", i), ViewSV("Name", i), School_Year_Of(person), person, ViewSV("Surname_id", i))
+                Else
+                    table.Rows.Add(ViewSV("Surname", i), ViewSV("Name", i), ViewSV("Surname_id", i), person, ViewSV("Position1", i))
+                End If
+            End If
+            ProgressBar.Value = i + 1
+            If i Mod 50 = 0 Then Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>The school year of a person from Tbl_personal_details, which Create_Table2 opened with OpenSV2.</summary>
+    Private Function School_Year_Of(person As Integer) As String
+        Dim rows As Object = DataRow_Retrieve_Data.LRow2("person_id=" & person)
+        If rows.length > 0 Then Return Vrow(rows(0)("School_year")) & ""
+        Return ""
+    End Function
+
 End Class

@@ -805,4 +805,71 @@ Partial Public Class C_Flexible_Sms_Control
 
     End Sub
 
+    ''' <summary>
+    ''' Fills Sms_List (tick, surname, given, mobile) with the people the opening form hands on,
+    ''' chosen by Sms_Mode as C_Flexible_Email_Control.load_People does by Email_Mode: 1-3 the ticked
+    ''' registry records of Registry_Find, 4/5 and 8/9 the booking grids of the venue forms (mobile
+    ''' one column before the email), 6/10/11 the contact of the booking forms, 12-15 the person on
+    ''' the Registry_Church tab. People without a mobile go to Sms_Without.
+    ''' </summary>
+    Public Sub load_People()
+        Try
+            CursorBusy()
+            Dim cnt As Integer
+            Dim add = Sub(Surname As String, Given As String, Mobile As String)
+                          If Len(Trim(Mobile & "")) > 0 Then
+                              Sms_List.Rows.Add(True, Surname, Given, Trim(Mobile))
+                              cnt = cnt + 1
+                          ElseIf Len(Surname & "") > 0 Or Len(Given & "") > 0 Then
+                              Sms_Without.Rows.Add(Surname, Given)
+                          End If
+                      End Sub
+            Dim from_grid = Sub(grid As DataGridView, mobile_col As Integer)
+                                For x As Integer = 0 To grid.Rows.Count - 1
+                                    add(grid(mobile_col + 2, x).Value & "", grid(mobile_col + 3, x).Value & "", grid(mobile_col, x).Value & "")
+                                Next
+                            End Sub
+            Select Case Sms_Mode
+                Case 1, 2, 3
+                    Dim find As Registry_Find = CType(Owner, Registry_Find)
+                    Dim grid As DataGridView = Choose(Sms_Mode, find.Commitment_find, find.Marriage_Find, find.Funeral_Find)
+                    OpenSV(Choose(Sms_Mode, "tbl_Registry_Commitment_table", "tbl_Registry_Marriage_table", "tbl_Registry_Funeral_table"))
+                    Dim id_col As Integer = Choose(Sms_Mode, 5, 6, 5)
+                    Dim key As String = Choose(Sms_Mode, "Commitment_Record_id=", "Marriage_Record_id=", "Funeral_Record_id=")
+                    For x As Integer = 0 To grid.Rows.Count - 1
+                        If grid(0, x).Value = True Then
+                            Dim data = DataRow_Retrieve_Data.LRow(key & CInt(grid(id_col, x).Value))
+                            If data.length > 0 Then
+                                If Sms_Mode = 2 Then
+                                    add(grid(2, x).Value, grid(3, x).Value, Vrow(data(0)("Groom_Mobile")))
+                                    add(grid(4, x).Value, grid(5, x).Value, Vrow(data(0)("Bride_Mobile")))
+                                Else
+                                    add(grid(Choose(Sms_Mode, 3, 0, 2), x).Value, grid(Choose(Sms_Mode, 4, 0, 3), x).Value, Vrow(data(0)("Mobile")))
+                                End If
+                            End If
+                        End If
+                    Next
+                Case 4 : from_grid(CType(Owner, A_Venue_Booking).Booking_Grid, 11)
+                Case 5 : from_grid(CType(Owner, A_Venue_Booking).All_Booking_Grid, 10)
+                Case 7 : from_grid(CType(Owner, Dashboard_Venue_Room).Booking_Grid, 11)
+                Case 8 : from_grid(CType(Owner, Dashboard_Venue_Global).All_Booking_Grid, 10)
+                Case 9 : from_grid(CType(Owner, View_all_Shared_Conflict).All_Booking_Grid, 10)
+                Case 6 : add(Trim(CType(Owner, Make_Booking).Contact_Surname.Text), Trim(CType(Owner, Make_Booking).Contact_Given.Text), CType(Owner, Make_Booking).Contact_Mobile.Text)
+                Case 10 : add(Trim(CType(Owner, Make_Booking_Conflict).Contact_Surname.Text), Trim(CType(Owner, Make_Booking_Conflict).Contact_Given.Text), CType(Owner, Make_Booking_Conflict).Contact_Mobile.Text)
+                Case 11 : add(Trim(CType(Owner, Make_Booking_Shared).Contact_Surname.Text), Trim(CType(Owner, Make_Booking_Shared).Contact_Given.Text), CType(Owner, Make_Booking_Shared).Contact_Mobile.Text)
+                Case 12 : add(Trim(CType(Owner, Registry_Church).Comm_Surname.Text), Trim(CType(Owner, Registry_Church).Comm_Given.Text), CType(Owner, Registry_Church).Comm_mobile.Text)
+                Case 13 : add(Trim(CType(Owner, Registry_Church).Groom_Surname.Text), Trim(CType(Owner, Registry_Church).Groom_Given.Text), CType(Owner, Registry_Church).Groom_Mobile.Text)
+                Case 14 : add(Trim(CType(Owner, Registry_Church).Bride_Surname.Text), Trim(CType(Owner, Registry_Church).Bride_Given.Text), CType(Owner, Registry_Church).Bride_mobile.Text)
+                Case 15 : add(Trim(CType(Owner, Registry_Church).Funeral_Surname.Text), Trim(CType(Owner, Registry_Church).funeral_Given.Text), CType(Owner, Registry_Church).Funeral_Relationship_Mobile.Text)
+            End Select
+            Tag_Amount.Text = cnt
+            btn_tag.Enabled = Sms_List.Rows.Count > 0
+            btn_untag.Enabled = Sms_List.Rows.Count > 0
+            CursorFree()
+        Catch ex As Exception
+            CursorFree()
+            err("C Flexible Sms - Load People", ex, "", 0)
+        End Try
+    End Sub
+
 End Class

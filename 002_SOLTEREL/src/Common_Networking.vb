@@ -1,5 +1,10 @@
 Module Common_Networking
 
+    ''' <summary>The lock areas of Network_Lock_Area, Network_Check_Lock_area and Network_Lock_Remove.</summary>
+    Public Enum Network_Resource
+        Family_Visitation_Activities = 1
+    End Enum
+
     ''' <summary>
     ''' Only rows holding this session's token are deleted. A pos other than 1 or 2 does nothing,
     ''' and the result is always 0.
