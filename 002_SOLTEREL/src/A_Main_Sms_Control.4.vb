@@ -115,7 +115,7 @@ Partial Public Class A_Main_Sms_Control
 
         mode_individual.Checked = -1
 
-        Load_Peoples_Files()
+        ToolStripButton_Load_Click(sender, dummy)
 
 
     End Sub
