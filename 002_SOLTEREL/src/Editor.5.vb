@@ -812,4 +812,79 @@ Partial Public Class Editor
         End If
     End Sub
 
+    ''' <summary>
+    ''' Copies this family into the church database chosen in Editor_Transfer_to_other_DB (pass1, its
+    ''' position): the family and person rows of the family tables, with a new surname id and new person
+    ''' ids handed out by that database, and the family's notebook files under the new ids. Abort comes
+    ''' back -1 when nothing was copied.
+    ''' </summary>
+    Public Sub Transfer_Family_DB(ByRef Abort As Integer)
+        Dim family_tables() As String = {"tbl_surname", "tbl_address", "tbl_suburb", "tbl_events", "tbl_family_date", "tbl_family_group", "tbl_file_memo", "tbl_other_contact", "tbl_visitation",
+                                         "tbl_people", "tbl_personal_details", "tbl_group", "tbl_status", "tbl_ministry", "tbl_medical", "tbl_flexi", "tbl_individual_date", "tbl_occupation"}
+        Dim target_folder As String = Path & "Church" & pass1 & "\"
+        Abort = -1
+        If pass1 = current_loaded_church Then MsgBox("This family is already in the " & PassB & " database.", MsgBoxStyle.Information, Pc) : Exit Sub
+        If System.IO.File.Exists(target_folder & Family_DB) = False Then MsgBox("The " & PassB & " database has not been set up.", MsgBoxStyle.Information, Pc) : Exit Sub
+        Get_People_Personal_Id()
+        Dim source As New DataSet
+        For Each table As String In family_tables
+            Dim adapter As New OleDb.OleDbDataAdapter("SELECT * FROM [" & table & "];", adoconnection)
+            adapter.Fill(source, table)
+        Next
+        Dim own_connection As OleDb.OleDbConnection = adoconnection
+        Dim target As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Persist Security Info=False;Jet OLEDB:Database Password=" & Db_password & ";Data Source=" & target_folder & Family_DB)
+        Try
+            CursorBusy()
+            ' The target opens as the program's own database does (its header bytes set as
+            ' Decrypt_Database sets them, and put back after, as Crypt_Database does).
+            FileOpen(1, target_folder & Family_DB, OpenMode.Binary, OpenAccess.Write) : FilePut(1, Chr(0), 66) : FilePut(1, Chr(96), 82) : FileClose(1)
+            target.Open()
+            adoconnection = target
+            Dim new_surname_id As Integer
+            If get_unique_id(new_surname_id, 1) = False Then Throw New Exception("No new family id could be had in the " & PassB & " database")
+            Dim new_person As New Dictionary(Of Integer, Integer)
+            For Each person_id As Integer In Id_Used
+                Dim new_id As Integer
+                If person_id > 0 AndAlso get_unique_id(new_id, 2) = False Then Throw New Exception("No new person id could be had in the " & PassB & " database")
+                If person_id > 0 Then new_person(person_id) = new_id
+            Next
+            For Each table As String In family_tables
+                Dim columns As DataColumnCollection = source.Tables(table).Columns
+                Dim has_surname As Boolean = columns.Contains("surname_id")
+                Dim has_person As Boolean = columns.Contains("person_id")
+                OpenSE(table)
+                For Each row As DataRow In source.Tables(table).Rows
+                    Dim mine As Boolean = (has_surname AndAlso Val(MNS(row("surname_id"))) = Surname_Id) OrElse (has_person AndAlso new_person.ContainsKey(CInt(Val(MNS(row("person_id"))))))
+                    If mine = False Then Continue For
+                    AddRowSE()
+                    For Each column As DataColumn In columns
+                        If UCase(column.ColumnName) = "DUMMY_KEY" Then Continue For
+                        Dim value As Object = row(column)
+                        If UCase(column.ColumnName) = "SURNAME_ID" Then value = new_surname_id
+                        If UCase(column.ColumnName) = "PERSON_ID" AndAlso new_person.ContainsKey(CInt(Val(MNS(value)))) Then value = new_person(CInt(Val(MNS(value))))
+                        RowDataSE(column.ColumnName, value)
+                    Next
+                    UpdateRowSE()
+                Next
+                SaveSE()
+            Next
+            ' The notebook files follow the new ids (G and V for the family, the person id for each member).
+            If System.IO.Directory.Exists(target_folder & "NBook\") = False Then System.IO.Directory.CreateDirectory(target_folder & "NBook\")
+            For Each prefix As String In New String() {"G", "V"}
+                If System.IO.File.Exists(Nbpath & prefix & Surname_Id & ".fll") Then System.IO.File.Copy(Nbpath & prefix & Surname_Id & ".fll", target_folder & "NBook\" & prefix & new_surname_id & ".fll", True)
+            Next
+            For Each pair As KeyValuePair(Of Integer, Integer) In new_person
+                If System.IO.File.Exists(Nbpath & pair.Key & ".fll") Then System.IO.File.Copy(Nbpath & pair.Key & ".fll", target_folder & "NBook\" & pair.Value & ".fll", True)
+            Next
+            Abort = 0
+        Catch ex As Exception
+            err("Editor Transfer Family to " & PassB, ex)
+        Finally
+            adoconnection = own_connection
+            target.Close()
+            FileOpen(1, target_folder & Family_DB, OpenMode.Binary, OpenAccess.Write) : FilePut(1, "M", 66) : FilePut(1, "'", 82) : FileClose(1)
+            CursorFree()
+        End Try
+    End Sub
+
 End Class
