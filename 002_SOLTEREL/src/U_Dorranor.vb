@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The evaluation notice of edition mode 4 (Setup_Registration_Edition_Mode). Evaluate closes it;
-''' Purchase opens the maker's page. It changes no edition or registration setting.
+''' Purchase tells how the program is ordered. It changes no edition or registration setting.
 ''' </summary>
 Public Class U_Dorranor
 
@@ -15,10 +15,7 @@ Public Class U_Dorranor
     End Sub
 
     Private Sub btn_Purchase_Click(sender As System.Object, e As System.EventArgs) Handles btn_Purchase.Click
-        ' If the browser cannot be started, the error is ignored and the form stays open.
-        On Error Resume Next
-        MsgBox("Pastoral Care is purchased from Dorranor." & Carriage_R_D & "You are now going to be directed to the Dorranor web site.", MsgBoxStyle.Information, Pc)
-        Process.Start("http://www.dorranor.example/_Products_FenviVio.php")
+        MsgBox("Pastoral Care is purchased from Dorranor." & Carriage_R_D & "Please contact Dorranor to order the program; the registration it gives is entered in the Registration area.", MsgBoxStyle.Information, Pc)
     End Sub
 
     Private Sub U_Dorranor_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
