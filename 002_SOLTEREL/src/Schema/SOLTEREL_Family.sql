@@ -311,7 +311,7 @@ CREATE TABLE [tbl_careplus_incident_details] (
     [Conclusion] TEXT,
     [incident_id_in] LONG DEFAULT 0,
     [incident_reported] TEXT,
-    [incident_status] TEXT,
+    [incident_status] LONG DEFAULT 0,
     [incident_time] TEXT,
     [Investigated_by] TEXT,
     [People_involved] TEXT,
@@ -639,7 +639,7 @@ CREATE TABLE [tbl_finance_locked] (
 
 CREATE TABLE [tbl_finance_memo] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Finance_date_id] DATETIME,
+    [Finance_date_id] LONG DEFAULT 0,
     [Finance_project_id] LONG DEFAULT 0,
     [finance_date] DATETIME,
     [Notes] MEMO
@@ -1875,7 +1875,7 @@ CREATE TABLE [tbl_roll_locked] (
 
 CREATE TABLE [tbl_roll_memo] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Roll_date_id] DATETIME,
+    [Roll_date_id] LONG DEFAULT 0,
     [Roll_project_id] LONG DEFAULT 0,
     [Notes] MEMO,
     [roll_date] DATETIME
@@ -2175,7 +2175,7 @@ CREATE TABLE [tbl_roster_max_table] (
 
 CREATE TABLE [tbl_roster_memo] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [date_id] DATETIME,
+    [date_id] LONG DEFAULT 0,
     [Roster_project_id] LONG DEFAULT 0,
     [date1] DATETIME,
     [Notes] MEMO
@@ -2331,12 +2331,154 @@ CREATE TABLE [tbl_security] (
     [sms_pass] TEXT,
     [sms_user] TEXT,
     [UserName] TEXT,
-    [Visitation_name] TEXT
+    [Visitation_name] TEXT,
+    [area0] LONG DEFAULT 0,
+    [area1] LONG DEFAULT 0,
+    [area2] LONG DEFAULT 0,
+    [area3] LONG DEFAULT 0,
+    [area4] LONG DEFAULT 0,
+    [area5] LONG DEFAULT 0,
+    [area6] LONG DEFAULT 0,
+    [area7] LONG DEFAULT 0,
+    [area8] LONG DEFAULT 0,
+    [area9] LONG DEFAULT 0,
+    [area10] LONG DEFAULT 0,
+    [area11] LONG DEFAULT 0,
+    [area12] LONG DEFAULT 0,
+    [area13] LONG DEFAULT 0,
+    [area14] LONG DEFAULT 0,
+    [area15] LONG DEFAULT 0,
+    [area16] LONG DEFAULT 0,
+    [area17] LONG DEFAULT 0,
+    [area18] LONG DEFAULT 0,
+    [area19] LONG DEFAULT 0,
+    [area20] LONG DEFAULT 0,
+    [area21] LONG DEFAULT 0,
+    [area22] LONG DEFAULT 0,
+    [area23] LONG DEFAULT 0,
+    [area24] LONG DEFAULT 0,
+    [area25] LONG DEFAULT 0,
+    [area26] LONG DEFAULT 0,
+    [area27] LONG DEFAULT 0,
+    [area28] LONG DEFAULT 0,
+    [area29] LONG DEFAULT 0,
+    [area30] LONG DEFAULT 0,
+    [area31] LONG DEFAULT 0,
+    [area32] LONG DEFAULT 0,
+    [area33] LONG DEFAULT 0,
+    [area34] LONG DEFAULT 0,
+    [area35] LONG DEFAULT 0,
+    [area36] LONG DEFAULT 0,
+    [area37] LONG DEFAULT 0,
+    [area38] LONG DEFAULT 0,
+    [area39] LONG DEFAULT 0,
+    [area40] LONG DEFAULT 0,
+    [area41] LONG DEFAULT 0,
+    [area42] LONG DEFAULT 0,
+    [area43] LONG DEFAULT 0,
+    [area44] LONG DEFAULT 0,
+    [area45] LONG DEFAULT 0,
+    [area46] LONG DEFAULT 0,
+    [area47] LONG DEFAULT 0,
+    [area48] LONG DEFAULT 0,
+    [area49] LONG DEFAULT 0,
+    [area50] LONG DEFAULT 0,
+    [area51] LONG DEFAULT 0,
+    [area52] LONG DEFAULT 0,
+    [area53] LONG DEFAULT 0,
+    [area54] LONG DEFAULT 0,
+    [area55] LONG DEFAULT 0,
+    [area56] LONG DEFAULT 0,
+    [area57] LONG DEFAULT 0,
+    [area58] LONG DEFAULT 0,
+    [area59] LONG DEFAULT 0,
+    [area60] LONG DEFAULT 0,
+    [area61] LONG DEFAULT 0,
+    [area62] LONG DEFAULT 0,
+    [area63] LONG DEFAULT 0,
+    [area64] LONG DEFAULT 0,
+    [area65] LONG DEFAULT 0,
+    [area66] LONG DEFAULT 0,
+    [area67] LONG DEFAULT 0,
+    [area68] LONG DEFAULT 0,
+    [area69] LONG DEFAULT 0,
+    [area70] LONG DEFAULT 0,
+    [area71] LONG DEFAULT 0,
+    [area72] LONG DEFAULT 0,
+    [area73] LONG DEFAULT 0,
+    [area74] LONG DEFAULT 0,
+    [area75] LONG DEFAULT 0,
+    [area76] LONG DEFAULT 0,
+    [area77] LONG DEFAULT 0,
+    [area78] LONG DEFAULT 0,
+    [area79] LONG DEFAULT 0,
+    [area80] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_security2] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [area] TEXT
+    [area] TEXT,
+    [User_id] LONG DEFAULT 0,
+    [area81] LONG DEFAULT 0,
+    [area82] LONG DEFAULT 0,
+    [area83] LONG DEFAULT 0,
+    [area84] LONG DEFAULT 0,
+    [area85] LONG DEFAULT 0,
+    [area86] LONG DEFAULT 0,
+    [area87] LONG DEFAULT 0,
+    [area88] LONG DEFAULT 0,
+    [area89] LONG DEFAULT 0,
+    [area90] LONG DEFAULT 0,
+    [area91] LONG DEFAULT 0,
+    [area92] LONG DEFAULT 0,
+    [area93] LONG DEFAULT 0,
+    [area94] LONG DEFAULT 0,
+    [area95] LONG DEFAULT 0,
+    [area96] LONG DEFAULT 0,
+    [area97] LONG DEFAULT 0,
+    [area98] LONG DEFAULT 0,
+    [area99] LONG DEFAULT 0,
+    [area100] LONG DEFAULT 0,
+    [area101] LONG DEFAULT 0,
+    [area102] LONG DEFAULT 0,
+    [area103] LONG DEFAULT 0,
+    [area104] LONG DEFAULT 0,
+    [area105] LONG DEFAULT 0,
+    [area106] LONG DEFAULT 0,
+    [area107] LONG DEFAULT 0,
+    [area108] LONG DEFAULT 0,
+    [area109] LONG DEFAULT 0,
+    [area110] LONG DEFAULT 0,
+    [area111] LONG DEFAULT 0,
+    [area112] LONG DEFAULT 0,
+    [area113] LONG DEFAULT 0,
+    [area114] LONG DEFAULT 0,
+    [area115] LONG DEFAULT 0,
+    [area116] LONG DEFAULT 0,
+    [area117] LONG DEFAULT 0,
+    [area118] LONG DEFAULT 0,
+    [area119] LONG DEFAULT 0,
+    [area120] LONG DEFAULT 0,
+    [area121] LONG DEFAULT 0,
+    [area122] LONG DEFAULT 0,
+    [area123] LONG DEFAULT 0,
+    [area124] LONG DEFAULT 0,
+    [area125] LONG DEFAULT 0,
+    [area126] LONG DEFAULT 0,
+    [area127] LONG DEFAULT 0,
+    [area128] LONG DEFAULT 0,
+    [area129] LONG DEFAULT 0,
+    [area130] LONG DEFAULT 0,
+    [area131] LONG DEFAULT 0,
+    [area132] LONG DEFAULT 0,
+    [area133] LONG DEFAULT 0,
+    [area134] LONG DEFAULT 0,
+    [area135] LONG DEFAULT 0,
+    [area136] LONG DEFAULT 0,
+    [area137] LONG DEFAULT 0,
+    [area138] LONG DEFAULT 0,
+    [area139] LONG DEFAULT 0,
+    [area140] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_security_archive] (
@@ -2421,8 +2563,8 @@ CREATE TABLE [tbl_sign_offline] (
     [Class_ID] LONG DEFAULT 0,
     [Sign_Date_ID] DATETIME,
     [Student_ID] LONG DEFAULT 0,
-    [Pickup_In] DATETIME,
-    [Pickup_Out] DATETIME,
+    [Pickup_In] TEXT,
+    [Pickup_Out] TEXT,
     [Sign_In] DATETIME,
     [Sign_Out] DATETIME
 );
@@ -2432,8 +2574,8 @@ CREATE TABLE [tbl_sign_online] (
     [Class_Id] LONG DEFAULT 0,
     [Sign_Date_ID] DATETIME,
     [Student_ID] LONG DEFAULT 0,
-    [Pickup_In] DATETIME,
-    [Pickup_Out] DATETIME,
+    [Pickup_In] TEXT,
+    [Pickup_Out] TEXT,
     [Sign_In] DATETIME,
     [Sign_Out] DATETIME
 );
@@ -2859,9 +3001,10 @@ CREATE TABLE [tbl_weekly_locked] (
 
 CREATE TABLE [tbl_weekly_memo] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Weekly_date_id] DATETIME,
+    [Weekly_date_id] LONG DEFAULT 0,
     [Weekly_project_id] LONG DEFAULT 0,
-    [weekly_date] DATETIME
+    [weekly_date] DATETIME,
+    [Notes] MEMO
 );
 
 CREATE TABLE [tbl_weekly_project] (
@@ -3060,8 +3203,14 @@ CREATE VIEW [qry_careplus_application_records] AS
 
 CREATE VIEW [qry_careplus_application_report_data] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_application_records] AS t0;
+        t0.[Application_date] AS [Application_date],
+        t0.[Application_id] AS [Application_id],
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t1.[approval] AS [approval],
+        t1.[approved_by] AS [approved_by],
+        t1.[Notes] AS [Notes]
+    FROM [tbl_careplus_application_records] AS t0 LEFT JOIN [tbl_careplus_application_details] AS t1 ON t0.[Application_id] = t1.[Application_id];
 
 CREATE VIEW [qry_careplus_audit_incident] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3106,18 +3255,30 @@ CREATE VIEW [qry_careplus_audit_status] AS
 
 CREATE VIEW [qry_careplus_custom_reviews] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_reviews] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[reviews_id] AS [reviews_id],
+        t1.[reviews] AS [reviews],
+        t1.[Position1] AS [Position1]
+    FROM [tbl_careplus_store_reviews] AS t0 LEFT JOIN [tbl_careplus_reviews] AS t1 ON t0.[reviews_id] = t1.[reviews_id];
 
 CREATE VIEW [qry_careplus_custom_risk] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_risk] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[risk_id] AS [risk_id],
+        t1.[Risk] AS [Risk],
+        t1.[Position1] AS [Position1]
+    FROM [tbl_careplus_store_risk] AS t0 LEFT JOIN [tbl_careplus_risk] AS t1 ON t0.[risk_id] = t1.[risk_id];
 
 CREATE VIEW [qry_careplus_custom_status] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_status] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[status_id] AS [status_id],
+        t1.[status] AS [status],
+        t1.[Position1] AS [Position1]
+    FROM [tbl_careplus_store_status] AS t0 LEFT JOIN [tbl_careplus_status] AS t1 ON t0.[status_id] = t1.[status_id];
 
 CREATE VIEW [qry_careplus_dashboard_comment] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3194,13 +3355,41 @@ CREATE VIEW [qry_careplus_document_all_view] AS
 
 CREATE VIEW [qry_careplus_incident_export] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_incident] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[Incident_date] AS [Incident_date],
+        t0.[incident_id_in] AS [incident_id_in],
+        t1.[incident_status] AS [incident_id],
+        t1.[incident_status] AS [incident_status],
+        t2.[Incident] AS [Incident],
+        t1.[incident_time] AS [incident_time],
+        t1.[Recorded_date] AS [Recorded_date],
+        t1.[Recorded_time] AS [Recorded_time],
+        t1.[recorded_by] AS [recorded_by],
+        t1.[Investigated_by] AS [Investigated_by],
+        t1.[incident_reported] AS [incident_reported],
+        t1.[People_involved] AS [People_involved],
+        t1.[Conclusion] AS [Conclusion]
+    FROM (([tbl_careplus_incident_records] AS t0 LEFT JOIN [tbl_careplus_incident_details] AS t1 ON t0.[incident_id_in] = t1.[incident_id_in]) LEFT JOIN [tbl_careplus_incident] AS t2 ON t1.[incident_status] = t2.[Incident_Id]);
 
 CREATE VIEW [qry_careplus_incident_filters] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_incident] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[Incident_date] AS [Incident_date],
+        t0.[incident_id_in] AS [incident_id_in],
+        t1.[incident_status] AS [incident_id],
+        t1.[incident_status] AS [incident_status],
+        t2.[Incident] AS [Incident],
+        t1.[incident_time] AS [incident_time],
+        t1.[Recorded_date] AS [Recorded_date],
+        t1.[Recorded_time] AS [Recorded_time],
+        t1.[recorded_by] AS [recorded_by],
+        t1.[Investigated_by] AS [Investigated_by],
+        t1.[incident_reported] AS [incident_reported],
+        t1.[People_involved] AS [People_involved],
+        t1.[Conclusion] AS [Conclusion]
+    FROM (([tbl_careplus_incident_records] AS t0 LEFT JOIN [tbl_careplus_incident_details] AS t1 ON t0.[incident_id_in] = t1.[incident_id_in]) LEFT JOIN [tbl_careplus_incident] AS t2 ON t1.[incident_status] = t2.[Incident_Id]);
 
 CREATE VIEW [qry_careplus_incident_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3212,13 +3401,41 @@ CREATE VIEW [qry_careplus_incident_records] AS
 
 CREATE VIEW [qry_careplus_incident_report_data] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_incident] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[Incident_date] AS [Incident_date],
+        t0.[incident_id_in] AS [incident_id_in],
+        t1.[incident_status] AS [incident_id],
+        t1.[incident_status] AS [incident_status],
+        t2.[Incident] AS [Incident],
+        t1.[incident_time] AS [incident_time],
+        t1.[Recorded_date] AS [Recorded_date],
+        t1.[Recorded_time] AS [Recorded_time],
+        t1.[recorded_by] AS [recorded_by],
+        t1.[Investigated_by] AS [Investigated_by],
+        t1.[incident_reported] AS [incident_reported],
+        t1.[People_involved] AS [People_involved],
+        t1.[Conclusion] AS [Conclusion]
+    FROM (([tbl_careplus_incident_records] AS t0 LEFT JOIN [tbl_careplus_incident_details] AS t1 ON t0.[incident_id_in] = t1.[incident_id_in]) LEFT JOIN [tbl_careplus_incident] AS t2 ON t1.[incident_status] = t2.[Incident_Id]);
 
 CREATE VIEW [qry_careplus_incident_statistics] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_incident] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[Incident_date] AS [Incident_date],
+        t0.[incident_id_in] AS [incident_id_in],
+        t1.[incident_status] AS [incident_id],
+        t1.[incident_status] AS [incident_status],
+        t2.[Incident] AS [Incident],
+        t1.[incident_time] AS [incident_time],
+        t1.[Recorded_date] AS [Recorded_date],
+        t1.[Recorded_time] AS [Recorded_time],
+        t1.[recorded_by] AS [recorded_by],
+        t1.[Investigated_by] AS [Investigated_by],
+        t1.[incident_reported] AS [incident_reported],
+        t1.[People_involved] AS [People_involved],
+        t1.[Conclusion] AS [Conclusion]
+    FROM (([tbl_careplus_incident_records] AS t0 LEFT JOIN [tbl_careplus_incident_details] AS t1 ON t0.[incident_id_in] = t1.[incident_id_in]) LEFT JOIN [tbl_careplus_incident] AS t2 ON t1.[incident_status] = t2.[Incident_Id]);
 
 CREATE VIEW [qry_careplus_load_comment] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3285,8 +3502,16 @@ CREATE VIEW [qry_careplus_referee_records] AS
 
 CREATE VIEW [qry_careplus_referee_report_data] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_referee_records] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[referee_date] AS [referee_date],
+        t0.[referee_id] AS [referee_id],
+        t1.[Address] AS [Address],
+        t1.[given_name] AS [given_name],
+        t1.[Notes] AS [Notes],
+        t1.[phone] AS [phone],
+        t1.[surname] AS [surname]
+    FROM [tbl_careplus_referee_records] AS t0 LEFT JOIN [tbl_careplus_referee_details] AS t1 ON t0.[referee_id] = t1.[referee_id];
 
 CREATE VIEW [qry_custom_preview] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3516,10 +3741,11 @@ CREATE VIEW [qry_finance_load_project] AS
 
 CREATE VIEW [qry_finance_memo] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[finance_date] AS [finance_date],
+        t1.[finance_date] AS [finance_date],
         t0.[Finance_date_id] AS [Finance_date_id],
-        t0.[Finance_project_id] AS [Finance_project_id]
-    FROM [tbl_finance_memo] AS t0;
+        t1.[Finance_project_id] AS [Finance_project_id],
+        t0.[Notes] AS [Notes]
+    FROM [tbl_finance_memo] AS t0 INNER JOIN [tbl_finance_date] AS t1 ON t0.[Finance_date_id] = t1.[Finance_date_id];
 
 CREATE VIEW [qry_finance_pin_order] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4385,10 +4611,11 @@ CREATE VIEW [qry_roll_lookback_visitors] AS
 
 CREATE VIEW [qry_roll_memo] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[roll_date] AS [roll_date],
+        t1.[roll_date] AS [roll_date],
         t0.[Roll_date_id] AS [Roll_date_id],
-        t0.[Roll_project_id] AS [Roll_project_id]
-    FROM [tbl_roll_memo] AS t0;
+        t1.[roll_project_id] AS [roll_project_id],
+        t0.[Notes] AS [Notes]
+    FROM [tbl_roll_memo] AS t0 INNER JOIN [tbl_roll_date] AS t1 ON t0.[Roll_date_id] = t1.[Roll_date_id];
 
 CREATE VIEW [qry_roster_absence_report] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4764,10 +4991,11 @@ CREATE VIEW [qry_roster_load_team_z_a] AS
 
 CREATE VIEW [qry_roster_memo] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[date1] AS [date1],
+        t1.[Date1] AS [Date1],
         t0.[date_id] AS [date_id],
-        t0.[Roster_project_id] AS [Roster_project_id]
-    FROM [tbl_roster_memo] AS t0;
+        t1.[Roster_Project_Id] AS [Roster_Project_Id],
+        t0.[Notes] AS [Notes]
+    FROM [tbl_roster_memo] AS t0 INNER JOIN [tbl_roster_date] AS t1 ON t0.[date_id] = t1.[date_id];
 
 CREATE VIEW [qry_roster_non_participation] AS
     SELECT t0.*
@@ -5371,7 +5599,9 @@ CREATE VIEW [qry_suburb_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[postcode_var] AS [postcode_var],
         t0.[suburb] AS [suburb],
-        t0.[Surname_ID] AS [Surname_ID]
+        t0.[Suburb_ID] AS [Suburb_ID],
+        t0.[Surname_ID] AS [Surname_ID],
+        t0.[Type] AS [Type]
     FROM [tbl_suburb] AS t0;
 
 CREATE VIEW [qry_title_list] AS
@@ -5528,10 +5758,11 @@ CREATE VIEW [qry_weekly_load_project] AS
 
 CREATE VIEW [qry_weekly_memo] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[weekly_date] AS [weekly_date],
+        t1.[Weekly_date] AS [Weekly_date],
         t0.[Weekly_date_id] AS [Weekly_date_id],
-        t0.[Weekly_project_id] AS [Weekly_project_id]
-    FROM [tbl_weekly_memo] AS t0;
+        t1.[Weekly_project_id] AS [Weekly_project_id],
+        t0.[Notes] AS [Notes]
+    FROM [tbl_weekly_memo] AS t0 INNER JOIN [tbl_weekly_date] AS t1 ON t0.[Weekly_date_id] = t1.[Weekly_date_id];
 
 CREATE VIEW [qry_weekly_output_anlaysis] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
