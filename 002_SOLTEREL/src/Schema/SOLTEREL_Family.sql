@@ -77,7 +77,7 @@ CREATE TABLE [tbl_alerts_careplus] (
 
 CREATE TABLE [tbl_alerts_family_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Family_date_id] DATETIME,
+    [Family_date_id] LONG DEFAULT 0,
     [days] LONG DEFAULT 0,
     [Fam_Active] LONG DEFAULT 0,
     [Fam_Archive] LONG DEFAULT 0,
@@ -94,7 +94,7 @@ CREATE TABLE [tbl_alerts_family_date] (
 
 CREATE TABLE [tbl_alerts_in_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [in_date_id] DATETIME,
+    [in_date_id] LONG DEFAULT 0,
     [person_id] LONG DEFAULT 0,
     [days] LONG DEFAULT 0,
     [Fam_Active] LONG DEFAULT 0,
@@ -189,13 +189,13 @@ CREATE TABLE [tbl_asset_status_setup] (
 CREATE TABLE [tbl_asset_stock] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Asset_ID] LONG DEFAULT 0,
-    [stock_Date_id] DATETIME,
+    [stock_Date_id] LONG DEFAULT 0,
     [stock_record] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_asset_stock_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [stock_date_Id] DATETIME,
+    [stock_date_Id] LONG DEFAULT 0,
     [Stock_Date] DATETIME
 );
 
@@ -207,7 +207,8 @@ CREATE TABLE [tbl_audio_note] (
 
 CREATE TABLE [tbl_backup_archive] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [backup_date] DATETIME
+    [backup_date] DATETIME,
+    [backup_where] TEXT
 );
 
 CREATE TABLE [tbl_careplus_application_details] (
@@ -575,7 +576,7 @@ CREATE TABLE [tbl_explore_titles] (
 CREATE TABLE [tbl_family_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [fam_date_id] LONG DEFAULT 0,
-    [family_date_ID] DATETIME,
+    [family_date_ID] LONG DEFAULT 0,
     [person_id] LONG DEFAULT 0,
     [Surname_ID] LONG DEFAULT 0,
     [Date_Description] MEMO,
@@ -616,7 +617,7 @@ CREATE TABLE [tbl_file_memo] (
 
 CREATE TABLE [tbl_finance_data] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [finance_date_id] DATETIME,
+    [finance_date_id] LONG DEFAULT 0,
     [finance_project_id] LONG DEFAULT 0,
     [person_id] LONG DEFAULT 0,
     [Data] MEMO
@@ -811,14 +812,14 @@ CREATE TABLE [tbl_fusion_sort_group] (
     [Date_Age_to] DATETIME,
     [Date_Date_From] DATETIME,
     [Date_Date_To] DATETIME,
-    [Date_Search] DATETIME,
+    [Date_Search] LONG DEFAULT 0,
     [Enable_sort] LONG DEFAULT 0,
     [Family_Add_in_Surname] TEXT,
     [Family_Format] TEXT,
     [Family_show_Hidden] YESNO DEFAULT 0,
     [In_Use_Family_surname] TEXT,
     [In_Use_In_surname_hidden] YESNO DEFAULT 0,
-    [Month_list] DATETIME,
+    [Month_list] LONG DEFAULT 0,
     [Order_date] LONG DEFAULT 0,
     [Search_Criteria] LONG DEFAULT 0,
     [Sort_list] LONG DEFAULT 0,
@@ -842,7 +843,7 @@ CREATE TABLE [tbl_group_details] (
     [assistant_leader] TEXT,
     [assistant_leader_phone] TEXT,
     [Comments] TEXT,
-    [Day1] DATETIME,
+    [Day1] TEXT,
     [Frequency] TEXT,
     [host] TEXT,
     [host_phone] TEXT,
@@ -1319,7 +1320,7 @@ CREATE TABLE [tbl_id_weekly_project] (
 
 CREATE TABLE [tbl_individual_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [in_date_id] DATETIME,
+    [in_date_id] LONG DEFAULT 0,
     [Person_ID] LONG DEFAULT 0,
     [Date_Description] MEMO,
     [In_Date] DATETIME,
@@ -1421,7 +1422,8 @@ CREATE TABLE [tbl_library_name] (
     [library_ID] LONG DEFAULT 0,
     [borrow_amount] CURRENCY DEFAULT 0,
     [library_name] TEXT,
-    [Position1] LONG DEFAULT 0
+    [Position1] LONG DEFAULT 0,
+    [borrowing_period] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_library_on_hold] (
@@ -1852,7 +1854,7 @@ CREATE TABLE [tbl_relationship_setup] (
 CREATE TABLE [tbl_roll_attendance] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [person_id] LONG DEFAULT 0,
-    [roll_date_id] DATETIME,
+    [roll_date_id] LONG DEFAULT 0,
     [roll_project_id] LONG DEFAULT 0,
     [Attendance] TEXT,
     [roll_date] DATETIME
@@ -1971,7 +1973,7 @@ CREATE TABLE [tbl_roll_tansfer_values] (
 
 CREATE TABLE [tbl_roll_visitors] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [roll_date_id] DATETIME,
+    [roll_date_id] LONG DEFAULT 0,
     [service_id] LONG DEFAULT 0,
     [visitors] TEXT
 );
@@ -1986,7 +1988,7 @@ CREATE TABLE [tbl_roster_absence] (
 
 CREATE TABLE [tbl_roster_build] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Date_id] DATETIME,
+    [Date_id] LONG DEFAULT 0,
     [duty_id] LONG DEFAULT 0,
     [Roster_people_id] LONG DEFAULT 0,
     [add_family] TEXT,
@@ -2005,7 +2007,7 @@ CREATE TABLE [tbl_roster_build] (
 
 CREATE TABLE [tbl_roster_comment] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [date_id] DATETIME,
+    [date_id] LONG DEFAULT 0,
     [Duty_Id] LONG DEFAULT 0,
     [comment] MEMO
 );
@@ -2119,9 +2121,9 @@ CREATE TABLE [tbl_roster_group_setup] (
     [Column_Position] LONG DEFAULT 0,
     [Column_Underline] LONG DEFAULT 0,
     [Darken] LONG DEFAULT 0,
-    [Date_Format] DATETIME,
+    [Date_Format] LONG DEFAULT 0,
     [Duty_Back_Colour] TEXT,
-    [Enable_Alternate] DATETIME,
+    [Enable_Alternate] LONG DEFAULT 0,
     [Enable_Duty] LONG DEFAULT 0,
     [Enable_Event] LONG DEFAULT 0,
     [Enable_Grid] LONG DEFAULT 0,
@@ -2504,7 +2506,7 @@ CREATE TABLE [tbl_sign_class] (
 
 CREATE TABLE [tbl_sign_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Sign_date_Id] DATETIME,
+    [Sign_date_Id] LONG DEFAULT 0,
     [Sign_Date] DATETIME
 );
 
@@ -2561,7 +2563,7 @@ CREATE TABLE [tbl_sign_link_pickup4] (
 CREATE TABLE [tbl_sign_offline] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Class_ID] LONG DEFAULT 0,
-    [Sign_Date_ID] DATETIME,
+    [Sign_Date_ID] LONG DEFAULT 0,
     [Student_ID] LONG DEFAULT 0,
     [Pickup_In] TEXT,
     [Pickup_Out] TEXT,
@@ -2572,7 +2574,7 @@ CREATE TABLE [tbl_sign_offline] (
 CREATE TABLE [tbl_sign_online] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Class_Id] LONG DEFAULT 0,
-    [Sign_Date_ID] DATETIME,
+    [Sign_Date_ID] LONG DEFAULT 0,
     [Student_ID] LONG DEFAULT 0,
     [Pickup_In] TEXT,
     [Pickup_Out] TEXT,
@@ -2970,7 +2972,7 @@ CREATE TABLE [tbl_visitation_team_members] (
 
 CREATE TABLE [tbl_weekly_amount] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [date_id] DATETIME,
+    [date_id] LONG DEFAULT 0,
     [Group_id] LONG DEFAULT 0,
     [amount] CURRENCY DEFAULT 0
 );
@@ -3190,8 +3192,12 @@ CREATE VIEW [qry_asset_used_by] AS
     FROM [tbl_asset] AS t0;
 
 CREATE VIEW [qry_birthdate_report] AS
-    SELECT t0.*
-    FROM [tbl_pin] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Surname_id] AS [Surname_id],
+        t0.[Birthdate] AS [Birthdate],
+        t0.[birthdate_hidden] AS [birthdate_hidden]
+    FROM [tbl_personal_details] AS t0;
 
 CREATE VIEW [qry_careplus_application_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3609,6 +3615,7 @@ CREATE VIEW [qry_family_date_load] AS
         t0.[Date_Description] AS [Date_Description],
         t0.[Family_date] AS [Family_date],
         t0.[family_date_ID] AS [family_date_ID],
+        t0.[Family_Date_tagged] AS [Family_Date_tagged],
         t0.[Surname_ID] AS [Surname_ID]
     FROM [tbl_family_date] AS t0;
 
@@ -3776,7 +3783,9 @@ CREATE VIEW [qry_flexi_list] AS
 CREATE VIEW [qry_flexi_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[flexi] AS [flexi],
+        t0.[Flexi_Field] AS [Flexi_Field],
         t0.[flexi_id] AS [flexi_id],
+        t0.[Flexi_tagged] AS [Flexi_tagged],
         t0.[Person_ID] AS [Person_ID]
     FROM [tbl_flexi] AS t0;
 
@@ -3879,6 +3888,7 @@ CREATE VIEW [qry_individual_date_load] AS
         t0.[Date_Description] AS [Date_Description],
         t0.[In_Date] AS [In_Date],
         t0.[in_date_id] AS [in_date_id],
+        t0.[In_Date_Tagged] AS [In_Date_Tagged],
         t0.[Person_ID] AS [Person_ID]
     FROM [tbl_individual_date] AS t0;
 
@@ -4340,12 +4350,20 @@ CREATE VIEW [qry_occupation_list] AS
     FROM [tbl_occupation_setup] AS t0;
 
 CREATE VIEW [qry_occupation_load] AS
-    SELECT t0.*
-    FROM [tbl_occupation] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Occupation_id] AS [Occupation_id],
+        t1.[occupation] AS [occupation],
+        t2.[Bussiness_hidden] AS [Bussiness_hidden]
+    FROM (([tbl_occupation] AS t0 LEFT JOIN [tbl_occupation_setup] AS t1 ON t0.[Occupation_id] = t1.[occupation_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_occupation_report] AS
-    SELECT t0.*
-    FROM [tbl_occupation] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Occupation_id] AS [Occupation_id],
+        t1.[occupation] AS [occupation],
+        t2.[Bussiness_hidden] AS [Bussiness_hidden]
+    FROM (([tbl_occupation] AS t0 LEFT JOIN [tbl_occupation_setup] AS t1 ON t0.[Occupation_id] = t1.[occupation_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_pastoral_address_book] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5664,6 +5682,7 @@ CREATE VIEW [qry_venue_load_records] AS
         t1.[Contact_Surname] AS [Contact_Surname],
         t1.[Created] AS [Created],
         t1.[Event] AS [Event],
+        t1.[Notes] AS [Notes],
         t0.[Pattern2_Date_Finish] AS [Pattern2_Date_Finish],
         t0.[Pattern2_Date_Start] AS [Pattern2_Date_Start],
         t0.[Pattern2_Day] AS [Pattern2_Day],
