@@ -3633,24 +3633,148 @@ CREATE VIEW [qry_family_group_load] AS
     FROM [tbl_family_group] AS t0;
 
 CREATE VIEW [qry_filter10_occupation] AS
-    SELECT t0.*
-    FROM [tbl_occupation] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Occupation_id] AS [occupation_id]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_occupation] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter11_suburb] AS
-    SELECT t0.*
-    FROM [tbl_suburb] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Suburb_ID] AS [suburb_id],
+        f0.[suburb] AS [suburb],
+        f0.[postcode_var] AS [postcode_var],
+        f0.[Type] AS [Type]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_suburb] AS f0 ON t0.[Surname_ID] = f0.[Surname_ID];
 
 CREATE VIEW [qry_filter13_medical] AS
-    SELECT t0.*
-    FROM [tbl_medical] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Medical_ID] AS [medical_id],
+        f0.[Medical_Notes] AS [medical_notes]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_medical] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter14_relationship] AS
-    SELECT t0.*
-    FROM [tbl_relationship] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Relationship_ID] AS [relationship_id]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_relationship] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter15_lists] AS
-    SELECT t0.*
-    FROM [tbl_pin] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[List_id] AS [list_id]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_list_groups] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter1_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3672,52 +3796,352 @@ CREATE VIEW [qry_filter1_all] AS
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_filter2_status] AS
-    SELECT t0.*
-    FROM [tbl_status] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Status_ID] AS [status_id]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_status] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter3_in_group] AS
-    SELECT t0.*
-    FROM [tbl_group] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Group_ID] AS [group_id]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_group] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter4_family_group] AS
-    SELECT t0.*
-    FROM [tbl_family_group] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[family_group_ID] AS [family_group_id]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_family_group] AS f0 ON t0.[Surname_ID] = f0.[Surname_ID];
 
 CREATE VIEW [qry_filter5_ministry] AS
-    SELECT t0.*
-    FROM [tbl_ministry] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Ministry_ID] AS [ministry_id],
+        f0.[Ministry_Type] AS [ministry_type]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_ministry] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter7_in_date] AS
-    SELECT t0.*
-    FROM [tbl_alerts_in_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[in_date_id] AS [in_date_id],
+        f0.[In_Date_Tagged] AS [in_date_tagged],
+        f0.[In_Date] AS [In_Date]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_individual_date] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter8_family_date] AS
-    SELECT t0.*
-    FROM [tbl_family_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[family_date_ID] AS [family_date_id],
+        f0.[Family_Date_tagged] AS [family_date_tagged],
+        f0.[Family_date] AS [Family_Date]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_family_date] AS f0 ON t0.[Surname_ID] = f0.[Surname_ID];
 
 CREATE VIEW [qry_filter9_flexi] AS
-    SELECT t0.*
-    FROM [tbl_flexi] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[flexi_id] AS [flexi_id],
+        f0.[Flexi_tagged] AS [flexi_tagged],
+        f0.[Flexi_Field] AS [Flexi_Field]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_flexi] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter_check_null_suburb] AS
     SELECT t0.*
     FROM [tbl_suburb] AS t0;
 
 CREATE VIEW [qry_filter_everything] AS
-    SELECT t0.*
-    FROM [tbl_pin] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Status_ID] AS [status_id],
+        f1.[Group_ID] AS [group_id],
+        f2.[Ministry_ID] AS [ministry_id],
+        f2.[Ministry_Type] AS [ministry_type],
+        f3.[in_date_id] AS [in_date_id],
+        f3.[In_Date_Tagged] AS [in_date_tagged],
+        f3.[In_Date] AS [In_Date],
+        f4.[flexi_id] AS [flexi_id],
+        f4.[Flexi_tagged] AS [flexi_tagged],
+        f4.[Flexi_Field] AS [Flexi_Field],
+        f5.[family_group_ID] AS [family_group_id],
+        f6.[family_date_ID] AS [family_date_id],
+        f6.[Family_Date_tagged] AS [family_date_tagged],
+        f6.[Family_date] AS [Family_Date],
+        f7.[Occupation_id] AS [occupation_id],
+        f8.[Suburb_ID] AS [suburb_id],
+        f8.[suburb] AS [suburb],
+        f8.[postcode_var] AS [postcode_var],
+        f8.[Type] AS [Type],
+        f9.[Medical_ID] AS [medical_id],
+        f9.[Medical_Notes] AS [medical_notes],
+        f10.[Relationship_ID] AS [relationship_id],
+        f11.[List_id] AS [list_id]
+    FROM ((((((((((((([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_status] AS f0 ON t0.[Person_ID] = f0.[Person_ID]) LEFT JOIN [tbl_group] AS f1 ON t0.[Person_ID] = f1.[Person_ID]) LEFT JOIN [tbl_ministry] AS f2 ON t0.[Person_ID] = f2.[Person_ID]) LEFT JOIN [tbl_individual_date] AS f3 ON t0.[Person_ID] = f3.[Person_ID]) LEFT JOIN [tbl_flexi] AS f4 ON t0.[Person_ID] = f4.[Person_ID]) LEFT JOIN [tbl_family_group] AS f5 ON t0.[Surname_ID] = f5.[Surname_ID]) LEFT JOIN [tbl_family_date] AS f6 ON t0.[Surname_ID] = f6.[Surname_ID]) LEFT JOIN [tbl_occupation] AS f7 ON t0.[Person_ID] = f7.[Person_ID]) LEFT JOIN [tbl_suburb] AS f8 ON t0.[Surname_ID] = f8.[Surname_ID]) LEFT JOIN [tbl_medical] AS f9 ON t0.[Person_ID] = f9.[Person_ID]) LEFT JOIN [tbl_relationship] AS f10 ON t0.[Person_ID] = f10.[Person_ID]) LEFT JOIN [tbl_list_groups] AS f11 ON t0.[Person_ID] = f11.[Person_ID];
 
 CREATE VIEW [qry_filter_everything_age] AS
-    SELECT t0.*
-    FROM [tbl_pin] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID];
 
 CREATE VIEW [qry_filter_everything_personal_date] AS
-    SELECT t0.*
-    FROM [tbl_roll_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[in_date_id] AS [in_date_id],
+        f0.[In_Date_Tagged] AS [in_date_tagged],
+        f0.[In_Date] AS [In_Date],
+        f1.[family_date_ID] AS [family_date_id],
+        f1.[Family_Date_tagged] AS [family_date_tagged],
+        f1.[Family_date] AS [Family_Date]
+    FROM ((([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_individual_date] AS f0 ON t0.[Person_ID] = f0.[Person_ID]) LEFT JOIN [tbl_family_date] AS f1 ON t0.[Surname_ID] = f1.[Surname_ID];
 
 CREATE VIEW [qry_filter_everything_personal_sort] AS
-    SELECT t0.*
-    FROM [tbl_personal_details] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Suburb_ID] AS [suburb_id],
+        f0.[suburb] AS [suburb],
+        f0.[postcode_var] AS [postcode_var],
+        f0.[Type] AS [Type]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_suburb] AS f0 ON t0.[Surname_ID] = f0.[Surname_ID];
 
 CREATE VIEW [qry_finance_data] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
