@@ -1627,7 +1627,10 @@ CREATE TABLE [tbl_registry_commitment_lock] (
 CREATE TABLE [tbl_registry_commitment_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Registry_Commitment_Id] LONG DEFAULT 0,
-    [Registry_Commitment] TEXT
+    [Registry_Commitment] TEXT,
+    [Commitment_id] LONG DEFAULT 0,
+    [Commitment] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_registry_commitment_table] (
@@ -1665,7 +1668,8 @@ CREATE TABLE [tbl_registry_director_setup] (
     [Director_id] LONG DEFAULT 0,
     [Registry_Director_Id] LONG DEFAULT 0,
     [Director] TEXT,
-    [Registry_Director] TEXT
+    [Registry_Director] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_registry_family_link] (
@@ -1732,7 +1736,8 @@ CREATE TABLE [tbl_registry_location_setup] (
     [Location_id] LONG DEFAULT 0,
     [Registry_Location_Id] LONG DEFAULT 0,
     [Location] TEXT,
-    [Registry_Location] TEXT
+    [Registry_Location] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_registry_marriage_lock] (
@@ -1804,7 +1809,8 @@ CREATE TABLE [tbl_registry_officiating_setup] (
     [Officiating_id] LONG DEFAULT 0,
     [Registry_Officiating_Id] LONG DEFAULT 0,
     [Officiating] TEXT,
-    [Registry_Officiating] TEXT
+    [Registry_Officiating] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_registry_options] (
@@ -1824,7 +1830,8 @@ CREATE TABLE [tbl_registry_sponsor_setup] (
     [Registry_Sponsor_Id] LONG DEFAULT 0,
     [Sponsor_id] LONG DEFAULT 0,
     [Registry_Sponsor] TEXT,
-    [Sponsor] TEXT
+    [Sponsor] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_relationship] (
@@ -2568,7 +2575,11 @@ CREATE TABLE [tbl_sign_offline] (
     [Pickup_In] TEXT,
     [Pickup_Out] TEXT,
     [Sign_In] DATETIME,
-    [Sign_Out] DATETIME
+    [Sign_Out] DATETIME,
+    [Watch_DropOff_Time] DATETIME,
+    [Watch_Pickup_Time] DATETIME,
+    [Watch_Person_Drop_Time] DATETIME,
+    [Watch_Person_Pickup_Time] DATETIME
 );
 
 CREATE TABLE [tbl_sign_online] (
@@ -2579,7 +2590,11 @@ CREATE TABLE [tbl_sign_online] (
     [Pickup_In] TEXT,
     [Pickup_Out] TEXT,
     [Sign_In] DATETIME,
-    [Sign_Out] DATETIME
+    [Sign_Out] DATETIME,
+    [Watch_DropOff_Time] DATETIME,
+    [Watch_Pickup_Time] DATETIME,
+    [Watch_Person_Drop_Time] DATETIME,
+    [Watch_Person_Pickup_Time] DATETIME
 );
 
 CREATE TABLE [tbl_sign_parent_offline] (
@@ -4145,8 +4160,10 @@ CREATE VIEW [qry_filter_everything_personal_sort] AS
 
 CREATE VIEW [qry_finance_data] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Data] AS [Data],
         t0.[finance_date_id] AS [finance_date_id],
-        t0.[finance_project_id] AS [finance_project_id]
+        t0.[finance_project_id] AS [finance_project_id],
+        t0.[person_id] AS [person_id]
     FROM [tbl_finance_data] AS t0;
 
 CREATE VIEW [qry_finance_individual_analysis] AS
@@ -4438,8 +4455,9 @@ CREATE VIEW [qry_legend_status] AS
 CREATE VIEW [qry_library_asset_catagory_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[asset_id] AS [asset_id],
-        t0.[catagory_id] AS [catagory_id]
-    FROM [tbl_library_asset_catagory] AS t0;
+        t0.[catagory_id] AS [catagory_id],
+        t1.[catagory] AS [catagory]
+    FROM [tbl_library_asset_catagory] AS t0 LEFT JOIN [tbl_library_catagory] AS t1 ON t0.[catagory_id] = t1.[catagory_id];
 
 CREATE VIEW [qry_library_asset_history] AS
     SELECT t0.[Asset_id] AS [Asset_id],
@@ -4623,9 +4641,13 @@ CREATE VIEW [qry_library_resource_load] AS
 
 CREATE VIEW [qry_library_who_borrowed] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[asset_id] AS [asset_id],
         t0.[Loan_Date] AS [Loan_Date],
-        t0.[loan_days] AS [loan_days]
-    FROM [tbl_library_loan] AS t0;
+        t0.[loan_days] AS [loan_days],
+        t0.[person_id] AS [person_id],
+        t1.[Name] AS [Name],
+        t2.[Surname] AS [Surname]
+    FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_list_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4818,8 +4840,9 @@ CREATE VIEW [qry_pin_look_up_pin] AS
 CREATE VIEW [qry_registry_comittment_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Commitment] AS [Commitment],
-        t0.[Commitment_id] AS [Commitment_id]
-    FROM [tbl_registry_family_link] AS t0;
+        t0.[Commitment_id] AS [Commitment_id],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_registry_commitment_setup] AS t0;
 
 CREATE VIEW [qry_registry_commitment_move_up_down] AS
     SELECT t0.*
@@ -4864,7 +4887,8 @@ CREATE VIEW [qry_registry_connect_people_details] AS
 CREATE VIEW [qry_registry_director_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Director] AS [Director],
-        t0.[Director_id] AS [Director_id]
+        t0.[Director_id] AS [Director_id],
+        t0.[Position1] AS [Position1]
     FROM [tbl_registry_director_setup] AS t0;
 
 CREATE VIEW [qry_registry_family_link] AS
@@ -4961,7 +4985,8 @@ CREATE VIEW [qry_registry_interment_list] AS
 CREATE VIEW [qry_registry_location_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Location] AS [Location],
-        t0.[Location_id] AS [Location_id]
+        t0.[Location_id] AS [Location_id],
+        t0.[Position1] AS [Position1]
     FROM [tbl_registry_location_setup] AS t0;
 
 CREATE VIEW [qry_registry_marriage_move_up_down] AS
@@ -4975,13 +5000,15 @@ CREATE VIEW [qry_registry_marriage_move_up_down_date] AS
 CREATE VIEW [qry_registry_officiating_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Officiating] AS [Officiating],
-        t0.[Officiating_id] AS [Officiating_id]
+        t0.[Officiating_id] AS [Officiating_id],
+        t0.[Position1] AS [Position1]
     FROM [tbl_registry_officiating_setup] AS t0;
 
 CREATE VIEW [qry_registry_sponsor_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Sponsor] AS [Sponsor],
-        t0.[Sponsor_id] AS [Sponsor_id]
+        t0.[Sponsor_id] AS [Sponsor_id],
+        t0.[Position1] AS [Position1]
     FROM [tbl_registry_sponsor_setup] AS t0;
 
 CREATE VIEW [qry_relationship_all] AS
@@ -5017,9 +5044,12 @@ CREATE VIEW [qry_relationship_people_view] AS
 
 CREATE VIEW [qry_roll_last_at_church] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Attendance] AS [Attendance],
+        t0.[person_id] AS [person_id],
         t0.[roll_date] AS [roll_date],
+        t0.[roll_date_id] AS [roll_date_id],
         t0.[roll_project_id] AS [roll_project_id]
-    FROM [tbl_roll_date] AS t0;
+    FROM [tbl_roll_attendance] AS t0;
 
 CREATE VIEW [qry_roll_load_attendance] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5624,24 +5654,39 @@ CREATE VIEW [qry_sign_4_offline_parent_pickup_offline_students] AS
 
 CREATE VIEW [qry_sign_attendance_offline_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Sign_Date_ID] AS [Sign_Date_ID]
-    FROM [tbl_sign_offline] AS t0;
+        t0.[Class_Id] AS [Class_Id],
+        t0.[Sign_Date_ID] AS [Sign_Date_ID],
+        t1.[Sign_Date] AS [Sign_Date],
+        t0.[Sign_In] AS [Sign_In],
+        t0.[Sign_Out] AS [Sign_Out],
+        t0.[Student_ID] AS [Student_ID]
+    FROM [tbl_sign_offline] AS t0 LEFT JOIN [tbl_sign_date] AS t1 ON t0.[Sign_Date_ID] = t1.[Sign_date_Id];
 
 CREATE VIEW [qry_sign_attendance_online_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Class_Id] AS [Class_Id],
         t0.[Sign_Date_ID] AS [Sign_Date_ID],
+        t1.[Sign_Date] AS [Sign_Date],
+        t0.[Sign_In] AS [Sign_In],
+        t0.[Sign_Out] AS [Sign_Out],
         t0.[Student_ID] AS [Student_ID]
-    FROM [tbl_sign_online] AS t0;
+    FROM [tbl_sign_online] AS t0 LEFT JOIN [tbl_sign_date] AS t1 ON t0.[Sign_Date_ID] = t1.[Sign_date_Id];
 
 CREATE VIEW [qry_sign_class_link1] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Department_ID] AS [Department_ID]
-    FROM [tbl_sign_link_class1] AS t0;
+        t0.[Class_G] AS [Class_G],
+        t0.[Class_id] AS [Class_id],
+        t0.[Department_id] AS [Department_ID],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_sign_class] AS t0;
 
 CREATE VIEW [qry_sign_class_link2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Department_ID] AS [Department_ID]
-    FROM [tbl_sign_link_class1] AS t0;
+        t0.[Class_G] AS [Class_G],
+        t0.[Class_id] AS [Class_id],
+        t0.[Department_id] AS [Department_ID],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_sign_class] AS t0;
 
 CREATE VIEW [qry_sign_class_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5712,8 +5757,11 @@ CREATE VIEW [qry_sign_find_teacher_class_online] AS
 
 CREATE VIEW [qry_sign_link_teacher] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Department_ID] AS [Department_ID]
-    FROM [tbl_sign_link_class1] AS t0;
+        t0.[Class_G] AS [Class_G],
+        t0.[Class_id] AS [Class_id],
+        t0.[Department_id] AS [Department_ID],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_sign_class] AS t0;
 
 CREATE VIEW [qry_sign_load_dates] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5822,8 +5870,12 @@ CREATE VIEW [qry_sign_main_menu_load_online_students_with_class] AS
     FROM (((([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_sign_link_class1] AS t2 ON t0.[Student_Id] = t2.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t3 ON t2.[Class_Id] = t3.[Class_id]) LEFT JOIN [tbl_sign_student_offline] AS t4 ON t0.[Student_Id] = t4.[Student_Id]);
 
 CREATE VIEW [qry_sign_offline_date_filter] AS
-    SELECT t0.*
-    FROM [tbl_sign_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Sign_date_Id] AS [Sign_date_Id],
+        t0.[Sign_Date] AS [Sign_Date],
+        t1.[Class_Id] AS [Class_Id],
+        t2.[Department_id] AS [Department_id]
+    FROM (([tbl_sign_date] AS t0 INNER JOIN [tbl_sign_offline] AS t1 ON t0.[Sign_date_Id] = t1.[Sign_Date_ID]) LEFT JOIN [tbl_sign_class] AS t2 ON t1.[Class_Id] = t2.[Class_id]);
 
 CREATE VIEW [qry_sign_offline_student_records_class_order] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5832,8 +5884,13 @@ CREATE VIEW [qry_sign_offline_student_records_class_order] AS
 
 CREATE VIEW [qry_sign_offline_student_records_date_order] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t1.[Sign_Date_ID] AS [Sign_Date_ID]
-    FROM ([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_offline] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
+        t1.[Class_Id] AS [Class_Id],
+        t1.[Sign_Date_ID] AS [Sign_Date_ID],
+        t2.[Sign_Date] AS [Sign_Date],
+        t1.[Sign_In] AS [Sign_In],
+        t1.[Sign_Out] AS [Sign_Out],
+        t0.[Student_Id] AS [Student_Id]
+    FROM (([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_offline] AS t1 ON t0.[Student_Id] = t1.[Student_ID]) LEFT JOIN [tbl_sign_date] AS t2 ON t1.[Sign_Date_ID] = t2.[Sign_date_Id]);
 
 CREATE VIEW [qry_sign_offline_visitor_pickup_load_names] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5850,8 +5907,12 @@ CREATE VIEW [qry_sign_offline_visitor_student_load_names] AS
     FROM [tbl_sign_student_offline] AS t0;
 
 CREATE VIEW [qry_sign_online_date_filter] AS
-    SELECT t0.*
-    FROM [tbl_sign_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Sign_date_Id] AS [Sign_date_Id],
+        t0.[Sign_Date] AS [Sign_Date],
+        t1.[Class_Id] AS [Class_Id],
+        t2.[Department_id] AS [Department_id]
+    FROM (([tbl_sign_date] AS t0 INNER JOIN [tbl_sign_online] AS t1 ON t0.[Sign_date_Id] = t1.[Sign_Date_ID]) LEFT JOIN [tbl_sign_class] AS t2 ON t1.[Class_Id] = t2.[Class_id]);
 
 CREATE VIEW [qry_sign_online_student_records_class_order] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5860,8 +5921,13 @@ CREATE VIEW [qry_sign_online_student_records_class_order] AS
 
 CREATE VIEW [qry_sign_online_student_records_date_order] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t1.[Sign_Date_ID] AS [Sign_Date_ID]
-    FROM ([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_sign_online] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
+        t1.[Class_Id] AS [Class_Id],
+        t1.[Sign_Date_ID] AS [Sign_Date_ID],
+        t2.[Sign_Date] AS [Sign_Date],
+        t1.[Sign_In] AS [Sign_In],
+        t1.[Sign_Out] AS [Sign_Out],
+        t0.[Student_Id] AS [Student_Id]
+    FROM (([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_sign_online] AS t1 ON t0.[Student_Id] = t1.[Student_ID]) LEFT JOIN [tbl_sign_date] AS t2 ON t1.[Sign_Date_ID] = t2.[Sign_date_Id]);
 
 CREATE VIEW [qry_sign_pickup_student_offline_parent_offline] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5898,8 +5964,19 @@ CREATE VIEW [qry_sign_pickup_student_online_parent_online] AS
     FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_sign_student_online] AS t3 ON t0.[Person_id] = t3.[person_id]);
 
 CREATE VIEW [qry_sign_sms_email_load] AS
-    SELECT t0.*
-    FROM [tbl_sign_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_id],
+        t0.[Surname_ID] AS [Surname_ID],
+        t0.[Name] AS [Name],
+        t1.[Surname] AS [Surname],
+        t1.[Business_Email] AS [Business_Email],
+        t1.[Business_Phone] AS [Business_Phone],
+        t1.[Mobile_Phone] AS [Mobile_Phone],
+        t1.[Personal_Email] AS [Personal_Email],
+        t2.[Family_email] AS [Family_email],
+        t2.[family_Mobile] AS [Family_Mobile],
+        t2.[phone] AS [Phone]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[Surname_ID] = t2.[surname_id]);
 
 CREATE VIEW [qry_sign_teacher_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
