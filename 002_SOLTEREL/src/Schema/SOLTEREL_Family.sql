@@ -4240,19 +4240,93 @@ CREATE VIEW [qry_group_all] AS
 
 CREATE VIEW [qry_group_edit_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[condition] AS [condition]
-    FROM [tbl_locked_group_edit] AS t0;
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_group_edit_load2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Condition] AS [condition],
         t0.[Archive] AS [Archive],
         t0.[Decease] AS [Decease],
-        t0.[Prospect] AS [Prospect]
-    FROM [tbl_locked_group_edit] AS t0;
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_group_edit_load_all] AS
-    SELECT t0.*
-    FROM [tbl_locked_group_edit] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
+
+CREATE VIEW [qry_group_edit_load_family] AS
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
+
+CREATE VIEW [qry_group_edit_load_family2] AS
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
+
+CREATE VIEW [qry_group_edit_load_all_family] AS
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_group_edit_load_family_group] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4345,13 +4419,35 @@ CREATE VIEW [qry_legend_email_list] AS
 
 CREATE VIEW [qry_legend_family] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[family_group_ID] AS [family_group_ID]
-    FROM [tbl_family_group] AS t0;
+        t2.[family_group_ID] AS [family_group_ID],
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) INNER JOIN [tbl_family_group] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_legend_family2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[family_group_ID] AS [family_group_ID]
-    FROM [tbl_family_group] AS t0;
+        t2.[family_group_ID] AS [family_group_ID],
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) INNER JOIN [tbl_family_group] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_legend_family_date] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
