@@ -5408,12 +5408,19 @@ CREATE VIEW [qry_roster_duty_setup] AS
     FROM [tbl_roster_duty] AS t0;
 
 CREATE VIEW [qry_roster_duty_setup2] AS
-    SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[person_id] AS [person_id],
-        t0.[position1] AS [position1],
-        t0.[primary_name] AS [primary_name],
-        t0.[Surname] AS [Surname]
-    FROM [tbl_roster_duty] AS t0;
+    SELECT t2.[Dummy_Key] AS [Dummy_Key],
+        t2.[Person_ID] AS [person_id],
+        t2.[Name] AS [name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Position1] AS [Position1],
+        t2.[Surname_ID] AS [Surname_ID],
+        t3.[Surname] AS [Surname],
+        t3.[Primary_Name] AS [primary_name],
+        t4.[other_surname] AS [other_surname],
+        t4.[surname_hidden] AS [surname_hidden],
+        CASE WHEN t4.[other_surname] IS NULL OR t4.[other_surname] = '' THEN t3.[Surname] ELSE t4.[other_surname] END AS [sort_surname]
+    FROM (([tbl_people] AS t2 LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t4 ON t2.[Person_ID] = t4.[Person_ID]);
 
 CREATE VIEW [qry_roster_email_history] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5566,8 +5573,23 @@ CREATE VIEW [qry_roster_memo] AS
     FROM [tbl_roster_memo] AS t0 INNER JOIN [tbl_roster_date] AS t1 ON t0.[date_id] = t1.[date_id];
 
 CREATE VIEW [qry_roster_non_participation] AS
-    SELECT t0.*
-    FROM [tbl_roster_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[person_id] AS [person_id],
+        t0.[Roster_people_id] AS [Roster_people_id],
+        t0.[duty_id] AS [duty_id],
+        t1.[duty] AS [duty],
+        t1.[Roster_Project_id] AS [roster_project_id],
+        t2.[Name] AS [name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Position1] AS [Position1],
+        t2.[Surname_ID] AS [Surname_ID],
+        t3.[Surname] AS [Surname],
+        t3.[Primary_Name] AS [primary_name],
+        t4.[other_surname] AS [other_surname],
+        t4.[surname_hidden] AS [surname_hidden],
+        CASE WHEN t4.[other_surname] IS NULL OR t4.[other_surname] = '' THEN t3.[Surname] ELSE t4.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t4 ON t0.[person_id] = t4.[Person_ID]);
 
 CREATE VIEW [qry_roster_not_allowed] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5619,19 +5641,41 @@ CREATE VIEW [qry_roster_print_history] AS
 
 CREATE VIEW [qry_roster_report_association_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[position1] AS [position1],
-        t2.[Primary_Name] AS [Primary_Name],
-        t1.[Surname] AS [Surname]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_id] = t2.[Surname_ID]);
+        t0.[person_id] AS [person_id],
+        t0.[Roster_people_id] AS [Roster_people_id],
+        t0.[duty_id] AS [duty_id],
+        t1.[duty] AS [duty],
+        t1.[Roster_Project_id] AS [roster_project_id],
+        t2.[Name] AS [name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Position1] AS [Position1],
+        t2.[Surname_ID] AS [Surname_ID],
+        t3.[Surname] AS [Surname],
+        t3.[Primary_Name] AS [primary_name],
+        t4.[other_surname] AS [other_surname],
+        t4.[surname_hidden] AS [surname_hidden],
+        CASE WHEN t4.[other_surname] IS NULL OR t4.[other_surname] = '' THEN t3.[Surname] ELSE t4.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t4 ON t0.[person_id] = t4.[Person_ID]);
 
 CREATE VIEW [qry_roster_report_availability_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[person_id] AS [person_id],
-        t0.[position1] AS [position1],
-        t2.[Primary_Name] AS [Primary_Name],
         t0.[Roster_people_id] AS [Roster_people_id],
-        t1.[Surname] AS [Surname]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_id] = t2.[Surname_ID]);
+        t0.[duty_id] AS [duty_id],
+        t1.[duty] AS [duty],
+        t1.[Roster_Project_id] AS [roster_project_id],
+        t2.[Name] AS [name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Position1] AS [Position1],
+        t2.[Surname_ID] AS [Surname_ID],
+        t3.[Surname] AS [Surname],
+        t3.[Primary_Name] AS [primary_name],
+        t4.[other_surname] AS [other_surname],
+        t4.[surname_hidden] AS [surname_hidden],
+        CASE WHEN t4.[other_surname] IS NULL OR t4.[other_surname] = '' THEN t3.[Surname] ELSE t4.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t4 ON t0.[person_id] = t4.[Person_ID]);
 
 CREATE VIEW [qry_roster_report_duty_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5642,10 +5686,22 @@ CREATE VIEW [qry_roster_report_duty_load] AS
 
 CREATE VIEW [qry_roster_report_duty_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[position1] AS [position1],
-        t0.[primary_name] AS [primary_name],
-        t0.[Surname] AS [Surname]
-    FROM [tbl_roster_duty] AS t0;
+        t0.[person_id] AS [person_id],
+        t0.[Roster_people_id] AS [Roster_people_id],
+        t0.[duty_id] AS [duty_id],
+        t1.[duty] AS [duty],
+        t1.[Roster_Project_id] AS [roster_project_id],
+        t2.[Name] AS [name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Position1] AS [Position1],
+        t2.[Surname_ID] AS [Surname_ID],
+        t3.[Surname] AS [Surname],
+        t3.[Primary_Name] AS [primary_name],
+        t4.[other_surname] AS [other_surname],
+        t4.[surname_hidden] AS [surname_hidden],
+        CASE WHEN t4.[other_surname] IS NULL OR t4.[other_surname] = '' THEN t3.[Surname] ELSE t4.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t4 ON t0.[person_id] = t4.[Person_ID]);
 
 CREATE VIEW [qry_roster_report_output_team] AS
     SELECT t0.*
