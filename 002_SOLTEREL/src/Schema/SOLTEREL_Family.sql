@@ -3136,6 +3136,7 @@ CREATE VIEW [qry_asset_alert_find] AS
 
 CREATE VIEW [qry_asset_auto] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Asset_Id] AS [Asset_Id],
         t0.[Asset_Tag] AS [Asset_Tag]
     FROM [tbl_asset] AS t0;
 
@@ -5198,8 +5199,17 @@ CREATE VIEW [qry_roster_association_get_people1] AS
         t1.[duty] AS [tbl_roster_duty.duty],
         t1.[duty] AS [tbl_roster_duty_1.duty],
         t2.[Roster_Project] AS [tbl_roster_project.roster_project],
-        t2.[Roster_Project] AS [tbl_roster_project_1.roster_project]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]);
+        t2.[Roster_Project] AS [tbl_roster_project_1.roster_project],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_association_get_people2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5207,8 +5217,17 @@ CREATE VIEW [qry_roster_association_get_people2] AS
         t1.[duty] AS [tbl_roster_duty.duty],
         t1.[duty] AS [tbl_roster_duty_1.duty],
         t2.[Roster_Project] AS [tbl_roster_project.roster_project],
-        t2.[Roster_Project] AS [tbl_roster_project_1.roster_project]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]);
+        t2.[Roster_Project] AS [tbl_roster_project_1.roster_project],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_auto_build_associate] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5304,8 +5323,18 @@ CREATE VIEW [qry_roster_build_priotity] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[duty_id] AS [duty_id],
         t1.[people_priority_frequency] AS [people_priority_frequency],
-        t0.[Roster_people_id] AS [Roster_people_id]
-    FROM ([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id]);
+        t0.[Roster_people_id] AS [Roster_people_id],
+        t1.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id])) LEFT JOIN [tbl_people] AS pp ON t1.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t1.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_build_team_availability] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5315,8 +5344,17 @@ CREATE VIEW [qry_roster_build_team_availability] AS
 CREATE VIEW [qry_roster_bulk_people_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[date1] AS [date1],
-        t0.[person_id] AS [person_id]
-    FROM ([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[duty_id] = t1.[duty_id]);
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[duty_id] = t1.[duty_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_check_status] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5325,8 +5363,18 @@ CREATE VIEW [qry_roster_check_status] AS
         t0.[contact] AS [contact],
         t0.[Decease] AS [Decease],
         t0.[Prospect] AS [Prospect],
-        t0.[Roster_people_id] AS [Roster_people_id]
-    FROM [tbl_roster_build] AS t0;
+        t0.[Roster_people_id] AS [Roster_people_id],
+        rp.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_build] AS t0) LEFT JOIN [tbl_roster_people] AS rp ON t0.[Roster_people_id] = rp.[Roster_people_id]) LEFT JOIN [tbl_people] AS pp ON rp.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON rp.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_comment_duty_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5379,8 +5427,16 @@ CREATE VIEW [qry_roster_display_people] AS
         t0.[duty_id] AS [duty_id],
         t0.[person_id] AS [person_id],
         t3.[Roster_Project_Id] AS [Roster_Project_Id],
-        t1.[Surname_ID] AS [Surname_ID]
-    FROM ((([tbl_roster_people] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_roster_comment] AS t2 ON t0.[duty_id] = t2.[Duty_Id]) LEFT JOIN [tbl_roster_date] AS t3 ON t2.[date_id] = t3.[Date_id]);
+        t1.[Surname_ID] AS [Surname_ID],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_roster_comment] AS t2 ON t0.[duty_id] = t2.[Duty_Id]) LEFT JOIN [tbl_roster_date] AS t3 ON t2.[date_id] = t3.[Date_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_duty_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5404,8 +5460,35 @@ CREATE VIEW [qry_roster_duty_report_person] AS
     FROM (([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_project] AS t1 ON t0.[Roster_Project_id] = t1.[roster_project_id]) LEFT JOIN [tbl_roster_people] AS t2 ON t0.[Duty_Id] = t2.[duty_id]);
 
 CREATE VIEW [qry_roster_duty_setup] AS
-    SELECT t0.*
-    FROM [tbl_roster_duty] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Duty_Id] AS [Duty_Id],
+        t0.[master_duty_id] AS [master_duty_id],
+        t0.[person_id] AS [person_id],
+        t0.[Roster_Project_id] AS [Roster_Project_id],
+        t0.[add_family] AS [add_family],
+        t0.[duty] AS [duty],
+        t0.[five] AS [five],
+        t0.[four] AS [four],
+        t0.[Frequency] AS [Frequency],
+        t0.[frequency_start] AS [frequency_start],
+        t0.[max_people] AS [max_people],
+        t0.[max_team] AS [max_team],
+        t0.[one] AS [one],
+        t0.[p_day] AS [p_day],
+        t0.[pattern_pos] AS [pattern_pos],
+        t0.[position1] AS [position1],
+        t0.[primary_name] AS [primary_name],
+        t0.[Surname] AS [Surname],
+        t0.[three] AS [three],
+        t0.[two] AS [two],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_duty] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_duty_setup2] AS
     SELECT t2.[Dummy_Key] AS [Dummy_Key],
@@ -5448,8 +5531,18 @@ CREATE VIEW [qry_roster_load_associate_people] AS
         t1.[duty] AS [duty],
         t0.[Roster_people_id] AS [Roster_people_id],
         t1.[roster_project] AS [roster_project],
-        t2.[to_be_connected] AS [to_be_connected]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]) LEFT JOIN [tbl_roster_to_connected] AS t2 ON t0.[Roster_people_id] = t2.[roster_people_id]);
+        t2.[to_be_connected] AS [to_be_connected],
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]) LEFT JOIN [tbl_roster_to_connected] AS t2 ON t0.[Roster_people_id] = t2.[roster_people_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_build] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5461,8 +5554,18 @@ CREATE VIEW [qry_roster_load_build] AS
         t0.[team_memory2] AS [team_memory2],
         t0.[team_memory3] AS [team_memory3],
         t0.[team_memory4] AS [team_memory4],
-        t0.[team_memory5] AS [team_memory5]
-    FROM [tbl_roster_build] AS t0;
+        t0.[team_memory5] AS [team_memory5],
+        rp.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_build] AS t0) LEFT JOIN [tbl_roster_people] AS rp ON t0.[Roster_people_id] = rp.[Roster_people_id]) LEFT JOIN [tbl_people] AS pp ON rp.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON rp.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_not_associate_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5470,8 +5573,18 @@ CREATE VIEW [qry_roster_load_not_associate_people] AS
         t0.[duty] AS [duty],
         t0.[not_to_be_connected] AS [not_to_be_connected],
         t0.[roster_people_id] AS [roster_people_id],
-        t0.[roster_project] AS [roster_project]
-    FROM ([tbl_roster_not_connected] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[roster_people_id] = t1.[Roster_people_id]);
+        t0.[roster_project] AS [roster_project],
+        t1.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_not_connected] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[roster_people_id] = t1.[Roster_people_id])) LEFT JOIN [tbl_people] AS pp ON t1.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t1.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_output_team] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5489,13 +5602,32 @@ CREATE VIEW [qry_roster_load_people] AS
         t0.[people_max] AS [people_max],
         t0.[people_priority_frequency] AS [people_priority_frequency],
         t0.[person_id] AS [person_id],
-        t0.[Roster_people_id] AS [Roster_people_id]
-    FROM [tbl_roster_people] AS t0;
+        t0.[Roster_people_id] AS [Roster_people_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_people_a_z] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[duty_id] AS [duty_id]
-    FROM [tbl_roster_people] AS t0;
+        t0.[duty_id] AS [duty_id],
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_people_association] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5503,27 +5635,66 @@ CREATE VIEW [qry_roster_load_people_association] AS
         t1.[duty] AS [duty],
         t0.[Roster_people_id] AS [Roster_people_id],
         t1.[roster_project] AS [roster_project],
-        t2.[Roster_Project_id] AS [Roster_Project_id]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]) LEFT JOIN [tbl_roster_duty] AS t2 ON t0.[duty_id] = t2.[Duty_Id]);
+        t2.[Roster_Project_id] AS [Roster_Project_id],
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]) LEFT JOIN [tbl_roster_duty] AS t2 ON t0.[duty_id] = t2.[Duty_Id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_people_random] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[duty_id] AS [duty_id],
-        t0.[Roster_people_id] AS [Roster_people_id]
-    FROM [tbl_roster_people] AS t0;
+        t0.[Roster_people_id] AS [Roster_people_id],
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_people_team] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[add_family] AS [add_family],
         t0.[person_id] AS [person_id],
         t0.[Roster_people_id] AS [Roster_people_id],
-        t1.[team_id] AS [team_id]
-    FROM ([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[duty_id] = t1.[duty_id]);
+        t1.[team_id] AS [team_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[duty_id] = t1.[duty_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_people_z_a] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[duty_id] AS [duty_id]
-    FROM [tbl_roster_people] AS t0;
+        t0.[duty_id] AS [duty_id],
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_project] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5594,8 +5765,18 @@ CREATE VIEW [qry_roster_non_participation] AS
 CREATE VIEW [qry_roster_not_allowed] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[date1] AS [date1],
-        t0.[roster_people_id] AS [roster_people_id]
-    FROM [tbl_roster_not_connected] AS t0;
+        t0.[roster_people_id] AS [roster_people_id],
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_not_connected] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_participation] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5615,8 +5796,14 @@ CREATE VIEW [qry_roster_participation_reminder] AS
         t0.[primary_name] AS [primary_name],
         t2.[roster_project] AS [roster_project],
         t0.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM (([tbl_roster_duty] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_roster_not_connected] AS t2 ON t0.[person_id] = t2.[person_id]);
+        t1.[Surname_id] AS [Surname_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((((([tbl_roster_duty] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_roster_not_connected] AS t2 ON t0.[person_id] = t2.[person_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_participation_sub] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5681,8 +5868,17 @@ CREATE VIEW [qry_roster_report_duty_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[add_family] AS [add_family],
         t0.[Duty_Id] AS [Duty_Id],
-        t0.[person_id] AS [person_id]
-    FROM [tbl_roster_duty] AS t0;
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_duty] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_report_duty_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5715,8 +5911,15 @@ CREATE VIEW [qry_roster_report_team_load] AS
         t0.[surname] AS [surname],
         t0.[team_id] AS [team_id],
         t0.[team_leader] AS [team_leader],
-        t0.[team_leader_phone] AS [team_leader_phone]
-    FROM [tbl_roster_team] AS t0;
+        t0.[team_leader_phone] AS [team_leader_phone],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_team] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_sort_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
