@@ -4015,8 +4015,13 @@ CREATE VIEW [qry_filter9_flexi] AS
     FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_flexi] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter_check_null_suburb] AS
-    SELECT t0.*
-    FROM [tbl_suburb] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Suburb_ID] AS [Suburb_ID],
+        t0.[Surname_ID] AS [Surname_ID],
+        t0.[suburb] AS [suburb],
+        t0.[postcode_var] AS [postcode_var]
+    FROM [tbl_suburb] AS t0
+    WHERE t0.[suburb] IS NOT NULL AND t0.[suburb] <> '';
 
 CREATE VIEW [qry_filter_everything] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4364,6 +4369,7 @@ CREATE VIEW [qry_group_history_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[date_in] AS [date_in],
         t0.[date_out] AS [date_out],
+        t0.[group_id] AS [group_id],
         t1.[group1] AS [group1],
         t0.[history_id] AS [history_id],
         t0.[Person_id] AS [Person_id]
@@ -5124,17 +5130,24 @@ CREATE VIEW [qry_relationship_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Person_ID] AS [Person_ID],
         t0.[relationship] AS [relationship],
-        t0.[Relationship_ID] AS [Relationship_ID]
+        t0.[Relationship_ID] AS [Relationship_ID],
+        t0.[Relationship_Key_id] AS [Relationship_Key_id]
     FROM [tbl_relationship] AS t0;
 
 CREATE VIEW [qry_relationship_load_connected_people] AS
-    SELECT t0.*
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_Connected_ID] AS [Person_Connected_ID],
+        t0.[Person_Connected_ID] AS [Relationship_People_id],
+        t0.[Relationship_Key_ID] AS [Relationship_Key_ID],
+        t0.[Name] AS [Name],
+        t0.[Surname] AS [Surname]
     FROM [tbl_relationship_people] AS t0;
 
 CREATE VIEW [qry_relationship_people_view] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Name] AS [Name],
         t0.[Person_Connected_ID] AS [Person_Connected_ID],
+        t0.[Person_Connected_ID] AS [Relationship_People_id],
         t0.[Relationship_Key_ID] AS [Relationship_Key_ID],
         t0.[Surname] AS [Surname]
     FROM [tbl_relationship_people] AS t0;
@@ -6440,8 +6453,13 @@ CREATE VIEW [qry_sms_main_menu_group] AS
     FROM ((([tbl_sms_history] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[surname_ID] = t2.[surname_id]) LEFT JOIN [tbl_people] AS t3 ON t0.[Person_ID] = t3.[Person_ID]);
 
 CREATE VIEW [qry_sms_report] AS
-    SELECT t0.*
-    FROM [tbl_sms_history] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [person_id],
+        t0.[surname_id] AS [surname_id],
+        t0.[List_id] AS [list_id],
+        t1.[list_name] AS [list_name],
+        t1.[list_type] AS [list_type]
+    FROM [tbl_list_groups] AS t0 LEFT JOIN [tbl_list_name] AS t1 ON t0.[List_id] = t1.[list_id];
 
 CREATE VIEW [qry_status_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
