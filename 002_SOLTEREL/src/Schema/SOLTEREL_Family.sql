@@ -808,8 +808,8 @@ CREATE TABLE [tbl_fusion_records] (
 CREATE TABLE [tbl_fusion_sort_group] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Sort_id] LONG DEFAULT 0,
-    [Date_Age_From] DATETIME,
-    [Date_Age_to] DATETIME,
+    [Date_Age_From] TEXT,
+    [Date_Age_to] TEXT,
     [Date_Date_From] DATETIME,
     [Date_Date_To] DATETIME,
     [Date_Search] LONG DEFAULT 0,
