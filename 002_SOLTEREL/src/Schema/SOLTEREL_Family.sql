@@ -4558,9 +4558,9 @@ CREATE VIEW [qry_legend_status] AS
 CREATE VIEW [qry_library_asset_catagory_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[asset_id] AS [asset_id],
-        t0.[catagory_id] AS [catagory_id],
-        t1.[catagory] AS [catagory]
-    FROM [tbl_library_asset_catagory] AS t0 LEFT JOIN [tbl_library_catagory] AS t1 ON t0.[catagory_id] = t1.[catagory_id];
+        t0.[catagory] AS [catagory],
+        t0.[catagory_id] AS [catagory_id]
+    FROM [tbl_library_asset_catagory] AS t0;
 
 CREATE VIEW [qry_library_asset_history] AS
     SELECT t0.[Asset_id] AS [Asset_id],
