@@ -1624,6 +1624,8 @@ CREATE TABLE [tbl_registry_commitment_lock] (
     [Commitment_id] LONG DEFAULT 0
 );
 
+-- Two names: the registry lists and setup code write and read Commitment_id/Commitment (as its sibling setup
+-- tables do); Registry_Commitment_Id/Registry_Commitment stay for the callers that name those.
 CREATE TABLE [tbl_registry_commitment_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Registry_Commitment_Id] LONG DEFAULT 0,
@@ -2567,6 +2569,7 @@ CREATE TABLE [tbl_sign_link_pickup4] (
     [Student_id] LONG DEFAULT 0
 );
 
+-- Pickup_In/Pickup_Out hold the name of the person who brought or collected the student (text, not a time).
 CREATE TABLE [tbl_sign_offline] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Class_ID] LONG DEFAULT 0,
@@ -3375,6 +3378,8 @@ CREATE VIEW [qry_careplus_document_all_view] AS
         t0.[person_id] AS [person_id]
     FROM [tbl_careplus_store_document] AS t0;
 
+-- qry_careplus_incident_export, _filters, _report_data and _statistics: a person's incident records with their details;
+-- incident_status (the incident kind's id) also answers as incident_id, the id the ChildSafe statistics filter on.
 CREATE VIEW [qry_careplus_incident_export] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[compliance_id] AS [compliance_id],
@@ -5134,6 +5139,8 @@ CREATE VIEW [qry_relationship_load] AS
         t0.[Relationship_Key_id] AS [Relationship_Key_id]
     FROM [tbl_relationship] AS t0;
 
+-- Two names: tbl_relationship_people keeps Person_Connected_ID (the editor writes it); the reports and the editor
+-- read the connected person as Relationship_People_id, which these views also give.
 CREATE VIEW [qry_relationship_load_connected_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Person_Connected_ID] AS [Person_Connected_ID],
