@@ -4135,8 +4135,24 @@ CREATE VIEW [qry_filter_everything_personal_date] AS
         f0.[In_Date] AS [In_Date],
         f1.[family_date_ID] AS [family_date_id],
         f1.[Family_Date_tagged] AS [family_date_tagged],
-        f1.[Family_date] AS [Family_Date]
-    FROM ((([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_individual_date] AS f0 ON t0.[Person_ID] = f0.[Person_ID]) LEFT JOIN [tbl_family_date] AS f1 ON t0.[Surname_ID] = f1.[Surname_ID];
+        f1.[Family_date] AS [Family_Date],
+        f2.[Date1] AS [date1],
+        f3.[event_date] AS [event_date],
+        CAST(strftime('%m', t2.[Birthdate]) AS INTEGER) AS [birthdate_month],
+        CAST(strftime('%d', t2.[Birthdate]) AS INTEGER) AS [birthdate_day],
+        CAST(strftime('%m', t1.[Created]) AS INTEGER) AS [created_month],
+        CAST(strftime('%d', t1.[Created]) AS INTEGER) AS [created_day],
+        CAST(strftime('%m', t1.[Last_Edit]) AS INTEGER) AS [last_edit_month],
+        CAST(strftime('%d', t1.[Last_Edit]) AS INTEGER) AS [last_edit_day],
+        CAST(strftime('%m', f0.[In_Date]) AS INTEGER) AS [In_month],
+        CAST(strftime('%d', f0.[In_Date]) AS INTEGER) AS [In_day],
+        CAST(strftime('%m', f1.[Family_date]) AS INTEGER) AS [family_month],
+        CAST(strftime('%d', f1.[Family_date]) AS INTEGER) AS [family_day],
+        CAST(strftime('%m', f2.[Date1]) AS INTEGER) AS [visit_month],
+        CAST(strftime('%d', f2.[Date1]) AS INTEGER) AS [visit_day],
+        CAST(strftime('%m', f3.[event_date]) AS INTEGER) AS [event_month],
+        CAST(strftime('%d', f3.[event_date]) AS INTEGER) AS [event_day]
+    FROM ((((([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_individual_date] AS f0 ON t0.[Person_ID] = f0.[Person_ID]) LEFT JOIN [tbl_family_date] AS f1 ON t0.[Surname_ID] = f1.[Surname_ID]) LEFT JOIN [tbl_visitation] AS f2 ON t0.[Surname_ID] = f2.[Surname_ID]) LEFT JOIN [tbl_events] AS f3 ON t0.[Surname_ID] = f3.[Surname_ID];
 
 CREATE VIEW [qry_filter_everything_personal_sort] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
