@@ -302,7 +302,7 @@ Module Common_All
 
         End If
     End Function
-    Public Sub Load_File_Names(ByVal lstbox As System.Windows.Forms.ListBox, ByVal pth As String, ByVal filter As String)
+    Public Sub Load_File_Names(ByVal lstbox As Object, ByVal pth As String, ByVal filter As String)
         Dim nme As String
         Dim msgs As FileInfo
         Dim dir As DirectoryInfo = New DirectoryInfo(pth & "\")
@@ -393,7 +393,7 @@ Module Common_All
         Try
             Dim di As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(FolderPath)
             Dim diar1 As System.IO.FileInfo()
-            diar1 = di.GetFiles(filter_c, SearchOption.TopDirectoryOnly)
+            diar1 = di.GetFiles(filter_c, IO.SearchOption.TopDirectoryOnly)
             FileCount = diar1.Length
         Catch ex As Exception
             FileCount = 0

@@ -860,7 +860,7 @@ Public Class Setup
         If Len(Trim(Email_Address.Text)) > 0 Then
             ' A result of 0 from Test_Email_Format cancels validation, keeping focus in the
             ' address box until it is fixed or cleared.
-            If Test_Email_Format(Trim(Email_Address.Text), 0) = 0 Then
+            If Email_common.Test_Email_Format(Trim(Email_Address.Text), 0) = 0 Then
                 e.Cancel = True ' stay in name field
             End If
         End If
@@ -886,7 +886,7 @@ Public Class Setup
             bad_Name = -1
         End If
         If Len(Trim(sms_name1.Text)) > 0 Then
-            If Test_Email_Format(Trim(sms_name1.Text), -1) = -1 Then
+            If Email_common.Test_Email_Format(Trim(sms_name1.Text), -1) = -1 Then
                 bad_Name = -1
             End If
         End If

@@ -175,6 +175,25 @@ Module Startup_Shutdown
     Public Hyper_link_view As Integer
     Public Server_Session_Active As Integer
     Public local_Data_Saving_Folder As String
+    ' Read by the messaging forms shared with RalvoZo (004) and by the shared modules of SyneRel (003).
+    Public group_to_open As String
+    Public lists_path As String
+    Public Com_Send As Communicator_export
+    Public Error_Log_Path As String
+    Public History_Folder, PC_Cloud_Folder, DB_Folder, Drop_Box_folder As String
+    Public Forced_Date_Format As String = "dd/MM/yyyy"
+    Public Forced_Time_Format As String = "hh:mm tt"
+    Public Registered_Number As Integer
+    Public New_Data() As String
+
+    Structure Communicator_export
+        Dim tag As Integer
+        Dim family_group As Integer
+        <VBFixedString(20)> Dim E_type As String
+        <VBFixedString(30)> Dim E_Name As String
+        <VBFixedString(30)> Dim E_Surname As String
+        <VBFixedString(80)> Dim E_Data As String
+    End Structure
 
     Public Sub main()
         Try
@@ -294,6 +313,11 @@ Module Startup_Shutdown
 
         Try
             If Not New DirectoryInfo(path & "\Upload").Exists Then MkDir(path & "\Upload")
+        Catch ex As Exception
+        End Try
+
+        Try
+            If Not New DirectoryInfo(path & "\Lists").Exists Then MkDir(path & "\Lists")
         Catch ex As Exception
         End Try
 
@@ -555,6 +579,7 @@ DriveException:
         Sms_Path = local_data_drive & Pastoral_Care_Folder & local_PC_Data_Folder & "Sms_Saved\"
         upload_path = local_data_drive & Pastoral_Care_Folder & local_PC_Data_Folder & "Upload\"
         Data_path = local_data_drive & Pastoral_Care_Folder & local_PC_Data_Folder & "Data\"
+        lists_path = local_data_drive & Pastoral_Care_Folder & local_PC_Data_Folder & "Lists\"
 
     End Sub
 
