@@ -518,7 +518,7 @@ Module Startup_Shutdown
         local_Data_Saving_Folder = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\"
 
         Dim std_drive As String
-        std_drive = Environment.SystemDirectory.Substring(0, 3) & "Pastoral_Care_Data\"
+        std_drive = Microsoft.VisualBasic.Left(Environment.SystemDirectory, 3) & "Pastoral_Care_Data\"
         Dim reader As StreamReader
         Dim path_of_application As String
         Dim dustbin As String
