@@ -64,14 +64,14 @@ Public Class Family_View
             End If
 
             ' current_file_position is passed ByRef, so clamping it here also moves the form's own
-            ' position. Record numbers start at 1. A position above Records - 1 is refused and set
+            ' position. Record numbers start at 1. A position above Records is refused and set
             ' to Records, so a following Previous loads Records - 1.
             If current_file_position < 1 Then
                 MsgBox("Unable to move this family file as no further records exist", vbInformation, Pc)
                 FileClose(1)
                 current_file_position = 1
                 Exit Sub
-            ElseIf current_file_position > Records - 1 Then
+            ElseIf current_file_position > Records Then
                 MsgBox("Unable to move this family file as no further records exist", vbInformation, Pc)
                 FileClose(1)
                 current_file_position = Records

@@ -76,6 +76,7 @@ Public Class Import
     End Sub
 
     Private Sub Import_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+        ' The window is disposed once its dialog loop runs: disposed within Shown, ShowDialog fails under Mono.
         ProgressBar.Maximum = 100
 
         pass1 = 0
@@ -107,7 +108,7 @@ Public Class Import
 
             ' On abort, Data_path is left untouched.
             If aborted_import = -1 Then
-                Me.Dispose()
+                BeginInvoke(New MethodInvoker(AddressOf Dispose))
                 Exit Sub
             End If
 
@@ -117,7 +118,7 @@ Public Class Import
             If Zip_Password_active <> 0 Then
                 If CountFiles(upload_path, "*.*") = 0 Then
                     MsgBox("Incorrect Password has been entered", MsgBoxStyle.Information, Pc)
-                    Me.Dispose()
+                    BeginInvoke(New MethodInvoker(AddressOf Dispose))
                     Exit Sub
                 End If
             End If
@@ -131,7 +132,7 @@ Public Class Import
             ' together.
             If f = 1 Then
                 MsgBox("The data imported was an incomplete Directory import file, please obtain a new import file to load into the program", MsgBoxStyle.Information, Pc)
-                Me.Dispose()
+                BeginInvoke(New MethodInvoker(AddressOf Dispose))
                 Exit Sub
             End If
 
@@ -174,7 +175,7 @@ Public Class Import
             ' pass1 is set to -1 only after the new data is installed.
             pass1 = -1
             MsgBox("The new Directory data has been installed", MsgBoxStyle.Information, Pc)
-            Me.Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose))
         Catch ex As Exception
 
             MsgBox("The program was unable to open the import file" & Carriage_R_D & "The following is the error message received" & Carriage_R_D & ex.Message, MsgBoxStyle.Information, Pc)
