@@ -1,6 +1,6 @@
 Imports System.IO
 ''' <summary>
-''' The Directory's list, field and window helpers that its forms and the shared messaging forms call.
+''' The Directory's list, field and portrait helpers that its forms call.
 ''' </summary>
 Module Directory_Common
 
@@ -51,26 +51,6 @@ Module Directory_Common
     Public Function ListItemD12(ByVal list_box As ListBox, Optional ByVal pos As Integer = -1) As Object
         Return ListItemD10(list_box, 1, pos)
     End Function
-
-    ''' <summary>
-    ''' Keeps the size, place and state of a window for the next one shown, and marks the return to the main menu.
-    ''' </summary>
-    Public Sub Get_Window_Size(ByVal frm As Form)
-        Returning_back_to_main_menu = True
-        Win_width = frm.Width
-        win_height = frm.Height
-        win_top = frm.Top
-        win_left = frm.Left
-        win_State = frm.WindowState
-    End Sub
-
-    Public Sub Setup_Window_Size(ByVal frm As Form)
-        frm.Width = Win_width
-        frm.Height = win_height
-        frm.Top = win_top
-        frm.Left = win_left
-        frm.WindowState = win_State
-    End Sub
 
     ''' <summary>
     ''' Shows a portrait file in the box, scaled down to fit it and centred. The file is not kept open.

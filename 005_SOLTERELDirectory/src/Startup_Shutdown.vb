@@ -185,6 +185,8 @@ Module Startup_Shutdown
     Public Forced_Time_Format As String = "hh:mm tt"
     Public Registered_Number As Integer
     Public New_Data() As String
+    Public Roster_Date_Ausy_USA As Integer
+    Public Sms_History_Path As String
 
     Structure Communicator_export
         Dim tag As Integer
@@ -580,6 +582,8 @@ DriveException:
         upload_path = local_data_drive & Pastoral_Care_Folder & local_PC_Data_Folder & "Upload\"
         Data_path = local_data_drive & Pastoral_Care_Folder & local_PC_Data_Folder & "Data\"
         lists_path = local_data_drive & Pastoral_Care_Folder & local_PC_Data_Folder & "Lists\"
+        Sms_History_Path = History_path
+        Error_Log_Path = local_setting_path
 
     End Sub
 

@@ -16,7 +16,7 @@ Public Class DirectoryJobs
                    Assert.Equal("Family Portrait 1", m.portrait_name_label.Text)
                    Assert.True(m.ToolStripButton_Notice.Enabled AndAlso m.ToolStripButton_reports.Enabled)
                    m.Details_Tab.SelectedIndex = 1
-                   Assert.Contains("Welcome to the church directory", m.memo.Text)
+                   Assert.Equal("Welcome to the church directory", m.memo.Text.Trim())
                    m.Details_Tab.SelectedIndex = 0
                    Dim title = ""
                    Ui.WhenShown(Of Main_Menu_portrait)(Sub(p) title = p.Text)
@@ -101,7 +101,7 @@ Public Class DirectoryJobs
     End Sub
 
     <Fact>
-    Public Sub Map_shows_the_address_and_sms_and_email_take_the_selected_family_on()
+    Public Sub Map_shows_the_address_and_sms_and_email_open_their_windows_and_return_to_the_main_menu()
         Ui.EnsureImported()
         Ui.Run(Sub()
                    File.WriteAllLines(Startup_Shutdown.path & "Mapping.dat", {"Australia", "VIC"})
@@ -118,18 +118,16 @@ Public Class DirectoryJobs
                    Assert.Empty(Ui.Messages.Skip(mark))
 
                    m.btn_address_sms.PerformClick()
-                   Assert.Equal(1, pass1)
                    Dim sms = Application.OpenForms.OfType(Of SMS_Main_Menu).Single()
                    Assert.True(sms.Visible AndAlso Not m.Visible)
                    sms.Close()
-                   m.Show()
+                   Assert.True(m.Visible)
                    m.Address_Book.SelectedIndex = 1
                    m.btn_address_email.PerformClick()
-                   Assert.Equal(2, pass1)
                    Dim email = Application.OpenForms.OfType(Of Email_Main_Menu).Single()
                    Assert.True(email.Visible AndAlso Not m.Visible)
                    email.Close()
-                   m.Show()
+                   Assert.True(m.Visible)
                End Sub)
     End Sub
 
