@@ -61,9 +61,11 @@ Public Class Startup_Background
     End Sub
     Public Sub Remover_Dictionary_Word(wrd As String)
         User_Dictionary.RemoveWord(wrd)
+        Dictionary_New_Word_Added = -1
     End Sub
     Public Sub Add_Dictionary_Word(wrd As String)
         User_Dictionary.addword(wrd)
+        Dictionary_New_Word_Added = -1
     End Sub
 
 
