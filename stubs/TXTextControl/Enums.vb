@@ -1,22 +1,24 @@
 ' Stand-in for the TX Text Control word-processing control: its enumerations and event argument types.
 Namespace TXTextControl
 
+    ' RichTextFormat 8 and PlainText 16 are the values the programs pass as numbers: 005 loads with 8 the memo that
+    ' 002 saves as RichTextFormat, and 002 saves its plain-text copy of an email with 16.
     Public Enum StreamType
         InternalFormat = 1
-        RichTextFormat = 2
+        RichTextFormat = 8
         HTMLFormat = 4
-        PlainText = 8
-        InternalUnicodeFormat = 16
+        PlainText = 16
+        InternalUnicodeFormat = 2
         ' The name 002 uses for the control's own format.
         DevelopmentFormat = 1
     End Enum
 
     Public Enum StringStreamType
         InternalFormat = 1
-        RichTextFormat = 2
+        RichTextFormat = 8
         HTMLFormat = 4
-        PlainText = 8
-        InternalUnicodeFormat = 16
+        PlainText = 16
+        InternalUnicodeFormat = 2
     End Enum
 
     Public Enum TableAddPosition
