@@ -105,14 +105,14 @@ Public Class Roster_Copy_Duties
 
     Private Sub btn_Copy_Click(sender As Object, e As EventArgs) Handles btn_Copy.Click
         If From_Duty.SelectedIndex = -1 Or To_Duty.SelectedIndex = -1 Then MsgBox("Please choose the duty to copy from and the duty to copy to", vbInformation, Pc) : Exit Sub
-        Dim from_duty As Integer = ComboItemD(From_Duty, -1), to_duty As Integer = ComboItemD(To_Duty, -1)
-        If from_duty = to_duty Then MsgBox("Please choose another duty to copy to", vbInformation, Pc) : Exit Sub
+        Dim source_duty As Integer = ComboItemD(From_Duty, -1), target_duty As Integer = ComboItemD(To_Duty, -1)
+        If source_duty = target_duty Then MsgBox("Please choose another duty to copy to", vbInformation, Pc) : Exit Sub
         Try
             CursorBusy()
             For Each i As Integer In People.CheckedIndices
                 Dim person As Integer = ListItemD2(People, 1, i)
-                Dim id As Integer = Copy_Person(person, from_duty, to_duty, Copy_Info.Checked)
-                If Cloud_Active = -1 Then Create_Cloud_Roster_Record_Update("43☺" & person & "☺" & from_duty & "☺" & to_duty & "☺" & Copy_Info.Checked & "☺" & id)
+                Dim id As Integer = Copy_Person(person, source_duty, target_duty, Copy_Info.Checked)
+                If Cloud_Active = -1 Then Create_Cloud_Roster_Record_Update("43☺" & person & "☺" & source_duty & "☺" & target_duty & "☺" & Copy_Info.Checked & "☺" & id)
                 copied = True
             Next
             For Each i As Integer In Teams.CheckedIndices
@@ -121,14 +121,14 @@ Public Class Roster_Copy_Duties
                 OpenSE("SELECT * FROM [tbl_roster_team] WHERE [team_id] = " & new_team & ";")
                 AddRowSE()
                 RowDataSE("team_id", new_team)
-                RowDataSE("duty_id", to_duty)
+                RowDataSE("duty_id", target_duty)
                 RowDataSE("team", Teams.Items(i).ToString)
                 UpdateRowSE()
                 SaveSE()
-                If Cloud_Active = -1 Then Create_Cloud_Roster_Record_Update("44☺" & new_team & "☺" & to_duty & "☺" & Teams.Items(i).ToString & "☺" & old_team & "☺" & Copy_Info.Checked & "☺" & from_duty)
+                If Cloud_Active = -1 Then Create_Cloud_Roster_Record_Update("44☺" & new_team & "☺" & target_duty & "☺" & Teams.Items(i).ToString & "☺" & old_team & "☺" & Copy_Info.Checked & "☺" & source_duty)
                 OpenSV4("SELECT * FROM [qry_roster_load_people_team] WHERE [team_id] = " & old_team & ";")
                 For m As Integer = 0 To MaxRowSV4
-                    Dim member As Integer = Copy_Person(ViewSV4("person_id", m), from_duty, to_duty, Copy_Info.Checked)
+                    Dim member As Integer = Copy_Person(ViewSV4("person_id", m), source_duty, target_duty, Copy_Info.Checked)
                     OpenSE("SELECT * FROM [tbl_roster_team_setup] WHERE [team_id] = " & new_team & " AND [roster_people_id]= " & member & ";")
                     If MaxRowSE = -1 Then
                         AddRowSE()
