@@ -15,11 +15,14 @@ Public Class Finance_Date_Record_Report
     End Sub
 
     Private Sub Finance_Date_Record_Report_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
-        Report_Name.Text = "Notes attached to records - " & PassB & " (" & Report_lower_Date & " - " & Report_Upper_Date & ")"
+        ' The options keep the dates as the SQL of the other reports wants them (DB_Date_Format).
+        Dim first As Date = Date.ParseExact(Report_lower_Date, "MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)
+        Dim last As Date = Date.ParseExact(Report_Upper_Date, "MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)
+        Report_Name.Text = "Notes attached to records - " & PassB & " (" & Date_Short_Time(first) & " - " & Date_Short_Time(last) & ")"
         Dim command As New OleDb.OleDbCommand("SELECT * FROM [tbl_finance_memo] WHERE [Finance_project_id]=? AND [finance_date]>=? AND [finance_date]<=? ORDER BY [finance_date];", adoconnection)
         command.Parameters.AddWithValue("@project", CInt(pass2))
-        command.Parameters.AddWithValue("@from", CDate(Report_lower_Date).Date)
-        command.Parameters.AddWithValue("@to", CDate(Report_Upper_Date).Date.AddDays(1).AddSeconds(-1))
+        command.Parameters.AddWithValue("@from", first)
+        command.Parameters.AddWithValue("@to", last.AddDays(1).AddSeconds(-1))
         notes.Clear()
         Call New OleDb.OleDbDataAdapter(command).Fill(notes)
         pos = -1

@@ -1,0 +1,10 @@
+''' <summary>The project and dates of Pre_Flight_Finance_Records_Notes for the date analysis of a roll project.</summary>
+Public Class Pre_Flight_Roll_Date_Anlaysis
+    Inherits Pre_Flight_Finance_Records_Notes
+
+    Protected Overrides ReadOnly Property Projects As String() = {"Qry_Roll_load_project", "Roll_project", "Roll_project_id", "6"}
+
+    Private Sub Pre_Flight_Roll_Date_Anlaysis_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Text = "Date Analysis"
+    End Sub
+End Class
