@@ -608,13 +608,15 @@ Partial Public Class Registry_Church
 
     ''' <summary>
     ''' Saves the tab on screen: mode 1 from the Save button, mode 2 before the form moves on (then
-    ''' only when the tab has changes). 0 stops the caller. The funeral tab is the one with a save
-    ''' routine (Save_Funeral: False when the user keeps an incomplete record open).
+    ''' only when the tab has changes). 0 stops the caller: the save returned False because the user
+    ''' keeps an incomplete record open.
     ''' </summary>
     Function Save_Registry_Data(mode As Integer) As Integer
-        If Registry_Main_Tab.SelectedIndex = 2 AndAlso (mode = 1 Or Funeral_Change = -1) Then
-            If Not Save_Funeral() Then Return 0
-        End If
+        Select Case Registry_Main_Tab.SelectedIndex
+            Case 0 : If (mode = 1 Or Commitment_Change = -1) AndAlso Not Save_Commitment() Then Return 0
+            Case 1 : If (mode = 1 Or Marriage_Change = -1) AndAlso Not Save_Marriage() Then Return 0
+            Case 2 : If (mode = 1 Or Funeral_Change = -1) AndAlso Not Save_Funeral() Then Return 0
+        End Select
         Return -1
     End Function
 

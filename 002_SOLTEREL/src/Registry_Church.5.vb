@@ -350,4 +350,154 @@ Partial Public Class Registry_Church
 
     End Function
 
+    ' ---------------------------------------------------------------------------------------
+    ' Commitment and wedding saves, in Save_Funeral's steps: names checked, the record row added
+    ' (ids from get_unique_id 73 and 74) or edited, its family links, the cloud record in the
+    ' field order the cloud program reads it, the network lock.
+    ' ---------------------------------------------------------------------------------------
+
+    ''' <summary>A birth date typed with an unknown year ("XXXX") is kept with the year 1800.</summary>
+    Private Shared Function Registry_Birthdate(text As String) As String
+        text = Trim(text)
+        If InStr(1, text, "XXXX") > 0 Then text = Left1(text, Len(text) - 4) & "1800"
+        Return text
+    End Function
+
+    Private Shared Function Cloud_Date(text As String) As String
+        Return If(Len(Trim(text)) > 0 AndAlso IsDate(Trim(text)), Convert_Date_For_Cloud(CDate(Trim(text))), "")
+    End Function
+
+    ''' <summary>Nothing when the names are there; else what Save_Funeral returns for a missing name (True to move on unsaved).</summary>
+    Private Function Registry_Names_Given(what As String, tab_button As ToolStripButton, ParamArray fields() As Object) As Object
+        For i As Integer = 0 To fields.Length - 2 Step 2
+            If Len(Trim(CType(fields(i), Control).Text)) = 0 Then
+                tab_button.PerformClick()
+                Return MsgBox("Unable to save this " & what & " Record until you have entered a '" & fields(i + 1) & "'" & Carriage_R_D & "Continue without saving this file?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Pc) = MsgBoxResult.Yes
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Writes the record's (column, value) pairs: a new row under a new id (into record) when record
+    ''' is 0 or its row is gone, else its row edited. -1 added, 0 edited, 1 when no id could be had.
+    ''' </summary>
+    Private Function Save_Registry_Row(table As String, key As String, ByRef record As Integer, counter As Integer, fields(,) As Object) As Integer
+        Dim added As Integer = 0
+        OpenSE("SELECT * FROM [" & table & "] WHERE [" & key & "] = " & record & ";")
+        If record = 0 OrElse MaxRowSE = -1 Then
+            If get_unique_id(record, counter) <> -1 Then Return 1
+            AddRowSE()
+            RowDataSE(key, record)
+            added = -1
+        End If
+        For i As Integer = 0 To fields.GetUpperBound(0)
+            If added = -1 Then RowDataSE(fields(i, 0), fields(i, 1)) Else EditSE(fields(i, 0), 0, fields(i, 1))
+        Next
+        If added = -1 Then UpdateRowSE()
+        SaveSE()
+        Return added
+    End Function
+
+    ''' <summary>The family link of a record (where picks its row): kept with the linked family and person, removed without one.</summary>
+    Private Sub Save_Registry_Link(where As String, surname_id As Integer, fields(,) As Object)
+        OpenSE("SELECT * FROM [Tbl_Registry_Family_Link] WHERE " & where & ";")
+        If surname_id <= 0 Then
+            DeleteAllRowsSE()
+        Else
+            If MaxRowSE = -1 Then AddRowSE()
+            For i As Integer = 0 To fields.GetUpperBound(0)
+                If MaxRowSE = -1 Then RowDataSE(fields(i, 0), fields(i, 1)) Else EditSE(fields(i, 0), 0, fields(i, 1))
+            Next
+            If MaxRowSE = -1 Then UpdateRowSE()
+        End If
+        SaveSE()
+    End Sub
+
+    Private Sub Registry_Lock(table As String, key As String, record As Integer)
+        If Network <> -1 Then Exit Sub
+        OpenSE("SELECT * FROM [" & table & "] WHERE [" & key & "] = " & record & ";")
+        If MaxRowSE = -1 Then AddRowSE() : RowDataSE(key, record) : UpdateRowSE() : SaveSE()
+    End Sub
+
+    Public Function Save_Commitment() As Boolean
+        Try
+            Dim ok As Object = Registry_Names_Given("Commitment", btn_Commitment, Comm_Surname, "Surname", Comm_Given, "Given Name")
+            If ok IsNot Nothing Then Return ok
+            Dim values(,) As Object = {{"Commitment_Type", ComboItemD(Commitment_Type, -1)}, {"Surname", Trim(Comm_Surname.Text)}, {"Given", Trim(Comm_Given.Text)},
+                {"Location_id", ComboItemD(Commitment_Location, -1)}, {"Officating_id", ComboItemD(Comittment_Officiating, -1)}, {"Suburb_id", ComboItemD10(Commitment_suburb, 1, -1)},
+                {"Sponsor1_id", ComboItemD(Sponsor1, -1)}, {"Sponsor2_id", ComboItemD(Sponsor2, -1)}, {"Certificate_Number", Trim(Commitment_certificate.Text)},
+                {"Preffered_Name", Trim(Comm_Preffered_Given.Text)}, {"Middle_Name", Trim(Comm_Other.Text)}, {"Title", Trim(Comm_title.Text)},
+                {"BirthDate", Registry_Birthdate(Com_Birthdate.Text)}, {"Place_Of_Birth", Trim(Comm_Birthplace.Text)}, {"Street1", Trim(Comm_street1.Text)},
+                {"Street2", Trim(Comm_street2.Text)}, {"Post_Code", Trim(commitment_postcode.Text)}, {"State", Trim(Commitment_state.Text)}, {"Phone", Trim(Comm_phone.Text)},
+                {"Mobile", Trim(Comm_mobile.Text)}, {"Email", Trim(comm_email.Text)}, {"Commitment_Date", Trim(Commitment_date.Text)},
+                {"Sponsor1", Trim(Comm_sponsor1.Text)}, {"Sponsor2", Trim(Comm_sponsor2.Text)}, {"Notes", Trim(Comm_notes.Text)}}
+            Dim added As Integer = Save_Registry_Row("Tbl_Registry_Commitment_Table", "Commitment_Record_id", Current_Commitment_Record, 73, values)
+            If added = 1 Then Return True
+            Save_Registry_Link("[Commitment_id] = " & Current_Commitment_Record, Commitement_Connect_Surname_id,
+                {{"Surname_id", Commitement_Connect_Surname_id}, {"Commitment_id", Current_Commitment_Record}, {"Commitment_Person_id", Commitement_Connect_Person_id},
+                 {"Commitment_group_id", ComboItemD(Commitment_Type, -1)}, {"Record_Date", Trim(Commitment_date.Text)}})
+            If Cloud_Active = -1 Then
+                Dim cloud As New List(Of String) From {added, Current_Commitment_Record}
+                For i As Integer = 0 To 23
+                    cloud.Add(If(i = 12 Or i = 21, Cloud_Date(values(i, 1)), values(i, 1) & ""))
+                Next
+                cloud.Add(Commitement_Connect_Surname_id)
+                cloud.Add(Commitement_Connect_Person_id)
+                Create_Cloud_Registry_Commitment_Update(added, String.Join("☺", cloud), Trim(Comm_notes.Text))
+            End If
+            Registry_Lock("Tbl_Registry_Commitment_Lock", "Commitment_id", Current_Commitment_Record)
+            Commitment_Change = 0
+            Tool_Delete.Enabled = True
+        Catch ex As Exception
+            err("Registry Save Commitment", ex, "", 0)
+        End Try
+        Return True
+    End Function
+
+    Public Function Save_Marriage() As Boolean
+        Try
+            Dim ok As Object = Registry_Names_Given("Wedding", btn_Marriage, Groom_Surname, "Groom's Surname", Groom_Given, "Groom's Given Name", Bride_Surname, "Bride's Surname", Bride_Given, "Bride's Given Name")
+            If ok IsNot Nothing Then Return ok
+            Dim values(,) As Object = {{"Groom_Surname", Trim(Groom_Surname.Text)}, {"Groom_Given", Trim(Groom_Given.Text)}, {"Bride_Surname", Trim(Bride_Surname.Text)},
+                {"Bride_Given", Trim(Bride_Given.Text)}, {"Location_id", ComboItemD(Marriage_Location, -1)}, {"Certificate_Number", Trim(Marriage_Cetificate.Text)},
+                {"Officating_id", ComboItemD(Marriage_Officiating, -1)}, {"Marriage_Date", Trim(Marriage_date.Text)}, {"Submission_Date", Trim(Submission_date.Text)},
+                {"Witness1", Trim(Marriage_Witness1.Text)}, {"Witness2", Trim(Marriage_Witness2.Text)},
+                {"Groom_Suburb_id", ComboItemD10(Groom_suburb, 1, -1)}, {"Groom_Preffered_Name", Trim(Groom_Preffered_Given.Text)}, {"Groom_Middle_Name", Trim(Groom_Other.Text)},
+                {"Groom_Title", Trim(Groom_Title.Text)}, {"Groom_BirthDate", Registry_Birthdate(Groom_Birthdate.Text)}, {"Groom_Place_Of_Birth", Trim(Groom_Birth_Place.Text)},
+                {"Groom_Residancy_Period", Trim(Groom_Residenance_Period.Text)}, {"Groom_Occupation", ComboItemD(Groom_Occupation, -1)}, {"Groom_Conjugal", Groom_Conjugal.SelectedIndex},
+                {"Groom_Marriage_Total", Groom_Marriage.SelectedIndex}, {"Groom_Street1", Trim(Groom_Street1.Text)}, {"Groom_Street2", Trim(Groom_Street2.Text)},
+                {"Groom_Post_Code", Trim(Groom_postcode.Text)}, {"Groom_State", Trim(Groom_State.Text)}, {"Groom_Phone", Trim(Groom_Phone.Text)}, {"Groom_Mobile", Trim(Groom_Mobile.Text)},
+                {"Groom_Email", Trim(Groom_Email.Text)}, {"Groom_Fathers_Name", Trim(Groom_Father.Text)}, {"Groom_Fathers_Country", Trim(Groom_Father_Country.Text)},
+                {"Groom_Mothers_Name", Trim(Groom_Mother.Text)}, {"Groom_Mothers_Country", Trim(Groom_mother_Country.Text)},
+                {"Bride_Suburb_id", ComboItemD10(Bride_Suburb, 1, -1)}, {"Bride_Preffered_Name", Trim(Bride_Preffered_Given.Text)}, {"Bride_Middle_Name", Trim(Bride_Other.Text)},
+                {"Bride_Title", Trim(Bride_Title.Text)}, {"Bride_BirthDate", Registry_Birthdate(Bride_Birthdate.Text)}, {"Bride_Place_Of_Birth", Trim(Bride_Birth_Place.Text)},
+                {"Bride_Residancy_Period", Trim(Bride_Residenance_Period.Text)}, {"Bride_Occupation", ComboItemD(Bride_Occupation, -1)}, {"Bride_Conjugal", Bride_Conjugal.SelectedIndex},
+                {"Bride_Marriage_Total", Bride_Marriage.SelectedIndex}, {"Bride_Street1", Trim(Bride_Street1.Text)}, {"Bride_Street2", Trim(Bride_Street2.Text)},
+                {"Bride_Post_Code", Trim(Bride_Postcode.Text)}, {"Bride_State", Trim(Bride_State.Text)}, {"Bride_Phone", Trim(Bride_Phone.Text)}, {"Bride_Mobile", Trim(Bride_mobile.Text)},
+                {"Bride_Email", Trim(Bride_Email.Text)}, {"Bride_Fathers_Name", Trim(Bride_Father.Text)}, {"Bride_Fathers_Country", Trim(Bride_Father_Country.Text)},
+                {"Bride_Mothers_Name", Trim(Bride_Mother.Text)}, {"Bride_Mothers_Country", Trim(Bride_Mother_country.Text)}, {"Marriage_Notes", Trim(Marriage_Notes.Text)}}
+            Dim added As Integer = Save_Registry_Row("Tbl_Registry_Marriage_Table", "Marriage_Record_id", Current_Marriage_Record, 74, values)
+            If added = 1 Then Return True
+            For Each link In {New Object() {1, Groom_Connect_Surname_id, Groom_Connect_Person_id}, New Object() {2, Bride_Connect_Surname_id, Bride_Connect_Person_id}}
+                Save_Registry_Link("[marriage_id] = " & Current_Marriage_Record & " AND [Marriage_pos]=" & link(0), link(1),
+                    {{"Surname_id", link(1)}, {"Marriage_id", Current_Marriage_Record}, {"Marriage_Person_id", link(2)}, {"Marriage_pos", link(0)}, {"Record_Date", Trim(Marriage_date.Text)}})
+            Next
+            If Cloud_Active = -1 Then
+                Dim cloud As New List(Of String) From {added, Current_Marriage_Record}
+                For i As Integer = 0 To 52
+                    cloud.Add(If(i = 7 Or i = 8 Or i = 15 Or i = 36, Cloud_Date(values(i, 1)), values(i, 1) & ""))
+                Next
+                cloud.AddRange({Groom_Connect_Surname_id, Groom_Connect_Person_id, Bride_Connect_Surname_id, Bride_Connect_Person_id})
+                Create_Cloud_Registry_Marriage_Update(added, String.Join("☺", cloud), Trim(Marriage_Notes.Text))
+            End If
+            Registry_Lock("Tbl_Registry_Marriage_Lock", "Marriage_id", Current_Marriage_Record)
+            Marriage_Change = 0
+            Tool_Delete.Enabled = True
+        Catch ex As Exception
+            err("Registry Save Wedding", ex, "", 0)
+        End Try
+        Return True
+    End Function
+
 End Class
