@@ -1,92 +1,82 @@
 Imports SOLTEREL
+Imports FilePath = System.IO.Path
 
 ''' <summary>
-''' Issue 10: 002's own start (MainMenu's constructor runs Startup_Shutdown.main, then its Load
-''' event) on a fresh data folder. The runner's folder holds no local_data_drive.dat, so the
-''' program takes its default data drive, which on a machine with no Windows system folder is
-''' Pastoral_Care_Data\ in the current folder: the test makes that folder as an installation
-''' leaves it and gives it the databases the start opens.
+''' Issue 10: 002's own start on a fresh data folder, in a process of its own (Start_Host) beside
+''' local_data_drive.dat and master\ as the installation leaves them: the program copies its
+''' databases from master\, asks for the edition (the host answers Evaluation, as a user does, so
+''' the registration check stays in force) and opens MainMenu on the training database, which the
+''' test gives with two families.
 ''' </summary>
 Public Class Start_Tests
 
-    Private ReadOnly Families As String()() = {New String() {"Smith", "John", "Mary"}, New String() {"Brown", "Ann"}}
-
     <Fact>
     Public Sub Start_on_a_fresh_data_folder_opens_MainMenu_with_its_four_lists_and_the_given_families()
-        Dim root As String = Path.Combine(Path.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N"))
-        Dim data As String = Path.Combine(root, "Pastoral_Care_Data", "Pastoral_Care_14_Data")
-        Directory.CreateDirectory(root)
-        Environment.CurrentDirectory = root
+        Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
+        Dim app As String = root & "app/"
+        Dim data As String = root & "data/Pastoral_Care_14_Data/"
         Set_Startup_Values()
-        ' The installation's folders. The code names the settings folder Local_settings, Local_Settings
-        ' and local_settings (one folder on Windows): the two other spellings link to it.
+        Directory.CreateDirectory(app & "master")
+        For Each file In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.EndsWith(".exe"))
+            IO.File.Copy(file, app & FilePath.GetFileName(file))
+        Next
+        For Each file In Directory.GetFiles(FilePath.Combine(AppDomain.CurrentDomain.BaseDirectory, "master"), "*.Pas")
+            IO.File.Copy(file, app & "master/" & FilePath.GetFileName(file))
+        Next
+        Process.Start("ln", "-s master " & app & "Master").WaitForExit() ' as the build lays it out (Master.targets)
+        IO.File.WriteAllText(app & "local_data_drive.dat", root & "data/")
+        ' The installation's folders. The code spells the settings folder Local_settings, Local_Settings
+        ' and local_settings (one folder on Windows): the other two link to the first.
         For Each folder In {"Local_settings", "Global", "Church1", "Training/Global"}
-            Directory.CreateDirectory(Path.Combine(data, folder))
+            Directory.CreateDirectory(data & folder)
         Next
         For Each spelling In {"Local_Settings", "local_settings"}
-            Process.Start("ln", "-s Local_settings " & Path.Combine(data, spelling)).WaitForExit()
+            Process.Start("ln", "-s Local_settings " & data & spelling).WaitForExit()
         Next
-        ' A new installation (Initial.Rec holds Edition_New): the start asks for the edition.
+        ' A new installation (Initial.Rec holds Edition_New), whose user gave the contact details before.
         Dim rec As Integer = FreeFile()
-        FileOpen(rec, Path.Combine(data, "Local_settings/Initial.Rec"), OpenMode.Binary)
+        FileOpen(rec, data & "Local_settings/Initial.Rec", OpenMode.Binary)
         FilePut(rec, Edition_New, 1)
         FileClose(rec)
-        ' Contact details a user gave before, so the contact form is not asked again.
-        File.WriteAllLines(Path.Combine(data, "Local_settings/Update_contact.dat"), {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
-        Dim master As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master")
-        For Each folder In {"Global", "Training/Global"}
-            File.Copy(Path.Combine(master, Global_DB), Path.Combine(data, folder, Global_DB))
-        Next
-        For Each folder In {"Church1", "Training"}
-            File.Copy(Path.Combine(master, Family_DB), Path.Combine(data, folder, Family_DB))
-        Next
-        Give_Families(Path.Combine(data, "Training", Family_DB))
+        IO.File.WriteAllLines(data & "Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
+        IO.File.Copy(app & "master/" & Family_DB, data & "Training/" & Family_DB)
+        Give_Families(data & "Training/" & Family_DB, {"Smith", "John", "Mary"}, {"Brown", "Ann"})
 
-        ' The user's answers: Evaluation, then Enter; any error window is recorded and closed.
-        Dim errors As New List(Of String)
-        Dim answer As New Timer With {.Interval = 200}
-        AddHandler answer.Tick, Sub()
-                                    For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                        If TypeOf window Is A_Startup_Mode Then
-                                            CType(window, A_Startup_Mode).btn_Evaluation.PerformClick()
-                                        ElseIf TypeOf window Is R_Internet_Evaluation Then
-                                            CType(window, R_Internet_Evaluation).btn_Enter.PerformClick()
-                                        ElseIf TypeOf window Is General_Error Then
-                                            errors.Add(PassA & ": " & PassB)
-                                            window.Close()
-                                        ElseIf window.GetType().Name = "MessageBoxForm" Then
-                                            window.Close()
-                                        End If
-                                    Next
-                                End Sub
-        answer.Start()
-        Dim menu As MainMenu = My.MyProject.Forms.MainMenu
-        menu.Show()
-        Application.DoEvents()
-        answer.Stop()
+        Dim start As New ProcessStartInfo("mono", """" & app & "Start_Host.exe""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = app}
+        start.EnvironmentVariables("MONO_IOMAP") = "all"
+        Dim output As String
+        Using host As Process = Process.Start(start)
+            output = host.StandardOutput.ReadToEnd()
+            host.WaitForExit(120000)
+        End Using
+        Dim lines As String() = output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Dim line = Function(head As String) lines.FirstOrDefault(Function(l) l.StartsWith(head & " "))
 
-        Assert.Empty(errors)
-        Assert.Equal("Training Mode", Church_DB_Name) ' the evaluation runs on the training database
-        Assert.Equal("Evaluation Edition", Engraved_Name)
-        For Each list In {menu.menu_List0, menu.menu_List1, menu.menu_List2, menu.menu_List3}
-            Assert.NotEmpty(list.Items)
-            Assert.Equal(0, list.SelectedIndex)
-        Next
-        Assert.Contains("Add a Family", menu.menu_List0.Items.Cast(Of Object).Select(Function(i) i.ToString()))
-        Assert.Equal({"Brown Ann", "Smith John & Mary"}, menu.Address_Book.Items.Cast(Of Object).Select(Function(i) i.ToString()).OrderBy(Function(s) s).ToArray())
-        menu.Dispose()
+        Assert.True(IO.File.Exists(data & "Global/" & Global_DB), "global database copied from master\: " & output)
+        Assert.True(IO.File.Exists(data & "Church1/" & Family_DB), "family database copied from master\")
+        Assert.Contains("DIALOG A_Startup_Mode", output) ' a new installation asks for the edition
+        Assert.DoesNotContain("ERROR", output)
+        Assert.Equal("DATABASE Training Mode | Evaluation Edition", line("DATABASE"))
+        Assert.Equal("ENABLED True", line("ENABLED"))
+        Assert.StartsWith("menu_List0 0 Add a Family|Search For a Family|", line("menu_List0"))
+        Assert.StartsWith("menu_List1 0 Create Reports|", line("menu_List1"))
+        Assert.StartsWith("menu_List2 0 Custom Directory Designer|", line("menu_List2"))
+        Assert.StartsWith("menu_List3 0 Global Settings|", line("menu_List3"))
+        Assert.Equal({"Brown Ann", "Smith John & Mary"}, line("ADDRESS").Substring(8).Split("|"c).OrderBy(Function(f) f)) ' a couple on one line
+        Directory.Delete(root, True)
     End Sub
 
-    ''' <summary>Each family: surname, then its members' given names (the first one position 1).</summary>
-    Private Sub Give_Families(file As String)
+    ''' <summary>Each family (its address record and its people): its surname, then its members' given names (the first at position 1).</summary>
+    Private Sub Give_Families(file As String, ParamArray families As String()())
         Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
             con.Open()
             Dim person As Integer = 0
-            For family As Integer = 0 To Families.Length - 1
-                For member As Integer = 1 To Families(family).Length - 1
+            For family As Integer = 0 To families.Length - 1
+                Run(con, "INSERT INTO [tbl_address] ([surname_id]) VALUES (?)", family + 1)
+                For member As Integer = 1 To families(family).Length - 1
                     person += 1
-                    Run(con, "INSERT INTO [tbl_people] ([Surname_ID], [Person_ID], [Name], [Position1], [Active]) VALUES (?, ?, ?, ?, 1)", family + 1, person, Families(family)(member), member)
-                    Run(con, "INSERT INTO [tbl_personal_details] ([Person_ID], [Surname]) VALUES (?, ?)", person, Families(family)(0))
+                    Run(con, "INSERT INTO [tbl_people] ([Surname_ID], [Person_ID], [Name], [Position1], [Active]) VALUES (?, ?, ?, ?, 1)", family + 1, person, families(family)(member), member)
+                    Run(con, "INSERT INTO [tbl_personal_details] ([Person_ID], [Surname]) VALUES (?, ?)", person, families(family)(0))
                 Next
             Next
         End Using

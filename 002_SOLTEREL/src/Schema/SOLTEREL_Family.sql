@@ -4123,6 +4123,8 @@ CREATE VIEW [qry_pastoral_address_book_include_decease] AS
         t1.[Decease] AS [Decease],
         t1.[Name] AS [Name],
         t1.[Position1] AS [Position1],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Prospect] AS [Prospect],
         t2.[Surname] AS [Surname],
         t0.[surname_id] AS [surname_id]

@@ -1,0 +1,59 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Starts 002 as its MyApplication does (MainMenu made through My.Forms runs Startup_Shutdown.main
+''' in its constructor, then shows and loads), answering the first-run windows as a user does:
+''' Evaluation, then Enter Pastoral Care; message boxes are answered No or OK, any other dialog is
+''' closed. Prints what the start leaves: the dialogs seen, the errors reported, the database
+''' loaded, the four menu lists and the address book.
+''' </summary>
+Module Start_Host
+
+    Sub Main()
+        Dim answer As New Timer With {.Interval = 300}
+        AddHandler answer.Tick, AddressOf Answer_Dialogs
+        answer.Start()
+        Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        menu.Show()
+        For i As Integer = 1 To 20
+            Application.DoEvents()
+            Threading.Thread.Sleep(100)
+        Next
+        answer.Stop()
+        Console.WriteLine("DATABASE " & Church_DB_Name & " | " & Engraved_Name)
+        Console.WriteLine("ENABLED " & menu.Enabled)
+        For Each list In {menu.menu_List0, menu.menu_List1, menu.menu_List2, menu.menu_List3}
+            Console.WriteLine(list.Name & " " & list.SelectedIndex & " " & String.Join("|", list.Items.Cast(Of Object)))
+        Next
+        Console.WriteLine("ADDRESS " & String.Join("|", menu.Address_Book.Items.Cast(Of Object)))
+        Console.Out.Flush()
+        Environment.Exit(0)
+    End Sub
+
+    Private Sub Answer_Dialogs(sender As Object, e As EventArgs)
+        For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not window.Visible OrElse Not window.Modal Then Continue For
+            Console.WriteLine("DIALOG " & window.GetType().Name & " " & window.Text)
+            If TypeOf window Is A_Startup_Mode Then
+                Later(window, AddressOf CType(window, A_Startup_Mode).btn_Evaluation.PerformClick)
+            ElseIf TypeOf window Is R_Internet_Evaluation Then
+                Later(window, AddressOf CType(window, R_Internet_Evaluation).btn_Enter.PerformClick)
+            ElseIf TypeOf window Is General_Error Then
+                Console.WriteLine("ERROR " & PassA & ": " & PassB)
+                Later(window, AddressOf window.Close)
+            ElseIf window.GetType().Name = "MessageBoxForm" Then
+                Dim text = window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(window)
+                Console.WriteLine("MESSAGE " & Replace(Replace(CStr(text), vbCr, " "), vbLf, " "))
+                Dim no As Button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "No")
+                If no IsNot Nothing Then Later(window, AddressOf no.PerformClick) Else Later(window, AddressOf window.Close)
+            Else
+                Later(window, AddressOf window.Close)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Answers once this tick is over, so that a dialog the answer opens gets its answer too.</summary>
+    Private Sub Later(window As Form, act As MethodInvoker)
+        window.BeginInvoke(act)
+    End Sub
+End Module
