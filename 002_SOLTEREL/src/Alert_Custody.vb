@@ -13,7 +13,7 @@ Public Class Alert_Custody
         Name_P.Text = ""
 
 
-        ' Skip rows outside the classroom selection or without the custody flag; running past the
+        ' Skip rows outside the classroom selection or without the Custody flag; running past the
         ' last row ends the report.
         Do
             pos = pos + 1

@@ -13,7 +13,7 @@ Public Class Alert_Medical
         Name_P.Text = ""
 
 
-        ' Skip rows outside the classroom selection or without the medical flag; running past the
+        ' Skip rows outside the classroom selection or without the Medical flag; running past the
         ' last row ends the report.
         Do
             pos = pos + 1

@@ -3,7 +3,7 @@ Imports GrapeCity.ActiveReports.Document.Section
 Imports GrapeCity.ActiveReports.SectionReportModel
 Imports System.Drawing.Printing
 ''' <summary>
-''' Lists students five to a detail record, each record drawn through Portrait_Common_1.
+''' Lists the class's students five to a detail record, each record drawn through Portrait_Common_1.
 ''' </summary>
 <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Public Class Class_Student_Portrait_1
@@ -159,20 +159,23 @@ LookAhead:
         End If
 
         Picture_path = ""
-        Student_Id = CInt(Master_Table.Rows(pos).Item("Person_Id"))
+        Student_Id = CInt(Master_Table.Rows(pos).Item("Student_Id"))
 
         ' A filter result of 0 skips the student without using a slot.
-        Dim filter As Integer = Class_Room_Tagging_filter_find(CInt(Master_Table.Rows(pos).Item("Student_Id")))
+        Dim filter As Integer = Class_Room_Tagging_filter_find(Student_Id)
 
         If filter = 0 Then
             GoTo LookAhead
         End If
 
-        ' No separator is added, so Portrait_Path must end with one.
-        If System.IO.File.Exists(Portrait_Path & Student_Id & ".jpg") Then
-
-            Picture_path = Portrait_Path & Student_Id & ".jpg"
-
+        ' On-line students (Mode 1) have their photo under their person id, off-line ones under
+        ' "SnS_" and their student id, as Students_Portrait_1 finds them.
+        If CInt(Master_Table.Rows(pos).Item("Mode")) = 1 Then
+            If System.IO.File.Exists(Portrait_Path & Master_Table.Rows(pos).Item("Person_Id") & ".jpg") Then
+                Picture_path = Portrait_Path & Master_Table.Rows(pos).Item("Person_Id") & ".jpg"
+            End If
+        ElseIf System.IO.File.Exists(Portrait_Path & "SnS_" & Student_Id & ".jpg") Then
+            Picture_path = Portrait_Path & "SnS_" & Student_Id & ".jpg"
         End If
 
         Lastname = Master_Table.Rows(pos).Item("Name")
