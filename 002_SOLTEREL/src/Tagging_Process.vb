@@ -85,7 +85,7 @@ Public Class Tagging_Process
             Case 11 : Tag_Relationship(pid, ListItemD(t.Relationship))
             Case 12 : Tag_Individual(pid)
             Case 13
-                If t.Enable_Family_Condition.Checked Then Tag_Row("tbl_surname", True, {"Surname_ID", sid}, {"Condition", t.family_Condition.SelectedIndex})
+                If t.Enable_Family_Condition.Checked Then Tag_Row("tbl_surname", True, {"Surname_ID", sid}, {"Condition", t.family_Condition.SelectedIndex}, True)
                 If t.enable_Memo.Checked Then
                     ' The memo is added below any memo the family already has.
                     Dim old As Object = Sql_Value("SELECT [memo_record] FROM [tbl_file_memo] WHERE [surname_id]=?", sid)
@@ -114,12 +114,12 @@ Public Class Tagging_Process
             Dim c As Integer = ListItemD(t.Individual_Condition)
             Dim f() As Object = {"Active", 0, "Privacy", 0, "Prospect", 0, "Archive", 0, "Contact", 0, "Decease", 0}
             f(c * 2 + 1) = 1
-            Tag_Row("tbl_people", True, {"Person_ID", pid}, f)
+            Tag_Row("tbl_people", True, {"Person_ID", pid}, f, True)
             ' Archive and Deceased take the person off the rosters, as Tagging warned.
             If c = 3 Or c = 5 Then Reset_indiviudal_rosters(pid)
         End If
-        If t.Enable_gender.Checked Then Tag_Row("tbl_personal_details", True, {"Person_ID", pid}, {"Gender", ListItemD(t.Gender)})
-        If t.Enable_title.Checked Then Tag_Row("tbl_personal_details", True, {"Person_ID", pid}, {"Title", Trim(t.Title_list.Text), "Title_hidden", If(t.Title_hidden.Checked, -1, 0)})
+        If t.Enable_gender.Checked Then Tag_Row("tbl_personal_details", True, {"Person_ID", pid}, {"Gender", ListItemD(t.Gender)}, True)
+        If t.Enable_title.Checked Then Tag_Row("tbl_personal_details", True, {"Person_ID", pid}, {"Title", Trim(t.Title_list.Text), "Title_hidden", If(t.Title_hidden.Checked, -1, 0)}, True)
         If t.Enable_Occupation.Checked Then
             Sql_Run("DELETE FROM [tbl_occupation] WHERE [Person_ID]=?", pid)
             Tag_Row("tbl_occupation", True, {"Person_ID", pid, "Occupation_id", ListItemD(t.Occupation)})
@@ -149,10 +149,10 @@ Public Class Tagging_Process
 
     ''' <summary>
     ''' Adding: the row matching the column/value pairs of match gets the pairs of setv, and is
-    ''' written first when there is none. Removing: the matching rows are deleted. Returns True when
-    ''' a row was added or deleted.
+    ''' written first when there is none (unless only_update). Removing: the matching rows are
+    ''' deleted. Returns True when a row was added or deleted.
     ''' </summary>
-    Private Function Tag_Row(table As String, add As Boolean, match() As Object, Optional setv() As Object = Nothing) As Boolean
+    Private Function Tag_Row(table As String, add As Boolean, match() As Object, Optional setv() As Object = Nothing, Optional only_update As Boolean = False) As Boolean
         Dim where As String = ""
         Dim mv As New List(Of Object)
         For m As Integer = 0 To match.Length - 1 Step 2
@@ -173,6 +173,7 @@ Public Class Tagging_Process
             Sql_Run("UPDATE [" & table & "] SET " & sets & " WHERE " & where, sv.ToArray)
             Return False
         End If
+        If only_update Then Return False
         Dim cols As String = ""
         Dim qs As String = ""
         Dim av As New List(Of Object)
