@@ -52,8 +52,7 @@ Public Class Sms_Quick
             CursorBusy()
             Sms_Create.ShowDialog()
             If typ = 1 Then
-                Auto_Start_Send = 1
-                Activate_Sms_Queue(Auto_Start_Send, Sms_Option, Sms_Name, Sms_Password, Sms_Return_Mobile, Sms_International_Area, Sms_Cost, Sms_First_Digits, Sms_Local_Area, Sms_Low_Amount, Sms_Daylight_Saving)
+                Activate_Sms_Queue(1, Sms_Option, Sms_Name, Sms_Password, Sms_Return_Mobile, Sms_International_Area, Sms_Cost, Sms_First_Digits, Sms_Local_Area, Sms_Low_Amount, Sms_Daylight_Saving)
             Else
                 MsgBox("The SMS Messages have been created and sent to the SMS 'Queue' ready to be dispatched, they have been marked with a 'Ready' status.", MsgBoxStyle.Information, Pc)
             End If
