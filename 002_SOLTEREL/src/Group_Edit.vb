@@ -52,7 +52,7 @@ Public Class Group_Edit
                 For r As Integer = 0 To MaxRowSV
                     surnames(ViewSV("Surname_ID", r)) = ViewSV("Surname", r)
                 Next
-                OpenSV("SELECT [Person_ID], [Surname_ID], [Name], [Decease] FROM [tbl_people]")
+                OpenSV("tbl_people")
                 For r As Integer = 0 To MaxRowSV
                     Dim sn As String = ""
                     surnames.TryGetValue(Val(ViewSV("Surname_ID", r)), sn)
@@ -67,9 +67,11 @@ Public Class Group_Edit
             Dim cmd As New OleDb.OleDbCommand(sql, adoconnection)
             cmd.Parameters.AddWithValue("?", Group_List_id)
             If kind = 2 Or kind = 3 Then cmd.Parameters.AddWithValue("?", kind - 1)
+            If Wifi_Active = True Then Open_Family_Database()
             Using da As New OleDb.OleDbDataAdapter(cmd)
                 da.Fill(rows)
             End Using
+            If Wifi_Active = True Then Close_Family_Database()
             For Each row As DataRow In rows.Rows
                 Dim id As Integer = Val(row(If(Families(), "Surname_ID", "Person_ID")).ToString)
                 Dim nm As String = ""

@@ -18,7 +18,6 @@ Public Class Tagging_Process
             t = CType(Owner, Tagging)
             CursorBusy()
             Application.DoEvents()
-            If Wifi_Active = True Then Open_Family_Database()
             locked_Listbox.Items.Clear()
             If Network = -1 Then OpenSV2("Tbl_locked_family_files")
             ProgressBar.Maximum = t.people.Items.Count
@@ -77,7 +76,7 @@ Public Class Tagging_Process
                 ' Type 1 is the residential suburb and 2 the postal one, one row of each a family.
                 Dim typ As Integer = If(t.S_Postal.Checked, 2, 1)
                 If t.add_suburb.Checked Then
-                    Tag_Row("tbl_suburb", True, {"Surname_ID", sid, "Type", typ}, {"Suburb_ID", ListItemD(t.Suburb), "suburb", ListDesc(t.Suburb)})
+                    Tag_Row("tbl_suburb", True, {"Surname_ID", sid, "Type", typ}, {"Suburb_ID", ListItemD(t.Suburb), "suburb", ListDesc(t.Suburb), "postcode_var", Sql_Value("SELECT [postcode] FROM [tbl_suburb_setup] WHERE [suburb_id]=?", ListItemD(t.Suburb))})
                 Else
                     Tag_Row("tbl_suburb", False, {"Surname_ID", sid, "Type", typ, "Suburb_ID", ListItemD(t.Suburb)})
                 End If
@@ -210,6 +209,8 @@ Public Class Tagging_Process
     End Function
 
     Private Function Sql_Command(sql As String, v() As Object) As OleDb.OleDbCommand
+        ' In Wifi mode the project's own readers close the database after each use.
+        If Wifi_Active = True Then Open_Family_Database()
         Dim c As New OleDb.OleDbCommand(sql, adoconnection)
         For Each p As Object In v
             c.Parameters.AddWithValue("?", If(p, DBNull.Value))
