@@ -46,8 +46,9 @@ Public Class Start_Tests
         start.EnvironmentVariables("MONO_IOMAP") = "all"
         Dim output As String
         Using host As Process = Process.Start(start)
-            output = host.StandardOutput.ReadToEnd()
-            host.WaitForExit(120000)
+            Dim reading = host.StandardOutput.ReadToEndAsync()
+            If Not host.WaitForExit(120000) Then host.Kill() ' a window left unanswered holds the start
+            output = reading.Result
         End Using
         Dim lines As String() = output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Dim line = Function(head As String) lines.FirstOrDefault(Function(l) l.StartsWith(head & " "))
