@@ -78,28 +78,21 @@ Public Class JetStandInTests
         End Using
     End Sub
 
-    ''' <summary>Decrypt_Database and Crypt_Database (006 Email_Edit_Names_DB.vb, 002 SEND_Functions1.vb, 003 DB_Central_Control_Family.vb)
-    ''' write these bytes, also while the database is open; the writes are repeated here as the routine makes them,
-    ''' since no part compiles yet on this branch to call it.</summary>
-    Private Sub WriteHeader(first As String, second As String)
-        FileOpen(1, _file, OpenMode.Binary, OpenAccess.Write, OpenShare.Shared, -1)
-        FilePut(1, first, 66, False)
-        FilePut(1, second, 82, False)
-        FileClose(1)
-    End Sub
-
     <Fact>
     Public Sub DatabaseAnswersWithTheProgramsHeaderBytes()
-        WriteHeader("N", "`")
+        ' The program's own routines (006's Email_Edit_Names_DB) write bytes 66 and 82, also while the database is open.
+        SOLTEREL_Email_Queue.DB_Path = _file
+        SOLTEREL_Email_Queue.Decrypt_Database()
         Using con = Connect()
-            WriteHeader("M", "'")
+            SOLTEREL_Email_Queue.Crypt_Database()
             Dim ds As New DataSet
             Dim adapter As New OleDb.OleDbDataAdapter("SELECT * FROM Tbl_roll WHERE [present] = -1", con)
             adapter.Fill(ds, "QRY_1")
             Dim builder As New OleDb.OleDbCommandBuilder(adapter)
             ds.Tables("QRY_1").Rows(0)("surname") = "Smyth"
             adapter.Update(ds, "QRY_1")
-            WriteHeader("N", "`")
+            SOLTEREL_Email_Queue.Decrypt_Database()
+            Assert.Equal(AscW("N"c), CInt(IO.File.ReadAllBytes(_file)(65)))
             Assert.Equal("Smyth", Fill(con, "SELECT surname FROM Tbl_roll WHERE roll_id = 1").Rows(0)(0))
         End Using
         Using con = Connect()
