@@ -196,7 +196,6 @@ Partial Class A_Main_Sms_Control
         Me.TabPage1.Controls.Add(Me.Sms_List)
         Me.TabPage1.Controls.Add(Me.btn_edit)
         Me.TabPage1.Controls.Add(Me.manual_group)
-        Me.TabPage1.ImageKey = "(none)"
         Me.TabPage1.Location = New System.Drawing.Point(4, 24)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Size = New System.Drawing.Size(1000, 570)

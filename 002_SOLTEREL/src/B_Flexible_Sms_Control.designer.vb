@@ -160,7 +160,6 @@ Partial Class B_Flexible_Sms_Control
         Me.TabPage1.Controls.Add(Me.Sms_List)
         Me.TabPage1.Controls.Add(Me.btn_edit)
         Me.TabPage1.Controls.Add(Me.manual_group)
-        Me.TabPage1.ImageKey = "(none)"
         Me.TabPage1.Location = New System.Drawing.Point(4, 24)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Size = New System.Drawing.Size(932, 525)
@@ -1054,10 +1053,6 @@ Partial Class B_Flexible_Sms_Control
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
-        Me.ImageList1.Images.SetKeyName(0, "Tracking.png")
-        Me.ImageList1.Images.SetKeyName(1, "Tracking_Active.png")
-        Me.ImageList1.Images.SetKeyName(2, "Queue32.png")
-        Me.ImageList1.Images.SetKeyName(3, "Queue32_Active.png")
         '
         'ToolStrip1
         '

@@ -153,10 +153,6 @@ Partial Class Editor
         '
         Me.ImageList3.ImageStream = CType(resources.GetObject("ImageList3.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList3.TransparentColor = System.Drawing.Color.Transparent
-        Me.ImageList3.Images.SetKeyName(0, "Portrait24X24 for tab.png")
-        Me.ImageList3.Images.SetKeyName(1, "Portrait_tick24X24 for tab.png")
-        Me.ImageList3.Images.SetKeyName(2, "Pin_Note_24.png")
-        Me.ImageList3.Images.SetKeyName(3, "Pin_Note_24_active.png")
         '
         'btn_Play_audio_Note
         '
@@ -324,7 +320,6 @@ Partial Class Editor
         'TabPage2
         '
         Me.TabPage2.Controls.Add(Me.Detail_panel)
-        Me.TabPage2.ImageKey = "(none)"
         Me.TabPage2.Location = New System.Drawing.Point(4, 47)
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.Size = New System.Drawing.Size(791, 521)

@@ -164,7 +164,6 @@ Partial Class Family_Setup
         Me.TabPage1.Controls.Add(Me.btn_Add)
         Me.TabPage1.Controls.Add(Me.Status_in)
         Me.TabPage1.Controls.Add(Me.Status)
-        Me.TabPage1.ImageKey = "(none)"
         Me.TabPage1.Location = New System.Drawing.Point(4, 70)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Size = New System.Drawing.Size(312, 454)

@@ -611,7 +611,6 @@ Partial Class Format_Filters
         'TabPage1
         '
         Me.TabPage1.Controls.Add(Me.Status)
-        Me.TabPage1.ImageKey = "(none)"
         Me.TabPage1.Location = New System.Drawing.Point(4, 93)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Size = New System.Drawing.Size(312, 478)

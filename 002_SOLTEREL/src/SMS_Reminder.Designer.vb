@@ -307,10 +307,6 @@ Partial Class SMS_Reminder
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
-        Me.ImageList1.Images.SetKeyName(0, "Tracking.png")
-        Me.ImageList1.Images.SetKeyName(1, "Tracking_Active.png")
-        Me.ImageList1.Images.SetKeyName(2, "Queue32.png")
-        Me.ImageList1.Images.SetKeyName(3, "Queue32_Active.png")
         '
         'Timer1
         '
