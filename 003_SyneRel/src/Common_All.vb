@@ -302,7 +302,7 @@ Module Common_All
 
         End If
     End Function
-    Public Sub Load_File_Names(ByVal lstbox As System.Windows.Forms.ListBox, ByVal pth As String, ByVal filter As String)
+    Public Sub Load_File_Names(ByVal lstbox As Object, ByVal pth As String, ByVal filter As String)
         Dim nme As String
         Dim msgs As FileInfo
         Dim dir As DirectoryInfo = New DirectoryInfo(pth & "\")
