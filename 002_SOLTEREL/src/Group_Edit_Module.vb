@@ -895,12 +895,14 @@ delete_add:
             list_box.SelectedIndex = list_box.Items.Count - 1
             ' The same object is inserted at index y, so for a moment the list holds it twice.
             list_box.Items.Insert(y, list_box.SelectedItem)
+            ' The copy at the end goes before the check is set: Mono leaves the selection at its old
+            ' index after the insert, and keeps the check with the object, not the index.
+            list_box.Items.RemoveAt(list_box.Items.Count - 1)
             ' The check is restored on index y only after the insert, because the rebuilt item
             ' starts unchecked.
             If c2A = -1 Then
                 list_box.SetItemChecked(y, True)
             End If
-            list_box.Items.RemoveAt(list_box.SelectedIndex)
             list_box.SelectedIndex = y
         End If
 
