@@ -77,7 +77,7 @@ CREATE TABLE [tbl_alerts_careplus] (
 
 CREATE TABLE [tbl_alerts_family_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Family_date_id] DATETIME,
+    [Family_date_id] LONG DEFAULT 0,
     [days] LONG DEFAULT 0,
     [Fam_Active] LONG DEFAULT 0,
     [Fam_Archive] LONG DEFAULT 0,
@@ -94,7 +94,7 @@ CREATE TABLE [tbl_alerts_family_date] (
 
 CREATE TABLE [tbl_alerts_in_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [in_date_id] DATETIME,
+    [in_date_id] LONG DEFAULT 0,
     [person_id] LONG DEFAULT 0,
     [days] LONG DEFAULT 0,
     [Fam_Active] LONG DEFAULT 0,
@@ -189,13 +189,13 @@ CREATE TABLE [tbl_asset_status_setup] (
 CREATE TABLE [tbl_asset_stock] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Asset_ID] LONG DEFAULT 0,
-    [stock_Date_id] DATETIME,
+    [stock_Date_id] LONG DEFAULT 0,
     [stock_record] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_asset_stock_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [stock_date_Id] DATETIME,
+    [stock_date_Id] LONG DEFAULT 0,
     [Stock_Date] DATETIME
 );
 
@@ -207,7 +207,8 @@ CREATE TABLE [tbl_audio_note] (
 
 CREATE TABLE [tbl_backup_archive] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [backup_date] DATETIME
+    [backup_date] DATETIME,
+    [backup_where] TEXT
 );
 
 CREATE TABLE [tbl_careplus_application_details] (
@@ -311,7 +312,7 @@ CREATE TABLE [tbl_careplus_incident_details] (
     [Conclusion] TEXT,
     [incident_id_in] LONG DEFAULT 0,
     [incident_reported] TEXT,
-    [incident_status] TEXT,
+    [incident_status] LONG DEFAULT 0,
     [incident_time] TEXT,
     [Investigated_by] TEXT,
     [People_involved] TEXT,
@@ -575,7 +576,7 @@ CREATE TABLE [tbl_explore_titles] (
 CREATE TABLE [tbl_family_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [fam_date_id] LONG DEFAULT 0,
-    [family_date_ID] DATETIME,
+    [family_date_ID] LONG DEFAULT 0,
     [person_id] LONG DEFAULT 0,
     [Surname_ID] LONG DEFAULT 0,
     [Date_Description] MEMO,
@@ -616,7 +617,7 @@ CREATE TABLE [tbl_file_memo] (
 
 CREATE TABLE [tbl_finance_data] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [finance_date_id] DATETIME,
+    [finance_date_id] LONG DEFAULT 0,
     [finance_project_id] LONG DEFAULT 0,
     [person_id] LONG DEFAULT 0,
     [Data] MEMO
@@ -639,7 +640,7 @@ CREATE TABLE [tbl_finance_locked] (
 
 CREATE TABLE [tbl_finance_memo] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Finance_date_id] DATETIME,
+    [Finance_date_id] LONG DEFAULT 0,
     [Finance_project_id] LONG DEFAULT 0,
     [finance_date] DATETIME,
     [Notes] MEMO
@@ -807,18 +808,18 @@ CREATE TABLE [tbl_fusion_records] (
 CREATE TABLE [tbl_fusion_sort_group] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Sort_id] LONG DEFAULT 0,
-    [Date_Age_From] DATETIME,
-    [Date_Age_to] DATETIME,
+    [Date_Age_From] TEXT,
+    [Date_Age_to] TEXT,
     [Date_Date_From] DATETIME,
     [Date_Date_To] DATETIME,
-    [Date_Search] DATETIME,
+    [Date_Search] LONG DEFAULT 0,
     [Enable_sort] LONG DEFAULT 0,
     [Family_Add_in_Surname] TEXT,
     [Family_Format] TEXT,
     [Family_show_Hidden] YESNO DEFAULT 0,
     [In_Use_Family_surname] TEXT,
     [In_Use_In_surname_hidden] YESNO DEFAULT 0,
-    [Month_list] DATETIME,
+    [Month_list] LONG DEFAULT 0,
     [Order_date] LONG DEFAULT 0,
     [Search_Criteria] LONG DEFAULT 0,
     [Sort_list] LONG DEFAULT 0,
@@ -842,7 +843,7 @@ CREATE TABLE [tbl_group_details] (
     [assistant_leader] TEXT,
     [assistant_leader_phone] TEXT,
     [Comments] TEXT,
-    [Day1] DATETIME,
+    [Day1] TEXT,
     [Frequency] TEXT,
     [host] TEXT,
     [host_phone] TEXT,
@@ -1319,7 +1320,7 @@ CREATE TABLE [tbl_id_weekly_project] (
 
 CREATE TABLE [tbl_individual_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [in_date_id] DATETIME,
+    [in_date_id] LONG DEFAULT 0,
     [Person_ID] LONG DEFAULT 0,
     [Date_Description] MEMO,
     [In_Date] DATETIME,
@@ -1421,7 +1422,8 @@ CREATE TABLE [tbl_library_name] (
     [library_ID] LONG DEFAULT 0,
     [borrow_amount] CURRENCY DEFAULT 0,
     [library_name] TEXT,
-    [Position1] LONG DEFAULT 0
+    [Position1] LONG DEFAULT 0,
+    [borrowing_period] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_library_on_hold] (
@@ -1622,10 +1624,15 @@ CREATE TABLE [tbl_registry_commitment_lock] (
     [Commitment_id] LONG DEFAULT 0
 );
 
+-- Two names: the registry lists and setup code write and read Commitment_id/Commitment (as its sibling setup
+-- tables do); Registry_Commitment_Id/Registry_Commitment stay for the callers that name those.
 CREATE TABLE [tbl_registry_commitment_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Registry_Commitment_Id] LONG DEFAULT 0,
-    [Registry_Commitment] TEXT
+    [Registry_Commitment] TEXT,
+    [Commitment_id] LONG DEFAULT 0,
+    [Commitment] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_registry_commitment_table] (
@@ -1663,7 +1670,8 @@ CREATE TABLE [tbl_registry_director_setup] (
     [Director_id] LONG DEFAULT 0,
     [Registry_Director_Id] LONG DEFAULT 0,
     [Director] TEXT,
-    [Registry_Director] TEXT
+    [Registry_Director] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_registry_family_link] (
@@ -1730,7 +1738,8 @@ CREATE TABLE [tbl_registry_location_setup] (
     [Location_id] LONG DEFAULT 0,
     [Registry_Location_Id] LONG DEFAULT 0,
     [Location] TEXT,
-    [Registry_Location] TEXT
+    [Registry_Location] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_registry_marriage_lock] (
@@ -1802,7 +1811,8 @@ CREATE TABLE [tbl_registry_officiating_setup] (
     [Officiating_id] LONG DEFAULT 0,
     [Registry_Officiating_Id] LONG DEFAULT 0,
     [Officiating] TEXT,
-    [Registry_Officiating] TEXT
+    [Registry_Officiating] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_registry_options] (
@@ -1822,7 +1832,8 @@ CREATE TABLE [tbl_registry_sponsor_setup] (
     [Registry_Sponsor_Id] LONG DEFAULT 0,
     [Sponsor_id] LONG DEFAULT 0,
     [Registry_Sponsor] TEXT,
-    [Sponsor] TEXT
+    [Sponsor] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_relationship] (
@@ -1852,7 +1863,7 @@ CREATE TABLE [tbl_relationship_setup] (
 CREATE TABLE [tbl_roll_attendance] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [person_id] LONG DEFAULT 0,
-    [roll_date_id] DATETIME,
+    [roll_date_id] LONG DEFAULT 0,
     [roll_project_id] LONG DEFAULT 0,
     [Attendance] TEXT,
     [roll_date] DATETIME
@@ -1875,7 +1886,7 @@ CREATE TABLE [tbl_roll_locked] (
 
 CREATE TABLE [tbl_roll_memo] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Roll_date_id] DATETIME,
+    [Roll_date_id] LONG DEFAULT 0,
     [Roll_project_id] LONG DEFAULT 0,
     [Notes] MEMO,
     [roll_date] DATETIME
@@ -1971,7 +1982,7 @@ CREATE TABLE [tbl_roll_tansfer_values] (
 
 CREATE TABLE [tbl_roll_visitors] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [roll_date_id] DATETIME,
+    [roll_date_id] LONG DEFAULT 0,
     [service_id] LONG DEFAULT 0,
     [visitors] TEXT
 );
@@ -1986,7 +1997,7 @@ CREATE TABLE [tbl_roster_absence] (
 
 CREATE TABLE [tbl_roster_build] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Date_id] DATETIME,
+    [Date_id] LONG DEFAULT 0,
     [duty_id] LONG DEFAULT 0,
     [Roster_people_id] LONG DEFAULT 0,
     [add_family] TEXT,
@@ -2005,7 +2016,7 @@ CREATE TABLE [tbl_roster_build] (
 
 CREATE TABLE [tbl_roster_comment] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [date_id] DATETIME,
+    [date_id] LONG DEFAULT 0,
     [Duty_Id] LONG DEFAULT 0,
     [comment] MEMO
 );
@@ -2119,9 +2130,9 @@ CREATE TABLE [tbl_roster_group_setup] (
     [Column_Position] LONG DEFAULT 0,
     [Column_Underline] LONG DEFAULT 0,
     [Darken] LONG DEFAULT 0,
-    [Date_Format] DATETIME,
+    [Date_Format] LONG DEFAULT 0,
     [Duty_Back_Colour] TEXT,
-    [Enable_Alternate] DATETIME,
+    [Enable_Alternate] LONG DEFAULT 0,
     [Enable_Duty] LONG DEFAULT 0,
     [Enable_Event] LONG DEFAULT 0,
     [Enable_Grid] LONG DEFAULT 0,
@@ -2175,7 +2186,7 @@ CREATE TABLE [tbl_roster_max_table] (
 
 CREATE TABLE [tbl_roster_memo] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [date_id] DATETIME,
+    [date_id] LONG DEFAULT 0,
     [Roster_project_id] LONG DEFAULT 0,
     [date1] DATETIME,
     [Notes] MEMO
@@ -2331,12 +2342,154 @@ CREATE TABLE [tbl_security] (
     [sms_pass] TEXT,
     [sms_user] TEXT,
     [UserName] TEXT,
-    [Visitation_name] TEXT
+    [Visitation_name] TEXT,
+    [area0] LONG DEFAULT 0,
+    [area1] LONG DEFAULT 0,
+    [area2] LONG DEFAULT 0,
+    [area3] LONG DEFAULT 0,
+    [area4] LONG DEFAULT 0,
+    [area5] LONG DEFAULT 0,
+    [area6] LONG DEFAULT 0,
+    [area7] LONG DEFAULT 0,
+    [area8] LONG DEFAULT 0,
+    [area9] LONG DEFAULT 0,
+    [area10] LONG DEFAULT 0,
+    [area11] LONG DEFAULT 0,
+    [area12] LONG DEFAULT 0,
+    [area13] LONG DEFAULT 0,
+    [area14] LONG DEFAULT 0,
+    [area15] LONG DEFAULT 0,
+    [area16] LONG DEFAULT 0,
+    [area17] LONG DEFAULT 0,
+    [area18] LONG DEFAULT 0,
+    [area19] LONG DEFAULT 0,
+    [area20] LONG DEFAULT 0,
+    [area21] LONG DEFAULT 0,
+    [area22] LONG DEFAULT 0,
+    [area23] LONG DEFAULT 0,
+    [area24] LONG DEFAULT 0,
+    [area25] LONG DEFAULT 0,
+    [area26] LONG DEFAULT 0,
+    [area27] LONG DEFAULT 0,
+    [area28] LONG DEFAULT 0,
+    [area29] LONG DEFAULT 0,
+    [area30] LONG DEFAULT 0,
+    [area31] LONG DEFAULT 0,
+    [area32] LONG DEFAULT 0,
+    [area33] LONG DEFAULT 0,
+    [area34] LONG DEFAULT 0,
+    [area35] LONG DEFAULT 0,
+    [area36] LONG DEFAULT 0,
+    [area37] LONG DEFAULT 0,
+    [area38] LONG DEFAULT 0,
+    [area39] LONG DEFAULT 0,
+    [area40] LONG DEFAULT 0,
+    [area41] LONG DEFAULT 0,
+    [area42] LONG DEFAULT 0,
+    [area43] LONG DEFAULT 0,
+    [area44] LONG DEFAULT 0,
+    [area45] LONG DEFAULT 0,
+    [area46] LONG DEFAULT 0,
+    [area47] LONG DEFAULT 0,
+    [area48] LONG DEFAULT 0,
+    [area49] LONG DEFAULT 0,
+    [area50] LONG DEFAULT 0,
+    [area51] LONG DEFAULT 0,
+    [area52] LONG DEFAULT 0,
+    [area53] LONG DEFAULT 0,
+    [area54] LONG DEFAULT 0,
+    [area55] LONG DEFAULT 0,
+    [area56] LONG DEFAULT 0,
+    [area57] LONG DEFAULT 0,
+    [area58] LONG DEFAULT 0,
+    [area59] LONG DEFAULT 0,
+    [area60] LONG DEFAULT 0,
+    [area61] LONG DEFAULT 0,
+    [area62] LONG DEFAULT 0,
+    [area63] LONG DEFAULT 0,
+    [area64] LONG DEFAULT 0,
+    [area65] LONG DEFAULT 0,
+    [area66] LONG DEFAULT 0,
+    [area67] LONG DEFAULT 0,
+    [area68] LONG DEFAULT 0,
+    [area69] LONG DEFAULT 0,
+    [area70] LONG DEFAULT 0,
+    [area71] LONG DEFAULT 0,
+    [area72] LONG DEFAULT 0,
+    [area73] LONG DEFAULT 0,
+    [area74] LONG DEFAULT 0,
+    [area75] LONG DEFAULT 0,
+    [area76] LONG DEFAULT 0,
+    [area77] LONG DEFAULT 0,
+    [area78] LONG DEFAULT 0,
+    [area79] LONG DEFAULT 0,
+    [area80] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_security2] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [area] TEXT
+    [area] TEXT,
+    [User_id] LONG DEFAULT 0,
+    [area81] LONG DEFAULT 0,
+    [area82] LONG DEFAULT 0,
+    [area83] LONG DEFAULT 0,
+    [area84] LONG DEFAULT 0,
+    [area85] LONG DEFAULT 0,
+    [area86] LONG DEFAULT 0,
+    [area87] LONG DEFAULT 0,
+    [area88] LONG DEFAULT 0,
+    [area89] LONG DEFAULT 0,
+    [area90] LONG DEFAULT 0,
+    [area91] LONG DEFAULT 0,
+    [area92] LONG DEFAULT 0,
+    [area93] LONG DEFAULT 0,
+    [area94] LONG DEFAULT 0,
+    [area95] LONG DEFAULT 0,
+    [area96] LONG DEFAULT 0,
+    [area97] LONG DEFAULT 0,
+    [area98] LONG DEFAULT 0,
+    [area99] LONG DEFAULT 0,
+    [area100] LONG DEFAULT 0,
+    [area101] LONG DEFAULT 0,
+    [area102] LONG DEFAULT 0,
+    [area103] LONG DEFAULT 0,
+    [area104] LONG DEFAULT 0,
+    [area105] LONG DEFAULT 0,
+    [area106] LONG DEFAULT 0,
+    [area107] LONG DEFAULT 0,
+    [area108] LONG DEFAULT 0,
+    [area109] LONG DEFAULT 0,
+    [area110] LONG DEFAULT 0,
+    [area111] LONG DEFAULT 0,
+    [area112] LONG DEFAULT 0,
+    [area113] LONG DEFAULT 0,
+    [area114] LONG DEFAULT 0,
+    [area115] LONG DEFAULT 0,
+    [area116] LONG DEFAULT 0,
+    [area117] LONG DEFAULT 0,
+    [area118] LONG DEFAULT 0,
+    [area119] LONG DEFAULT 0,
+    [area120] LONG DEFAULT 0,
+    [area121] LONG DEFAULT 0,
+    [area122] LONG DEFAULT 0,
+    [area123] LONG DEFAULT 0,
+    [area124] LONG DEFAULT 0,
+    [area125] LONG DEFAULT 0,
+    [area126] LONG DEFAULT 0,
+    [area127] LONG DEFAULT 0,
+    [area128] LONG DEFAULT 0,
+    [area129] LONG DEFAULT 0,
+    [area130] LONG DEFAULT 0,
+    [area131] LONG DEFAULT 0,
+    [area132] LONG DEFAULT 0,
+    [area133] LONG DEFAULT 0,
+    [area134] LONG DEFAULT 0,
+    [area135] LONG DEFAULT 0,
+    [area136] LONG DEFAULT 0,
+    [area137] LONG DEFAULT 0,
+    [area138] LONG DEFAULT 0,
+    [area139] LONG DEFAULT 0,
+    [area140] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_security_archive] (
@@ -2362,7 +2515,7 @@ CREATE TABLE [tbl_sign_class] (
 
 CREATE TABLE [tbl_sign_date] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Sign_date_Id] DATETIME,
+    [Sign_date_Id] LONG DEFAULT 0,
     [Sign_Date] DATETIME
 );
 
@@ -2416,26 +2569,35 @@ CREATE TABLE [tbl_sign_link_pickup4] (
     [Student_id] LONG DEFAULT 0
 );
 
+-- Pickup_In/Pickup_Out hold the name of the person who brought or collected the student (text, not a time).
 CREATE TABLE [tbl_sign_offline] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Class_ID] LONG DEFAULT 0,
-    [Sign_Date_ID] DATETIME,
+    [Sign_Date_ID] LONG DEFAULT 0,
     [Student_ID] LONG DEFAULT 0,
-    [Pickup_In] DATETIME,
-    [Pickup_Out] DATETIME,
+    [Pickup_In] TEXT,
+    [Pickup_Out] TEXT,
     [Sign_In] DATETIME,
-    [Sign_Out] DATETIME
+    [Sign_Out] DATETIME,
+    [Watch_DropOff_Time] DATETIME,
+    [Watch_Pickup_Time] DATETIME,
+    [Watch_Person_Drop_Time] DATETIME,
+    [Watch_Person_Pickup_Time] DATETIME
 );
 
 CREATE TABLE [tbl_sign_online] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Class_Id] LONG DEFAULT 0,
-    [Sign_Date_ID] DATETIME,
+    [Sign_Date_ID] LONG DEFAULT 0,
     [Student_ID] LONG DEFAULT 0,
-    [Pickup_In] DATETIME,
-    [Pickup_Out] DATETIME,
+    [Pickup_In] TEXT,
+    [Pickup_Out] TEXT,
     [Sign_In] DATETIME,
-    [Sign_Out] DATETIME
+    [Sign_Out] DATETIME,
+    [Watch_DropOff_Time] DATETIME,
+    [Watch_Pickup_Time] DATETIME,
+    [Watch_Person_Drop_Time] DATETIME,
+    [Watch_Person_Pickup_Time] DATETIME
 );
 
 CREATE TABLE [tbl_sign_parent_offline] (
@@ -2828,7 +2990,7 @@ CREATE TABLE [tbl_visitation_team_members] (
 
 CREATE TABLE [tbl_weekly_amount] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [date_id] DATETIME,
+    [date_id] LONG DEFAULT 0,
     [Group_id] LONG DEFAULT 0,
     [amount] CURRENCY DEFAULT 0
 );
@@ -2859,9 +3021,10 @@ CREATE TABLE [tbl_weekly_locked] (
 
 CREATE TABLE [tbl_weekly_memo] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Weekly_date_id] DATETIME,
+    [Weekly_date_id] LONG DEFAULT 0,
     [Weekly_project_id] LONG DEFAULT 0,
-    [weekly_date] DATETIME
+    [weekly_date] DATETIME,
+    [Notes] MEMO
 );
 
 CREATE TABLE [tbl_weekly_project] (
@@ -2976,6 +3139,7 @@ CREATE VIEW [qry_asset_alert_find] AS
 
 CREATE VIEW [qry_asset_auto] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Asset_Id] AS [Asset_Id],
         t0.[Asset_Tag] AS [Asset_Tag]
     FROM [tbl_asset] AS t0;
 
@@ -3047,8 +3211,12 @@ CREATE VIEW [qry_asset_used_by] AS
     FROM [tbl_asset] AS t0;
 
 CREATE VIEW [qry_birthdate_report] AS
-    SELECT t0.*
-    FROM [tbl_pin] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Surname_id] AS [Surname_id],
+        t0.[Birthdate] AS [Birthdate],
+        t0.[birthdate_hidden] AS [birthdate_hidden]
+    FROM [tbl_personal_details] AS t0;
 
 CREATE VIEW [qry_careplus_application_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3060,8 +3228,14 @@ CREATE VIEW [qry_careplus_application_records] AS
 
 CREATE VIEW [qry_careplus_application_report_data] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_application_records] AS t0;
+        t0.[Application_date] AS [Application_date],
+        t0.[Application_id] AS [Application_id],
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t1.[approval] AS [approval],
+        t1.[approved_by] AS [approved_by],
+        t1.[Notes] AS [Notes]
+    FROM [tbl_careplus_application_records] AS t0 LEFT JOIN [tbl_careplus_application_details] AS t1 ON t0.[Application_id] = t1.[Application_id];
 
 CREATE VIEW [qry_careplus_audit_incident] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3106,18 +3280,30 @@ CREATE VIEW [qry_careplus_audit_status] AS
 
 CREATE VIEW [qry_careplus_custom_reviews] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_reviews] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[reviews_id] AS [reviews_id],
+        t1.[reviews] AS [reviews],
+        t1.[Position1] AS [Position1]
+    FROM [tbl_careplus_store_reviews] AS t0 LEFT JOIN [tbl_careplus_reviews] AS t1 ON t0.[reviews_id] = t1.[reviews_id];
 
 CREATE VIEW [qry_careplus_custom_risk] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_risk] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[risk_id] AS [risk_id],
+        t1.[Risk] AS [Risk],
+        t1.[Position1] AS [Position1]
+    FROM [tbl_careplus_store_risk] AS t0 LEFT JOIN [tbl_careplus_risk] AS t1 ON t0.[risk_id] = t1.[risk_id];
 
 CREATE VIEW [qry_careplus_custom_status] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_status] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[status_id] AS [status_id],
+        t1.[status] AS [status],
+        t1.[Position1] AS [Position1]
+    FROM [tbl_careplus_store_status] AS t0 LEFT JOIN [tbl_careplus_status] AS t1 ON t0.[status_id] = t1.[status_id];
 
 CREATE VIEW [qry_careplus_dashboard_comment] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3192,15 +3378,45 @@ CREATE VIEW [qry_careplus_document_all_view] AS
         t0.[person_id] AS [person_id]
     FROM [tbl_careplus_store_document] AS t0;
 
+-- qry_careplus_incident_export, _filters, _report_data and _statistics: a person's incident records with their details;
+-- incident_status (the incident kind's id) also answers as incident_id, the id the ChildSafe statistics filter on.
 CREATE VIEW [qry_careplus_incident_export] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_incident] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[Incident_date] AS [Incident_date],
+        t0.[incident_id_in] AS [incident_id_in],
+        t1.[incident_status] AS [incident_id],
+        t1.[incident_status] AS [incident_status],
+        t2.[Incident] AS [Incident],
+        t1.[incident_time] AS [incident_time],
+        t1.[Recorded_date] AS [Recorded_date],
+        t1.[Recorded_time] AS [Recorded_time],
+        t1.[recorded_by] AS [recorded_by],
+        t1.[Investigated_by] AS [Investigated_by],
+        t1.[incident_reported] AS [incident_reported],
+        t1.[People_involved] AS [People_involved],
+        t1.[Conclusion] AS [Conclusion]
+    FROM (([tbl_careplus_incident_records] AS t0 LEFT JOIN [tbl_careplus_incident_details] AS t1 ON t0.[incident_id_in] = t1.[incident_id_in]) LEFT JOIN [tbl_careplus_incident] AS t2 ON t1.[incident_status] = t2.[Incident_Id]);
 
 CREATE VIEW [qry_careplus_incident_filters] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_incident] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[Incident_date] AS [Incident_date],
+        t0.[incident_id_in] AS [incident_id_in],
+        t1.[incident_status] AS [incident_id],
+        t1.[incident_status] AS [incident_status],
+        t2.[Incident] AS [Incident],
+        t1.[incident_time] AS [incident_time],
+        t1.[Recorded_date] AS [Recorded_date],
+        t1.[Recorded_time] AS [Recorded_time],
+        t1.[recorded_by] AS [recorded_by],
+        t1.[Investigated_by] AS [Investigated_by],
+        t1.[incident_reported] AS [incident_reported],
+        t1.[People_involved] AS [People_involved],
+        t1.[Conclusion] AS [Conclusion]
+    FROM (([tbl_careplus_incident_records] AS t0 LEFT JOIN [tbl_careplus_incident_details] AS t1 ON t0.[incident_id_in] = t1.[incident_id_in]) LEFT JOIN [tbl_careplus_incident] AS t2 ON t1.[incident_status] = t2.[Incident_Id]);
 
 CREATE VIEW [qry_careplus_incident_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3212,13 +3428,41 @@ CREATE VIEW [qry_careplus_incident_records] AS
 
 CREATE VIEW [qry_careplus_incident_report_data] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_incident] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[Incident_date] AS [Incident_date],
+        t0.[incident_id_in] AS [incident_id_in],
+        t1.[incident_status] AS [incident_id],
+        t1.[incident_status] AS [incident_status],
+        t2.[Incident] AS [Incident],
+        t1.[incident_time] AS [incident_time],
+        t1.[Recorded_date] AS [Recorded_date],
+        t1.[Recorded_time] AS [Recorded_time],
+        t1.[recorded_by] AS [recorded_by],
+        t1.[Investigated_by] AS [Investigated_by],
+        t1.[incident_reported] AS [incident_reported],
+        t1.[People_involved] AS [People_involved],
+        t1.[Conclusion] AS [Conclusion]
+    FROM (([tbl_careplus_incident_records] AS t0 LEFT JOIN [tbl_careplus_incident_details] AS t1 ON t0.[incident_id_in] = t1.[incident_id_in]) LEFT JOIN [tbl_careplus_incident] AS t2 ON t1.[incident_status] = t2.[Incident_Id]);
 
 CREATE VIEW [qry_careplus_incident_statistics] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_incident] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[Incident_date] AS [Incident_date],
+        t0.[incident_id_in] AS [incident_id_in],
+        t1.[incident_status] AS [incident_id],
+        t1.[incident_status] AS [incident_status],
+        t2.[Incident] AS [Incident],
+        t1.[incident_time] AS [incident_time],
+        t1.[Recorded_date] AS [Recorded_date],
+        t1.[Recorded_time] AS [Recorded_time],
+        t1.[recorded_by] AS [recorded_by],
+        t1.[Investigated_by] AS [Investigated_by],
+        t1.[incident_reported] AS [incident_reported],
+        t1.[People_involved] AS [People_involved],
+        t1.[Conclusion] AS [Conclusion]
+    FROM (([tbl_careplus_incident_records] AS t0 LEFT JOIN [tbl_careplus_incident_details] AS t1 ON t0.[incident_id_in] = t1.[incident_id_in]) LEFT JOIN [tbl_careplus_incident] AS t2 ON t1.[incident_status] = t2.[Incident_Id]);
 
 CREATE VIEW [qry_careplus_load_comment] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3285,8 +3529,16 @@ CREATE VIEW [qry_careplus_referee_records] AS
 
 CREATE VIEW [qry_careplus_referee_report_data] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_referee_records] AS t0;
+        t0.[compliance_id] AS [compliance_id],
+        t0.[person_id] AS [person_id],
+        t0.[referee_date] AS [referee_date],
+        t0.[referee_id] AS [referee_id],
+        t1.[Address] AS [Address],
+        t1.[given_name] AS [given_name],
+        t1.[Notes] AS [Notes],
+        t1.[phone] AS [phone],
+        t1.[surname] AS [surname]
+    FROM [tbl_careplus_referee_records] AS t0 LEFT JOIN [tbl_careplus_referee_details] AS t1 ON t0.[referee_id] = t1.[referee_id];
 
 CREATE VIEW [qry_custom_preview] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3384,6 +3636,7 @@ CREATE VIEW [qry_family_date_load] AS
         t0.[Date_Description] AS [Date_Description],
         t0.[Family_date] AS [Family_date],
         t0.[family_date_ID] AS [family_date_ID],
+        t0.[Family_Date_tagged] AS [Family_Date_tagged],
         t0.[Surname_ID] AS [Surname_ID]
     FROM [tbl_family_date] AS t0;
 
@@ -3401,24 +3654,148 @@ CREATE VIEW [qry_family_group_load] AS
     FROM [tbl_family_group] AS t0;
 
 CREATE VIEW [qry_filter10_occupation] AS
-    SELECT t0.*
-    FROM [tbl_occupation] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Occupation_id] AS [occupation_id]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_occupation] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter11_suburb] AS
-    SELECT t0.*
-    FROM [tbl_suburb] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Suburb_ID] AS [suburb_id],
+        f0.[suburb] AS [suburb],
+        f0.[postcode_var] AS [postcode_var],
+        f0.[Type] AS [Type]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_suburb] AS f0 ON t0.[Surname_ID] = f0.[Surname_ID];
 
 CREATE VIEW [qry_filter13_medical] AS
-    SELECT t0.*
-    FROM [tbl_medical] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Medical_ID] AS [medical_id],
+        f0.[Medical_Notes] AS [medical_notes]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_medical] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter14_relationship] AS
-    SELECT t0.*
-    FROM [tbl_relationship] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Relationship_ID] AS [relationship_id]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_relationship] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter15_lists] AS
-    SELECT t0.*
-    FROM [tbl_pin] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[List_id] AS [list_id]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_list_groups] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter1_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3440,57 +3817,380 @@ CREATE VIEW [qry_filter1_all] AS
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_filter2_status] AS
-    SELECT t0.*
-    FROM [tbl_status] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Status_ID] AS [status_id]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_status] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter3_in_group] AS
-    SELECT t0.*
-    FROM [tbl_group] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Group_ID] AS [group_id]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_group] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter4_family_group] AS
-    SELECT t0.*
-    FROM [tbl_family_group] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[family_group_ID] AS [family_group_id]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_family_group] AS f0 ON t0.[Surname_ID] = f0.[Surname_ID];
 
 CREATE VIEW [qry_filter5_ministry] AS
-    SELECT t0.*
-    FROM [tbl_ministry] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Ministry_ID] AS [ministry_id],
+        f0.[Ministry_Type] AS [ministry_type]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_ministry] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter7_in_date] AS
-    SELECT t0.*
-    FROM [tbl_alerts_in_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[in_date_id] AS [in_date_id],
+        f0.[In_Date_Tagged] AS [in_date_tagged],
+        f0.[In_Date] AS [In_Date]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_individual_date] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter8_family_date] AS
-    SELECT t0.*
-    FROM [tbl_family_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[family_date_ID] AS [family_date_id],
+        f0.[Family_Date_tagged] AS [family_date_tagged],
+        f0.[Family_date] AS [Family_Date]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_family_date] AS f0 ON t0.[Surname_ID] = f0.[Surname_ID];
 
 CREATE VIEW [qry_filter9_flexi] AS
-    SELECT t0.*
-    FROM [tbl_flexi] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[flexi_id] AS [flexi_id],
+        f0.[Flexi_tagged] AS [flexi_tagged],
+        f0.[Flexi_Field] AS [Flexi_Field]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_flexi] AS f0 ON t0.[Person_ID] = f0.[Person_ID];
 
 CREATE VIEW [qry_filter_check_null_suburb] AS
-    SELECT t0.*
-    FROM [tbl_suburb] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Suburb_ID] AS [Suburb_ID],
+        t0.[Surname_ID] AS [Surname_ID],
+        t0.[suburb] AS [suburb],
+        t0.[postcode_var] AS [postcode_var]
+    FROM [tbl_suburb] AS t0
+    WHERE t0.[suburb] IS NOT NULL AND t0.[suburb] <> '';
 
 CREATE VIEW [qry_filter_everything] AS
-    SELECT t0.*
-    FROM [tbl_pin] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Status_ID] AS [status_id],
+        f1.[Group_ID] AS [group_id],
+        f2.[Ministry_ID] AS [ministry_id],
+        f2.[Ministry_Type] AS [ministry_type],
+        f3.[in_date_id] AS [in_date_id],
+        f3.[In_Date_Tagged] AS [in_date_tagged],
+        f3.[In_Date] AS [In_Date],
+        f4.[flexi_id] AS [flexi_id],
+        f4.[Flexi_tagged] AS [flexi_tagged],
+        f4.[Flexi_Field] AS [Flexi_Field],
+        f5.[family_group_ID] AS [family_group_id],
+        f6.[family_date_ID] AS [family_date_id],
+        f6.[Family_Date_tagged] AS [family_date_tagged],
+        f6.[Family_date] AS [Family_Date],
+        f7.[Occupation_id] AS [occupation_id],
+        f8.[Suburb_ID] AS [suburb_id],
+        f8.[suburb] AS [suburb],
+        f8.[postcode_var] AS [postcode_var],
+        f8.[Type] AS [Type],
+        f9.[Medical_ID] AS [medical_id],
+        f9.[Medical_Notes] AS [medical_notes],
+        f10.[Relationship_ID] AS [relationship_id],
+        f11.[List_id] AS [list_id]
+    FROM ((((((((((((([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_status] AS f0 ON t0.[Person_ID] = f0.[Person_ID]) LEFT JOIN [tbl_group] AS f1 ON t0.[Person_ID] = f1.[Person_ID]) LEFT JOIN [tbl_ministry] AS f2 ON t0.[Person_ID] = f2.[Person_ID]) LEFT JOIN [tbl_individual_date] AS f3 ON t0.[Person_ID] = f3.[Person_ID]) LEFT JOIN [tbl_flexi] AS f4 ON t0.[Person_ID] = f4.[Person_ID]) LEFT JOIN [tbl_family_group] AS f5 ON t0.[Surname_ID] = f5.[Surname_ID]) LEFT JOIN [tbl_family_date] AS f6 ON t0.[Surname_ID] = f6.[Surname_ID]) LEFT JOIN [tbl_occupation] AS f7 ON t0.[Person_ID] = f7.[Person_ID]) LEFT JOIN [tbl_suburb] AS f8 ON t0.[Surname_ID] = f8.[Surname_ID]) LEFT JOIN [tbl_medical] AS f9 ON t0.[Person_ID] = f9.[Person_ID]) LEFT JOIN [tbl_relationship] AS f10 ON t0.[Person_ID] = f10.[Person_ID]) LEFT JOIN [tbl_list_groups] AS f11 ON t0.[Person_ID] = f11.[Person_ID];
 
 CREATE VIEW [qry_filter_everything_age] AS
-    SELECT t0.*
-    FROM [tbl_pin] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID];
 
 CREATE VIEW [qry_filter_everything_personal_date] AS
-    SELECT t0.*
-    FROM [tbl_roll_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[in_date_id] AS [in_date_id],
+        f0.[In_Date_Tagged] AS [in_date_tagged],
+        f0.[In_Date] AS [In_Date],
+        f1.[family_date_ID] AS [family_date_id],
+        f1.[Family_Date_tagged] AS [family_date_tagged],
+        f1.[Family_date] AS [Family_Date],
+        f2.[Date1] AS [date1],
+        f3.[event_date] AS [event_date],
+        CAST(strftime('%m', t2.[Birthdate]) AS INTEGER) AS [birthdate_month],
+        CAST(strftime('%d', t2.[Birthdate]) AS INTEGER) AS [birthdate_day],
+        CAST(strftime('%m', t1.[Created]) AS INTEGER) AS [created_month],
+        CAST(strftime('%d', t1.[Created]) AS INTEGER) AS [created_day],
+        CAST(strftime('%m', t1.[Last_Edit]) AS INTEGER) AS [last_edit_month],
+        CAST(strftime('%d', t1.[Last_Edit]) AS INTEGER) AS [last_edit_day],
+        CAST(strftime('%m', f0.[In_Date]) AS INTEGER) AS [In_month],
+        CAST(strftime('%d', f0.[In_Date]) AS INTEGER) AS [In_day],
+        CAST(strftime('%m', f1.[Family_date]) AS INTEGER) AS [family_month],
+        CAST(strftime('%d', f1.[Family_date]) AS INTEGER) AS [family_day],
+        CAST(strftime('%m', f2.[Date1]) AS INTEGER) AS [visit_month],
+        CAST(strftime('%d', f2.[Date1]) AS INTEGER) AS [visit_day],
+        CAST(strftime('%m', f3.[event_date]) AS INTEGER) AS [event_month],
+        CAST(strftime('%d', f3.[event_date]) AS INTEGER) AS [event_day]
+    FROM ((((([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_individual_date] AS f0 ON t0.[Person_ID] = f0.[Person_ID]) LEFT JOIN [tbl_family_date] AS f1 ON t0.[Surname_ID] = f1.[Surname_ID]) LEFT JOIN [tbl_visitation] AS f2 ON t0.[Surname_ID] = f2.[Surname_ID]) LEFT JOIN [tbl_events] AS f3 ON t0.[Surname_ID] = f3.[Surname_ID];
 
 CREATE VIEW [qry_filter_everything_personal_sort] AS
-    SELECT t0.*
-    FROM [tbl_personal_details] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Active] AS [Active],
+        t0.[Archive] AS [Archive],
+        t1.[Condition] AS [Condition],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t0.[Marital] AS [Marital],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Primary_Name] AS [Primary_Name],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID],
+        t1.[Created] AS [Created],
+        t1.[Last_Edit] AS [Last_Edit],
+        t2.[Birthdate] AS [Birthdate],
+        t2.[Gender] AS [Gender],
+        t2.[other_surname] AS [other_surname],
+        t2.[School_Year] AS [School_Year],
+        t2.[surname_hidden] AS [surname_hidden],
+        f0.[Suburb_ID] AS [suburb_id],
+        f0.[suburb] AS [suburb],
+        f0.[postcode_var] AS [postcode_var],
+        f0.[Type] AS [Type]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_suburb] AS f0 ON t0.[Surname_ID] = f0.[Surname_ID];
 
 CREATE VIEW [qry_finance_data] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Data] AS [Data],
         t0.[finance_date_id] AS [finance_date_id],
-        t0.[finance_project_id] AS [finance_project_id]
+        t0.[finance_project_id] AS [finance_project_id],
+        t0.[person_id] AS [person_id]
     FROM [tbl_finance_data] AS t0;
 
 CREATE VIEW [qry_finance_individual_analysis] AS
@@ -3516,10 +4216,11 @@ CREATE VIEW [qry_finance_load_project] AS
 
 CREATE VIEW [qry_finance_memo] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[finance_date] AS [finance_date],
+        t1.[finance_date] AS [finance_date],
         t0.[Finance_date_id] AS [Finance_date_id],
-        t0.[Finance_project_id] AS [Finance_project_id]
-    FROM [tbl_finance_memo] AS t0;
+        t1.[Finance_project_id] AS [Finance_project_id],
+        t0.[Notes] AS [Notes]
+    FROM [tbl_finance_memo] AS t0 INNER JOIN [tbl_finance_date] AS t1 ON t0.[Finance_date_id] = t1.[Finance_date_id];
 
 CREATE VIEW [qry_finance_pin_order] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3550,7 +4251,9 @@ CREATE VIEW [qry_flexi_list] AS
 CREATE VIEW [qry_flexi_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[flexi] AS [flexi],
+        t0.[Flexi_Field] AS [Flexi_Field],
         t0.[flexi_id] AS [flexi_id],
+        t0.[Flexi_tagged] AS [Flexi_tagged],
         t0.[Person_ID] AS [Person_ID]
     FROM [tbl_flexi] AS t0;
 
@@ -3564,19 +4267,93 @@ CREATE VIEW [qry_group_all] AS
 
 CREATE VIEW [qry_group_edit_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[condition] AS [condition]
-    FROM [tbl_locked_group_edit] AS t0;
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_group_edit_load2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Condition] AS [condition],
         t0.[Archive] AS [Archive],
         t0.[Decease] AS [Decease],
-        t0.[Prospect] AS [Prospect]
-    FROM [tbl_locked_group_edit] AS t0;
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_group_edit_load_all] AS
-    SELECT t0.*
-    FROM [tbl_locked_group_edit] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
+
+CREATE VIEW [qry_group_edit_load_family] AS
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
+
+CREATE VIEW [qry_group_edit_load_family2] AS
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
+
+CREATE VIEW [qry_group_edit_load_all_family] AS
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_group_edit_load_family_group] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3613,6 +4390,7 @@ CREATE VIEW [qry_group_history_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[date_in] AS [date_in],
         t0.[date_out] AS [date_out],
+        t0.[group_id] AS [group_id],
         t1.[group1] AS [group1],
         t0.[history_id] AS [history_id],
         t0.[Person_id] AS [Person_id]
@@ -3653,6 +4431,7 @@ CREATE VIEW [qry_individual_date_load] AS
         t0.[Date_Description] AS [Date_Description],
         t0.[In_Date] AS [In_Date],
         t0.[in_date_id] AS [in_date_id],
+        t0.[In_Date_Tagged] AS [In_Date_Tagged],
         t0.[Person_ID] AS [Person_ID]
     FROM [tbl_individual_date] AS t0;
 
@@ -3668,13 +4447,35 @@ CREATE VIEW [qry_legend_email_list] AS
 
 CREATE VIEW [qry_legend_family] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[family_group_ID] AS [family_group_ID]
-    FROM [tbl_family_group] AS t0;
+        t2.[family_group_ID] AS [family_group_ID],
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) INNER JOIN [tbl_family_group] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_legend_family2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[family_group_ID] AS [family_group_ID]
-    FROM [tbl_family_group] AS t0;
+        t2.[family_group_ID] AS [family_group_ID],
+        t1.[Condition] AS [condition],
+        t0.[Archive] AS [Archive],
+        t0.[Decease] AS [Decease],
+        t0.[Prospect] AS [Prospect],
+        t0.[Name] AS [Name],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Position1] AS [Position1],
+        t1.[Primary_Name] AS [Primary_Name],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_ID]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) INNER JOIN [tbl_family_group] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID])
+    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_legend_family_date] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3778,6 +4579,7 @@ CREATE VIEW [qry_legend_status] AS
 CREATE VIEW [qry_library_asset_catagory_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[asset_id] AS [asset_id],
+        t0.[catagory] AS [catagory],
         t0.[catagory_id] AS [catagory_id]
     FROM [tbl_library_asset_catagory] AS t0;
 
@@ -3963,9 +4765,13 @@ CREATE VIEW [qry_library_resource_load] AS
 
 CREATE VIEW [qry_library_who_borrowed] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[asset_id] AS [asset_id],
         t0.[Loan_Date] AS [Loan_Date],
-        t0.[loan_days] AS [loan_days]
-    FROM [tbl_library_loan] AS t0;
+        t0.[loan_days] AS [loan_days],
+        t0.[person_id] AS [person_id],
+        t1.[Name] AS [Name],
+        t2.[Surname] AS [Surname]
+    FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_list_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4114,12 +4920,20 @@ CREATE VIEW [qry_occupation_list] AS
     FROM [tbl_occupation_setup] AS t0;
 
 CREATE VIEW [qry_occupation_load] AS
-    SELECT t0.*
-    FROM [tbl_occupation] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Occupation_id] AS [Occupation_id],
+        t1.[occupation] AS [occupation],
+        t2.[Bussiness_hidden] AS [Bussiness_hidden]
+    FROM (([tbl_occupation] AS t0 LEFT JOIN [tbl_occupation_setup] AS t1 ON t0.[Occupation_id] = t1.[occupation_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_occupation_report] AS
-    SELECT t0.*
-    FROM [tbl_occupation] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_ID],
+        t0.[Occupation_id] AS [Occupation_id],
+        t1.[occupation] AS [occupation],
+        t2.[Bussiness_hidden] AS [Bussiness_hidden]
+    FROM (([tbl_occupation] AS t0 LEFT JOIN [tbl_occupation_setup] AS t1 ON t0.[Occupation_id] = t1.[occupation_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
 CREATE VIEW [qry_pastoral_address_book] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4152,8 +4966,9 @@ CREATE VIEW [qry_pin_look_up_pin] AS
 CREATE VIEW [qry_registry_comittment_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Commitment] AS [Commitment],
-        t0.[Commitment_id] AS [Commitment_id]
-    FROM [tbl_registry_family_link] AS t0;
+        t0.[Commitment_id] AS [Commitment_id],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_registry_commitment_setup] AS t0;
 
 CREATE VIEW [qry_registry_commitment_move_up_down] AS
     SELECT t0.*
@@ -4198,7 +5013,8 @@ CREATE VIEW [qry_registry_connect_people_details] AS
 CREATE VIEW [qry_registry_director_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Director] AS [Director],
-        t0.[Director_id] AS [Director_id]
+        t0.[Director_id] AS [Director_id],
+        t0.[Position1] AS [Position1]
     FROM [tbl_registry_director_setup] AS t0;
 
 CREATE VIEW [qry_registry_family_link] AS
@@ -4295,7 +5111,8 @@ CREATE VIEW [qry_registry_interment_list] AS
 CREATE VIEW [qry_registry_location_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Location] AS [Location],
-        t0.[Location_id] AS [Location_id]
+        t0.[Location_id] AS [Location_id],
+        t0.[Position1] AS [Position1]
     FROM [tbl_registry_location_setup] AS t0;
 
 CREATE VIEW [qry_registry_marriage_move_up_down] AS
@@ -4309,13 +5126,15 @@ CREATE VIEW [qry_registry_marriage_move_up_down_date] AS
 CREATE VIEW [qry_registry_officiating_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Officiating] AS [Officiating],
-        t0.[Officiating_id] AS [Officiating_id]
+        t0.[Officiating_id] AS [Officiating_id],
+        t0.[Position1] AS [Position1]
     FROM [tbl_registry_officiating_setup] AS t0;
 
 CREATE VIEW [qry_registry_sponsor_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Sponsor] AS [Sponsor],
-        t0.[Sponsor_id] AS [Sponsor_id]
+        t0.[Sponsor_id] AS [Sponsor_id],
+        t0.[Position1] AS [Position1]
     FROM [tbl_registry_sponsor_setup] AS t0;
 
 CREATE VIEW [qry_relationship_all] AS
@@ -4334,26 +5153,38 @@ CREATE VIEW [qry_relationship_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Person_ID] AS [Person_ID],
         t0.[relationship] AS [relationship],
-        t0.[Relationship_ID] AS [Relationship_ID]
+        t0.[Relationship_ID] AS [Relationship_ID],
+        t0.[Relationship_Key_id] AS [Relationship_Key_id]
     FROM [tbl_relationship] AS t0;
 
+-- Two names: tbl_relationship_people keeps Person_Connected_ID (the editor writes it); the reports and the editor
+-- read the connected person as Relationship_People_id, which these views also give.
 CREATE VIEW [qry_relationship_load_connected_people] AS
-    SELECT t0.*
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_Connected_ID] AS [Person_Connected_ID],
+        t0.[Person_Connected_ID] AS [Relationship_People_id],
+        t0.[Relationship_Key_ID] AS [Relationship_Key_ID],
+        t0.[Name] AS [Name],
+        t0.[Surname] AS [Surname]
     FROM [tbl_relationship_people] AS t0;
 
 CREATE VIEW [qry_relationship_people_view] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Name] AS [Name],
         t0.[Person_Connected_ID] AS [Person_Connected_ID],
+        t0.[Person_Connected_ID] AS [Relationship_People_id],
         t0.[Relationship_Key_ID] AS [Relationship_Key_ID],
         t0.[Surname] AS [Surname]
     FROM [tbl_relationship_people] AS t0;
 
 CREATE VIEW [qry_roll_last_at_church] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Attendance] AS [Attendance],
+        t0.[person_id] AS [person_id],
         t0.[roll_date] AS [roll_date],
+        t0.[roll_date_id] AS [roll_date_id],
         t0.[roll_project_id] AS [roll_project_id]
-    FROM [tbl_roll_date] AS t0;
+    FROM [tbl_roll_attendance] AS t0;
 
 CREATE VIEW [qry_roll_load_attendance] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4387,10 +5218,11 @@ CREATE VIEW [qry_roll_lookback_visitors] AS
 
 CREATE VIEW [qry_roll_memo] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[roll_date] AS [roll_date],
+        t1.[roll_date] AS [roll_date],
         t0.[Roll_date_id] AS [Roll_date_id],
-        t0.[Roll_project_id] AS [Roll_project_id]
-    FROM [tbl_roll_memo] AS t0;
+        t1.[roll_project_id] AS [roll_project_id],
+        t0.[Notes] AS [Notes]
+    FROM [tbl_roll_memo] AS t0 INNER JOIN [tbl_roll_date] AS t1 ON t0.[Roll_date_id] = t1.[Roll_date_id];
 
 CREATE VIEW [qry_roster_absence_report] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4405,8 +5237,17 @@ CREATE VIEW [qry_roster_association_get_people1] AS
         t1.[duty] AS [tbl_roster_duty.duty],
         t1.[duty] AS [tbl_roster_duty_1.duty],
         t2.[Roster_Project] AS [tbl_roster_project.roster_project],
-        t2.[Roster_Project] AS [tbl_roster_project_1.roster_project]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]);
+        t2.[Roster_Project] AS [tbl_roster_project_1.roster_project],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_association_get_people2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4414,8 +5255,17 @@ CREATE VIEW [qry_roster_association_get_people2] AS
         t1.[duty] AS [tbl_roster_duty.duty],
         t1.[duty] AS [tbl_roster_duty_1.duty],
         t2.[Roster_Project] AS [tbl_roster_project.roster_project],
-        t2.[Roster_Project] AS [tbl_roster_project_1.roster_project]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]);
+        t2.[Roster_Project] AS [tbl_roster_project_1.roster_project],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_auto_build_associate] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4511,8 +5361,18 @@ CREATE VIEW [qry_roster_build_priotity] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[duty_id] AS [duty_id],
         t1.[people_priority_frequency] AS [people_priority_frequency],
-        t0.[Roster_people_id] AS [Roster_people_id]
-    FROM ([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id]);
+        t0.[Roster_people_id] AS [Roster_people_id],
+        t1.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id])) LEFT JOIN [tbl_people] AS pp ON t1.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t1.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_build_team_availability] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4522,8 +5382,17 @@ CREATE VIEW [qry_roster_build_team_availability] AS
 CREATE VIEW [qry_roster_bulk_people_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[date1] AS [date1],
-        t0.[person_id] AS [person_id]
-    FROM ([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[duty_id] = t1.[duty_id]);
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[duty_id] = t1.[duty_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_check_status] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4532,8 +5401,18 @@ CREATE VIEW [qry_roster_check_status] AS
         t0.[contact] AS [contact],
         t0.[Decease] AS [Decease],
         t0.[Prospect] AS [Prospect],
-        t0.[Roster_people_id] AS [Roster_people_id]
-    FROM [tbl_roster_build] AS t0;
+        t0.[Roster_people_id] AS [Roster_people_id],
+        rp.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_build] AS t0) LEFT JOIN [tbl_roster_people] AS rp ON t0.[Roster_people_id] = rp.[Roster_people_id]) LEFT JOIN [tbl_people] AS pp ON rp.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON rp.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_comment_duty_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4586,8 +5465,16 @@ CREATE VIEW [qry_roster_display_people] AS
         t0.[duty_id] AS [duty_id],
         t0.[person_id] AS [person_id],
         t3.[Roster_Project_Id] AS [Roster_Project_Id],
-        t1.[Surname_ID] AS [Surname_ID]
-    FROM ((([tbl_roster_people] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_roster_comment] AS t2 ON t0.[duty_id] = t2.[Duty_Id]) LEFT JOIN [tbl_roster_date] AS t3 ON t2.[date_id] = t3.[Date_id]);
+        t1.[Surname_ID] AS [Surname_ID],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_roster_comment] AS t2 ON t0.[duty_id] = t2.[Duty_Id]) LEFT JOIN [tbl_roster_date] AS t3 ON t2.[date_id] = t3.[Date_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_duty_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4611,16 +5498,50 @@ CREATE VIEW [qry_roster_duty_report_person] AS
     FROM (([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_project] AS t1 ON t0.[Roster_Project_id] = t1.[roster_project_id]) LEFT JOIN [tbl_roster_people] AS t2 ON t0.[Duty_Id] = t2.[duty_id]);
 
 CREATE VIEW [qry_roster_duty_setup] AS
-    SELECT t0.*
-    FROM [tbl_roster_duty] AS t0;
-
-CREATE VIEW [qry_roster_duty_setup2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Duty_Id] AS [Duty_Id],
+        t0.[master_duty_id] AS [master_duty_id],
         t0.[person_id] AS [person_id],
+        t0.[Roster_Project_id] AS [Roster_Project_id],
+        t0.[add_family] AS [add_family],
+        t0.[duty] AS [duty],
+        t0.[five] AS [five],
+        t0.[four] AS [four],
+        t0.[Frequency] AS [Frequency],
+        t0.[frequency_start] AS [frequency_start],
+        t0.[max_people] AS [max_people],
+        t0.[max_team] AS [max_team],
+        t0.[one] AS [one],
+        t0.[p_day] AS [p_day],
+        t0.[pattern_pos] AS [pattern_pos],
         t0.[position1] AS [position1],
         t0.[primary_name] AS [primary_name],
-        t0.[Surname] AS [Surname]
-    FROM [tbl_roster_duty] AS t0;
+        t0.[Surname] AS [Surname],
+        t0.[three] AS [three],
+        t0.[two] AS [two],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_duty] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
+
+CREATE VIEW [qry_roster_duty_setup2] AS
+    SELECT t2.[Dummy_Key] AS [Dummy_Key],
+        t2.[Person_ID] AS [person_id],
+        t2.[Name] AS [name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Position1] AS [Position1],
+        t2.[Surname_ID] AS [Surname_ID],
+        t3.[Surname] AS [Surname],
+        t3.[Primary_Name] AS [primary_name],
+        t4.[other_surname] AS [other_surname],
+        t4.[surname_hidden] AS [surname_hidden],
+        CASE WHEN t4.[other_surname] IS NULL OR t4.[other_surname] = '' THEN t3.[Surname] ELSE t4.[other_surname] END AS [sort_surname]
+    FROM (([tbl_people] AS t2 LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t4 ON t2.[Person_ID] = t4.[Person_ID]);
 
 CREATE VIEW [qry_roster_email_history] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4648,8 +5569,18 @@ CREATE VIEW [qry_roster_load_associate_people] AS
         t1.[duty] AS [duty],
         t0.[Roster_people_id] AS [Roster_people_id],
         t1.[roster_project] AS [roster_project],
-        t2.[to_be_connected] AS [to_be_connected]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]) LEFT JOIN [tbl_roster_to_connected] AS t2 ON t0.[Roster_people_id] = t2.[roster_people_id]);
+        t2.[to_be_connected] AS [to_be_connected],
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]) LEFT JOIN [tbl_roster_to_connected] AS t2 ON t0.[Roster_people_id] = t2.[roster_people_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_build] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4661,8 +5592,18 @@ CREATE VIEW [qry_roster_load_build] AS
         t0.[team_memory2] AS [team_memory2],
         t0.[team_memory3] AS [team_memory3],
         t0.[team_memory4] AS [team_memory4],
-        t0.[team_memory5] AS [team_memory5]
-    FROM [tbl_roster_build] AS t0;
+        t0.[team_memory5] AS [team_memory5],
+        rp.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_build] AS t0) LEFT JOIN [tbl_roster_people] AS rp ON t0.[Roster_people_id] = rp.[Roster_people_id]) LEFT JOIN [tbl_people] AS pp ON rp.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON rp.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_not_associate_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4670,8 +5611,18 @@ CREATE VIEW [qry_roster_load_not_associate_people] AS
         t0.[duty] AS [duty],
         t0.[not_to_be_connected] AS [not_to_be_connected],
         t0.[roster_people_id] AS [roster_people_id],
-        t0.[roster_project] AS [roster_project]
-    FROM ([tbl_roster_not_connected] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[roster_people_id] = t1.[Roster_people_id]);
+        t0.[roster_project] AS [roster_project],
+        t1.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_not_connected] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[roster_people_id] = t1.[Roster_people_id])) LEFT JOIN [tbl_people] AS pp ON t1.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t1.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_output_team] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4689,13 +5640,32 @@ CREATE VIEW [qry_roster_load_people] AS
         t0.[people_max] AS [people_max],
         t0.[people_priority_frequency] AS [people_priority_frequency],
         t0.[person_id] AS [person_id],
-        t0.[Roster_people_id] AS [Roster_people_id]
-    FROM [tbl_roster_people] AS t0;
+        t0.[Roster_people_id] AS [Roster_people_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_people_a_z] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[duty_id] AS [duty_id]
-    FROM [tbl_roster_people] AS t0;
+        t0.[duty_id] AS [duty_id],
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_people_association] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4703,27 +5673,66 @@ CREATE VIEW [qry_roster_load_people_association] AS
         t1.[duty] AS [duty],
         t0.[Roster_people_id] AS [Roster_people_id],
         t1.[roster_project] AS [roster_project],
-        t2.[Roster_Project_id] AS [Roster_Project_id]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]) LEFT JOIN [tbl_roster_duty] AS t2 ON t0.[duty_id] = t2.[Duty_Id]);
+        t2.[Roster_Project_id] AS [Roster_Project_id],
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]) LEFT JOIN [tbl_roster_duty] AS t2 ON t0.[duty_id] = t2.[Duty_Id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_people_random] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[duty_id] AS [duty_id],
-        t0.[Roster_people_id] AS [Roster_people_id]
-    FROM [tbl_roster_people] AS t0;
+        t0.[Roster_people_id] AS [Roster_people_id],
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_people_team] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[add_family] AS [add_family],
         t0.[person_id] AS [person_id],
         t0.[Roster_people_id] AS [Roster_people_id],
-        t1.[team_id] AS [team_id]
-    FROM ([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[duty_id] = t1.[duty_id]);
+        t1.[team_id] AS [team_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[duty_id] = t1.[duty_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_people_z_a] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[duty_id] AS [duty_id]
-    FROM [tbl_roster_people] AS t0;
+        t0.[duty_id] AS [duty_id],
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_project] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4766,20 +5775,46 @@ CREATE VIEW [qry_roster_load_team_z_a] AS
 
 CREATE VIEW [qry_roster_memo] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[date1] AS [date1],
+        t1.[Date1] AS [Date1],
         t0.[date_id] AS [date_id],
-        t0.[Roster_project_id] AS [Roster_project_id]
-    FROM [tbl_roster_memo] AS t0;
+        t1.[Roster_Project_Id] AS [Roster_Project_Id],
+        t0.[Notes] AS [Notes]
+    FROM [tbl_roster_memo] AS t0 INNER JOIN [tbl_roster_date] AS t1 ON t0.[date_id] = t1.[date_id];
 
 CREATE VIEW [qry_roster_non_participation] AS
-    SELECT t0.*
-    FROM [tbl_roster_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[person_id] AS [person_id],
+        t0.[Roster_people_id] AS [Roster_people_id],
+        t0.[duty_id] AS [duty_id],
+        t1.[duty] AS [duty],
+        t1.[Roster_Project_id] AS [roster_project_id],
+        t2.[Name] AS [name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Position1] AS [Position1],
+        t2.[Surname_ID] AS [Surname_ID],
+        t3.[Surname] AS [Surname],
+        t3.[Primary_Name] AS [primary_name],
+        t4.[other_surname] AS [other_surname],
+        t4.[surname_hidden] AS [surname_hidden],
+        CASE WHEN t4.[other_surname] IS NULL OR t4.[other_surname] = '' THEN t3.[Surname] ELSE t4.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t4 ON t0.[person_id] = t4.[Person_ID]);
 
 CREATE VIEW [qry_roster_not_allowed] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[date1] AS [date1],
-        t0.[roster_people_id] AS [roster_people_id]
-    FROM [tbl_roster_not_connected] AS t0;
+        t0.[roster_people_id] AS [roster_people_id],
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_not_connected] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_participation] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4799,8 +5834,14 @@ CREATE VIEW [qry_roster_participation_reminder] AS
         t0.[primary_name] AS [primary_name],
         t2.[roster_project] AS [roster_project],
         t0.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM (([tbl_roster_duty] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_roster_not_connected] AS t2 ON t0.[person_id] = t2.[person_id]);
+        t1.[Surname_id] AS [Surname_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((((([tbl_roster_duty] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_roster_not_connected] AS t2 ON t0.[person_id] = t2.[person_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_participation_sub] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4825,33 +5866,76 @@ CREATE VIEW [qry_roster_print_history] AS
 
 CREATE VIEW [qry_roster_report_association_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[position1] AS [position1],
-        t2.[Primary_Name] AS [Primary_Name],
-        t1.[Surname] AS [Surname]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_id] = t2.[Surname_ID]);
+        t0.[person_id] AS [person_id],
+        t0.[Roster_people_id] AS [Roster_people_id],
+        t0.[duty_id] AS [duty_id],
+        t1.[duty] AS [duty],
+        t1.[Roster_Project_id] AS [roster_project_id],
+        t2.[Name] AS [name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Position1] AS [Position1],
+        t2.[Surname_ID] AS [Surname_ID],
+        t3.[Surname] AS [Surname],
+        t3.[Primary_Name] AS [primary_name],
+        t4.[other_surname] AS [other_surname],
+        t4.[surname_hidden] AS [surname_hidden],
+        CASE WHEN t4.[other_surname] IS NULL OR t4.[other_surname] = '' THEN t3.[Surname] ELSE t4.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t4 ON t0.[person_id] = t4.[Person_ID]);
 
 CREATE VIEW [qry_roster_report_availability_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[person_id] AS [person_id],
-        t0.[position1] AS [position1],
-        t2.[Primary_Name] AS [Primary_Name],
         t0.[Roster_people_id] AS [Roster_people_id],
-        t1.[Surname] AS [Surname]
-    FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_id] = t2.[Surname_ID]);
+        t0.[duty_id] AS [duty_id],
+        t1.[duty] AS [duty],
+        t1.[Roster_Project_id] AS [roster_project_id],
+        t2.[Name] AS [name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Position1] AS [Position1],
+        t2.[Surname_ID] AS [Surname_ID],
+        t3.[Surname] AS [Surname],
+        t3.[Primary_Name] AS [primary_name],
+        t4.[other_surname] AS [other_surname],
+        t4.[surname_hidden] AS [surname_hidden],
+        CASE WHEN t4.[other_surname] IS NULL OR t4.[other_surname] = '' THEN t3.[Surname] ELSE t4.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t4 ON t0.[person_id] = t4.[Person_ID]);
 
 CREATE VIEW [qry_roster_report_duty_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[add_family] AS [add_family],
         t0.[Duty_Id] AS [Duty_Id],
-        t0.[person_id] AS [person_id]
-    FROM [tbl_roster_duty] AS t0;
+        t0.[person_id] AS [person_id],
+        pp.[Name] AS [name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Surname] AS [Surname],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_duty] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_report_duty_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[position1] AS [position1],
-        t0.[primary_name] AS [primary_name],
-        t0.[Surname] AS [Surname]
-    FROM [tbl_roster_duty] AS t0;
+        t0.[person_id] AS [person_id],
+        t0.[Roster_people_id] AS [Roster_people_id],
+        t0.[duty_id] AS [duty_id],
+        t1.[duty] AS [duty],
+        t1.[Roster_Project_id] AS [roster_project_id],
+        t2.[Name] AS [name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Position1] AS [Position1],
+        t2.[Surname_ID] AS [Surname_ID],
+        t3.[Surname] AS [Surname],
+        t3.[Primary_Name] AS [primary_name],
+        t4.[other_surname] AS [other_surname],
+        t4.[surname_hidden] AS [surname_hidden],
+        CASE WHEN t4.[other_surname] IS NULL OR t4.[other_surname] = '' THEN t3.[Surname] ELSE t4.[other_surname] END AS [sort_surname]
+    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t4 ON t0.[person_id] = t4.[Person_ID]);
 
 CREATE VIEW [qry_roster_report_output_team] AS
     SELECT t0.*
@@ -4865,8 +5949,15 @@ CREATE VIEW [qry_roster_report_team_load] AS
         t0.[surname] AS [surname],
         t0.[team_id] AS [team_id],
         t0.[team_leader] AS [team_leader],
-        t0.[team_leader_phone] AS [team_leader_phone]
-    FROM [tbl_roster_team] AS t0;
+        t0.[team_leader_phone] AS [team_leader_phone],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pp.[Surname_ID] AS [Surname_ID],
+        ps.[Primary_Name] AS [primary_name],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden],
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
+    FROM ((([tbl_roster_team] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_sort_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4956,24 +6047,39 @@ CREATE VIEW [qry_sign_4_offline_parent_pickup_offline_students] AS
 
 CREATE VIEW [qry_sign_attendance_offline_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Sign_Date_ID] AS [Sign_Date_ID]
-    FROM [tbl_sign_offline] AS t0;
+        t0.[Class_Id] AS [Class_Id],
+        t0.[Sign_Date_ID] AS [Sign_Date_ID],
+        t1.[Sign_Date] AS [Sign_Date],
+        t0.[Sign_In] AS [Sign_In],
+        t0.[Sign_Out] AS [Sign_Out],
+        t0.[Student_ID] AS [Student_ID]
+    FROM [tbl_sign_offline] AS t0 LEFT JOIN [tbl_sign_date] AS t1 ON t0.[Sign_Date_ID] = t1.[Sign_date_Id];
 
 CREATE VIEW [qry_sign_attendance_online_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Class_Id] AS [Class_Id],
         t0.[Sign_Date_ID] AS [Sign_Date_ID],
+        t1.[Sign_Date] AS [Sign_Date],
+        t0.[Sign_In] AS [Sign_In],
+        t0.[Sign_Out] AS [Sign_Out],
         t0.[Student_ID] AS [Student_ID]
-    FROM [tbl_sign_online] AS t0;
+    FROM [tbl_sign_online] AS t0 LEFT JOIN [tbl_sign_date] AS t1 ON t0.[Sign_Date_ID] = t1.[Sign_date_Id];
 
 CREATE VIEW [qry_sign_class_link1] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Department_ID] AS [Department_ID]
-    FROM [tbl_sign_link_class1] AS t0;
+        t0.[Class_G] AS [Class_G],
+        t0.[Class_id] AS [Class_id],
+        t0.[Department_id] AS [Department_ID],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_sign_class] AS t0;
 
 CREATE VIEW [qry_sign_class_link2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Department_ID] AS [Department_ID]
-    FROM [tbl_sign_link_class1] AS t0;
+        t0.[Class_G] AS [Class_G],
+        t0.[Class_id] AS [Class_id],
+        t0.[Department_id] AS [Department_ID],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_sign_class] AS t0;
 
 CREATE VIEW [qry_sign_class_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5044,8 +6150,11 @@ CREATE VIEW [qry_sign_find_teacher_class_online] AS
 
 CREATE VIEW [qry_sign_link_teacher] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Department_ID] AS [Department_ID]
-    FROM [tbl_sign_link_class1] AS t0;
+        t0.[Class_G] AS [Class_G],
+        t0.[Class_id] AS [Class_id],
+        t0.[Department_id] AS [Department_ID],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_sign_class] AS t0;
 
 CREATE VIEW [qry_sign_load_dates] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5154,8 +6263,12 @@ CREATE VIEW [qry_sign_main_menu_load_online_students_with_class] AS
     FROM (((([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_sign_link_class1] AS t2 ON t0.[Student_Id] = t2.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t3 ON t2.[Class_Id] = t3.[Class_id]) LEFT JOIN [tbl_sign_student_offline] AS t4 ON t0.[Student_Id] = t4.[Student_Id]);
 
 CREATE VIEW [qry_sign_offline_date_filter] AS
-    SELECT t0.*
-    FROM [tbl_sign_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Sign_date_Id] AS [Sign_date_Id],
+        t0.[Sign_Date] AS [Sign_Date],
+        t1.[Class_Id] AS [Class_Id],
+        t2.[Department_id] AS [Department_id]
+    FROM (([tbl_sign_date] AS t0 INNER JOIN [tbl_sign_offline] AS t1 ON t0.[Sign_date_Id] = t1.[Sign_Date_ID]) LEFT JOIN [tbl_sign_class] AS t2 ON t1.[Class_Id] = t2.[Class_id]);
 
 CREATE VIEW [qry_sign_offline_student_records_class_order] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5164,8 +6277,13 @@ CREATE VIEW [qry_sign_offline_student_records_class_order] AS
 
 CREATE VIEW [qry_sign_offline_student_records_date_order] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t1.[Sign_Date_ID] AS [Sign_Date_ID]
-    FROM ([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_offline] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
+        t1.[Class_Id] AS [Class_Id],
+        t1.[Sign_Date_ID] AS [Sign_Date_ID],
+        t2.[Sign_Date] AS [Sign_Date],
+        t1.[Sign_In] AS [Sign_In],
+        t1.[Sign_Out] AS [Sign_Out],
+        t0.[Student_Id] AS [Student_Id]
+    FROM (([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_offline] AS t1 ON t0.[Student_Id] = t1.[Student_ID]) LEFT JOIN [tbl_sign_date] AS t2 ON t1.[Sign_Date_ID] = t2.[Sign_date_Id]);
 
 CREATE VIEW [qry_sign_offline_visitor_pickup_load_names] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5182,8 +6300,12 @@ CREATE VIEW [qry_sign_offline_visitor_student_load_names] AS
     FROM [tbl_sign_student_offline] AS t0;
 
 CREATE VIEW [qry_sign_online_date_filter] AS
-    SELECT t0.*
-    FROM [tbl_sign_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Sign_date_Id] AS [Sign_date_Id],
+        t0.[Sign_Date] AS [Sign_Date],
+        t1.[Class_Id] AS [Class_Id],
+        t2.[Department_id] AS [Department_id]
+    FROM (([tbl_sign_date] AS t0 INNER JOIN [tbl_sign_online] AS t1 ON t0.[Sign_date_Id] = t1.[Sign_Date_ID]) LEFT JOIN [tbl_sign_class] AS t2 ON t1.[Class_Id] = t2.[Class_id]);
 
 CREATE VIEW [qry_sign_online_student_records_class_order] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5192,8 +6314,13 @@ CREATE VIEW [qry_sign_online_student_records_class_order] AS
 
 CREATE VIEW [qry_sign_online_student_records_date_order] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t1.[Sign_Date_ID] AS [Sign_Date_ID]
-    FROM ([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_sign_online] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
+        t1.[Class_Id] AS [Class_Id],
+        t1.[Sign_Date_ID] AS [Sign_Date_ID],
+        t2.[Sign_Date] AS [Sign_Date],
+        t1.[Sign_In] AS [Sign_In],
+        t1.[Sign_Out] AS [Sign_Out],
+        t0.[Student_Id] AS [Student_Id]
+    FROM (([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_sign_online] AS t1 ON t0.[Student_Id] = t1.[Student_ID]) LEFT JOIN [tbl_sign_date] AS t2 ON t1.[Sign_Date_ID] = t2.[Sign_date_Id]);
 
 CREATE VIEW [qry_sign_pickup_student_offline_parent_offline] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5230,8 +6357,19 @@ CREATE VIEW [qry_sign_pickup_student_online_parent_online] AS
     FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_sign_student_online] AS t3 ON t0.[Person_id] = t3.[person_id]);
 
 CREATE VIEW [qry_sign_sms_email_load] AS
-    SELECT t0.*
-    FROM [tbl_sign_date] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [Person_id],
+        t0.[Surname_ID] AS [Surname_ID],
+        t0.[Name] AS [Name],
+        t1.[Surname] AS [Surname],
+        t1.[Business_Email] AS [Business_Email],
+        t1.[Business_Phone] AS [Business_Phone],
+        t1.[Mobile_Phone] AS [Mobile_Phone],
+        t1.[Personal_Email] AS [Personal_Email],
+        t2.[Family_email] AS [Family_email],
+        t2.[family_Mobile] AS [Family_Mobile],
+        t2.[phone] AS [Phone]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[Surname_ID] = t2.[surname_id]);
 
 CREATE VIEW [qry_sign_teacher_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5340,8 +6478,13 @@ CREATE VIEW [qry_sms_main_menu_group] AS
     FROM ((([tbl_sms_history] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[surname_ID] = t2.[surname_id]) LEFT JOIN [tbl_people] AS t3 ON t0.[Person_ID] = t3.[Person_ID]);
 
 CREATE VIEW [qry_sms_report] AS
-    SELECT t0.*
-    FROM [tbl_sms_history] AS t0;
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Person_ID] AS [person_id],
+        t0.[surname_id] AS [surname_id],
+        t0.[List_id] AS [list_id],
+        t1.[list_name] AS [list_name],
+        t1.[list_type] AS [list_type]
+    FROM [tbl_list_groups] AS t0 LEFT JOIN [tbl_list_name] AS t1 ON t0.[List_id] = t1.[list_id];
 
 CREATE VIEW [qry_status_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5373,7 +6516,9 @@ CREATE VIEW [qry_suburb_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[postcode_var] AS [postcode_var],
         t0.[suburb] AS [suburb],
-        t0.[Surname_ID] AS [Surname_ID]
+        t0.[Suburb_ID] AS [Suburb_ID],
+        t0.[Surname_ID] AS [Surname_ID],
+        t0.[Type] AS [Type]
     FROM [tbl_suburb] AS t0;
 
 CREATE VIEW [qry_title_list] AS
@@ -5436,6 +6581,7 @@ CREATE VIEW [qry_venue_load_records] AS
         t1.[Contact_Surname] AS [Contact_Surname],
         t1.[Created] AS [Created],
         t1.[Event] AS [Event],
+        t1.[Notes] AS [Notes],
         t0.[Pattern2_Date_Finish] AS [Pattern2_Date_Finish],
         t0.[Pattern2_Date_Start] AS [Pattern2_Date_Start],
         t0.[Pattern2_Day] AS [Pattern2_Day],
@@ -5530,10 +6676,11 @@ CREATE VIEW [qry_weekly_load_project] AS
 
 CREATE VIEW [qry_weekly_memo] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[weekly_date] AS [weekly_date],
+        t1.[Weekly_date] AS [Weekly_date],
         t0.[Weekly_date_id] AS [Weekly_date_id],
-        t0.[Weekly_project_id] AS [Weekly_project_id]
-    FROM [tbl_weekly_memo] AS t0;
+        t1.[Weekly_project_id] AS [Weekly_project_id],
+        t0.[Notes] AS [Notes]
+    FROM [tbl_weekly_memo] AS t0 INNER JOIN [tbl_weekly_date] AS t1 ON t0.[Weekly_date_id] = t1.[Weekly_date_id];
 
 CREATE VIEW [qry_weekly_output_anlaysis] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
