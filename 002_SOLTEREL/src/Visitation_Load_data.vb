@@ -101,7 +101,7 @@ Public Class Visitation_Load_data
                 Save_info(c_nm1, c_nm2, c_surname, c_tg)
             End If
 
-            Me.Dispose()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
         Catch ex As Exception
             Dim progress As String = ""
             err("visitation load data window", ex, progress)

@@ -6632,18 +6632,22 @@ CREATE VIEW [qry_visitation_request_load] AS
 CREATE VIEW [qry_visitation_team_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Team] AS [Team],
-        t0.[team_id] AS [team_id]
-    FROM [tbl_visitation_team_members] AS t0;
+        t0.[Team_Id] AS [team_id]
+    FROM [tbl_visitation_setup] AS t0
+    ORDER BY t0.[Team_position];
 
 CREATE VIEW [qry_visitation_team_members] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Name] AS [Name],
+        p.[Name] AS [Name],
         t0.[Person_id] AS [Person_id],
         t0.[position1] AS [position1],
-        t0.[Surname] AS [Surname],
-        t0.[surname_id] AS [surname_id],
+        d.[Surname] AS [Surname],
+        p.[Surname_ID] AS [surname_id],
         t0.[team_id] AS [team_id]
-    FROM [tbl_visitation_team_members] AS t0;
+    FROM ([tbl_visitation_team_members] AS t0
+        LEFT JOIN [tbl_people] AS p ON p.[Person_ID] = t0.[Person_id])
+        LEFT JOIN [tbl_personal_details] AS d ON d.[Person_ID] = t0.[Person_id]
+    ORDER BY t0.[position1];
 
 CREATE VIEW [qry_weekly_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
