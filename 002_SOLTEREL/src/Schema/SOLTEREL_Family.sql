@@ -6619,15 +6619,19 @@ CREATE VIEW [qry_venue_load_room] AS
 CREATE VIEW [qry_visitation_request_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[email] AS [email],
-        t0.[name] AS [name],
+        p.[Name] AS [name],
+        p.[preferred_name] AS [preferred_name],
+        p.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Person_id] AS [Person_id],
         t0.[Pre_notes] AS [Pre_notes],
         t0.[Request_Date] AS [Request_Date],
         t0.[Requested_by] AS [Requested_by],
-        t0.[surname] AS [surname],
+        d.[Surname] AS [surname],
         t0.[surname_id] AS [surname_id],
         t0.[team_id] AS [team_id]
-    FROM [tbl_visitation_request] AS t0;
+    FROM ([tbl_visitation_request] AS t0
+        LEFT JOIN [tbl_people] AS p ON p.[Person_ID] = t0.[Person_id])
+        LEFT JOIN [tbl_personal_details] AS d ON d.[Person_ID] = t0.[Person_id];
 
 CREATE VIEW [qry_visitation_team_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6639,6 +6643,8 @@ CREATE VIEW [qry_visitation_team_load] AS
 CREATE VIEW [qry_visitation_team_members] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         p.[Name] AS [Name],
+        p.[preferred_name] AS [preferred_name],
+        p.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Person_id] AS [Person_id],
         t0.[position1] AS [position1],
         d.[Surname] AS [Surname],

@@ -52,23 +52,29 @@ Module Visit_Roll_Roster_Host
         pv.ToolStripButton_Load.PerformClick()
         Console.WriteLine("PEOPLE " & String.Join("|", people.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & ";" & r.Cells(4).Value)))
         Console.WriteLine("TEAM " & String.Join("|", Grid(pv, "Team_member").Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value)))
-        pv.btn_Complete.PerformClick() ' no request yet: the code says so
+        Press(pv.btn_Complete) ' no request yet: the code says so
         For row As Integer = 0 To people.Rows.Count - 1
             people.CurrentCell = people.Rows(row).Cells(0)
             pv.Requested_Date.Value = New Date(2026, 12, 20 + row)
             pv.Pre_Visit_Note.Text = "Before visit " & row
-            pv.btn_Request.PerformClick()
+            Press(pv.btn_Request)
         Next
         Answers("Pastoral_Visitation_complete2") = Sub(f)
                                                        Dim c = CType(f, Pastoral_Visitation_complete2)
                                                        c.update_check.Checked = True
                                                        c.Post_Visit_Note.Text = "Visited, all well"
-                                                       c.btn_Complete.PerformClick()
+                                                       Press(c.btn_Complete)
                                                        c.Close()
                                                    End Sub
         people.CurrentCell = people.Rows(0).Cells(0)
-        pv.btn_Complete.PerformClick()
+        Press(pv.btn_Complete)
         Console.WriteLine("VISITS " & String.Join("|", people.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & ";" & r.Cells(2).Value & ";" & r.Cells(3).Value)))
+    End Sub
+
+    ''' <summary>A click on a button, as PerformClick gives it where the window is in view.</summary>
+    Private Sub Press(button As Button)
+        Console.WriteLine("PRESS " & button.Name & " " & button.Enabled & " " & button.CanSelect)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(button, {EventArgs.Empty})
     End Sub
 
     Private Function Grid(window As Form, name As String) As DataGridView

@@ -1,0 +1,101 @@
+Imports SOLTEREL
+Imports FilePath = System.IO.Path
+
+''' <summary>
+''' Issue 14: Visitation Management worked from 002's start (Visit_Roll_Roster_Host) on a fresh data
+''' folder whose training database holds two families and a visitation team (Elders: Ann Brown).
+''' </summary>
+Public Class Visitation_Tests
+
+    <Fact>
+    Public Sub Requests_for_two_families_then_a_visit_completed_is_recorded_in_the_family_file()
+        Dim data As String = Lay_Out()
+        Dim file As String = data & "Training/" & Family_DB
+        Run_Sql(file, "INSERT INTO [tbl_visitation_setup] ([Team_Id], [Team], [Team_position]) VALUES (1, 'Elders', 1)",
+                "INSERT INTO [tbl_visitation_team_members] ([Person_id], [team_id], [position1]) VALUES (3, 1, 1)")
+        Dim output As String = Work_Job(data, "visit")
+        Dim line = Function(head As String) output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).FirstOrDefault(Function(l) l.StartsWith(head & " "))
+
+        Assert.DoesNotContain("ERROR", output)
+        Assert.Equal("PEOPLE Brown Ann;2|Smith John & Mary;1", line("PEOPLE"))
+        Assert.Equal("TEAM Brown Ann", line("TEAM"))
+        Assert.Contains("MESSAGE Currently there are no 'Visitation Requests' for this family", output) ' completing before any request
+        Assert.Contains("MESSAGE The Visitation Request has now been completed", output)
+        Assert.Equal("VISITS Brown Ann;;1|Smith John & Mary;1;", line("VISITS")) ' Brown visited this year, Smith's request open
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
+            con.Open()
+            Dim visits As New DataTable
+            Call New OleDb.OleDbDataAdapter("SELECT * FROM [tbl_visitation]", con).Fill(visits)
+            Assert.Equal(1, visits.Rows.Count)
+            Assert.Equal(2, CInt(visits.Rows(0)("Surname_ID")))
+            Assert.Equal(New Date(2026, 12, 20), CDate(visits.Rows(0)("Date1")))
+            Assert.Equal("Before visit 0|Visited, all well|Ann Brown", visits.Rows(0)("Pre_comments") & "|" & visits.Rows(0)("Comments") & "|" & visits.Rows(0)("visitor"))
+            Dim requests As New DataTable
+            Call New OleDb.OleDbDataAdapter("SELECT * FROM [qry_visitation_request_load]", con).Fill(requests)
+            Assert.Equal("1 3 Ann Brown", requests.Rows.Count & " " & requests.Rows(0)("Person_id") & " " & requests.Rows(0)("name") & " " & requests.Rows(0)("surname"))
+            Assert.Equal(1, CInt(New OleDb.OleDbCommand("SELECT COUNT(*) FROM [tbl_visitation_history] WHERE [person_id] = 3", con).ExecuteScalar()))
+        End Using
+        Directory.Delete(FilePath.GetDirectoryName(FilePath.GetDirectoryName(FilePath.GetDirectoryName(data.TrimEnd("/"c)))), True)
+    End Sub
+
+    ''' <summary>The installation as Start_Tests lays it out, its training database holding Smith (John, Mary) and Brown (Ann); returns the data folder.</summary>
+    Friend Shared Function Lay_Out() As String
+        Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
+        Dim app As String = root & "app/"
+        Dim data As String = root & "data/Pastoral_Care_14_Data/"
+        Set_Startup_Values()
+        Directory.CreateDirectory(app & "master")
+        For Each file In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.EndsWith(".exe"))
+            IO.File.Copy(file, app & FilePath.GetFileName(file))
+        Next
+        For Each file In Directory.GetFiles(FilePath.Combine(AppDomain.CurrentDomain.BaseDirectory, "master"), "*.Pas")
+            IO.File.Copy(file, app & "master/" & FilePath.GetFileName(file))
+        Next
+        Process.Start("ln", "-s master " & app & "Master").WaitForExit()
+        IO.File.WriteAllText(app & "local_data_drive.dat", root & "data/")
+        For Each folder In {"Local_settings", "Global", "Church1", "Training/Global"}
+            Directory.CreateDirectory(data & folder)
+        Next
+        For Each spelling In {"Local_Settings", "local_settings"}
+            Process.Start("ln", "-s Local_settings " & data & spelling).WaitForExit()
+        Next
+        Dim rec As Integer = FreeFile()
+        FileOpen(rec, data & "Local_settings/Initial.Rec", OpenMode.Binary)
+        FilePut(rec, Edition_New, 1)
+        FileClose(rec)
+        IO.File.WriteAllLines(data & "Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
+        IO.File.Copy(app & "master/" & Family_DB, data & "Training/" & Family_DB)
+        Run_Sql(data & "Training/" & Family_DB,
+                "INSERT INTO [tbl_address] ([surname_id]) VALUES (1)", "INSERT INTO [tbl_address] ([surname_id]) VALUES (2)",
+                "INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith')", "INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (2, 'Brown')",
+                "INSERT INTO [tbl_people] ([Surname_ID], [Person_ID], [Name], [Position1], [Active]) VALUES (1, 1, 'John', 1, 1)",
+                "INSERT INTO [tbl_people] ([Surname_ID], [Person_ID], [Name], [Position1], [Active]) VALUES (1, 2, 'Mary', 2, 1)",
+                "INSERT INTO [tbl_people] ([Surname_ID], [Person_ID], [Name], [Position1], [Active]) VALUES (2, 3, 'Ann', 1, 1)",
+                "INSERT INTO [tbl_personal_details] ([Person_ID], [Surname]) VALUES (1, 'Smith')", "INSERT INTO [tbl_personal_details] ([Person_ID], [Surname]) VALUES (2, 'Smith')",
+                "INSERT INTO [tbl_personal_details] ([Person_ID], [Surname]) VALUES (3, 'Brown')")
+        Return data
+    End Function
+
+    ''' <summary>Starts the host beside the laid-out program and works the job; returns what it printed.</summary>
+    Friend Shared Function Work_Job(data As String, job As String) As String
+        Dim app As String = FilePath.GetFullPath(data & "../../app/")
+        Dim start As New ProcessStartInfo("mono", """" & app & "Visit_Roll_Roster_Host.exe"" " & job) With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = app}
+        start.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using host As Process = Process.Start(start)
+            Dim reading = host.StandardOutput.ReadToEndAsync()
+            If Not host.WaitForExit(180000) Then host.Kill()
+            Return reading.Result
+        End Using
+    End Function
+
+    Friend Shared Sub Run_Sql(file As String, ParamArray statements As String())
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
+            con.Open()
+            For Each statement In statements
+                Using command As New OleDb.OleDbCommand(statement, con)
+                    command.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+End Class
