@@ -35,7 +35,7 @@ Public Class Visitation_Tests
             Assert.Equal("1 3 Ann Brown", requests.Rows.Count & " " & requests.Rows(0)("Person_id") & " " & requests.Rows(0)("name") & " " & requests.Rows(0)("surname"))
             Assert.Equal(1, CInt(New OleDb.OleDbCommand("SELECT COUNT(*) FROM [tbl_visitation_history] WHERE [person_id] = 3", con).ExecuteScalar()))
         End Using
-        Directory.Delete(FilePath.GetDirectoryName(FilePath.GetDirectoryName(FilePath.GetDirectoryName(data.TrimEnd("/"c)))), True)
+        Directory.Delete(FilePath.GetFullPath(data & "../../"), True) ' the test's own folder (solterel-<guid>) only
     End Sub
 
     ''' <summary>The installation as Start_Tests lays it out, its training database holding Smith (John, Mary) and Brown (Ann); returns the data folder.</summary>
