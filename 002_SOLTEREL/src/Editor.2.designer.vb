@@ -324,7 +324,6 @@ Partial Class Editor
         'TabPage2
         '
         Me.TabPage2.Controls.Add(Me.Detail_panel)
-        Me.TabPage2.ImageKey = "(none)"
         Me.TabPage2.Location = New System.Drawing.Point(4, 47)
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.Size = New System.Drawing.Size(791, 521)

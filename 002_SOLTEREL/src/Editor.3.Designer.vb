@@ -635,7 +635,6 @@ Partial Class Editor
         Me.In_Date_Filter.Name = "In_Date_Filter"
         Me.In_Date_Filter.Size = New System.Drawing.Size(119, 20)
         Me.In_Date_Filter.TabIndex = 36
-        Me.In_Date_Filter.Text = "In_date_Filter"
         Me.In_Date_Filter.Visible = False
         '
         'In_date_list

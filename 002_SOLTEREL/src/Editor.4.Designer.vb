@@ -981,7 +981,6 @@ Partial Class Editor
         Me.family_event_Filter.Name = "family_event_Filter"
         Me.family_event_Filter.Size = New System.Drawing.Size(119, 20)
         Me.family_event_Filter.TabIndex = 47
-        Me.family_event_Filter.Text = "family_event_Filter"
         Me.family_event_Filter.Visible = False
         '
         'event_label
@@ -1119,7 +1118,6 @@ Partial Class Editor
         Me.Family_Date_Filter.Name = "Family_Date_Filter"
         Me.Family_Date_Filter.Size = New System.Drawing.Size(119, 20)
         Me.Family_Date_Filter.TabIndex = 36
-        Me.Family_Date_Filter.Text = "family_date_Filter"
         Me.Family_Date_Filter.Visible = False
         '
         'Family_date_list

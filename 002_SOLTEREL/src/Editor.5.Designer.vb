@@ -290,7 +290,6 @@ Partial Class Editor
         Me.Visitation_date_Filter.Name = "Visitation_date_Filter"
         Me.Visitation_date_Filter.Size = New System.Drawing.Size(119, 20)
         Me.Visitation_date_Filter.TabIndex = 65
-        Me.Visitation_date_Filter.Text = "family_date_Filter"
         Me.Visitation_date_Filter.Visible = False
         '
         'visitation_label

@@ -5,8 +5,6 @@
 ''' </summary>
 Module Open_Family_DB
 
-    Private Current_Set As New DataSet
-
     Private ReadOnly Setup_Sql() As String = {
         "SELECT * FROM [Qry_status_list];",
         "SELECT * FROM [Qry_group_list];",
@@ -48,7 +46,7 @@ Module Open_Family_DB
         "SELECT * FROM [tbl_events] WHERE [Surname_ID]={0} ORDER BY [e_position];",
         "SELECT * FROM [qry_family_date_load] WHERE [Surname_ID]={0};",
         "SELECT * FROM [tbl_visitation] WHERE [Surname_ID]={0} ORDER BY [Date1];",
-        "",
+        "SELECT * FROM [tbl_library_loan] WHERE [person_id] IN ({1});",
         "SELECT * FROM [tbl_file_memo] WHERE [surname_id]={0};",
         "SELECT * FROM [tbl_last_portrait] WHERE [Surname_id]={0};",
         "SELECT * FROM [tbl_visitation_target] WHERE [Surname_ID]={0};",
@@ -62,7 +60,7 @@ Module Open_Family_DB
         Dim people As New List(Of String)
         Dim sqls(Family_Sql.Length - 1) As String
         Load_Set({String.Format(Family_Sql(1), Surname_Id)})
-        For Each r As DataRow In Current_Set.Tables(0).Rows
+        For Each r As DataRow In Family_Load_Dataset.Tables(0).Rows
             people.Add(CStr(Val(r("Person_ID") & "")))
         Next
         If people.Count = 0 Then people.Add("-1")
@@ -74,7 +72,7 @@ Module Open_Family_DB
 
     ''' <summary>The rows of table number Table_Number of the set opened last that meet Filter (all for "").</summary>
     Public Function Family_Row(ByVal Table_Number As Integer, ByVal Filter As String) As DataRow()
-        Dim t As DataTable = Current_Set.Tables("T" & Table_Number)
+        Dim t As DataTable = Family_Load_Dataset.Tables("Table_" & Table_Number)
         If t Is Nothing Then Return New DataRow() {}
         Return t.Select(Filter)
     End Function
@@ -93,7 +91,7 @@ Module Open_Family_DB
         Next
     End Sub
 
-    ''' <summary>Reads each SQL into table T0, T1, ... of a new current set; an empty one, or one that fails, gives
+    ''' <summary>Reads each SQL into table Table_0, Table_1, ... of a new Family_Load_Dataset; an empty one, or one that fails, gives
     ''' an empty table.</summary>
     Private Sub Load_Set(ByVal sqls() As String)
         If Wifi_Active = True Then
@@ -102,7 +100,7 @@ Module Open_Family_DB
         End If
         Dim ds As New DataSet
         For i As Integer = 0 To sqls.Length - 1
-            Dim t As New DataTable("T" & i)
+            Dim t As New DataTable("Table_" & i)
             If Len(sqls(i)) > 0 Then
                 Try
                     Using adapter As New OleDb.OleDbDataAdapter(sqls(i), adoconnection)
@@ -114,7 +112,7 @@ Module Open_Family_DB
             End If
             ds.Tables.Add(t)
         Next
-        Current_Set = ds
+        Family_Load_Dataset = ds
         If Wifi_Active = True Then Close_Family_Database()
     End Sub
 End Module

@@ -12,7 +12,33 @@ Public Class Start_Tests
 
     <Fact>
     Public Sub Start_on_a_fresh_data_folder_opens_MainMenu_with_its_four_lists_and_the_given_families()
-        Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
+        Dim root As String = Nothing
+        Dim output As String = Start_Program(root, "", {"Smith", "John", "Mary"}, {"Brown", "Ann"})
+        Dim data As String = root & "data/Pastoral_Care_14_Data/"
+        Dim lines As String() = output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Dim line = Function(head As String) lines.FirstOrDefault(Function(l) l.StartsWith(head & " "))
+
+        Assert.True(IO.File.Exists(data & "Global/" & Global_DB), "global database copied from master\: " & output)
+        Assert.True(IO.File.Exists(data & "Church1/" & Family_DB), "family database copied from master\")
+        Assert.Contains("DIALOG A_Startup_Mode", output) ' a new installation asks for the edition
+        Assert.DoesNotContain("ERROR", output)
+        Assert.Equal("DATABASE Training Mode | Evaluation Edition", line("DATABASE"))
+        Assert.Equal("ENABLED True", line("ENABLED"))
+        Assert.StartsWith("menu_List0 0 Add a Family|Search For a Family|", line("menu_List0"))
+        Assert.StartsWith("menu_List1 0 Create Reports|", line("menu_List1"))
+        Assert.StartsWith("menu_List2 0 Custom Directory Designer|", line("menu_List2"))
+        Assert.StartsWith("menu_List3 0 Global Settings|", line("menu_List3"))
+        Assert.Equal({"Brown Ann", "Smith John & Mary"}, line("ADDRESS").Substring(8).Split("|"c).OrderBy(Function(f) f)) ' a couple on one line
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>
+    ''' Starts 002 in Start_Host on a fresh data folder under root (set here) whose training database
+    ''' holds the given families, runs the named job ("full class name, space, shared method" of this assembly, or "")
+    ''' on the started program, and returns what the host printed.
+    ''' </summary>
+    Public Shared Function Start_Program(ByRef root As String, job As String, ParamArray families As String()()) As String
+        root = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
         Dim app As String = root & "app/"
         Dim data As String = root & "data/Pastoral_Care_14_Data/"
         Set_Startup_Values()
@@ -40,50 +66,39 @@ Public Class Start_Tests
         FileClose(rec)
         IO.File.WriteAllLines(data & "Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
         IO.File.Copy(app & "master/" & Family_DB, data & "Training/" & Family_DB)
-        Give_Families(data & "Training/" & Family_DB, {"Smith", "John", "Mary"}, {"Brown", "Ann"})
+        Give_Families(data & "Training/" & Family_DB, families)
 
-        Dim start As New ProcessStartInfo("mono", """" & app & "Start_Host.exe""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = app}
+        Dim arguments As String = """" & app & "Start_Host.exe"" " & job
+        Dim start As New ProcessStartInfo("mono", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = app}
         start.EnvironmentVariables("MONO_IOMAP") = "all"
-        Dim output As String
         Using host As Process = Process.Start(start)
             Dim reading = host.StandardOutput.ReadToEndAsync()
             If Not host.WaitForExit(120000) Then host.Kill() ' a window left unanswered holds the start
-            output = reading.Result
+            Start_Program = reading.Result
         End Using
-        Dim lines As String() = output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-        Dim line = Function(head As String) lines.FirstOrDefault(Function(l) l.StartsWith(head & " "))
+    End Function
 
-        Assert.True(IO.File.Exists(data & "Global/" & Global_DB), "global database copied from master\: " & output)
-        Assert.True(IO.File.Exists(data & "Church1/" & Family_DB), "family database copied from master\")
-        Assert.Contains("DIALOG A_Startup_Mode", output) ' a new installation asks for the edition
-        Assert.DoesNotContain("ERROR", output)
-        Assert.Equal("DATABASE Training Mode | Evaluation Edition", line("DATABASE"))
-        Assert.Equal("ENABLED True", line("ENABLED"))
-        Assert.StartsWith("menu_List0 0 Add a Family|Search For a Family|", line("menu_List0"))
-        Assert.StartsWith("menu_List1 0 Create Reports|", line("menu_List1"))
-        Assert.StartsWith("menu_List2 0 Custom Directory Designer|", line("menu_List2"))
-        Assert.StartsWith("menu_List3 0 Global Settings|", line("menu_List3"))
-        Assert.Equal({"Brown Ann", "Smith John & Mary"}, line("ADDRESS").Substring(8).Split("|"c).OrderBy(Function(f) f)) ' a couple on one line
-        Directory.Delete(root, True)
-    End Sub
-
-    ''' <summary>Each family (its address record and its people): its surname, then its members' given names (the first at position 1).</summary>
-    Private Sub Give_Families(file As String, ParamArray families As String()())
+    ''' <summary>Each family (its surname and address records and its people): its surname, then its members' given names (the first at position 1).</summary>
+    Private Shared Sub Give_Families(file As String, ParamArray families As String()())
         Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
             con.Open()
             Dim person As Integer = 0
             For family As Integer = 0 To families.Length - 1
                 Run(con, "INSERT INTO [tbl_address] ([surname_id]) VALUES (?)", family + 1)
+                Run(con, "INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (?, ?)", family + 1, families(family)(0))
                 For member As Integer = 1 To families(family).Length - 1
                     person += 1
                     Run(con, "INSERT INTO [tbl_people] ([Surname_ID], [Person_ID], [Name], [Position1], [Active]) VALUES (?, ?, ?, ?, 1)", family + 1, person, families(family)(member), member)
                     Run(con, "INSERT INTO [tbl_personal_details] ([Person_ID], [Surname]) VALUES (?, ?)", person, families(family)(0))
                 Next
             Next
+            ' The ids given, as the program's get_unique_id keeps them, so that a family added later takes the next ones.
+            Run(con, "INSERT INTO [tbl_id_surname] ([Id_found]) VALUES (?)", families.Length)
+            Run(con, "INSERT INTO [tbl_id_person] ([Id_found]) VALUES (?)", person)
         End Using
     End Sub
 
-    Private Sub Run(con As OleDb.OleDbConnection, sql As String, ParamArray values() As Object)
+    Public Shared Sub Run(con As OleDb.OleDbConnection, sql As String, ParamArray values() As Object)
         Using command As New OleDb.OleDbCommand(sql, con)
             For Each value In values
                 command.Parameters.AddWithValue("?", value)

@@ -4940,8 +4940,14 @@ CREATE VIEW [qry_pastoral_address_book] AS
         t1.[Archive] AS [Archive],
         t2.[Condition] AS [Condition],
         t1.[Decease] AS [Decease],
-        t1.[Prospect] AS [Prospect]
-    FROM (([tbl_address] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[surname_id] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[surname_id] = t2.[Surname_ID]);
+        t1.[Name] AS [Name],
+        t1.[Position1] AS [Position1],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Prospect] AS [Prospect],
+        t2.[Surname] AS [Surname],
+        t0.[surname_id] AS [surname_id]
+    FROM (([tbl_address] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[surname_id] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[surname_id] = t2.[Surname_ID]) ORDER BY t2.[Surname], t0.[surname_id], t1.[Position1];
 
 CREATE VIEW [qry_pastoral_address_book_include_decease] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4954,7 +4960,7 @@ CREATE VIEW [qry_pastoral_address_book_include_decease] AS
         t1.[Prospect] AS [Prospect],
         t2.[Surname] AS [Surname],
         t0.[surname_id] AS [surname_id]
-    FROM (([tbl_address] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[surname_id] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[Person_ID] = t2.[Person_ID]);
+    FROM (([tbl_address] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[surname_id] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[surname_id] = t2.[Surname_ID]) ORDER BY t2.[Surname], t0.[surname_id], t1.[Position1];
 
 CREATE VIEW [qry_pin_look_up_pin] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

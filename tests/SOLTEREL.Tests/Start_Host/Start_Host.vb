@@ -7,7 +7,7 @@ Imports SOLTEREL
 ''' closed. Prints what the start leaves: the dialogs seen, the errors reported, the database
 ''' loaded, the four menu lists and the address book.
 ''' </summary>
-Module Start_Host
+Public Module Start_Host
 
     Sub Main()
         Dim answer As New Timer With {.Interval = 300}
@@ -26,13 +26,28 @@ Module Start_Host
             Console.WriteLine(list.Name & " " & list.SelectedIndex & " " & String.Join("|", list.Items.Cast(Of Object)))
         Next
         Console.WriteLine("ADDRESS " & String.Join("|", menu.Address_Book.Items.Cast(Of Object)))
+        ' A job test names its job (class and shared method of SOLTEREL.Tests.dll beside this host):
+        ' it runs here on the started program, dialogs still answered, and prints what it reads back.
+        Dim args As String() = Environment.GetCommandLineArgs()
+        If args.Length > 2 Then
+            answer.Start()
+            Try
+                Reflection.Assembly.LoadFrom(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SOLTEREL.Tests.dll")).GetType(args(1)).GetMethod(args(2)).Invoke(Nothing, {menu})
+            Catch ex As Exception
+                Console.WriteLine("ERROR job: " & ex.ToString().Replace(vbLf, " "))
+            End Try
+        End If
         Console.Out.Flush()
         Environment.Exit(0)
     End Sub
 
+    ''' <summary>A job's own answer to a dialog: True when it answered (or leaves it open on purpose).</summary>
+    Public Job_Answer As Func(Of Form, Boolean)
+
     Private Sub Answer_Dialogs(sender As Object, e As EventArgs)
         For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not window.Visible OrElse Not window.Modal Then Continue For
+            If Job_Answer IsNot Nothing AndAlso Job_Answer(window) Then Continue For
             Console.WriteLine("DIALOG " & window.GetType().Name & " " & window.Text)
             If TypeOf window Is A_Startup_Mode Then
                 Later(window, AddressOf CType(window, A_Startup_Mode).btn_Evaluation.PerformClick)

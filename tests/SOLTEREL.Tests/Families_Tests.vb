@@ -1,0 +1,117 @@
+Imports SOLTEREL
+Imports System.Reflection
+
+''' <summary>
+''' Issue 12: families and people. Each job runs in Start_Host on 002 started from its own start
+''' (Start_Tests.Start_Program), through the main-menu entry a user chooses, and prints what it reads back.
+''' </summary>
+Public Class Families_Tests
+
+    <Fact>
+    Public Sub Add_a_Family_through_the_Editor_saves_it_and_it_reopens_with_its_members_and_details()
+        Dim root As String = Nothing
+        Dim output As String = Start_Tests.Start_Program(root, GetType(Families_Tests).FullName & " Add_Family", {"Smith", "John", "Mary"}, {"Brown", "Ann"})
+        Assert.Contains("MESSAGE Before continuing you need to enter a 'Surname'", output) ' the empty surname the code checks for
+        Assert.Contains("SAVED Green|12 Hill St|555 1234|green@church.test|Peter,Jane|Tim", output)
+        Assert.Contains("REOPENED Green|12 Hill St|555 1234|green@church.test|Peter,Jane|Tim|Moved from Perth", output)
+        Assert.Contains("Green Peter & Jane", Line(output, "ADDRESS"))
+        Assert.DoesNotContain("ERROR", output)
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>The job "Add a Family": the main menu's first entry opens a new family file in the Editor.</summary>
+    Public Shared Sub Add_Family(menu As MainMenu)
+        Start_Host.Start_Host.Job_Answer = AddressOf Yes_To_Adult
+        Choose(menu, menu.menu_List0, "Add a Family")
+        Dim editor As Editor = Application.OpenForms.OfType(Of Editor)().First()
+        Type_Name(editor, "Peter") ' no surname yet
+        Type_Name(editor, "Jane") ' asked: as an adult (Yes)
+        Type_Name(editor, "Tim")
+        editor.Tool_Save.PerformClick() ' refused: the surname is empty
+        editor.Surname.Text = "Green"
+        editor.Residential_street.Text = "12 Hill St"
+        editor.Family_Phone.Text = "555 1234"
+        editor.Family_email.Text = "green@church.test"
+        editor.File_Memo.Text = "Moved from Perth"
+        editor.Tool_Save.PerformClick()
+        Pump(500)
+        Dim id As Integer = CInt(Query("SELECT [Surname_ID] FROM [tbl_surname] WHERE [Surname] = 'Green'")(0)(0))
+        Console.WriteLine("SAVED " & Family_Line(id))
+        editor.Tool_Close.PerformClick()
+        Handler(menu, "MainMenu_Activated").Invoke(menu, {menu, EventArgs.Empty}) ' the main menu, shown again, is activated (Xvfb runs no window manager)
+        Pump(1000)
+        Console.WriteLine("ADDRESS " & String.Join("|", menu.Address_Book.Items.Cast(Of Object)))
+        ' Reopened as the program opens a family it found (pass1 2, pass2 its id).
+        pass1 = 2
+        pass2 = id
+        Dim again As New Editor
+        again.Show()
+        Pump(1000)
+        Console.WriteLine("REOPENED " & again.Surname.Text & "|" & again.Residential_street.Text & "|" & again.Family_Phone.Text & "|" &
+                          again.Family_email.Text & "|" & String.Join(",", again.Adult_list.Items.Cast(Of Object)) & "|" &
+                          String.Join(",", again.Child_list.Items.Cast(Of Object)) & "|" & again.File_Memo.Text)
+    End Sub
+
+    ''' <summary>The saved family read back from the database: surname, street, phone, email, adults, children.</summary>
+    Private Shared Function Family_Line(id As Integer) As String
+        Dim family = Query("SELECT [res_street], [phone], [family_email] FROM [tbl_address] WHERE [surname_id] = " & id)(0)
+        Dim people = Query("SELECT [Name], [Position1] FROM [tbl_people] WHERE [Surname_ID] = " & id & " ORDER BY [Position1]")
+        Return Query("SELECT [Surname] FROM [tbl_surname] WHERE [Surname_ID] = " & id)(0)(0) & "|" & String.Join("|", family) & "|" & String.Join(",", people.Where(Function(p) CInt(p(1)) <= 2).Select(Function(p) p(0))) &
+            "|" & String.Join(",", people.Where(Function(p) CInt(p(1)) > 2).Select(Function(p) p(0)))
+    End Function
+
+    ''' <summary>Answers Yes to the Editor's question whether a second name is an adult (the host answers the rest).</summary>
+    Private Shared Function Yes_To_Adult(window As Form) As Boolean
+        If window.GetType().Name <> "MessageBoxForm" Then Return False
+        Dim text = CStr(window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(window))
+        If text Is Nothing OrElse Not text.EndsWith("as an Adult") Then Return False
+        Dim yes As Button = window.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Yes")
+        window.BeginInvoke(New MethodInvoker(AddressOf yes.PerformClick))
+        Return True
+    End Function
+
+    ''' <summary>Types a given name into the Editor's name box and presses Enter.</summary>
+    Friend Shared Sub Type_Name(editor As Editor, name As String)
+        editor.Enter_Name.Text = name
+        Handler(editor, "Enter_Name_KeyDown").Invoke(editor, {editor.Enter_Name, New KeyEventArgs(Keys.Enter)})
+        Pump(300)
+    End Sub
+
+    ''' <summary>Chooses an entry of a main-menu list and double-clicks it, as a user starts a job.</summary>
+    Friend Shared Sub Choose(menu As MainMenu, list As ListBox, entry As String)
+        list.SelectedIndex = list.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString() = entry)
+        Handler(menu, "menu_List0_DoubleClick").Invoke(menu, {list, EventArgs.Empty})
+        Pump(1500)
+    End Sub
+
+    Friend Shared Function Handler(form As Object, name As String) As MethodInfo
+        Return form.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+    End Function
+
+    Friend Shared Sub Pump(ms As Integer)
+        For i As Integer = 1 To ms \ 50
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Next
+    End Sub
+
+    ''' <summary>Rows of a query on the family database the program has open.</summary>
+    Friend Shared Function Query(sql As String) As List(Of Object())
+        Dim rows As New List(Of Object())
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Church_Path & Family_DB)
+            con.Open()
+            Using reader = New OleDb.OleDbCommand(sql, con).ExecuteReader()
+                While reader.Read()
+                    Dim row(reader.FieldCount - 1) As Object
+                    reader.GetValues(row)
+                    rows.Add(row)
+                End While
+            End Using
+        End Using
+        Return rows
+    End Function
+
+    Friend Shared Function Line(output As String, head As String) As String
+        Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).LastOrDefault(Function(l) l.StartsWith(head & " "))
+    End Function
+End Class
