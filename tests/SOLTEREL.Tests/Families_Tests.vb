@@ -52,6 +52,62 @@ Public Class Families_Tests
                           String.Join(",", again.Child_list.Items.Cast(Of Object)) & "|" & again.File_Memo.Text)
     End Sub
 
+    <Fact>
+    Public Sub Search_For_a_Family_finds_by_given_name_opens_edits_saves_and_navigates()
+        Dim root As String = Nothing
+        Dim output As String = Start_Tests.Start_Program(root, GetType(Families_Tests).FullName & " Search_Family", {"Smith", "John", "Mary"}, {"Brown", "Ann"})
+        Assert.Contains("MESSAGE Please select a family file to open first", output) ' Open with no family chosen
+        Assert.Contains("FOUND Smith", output)
+        Assert.Contains("OPENED Smith|John,Mary", output)
+        Assert.Contains("SAVED 555 9876", output)
+        Assert.Contains("MESSAGE Unable to Move Forward as this is the last family file", output)
+        Assert.Contains("PREVIOUS Brown|Ann", output)
+        Assert.Contains("NEXT Smith|John,Mary|555 9876", output)
+        Assert.DoesNotContain("ERROR", output)
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>The job "Search For a Family": the search window finds Mary and opens her family in the Editor.</summary>
+    Public Shared Sub Search_Family(menu As MainMenu)
+        Dim searched As Boolean = False
+        Start_Host.Start_Host.Job_Answer =
+            Function(window As Form) As Boolean
+                Dim search = TryCast(window, Editor_Search)
+                If search Is Nothing Then Return False
+                If Not searched Then
+                    searched = True
+                    search.BeginInvoke(New MethodInvoker(
+                        Sub()
+                            search.Available_Members.SelectedIndex = -1
+                            search.btn_address_open.PerformClick() ' nothing chosen yet
+                            search.Find.Text = "mary"
+                            search.btn_search.PerformClick()
+                            Console.WriteLine("FOUND " & search.Available_Members.Text)
+                            search.btn_address_open.PerformClick()
+                        End Sub))
+                Else
+                    search.BeginInvoke(New MethodInvoker(AddressOf search.Close)) ' the search found nothing to open
+                End If
+                Return True
+            End Function
+        Choose(menu, menu.menu_List0, "Search For a Family")
+        Start_Host.Start_Host.Job_Answer = Nothing
+        Dim editor As Editor = Application.OpenForms.OfType(Of Editor)().First()
+        Console.WriteLine("OPENED " & editor.Surname.Text & "|" & String.Join(",", editor.Adult_list.Items.Cast(Of Object)))
+        editor.Family_Phone.Text = "555 9876"
+        editor.Tool_Save.PerformClick()
+        Pump(500)
+        Console.WriteLine("SAVED " & Query("SELECT [phone] FROM [tbl_address] WHERE [surname_id] = 1")(0)(0).ToString())
+        editor.Tool_Next.PerformClick() ' Smith is the last family
+        Pump(500)
+        editor.Tool_Previous.PerformClick()
+        Pump(1000)
+        Console.WriteLine("PREVIOUS " & editor.Surname.Text & "|" & String.Join(",", editor.Adult_list.Items.Cast(Of Object)))
+        editor.Tool_Next.PerformClick()
+        Pump(1000)
+        Console.WriteLine("NEXT " & editor.Surname.Text & "|" & String.Join(",", editor.Adult_list.Items.Cast(Of Object)) & "|" & editor.Family_Phone.Text)
+    End Sub
+
     ''' <summary>The saved family read back from the database: surname, street, phone, email, adults, children.</summary>
     Private Shared Function Family_Line(id As Integer) As String
         Dim family = Query("SELECT [res_street], [phone], [family_email] FROM [tbl_address] WHERE [surname_id] = " & id)(0)

@@ -4910,8 +4910,10 @@ CREATE VIEW [qry_ministry_load] AS
 
 CREATE VIEW [qry_move_up_down] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Condition] AS [Condition]
-    FROM [tbl_surname] AS t0;
+        t0.[Condition] AS [Condition],
+        t0.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [surname_id]
+    FROM [tbl_surname] AS t0 ORDER BY t0.[Surname], t0.[Surname_ID];
 
 CREATE VIEW [qry_occupation_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6005,17 +6007,42 @@ CREATE VIEW [qry_roster_view_date_load] AS
 
 CREATE VIEW [qry_search_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
-        t0.[surname_id] AS [surname_id]
-    FROM [tbl_group] AS t0;
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Surname_ID] AS [surname_id],
+        t1.[Surname] AS [surname],
+        t2.[middle_name] AS [middle_name],
+        t2.[other_surname] AS [other_surname],
+        t2.[Business_Email] AS [business_email],
+        t2.[business_fax] AS [business_fax],
+        t2.[Business_Phone] AS [business_phone],
+        t2.[Mobile_Phone] AS [Mobile_phone],
+        t2.[Personal_Email] AS [Personal_email],
+        t3.[Family_email] AS [family_email],
+        t3.[family_fax] AS [family_fax],
+        t3.[phone] AS [phone],
+        t3.[post_country] AS [post_country],
+        t3.[post_state] AS [post_state],
+        t3.[post_street] AS [post_street],
+        t3.[post_street2] AS [post_street2],
+        t3.[res_country] AS [res_country],
+        t3.[res_map] AS [res_map],
+        t3.[res_state] AS [res_state],
+        t3.[res_street] AS [res_street],
+        t3.[res_street2] AS [res_street2]
+    FROM ((([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_address] AS t3 ON t0.[Surname_ID] = t3.[surname_id]) ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_search_names] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Name] AS [Name],
-        t0.[Person_id] AS [Person_id],
-        t0.[surname] AS [surname],
-        t0.[Surname_id] AS [Surname_id]
-    FROM [tbl_alert_venue] AS t0;
+        t0.[Person_ID] AS [Person_ID],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Surname_ID] AS [surname_id],
+        t1.[Surname] AS [surname],
+        t2.[middle_name] AS [middle_name],
+        t2.[other_surname] AS [other_surname]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_sign_1_online_parent_pickup_online_students] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
