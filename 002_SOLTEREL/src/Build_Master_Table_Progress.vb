@@ -36,7 +36,7 @@ Public Class Build_Master_Table_Progress
             Format_Sql_Memory = SqlCall
             ' This stops before loading when the query was flagged too complex.
             If Sql_Too_Complex = -1 Then
-                Dispose()
+                Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
                 Exit Sub
             End If
 
@@ -47,7 +47,7 @@ Public Class Build_Master_Table_Progress
             Loop
 
             Me.TopMost = False
-            Me.Dispose()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
 
         Catch ex As Exception
             Dim Extra_Info As String = ""
