@@ -4503,9 +4503,11 @@ CREATE VIEW [qry_legend_group] AS
         t0.[Group_ID] AS [Group_ID],
         t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[Surname] AS [Surname],
-        t0.[surname_id] AS [surname_id]
-    FROM (([tbl_group] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+        t1.[Surname_ID] AS [surname_id]
+    FROM (([tbl_group] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_legend_individual_dates] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
