@@ -101,11 +101,11 @@ Public Class School_Year_Update
                 new_time = CInt(timer())
             Loop
             System.Windows.Forms.Application.DoEvents()
-            Call Me.Dispose()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
         Catch ex As Exception
             Dim add_on As String = ""
             Call err("School year update", ex, add_on, 0)
-            Call Me.Dispose()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
         End Try
 
     End Sub
