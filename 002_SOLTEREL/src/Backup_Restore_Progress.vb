@@ -1,6 +1,7 @@
 ''' <summary>
 ''' One-shot progress window. zipp.Mode 1 stages files with prepare_backup and then zips them; any
-''' other mode extracts and restores. The form disposes itself on every path.
+''' other mode extracts and restores. The form closes itself on every path (Mono's ShowDialog fails on a
+''' form disposed inside its own Shown), and the next showing runs afresh.
 ''' </summary>
 Public Class Backup_Restore_Progress
     ''' <summary>
@@ -32,6 +33,7 @@ Public Class Backup_Restore_Progress
         ' Clearing the flag on close means the cloud host files are gathered only in the run where
         ' the flag was set.
         Remote_Upload_Active = 0
+        loaded = 0
     End Sub
 
     Private Sub Zip_Progress_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -215,7 +217,7 @@ Public Class Backup_Restore_Progress
                     ' -1 means staging failed and err has already reported it, so nothing is
                     ' zipped.
                     If prepare_backup() = -1 Then
-                        Me.Dispose()
+                        Me.Close()
                         Exit Sub
                     End If
                     compress_file()
@@ -223,11 +225,11 @@ Public Class Backup_Restore_Progress
                     extract_file()
                 End If
                 CursorFree()
-                Me.Dispose()
+                Me.Close()
             End If
         Catch ex As Exception
             err("Backup/Restore", ex, "", 0)
-            Me.Dispose()
+            Me.Close()
         End Try
     End Sub
     ''' <summary>

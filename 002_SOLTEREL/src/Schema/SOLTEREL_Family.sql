@@ -207,7 +207,8 @@ CREATE TABLE [tbl_audio_note] (
 
 CREATE TABLE [tbl_backup_archive] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [backup_date] DATETIME
+    [backup_date] DATETIME,
+    [backup_where] TEXT
 );
 
 CREATE TABLE [tbl_careplus_application_details] (
