@@ -88,7 +88,8 @@ Module Jobs_Host
                 ' First Restore with no archive chosen (the code asks for one), then the newest.
                 Later(window, Sub()
                                   Dim archives = Find(Of ListBox)(window, "HD")
-                                  window.Activate() ' the list fills when the window is first activated (a click on it; Xvfb has no window manager)
+                                  ' The list fills when the window is first activated: Xvfb has no window manager to activate it.
+                                  GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {EventArgs.Empty})
                                   For wait As Integer = 1 To 30
                                       If archives.Items.Count > 0 Then Exit For
                                       Pump(1)
