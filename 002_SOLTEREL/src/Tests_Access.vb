@@ -2,3 +2,4 @@
 <Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("SOLTEREL.Tests")>
 <Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("Start_Host")>
 <Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("Visit_Roll_Roster_Host")>
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("Jobs_Host")>

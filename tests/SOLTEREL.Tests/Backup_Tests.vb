@@ -1,0 +1,16 @@
+''' <summary>Issue 25: backup, restore, clearance, export, smartphone, date alerts and upload.</summary>
+Public Class Backup_Tests
+
+    <Fact>
+    Public Sub Backup_Data_to_the_hard_drive_writes_the_archive_and_records_where()
+        Using run As New Job_Host_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            Dim backup As String = run.Run("backup")
+            Assert.False(backup.Contains("ERROR"), backup)
+            Assert.True(backup.Contains("MESSAGE Success - The Pastoral Care data has been saved to the hard drive"), backup)
+            Assert.True(IO.File.Exists(run.Data & "Training/Backup1/" & Backup_file), backup) ' the first free rotation slot
+            Dim recorded = Job_Host_Run.Query(run.Family_File, "SELECT [backup_where] FROM [tbl_backup_archive]")
+            Assert.Single(recorded)
+            Assert.EndsWith("Backup1\" & Backup_file, CStr(recorded(0)(0)))
+        End Using
+    End Sub
+End Class
