@@ -884,7 +884,6 @@ Partial Class A_Venue_Booking
         Me.TabPage1.Controls.Add(Me.Label1)
         Me.TabPage1.Controls.Add(Me.Booking_Grid)
         Me.TabPage1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TabPage1.ImageKey = "(none)"
         Me.TabPage1.Location = New System.Drawing.Point(4, 24)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Size = New System.Drawing.Size(1011, 618)
@@ -1551,20 +1550,6 @@ Partial Class A_Venue_Booking
         '
         Me.ImageList2.ImageStream = CType(resources.GetObject("ImageList2.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList2.TransparentColor = System.Drawing.Color.Transparent
-        Me.ImageList2.Images.SetKeyName(0, "Reports_closed.png")
-        Me.ImageList2.Images.SetKeyName(1, "Reports_open.png")
-        Me.ImageList2.Images.SetKeyName(2, "document.png")
-        Me.ImageList2.Images.SetKeyName(3, "active_document.png")
-        Me.ImageList2.Images.SetKeyName(4, "View_All.png")
-        Me.ImageList2.Images.SetKeyName(5, "View_All_active.png")
-        Me.ImageList2.Images.SetKeyName(6, "Address3.png")
-        Me.ImageList2.Images.SetKeyName(7, "Address3_active.png")
-        Me.ImageList2.Images.SetKeyName(8, "custom_Report.png")
-        Me.ImageList2.Images.SetKeyName(9, "custom_Report_active.png")
-        Me.ImageList2.Images.SetKeyName(10, "letter.png")
-        Me.ImageList2.Images.SetKeyName(11, "letter_active.png")
-        Me.ImageList2.Images.SetKeyName(12, "Analysis.png")
-        Me.ImageList2.Images.SetKeyName(13, "Analysis_active.png")
         '
         'A_Venue_Booking
         '

@@ -249,7 +249,6 @@ Partial Class CarePlus_Setup
         Me.TabPage1.Controls.Add(Me.Compliance_p_add)
         Me.TabPage1.Controls.Add(Me.Compliance_in)
         Me.TabPage1.Controls.Add(Me.Compliance)
-        Me.TabPage1.ImageKey = "(none)"
         Me.TabPage1.Location = New System.Drawing.Point(4, 24)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Size = New System.Drawing.Size(747, 384)

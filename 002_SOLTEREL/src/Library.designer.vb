@@ -517,7 +517,6 @@ Partial Class Library
         'TabPage1
         '
         Me.TabPage1.Controls.Add(Me.setup_panel)
-        Me.TabPage1.ImageKey = "(none)"
         Me.TabPage1.Location = New System.Drawing.Point(4, 24)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Size = New System.Drawing.Size(1000, 607)
@@ -1447,20 +1446,6 @@ Partial Class Library
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
-        Me.ImageList1.Images.SetKeyName(0, "Reports_closed.png")
-        Me.ImageList1.Images.SetKeyName(1, "Reports_open.png")
-        Me.ImageList1.Images.SetKeyName(2, "document.png")
-        Me.ImageList1.Images.SetKeyName(3, "active_document.png")
-        Me.ImageList1.Images.SetKeyName(4, "View_All.png")
-        Me.ImageList1.Images.SetKeyName(5, "View_All_active.png")
-        Me.ImageList1.Images.SetKeyName(6, "Address3.png")
-        Me.ImageList1.Images.SetKeyName(7, "Address3_active.png")
-        Me.ImageList1.Images.SetKeyName(8, "custom_Report.png")
-        Me.ImageList1.Images.SetKeyName(9, "custom_Report_active.png")
-        Me.ImageList1.Images.SetKeyName(10, "letter.png")
-        Me.ImageList1.Images.SetKeyName(11, "letter_active.png")
-        Me.ImageList1.Images.SetKeyName(12, "Analysis.png")
-        Me.ImageList1.Images.SetKeyName(13, "Analysis_active.png")
         '
         'ToolStripMenuItem6
         '

@@ -105,7 +105,6 @@ Partial Class Registry_setup
         Me.TabPage1.Controls.Add(Me.btn_Add)
         Me.TabPage1.Controls.Add(Me.Comittment_in)
         Me.TabPage1.Controls.Add(Me.Commitment)
-        Me.TabPage1.ImageKey = "(none)"
         Me.TabPage1.Location = New System.Drawing.Point(4, 47)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Size = New System.Drawing.Size(312, 329)

@@ -1,0 +1,38 @@
+Imports SOLTEREL
+
+''' <summary>The steps of each job, after its area is open (job.txt's second line names the job, the lines after it its input).</summary>
+Module Area_Steps
+    Public Sub Run(job As String())
+        If job.Length < 2 Then Return
+        Select Case job(1)
+            Case "marriage" : Marriages(job.Skip(2).ToArray())
+        End Select
+    End Sub
+
+    ''' <summary>Answers a dialog that a job's step opens; False closes it.</summary>
+    Public Function Answer(window As Form) As Boolean
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Registry: each input line a wedding (groom surname|given|bride surname|given|date|witness 1|witness 2) entered on
+    ''' the Marriage tab and saved with New (the tab is then cleared for the next); the last one saved with Save.
+    ''' </summary>
+    Private Sub Marriages(weddings As String())
+        Dim form = Opened(Of Registry_Church)()
+        form.btn_Marriage.PerformClick()
+        For i As Integer = 0 To weddings.Length - 1
+            Dim w = weddings(i).Split("|"c)
+            form.Groom_Surname.Text = w(0) : form.Groom_Given.Text = w(1)
+            form.Bride_Surname.Text = w(2) : form.Bride_Given.Text = w(3)
+            form.Marriage_date.Text = w(4)
+            form.Marriage_Witness1.Text = w(5) : form.Marriage_Witness2.Text = w(6)
+            If i < weddings.Length - 1 Then form.Tool_New.PerformClick() Else form.ToolButton_Save.PerformClick()
+            Pump(2)
+            Say("SAVED " & i & " tab " & form.Registry_Main_Tab.SelectedIndex & " groom '" & form.Groom_Surname.Text & "'")
+        Next
+        form.Tool_Previous.PerformClick()
+        Pump(2)
+        Say("PREVIOUS " & form.Groom_Surname.Text & " & " & form.Bride_Surname.Text & " " & form.Marriage_Witness1.Text)
+    End Sub
+End Module

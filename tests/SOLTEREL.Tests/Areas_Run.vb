@@ -1,0 +1,105 @@
+Imports SOLTEREL
+Imports FilePath = System.IO.Path
+
+''' <summary>
+''' Issues 17-21: a fresh installation as Start_Tests lays it out (the program's files and master\, local_data_drive.dat,
+''' the data folders, a new installation that the host answers Evaluation), with families in the training database that
+''' the start opens; Run starts 002 in Areas_Host, opens one main-menu area and works the job's steps there.
+''' </summary>
+Public Class Areas_Run
+    Implements IDisposable
+    Public ReadOnly Root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
+    Public ReadOnly App As String = Root & "app/"
+    Public ReadOnly Data As String = Root & "data/Pastoral_Care_14_Data/"
+
+    ''' <summary>Each family: its surname, then its members' given names.</summary>
+    Public Sub New(ParamArray families As String()())
+        Set_Startup_Values()
+        Directory.CreateDirectory(App & "master")
+        For Each file In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.EndsWith(".exe"))
+            IO.File.Copy(file, App & FilePath.GetFileName(file))
+        Next
+        For Each file In Directory.GetFiles(FilePath.Combine(AppDomain.CurrentDomain.BaseDirectory, "master"), "*.Pas")
+            IO.File.Copy(file, App & "master/" & FilePath.GetFileName(file))
+        Next
+        Process.Start("ln", "-s master " & App & "Master").WaitForExit()
+        IO.File.WriteAllText(App & "local_data_drive.dat", Root & "data/")
+        For Each folder In {"Local_settings", "Global", "Church1", "Training/Global"}
+            Directory.CreateDirectory(Data & folder)
+        Next
+        For Each spelling In {"Local_Settings", "local_settings"}
+            Process.Start("ln", "-s Local_settings " & Data & spelling).WaitForExit()
+        Next
+        Dim rec As Integer = FreeFile()
+        FileOpen(rec, Data & "Local_settings/Initial.Rec", OpenMode.Binary)
+        FilePut(rec, Edition_New, 1)
+        FileClose(rec)
+        IO.File.WriteAllLines(Data & "Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
+        IO.File.Copy(App & "master/" & Family_DB, Family_File)
+        Dim person As Integer = 0
+        For family As Integer = 0 To families.Length - 1
+            Execute("INSERT INTO [tbl_address] ([surname_id]) VALUES (?)", family + 1)
+            For member As Integer = 1 To families(family).Length - 1
+                person += 1
+                Execute("INSERT INTO [tbl_people] ([Surname_ID], [Person_ID], [Name], [Position1], [Active]) VALUES (?, ?, ?, ?, 1)", family + 1, person, families(family)(member), member)
+                Execute("INSERT INTO [tbl_personal_details] ([Person_ID], [Surname]) VALUES (?, ?)", person, families(family)(0))
+            Next
+        Next
+    End Sub
+
+    ''' <summary>The training database, which the start opens.</summary>
+    Public ReadOnly Property Family_File As String
+        Get
+            Return Data & "Training/" & Family_DB
+        End Get
+    End Property
+
+    ''' <summary>Opens main-menu entry <paramref name="entry"/> in the host, works the job's steps, and returns what it printed.</summary>
+    Public Function Run(entry As Integer, ParamArray steps As String()) As String
+        IO.File.WriteAllLines(App & "job.txt", {CStr(entry)}.Concat(steps))
+        Dim start As New ProcessStartInfo("mono", """" & App & "Areas_Host.exe""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = App}
+        start.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using host As Process = Process.Start(start)
+            Dim output As String = host.StandardOutput.ReadToEnd()
+            host.WaitForExit(120000)
+            Return output
+        End Using
+    End Function
+
+    ''' <summary>The rows a query of the training database returns.</summary>
+    Public Function Query(sql As String, ParamArray values() As Object) As List(Of Object())
+        Dim rows As New List(Of Object())
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Family_File)
+            con.Open()
+            Using command As New OleDb.OleDbCommand(sql, con)
+                For Each value In values
+                    command.Parameters.AddWithValue("?", value)
+                Next
+                Using reader = command.ExecuteReader()
+                    While reader.Read()
+                        Dim row(reader.FieldCount - 1) As Object
+                        reader.GetValues(row)
+                        rows.Add(row)
+                    End While
+                End Using
+            End Using
+        End Using
+        Return rows
+    End Function
+
+    Public Sub Execute(sql As String, ParamArray values() As Object)
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Family_File)
+            con.Open()
+            Using command As New OleDb.OleDbCommand(sql, con)
+                For Each value In values
+                    command.Parameters.AddWithValue("?", value)
+                Next
+                command.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Root, True)
+    End Sub
+End Class
