@@ -2126,6 +2126,7 @@ Partial Class Registry_Church
         Me.Registry_Main_Tab.Location = New System.Drawing.Point(392, 1340)
         Me.Registry_Main_Tab.Size = New System.Drawing.Size(180, 150)
         Me.Registry_Main_Tab.Name = "Registry_Main_Tab"
+        Me.Registry_Main_Tab.TabPages.AddRange({New System.Windows.Forms.TabPage("Commitment"), New System.Windows.Forms.TabPage("Marriage"), New System.Windows.Forms.TabPage("Funeral"), New System.Windows.Forms.TabPage("Reports")})
         '
         'TabPage1
         '

@@ -24,7 +24,7 @@ Public Class Areas_Run
         Next
         Process.Start("ln", "-s master " & App & "Master").WaitForExit()
         IO.File.WriteAllText(App & "local_data_drive.dat", Root & "data/")
-        For Each folder In {"Local_settings", "Global", "Church1", "Training/Global"}
+        For Each folder In {"Local_settings", "Global", "Church1", "Training/Global", "Training/Letter"} ' the installation's folders, with the training letters' one
             Directory.CreateDirectory(Data & folder)
         Next
         For Each spelling In {"Local_Settings", "local_settings"}
