@@ -4168,6 +4168,8 @@ CREATE VIEW [qry_registry_connect_people] AS
         t0.[Decease] AS [Decease],
         t0.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);

@@ -2,15 +2,23 @@ Imports SOLTEREL
 
 ''' <summary>The steps of each job, after its area is open (job.txt's second line names the job, the lines after it its input).</summary>
 Module Area_Steps
+    Private scans As String()
+
     Public Sub Run(job As String())
         If job.Length < 2 Then Return
         Select Case job(1)
             Case "marriage" : Marriages(job.Skip(2).ToArray())
+            Case "lend" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
+            Case "return" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
         End Select
     End Sub
 
     ''' <summary>Answers a dialog that a job's step opens; False closes it.</summary>
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
+            window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
+            Return True
+        End If
         Return False
     End Function
 
@@ -34,5 +42,21 @@ Module Area_Steps
         form.Tool_Previous.PerformClick()
         Pump(2)
         Say("PREVIOUS " & form.Groom_Surname.Text & " & " & form.Bride_Surname.Text & " " & form.Marriage_Witness1.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Library: each scan (a bar code such as 12P or 7X) typed into the window's bar code entry, then Enter, as a scanner
+    ''' types it; prints the person and asset lines the window shows after each, then closes it.
+    ''' </summary>
+    Private Sub Scan(window As Form)
+        Dim press = window.GetType().GetMethods(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(m) m.Name.StartsWith("bar_entry_KeyPress") AndAlso m.GetParameters().Length = 2)
+        Dim shown = Function(name As String) CType(window.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public)?.GetValue(window), Control)?.Text
+        For Each code In scans
+            For Each c In code & vbCr
+                press.Invoke(window, {window, New KeyPressEventArgs(c)})
+            Next
+            Say("SCAN " & code & " | " & shown("last_person") & " | " & shown("last_asset"))
+        Next
+        window.Close()
     End Sub
 End Module
