@@ -1,0 +1,140 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 11: starts 002 as Start_Host does (Evaluation, then Enter Pastoral Care), then opens each form
+''' whose layout was written from its menu entry (the main menu's; for a form that an area's entry opens,
+''' what that entry's handler does, as the areas Rosters, Export and Class_Room_Manager do not open here yet) and uses its close control, whose handler was joined. Prints OPENED and CLOSED (True
+''' when the close control's handler closed the form) for each, and ERROR for an error the program reports.
+''' Message boxes are answered No or OK, other dialogs are closed.
+''' </summary>
+Module Layouts_Host
+    Private Target As String = ""
+    Private Handled As Boolean
+    Private Shown As Form
+    Private Clicked_At As Date
+
+    Private ReadOnly Entries As New List(Of KeyValuePair(Of String, Action)) From {
+        Entry("A_Main_Email_control", Sub() Main_Menu_Activate_Program(11)),
+        Entry("Custom_Letter", Sub() Main_Menu_Activate_Program(23)),
+        Entry("Email_Signature_Designer", Sub() Main_Menu_Activate_Program(48)),
+        Entry("Registry_Church", Sub() Main_Menu_Activate_Program(39)),
+        Entry("Global_setup", Sub() Main_Menu_Activate_Program(33)),
+        Entry("Scribble_Pad", Sub() ToolBox_Scribble_Pad()),
+        Entry("Email_Reminder", Sub() Global.SOLTEREL.My.MyProject.Forms.Email_Reminder.ShowDialog()),
+        Entry("Email_Duty_Participants", Sub() Global.SOLTEREL.My.MyProject.Forms.Email_Duty_Participants.ShowDialog()),
+        Entry("Email_Roster", Sub() Global.SOLTEREL.My.MyProject.Forms.Email_Roster.ShowDialog()),
+        Entry("Export_Pin_Memo", Sub() Global.SOLTEREL.My.MyProject.Forms.Export_Pin_Memo.ShowDialog()),
+        Entry("Export_Notice", Sub() Global.SOLTEREL.My.MyProject.Forms.Export_Notice.ShowDialog()),
+        Entry("Bulk_Pickup_Email", Sub() Global.SOLTEREL.My.MyProject.Forms.Bulk_Pickup_Email.ShowDialog()),
+        Entry("Link_B_Student_Class_Pickup", Sub() Global.SOLTEREL.My.MyProject.Forms.Link_B_Student_Class_Pickup.ShowDialog()),
+        Entry("Format_Page", Sub()
+                                  Format_Window_Mode = 3
+                                  Global.SOLTEREL.My.MyProject.Forms.Format_Page.ShowDialog()
+                              End Sub),
+        Entry("Format_Plain_English", Sub() Global.SOLTEREL.My.MyProject.Forms.Format_Plain_English.ShowDialog()),
+        Entry("Editor_Family_Notes", Sub() Global.SOLTEREL.My.MyProject.Forms.Editor_Family_Notes.ShowDialog()),
+        Entry("B_Flexible_Email_Control", Sub()
+                                               Email_Mode = 11
+                                               Global.SOLTEREL.My.MyProject.Forms.B_Flexible_Email_Control.ShowDialog()
+                                           End Sub),
+        Entry("C_Flexible_Email_Control", Sub()
+                                               Email_Mode = 7
+                                               Global.SOLTEREL.My.MyProject.Forms.C_Flexible_Email_Control.ShowDialog()
+                                           End Sub)}
+
+    Private Function Entry(name As String, open As Action) As KeyValuePair(Of String, Action)
+        Return New KeyValuePair(Of String, Action)(name, open)
+    End Function
+
+    Sub Main(args As String())
+        ' A form that stays modal past its entry's time keeps the host from ending: stop it.
+        Dim watchdog As New Threading.Thread(Sub()
+                                                 Threading.Thread.Sleep(240000)
+                                                 Console.WriteLine("TIMEOUT " & Target)
+                                                 Environment.Exit(1)
+                                             End Sub) With {.IsBackground = True}
+        watchdog.Start()
+        Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+        AddHandler Application.ThreadException, Sub(s, e) Console.WriteLine("ERROR " & Target & " " & e.Exception.ToString().Replace(vbLf, " "))
+        Dim answer As New Timer With {.Interval = 300}
+        AddHandler answer.Tick, AddressOf Answer_Dialogs
+        answer.Start()
+        Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        menu.Show()
+        Pump(2000)
+        For Each item In Entries.Where(Function(en) args.Length = 0 OrElse args.Contains(en.Key))
+            Target = item.Key
+            Handled = False
+            Shown = Nothing
+            Try
+                item.Value.Invoke()
+            Catch ex As Exception
+                Console.WriteLine("ERROR " & Target & " " & ex.ToString().Replace(vbLf, " "))
+            End Try
+            For i As Integer = 1 To 100
+                If Handled AndAlso Shown Is Nothing Then Exit For
+                Pump(100)
+            Next
+            Pump(300)
+        Next
+        Console.Out.Flush()
+        Environment.Exit(0)
+    End Sub
+
+    Private Sub Pump(ms As Integer)
+        For i As Integer = 1 To ms \ 50
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Next
+    End Sub
+
+    Private Sub Answer_Dialogs(sender As Object, e As EventArgs)
+        ' The close control's handler had its time: the form is still there.
+        If Shown IsNot Nothing AndAlso Clicked_At <> Nothing AndAlso (Shown.IsDisposed OrElse Not Shown.Visible OrElse Now > Clicked_At.AddSeconds(4)) Then
+            Dim window As Form = Shown
+            Shown = Nothing
+            Console.WriteLine("CLOSED " & Target & " " & (window.IsDisposed OrElse Not window.Visible))
+            If Not window.IsDisposed Then window.Dispose()
+        End If
+        For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not window.Visible Then Continue For
+            If window.GetType().Name = Target AndAlso Not Handled Then
+                Handled = True
+                Shown = window
+                Clicked_At = Nothing
+                Console.WriteLine("OPENED " & Target)
+                window.BeginInvoke(New MethodInvoker(Sub() Use_Close_Control(window)))
+            ElseIf Not window.Modal OrElse window.GetType().Name = Target Then
+                Continue For
+            ElseIf TypeOf window Is A_Startup_Mode Then
+                window.BeginInvoke(New MethodInvoker(AddressOf CType(window, A_Startup_Mode).btn_Evaluation.PerformClick))
+            ElseIf TypeOf window Is R_Internet_Evaluation Then
+                window.BeginInvoke(New MethodInvoker(AddressOf CType(window, R_Internet_Evaluation).btn_Enter.PerformClick))
+            ElseIf TypeOf window Is General_Error Then
+                Console.WriteLine("ERROR " & Target & " " & PassA & ": " & PassB)
+                window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
+            ElseIf window.GetType().Name = "MessageBoxForm" Then
+                Dim text = window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(window)
+                Console.WriteLine("MESSAGE " & Target & " " & Replace(Replace(CStr(text), vbCr, " "), vbLf, " "))
+                Dim no As Button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "No")
+                If no Is Nothing Then no = window.Controls.OfType(Of Button).FirstOrDefault()
+                window.BeginInvoke(New MethodInvoker(AddressOf no.PerformClick))
+            Else
+                window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
+            End If
+        Next
+    End Sub
+
+    ''' <summary>The form's own close control (a tool strip button or a button), as a user presses it.</summary>
+    Private Sub Use_Close_Control(window As Form)
+        Clicked_At = Now
+        For Each control In {"ToolStripButton_Close", "Btn_Close", "btn_button"}
+            Dim found = window.GetType().GetProperty(control, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.IgnoreCase)
+            If found Is Nothing Then Continue For
+            Dim item As Object = found.GetValue(window)
+            item.PerformClick()
+
+            Exit For
+        Next
+    End Sub
+End Module

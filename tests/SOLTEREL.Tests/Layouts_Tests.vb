@@ -1,0 +1,76 @@
+Imports SOLTEREL
+Imports FilePath = System.IO.Path
+
+''' <summary>
+''' Issue 11: the forms whose layouts were written open from their menu entries without an error, and
+''' their close control's joined handler closes them. One run of Layouts_Host (002's own start on a fresh
+''' data folder, as in Start_Tests) opens them all; each form is one case.
+''' </summary>
+Public Class Layouts_Tests
+
+    Private Shared ReadOnly Output As New Lazy(Of String())(AddressOf Run_Host)
+
+    Private Shared Function Run_Host() As String()
+        Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
+        Dim app As String = root & "app/"
+        Dim data As String = root & "data/Pastoral_Care_14_Data/"
+        Directory.CreateDirectory(app & "master")
+        For Each file In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.EndsWith(".exe"))
+            IO.File.Copy(file, app & FilePath.GetFileName(file))
+        Next
+        For Each file In Directory.GetFiles(FilePath.Combine(AppDomain.CurrentDomain.BaseDirectory, "master"), "*.Pas")
+            IO.File.Copy(file, app & "master/" & FilePath.GetFileName(file))
+        Next
+        Process.Start("ln", "-s master " & app & "Master").WaitForExit()
+        IO.File.WriteAllText(app & "local_data_drive.dat", root & "data/")
+        For Each folder In {"Local_settings", "Global", "Church1", "Training/Global", "Training/letter", "Training/Logo"}
+            Directory.CreateDirectory(data & folder)
+        Next
+        For Each spelling In {"Local_Settings", "local_settings"}
+            Process.Start("ln", "-s Local_settings " & data & spelling).WaitForExit()
+        Next
+        Set_Startup_Values()
+        Dim rec As Integer = FreeFile()
+        FileOpen(rec, data & "Local_settings/Initial.Rec", OpenMode.Binary)
+        FilePut(rec, Edition_New, 1)
+        FileClose(rec)
+        IO.File.WriteAllLines(data & "Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
+        IO.File.Copy(app & "master/" & Family_DB, data & "Training/" & Family_DB)
+
+        Dim start As New ProcessStartInfo("mono", """" & app & "Layouts_Host.exe""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = app}
+        start.EnvironmentVariables("MONO_IOMAP") = "all"
+        Dim text As String
+        Using host As Process = Process.Start(start)
+            text = host.StandardOutput.ReadToEnd()
+            host.WaitForExit(300000)
+        End Using
+        Directory.Delete(root, True)
+        Return text.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    <Theory>
+    <InlineData("A_Main_Email_control")>
+    <InlineData("B_Flexible_Email_Control")>
+    <InlineData("Bulk_Pickup_Email")>
+    <InlineData("C_Flexible_Email_Control")>
+    <InlineData("Custom_Letter")>
+    <InlineData("Editor_Family_Notes")>
+    <InlineData("Email_Duty_Participants")>
+    <InlineData("Email_Reminder")>
+    <InlineData("Email_Roster")>
+    <InlineData("Email_Signature_Designer")>
+    <InlineData("Export_Notice")>
+    <InlineData("Export_Pin_Memo")>
+    <InlineData("Format_Page")>
+    <InlineData("Format_Plain_English")>
+    <InlineData("Global_setup")>
+    <InlineData("Link_B_Student_Class_Pickup")>
+    <InlineData("Registry_Church")>
+    <InlineData("Scribble_Pad")>
+    Public Sub Form_opens_from_its_menu_entry_and_its_close_control_closes_it(form As String)
+        Dim lines As String() = Output.Value
+        Assert.Contains("OPENED " & form, lines)
+        Assert.Empty(lines.Where(Function(l) l.StartsWith("ERROR " & form & " ")))
+        Assert.Contains("CLOSED " & form & " True", lines)
+    End Sub
+End Class
