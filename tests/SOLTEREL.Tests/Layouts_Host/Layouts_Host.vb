@@ -98,7 +98,7 @@ Module Layouts_Host
         End If
         For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not window.Visible Then Continue For
-            If window.GetType().Name = Target AndAlso Not Handled Then
+            If window.GetType().Name = Target AndAlso Not Handled AndAlso window.Enabled Then ' no message box of its own on top
                 Handled = True
                 Shown = window
                 Clicked_At = Nothing
