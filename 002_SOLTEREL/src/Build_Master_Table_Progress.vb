@@ -47,7 +47,7 @@ Public Class Build_Master_Table_Progress
             Loop
 
             Me.TopMost = False
-            Me.Dispose()
+            Me.Close() ' Close, not Dispose: Mono's ShowDialog throws on a dialog disposed in its own Shown
 
         Catch ex As Exception
             Dim Extra_Info As String = ""
