@@ -77,7 +77,7 @@ Public Class Email_Load_Progress
             End Select
             If maximum < 1 Then
                 MsgBox("There are no people to load", MsgBoxStyle.Information, PC)
-                Me.Dispose()
+                BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
                 Exit Sub
             End If
             CursorBusy()
@@ -240,7 +240,7 @@ Public Class Email_Load_Progress
                 pass1 = 1
                 Viewer_People_Not_Loaded.ShowDialog()
             End If
-            Me.Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
         Catch ex As Exception
             Dim Mname As String = ""
             Call err("Email load progress shown event", ex, Mname, 0)

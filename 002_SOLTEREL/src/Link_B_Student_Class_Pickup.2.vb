@@ -42,7 +42,7 @@ Partial Public Class Link_B_Student_Class_Pickup
         If Format_tagging_on = True Then
             Format_Filters_Tagging.Dispose()
         End If
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a dialog disposed while it closes
     End Sub
 
     Private Sub Sign_Add_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

@@ -229,12 +229,12 @@ Public Class Sms_Create
                 DoEvents()
             End While
 
-            Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
             CursorFree()
         Catch ex As Exception
             errString = ""
             err("SMS send window shown", ex, errString, 0)
-            Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
         End Try
     End Sub
     ''' <summary>

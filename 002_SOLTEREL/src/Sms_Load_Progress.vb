@@ -100,7 +100,7 @@ Public Class Sms_Load_Progress
             ' Leaves before CursorBusy, so the cursor is never left busy on this path.
             If total < 1 Then
                 MsgBox("There are no people to load", vbInformation, Pc)
-                Me.Dispose()
+                BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
                 Exit Sub
             End If
             CursorBusy()
@@ -282,12 +282,12 @@ Next_Indiv:
                 End If
             End If
             ' Every path ends by disposing the form, the catch below included.
-            Me.Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
         Catch ex As Exception
 
             Dim cap As String = ""
             Error_Control.err("SMS load progress shown event", ex, cap, 0)
-            Me.Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
         End Try
 
     End Sub

@@ -49,6 +49,13 @@ Public Class Layouts_Tests
     End Function
 
     <Theory>
+    <InlineData("A_Main_Email_control")>
+    <InlineData("A_Main_Sms_Control")>
+    <InlineData("Custom_Letter")>
+    <InlineData("Email_Signature_Designer")>
+    <InlineData("Format_Page")>
+    <InlineData("Format_Plain_English")>
+    <InlineData("Link_B_Student_Class_Pickup")>
     <InlineData("Bulk_Pickup_Email")>
     <InlineData("Email_Duty_Participants")>
     <InlineData("Email_Reminder")>

@@ -14,15 +14,38 @@ Module Layouts_Host
     Private Clicked_At As Date
 
     Private ReadOnly Entries As New List(Of KeyValuePair(Of String, Action)) From {
-        Entry("Registry_Church", Sub() Main_Menu_Activate_Program(39)),
-        Entry("Global_setup", Sub() Main_Menu_Activate_Program(33)),
+        Entry("Registry_Church", Sub() Menu_Entry(39)),
+        Entry("Global_setup", Sub() Menu_Entry(33)),
         Entry("Scribble_Pad", Sub() ToolBox_Scribble_Pad()),
         Entry("Email_Reminder", Sub() Global.SOLTEREL.My.MyProject.Forms.Email_Reminder.ShowDialog()),
         Entry("Email_Duty_Participants", Sub() Global.SOLTEREL.My.MyProject.Forms.Email_Duty_Participants.ShowDialog()),
         Entry("Email_Roster", Sub() Global.SOLTEREL.My.MyProject.Forms.Email_Roster.ShowDialog()),
         Entry("Export_Pin_Memo", Sub() Global.SOLTEREL.My.MyProject.Forms.Export_Pin_Memo.ShowDialog()),
         Entry("Export_Notice", Sub() Global.SOLTEREL.My.MyProject.Forms.Export_Notice.ShowDialog()),
-        Entry("Bulk_Pickup_Email", Sub() Global.SOLTEREL.My.MyProject.Forms.Bulk_Pickup_Email.ShowDialog())}
+        Entry("Bulk_Pickup_Email", Sub() Global.SOLTEREL.My.MyProject.Forms.Bulk_Pickup_Email.ShowDialog()),
+        Entry("A_Main_Email_control", Sub() Menu_Entry(11)),
+        Entry("Custom_Letter", Sub() Menu_Entry(23)),
+        Entry("A_Main_Sms_Control", Sub() Menu_Entry(10)),
+        Entry("Email_Signature_Designer", Sub() Menu_Entry(48)),
+        Entry("Link_B_Student_Class_Pickup", Sub() Global.SOLTEREL.My.MyProject.Forms.Link_B_Student_Class_Pickup.ShowDialog()),
+        Entry("Format_Page", Sub()
+                                  Format_Window_Mode = 3
+                                  Global.SOLTEREL.My.MyProject.Forms.Format_Page.ShowDialog()
+                              End Sub),
+        Entry("Format_Plain_English", Sub() Global.SOLTEREL.My.MyProject.Forms.Format_Plain_English.ShowDialog())}
+
+    ''' <summary>A main-menu entry double-clicked in the menu list that holds it, as a user opens it.</summary>
+    Public Sub Menu_Entry(number As Integer)
+        Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        For Each list In {menu.menu_List0, menu.menu_List1, menu.menu_List2, menu.menu_List3}
+            For Each item As Common_ListItem.ItemData In list.Items
+                If item.Value1 <> number Then Continue For
+                list.SelectedItem = item
+                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
+                Return
+            Next
+        Next
+    End Sub
 
     Private Function Entry(name As String, open As Action) As KeyValuePair(Of String, Action)
         Return New KeyValuePair(Of String, Action)(name, open)
