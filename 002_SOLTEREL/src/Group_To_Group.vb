@@ -144,6 +144,7 @@ Public Class Group_To_Group
         Tool_Report.Enabled = False
 
         Group_Load.ShowDialog(Me)
+        Group_Load.Dispose()
 
         ToolStripButton_Link.Enabled = False
         All_label.Text = ""

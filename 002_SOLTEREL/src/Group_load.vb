@@ -6,9 +6,8 @@ Imports System.Data.Odbc
 ''' </summary>
 Public Class Group_Load
     Private Sub Group_Load_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' The form disposes itself as it closes, so each run needs a new instance, and nothing may
-        ' touch it after Close.
-        Me.Dispose()
+        ' Group_To_Group disposes the form once ShowDialog returns (Mono's ShowDialog throws on a dialog
+        ' disposed while it closes in its own Shown), so each run gets a new instance.
     End Sub
 
     Sub New()

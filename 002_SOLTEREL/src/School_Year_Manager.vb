@@ -30,7 +30,7 @@ Public Class School_Year_Manager
         loaded = 0
         Students.Rows.Clear()
         ' The living people with their family's surname and their school year.
-        OpenSV("SELECT s.[Surname], p.[Name], d.[School_Year], p.[Person_ID], p.[Surname_ID] FROM ([tbl_people] AS p INNER JOIN [tbl_surname] AS s ON p.[Surname_ID] = s.[Surname_ID]) " &
+        OpenSV("SELECT s.[Surname], p.[Name], p.[preferred_name], p.[Preferred_Name_hidden], d.[School_Year], p.[Person_ID], p.[Surname_ID] FROM ([tbl_people] AS p INNER JOIN [tbl_surname] AS s ON p.[Surname_ID] = s.[Surname_ID]) " &
                "INNER JOIN [tbl_personal_details] AS d ON p.[Person_ID] = d.[Person_ID] WHERE p.[Decease] = 0 ORDER BY s.[Surname], p.[Name];")
         For i = 0 To MaxRowSV
             Students.Rows.Add(ViewSV("Surname", i), ViewSV("Name", i), ViewSV("School_Year", i), ViewSV("Person_ID", i), ViewSV("Surname_ID", i), 0)

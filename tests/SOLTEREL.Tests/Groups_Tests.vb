@@ -50,4 +50,176 @@ Public Class Groups_Tests
         Families_Tests.Pump(500)
         Console.WriteLine("MEMBERS " & members.Replace(" Members:", ":"))
     End Sub
+
+    <Fact>
+    Public Sub Group_To_Group_links_the_groups_that_share_members_and_lists_a_members_groups()
+        Dim root As String = Nothing
+        Dim output As String = Start_Tests.Start_Program(root, GetType(Groups_Tests).FullName & " Group_To_Group_Job", {"Smith", "John", "Mary"}, {"Brown", "Ann"})
+        Assert.Contains("SELECTED (Individual Group) Bells|(Individual Group) Choir|(Individual Group) Youth", output)
+        Assert.Contains("RELATED Choir: (Individual Group) Youth", output) ' Bells shares no member with Choir
+        Assert.Contains("BOTH Smith Mary | YOUTH Smith John|Smith Mary", output)
+        Assert.Contains("MESSAGE Please select a persons name first", output) ' Link with no one chosen
+        Assert.Contains("LINK Smith Mary: (Individual Group) Choir|(Individual Group) Youth", output)
+        Assert.DoesNotContain("ERROR", output)
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>
+    ''' The job "Group To Group Relationship": Choir (Mary, Ann), Youth (Mary, John) and Bells (John) are loaded
+    ''' through Group_Selection; Choir relates to Youth through Mary, whose groups Link lists.
+    ''' </summary>
+    Public Shared Sub Group_To_Group_Job(menu As MainMenu)
+        For Each setup In {"1, 'Choir'", "2, 'Youth'", "3, 'Bells'"}
+            Families_Tests.Query("INSERT INTO [tbl_group_setup] ([Group_Id], [group1]) VALUES (" & setup & ")")
+        Next
+        For Each member In {"1, 2", "1, 3", "2, 2", "2, 1", "3, 1"}
+            Families_Tests.Query("INSERT INTO [tbl_group] ([Group_ID], [Person_ID]) VALUES (" & member & ")")
+        Next
+        Dim link As String = ""
+        Start_Host.Start_Host.Job_Answer =
+            Function(dialog As Form) As Boolean
+                If TypeOf dialog Is Group_Load Then Return True ' it closes itself when the groups are loaded
+                If Not First_Time(dialog) Then Return True
+                Dim choice = TryCast(dialog, Group_Selection)
+                If choice IsNot Nothing Then
+                    For i = 0 To choice.in_group.Items.Count - 1
+                        choice.in_group.SetItemChecked(i, True)
+                    Next
+                    choice.BeginInvoke(New MethodInvoker(AddressOf choice.btn_Load.PerformClick))
+                    Return True
+                End If
+                Dim groups = TryCast(dialog, Group_Link)
+                If groups Is Nothing Then Return False
+                link = String.Join("|", groups.Groups_a_part_off.Items.Cast(Of Object))
+                groups.BeginInvoke(New MethodInvoker(AddressOf groups.Btn_Close.PerformClick))
+                Return True
+            End Function
+        Families_Tests.Choose(menu, menu.menu_List1, "Group To Group Relationship")
+        Dim window As Group_To_Group = Application.OpenForms.OfType(Of Group_To_Group)().First()
+        window.ToolStripButton_Load.PerformClick()
+        Families_Tests.Pump(1500)
+        Console.WriteLine("SELECTED " & String.Join("|", window.Selected_Group.Items.Cast(Of Object).Select(Function(g) g.ToString()).OrderBy(Function(g) g)))
+        window.Selected_Group.SelectedIndex = window.Selected_Group.FindStringExact("(Individual Group) Choir")
+        Console.WriteLine("RELATED Choir: " & String.Join("|", window.Relationship_Group.Items.Cast(Of Object)))
+        window.Relationship_Group.SelectedIndex = 0
+        Console.WriteLine("BOTH " & String.Join("|", window.both_groups.Items.Cast(Of Object)) & " | YOUTH " & String.Join("|", window.All_members_Relationship.Items.Cast(Of Object).Select(Function(p) p.ToString()).OrderBy(Function(p) p)))
+        window.ToolStripButton_Link.Enabled = True ' as the list's focus enables it
+        window.ToolStripButton_Link.PerformClick()
+        Families_Tests.Pump(500)
+        window.both_groups.SelectedIndex = 0
+        window.ToolStripButton_Link.PerformClick()
+        Families_Tests.Pump(500)
+        Console.WriteLine("LINK " & window.both_groups.Text & ": " & link)
+    End Sub
+
+    <Fact>
+    Public Sub School_Year_Manager_moves_everyone_at_school_up_a_year_and_saves_the_years_changed()
+        Dim root As String = Nothing
+        Dim output As String = Start_Tests.Start_Program(root, GetType(Groups_Tests).FullName & " School_Year_Job", {"Smith", "John", "Mary"}, {"Brown", "Ann"})
+        Assert.Contains("LISTED Brown Ann 7|Smith John 3|Smith Mary 0", output)
+        Assert.Contains("KEPT Brown Ann 7|Smith John 3|Smith Mary 0", output) ' Next Year answered No
+        Assert.Contains("SAVED 1:4|2:1|3:8", output) ' Next Year, and Mary starting school by hand
+        Assert.Contains("REOPENED Brown Ann 8|Smith John 4|Smith Mary 1", output)
+        Assert.DoesNotContain("ERROR", output)
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>The job "School Year Manager": John in year 3, Ann in year 7, Mary not at school.</summary>
+    Public Shared Sub School_Year_Job(menu As MainMenu)
+        Families_Tests.Query("UPDATE [tbl_personal_details] SET [School_Year] = 3 WHERE [Person_ID] = 1")
+        Families_Tests.Query("UPDATE [tbl_personal_details] SET [School_Year] = 7 WHERE [Person_ID] = 3")
+        Families_Tests.Choose(menu, menu.menu_List1, "School Year Manager")
+        Dim window As School_Year_Manager = Application.OpenForms.OfType(Of School_Year_Manager)().First()
+        Dim years = Function() String.Join("|", window.Students.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value & " " & r.Cells(2).Value))
+        Console.WriteLine("LISTED " & years())
+        window.Btn_Next_Year.PerformClick() ' answered No
+        Families_Tests.Pump(500)
+        Console.WriteLine("KEPT " & years())
+        Start_Host.Start_Host.Job_Answer = Function(dialog) Answer_Yes(dialog, "Move everyone")
+        window.Btn_Next_Year.PerformClick()
+        Families_Tests.Pump(500)
+        Start_Host.Start_Host.Job_Answer = Function(dialog) TypeOf dialog Is School_Year_Update ' it closes itself when saved
+        window.Students.Rows(2).Cells(2).Value = 1
+        window.Btn_Save.PerformClick()
+        Families_Tests.Pump(1500)
+        Console.WriteLine("SAVED " & String.Join("|", Families_Tests.Query("SELECT [Person_ID], [School_Year] FROM [tbl_personal_details] ORDER BY [Person_ID]").Select(Function(r) r(0) & ":" & r(1))))
+        window.Btn_Close.PerformClick()
+        Families_Tests.Pump(500)
+        Families_Tests.Choose(menu, menu.menu_List1, "School Year Manager")
+        Console.WriteLine("REOPENED " & String.Join("|", Application.OpenForms.OfType(Of School_Year_Manager)().Last().Students.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value & " " & r.Cells(2).Value)))
+    End Sub
+
+    Private Shared ReadOnly answered As New HashSet(Of Form)
+
+    ''' <summary>True the first time a job's answer sees the dialog (the host asks again at each tick while it is open).</summary>
+    Friend Shared Function First_Time(dialog As Form) As Boolean
+        Return answered.Add(dialog)
+    End Function
+
+    ''' <summary>Answers Yes to the message box whose text starts so (the host answers the rest).</summary>
+    Friend Shared Function Answer_Yes(window As Form, start As String) As Boolean
+        If window.GetType().Name <> "MessageBoxForm" Then Return False
+        Dim text = CStr(window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(window))
+        If text Is Nothing OrElse Not text.StartsWith(start) Then Return False
+        Console.WriteLine("MESSAGE " & text)
+        Dim yes As Button = window.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Yes")
+        window.BeginInvoke(New MethodInvoker(AddressOf yes.PerformClick))
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub Group_History_Manager_shows_who_was_in_the_group_and_when()
+        Dim root As String = Nothing
+        Dim output As String = Start_Tests.Start_Program(root, GetType(Groups_Tests).FullName & " Group_History_Job", {"Smith", "John", "Mary"}, {"Brown", "Ann"})
+        Assert.Contains("MESSAGE To view the group history please select a group first", output)
+        Assert.Contains("GROUPS Choir|Youth", output)
+        Assert.Contains("FIND Choir|Smith Mary|Brown Ann", output)
+        Assert.Contains("HISTORY Choir: Smith Mary 01/05/2026 03/01/2026|Brown Ann 02/10/2026 ", output)
+        Assert.Contains("HISTORY Smith Mary: Choir 01/05/2026 03/01/2026|Youth 03/02/2026 ", output)
+        Assert.DoesNotContain("ERROR", output)
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>
+    ''' The job "Group History Manager": Mary was in Choir from January to March and then joined Youth; Ann joined
+    ''' Choir in February. The group's history, then Mary's, as Group_History shows them.
+    ''' </summary>
+    Public Shared Sub Group_History_Job(menu As MainMenu)
+        For Each setup In {"1, 'Choir'", "2, 'Youth'"}
+            Families_Tests.Query("INSERT INTO [tbl_group_setup] ([Group_Id], [group1]) VALUES (" & setup & ")")
+        Next
+        For Each stay In {"1, 1, 2, #2026-01-05#, #2026-03-01#", "2, 1, 3, #2026-02-10#, Null", "3, 2, 2, #2026-03-02#, Null"}
+            Families_Tests.Query("INSERT INTO [tbl_group_history] ([history_id], [group_id], [Person_id], [date_in], [date_out]) VALUES (" & stay & ")")
+        Next
+        Families_Tests.Query("INSERT INTO [tbl_group] ([Group_ID], [Person_ID]) VALUES (1, 2)")
+        Families_Tests.Query("INSERT INTO [tbl_group] ([Group_ID], [Person_ID]) VALUES (1, 3)")
+        Families_Tests.Choose(menu, menu.menu_List1, "Group History Manager")
+        Dim window As Group_History_Manager = Application.OpenForms.OfType(Of Group_History_Manager)().First()
+        Console.WriteLine("GROUPS " & String.Join("|", window.Group_List.Items.Cast(Of Object)))
+        window.Btn_History.PerformClick() ' no group chosen
+        Families_Tests.Pump(500)
+        Dim rows = Function(history As Group_History) String.Join("|", CType(history.Controls.Find("DataGridView1", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Format("{0} {1} {2}", r.Cells(0).Value, r.Cells(1).Value, r.Cells(2).Value)))
+        Start_Host.Start_Host.Job_Answer =
+            Function(dialog As Form) As Boolean
+                Dim history = TryCast(dialog, Group_History)
+                If history Is Nothing Then Return False
+                If Not First_Time(dialog) Then Return True
+                history.BeginInvoke(New MethodInvoker(
+                    Sub()
+                        Try
+                        Console.WriteLine("FIND " & String.Join("|", history.Record_Find.Items.Cast(Of Object)))
+                        Console.WriteLine("HISTORY " & history.Record_Find.Text & ": " & rows(history))
+                        history.Record_Find.SelectedIndex = 1
+                        Console.WriteLine("HISTORY " & history.Record_Find.Text & ": " & rows(history))
+                        history.Button2.PerformClick()
+                        Catch ex As Exception
+                        Console.WriteLine("ERROR answer " & ex.ToString())
+                        End Try
+                    End Sub))
+                Return True
+            End Function
+        window.Group_List.SelectedIndex = 0
+        window.Btn_History.PerformClick()
+        Families_Tests.Pump(500)
+    End Sub
 End Class

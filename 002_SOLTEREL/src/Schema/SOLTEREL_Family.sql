@@ -865,7 +865,8 @@ CREATE TABLE [tbl_group_history] (
 CREATE TABLE [tbl_group_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Group_Id] LONG DEFAULT 0,
-    [Group] TEXT
+    [group1] TEXT,
+    [not_active] YESNO DEFAULT 0
 );
 
 CREATE TABLE [tbl_id_allegie] (
@@ -4383,6 +4384,8 @@ CREATE VIEW [qry_group_history_group_records] AS
         t0.[group_id] AS [group_id],
         t0.[history_id] AS [history_id],
         t2.[Name] AS [Name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Surname] AS [Surname]
     FROM (([tbl_group_history] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]);
 
@@ -4394,13 +4397,13 @@ CREATE VIEW [qry_group_history_records] AS
         t1.[group1] AS [group1],
         t0.[history_id] AS [history_id],
         t0.[Person_id] AS [Person_id]
-    FROM ([tbl_group_history] AS t0 LEFT JOIN [tbl_weekly_group] AS t1 ON t0.[group_id] = t1.[group_id]);
+    FROM ([tbl_group_history] AS t0 LEFT JOIN [tbl_group_setup] AS t1 ON t0.[group_id] = t1.[group_id]);
 
 CREATE VIEW [qry_group_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[group1] AS [group1],
         t0.[group_id] AS [group_id]
-    FROM [tbl_weekly_group] AS t0;
+    FROM [tbl_group_setup] AS t0;
 
 CREATE VIEW [qry_group_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4411,7 +4414,7 @@ CREATE VIEW [qry_group_load] AS
 
 CREATE VIEW [qry_group_setup] AS
     SELECT t0.*
-    FROM [tbl_group] AS t0;
+    FROM [tbl_group_setup] AS t0;
 
 CREATE VIEW [qry_in_date_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
