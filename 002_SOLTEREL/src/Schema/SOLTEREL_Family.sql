@@ -866,7 +866,8 @@ CREATE TABLE [tbl_group_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Group_Id] LONG DEFAULT 0,
     [group1] TEXT,
-    [not_active] YESNO DEFAULT 0
+    [not_active] YESNO DEFAULT 0,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_id_allegie] (
@@ -2780,7 +2781,8 @@ CREATE TABLE [tbl_status] (
 CREATE TABLE [tbl_status_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Status_Id] LONG DEFAULT 0,
-    [Status] TEXT
+    [Status] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_suburb] (
@@ -4403,7 +4405,7 @@ CREATE VIEW [qry_group_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[group1] AS [group1],
         t0.[group_id] AS [group_id]
-    FROM [tbl_group_setup] AS t0;
+    FROM [tbl_group_setup] AS t0 ORDER BY t0.[Position1];
 
 CREATE VIEW [qry_group_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4414,7 +4416,7 @@ CREATE VIEW [qry_group_load] AS
 
 CREATE VIEW [qry_group_setup] AS
     SELECT t0.*
-    FROM [tbl_group_setup] AS t0;
+    FROM [tbl_group_setup] AS t0 ORDER BY t0.[Position1];
 
 CREATE VIEW [qry_in_date_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6535,8 +6537,9 @@ CREATE VIEW [qry_status_all] AS
 CREATE VIEW [qry_status_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Status] AS [Status],
-        t0.[Status_Id] AS [Status_Id]
-    FROM [tbl_status_setup] AS t0;
+        t0.[Status_Id] AS [Status_Id],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_status_setup] AS t0 ORDER BY t0.[Position1];
 
 CREATE VIEW [qry_status_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -1,0 +1,67 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 12: Family File settings (Setup, menu_List3 "Family File"): the pick lists saved in Family_Setup are the
+''' ones the Editor then offers. Runs in Start_Host on 002 started from its own start (Start_Tests.Start_Program).
+''' </summary>
+Public Class Family_File_Tests
+
+    <Fact>
+    Public Sub The_statuses_and_groups_saved_in_Family_File_are_the_ones_the_Editor_offers()
+        Dim root As String = Nothing
+        Dim output As String = Start_Tests.Start_Program(root, GetType(Family_File_Tests).FullName & " Family_File_Job", {"Smith", "John", "Mary"}, {"Brown", "Ann"})
+        Assert.Contains("LISTS Member|Visitor / Choir|Youth", output) ' the empty entry typed between them is not added
+        Assert.Contains("SAVED Member:1|Visitor:2 / Choir|Youth", output)
+        Assert.Contains("OFFERED Member|Visitor / Choir|Youth", output)
+        Assert.DoesNotContain("ERROR", output)
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>The job: statuses Member and Visitor (and an empty one), groups Choir and Youth entered and saved; Smith's family opened in the Editor.</summary>
+    Public Shared Sub Family_File_Job(menu As MainMenu)
+        Start_Host.Start_Host.Job_Answer =
+            Function(dialog As Form) As Boolean
+                Dim setup = TryCast(dialog, Family_Setup)
+                If setup Is Nothing Then Return False
+                If Not Groups_Tests.First_Time(setup) Then Return True
+                setup.BeginInvoke(New MethodInvoker(
+                    Sub()
+                        Try
+                            Section(setup, "Status")
+                            For Each entry In {"Member", " ", "Visitor"}
+                                Enter(setup, setup.Status_in, entry, "Status_in_KeyDown")
+                            Next
+                            Section(setup, "Individual Groups")
+                            For Each entry In {"Choir", "Youth"}
+                                Enter(setup, setup.Group_in, entry, "Group_in_KeyDown")
+                            Next
+                            Console.WriteLine("LISTS " & String.Join("|", setup.Status.Items.Cast(Of Object)) & " / " & String.Join("|", setup.Groups.Items.Cast(Of Object)))
+                            setup.Btn_Close.PerformClick()
+                        Catch ex As Exception
+                            Console.WriteLine("ERROR answer " & ex.ToString())
+                        End Try
+                    End Sub))
+                Return True
+            End Function
+        Families_Tests.Choose(menu, menu.menu_List3, "Family File")
+        Start_Host.Start_Host.Job_Answer = Nothing
+        Console.WriteLine("SAVED " & String.Join("|", Families_Tests.Query("SELECT [Status], [Position1] FROM [tbl_status_setup] ORDER BY [Position1]").Select(Function(r) r(0) & ":" & r(1))) &
+                          " / " & String.Join("|", Families_Tests.Query("SELECT [group1] FROM [tbl_group_setup] ORDER BY [Position1]").Select(Function(r) r(0))))
+        pass1 = 2
+        pass2 = 1
+        Dim editor As New Editor
+        editor.Show()
+        Families_Tests.Pump(1000)
+        Console.WriteLine("OFFERED " & String.Join("|", editor.Available_Status.Items.Cast(Of Object)) & " / " & String.Join("|", editor.Available_In_Group.Items.Cast(Of Object)))
+    End Sub
+
+    Private Shared Sub Section(setup As Family_Setup, name As String)
+        setup.Item_list.SelectedIndex = setup.Item_list.FindStringExact(name)
+    End Sub
+
+    ''' <summary>Types an entry into a section's box and presses Enter.</summary>
+    Private Shared Sub Enter(setup As Family_Setup, box As TextBox, entry As String, handler As String)
+        box.Text = entry
+        Families_Tests.Handler(setup, handler).Invoke(setup, {box, New KeyEventArgs(Keys.Enter)})
+    End Sub
+End Class
