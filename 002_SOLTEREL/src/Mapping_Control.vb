@@ -34,6 +34,7 @@ Public Class Mapping_Control
 
     Private Sub Mapping_Control_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         Try
+            Dim record As Integer = pass1 ' the Mapping Setup answers in pass1
             OpenGSV("Tbl_google_map")
             If MaxrowsGSV = -1 OrElse Len(Trim(ViewGSV("Country", 0) & "")) = 0 Then
                 Mapping_Setup.ShowDialog()
@@ -49,7 +50,7 @@ Public Class Mapping_Control
                 Dim tables() As String = {"commitment", "marriage", "funeral"}
                 Dim p As String = ""
                 If pass2 = 2 Then p = If(pass3 = 2, "Bride_", "Groom_")
-                row = Read_Row("SELECT * FROM [tbl_registry_" & tables(pass2 - 1) & "_table] WHERE [" & StrConv(tables(pass2 - 1), VbStrConv.ProperCase) & "_Record_id]=?;", pass1)
+                row = Read_Row("SELECT * FROM [tbl_registry_" & tables(pass2 - 1) & "_table] WHERE [" & StrConv(tables(pass2 - 1), VbStrConv.ProperCase) & "_Record_id]=?;", record)
                 name = Text_Of(row, p & "Given") & " " & Text_Of(row, p & "Surname")
                 street = Text_Of(row, p & "Street1") : street2 = Text_Of(row, p & "Street2")
                 state = Text_Of(row, p & "State") : postcode = Text_Of(row, p & "Post_Code")

@@ -89,6 +89,7 @@ Partial Public Class Registry_Find
         ' pass10 is cleared after the dialog returns, so 213 is only set while Mapping_Control is
         ' open.
         pass10 = 0
+        pass2 = -1 ' the map's record kind is no record chosen to open when Find closes
     End Sub
 
     ''' <summary>

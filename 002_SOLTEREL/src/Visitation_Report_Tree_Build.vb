@@ -5,6 +5,7 @@ Module Visitation_Report_Tree_Build
     ''' their members' personal information (402 a page a team when asked).
     ''' </summary>
     Public Sub Build_Visitation_Report_tree(ByVal Report_tree As System.Windows.Forms.TreeView, ByVal imagelist1 As System.Windows.Forms.ImageList)
+        Access_Form_Page = Format_Page ' the reports' format options, as the other areas' tree builders set it
         Report_tree.BeginUpdate()
         Report_tree.Nodes.Clear()
         Report_tree.Nodes.Add("F", "Visitation Teams")

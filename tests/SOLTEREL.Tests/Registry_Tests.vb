@@ -20,4 +20,71 @@ Public Class Registry_Tests
             Assert.Contains("PREVIOUS Smith & Brown Ann Witness", output)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Commitments_and_funerals_are_saved_linked_to_families_stepped_through_and_found()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith')")
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (2, 'Brown')")
+            ' Dates as this machine's culture writes them (month first).
+            Dim output As String = run.Run(39, "records",
+                "C||Peter|05/01/2026|", "C|Smith|John|03/12/2026|John", "C|Brown|Ann|06/20/2026|",
+                "F|White|Sue|02/02/2026|", "F|Green|Tom|03/23/2026|Ann")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("MESSAGE Unable to save this Commitment Record until you have entered a 'Surname'", output)
+            Assert.Equal({"Smith John", "Brown Ann"}, run.Query("SELECT [Surname], [Given] FROM [Tbl_Registry_Commitment_Table] ORDER BY [Commitment_Record_id]").Select(Function(r) r(0) & " " & r(1)))
+            Assert.Equal({"White Sue", "Green Tom"}, run.Query("SELECT [Surname], [Given] FROM [Tbl_Registry_Funeral_Table] ORDER BY [Funeral_Record_id]").Select(Function(r) r(0) & " " & r(1)))
+            Assert.Equal(2, run.Query("SELECT * FROM [Tbl_Registry_Family_Link]").Count)
+            ' Previous from a new record goes to the last funeral, then the one before; Next comes back.
+            Assert.Contains("MOVE Tool_Previous Green Tom Brown", output)
+            Assert.Contains("MOVE Tool_Previous White Sue", output)
+            Assert.Contains("MESSAGE Unable to Move Back as this is the first Funeral Record", output)
+            Assert.Contains("MOVE Tool_Next Green Tom Brown", output)
+            Assert.Contains("FIND Smith John", output)
+            Assert.Contains("FOUND 0 Smith John Smith", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Registry_settings_are_typed_into_their_lists_and_saved_on_close()
+        Using run As New Areas_Run({"Smith", "John"})
+            ' An empty entry is typed once: the code adds nothing for it.
+            Dim output As String = run.Run(42, "settings", "0|Baptism", "0|  ", "0|Membership", "1|St Test Church", "4|Rest Well Funerals")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("LISTS Baptism,Membership|St Test Church", output)
+            Assert.Equal({"Baptism 1", "Membership 2"}, run.Query("SELECT [Commitment], [Position1] FROM [tbl_registry_commitment_setup] ORDER BY [Position1]").Select(Function(r) r(0) & " " & r(1)))
+            Assert.Equal("St Test Church", run.Query("SELECT [Location] FROM [tbl_registry_location_setup]").Single()(0))
+            Assert.Equal("Rest Well Funerals", run.Query("SELECT [Director] FROM [tbl_registry_director_setup]").Single()(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub The_weddings_brief_report_prints_the_weddings_on_its_pages()
+        Using run As New Areas_Run({"Smith", "John"})
+            For Each w In {New Object() {1, "Smith", "John", "Brown", "Mary", New Date(2026, 3, 12)}, New Object() {2, "Jones", "Peter", "White", "Sue", New Date(2026, 6, 20)}}
+                run.Execute("INSERT INTO [Tbl_Registry_Marriage_Table] ([Marriage_Record_id], [Groom_Surname], [Groom_Given], [Bride_Surname], [Bride_Given], [Marriage_Date]) VALUES (?, ?, ?, ?, ?, ?)", w)
+            Next
+            Directory.CreateDirectory(run.Data & "Training/letter") ' the registry's letters, as the report tree reads them
+            Dim output As String = run.Run(39, "report", "R1204")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Dim page = output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Single(Function(l) l.StartsWith("PAGE "))
+            Assert.Matches("^PAGE 1 .*\|John Smith & Mary Brown\|.*\|Peter Jones & Sue White\|Page: 1$", page)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_found_wedding_is_mapped_at_the_grooms_address()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Execute("INSERT INTO [tbl_suburb] ([Suburb_ID], [suburb], [postcode_var]) VALUES (7, 'Parramatta', '2150')")
+            run.Execute("INSERT INTO [Tbl_Registry_Marriage_Table] ([Marriage_Record_id], [Groom_Surname], [Groom_Given], [Groom_Street1], [Groom_Suburb_id], [Bride_Surname], [Bride_Given]) VALUES (1, 'Smith', 'John', '1 Church St', 7, 'Brown', 'Mary')")
+            Dim output As String = run.Run(39, "map")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.DoesNotContain("MESSAGE", output.Substring(output.IndexOf("STARTED"))) ' no record is opened when Find closes after the map
+            Assert.Contains("MAP John Smith|1 Church St|Parramatta 2150|NSW|Australia", output)
+        End Using
+    End Sub
 End Class

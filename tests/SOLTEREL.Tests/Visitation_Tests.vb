@@ -38,6 +38,52 @@ Public Class Visitation_Tests
         Directory.Delete(FilePath.GetFullPath(data & "../../"), True) ' the test's own folder (solterel-<guid>) only
     End Sub
 
+    <Fact>
+    Public Sub Team_members_and_family_targets_are_set_and_the_team_report_prints_them()
+        Dim data As String = Lay_Out()
+        Dim file As String = data & "Training/" & Family_DB
+        Run_Sql(file, "INSERT INTO [tbl_visitation_setup] ([Team_Id], [Team], [Team_position]) VALUES (1, 'Elders', 1)")
+        Dim output As String = Work_Job(data, "teams")
+        Dim line = Function(head As String) output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).FirstOrDefault(Function(l) l.StartsWith(head & " "))
+        Assert.DoesNotContain("ERROR", output)
+        Assert.DoesNotContain("EXCEPTION", output)
+        Assert.Contains("MESSAGE Please select the person that you would like to add to the visitation team", output) ' Add before anyone is chosen
+        Assert.Contains("MESSAGE This person is already a member of this visitation team", output)
+        Assert.Equal("MEMBERS Brown Ann|Smith John", line("MEMBERS"))
+        Assert.Equal("TARGETS Brown Ann;2|Smith John & Mary;3", line("TARGETS"))
+        Assert.StartsWith("PAGE 1 Teams with Personal Information|Elders|Ann Brown|John Smith|", line("PAGE 1"))
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
+            con.Open()
+            Dim rows = Function(sql As String)
+                           Dim t As New DataTable
+                           Call New OleDb.OleDbDataAdapter(sql, con).Fill(t)
+                           Return String.Join("|", t.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+                       End Function
+            Assert.Equal("1 3 1|1 1 2", rows("SELECT [team_id], [person_id], [position1] FROM [tbl_visitation_team_members] ORDER BY [position1]"))
+            Assert.Equal("1 3|2 2", rows("SELECT [surname_id], [target] FROM [tbl_visitation_target] ORDER BY [surname_id]"))
+        End Using
+        Directory.Delete(FilePath.GetFullPath(data & "../../"), True)
+    End Sub
+
+    <Fact>
+    Public Sub Visitation_settings_teams_are_typed_sorted_and_saved_on_close()
+        Dim data As String = Lay_Out()
+        Dim file As String = data & "Training/" & Family_DB
+        Dim output As String = Work_Job(data, "settings")
+        Assert.DoesNotContain("ERROR", output)
+        Assert.DoesNotContain("EXCEPTION", output)
+        Assert.Contains("MESSAGE You need more than two items entered before you can sort them", output) ' Sort asked with one team
+        Assert.Contains("SETUP Deacons|Elders", output)
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
+            con.Open()
+            Dim teams As New DataTable
+            Call New OleDb.OleDbDataAdapter("SELECT [Team], [Team_position], [Team_Id] FROM [tbl_visitation_setup] ORDER BY [Team_position]", con).Fill(teams)
+            Assert.Equal("Deacons 1|Elders 2", String.Join("|", teams.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
+            Assert.NotEqual(teams.Rows(0)(2), teams.Rows(1)(2))
+        End Using
+        Directory.Delete(FilePath.GetFullPath(data & "../../"), True)
+    End Sub
+
     ''' <summary>The installation as Start_Tests lays it out, its training database holding Smith (John, Mary) and Brown (Ann); returns the data folder.</summary>
     Friend Shared Function Lay_Out() As String
         Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"

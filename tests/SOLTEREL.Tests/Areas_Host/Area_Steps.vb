@@ -8,6 +8,9 @@ Module Area_Steps
         If job.Length < 2 Then Return
         Select Case job(1)
             Case "marriage" : Marriages(job.Skip(2).ToArray())
+            Case "records" : Registry_Steps.Records()
+            Case "report" : Registry_Steps.Report()
+            Case "map" : Registry_Steps.Map()
             Case "lend" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
             Case "return" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
         End Select
@@ -15,6 +18,7 @@ Module Area_Steps
 
     ''' <summary>Answers a dialog that a job's step opens; False closes it.</summary>
     Public Function Answer(window As Form) As Boolean
+        If Registry_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True

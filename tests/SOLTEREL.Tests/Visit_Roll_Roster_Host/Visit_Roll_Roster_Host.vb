@@ -9,7 +9,7 @@ Imports SOLTEREL
 Module Visit_Roll_Roster_Host
 
     Private Starting As Boolean = True
-    Private ReadOnly Answers As New Dictionary(Of String, Action(Of Form))
+    Friend ReadOnly Answers As New Dictionary(Of String, Action(Of Form))
     Private ReadOnly Answered As New HashSet(Of Form)
 
     Sub Main(args As String())
@@ -34,6 +34,8 @@ Module Visit_Roll_Roster_Host
             End If
             Select Case args(0)
                 Case "visit" : Visit(menu)
+                Case "teams" : Visitation_Steps.Teams(menu)
+                Case "settings" : Visitation_Steps.Settings(menu)
             End Select
         Catch ex As Exception
             Console.WriteLine("EXCEPTION " & ex.ToString())
@@ -72,17 +74,17 @@ Module Visit_Roll_Roster_Host
     End Sub
 
     ''' <summary>A click on a button, as PerformClick gives it where the window is in view.</summary>
-    Private Sub Press(button As Button)
+    Friend Sub Press(button As Button)
         Console.WriteLine("PRESS " & button.Name & " " & button.Enabled & " " & button.CanSelect)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(button, {EventArgs.Empty})
     End Sub
 
-    Private Function Grid(window As Form, name As String) As DataGridView
+    Friend Function Grid(window As Form, name As String) As DataGridView
         Return CType(window.Controls.Find(name, True)(0), DataGridView)
     End Function
 
     ''' <summary>Opens a main-menu entry as a double click on it does; returns the window it opened.</summary>
-    Private Function Open_Area(list As ListBox, entry As String) As Form
+    Friend Function Open_Area(list As ListBox, entry As String) As Form
         Dim before = Application.OpenForms.Cast(Of Form).ToList()
         list.SelectedIndex = list.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString() = entry)
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
@@ -92,7 +94,7 @@ Module Visit_Roll_Roster_Host
         Return opened
     End Function
 
-    Private Sub Wait(ms As Integer)
+    Friend Sub Wait(ms As Integer)
         For i As Integer = 1 To ms \ 50
             Application.DoEvents()
             Threading.Thread.Sleep(50)

@@ -1,0 +1,171 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 20: the Registry's commitment and funeral records (Find, Next/Previous, the family link), and the
+''' Registry settings dialog (main-menu entry 42), worked as a user works them.
+''' </summary>
+Module Registry_Steps
+
+    ''' <summary>The job's input lines (job.txt after its entry and job name).</summary>
+    Private Function Lines() As String()
+        Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        Return job.Skip(2).ToArray()
+    End Function
+
+    ''' <summary>A click as the user gives it (PerformClick does nothing on an unfocused window under Xvfb).</summary>
+    Public Sub Press(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Text typed into a box, then Enter.</summary>
+    Public Sub Type_Enter(box As TextBox, text As String)
+        box.Text = text
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    ''' <summary>
+    ''' Records: each line C (commitment) or F (funeral)|surname|given|date|family person to link (or empty), entered on its
+    ''' tab and saved with New. Then Previous three times (past the first) and Next on the funeral tab, and Find of the commitment "Smith".
+    ''' </summary>
+    Public Sub Records()
+        Dim form = Opened(Of Registry_Church)()
+        For Each line In Lines()
+            Dim r = line.Split("|"c)
+            If r(0) = "C" Then
+                form.btn_Commitment.PerformClick()
+                form.Comm_Surname.Text = r(1) : form.Comm_Given.Text = r(2) : form.Commitment_date.Text = r(3)
+                If r(4) <> "" Then Link_To(r(4)) : Press(form.Btn_Commitment_Link)
+            Else
+                form.btn_Funeral.PerformClick()
+                form.Funeral_Surname.Text = r(1) : form.funeral_Given.Text = r(2) : form.Funeral_date.Text = r(3)
+                If r(4) <> "" Then Link_To(r(4)) : Press(form.btn_Funeral_Link)
+            End If
+            form.Tool_New.PerformClick()
+            Pump(2)
+            Say("NEW " & r(1) & " tab " & form.Registry_Main_Tab.SelectedIndex & " left '" & form.Comm_Surname.Text & form.Funeral_Surname.Text & "'")
+        Next
+        For Each move In {form.Tool_Previous, form.Tool_Previous, form.Tool_Previous, form.Tool_Next}
+            move.PerformClick()
+            Pump(2)
+            Say("MOVE " & move.Name & " " & form.Funeral_Surname.Text & " " & form.funeral_Given.Text & " " & form.funeral_Family_Link.Text)
+        Next
+        form.Tool_Find.PerformClick()
+        Pump(2)
+        Say("FOUND " & form.Registry_Main_Tab.SelectedIndex & " " & form.Comm_Surname.Text & " " & form.Comm_Given.Text & " " & form.Comm_Family_Link.Text)
+    End Sub
+
+    ''' <summary>Reports: the report tab's node that the job's first line names chosen and run (the options left as they open, all years).</summary>
+    Public Sub Report()
+        Dim form = Opened(Of Registry_Church)()
+        form.btn_Report.PerformClick()
+        Pump(2)
+        Dim shown As IntPtr = form.Report_tree.Handle ' its handle, as on screen: a node selected before it has one is not reported
+        form.Report_tree.SelectedNode = form.Report_tree.Nodes.Find(Lines()(0), True)(0)
+        Pump(1)
+        form.ToolStripButton_Process.PerformClick()
+        Pump(2)
+    End Sub
+
+    Private mapping As Boolean
+
+    ''' <summary>Marriage map: Find, the Weddings tab, its first wedding mapped for the groom; the first map asks the country (answered Australia, NSW).</summary>
+    Public Sub Map()
+        mapping = True
+        Opened(Of Registry_Church)().Tool_Find.PerformClick()
+        Pump(2)
+    End Sub
+
+    Private Sub Map_From(find As Registry_Find)
+        find.Find_Tab.SelectedIndex = 1
+        Press(find.Btn_Marriage_Find_Again)
+        find.Marriage_Find.CurrentCell = find.Marriage_Find.Rows(0).Cells(2)
+        Press(find.btn_address_map)
+        Press(find.Btn_Close)
+    End Sub
+
+    ''' <summary>Prints each page of the report the viewer shows once it has run, then closes the viewer.</summary>
+    Private Sub Read_Pages(viewer As Report_Viewer)
+        For i As Integer = 1 To 100
+            If viewer.T_Close.Enabled Then Exit For
+            Pump(1)
+        Next
+        Dim n As Integer = 0
+        For Each page In viewer.Viewer1.Document.Pages
+            n += 1
+            Say("PAGE " & n & " " & page.GetText().Replace(vbLf, "|"))
+        Next
+        viewer.Close()
+    End Sub
+
+    Private link As String
+
+    ''' <summary>The person the next family link picks; the picker (one window, shown again) is answered anew.</summary>
+    Private Sub Link_To(person As String)
+        link = person
+        Dim seen = CType(GetType(Areas_Host).GetField("answered", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), HashSet(Of Form))
+        seen.RemoveWhere(Function(f) TypeOf f Is Registry_Family_Add)
+    End Sub
+
+    ''' <summary>The registry's dialogs: the family person chosen by name, Find searched for the commitment "Smith" and opened, the settings typed in.</summary>
+    Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Registry_Family_Add Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim pick = CType(window, Registry_Family_Add)
+                                                     pick.Search_in.Text = link
+                                                     pick.People_List.SelectedIndex = 0
+                                                     Press(pick.btn_Ok)
+                                                 End Sub))
+        ElseIf TypeOf window Is Registry_Find Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim find = CType(window, Registry_Find)
+                                                     If mapping Then Map_From(find) : Return
+                                                     find.Find_Tab.SelectedIndex = 0
+                                                     find.Comm_Search.Text = "smith"
+                                                     Press(find.btn_Commitment_findagain)
+                                                     Say("FIND " & String.Join("|", find.Commitment_find.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value & " " & r.Cells(4).Value)))
+                                                     find.Commitment_find.CurrentCell = find.Commitment_find.Rows(0).Cells(3)
+                                                     Press(find.btn_address_open)
+                                                 End Sub))
+        ElseIf TypeOf window Is Weddings_Pre_Flight Then
+            window.BeginInvoke(New MethodInvoker(Sub() Press(CType(window, Weddings_Pre_Flight).btn_Process)))
+        ElseIf TypeOf window Is Report_Viewer Then
+            window.BeginInvoke(New MethodInvoker(Sub() Read_Pages(CType(window, Report_Viewer))))
+        ElseIf TypeOf window Is Registry_Marriage_Map Then
+            window.BeginInvoke(New MethodInvoker(Sub() Press(CType(window, Registry_Marriage_Map).Button1)))
+        ElseIf TypeOf window Is Mapping_Setup Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim setup = CType(window, Mapping_Setup)
+                                                     setup.live_country.Text = "Australia" : setup.live_State.Text = "NSW"
+                                                     Press(setup.Btn_OK)
+                                                 End Sub))
+        ElseIf TypeOf window Is Mapping_Control Then
+            Dim map = CType(window, Mapping_Control)
+            Dim wait As New Timer With {.Interval = 300} ' until the address shows, after the Mapping Setup
+            AddHandler wait.Tick, Sub()
+                                      If map.Current_address.Text = "Label1" Then Return
+                                      wait.Stop()
+                                      Say("MAP " & map.Current_address.Text.Replace(vbCr, "|").Replace(vbLf, ""))
+                                      Press(map.Btn_Map)
+                                      Press(map.Btn_Close)
+                                  End Sub
+            wait.Start()
+        ElseIf TypeOf window Is Registry_Setup Then
+            window.BeginInvoke(New MethodInvoker(Sub() Settings(CType(window, Registry_Setup))))
+        Else
+            Return False
+        End If
+        Return True
+    End Function
+
+    ''' <summary>Registry settings: each line list number|entry (0 commitment, 1 location, ...; an empty entry is typed too), then Close.</summary>
+    Private Sub Settings(setup As Registry_Setup)
+        Dim boxes As TextBox() = {setup.Comittment_in, setup.Location_in, setup.Officiating_in, setup.Sponsor_in, setup.Director_in, setup.Interment_In}
+        For Each line In Lines()
+            Dim l = line.Split("|"c)
+            setup.Item_list.SelectedIndex = CInt(l(0))
+            Type_Enter(boxes(CInt(l(0))), l(1))
+        Next
+        Say("LISTS " & String.Join("|", {setup.Commitment, setup.Location_list}.Select(Function(b) String.Join(",", b.Items.Cast(Of Object)))))
+        Press(setup.Btn_Close)
+    End Sub
+End Module
