@@ -4189,15 +4189,15 @@ CREATE VIEW [qry_finance_data] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Data] AS [Data],
         t0.[finance_date_id] AS [finance_date_id],
-        t0.[finance_project_id] AS [finance_project_id],
+        t1.[Finance_project_id] AS [finance_project_id],
         t0.[person_id] AS [person_id]
-    FROM [tbl_finance_data] AS t0;
+    FROM ([tbl_finance_data] AS t0 LEFT JOIN [tbl_finance_date] AS t1 ON t0.[finance_date_id] = t1.[Finance_date_id]);
 
 CREATE VIEW [qry_finance_individual_analysis] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Data] AS [Data],
         t1.[finance_date] AS [finance_date],
-        t0.[finance_project_id] AS [finance_project_id],
+        t1.[Finance_project_id] AS [finance_project_id],
         t0.[person_id] AS [person_id]
     FROM ([tbl_finance_data] AS t0 LEFT JOIN [tbl_finance_date] AS t1 ON t0.[finance_date_id] = t1.[Finance_date_id]);
 
@@ -5193,19 +5193,19 @@ CREATE VIEW [qry_roll_last_at_church] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Attendance] AS [Attendance],
         t0.[person_id] AS [person_id],
-        t0.[roll_date] AS [roll_date],
+        t1.[roll_date] AS [roll_date],
         t0.[roll_date_id] AS [roll_date_id],
-        t0.[roll_project_id] AS [roll_project_id]
-    FROM [tbl_roll_attendance] AS t0;
+        t1.[roll_project_id] AS [roll_project_id]
+    FROM ([tbl_roll_attendance] AS t0 INNER JOIN [tbl_roll_date] AS t1 ON t0.[roll_date_id] = t1.[Roll_date_id]);
 
 CREATE VIEW [qry_roll_load_attendance] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Attendance] AS [Attendance],
         t0.[person_id] AS [person_id],
-        t0.[roll_date] AS [roll_date],
+        t1.[roll_date] AS [roll_date],
         t0.[roll_date_id] AS [roll_date_id],
-        t0.[roll_project_id] AS [roll_project_id]
-    FROM [tbl_roll_attendance] AS t0;
+        t1.[roll_project_id] AS [roll_project_id]
+    FROM ([tbl_roll_attendance] AS t0 INNER JOIN [tbl_roll_date] AS t1 ON t0.[roll_date_id] = t1.[Roll_date_id]);
 
 CREATE VIEW [qry_roll_load_dates] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

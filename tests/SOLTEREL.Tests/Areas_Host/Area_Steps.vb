@@ -10,11 +10,14 @@ Module Area_Steps
             Case "marriage" : Marriages(job.Skip(2).ToArray())
             Case "lend" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
             Case "return" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
+            Case "roll" : Roll_Steps.Roll(job.Skip(2).ToArray())
+            Case "finance" : Roll_Steps.Finance(job.Skip(2).ToArray())
         End Select
     End Sub
 
     ''' <summary>Answers a dialog that a job's step opens; False closes it.</summary>
     Public Function Answer(window As Form) As Boolean
+        If Roll_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True
