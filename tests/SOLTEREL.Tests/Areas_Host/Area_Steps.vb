@@ -10,6 +10,8 @@ Module Area_Steps
             Case "marriage" : Marriages(job.Skip(2).ToArray())
             Case "lend" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
             Case "return" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
+            Case "roster" : Roster_Steps.Build(job.Skip(2).ToArray())
+            Case "childsafe" : ChildSafe_Steps.Records(job.Skip(2).ToArray())
         End Select
     End Sub
 
@@ -19,6 +21,7 @@ Module Area_Steps
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True
         End If
+        If ChildSafe_Steps.Answer(window) Then Return True
         Return False
     End Function
 

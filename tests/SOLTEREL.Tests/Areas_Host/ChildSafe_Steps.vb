@@ -1,0 +1,69 @@
+Imports SOLTEREL
+
+''' <summary>Issue 17's steps in the Child Safe area (main-menu entry 7), after Areas_Host has opened it.</summary>
+Module ChildSafe_Steps
+    Private application As String()
+
+    ''' <summary>
+    ''' Child Safe records: the compliance's people loaded (the load dialog first asked for a conditional flag with none
+    ''' chosen, then for all files). Each input line "name|risk|date;date..." chooses that person, sets the risk and
+    ''' types each date in turn into the first event's (security check's) date cell, as a user corrects a rejected
+    ''' entry; a line "application|approval|approved by" adds an application for the person chosen last. Then the
+    ''' first person is chosen again (which saves the last) and each person's risk, event date and applications,
+    ''' as the area loads them back, are printed.
+    ''' </summary>
+    Public Sub Records(lines As String())
+        Dim form = Opened(Of ChildSafe)()
+        Roster_Steps.Press(form.ToolStripButton_Load)
+        Pump(5)
+        Say("PEOPLE " & String.Join("|", form.People.Items.Cast(Of Object)))
+        Dim events = CType(form.Controls.Find("CarePlus_event", True)(0), DataGridView)
+        For Each line In lines
+            Dim part = line.Split("|"c)
+            If part(0) = "application" Then
+                application = part
+                Roster_Steps.Press(form.Btn_New_application)
+                Pump(5)
+                Continue For
+            End If
+            form.People.SelectedIndex = form.People.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString().Trim() = part(0))
+            form.Risk.SelectedIndex = form.Risk.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString() = part(1))
+            events.CurrentCell = events.Rows(0).Cells(1)
+            events.BeginEdit(True)
+            For Each typed In part(2).Split(";"c)
+                events.EditingControl.Text = typed
+                events.EndEdit()
+                Pump(2)
+            Next
+            Next
+        For Each person In form.People.Items.Cast(Of Object).ToList()
+            form.People.SelectedItem = person
+            Pump(2)
+            Say("RECORD " & person.ToString().Trim() & " | " & form.Risk.Text & " | " & events.Rows(0).Cells(0).Value & " " & events.Rows(0).Cells(1).Value & " | " & String.Join(",", form.Application_records.Items.Cast(Of Object)))
+        Next
+    End Sub
+
+    ''' <summary>Answers the Child Safe dialogs the steps open; False leaves the dialog to Areas_Host.</summary>
+    Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is ChildSafe_Load_Records Then
+            Dim load = CType(window, ChildSafe_Load_Records)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     load.Conditional_flag.Checked = True
+                                                     Roster_Steps.Press(load.Btn_Load)
+                                                     load.All_files.Checked = True
+                                                     Roster_Steps.Press(load.Btn_Load)
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is ChildSafe_Application AndAlso application IsNot Nothing Then
+            Dim dialog = CType(window, ChildSafe_Application)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     dialog.application_approval.SelectedIndex = dialog.application_approval.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString() = application(1))
+                                                     dialog.application_approved_by.Text = application(2)
+                                                     Roster_Steps.Press(dialog.btn_Save)
+                                                 End Sub))
+            Return True
+        End If
+        Return False
+    End Function
+End Module

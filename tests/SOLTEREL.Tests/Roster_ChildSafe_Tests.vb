@@ -1,0 +1,74 @@
+''' <summary>
+''' Issues 16 and 17: Rosters (main-menu entry 6) and Child Safe (entry 7), run in Areas_Host from 002's start on a
+''' training database holding Smith (John, Mary) and Brown (Ann), with a roster event and a compliance set up.
+''' </summary>
+Public Class Roster_ChildSafe_Tests
+
+    ''' <summary>The two families and a roster event: Sunday Service, duty Welcomers (at most 2 people; John, Mary and Ann on it), two dates.</summary>
+    Private Shared Function Roster_Run() As Areas_Run
+        Dim run = Families()
+        run.Execute("INSERT INTO [tbl_roster_project] ([roster_project_id], [Roster_Project], [position1]) VALUES (1, 'Sunday Service', 1)")
+        run.Execute("INSERT INTO [tbl_roster_duty] ([Duty_Id], [Roster_Project_id], [duty], [max_people], [max_team]) VALUES (1, 1, 'Welcomers', 2, 1)")
+        For person As Integer = 1 To 3
+            run.Execute("INSERT INTO [tbl_roster_people] ([duty_id], [person_id], [Roster_people_id]) VALUES (1, ?, ?)", person, 10 + person)
+        Next
+        run.Execute("INSERT INTO [tbl_roster_date] ([Date_id], [Roster_Project_Id], [Date1]) VALUES (1, 1, ?)", New Date(2027, 1, 3))
+        run.Execute("INSERT INTO [tbl_roster_date] ([Date_id], [Roster_Project_Id], [Date1]) VALUES (2, 1, ?)", New Date(2027, 1, 10))
+        Return run
+    End Function
+
+    ''' <summary>The installation with its two families and their surnames.</summary>
+    Private Shared Function Families() As Areas_Run
+        Dim run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+        run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith')")
+        run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (2, 'Brown')")
+        Return run
+    End Function
+
+    <Fact>
+    Public Sub A_roster_is_built_for_a_date_and_duty_and_a_person_added_twice_is_refused()
+        Using run = Roster_Run()
+            Dim output As String = run.Run(6, "roster", "Smith John", "Brown Ann", "Brown Ann")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("DUTIES Welcomers", output)
+            Assert.Contains("AVAILABLE Smith John|Smith Mary|Brown Ann", output)
+            Assert.Contains("MESSAGE This person has already been selected", output)
+            Assert.Contains("SELECTED Smith John|Brown Ann", output)
+            Dim rows = run.Query("SELECT [Roster_people_id], [Date_id] FROM [tbl_roster_build] ORDER BY [Roster_people_id]")
+            Assert.Equal({"11 1", "13 1"}, rows.Select(Function(r) String.Join(" ", r)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub The_roster_rules_ask_before_an_absent_person_or_one_over_the_duty_s_maximum_is_added()
+        Using run = Roster_Run()
+            run.Execute("INSERT INTO [tbl_roster_absence] ([Roster_people_id], [absent_from], [absent_to]) VALUES (12, ?, ?)", New Date(2027, 1, 1), New Date(2027, 1, 5))
+            Dim output As String = run.Run(6, "roster", "analysis", "Smith Mary", "Smith John", "Brown Ann", "Smith Mary")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Smith Mary is not available for this duty between", output) ' answered No: not added
+            Assert.Contains("MESSAGE The Maximum amount of people that has been set for this duty has been reached", output)
+            Assert.Contains("SELECTED Smith John|Brown Ann", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Child_safe_records_of_two_people_are_saved_and_loaded_back_a_wrong_date_refused()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_careplus_compliance] ([compliance_id], [compliance]) VALUES (1, 'Youth Leaders')")
+            run.Execute("INSERT INTO [tbl_careplus_risk] ([compliance_id], [Risk_id], [Risk]) VALUES (1, 1, 'Low')")
+            run.Execute("INSERT INTO [tbl_careplus_risk] ([compliance_id], [Risk_id], [Risk]) VALUES (1, 2, 'High')")
+            run.Execute("INSERT INTO [tbl_careplus_event] ([compliance_id], [event_id], [event]) VALUES (1, 1, 'Police Check Expires')")
+            Dim output As String = run.Run(7, "childsafe", "Smith John|High|45/45/2027;2027-03-01", "Brown Ann|Low|2027-06-30", "application|Yes|Rev Grey")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("MESSAGE A conditional flag is yet to be selected to filter on", output)
+            Assert.Contains("MESSAGE The entered date is not in a correct date format.", output)
+            Dim stored = run.Query("SELECT [person_id], [event_id], [event_date] FROM [tbl_careplus_store_event] ORDER BY [person_id]")
+            Assert.Equal({"1 1 " & New Date(2027, 3, 1).ToString(), "3 1 " & New Date(2027, 6, 30).ToString()}, stored.Select(Function(r) String.Join(" ", r)))
+            Assert.Equal({"1 2", "3 1"}, run.Query("SELECT [person_id], [risk_id] FROM [tbl_careplus_store_risk] ORDER BY [person_id]").Select(Function(r) String.Join(" ", r)))
+            Assert.Equal("3 1 Rev Grey", String.Join(" ", run.Query("SELECT r.[person_id], d.[approval], d.[approved_by] FROM [tbl_careplus_application_records] AS r INNER JOIN [tbl_careplus_application_details] AS d ON r.[application_id] = d.[application_id]").Single()))
+            Assert.Matches("RECORD Smith John \| High \| Police Check Expires \S*2027 \| \r?\n", output) ' loaded back on choosing him again
+        End Using
+    End Sub
+End Class
