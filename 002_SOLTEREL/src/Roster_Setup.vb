@@ -222,14 +222,13 @@ Public Class Roster_Setup
                     Master_Duty_ID = New_Record
                     ' Replaces the item in place with one that carries the real id. For [A,B,C] at
                     ' index 1 the steps give [A,C], then [A,C,B'], then [A,B',C,B'] after the
-                    ' insert, and finally [A,B',C] once the trailing copy, now at the selected
-                    ' index, is removed. This depends on the selection moving down when the insert
-                    ' happens above it.
+                    ' insert, and finally [A,B',C] once the trailing copy, the last item, is
+                    ' removed (Mono's ListBox keeps the selected index where it was on an insert).
                     Roster_Project.Items.RemoveAt(Roster_Project.SelectedIndex)
                     Roster_Project.Items.Add(New Common_ListItem.ItemData(ID_Move_Desc, Master_Duty_ID))
                     Roster_Project.SelectedIndex = Roster_Project.Items.Count - 1
                     Roster_Project.Items.Insert(Move_Listbox_Item_Store, Roster_Project.SelectedItem)
-                    Roster_Project.Items.RemoveAt(Roster_Project.SelectedIndex)
+                    Roster_Project.Items.RemoveAt(Roster_Project.Items.Count - 1)
 
                     ' Grid cell 0 is repointed from the placeholder to the new id so the duty rows
                     ' saved later use it.
@@ -349,7 +348,7 @@ Public Class Roster_Setup
                     Duties.Items.Add(New Common_ListItem.ItemData(ID_Move_Desc, Master_Duty_ID))
                     Duties.SelectedIndex = Duties.Items.Count - 1
                     Duties.Items.Insert(Move_Listbox_Item_Store, Duties.SelectedItem)
-                    Duties.Items.RemoveAt(Duties.SelectedIndex)
+                    Duties.Items.RemoveAt(Duties.Items.Count - 1)
 
                     For Move_Listbox_Item_Store_Stop_Row = 0 To Roster_Store.Rows.Count - 1
                         If Val(Roster_Store.Rows(Move_Listbox_Item_Store_Stop_Row).Cells(1).Value) = Move_Listbox_Item Then
@@ -669,7 +668,7 @@ Public Class Roster_Setup
                 Roster_Project.Items.Add(New Common_ListItem.ItemData(Trim(Roster_In.Text), Roster_Project_id))
                 Roster_Project.SelectedIndex = Roster_Project.Items.Count - 1
                 Roster_Project.Items.Insert(Roster_Project_Pos, Roster_Project.SelectedItem)
-                Roster_Project.Items.RemoveAt(Roster_Project.SelectedIndex)
+                Roster_Project.Items.RemoveAt(Roster_Project.Items.Count - 1)
                 Roster_Project.SelectedIndex = Roster_Project_Pos
                 Roster_Project.SelectedIndex = -1
                 Roster_In.Text = ""
@@ -809,7 +808,7 @@ Public Class Roster_Setup
                     Duties.Items.Add(New Common_ListItem.ItemData(Trim(Duties_in.Text), Duties_ID))
                     Duties.SelectedIndex = Duties.Items.Count - 1
                     Duties.Items.Insert(Duties_pos, Duties.SelectedItem)
-                    Duties.Items.RemoveAt(Duties.SelectedIndex)
+                    Duties.Items.RemoveAt(Duties.Items.Count - 1)
                     Duties.SelectedIndex = Duties_pos
                     ' Deselecting before SetItemChecked makes Duties_ItemCheck skip the restored
                     ' tick, because it only acts when a duty is selected. No row is added and no

@@ -53,6 +53,20 @@ Public Class Roster_ChildSafe_Tests
     End Sub
 
     <Fact>
+    Public Sub Roster_settings_save_two_events_with_their_duties_an_empty_name_refused()
+        Using run = Families()
+            Dim output As String = run.Run(30, "setup", "event:", "event:Sunday Service", "event:Youth Night", "duty:Welcomers", "duty:Readers",
+                                           "tick:Sunday Service|Welcomers|3", "tick:Sunday Service|Readers|1", "tick:Youth Night|Welcomers|2")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("MESSAGE Please enter a Roster Event Description first", output)
+            Assert.Contains("SETUP Sunday Service|Youth Night / Welcomers|Readers", output)
+            Dim rows = run.Query("SELECT p.[Roster_Project], d.[duty], d.[max_people] FROM [tbl_roster_duty] AS d INNER JOIN [tbl_roster_project] AS p ON d.[Roster_Project_id] = p.[roster_project_id] ORDER BY p.[position1], d.[duty]")
+            Assert.Equal({"Sunday Service Readers 1", "Sunday Service Welcomers 3", "Youth Night Welcomers 2"}, rows.Select(Function(r) String.Join(" ", r)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Child_safe_records_of_two_people_are_saved_and_loaded_back_a_wrong_date_refused()
         Using run = Families()
             run.Execute("INSERT INTO [tbl_careplus_compliance] ([compliance_id], [compliance]) VALUES (1, 'Youth Leaders')")

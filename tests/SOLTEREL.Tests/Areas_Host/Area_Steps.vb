@@ -22,6 +22,7 @@ Module Area_Steps
             Return True
         End If
         If ChildSafe_Steps.Answer(window) Then Return True
+        If Roster_Steps.Answer(window) Then Return True
         Return False
     End Function
 

@@ -24,6 +24,40 @@ Module Roster_Steps
         Say("SELECTED " & String.Join("|", form.selected_people.Items.Cast(Of Object)))
     End Sub
 
+    ''' <summary>
+    ''' Roster settings (menu_List3 "Rosters", a dialog): each input line "event:NAME" or "duty:NAME" typed into the event
+    ''' or duty entry and Enter pressed (an empty name too); "tick:EVENT|DUTY|MAX" ticks the duty for the event and
+    ''' sets its maximum people. Prints the lists, then closes the dialog, which saves them.
+    ''' </summary>
+    Public Function Answer(window As Form) As Boolean
+        If Not TypeOf window Is Roster_Setup Then Return False
+        Dim setup = CType(window, Roster_Setup)
+        Dim job = CType(GetType(Area_Steps).Assembly.GetType("Areas_Host.Areas_Host").GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        window.BeginInvoke(New MethodInvoker(
+            Sub()
+                Dim find = Function(list As ListBox, name As String) list.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString() = name)
+                Dim enter = Sub(box As TextBox, text As String)
+                                box.Text = text
+                                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
+                            End Sub
+                For Each line In job.Skip(2)
+                    Dim part = line.Split(":"c, "|"c)
+                    Select Case part(0)
+                        Case "event" : enter(setup.Roster_In, part(1))
+                        Case "duty" : enter(setup.Duties_in, part(1))
+                        Case "tick"
+                            setup.Roster_Project.SelectedIndex = find(setup.Roster_Project, part(1))
+                            setup.Duties.SelectedIndex = find(setup.Duties, part(2))
+                            setup.Duties.SetItemChecked(setup.Duties.SelectedIndex, True)
+                            setup.duty_m.SelectedIndex = CInt(part(3)) - 1
+                    End Select
+                Next
+                Say("SETUP " & String.Join("|", setup.Roster_Project.Items.Cast(Of Object)) & " / " & String.Join("|", setup.Duties.Items.Cast(Of Object)))
+                Press(setup.Btn_Close)
+            End Sub))
+        Return True
+    End Function
+
     ''' <summary>A click on a button or tool button, as the user gives it (PerformClick needs a focused window on Mono).</summary>
     Public Sub Press(item As Object)
         item.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item, {EventArgs.Empty})
