@@ -454,7 +454,7 @@ Public Class CarePlus_Setup
                         list_box.Items.Add(New CarePlus_Compliance_temData(Trim(text_box.Text), Temp_Selected_id, Risk, Status, Reviews, Procedure, Event_box, Comment, Incident))
                         list_box.SelectedIndex = list_box.Items.Count() - 1
                         list_box.Items.Insert(list_position, list_box.SelectedItem)
-                        list_box.Items.RemoveAt(list_box.SelectedIndex)
+                        list_box.Items.RemoveAt(list_box.Items.Count - 1)
                         list_box.SelectedIndex = list_position
                         list_box.SelectedIndex = -1
                         text_box.Text = ""
@@ -577,7 +577,7 @@ Public Class CarePlus_Setup
             'Move new item to selected index position
             Compliance.SelectedIndex = Compliance.Items.Count() - 1
             Compliance.Items.Insert(SelectedValue, Compliance.SelectedItem)
-            Compliance.Items.RemoveAt(Compliance.SelectedIndex)
+            Compliance.Items.RemoveAt(Compliance.Items.Count - 1)
             Compliance.SelectedIndex = list_position
             Compliance_change = 0
             updating_list = 0

@@ -85,4 +85,19 @@ Public Class Roster_ChildSafe_Tests
             Assert.Matches("RECORD Smith John \| High \| Police Check Expires \S*2027 \| \r?\n", output) ' loaded back on choosing him again
         End Using
     End Sub
+    <Fact>
+    Public Sub Child_safe_settings_save_two_compliances_with_their_risks_and_events_a_remove_of_nothing_refused()
+        Using run = Families()
+            Dim output As String = run.Run(31, "setup", "compliance:Youth Leaders", "compliance:Creche", "select:Youth Leaders", "delete",
+                                           "risk:Low", "risk:High", "event:Police Check Expires", "select:Creche", "risk:Medium")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("MESSAGE Please select an item to remove first", output)
+            Assert.Contains("SETUP Youth Leaders|Creche", output)
+            Dim risks = run.Query("SELECT c.[compliance], r.[Risk] FROM [tbl_careplus_risk] AS r INNER JOIN [tbl_careplus_compliance] AS c ON r.[compliance_id] = c.[compliance_id] ORDER BY c.[compliance], r.[Position1]")
+            Assert.Equal({"Creche Medium", "Youth Leaders Low", "Youth Leaders High"}, risks.Select(Function(r) String.Join(" ", r)))
+            Assert.Equal("Youth Leaders Police Check Expires", String.Join(" ", run.Query("SELECT c.[compliance], e.[event] FROM [tbl_careplus_event] AS e INNER JOIN [tbl_careplus_compliance] AS c ON e.[compliance_id] = c.[compliance_id]").Single()))
+        End Using
+    End Sub
+
 End Class

@@ -64,6 +64,37 @@ Module ChildSafe_Steps
                                                  End Sub))
             Return True
         End If
+        If TypeOf window Is CarePlus_Setup Then
+            Dim setup = CType(window, CarePlus_Setup)
+            Dim job = CType(GetType(Area_Steps).Assembly.GetType("Areas_Host.Areas_Host").GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+            window.BeginInvoke(New MethodInvoker(Sub() Setup_Lists(setup, job.Skip(2).ToArray())))
+            Return True
+        End If
         Return False
     End Function
+
+    ''' <summary>
+    ''' Child Safe settings (menu_List3 "Child Safe", a dialog): each input line "compliance:NAME", "risk:NAME" or
+    ''' "event:NAME" typed into that entry and Enter pressed, "select:NAME" chooses a compliance, "delete" presses Remove.
+    ''' Prints the compliances, then closes the dialog, which saves them.
+    ''' </summary>
+    Private Sub Setup_Lists(setup As CarePlus_Setup, lines As String())
+        For Each line In lines
+            Dim part = line.Split(":"c)
+            Dim box As TextBox = Nothing
+            Select Case part(0)
+                Case "compliance" : box = setup.Compliance_in
+                Case "risk" : box = setup.Risk_in
+                Case "event" : box = setup.event_in
+                Case "select" : setup.Compliance.SelectedIndex = setup.Compliance.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString() = part(1))
+                Case "delete" : Roster_Steps.Press(setup.Btn_Delete)
+            End Select
+            If box IsNot Nothing Then
+                box.Text = part(1)
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
+            End If
+        Next
+        Say("SETUP " & String.Join("|", setup.Compliance.Items.Cast(Of Object)))
+        Roster_Steps.Press(setup.Btn_Close)
+    End Sub
 End Module
