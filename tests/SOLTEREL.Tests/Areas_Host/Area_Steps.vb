@@ -15,6 +15,8 @@ Module Area_Steps
             Case "return" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
             Case "roll" : Roll_Steps.Roll(job.Skip(2).ToArray())
             Case "finance" : Roll_Steps.Finance(job.Skip(2).ToArray())
+            Case "roster" : Roster_Steps.Build(job.Skip(2).ToArray())
+            Case "childsafe" : ChildSafe_Steps.Records(job.Skip(2).ToArray())
         End Select
     End Sub
 
@@ -26,6 +28,8 @@ Module Area_Steps
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True
         End If
+        If ChildSafe_Steps.Answer(window) Then Return True
+        If Roster_Steps.Answer(window) Then Return True
         Return False
     End Function
 
