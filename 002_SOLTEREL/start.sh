@@ -18,5 +18,7 @@ for church in Church1 Training; do
   for f in Backup1 Backup2 Backup3 Backup4 Backup5 Compact/Backup Nbook Portrait Email_History Roster_History Sms_History Audio Custom/Export Export Reports CarePlus Letter Email Email_Signature SMS Logo; do mkdir -p "$pc/$church/$f"; done
 done
 for spelling in Local_Settings local_settings; do [ -e "$pc/$spelling" ] || ln -s Local_settings "$pc/$spelling"; done
+# Compact/Backup is spelled Compact\backup where a restore keeps the data it replaces.
+for church in Church1 Training; do [ -e "$pc/$church/Compact/backup" ] || ln -s Backup "$pc/$church/Compact/backup"; done
 [ -e "$pc/Local_settings/Initial.Rec" ] || printf '\xb9\xd4\x73\x56' > "$pc/Local_settings/Initial.Rec"
 MONO_IOMAP=all exec xvfb-run -a mono SOLTEREL.exe

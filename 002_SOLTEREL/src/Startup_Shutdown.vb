@@ -3547,6 +3547,9 @@ bypass1:
             ' throws, the catch tells the user and ends.
             program_sutting_down = True
             Application.Restart()
+            ' Restart has closed and disposed every form and started the new copy: this one ends here
+            ' (on Mono a modal dialog still on the stack would otherwise throw on its disposed form).
+            End
             program_sutting_down = 0
             Application.DoEvents()
 

@@ -13,4 +13,17 @@ Public Class Backup_Tests
             Assert.EndsWith("Backup1\" & Backup_file, CStr(recorded(0)(0)))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Restore_Data_puts_back_the_families_that_were_backed_up()
+        Using run As New Job_Host_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            Assert.DoesNotContain("ERROR", run.Run("backup"))
+            run.Add_Family({"White", "Sue"}, 3)
+            Dim restore As String = run.Run("restore")
+            Assert.DoesNotContain("ERROR", restore)
+            Assert.Contains("MESSAGE Please select which backup archive you would like to restore first", restore)
+            Assert.Contains("MESSAGE Success - The backup file has now been restored.", restore)
+            Assert.Equal({"John", "Mary", "Ann"}, Job_Host_Run.Query(run.Family_File, "SELECT [Name] FROM [tbl_people] ORDER BY [Person_ID]").Select(Function(r) CStr(r(0))))
+        End Using
+    End Sub
 End Class

@@ -35,6 +35,7 @@ Public Class Job_Host_Run
         For Each spelling In {"Local_Settings", "local_settings"}
             Process.Start("ln", "-s Local_settings " & Data & spelling).WaitForExit()
         Next
+        Process.Start("ln", "-s Backup " & Data & "Training/Compact/backup").WaitForExit() ' the restore's spelling of it
         Dim rec As Integer = FreeFile()
         FileOpen(rec, Data & "Local_settings/Initial.Rec", OpenMode.Binary)
         FilePut(rec, Edition_New, 1)
