@@ -26,4 +26,20 @@ Public Class Backup_Tests
             Assert.Equal({"John", "Mary", "Ann"}, Job_Host_Run.Query(run.Family_File, "SELECT [Name] FROM [tbl_people] ORDER BY [Person_ID]").Select(Function(r) CStr(r(0))))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub File_Clearance_clears_the_ticked_history_only()
+        Using run As New Job_Host_Run({"Smith", "John"})
+            For Each record In {"Newsletter", "Roster"}
+                Job_Host_Run.Execute(run.Family_File, "INSERT INTO [tbl_email_history] ([history_id], [Record]) VALUES (1, ?)", record)
+            Next
+            Job_Host_Run.Execute(run.Family_File, "INSERT INTO [tbl_sms_history] ([history_id], [Record]) VALUES (1, 'Reminder')")
+            Dim clear As String = run.Run("clear")
+            Assert.DoesNotContain("ERROR", clear)
+            Assert.Contains("MESSAGE Please tick the areas to clear.", clear)
+            Assert.Contains("MESSAGE The ticked areas have been cleared.", clear)
+            Assert.Empty(Job_Host_Run.Query(run.Family_File, "SELECT * FROM [tbl_email_history]"))
+            Assert.Single(Job_Host_Run.Query(run.Family_File, "SELECT * FROM [tbl_sms_history]"))
+        End Using
+    End Sub
 End Class

@@ -4772,6 +4772,8 @@ CREATE VIEW [qry_library_who_borrowed] AS
         t0.[loan_days] AS [loan_days],
         t0.[person_id] AS [person_id],
         t1.[Name] AS [Name],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[Surname] AS [Surname]
     FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 

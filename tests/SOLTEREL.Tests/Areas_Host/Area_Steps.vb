@@ -8,13 +8,14 @@ Module Area_Steps
         If job.Length < 2 Then Return
         Select Case job(1)
             Case "marriage" : Marriages(job.Skip(2).ToArray())
-            Case "lend" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
-            Case "return" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
+            Case "lend" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
+            Case "return" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
         End Select
     End Sub
 
     ''' <summary>Answers a dialog that a job's step opens; False closes it.</summary>
     Public Function Answer(window As Form) As Boolean
+        If Library_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True
@@ -49,11 +50,12 @@ Module Area_Steps
     ''' types it; prints the person and asset lines the window shows after each, then closes it.
     ''' </summary>
     Private Sub Scan(window As Form)
-        Dim press = window.GetType().GetMethods(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(m) m.Name.StartsWith("bar_entry_KeyPress") AndAlso m.GetParameters().Length = 2)
+        Dim entry As Control = window.Controls.Find("bar_entry", True).First() ' its KeyPress raised as a scanner's typing raises it
+        Dim press = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim shown = Function(name As String) CType(window.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public)?.GetValue(window), Control)?.Text
         For Each code In scans
             For Each c In code & vbCr
-                press.Invoke(window, {window, New KeyPressEventArgs(c)})
+                press.Invoke(entry, {New KeyPressEventArgs(c)})
             Next
             Say("SCAN " & code & " | " & shown("last_person") & " | " & shown("last_asset"))
         Next

@@ -33,6 +33,7 @@ Module Jobs_Host
             Case "backup" : Main_Menu_Activate_Program(24)
                 Say("BACKUPS " & String.Join("|", Enumerable.Range(1, 5).Select(Function(i) Backup_Actual_Path & "Backup" & i & "\" & Backup_file).Where(Function(f) IO.File.Exists(f.Replace("\", "/")))))
             Case "restore" : Main_Menu_Activate_Program(25)
+            Case "clear" : Main_Menu_Activate_Program(26)
         End Select
         Pump(10)
         answer.Stop()
@@ -68,7 +69,7 @@ Module Jobs_Host
             ElseIf window.GetType().Name = "MessageBoxForm" Then
                 Dim text = CStr(window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(window))
                 Say("MESSAGE " & Replace(Replace(text, vbCr, " "), vbLf, " "))
-                Dim reply As String = If(job = "restore" AndAlso (text.Contains("Please confirm") OrElse text.Contains("wish to proceed")), "Yes", "No")
+                Dim reply As String = If((job = "restore" OrElse job = "clear") AndAlso (text.Contains("Please confirm") OrElse text.Contains("wish to proceed")), "Yes", "No")
                 Dim button As Button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = reply)
                 If button IsNot Nothing Then Later(window, AddressOf button.PerformClick) Else Later(window, AddressOf window.Close)
             ElseIf TypeOf window Is Backup Then
@@ -98,6 +99,13 @@ Module Jobs_Host
                                   Find(Of Button)(window, "btn_backup").PerformClick()
                                   archives.SelectedIndex = 0
                                   Find(Of Button)(window, "btn_backup").PerformClick()
+                              End Sub)
+            ElseIf TypeOf window Is Clearance Then
+                ' Clear with nothing ticked (the code asks for a tick), then with Email History ticked.
+                Later(window, Sub()
+                                  Find(Of Button)(window, "Btn_Clear").PerformClick()
+                                  Find(Of CheckedListBox)(window, "Areas").SetItemChecked(0, True)
+                                  Find(Of Button)(window, "Btn_Clear").PerformClick()
                               End Sub)
             Else
                 Later(window, AddressOf window.Close)

@@ -1,0 +1,32 @@
+''' <summary>
+''' Issue 19: the Library Manager (main-menu entry "Library Manager"), run in Areas_Host from 002's start on a library
+''' with two assets: lent by bar code (Multiple Borrow) to a member's card, then returned by bar code.
+''' </summary>
+Public Class Library_Tests
+
+    <Fact>
+    Public Sub Two_assets_are_lent_by_bar_code_to_the_card_scanned_first_then_one_is_returned()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (1, 'Smith', 'John')")
+            run.Execute("INSERT INTO [tbl_library_name] ([library_ID], [library_name], [borrow_amount], [Position1]) VALUES (1, 'Church Library', 5, 1)")
+            run.Execute("INSERT INTO [tbl_library_resource] ([library_id], [resource_id], [resource], [borrowing_period]) VALUES (1, 1, 'Books', 14)")
+            run.Execute("INSERT INTO [tbl_library_asset] ([Asset_id], [Library_id], [resource_id], [Title], [loan_days], [Status]) VALUES (1, 1, 1, 'Bible Atlas', '14', 1)")
+            run.Execute("INSERT INTO [tbl_library_asset] ([Asset_id], [Library_id], [resource_id], [Title], [loan_days], [Status]) VALUES (2, 1, 1, 'Hymn Book', '7', 1)")
+
+            Dim lent As String = run.Run(8, "lend", "1X", "1P", "1X", "2X", "1X")
+            Assert.False(lent.Contains("ERROR") OrElse lent.Contains("EXCEPTION"), lent)
+            Assert.True(lent.Contains("LOADED 1 people, 2 assets, 2 to lend, bar codes True"), lent)
+            Assert.DoesNotContain("SCAN 2X | John Smith | Scan", lent)
+            Assert.Contains("SCAN 1X |  | Scan the borrower's card first", lent) ' an asset before any card is refused
+            Assert.Contains("SCAN 1P | John Smith |", lent)
+            Assert.Contains("SCAN 1X | John Smith | 'Bible Atlas' is already on loan", lent)
+            Assert.Equal({"1 1 14", "2 1 7"}, run.Query("SELECT [asset_id], [person_id], [loan_days] FROM [tbl_library_loan] ORDER BY [asset_id]").Select(Function(r) String.Join(" ", r)))
+            Assert.Equal({"1 2", "2 2"}, run.Query("SELECT [Asset_id], [Status] FROM [tbl_library_asset] ORDER BY [Asset_id]").Select(Function(r) String.Join(" ", r)))
+
+            Dim returned As String = run.Run(8, "return", "2X")
+            Assert.DoesNotContain("ERROR", returned)
+            Assert.Contains("SCAN 2X |  | Hymn Book", returned)
+            Assert.Equal({"1"}, run.Query("SELECT [asset_id] FROM [tbl_library_loan]").Select(Function(r) CStr(r(0))))
+        End Using
+    End Sub
+End Class
