@@ -42,4 +42,24 @@ Public Class Backup_Tests
             Assert.Single(Job_Host_Run.Query(run.Family_File, "SELECT * FROM [tbl_sms_history]"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Date_Alerts_birthday_alert_counts_the_birthdays_within_its_days_at_the_next_start()
+        Using run As New Job_Host_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            For Each family In {"1 Smith", "2 Brown"}
+                Job_Host_Run.Execute(run.Family_File, "INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (?, ?)", CInt(family.Split(" "c)(0)), family.Split(" "c)(1))
+            Next
+            For Each born In {New Object() {1, 3}, New Object() {2, 20}, New Object() {3, 5}} ' John in 3 days, Mary in 20, Ann (archived) in 5
+                Job_Host_Run.Execute(run.Family_File, "UPDATE [tbl_personal_details] SET [Birthdate] = ? WHERE [Person_ID] = ?", Today.AddDays(CInt(born(1))).AddYears(-40), born(0))
+            Next
+            Job_Host_Run.Execute(run.Family_File, "UPDATE [tbl_people] SET [Active] = 0, [Archive] = 1 WHERE [Person_ID] = 3")
+            Dim configure As String = run.Run("alerts")
+            Assert.DoesNotContain("ERROR", configure)
+            Assert.Contains("MESSAGE Please enter an Alert period to watch for first", configure)
+            Assert.Equal("7", CStr(Job_Host_Run.Query(run.Family_File, "SELECT [days] FROM [tbl_alerts_birthday]").Single()(0)))
+            Dim start As String = run.Run("start")
+            Assert.DoesNotContain("ERROR", start)
+            Assert.Contains("ALERTS Birth Date 1", start)
+        End Using
+    End Sub
 End Class

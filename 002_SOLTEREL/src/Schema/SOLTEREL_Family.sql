@@ -3048,12 +3048,19 @@ CREATE VIEW [qry_alert_asset_load] AS
 
 CREATE VIEW [qry_alert_birthdate] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Birthdate] AS [Birthdate],
+        t1.[Birthdate] AS [Birthdate],
         t0.[Name] AS [Name],
-        t0.[Person_id] AS [Person_id],
-        t0.[surname] AS [surname],
-        t0.[Surname_id] AS [Surname_id]
-    FROM [tbl_alert_venue] AS t0;
+        t0.[Person_ID] AS [Person_id],
+        t2.[Surname] AS [surname],
+        t0.[Surname_ID] AS [Surname_id],
+        t0.[Active] AS [Active],
+        t0.[Privacy] AS [Privacy],
+        t0.[Prospect] AS [Prospect],
+        t0.[Archive] AS [Archive],
+        t0.[Contact] AS [Contact],
+        t0.[Decease] AS [Decease],
+        t2.[Condition] AS [Condition]
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_alert_careplus] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -34,6 +34,7 @@ Module Jobs_Host
                 Say("BACKUPS " & String.Join("|", Enumerable.Range(1, 5).Select(Function(i) Backup_Actual_Path & "Backup" & i & "\" & Backup_file).Where(Function(f) IO.File.Exists(f.Replace("\", "/")))))
             Case "restore" : Main_Menu_Activate_Program(25)
             Case "clear" : Main_Menu_Activate_Program(26)
+            Case "alerts" : Main_Menu_Activate_Program(45)
         End Select
         Pump(10)
         answer.Stop()
@@ -99,6 +100,21 @@ Module Jobs_Host
                                   Find(Of Button)(window, "btn_backup").PerformClick()
                                   archives.SelectedIndex = 0
                                   Find(Of Button)(window, "btn_backup").PerformClick()
+                              End Sub)
+            ElseIf TypeOf window Is Alert_Display Then
+                Say("ALERTS " & String.Join("|", CType(window, Alert_Display).Date_Alert_Displays.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value)))
+                Later(window, AddressOf window.Close)
+            ElseIf TypeOf window Is Date_Alerts_Configure Then
+                ' Birth Date: Add with no period (the code asks for one), then a 7-day alert; Close saves it.
+                Later(window, Sub()
+                                  Dim alerts = CType(window, Date_Alerts_Configure)
+                                  alerts.Available_Groups.CurrentCell = alerts.Available_Groups.Rows(0).Cells(0)
+                                  alerts.Manage_Available_Alerts()
+                                  alerts.days_Alert.Text = ""
+                                  alerts.btn_add.PerformClick()
+                                  alerts.days_Alert.Text = "7"
+                                  alerts.btn_add.PerformClick()
+                                  alerts.btn_close.PerformClick()
                               End Sub)
             ElseIf TypeOf window Is Clearance Then
                 ' Clear with nothing ticked (the code asks for a tick), then with Email History ticked.
