@@ -106,6 +106,6 @@ Public Class Export_Family_Progress
             err("Family File Export", ex, "", 0)
         End Try
         CursorFree()
-        Me.Close()
+        BeginInvoke(New MethodInvoker(AddressOf Close)) ' once Shown is over: Mono's ShowDialog throws on a form its FormClosing disposed during Shown
     End Sub
 End Class

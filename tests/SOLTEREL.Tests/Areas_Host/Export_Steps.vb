@@ -1,0 +1,36 @@
+Imports SOLTEREL
+
+''' <summary>Export's steps: a Directory Export refused without its password, then a Family File Export saved where the job says.</summary>
+Module Export_Steps
+    Private save_as As String
+
+    Public Sub Family_File(path As String)
+        save_as = path
+        Dim form = Opened(Of Export)()
+        Pick(form, 2)
+        form.directory_password_option.Checked = True
+        form.directory_password.Text = ""
+        form.ToolStripButton_process.PerformClick()
+        Pick(form, 3)
+        form.Family_file_export.SetItemChecked(4, True) ' Birth Date
+        form.ToolStripButton_process.PerformClick()
+        Pump(5)
+    End Sub
+
+    ''' <summary>Selects the export whose list value is <paramref name="id"/>.</summary>
+    Private Sub Pick(form As Export, id As Integer)
+        For i As Integer = 0 To form.Item_list.Items.Count - 1
+            If CType(form.Item_list.Items(i), Common_ListItem.ItemData).Value1 = id Then form.Item_list.SelectedIndex = i
+        Next
+    End Sub
+
+    ''' <summary>The save dialog (Mono's file dialog window) gets the job's path, then Save.</summary>
+    Public Function Answer(window As Form) As Boolean
+        If window.GetType().Name <> "DialogForm" OrElse save_as Is Nothing Then Return False
+        window.BeginInvoke(New MethodInvoker(Sub()
+                                                 window.Controls.OfType(Of ComboBox).First(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = save_as
+                                                 window.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
+                                             End Sub))
+        Return True
+    End Function
+End Module
