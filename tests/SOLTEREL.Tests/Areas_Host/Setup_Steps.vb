@@ -1,0 +1,89 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 26: the setup dialogs of main-menu list 3 (global settings, security, vision, licence, network, cloud). These
+''' open modally, so their steps run when the dialog shows (Area_Steps.Answer), on job.txt's lines after the job's name.
+''' </summary>
+Module Setup_Steps
+    Private ReadOnly Property Job As String()
+        Get
+            Return CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        End Get
+    End Property
+
+    ''' <summary>Works the dialog that the job's entry opened; False for any other window.</summary>
+    Public Function Answer(window As Form) As Boolean
+        If Job.Length < 2 Then Return False
+        Dim steps As Action = Nothing
+        Select Case Job(1)
+            Case "licence" : If TypeOf window Is MultiUser_Licence Then steps = Sub() Licence(CType(window, MultiUser_Licence))
+            Case "vision" : If TypeOf window Is Vision_setup Then steps = Sub() Vision(CType(window, Vision_setup))
+            Case "global" : If TypeOf window Is Global_setup Then steps = Sub() Global_Settings(CType(window, Global_setup))
+        End Select
+        If steps Is Nothing Then Return False
+        window.BeginInvoke(New MethodInvoker(Sub() When_Shown(window, steps)))
+        Return True
+    End Function
+
+    ''' <summary>A dialog whose Load shows a message is answered before it has shown: its steps wait for Shown (Mono's shown_raised).</summary>
+    Private Sub When_Shown(window As Form, steps As Action)
+        If CBool(GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(window)) Then steps() : Return
+        Dim later As New Timer With {.Interval = 200}
+        AddHandler later.Tick, Sub()
+                                   later.Dispose()
+                                   When_Shown(window, steps)
+                               End Sub
+        later.Start()
+    End Sub
+
+    ''' <summary>Multi User License: reads the window's notice, then presses its Close button as a user does.</summary>
+    Private Sub Licence(window As MultiUser_Licence)
+        Pump(5)
+        Say("LICENCE " & window.Label1.Text)
+        window.btn_button.PerformClick()
+    End Sub
+
+    Private visions As Integer
+
+    ''' <summary>
+    ''' Vision: the first opening types job line 3 and presses OK; the second reads what it shows, types job line 4 and
+    ''' presses Cancel; the third reads it again and closes.
+    ''' </summary>
+    Private Sub Vision(window As Vision_setup)
+        visions += 1
+        Pump(3)
+        Say("VISION " & visions & " shows '" & window.Vision_entry.Text & "'")
+        If visions = 3 Then window.btn_ok.PerformClick() : Return
+        window.Vision_entry.Text = Job(1 + visions)
+        If visions = 1 Then window.btn_ok.PerformClick() Else window.btn_cancel.PerformClick()
+    End Sub
+
+    ''' <summary>Reopens the entry until the vision has been shown three times, printing the main menu's vision text each time.</summary>
+    Public Sub Vision_Reopen()
+        While visions < 3
+            Say("TOOLBAR " & Global.SOLTEREL.My.MyProject.Forms.MainMenu.Toolbar_Vision.Text)
+            Main_Menu_Activate_Program(35)
+            Pump(5)
+        End While
+    End Sub
+
+    ''' <summary>
+    ''' Global Settings: job lines 3 on are the church names typed into Church1, Church2...; an SMTP server is given
+    ''' without the sender's address (the window refuses to close), then the address and name are given and it closes.
+    ''' </summary>
+    Private Sub Global_Settings(window As Global_setup)
+        Pump(3)
+        Dim names As TextBox() = {window.Church1, window.Church2, window.Church3}
+        For i As Integer = 2 To Job.Length - 1
+            names(i - 2).Text = Job(i)
+        Next
+        window.smtp.Text = "127.0.0.1"
+        window.Btn_Close.PerformClick()
+        Pump(3)
+        Say("STILL OPEN " & window.Visible)
+        window.Email_Address.Text = "office@church.test"
+        window.Email_Name.Text = "Church Office"
+        window.Port.Text = "25"
+        window.Btn_Close.PerformClick()
+    End Sub
+End Module

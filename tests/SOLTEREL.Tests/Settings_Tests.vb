@@ -1,0 +1,48 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 26: the setup entries of main-menu list 3, each worked in Areas_Host (Setup_Steps) on 002 started as the
+''' installation leaves it, through the entry's number as the main menu runs it.
+''' </summary>
+Public Class Settings_Tests
+
+    <Fact>
+    Public Sub Global_Settings_saves_the_church_names_and_email_setup_after_refusing_a_missing_sender()
+        Using run As New Areas_Run({"Smith", "John"}, {"Brown", "Ann"})
+            Dim output As String = run.Run(33, "global", "St Peter", "St Paul", "")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE You need to enter 'Your Email' address setting for email'", output) ' an SMTP server with no sender
+            Assert.Contains("STILL OPEN True", output)
+            Assert.Contains("CHURCHES St Peter|St Paul|Church 3|", output) ' an empty name takes its default
+            Dim global_file As String = run.Data & "Training/Global/" & Global_DB
+            Dim names = Job_Host_Run.Query(global_file, "SELECT [church1], [church2], [church3] FROM [Church_DB_Names]")
+            Assert.Equal({"St Peter", "St Paul", "Church 3"}, names(0).Select(Function(n) CStr(n)))
+            Dim mail = Job_Host_Run.Query(global_file, "SELECT [SMTP], [Email_Address], [Your_Name], [Port] FROM [Tbl_Email_Setup]")
+            Assert.Equal({"127.0.0.1", "office@church.test", "Church Office", "25"}, mail(0).Select(Function(n) CStr(n)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Vision_is_saved_with_OK_shown_on_the_main_menu_and_left_as_it_was_by_Cancel()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(35, "vision", "Making disciples", "Changed my mind")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("VISION 1 shows ''", output)
+            Assert.Contains("TOOLBAR | Making disciples", output)
+            Assert.Contains("VISION 2 shows 'Making disciples'", output)
+            Assert.Contains("VISION 3 shows 'Making disciples'", output) ' the cancelled edit is not kept
+            Assert.Equal("Making disciples", CStr(run.Query("SELECT [vision] FROM [tbl_format_default]")(0)(0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Multi_User_License_shows_its_notice_and_closes_back_to_the_main_menu()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(36, "licence")
+            Assert.Contains("DIALOG MultiUser_Licence", output)
+            Assert.Contains("LICENCE", output)
+            Assert.Contains("OPEN Startup_Background|MainMenu", output) ' its Close button ended the dialog
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
+End Class
