@@ -18,6 +18,8 @@ Module Area_Steps
             Case "lend" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
             Case "export" : Export_Steps.Family_File(job(2))
             Case "return" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
+            Case "vision" : Setup_Steps.Vision_Reopen()
+            Case "global" : Say("CHURCHES " & String.Join("|", Church_Names) & " | " & Global.SOLTEREL.My.MyProject.Forms.MainMenu.Text)
         End Select
     End Sub
 
@@ -26,6 +28,7 @@ Module Area_Steps
         If Registry_Steps.Answer(window) Then Return True
         If Roll_Steps.Answer(window) Then Return True
         If Library_Steps.Answer(window) OrElse Export_Steps.Answer(window) Then Return True
+        If Setup_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True
