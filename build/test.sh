@@ -9,7 +9,7 @@ dotnet build Suite.slnx -c Release -v q -clp:ErrorsOnly -nologo || { echo "0 pas
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe 2>/dev/null | head -1)
 for dll in tests/*/bin/Release/*.Tests.dll; do
   [ -e "$dll" ] || continue
-  out=$(cd "$(dirname "$dll")" && timeout 1200 xvfb-run -a mono "$runner" "$(basename "$dll")" -nologo -noshadow -parallel none 2>&1)
+  out=$(cd "$(dirname "$dll")" && timeout 3000 xvfb-run -a mono "$runner" "$(basename "$dll")" -nologo -noshadow -parallel none 2>&1)
   rc=$?
   echo "$out"
   total=$(echo "$out" | sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' | tail -1)

@@ -60,9 +60,9 @@ Public Class Areas_Run
         Dim start As New ProcessStartInfo("mono", """" & App & "Areas_Host.exe""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = App}
         start.EnvironmentVariables("MONO_IOMAP") = "all"
         Using host As Process = Process.Start(start)
-            Dim output As String = host.StandardOutput.ReadToEnd()
-            host.WaitForExit(120000)
-            Return output
+            Dim reading = host.StandardOutput.ReadToEndAsync()
+            If Not host.WaitForExit(120000) Then host.Kill() ' a window left unanswered holds the host
+            Return reading.Result
         End Using
     End Function
 

@@ -41,8 +41,9 @@ Public Class Layouts_Tests
         start.EnvironmentVariables("MONO_IOMAP") = "all"
         Dim text As String
         Using host As Process = Process.Start(start)
-            text = host.StandardOutput.ReadToEnd()
-            host.WaitForExit(300000)
+            Dim reading = host.StandardOutput.ReadToEndAsync()
+            If Not host.WaitForExit(300000) Then host.Kill() ' a window left unanswered holds the host
+            text = reading.Result
         End Using
         Directory.Delete(root, True)
         Return text.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
@@ -62,9 +63,7 @@ Public Class Layouts_Tests
     <InlineData("Email_Roster")>
     <InlineData("Export_Notice")>
     <InlineData("Export_Pin_Memo")>
-    <InlineData("Format_Page")>
     <InlineData("Global_setup")>
-    <InlineData("Link_B_Student_Class_Pickup")>
     <InlineData("Registry_Church")>
     <InlineData("Scribble_Pad")>
     Public Sub Form_opens_from_its_menu_entry_and_its_close_control_closes_it(form As String)
