@@ -122,6 +122,7 @@ Module Registry_Pre_Flight_Check
                     pass2 = 0
                     pass3 = 0
                     pass4 = 0
+                    pass5 = 2 ' the letter reads the groom, then the bride, of each wedding (also without a record selection)
 
                     Weddings_Pre_Flight.ShowDialog()
 

@@ -66,7 +66,7 @@ Public Class Registry_Tests
             For Each w In {New Object() {1, "Smith", "John", "Brown", "Mary", New Date(2026, 3, 12)}, New Object() {2, "Jones", "Peter", "White", "Sue", New Date(2026, 6, 20)}}
                 run.Execute("INSERT INTO [Tbl_Registry_Marriage_Table] ([Marriage_Record_id], [Groom_Surname], [Groom_Given], [Bride_Surname], [Bride_Given], [Marriage_Date]) VALUES (?, ?, ?, ?, ?, ?)", w)
             Next
-            Directory.CreateDirectory(run.Data & "Training/letter") ' the registry's letters, as the report tree reads them
+            Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the letters' folder as the registry spells it
             Dim output As String = run.Run(39, "report", "R1204")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
@@ -85,6 +85,26 @@ Public Class Registry_Tests
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.DoesNotContain("MESSAGE", output.Substring(output.IndexOf("STARTED"))) ' no record is opened when Find closes after the map
             Assert.Contains("MAP John Smith|1 Church St|Parramatta 2150|NSW|Australia", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_wedding_certificate_letter_is_merged_for_each_wedding()
+        Using run As New Areas_Run({"Smith", "John"})
+            For Each w In {New Object() {1, "Smith", "John", "Brown", "Mary", "C-101"}, New Object() {2, "Jones", "Peter", "White", "Sue", "C-102"}}
+                run.Execute("INSERT INTO [Tbl_Registry_Marriage_Table] ([Marriage_Record_id], [Groom_Surname], [Groom_Given], [Bride_Surname], [Bride_Given], [Certificate_Number]) VALUES (?, ?, ?, ?, ?, ?)", w)
+            Next
+            Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the letters' folder as the registry spells it
+            IO.File.WriteAllText(run.Data & "Training/Letter/Wedding Certificate.CsL", "Certificate of marriage for [Primary_Adult_Name] [Surname]")
+            ' As the letter editor saves it: its don't-print flags (none), A4 in millimetres and its margins.
+            IO.File.WriteAllLines(run.Data & "Training/Letter/Wedding Certificate.CsL.settings", {"0,0,0,0,0,0,0", "210", "294", "20", "20", "20", "20"})
+            Dim output As String = run.Run(39, "report", "T")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            ' A letter a page, the groom's then the bride's of each wedding (by the groom's surname).
+            Dim pages = output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Where(Function(l) l.Contains("Certificate of marriage for")).ToList()
+            Assert.Equal({"Peter Jones", "Sue White", "John Smith", "Mary Brown"}, pages.Select(Function(l) Text.RegularExpressions.Regex.Match(l, "Certificate of marriage for ([A-Za-z]+ [A-Za-z]+)").Groups(1).Value))
+            Assert.StartsWith("PAGE 1 ", pages(0))
         End Using
     End Sub
 End Class
