@@ -43,6 +43,7 @@ Public Class Registry_Tests
             Assert.Contains("MOVE Tool_Next Green Tom Brown", output)
             Assert.Contains("FIND Smith John", output)
             Assert.Contains("FOUND 0 Smith John Smith", output)
+            Assert.Contains("LINKS 03/12/2026;;Smith John;Smith J & M (John);1;1;1", output) ' the family's registry records
         End Using
     End Sub
 

@@ -1826,6 +1826,8 @@ CREATE TABLE [tbl_registry_options] (
     [Registry_Marriage_Load] LONG DEFAULT 0,
     [Registry_Marriage_Move] LONG DEFAULT 0
 );
+-- Its one settings row, which Registry_Options and Registry_View_all_Links edit at row 0.
+INSERT INTO [tbl_registry_options] ([Registry_Double_Click]) VALUES ('0');
 
 CREATE TABLE [tbl_registry_sponsor_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,

@@ -25,7 +25,7 @@ Module Registry_Steps
 
     ''' <summary>
     ''' Records: each line C (commitment) or F (funeral)|surname|given|date|family person to link (or empty), entered on its
-    ''' tab and saved with New. Then Previous three times (past the first) and Next on the funeral tab, and Find of the commitment "Smith".
+    ''' tab and saved with New. Then Previous three times (past the first) and Next on the funeral tab, Find of the commitment "Smith", and its family's links.
     ''' </summary>
     Public Sub Records()
         Dim form = Opened(Of Registry_Church)()
@@ -52,6 +52,8 @@ Module Registry_Steps
         form.Tool_Find.PerformClick()
         Pump(2)
         Say("FOUND " & form.Registry_Main_Tab.SelectedIndex & " " & form.Comm_Surname.Text & " " & form.Comm_Given.Text & " " & form.Comm_Family_Link.Text)
+        Press(form.btn_Comm_View_all_Links)
+        Pump(2)
     End Sub
 
     ''' <summary>Reports: the report tab's node that the job's first line names chosen and run (the options left as they open, all years).</summary>
@@ -149,6 +151,12 @@ Module Registry_Steps
                                       Press(map.Btn_Close)
                                   End Sub
             wait.Start()
+        ElseIf TypeOf window Is Registry_View_all_Links Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim links = CType(window, Registry_View_all_Links)
+                                                     Say("LINKS " & String.Join("|", links.Link_People.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(";", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))))
+                                                     Press(links.Btn_Close)
+                                                 End Sub))
         ElseIf TypeOf window Is Registry_Setup Then
             window.BeginInvoke(New MethodInvoker(Sub() Settings(CType(window, Registry_Setup))))
         Else
