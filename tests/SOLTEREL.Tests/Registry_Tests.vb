@@ -48,7 +48,7 @@ Public Class Registry_Tests
     End Sub
 
     <Fact>
-    Public Sub Registry_settings_are_typed_into_their_lists_and_saved_on_close()
+    Public Sub Registry_settings_are_typed_into_their_lists_saved_on_close_and_not_on_cancel()
         Using run As New Areas_Run({"Smith", "John"})
             ' An empty entry is typed once: the code adds nothing for it.
             Dim output As String = run.Run(42, "settings", "0|Baptism", "0|  ", "0|Membership", "1|St Test Church", "4|Rest Well Funerals")
@@ -58,6 +58,11 @@ Public Class Registry_Tests
             Assert.Equal({"Baptism 1", "Membership 2"}, run.Query("SELECT [Commitment], [Position1] FROM [tbl_registry_commitment_setup] ORDER BY [Position1]").Select(Function(r) r(0) & " " & r(1)))
             Assert.Equal("St Test Church", run.Query("SELECT [Location] FROM [tbl_registry_location_setup]").Single()(0))
             Assert.Equal("Rest Well Funerals", run.Query("SELECT [Director] FROM [tbl_registry_director_setup]").Single()(0))
+            ' Reopened, the lists are as saved; an entry then cancelled is not kept.
+            output = run.Run(42, "settings", "0|Confirmation", "cancel")
+            Assert.Contains("OPENED Baptism,Membership|St Test Church", output)
+            Assert.Contains("LISTS Baptism,Membership,Confirmation|St Test Church", output)
+            Assert.Equal(2, run.Query("SELECT * FROM [tbl_registry_commitment_setup]").Count)
         End Using
     End Sub
 

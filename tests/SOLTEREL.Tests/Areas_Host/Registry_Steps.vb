@@ -165,15 +165,16 @@ Module Registry_Steps
         Return True
     End Function
 
-    ''' <summary>Registry settings: each line list number|entry (0 commitment, 1 location, ...; an empty entry is typed too), then Close.</summary>
+    ''' <summary>Registry settings: each line list number|entry (0 commitment, 1 location, ...; an empty entry is typed too), then Close (Cancel where a line says cancel).</summary>
     Private Sub Settings(setup As Registry_Setup)
         Dim boxes As TextBox() = {setup.Comittment_in, setup.Location_in, setup.Officiating_in, setup.Sponsor_in, setup.Director_in, setup.Interment_In}
-        For Each line In Lines()
+        Say("OPENED " & String.Join("|", {setup.Commitment, setup.Location_list}.Select(Function(b) String.Join(",", b.Items.Cast(Of Object)))))
+        For Each line In Lines().Where(Function(l) l <> "cancel")
             Dim l = line.Split("|"c)
             setup.Item_list.SelectedIndex = CInt(l(0))
             Type_Enter(boxes(CInt(l(0))), l(1))
         Next
         Say("LISTS " & String.Join("|", {setup.Commitment, setup.Location_list}.Select(Function(b) String.Join(",", b.Items.Cast(Of Object)))))
-        Press(setup.Btn_Close)
+        Press(If(Lines().Contains("cancel"), setup.Button2, setup.Btn_Close))
     End Sub
 End Module
