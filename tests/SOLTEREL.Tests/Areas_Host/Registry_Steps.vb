@@ -87,16 +87,21 @@ Module Registry_Steps
 
     ''' <summary>Prints each page of the report the viewer shows once it has run, then closes the viewer.</summary>
     Private Sub Read_Pages(viewer As Report_Viewer)
-        For i As Integer = 1 To 100
-            If viewer.T_Close.Enabled Then Exit For
-            Pump(1)
-        Next
-        Dim n As Integer = 0
-        For Each page In viewer.Viewer1.Document.Pages
-            n += 1
-            Say("PAGE " & n & " " & page.GetText().Replace(vbLf, "|"))
-        Next
-        viewer.Close()
+        Dim ran As New Timer With {.Interval = 300} ' polled, so that the viewer's own run (in its Shown) is not held up
+        Dim printed As Boolean = False
+        AddHandler ran.Tick, Sub()
+                                 If Not viewer.Visible Then ran.Stop() : Return
+                                 If Not viewer.T_Close.Enabled AndAlso (viewer.Viewer1.Document Is Nothing OrElse viewer.Viewer1.Document.Pages.Count = 0) Then Return
+                                 If printed Then viewer.Close() : Return ' until the viewer lets itself close
+                                 printed = True
+                                 Dim n As Integer = 0
+                                 For Each page In viewer.Viewer1.Document.Pages
+                                     n += 1
+                                     Say("PAGE " & n & " " & page.GetText().Replace(vbLf, "|"))
+                                 Next
+                                 viewer.Close()
+                             End Sub
+        ran.Start()
     End Sub
 
     Private link As String

@@ -7,7 +7,15 @@ Module Visitation_Steps
     ''' Visitation Management: on Team Management, Add before anyone is chosen (the code says so), then Ann and John added to
     ''' the first team (Ann a second time: the code refuses); targets set for both families; the report "Teams with Personal Information" run and its pages printed.
     ''' </summary>
+    ''' <summary>The start's own windows, where a loaded machine shows them after the host's start wait: closed as at the start.</summary>
+    Private Sub Late_Start_Windows()
+        For Each name In {"Getting_Help", "Getting_started"}
+            Answers(name) = Sub(f) f.Close()
+        Next
+    End Sub
+
     Sub Teams(menu As MainMenu)
+        Late_Start_Windows()
         Dim pv As Pastoral_Visitation = CType(Open_Area(menu.menu_List0, "Visitation Management"), Pastoral_Visitation)
         pv.Item_list.SelectedIndex = 1
         pv.Visit_Team.SelectedIndex = 0
@@ -53,20 +61,26 @@ Module Visitation_Steps
 
     ''' <summary>Prints each page of the report the viewer shows once it has run, then closes the viewer.</summary>
     Private Sub Read_Pages(viewer As Report_Viewer)
-        For i As Integer = 1 To 100
-            If viewer.T_Close.Enabled Then Exit For
-            Wait(100)
-        Next
-        Dim n As Integer = 0
-        For Each page In viewer.Viewer1.Document.Pages
-            n += 1
-            Console.WriteLine("PAGE " & n & " " & page.GetText().Replace(vbLf, "|"))
-        Next
-        viewer.Close()
+        Dim ran As New Timer With {.Interval = 300} ' polled, so that the viewer's own run (in its Shown) is not held up
+        Dim printed As Boolean = False
+        AddHandler ran.Tick, Sub()
+                                 If Not viewer.Visible Then ran.Stop() : Return
+                                 If Not viewer.T_Close.Enabled AndAlso (viewer.Viewer1.Document Is Nothing OrElse viewer.Viewer1.Document.Pages.Count = 0) Then Return
+                                 If printed Then viewer.Close() : Return ' until the viewer lets itself close
+                                 printed = True
+                                 Dim n As Integer = 0
+                                 For Each page In viewer.Viewer1.Document.Pages
+                                     n += 1
+                                     Console.WriteLine("PAGE " & n & " " & page.GetText().Replace(vbLf, "|"))
+                                 Next
+                                 viewer.Close()
+                             End Sub
+        ran.Start()
     End Sub
 
     ''' <summary>Visitation settings: a team typed, Sort asked of one team (the code says it needs more), a second team, Sort, Close.</summary>
     Sub Settings(menu As MainMenu)
+        Late_Start_Windows()
         Answers("Pastoral_Visitation_Setup") = Sub(f)
                                                        Dim s = CType(f, Pastoral_Visitation_Setup)
                                                        For Each team In {"Elders", "", "Deacons"}
