@@ -43,11 +43,12 @@ Public Class Registry_Tests
             Assert.Contains("MOVE Tool_Next Green Tom Brown", output)
             Assert.Contains("FIND Smith John", output)
             Assert.Contains("FOUND 0 Smith John Smith", output)
+            Assert.Contains("LINKS 03/12/2026;;Smith John;Smith J & M (John);1;1;1", output) ' the family's registry records
         End Using
     End Sub
 
     <Fact>
-    Public Sub Registry_settings_are_typed_into_their_lists_and_saved_on_close()
+    Public Sub Registry_settings_are_typed_into_their_lists_saved_on_close_and_not_on_cancel()
         Using run As New Areas_Run({"Smith", "John"})
             ' An empty entry is typed once: the code adds nothing for it.
             Dim output As String = run.Run(42, "settings", "0|Baptism", "0|  ", "0|Membership", "1|St Test Church", "4|Rest Well Funerals")
@@ -57,6 +58,11 @@ Public Class Registry_Tests
             Assert.Equal({"Baptism 1", "Membership 2"}, run.Query("SELECT [Commitment], [Position1] FROM [tbl_registry_commitment_setup] ORDER BY [Position1]").Select(Function(r) r(0) & " " & r(1)))
             Assert.Equal("St Test Church", run.Query("SELECT [Location] FROM [tbl_registry_location_setup]").Single()(0))
             Assert.Equal("Rest Well Funerals", run.Query("SELECT [Director] FROM [tbl_registry_director_setup]").Single()(0))
+            ' Reopened, the lists are as saved; an entry then cancelled is not kept.
+            output = run.Run(42, "settings", "0|Confirmation", "cancel")
+            Assert.Contains("OPENED Baptism,Membership|St Test Church", output)
+            Assert.Contains("LISTS Baptism,Membership,Confirmation|St Test Church", output)
+            Assert.Equal(2, run.Query("SELECT * FROM [tbl_registry_commitment_setup]").Count)
         End Using
     End Sub
 
@@ -66,7 +72,7 @@ Public Class Registry_Tests
             For Each w In {New Object() {1, "Smith", "John", "Brown", "Mary", New Date(2026, 3, 12)}, New Object() {2, "Jones", "Peter", "White", "Sue", New Date(2026, 6, 20)}}
                 run.Execute("INSERT INTO [Tbl_Registry_Marriage_Table] ([Marriage_Record_id], [Groom_Surname], [Groom_Given], [Bride_Surname], [Bride_Given], [Marriage_Date]) VALUES (?, ?, ?, ?, ?, ?)", w)
             Next
-            Directory.CreateDirectory(run.Data & "Training/letter") ' the registry's letters, as the report tree reads them
+            Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the letters' folder as the registry spells it
             Dim output As String = run.Run(39, "report", "R1204")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
@@ -85,6 +91,26 @@ Public Class Registry_Tests
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.DoesNotContain("MESSAGE", output.Substring(output.IndexOf("STARTED"))) ' no record is opened when Find closes after the map
             Assert.Contains("MAP John Smith|1 Church St|Parramatta 2150|NSW|Australia", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_wedding_certificate_letter_is_merged_for_each_wedding()
+        Using run As New Areas_Run({"Smith", "John"})
+            For Each w In {New Object() {1, "Smith", "John", "Brown", "Mary", "C-101"}, New Object() {2, "Jones", "Peter", "White", "Sue", "C-102"}}
+                run.Execute("INSERT INTO [Tbl_Registry_Marriage_Table] ([Marriage_Record_id], [Groom_Surname], [Groom_Given], [Bride_Surname], [Bride_Given], [Certificate_Number]) VALUES (?, ?, ?, ?, ?, ?)", w)
+            Next
+            Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the letters' folder as the registry spells it
+            IO.File.WriteAllText(run.Data & "Training/Letter/Wedding Certificate.CsL", "Certificate of marriage for [Primary_Adult_Name] [Surname]")
+            ' As the letter editor saves it: its don't-print flags (none), A4 in millimetres and its margins.
+            IO.File.WriteAllLines(run.Data & "Training/Letter/Wedding Certificate.CsL.settings", {"0,0,0,0,0,0,0", "210", "294", "20", "20", "20", "20"})
+            Dim output As String = run.Run(39, "report", "T")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            ' A letter a page, the groom's then the bride's of each wedding (by the groom's surname).
+            Dim pages = output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Where(Function(l) l.Contains("Certificate of marriage for")).ToList()
+            Assert.Equal({"Peter Jones", "Sue White", "John Smith", "Mary Brown"}, pages.Select(Function(l) Text.RegularExpressions.Regex.Match(l, "Certificate of marriage for ([A-Za-z]+ [A-Za-z]+)").Groups(1).Value))
+            Assert.StartsWith("PAGE 1 ", pages(0))
         End Using
     End Sub
 End Class

@@ -25,7 +25,7 @@ Module Registry_Steps
 
     ''' <summary>
     ''' Records: each line C (commitment) or F (funeral)|surname|given|date|family person to link (or empty), entered on its
-    ''' tab and saved with New. Then Previous three times (past the first) and Next on the funeral tab, and Find of the commitment "Smith".
+    ''' tab and saved with New. Then Previous three times (past the first) and Next on the funeral tab, Find of the commitment "Smith", and its family's links.
     ''' </summary>
     Public Sub Records()
         Dim form = Opened(Of Registry_Church)()
@@ -52,6 +52,8 @@ Module Registry_Steps
         form.Tool_Find.PerformClick()
         Pump(2)
         Say("FOUND " & form.Registry_Main_Tab.SelectedIndex & " " & form.Comm_Surname.Text & " " & form.Comm_Given.Text & " " & form.Comm_Family_Link.Text)
+        Press(form.btn_Comm_View_all_Links)
+        Pump(2)
     End Sub
 
     ''' <summary>Reports: the report tab's node that the job's first line names chosen and run (the options left as they open, all years).</summary>
@@ -85,16 +87,21 @@ Module Registry_Steps
 
     ''' <summary>Prints each page of the report the viewer shows once it has run, then closes the viewer.</summary>
     Private Sub Read_Pages(viewer As Report_Viewer)
-        For i As Integer = 1 To 100
-            If viewer.T_Close.Enabled Then Exit For
-            Pump(1)
-        Next
-        Dim n As Integer = 0
-        For Each page In viewer.Viewer1.Document.Pages
-            n += 1
-            Say("PAGE " & n & " " & page.GetText().Replace(vbLf, "|"))
-        Next
-        viewer.Close()
+        Dim ran As New Timer With {.Interval = 300} ' polled, so that the viewer's own run (in its Shown) is not held up
+        Dim printed As Boolean = False
+        AddHandler ran.Tick, Sub()
+                                 If Not viewer.Visible Then ran.Stop() : Return
+                                 If Not viewer.T_Close.Enabled AndAlso (viewer.Viewer1.Document Is Nothing OrElse viewer.Viewer1.Document.Pages.Count = 0) Then Return
+                                 If printed Then viewer.Close() : Return ' until the viewer lets itself close
+                                 printed = True
+                                 Dim n As Integer = 0
+                                 For Each page In viewer.Viewer1.Document.Pages
+                                     n += 1
+                                     Say("PAGE " & n & " " & page.GetText().Replace(vbLf, "|"))
+                                 Next
+                                 viewer.Close()
+                             End Sub
+        ran.Start()
     End Sub
 
     Private link As String
@@ -149,6 +156,12 @@ Module Registry_Steps
                                       Press(map.Btn_Close)
                                   End Sub
             wait.Start()
+        ElseIf TypeOf window Is Registry_View_all_Links Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim links = CType(window, Registry_View_all_Links)
+                                                     Say("LINKS " & String.Join("|", links.Link_People.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(";", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))))
+                                                     Press(links.Btn_Close)
+                                                 End Sub))
         ElseIf TypeOf window Is Registry_Setup Then
             window.BeginInvoke(New MethodInvoker(Sub() Settings(CType(window, Registry_Setup))))
         Else
@@ -157,15 +170,16 @@ Module Registry_Steps
         Return True
     End Function
 
-    ''' <summary>Registry settings: each line list number|entry (0 commitment, 1 location, ...; an empty entry is typed too), then Close.</summary>
+    ''' <summary>Registry settings: each line list number|entry (0 commitment, 1 location, ...; an empty entry is typed too), then Close (Cancel where a line says cancel).</summary>
     Private Sub Settings(setup As Registry_Setup)
         Dim boxes As TextBox() = {setup.Comittment_in, setup.Location_in, setup.Officiating_in, setup.Sponsor_in, setup.Director_in, setup.Interment_In}
-        For Each line In Lines()
+        Say("OPENED " & String.Join("|", {setup.Commitment, setup.Location_list}.Select(Function(b) String.Join(",", b.Items.Cast(Of Object)))))
+        For Each line In Lines().Where(Function(l) l <> "cancel")
             Dim l = line.Split("|"c)
             setup.Item_list.SelectedIndex = CInt(l(0))
             Type_Enter(boxes(CInt(l(0))), l(1))
         Next
         Say("LISTS " & String.Join("|", {setup.Commitment, setup.Location_list}.Select(Function(b) String.Join(",", b.Items.Cast(Of Object)))))
-        Press(setup.Btn_Close)
+        Press(If(Lines().Contains("cancel"), setup.Button2, setup.Btn_Close))
     End Sub
 End Module
