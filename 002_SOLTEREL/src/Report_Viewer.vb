@@ -55,7 +55,7 @@ Public Class Report_Viewer
             Report_Viewer2.Document.Dispose()
             Report_Viewer2.Dispose()
             Report_Viewer2 = Nothing
-            Me.Dispose()
+            ' The window itself is not disposed here: disposing it while closing ends ShowDialog with an error.
         End If
 
     End Sub

@@ -47,4 +47,22 @@ Public Class Roll_Finance_Weekly_Tests
             Assert.Equal("1:12.5|3:20", String.Join("|", run.Query("SELECT [person_id], [Data] FROM [tbl_finance_data] ORDER BY [person_id]").Select(Function(r) r(0) & ":" & r(1))))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Weekly_figures_entered_for_a_date_are_reopened_and_totalled_by_the_monthly_analysis()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_weekly_project] ([Weekly_project_id], [Weekly_project], [Position1]) VALUES (1, 'Sunday', 1)")
+            For Each group In {({1, "Offering", 1}), ({2, "Building", 1}), ({3, "Adults", 2}), ({4, "Children", 2})}
+                run.Execute("INSERT INTO [tbl_weekly_group] ([group_id], [weekly_project_id], [group1], [group_type], [Position1]) VALUES (?, 1, ?, ?, ?)", group(0), group(1), group(2), group(0))
+            Next
+            Dim output = run.Run(5, "weekly", Date.Today.ToString("yyyy-MM-dd"), "250|120000|80.50", "45|12") ' this year, which the analysis shows
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Please enter an amount under $99,9999", output) ' 120000 refused, 80.50 entered in its place
+            Assert.StartsWith("REOPENED Offering;$250.00;1|Building;$80.50;2 / Adults;45;3|Children;12;4 / ", Line(output, "REOPENED").Replace("¤", "$"))
+            Assert.EndsWith("Attendance Total = 57", Line(output, "REOPENED"))
+            Assert.Equal("1:250|2:80.5|3:45|4:12", String.Join("|", run.Query("SELECT [Group_id], [amount] FROM [tbl_weekly_amount] ORDER BY [Group_id]").Select(Function(r) r(0) & ":" & r(1))))
+            Assert.Contains(Date.Today.Year & " Calendar Year (Sunday project)|Group|Jan|", output)
+            Assert.Contains("|Offering|$250|$250|Building|$80|$80|Adults|45|45|Children|12|12|Finance Total|Attendance Total|$330|57|", Line(output, "PAGE 1")) ' its month and the year
+        End Using
+    End Sub
 End Class

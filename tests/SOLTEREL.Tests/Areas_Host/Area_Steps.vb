@@ -12,6 +12,7 @@ Module Area_Steps
             Case "return" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
             Case "roll" : Roll_Steps.Roll(job.Skip(2).ToArray())
             Case "finance" : Roll_Steps.Finance(job.Skip(2).ToArray())
+            Case "weekly" : Roll_Steps.Weekly(job.Skip(2).ToArray())
         End Select
     End Sub
 

@@ -3,8 +3,29 @@ Imports SOLTEREL
 ''' <summary>Issue 15: the steps of the roll, finance and weekly statistics jobs and their setup.</summary>
 Module Roll_Steps
 
-    ''' <summary>Leaves the progress window that builds the people list to close itself.</summary>
+    ''' <summary>
+    ''' Leaves the progress window that builds the people list to close itself; ticks every category to analyse in
+    ''' the weekly analysis options and processes them; prints the pages of a report shown, then closes it.
+    ''' </summary>
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Pre_Flight_Weekly_Monthly_Analysis Then
+            Dim options = CType(window, Pre_Flight_Weekly_Monthly_Analysis)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     For Each row In options.Money_in.Rows.Cast(Of DataGridViewRow).Concat(options.Attendance_in.Rows.Cast(Of DataGridViewRow))
+                                                         row.Cells(1).Value = True
+                                                     Next
+                                                     options.btn_Process.PerformClick()
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is Report_Viewer Then
+            Dim pages = CType(window, Report_Viewer).Viewer1.Document.Pages
+            For p As Integer = 0 To pages.Count - 1
+                Say("PAGE " & (p + 1) & " " & pages(p).GetText().Replace(vbLf, "|"))
+            Next
+            window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
+            Return True
+        End If
         Return TypeOf window Is Build_Master_Table_Progress
     End Function
 
@@ -86,4 +107,46 @@ Module Roll_Steps
         Dim records = CType(form.Controls.Find(name, True)(0), DataGridView)
         Return String.Join("|", records.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(";", r.Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) c.Value))))
     End Function
+
+    ''' <summary>
+    ''' Weekly Statistics: a new date (input line 1) loaded; each giving amount of input line 2 (a|b|...) typed into
+    ''' the giving box and entered, an amount over the limit among them; each attendance of line 3 likewise; saved (Yes);
+    ''' the date reopened, printing both grids and their totals; then the monthly total analysis (report 700) run.
+    ''' </summary>
+    Public Sub Weekly(input As String())
+        Dim form = Opened(Of SOLTEREL.Weekly)()
+        Reply = "Yes"
+        form.add_date.Value = Date.Parse(input(0))
+        form.ToolStripButton_Load.PerformClick()
+        Pump(5)
+        ' Typing stays in the boxes: the grids, which edit on entering a cell, are kept out of editing (Mono starts their
+        ' edit without focus, and its empty text would then overwrite the amount entered).
+        Dim giving = CType(form.Controls.Find("Records_M", True)(0), DataGridView), people = CType(form.Controls.Find("Records_A", True)(0), DataGridView)
+        For Each amount In input(1).Split("|"c)
+            giving.CancelEdit() : giving.EndEdit()
+            form.Money_In.Text = "" ' typed over
+            Type(form, form.Money_In, "Money_In_KeyPress", amount & vbCr)
+        Next
+        For Each count In input(2).Split("|"c)
+            giving.CancelEdit() : giving.EndEdit() : people.CancelEdit() : people.EndEdit()
+            people.CurrentCell = people(1, Array.IndexOf(input(2).Split("|"c), count)) ' a click on the attendance row
+            people.CancelEdit() : people.EndEdit()
+            form.attendance_in.Text = ""
+            Type(form, form.attendance_in, "attendance_in_KeyPress", count & vbCr)
+        Next
+        people.CancelEdit() : people.EndEdit()
+        Say("ENTERED " & Grid(form, "Records_M") & " / " & Grid(form, "Records_A") & " / " & form.fin_label.Text & " / " & form.All_label.Text)
+        form.ToolStripButton1_save.PerformClick()
+        Pump(5)
+        form.View_Record.Checked = True
+        form.ToolStripButton_Load.PerformClick()
+        Pump(5)
+        Say("REOPENED " & Grid(form, "Records_M") & " / " & Grid(form, "Records_A") & " / " & form.fin_label.Text & " / " & form.All_label.Text)
+        form.ToolStripButton1_save.PerformClick() ' nothing changed: closes the date without asking
+        Pump(5)
+        Selected_report_To_run = 700 ' Monthly Analysis - Total, chosen in the report tree
+        form.Item_list.SelectedIndex = 1
+        form.ToolStripButton_Process.PerformClick()
+        Pump(5)
+    End Sub
 End Module
