@@ -502,12 +502,12 @@ Module CommonClass
 10:
         If list1.SelectedIndex > 0 Then
             Dim H
-            ' Inserting one place earlier pushes the original, which stays selected, to
-            ' SelectedIndex + 1; removing it leaves the copy at H. Example: with item 3 selected,
-            ' insert at 2, the original moves to 4 and is removed, and the item ends at 2.
+            ' Inserting one place earlier pushes the original to H + 2; removing it there leaves
+            ' the copy at H (the selection need not follow the insert, as on Mono). Example: with
+            ' item 3 selected, insert at 2, the original moves to 4 and is removed, and the item ends at 2.
             H = list1.SelectedIndex - 1
             list1.Items.Insert(H, list1.SelectedItem)
-            list1.Items.RemoveAt(list1.SelectedIndex)
+            list1.Items.RemoveAt(H + 2)
             list1.SelectedIndex = H
             If I = -1 Then
                 list1.setItemChecked(list1.SelectedIndex, st)

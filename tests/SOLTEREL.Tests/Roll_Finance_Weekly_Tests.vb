@@ -65,4 +65,20 @@ Public Class Roll_Finance_Weekly_Tests
             Assert.Contains("|Offering|$250|$250|Building|$80|$80|Adults|45|45|Children|12|12|Finance Total|Attendance Total|$330|57|", Line(output, "PAGE 1")) ' its month and the year
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Roll_setup_names_the_events_and_absence_in_the_order_chosen_and_the_roll_lists_them_so()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_roll_project] ([Roll_project_id], [Roll_project], [Position1]) VALUES (1, 'Sunday', 1)")
+            run.Execute("INSERT INTO [tbl_roll_setup] ([roll_project_id], [service1], [Location1]) VALUES (1, 'Morning', '1')")
+            Dim output = run.Run(0, "roll setup", "Morning Service", "Evening", "Away")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Equal("PROJECTS Sunday / Morning", Line(output, "PROJECTS"))
+            Assert.Contains("MESSAGE For changing the display order within the Roll program you need to have a total of two or more", output) ' one name only
+            Assert.Contains(vbLf & "ORDER Morning" & vbLf, output)
+            Assert.Contains(vbLf & "ORDER Morning Service|Evening|Away" & vbLf, output) ' the new names; Away is then moved up
+            Assert.Equal("ROLL Morning Service|Away|Evening", Line(output, "ROLL"))
+            Assert.Equal("Morning Service|Evening|Away|1|3|2", String.Join("|", run.Query("SELECT [service1], [service2], [absent1], [Location1], [Location2], [Location8] FROM [tbl_roll_setup]").Single()))
+        End Using
+    End Sub
 End Class

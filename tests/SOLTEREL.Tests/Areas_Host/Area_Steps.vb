@@ -13,6 +13,7 @@ Module Area_Steps
             Case "roll" : Roll_Steps.Roll(job.Skip(2).ToArray())
             Case "finance" : Roll_Steps.Finance(job.Skip(2).ToArray())
             Case "weekly" : Roll_Steps.Weekly(job.Skip(2).ToArray())
+            Case "roll setup" : Roll_Steps.Setup_Job(job.Skip(2).ToArray())
         End Select
     End Sub
 

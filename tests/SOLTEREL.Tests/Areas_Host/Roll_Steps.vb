@@ -26,8 +26,60 @@ Module Roll_Steps
             window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
             Return True
         End If
+        If TypeOf window Is Roll_Weekly_Finance_Setup Then
+            window.BeginInvoke(New MethodInvoker(Sub() Setup(CType(window, Roll_Weekly_Finance_Setup))))
+            Return True
+        End If
+        If TypeOf window Is Roll_display_Order Then
+            window.BeginInvoke(New MethodInvoker(Sub() Order(CType(window, Roll_display_Order))))
+            Return True
+        End If
         Return TypeOf window Is Build_Master_Table_Progress
     End Function
+
+    Private setup_input As String()
+
+    ''' <summary>
+    ''' Roll - Finance - Weekly Statistics setup: opened from the main menu's setup list; the input lines are the names of
+    ''' events 1 and 2 and absence 1 of the first roll project. Display Order is pressed first with one name (the
+    ''' code refuses), then with the three names; then the setup is closed and the Roll area opened, printing its items.
+    ''' </summary>
+    Public Sub Setup_Job(input As String())
+        setup_input = input
+        Main_Menu_Activate_Program(29)
+        Pump(5)
+        Main_Menu_Activate_Program(3)
+        Pump(5)
+        Say("ROLL " & String.Join("|", Opened(Of SOLTEREL.Roll)().attendance.Items.Cast(Of Object)))
+    End Sub
+
+    Private Sub Setup(form As Roll_Weekly_Finance_Setup)
+        Say("PROJECTS " & String.Join("|", form.Project.Items.Cast(Of Object)) & " / " & form.Service1.Text)
+        form.btn_Order.PerformClick() ' one name only
+        form.Service1.Text = setup_input(0) : form.Service2.Text = setup_input(1) : form.Absent1.Text = setup_input(2)
+        form.btn_Order.PerformClick()
+        form.btn_Close.PerformClick()
+    End Sub
+
+    ''' <summary>Display Order: once any message is answered, moves the last name up one place and closes.</summary>
+    Private Sub Order(form As Roll_display_Order)
+        Dim wait As New Timer With {.Interval = 500}
+        AddHandler wait.Tick, Sub()
+                                  If Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().Name = "MessageBoxForm") Then Return
+                                  wait.Dispose()
+                                  Reorder(form)
+                              End Sub
+        wait.Start()
+    End Sub
+
+    Private Sub Reorder(form As Roll_display_Order)
+        Say("ORDER " & String.Join("|", form.Order.Items.Cast(Of Object)))
+        If form.btn_up.Enabled Then
+            form.Order.SelectedIndex = form.Order.Items.Count - 1
+            form.btn_up.PerformClick()
+        End If
+        form.Btn_Close.PerformClick()
+    End Sub
 
     ''' <summary>
     ''' Roll: a new date (input line 1, yyyy-mm-dd) loaded; an attendance pressed with nobody chosen; then each
