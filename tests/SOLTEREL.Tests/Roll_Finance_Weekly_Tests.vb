@@ -81,4 +81,40 @@ Public Class Roll_Finance_Weekly_Tests
             Assert.Equal("Morning Service|Evening|Away|1|3|2", String.Join("|", run.Query("SELECT [service1], [service2], [absent1], [Location1], [Location2], [Location8] FROM [tbl_roll_setup]").Single()))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Roll_unmarking_a_person_deletes_their_record_and_a_used_date_is_refused_as_new()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_roll_project] ([Roll_project_id], [Roll_project], [Position1]) VALUES (1, 'Sunday', 1)")
+            run.Execute("INSERT INTO [tbl_roll_setup] ([roll_project_id], [service1], [service2], [Location1], [Location2]) VALUES (1, 'Morning', 'Evening', '1', '2')")
+            run.Execute("INSERT INTO [tbl_roll_date] ([Roll_date_id], [roll_project_id], [roll_date]) VALUES (5, 1, #2026-12-06#)")
+            run.Execute("INSERT INTO [tbl_roll_attendance] ([person_id], [roll_date_id], [Attendance]) VALUES (3, 5, '640')") ' Ann: Morning
+            run.Execute("INSERT INTO [tbl_roll_attendance] ([person_id], [roll_date_id], [Attendance]) VALUES (1, 5, '32896')") ' John: Evening
+            Dim output = run.Run(3, "roll again", "2026-12-06")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Equal("PRESENT Brown Ann|Smith John", Line(output, "PRESENT"))
+            Assert.Equal("MARKED Smith John / Brown Ann|Smith Mary", Line(output, "MARKED"))
+            Assert.Contains("MESSAGE This date has already been used", output)
+            Assert.Equal("1:32896", String.Join("|", run.Query("SELECT [person_id], [Attendance] FROM [tbl_roll_attendance]").Select(Function(r) r(0) & ":" & r(1))))
+            Assert.Equal(1, run.Query("SELECT * FROM [tbl_roll_date]").Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Finance_amounts_changed_on_a_reopened_date_update_their_records_and_a_zero_deletes_one()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_finance_project] ([finance_project_id], [finance_project], [Position1]) VALUES (1, 'Offering', 1)")
+            For Each pin In {({1, 101}), ({2, 102}), ({3, 103})}
+                run.Execute("INSERT INTO [tbl_pin] ([Person_id], [personal_pin]) VALUES (?, ?)", pin(0), pin(1))
+            Next
+            run.Execute("INSERT INTO [tbl_finance_date] ([Finance_date_id], [Finance_project_id], [finance_date]) VALUES (7, 1, #2026-12-06#)")
+            run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (7, 1, '12.5')")
+            run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (7, 3, '20')")
+            Dim output = run.Run(4, "finance again", "101|0", "103|35")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Equal("LOADED Brown Ann;103;$20.00|Smith John;101;$12.50|Smith Mary;102;", Line(output, "LOADED").Replace("¤", "$")) ' name order
+            Assert.Equal("REOPENED Brown Ann;103;$35.00|Smith John;101;|Smith Mary;102;", Line(output, "REOPENED").Replace("¤", "$"))
+            Assert.Equal("3:35", String.Join("|", run.Query("SELECT [person_id], [Data] FROM [tbl_finance_data]").Select(Function(r) r(0) & ":" & r(1))))
+        End Using
+    End Sub
 End Class

@@ -14,6 +14,8 @@ Module Area_Steps
             Case "finance" : Roll_Steps.Finance(job.Skip(2).ToArray())
             Case "weekly" : Roll_Steps.Weekly(job.Skip(2).ToArray())
             Case "roll setup" : Roll_Steps.Setup_Job(job.Skip(2).ToArray())
+            Case "roll again" : Roll_Steps.Roll_Again(job.Skip(2).ToArray())
+            Case "finance again" : Roll_Steps.Finance_Again(job.Skip(2).ToArray())
         End Select
     End Sub
 

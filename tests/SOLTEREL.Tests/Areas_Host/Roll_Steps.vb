@@ -112,6 +112,31 @@ Module Roll_Steps
         Say("REOPENED " & String.Join("|", form.with_att.Items.Cast(Of Object)) & " / " & String.Join("|", form.with_none.Items.Cast(Of Object)))
     End Sub
 
+    ''' <summary>
+    ''' Roll, a date saved before (input line 1): reopened with View / Alter; the first person present has each checked
+    ''' attendance unticked (back to absent); saved (Yes); then the same date tried again as a new date.
+    ''' </summary>
+    Public Sub Roll_Again(input As String())
+        Dim form = Opened(Of SOLTEREL.Roll)()
+        Reply = "Yes"
+        form.View_Record.Checked = True
+        form.ToolStripButton_Load.PerformClick()
+        Pump(10)
+        Say("PRESENT " & String.Join("|", form.with_att.Items.Cast(Of Object)))
+        form.with_att.SelectedIndex = 0
+        For Each item In form.attendance.CheckedIndices.Cast(Of Integer).ToList()
+            form.attendance.SelectedIndex = item
+            form.attendance.SetItemChecked(item, False)
+        Next
+        Say("MARKED " & String.Join("|", form.with_att.Items.Cast(Of Object)) & " / " & String.Join("|", form.with_none.Items.Cast(Of Object)))
+        form.ToolStripButton1_save.PerformClick()
+        Pump(5)
+        form.Add_Record.Checked = True
+        form.add_date.Value = Date.Parse(input(0))
+        form.ToolStripButton_Load.PerformClick()
+        Pump(5)
+    End Sub
+
     ''' <summary>A click on attendance item <paramref name="item"/> of the checklist.</summary>
     Private Sub Mark(form As SOLTEREL.Roll, item As Integer)
         form.attendance.SelectedIndex = item
@@ -143,6 +168,32 @@ Module Roll_Steps
         form.ToolStripButton_Load.PerformClick()
         Pump(10)
         Say("REOPENED " & Grid(form, "Records") & " / " & form.Total_Label.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Finance, a date saved before: listed in name order and reopened; each input line (P.I.N.|amount) entered as in
+    ''' Finance; saved (Yes); the date reopened again, printing the grid.
+    ''' </summary>
+    Public Sub Finance_Again(input As String())
+        Dim form = Opened(Of SOLTEREL.Finance)()
+        Reply = "Yes"
+        form.Name_Order.Checked = True
+        form.View_Record.Checked = True
+        form.ToolStripButton_Load.PerformClick()
+        Pump(10)
+        Say("LOADED " & Grid(form, "Records"))
+        form.PIN_Entry.Checked = True
+        For Each entry In input
+            Dim e = entry.Split("|"c)
+            form.Enter_PIN.Text = e(0)
+            Type(form, form.Enter_amount, "Enter_amount_KeyPress", e(1) & vbCr)
+        Next
+        form.ToolStripButton1_save.PerformClick()
+        Pump(5)
+        form.View_Record.Checked = False : form.View_Record.Checked = True
+        form.ToolStripButton_Load.PerformClick()
+        Pump(10)
+        Say("REOPENED " & Grid(form, "Records"))
     End Sub
 
     ''' <summary>Keys typed into a box: each character added to its text, then its KeyPress handler run.</summary>
