@@ -47,4 +47,74 @@ Public Class Roll_Finance_Weekly_Tests
             Assert.Equal("1:12.5|3:20", String.Join("|", run.Query("SELECT [person_id], [Data] FROM [tbl_finance_data] ORDER BY [person_id]").Select(Function(r) r(0) & ":" & r(1))))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Weekly_figures_entered_for_a_date_are_reopened_and_totalled_by_the_monthly_analysis()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_weekly_project] ([Weekly_project_id], [Weekly_project], [Position1]) VALUES (1, 'Sunday', 1)")
+            For Each group In {({1, "Offering", 1}), ({2, "Building", 1}), ({3, "Adults", 2}), ({4, "Children", 2})}
+                run.Execute("INSERT INTO [tbl_weekly_group] ([group_id], [weekly_project_id], [group1], [group_type], [Position1]) VALUES (?, 1, ?, ?, ?)", group(0), group(1), group(2), group(0))
+            Next
+            Dim output = run.Run(5, "weekly", Date.Today.ToString("yyyy-MM-dd"), "250|120000|80.50", "45|12") ' this year, which the analysis shows
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Please enter an amount under $99,9999", output) ' 120000 refused, 80.50 entered in its place
+            Assert.StartsWith("REOPENED Offering;$250.00;1|Building;$80.50;2 / Adults;45;3|Children;12;4 / ", Line(output, "REOPENED").Replace("¤", "$"))
+            Assert.EndsWith("Attendance Total = 57", Line(output, "REOPENED"))
+            Assert.Equal("1:250|2:80.5|3:45|4:12", String.Join("|", run.Query("SELECT [Group_id], [amount] FROM [tbl_weekly_amount] ORDER BY [Group_id]").Select(Function(r) r(0) & ":" & r(1))))
+            Assert.Contains(Date.Today.Year & " Calendar Year (Sunday project)|Group|Jan|", output)
+            Assert.Contains("|Offering|$250|$250|Building|$80|$80|Adults|45|45|Children|12|12|Finance Total|Attendance Total|$330|57|", Line(output, "PAGE 1")) ' its month and the year
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Roll_setup_names_the_events_and_absence_in_the_order_chosen_and_the_roll_lists_them_so()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_roll_project] ([Roll_project_id], [Roll_project], [Position1]) VALUES (1, 'Sunday', 1)")
+            run.Execute("INSERT INTO [tbl_roll_setup] ([roll_project_id], [service1], [Location1]) VALUES (1, 'Morning', '1')")
+            Dim output = run.Run(0, "roll setup", "Morning Service", "Evening", "Away")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Equal("PROJECTS Sunday / Morning", Line(output, "PROJECTS"))
+            Assert.Contains("MESSAGE For changing the display order within the Roll program you need to have a total of two or more", output) ' one name only
+            Assert.Contains(vbLf & "ORDER Morning" & vbLf, output)
+            Assert.Contains(vbLf & "ORDER Morning Service|Evening|Away" & vbLf, output) ' the new names; Away is then moved up
+            Assert.Equal("ROLL Morning Service|Away|Evening", Line(output, "ROLL"))
+            Assert.Equal("Morning Service|Evening|Away|1|3|2", String.Join("|", run.Query("SELECT [service1], [service2], [absent1], [Location1], [Location2], [Location8] FROM [tbl_roll_setup]").Single()))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Roll_unmarking_a_person_deletes_their_record_and_a_used_date_is_refused_as_new()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_roll_project] ([Roll_project_id], [Roll_project], [Position1]) VALUES (1, 'Sunday', 1)")
+            run.Execute("INSERT INTO [tbl_roll_setup] ([roll_project_id], [service1], [service2], [Location1], [Location2]) VALUES (1, 'Morning', 'Evening', '1', '2')")
+            run.Execute("INSERT INTO [tbl_roll_date] ([Roll_date_id], [roll_project_id], [roll_date]) VALUES (5, 1, #2026-12-06#)")
+            run.Execute("INSERT INTO [tbl_roll_attendance] ([person_id], [roll_date_id], [Attendance]) VALUES (3, 5, '640')") ' Ann: Morning
+            run.Execute("INSERT INTO [tbl_roll_attendance] ([person_id], [roll_date_id], [Attendance]) VALUES (1, 5, '32896')") ' John: Evening
+            Dim output = run.Run(3, "roll again", "2026-12-06")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Equal("PRESENT Brown Ann|Smith John", Line(output, "PRESENT"))
+            Assert.Equal("MARKED Smith John / Brown Ann|Smith Mary", Line(output, "MARKED"))
+            Assert.Contains("MESSAGE This date has already been used", output)
+            Assert.Equal("1:32896", String.Join("|", run.Query("SELECT [person_id], [Attendance] FROM [tbl_roll_attendance]").Select(Function(r) r(0) & ":" & r(1))))
+            Assert.Equal(1, run.Query("SELECT * FROM [tbl_roll_date]").Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Finance_amounts_changed_on_a_reopened_date_update_their_records_and_a_zero_deletes_one()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_finance_project] ([finance_project_id], [finance_project], [Position1]) VALUES (1, 'Offering', 1)")
+            For Each pin In {({1, 101}), ({2, 102}), ({3, 103})}
+                run.Execute("INSERT INTO [tbl_pin] ([Person_id], [personal_pin]) VALUES (?, ?)", pin(0), pin(1))
+            Next
+            run.Execute("INSERT INTO [tbl_finance_date] ([Finance_date_id], [Finance_project_id], [finance_date]) VALUES (7, 1, #2026-12-06#)")
+            run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (7, 1, '12.5')")
+            run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (7, 3, '20')")
+            Dim output = run.Run(4, "finance again", "101|0", "103|35")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Equal("LOADED Brown Ann;103;$20.00|Smith John;101;$12.50|Smith Mary;102;", Line(output, "LOADED").Replace("¤", "$")) ' name order
+            Assert.Equal("REOPENED Brown Ann;103;$35.00|Smith John;101;|Smith Mary;102;", Line(output, "REOPENED").Replace("¤", "$"))
+            Assert.Equal("3:35", String.Join("|", run.Query("SELECT [person_id], [Data] FROM [tbl_finance_data]").Select(Function(r) r(0) & ":" & r(1))))
+        End Using
+    End Sub
 End Class

@@ -20,6 +20,10 @@ Module Area_Steps
             Case "return" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
             Case "vision" : Setup_Steps.Vision_Reopen()
             Case "global" : Say("CHURCHES " & String.Join("|", Church_Names) & " | " & Global.SOLTEREL.My.MyProject.Forms.MainMenu.Text)
+            Case "weekly" : Roll_Steps.Weekly(job.Skip(2).ToArray())
+            Case "roll setup" : Roll_Steps.Setup_Job(job.Skip(2).ToArray())
+            Case "roll again" : Roll_Steps.Roll_Again(job.Skip(2).ToArray())
+            Case "finance again" : Roll_Steps.Finance_Again(job.Skip(2).ToArray())
         End Select
     End Sub
 

@@ -3,10 +3,83 @@ Imports SOLTEREL
 ''' <summary>Issue 15: the steps of the roll, finance and weekly statistics jobs and their setup.</summary>
 Module Roll_Steps
 
-    ''' <summary>Leaves the progress window that builds the people list to close itself.</summary>
+    ''' <summary>
+    ''' Leaves the progress window that builds the people list to close itself; ticks every category to analyse in
+    ''' the weekly analysis options and processes them; prints the pages of a report shown, then closes it.
+    ''' </summary>
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Pre_Flight_Weekly_Monthly_Analysis Then
+            Dim options = CType(window, Pre_Flight_Weekly_Monthly_Analysis)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     For Each row In options.Money_in.Rows.Cast(Of DataGridViewRow).Concat(options.Attendance_in.Rows.Cast(Of DataGridViewRow))
+                                                         row.Cells(1).Value = True
+                                                     Next
+                                                     options.btn_Process.PerformClick()
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is Report_Viewer Then
+            Dim pages = CType(window, Report_Viewer).Viewer1.Document.Pages
+            For p As Integer = 0 To pages.Count - 1
+                Say("PAGE " & (p + 1) & " " & pages(p).GetText().Replace(vbLf, "|"))
+            Next
+            window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
+            Return True
+        End If
+        If TypeOf window Is Roll_Weekly_Finance_Setup Then
+            window.BeginInvoke(New MethodInvoker(Sub() Setup(CType(window, Roll_Weekly_Finance_Setup))))
+            Return True
+        End If
+        If TypeOf window Is Roll_display_Order Then
+            window.BeginInvoke(New MethodInvoker(Sub() Order(CType(window, Roll_display_Order))))
+            Return True
+        End If
         Return TypeOf window Is Build_Master_Table_Progress
     End Function
+
+    Private setup_input As String()
+
+    ''' <summary>
+    ''' Roll - Finance - Weekly Statistics setup: opened from the main menu's setup list; the input lines are the names of
+    ''' events 1 and 2 and absence 1 of the first roll project. Display Order is pressed first with one name (the
+    ''' code refuses), then with the three names; then the setup is closed and the Roll area opened, printing its items.
+    ''' </summary>
+    Public Sub Setup_Job(input As String())
+        setup_input = input
+        Main_Menu_Activate_Program(29)
+        Pump(5)
+        Main_Menu_Activate_Program(3)
+        Pump(5)
+        Say("ROLL " & String.Join("|", Opened(Of SOLTEREL.Roll)().attendance.Items.Cast(Of Object)))
+    End Sub
+
+    Private Sub Setup(form As Roll_Weekly_Finance_Setup)
+        Say("PROJECTS " & String.Join("|", form.Project.Items.Cast(Of Object)) & " / " & form.Service1.Text)
+        form.btn_Order.PerformClick() ' one name only
+        form.Service1.Text = setup_input(0) : form.Service2.Text = setup_input(1) : form.Absent1.Text = setup_input(2)
+        form.btn_Order.PerformClick()
+        form.btn_Close.PerformClick()
+    End Sub
+
+    ''' <summary>Display Order: once any message is answered, moves the last name up one place and closes.</summary>
+    Private Sub Order(form As Roll_display_Order)
+        Dim wait As New Timer With {.Interval = 500}
+        AddHandler wait.Tick, Sub()
+                                  If Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().Name = "MessageBoxForm") Then Return
+                                  wait.Dispose()
+                                  Reorder(form)
+                              End Sub
+        wait.Start()
+    End Sub
+
+    Private Sub Reorder(form As Roll_display_Order)
+        Say("ORDER " & String.Join("|", form.Order.Items.Cast(Of Object)))
+        If form.btn_up.Enabled Then
+            form.Order.SelectedIndex = form.Order.Items.Count - 1
+            form.btn_up.PerformClick()
+        End If
+        form.Btn_Close.PerformClick()
+    End Sub
 
     ''' <summary>
     ''' Roll: a new date (input line 1, yyyy-mm-dd) loaded; an attendance pressed with nobody chosen; then each
@@ -37,6 +110,31 @@ Module Roll_Steps
         form.ToolStripButton_Load.PerformClick()
         Pump(10)
         Say("REOPENED " & String.Join("|", form.with_att.Items.Cast(Of Object)) & " / " & String.Join("|", form.with_none.Items.Cast(Of Object)))
+    End Sub
+
+    ''' <summary>
+    ''' Roll, a date saved before (input line 1): reopened with View / Alter; the first person present has each checked
+    ''' attendance unticked (back to absent); saved (Yes); then the same date tried again as a new date.
+    ''' </summary>
+    Public Sub Roll_Again(input As String())
+        Dim form = Opened(Of SOLTEREL.Roll)()
+        Reply = "Yes"
+        form.View_Record.Checked = True
+        form.ToolStripButton_Load.PerformClick()
+        Pump(10)
+        Say("PRESENT " & String.Join("|", form.with_att.Items.Cast(Of Object)))
+        form.with_att.SelectedIndex = 0
+        For Each item In form.attendance.CheckedIndices.Cast(Of Integer).ToList()
+            form.attendance.SelectedIndex = item
+            form.attendance.SetItemChecked(item, False)
+        Next
+        Say("MARKED " & String.Join("|", form.with_att.Items.Cast(Of Object)) & " / " & String.Join("|", form.with_none.Items.Cast(Of Object)))
+        form.ToolStripButton1_save.PerformClick()
+        Pump(5)
+        form.Add_Record.Checked = True
+        form.add_date.Value = Date.Parse(input(0))
+        form.ToolStripButton_Load.PerformClick()
+        Pump(5)
     End Sub
 
     ''' <summary>A click on attendance item <paramref name="item"/> of the checklist.</summary>
@@ -72,6 +170,32 @@ Module Roll_Steps
         Say("REOPENED " & Grid(form, "Records") & " / " & form.Total_Label.Text)
     End Sub
 
+    ''' <summary>
+    ''' Finance, a date saved before: listed in name order and reopened; each input line (P.I.N.|amount) entered as in
+    ''' Finance; saved (Yes); the date reopened again, printing the grid.
+    ''' </summary>
+    Public Sub Finance_Again(input As String())
+        Dim form = Opened(Of SOLTEREL.Finance)()
+        Reply = "Yes"
+        form.Name_Order.Checked = True
+        form.View_Record.Checked = True
+        form.ToolStripButton_Load.PerformClick()
+        Pump(10)
+        Say("LOADED " & Grid(form, "Records"))
+        form.PIN_Entry.Checked = True
+        For Each entry In input
+            Dim e = entry.Split("|"c)
+            form.Enter_PIN.Text = e(0)
+            Type(form, form.Enter_amount, "Enter_amount_KeyPress", e(1) & vbCr)
+        Next
+        form.ToolStripButton1_save.PerformClick()
+        Pump(5)
+        form.View_Record.Checked = False : form.View_Record.Checked = True
+        form.ToolStripButton_Load.PerformClick()
+        Pump(10)
+        Say("REOPENED " & Grid(form, "Records"))
+    End Sub
+
     ''' <summary>Keys typed into a box: each character added to its text, then its KeyPress handler run.</summary>
     Private Sub Type(form As Form, box As TextBox, handler As String, keys As String)
         Dim press = form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
@@ -86,4 +210,46 @@ Module Roll_Steps
         Dim records = CType(form.Controls.Find(name, True)(0), DataGridView)
         Return String.Join("|", records.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(";", r.Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) c.Value))))
     End Function
+
+    ''' <summary>
+    ''' Weekly Statistics: a new date (input line 1) loaded; each giving amount of input line 2 (a|b|...) typed into
+    ''' the giving box and entered, an amount over the limit among them; each attendance of line 3 likewise; saved (Yes);
+    ''' the date reopened, printing both grids and their totals; then the monthly total analysis (report 700) run.
+    ''' </summary>
+    Public Sub Weekly(input As String())
+        Dim form = Opened(Of SOLTEREL.Weekly)()
+        Reply = "Yes"
+        form.add_date.Value = Date.Parse(input(0))
+        form.ToolStripButton_Load.PerformClick()
+        Pump(5)
+        ' Typing stays in the boxes: the grids, which edit on entering a cell, are kept out of editing (Mono starts their
+        ' edit without focus, and its empty text would then overwrite the amount entered).
+        Dim giving = CType(form.Controls.Find("Records_M", True)(0), DataGridView), people = CType(form.Controls.Find("Records_A", True)(0), DataGridView)
+        For Each amount In input(1).Split("|"c)
+            giving.CancelEdit() : giving.EndEdit()
+            form.Money_In.Text = "" ' typed over
+            Type(form, form.Money_In, "Money_In_KeyPress", amount & vbCr)
+        Next
+        For Each count In input(2).Split("|"c)
+            giving.CancelEdit() : giving.EndEdit() : people.CancelEdit() : people.EndEdit()
+            people.CurrentCell = people(1, Array.IndexOf(input(2).Split("|"c), count)) ' a click on the attendance row
+            people.CancelEdit() : people.EndEdit()
+            form.attendance_in.Text = ""
+            Type(form, form.attendance_in, "attendance_in_KeyPress", count & vbCr)
+        Next
+        people.CancelEdit() : people.EndEdit()
+        Say("ENTERED " & Grid(form, "Records_M") & " / " & Grid(form, "Records_A") & " / " & form.fin_label.Text & " / " & form.All_label.Text)
+        form.ToolStripButton1_save.PerformClick()
+        Pump(5)
+        form.View_Record.Checked = True
+        form.ToolStripButton_Load.PerformClick()
+        Pump(5)
+        Say("REOPENED " & Grid(form, "Records_M") & " / " & Grid(form, "Records_A") & " / " & form.fin_label.Text & " / " & form.All_label.Text)
+        form.ToolStripButton1_save.PerformClick() ' nothing changed: closes the date without asking
+        Pump(5)
+        Selected_report_To_run = 700 ' Monthly Analysis - Total, chosen in the report tree
+        form.Item_list.SelectedIndex = 1
+        form.ToolStripButton_Process.PerformClick()
+        Pump(5)
+    End Sub
 End Module
