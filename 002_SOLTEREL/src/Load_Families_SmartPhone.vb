@@ -96,7 +96,7 @@ Public Class Load_Families_SmartPhone
                 upper += 1
 60:         Next loader_1
             Call save_info(first, second, last_surname, saved_code, saved_people_code)
-            Me.Dispose()
+            Me.Close() ' Close, not Dispose: Mono's ShowDialog throws on a dialog disposed in its own Shown
 
         Catch ex As Exception
             Dim loc1 As String

@@ -28,8 +28,15 @@ Module Export_Steps
     Public Function Answer(window As Form) As Boolean
         If window.GetType().Name <> "DialogForm" OrElse save_as Is Nothing Then Return False
         window.BeginInvoke(New MethodInvoker(Sub()
-                                                 window.Controls.OfType(Of ComboBox).First(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = save_as
-                                                 window.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
+                                                 Dim name = window.Controls.OfType(Of ComboBox).First(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                                 Dim save = window.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Save")
+                                                 ' The dialog's start folder (a Desktop) may not exist here: its file view is moved to the job's folder first.
+                                                 Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                                 Dim dialog = window.GetType().GetField("owner", flags).GetValue(window)
+                                                 Dim view = GetType(FileDialog).GetField("mwfFileView", flags).GetValue(dialog)
+                                                 view.GetType().GetMethod("ChangeDirectory", flags Or Reflection.BindingFlags.Public, Nothing, {GetType(Object), GetType(String), GetType(String)}, Nothing).Invoke(view, {Nothing, IO.Path.GetDirectoryName(save_as), Nothing})
+                                                 name.Text = save_as
+                                                 save.PerformClick()
                                              End Sub))
         Return True
     End Function
