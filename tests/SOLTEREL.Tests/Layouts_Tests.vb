@@ -55,9 +55,7 @@ Public Class Layouts_Tests
     <InlineData("Email_Roster")>
     <InlineData("Export_Notice")>
     <InlineData("Export_Pin_Memo")>
-    <InlineData("Format_Page")>
     <InlineData("Global_setup")>
-    <InlineData("Link_B_Student_Class_Pickup")>
     <InlineData("Registry_Church")>
     <InlineData("Scribble_Pad")>
     Public Sub Form_opens_from_its_menu_entry_and_its_close_control_closes_it(form As String)

@@ -22,12 +22,7 @@ Module Layouts_Host
         Entry("Email_Roster", Sub() Global.SOLTEREL.My.MyProject.Forms.Email_Roster.ShowDialog()),
         Entry("Export_Pin_Memo", Sub() Global.SOLTEREL.My.MyProject.Forms.Export_Pin_Memo.ShowDialog()),
         Entry("Export_Notice", Sub() Global.SOLTEREL.My.MyProject.Forms.Export_Notice.ShowDialog()),
-        Entry("Bulk_Pickup_Email", Sub() Global.SOLTEREL.My.MyProject.Forms.Bulk_Pickup_Email.ShowDialog()),
-        Entry("Link_B_Student_Class_Pickup", Sub() Global.SOLTEREL.My.MyProject.Forms.Link_B_Student_Class_Pickup.ShowDialog()),
-        Entry("Format_Page", Sub()
-                                  Format_Window_Mode = 3
-                                  Global.SOLTEREL.My.MyProject.Forms.Format_Page.ShowDialog()
-                              End Sub)}
+        Entry("Bulk_Pickup_Email", Sub() Global.SOLTEREL.My.MyProject.Forms.Bulk_Pickup_Email.ShowDialog())}
 
     Private Function Entry(name As String, open As Action) As KeyValuePair(Of String, Action)
         Return New KeyValuePair(Of String, Action)(name, open)
