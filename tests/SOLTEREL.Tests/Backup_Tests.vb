@@ -62,4 +62,14 @@ Public Class Backup_Tests
             Assert.Contains("ALERTS Birth Date 1", start)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Date_alert_window_is_month_day_keys_and_wraps_over_the_year_end()
+        Set_Startup_Values()
+        Dim from_key As String = "", to_key As String = ""
+        Get_Alert_Dates(7, Date_Short_Time(New Date(2026, 3, 5)), from_key, to_key)
+        Assert.Equal({"305", "312"}, {from_key, to_key})
+        Get_Alert_Dates(14, Date_Short_Time(New Date(2026, 12, 25)), from_key, to_key) ' Collect_Date_Alerts then takes From OR To
+        Assert.Equal({"1225", "108"}, {from_key, to_key})
+    End Sub
 End Class
