@@ -20,6 +20,21 @@ Public Class Create_Report
         Call Setup_Caption(Me)
     End Sub
 
+    ''' <summary>
+    ''' The area starts from the whole database, not from a list that a caller built: each run builds Master_Table
+    ''' through the filters (Format_Page), as the other report areas do.
+    ''' </summary>
+    Protected Overrides Function Find_Report_People() As Integer
+        Format_Progress_Run = 1
+        Build_Master_Table_Progress.ShowDialog()
+        If Cancel_Operation = -1 Then Return -1
+        If Master_Table.Rows.Count = 0 Then
+            MsgBox("No people found for placing on the report", MsgBoxStyle.Information, Pc)
+            Return -1
+        End If
+        Return 0
+    End Function
+
     Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
         ' Floating_Tree_Control's handler clears the format windows and disposes the form first.
         MyBase.OnFormClosing(e)

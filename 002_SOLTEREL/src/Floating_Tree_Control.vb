@@ -44,6 +44,7 @@ Public Class Floating_Tree_Control
         Basic_Report_Viewer = 0
 
         If Pre_Flight_Test() = -1 Then Exit Sub
+        If Find_Report_People() = -1 Then Exit Sub
 
 
         Me.Refresh() : Application.DoEvents() : CursorBusy() : Call Report_Pre_Setup()
@@ -53,6 +54,11 @@ Public Class Floating_Tree_Control
         Dim child_form As Report_Viewer = New Report_Viewer
         child_form.ShowDialog()
     End Sub
+
+    ''' <summary>The people a report runs on: here Master_Table as the caller built it before showing the tree; -1 stops the run.</summary>
+    Protected Overridable Function Find_Report_People() As Integer
+        Return 0
+    End Function
 
     Private Sub Report_tree_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles Report_tree.AfterSelect
 

@@ -11,13 +11,15 @@ Module Area_Steps
             Case "lend" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
             Case "vision" : Setup_Steps.Vision_Reopen()
             Case "global" : Say("CHURCHES " & String.Join("|", Church_Names) & " | " & Global.SOLTEREL.My.MyProject.Forms.MainMenu.Text)
+            Case "report" : Report_Steps.File_Answer = job.ElementAtOrDefault(3) : Report_Steps.Create(job(2))
+            Case "saved" : Report_Steps.View_Saved(job(2))
             Case "return" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
         End Select
     End Sub
 
     ''' <summary>Answers a dialog that a job's step opens; False closes it.</summary>
     Public Function Answer(window As Form) As Boolean
-        If Setup_Steps.Answer(window) Then Return True
+        If Setup_Steps.Answer(window) OrElse Report_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True

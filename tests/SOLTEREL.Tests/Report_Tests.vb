@@ -1,0 +1,61 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 22: reports, worked in Areas_Host (Report_Steps) on 002 started as the installation leaves it, with the
+''' families' surname records and the installation's custom report and template folders.
+''' </summary>
+Public Class Report_Tests
+
+    Private Shared Function Families(ParamArray given As String()()) As Areas_Run
+        Dim run As New Areas_Run(given)
+        For Each folder In {"Training/custom/Export", "Training/letter", "Local_settings/Custom_Templates"}
+            Directory.CreateDirectory(run.Data & folder)
+        Next
+        ' The export folder setting (Global Settings, Export) points at the saved reports' folder beside the program's.
+        Directory.CreateDirectory(run.Root & "RDFs")
+        Dim global_file As String = run.Data & "Training/Global/" & Global_DB
+        IO.File.Copy(run.App & "master/" & Global_DB, global_file)
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & global_file)
+            con.Open()
+            Start_Tests.Run(con, "UPDATE [tbl_startup] SET [Export_Path_Option] = ?, [Export_Path] = ?", "1", run.Root & "RDFs")
+        End Using
+        For i As Integer = 0 To given.Length - 1
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (?, ?)", i + 1, given(i)(0))
+        Next
+        Return run
+    End Function
+
+    <Fact>
+    Public Sub Create_Reports_runs_the_chosen_report_on_the_filtered_families_and_saves_its_document()
+        Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            Dim saved As String = run.Root & "RDFs/names.rdf"
+            Dim output As String = run.Run(9, "report", "Names Report", "names.rdf")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("PAGES 1", output)
+            Assert.Contains("PAGE 1: Brown|Ann|Smith|John & Mary|Page: 1", output) ' a family a row, a couple on one line
+            Assert.Contains("MESSAGE The report has been saved to " & saved, output)
+            Assert.True(IO.File.Exists(saved))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub View_Saved_Reports_opens_a_saved_report_with_its_pages()
+        Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            run.Run(9, "report", "Names Report", "names.rdf")
+            Dim output As String = run.Run(13, "saved", "names.rdf")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("VIEWING View Saved Reports - names print True", output)
+            Assert.Contains("PAGE 1: Brown|Ann|Smith|John & Mary|Page: 1", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_report_on_no_families_is_stopped_with_a_message_and_no_viewer()
+        Using run = Families()
+            Dim output As String = run.Run(9, "report", "Names Report")
+            Assert.Contains("MESSAGE No people found for placing on the report", output)
+            Assert.DoesNotContain("DIALOG Report_Viewer", output)
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
+End Class
