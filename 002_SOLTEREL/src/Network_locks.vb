@@ -35,7 +35,7 @@ Public Class Network_locks
     End Sub
 
     Private Sub btn_close_Click(sender As Object, e As EventArgs) Handles btn_close.Click
-        Me.Dispose()
+        Me.Close() ' closed, not disposed: Mono's modal loop waits forever on a dialog disposed from its own button
     End Sub
 
     ''' <summary>

@@ -291,7 +291,7 @@ Public Class Networking_Setup
         End If
         ' Saves the LAN or Wi-Fi choice on every close, whatever the mode.
         Wifi_Setup()
-        Me.Dispose()
+        Me.Close() ' closed, not disposed: Mono's modal loop waits forever on a dialog disposed from its own button
     End Sub
 
     ''' <summary>

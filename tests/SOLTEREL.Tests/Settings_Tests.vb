@@ -45,4 +45,26 @@ Public Class Settings_Tests
             Assert.DoesNotContain("ERROR", output)
         End Using
     End Sub
+    <Fact>
+    Public Sub Network_Configuration_keeps_Wi_Fi_mode_and_warns_that_network_mode_needs_a_folder()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(37, "network")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("NETWORK 1 network False wifi False path {This edition is yet to be configured for network mode}", output)
+            Assert.Contains("MESSAGE Please note, although the Network Mode option has been chosen Pastoral Care is still in standalone mode", output)
+            Assert.Contains("WIFI -1 True", output) ' Wifi_Active.dat written; the dialog closed
+            Assert.Contains("NETWORK 2 network False wifi True", output) ' reopened: Wi-Fi read back, still standalone
+            Assert.False(IO.File.Exists(run.Data & "Local_settings/Network.dat"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Network_Locked_Files_outside_network_mode_says_so_and_closes()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(38, "locks")
+            Assert.Contains("MESSAGE The network locks area is only needed when Pastoral Care is in network mode", output)
+            Assert.Contains("OPEN Startup_Background|MainMenu", output) ' its Close button ended the dialog
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
 End Class

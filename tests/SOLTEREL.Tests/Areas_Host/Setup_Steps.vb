@@ -19,6 +19,8 @@ Module Setup_Steps
             Case "licence" : If TypeOf window Is MultiUser_Licence Then steps = Sub() Licence(CType(window, MultiUser_Licence))
             Case "vision" : If TypeOf window Is Vision_setup Then steps = Sub() Vision(CType(window, Vision_setup))
             Case "global" : If TypeOf window Is Global_setup Then steps = Sub() Global_Settings(CType(window, Global_setup))
+            Case "network" : If TypeOf window Is Networking_Setup Then steps = Sub() Network(CType(window, Networking_Setup))
+            Case "locks" : If TypeOf window Is Network_locks Then steps = Sub() CType(window, Network_locks).btn_close.PerformClick()
         End Select
         If steps Is Nothing Then Return False
         window.BeginInvoke(New MethodInvoker(Sub() When_Shown(window, steps)))
@@ -85,5 +87,31 @@ Module Setup_Steps
         window.Email_Name.Text = "Church Office"
         window.Port.Text = "25"
         window.Btn_Close.PerformClick()
+    End Sub
+    Private networks As Integer
+
+    ''' <summary>
+    ''' Network Configuration: the first opening chooses network mode (answering Yes to its caution) with no network
+    ''' folder selected, and Wi-Fi, then Close; the second prints what it shows and closes.
+    ''' </summary>
+    Private Sub Network(window As Networking_Setup)
+        networks += 1
+        ' Xvfb has no window manager to activate the dialog: the host raises Activated, where the window reads its settings.
+        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {EventArgs.Empty})
+        Say("NETWORK " & networks & " network " & window.opt_network.Checked & " wifi " & window.wifi.Checked & " path " & window.Current_Path.Text)
+        If networks = 1 Then
+            Reply = "Yes"
+            window.opt_network.PerformClick()
+            Reply = "No"
+            window.wifi.Checked = True
+        End If
+        window.btn_close.PerformClick()
+    End Sub
+
+    ''' <summary>Reopens Network Configuration once, after printing the Wi-Fi setting and its file.</summary>
+    Public Sub Network_Reopen()
+        Say("WIFI " & Connection_test & " " & IO.File.Exists(local_setting_path & "Wifi_Active.dat"))
+        Main_Menu_Activate_Program(37)
+        Pump(5)
     End Sub
 End Module
