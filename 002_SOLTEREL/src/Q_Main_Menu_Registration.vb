@@ -1,6 +1,6 @@
 Public Class Q_Main_Menu_Registration
     Private Sub btn_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Close.Click
-        Dispose()
+        Close() ' closed, not disposed: Mono's modal loop waits forever on a dialog disposed from its own button
     End Sub
 
     Private Sub Q_Main_Menu_Registration_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

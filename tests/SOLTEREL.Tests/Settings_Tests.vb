@@ -67,4 +67,15 @@ Public Class Settings_Tests
             Assert.DoesNotContain("ERROR", output)
         End Using
     End Sub
+    <Fact>
+    Public Sub Toolbar_Registration_refuses_a_made_up_serial_key_and_About_shows_the_copy_unregistered()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(0, "toolbar", "ZZ-1234-5678")
+            Assert.Contains("MESSAGE This is not a correct Pastoral Care Serial Key", output)
+            Assert.Contains("CAPTION Pastoral Care 14 Main Menu (Training Mode) (Evaluation Edition) | Evaluation Edition", output) ' still behind the check
+            Assert.Contains("ABOUT Edition Released:", output)
+            Assert.Contains("| This product is yet to be registered", output)
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
 End Class

@@ -11,6 +11,7 @@ Module Area_Steps
             Case "lend" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
             Case "vision" : Setup_Steps.Vision_Reopen()
             Case "network" : Setup_Steps.Network_Reopen()
+            Case "toolbar" : Setup_Steps.Toolbar()
             Case "global" : Say("CHURCHES " & String.Join("|", Church_Names) & " | " & Global.SOLTEREL.My.MyProject.Forms.MainMenu.Text)
             Case "report" : Report_Steps.File_Answer = job.ElementAtOrDefault(3) : Report_Steps.Create(job(2))
             Case "saved" : Report_Steps.View_Saved(job(2))

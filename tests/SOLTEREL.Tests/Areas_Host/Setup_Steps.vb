@@ -20,6 +20,9 @@ Module Setup_Steps
             Case "vision" : If TypeOf window Is Vision_setup Then steps = Sub() Vision(CType(window, Vision_setup))
             Case "global" : If TypeOf window Is Global_setup Then steps = Sub() Global_Settings(CType(window, Global_setup))
             Case "network" : If TypeOf window Is Networking_Setup Then steps = Sub() Network(CType(window, Networking_Setup))
+            Case "toolbar"
+                If TypeOf window Is Q_Main_Menu_Registration Then steps = Sub() Registration(CType(window, Q_Main_Menu_Registration))
+                If TypeOf window Is About Then steps = Sub() About_Window(CType(window, About))
             Case "locks" : If TypeOf window Is Network_locks Then steps = Sub() CType(window, Network_locks).btn_close.PerformClick()
         End Select
         If steps Is Nothing Then Return False
@@ -113,5 +116,28 @@ Module Setup_Steps
         Say("WIFI " & Connection_test & " " & IO.File.Exists(local_setting_path & "Wifi_Active.dat"))
         Main_Menu_Activate_Program(37)
         Pump(5)
+    End Sub
+    ''' <summary>Registration: a made-up serial key and the church's name, applied, then Close.</summary>
+    Private Sub Registration(window As Q_Main_Menu_Registration)
+        window.Serial.Text = Job(2)
+        window.c_name.Text = "St Test Uniting Church"
+        window.btn_apply.PerformClick()
+        window.btn_Close.PerformClick()
+    End Sub
+
+    Private Sub About_Window(window As About)
+        Say("ABOUT " & window.Edition.Text & " | " & window.Church_Name.Text)
+        window.btn_button.PerformClick()
+    End Sub
+
+    ''' <summary>The main menu's toolbar: Registration, then About; prints the menu's caption after each.</summary>
+    Public Sub Toolbar()
+        Dim menu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        menu.ToolStripButton_Registration.PerformClick()
+        Pump(3)
+        Say("CAPTION " & menu.Text & " | " & Engraved_Name)
+        menu.Drop_Tool_About.PerformClick()
+        Pump(3)
+        Say("CAPTION " & menu.Text)
     End Sub
 End Module
