@@ -78,4 +78,23 @@ Public Class Settings_Tests
             Assert.DoesNotContain("ERROR", output)
         End Using
     End Sub
+    <Fact>
+    Public Sub Security_saves_its_users_with_their_permissions_once_someone_may_open_Security_Setup()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(34, "security", "Pastor Ann", "Office Bob")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("USERS Pastor Ann|Office Bob", output)
+            Assert.Contains("MESSAGE A least one User-name 'Must' have the security level 'Security Setup'", output)
+            Assert.Contains("STILL OPEN True", output)
+            Assert.Contains("MESSAGE The security changes will take effect the next time you enter", output)
+            Dim users = run.Query("SELECT [UserName], [area0], [area1], [area2], [passwrd] FROM [tbl_security] ORDER BY [UserName]")
+            Assert.Equal(2, users.Count)
+            Dim flags = Function(row As Object()) String.Join(",", row.Skip(1).Take(3).Select(Function(v) CBool(v)))
+            Assert.Equal("Office Bob", CStr(users(0)(0)))
+            Assert.Equal("False,False,True", flags(users(0))) ' Read/Write Family Files only
+            Assert.Equal("Pastor Ann", CStr(users(1)(0)))
+            Assert.Equal("True,True,False", flags(users(1))) ' Security Setup and Add a Family
+            Assert.NotEqual("pw0", CStr(users(1)(4))) ' the password is not kept as typed
+        End Using
+    End Sub
 End Class

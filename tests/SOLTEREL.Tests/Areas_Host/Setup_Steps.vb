@@ -23,6 +23,7 @@ Module Setup_Steps
             Case "toolbar"
                 If TypeOf window Is Q_Main_Menu_Registration Then steps = Sub() Registration(CType(window, Q_Main_Menu_Registration))
                 If TypeOf window Is About Then steps = Sub() About_Window(CType(window, About))
+            Case "security" : If TypeOf window Is Security_setup Then steps = Sub() Security(CType(window, Security_setup))
             Case "locks" : If TypeOf window Is Network_locks Then steps = Sub() CType(window, Network_locks).btn_close.PerformClick()
         End Select
         If steps Is Nothing Then Return False
@@ -117,6 +118,34 @@ Module Setup_Steps
         Main_Menu_Activate_Program(37)
         Pump(5)
     End Sub
+    ''' <summary>
+    ''' Security: turns security on and adds the users that job lines 3 on name (each typed, then Enter), each with a
+    ''' password and the first permission of the first list; Close is refused while nobody may open Security Setup,
+    ''' then the first user is given it and Close saves.
+    ''' </summary>
+    Private Sub Security(window As Security_setup)
+        window.On_Mode.Checked = True
+        Dim key_down = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For i As Integer = 2 To Job.Length - 1
+            window.User_in.Text = Job(i)
+            key_down.Invoke(window.User_in, {New KeyEventArgs(Keys.Enter)})
+        Next
+        For i As Integer = 0 To window.User.Items.Count - 1
+            window.User.SelectedIndex = i
+            window.SPassword.Text = "pw" & i
+            window.Level1.SelectedIndex = -1
+            window.Level1.SetItemChecked(i, True)
+            window.Level1.SelectedIndex = i
+        Next
+        Say("USERS " & String.Join("|", window.User.Items.Cast(Of Object)))
+        window.btn_Close.PerformClick()
+        Pump(3)
+        Say("STILL OPEN " & window.Visible)
+        window.User.SelectedIndex = 0
+        window.Security_Check.Checked = True
+        window.btn_Close.PerformClick()
+    End Sub
+
     ''' <summary>Registration: a made-up serial key and the church's name, applied, then Close.</summary>
     Private Sub Registration(window As Q_Main_Menu_Registration)
         window.Serial.Text = Job(2)
