@@ -97,4 +97,17 @@ Public Class Settings_Tests
             Assert.NotEqual("pw0", CStr(users(1)(4))) ' the password is not kept as typed
         End Using
     End Sub
+    <Fact>
+    Public Sub Cloud_Guest_Configuration_keeps_the_shared_folder_user_and_password_once_a_password_is_given()
+        Using run As New Areas_Run({"Smith", "John"})
+            IO.File.WriteAllText(run.Data & "Local_settings/Cloud_Email.Data", "") ' the Cloud email setup done before
+            Dim shared_folder As String = run.Root & "Dropbox"
+            Dim output As String = run.Run(28, "cloud", shared_folder)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Please enter a password used to unlock the Cloud files", output)
+            Assert.Contains("STILL OPEN True", output)
+            Assert.Contains("MESSAGE When Pastoral Care next starts an option will be made available for entering Cloud mode.", output)
+            Assert.Equal({shared_folder, "secret", "1", "Ann Office"}, IO.File.ReadAllLines(run.Data & "Local_settings/Cloud_Active.dat"))
+        End Using
+    End Sub
 End Class

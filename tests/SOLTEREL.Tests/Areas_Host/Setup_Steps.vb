@@ -24,6 +24,7 @@ Module Setup_Steps
                 If TypeOf window Is Q_Main_Menu_Registration Then steps = Sub() Registration(CType(window, Q_Main_Menu_Registration))
                 If TypeOf window Is About Then steps = Sub() About_Window(CType(window, About))
             Case "security" : If TypeOf window Is Security_setup Then steps = Sub() Security(CType(window, Security_setup))
+            Case "cloud" : If TypeOf window Is Cloud_Setup Then steps = Sub() Cloud(CType(window, Cloud_Setup))
             Case "locks" : If TypeOf window Is Network_locks Then steps = Sub() CType(window, Network_locks).btn_close.PerformClick()
         End Select
         If steps Is Nothing Then Return False
@@ -144,6 +145,25 @@ Module Setup_Steps
         window.User.SelectedIndex = 0
         window.Security_Check.Checked = True
         window.btn_Close.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Cloud Guest Configuration: Cloud on, with the shared folder typed in (job line 3, where the church office
+    ''' shares its data folder: made here), a user name but no password: Close is refused; then the password, and Close
+    ''' (Yes to leaving before joining the Cloud network).
+    ''' </summary>
+    Private Sub Cloud(window As Cloud_Setup)
+        IO.Directory.CreateDirectory(IO.Path.Combine(Job(2), PC_Cloud_Folder))
+        window.Cloud_Active_Option.Checked = True
+        window.Manual_button.Checked = True
+        window.dropbox_Folder.Text = Job(2)
+        window.User_Name.Text = "Ann Office"
+        window.Btn_Close.PerformClick()
+        Pump(3)
+        Say("STILL OPEN " & window.Visible)
+        window.password_entry.Text = "secret"
+        Reply = "Yes"
+        window.Btn_Close.PerformClick()
     End Sub
 
     ''' <summary>Registration: a made-up serial key and the church's name, applied, then Close.</summary>
