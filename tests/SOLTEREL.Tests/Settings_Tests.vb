@@ -45,4 +45,69 @@ Public Class Settings_Tests
             Assert.DoesNotContain("ERROR", output)
         End Using
     End Sub
+    <Fact>
+    Public Sub Network_Configuration_keeps_Wi_Fi_mode_and_warns_that_network_mode_needs_a_folder()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(37, "network")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("NETWORK 1 network False wifi False path {This edition is yet to be configured for network mode}", output)
+            Assert.Contains("MESSAGE Please note, although the Network Mode option has been chosen Pastoral Care is still in standalone mode", output)
+            Assert.Contains("WIFI -1 True", output) ' Wifi_Active.dat written; the dialog closed
+            Assert.Contains("NETWORK 2 network False wifi True", output) ' reopened: Wi-Fi read back, still standalone
+            Assert.False(IO.File.Exists(run.Data & "Local_settings/Network.dat"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Network_Locked_Files_outside_network_mode_says_so_and_closes()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(38, "locks")
+            Assert.Contains("MESSAGE The network locks area is only needed when Pastoral Care is in network mode", output)
+            Assert.Contains("OPEN Startup_Background|MainMenu", output) ' its Close button ended the dialog
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
+    <Fact>
+    Public Sub Toolbar_Registration_refuses_a_made_up_serial_key_and_About_shows_the_copy_unregistered()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(0, "toolbar", "ZZ-1234-5678")
+            Assert.Contains("MESSAGE This is not a correct Pastoral Care Serial Key", output)
+            Assert.Contains("CAPTION Pastoral Care 14 Main Menu (Training Mode) (Evaluation Edition) | Evaluation Edition", output) ' still behind the check
+            Assert.Contains("ABOUT Edition Released:", output)
+            Assert.Contains("| This product is yet to be registered", output)
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
+    <Fact>
+    Public Sub Security_saves_its_users_with_their_permissions_once_someone_may_open_Security_Setup()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(34, "security", "Pastor Ann", "Office Bob")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("USERS Pastor Ann|Office Bob", output)
+            Assert.Contains("MESSAGE A least one User-name 'Must' have the security level 'Security Setup'", output)
+            Assert.Contains("STILL OPEN True", output)
+            Assert.Contains("MESSAGE The security changes will take effect the next time you enter", output)
+            Dim users = run.Query("SELECT [UserName], [area0], [area1], [area2], [passwrd] FROM [tbl_security] ORDER BY [UserName]")
+            Assert.Equal(2, users.Count)
+            Dim flags = Function(row As Object()) String.Join(",", row.Skip(1).Take(3).Select(Function(v) CBool(v)))
+            Assert.Equal("Office Bob", CStr(users(0)(0)))
+            Assert.Equal("False,False,True", flags(users(0))) ' Read/Write Family Files only
+            Assert.Equal("Pastor Ann", CStr(users(1)(0)))
+            Assert.Equal("True,True,False", flags(users(1))) ' Security Setup and Add a Family
+            Assert.NotEqual("pw0", CStr(users(1)(4))) ' the password is not kept as typed
+        End Using
+    End Sub
+    <Fact>
+    Public Sub Cloud_Guest_Configuration_keeps_the_shared_folder_user_and_password_once_a_password_is_given()
+        Using run As New Areas_Run({"Smith", "John"})
+            IO.File.WriteAllText(run.Data & "Local_settings/Cloud_Email.Data", "") ' the Cloud email setup done before
+            Dim shared_folder As String = run.Root & "Dropbox"
+            Dim output As String = run.Run(28, "cloud", shared_folder)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Please enter a password used to unlock the Cloud files", output)
+            Assert.Contains("STILL OPEN True", output)
+            Assert.Contains("MESSAGE When Pastoral Care next starts an option will be made available for entering Cloud mode.", output)
+            Assert.Equal({shared_folder, "secret", "1", "Ann Office"}, IO.File.ReadAllLines(run.Data & "Local_settings/Cloud_Active.dat"))
+        End Using
+    End Sub
 End Class

@@ -19,11 +19,15 @@ Module Area_Steps
             Case "export" : Export_Steps.Family_File(job(2))
             Case "return" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
             Case "vision" : Setup_Steps.Vision_Reopen()
+            Case "network" : Setup_Steps.Network_Reopen()
+            Case "toolbar" : Setup_Steps.Toolbar()
             Case "global" : Say("CHURCHES " & String.Join("|", Church_Names) & " | " & Global.SOLTEREL.My.MyProject.Forms.MainMenu.Text)
             Case "weekly" : Roll_Steps.Weekly(job.Skip(2).ToArray())
             Case "roll setup" : Roll_Steps.Setup_Job(job.Skip(2).ToArray())
             Case "roll again" : Roll_Steps.Roll_Again(job.Skip(2).ToArray())
             Case "finance again" : Roll_Steps.Finance_Again(job.Skip(2).ToArray())
+            Case "create" : Report_Steps.File_Answer = job.ElementAtOrDefault(3) : Report_Steps.Create(job(2))
+            Case "saved" : Report_Steps.View_Saved(job(2))
         End Select
     End Sub
 
@@ -32,7 +36,7 @@ Module Area_Steps
         If Registry_Steps.Answer(window) Then Return True
         If Roll_Steps.Answer(window) Then Return True
         If Library_Steps.Answer(window) OrElse Export_Steps.Answer(window) Then Return True
-        If Setup_Steps.Answer(window) Then Return True
+        If Setup_Steps.Answer(window) OrElse Report_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True

@@ -19,6 +19,13 @@ Module Setup_Steps
             Case "licence" : If TypeOf window Is MultiUser_Licence Then steps = Sub() Licence(CType(window, MultiUser_Licence))
             Case "vision" : If TypeOf window Is Vision_setup Then steps = Sub() Vision(CType(window, Vision_setup))
             Case "global" : If TypeOf window Is Global_setup Then steps = Sub() Global_Settings(CType(window, Global_setup))
+            Case "network" : If TypeOf window Is Networking_Setup Then steps = Sub() Network(CType(window, Networking_Setup))
+            Case "toolbar"
+                If TypeOf window Is Q_Main_Menu_Registration Then steps = Sub() Registration(CType(window, Q_Main_Menu_Registration))
+                If TypeOf window Is About Then steps = Sub() About_Window(CType(window, About))
+            Case "security" : If TypeOf window Is Security_setup Then steps = Sub() Security(CType(window, Security_setup))
+            Case "cloud" : If TypeOf window Is Cloud_Setup Then steps = Sub() Cloud(CType(window, Cloud_Setup))
+            Case "locks" : If TypeOf window Is Network_locks Then steps = Sub() CType(window, Network_locks).btn_close.PerformClick()
         End Select
         If steps Is Nothing Then Return False
         window.BeginInvoke(New MethodInvoker(Sub() When_Shown(window, steps)))
@@ -85,5 +92,101 @@ Module Setup_Steps
         window.Email_Name.Text = "Church Office"
         window.Port.Text = "25"
         window.Btn_Close.PerformClick()
+    End Sub
+    Private networks As Integer
+
+    ''' <summary>
+    ''' Network Configuration: the first opening chooses network mode (answering Yes to its caution) with no network
+    ''' folder selected, and Wi-Fi, then Close; the second prints what it shows and closes.
+    ''' </summary>
+    Private Sub Network(window As Networking_Setup)
+        networks += 1
+        ' Xvfb has no window manager to activate the dialog: the host raises Activated, where the window reads its settings.
+        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {EventArgs.Empty})
+        Say("NETWORK " & networks & " network " & window.opt_network.Checked & " wifi " & window.wifi.Checked & " path " & window.Current_Path.Text)
+        If networks = 1 Then
+            Reply = "Yes"
+            window.opt_network.PerformClick()
+            Reply = "No"
+            window.wifi.Checked = True
+        End If
+        window.btn_close.PerformClick()
+    End Sub
+
+    ''' <summary>Reopens Network Configuration once, after printing the Wi-Fi setting and its file.</summary>
+    Public Sub Network_Reopen()
+        Say("WIFI " & Connection_test & " " & IO.File.Exists(local_setting_path & "Wifi_Active.dat"))
+        Main_Menu_Activate_Program(37)
+        Pump(5)
+    End Sub
+    ''' <summary>
+    ''' Security: turns security on and adds the users that job lines 3 on name (each typed, then Enter), each with a
+    ''' password and the first permission of the first list; Close is refused while nobody may open Security Setup,
+    ''' then the first user is given it and Close saves.
+    ''' </summary>
+    Private Sub Security(window As Security_setup)
+        window.On_Mode.Checked = True
+        Dim key_down = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For i As Integer = 2 To Job.Length - 1
+            window.User_in.Text = Job(i)
+            key_down.Invoke(window.User_in, {New KeyEventArgs(Keys.Enter)})
+        Next
+        For i As Integer = 0 To window.User.Items.Count - 1
+            window.User.SelectedIndex = i
+            window.SPassword.Text = "pw" & i
+            window.Level1.SelectedIndex = -1
+            window.Level1.SetItemChecked(i, True)
+            window.Level1.SelectedIndex = i
+        Next
+        Say("USERS " & String.Join("|", window.User.Items.Cast(Of Object)))
+        window.btn_Close.PerformClick()
+        Pump(3)
+        Say("STILL OPEN " & window.Visible)
+        window.User.SelectedIndex = 0
+        window.Security_Check.Checked = True
+        window.btn_Close.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Cloud Guest Configuration: Cloud on, with the shared folder typed in (job line 3, where the church office
+    ''' shares its data folder: made here), a user name but no password: Close is refused; then the password, and Close
+    ''' (Yes to leaving before joining the Cloud network).
+    ''' </summary>
+    Private Sub Cloud(window As Cloud_Setup)
+        IO.Directory.CreateDirectory(IO.Path.Combine(Job(2), PC_Cloud_Folder))
+        window.Cloud_Active_Option.Checked = True
+        window.Manual_button.Checked = True
+        window.dropbox_Folder.Text = Job(2)
+        window.User_Name.Text = "Ann Office"
+        window.Btn_Close.PerformClick()
+        Pump(3)
+        Say("STILL OPEN " & window.Visible)
+        window.password_entry.Text = "secret"
+        Reply = "Yes"
+        window.Btn_Close.PerformClick()
+    End Sub
+
+    ''' <summary>Registration: a made-up serial key and the church's name, applied, then Close.</summary>
+    Private Sub Registration(window As Q_Main_Menu_Registration)
+        window.Serial.Text = Job(2)
+        window.c_name.Text = "St Test Uniting Church"
+        window.btn_apply.PerformClick()
+        window.btn_Close.PerformClick()
+    End Sub
+
+    Private Sub About_Window(window As About)
+        Say("ABOUT " & window.Edition.Text & " | " & window.Church_Name.Text)
+        window.btn_button.PerformClick()
+    End Sub
+
+    ''' <summary>The main menu's toolbar: Registration, then About; prints the menu's caption after each.</summary>
+    Public Sub Toolbar()
+        Dim menu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        menu.ToolStripButton_Registration.PerformClick()
+        Pump(3)
+        Say("CAPTION " & menu.Text & " | " & Engraved_Name)
+        menu.Drop_Tool_About.PerformClick()
+        Pump(3)
+        Say("CAPTION " & menu.Text)
     End Sub
 End Module
