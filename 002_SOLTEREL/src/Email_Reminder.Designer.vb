@@ -323,6 +323,18 @@ Partial Class Email_Reminder
         Me.Send_Email.Location = New System.Drawing.Point(12, 60)
         Me.Send_Email.Size = New System.Drawing.Size(180, 150)
         Me.Send_Email.Name = "Send_Email"
+        Me.Send_Email.AllowUserToAddRows = False
+        Me.DataGridViewCheckBoxColumn2 = New System.Windows.Forms.DataGridViewCheckBoxColumn() With {.HeaderText = "Tag", .Width = 50}
+        Me.DataGridViewTextBoxColumn4 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Surname"}
+        Me.DataGridViewTextBoxColumn5 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Given"}
+        Me.DataGridViewTextBoxColumn6 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Person_id", .Visible = False}
+        Me.Column4 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Surname_id", .Visible = False}
+        Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Date"}
+        Me.Column2 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Email"}
+        Me.Column3 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Email Type"}
+        Me.Column5 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Family Description"}
+        Me.Column6 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Event \ Duty"}
+        Me.Send_Email.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewCheckBoxColumn2, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.Column4, Me.Column1, Me.Column2, Me.Column3, Me.Column5, Me.Column6})
         '
         'Panel1
         '
@@ -385,6 +397,12 @@ Partial Class Email_Reminder
         Me.No_Email.Location = New System.Drawing.Point(202, 60)
         Me.No_Email.Size = New System.Drawing.Size(180, 150)
         Me.No_Email.Name = "No_Email"
+        Me.No_Email.AllowUserToAddRows = False
+        Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Surname"}
+        Me.DataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Given"}
+        Me.DataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Person_id", .Visible = False}
+        Me.DataGridViewTextBoxColumn8 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Date"}
+        Me.No_Email.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn8})
         '
         'Hidden_Email
         '

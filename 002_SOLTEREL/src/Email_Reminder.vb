@@ -569,8 +569,9 @@ Public Class Email_Reminder
             End If
             '  DONT HIGHLIGHT IN GREY THE ROW SELECTED IF NO ONE WAS FOUND
             If No_Email.Rows.Count > 0 Then
-                ' The first row is selected by default, and this clears that highlight.
-                No_Email.Rows(No_Email.CurrentRow.Index).Selected = False
+                ' The first row is selected by default, and this clears that highlight (Mono's
+                ' grid gives no current row here, so the first row is named).
+                No_Email.Rows(0).Selected = False
             End If
             CursorFree()
         Catch ex As Exception

@@ -305,7 +305,7 @@ exit_point9:
                 Application.DoEvents()
 
             Loop
-            Me.Dispose()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
 
             CursorFree()
 

@@ -53,6 +53,37 @@ Public Class Roster_ChildSafe_Tests
     End Sub
 
     <Fact>
+    Public Sub Emailing_the_participants_of_a_date_queues_one_email_each_for_the_email_program()
+        Using run = Roster_Run()
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 2)")
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (13, 2)")
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (12, 1)")
+            For Each folder In {"Email_To_Send", "Email_Current_Edit"} ' the email queue's folders, as the installation lays them out
+                Directory.CreateDirectory(run.Data & "Local_settings/Email_Queue/" & folder)
+            Next
+            Directory.CreateDirectory(run.Data & "Training/email_history")
+            run.Execute("UPDATE [tbl_personal_details] SET [Personal_Email] = ? WHERE [Person_ID] = ?", "john@church.test", 1)
+            run.Execute("UPDATE [tbl_personal_details] SET [Personal_Email] = ? WHERE [Person_ID] = ?", "mary@church.test", 2)
+            Dim global_file As String = run.Data & "Training/Global/" & SOLTEREL.Global_DB
+            IO.File.Copy(run.App & "master/" & SOLTEREL.Global_DB, global_file)
+            Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & global_file)
+                con.Open()
+                Call New OleDb.OleDbCommand("UPDATE [Tbl_Email_Setup] SET [SMTP] = '127.0.0.1', [Port] = 25, [Email_Address] = 'office@church.test', [Your_Name] = 'Ann Office', [Server_Authentication] = '0'", con).ExecuteNonQuery() ' the email setup's one row
+            End Using
+            Dim output As String = run.Run(6, "email", "Roster reminder", "Dear [Given], you are on [Roster_Event_Duty]")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Matches("SEND True;Smith;John;1;1;\S+;john@church\.test;Personal Email;;Sunday Service \\ Welcomers / NONE Brown;Ann;3;\S+\r?\n", output) ' the later date, listed first
+            Assert.Contains("MESSAGE Please enter a subject for this email before sending it.", output)
+            Dim queued = Directory.GetFiles(run.Data & "Local_settings/Email_Queue/Email_To_Send", "*.Qml").Select(Function(f) IO.File.ReadAllText(f)).ToList()
+            Assert.NotEmpty(queued) ' to John only: Ann has no address, Mary is on the other date
+            Assert.All(queued, Sub(q) Assert.Contains("To: John Smith <john@church.test>", q))
+            Assert.Contains("Subject: Roster reminder", queued(0))
+            Assert.Contains("Dear John, you are on Sunday Service \ Welcomers", queued(0))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Roster_settings_save_two_events_with_their_duties_an_empty_name_refused()
         Using run = Families()
             Dim output As String = run.Run(30, "setup", "event:", "event:Sunday Service", "event:Youth Night", "duty:Welcomers", "duty:Readers",

@@ -3590,7 +3590,7 @@ CREATE VIEW [qry_email_main_menu_group] AS
         t1.[Surname] AS [Surname],
         t1.[surname_hidden] AS [surname_hidden],
         t1.[Surname_id] AS [Surname_id]
-    FROM ((([tbl_group] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t1.[Surname_id] = t2.[surname_id]) LEFT JOIN [tbl_people] AS t3 ON t0.[Person_ID] = t3.[Person_ID]);
+    FROM ((([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t1.[Surname_id] = t2.[surname_id]) LEFT JOIN [tbl_people] AS t3 ON t0.[Person_ID] = t3.[Person_ID]);
 
 CREATE VIEW [qry_email_queue_load_names] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5839,21 +5839,24 @@ CREATE VIEW [qry_roster_participation] AS
 
 CREATE VIEW [qry_roster_participation_reminder] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t2.[date1] AS [date1],
-        t0.[duty] AS [duty],
-        t0.[person_id] AS [person_id],
-        t0.[position1] AS [position1],
-        t0.[primary_name] AS [primary_name],
-        t2.[roster_project] AS [roster_project],
-        t0.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id],
+        t2.[Date1] AS [date1],
+        t0.[Date_id] AS [Date_id],
+        t3.[duty] AS [duty],
+        t1.[duty_id] AS [Duty_id],
+        t1.[person_id] AS [person_id],
+        pp.[Position1] AS [position1],
+        ps.[Primary_Name] AS [primary_name],
+        t4.[Roster_Project] AS [roster_project],
+        t3.[Roster_Project_id] AS [roster_project_id],
+        ps.[Surname] AS [Surname],
+        pp.[Surname_ID] AS [Surname_id],
         pp.[Name] AS [name],
         pp.[preferred_name] AS [preferred_name],
         pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         pd.[other_surname] AS [other_surname],
         pd.[surname_hidden] AS [surname_hidden],
         CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
-    FROM ((((([tbl_roster_duty] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_roster_not_connected] AS t2 ON t0.[person_id] = t2.[person_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
+    FROM (((((([tbl_roster_build] AS t0 INNER JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id]) INNER JOIN [tbl_roster_date] AS t2 ON t0.[Date_id] = t2.[Date_id]) INNER JOIN [tbl_roster_duty] AS t3 ON t1.[duty_id] = t3.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t4 ON t3.[Roster_Project_id] = t4.[roster_project_id]) LEFT JOIN [tbl_people] AS pp ON t1.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t1.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_participation_sub] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -11,6 +11,7 @@ Module Area_Steps
             Case "lend" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
             Case "return" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
             Case "roster" : Roster_Steps.Build(job.Skip(2).ToArray())
+            Case "email" : Roster_Steps.Email(job.Skip(2).ToArray())
             Case "childsafe" : ChildSafe_Steps.Records(job.Skip(2).ToArray())
         End Select
     End Sub

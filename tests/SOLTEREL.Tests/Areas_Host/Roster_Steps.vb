@@ -25,11 +25,50 @@ Module Roster_Steps
     End Sub
 
     ''' <summary>
+    ''' Email the participants: the Rosters area's Send Email opens the reminder; there the first event, its first
+    ''' duty and first date are chosen, Create pressed before a subject is given, then with the subject and text of
+    ''' the input's first two lines. Prints who is listed to receive it and who has no address.
+    ''' </summary>
+    Public Sub Email(text As String())
+        mail = text
+        Press(Opened(Of Rosters)().ToolStripMenuItem_Send_Email)
+    End Sub
+
+    Private mail As String()
+
+    Private Sub Reminder(dialog As Email_Reminder)
+        If dialog.Project.Items.Count = 0 Then ' still loading (its help message is up): look again shortly
+            Dim later As New Timer With {.Interval = 300}
+            AddHandler later.Tick, Sub()
+                                       later.Stop()
+                                       Reminder(dialog)
+                                   End Sub
+            later.Start()
+            Return
+        End If
+        dialog.Project.SetItemChecked(0, True)
+        dialog.Duty.SetItemChecked(0, True)
+        dialog.start.SelectedIndex = 0
+        Pump(2)
+        Dim grid = Function(name As String) CType(dialog.Controls.Find(name, True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(";", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))
+        Say("SEND " & String.Join("|", grid("Send_Email")) & " / NONE " & String.Join("|", grid("No_Email")))
+        Press(dialog.Create_only)
+        dialog.Subject.Text = mail(0)
+        dialog.Email_Text.Text = mail(1)
+        Press(dialog.Create_only)
+        Pump(5)
+        Say("DONE") ' the reminder window, closed on Mono after creating, never returns from its ShowDialog: the host ends here
+        Environment.Exit(0)
+    End Sub
+
+    ''' <summary>
     ''' Roster settings (menu_List3 "Rosters", a dialog): each input line "event:NAME" or "duty:NAME" typed into the event
     ''' or duty entry and Enter pressed (an empty name too); "tick:EVENT|DUTY|MAX" ticks the duty for the event and
     ''' sets its maximum people. Prints the lists, then closes the dialog, which saves them.
     ''' </summary>
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Email_Reminder_Create Then Return True ' it makes the emails in its Shown event and closes itself
+        If TypeOf window Is Email_Reminder Then window.BeginInvoke(New MethodInvoker(Sub() Reminder(CType(window, Email_Reminder)))) : Return True
         If Not TypeOf window Is Roster_Setup Then Return False
         Dim setup = CType(window, Roster_Setup)
         Dim job = CType(GetType(Area_Steps).Assembly.GetType("Areas_Host.Areas_Host").GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
