@@ -2,13 +2,14 @@ Imports SOLTEREL
 
 ''' <summary>Issue 17's steps in the Child Safe area (main-menu entry 7), after Areas_Host has opened it.</summary>
 Module ChildSafe_Steps
-    Private application As String()
+    Private application, schedule As String()
 
     ''' <summary>
     ''' Child Safe records: the compliance's people loaded (the load dialog first asked for a conditional flag with none
     ''' chosen, then for all files). Each input line "name|risk|date;date..." chooses that person, sets the risk and
     ''' types each date in turn into the first event's (security check's) date cell, as a user corrects a rejected
-    ''' entry; a line "application|approval|approved by" adds an application for the person chosen last. Then the
+    ''' entry; a line "application|approval|approved by" adds an application for the person chosen last, and
+    ''' "schedule|days" sets an expiry alert (first compliance and event, days ahead) in the scheduler. Then the
     ''' first person is chosen again (which saves the last) and each person's risk, event date and applications,
     ''' as the area loads them back, are printed.
     ''' </summary>
@@ -20,6 +21,12 @@ Module ChildSafe_Steps
         Dim events = CType(form.Controls.Find("CarePlus_event", True)(0), DataGridView)
         For Each line In lines
             Dim part = line.Split("|"c)
+            If part(0) = "schedule" Then
+                schedule = part
+                Roster_Steps.Press(form.ToolStripButton_Schedule)
+                Pump(5)
+                Continue For
+            End If
             If part(0) = "application" Then
                 application = part
                 Roster_Steps.Press(form.Btn_New_application)
@@ -61,6 +68,19 @@ Module ChildSafe_Steps
                                                      dialog.application_approval.SelectedIndex = dialog.application_approval.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString() = application(1))
                                                      dialog.application_approved_by.Text = application(2)
                                                      Roster_Steps.Press(dialog.btn_Save)
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is ChildSafe_Alerts_Configure Then
+            Dim alerts = CType(window, ChildSafe_Alerts_Configure)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     alerts.compliance_1.SelectedIndex = 0
+                                                     alerts.event_in_1.SelectedIndex = 0
+                                                     alerts.days_Alert.Text = schedule(1)
+                                                     Roster_Steps.Press(alerts.btn_add)
+                                                     Roster_Steps.Press(alerts.btn_add) ' the same alert again
+                                                     Say("ALERTS " & String.Join("|", alerts.Active_Alerts.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & ";" & r.Cells(1).Value & ";" & r.Cells(2).Value)))
+                                                     Roster_Steps.Press(alerts.btn_close)
                                                  End Sub))
             Return True
         End If
