@@ -2,13 +2,14 @@ Imports SOLTEREL
 
 ''' <summary>Issue 17's steps in the Child Safe area (main-menu entry 7), after Areas_Host has opened it.</summary>
 Module ChildSafe_Steps
-    Private application, schedule As String()
+    Private application, referee, schedule As String()
 
     ''' <summary>
     ''' Child Safe records: the compliance's people loaded (the load dialog first asked for a conditional flag with none
     ''' chosen, then for all files). Each input line "name|risk|date;date..." chooses that person, sets the risk and
     ''' types each date in turn into the first event's (security check's) date cell, as a user corrects a rejected
-    ''' entry; a line "application|approval|approved by" adds an application for the person chosen last, and
+    ''' entry; a line "application|approval|approved by" adds an application for the person chosen last,
+    ''' "referee|given|surname|phone" a referee, and
     ''' "schedule|days" sets an expiry alert (first compliance and event, days ahead) in the scheduler. Then the
     ''' first person is chosen again (which saves the last) and each person's risk, event date and applications,
     ''' as the area loads them back, are printed.
@@ -24,6 +25,12 @@ Module ChildSafe_Steps
             If part(0) = "schedule" Then
                 schedule = part
                 Roster_Steps.Press(form.ToolStripButton_Schedule)
+                Pump(5)
+                Continue For
+            End If
+            If part(0) = "referee" Then
+                referee = part
+                Roster_Steps.Press(form.btn_New_Referee)
                 Pump(5)
                 Continue For
             End If
@@ -46,7 +53,7 @@ Module ChildSafe_Steps
         For Each person In form.People.Items.Cast(Of Object).ToList()
             form.People.SelectedItem = person
             Pump(2)
-            Say("RECORD " & person.ToString().Trim() & " | " & form.Risk.Text & " | " & events.Rows(0).Cells(0).Value & " " & events.Rows(0).Cells(1).Value & " | " & String.Join(",", form.Application_records.Items.Cast(Of Object)))
+            Say("RECORD " & person.ToString().Trim() & " | " & form.Risk.Text & " | " & events.Rows(0).Cells(0).Value & " " & events.Rows(0).Cells(1).Value & " | " & String.Join(",", form.Application_records.Items.Cast(Of Object)) & " | " & form.referee_records.Items.Count)
         Next
     End Sub
 
@@ -67,6 +74,16 @@ Module ChildSafe_Steps
             window.BeginInvoke(New MethodInvoker(Sub()
                                                      dialog.application_approval.SelectedIndex = dialog.application_approval.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString() = application(1))
                                                      dialog.application_approved_by.Text = application(2)
+                                                     Roster_Steps.Press(dialog.btn_Save)
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is ChildSafe_Referee AndAlso referee IsNot Nothing Then
+            Dim dialog = CType(window, ChildSafe_Referee)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     dialog.referee_given.Text = referee(1)
+                                                     dialog.referee_surname.Text = referee(2)
+                                                     dialog.referee_phone.Text = referee(3)
                                                      Roster_Steps.Press(dialog.btn_Save)
                                                  End Sub))
             Return True
