@@ -98,13 +98,13 @@ Public Class Roster_ChildSafe_Tests
     End Sub
 
     <Fact>
-    Public Sub Child_safe_records_of_two_people_are_saved_and_loaded_back_a_wrong_date_refused_and_an_expiry_alert_set()
+    Public Sub Child_safe_records_applications_referees_incidents_and_an_expiry_alert_are_saved_and_loaded_back_a_wrong_date_refused()
         Using run = Families()
             run.Execute("INSERT INTO [tbl_careplus_compliance] ([compliance_id], [compliance]) VALUES (1, 'Youth Leaders')")
             run.Execute("INSERT INTO [tbl_careplus_risk] ([compliance_id], [Risk_id], [Risk]) VALUES (1, 1, 'Low')")
             run.Execute("INSERT INTO [tbl_careplus_risk] ([compliance_id], [Risk_id], [Risk]) VALUES (1, 2, 'High')")
             run.Execute("INSERT INTO [tbl_careplus_event] ([compliance_id], [event_id], [event]) VALUES (1, 1, 'Police Check Expires')")
-            Dim output As String = run.Run(7, "childsafe", "Smith John|High|45/45/2027;2027-03-01", "Brown Ann|Low|2027-06-30", "application|Yes|Rev Grey", "referee|Tom|Reed|0400 111 222", "schedule|30")
+            Dim output As String = run.Run(7, "childsafe", "Smith John|High|45/45/2027;2027-03-01", "Brown Ann|Low|2027-06-30", "application|Yes|Rev Grey", "referee|Tom|Reed|0400 111 222", "incident|Fell in the hall|Ann, two leaders", "schedule|30")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.Contains("MESSAGE A conditional flag is yet to be selected to filter on", output)
@@ -116,6 +116,7 @@ Public Class Roster_ChildSafe_Tests
             Assert.Contains("MESSAGE An Alert already exists for this Compliance Type\Event combination.", output)
             Assert.Contains("ALERTS Youth Leaders;Police Check Expires;30", output)
             Assert.Equal("3 Tom Reed 0400 111 222", String.Join(" ", run.Query("SELECT r.[person_id], d.[given_name], d.[surname], d.[phone] FROM [tbl_careplus_referee_records] AS r INNER JOIN [tbl_careplus_referee_details] AS d ON r.[referee_id] = d.[referee_id]").Single()))
+            Assert.Equal("3 Fell in the hall Ann, two leaders", String.Join(" ", run.Query("SELECT r.[person_id], d.[incident_reported], d.[People_involved] FROM [tbl_careplus_incident_records] AS r INNER JOIN [tbl_careplus_incident_details] AS d ON r.[incident_id_in] = d.[incident_id_in]").Single()))
             Assert.Equal("1 1 30", String.Join(" ", run.Query("SELECT [Compliance_id], [Events_Id], [Alert_Days] FROM [Tbl_Alerts_Careplus]").Single()))
             Assert.Matches("RECORD Smith John \| High \| Police Check Expires \S*2027 \|  \| 0\r?\n", output) ' loaded back on choosing him again
         End Using

@@ -2,14 +2,15 @@ Imports SOLTEREL
 
 ''' <summary>Issue 17's steps in the Child Safe area (main-menu entry 7), after Areas_Host has opened it.</summary>
 Module ChildSafe_Steps
-    Private application, referee, schedule As String()
+    Private application, referee, incident, schedule As String()
 
     ''' <summary>
     ''' Child Safe records: the compliance's people loaded (the load dialog first asked for a conditional flag with none
     ''' chosen, then for all files). Each input line "name|risk|date;date..." chooses that person, sets the risk and
     ''' types each date in turn into the first event's (security check's) date cell, as a user corrects a rejected
     ''' entry; a line "application|approval|approved by" adds an application for the person chosen last,
-    ''' "referee|given|surname|phone" a referee, and
+    ''' "referee|given|surname|phone" a referee,
+    ''' "incident|reported|people involved" an incident, and
     ''' "schedule|days" sets an expiry alert (first compliance and event, days ahead) in the scheduler. Then the
     ''' first person is chosen again (which saves the last) and each person's risk, event date and applications,
     ''' as the area loads them back, are printed.
@@ -25,6 +26,12 @@ Module ChildSafe_Steps
             If part(0) = "schedule" Then
                 schedule = part
                 Roster_Steps.Press(form.ToolStripButton_Schedule)
+                Pump(5)
+                Continue For
+            End If
+            If part(0) = "incident" Then
+                incident = part
+                Roster_Steps.Press(form.btn_New_Incident)
                 Pump(5)
                 Continue For
             End If
@@ -84,6 +91,16 @@ Module ChildSafe_Steps
                                                      dialog.referee_given.Text = referee(1)
                                                      dialog.referee_surname.Text = referee(2)
                                                      dialog.referee_phone.Text = referee(3)
+                                                     Roster_Steps.Press(dialog.btn_Save)
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is ChildSafe_Incidents AndAlso incident IsNot Nothing Then
+            Dim dialog = CType(window, ChildSafe_Incidents)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     If dialog.incident_status_combo.Items.Count > 0 Then dialog.incident_status_combo.SelectedIndex = 0
+                                                     dialog.incident_reported.Text = incident(1)
+                                                     dialog.incident_people.Text = incident(2)
                                                      Roster_Steps.Press(dialog.btn_Save)
                                                  End Sub))
             Return True
