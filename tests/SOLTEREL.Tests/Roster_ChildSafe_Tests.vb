@@ -53,6 +53,37 @@ Public Class Roster_ChildSafe_Tests
     End Sub
 
     <Fact>
+    Public Sub Emailing_the_participants_of_a_date_queues_one_email_each_for_the_email_program()
+        Using run = Roster_Run()
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 2)")
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (13, 2)")
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (12, 1)")
+            For Each folder In {"Email_To_Send", "Email_Current_Edit"} ' the email queue's folders, as the installation lays them out
+                Directory.CreateDirectory(run.Data & "Local_settings/Email_Queue/" & folder)
+            Next
+            Directory.CreateDirectory(run.Data & "Training/email_history")
+            run.Execute("UPDATE [tbl_personal_details] SET [Personal_Email] = ? WHERE [Person_ID] = ?", "john@church.test", 1)
+            run.Execute("UPDATE [tbl_personal_details] SET [Personal_Email] = ? WHERE [Person_ID] = ?", "mary@church.test", 2)
+            Dim global_file As String = run.Data & "Training/Global/" & SOLTEREL.Global_DB
+            IO.File.Copy(run.App & "master/" & SOLTEREL.Global_DB, global_file)
+            Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & global_file)
+                con.Open()
+                Call New OleDb.OleDbCommand("UPDATE [Tbl_Email_Setup] SET [SMTP] = '127.0.0.1', [Port] = 25, [Email_Address] = 'office@church.test', [Your_Name] = 'Ann Office', [Server_Authentication] = '0'", con).ExecuteNonQuery() ' the email setup's one row
+            End Using
+            Dim output As String = run.Run(6, "email", "Roster reminder", "Dear [Given], you are on [Roster_Event_Duty]")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Matches("SEND True;Smith;John;1;1;\S+;john@church\.test;Personal Email;;Sunday Service \\ Welcomers / NONE Brown;Ann;3;\S+\r?\n", output) ' the later date, listed first
+            Assert.Contains("MESSAGE Please enter a subject for this email before sending it.", output)
+            Dim queued = Directory.GetFiles(run.Data & "Local_settings/Email_Queue/Email_To_Send", "*.Qml").Select(Function(f) IO.File.ReadAllText(f)).ToList()
+            Assert.NotEmpty(queued) ' to John only: Ann has no address, Mary is on the other date
+            Assert.All(queued, Sub(q) Assert.Contains("To: John Smith <john@church.test>", q))
+            Assert.Contains("Subject: Roster reminder", queued(0))
+            Assert.Contains("Dear John, you are on Sunday Service \ Welcomers", queued(0))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Roster_settings_save_two_events_with_their_duties_an_empty_name_refused()
         Using run = Families()
             Dim output As String = run.Run(30, "setup", "event:", "event:Sunday Service", "event:Youth Night", "duty:Welcomers", "duty:Readers",
@@ -67,13 +98,13 @@ Public Class Roster_ChildSafe_Tests
     End Sub
 
     <Fact>
-    Public Sub Child_safe_records_of_two_people_are_saved_and_loaded_back_a_wrong_date_refused()
+    Public Sub Child_safe_records_applications_referees_incidents_and_an_expiry_alert_are_saved_and_loaded_back_a_wrong_date_refused()
         Using run = Families()
             run.Execute("INSERT INTO [tbl_careplus_compliance] ([compliance_id], [compliance]) VALUES (1, 'Youth Leaders')")
             run.Execute("INSERT INTO [tbl_careplus_risk] ([compliance_id], [Risk_id], [Risk]) VALUES (1, 1, 'Low')")
             run.Execute("INSERT INTO [tbl_careplus_risk] ([compliance_id], [Risk_id], [Risk]) VALUES (1, 2, 'High')")
             run.Execute("INSERT INTO [tbl_careplus_event] ([compliance_id], [event_id], [event]) VALUES (1, 1, 'Police Check Expires')")
-            Dim output As String = run.Run(7, "childsafe", "Smith John|High|45/45/2027;2027-03-01", "Brown Ann|Low|2027-06-30", "application|Yes|Rev Grey")
+            Dim output As String = run.Run(7, "childsafe", "Smith John|High|45/45/2027;2027-03-01", "Brown Ann|Low|2027-06-30", "application|Yes|Rev Grey", "referee|Tom|Reed|0400 111 222", "incident|Fell in the hall|Ann, two leaders", "schedule|30")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.Contains("MESSAGE A conditional flag is yet to be selected to filter on", output)
@@ -82,7 +113,12 @@ Public Class Roster_ChildSafe_Tests
             Assert.Equal({"1 1 " & New Date(2027, 3, 1).ToString(), "3 1 " & New Date(2027, 6, 30).ToString()}, stored.Select(Function(r) String.Join(" ", r)))
             Assert.Equal({"1 2", "3 1"}, run.Query("SELECT [person_id], [risk_id] FROM [tbl_careplus_store_risk] ORDER BY [person_id]").Select(Function(r) String.Join(" ", r)))
             Assert.Equal("3 1 Rev Grey", String.Join(" ", run.Query("SELECT r.[person_id], d.[approval], d.[approved_by] FROM [tbl_careplus_application_records] AS r INNER JOIN [tbl_careplus_application_details] AS d ON r.[application_id] = d.[application_id]").Single()))
-            Assert.Matches("RECORD Smith John \| High \| Police Check Expires \S*2027 \| \r?\n", output) ' loaded back on choosing him again
+            Assert.Contains("MESSAGE An Alert already exists for this Compliance Type\Event combination.", output)
+            Assert.Contains("ALERTS Youth Leaders;Police Check Expires;30", output)
+            Assert.Equal("3 Tom Reed 0400 111 222", String.Join(" ", run.Query("SELECT r.[person_id], d.[given_name], d.[surname], d.[phone] FROM [tbl_careplus_referee_records] AS r INNER JOIN [tbl_careplus_referee_details] AS d ON r.[referee_id] = d.[referee_id]").Single()))
+            Assert.Equal("3 Fell in the hall Ann, two leaders", String.Join(" ", run.Query("SELECT r.[person_id], d.[incident_reported], d.[People_involved] FROM [tbl_careplus_incident_records] AS r INNER JOIN [tbl_careplus_incident_details] AS d ON r.[incident_id_in] = d.[incident_id_in]").Single()))
+            Assert.Equal("1 1 30", String.Join(" ", run.Query("SELECT [Compliance_id], [Events_Id], [Alert_Days] FROM [Tbl_Alerts_Careplus]").Single()))
+            Assert.Matches("RECORD Smith John \| High \| Police Check Expires \S*2027 \|  \| 0\r?\n", output) ' loaded back on choosing him again
         End Using
     End Sub
     <Fact>

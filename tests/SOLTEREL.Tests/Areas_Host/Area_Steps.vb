@@ -14,6 +14,7 @@ Module Area_Steps
             Case "roll" : Roll_Steps.Roll(job.Skip(2).ToArray())
             Case "finance" : Roll_Steps.Finance(job.Skip(2).ToArray())
             Case "roster" : Roster_Steps.Build(job.Skip(2).ToArray())
+            Case "email" : Roster_Steps.Email(job.Skip(2).ToArray())
             Case "childsafe" : ChildSafe_Steps.Records(job.Skip(2).ToArray())
             Case "lend" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
             Case "export" : Export_Steps.Family_File(job(2))
