@@ -245,7 +245,7 @@ Public Class Venue_Setup
             Venue_Project.Items.Add(New Venue_Setup_ItemData(venue_name, Venue_id_selection, Table_Room, Table_Event, Table_Administrator))
             Venue_Project.SelectedIndex = Venue_Project.Items.Count - 1
             Venue_Project.Items.Insert(Venue_Selection, Venue_Project.SelectedItem)
-            Venue_Project.Items.RemoveAt(Venue_Project.SelectedIndex)
+            Venue_Project.Items.RemoveAt(Venue_Project.Items.Count - 1) ' the appended copy (Mono keeps SelectedIndex where Insert put it)
             Venue_Project.SelectedIndex = Venue_Current_Selection
             Venue_change = 0
             updating_list = 0
@@ -300,7 +300,7 @@ Public Class Venue_Setup
                         list_box.Items.Add(New Venue_Setup_ItemData(Trim(text_box.Text), Id, Table_Room, Table_Event, Table_Administrator))
                         list_box.SelectedIndex = list_box.Items.Count - 1
                         list_box.Items.Insert(Selection, list_box.SelectedItem)
-                        list_box.Items.RemoveAt(list_box.SelectedIndex)
+                        list_box.Items.RemoveAt(list_box.Items.Count - 1)
                         list_box.SelectedIndex = Selection
                         ' The edited venue is deselected and the panel emptied. Setting
                         ' Venue_Memory_Postion to -1 stops the next selection change writing the

@@ -9,12 +9,17 @@ Module Area_Steps
         Select Case job(1)
             Case "marriage" : Marriages(job.Skip(2).ToArray())
             Case "lend" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
+            Case "venues" : Venue_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(47)
+            Case "book" : Venue_Steps.Input = job.Skip(2).ToArray() : Venue_Steps.Area()
+            Case "classsetup" : Class_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(52)
+            Case "link" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
             Case "return" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
         End Select
     End Sub
 
     ''' <summary>Answers a dialog that a job's step opens; False closes it.</summary>
     Public Function Answer(window As Form) As Boolean
+        If Venue_Steps.Answer(window) OrElse Class_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True

@@ -1,0 +1,115 @@
+Imports SOLTEREL
+
+''' <summary>Issue 21: the steps of the venue jobs (Venue Setup, then the Venue Booking area and its Make Booking window).</summary>
+Module Venue_Steps
+    Public Input As String() = {}
+
+    ''' <summary>Presses a key in a control as the keyboard does (its KeyDown handlers run).</summary>
+    Public Sub Key(box As Control, k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(k)})
+    End Sub
+
+    ''' <summary>
+    ''' Venue Setup: each input line a venue (name|rooms|events|administrators, lists split by commas), typed in and
+    ''' added with Enter (once a blank name, which the setup ignores), then its lists filled; Close saves.
+    ''' </summary>
+    Public Sub Setup(form As Venue_Setup)
+        form.Venue_In.Text = "   " : Key(form.Venue_In, Keys.Enter)
+        For Each venue In Input
+            form.Venue_In.Text = venue.Split("|"c)(0) : Key(form.Venue_In, Keys.Enter)
+        Next
+        For i As Integer = 0 To Input.Length - 1
+            form.Venue_Project.SelectedIndex = i
+            Dim v = Input(i).Split("|"c)
+            For Each pair In {({form.Room_in, v(1)}), ({form.Event_in, v(2)}), ({form.Administrator_in, v(3)})}
+                For Each name In CStr(pair(1)).Split(","c)
+                    CType(pair(0), TextBox).Text = name : Key(CType(pair(0), Control), Keys.Enter)
+                Next
+            Next
+        Next
+        Say("SETUP " & String.Join("|", form.Venue_Project.Items.Cast(Of Object)))
+        form.Btn_Close.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Venue Booking: prints the venues, makes a new booking (Make_Booking, as Booking does), then loads the calendar
+    ''' and the list of all bookings and prints them.
+    ''' </summary>
+    Public Sub Area()
+        Dim form = Opened(Of A_Venue_Booking)()
+        Say("VENUES " & String.Join("|", form.Venue_Project.Items.Cast(Of Object)) & " new " & form.Tool_New.Enabled)
+        form.Tool_New.PerformClick()
+        Pump(3)
+        form.Booking_Date_From.Value = New Date(2027, 3, 1) : form.Booking_Date_to.Value = New Date(2027, 3, 31)
+        form.Tool_load.PerformClick()
+        Pump(3)
+        Say("CALENDAR " & String.Join("|", form.Booking_Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Where(Function(c) c.Value IsNot Nothing AndAlso CStr(c.Value) <> "").Select(Function(c) c.Value)))))
+        form.Booking_To_Load.SelectedIndex = 1 ' loads the list
+        Pump(3)
+        Say("ALL " & String.Join("|", form.All_Booking_Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Where(Function(c) c.Value IsNot Nothing AndAlso CStr(c.Value) <> "").Select(Function(c) c.Value)))))
+    End Sub
+
+    ''' <summary>
+    ''' Make Booking: each input line (room|event|administrator|yyyy-MM-dd HH:mm|hours|check or book, then for a pattern 1
+    ''' booking: its weeks of the month (digits)|last date|an exclusion period from~to or nothing) entered, then Check
+    ''' Conflict or Book pressed; then Close.
+    ''' </summary>
+    Public Sub Booking(form As Make_Booking)
+        For Each line In Input
+            Dim b = line.Split("|"c)
+            For i As Integer = 0 To form.Room_list.Items.Count - 1
+                form.Room_list.SetItemChecked(i, form.Room_list.Items(i).ToString() = b(0))
+            Next
+            form.Event_List.Text = b(1)
+            form.Administrator_List.SelectedIndex = form.Administrator_List.FindStringExact(b(2))
+            Dim start = Date.ParseExact(b(3), "yyyy-MM-dd HH:mm", Nothing)
+            form.Booking_Date.Value = start : form.Booking_Date_to.Value = start
+            form.Booking_Time.Value = start
+            form.Booking_Period.Value = form.Booking_Period.Value.Date.AddHours(CInt(b(4)))
+            If b.Length > 6 Then
+                form.Pattern_Book1.Checked = True
+                form.Pattern_Available_Day.SelectedIndex = start.DayOfWeek
+                For Each box In {form.Bk1, form.Bk2, form.Bk3, form.Bk4, form.Bk5}
+                    box.Checked = b(6).Contains(box.Name.Substring(2))
+                Next
+                form.Booking_Date_to.Value = Date.ParseExact(b(7), "yyyy-MM-dd", Nothing)
+                Exclusion = b(8)
+                If Exclusion <> "" Then form.Btn_Booking_Pattern.PerformClick()
+            End If
+            Say(b(5).ToUpper() & " " & String.Join(" ", b.Take(4).Concat(b.Skip(6))))
+            If b(5) = "check" Then form.Btn_check_Conflict.PerformClick() Else form.Btn_Book.PerformClick()
+            Pump(2)
+        Next
+        form.Btn_Close.PerformClick()
+    End Sub
+
+    Private Exclusion As String
+
+    ''' <summary>The exclusion period (from~to) added in the Exclusion window.</summary>
+    Private Sub Exclude(form As Make_Booking_Exclusion)
+        Dim p = Exclusion.Split("~"c)
+        form.Exclude_From.Value = Date.Parse(p(0)) : form.Exclude_To.Value = Date.Parse(p(1))
+        form.Btn_Add.PerformClick()
+        Say("EXCLUDED " & String.Join("|", form.Period_List.Items.Cast(Of Object)))
+        form.Btn_Close.PerformClick()
+    End Sub
+
+    Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Venue_Setup Then
+            window.BeginInvoke(New MethodInvoker(Sub() Setup(CType(window, Venue_Setup))))
+        ElseIf TypeOf window Is Make_Booking Then
+            window.BeginInvoke(New MethodInvoker(Sub() Booking(CType(window, Make_Booking))))
+        ElseIf TypeOf window Is Make_Booking_Exclusion Then
+            window.BeginInvoke(New MethodInvoker(Sub() Exclude(CType(window, Make_Booking_Exclusion))))
+        ElseIf TypeOf window Is Make_Booking_Conflict Then
+            Dim c = CType(window, Make_Booking_Conflict)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Say("CONFLICTS " & c.Conflict_List.Items.Count & ": " & c.lb_Event.Text & " in " & String.Join(",", c.Room_list.Items.Cast(Of Object)))
+                                                     window.Close()
+                                                 End Sub))
+        Else
+            Return False
+        End If
+        Return True
+    End Function
+End Module
