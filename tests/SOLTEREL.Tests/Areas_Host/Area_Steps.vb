@@ -12,6 +12,7 @@ Module Area_Steps
             Case "venues" : Venue_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(47)
             Case "book" : Venue_Steps.Input = job.Skip(2).ToArray() : Venue_Steps.Area()
             Case "classsetup" : Class_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(52)
+            Case "signin" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripButton_Sign_In_Out.PerformClick()
             Case "link" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
             Case "return" : scans = job.Skip(2).ToArray() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
         End Select

@@ -27,7 +27,6 @@ Module Class_Steps
         Next
         Say("SETUP " & String.Join("|", form.Department.Items.Cast(Of Object)) & ": " & String.Join("|", form.Class_G.Items.Cast(Of Object)))
         form.Btn_Close.PerformClick()
-        Say("CLOSED " & form.IsDisposed)
         form.Admin_password.Text = d(2)
         form.Btn_Close.PerformClick()
     End Sub
@@ -37,10 +36,7 @@ Module Class_Steps
     ''' chosen in the lists and linked with Create Link.
     ''' </summary>
     Public Sub Link(form As Link_B_Student_Class_Pickup)
-        Say("MASTER " & Master_Table.Rows.Count & " " & Format_Sql_Memory)
-        Say("LISTS " & form.Student_DB.Items.Count & " " & form.Student_DB.SelectedIndex & " " & form.Link_files.SelectedIndex & " " & form.Student_Visitor.SelectedIndex & " " & form.Visible & form.IsDisposed)
         Press(form.Btn_Create_Link)
-        Say("PRESSED")
         form.Department.SelectedIndex = 0
         For Each line In Input
             Dim l = line.Split("|"c)
@@ -58,8 +54,53 @@ Module Class_Steps
         Next
         Say("LINKED " & String.Join("|", form.Link_files.Items.Cast(Of Object)))
         Press(form.Btn_Close)
-        Say("CLOSED " & form.IsDisposed)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
     End Sub
+
+    Private pins As Integer
+
+    ''' <summary>
+    ''' Sign in: the Sign In / Out window loaded for a new date with all classes; Sign In / Out pressed; each input line a
+    ''' PIN typed by the pickup person (the last one right), the pickup's students ticked and accepted; then the
+    ''' PIN window closed, the times read back from the window's list and saved.
+    ''' </summary>
+    Private Sub Load_Settings(form As Sign_In_Out_Load_Settings)
+        form.Add_Record.Checked = True
+        form.All_Class.Checked = True
+        Press(form.Btn_Load)
+    End Sub
+
+    Private Sub Signing(form As A_Sign_In)
+        Say("SIGN LIST " & Rows(form.Students, 0))
+        form.ToolStripButton_Sign.PerformClick()
+        Say("SIGNED " & Rows(form.Students, 0, 2, 16))
+        form.ToolStripButton_Save.PerformClick()
+        form.Close()
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel
+    End Sub
+
+    Private Sub Pin(form As E_Sign_PIN_Pickup)
+        If pins >= Input.Length Then Press(form.Btn_Close)
+        Do While pins < Input.Length
+            form.Pin_Text.Text = Input(pins)
+            pins += 1
+            Say("PIN " & form.Pin_Text.Text)
+            Venue_Steps.Key(form.Pin_Text, Keys.Enter)
+        Loop
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
+    End Sub
+
+    Private Sub Pickup(form As B_Sign_Control)
+        Say("PICKUP " & Rows(form.Students, 1))
+        For Each row As DataGridViewRow In form.Students.Rows
+            row.Cells(0).Value = True
+        Next
+        Press(form.btn_Accept)
+    End Sub
+
+    Private Function Rows(grid As DataGridView, ParamArray cells As Integer()) As String
+        Return String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", cells.Select(Function(c) r.Cells(c).Value))))
+    End Function
 
     ''' <summary>Runs a step once <paramref name="window"/> is the last dialog open (those that its Shown opens are gone).</summary>
     Public Sub Later(window As Form, work As Action, Optional ready As Func(Of Boolean) = Nothing)
@@ -80,7 +121,17 @@ Module Class_Steps
         ElseIf TypeOf window Is Link_B_Student_Class_Pickup Then
             Dim link_window = CType(window, Link_B_Student_Class_Pickup)
             Later(window, Sub() Link(link_window), Function() link_window.Student_DB.Items.Count > 0)
-        ElseIf TypeOf window Is Build_Master_Table_Progress Then
+        ElseIf TypeOf window Is Sign_In_Out_Load_Settings Then
+            Later(window, Sub() Load_Settings(CType(window, Sign_In_Out_Load_Settings)))
+        ElseIf TypeOf window Is A_Sign_In Then
+            Dim list = CType(window, A_Sign_In)
+            Later(window, Sub() Signing(list), Function() list.Students.Rows.Count > 0)
+        ElseIf TypeOf window Is E_Sign_PIN_Pickup Then
+            Later(window, Sub() Pin(CType(window, E_Sign_PIN_Pickup)))
+        ElseIf TypeOf window Is B_Sign_Control Then
+            Dim control = CType(window, B_Sign_Control)
+            Later(window, Sub() Pickup(control), Function() control.Students.Rows.Count > 0)
+        ElseIf TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sign_In_Out_Load_Now Then
             ' it closes itself once the list is built
         Else
             Return False
