@@ -8,7 +8,7 @@ Public Class Sign_In_Out_Load_Now
     Dim In_Time As Date
     Dim out_Time As Date
     Private Sub Sign_Load_Now_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' after ShowDialog returns: Mono's ShowDialog fails on a form disposed while it closes
     End Sub
     Private Sub Sign_Load_Now_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Sign_in_Out_Date_id = pass2

@@ -182,8 +182,9 @@ Public Class Sign_In_Out_Load_Settings
 
             pass28 = 0
             pass1 = 0
-            ' Hide, not Close, so the form and its control values remain after the caller resumes.
-            Me.Hide()
+            ' Close ends the modal dialog (on Mono, Hide does not); a modal form is not disposed by
+            ' Close, so its control values remain after the caller resumes.
+            Me.Close()
 
         Catch ex As Exception
             Dim Str As String = ""
@@ -200,7 +201,7 @@ Public Class Sign_In_Out_Load_Settings
         End If
 
         pass1 = -1
-        Me.Hide()
+        Me.Close()
 
     End Sub
 

@@ -26,4 +26,26 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub A_pickup_person_signs_a_child_in_with_their_PIN_after_a_wrong_one()
+        Using run As New Areas_Run({"Smith", "John", "Mary"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (1, 'Smith', 'John')")
+            run.Execute("INSERT INTO [tbl_sign_department] ([Department_id], [Department], [Admin_password]) VALUES (1, 'Sunday School', '1234')")
+            run.Execute("INSERT INTO [tbl_sign_class] ([Class_id], [Department_id], [Class_G]) VALUES (1, 1, 'Juniors')")
+            ' Mary is linked to Juniors with John to pick her up, as Create Link leaves them; John's PIN is 4321
+            run.Execute("INSERT INTO [tbl_sign_student_online] ([person_id], [Student_Id]) VALUES (2, 1)")
+            run.Execute("INSERT INTO [tbl_sign_link_class1] ([Class_Id], [Department_ID], [Student_ID]) VALUES (1, 1, 1)")
+            run.Execute("INSERT INTO [tbl_sign_parent_online] ([Person_id], [Adult_ID], [PIN]) VALUES (1, 1, '4321')")
+            run.Execute("INSERT INTO [tbl_sign_link_pickup1] ([Adult_Id], [Student_ID]) VALUES (1, 1)")
+            Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit()
+            Dim output As String = run.Run(51, "signin", "9999", "4321")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE The Entered P.I.N. is Incorrect.", output)
+            Assert.Matches("PICKUP .*Mary", output)
+            Dim signed = run.Query("SELECT [Student_ID], [Class_Id], [Sign_In], [Pickup_In] FROM [tbl_sign_online]")
+            Assert.Equal("1 1", signed(0)(0) & " " & signed(0)(1))
+            Assert.Contains("John", CStr(signed(0)(3)))
+            Assert.Equal(Today, CDate(signed(0)(2)).Date)
+        End Using
+    End Sub
 End Class

@@ -6052,10 +6052,12 @@ CREATE VIEW [qry_sign_1_online_parent_pickup_online_students] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Adult_ID] AS [Adult_ID],
         t2.[Name] AS [Name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Person_id] AS [Person_id],
         t3.[student_id] AS [student_id],
         t1.[Surname] AS [Surname]
-    FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_sign_parent_offline] AS t3 ON t0.[Adult_ID] = t3.[Adult_ID]);
+    FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_sign_link_pickup1] AS t3 ON t0.[Adult_ID] = t3.[Adult_Id]);
 
 CREATE VIEW [qry_sign_2_online_parent_pickup_offline_students] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6069,6 +6071,8 @@ CREATE VIEW [qry_sign_3_offline_parent_pickup_online_students] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Adult_ID] AS [Adult_ID],
         t2.[Name] AS [Name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Person_id] AS [Person_id],
         t0.[student_id] AS [student_id],
         t0.[Surname] AS [Surname]
@@ -6156,6 +6160,8 @@ CREATE VIEW [qry_sign_find_online_pickup_surname_id] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Adult_ID] AS [Adult_ID],
         t2.[Name] AS [Name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Notes] AS [Notes],
         t0.[Person_id] AS [Person_id],
         t0.[Pickup_ID] AS [Pickup_ID],
@@ -6221,6 +6227,8 @@ CREATE VIEW [qry_sign_load_offline_students_with_class] AS
         t0.[Given] AS [Given],
         t0.[Medical] AS [Medical],
         t5.[Name] AS [Name],
+        t5.[preferred_name] AS [preferred_name],
+        t5.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t4.[other_surname] AS [other_surname],
         t3.[person_id] AS [person_id],
         t2.[Position1] AS [Position1],
@@ -6231,9 +6239,9 @@ CREATE VIEW [qry_sign_load_offline_students_with_class] AS
     FROM ((((([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_offline] AS t1 ON t0.[Student_Id] = t1.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t2 ON t1.[Class_ID] = t2.[Class_id]) LEFT JOIN [tbl_sign_student_online] AS t3 ON t0.[Student_Id] = t3.[Student_Id]) LEFT JOIN [tbl_personal_details] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_people] AS t5 ON t3.[person_id] = t5.[Person_ID]);
 
 CREATE VIEW [qry_sign_load_online_in_out] AS
-    SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Sign_Date_ID] AS [Sign_Date_ID]
-    FROM [tbl_sign_online] AS t0;
+    SELECT t0.*,
+        t1.[Department_id] AS [Department_ID]
+    FROM ([tbl_sign_online] AS t0 LEFT JOIN [tbl_sign_class] AS t1 ON t0.[Class_Id] = t1.[Class_id]);
 
 CREATE VIEW [qry_sign_load_online_students] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6253,13 +6261,22 @@ CREATE VIEW [qry_sign_load_online_students] AS
 
 CREATE VIEW [qry_sign_load_online_students_with_class] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Class_G] AS [Class_G],
-        t0.[Class_id] AS [Class_id],
-        t3.[Name] AS [Name],
-        t2.[person_id] AS [person_id],
-        t0.[Position1] AS [Position1],
-        t1.[Student_ID] AS [Student_ID]
-    FROM ((([tbl_sign_class] AS t0 LEFT JOIN [tbl_sign_online] AS t1 ON t0.[Class_id] = t1.[Class_Id]) LEFT JOIN [tbl_sign_student_online] AS t2 ON t1.[Student_ID] = t2.[Student_Id]) LEFT JOIN [tbl_people] AS t3 ON t2.[person_id] = t3.[Person_ID]);
+        t1.[Class_G] AS [Class_G],
+        t0.[Class_Id] AS [Class_id],
+        t1.[Department_id] AS [Department_ID],
+        t2.[Position1] AS [Dept_Position],
+        t3.[Custody_Alert] AS [Custody_alert],
+        t3.[Family_Violence] AS [Family_Violence],
+        t3.[Medical] AS [Medical],
+        t3.[Protection_Order] AS [Protection_Order],
+        t4.[Name] AS [Name],
+        t4.[preferred_name] AS [preferred_name],
+        t4.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t5.[Surname] AS [Surname],
+        t3.[person_id] AS [person_id],
+        t1.[Position1] AS [Position1],
+        t0.[Student_ID] AS [Student_ID]
+    FROM (((([tbl_sign_link_class1] AS t0 INNER JOIN [tbl_sign_student_online] AS t3 ON t0.[Student_ID] = t3.[Student_Id]) LEFT JOIN [tbl_sign_class] AS t1 ON t0.[Class_Id] = t1.[Class_id]) LEFT JOIN [tbl_sign_department] AS t2 ON t1.[Department_id] = t2.[Department_id]) LEFT JOIN [tbl_people] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t5 ON t3.[person_id] = t5.[Person_ID];
 
 CREATE VIEW [qry_sign_load_teacher_link] AS
     SELECT t0.*
@@ -6276,6 +6293,8 @@ CREATE VIEW [qry_sign_main_menu_load_offline_students_with_class] AS
         t0.[Given] AS [Given],
         t0.[Medical] AS [Medical],
         t5.[Name] AS [Name],
+        t5.[preferred_name] AS [preferred_name],
+        t5.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t4.[other_surname] AS [other_surname],
         t3.[person_id] AS [person_id],
         t2.[Position1] AS [Position1],
@@ -6294,6 +6313,8 @@ CREATE VIEW [qry_sign_main_menu_load_online_students_with_class] AS
         t4.[Dept_Position] AS [Dept_Position],
         t0.[Family_Violence] AS [Family_Violence],
         t1.[Name] AS [Name],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[person_id] AS [person_id],
         t1.[Position1] AS [Position1],
         t0.[Protection_Order] AS [Protection_Order],
@@ -6373,6 +6394,8 @@ CREATE VIEW [qry_sign_pickup_student_offline_parent_online] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Adult_ID] AS [Adult_ID],
         t2.[Name] AS [Name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[person_id] AS [person_id],
         t0.[student_id] AS [student_id],
         t0.[Surname] AS [Surname]
@@ -6390,6 +6413,8 @@ CREATE VIEW [qry_sign_pickup_student_online_parent_online] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Adult_ID] AS [Adult_ID],
         t2.[Name] AS [Name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Person_id] AS [Person_id],
         t3.[Student_Id] AS [Student_Id],
         t1.[Surname] AS [Surname]
@@ -6400,6 +6425,8 @@ CREATE VIEW [qry_sign_sms_email_load] AS
         t0.[Person_ID] AS [Person_id],
         t0.[Surname_ID] AS [Surname_ID],
         t0.[Name] AS [Name],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Surname] AS [Surname],
         t1.[Business_Email] AS [Business_Email],
         t1.[Business_Phone] AS [Business_Phone],

@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 18: the steps of the classroom jobs (Classroom Manager setup, linking students to classes and pickups).</summary>
+''' <summary>Issue 18: the steps of the classroom jobs (Classroom Manager setup, linking students to classes and pickups, signing in by PIN).</summary>
 Module Class_Steps
     Public Input As String() = {}
 
@@ -9,9 +9,8 @@ Module Class_Steps
         GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(button, {EventArgs.Empty})
     End Sub
 
-    Private Function Pick(list As ListControl, text As String) As Integer
-        Dim items = If(TypeOf list Is ListBox, CType(list, ListBox).Items.Cast(Of Object), CType(list, ComboBox).Items.Cast(Of Object)).Select(Function(i) i.ToString()).ToList()
-        Return items.FindIndex(Function(i) i.Contains(text))
+    Private Function Pick(list As ListBox, text As String) As Integer
+        Return list.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString().Contains(text))
     End Function
 
     ''' <summary>
@@ -102,11 +101,13 @@ Module Class_Steps
         Return String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", cells.Select(Function(c) r.Cells(c).Value))))
     End Function
 
-    ''' <summary>Runs a step once <paramref name="window"/> is the last dialog open (those that its Shown opens are gone).</summary>
+    Private ReadOnly seen As New List(Of Form) ' the dialogs in the order they opened
+
+    ''' <summary>Runs a step once <paramref name="window"/> is the top dialog (those opened after it, as by its Shown, are gone).</summary>
     Public Sub Later(window As Form, work As Action, Optional ready As Func(Of Boolean) = Nothing)
         Dim wait As New Timer With {.Interval = 300}, ticks As Integer
         AddHandler wait.Tick, Sub()
-                                  If Application.OpenForms.Cast(Of Form).Any(Function(f) f IsNot window AndAlso f.Visible AndAlso f.Modal) Then Return
+                                  If seen.Skip(seen.IndexOf(window) + 1).Any(Function(f) f.Visible AndAlso Not f.IsDisposed) Then Return
                                   ticks += 1
                                   If ready IsNot Nothing AndAlso Not ready() AndAlso ticks < 30 Then Return
                                   wait.Stop()
@@ -116,6 +117,7 @@ Module Class_Steps
     End Sub
 
     Public Function Answer(window As Form) As Boolean
+        seen.Add(window)
         If TypeOf window Is Class_Room_Manager_Setup Then
             Later(window, Sub() Setup(CType(window, Class_Room_Manager_Setup)))
         ElseIf TypeOf window Is Link_B_Student_Class_Pickup Then
