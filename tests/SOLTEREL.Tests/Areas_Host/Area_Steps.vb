@@ -29,6 +29,11 @@ Module Area_Steps
             Case "finance again" : Roll_Steps.Finance_Again(job.Skip(2).ToArray())
             Case "create" : Report_Steps.File_Answer = job.ElementAtOrDefault(3) : Report_Steps.Create(job(2))
             Case "saved" : Report_Steps.View_Saved(job(2))
+            Case "venues" : Venue_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(47)
+            Case "book" : Venue_Steps.Input = job.Skip(2).ToArray() : Venue_Steps.Area()
+            Case "classsetup" : Class_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(52)
+            Case "signin" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripButton_Sign_In_Out.PerformClick()
+            Case "link" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
         End Select
     End Sub
 
@@ -38,6 +43,7 @@ Module Area_Steps
         If Roll_Steps.Answer(window) Then Return True
         If Library_Steps.Answer(window) OrElse Export_Steps.Answer(window) Then Return True
         If Setup_Steps.Answer(window) OrElse Report_Steps.Answer(window) Then Return True
+        If Venue_Steps.Answer(window) OrElse Class_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True
