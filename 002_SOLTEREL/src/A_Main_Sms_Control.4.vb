@@ -526,6 +526,7 @@ bypass_S_M_S_save:
             If test_order() = 0 Then Exit Sub
             ' A normal press rebuilds the master table first; a load started from a list does not.
             If by_pass_reset = 0 Then
+                Sms_Mode = 5 ' SMS mode - load new data (the master table), as the e-mail window does
                 Text = Original_caption
                 Format_Progress_Run = 1
                 Build_Master_Table_Progress.ShowDialog()
@@ -579,6 +580,8 @@ bypass_S_M_S_save:
             Setup_Window_Size(Me)
             Original_caption = Me.Text
             LoadHelp(Me)
+            ' The SMS account and its settings (Global Setup's SMS area) that the balance, costs and sending read.
+            Load_In_SMS_Details(Sms_Option, Sms_Name, Sms_Password, Sms_Return_Mobile, Sms_International_Area, Sms_Cost, Sms_First_Digits, Sms_Local_Area, Sms_Low_Amount, Sms_Daylight_Saving)
             Check_for_Queue_files()
             Spelling_Setup(Sms_Text, Speller_Switch, -1)
             family_group = -1

@@ -474,6 +474,8 @@ Partial Public Class B_Flexible_Sms_Control
             Setup_Window_Size(Me)
             Original_caption = Me.Text
             LoadHelp(Me)
+            ' The SMS account and its settings (Global Setup's SMS area) that the balance, costs and sending read.
+            Load_In_SMS_Details(Sms_Option, Sms_Name, Sms_Password, Sms_Return_Mobile, Sms_International_Area, Sms_Cost, Sms_First_Digits, Sms_Local_Area, Sms_Low_Amount, Sms_Daylight_Saving)
             Check_for_Queue_files()
             Spelling_Setup(Sms_Text, Speller_Switch, -1)
             family_group = -1

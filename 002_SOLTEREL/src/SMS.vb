@@ -109,7 +109,7 @@ Public Class Sms_Get_Balance
                    vbInformation, Pc)
             ' pass1 = -1 tells the caller the connection failed; 0 means it succeeded.
             pass1 = -1
-            Me.Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
             Exit Sub
         End If
 
@@ -129,6 +129,6 @@ Public Class Sms_Get_Balance
         Loop
         CursorFree()
 
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
     End Sub
 End Class

@@ -83,14 +83,14 @@ Public Class SMS_Contact
             MsgBox("The SMS message didn't work. Please confirm your username and password setup values. To confirm that you have the correct username and password go to www.smsglobal.com and login with your details." & Carriage_R_D & "The message sent back from the Smsglobal server when attempting to send a test sms message was-" & Carriage_R_D & Result, MsgBoxStyle.Information, Pc)
         End If
         ' The form has no control box, so disposing here is how it goes away.
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
     End Sub
     '******************* SENDING A SMS *************************
     Private Function SendSms() As String
         ' Merge values for complete  url
         Dim str_1 As String
 
-        str_1 = "https://api.smsglobal.com/http-api.php?action=sendsms&"
+        str_1 = Sms_Gateway_Address() & "http-api.php?action=sendsms&"
         '    'NOTE from SMS Global: we fixed UTF8 issue with the encoding on sending,
         '    'for a reliable response we need to add the maxsplit option in our api call
         '    'When using UTF8 please add &maxsplit=5 to your query string i.e &maxsplit=5&text=Hi there

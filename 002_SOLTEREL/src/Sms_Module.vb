@@ -4,6 +4,19 @@ Imports System.Text
 
 Module Sms_Module
 
+    ''' <summary>
+    ''' The SMS gateway: the first line of Sms_Gateway.dat beside the program when it names one (so a run
+    ''' can point it at a server on this machine), else the provider's address.
+    ''' </summary>
+    Public Function Sms_Gateway_Address() As String
+        Dim setting As String = root_path & "Sms_Gateway.dat"
+        If File.Exists(setting) Then
+            Dim first As String = Trim(File.ReadAllLines(setting)(0))
+            If Len(first) > 0 Then Return first.TrimEnd("/"c) & "/"
+        End If
+        Return "https://api.smsglobal.com/"
+    End Function
+
     Public Sub username_register(ByVal sms_user_name() As String, ByVal sms_password() As String, ByVal opt As Integer, ByVal amt As Integer)
         'for future development
 
@@ -85,7 +98,7 @@ Module Sms_Module
 
         Try
 
-            webAddr = "https://api.smsglobal.com/credit-api.php?"
+            webAddr = Sms_Gateway_Address() & "credit-api.php?"
 
             new_country = Sms_Country_Solution(SMS_international_area)
 

@@ -6491,6 +6491,7 @@ CREATE VIEW [qry_sms_list_forced_name] AS
         t0.[surname_ID] AS [surname_ID]
     FROM ([tbl_sms_history] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
+-- Every person (the SMS loaders and Find_If_Data_Missing look anyone up by person_ID) with their details and family.
 CREATE VIEW [qry_sms_main_menu_group] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[business_fax] AS [business_fax],
@@ -6506,13 +6507,15 @@ CREATE VIEW [qry_sms_main_menu_group] AS
         t0.[Name] AS [Name],
         t1.[other_surname] AS [other_surname],
         t0.[Person_ID] AS [Person_ID],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[phone] AS [phone],
         t2.[phone_hidden] AS [phone_hidden],
-        t3.[Position1] AS [Position1],
-        t0.[Surname] AS [Surname],
+        t0.[Position1] AS [Position1],
+        t1.[Surname] AS [Surname],
         t1.[surname_hidden] AS [surname_hidden],
         t0.[surname_ID] AS [surname_ID]
-    FROM ((([tbl_sms_history] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[surname_ID] = t2.[surname_id]) LEFT JOIN [tbl_people] AS t3 ON t0.[Person_ID] = t3.[Person_ID]);
+    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[surname_ID] = t2.[surname_id]);
 
 CREATE VIEW [qry_sms_report] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

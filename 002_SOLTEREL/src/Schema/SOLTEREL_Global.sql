@@ -182,7 +182,7 @@ CREATE TABLE [tbl_startup] (
     [Export_Path_Option] TEXT,
     [follow_up] TEXT,
     [Main_Menu_Address_book] TEXT,
-    [Message_Board] YESNO DEFAULT 0,
+    [Message_Board] LONG DEFAULT 0, -- a number: the main menu stores True (1) and opens the board when it reads 1
     [Pastoral_address_position] LONG DEFAULT 0,
     [pin_auto_number_start] TEXT,
     [Scribble_pad] MEMO,

@@ -1,0 +1,80 @@
+Imports SOLTEREL
+
+''' <summary>Issue 23's jobs (SMS, e-mail, letters, signatures, the message board), worked after 002's start.</summary>
+Module Messages_Steps
+
+    ''' <summary>A main-menu entry double-clicked in the menu list that holds it, as a user opens it.</summary>
+    Public Sub Menu_Entry(number As Integer)
+        Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        For Each list In {menu.menu_List0, menu.menu_List1, menu.menu_List2, menu.menu_List3}
+            For Each item As Common_ListItem.ItemData In list.Items
+                If item.Value1 <> number Then Continue For
+                list.SelectedItem = item
+                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
+                Return
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The message board (the main window's last tab): "write" types each input line into it, ticks
+    ''' "show on start up" and closes the program, which saves the board; "read" prints the tab the
+    ''' start opened and the board's text.
+    ''' </summary>
+    Public Sub Board(job As String())
+        Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        If job(2) = "read" Then
+            Say("BOARD tab " & menu.TabControl1.SelectedIndex & " ticked " & menu.Message_on_startup.Checked & " text " & Replace(Replace(menu.TextControl.Text, vbCr, ""), vbLf, "|"))
+            Return
+        End If
+        menu.TabControl1.SelectedIndex = 5
+        Pump(2)
+        menu.TextControl.Text = String.Join(vbLf, job.Skip(3))
+        menu.Message_on_startup.Checked = True
+        menu.Close()
+        Pump(5)
+        Say("CLOSED " & menu.IsDisposed)
+    End Sub
+
+    ''' <summary>Runs a form's own event handler, as its control does when used.</summary>
+    Private Sub Press(form As Form, handler As String)
+        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
+        Pump(3)
+    End Sub
+
+    ''' <summary>
+    ''' SMS Manager: prints the credit the gateway gave, loads everyone one person a line, types the message
+    ''' (job line 3), creates it once without a Return ID (refused) and once with job line 4 as the Return ID,
+    ''' then prints each queue file and the history the creation wrote.
+    ''' </summary>
+    Public Sub Sms(job As String())
+        Menu_Entry(10)
+        Pump(10)
+        Dim form = Opened(Of A_Main_Sms_Control)()
+        Say("CREDIT " & form.Label_Available_Credit.Text & " connected " & form.connection_established.Visible)
+        form.mode_individual.Checked = True
+        Press(form, "ToolStripButton_Load_Click")
+        For Each row As DataRow In Global_Table.Rows ' the list's rows
+            Say("ROW " & String.Join("|", row.ItemArray.Take(5)))
+        Next
+        form.Item_list.SelectedIndex = 1 ' the Compose SMS page
+        form.Sms_Text.Text = job(2)
+        form.Return_Id.Text = ""
+        Press(form, "Create_only_Click")
+        form.Return_Id.Text = job(3)
+        Press(form, "Create_only_Click")
+        For Each file In IO.Directory.GetFiles(Sms_To_Send_Path, "*.Qsm").OrderBy(Function(f) f)
+            Say("QUEUED " & String.Join("|", IO.File.ReadAllLines(file).Take(6)))
+        Next
+        For Each file In IO.Directory.GetFiles(Sms_History_Path, "*.sms")
+            Using box As New RichTextBox
+                box.LoadFile(file)
+                Say("HISTORY " & Replace(Replace(box.Text, vbCr, ""), vbLf, "|"))
+            End Using
+        Next
+    End Sub
+    ''' <summary>The progress windows of these jobs do their work and close themselves: they are left alone.</summary>
+    Public Function Working(window As Form) As Boolean
+        Return TypeOf window Is Sms_Get_Balance OrElse TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sms_Load_Progress OrElse TypeOf window Is Sms_Create
+    End Function
+End Module
