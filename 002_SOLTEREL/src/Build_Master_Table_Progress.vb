@@ -36,7 +36,7 @@ Public Class Build_Master_Table_Progress
             Format_Sql_Memory = SqlCall
             ' This stops before loading when the query was flagged too complex.
             If Sql_Too_Complex = -1 Then
-                BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
+                Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown and leaves its owner disabled
                 Exit Sub
             End If
 
@@ -47,7 +47,7 @@ Public Class Build_Master_Table_Progress
             Loop
 
             Me.TopMost = False
-            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
+            Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown and leaves its owner disabled
 
         Catch ex As Exception
             Dim Extra_Info As String = ""

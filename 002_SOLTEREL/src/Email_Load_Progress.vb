@@ -6,7 +6,7 @@ Public Class Email_Load_Progress
     Dim no_data_active As Integer
     Dim No_email_Name As String
     Private Sub Main_Menu_Group_Email_Load_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
 
     End Sub
 
@@ -77,7 +77,7 @@ Public Class Email_Load_Progress
             End Select
             If maximum < 1 Then
                 MsgBox("There are no people to load", MsgBoxStyle.Information, PC)
-                BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
+                Close() ' FormClosing disposes it once the dialog ends (Mono fails a dialog disposed in Shown)
                 Exit Sub
             End If
             CursorBusy()
@@ -240,7 +240,7 @@ Public Class Email_Load_Progress
                 pass1 = 1
                 Viewer_People_Not_Loaded.ShowDialog()
             End If
-            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
+            Close() ' FormClosing disposes it once the dialog ends (Mono fails a dialog disposed in Shown)
         Catch ex As Exception
             Dim Mname As String = ""
             Call err("Email load progress shown event", ex, Mname, 0)

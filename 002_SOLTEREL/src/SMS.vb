@@ -109,7 +109,7 @@ Public Class Sms_Get_Balance
                    vbInformation, Pc)
             ' pass1 = -1 tells the caller the connection failed; 0 means it succeeded.
             pass1 = -1
-            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
+            Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown and leaves its owner disabled
             Exit Sub
         End If
 
@@ -129,6 +129,6 @@ Public Class Sms_Get_Balance
         Loop
         CursorFree()
 
-        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
+        Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown and leaves its owner disabled
     End Sub
 End Class

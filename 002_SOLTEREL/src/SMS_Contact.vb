@@ -83,7 +83,7 @@ Public Class SMS_Contact
             MsgBox("The SMS message didn't work. Please confirm your username and password setup values. To confirm that you have the correct username and password go to www.smsglobal.com and login with your details." & Carriage_R_D & "The message sent back from the Smsglobal server when attempting to send a test sms message was-" & Carriage_R_D & Result, MsgBoxStyle.Information, Pc)
         End If
         ' The form has no control box, so disposing here is how it goes away.
-        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
+        Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown and leaves its owner disabled
     End Sub
     '******************* SENDING A SMS *************************
     Private Function SendSms() As String

@@ -18,7 +18,7 @@ Public Class Sms_Create
     Dim Schedule_Time_picker, Schedule_Date_picker As String
     Dim first_time_created As Integer
     Private Sub Email_Send_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
     Public Sub New()
         ' Scaling setup must run before the designer creates the controls, and the rescale after.
@@ -229,12 +229,12 @@ Public Class Sms_Create
                 DoEvents()
             End While
 
-            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
+            Close() ' FormClosed disposes it once the dialog ends (Mono fails a dialog disposed in Shown)
             CursorFree()
         Catch ex As Exception
             errString = ""
             err("SMS send window shown", ex, errString, 0)
-            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
+            Close() ' FormClosed disposes it once the dialog ends (Mono fails a dialog disposed in Shown)
         End Try
     End Sub
     ''' <summary>

@@ -13,7 +13,7 @@ Public Class Sms_Load_Progress
     Private Sub Main_Menu_Group_Email_Load_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Disposing on close means this instance cannot be shown again.
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
     Private Sub Main_Menu_Group_Email_Load_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -100,7 +100,7 @@ Public Class Sms_Load_Progress
             ' Leaves before CursorBusy, so the cursor is never left busy on this path.
             If total < 1 Then
                 MsgBox("There are no people to load", vbInformation, Pc)
-                BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
+                Close() ' FormClosing disposes it once the dialog ends (Mono fails a dialog disposed in Shown)
                 Exit Sub
             End If
             CursorBusy()
@@ -282,12 +282,12 @@ Next_Indiv:
                 End If
             End If
             ' Every path ends by disposing the form, the catch below included.
-            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
+            Close() ' FormClosing disposes it once the dialog ends (Mono fails a dialog disposed in Shown)
         Catch ex As Exception
 
             Dim cap As String = ""
             Error_Control.err("SMS load progress shown event", ex, cap, 0)
-            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
+            Close() ' FormClosing disposes it once the dialog ends (Mono fails a dialog disposed in Shown)
         End Try
 
     End Sub

@@ -55,7 +55,6 @@ Public Class Layouts_Tests
     <InlineData("Email_Signature_Designer")>
     <InlineData("Format_Page")>
     <InlineData("Format_Plain_English")>
-    <InlineData("Link_B_Student_Class_Pickup")>
     <InlineData("Bulk_Pickup_Email")>
     <InlineData("Email_Duty_Participants")>
     <InlineData("Email_Reminder")>

@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 23's jobs (SMS, e-mail, letters, signatures, the message board), worked after 002's start.</summary>
+''' <summary>Issue 23's jobs (the SMS Manager, the message board), worked after 002's start.</summary>
 Module Messages_Steps
 
     ''' <summary>A main-menu entry double-clicked in the menu list that holds it, as a user opens it.</summary>
@@ -51,7 +51,7 @@ Module Messages_Steps
         Menu_Entry(10)
         Pump(10)
         Dim form = Opened(Of A_Main_Sms_Control)()
-        Say("CREDIT " & form.Label_Available_Credit.Text & " connected " & form.connection_established.Visible)
+        Say("CREDIT " & form.Label_Available_Credit.Text & " texts " & form.Label_Txt_available.Text)
         form.mode_individual.Checked = True
         Press(form, "ToolStripButton_Load_Click")
         For Each row As DataRow In Global_Table.Rows ' the list's rows
@@ -73,6 +73,7 @@ Module Messages_Steps
             End Using
         Next
     End Sub
+
     ''' <summary>The progress windows of these jobs do their work and close themselves: they are left alone.</summary>
     Public Function Working(window As Form) As Boolean
         Return TypeOf window Is Sms_Get_Balance OrElse TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sms_Load_Progress OrElse TypeOf window Is Sms_Create

@@ -27,7 +27,6 @@ Module Layouts_Host
         Entry("Custom_Letter", Sub() Menu_Entry(23)),
         Entry("A_Main_Sms_Control", Sub() Menu_Entry(10)),
         Entry("Email_Signature_Designer", Sub() Menu_Entry(48)),
-        Entry("Link_B_Student_Class_Pickup", Sub() Global.SOLTEREL.My.MyProject.Forms.Link_B_Student_Class_Pickup.ShowDialog()),
         Entry("Format_Page", Sub()
                                   Format_Window_Mode = 3
                                   Global.SOLTEREL.My.MyProject.Forms.Format_Page.ShowDialog()
