@@ -12,11 +12,11 @@ Public Class Messages_Tests
             Assert.Contains("BOARD tab 5 ticked True text Choir practice moved to Friday|Working bee Saturday 9am", second)
         End Using
     End Sub
+
     ''' <summary>
-    ''' SMS Manager over the SMS gateway stand-in (stubs/SmsGateway, started on 127.0.0.1 with an account the
-    ''' test tops up, named in Sms_Gateway.dat as 004 does): the window shows the account's credit, loads
-    ''' the people with mobiles, refuses a message without a Return ID, and queues one message a person with
-    ''' [Given] merged, recorded in the SMS history.
+    ''' SMS Manager over the SMS gateway stand-in (named in Sms_Gateway.dat as 004 does): the window shows the account's
+    ''' credit, loads the people with mobiles, refuses a message without a Return ID, and queues one message a person
+    ''' with [Given] merged, recorded in the SMS history.
     ''' </summary>
     <Fact>
     Public Sub Sms_manager_shows_the_credit_and_queues_a_merged_message_for_each_mobile()
@@ -33,20 +33,8 @@ Public Class Messages_Tests
                     command.ExecuteNonQuery()
                 End Using
             End Using
-            Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-            Do Until Directory.Exists(FilePath.Combine(root, "stubs"))
-                root = FilePath.GetDirectoryName(root.TrimEnd("/"c))
-            Loop
-            Dim port As Integer = 20000 + New Random().Next(20000)
-            Dim start As New ProcessStartInfo("mono", FilePath.Combine(root, "stubs/SmsGateway/bin/Release/SmsGateway.exe") & " " & port & " " & run.Root & "gateway") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True}
-            Using gateway As Process = Process.Start(start)
-                gateway.StandardOutput.ReadLine()
-                Using web As New Net.WebClient
-                    web.Headers(Net.HttpRequestHeader.ContentType) = "application/x-www-form-urlencoded"
-                    web.UploadString("http://127.0.0.1:" & port & "/register", "user=church&password=secret")
-                    web.Headers(Net.HttpRequestHeader.ContentType) = "application/x-www-form-urlencoded"
-                    web.UploadString("http://127.0.0.1:" & port & "/topup", "user=church&amount=12.5")
-                End Using
+            Dim port As Integer
+            Using gateway As Process = Start_Gateway(run.Root & "gateway", port)
                 IO.File.WriteAllText(run.App & "Sms_Gateway.dat", "http://127.0.0.1:" & port & "/")
                 Dim output As String
                 Try
@@ -63,4 +51,50 @@ Public Class Messages_Tests
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The credit check the SMS windows rest on: the gateway's credit over the cost of a text gives the texts left; a
+    ''' refused account (wrong password) gives -1, which the windows show as no connection.
+    ''' </summary>
+    <Fact>
+    Public Sub Sms_balance_counts_the_texts_the_credit_pays_for_and_a_refused_account_gives_minus_one()
+        Dim folder As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
+        Directory.CreateDirectory(folder)
+        Dim port As Integer
+        Dim program_path As String = root_path
+        Using gateway As Process = Start_Gateway(folder & "gateway", port)
+            Try
+                IO.File.WriteAllText(folder & "Sms_Gateway.dat", "http://127.0.0.1:" & port & "/")
+                root_path = folder
+                Dim texts, refused As Integer, balance As String = "", credit As Single
+                SMS_Find_Balance(texts, balance, credit, "church", "secret", "61", "0.05")
+                SMS_Find_Balance(refused, balance, credit, "church", "wrong", "61", "0.05")
+                Assert.Equal(250, texts)
+                Assert.Equal(12.5F, credit)
+                Assert.Equal(-1, refused)
+            Finally
+                root_path = program_path
+                gateway.Kill()
+                Directory.Delete(folder, True)
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>The SMS gateway stand-in (stubs/SmsGateway) on a free port of 127.0.0.1, with the account church/secret holding 12.50.</summary>
+    Private Shared Function Start_Gateway(folder As String, ByRef port As Integer) As Process
+        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until Directory.Exists(FilePath.Combine(root, "stubs"))
+            root = FilePath.GetDirectoryName(root.TrimEnd("/"c))
+        Loop
+        port = 20000 + New Random().Next(20000)
+        Dim gateway As Process = Process.Start(New ProcessStartInfo("mono", FilePath.Combine(root, "stubs/SmsGateway/bin/Release/SmsGateway.exe") & " " & port & " " & folder) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+        gateway.StandardOutput.ReadLine()
+        For Each request In {"register|user=church&password=secret", "topup|user=church&amount=12.5"}
+            Using web As New Net.WebClient
+                web.Headers(Net.HttpRequestHeader.ContentType) = "application/x-www-form-urlencoded"
+                web.UploadString("http://127.0.0.1:" & port & "/" & request.Split("|"c)(0), request.Split("|"c)(1))
+            End Using
+        Next
+        Return gateway
+    End Function
 End Class
