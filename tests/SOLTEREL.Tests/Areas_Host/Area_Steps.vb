@@ -34,6 +34,8 @@ Module Area_Steps
             Case "classsetup" : Class_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(52)
             Case "signin" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripButton_Sign_In_Out.PerformClick()
             Case "link" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
+            Case "board" : Board(job)
+            Case "sms" : Sms(job)
         End Select
     End Sub
 
@@ -44,6 +46,7 @@ Module Area_Steps
         If Library_Steps.Answer(window) OrElse Export_Steps.Answer(window) Then Return True
         If Setup_Steps.Answer(window) OrElse Report_Steps.Answer(window) Then Return True
         If Venue_Steps.Answer(window) OrElse Class_Steps.Answer(window) Then Return True
+        If Working(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True

@@ -1,0 +1,100 @@
+Imports FilePath = System.IO.Path
+
+''' <summary>Issue 23: the SMS Manager and the main window's message board, each worked from 002's start (Areas_Host).</summary>
+Public Class Messages_Tests
+
+    <Fact>
+    Public Sub Message_board_written_and_closed_opens_with_its_text_at_the_next_start()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim first As String = run.Run(0, "board", "write", "Choir practice moved to Friday", "Working bee Saturday 9am")
+            Assert.Contains("CLOSED True", first)
+            Dim second As String = run.Run(0, "board", "read")
+            Assert.Contains("BOARD tab 5 ticked True text Choir practice moved to Friday|Working bee Saturday 9am", second)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' SMS Manager over the SMS gateway stand-in (named in Sms_Gateway.dat as 004 does): the window shows the account's
+    ''' credit, loads the people with mobiles, refuses a message without a Return ID, and queues one message a person
+    ''' with [Given] merged, recorded in the SMS history.
+    ''' </summary>
+    <Fact>
+    Public Sub Sms_manager_shows_the_credit_and_queues_a_merged_message_for_each_mobile()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Jones", "Bob"})
+            Directory.CreateDirectory(run.Data & "Local_settings/Sms_Queue/Sms_To_Send") ' the installation's SMS queue and history folders
+            Directory.CreateDirectory(run.Data & "Training/SMS_history")
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Condition]) VALUES (1, 'Smith', 0)")
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Condition]) VALUES (2, 'Jones', 0)")
+            run.Execute("UPDATE [tbl_personal_details] SET [Mobile_Phone] = ? WHERE [Person_ID] = ?", "0411 111 111", 1)
+            run.Execute("UPDATE [tbl_personal_details] SET [Mobile_Phone] = ? WHERE [Person_ID] = ?", "0422-222-222", 3)
+            Using setup As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & run.App & "master/SOLTEREL_Global.Pas")
+                setup.Open()
+                Using command As New OleDb.OleDbCommand("UPDATE [tbl_sms_setup] SET [SMS_Name] = 'church', [SMS_Password] = 'secret', [SMS_Area] = '61', [SMS_Cost] = '10', [SMS_option] = '2', [SMS_Daylight_Saving] = '0'", setup)
+                    command.ExecuteNonQuery()
+                End Using
+            End Using
+            Dim port As Integer
+            Using gateway As Process = Start_Gateway(run.Root & "gateway", port)
+                IO.File.WriteAllText(run.App & "Sms_Gateway.dat", "http://127.0.0.1:" & port & "/")
+                Dim output As String
+                Try
+                    output = run.Run(0, "sms", "Hello [Given], choir at 7pm", "St Test")
+                Finally
+                    gateway.Kill()
+                End Try
+                Assert.Contains("12.50 texts 125", output) ' 12.50 credit at 10 cents a text
+                Assert.Contains("MESSAGE You need to enter a return mobile number", output)
+                Assert.Contains("QUEUED StTest|Smith|John||Hello John, choir at 7pm|0411111111", output)
+                Assert.Contains("QUEUED StTest|Jones|Bob||Hello Bob, choir at 7pm|0422222222", output)
+                Assert.DoesNotContain("Mary", output)
+                Assert.Matches("HISTORY .*Hello \[Given\], choir at 7pm.*Jones Bob \(0422222222\).*Smith John \(0411111111\)", output)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The credit check the SMS windows rest on: the gateway's credit over the cost of a text gives the texts left; a
+    ''' refused account (wrong password) gives -1, which the windows show as no connection.
+    ''' </summary>
+    <Fact>
+    Public Sub Sms_balance_counts_the_texts_the_credit_pays_for_and_a_refused_account_gives_minus_one()
+        Dim folder As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
+        Directory.CreateDirectory(folder)
+        Dim port As Integer
+        Dim program_path As String = root_path
+        Using gateway As Process = Start_Gateway(folder & "gateway", port)
+            Try
+                IO.File.WriteAllText(folder & "Sms_Gateway.dat", "http://127.0.0.1:" & port & "/")
+                root_path = folder
+                Dim texts, refused As Integer, balance As String = "", credit As Single
+                SMS_Find_Balance(texts, balance, credit, "church", "secret", "61", "0.05")
+                SMS_Find_Balance(refused, balance, credit, "church", "wrong", "61", "0.05")
+                Assert.Equal(250, texts)
+                Assert.Equal(12.5F, credit)
+                Assert.Equal(-1, refused)
+            Finally
+                root_path = program_path
+                gateway.Kill()
+                Directory.Delete(folder, True)
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>The SMS gateway stand-in (stubs/SmsGateway) on a free port of 127.0.0.1, with the account church/secret holding 12.50.</summary>
+    Private Shared Function Start_Gateway(folder As String, ByRef port As Integer) As Process
+        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until Directory.Exists(FilePath.Combine(root, "stubs"))
+            root = FilePath.GetDirectoryName(root.TrimEnd("/"c))
+        Loop
+        port = 20000 + New Random().Next(20000)
+        Dim gateway As Process = Process.Start(New ProcessStartInfo("mono", FilePath.Combine(root, "stubs/SmsGateway/bin/Release/SmsGateway.exe") & " " & port & " " & folder) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+        gateway.StandardOutput.ReadLine()
+        For Each request In {"register|user=church&password=secret", "topup|user=church&amount=12.5"}
+            Using web As New Net.WebClient
+                web.Headers(Net.HttpRequestHeader.ContentType) = "application/x-www-form-urlencoded"
+                web.UploadString("http://127.0.0.1:" & port & "/" & request.Split("|"c)(0), request.Split("|"c)(1))
+            End Using
+        Next
+        Return gateway
+    End Function
+End Class
