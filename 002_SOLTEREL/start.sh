@@ -20,5 +20,12 @@ done
 for spelling in Local_Settings local_settings; do [ -e "$pc/$spelling" ] || ln -s Local_settings "$pc/$spelling"; done
 # Compact/Backup is spelled Compact\backup where a restore keeps the data it replaces.
 for church in Church1 Training; do [ -e "$pc/$church/Compact/backup" ] || ln -s Backup "$pc/$church/Compact/backup"; done
+# Letter and Custom are spelled letter and custom in places (the registry's letters, the report tree's custom reports).
+for church in Church1 Training; do for f in Letter Custom; do l=$(echo $f | tr A-Z a-z); [ -e "$pc/$church/$l" ] || ln -s $f "$pc/$church/$l"; done; done
 [ -e "$pc/Local_settings/Initial.Rec" ] || printf '\xb9\xd4\x73\x56' > "$pc/Local_settings/Initial.Rec"
-MONO_IOMAP=all exec xvfb-run -a mono SOLTEREL.exe
+# The SMS gateway stand-in (stubs/SmsGateway) that Sms_Gateway.dat names; it stops when its standard input ends.
+mkdir -p /tmp/solterel-gateway
+tail -f /dev/null | mono "$root/stubs/SmsGateway/bin/Release/SmsGateway.exe" 8027 /tmp/solterel-gateway &
+trap 'pkill -P $$ tail' EXIT
+echo http://127.0.0.1:8027/ > Sms_Gateway.dat
+MONO_IOMAP=all xvfb-run -a mono SOLTEREL.exe
