@@ -75,7 +75,9 @@ Public Class Common_Image_Editor
     Private Sub btn_Save_Click(sender As Object, e As EventArgs) Handles btn_Save.Click
         Try
             If File.Exists(Temp_File) Then File.Delete(Temp_File)
-            Image_Shown.Save(Temp_File, ImageFormat.Jpeg)
+            Using target As Stream = File.Create(Temp_File) ' through a stream: GDI+ would take the path's backslashes literally here
+                Image_Shown.Save(target, ImageFormat.Jpeg)
+            End Using
             pass16 = -1
             Close()
         Catch ex As Exception
