@@ -39,11 +39,11 @@ Public Class Tagging_Process
             If Wifi_Active = True Then Close_Family_Database()
             address_book_refresh = -1
             CursorFree()
-            Me.Dispose()
+            Me.Close() ' Close, not Dispose: Mono's ShowDialog throws on a dialog disposed in its own Shown
         Catch ex As Exception
             CursorFree()
             err("Tagging Process", ex, "", 0)
-            Me.Dispose()
+            Me.Close() ' Close, not Dispose: Mono's ShowDialog throws on a dialog disposed in its own Shown
         End Try
     End Sub
 

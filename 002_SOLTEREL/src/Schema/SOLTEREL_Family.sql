@@ -4443,12 +4443,14 @@ CREATE VIEW [qry_individual_date_load] AS
 CREATE VIEW [qry_legend_email_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Decease] AS [Decease],
-        t3.[List_id] AS [List_id],
+        t0.[List_id] AS [List_id],
         t1.[Name] AS [Name],
-        t0.[person_id] AS [person_id],
+        t0.[Person_ID] AS [Person_ID],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]
-    FROM ((([tbl_email_memory] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_list_groups] AS t3 ON t0.[person_id] = t3.[Person_ID]);
+    FROM (([tbl_list_groups] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_legend_family] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4565,13 +4567,15 @@ CREATE VIEW [qry_legend_relationship] AS
 
 CREATE VIEW [qry_legend_sms_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Decease] AS [Decease],
-        t0.[list_id] AS [list_id],
-        t0.[Name] AS [Name],
+        t1.[Decease] AS [Decease],
+        t0.[List_id] AS [List_id],
+        t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
-        t0.[Surname] AS [Surname],
-        t0.[surname_ID] AS [surname_ID]
-    FROM [tbl_sms_history] AS t0;
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Surname] AS [Surname],
+        t1.[Surname_ID] AS [Surname_ID]
+    FROM (([tbl_list_groups] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_legend_status] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
