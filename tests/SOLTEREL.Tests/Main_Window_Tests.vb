@@ -136,7 +136,7 @@ Public Class Main_Window_Tests
         End If
         Dim map = TryCast(dialog, Mapping_Control)
         If map Is Nothing Then Return False
-        If Application.OpenForms.OfType(Of Mapping_Setup).Any() OrElse map.Current_address.Text = "" Then Return True ' its Shown has not shown the address yet
+        If Application.OpenForms.OfType(Of Mapping_Setup).Any() OrElse Not map.Current_address.Text.Contains(vbCr) Then Return True ' its Shown has not put the address lines in yet
         If Not Groups_Tests.First_Time(map) Then Return True
         Console.WriteLine("MAP " & pass2 & ": " & Replace(map.Current_address.Text, vbCr, " ").Replace(vbLf, ""))
         map.BeginInvoke(New MethodInvoker(AddressOf map.Btn_Close.PerformClick))
