@@ -41,10 +41,10 @@ Module Area_Steps
 
     ''' <summary>Answers a dialog that a job's step opens; False closes it.</summary>
     Public Function Answer(window As Form) As Boolean
+        If Setup_Steps.Answer(window) OrElse Report_Steps.Answer(window) Then Return True
         If Registry_Steps.Answer(window) Then Return True
         If Roll_Steps.Answer(window) Then Return True
         If Library_Steps.Answer(window) OrElse Export_Steps.Answer(window) Then Return True
-        If Setup_Steps.Answer(window) OrElse Report_Steps.Answer(window) Then Return True
         If Venue_Steps.Answer(window) OrElse Class_Steps.Answer(window) Then Return True
         If Working(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then

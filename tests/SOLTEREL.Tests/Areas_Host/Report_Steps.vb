@@ -29,8 +29,9 @@ Module Report_Steps
 
     ''' <summary>Report_Viewer: once its report has run, prints the page count and each page's printed texts, then closes it.</summary>
     Public Function Answer(window As Form) As Boolean
-        If TypeOf window Is Build_Master_Table_Progress Then Return True ' it closes itself when the list is built
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        If job.ElementAtOrDefault(1) <> "create" AndAlso job.ElementAtOrDefault(1) <> "saved" Then Return False ' the other areas' jobs read their own viewers
+        If TypeOf window Is Build_Master_Table_Progress Then Return True ' it closes itself when the list is built
         If job.ElementAtOrDefault(1) = "saved" Then File_Answer = job(2) ' the Open dialog shows as the area opens
         If window.GetType().Name = "DialogForm" AndAlso File_Answer IsNot Nothing Then
             window.BeginInvoke(New MethodInvoker(Sub() Answer_File(window)))
