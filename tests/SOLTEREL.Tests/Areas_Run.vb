@@ -2,8 +2,7 @@ Imports SOLTEREL
 Imports FilePath = System.IO.Path
 
 ''' <summary>
-''' Issues 17-21: a fresh installation as Start_Tests lays it out (the program's files and master\, local_data_drive.dat,
-''' the data folders, a new installation that the host answers Evaluation), with families in the training database that
+''' Issues 17-21: a fresh installation (Install; the host answers Evaluation to the new installation), with families in the training database that
 ''' the start opens; Run starts 002 in Areas_Host, opens one main-menu area and works the job's steps there.
 ''' </summary>
 Public Class Areas_Run
@@ -14,28 +13,7 @@ Public Class Areas_Run
 
     ''' <summary>Each family: its surname, then its members' given names.</summary>
     Public Sub New(ParamArray families As String()())
-        Set_Startup_Values()
-        Directory.CreateDirectory(App & "master")
-        For Each file In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.EndsWith(".exe"))
-            IO.File.Copy(file, App & FilePath.GetFileName(file))
-        Next
-        For Each file In Directory.GetFiles(FilePath.Combine(AppDomain.CurrentDomain.BaseDirectory, "master"), "*.Pas")
-            IO.File.Copy(file, App & "master/" & FilePath.GetFileName(file))
-        Next
-        Process.Start("ln", "-s master " & App & "Master").WaitForExit()
-        IO.File.WriteAllText(App & "local_data_drive.dat", Root & "data/")
-        For Each folder In {"Local_settings", "Global", "Church1", "Training/Global", "Training/Letter"} ' the installation's folders, with the training letters' one
-            Directory.CreateDirectory(Data & folder)
-        Next
-        For Each spelling In {"Local_Settings", "local_settings"}
-            Process.Start("ln", "-s Local_settings " & Data & spelling).WaitForExit()
-        Next
-        Dim rec As Integer = FreeFile()
-        FileOpen(rec, Data & "Local_settings/Initial.Rec", OpenMode.Binary)
-        FilePut(rec, Edition_New, 1)
-        FileClose(rec)
-        IO.File.WriteAllLines(Data & "Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
-        IO.File.Copy(App & "master/" & Family_DB, Family_File)
+        Install(Root)
         Dim person As Integer = 0
         For family As Integer = 0 To families.Length - 1
             Execute("INSERT INTO [tbl_address] ([surname_id]) VALUES (?)", family + 1)
@@ -45,6 +23,44 @@ Public Class Areas_Run
                 Execute("INSERT INTO [tbl_personal_details] ([Person_ID], [Surname]) VALUES (?, ?)", person, families(family)(0))
             Next
         Next
+    End Sub
+
+    ''' <summary>
+    ''' A fresh installation under root: the program's files and master\ in app\ (with the Master link the build lays out),
+    ''' local_data_drive.dat, the training church's folders as an installation lays them out (Networking_Make_Network makes
+    ''' the same; the code spells the settings folder three ways, one folder on Windows: the others link to it), a new
+    ''' installation (Initial.Rec holds Edition_New) whose user gave the contact details before, and the training database.
+    ''' </summary>
+    Public Shared Sub Install(root As String)
+        Dim app As String = root & "app/"
+        Dim data As String = root & "data/Pastoral_Care_14_Data/"
+        Set_Startup_Values()
+        Directory.CreateDirectory(app & "master")
+        For Each file In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.EndsWith(".exe"))
+            IO.File.Copy(file, app & FilePath.GetFileName(file))
+        Next
+        For Each file In Directory.GetFiles(FilePath.Combine(AppDomain.CurrentDomain.BaseDirectory, "master"), "*.Pas")
+            IO.File.Copy(file, app & "master/" & FilePath.GetFileName(file))
+        Next
+        Process.Start("ln", "-s master " & app & "Master").WaitForExit()
+        IO.File.WriteAllText(app & "local_data_drive.dat", root & "data/")
+        For Each folder In {"Local_settings", "Global", "Church1", "Training/Global", "Training/Backup1", "Training/Backup2", "Training/Backup3",
+                            "Training/Backup4", "Training/Backup5", "Training/Compact/Backup", "Training/Nbook", "Training/Portrait",
+                            "Training/Email_History", "Training/Roster_History", "Training/Sms_History", "Training/Audio", "Training/Custom/Export",
+                            "Training/Export", "Training/Reports", "Training/CarePlus", "Training/Letter", "Training/Email",
+                            "Training/Email_Signature", "Training/SMS", "Training/Logo"}
+            Directory.CreateDirectory(data & folder)
+        Next
+        For Each spelling In {"Local_Settings", "local_settings"}
+            Process.Start("ln", "-s Local_settings " & data & spelling).WaitForExit()
+        Next
+        Process.Start("ln", "-s Backup " & data & "Training/Compact/backup").WaitForExit() ' the restore's spelling of it
+        Dim rec As Integer = FreeFile()
+        FileOpen(rec, data & "Local_settings/Initial.Rec", OpenMode.Binary)
+        FilePut(rec, Edition_New, 1)
+        FileClose(rec)
+        IO.File.WriteAllLines(data & "Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
+        IO.File.Copy(app & "master/" & Family_DB, data & "Training/" & Family_DB)
     End Sub
 
     ''' <summary>The training database, which the start opens.</summary>

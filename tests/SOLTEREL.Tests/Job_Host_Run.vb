@@ -2,8 +2,7 @@ Imports SOLTEREL
 Imports FilePath = System.IO.Path
 
 ''' <summary>
-''' A fresh installation as Start_Tests lays it out (the program's files and master\, local_data_drive.dat, the data
-''' folders, a new installation that the host answers Evaluation), with families in the training database that the
+''' A fresh installation (Areas_Run.Install), with families in the training database that the
 ''' start opens; Run starts 002 in Jobs_Host on it and runs one main-menu job there.
 ''' </summary>
 Public Class Job_Host_Run
@@ -14,34 +13,7 @@ Public Class Job_Host_Run
 
     ''' <summary>Each family: its surname, then its members' given names.</summary>
     Public Sub New(ParamArray families As String()())
-        Set_Startup_Values()
-        Directory.CreateDirectory(App & "master")
-        For Each file In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.EndsWith(".exe"))
-            IO.File.Copy(file, App & FilePath.GetFileName(file))
-        Next
-        For Each file In Directory.GetFiles(FilePath.Combine(AppDomain.CurrentDomain.BaseDirectory, "master"), "*.Pas")
-            IO.File.Copy(file, App & "master/" & FilePath.GetFileName(file))
-        Next
-        Process.Start("ln", "-s master " & App & "Master").WaitForExit()
-        IO.File.WriteAllText(App & "local_data_drive.dat", Root & "data/")
-        ' The training church's folders as an installation lays them out (Networking_Make_Network makes the same).
-        For Each folder In {"Local_settings", "Global", "Church1", "Training/Global", "Training/Backup1", "Training/Backup2", "Training/Backup3",
-                            "Training/Backup4", "Training/Backup5", "Training/Compact/Backup", "Training/Nbook", "Training/Portrait",
-                            "Training/Email_History", "Training/Roster_History", "Training/Sms_History", "Training/Audio", "Training/Custom/Export",
-                            "Training/Export", "Training/Reports", "Training/CarePlus", "Training/Letter", "Training/Email",
-                            "Training/Email_Signature", "Training/SMS", "Training/Logo"}
-            Directory.CreateDirectory(Data & folder)
-        Next
-        For Each spelling In {"Local_Settings", "local_settings"}
-            Process.Start("ln", "-s Local_settings " & Data & spelling).WaitForExit()
-        Next
-        Process.Start("ln", "-s Backup " & Data & "Training/Compact/backup").WaitForExit() ' the restore's spelling of it
-        Dim rec As Integer = FreeFile()
-        FileOpen(rec, Data & "Local_settings/Initial.Rec", OpenMode.Binary)
-        FilePut(rec, Edition_New, 1)
-        FileClose(rec)
-        IO.File.WriteAllLines(Data & "Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
-        IO.File.Copy(App & "master/" & Family_DB, Family_File)
+        Areas_Run.Install(Root)
         Dim person As Integer = 0
         For Each family In families
             Add_Family(family, person)

@@ -13,29 +13,8 @@ Public Class Layouts_Tests
     Private Shared Function Run_Host() As String()
         Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
         Dim app As String = root & "app/"
-        Dim data As String = root & "data/Pastoral_Care_14_Data/"
-        Directory.CreateDirectory(app & "master")
-        For Each file In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.EndsWith(".exe"))
-            IO.File.Copy(file, app & FilePath.GetFileName(file))
-        Next
-        For Each file In Directory.GetFiles(FilePath.Combine(AppDomain.CurrentDomain.BaseDirectory, "master"), "*.Pas")
-            IO.File.Copy(file, app & "master/" & FilePath.GetFileName(file))
-        Next
-        Process.Start("ln", "-s master " & app & "Master").WaitForExit()
-        IO.File.WriteAllText(app & "local_data_drive.dat", root & "data/")
-        For Each folder In {"Local_settings", "Global", "Church1", "Training/Global", "Training/letter", "Training/Logo"}
-            Directory.CreateDirectory(data & folder)
-        Next
-        For Each spelling In {"Local_Settings", "local_settings"}
-            Process.Start("ln", "-s Local_settings " & data & spelling).WaitForExit()
-        Next
-        Set_Startup_Values()
-        Dim rec As Integer = FreeFile()
-        FileOpen(rec, data & "Local_settings/Initial.Rec", OpenMode.Binary)
-        FilePut(rec, Edition_New, 1)
-        FileClose(rec)
-        IO.File.WriteAllLines(data & "Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
-        IO.File.Copy(app & "master/" & Family_DB, data & "Training/" & Family_DB)
+        Areas_Run.Install(root)
+        Process.Start("ln", "-s Letter " & root & "data/Pastoral_Care_14_Data/Training/letter").WaitForExit()
 
         Dim start As New ProcessStartInfo("mono", """" & app & "Layouts_Host.exe""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = app}
         start.EnvironmentVariables("MONO_IOMAP") = "all"

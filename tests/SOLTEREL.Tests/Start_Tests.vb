@@ -40,33 +40,8 @@ Public Class Start_Tests
     Public Shared Function Start_Program(ByRef root As String, job As String, ParamArray families As String()()) As String
         root = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
         Dim app As String = root & "app/"
-        Dim data As String = root & "data/Pastoral_Care_14_Data/"
-        Set_Startup_Values()
-        Directory.CreateDirectory(app & "master")
-        For Each file In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.EndsWith(".exe"))
-            IO.File.Copy(file, app & FilePath.GetFileName(file))
-        Next
-        For Each file In Directory.GetFiles(FilePath.Combine(AppDomain.CurrentDomain.BaseDirectory, "master"), "*.Pas")
-            IO.File.Copy(file, app & "master/" & FilePath.GetFileName(file))
-        Next
-        Process.Start("ln", "-s master " & app & "Master").WaitForExit() ' as the build lays it out (Master.targets)
-        IO.File.WriteAllText(app & "local_data_drive.dat", root & "data/")
-        ' The installation's folders. The code spells the settings folder Local_settings, Local_Settings
-        ' and local_settings (one folder on Windows): the other two link to the first.
-        For Each folder In {"Local_settings", "Global", "Church1", "Training/Global"}
-            Directory.CreateDirectory(data & folder)
-        Next
-        For Each spelling In {"Local_Settings", "local_settings"}
-            Process.Start("ln", "-s Local_settings " & data & spelling).WaitForExit()
-        Next
-        ' A new installation (Initial.Rec holds Edition_New), whose user gave the contact details before.
-        Dim rec As Integer = FreeFile()
-        FileOpen(rec, data & "Local_settings/Initial.Rec", OpenMode.Binary)
-        FilePut(rec, Edition_New, 1)
-        FileClose(rec)
-        IO.File.WriteAllLines(data & "Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
-        IO.File.Copy(app & "master/" & Family_DB, data & "Training/" & Family_DB)
-        Give_Families(data & "Training/" & Family_DB, families)
+        Areas_Run.Install(root)
+        Give_Families(root & "data/Pastoral_Care_14_Data/Training/" & Family_DB, families)
 
         Dim arguments As String = """" & app & "Start_Host.exe"" " & job
         Dim start As New ProcessStartInfo("mono", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = app}

@@ -84,33 +84,11 @@ Public Class Visitation_Tests
         Directory.Delete(FilePath.GetFullPath(data & "../../"), True)
     End Sub
 
-    ''' <summary>The installation as Start_Tests lays it out, its training database holding Smith (John, Mary) and Brown (Ann); returns the data folder.</summary>
+    ''' <summary>A fresh installation (Areas_Run.Install), its training database holding Smith (John, Mary) and Brown (Ann); returns the data folder.</summary>
     Friend Shared Function Lay_Out() As String
         Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
-        Dim app As String = root & "app/"
         Dim data As String = root & "data/Pastoral_Care_14_Data/"
-        Set_Startup_Values()
-        Directory.CreateDirectory(app & "master")
-        For Each file In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.EndsWith(".exe"))
-            IO.File.Copy(file, app & FilePath.GetFileName(file))
-        Next
-        For Each file In Directory.GetFiles(FilePath.Combine(AppDomain.CurrentDomain.BaseDirectory, "master"), "*.Pas")
-            IO.File.Copy(file, app & "master/" & FilePath.GetFileName(file))
-        Next
-        Process.Start("ln", "-s master " & app & "Master").WaitForExit()
-        IO.File.WriteAllText(app & "local_data_drive.dat", root & "data/")
-        For Each folder In {"Local_settings", "Global", "Church1", "Training/Global"}
-            Directory.CreateDirectory(data & folder)
-        Next
-        For Each spelling In {"Local_Settings", "local_settings"}
-            Process.Start("ln", "-s Local_settings " & data & spelling).WaitForExit()
-        Next
-        Dim rec As Integer = FreeFile()
-        FileOpen(rec, data & "Local_settings/Initial.Rec", OpenMode.Binary)
-        FilePut(rec, Edition_New, 1)
-        FileClose(rec)
-        IO.File.WriteAllLines(data & "Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
-        IO.File.Copy(app & "master/" & Family_DB, data & "Training/" & Family_DB)
+        Areas_Run.Install(root)
         Run_Sql(data & "Training/" & Family_DB,
                 "INSERT INTO [tbl_address] ([surname_id]) VALUES (1)", "INSERT INTO [tbl_address] ([surname_id]) VALUES (2)",
                 "INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith')", "INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (2, 'Brown')",
