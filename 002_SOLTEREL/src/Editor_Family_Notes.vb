@@ -54,7 +54,7 @@ Public Class Editor_Family_Notes
                 End If
             End If
         End If
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a dialog disposed while it closes
     End Sub
 
     Private Sub Editor_Family_Notes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown

@@ -65,6 +65,8 @@ Public Class Layouts_Tests
     <InlineData("Global_setup")>
     <InlineData("Registry_Church")>
     <InlineData("Scribble_Pad")>
+    <InlineData("Link_B_Student_Class_Pickup")>
+    <InlineData("Editor_Family_Notes")>
     Public Sub Form_opens_from_its_menu_entry_and_its_close_control_closes_it(form As String)
         Dim lines As String() = Output.Value
         Assert.Contains("OPENED " & form, lines)

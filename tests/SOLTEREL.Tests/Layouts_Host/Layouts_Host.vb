@@ -31,7 +31,21 @@ Module Layouts_Host
                                   Format_Window_Mode = 3
                                   Global.SOLTEREL.My.MyProject.Forms.Format_Page.ShowDialog()
                               End Sub),
-        Entry("Format_Plain_English", Sub() Global.SOLTEREL.My.MyProject.Forms.Format_Plain_English.ShowDialog())}
+        Entry("Format_Plain_English", Sub() Global.SOLTEREL.My.MyProject.Forms.Format_Plain_English.ShowDialog()),
+        Entry("Link_B_Student_Class_Pickup", Sub() Global.SOLTEREL.My.MyProject.Forms.Link_B_Student_Class_Pickup.ShowDialog()),
+        Entry("Editor_Family_Notes", AddressOf Family_Notes)}
+
+    ''' <summary>A new family (Add a Family) with one person typed in, then its Notes button, which opens Editor_Family_Notes.</summary>
+    Private Sub Family_Notes()
+        Menu_Entry(1)
+        Pump(1500)
+        Dim editor As Editor = Application.OpenForms.OfType(Of Editor)().First()
+        editor.Surname.Text = "Green"
+        editor.Enter_Name.Text = "Peter"
+        GetType(Editor).GetMethod("Enter_Name_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(editor, {editor.Enter_Name, New KeyEventArgs(Keys.Enter)})
+        editor.Tool_Notes.PerformClick()
+        editor.Tool_Close.PerformClick()
+    End Sub
 
     ''' <summary>A main-menu entry double-clicked in the menu list that holds it, as a user opens it.</summary>
     Public Sub Menu_Entry(number As Integer)
@@ -102,7 +116,7 @@ Module Layouts_Host
         End If
         For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not window.Visible Then Continue For
-            If window.GetType().Name = Target AndAlso Not Handled AndAlso window.Enabled Then ' no message box of its own on top
+            If window.GetType().Name = Target AndAlso Not Handled AndAlso window.Enabled AndAlso Not Loading() Then ' no message box of its own on top
                 Handled = True
                 Shown = window
                 Clicked_At = Nothing
@@ -128,6 +142,16 @@ Module Layouts_Host
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' True while this tick runs inside a form's Load or Shown (in a message box or progress dialog they show, or the
+    ''' program's own DoEvents): the window is not yet waiting for its user, and on Mono a dialog closed then is disposed
+    ''' before its dialog loop starts.
+    ''' </summary>
+    Private Function Loading() As Boolean
+        Dim names = New StackTrace().GetFrames().Select(Function(f) f.GetMethod().Name).ToList()
+        Return names.Contains("OnLoad") OrElse names.Contains("OnShown")
+    End Function
 
     ''' <summary>The form's own close control (a tool strip button or a button), as a user presses it.</summary>
     Private Sub Use_Close_Control(window As Form)
