@@ -5,7 +5,7 @@ Imports SOLTEREL
 ''' whose layout was written from its menu entry (the main menu's; for a form that an area's entry opens,
 ''' what that entry's handler does, as the areas Rosters, Export and Class_Room_Manager do not open here yet) and uses its close control, whose handler was joined. Prints OPENED and CLOSED (True
 ''' when the close control's handler closed the form) for each, and ERROR for an error the program reports.
-''' Message boxes are answered No or OK, other dialogs are closed.
+''' Message boxes are answered No or OK, other dialogs are closed. Last, a custom report's personal details section runs (PERSONAL).
 ''' </summary>
 Module Layouts_Host
     Private Target As String = ""
@@ -33,7 +33,39 @@ Module Layouts_Host
                               End Sub),
         Entry("Format_Plain_English", Sub() Global.SOLTEREL.My.MyProject.Forms.Format_Plain_English.ShowDialog()),
         Entry("Link_B_Student_Class_Pickup", Sub() Global.SOLTEREL.My.MyProject.Forms.Link_B_Student_Class_Pickup.ShowDialog()),
-        Entry("Editor_Family_Notes", AddressOf Family_Notes)}
+        Entry("Editor_Family_Notes", AddressOf Family_Notes),
+        Entry("Section_Personal_Details", AddressOf Personal_Section)}
+
+    ''' <summary>
+    ''' A custom report's personal details section (its ReportStart and FetchData joined) run on two people, the second
+    ''' with a hidden mobile, laid out with the name, condition, gender and mobile slots: prints its page's texts.
+    ''' </summary>
+    Private Sub Personal_Section()
+        Handled = True
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Church_Path & Family_DB)
+            con.Open()
+            For Each statement As String In {"INSERT INTO [tbl_people] ([Person_ID], [Surname_ID], [Name], [Active]) VALUES (901, 90, 'Peter', 1)",
+                             "INSERT INTO [tbl_people] ([Person_ID], [Surname_ID], [Name], [Prospect]) VALUES (902, 90, 'Jane', 1)",
+                             "INSERT INTO [tbl_personal_details] ([Person_ID], [Surname_id], [Gender], [Mobile_Phone]) VALUES (901, 90, 1, '0400 111')",
+                             "INSERT INTO [tbl_personal_details] ([Person_ID], [Surname_id], [Gender], [Mobile_Phone], [Mobile_hidden]) VALUES (902, 90, 2, '0400 222', 1)"}
+                Call New OleDb.OleDbCommand(statement, con).ExecuteNonQuery()
+            Next
+        End Using
+        Report_DB({"Tbl_people", "Tbl_personal_details", "qry_occupation_report"}, {"B", "C", "G"})
+        Report_person_id = {901, 902}
+        Report_Given_Name = {"Peter", "Jane"}
+        ReDim Sub_Objects(16, 81)
+        ReDim Sub_Header_objects(16, 25)
+        For Each slot In {1, 2, 4, 5}
+            Sub_Objects(0, slot) = New Global.Custom_Report.Custom_Structure.Sub_Report_Objects With {.status = -1, .Left = slot * 100, .width = 90, .Height = 20, .Font = "Arial", .Font_Size = 10, .ForColor = "Black", .FillColor = "White"}
+        Next
+        Custom_Section_Print_Width = 7
+        Dim report As New Section_Personal_Details
+        report.Run()
+        For Each page In report.Document.Pages
+            Console.WriteLine("PERSONAL " & String.Join("|", page.Items.Where(Function(i) Not String.IsNullOrWhiteSpace(i.Text)).Select(Function(i) i.Text)))
+        Next
+    End Sub
 
     ''' <summary>A new family (Add a Family) with one person typed in, then its Notes button, which opens Editor_Family_Notes.</summary>
     Private Sub Family_Notes()
