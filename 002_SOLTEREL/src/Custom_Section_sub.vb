@@ -392,4 +392,37 @@ Module Custom_Section_sub
         Find_Custom_family_NoteBook_Section_exist = False
     End Function
 
+    ''' <summary>
+    ''' A person's details for the personal details slots 2 to 16, in the order Report_Section_Sub_Reports names them
+    ''' (condition, prefer/actual name, gender, mobile, email, other surname, middle name, occupation, birth date, school year,
+    ''' title, condition, business phone, email and fax), from the report tables B, C and G. A detail the person hid stays
+    ''' empty unless the report shows hidden ones (Format_Page's Hidden_ flags).
+    ''' </summary>
+    Public Function Custom_Personal_Details_Slots(ByVal id As Integer) As String()
+        Dim v(14) As String
+        Dim shown = Function(row As DataRow, hidden As String, show As Integer) show = -1 OrElse Val(MNS(row(hidden))) = 0
+        For Each row As DataRow In Family_Table_Data("B", "person_id=" & id)
+            If shown(row, "Preferred_Name_hidden", Hidden_Prefer_Given) Then v(1) = MNS(row("preferred_name"))
+            Dim condition As Integer = Array.FindIndex({"Active", "Privacy", "Prospect", "Archive", "Contact", "Decease"}, Function(flag) Val(MNS(row(flag))) <> 0)
+            If condition > -1 Then v(0) = {"Active", "Privacy Request", "Prospect", "Archive", "Contact", "Deceased"}(condition) : v(11) = v(0)
+        Next
+        For Each row As DataRow In Family_Table_Data("G", "person_id=" & id)
+            If shown(row, "Bussiness_hidden", Hidden_occupation) Then v(7) = MNS(row("occupation"))
+        Next
+        For Each row As DataRow In Family_Table_Data("C", "person_id=" & id)
+            v(2) = Choose(Val(MNS(row("Gender"))) + 1, "", "Male", "Female")
+            If shown(row, "Mobile_hidden", Hidden_personal_phone) Then v(3) = MNS(row("Mobile_Phone"))
+            If shown(row, "Email_hidden", Hidden_personal_email) Then v(4) = MNS(row("Personal_Email"))
+            If shown(row, "surname_hidden", Hidden_Other_surname) Then v(5) = MNS(row("other_surname"))
+            If shown(row, "middle_hidden", Hidden_middle) Then v(6) = MNS(row("middle_name"))
+            If shown(row, "birthdate_hidden", Hidden_Birth) AndAlso Len(MNS(row("Birthdate"))) > 0 Then v(8) = Date_Short_Time(MNS(row("Birthdate")))
+            If Val(MNS(row("School_Year"))) <> 0 Then v(9) = MNS(row("School_Year"))
+            If shown(row, "Title_hidden", Hidden_Title) Then v(10) = MNS(row("Title"))
+            If shown(row, "Bussiness_phone_hidden", Hidden_bussiness_phone) Then v(12) = MNS(row("Business_Phone"))
+            If shown(row, "Bussiness_email_hidden", Hidden_Bussiness_email) Then v(13) = MNS(row("Business_Email"))
+            If shown(row, "Bussiness_fax_hidden", Hidden_bussiness_fax) Then v(14) = MNS(row("business_fax"))
+        Next
+        Return v
+    End Function
+
 End Module

@@ -24,8 +24,8 @@ Partial Public Class Section_Personal_Details
     End Sub
 
     ''' <summary>
-    ''' Fills the next person's row with the details the designer names for each slot (tables B, C and G); a detail
-    ''' the person hid stays empty unless the report shows it (Format_Page's Hidden_ flags). EOF once the list is used up.
+    ''' Fills the next person's row: name, the details of slots 2 to 16 (Custom_Personal_Details_Slots), the bar code.
+    ''' EOF once the list is used up.
     ''' </summary>
     Private Sub Section_Personal_Details_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
         Try
@@ -33,35 +33,10 @@ Partial Public Class Section_Personal_Details
             pos = pos + 1
             If pos > UBound(Report_person_id) Or Custom_Section_Deactive_Personal = -1 Then eArgs.EOF = True : pos = -1 : Exit Sub
             Dim id As Integer = Report_person_id(pos)
-            D_Condition = "" : D_prefer = "" : D_Occupation = "" : D_title = "" : D_Gender = "" : D_BirthDate = "" : D_Surname = "" : D_Middle = ""
-            D_Email = "" : D_Mobile = "" : D_Business_phone = "" : D_Business_email = "" : D_Business_fax = "" : D_School_year = ""
-            Dim shown = Function(row As DataRow, hidden As String, show As Integer) show = -1 OrElse Val(MNS(row(hidden))) = 0
-            For Each row As DataRow In Family_Table_Data("B", "person_id=" & id)
-                If shown(row, "Preferred_Name_hidden", Hidden_Prefer_Given) Then D_prefer = MNS(row("preferred_name"))
-                Dim condition As Integer = Array.FindIndex({"Active", "Privacy", "Prospect", "Archive", "Contact", "Decease"}, Function(flag) Val(MNS(row(flag))) <> 0)
-                If condition > -1 Then D_Condition = {"Active", "Privacy Request", "Prospect", "Archive", "Contact", "Deceased"}(condition)
-            Next
-            For Each row As DataRow In Family_Table_Data("G", "person_id=" & id)
-                If shown(row, "Bussiness_hidden", Hidden_occupation) Then D_Occupation = MNS(row("occupation"))
-            Next
-            For Each row As DataRow In Family_Table_Data("C", "person_id=" & id)
-                If shown(row, "Title_hidden", Hidden_Title) Then D_title = MNS(row("Title"))
-                D_Gender = Choose(Val(MNS(row("Gender"))) + 1, "", "Male", "Female")
-                If shown(row, "birthdate_hidden", Hidden_Birth) AndAlso Len(MNS(row("Birthdate"))) > 0 Then D_BirthDate = Date_Short_Time(MNS(row("Birthdate")))
-                If shown(row, "surname_hidden", Hidden_Other_surname) Then D_Surname = MNS(row("other_surname"))
-                If shown(row, "middle_hidden", Hidden_middle) Then D_Middle = MNS(row("middle_name"))
-                If shown(row, "Email_hidden", Hidden_personal_email) Then D_Email = MNS(row("Personal_Email"))
-                If shown(row, "Mobile_hidden", Hidden_personal_phone) Then D_Mobile = MNS(row("Mobile_Phone"))
-                If shown(row, "Bussiness_phone_hidden", Hidden_bussiness_phone) Then D_Business_phone = MNS(row("Business_Phone"))
-                If shown(row, "Bussiness_email_hidden", Hidden_Bussiness_email) Then D_Business_email = MNS(row("Business_Email"))
-                If shown(row, "Bussiness_fax_hidden", Hidden_bussiness_fax) Then D_Business_fax = MNS(row("business_fax"))
-                If Val(MNS(row("School_Year"))) <> 0 Then D_School_year = MNS(row("School_Year"))
-            Next
-            ' Slots 1-16 as Report_Section_Sub_Reports names them (2 and 13 are both the condition), 17 the bar code.
-            Objects2.Text = Report_Given_Name(pos) : Objects3.Text = D_Condition : Objects4.Text = D_prefer : Objects5.Text = D_Gender
-            Objects6.Text = D_Mobile : Objects7.Text = D_Email : Objects8.Text = D_Surname : Objects9.Text = D_Middle
-            Objects10.Text = D_Occupation : Objects11.Text = D_BirthDate : Objects12.Text = D_School_year : Objects13.Text = D_title
-            Objects14.Text = D_Condition : Objects15.Text = D_Business_phone : Objects16.Text = D_Business_email : Objects17.Text = D_Business_fax
+            Dim v() As String = Custom_Personal_Details_Slots(id)
+            Objects2.Text = Report_Given_Name(pos) : Objects3.Text = v(0) : Objects4.Text = v(1) : Objects5.Text = v(2) : Objects6.Text = v(3)
+            Objects7.Text = v(4) : Objects8.Text = v(5) : Objects9.Text = v(6) : Objects10.Text = v(7) : Objects11.Text = v(8) : Objects12.Text = v(9)
+            Objects13.Text = v(10) : Objects14.Text = v(11) : Objects15.Text = v(12) : Objects16.Text = v(13) : Objects17.Text = v(14)
             Barcode1.Text = id & "P"
         Catch ex As Exception
             err("Custom Report - Section Sub Fetch Data", ex, "", 0)

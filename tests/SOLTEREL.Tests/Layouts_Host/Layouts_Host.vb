@@ -5,7 +5,7 @@ Imports SOLTEREL
 ''' whose layout was written from its menu entry (the main menu's; for a form that an area's entry opens,
 ''' what that entry's handler does, as the areas Rosters, Export and Class_Room_Manager do not open here yet) and uses its close control, whose handler was joined. Prints OPENED and CLOSED (True
 ''' when the close control's handler closed the form) for each, and ERROR for an error the program reports.
-''' Message boxes are answered No or OK, other dialogs are closed. Last, a custom report's personal details section runs (PERSONAL).
+''' Message boxes are answered No or OK, other dialogs are closed. Last, a custom report's personal details section and floating sub-report run (PERSONAL, FLOATING).
 ''' </summary>
 Module Layouts_Host
     Private Target As String = ""
@@ -64,6 +64,20 @@ Module Layouts_Host
         report.Run()
         For Each page In report.Document.Pages
             Console.WriteLine("PERSONAL " & String.Join("|", page.Items.Where(Function(i) Not String.IsNullOrWhiteSpace(i.Text)).Select(Function(i) i.Text)))
+        Next
+        ' The same people in the floating sub-report (Floating_General_Sub) showing personal details, laid out with the name and mobile.
+        Custom_Report_sub = 0
+        ReDim Objects(103)
+        Objects(103).width = 600
+        ReDim Sub_Section_Objects(81)
+        ReDim Sub_Section_Header_Objects(25)
+        For Each slot In {1, 5}
+            Sub_Section_Objects(slot) = Sub_Objects(0, slot)
+        Next
+        Dim floating As New Floating_General_Sub
+        floating.Run()
+        For Each page In floating.Document.Pages
+            Console.WriteLine("FLOATING " & String.Join("|", page.Items.Where(Function(i) Not String.IsNullOrWhiteSpace(i.Text)).Select(Function(i) i.Text)))
         Next
     End Sub
 
