@@ -332,4 +332,24 @@ Module Custom_Floating_Sub
     End Sub
 
 
+    ''' <summary>
+    ''' A floating sub-report's header from Sub_Section_Header_Objects (height and growth from Sub_Section_Objects(0)) and
+    ''' its items: labels in slots 0-4, frames 5-9, horizontal lines 10-14, vertical lines 15-24.
+    ''' </summary>
+    Public Sub Setup_Floating_Header(ByRef Group_Header As ActiveReports.SectionReportModel.GroupHeader, labels() As ActiveReports.SectionReportModel.TextBox,
+                                     frames() As ActiveReports.SectionReportModel.Shape, lines() As ActiveReports.SectionReportModel.Line)
+        If Sub_Section_Objects(0).status = True Then
+            Group_Header.Height = PixelToInches(Sub_Section_Objects(0).Height)
+            Group_Header.CanGrow = CBool(Sub_Section_Objects(0).Can_Grow)
+            Group_Header.CanShrink = CBool(Sub_Section_Objects(0).Can_Shrink)
+        End If
+        For i As Integer = 0 To 4
+            Setup_Floating_Header_Label_Objects(labels(i), i)
+            Setup_Floating_Header_Frame_Objects(frames(i), i + 5)
+        Next
+        For i As Integer = 0 To 14
+            If i < 5 Then Setup_Floating_Header_Horizontal_Line_Objects(lines(i), i + 10) Else Setup_Floating_Header_Vertical_Line_Objects(lines(i), i + 10)
+        Next
+    End Sub
+
 End Module

@@ -50,24 +50,11 @@ Partial Public Class Floating_General_Sub
         End Try
     End Sub
 
-    ''' <summary>The header from slot 0 and its items: slots 0-4 labels, 5-9 frames, 10-14 horizontal and 15-24 vertical lines.</summary>
+    ''' <summary>The header and its items (Custom_Floating_Sub.Setup_Floating_Header), then their layering.</summary>
     Private Sub Setup_Header()
         Try
-            If Sub_Section_Objects(0).status = True Then
-                GroupHeader1.Height = PixelToInches(Sub_Section_Objects(0).Height)
-                GroupHeader1.CanGrow = CBool(Sub_Section_Objects(0).Can_Grow)
-                GroupHeader1.CanShrink = CBool(Sub_Section_Objects(0).Can_Shrink)
-            End If
-            Dim labels = {Header1, Header2, Header3, Header4, Header5}
-            Dim frames = {Header6, Header7, Header8, Header9, Header10}
-            Dim lines = {Header11, Header12, Header13, Header14, Header15, Header16, Header17, Header18, Header19, Header20, Header21, Header22, Header23, Header24, Header25}
-            For i As Integer = 0 To 4
-                Custom_Floating_Sub.Setup_Floating_Header_Label_Objects(labels(i), i)
-                Custom_Floating_Sub.Setup_Floating_Header_Frame_Objects(frames(i), i + 5)
-            Next
-            For i As Integer = 0 To 14
-                If i < 5 Then Custom_Floating_Sub.Setup_Floating_Header_Horizontal_Line_Objects(lines(i), i + 10) Else Custom_Floating_Sub.Setup_Floating_Header_Vertical_Line_Objects(lines(i), i + 10)
-            Next
+            Custom_Floating_Sub.Setup_Floating_Header(GroupHeader1, {Header1, Header2, Header3, Header4, Header5}, {Header6, Header7, Header8, Header9, Header10},
+                {Header11, Header12, Header13, Header14, Header15, Header16, Header17, Header18, Header19, Header20, Header21, Header22, Header23, Header24, Header25})
             Setup_floating_Header_Detail_Z_Order()
         Catch ex As Exception
             err("Custom Report - Floating Sub Build Header", ex, "", 0)

@@ -451,4 +451,50 @@ Partial Public Class Floating_Sub_Sub
     End Sub
 
 
+    ' Report events, as Section_In_Date and Section_Flexi have them for the same sections (6 individual dates, 7 flexi
+    ' fields): a row a person with the name, the person's entries shown by the nested report (pass4 names the person).
+    Private Sub Floating_Sub_Sub_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+        If Sub_activated = 0 Then
+            Sub_activated = -1
+            If Custom_Report_sub = 6 Then FloatingSubSubReport = New Individual_Date_Sub_Sub Else FloatingSubSubReport = New Flexi_Sub_Sub
+            SubSubFloating.Report = FloatingSubSubReport
+        End If
+        Try
+            Custom_Report_Compansation = 0
+            If Sub_Section_Objects(0).status = True Then Sub_Report_Compensation = Sub_Section_Objects(0).Top + Sub_Section_Objects(0).Height
+            Me.PrintWidth = PixelToInches(Objects(103).width)
+            Detail1.CanGrow = True
+            Detail1.CanShrink = True
+            Setup_Objects()
+            Custom_Floating_Sub.Setup_Floating_Header(GroupHeader1, {Header1, Header2, Header3, Header4, Header5}, {Header6, Header7, Header8, Header9, Header10},
+                {Header11, Header12, Header13, Header14, Header15, Header16, Header17, Header18, Header19, Header20, Header21, Header22, Header23, Header24, Header25})
+            Setup_floating_Header_Detail_Z_Order()
+            Customs_Main_Report.Custom_Find_Height_Of_Detail_Area(Me, Detail1)
+            Custom_Floating_Sub.Custom_Find_Height_Of_Section_Group_Header_Area(Me, GroupHeader1)
+        Catch ex As Exception
+            err("Custom Report - Setup Floating Sub", ex, "", 0)
+        End Try
+    End Sub
+
+    ''' <summary>The next person's row; a person with no entries is passed over when the section shows only data.</summary>
+    Private Sub Detail1_Format(sender As Object, e As EventArgs) Handles Detail1.Format
+        Try
+            Do
+                pos += 1
+                If pos > UBound(Report_person_id) Or Custom_Floating_Deactive_Sub = True Then Make_All_Objects_Invisible(Me) : Exit Sub
+            Loop While Custom.Subs_Activate_only_if_data(Custom_Report_sub) = True AndAlso
+                If(Custom_Report_sub = 6, Find_Individual_Date_specific_person_exists(Report_person_id(pos)), Find_Individual_Flexi_person_exists(Report_person_id(pos))) = 0
+            Objects2.Text = Report_Given_Name(pos)
+            pass4 = pos
+        Catch ex As Exception
+            err("Custom Report - Floating Sub Format", ex, "", 0)
+        End Try
+    End Sub
+
+    ''' <summary>Ends the data once Detail1_Format has run past the last person.</summary>
+    Private Sub Floating_Sub_Sub_FetchData(sender As Object, eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
+        eArgs.EOF = pos > UBound(Report_person_id)
+        If eArgs.EOF Then pos = -1
+    End Sub
+
 End Class

@@ -74,12 +74,13 @@ Public Class Layouts_Tests
         Assert.Contains("CLOSED " & form & " True", lines)
     End Sub
 
-    ''' <summary>A custom report's personal details section, and its floating sub-report, fill a row a person from the family file, a detail the person hid left out.</summary>
+    ''' <summary>A custom report's personal details section, and its floating sub-reports, fill a row a person from the family file, a detail the person hid left out.</summary>
     <Fact>
-    Public Sub The_personal_details_section_and_floating_sub_print_each_persons_details_and_leave_out_a_hidden_one()
+    Public Sub The_personal_details_section_and_floating_subs_print_each_persons_details_and_leave_out_a_hidden_one()
         Dim lines As String() = Output.Value
         Assert.Contains("PERSONAL Peter|Active|Male|0400 111|Jane|Prospect|Female", lines) ' Jane's mobile is hidden
         Assert.Contains("FLOATING Peter|0400 111|Jane", lines)
+        Assert.Contains("FLEXI Peter|Jane", lines) ' the flexi fields' floating sub, with none to show
         Assert.Empty(lines.Where(Function(l) l.StartsWith("ERROR Section_Personal_Details ")))
     End Sub
 End Class

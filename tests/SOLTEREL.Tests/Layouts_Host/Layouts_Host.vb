@@ -5,7 +5,7 @@ Imports SOLTEREL
 ''' whose layout was written from its menu entry (the main menu's; for a form that an area's entry opens,
 ''' what that entry's handler does, as the areas Rosters, Export and Class_Room_Manager do not open here yet) and uses its close control, whose handler was joined. Prints OPENED and CLOSED (True
 ''' when the close control's handler closed the form) for each, and ERROR for an error the program reports.
-''' Message boxes are answered No or OK, other dialogs are closed. Last, a custom report's personal details section and floating sub-report run (PERSONAL, FLOATING).
+''' Message boxes are answered No or OK, other dialogs are closed. Last, a custom report's personal details section and floating sub-report run (PERSONAL, FLOATING, FLEXI).
 ''' </summary>
 Module Layouts_Host
     Private Target As String = ""
@@ -78,6 +78,15 @@ Module Layouts_Host
         floating.Run()
         For Each page In floating.Document.Pages
             Console.WriteLine("FLOATING " & String.Join("|", page.Items.Where(Function(i) Not String.IsNullOrWhiteSpace(i.Text)).Select(Function(i) i.Text)))
+        Next
+        ' And in the one for flexi fields (Floating_Sub_Sub), the people having none: a row each with the name.
+        Report_DB({"Tbl_people", "Tbl_personal_details", "qry_occupation_report", "qry_flexi_load"}, {"B", "C", "G", "O"})
+        Custom_Report_sub = 7
+        ReDim Custom.Subs_Activate_only_if_data(16)
+        Dim flexi As New Floating_Sub_Sub
+        flexi.Run()
+        For Each page In flexi.Document.Pages
+            Console.WriteLine("FLEXI " & String.Join("|", page.Items.Where(Function(i) Not String.IsNullOrWhiteSpace(i.Text)).Select(Function(i) i.Text)))
         Next
     End Sub
 
