@@ -3,6 +3,46 @@ Partial Public Class Section_Personal_Details
 
     'Declare the Compensation by a Module Level Variable as all SubReports will have separate Compensation values
 
+    ' Report events: one detail row a person, as the other Section_ sub-reports have them.
+    Private Sub Section_Personal_Details_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+        If Dont_Activate_build <> -1 Then
+            Dont_Activate_build = -1
+            Try
+                Custom_Report_Compansation = 0
+                If Sub_Objects(Active_Sub, 0).status = -1 Then Sub_Report_Compensation = Sub_Objects(Active_Sub, 0).Top + Sub_Objects(Active_Sub, 0).Height
+                Me.PrintWidth = Custom_Section_Print_Width
+                Detail1.CanGrow = True
+                Detail1.CanShrink = True
+                Setup_Objects()
+                Setup_Header()
+                Custom_Find_Height_Of_Detail_Area(Me, Detail1)
+                Custom_Find_Height_Of_SectionSub_Group_Header_Area(Active_Sub, Me, GroupHeader1)
+            Catch ex As Exception
+                err("Custom Report - Setup Section Sub", ex, "", 0)
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Fills the next person's row: name, the details of slots 2 to 16 (Custom_Personal_Details_Slots), the bar code.
+    ''' EOF once the list is used up.
+    ''' </summary>
+    Private Sub Section_Personal_Details_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
+        Try
+            eArgs.EOF = False
+            pos = pos + 1
+            If pos > UBound(Report_person_id) Or Custom_Section_Deactive_Personal = -1 Then eArgs.EOF = True : pos = -1 : Exit Sub
+            Dim id As Integer = Report_person_id(pos)
+            Dim v() As String = Custom_Personal_Details_Slots(id)
+            Objects2.Text = Report_Given_Name(pos) : Objects3.Text = v(0) : Objects4.Text = v(1) : Objects5.Text = v(2) : Objects6.Text = v(3)
+            Objects7.Text = v(4) : Objects8.Text = v(5) : Objects9.Text = v(6) : Objects10.Text = v(7) : Objects11.Text = v(8) : Objects12.Text = v(9)
+            Objects13.Text = v(10) : Objects14.Text = v(11) : Objects15.Text = v(12) : Objects16.Text = v(13) : Objects17.Text = v(14)
+            Barcode1.Text = id & "P"
+        Catch ex As Exception
+            err("Custom Report - Section Sub Fetch Data", ex, "", 0)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Places the header controls from row Active_Sub of Sub_Objects. Each HeaderN uses slot N
     ''' minus one: Header1 is slot 0 and Header25 is slot 24. Slots 0 to 4 are labels, 5 to 9

@@ -44,10 +44,22 @@ Public Class Layouts_Tests
     <InlineData("Global_setup")>
     <InlineData("Registry_Church")>
     <InlineData("Scribble_Pad")>
+    <InlineData("Link_B_Student_Class_Pickup")>
+    <InlineData("Editor_Family_Notes")>
     Public Sub Form_opens_from_its_menu_entry_and_its_close_control_closes_it(form As String)
         Dim lines As String() = Output.Value
         Assert.Contains("OPENED " & form, lines)
         Assert.Empty(lines.Where(Function(l) l.StartsWith("ERROR " & form & " ")))
         Assert.Contains("CLOSED " & form & " True", lines)
+    End Sub
+
+    ''' <summary>A custom report's personal details section, and its floating sub-reports, fill a row a person from the family file, a detail the person hid left out.</summary>
+    <Fact>
+    Public Sub The_personal_details_section_and_floating_subs_print_each_persons_details_and_leave_out_a_hidden_one()
+        Dim lines As String() = Output.Value
+        Assert.Contains("PERSONAL Peter|Active|Male|0400 111|Jane|Prospect|Female", lines) ' Jane's mobile is hidden
+        Assert.Contains("FLOATING Peter|0400 111|Jane", lines)
+        Assert.Contains("FLEXI Peter|Jane", lines) ' the flexi fields' floating sub, with none to show
+        Assert.Empty(lines.Where(Function(l) l.StartsWith("ERROR Section_Personal_Details ")))
     End Sub
 End Class
