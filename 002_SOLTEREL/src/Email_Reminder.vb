@@ -155,7 +155,7 @@ Public Class Email_Reminder
         email_Tracking_Control.Dispose()
         Email_Attachments.Dispose()
         Email_CC_Control.Dispose()
-        MyBase.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono's ShowDialog fails on a dialog disposed while it closes
     End Sub
     Private Sub SMS_Reminder_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         LoadHelpKey(e, Me.Tag)

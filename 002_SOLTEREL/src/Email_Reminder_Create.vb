@@ -19,7 +19,7 @@ Public Class Email_Reminder_Create
     Dim Cancel_Email As Integer
 
     Private Sub Email_Send_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
 
     Public Sub New()
@@ -305,7 +305,7 @@ exit_point9:
                 Application.DoEvents()
 
             Loop
-            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown event
+            Close() ' FormClosed disposes it once the dialog ends (Mono fails a dialog disposed in Shown and leaves its owner disabled)
 
             CursorFree()
 

@@ -351,7 +351,7 @@ Public Class PreFlight_Find_CarePlus_Data
 
             ' Closes the dialog once filtering ends; the result is left in Master_Table for the
             ' caller.
-            MyBase.Dispose()
+            Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown
 
         Catch ex As Exception
             Dim routine As String = ""

@@ -75,6 +75,7 @@ Public Class Roster_ChildSafe_Tests
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.Matches("SEND True;Smith;John;1;1;\S+;john@church\.test;Personal Email;;Sunday Service \\ Welcomers / NONE Brown;Ann;3;\S+\r?\n", output) ' the later date, listed first
             Assert.Contains("MESSAGE Please enter a subject for this email before sending it.", output)
+            Assert.Contains("RETURNED ", output) ' the reminder window, closed, returns from its ShowDialog
             Dim queued = Directory.GetFiles(run.Data & "Local_settings/Email_Queue/Email_To_Send", "*.Qml").Select(Function(f) IO.File.ReadAllText(f)).ToList()
             Assert.NotEmpty(queued) ' to John only: Ann has no address, Mary is on the other date
             Assert.All(queued, Sub(q) Assert.Contains("To: John Smith <john@church.test>", q))
@@ -133,6 +134,66 @@ Public Class Roster_ChildSafe_Tests
             Dim risks = run.Query("SELECT c.[compliance], r.[Risk] FROM [tbl_careplus_risk] AS r INNER JOIN [tbl_careplus_compliance] AS c ON r.[compliance_id] = c.[compliance_id] ORDER BY c.[compliance], r.[Position1]")
             Assert.Equal({"Creche Medium", "Youth Leaders Low", "Youth Leaders High"}, risks.Select(Function(r) String.Join(" ", r)))
             Assert.Equal("Youth Leaders Police Check Expires", String.Join(" ", run.Query("SELECT c.[compliance], e.[event] FROM [tbl_careplus_event] AS e INNER JOIN [tbl_careplus_compliance] AS c ON e.[compliance_id] = c.[compliance_id]").Single()))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub The_church_roster_report_asks_its_pre_flight_options_then_prints_each_date_s_people()
+        Using run = Roster_Run()
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 1)")
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (13, 1)")
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (12, 2)")
+            run.Execute("INSERT INTO [tbl_roster_master_duty] ([master_duty_id], [master_duty]) VALUES (1, 'Welcomers')") ' the duty's name, as the settings keep it
+            run.Execute("UPDATE [tbl_roster_duty] SET [master_duty_id] = 1")
+            Dim output As String = run.Run(6, "reports", "Church Roster")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("MESSAGE Please select a Duty before continuing", output)
+            Assert.Matches("PREFLIGHT Welcomers / \S+\|\S+\r?\n", output) ' the duty and the event's two dates offered
+            Assert.Matches("PAGE 1 \S+\r?\|Sunday Service\|\s*\|Welcomers: John Smith\r?\|Ann Brown\|\S+\r?\|Sunday Service\|\s*\|Welcomers: Mary Smith\|Page: 1\r?\n", output) ' a row a date, its people under the duty
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_comment_and_a_date_memo_are_saved_and_loaded_back_a_comment_without_a_date_refused()
+        Using run = Roster_Run()
+            Dim output As String = run.Run(6, "notes", "Bring the keys", "Hall booked till noon")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("MESSAGE Please select a date first before adding a comment to the roster", output)
+            Assert.Contains("SELECTED Bring the keys", output)
+            Assert.Matches("NOTES \S+ / Hall booked till noon\r?\n", output) ' reopened
+            Assert.Equal("1 1 Bring the keys", String.Join(" ", run.Query("SELECT [date_id], [duty_id], [comment] FROM [tbl_roster_comment]").Single()))
+            Assert.Equal("1 Hall booked till noon", String.Join(" ", run.Query("SELECT [date_id], [Notes] FROM [tbl_roster_memo]").Single()))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub The_duty_of_care_report_prints_the_families_names()
+        Using run = Families()
+            Directory.CreateDirectory(run.Data & "Training/custom") ' the custom reports' folder, which the report tree lists
+            Dim output As String = run.Run(9, "create", "Duty of Care 1")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("PAGES 1", output)
+            Assert.Contains("PAGE 1: Duty of Care 1|Time In|Print Name|Signature|Time Out|Print Name|Signature|Brown|Ann|Smith|John|Smith|Mary|Page: 1", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub The_expiring_events_report_lists_only_the_people_whose_check_falls_due_within_the_days_chosen()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_careplus_compliance] ([compliance_id], [compliance]) VALUES (1, 'Youth Leaders')")
+            run.Execute("INSERT INTO [tbl_careplus_event] ([compliance_id], [event_id], [event]) VALUES (1, 1, 'Police Check Expires')")
+            For Each person In {1, 3}
+                run.Execute("INSERT INTO [tbl_careplus_store_active_people] ([compliance_id], [person_id]) VALUES (1, ?)", person)
+            Next
+            run.Execute("INSERT INTO [tbl_careplus_store_event] ([compliance_id], [event_id], [person_id], [event_date]) VALUES (1, 1, 1, ?)", Date.Today.AddDays(10))
+            run.Execute("INSERT INTO [tbl_careplus_store_event] ([compliance_id], [event_id], [person_id], [event_date]) VALUES (1, 1, 3, ?)", Date.Today.AddDays(200))
+            Dim output As String = run.Run(7, "reports", "Expiring Events Report", "30")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("MESSAGE Please choose an Expiring Date greater than zero days", output)
+            Assert.Matches("PAGE 1 Police Check Expires \(Youth Leaders\) due within 30 days of \S+\|Smith\|John\|\S+ +due in \d+ days\|Page: 1\r?\n", output) ' Ann's falls due later
         End Using
     End Sub
 

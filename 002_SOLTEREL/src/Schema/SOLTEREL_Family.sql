@@ -5505,8 +5505,15 @@ CREATE VIEW [qry_roster_display_people] AS
         ps.[Primary_Name] AS [primary_name],
         pd.[other_surname] AS [other_surname],
         pd.[surname_hidden] AS [surname_hidden],
-        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
-    FROM (((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_roster_comment] AS t2 ON t0.[duty_id] = t2.[Duty_Id]) LEFT JOIN [tbl_roster_date] AS t3 ON t2.[date_id] = t3.[Date_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
+        CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname],
+        t0.[Display] AS [display],
+        t0.[add_family] AS [add_family],
+        t2.[team_memory1] AS [team_memory1],
+        t2.[team_memory2] AS [team_memory2],
+        t2.[team_memory3] AS [team_memory3],
+        t2.[team_memory4] AS [team_memory4],
+        t2.[team_memory5] AS [team_memory5]
+    FROM (((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) INNER JOIN [tbl_roster_build] AS t2 ON t0.[Roster_people_id] = t2.[Roster_people_id]) LEFT JOIN [tbl_roster_date] AS t3 ON t2.[date_id] = t3.[Date_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_duty_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5661,7 +5668,8 @@ CREATE VIEW [qry_roster_load_output_team] AS
         t1.[duty] AS [duty],
         t2.[Roster_Project] AS [Roster_Project],
         t0.[team] AS [team],
-        t0.[team_id] AS [team_id]
+        t0.[team_id] AS [team_id],
+        t1.[Roster_Project_id] AS [roster_project_id]
     FROM (([tbl_roster_team] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]);
 
 CREATE VIEW [qry_roster_load_people] AS

@@ -15,6 +15,8 @@ Module Area_Steps
             Case "finance" : Roll_Steps.Finance(job.Skip(2).ToArray())
             Case "roster" : Roster_Steps.Build(job.Skip(2).ToArray())
             Case "email" : Roster_Steps.Email(job.Skip(2).ToArray())
+            Case "reports" : Roster_Steps.Report(job.Skip(2).ToArray())
+            Case "notes" : Roster_Steps.Notes(job.Skip(2).ToArray())
             Case "childsafe" : ChildSafe_Steps.Records(job.Skip(2).ToArray())
             Case "lend" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
             Case "return" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()

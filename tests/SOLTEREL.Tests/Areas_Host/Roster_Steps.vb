@@ -32,6 +32,7 @@ Module Roster_Steps
     Public Sub Email(text As String())
         mail = text
         Press(Opened(Of Rosters)().ToolStripMenuItem_Send_Email)
+        Say("RETURNED " & String.Join("|", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name)))
     End Sub
 
     Private mail As String()
@@ -57,8 +58,7 @@ Module Roster_Steps
         dialog.Email_Text.Text = mail(1)
         Press(dialog.Create_only)
         Pump(5)
-        Say("DONE") ' the reminder window, closed on Mono after creating, never returns from its ShowDialog: the host ends here
-        Environment.Exit(0)
+        Press(dialog.ToolStripButton_Close)
     End Sub
 
     ''' <summary>
@@ -69,6 +69,26 @@ Module Roster_Steps
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Email_Reminder_Create Then Return True ' it makes the emails in its Shown event and closes itself
         If TypeOf window Is Email_Reminder Then window.BeginInvoke(New MethodInvoker(Sub() Reminder(CType(window, Email_Reminder)))) : Return True
+        If TypeOf window Is Pre_Flight_Create_Roster Then Return True ' it builds the roster in its Shown event and closes itself
+        If TypeOf window Is Pre_Flight_Roster_Church OrElse TypeOf window Is Preflight_Expired_Events Then window.BeginInvoke(New MethodInvoker(Sub() Pre_Flight(window))) : Return True
+        If TypeOf window Is Roster_Comment Then
+            Dim comment = CType(window, Roster_Comment)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     comment.comment.Text = mail(0)
+                                                     comment.which_one_1.Checked = True
+                                                     Press(comment.btn_Ok)
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is Common_Edit_Notes Then
+            Dim notes = CType(window, Common_Edit_Notes)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Say("NOTES " & String.Join("|", notes.memo_Dates.Items.Cast(Of Object)) & " / " & notes.Text1.Text)
+                                                     If mail IsNot Nothing Then notes.Text1.Text = mail(1)
+                                                     Press(notes.Btn_Close)
+                                                 End Sub))
+            Return True
+        End If
         If Not TypeOf window Is Roster_Setup Then Return False
         Dim setup = CType(window, Roster_Setup)
         Dim job = CType(GetType(Area_Steps).Assembly.GetType("Areas_Host.Areas_Host").GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
@@ -96,6 +116,93 @@ Module Roster_Steps
             End Sub))
         Return True
     End Function
+
+    ''' <summary>
+    ''' A report of the area's Reports list (Rosters or Child Safe): the node whose text is the first input line chosen
+    ''' in the report tree and Process pressed; its pre-flight options dialog is answered (Answer), and the viewer's
+    ''' pages are printed by Roll_Steps.
+    ''' </summary>
+    Public Sub Report(lines As String())
+        Dim form As Form = Application.OpenForms.Cast(Of Form).Last(Function(f) TypeOf f Is Rosters OrElse TypeOf f Is ChildSafe)
+        CType(form.Controls.Find("Item_list", True)(0), ListBox).SelectedIndex = 1
+        Dim tree = CType(form.Controls.Find("Report_tree", True)(0), TreeView)
+        Dim all As New List(Of TreeNode)
+        Dim walk As Action(Of TreeNodeCollection) = Sub(nodes)
+                                                        For Each n As TreeNode In nodes
+                                                            all.Add(n) : walk(n.Nodes)
+                                                        Next
+                                                    End Sub
+        walk(tree.Nodes)
+        tree.SelectedNode = all.First(Function(n) n.Text = lines(0))
+        options = lines.Skip(1).ToArray()
+        Press(form.GetType().GetProperty("ToolStripButton_process", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(form))
+        Pump(5)
+    End Sub
+
+    Private options As String()
+
+    ''' <summary>
+    ''' The pre-flight options of a report: Process pressed first with nothing chosen (the dialog refuses), then the
+    ''' first event, every duty and the whole date range (Church Roster), or the first compliance and event with
+    ''' the days emptied, then those of the option line (Expiring Events), and Process pressed again.
+    ''' </summary>
+    Private Sub Pre_Flight(window As Form)
+        Dim process = Sub() Press(window.Controls.Find("btn_Process", True)(0))
+        If TypeOf window Is Pre_Flight_Roster_Church AndAlso Rosters_Filters_Teams_Loaded = 0 Then ' its Shown still loads the setup windows: look again shortly
+            Dim later As New Timer With {.Interval = 300}
+            AddHandler later.Tick, Sub()
+                                       later.Stop()
+                                       Pre_Flight(window)
+                                   End Sub
+            later.Start()
+            Return
+        End If
+        If TypeOf window Is Pre_Flight_Roster_Church Then
+            Dim church = CType(window, Pre_Flight_Roster_Church)
+            process()
+            church.Project.SetItemChecked(0, True)
+            For i As Integer = 0 To church.Duty.Items.Count - 1
+                church.Duty.SetItemChecked(i, True)
+            Next
+            church.start.SelectedIndex = 0
+            church.Finish.SelectedIndex = church.Finish.Items.Count - 1
+            Say("PREFLIGHT " & String.Join("|", church.Duty.Items.Cast(Of Object)) & " / " & String.Join("|", church.start.Items.Cast(Of Object)))
+        Else
+            Dim expired = CType(window, Preflight_Expired_Events)
+            expired.Project.SelectedIndex = 0
+            expired.event_in_1.SelectedIndex = 0
+            expired.days_text_1.Text = ""
+            process()
+            expired.days_text_1.Text = options(0)
+        End If
+        process()
+    End Sub
+
+    ''' <summary>
+    ''' Comments and memos: the roster loaded with no date chosen, Comment pressed (refused); then the first date and
+    ''' duty chosen and Comment pressed again, the comment dialog given the first input line for the current duty;
+    ''' then Notes pressed and the date's memo given the second input line. Prints the selected list (comments
+    ''' first) and the date's notes as the dialog loads them back when Notes is pressed again.
+    ''' </summary>
+    Public Sub Notes(text As String())
+        mail = text
+        Dim form = Opened(Of Rosters)()
+        Press(form.ToolStripButton_Load)
+        form.Select_date.SelectedIndex = -1
+        Press(form.btn_Comment)
+        Pump(2)
+        form.Select_date.SelectedIndex = 0
+        form.Select_duty.SelectedIndex = 0
+        Pump(2)
+        Press(form.btn_Comment)
+        Pump(2)
+        Say("SELECTED " & String.Join("|", form.selected_people.Items.Cast(Of Object)))
+        Press(form.Btn_Date_Notes)
+        Pump(2)
+        mail = Nothing
+        Press(form.Btn_Date_Notes)
+        Pump(2)
+    End Sub
 
     ''' <summary>A click on a button or tool button, as the user gives it (PerformClick needs a focused window on Mono).</summary>
     Public Sub Press(item As Object)
