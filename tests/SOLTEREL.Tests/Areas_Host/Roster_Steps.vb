@@ -27,7 +27,8 @@ Module Roster_Steps
     ''' <summary>
     ''' Email the participants: the Rosters area's Send Email opens the reminder; there the first event, its first
     ''' duty and first date are chosen, Create pressed before a subject is given, then with the subject and text of
-    ''' the input's first two lines. Prints who is listed to receive it and who has no address.
+    ''' the input's first two lines. Prints who is listed to receive it and who has no address; then the reminder is
+    ''' closed and, once its ShowDialog returns, the windows still open are printed.
     ''' </summary>
     Public Sub Email(text As String())
         mail = text
