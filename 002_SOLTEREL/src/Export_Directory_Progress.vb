@@ -91,7 +91,7 @@ Public Class Export_Directory_Progress
     End Sub
 
     Private Sub Tagging_Process_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
 
     Private Sub cleanup_old_files()
@@ -382,16 +382,16 @@ Public Class Export_Directory_Progress
             End While
             CursorFree()
 
-            ' All work runs inside Shown, with DoEvents keeping the window painted. Disposing here
+            ' All work runs inside Shown, with DoEvents keeping the window painted. Closing here
             ' closes the dialog once the export ends.
-            Dispose()
+            Close() ' Mono's ShowDialog fails on a form disposed in its Shown event; FormClosing disposes it after
 
         Catch ex As Exception
             Dim Comment As String = ""
             ' On any error it is reported and the form closed. Records written before the error
             ' stay in the compile folder.
             err("Export Family Directory shown window", ex, Comment, 0)
-            Dispose()
+            Close() ' Mono's ShowDialog fails on a form disposed in its Shown event; FormClosing disposes it after
 
         End Try
 

@@ -269,7 +269,7 @@ Public Class Publish_To_Google
                     ' Cancel is only polled here, so a row that has already started always
                     ' finishes before the form is disposed.
                     If Cancel_publish = -1 Then
-                        MyBase.Dispose()
+                        Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown
                         Exit Sub
                     End If
 
@@ -331,7 +331,7 @@ Public Class Publish_To_Google
                     System.Diagnostics.Process.Start("explorer.exe", "/select," & Created_Google_File)
                 End If
 
-                MyBase.Dispose()
+                Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono's ShowDialog fails on a form disposed in its Shown
             Catch ex As Exception
                 ' This test depends on the English wording of the exception text. Any other
                 ' failure is sent to err instead.
@@ -1462,13 +1462,15 @@ Public Class Publish_To_Google
     ''' <summary>The family dates of the kinds checked in Notes_Data (matched by their description).</summary>
     Public Sub Add_Family_Date_Details(ByRef out As String)
         Dim dat As String = ""
-        For Each row As DataRow In Family_Table_Data("U", "surname_id=" & Report_surname_id)
-            For Each item As Object In Notes_Data.fm_date.CheckedItems
-                If UCase(CType(item, Common_ListItem.ItemData).Description) = UCase(Mrow(row, "Date_Description")) Then
-                    dat = dat & Mrow(row, "Date_Description") & "- " & Date_Short_Time(Mrow(row, "Family_date")) & Carriage_R
-                End If
+        If Notes_Data.fm_date.CheckedItems.Count > 0 Then ' setup_data_options loads the family dates (U) only then
+            For Each row As DataRow In Family_Table_Data("U", "surname_id=" & Report_surname_id)
+                For Each item As Object In Notes_Data.fm_date.CheckedItems
+                    If UCase(CType(item, Common_ListItem.ItemData).Description) = UCase(Mrow(row, "Date_Description")) Then
+                        dat = dat & Mrow(row, "Date_Description") & "- " & Date_Short_Time(Mrow(row, "Family_date")) & Carriage_R
+                    End If
+                Next
             Next
-        Next
+        End If
         Family_Section(out, "Family Dates", dat)
     End Sub
 

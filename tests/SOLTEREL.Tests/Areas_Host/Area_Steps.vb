@@ -17,6 +17,9 @@ Module Area_Steps
             Case "email" : Roster_Steps.Email(job.Skip(2).ToArray())
             Case "childsafe" : ChildSafe_Steps.Records(job.Skip(2).ToArray())
             Case "lend" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
+            Case "export" : Export_Steps.Family_File(job(2))
+            Case "smartphone" : Export_Steps.Smartphone(job(2))
+            Case "directory" : Export_Steps.Directory(job(2))
             Case "return" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
             Case "vision" : Setup_Steps.Vision_Reopen()
             Case "network" : Setup_Steps.Network_Reopen()
@@ -43,7 +46,7 @@ Module Area_Steps
         If Setup_Steps.Answer(window) OrElse Report_Steps.Answer(window) Then Return True
         If Registry_Steps.Answer(window) Then Return True
         If Roll_Steps.Answer(window) Then Return True
-        If Library_Steps.Answer(window) Then Return True
+        If Library_Steps.Answer(window) OrElse Export_Steps.Answer(window) Then Return True
         If Venue_Steps.Answer(window) OrElse Class_Steps.Answer(window) Then Return True
         If Working(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then

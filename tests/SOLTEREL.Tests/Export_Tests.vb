@@ -1,0 +1,68 @@
+''' <summary>Issue 25: Export (main-menu entry "Export"), run in Areas_Host from 002's start.</summary>
+Public Class Export_Tests
+
+    <Fact>
+    Public Sub Family_File_Export_writes_each_person_with_the_ticked_fields()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            For Each family In {"1 Smith", "2 Brown"}
+                run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (?, ?)", CInt(family.Split(" "c)(0)), family.Split(" "c)(1))
+            Next
+            run.Execute("UPDATE [tbl_personal_details] SET [Birthdate] = ? WHERE [Person_ID] = 2", New Date(1990, 3, 5)) ' written in the program's date format
+            Dim file As String = run.Root & "family.txt"
+            Dim output As String = run.Run(21, "export", file)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Please enter a password to secure the export file before continuing", output)
+            Assert.Contains("MESSAGE The 'Family File' export file has been created", output)
+            Dim lines = IO.File.ReadAllLines(file)
+            Assert.Equal("Surname,Given Name,Birth Date", lines(0))
+            Assert.Equal({"Brown,Ann,", "Smith,John,", "Smith,Mary,03/05/1990"}, lines.Skip(1).OrderBy(Function(l) l))
+        End Using
+    End Sub
+End Class
+
+''' <summary>Issue 25: Directory export for 005 (Export, "Directory"), run in Areas_Host from 002's start.</summary>
+Public Class Directory_Export_Tests
+    <Fact>
+    Public Sub Directory_Export_zips_each_family_and_person_for_the_directory_program()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            For Each family In {"1 Smith", "2 Brown"}
+                run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (?, ?)", CInt(family.Split(" "c)(0)), family.Split(" "c)(1))
+            Next
+            Directory.CreateDirectory(run.Data & "Directory_Setup/Compile")
+            Process.Start("ln", "-s Compile " & run.Data & "Directory_Setup/compile").WaitForExit() ' the code spells it both ways
+            Dim file As String = run.Root & "directory.zip"
+            Dim output As String = run.Run(21, "directory", file)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE The 'Directory' export file has been created", output)
+            Dim compiled As String = run.Data & "Directory_Setup/Compile/" ' the records the archive was made from
+            Dim families As String = IO.File.ReadAllText(compiled & "Family_Details.dat"), people As String = IO.File.ReadAllText(compiled & "Personal_Details.dat")
+            Assert.True(families.Contains("Smith") AndAlso families.Contains("Brown"), families)
+            Assert.True({"John", "Mary", "Ann"}.All(Function(n) people.Contains(n)), people)
+            Dim archive As String = Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(file))
+            Assert.True(archive.Contains("Family_Details.dat") AndAlso archive.Contains("Personal_Details.dat"))
+        End Using
+    End Sub
+End Class
+
+''' <summary>Issue 25: Smartphone (main-menu entry "Smart Phone"), run in Areas_Host from 002's start.</summary>
+Public Class Smartphone_Tests
+
+    <Fact>
+    Public Sub Publish_writes_each_tagged_family_to_the_contacts_file()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            For Each family In {"1 Smith", "2 Brown"}
+                run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (?, ?)", CInt(family.Split(" "c)(0)), family.Split(" "c)(1))
+            Next
+            Dim file As String = run.Root & "contacts.csv"
+            Dim output As String = run.Run(43, "smartphone", file)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Nobody has been tagged yet so as to publish their information", output)
+            Assert.Contains("MESSAGE Success! All Selected Contacts have been Published.", output)
+            Dim contacts As String = IO.File.ReadAllText(file)
+            Assert.StartsWith("Name,Given Name,Additional Name,Family Name,", contacts)
+            Assert.Contains("Smith John & Mary,John & Mary,,Smith,", contacts) ' a family's parents as one contact, in the chosen group
+            Assert.Contains("Brown Ann,Ann,,Brown,", contacts)
+            Assert.Equal(2, contacts.Split({"* myContacts"}, StringSplitOptions.None).Length - 1)
+        End Using
+    End Sub
+End Class
