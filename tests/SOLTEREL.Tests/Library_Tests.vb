@@ -30,3 +30,20 @@ Public Class Library_Tests
         End Using
     End Sub
 End Class
+
+''' <summary>Issue 19: the Library Manager's catalogue (Add), run in Areas_Host from 002's start.</summary>
+Public Class Library_Catalogue_Tests
+    <Fact>
+    Public Sub Add_puts_each_titled_asset_in_the_catalogue()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (1, 'Smith', 'John')")
+            run.Execute("INSERT INTO [tbl_library_name] ([library_ID], [library_name], [borrow_amount], [Position1]) VALUES (1, 'Church Library', 5, 1)")
+            run.Execute("INSERT INTO [tbl_library_resource] ([library_id], [resource_id], [resource], [borrowing_period]) VALUES (1, 1, 'Books', 14)")
+            Dim output As String = run.Run(8, "catalogue", "Bible Atlas", "Hymn Book")
+            Assert.False(output.Contains("ERROR") OrElse output.Contains("EXCEPTION"), output)
+            Assert.Contains("MESSAGE Please add a Title description before attempting to add this asset", output) ' an empty title is refused
+            Assert.Contains("MESSAGE The Asset...    Hymn Book    Has been added to the Library", output)
+            Assert.Equal({"1 1 1 Bible Atlas 14 1", "2 1 1 Hymn Book 14 1"}, run.Query("SELECT [Asset_id], [Library_id], [resource_id], [Title], [loan_days], [Status] FROM [tbl_library_asset] ORDER BY [Asset_id]").Select(Function(r) String.Join(" ", r)))
+        End Using
+    End Sub
+End Class

@@ -10,8 +10,31 @@ Module Library_Steps
         Say("LOADED " & form.People.Items.Count & " people, " & form.record.Rows.Count & " assets, " & form.Assets_for_loaning_n.Rows.Count & " to lend, bar codes " & form.ToolStripButton_Control.Enabled)
     End Sub
 
+    Private titles As String()
+
+    ''' <summary>Load, then Add (the catalogue's add window): each title added as the first asset type; first an empty title, which it refuses.</summary>
+    Public Sub Catalogue(input As String())
+        titles = input
+        Load_Library() ' Record_Panel with its Add button is enabled once loaded
+        Dim form = Opened(Of Library)()
+        ' Add (on the Edit tab) is clicked through its OnClick: PerformClick does nothing for a button on a tab not shown
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.btn_Asset_Add, {EventArgs.Empty})
+        Pump(5)
+    End Sub
+
+    Private Sub Add(window As Library_Asset_Add)
+        window.btn_Add.PerformClick()
+        For Each title In titles
+            window.Asset_Title.Text = title
+            window.Asset_type.SelectedIndex = 0
+            window.btn_Add.PerformClick()
+        Next
+        window.Btn_Close.PerformClick()
+    End Sub
+
     ''' <summary>The load dialog is answered Load; the master table's progress window works and closes itself.</summary>
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Library_Asset_Add AndAlso titles IsNot Nothing Then window.BeginInvoke(New MethodInvoker(Sub() Add(CType(window, Library_Asset_Add)))) : Return True
         If TypeOf window Is Load_Borrow_Return Then window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Load_Borrow_Return).Btn_Load.PerformClick))
         Return TypeOf window Is Load_Borrow_Return OrElse TypeOf window Is Build_Master_Table_Progress
     End Function
