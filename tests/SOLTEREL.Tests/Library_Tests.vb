@@ -46,4 +46,21 @@ Public Class Library_Catalogue_Tests
             Assert.Equal({"1 1 1 Bible Atlas 14 1", "2 1 1 Hymn Book 14 1"}, run.Query("SELECT [Asset_id], [Library_id], [resource_id], [Title], [loan_days], [Status] FROM [tbl_library_asset] ORDER BY [Asset_id]").Select(Function(r) String.Join(" ", r)))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Search_finds_each_matching_title_in_turn()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (1, 'Smith', 'John')")
+            run.Execute("INSERT INTO [tbl_library_name] ([library_ID], [library_name], [borrow_amount], [Position1]) VALUES (1, 'Church Library', 5, 1)")
+            run.Execute("INSERT INTO [tbl_library_resource] ([library_id], [resource_id], [resource], [borrowing_period]) VALUES (1, 1, 'Books', 14)")
+            For Each asset In {"1 Bible Atlas", "2 Hymn Book", "3 Bible Stories"}
+                run.Execute("INSERT INTO [tbl_library_asset] ([Asset_id], [Library_id], [resource_id], [Title], [loan_days], [Status]) VALUES (?, 1, 1, ?, '14', 1)", CInt(asset.Split(" "c)(0)), asset.Substring(2))
+            Next
+            Dim output As String = run.Run(8, "search", "bible", "psalms")
+            Assert.False(output.Contains("ERROR") OrElse output.Contains("EXCEPTION"), output)
+            Assert.Contains("FIND bible 1 | Bible Atlas", output) ' Find, then Next: the matches in turn, Hymn Book passed over
+            Assert.Contains("FIND bible 2 | Bible Stories", output)
+            Assert.Contains("MESSAGE No items found", output.Substring(output.IndexOf("FIND bible 2"))) ' a title in no asset
+        End Using
+    End Sub
 End Class

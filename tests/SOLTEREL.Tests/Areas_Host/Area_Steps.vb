@@ -21,6 +21,7 @@ Module Area_Steps
             Case "smartphone" : Export_Steps.Smartphone(job(2))
             Case "directory" : Export_Steps.Directory(job(2))
             Case "catalogue" : Library_Steps.Catalogue(job.Skip(2).ToArray())
+            Case "search" : Library_Steps.Search(job.Skip(2).ToArray())
             Case "return" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
             Case "vision" : Setup_Steps.Vision_Reopen()
             Case "network" : Setup_Steps.Network_Reopen()

@@ -32,8 +32,32 @@ Module Library_Steps
         window.Btn_Close.PerformClick()
     End Sub
 
+    Private finds As String()
+
+    ''' <summary>Load, then Search: each word typed into the search window and Find pressed twice; prints the title then selected.</summary>
+    Public Sub Search(words As String())
+        finds = words
+        Load_Library()
+        Dim form = Opened(Of Library)()
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Btn_search, {EventArgs.Empty})
+        Pump(5)
+    End Sub
+
+    Private Sub Find(window As Library_Search)
+        Dim grid = CType(window.Owner, Library).Assets_for_loaning_n
+        For Each word In finds
+            window.Search_input.Text = word
+            For i As Integer = 1 To 2
+                window.Btn_find.PerformClick()
+                Say("FIND " & word & " " & i & " | " & grid.CurrentRow?.Cells(3).Value)
+            Next
+        Next
+        window.Close()
+    End Sub
+
     ''' <summary>The load dialog is answered Load; the master table's progress window works and closes itself.</summary>
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Library_Search Then window.BeginInvoke(New MethodInvoker(Sub() Find(CType(window, Library_Search)))) : Return True
         If TypeOf window Is Library_Asset_Add AndAlso titles IsNot Nothing Then window.BeginInvoke(New MethodInvoker(Sub() Add(CType(window, Library_Asset_Add)))) : Return True
         If TypeOf window Is Load_Borrow_Return Then window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Load_Borrow_Return).Btn_Load.PerformClick))
         Return TypeOf window Is Load_Borrow_Return OrElse TypeOf window Is Build_Master_Table_Progress
