@@ -29,6 +29,25 @@ Public Class Library_Tests
             Assert.Equal({"1"}, run.Query("SELECT [asset_id] FROM [tbl_library_loan]").Select(Function(r) CStr(r(0))))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Returned_asset_stays_on_hold_for_the_reserver_once_phoned()
+        Using run As New Areas_Run({"Smith", "John", "Mary"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (1, 'Smith', 'John')")
+            run.Execute("INSERT INTO [tbl_library_name] ([library_ID], [library_name], [borrow_amount], [Position1]) VALUES (1, 'Church Library', 5, 1)")
+            run.Execute("INSERT INTO [tbl_library_resource] ([library_id], [resource_id], [resource], [borrowing_period]) VALUES (1, 1, 'Books', 14)")
+            run.Execute("INSERT INTO [tbl_library_asset] ([Asset_id], [Library_id], [resource_id], [Title], [loan_days], [Status]) VALUES (1, 1, 1, 'Bible Atlas', '14', 2)")
+            run.Execute("INSERT INTO [tbl_library_loan] ([asset_id], [person_id], [Loan_Date], [loan_days]) VALUES (1, 1, ?, 14)", Today)
+            run.Execute("INSERT INTO [tbl_library_on_hold] ([asset_id], [Person_id], [surname_id], [name], [surname], [on_hold_date]) VALUES (1, 2, 1, 'Mary', 'Smith', ?)", Today)
+            Dim output As String = run.Run(8, "return", "1X")
+            Assert.False(output.Contains("ERROR") OrElse output.Contains("EXCEPTION"), output)
+            Assert.Contains("RESERVED Mary Smith", output) ' the reservation shown as the asset comes back
+            Assert.Contains("MESSAGE Success - Asset Bible Atlas has been returned and the person who has it reserved has been notified", output)
+            Assert.Equal("3", CStr(run.Query("SELECT [Status] FROM [tbl_library_asset]").Single()(0))) ' On Hold, not back on the shelf
+            Assert.Empty(run.Query("SELECT * FROM [tbl_library_loan]"))
+            Assert.False(IsDBNull(run.Query("SELECT [phone_call] FROM [tbl_library_on_hold]").Single()(0)))
+        End Using
+    End Sub
 End Class
 
 ''' <summary>Issue 19: the Library Manager's catalogue (Add), run in Areas_Host from 002's start.</summary>

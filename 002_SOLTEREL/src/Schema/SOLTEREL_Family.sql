@@ -4707,15 +4707,18 @@ CREATE VIEW [qry_library_name_load] AS
 
 CREATE VIEW [qry_library_on_hold_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[asset_id] AS [asset_id],
         t0.[email_sent] AS [email_sent],
         t0.[name] AS [name],
         t0.[on_hold_date] AS [on_hold_date],
         t0.[Person_id] AS [Person_id],
         t0.[phone_call] AS [phone_call],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[sms_sent] AS [sms_sent],
         t0.[surname] AS [surname],
         t0.[surname_id] AS [surname_id]
-    FROM [tbl_library_on_hold] AS t0;
+    FROM ([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_id] = t1.[Person_id]);
 
 CREATE VIEW [qry_library_on_hold_people_family_details] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

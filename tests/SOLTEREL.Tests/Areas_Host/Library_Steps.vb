@@ -55,8 +55,23 @@ Module Library_Steps
         window.Close()
     End Sub
 
+    ''' <summary>
+    ''' A returned asset's reservations: prints who reserved it, ticks On Hold, phones the first (answering Yes to
+    ''' record the call), then closes.
+    ''' </summary>
+    Private Sub Next_Person(window As Library_On_Hold_Next_Person)
+        Dim reserved = CType(window.Controls.Find("Reserved", True).First(), DataGridView)
+        Say("RESERVED " & String.Join("|", reserved.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(4).Value)))
+        window.on_hold.Checked = True
+        Reply = "Yes"
+        window.btn_address_phone.PerformClick()
+        Reply = "No"
+        window.Btn_Close.PerformClick()
+    End Sub
+
     ''' <summary>The load dialog is answered Load; the master table's progress window works and closes itself.</summary>
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Library_On_Hold_Next_Person Then window.BeginInvoke(New MethodInvoker(Sub() Next_Person(CType(window, Library_On_Hold_Next_Person)))) : Return True
         If TypeOf window Is Library_Search Then window.BeginInvoke(New MethodInvoker(Sub() Find(CType(window, Library_Search)))) : Return True
         If TypeOf window Is Library_Asset_Add AndAlso titles IsNot Nothing Then window.BeginInvoke(New MethodInvoker(Sub() Add(CType(window, Library_Asset_Add)))) : Return True
         If TypeOf window Is Load_Borrow_Return Then window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Load_Borrow_Return).Btn_Load.PerformClick))
