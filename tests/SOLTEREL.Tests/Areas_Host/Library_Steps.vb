@@ -10,8 +10,70 @@ Module Library_Steps
         Say("LOADED " & form.People.Items.Count & " people, " & form.record.Rows.Count & " assets, " & form.Assets_for_loaning_n.Rows.Count & " to lend, bar codes " & form.ToolStripButton_Control.Enabled)
     End Sub
 
+    Private titles As String()
+
+    ''' <summary>Load, then Add (the catalogue's add window): each title added as the first asset type; first an empty title, which it refuses.</summary>
+    Public Sub Catalogue(input As String())
+        titles = input
+        Load_Library() ' Record_Panel with its Add button is enabled once loaded
+        Dim form = Opened(Of Library)()
+        ' Add (on the Edit tab) is clicked through its OnClick: PerformClick does nothing for a button on a tab not shown
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.btn_Asset_Add, {EventArgs.Empty})
+        Pump(5)
+    End Sub
+
+    Private Sub Add(window As Library_Asset_Add)
+        window.btn_Add.PerformClick()
+        For Each title In titles
+            window.Asset_Title.Text = title
+            window.Asset_type.SelectedIndex = 0
+            window.btn_Add.PerformClick()
+        Next
+        window.Btn_Close.PerformClick()
+    End Sub
+
+    Private finds As String()
+
+    ''' <summary>Load, then Search: each word typed into the search window and Find pressed twice; prints the title then selected.</summary>
+    Public Sub Search(words As String())
+        finds = words
+        Load_Library()
+        Dim form = Opened(Of Library)()
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Btn_search, {EventArgs.Empty})
+        Pump(5)
+    End Sub
+
+    Private Sub Find(window As Library_Search)
+        Dim grid = CType(window.Owner, Library).Assets_for_loaning_n
+        For Each word In finds
+            window.Search_input.Text = word
+            For i As Integer = 1 To 2
+                window.Btn_find.PerformClick()
+                Say("FIND " & word & " " & i & " | " & grid.CurrentRow?.Cells(3).Value)
+            Next
+        Next
+        window.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A returned asset's reservations: prints who reserved it, ticks On Hold, phones the first (answering Yes to
+    ''' record the call), then closes.
+    ''' </summary>
+    Private Sub Next_Person(window As Library_On_Hold_Next_Person)
+        Dim reserved = CType(window.Controls.Find("Reserved", True).First(), DataGridView)
+        Say("RESERVED " & String.Join("|", reserved.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(4).Value)))
+        window.on_hold.Checked = True
+        Reply = "Yes"
+        window.btn_address_phone.PerformClick()
+        Reply = "No"
+        window.Btn_Close.PerformClick()
+    End Sub
+
     ''' <summary>The load dialog is answered Load; the master table's progress window works and closes itself.</summary>
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Library_On_Hold_Next_Person Then window.BeginInvoke(New MethodInvoker(Sub() Next_Person(CType(window, Library_On_Hold_Next_Person)))) : Return True
+        If TypeOf window Is Library_Search Then window.BeginInvoke(New MethodInvoker(Sub() Find(CType(window, Library_Search)))) : Return True
+        If TypeOf window Is Library_Asset_Add AndAlso titles IsNot Nothing Then window.BeginInvoke(New MethodInvoker(Sub() Add(CType(window, Library_Asset_Add)))) : Return True
         If TypeOf window Is Load_Borrow_Return Then window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Load_Borrow_Return).Btn_Load.PerformClick))
         Return TypeOf window Is Load_Borrow_Return OrElse TypeOf window Is Build_Master_Table_Progress
     End Function
