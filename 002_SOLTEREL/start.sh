@@ -22,6 +22,8 @@ for spelling in Local_Settings local_settings; do [ -e "$pc/$spelling" ] || ln -
 for church in Church1 Training; do [ -e "$pc/$church/Compact/backup" ] || ln -s Backup "$pc/$church/Compact/backup"; done
 # Letter and Custom are spelled letter and custom in places (the registry's letters, the report tree's custom reports).
 for church in Church1 Training; do for f in Letter Custom; do l=$(echo $f | tr A-Z a-z); [ -e "$pc/$church/$l" ] || ln -s $f "$pc/$church/$l"; done; done
+# The directory export writes the records into Directory_Setup\Compile and zips them from Directory_Setup\compile.
+mkdir -p "$pc/Directory_Setup/Compile"; [ -e "$pc/Directory_Setup/compile" ] || ln -s Compile "$pc/Directory_Setup/compile"
 [ -e "$pc/Local_settings/Initial.Rec" ] || printf '\xb9\xd4\x73\x56' > "$pc/Local_settings/Initial.Rec"
 # The SMS gateway stand-in (stubs/SmsGateway) that Sms_Gateway.dat names; it stops when its standard input ends.
 mkdir -p /tmp/solterel-gateway
