@@ -407,7 +407,7 @@ Partial Public Class Global_setup
     Private Sub btn_region_Click(sender As Object, e As EventArgs) Handles btn_region.Click
         pass1 = 456
         ' pass1 is set only while the modal dialog is open and is reset to 0 after it closes.
-        Mapping_Setup.ShowDialog()
+        Mapping_Setup.ShowDialog() : Mapping_Setup.Dispose()
         pass1 = 0
     End Sub
 

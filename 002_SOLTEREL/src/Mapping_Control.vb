@@ -37,7 +37,7 @@ Public Class Mapping_Control
             Dim record As Integer = pass1 ' the Mapping Setup answers in pass1
             OpenGSV("Tbl_google_map")
             If MaxrowsGSV = -1 OrElse Len(Trim(ViewGSV("Country", 0) & "")) = 0 Then
-                Mapping_Setup.ShowDialog()
+                Mapping_Setup.ShowDialog() : Mapping_Setup.Dispose()
                 If pass1 = -1 Then Close() : Exit Sub
                 OpenGSV("Tbl_google_map")
             End If
@@ -108,6 +108,6 @@ Public Class Mapping_Control
     End Sub
 
     Private Sub Mapping_Control_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono's ShowDialog throws on a dialog disposed while it is shown
     End Sub
 End Class

@@ -51,7 +51,7 @@ Public Class Mapping_Setup
     End Sub
 
     Private Sub Mapping_Setup_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
+        ' Its callers dispose it once ShowDialog returns: Mono's ShowDialog throws on a dialog disposed while it is still being shown
     End Sub
 
     Sub New()

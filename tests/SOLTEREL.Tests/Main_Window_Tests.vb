@@ -15,6 +15,7 @@ Public Class Main_Window_Tests
         Assert.Contains("FILTER Privacy Request by Family: Smith John & Mary", output)
         Assert.Contains("MESSAGE Please select the family you wish to send an email to.", output) ' nothing chosen
         Assert.Contains("MESSAGE Please select the family you wish to send a SMS message to.", output)
+        Assert.Contains("MAP 2:  5 Lake Rd", output)
         Assert.Contains("REPORT Brown Ann 2", output)
         Assert.Contains("EDIT new family file 1 ''", output) ' Edit starts the Editor on a new family file
         Assert.Contains("OPENED Brown|Ann", output)
@@ -25,8 +26,10 @@ Public Class Main_Window_Tests
     ''' <summary>The Smiths asked for privacy (condition 1); Ann Brown is active. Email and SMS with no family chosen, then each button on Ann's family.</summary>
     Public Shared Sub Address_Book_Job(menu As MainMenu)
         Families_Tests.Query("UPDATE [tbl_surname] SET [Condition] = 1 WHERE [Surname_ID] = 1")
+        Families_Tests.Query("UPDATE [tbl_address] SET [res_street] = '5 Lake Rd' WHERE [surname_id] = 2")
         Start_Host.Start_Host.Job_Answer =
             Function(dialog As Form) As Boolean
+                If Map_Answer(dialog) Then Return True
                 If dialog.GetType().Name = "MessageBoxForm" Then Return False
                 If Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().Name = "MessageBoxForm") Then Return True ' its own message first
                 If Not Groups_Tests.First_Time(dialog) Then Return True
@@ -50,7 +53,7 @@ Public Class Main_Window_Tests
             Families_Tests.Pump(500)
         Next
         menu.Address_Book.SelectedIndex = menu.Address_Book.FindStringExact("Brown Ann")
-        For Each button In {"btn_address_report_Click", "btn_address_edit_Click", "btn_address_open_Click"}
+        For Each button In {"btn_address_map_Click", "btn_address_report_Click", "btn_address_edit_Click", "btn_address_open_Click"}
             Families_Tests.Handler(menu, button).Invoke(menu, {menu, EventArgs.Empty})
             Families_Tests.Pump(1000)
             If button <> "btn_address_edit_Click" Then Continue For
@@ -71,14 +74,16 @@ Public Class Main_Window_Tests
         Assert.Contains("GROUPS Choir|Youth", output)
         Assert.Contains("MESSAGE Please select which group you would like to send email to first.", output)
         Assert.Contains("PEOPLE Brown Ann|Smith Mary Total = 2", output)
+        Assert.Contains("MAP 1:  12 Hill St", output) ' Mary's family
         Assert.Contains("EDIT Choir: Brown Ann|Smith Mary", output)
         Assert.Contains("OPENED Smith|John,Mary", output)
         Assert.DoesNotContain("ERROR", output)
         Directory.Delete(root, True)
     End Sub
 
-    ''' <summary>The main window's groups panel: Individual Group, Choir (Mary, Ann); email with no group chosen; the group edited, Mary's family opened.</summary>
+    ''' <summary>The main window's groups panel: Individual Group, Choir (Mary, Ann); email with no group chosen; Mary's family mapped, the group edited, Mary's family opened.</summary>
     Public Shared Sub Groups_Panel_Job(menu As MainMenu)
+        Families_Tests.Query("UPDATE [tbl_address] SET [res_street] = '12 Hill St' WHERE [surname_id] = 1")
         For Each setup In {"1, 'Choir'", "2, 'Youth'"}
             Families_Tests.Query("INSERT INTO [tbl_group_setup] ([Group_Id], [group1]) VALUES (" & setup & ")")
         Next
@@ -87,6 +92,7 @@ Public Class Main_Window_Tests
         Next
         Start_Host.Start_Host.Job_Answer =
             Function(dialog As Form) As Boolean
+                If Map_Answer(dialog) Then Return True
                 If Not Groups_Tests.First_Time(dialog) Then Return True
                 If TypeOf dialog Is Group_Edit Then
                     Console.WriteLine("EDIT " & Group_List_Description & ": " & String.Join("|", CType(dialog, Group_Edit).Members.Items.Cast(Of Object).Select(Function(p) p.ToString()).OrderBy(Function(p) p)))
@@ -105,11 +111,35 @@ Public Class Main_Window_Tests
         Families_Tests.Pump(300)
         Console.WriteLine("PEOPLE " & String.Join("|", menu.Group_people.Items.Cast(Of Object).Select(Function(p) p.ToString()).OrderBy(Function(p) p)) & " " & menu.Group_Total.Text)
         menu.Group_people.SelectedIndex = menu.Group_people.FindStringExact("Smith Mary")
-        For Each button In {"btn_group_edit_Click", "btn_group_open_Click"}
+        For Each button In {"btn_group_map_Click", "btn_group_edit_Click", "btn_group_open_Click"}
             Families_Tests.Handler(menu, button).Invoke(menu, {menu, EventArgs.Empty})
             Families_Tests.Pump(1000)
         Next
         Dim editor As Editor = Application.OpenForms.OfType(Of Editor)().First()
         Console.WriteLine("OPENED " & editor.Surname.Text & "|" & String.Join(",", editor.Adult_list.Items.Cast(Of Object)))
     End Sub
+
+
+    ''' <summary>
+    ''' The map: the first time, Mapping Setup asks for the church's country (answered as a user does); Mapping_Control, once
+    ''' shown, prints the family (pass2) and the address it shows, and is closed.
+    ''' </summary>
+    Private Shared Function Map_Answer(dialog As Form) As Boolean
+        Dim setup = TryCast(dialog, Mapping_Setup)
+        If setup IsNot Nothing Then
+            If Groups_Tests.First_Time(setup) Then
+                setup.live_country.Text = "Australia"
+                setup.live_State.Text = "WA"
+                setup.BeginInvoke(New MethodInvoker(AddressOf setup.Btn_OK.PerformClick))
+            End If
+            Return True
+        End If
+        Dim map = TryCast(dialog, Mapping_Control)
+        If map Is Nothing Then Return False
+        If Application.OpenForms.OfType(Of Mapping_Setup).Any() OrElse Not map.Current_address.Text.Contains(vbCr) Then Return True ' its Shown has not put the address lines in yet
+        If Not Groups_Tests.First_Time(map) Then Return True
+        Console.WriteLine("MAP " & pass2 & ": " & Replace(map.Current_address.Text, vbCr, " ").Replace(vbLf, ""))
+        map.BeginInvoke(New MethodInvoker(AddressOf map.Btn_Close.PerformClick))
+        Return True
+    End Function
 End Class
