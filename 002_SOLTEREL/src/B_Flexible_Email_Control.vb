@@ -68,7 +68,7 @@ Public Class B_Flexible_Email_Control
         Call unload_attachment_files()
         email_Tracking_Control.Dispose()
         Email_CC_Control.Dispose()
-        MyBase.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
     ''' <summary>
     ''' Each Dispose is independent. Resume Next lets the rest run if one fails.

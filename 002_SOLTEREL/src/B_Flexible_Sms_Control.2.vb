@@ -17,7 +17,7 @@ Partial Public Class B_Flexible_Sms_Control
         Sms_Tracking_Control.Dispose()
         ' After this the form and its controls can't be used again. Opening the screen again needs
         ' a new instance.
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
 
     End Sub
 

@@ -478,7 +478,7 @@ Partial Public Class B_Flexible_Sms_Control
             Load_In_SMS_Details(Sms_Option, Sms_Name, Sms_Password, Sms_Return_Mobile, Sms_International_Area, Sms_Cost, Sms_First_Digits, Sms_Local_Area, Sms_Low_Amount, Sms_Daylight_Saving)
             Check_for_Queue_files()
             Spelling_Setup(Sms_Text, Speller_Switch, -1)
-            family_group = -1
+            family_group = If(pass1 = -1, -1, 0) ' the caller's layout, as the email window takes it: -1 a family a line, 0 a person a line
             mem_family_group = family_group
             mem_sms_mode = Sms_Mode
             Order.Items.Clear()

@@ -345,7 +345,7 @@ Public Class C_Flexible_Email_Control
 
         email_Tracking_Control.Dispose()
         Email_CC_Control.Dispose()
-        MyBase.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
 
     End Sub
 

@@ -13,7 +13,7 @@ Public Class C_Flexible_Email_Create
 
 
     Private Sub Email_Send_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
     Public Sub New()
         Scale_Mode_Auto_Set(Me)
@@ -335,11 +335,11 @@ line1:
                 Application.DoEvents()
             Loop
 
-            Call Me.Dispose()
+            Close() ' FormClosed disposes it once the dialog ends (Mono fails a dialog disposed in Shown)
             Call CursorFree()
         Catch ex As Exception
             Call err("C Email send window shown", ex, "")
-            Call Me.Dispose()
+            Close() ' FormClosed disposes it once the dialog ends (Mono fails a dialog disposed in Shown)
 
 
         End Try

@@ -3599,6 +3599,8 @@ CREATE VIEW [qry_email_main_menu_group] AS
         t0.[Person_ID] AS [Person_ID],
         t1.[Personal_Email] AS [Personal_Email],
         t3.[Position1] AS [Position1],
+        t3.[preferred_name] AS [preferred_name],
+        t3.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Surname] AS [Surname],
         t1.[surname_hidden] AS [surname_hidden],
         t1.[Surname_id] AS [Surname_id]

@@ -35,6 +35,8 @@ Module Area_Steps
             Case "link" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
             Case "board" : Board(job)
             Case "sms" : Sms(job)
+            Case "group email" : Email_Steps.Group("btn_group_email_Click")
+            Case "group sms" : Email_Steps.Group("btn_group_sms_Click")
         End Select
     End Sub
 
@@ -46,6 +48,7 @@ Module Area_Steps
         If Library_Steps.Answer(window) Then Return True
         If Venue_Steps.Answer(window) OrElse Class_Steps.Answer(window) Then Return True
         If Working(window) Then Return True
+        If Email_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True

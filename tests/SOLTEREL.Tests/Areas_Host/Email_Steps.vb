@@ -1,0 +1,56 @@
+Imports SOLTEREL
+
+''' <summary>Issue 23's email jobs (the flexible email window of the main window's groups panel), worked after 002's start.</summary>
+Module Email_Steps
+    ''' <summary>
+    ''' The main window's groups panel: the first group of "Individual Group" chosen and its Email (or SMS) button
+    ''' pressed, as a user does; the flexible window it opens is worked by Flexible.
+    ''' </summary>
+    Public Sub Group(button As String)
+        Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        menu.Group_Choice.SelectedIndex = menu.Group_Choice.FindStringExact("Individual Group")
+        Pump(3)
+        menu.Group_List.SelectedIndex = 0
+        Pump(3)
+        menu.GetType().GetMethod(button, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {menu, EventArgs.Empty})
+        Pump(5)
+        Say("RETURNED " & String.Join("|", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.GetType().Name)))
+    End Sub
+
+    ''' <summary>The flexible windows load their people as they open: prints the rows loaded, then closes the window.</summary>
+    Private Sub Flexible(window As Form)
+        ' Its loading dialogs and its Shown (which loads and asks) end first, as a user waits for them.
+        If Application.OpenForms.Cast(Of Form).SkipWhile(Function(f) f IsNot window).Skip(1).Any(Function(f) f.Visible) OrElse In_Event(window, "_Shown") Then
+            Dim later As New Timer With {.Interval = 500}
+            AddHandler later.Tick, Sub()
+                                       later.Dispose()
+                                       Flexible(window)
+                                   End Sub
+            later.Start()
+            Return
+        End If
+        Dim grid = CType(window.Controls.Find(If(TypeOf window Is B_Flexible_Email_Control, "Email_List", "Sms_List"), True).FirstOrDefault(), DataGridView)
+        For Each row As DataGridViewRow In grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow)
+            Say("ROW " & String.Join("|", row.Cells.Cast(Of DataGridViewCell).Take(5).Select(Function(c) c.Value)))
+        Next
+        window.Close()
+    End Sub
+
+    ''' <summary>Whether the window's own handler of an event (its name ending so) is running below this call.</summary>
+    Private Function In_Event(window As Form, ending As String) As Boolean
+        Return New Diagnostics.StackTrace().GetFrames().Any(Function(f) f.GetMethod().DeclaringType Is window.GetType() AndAlso f.GetMethod().Name.EndsWith(ending))
+    End Function
+
+    Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Email_Load_Progress OrElse TypeOf window Is Email_Create Then Return True
+        If TypeOf window Is B_Flexible_Email_Control OrElse TypeOf window Is B_Flexible_Sms_Control Then
+            If In_Event(window, "_Load") Then ' answered while it loads: worked once its Shown has loaded the people
+                AddHandler window.Shown, Sub() window.BeginInvoke(New MethodInvoker(Sub() Flexible(window)))
+            Else
+                window.BeginInvoke(New MethodInvoker(Sub() Flexible(window)))
+            End If
+            Return True
+        End If
+        Return False
+    End Function
+End Module
