@@ -16,6 +16,8 @@ Public Class Main_Window_Tests
         Assert.Contains("MESSAGE Please select the family you wish to send an email to.", output) ' nothing chosen
         Assert.Contains("MESSAGE Please select the family you wish to send a SMS message to.", output)
         Assert.Contains("MAP 2:  5 Lake Rd", output)
+        Assert.Contains("EMAIL Email for the 'Brown Ann' family: Personal Email Brown Ann ann@church.test", output)
+        Assert.Contains(vbLf & "SMS ", output) ' the SMS window opened on Ann's family (Sms_Mode 3: it lists no numbers by itself)
         Assert.Contains("REPORT Brown Ann 2", output)
         Assert.Contains("EDIT new family file 1 ''", output) ' Edit starts the Editor on a new family file
         Assert.Contains("OPENED Brown|Ann", output)
@@ -23,13 +25,15 @@ Public Class Main_Window_Tests
         Directory.Delete(root, True)
     End Sub
 
-    ''' <summary>The Smiths asked for privacy (condition 1); Ann Brown is active. Email and SMS with no family chosen, then each button on Ann's family.</summary>
+    ''' <summary>The Smiths asked for privacy (condition 1); Ann Brown is active, with an email address and a mobile. Email and SMS with no family chosen, then each button on Ann's family.</summary>
     Public Shared Sub Address_Book_Job(menu As MainMenu)
         Families_Tests.Query("UPDATE [tbl_surname] SET [Condition] = 1 WHERE [Surname_ID] = 1")
         Families_Tests.Query("UPDATE [tbl_address] SET [res_street] = '5 Lake Rd' WHERE [surname_id] = 2")
+        Families_Tests.Query("UPDATE [tbl_personal_details] SET [Personal_Email] = 'ann@church.test', [Mobile_Phone] = '0400111222', [Surname_id] = 2 WHERE [Person_ID] = 3")
+        Directory.CreateDirectory(Custom_Letter_Path) ' the letters folder the installation lays out
         Start_Host.Start_Host.Job_Answer =
             Function(dialog As Form) As Boolean
-                If Map_Answer(dialog) Then Return True
+                If Map_Answer(dialog) OrElse Send_Answer(dialog) Then Return True
                 If dialog.GetType().Name = "MessageBoxForm" Then Return False
                 If Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().Name = "MessageBoxForm") Then Return True ' its own message first
                 If Not Groups_Tests.First_Time(dialog) Then Return True
@@ -53,7 +57,7 @@ Public Class Main_Window_Tests
             Families_Tests.Pump(500)
         Next
         menu.Address_Book.SelectedIndex = menu.Address_Book.FindStringExact("Brown Ann")
-        For Each button In {"btn_address_map_Click", "btn_address_report_Click", "btn_address_edit_Click", "btn_address_open_Click"}
+        For Each button In {"btn_address_map_Click", "btn_address_email_Click", "btn_address_sms_Click", "btn_address_report_Click", "btn_address_edit_Click", "btn_address_open_Click"}
             Families_Tests.Handler(menu, button).Invoke(menu, {menu, EventArgs.Empty})
             Families_Tests.Pump(1000)
             If button <> "btn_address_edit_Click" Then Continue For
@@ -119,6 +123,21 @@ Public Class Main_Window_Tests
         Console.WriteLine("OPENED " & editor.Surname.Text & "|" & String.Join(",", editor.Adult_list.Items.Cast(Of Object)))
     End Sub
 
+
+    ''' <summary>The family's email and SMS windows, once their Shown is over (Mono raises it while it shows the window): their list printed, then closed.</summary>
+    Private Shared Function Send_Answer(dialog As Form) As Boolean
+        Dim email = TryCast(dialog, B_Flexible_Email_Control), sms = TryCast(dialog, B_Flexible_Sms_Control)
+        If email Is Nothing AndAlso sms Is Nothing Then Return False
+        If Not CBool(GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)) Then Return True
+        If Not Groups_Tests.First_Time(dialog) Then Return True
+        dialog.BeginInvoke(New MethodInvoker(
+            Sub()
+                Dim list = CType(dialog.Controls.Find(If(email IsNot Nothing, "Email_List", "Sms_List"), True)(0), DataGridView)
+                Console.WriteLine(If(email IsNot Nothing, "EMAIL ", "SMS ") & dialog.Text & ": " & String.Join("|", list.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Skip(1).Take(4).Select(Function(c) c.Value)))))
+                dialog.Close()
+            End Sub))
+        Return True
+    End Function
 
     ''' <summary>
     ''' The map: the first time, Mapping Setup asks for the church's country (answered as a user does); Mapping_Control, once
