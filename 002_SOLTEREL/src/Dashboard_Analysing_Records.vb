@@ -79,7 +79,8 @@ Public Class Dashboard_Analysing_Records
         End Try
 
         Me.TopMost = False
-        Me.Dispose()
+        ' Closed first: Mono's ShowDialog throws for a dialog disposed while it runs.
+        Me.Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose))
     End Sub
     Public Sub Find_Condition_records()
 

@@ -39,6 +39,17 @@ Public Class Report_Tests
     End Sub
 
     <Fact>
+    Public Sub Create_Reports_prints_the_report_to_the_printer_and_says_when_none_is_installed()
+        Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            Dim output As String = run.Run(9, "print", "Names Report")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("PAGE 1: Brown|Ann|Smith|John & Mary|Page: 1", output)
+            Assert.Contains("MESSAGE Currently No Printers are installed to print this report", output) ' this machine has no printer
+            Assert.Contains("PRINTED Pastoral Care Document", output)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub View_Saved_Reports_opens_a_saved_report_with_its_pages()
         Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})
             run.Run(9, "create", "Names Report", "names.rdf")

@@ -2742,7 +2742,7 @@ CREATE TABLE [tbl_startup] (
     [compacting_Total] CURRENCY DEFAULT 0,
     [Default_Format] TEXT,
     [Disable_Portrait] YESNO DEFAULT 0,
-    [encrpted_notebook] TEXT,
+    [encrpted_notebook] YESNO DEFAULT 0,
     [Export_Path] TEXT,
     [Export_Path_Option] TEXT,
     [follow_up] TEXT,
@@ -2751,9 +2751,9 @@ CREATE TABLE [tbl_startup] (
     [Pastoral_address_position] LONG DEFAULT 0,
     [pin_auto_number_start] TEXT,
     [Scribble_pad] MEMO,
-    [Security] TEXT,
-    [Security_Case_Sensitive] TEXT,
-    [Security_on_startup] TEXT,
+    [Security] YESNO DEFAULT 0,
+    [Security_Case_Sensitive] YESNO DEFAULT 0,
+    [Security_on_startup] YESNO DEFAULT 0,
     [Spare1_integer] TEXT,
     [Spare1_string] TEXT,
     [Spare2_integer] TEXT,
@@ -3124,7 +3124,8 @@ CREATE VIEW [qry_analysis_condition] AS
         t0.[Contact] AS [Contact],
         t0.[Decease] AS [Decease],
         t0.[Privacy] AS [Privacy],
-        t0.[Prospect] AS [Prospect]
+        t0.[Prospect] AS [Prospect],
+        t0.[Person_ID] AS [Person_ID]
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_analysis_map] AS
@@ -3139,7 +3140,8 @@ CREATE VIEW [qry_analysis_people] AS
         t1.[Birthdate] AS [Birthdate],
         t1.[Gender] AS [Gender],
         t0.[Marital] AS [Marital],
-        t0.[Position1] AS [Position1]
+        t0.[Position1] AS [Position1],
+        t0.[Person_ID] AS [Person_ID]
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
 CREATE VIEW [qry_asset_alert_find] AS

@@ -35,6 +35,10 @@ Module Area_Steps
             Case "link" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
             Case "board" : Board(job)
             Case "sms" : Sms(job)
+            Case "password" : Toolbar_Steps.Signed_In()
+            Case "dashboard" : Toolbar_Steps.Dashboard_Figures()
+            Case "help" : Toolbar_Steps.Help()
+            Case "print" : Report_Steps.Create(job(2))
         End Select
     End Sub
 
@@ -52,6 +56,7 @@ Module Area_Steps
         End If
         If ChildSafe_Steps.Answer(window) Then Return True
         If Roster_Steps.Answer(window) Then Return True
+        If Toolbar_Steps.Answer(window) Then Return True
         Return False
     End Function
 

@@ -32,6 +32,8 @@ Module Areas_Host
                     Say("EXCEPTION " & ex.ToString().Replace(vbLf, " "))
                 End Try
             Else
+                ' The menu's list saves its window's place before it opens an entry (MainMenu.vb); areas take that size.
+                Win_width = menu.Width : win_height = menu.Height : win_top = menu.Top : win_left = menu.Left : win_State = menu.WindowState
                 Main_Menu_Activate_Program(CInt(job(0)))
             End If
             Pump(10)

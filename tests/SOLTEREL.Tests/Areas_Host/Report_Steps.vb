@@ -30,9 +30,15 @@ Module Report_Steps
     ''' <summary>Report_Viewer: once its report has run, prints the page count and each page's printed texts, then closes it.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
-        If job.ElementAtOrDefault(1) <> "create" AndAlso job.ElementAtOrDefault(1) <> "saved" Then Return False ' the other areas' jobs read their own viewers
+        If job.ElementAtOrDefault(1) <> "create" AndAlso job.ElementAtOrDefault(1) <> "saved" AndAlso job.ElementAtOrDefault(1) <> "print" Then Return False ' the other areas' jobs read their own viewers
         If TypeOf window Is Build_Master_Table_Progress Then Return True ' it closes itself when the list is built
         If job.ElementAtOrDefault(1) = "saved" Then File_Answer = job(2) ' the Open dialog shows as the area opens
+        If window.GetType().Name = "DialogForm" AndAlso job(1) = "print" Then ' Mono's Print dialog: its Print button, as a user presses it
+            Dim press = window.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Print" OrElse b.Text = "OK")
+            Say("PRINT DIALOG " & If(press Is Nothing, "no button", press.Text & " " & press.Enabled))
+            window.BeginInvoke(New MethodInvoker(AddressOf press.PerformClick))
+            Return True
+        End If
         If window.GetType().Name = "DialogForm" AndAlso File_Answer IsNot Nothing Then
             window.BeginInvoke(New MethodInvoker(Sub() Answer_File(window)))
             Return True
@@ -51,6 +57,7 @@ Module Report_Steps
                                       Say("PAGE " & p + 1 & ": " & String.Join("|", pages(p).Items.Where(Function(i) Not String.IsNullOrWhiteSpace(i.Text)).Select(Function(i) i.Text.Replace(vbCr, " ").Replace(vbLf, " "))))
                                   Next
                                   If File_Answer IsNot Nothing Then viewer.T_save.PerformClick()
+                                  If job(1) = "print" Then viewer.Toolstrip_Print_Report.PerformClick() : Say("PRINTED " & viewer.Viewer1.Document.Printer.DocumentName)
                                   viewer.T_Close.PerformClick()
                               End Sub
         read.Start()
