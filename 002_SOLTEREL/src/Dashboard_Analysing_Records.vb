@@ -79,8 +79,7 @@ Public Class Dashboard_Analysing_Records
         End Try
 
         Me.TopMost = False
-        ' Closed first: Mono's ShowDialog throws for a dialog disposed while it runs.
-        Me.Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose))
+        Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown and leaves its owner disabled
     End Sub
     Public Sub Find_Condition_records()
 

@@ -3123,9 +3123,9 @@ CREATE VIEW [qry_analysis_condition] AS
         t1.[Condition] AS [Condition],
         t0.[Contact] AS [Contact],
         t0.[Decease] AS [Decease],
+        t0.[Person_ID] AS [person_id],
         t0.[Privacy] AS [Privacy],
-        t0.[Prospect] AS [Prospect],
-        t0.[Person_ID] AS [Person_ID]
+        t0.[Prospect] AS [Prospect]
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_analysis_map] AS
@@ -3140,8 +3140,8 @@ CREATE VIEW [qry_analysis_people] AS
         t1.[Birthdate] AS [Birthdate],
         t1.[Gender] AS [Gender],
         t0.[Marital] AS [Marital],
-        t0.[Position1] AS [Position1],
-        t0.[Person_ID] AS [Person_ID]
+        t0.[Person_ID] AS [person_id],
+        t0.[Position1] AS [Position1]
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
 CREATE VIEW [qry_asset_alert_find] AS
