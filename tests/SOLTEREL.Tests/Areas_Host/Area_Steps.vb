@@ -44,6 +44,10 @@ Module Area_Steps
             Case "sms" : Sms(job)
             Case "group email" : Email_Steps.Group("btn_group_email_Click")
             Case "group sms" : Email_Steps.Group("btn_group_sms_Click")
+            Case "password" : Toolbar_Steps.Signed_In()
+            Case "dashboard" : Toolbar_Steps.Dashboard_Figures()
+            Case "help" : Toolbar_Steps.Help()
+            Case "print" : Report_Steps.Create(job(2))
         End Select
     End Sub
 
@@ -62,6 +66,7 @@ Module Area_Steps
         End If
         If ChildSafe_Steps.Answer(window) Then Return True
         If Roster_Steps.Answer(window) Then Return True
+        If Toolbar_Steps.Answer(window) Then Return True
         Return False
     End Function
 
