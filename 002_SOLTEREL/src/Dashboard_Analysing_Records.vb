@@ -79,7 +79,7 @@ Public Class Dashboard_Analysing_Records
         End Try
 
         Me.TopMost = False
-        Me.Dispose()
+        Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown and leaves its owner disabled
     End Sub
     Public Sub Find_Condition_records()
 

@@ -4,6 +4,7 @@ Module Roll_Report_Tree_Launch
     ''' ByRef; any other number leaves it as it was.
     ''' </summary>
     Public Sub load_Roll_Report(ByRef Report_Viewer2 As GrapeCity.ActiveReports.SectionReport)
+        ReDim Table_Switch(50) ' cleared before each report, as the other areas' launchers do; the reports set their own
         Select Case Selected_report_To_run
             Case 801
                 Report_Viewer2 = New Roll_Attendance_Record_1_Report

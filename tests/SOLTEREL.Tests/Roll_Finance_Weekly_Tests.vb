@@ -117,4 +117,39 @@ Public Class Roll_Finance_Weekly_Tests
             Assert.Equal("3:35", String.Join("|", run.Query("SELECT [person_id], [Data] FROM [tbl_finance_data]").Select(Function(r) r(0) & ":" & r(1))))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Roll_report_prints_who_attended_each_date_from_the_marked_roll()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_roll_project] ([Roll_project_id], [Roll_project], [Position1]) VALUES (1, 'Sunday', 1)")
+            run.Execute("INSERT INTO [tbl_roll_setup] ([roll_project_id], [service1], [service2], [absent1], [Location1], [Location2], [Location8]) VALUES (1, 'Morning', 'Evening', 'Sick', '1', '2', '3')")
+            run.Execute("INSERT INTO [tbl_roll_date] ([Roll_date_id], [roll_project_id], [roll_date]) VALUES (5, 1, #2026-12-06#)")
+            run.Execute("INSERT INTO [tbl_roll_date] ([Roll_date_id], [roll_project_id], [roll_date]) VALUES (6, 1, #2026-12-13#)")
+            run.Execute("INSERT INTO [tbl_roll_attendance] ([person_id], [roll_date_id], [Attendance]) VALUES (3, 5, '640')") ' Ann: Morning
+            run.Execute("INSERT INTO [tbl_roll_attendance] ([person_id], [roll_date_id], [Attendance]) VALUES (1, 6, '32896')") ' John: Evening
+            Dim output = run.Run(3, "roll report", "R802") ' attendance over a period
+            Assert.DoesNotContain("ERROR", output)
+            Dim page = Line(output, "PAGE 1")
+            Assert.Contains("|12/06/2026|", page)
+            Assert.Contains("|A = Sick|Name|12/13/2026|Total|Brown|Ann|1|1|Smith|John|A|Smith|Mary|", page) ' Ann at one event, John away sick
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Finance_analysis_of_a_person_prints_their_giving_over_the_dates_chosen()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_finance_project] ([finance_project_id], [finance_project], [Position1]) VALUES (1, 'Offering', 1)")
+            For Each pin In {({1, 101}), ({2, 102}), ({3, 103})}
+                run.Execute("INSERT INTO [tbl_pin] ([Person_id], [personal_pin]) VALUES (?, ?)", pin(0), pin(1))
+            Next
+            run.Execute("INSERT INTO [tbl_finance_date] ([Finance_date_id], [Finance_project_id], [finance_date]) VALUES (7, 1, #2026-12-06#)")
+            run.Execute("INSERT INTO [tbl_finance_date] ([Finance_date_id], [Finance_project_id], [finance_date]) VALUES (8, 1, #2026-12-13#)")
+            run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (7, 1, '12.5')")
+            run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (8, 1, '20')")
+            run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (8, 3, '7')")
+            Dim output = run.Run(4, "finance analysis", "0") ' John, the first in P.I.N. order
+            Assert.DoesNotContain("ERROR", output)
+            Assert.EndsWith("|Smith John|Total Amount Received|Average Amount|Lowest Non Zero Amount Received|Highest Amount Received|Start Date|End Date|Number of Records|12/06/2026|$16.25|$12.50|$20.00|$32.50|12/13/2026|2|12/06/2026|$12.50|12/13/2026|$20.00|Page: 1", Line(output, "PAGE 1").Replace("¤", "$"))
+        End Using
+    End Sub
 End Class

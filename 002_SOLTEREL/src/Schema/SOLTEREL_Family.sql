@@ -3123,6 +3123,7 @@ CREATE VIEW [qry_analysis_condition] AS
         t1.[Condition] AS [Condition],
         t0.[Contact] AS [Contact],
         t0.[Decease] AS [Decease],
+        t0.[Person_ID] AS [person_id],
         t0.[Privacy] AS [Privacy],
         t0.[Prospect] AS [Prospect]
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]);
@@ -3139,6 +3140,7 @@ CREATE VIEW [qry_analysis_people] AS
         t1.[Birthdate] AS [Birthdate],
         t1.[Gender] AS [Gender],
         t0.[Marital] AS [Marital],
+        t0.[Person_ID] AS [person_id],
         t0.[Position1] AS [Position1]
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
@@ -3554,13 +3556,15 @@ CREATE VIEW [qry_careplus_referee_report_data] AS
 
 CREATE VIEW [qry_custom_preview] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[decease] AS [decease],
+        t0.[Decease] AS [decease],
         t0.[Name] AS [Name],
-        t0.[person_id] AS [person_id],
-        t0.[position1] AS [position1],
-        t0.[Surname] AS [Surname],
-        t0.[Surname_id] AS [Surname_id]
-    FROM [tbl_custom_letter_lock] AS t0;
+        t0.[Person_ID] AS [person_id],
+        t0.[Position1] AS [position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_id]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_email_edit_family_details] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -32,6 +32,9 @@ Module Areas_Host
                     Say("EXCEPTION " & ex.ToString().Replace(vbLf, " "))
                 End Try
             Else
+                ' The window's place and size saved first, as the menu's double-click does: the area opens in them (at 0 x 0 its
+                ' layout breaks, and painting it fails in GDI+).
+                Win_width = menu.Width : win_height = menu.Height : win_top = menu.Top : win_left = menu.Left : win_State = menu.WindowState
                 Main_Menu_Activate_Program(CInt(job(0)))
             End If
             Pump(10)

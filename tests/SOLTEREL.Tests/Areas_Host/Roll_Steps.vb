@@ -5,7 +5,8 @@ Module Roll_Steps
 
     ''' <summary>
     ''' Leaves the progress window that builds the people list to close itself; ticks every category to analyse in
-    ''' the weekly analysis options and processes them; prints the pages of a report shown, then closes it.
+    ''' the weekly analysis options, and every attendance in the roll report options, and processes them; takes the whole
+    ''' period in the finance analysis dialog. (Registry_Steps.Read_Pages prints the pages of the report then shown.)
     ''' </summary>
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Pre_Flight_Weekly_Monthly_Analysis Then
@@ -18,12 +19,23 @@ Module Roll_Steps
                                                  End Sub))
             Return True
         End If
-        If TypeOf window Is Report_Viewer Then
-            Dim pages = CType(window, Report_Viewer).Viewer1.Document.Pages
-            For p As Integer = 0 To pages.Count - 1
-                Say("PAGE " & (p + 1) & " " & pages(p).GetText().Replace(vbLf, "|"))
-            Next
-            window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
+        If TypeOf window Is Pre_Flight_Attendance_Record Then
+            Dim options = CType(window, Pre_Flight_Attendance_Record)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     For i As Integer = 0 To options.attendance.Items.Count - 1
+                                                         options.attendance.SetItemChecked(i, True)
+                                                     Next
+                                                     options.lookback.Text = "4"
+                                                     options.btn_Process.PerformClick()
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is Finance_PIN_Analysis Then ' the whole period: first date to last
+            Dim period = CType(window, Finance_PIN_Analysis)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     period.A_to.SelectedIndex = period.A_to.Items.Count - 1
+                                                     period.Button1.PerformClick()
+                                                 End Sub))
             Return True
         End If
         If TypeOf window Is Roll_Weekly_Finance_Setup Then
@@ -250,6 +262,33 @@ Module Roll_Steps
         Selected_report_To_run = 700 ' Monthly Analysis - Total, chosen in the report tree
         form.Item_list.SelectedIndex = 1
         form.ToolStripButton_Process.PerformClick()
+        Pump(5)
+    End Sub
+
+    ''' <summary>
+    ''' Roll reports: the reports tab chosen, the report named by input line 1 (its tree key, e.g. R801) selected and
+    ''' Process pressed; its options dialog is answered with every attendance ticked; the viewer's pages are printed.
+    ''' </summary>
+    Public Sub Roll_Report(input As String())
+        Dim form = Opened(Of SOLTEREL.Roll)()
+        form.Item_list.SelectedIndex = 1
+        form.Report_tree.SelectedNode = form.Report_tree.Nodes.Find(input(0), True).First()
+        form.ToolStripButton_Process.PerformClick()
+        Pump(5)
+    End Sub
+
+    ''' <summary>
+    ''' Finance analysis of one person (report 600): the date saved before reopened, the grid row of input line 1 (0 the
+    ''' first) chosen and Analysis pressed; the period dialog is answered with all dates; the viewer's pages are printed.
+    ''' </summary>
+    Public Sub Finance_Analysis(input As String())
+        Dim form = Opened(Of SOLTEREL.Finance)()
+        form.View_Record.Checked = True
+        form.ToolStripButton_Load.PerformClick()
+        Pump(10)
+        Dim records = CType(form.Controls.Find("Records", True)(0), DataGridView)
+        records.CurrentCell = records(0, CInt(input(0)))
+        form.btn_Analysis.PerformClick()
         Pump(5)
     End Sub
 End Module
