@@ -152,4 +152,26 @@ Public Class Roll_Finance_Weekly_Tests
             Assert.EndsWith("|Smith John|Total Amount Received|Average Amount|Lowest Non Zero Amount Received|Highest Amount Received|Start Date|End Date|Number of Records|12/06/2026|$16.25|$12.50|$20.00|$32.50|12/13/2026|2|12/06/2026|$12.50|12/13/2026|$20.00|Page: 1", Line(output, "PAGE 1").Replace("¤", "$"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Dashboard_finance_lists_each_giver_and_analyses_the_one_double_clicked()
+        Using run = Families()
+            run.Execute("INSERT INTO [tbl_finance_project] ([finance_project_id], [finance_project], [Position1]) VALUES (1, 'Offering', 1)")
+            For Each pin In {({1, 101}), ({2, 102}), ({3, 103})}
+                run.Execute("INSERT INTO [tbl_pin] ([Person_id], [personal_pin]) VALUES (?, ?)", pin(0), pin(1))
+            Next
+            run.Execute("INSERT INTO [tbl_finance_date] ([Finance_date_id], [Finance_project_id], [finance_date]) VALUES (7, 1, #2026-12-06#)")
+            run.Execute("INSERT INTO [tbl_finance_date] ([Finance_date_id], [Finance_project_id], [finance_date]) VALUES (8, 1, #2026-12-13#)")
+            run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (7, 1, '12.5')")
+            run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (8, 1, '20')")
+            run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (8, 3, '7')")
+            ' The dashboard's settings with the gauges not shown at its start (their window's chart has no Mono implementation).
+            IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "2", "0", "0"})
+            Dim output = run.Run(41, "dashboard finance", "2", "1") ' Mary, who gave nothing, then John
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Equal("FINANCE 103;Brown;Ann;$7.00;$7.00;1|101;Smith;John;$32.50;$16.25;2|102;Smith;Mary;$0.00;$0.00;0 / $39.50", Line(output, "FINANCE").Replace("¤", "$"))
+            Assert.Contains("MESSAGE There are no records to show.", output)
+            Assert.Equal("ANALYSIS Analysis for John Smith / 12/06/2026;$12.50|12/13/2026;$20.00 / 2|$32.50|$16.25|$12.50|$20.00", Line(output, "ANALYSIS").Replace("¤", "$"))
+        End Using
+    End Sub
 End Class

@@ -28,6 +28,7 @@ Module Area_Steps
             Case "finance again" : Roll_Steps.Finance_Again(job.Skip(2).ToArray())
             Case "roll report" : Roll_Steps.Roll_Report(job.Skip(2).ToArray())
             Case "finance analysis" : Roll_Steps.Finance_Analysis(job.Skip(2).ToArray())
+            Case "dashboard finance" : Roll_Steps.Dashboard_Finance(job.Skip(2).ToArray())
             Case "create" : Report_Steps.File_Answer = job.ElementAtOrDefault(3) : Report_Steps.Create(job(2))
             Case "saved" : Report_Steps.View_Saved(job(2))
             Case "venues" : Venue_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(47)

@@ -38,6 +38,10 @@ Module Roll_Steps
                                                  End Sub))
             Return True
         End If
+        If TypeOf window Is Dashboard_Finance_Analysis Then
+            window.BeginInvoke(New MethodInvoker(Sub() Finance_Analysis_Shown(CType(window, Dashboard_Finance_Analysis))))
+            Return True
+        End If
         If TypeOf window Is Roll_Weekly_Finance_Setup Then
             window.BeginInvoke(New MethodInvoker(Sub() Setup(CType(window, Roll_Weekly_Finance_Setup))))
             Return True
@@ -290,5 +294,34 @@ Module Roll_Steps
         records.CurrentCell = records(0, CInt(input(0)))
         form.btn_Analysis.PerformClick()
         Pump(5)
+    End Sub
+
+    ''' <summary>
+    ''' Dashboard, Finance page: the page chosen (its menu label clicked), the first project's whole period taken (last
+    ''' date To, first From); prints the people's rows and the total; then the row of each input line double-clicked (an
+    ''' analysis window prints itself, see Answer).
+    ''' </summary>
+    Public Sub Dashboard_Finance(input As String())
+        Dim form = Opened(Of Dashboard)()
+        Dim raise = Function(name As String) GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        raise("OnClick").Invoke(form.Menu6, {EventArgs.Empty})
+        Pump(5)
+        If form.Finance_project.SelectedIndex <> 0 Then form.Finance_project.SelectedIndex = 0
+        form.A_To.SelectedIndex = form.A_To.Items.Count - 1
+        form.a_From.SelectedIndex = 0
+        Pump(5)
+        Say("FINANCE " & String.Join("|", form.Finance_Records.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(";", r.Cells.Cast(Of DataGridViewCell).Take(6).Select(Function(c) c.Value)))) & " / " & form.Total_received.Text)
+        For Each row In input
+            form.Finance_Records.CurrentCell = form.Finance_Records(1, CInt(row))
+            raise("OnDoubleClick").Invoke(form.Finance_Records, {EventArgs.Empty})
+            Pump(5)
+        Next
+    End Sub
+
+    Private Sub Finance_Analysis_Shown(window As Dashboard_Finance_Analysis)
+        Dim records = CType(window.Controls.Find("Person_records", True)(0), DataGridView)
+        Say("ANALYSIS " & window.Analysis_Name.Text & " / " & String.Join("|", records.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & ";" & r.Cells(1).Value)) &
+            " / " & String.Join("|", window.Records_Total.Text, window.Total_received.Text, window.Average_received.Text, window.lowest.Text, window.Highest.Text))
+        window.Close()
     End Sub
 End Module
