@@ -3556,13 +3556,15 @@ CREATE VIEW [qry_careplus_referee_report_data] AS
 
 CREATE VIEW [qry_custom_preview] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[decease] AS [decease],
+        t0.[Decease] AS [decease],
         t0.[Name] AS [Name],
-        t0.[person_id] AS [person_id],
-        t0.[position1] AS [position1],
-        t0.[Surname] AS [Surname],
-        t0.[Surname_id] AS [Surname_id]
-    FROM [tbl_custom_letter_lock] AS t0;
+        t0.[Person_ID] AS [person_id],
+        t0.[Position1] AS [position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Surname] AS [Surname],
+        t0.[Surname_ID] AS [Surname_id]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_email_edit_family_details] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
