@@ -84,9 +84,9 @@ Public Class All_Venue_Pre_Flight
                 If Room_list.GetItemChecked(X) = True Then
                     If Xyz = 0 Then
                         Xyz = -1
-                        RoomX = RoomX + "Room_ID = " + ListItemD(Room_list, X)
+                        RoomX = RoomX + "Room_ID = " & ListItemD(Room_list, X)
                     Else
-                        RoomX = RoomX + " OR Room_ID = " + ListItemD(Room_list, X)
+                        RoomX = RoomX + " OR Room_ID = " & ListItemD(Room_list, X)
                     End If
                 Else
                     ' Any unchecked room marks the selection as partial. Only then is a room

@@ -21,7 +21,7 @@ Public Class Pre_Flight_Pickups_1_Run
     ''' The form is disposed as soon as it closes, so it cannot be shown again once closed.
     ''' </summary>
     Private Sub Sign_Load_Now_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
 
     Sub New()

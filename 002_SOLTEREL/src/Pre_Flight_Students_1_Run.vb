@@ -18,7 +18,7 @@ Public Class Pre_Flight_Students_1_Run
     ''' Disposes the form on close, so each run needs a new instance.
     ''' </summary>
     Private Sub Sign_Load_Now_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
     ''' <summary>
     ''' The filters are copied from the pass values here, so later changes to those values do not

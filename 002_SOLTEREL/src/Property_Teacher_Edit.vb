@@ -21,7 +21,7 @@ Public Class Property_Teacher_Edit
     End Sub
 
     Private Sub Sign_Link_Student_Properties_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
 
     Private Sub Sign_Link_Student_Properties_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown

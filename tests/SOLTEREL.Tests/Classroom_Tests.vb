@@ -27,25 +27,82 @@ Public Class Classroom_Tests
     End Sub
 
     <Fact>
-    Public Sub A_pickup_person_signs_a_child_in_with_their_PIN_after_a_wrong_one()
+    Public Sub A_pickup_person_signs_a_child_in_with_their_PIN_after_a_wrong_one_then_out()
         Using run As New Areas_Run({"Smith", "John", "Mary"})
-            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (1, 'Smith', 'John')")
-            run.Execute("INSERT INTO [tbl_sign_department] ([Department_id], [Department], [Admin_password]) VALUES (1, 'Sunday School', '1234')")
-            run.Execute("INSERT INTO [tbl_sign_class] ([Class_id], [Department_id], [Class_G]) VALUES (1, 1, 'Juniors')")
-            ' Mary is linked to Juniors with John to pick her up, as Create Link leaves them; John's PIN is 4321
-            run.Execute("INSERT INTO [tbl_sign_student_online] ([person_id], [Student_Id]) VALUES (2, 1)")
-            run.Execute("INSERT INTO [tbl_sign_link_class1] ([Class_Id], [Department_ID], [Student_ID]) VALUES (1, 1, 1)")
-            run.Execute("INSERT INTO [tbl_sign_parent_online] ([Person_id], [Adult_ID], [PIN]) VALUES (1, 1, '4321')")
-            run.Execute("INSERT INTO [tbl_sign_link_pickup1] ([Adult_Id], [Student_ID]) VALUES (1, 1)")
-            Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit()
-            Dim output As String = run.Run(51, "signin", "9999", "4321")
+            Linked(run)
+            Dim output As String = run.Run(51, "signin", "9999", "4321", "out 4321")
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("MESSAGE The Entered P.I.N. is Incorrect.", output)
-            Assert.Matches("PICKUP .*Mary", output)
-            Dim signed = run.Query("SELECT [Student_ID], [Class_Id], [Sign_In], [Pickup_In] FROM [tbl_sign_online]")
+            Assert.Matches("PICKUP Drop Off Mode .*Mary", output)
+            Assert.Matches("PICKUP Pickup Mode .*Mary", output)
+            Assert.Contains("MESSAGE Student(s) are yet to be selected for signing out", output)
+            Dim signed = run.Query("SELECT [Student_ID], [Class_Id], [Sign_In], [Pickup_In], [Sign_Out], [Pickup_Out] FROM [tbl_sign_online]")
             Assert.Equal("1 1", signed(0)(0) & " " & signed(0)(1))
             Assert.Contains("John", CStr(signed(0)(3)))
             Assert.Equal(Today, CDate(signed(0)(2)).Date)
+            Assert.Equal(Today, CDate(signed(0)(4)).Date)
+            Assert.Contains("John", CStr(signed(0)(5)))
         End Using
+    End Sub
+    <Fact>
+    Public Sub The_PIN_manager_opens_behind_the_admin_password_and_saves_a_changed_PIN()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann", "Tom"})
+            Linked(run)
+            Dim output As String = run.Run(51, "pins", "0000|1234", "John|5678")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Incorrect Password Entered.", output)
+            Assert.Contains("MESSAGE Please select at least one class before running this report", output)
+            Assert.Matches("PINS Brown +Ann 8765\|Smith +John 4321", output)
+            Assert.Equal({"1 5678", "2 8765"}, run.Query("SELECT [Adult_ID], [PIN] FROM [tbl_sign_parent_online] ORDER BY [Adult_ID]").Select(Function(r) r(0) & " " & r(1)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub The_pickup_id_manager_saves_a_changed_id()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann", "Tom"})
+            Linked(run)
+            run.Execute("UPDATE [tbl_sign_parent_online] SET [Pickup_ID] = 'B2' WHERE [Adult_ID] = 2")
+            Dim output As String = run.Run(51, "pickupids", "", "John|S1")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("PINS Brown +Ann B2\|Smith +John $", output.Replace(vbCr, "").Split(CChar(vbLf)).First(Function(l) l.StartsWith("PINS")))
+            Assert.Equal({"1 S1", "2 B2"}, run.Query("SELECT [Adult_ID], [Pickup_ID] FROM [tbl_sign_parent_online] ORDER BY [Adult_ID]").Select(Function(r) r(0) & " " & r(1)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_check_list_prints_the_students_of_the_classes_chosen()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann", "Tom"})
+            Linked(run)
+            Dim output As String = run.Run(51, "creport", "Students/Check Lists/Check List 1")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Please select at least one class before running this report", output)
+            Assert.Contains("PAGE 1 Check List 1|Brown|Tom|Smith|Mary|Page: 1", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Two_people_are_made_teachers()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann", "Tom"})
+            Linked(run)
+            Dim output As String = run.Run(51, "teachers", "Smith John", "Brown Ann")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Please select the person who is to become a teacher", output)
+            Assert.Equal({"1", "3"}, run.Query("SELECT [person_id] FROM [tbl_Sign_Teacher] ORDER BY [person_id]").Select(Function(r) CStr(r(0))))
+        End Using
+    End Sub
+
+    ''' <summary>Mary (and Tom, where the Browns are there) linked to Juniors with John (Ann) to pick them up, as Create Link leaves them; John's PIN is 4321, Ann's 8765.</summary>
+    Private Shared Sub Linked(run As Areas_Run)
+        run.Execute("INSERT INTO [tbl_sign_department] ([Department_id], [Department], [Admin_password]) VALUES (1, 'Sunday School', '1234')")
+        run.Execute("INSERT INTO [tbl_sign_class] ([Class_id], [Department_id], [Class_G]) VALUES (1, 1, 'Juniors')")
+        For Each family In run.Query("SELECT p.[Surname_ID], d.[Surname], p.[Name], p.[Person_ID] FROM [tbl_people] AS p INNER JOIN [tbl_personal_details] AS d ON p.[Person_ID] = d.[Person_ID] WHERE p.[Position1] = 1")
+            Dim id As Integer = CInt(family(0))
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (?, ?, ?)", id, family(1), family(2))
+            run.Execute("INSERT INTO [tbl_sign_student_online] ([person_id], [Student_Id]) VALUES (?, ?)", CInt(family(3)) + 1, id)
+            run.Execute("INSERT INTO [tbl_sign_link_class1] ([Class_Id], [Department_ID], [Student_ID]) VALUES (1, 1, ?)", id)
+            run.Execute("INSERT INTO [tbl_sign_parent_online] ([Person_id], [Adult_ID], [PIN]) VALUES (?, ?, ?)", family(3), id, If(id = 1, "4321", "8765"))
+            run.Execute("INSERT INTO [tbl_sign_link_pickup1] ([Adult_Id], [Student_ID]) VALUES (?, ?)", id, id)
+        Next
+        Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the spelling the report tree reads
     End Sub
 End Class

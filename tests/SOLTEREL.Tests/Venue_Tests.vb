@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Issue 21: Venue Booking (main-menu entry 44) and its settings (Setup "Venue Booking", 47), run in Areas_Host from
-''' 002's start. Two bookings stand in the database as saved ones; a third is made in the area.
+''' 002's start. Two bookings stand in the database as saved ones; a third is made in the area; a report prints them.
 ''' </summary>
 Public Class Venue_Tests
 
@@ -63,6 +63,27 @@ Public Class Venue_Tests
             Assert.Contains("MESSAGE Unable to save this Booking while this program is in 'Evaluation' mode.", output)
             Assert.Single(run.Query("SELECT * FROM [tbl_venue_booking]"))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_venue_report_prints_the_bookings_of_the_rooms_chosen()
+        Using run As New Areas_Run({"Smith", "John"})
+            Two_Bookings(run)
+            Dim output As String = run.Run(44, "vreport", "Brief Report - Portrait")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Before Running a Report you need to first choose the Room(s) you wish to load.", output)
+            Assert.Matches("PAGE 1 All Booking Brief Report\|Venue: Main Hall\|.*\|Hall A\|10:00 AM\|12:00 PM\|Wednesday, 10 March 2027\|Wedding\|John Smith\|.*\|Hall B\|06:00 PM\|08:00 PM\|Wednesday, 17 March 2027\|Choir\|", output)
+        End Using
+    End Sub
+
+    ''' <summary>Main Hall with rooms Hall A and Hall B, booked for a Wedding on 10 March 2027 and a Choir on 17 March.</summary>
+    Private Shared Sub Two_Bookings(run As Areas_Run)
+        run.Execute("INSERT INTO [tbl_venue_project_setup] ([Venue_project_id], [Venue_project_Name]) VALUES (1, 'Main Hall')")
+        run.Execute("INSERT INTO [tbl_venue_room_setup] ([Room_Id], [Venue_Project_Id], [Room_Name]) VALUES (1, 1, 'Hall A')")
+        run.Execute("INSERT INTO [tbl_venue_room_setup] ([Room_Id], [Venue_Project_Id], [Room_Name]) VALUES (2, 1, 'Hall B')")
+        run.Execute("INSERT INTO [tbl_venue_administrator_setup] ([Administrator_Id], [Venue_Project_Id], [Administrator_Name]) VALUES (1, 1, 'Ann Office')")
+        Booked(run, 1, 1, 1, 1, "Wedding", New Date(2027, 3, 10, 10, 0, 0))
+        Booked(run, 2, 1, 2, 1, "Choir", New Date(2027, 3, 17, 18, 0, 0))
     End Sub
 
     ''' <summary>A fixed booking of two hours as Make_Booking saves one.</summary>

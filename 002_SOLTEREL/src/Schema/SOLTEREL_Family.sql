@@ -6342,8 +6342,10 @@ CREATE VIEW [qry_sign_main_menu_load_online_students_with_class] AS
         t1.[Position1] AS [Position1],
         t0.[Protection_Order] AS [Protection_Order],
         t0.[Student_Id] AS [Student_Id],
-        t1.[Surname_ID] AS [Surname_ID]
-    FROM (((([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_sign_link_class1] AS t2 ON t0.[Student_Id] = t2.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t3 ON t2.[Class_Id] = t3.[Class_id]) LEFT JOIN [tbl_sign_student_offline] AS t4 ON t0.[Student_Id] = t4.[Student_Id]);
+        t1.[Surname_ID] AS [Surname_ID],
+        t0.[Medical] AS [Medical],
+        t5.[Surname] AS [Surname]
+    FROM ((((([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_sign_link_class1] AS t2 ON t0.[Student_Id] = t2.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t3 ON t2.[Class_Id] = t3.[Class_id]) LEFT JOIN [tbl_sign_student_offline] AS t4 ON t0.[Student_Id] = t4.[Student_Id]) LEFT JOIN [tbl_personal_details] AS t5 ON t0.[person_id] = t5.[Person_ID]);
 
 CREATE VIEW [qry_sign_offline_date_filter] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

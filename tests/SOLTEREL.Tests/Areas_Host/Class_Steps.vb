@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 18: the steps of the classroom jobs (Classroom Manager setup, linking students to classes and pickups, signing in by PIN).</summary>
+''' <summary>Issue 18: the steps of the classroom jobs (Classroom Manager setup, linking students to classes and pickups, signing in and out by PIN, teachers, the PIN and pickup id managers, reports).</summary>
 Module Class_Steps
     Public Input As String() = {}
 
@@ -80,8 +80,9 @@ Module Class_Steps
 
     Private Sub Pin(form As E_Sign_PIN_Pickup)
         If pins >= Input.Length Then Press(form.Btn_Close)
-        Do While pins < Input.Length
-            form.Pin_Text.Text = Input(pins)
+        Do While pins < Input.Length AndAlso form.Visible
+            If Input(pins).StartsWith("out ") Then form.Opn_out.Checked = True ' pickup (sign out) chosen in the window
+            form.Pin_Text.Text = Input(pins).Replace("out ", "")
             pins += 1
             Say("PIN " & form.Pin_Text.Text)
             Venue_Steps.Key(form.Pin_Text, Keys.Enter)
@@ -89,12 +90,98 @@ Module Class_Steps
         If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
     End Sub
 
+    ''' <summary>Ticks the students listed for the pickup person and commits them (in pickup mode first with none ticked, which the code refuses), until the PIN window is closed.</summary>
     Private Sub Pickup(form As B_Sign_Control)
-        Say("PICKUP " & Rows(form.Students, 1))
-        For Each row As DataGridViewRow In form.Students.Rows
-            row.Cells(0).Value = True
+        Do While form.Students.Rows.Count > 0 AndAlso Not form.IsDisposed
+            Say("PICKUP " & form.Label_Mode.Text & " " & Rows(form.Students, 1))
+            If form.Pickup_Mode = 2 Then
+                form.Students.Rows(0).Cells(0).Value = False
+                Press(form.btn_Accept)
+            End If
+            For Each row As DataGridViewRow In form.Students.Rows
+                row.Cells(0).Value = True
+            Next
+            Press(form.btn_Accept)
+        Loop
+    End Sub
+
+    ''' <summary>Classroom reports: the report at the input line's path (group/folder/report) chosen in the area's report tree and run with Process.</summary>
+    Public Sub Report()
+        Dim form = Opened(Of Class_Room_Manager)()
+        form.Report_tree.Handle.ToString() ' the tree's window, as its tab makes it when shown (Mono raises AfterSelect only for a tree with one)
+        Dim nodes = form.Report_tree.Nodes
+        Dim node As TreeNode = Nothing
+        For Each name In Input(0).Split("/"c)
+            node = nodes.Cast(Of TreeNode).First(Function(n) n.Text = name)
+            nodes = node.Nodes
         Next
-        Press(form.btn_Accept)
+        form.Report_tree.SelectedNode = node
+        Say("REPORT " & node.Name & " process " & form.ToolStripButton_Process.Enabled)
+        form.ToolStripButton_Process.PerformClick()
+        Pump(3)
+    End Sub
+
+    ''' <summary>Create a Teacher, once for each input line (a person's name as listed); the first time Create is pressed with no one chosen (the code refuses).</summary>
+    Public Sub Teachers()
+        For Each name In Input
+            Dim wait As New Timer With {.Interval = 300} ' the window is shown again for each (the host answers a window once)
+            AddHandler wait.Tick, Sub()
+                                      Dim window = Opened(Of Property_Teacher_Add)()
+                                      If window Is Nothing OrElse Not window.Visible Then Return
+                                      wait.Stop()
+                                      Teacher(window)
+                                  End Sub
+            wait.Start()
+            Opened(Of Class_Room_Manager)().CtreateATeacherToolStripMenuItem.PerformClick()
+            Pump(3)
+        Next
+    End Sub
+
+    Private teachers_made As Integer
+
+    Private Sub Teacher(form As Property_Teacher_Add)
+        If teachers_made = 0 Then Press(form.btn_Create)
+        form.People.SelectedIndex = form.People.FindStringExact(Input(teachers_made))
+        teachers_made += 1
+        Say("TEACHER " & form.People.Text)
+        Press(form.btn_Create)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel
+    End Sub
+
+    ''' <summary>The admin password (input line 1: a wrong one, then the right one) typed and Unlock pressed.</summary>
+    Private Sub Password(form As Sign_Admin_Password)
+        For Each typed In Input(0).Split("|"c)
+            If form.IsDisposed Then Exit For
+            form.Password_enter.Text = typed
+            Say("PASSWORD " & typed)
+            Press(form.Btn_Unlock)
+        Next
+    End Sub
+
+    ''' <summary>The classes a report covers: Load first with none chosen (the code refuses), then with all classes.</summary>
+    Private Sub Classes(form As Pre_Flight_Class2_Common)
+        form.All_Class.Checked = False
+        Press(form.Btn_Load)
+        form.All_Class.Checked = True
+        Press(form.Btn_Load)
+    End Sub
+
+    ''' <summary>
+    ''' P.I.N. or pickup id records: prints the pickup people and their PINs (ids); each input line after the first
+    ''' (name|new PIN or id) typed into that cell as a user edits it; then Close, which saves.
+    ''' </summary>
+    Private Sub Pickup_Records(form As Form, grid As DataGridView, close As Button)
+        Say("PINS " & Rows(grid, 2, 1))
+        For Each line In Input.Skip(1)
+            Dim l = line.Split("|"c)
+            Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(2).Value).Contains(l(0)))
+            grid.CurrentCell = row.Cells(1)
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = l(1) ' typed into the cell's editing box
+            grid.EndEdit()
+        Next
+        Press(close)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Function Rows(grid As DataGridView, ParamArray cells As Integer()) As String
@@ -133,7 +220,21 @@ Module Class_Steps
         ElseIf TypeOf window Is B_Sign_Control Then
             Dim control = CType(window, B_Sign_Control)
             Later(window, Sub() Pickup(control), Function() control.Students.Rows.Count > 0)
-        ElseIf TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sign_In_Out_Load_Now Then
+        ElseIf TypeOf window Is Property_Teacher_Add Then ' the Teachers step answers each showing
+        ElseIf TypeOf window Is Property_Teacher_Edit Then
+            Later(window, Sub()
+                              Press(CType(window, Property_Teacher_Edit).Btn_Close)
+                              If Not window.IsDisposed Then window.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
+                          End Sub)
+        ElseIf TypeOf window Is Sign_Admin_Password Then
+            Later(window, Sub() Password(CType(window, Sign_Admin_Password)))
+        ElseIf TypeOf window Is Pre_Flight_Class2_Common Then
+            Later(window, Sub() Classes(CType(window, Pre_Flight_Class2_Common)))
+        ElseIf TypeOf window Is Manage_Pin_Records Then
+            Later(window, Sub() Pickup_Records(window, CType(window, Manage_Pin_Records).Pickups, CType(window, Manage_Pin_Records).Btn_Close))
+        ElseIf TypeOf window Is Manage_PickupID_Records Then
+            Later(window, Sub() Pickup_Records(window, CType(window, Manage_PickupID_Records).Pickups, CType(window, Manage_PickupID_Records).Btn_Close))
+        ElseIf TypeOf window Is Pre_Flight_Pickups_1_Run OrElse TypeOf window Is Pre_Flight_Students_1_Run OrElse TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sign_In_Out_Load_Now Then
             ' it closes itself once the list is built
         Else
             Return False

@@ -85,6 +85,28 @@ Module Venue_Steps
 
     Private Exclusion As String
 
+    ''' <summary>Venue reports: the report that the input line names is chosen in the area's report tree and run with Process.</summary>
+    Public Sub Report()
+        Dim form = Opened(Of A_Venue_Booking)()
+        form.Report_tree.Handle.ToString() ' the tree's window, as its tab makes it when shown (Mono raises AfterSelect only for a tree with one)
+        form.Report_tree.SelectedNode = form.Report_tree.Nodes.Cast(Of TreeNode).SelectMany(Function(f) f.Nodes.Cast(Of TreeNode)).First(Function(n) n.Text = Input(0))
+        Say("REPORT " & form.Report_tree.SelectedNode.Name & " process " & form.ToolStripButton_Process.Enabled)
+        form.ToolStripButton_Process.PerformClick()
+        Pump(3)
+    End Sub
+
+    ''' <summary>The report's options: Process first with no room ticked (the code refuses), then with every room.</summary>
+    Private Sub Options(form As All_Venue_Pre_Flight)
+        For i As Integer = 0 To form.Room_list.Items.Count - 1
+            form.Room_list.SetItemChecked(i, False)
+        Next
+        Class_Steps.Press(form.btn_Process)
+        For i As Integer = 0 To form.Room_list.Items.Count - 1
+            form.Room_list.SetItemChecked(i, True)
+        Next
+        Class_Steps.Press(form.btn_Process)
+    End Sub
+
     ''' <summary>The exclusion period (from~to) added in the Exclusion window.</summary>
     Private Sub Exclude(form As Make_Booking_Exclusion)
         Dim p = Exclusion.Split("~"c)
@@ -101,6 +123,8 @@ Module Venue_Steps
             window.BeginInvoke(New MethodInvoker(Sub() Booking(CType(window, Make_Booking))))
         ElseIf TypeOf window Is Make_Booking_Exclusion Then
             window.BeginInvoke(New MethodInvoker(Sub() Exclude(CType(window, Make_Booking_Exclusion))))
+        ElseIf TypeOf window Is All_Venue_Pre_Flight Then
+            Class_Steps.Later(window, Sub() Options(CType(window, All_Venue_Pre_Flight)))
         ElseIf TypeOf window Is Make_Booking_Conflict Then
             Dim c = CType(window, Make_Booking_Conflict)
             window.BeginInvoke(New MethodInvoker(Sub()
