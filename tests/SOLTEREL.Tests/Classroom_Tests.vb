@@ -91,6 +91,15 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub A_family_check_list_from_Create_Reports_lists_each_family()
+        Using run = Report_Tests.Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            Dim output As String = run.Run(9, "create", "Check List 1")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("PAGE 1: Check List 1|Brown|Ann|Smith|John|Smith|Mary|Page: 1", output)
+        End Using
+    End Sub
+
     ''' <summary>Mary (and Tom, where the Browns are there) linked to Juniors with John (Ann) to pick them up, as Create Link leaves them; John's PIN is 4321, Ann's 8765.</summary>
     Private Shared Sub Linked(run As Areas_Run)
         run.Execute("INSERT INTO [tbl_sign_department] ([Department_id], [Department], [Admin_password]) VALUES (1, 'Sunday School', '1234')")

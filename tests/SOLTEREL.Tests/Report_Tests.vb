@@ -6,7 +6,7 @@ Imports SOLTEREL
 ''' </summary>
 Public Class Report_Tests
 
-    Private Shared Function Families(ParamArray given As String()()) As Areas_Run
+    Friend Shared Function Families(ParamArray given As String()()) As Areas_Run
         Dim run As New Areas_Run(given)
         For Each folder In {"Training/custom/Export", "Training/letter", "Local_settings/Custom_Templates"}
             Directory.CreateDirectory(run.Data & folder)

@@ -76,6 +76,16 @@ Public Class Venue_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub The_month_display_shows_each_booking_on_its_day()
+        Using run As New Areas_Run({"Smith", "John"})
+            Two_Bookings(run)
+            Dim output As String = run.Run(44, "month", "2027-03")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("MONTH 2027-03 Data11: 1 Booking +Start 10:00am +Finish 12:00pm\|Data18: 1 Booking +Start 06:00pm +Finish 08:00pm\r?\n", output)
+        End Using
+    End Sub
+
     ''' <summary>Main Hall with rooms Hall A and Hall B, booked for a Wedding on 10 March 2027 and a Choir on 17 March.</summary>
     Private Shared Sub Two_Bookings(run As Areas_Run)
         run.Execute("INSERT INTO [tbl_venue_project_setup] ([Venue_project_id], [Venue_project_Name]) VALUES (1, 'Main Hall')")

@@ -30,6 +30,7 @@ Module Area_Steps
             Case "saved" : Report_Steps.View_Saved(job(2))
             Case "venues" : Venue_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(47)
             Case "book" : Venue_Steps.Input = job.Skip(2).ToArray() : Venue_Steps.Area()
+            Case "month" : Venue_Steps.Input = job.Skip(2).ToArray() : Opened(Of A_Venue_Booking)().Tool_Display.PerformClick()
             Case "vreport" : Venue_Steps.Input = job.Skip(2).ToArray() : Venue_Steps.Report()
             Case "classsetup" : Class_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(52)
             Case "signin" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripButton_Sign_In_Out.PerformClick()

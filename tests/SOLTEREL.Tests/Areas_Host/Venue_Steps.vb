@@ -95,6 +95,15 @@ Module Venue_Steps
         Pump(3)
     End Sub
 
+    ''' <summary>Month display: the month of the input line (yyyy-MM) chosen; prints each day's cell that shows bookings, then closes.</summary>
+    Private Sub Month(form As Venue_Month_Display)
+        form.Chosen_Date_From.Value = Date.ParseExact(Input(0), "yyyy-MM", Nothing)
+        Pump(3)
+        Dim cells = Enumerable.Range(1, 42).SelectMany(Function(i) form.Controls.Find("Data" & i, True))
+        Say("MONTH " & form.Chosen_Date_From.Value.ToString("yyyy-MM") & " " & String.Join("|", cells.Where(Function(c) c.Text.Trim() <> "").Select(Function(c) c.Name & ": " & c.Text.Replace(vbCr, " ").Replace(vbLf, " ").Trim())))
+        form.Close()
+    End Sub
+
     ''' <summary>The report's options: Process first with no room ticked (the code refuses), then with every room.</summary>
     Private Sub Options(form As All_Venue_Pre_Flight)
         For i As Integer = 0 To form.Room_list.Items.Count - 1
@@ -123,6 +132,8 @@ Module Venue_Steps
             window.BeginInvoke(New MethodInvoker(Sub() Booking(CType(window, Make_Booking))))
         ElseIf TypeOf window Is Make_Booking_Exclusion Then
             window.BeginInvoke(New MethodInvoker(Sub() Exclude(CType(window, Make_Booking_Exclusion))))
+        ElseIf TypeOf window Is Venue_Month_Display Then ' once its Shown has built the current month
+            Class_Steps.Later(window, Sub() Month(CType(window, Venue_Month_Display)))
         ElseIf TypeOf window Is All_Venue_Pre_Flight Then
             Class_Steps.Later(window, Sub() Options(CType(window, All_Venue_Pre_Flight)))
         ElseIf TypeOf window Is Make_Booking_Conflict Then
