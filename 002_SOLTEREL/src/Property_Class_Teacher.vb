@@ -9,7 +9,7 @@ Public Class Property_Class_Teacher
 
 
     Private Sub Main_Menu_Class_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
     Sub New()
         Call Scale_Mode_Auto_Set(Me)

@@ -81,13 +81,13 @@ Public Class Classroom_Tests
     End Sub
 
     <Fact>
-    Public Sub Two_people_are_made_teachers()
+    Public Sub Two_people_are_made_teachers_of_a_class()
         Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann", "Tom"})
             Linked(run)
             Dim output As String = run.Run(51, "teachers", "Smith John", "Brown Ann")
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("MESSAGE Please select the person who is to become a teacher", output)
-            Assert.Equal({"1", "3"}, run.Query("SELECT [person_id] FROM [tbl_Sign_Teacher] ORDER BY [person_id]").Select(Function(r) CStr(r(0))))
+            Assert.Equal({"1 1", "3 1"}, run.Query("SELECT t.[person_id], c.[Class_id] FROM [tbl_Sign_Teacher] AS t LEFT JOIN [Tbl_Sign_Teacher_Class] AS c ON t.[Teacher_Id] = c.[Teacher_Id] ORDER BY t.[person_id]").Select(Function(r) r(0) & " " & r(1)))
         End Using
     End Sub
 

@@ -6065,6 +6065,7 @@ CREATE VIEW [qry_search_names] AS
         t0.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
         t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Surname_ID] AS [surname_id],
         t1.[Surname] AS [surname],
         t2.[middle_name] AS [middle_name],

@@ -121,7 +121,7 @@ Module Class_Steps
         Pump(3)
     End Sub
 
-    ''' <summary>Create a Teacher, once for each input line (a person's name as listed); the first time Create is pressed with no one chosen (the code refuses).</summary>
+    ''' <summary>Create a Teacher, once for each input line (a person's name as listed; the first time Create is pressed with no one chosen, which the code refuses); in the teacher's properties, Classes links the teacher to a class.</summary>
     Public Sub Teachers()
         For Each name In Input
             Dim wait As New Timer With {.Interval = 300} ' the window is shown again for each (the host answers a window once)
@@ -145,6 +145,14 @@ Module Class_Steps
         teachers_made += 1
         Say("TEACHER " & form.People.Text)
         Press(form.btn_Create)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel
+    End Sub
+
+    ''' <summary>The new teacher's classes: the first class of the list ticked, then Close, which saves.</summary>
+    Private Sub Teacher_Classes(form As Property_Class_Teacher)
+        form.Class_Attach.SetItemChecked(0, True)
+        Say("CLASSES " & form.pickup_label.Text & ": " & String.Join("|", form.Class_Attach.CheckedItems.Cast(Of Object)))
+        Press(form.Btn_Close)
         If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel
     End Sub
 
@@ -223,9 +231,12 @@ Module Class_Steps
         ElseIf TypeOf window Is Property_Teacher_Add Then ' the Teachers step answers each showing
         ElseIf TypeOf window Is Property_Teacher_Edit Then
             Later(window, Sub()
+                              Press(CType(window, Property_Teacher_Edit).Btn_Class)
                               Press(CType(window, Property_Teacher_Edit).Btn_Close)
                               If Not window.IsDisposed Then window.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
                           End Sub)
+        ElseIf TypeOf window Is Property_Class_Teacher Then
+            Later(window, Sub() Teacher_Classes(CType(window, Property_Class_Teacher)))
         ElseIf TypeOf window Is Sign_Admin_Password Then
             Later(window, Sub() Password(CType(window, Sign_Admin_Password)))
         ElseIf TypeOf window Is Pre_Flight_Class2_Common Then
