@@ -5,6 +5,9 @@ Public Class Email_Tests
     Private Shared Function Choir() As Areas_Run
         Dim run As New Areas_Run({"Smith", "John", "Mary"}, {"Jones", "Bob"})
         Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the letters' folder as the email windows spell it (start.sh links it)
+        For Each family In {"1, 'Smith'", "2, 'Jones'"} ' the families the master table lists (no privacy condition)
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Condition]) VALUES (" & family & ", 0)")
+        Next
         run.Execute("INSERT INTO [tbl_group_setup] ([Group_Id], [group1]) VALUES (1, 'Choir')")
         For Each member In {New Object() {2, 1, "mary@church.test", "0411 111 111"}, New Object() {3, 2, "bob@church.test", "0422 222 222"}}
             run.Execute("INSERT INTO [tbl_group] ([Group_ID], [Person_ID], [surname_id]) VALUES (1, ?, ?)", member(0), member(1))
@@ -30,6 +33,30 @@ Public Class Email_Tests
             Assert.Contains("ROW True|Personal Mobile|Jones|Bob|0422 222 222", output)
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Email Manager: the people with addresses loaded, a message without a subject refused, then one email a person queued
+    ''' where 006 sends it, with [Given] merged and the attachment carried.
+    ''' </summary>
+    <Fact>
+    Public Sub Email_manager_queues_a_merged_email_with_its_attachment_for_each_person()
+        Using run = Choir()
+            Directory.CreateDirectory(run.Data & "Local_settings/Email_Queue/Email_To_Send") ' the installation's email queue and history folders
+            Directory.CreateDirectory(run.Data & "Training/email_history")
+            IO.File.WriteAllText(run.Root & "roster.txt", "June roster")
+            Using setup As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & run.App & "master/SOLTEREL_Global.Pas")
+                setup.Open()
+                Using command As New OleDb.OleDbCommand("UPDATE [tbl_email_setup] SET [SMTP] = '127.0.0.1', [Port] = 25, [Email_Address] = 'office@church.test', [Your_Name] = 'Church Office', [Server_Authentication] = '0', [Auto_Port_SSL] = '0'", setup)
+                    command.ExecuteNonQuery()
+                End Using
+            End Using
+            Dim output As String = run.Run(0, "email manager", "Choir news", "Dear [Given], see the roster.", run.Root & "roster.txt")
+            Assert.Contains("MESSAGE Please enter a subject for this email before sending it.", output)
+            Assert.Contains("QUEUED Mary Smith <mary@church.test>|Choir news|Dear Mary, see the roster.|roster.txt June roster", output)
+            Assert.Contains("QUEUED Bob Jones <bob@church.test>|Choir news|Dear Bob, see the roster.|roster.txt June roster", output)
+            Assert.DoesNotContain("ERROR", output)
         End Using
     End Sub
 End Class

@@ -37,6 +37,7 @@ Module Area_Steps
             Case "sms" : Sms(job)
             Case "group email" : Email_Steps.Group("btn_group_email_Click")
             Case "group sms" : Email_Steps.Group("btn_group_sms_Click")
+            Case "email manager" : Email_Steps.Manager(job)
         End Select
     End Sub
 

@@ -2,6 +2,42 @@ Imports SOLTEREL
 
 ''' <summary>Issue 23's email jobs (the flexible email window of the main window's groups panel), worked after 002's start.</summary>
 Module Email_Steps
+    Private attachment As String
+
+    ''' <summary>
+    ''' Email Manager (main-menu entry 11): loads everyone one person a line, creates once with no subject (refused), then
+    ''' with the subject (job line 3), the text (line 4) and the attachment (line 5, chosen in the file dialog) queued
+    ''' for 006 (Create only); prints each queued email as 006 reads it.
+    ''' </summary>
+    Public Sub Manager(job As String())
+        Messages_Steps.Menu_Entry(11)
+        Pump(10)
+        Dim form = Opened(Of A_Main_Email_control)()
+        Dim field = Function(name As String) form.Controls.Find(name, True)(0)
+        CType(field("Mode_Family"), RadioButton).Checked = True ' a person a line, chosen as a user clicks it
+        CType(field("mode_individual"), RadioButton).Checked = True
+        Press(form, "ToolStripButton_Load_Click")
+        For Each row As DataGridViewRow In CType(field("Email_List"), DataGridView).Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow)
+            Say("ROW " & String.Join("|", row.Cells.Cast(Of DataGridViewCell).Take(5).Select(Function(c) c.Value)))
+        Next
+        CType(field("Item_list"), ListBox).SelectedIndex = 1 ' the Compose Email page
+        field("Email_Text").Text = job(3)
+        Press(form, "Create_only_Click")
+        field("Subject").Text = job(2)
+        attachment = job(4)
+        Press(form, "bnt_Attachment_Click")
+        Press(form, "Create_only_Click")
+        For Each file In IO.Directory.GetFiles(Email_To_Send_Path, "*.Qml").OrderBy(Function(f) f)
+            Dim mail As New MailBee.Mime.MailMessage
+            mail.LoadMessage(file)
+            Say("QUEUED " & mail.To.AsString & "|" & mail.Subject & "|" & mail.BodyPlainText.Trim() & "|" & String.Join(",", mail.Attachments.Select(Function(a) a.Filename & " " & Text.Encoding.UTF8.GetString(a.Data))))
+        Next
+    End Sub
+
+    Private Sub Press(form As Form, handler As String)
+        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
+        Pump(3)
+    End Sub
     ''' <summary>
     ''' The main window's groups panel: the first group of "Individual Group" chosen and its Email (or SMS) button
     ''' pressed, as a user does; the flexible window it opens is worked by Flexible.
@@ -43,6 +79,12 @@ Module Email_Steps
 
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Email_Load_Progress OrElse TypeOf window Is Email_Create Then Return True
+        If window.GetType().Name = "DialogForm" AndAlso attachment IsNot Nothing Then ' the file dialog: the file name typed, then Open
+            window.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = attachment
+            Dim open = window.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open")
+            window.BeginInvoke(New MethodInvoker(Sub() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(open, {EventArgs.Empty})))
+            Return True
+        End If
         If TypeOf window Is B_Flexible_Email_Control OrElse TypeOf window Is B_Flexible_Sms_Control Then
             If In_Event(window, "_Load") Then ' answered while it loads: worked once its Shown has loaded the people
                 AddHandler window.Shown, Sub() window.BeginInvoke(New MethodInvoker(Sub() Flexible(window)))
