@@ -57,6 +57,7 @@ Module Area_Steps
             Case "dashboard" : Toolbar_Steps.Dashboard_Figures()
             Case "help" : Toolbar_Steps.Help()
             Case "print" : Report_Steps.Create(job(2))
+            Case "email manager" : Email_Steps.Manager(job)
         End Select
     End Sub
 
