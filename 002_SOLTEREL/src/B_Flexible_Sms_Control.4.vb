@@ -506,6 +506,7 @@ Partial Public Class B_Flexible_Sms_Control
             btn_untag.Enabled = False
             btn_edit.Enabled = False
             Tag_Amount.Text = "0"
+            If Sms_Mode = 3 Then load_in_family_sms()
             Item_list.SelectedIndex = 0
         Catch ex As Exception
             err("SMS Load", ex, "", 0)
@@ -523,6 +524,34 @@ Partial Public Class B_Flexible_Sms_Control
         Sms_List.DataSource = Nothing
         Sms_List.DataMember = Nothing
         Global_Table.Columns.Clear()
+    End Sub
+
+    ''' <summary>
+    ''' Sms_Mode 3, a family file (pass2 the Surname_ID, PassA its name), as the e-mail window's
+    ''' load_in_family_email: the family's Family Mobile and each person's Personal Mobile, in the
+    ''' person layout of Sms_Load_Progress (15 columns, the number in column 4) that Sms_Create reads.
+    ''' Individual_SMS_ID above 0 keeps only that person's row.
+    ''' </summary>
+    Private Sub load_in_family_sms()
+        ToolStripButton_Load.Visible = False
+        Text = If(Individual_SMS_ID = 0, "SMS for the '" & PassA & "' family", PassA)
+        If Individual_SMS_ID > 0 Then Sms_Text.Text = Individual_SMS_Message
+        Sms_List.Columns.Clear()
+        Sms_List.Columns.Add(New DataGridViewCheckBoxColumn(False) With {.HeaderText = "Send", .Width = 50})
+        For Each column As String In New String() {"Type", "Surname", "Given", "Phone Number", "Family ID", "Person ID", "Forced List", "Forced Person", "Birth Date", "Age", "ScheduleDateTime", "ScheduleDate", "ScheduleTime", "Scheduledate_time_display"}
+            Sms_List.Columns(Sms_List.Columns.Add(column, column)).Visible = Sms_List.ColumnCount <= 5
+        Next
+        Dim command As New OleDb.OleDbCommand("SELECT * FROM [qry_sms_main_menu_group] WHERE [Surname_ID]=?;", adoconnection)
+        command.Parameters.AddWithValue("@Surname_ID", pass2)
+        Dtset_S_V = New DataSet ' read back through ViewSV, as OpenSV fills it
+        MaxRowSV = New OleDb.OleDbDataAdapter(command).Fill(Dtset_S_V, "QRY_1") - 1
+        If MaxRowSV > -1 AndAlso Individual_SMS_ID = 0 AndAlso Len(ViewSV("family_Mobile", 0)) > 0 Then Sms_List.Rows.Add(False, "Family Mobile", ViewSV("Surname", 0) & " Family", "", ViewSV("family_Mobile", 0), pass2, ViewSV("Person_ID", 0))
+        For x = 0 To MaxRowSV
+            If (Individual_SMS_ID <= 0 Or ViewSV("Person_ID", x) = Individual_SMS_ID) AndAlso Len(ViewSV("Mobile_Phone", x)) > 0 Then Sms_List.Rows.Add(False, "Personal Mobile", ViewSV("Surname", x), ViewSV("Name", x), ViewSV("Mobile_Phone", x), pass2, ViewSV("Person_ID", x))
+        Next
+        Sms_List.Enabled = Sms_List.RowCount > 0
+        btn_tag.Enabled = Sms_List.Enabled
+        btn_untag.Enabled = Sms_List.Enabled
     End Sub
 
 End Class

@@ -17,7 +17,7 @@ Public Class Main_Window_Tests
         Assert.Contains("MESSAGE Please select the family you wish to send a SMS message to.", output)
         Assert.Contains("MAP 2:  5 Lake Rd", output)
         Assert.Contains("EMAIL Email for the 'Brown Ann' family: Personal Email Brown Ann ann@church.test", output)
-        Assert.Contains(vbLf & "SMS ", output) ' the SMS window opened on Ann's family (Sms_Mode 3: it lists no numbers by itself)
+        Assert.Contains("SMS SMS for the 'Brown Ann' family: Family Mobile Brown Family  0400999888|Personal Mobile Brown Ann 0400111222", output)
         Assert.Contains("REPORT Brown Ann 2", output)
         Assert.Contains("EDIT new family file 1 ''", output) ' Edit starts the Editor on a new family file
         Assert.Contains("OPENED Brown|Ann", output)
@@ -25,10 +25,10 @@ Public Class Main_Window_Tests
         Directory.Delete(root, True)
     End Sub
 
-    ''' <summary>The Smiths asked for privacy (condition 1); Ann Brown is active, with an email address and a mobile. Email and SMS with no family chosen, then each button on Ann's family.</summary>
+    ''' <summary>The Smiths asked for privacy (condition 1); Ann Brown is active, with an email address and a mobile, and a family mobile. Email and SMS with no family chosen, then each button on Ann's family.</summary>
     Public Shared Sub Address_Book_Job(menu As MainMenu)
         Families_Tests.Query("UPDATE [tbl_surname] SET [Condition] = 1 WHERE [Surname_ID] = 1")
-        Families_Tests.Query("UPDATE [tbl_address] SET [res_street] = '5 Lake Rd' WHERE [surname_id] = 2")
+        Families_Tests.Query("UPDATE [tbl_address] SET [res_street] = '5 Lake Rd', [family_Mobile] = '0400999888' WHERE [surname_id] = 2")
         Families_Tests.Query("UPDATE [tbl_personal_details] SET [Personal_Email] = 'ann@church.test', [Mobile_Phone] = '0400111222', [Surname_id] = 2 WHERE [Person_ID] = 3")
         Directory.CreateDirectory(Custom_Letter_Path) ' the letters folder the installation lays out
         Start_Host.Start_Host.Job_Answer =
