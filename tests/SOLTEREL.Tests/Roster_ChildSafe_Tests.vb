@@ -155,6 +155,20 @@ Public Class Roster_ChildSafe_Tests
     End Sub
 
     <Fact>
+    Public Sub The_absence_report_prints_the_absences_of_each_absent_person_under_their_duty()
+        Using run = Roster_Run()
+            run.Execute("INSERT INTO [tbl_roster_absence] ([Roster_people_id], [absent_from], [absent_to]) VALUES (12, ?, ?)", New Date(2027, 1, 1), New Date(2027, 1, 5))
+            run.Execute("INSERT INTO [tbl_roster_absence] ([Roster_people_id], [absent_from], [absent_to]) VALUES (13, ?, ?)", New Date(2027, 2, 1), New Date(2027, 2, 7))
+            Dim output As String = run.Run(6, "reports", "Absence")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("MESSAGE Please choose a Duty before continuing", output)
+            Assert.Contains("PREFLIGHT Sunday Service \ Welcomers", output)
+            Assert.Matches("PAGE 1 Roster Absence Report\|Brown\|Ann\|Sunday Service \\ Welcomers\|Not Available between \S*2027 to \S*2027,\|Smith\|Mary\|Sunday Service \\ Welcomers\|Not Available between \S*2027 to \S*2027,\|Page: 1\r?\n", output) ' John, with no absence, left out
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub A_comment_and_a_date_memo_are_saved_and_loaded_back_a_comment_without_a_date_refused()
         Using run = Roster_Run()
             Dim output As String = run.Run(6, "notes", "Bring the keys", "Hall booked till noon")

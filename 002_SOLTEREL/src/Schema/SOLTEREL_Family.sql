@@ -5269,8 +5269,11 @@ CREATE VIEW [qry_roster_absence_report] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[absent_from] AS [absent_from],
         t0.[absent_to] AS [absent_to],
-        t0.[person_id] AS [person_id]
-    FROM [tbl_roster_absence] AS t0;
+        t1.[person_id] AS [person_id],
+        t1.[duty_id] AS [duty_id],
+        t2.[duty] AS [duty],
+        t2.[Roster_Project_id] AS [roster_project_id]
+    FROM (([tbl_roster_absence] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id]) LEFT JOIN [tbl_roster_duty] AS t2 ON t1.[duty_id] = t2.[Duty_Id]);
 
 CREATE VIEW [qry_roster_association_get_people1] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5375,6 +5378,9 @@ CREATE VIEW [qry_roster_availability_report_person] AS
         t0.[every_Wednesday] AS [every_Wednesday],
         t0.[every_week] AS [every_week],
         t0.[person_id] AS [person_id],
+        t0.[Roster_people_id] AS [Roster_people_id],
+        t0.[duty_id] AS [duty_id],
+        t1.[Roster_Project_id] AS [roster_project_id],
         t2.[Roster_Project] AS [Roster_Project]
     FROM (([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]);
 
@@ -5942,6 +5948,12 @@ CREATE VIEW [qry_roster_report_availability_people] AS
         t0.[duty_id] AS [duty_id],
         t1.[duty] AS [duty],
         t1.[Roster_Project_id] AS [roster_project_id],
+        t0.[absent_1st] AS [absent_1st],
+        t0.[absent_2nd] AS [absent_2nd],
+        t0.[absent_3rd] AS [absent_3rd],
+        t0.[absent_4th] AS [absent_4th],
+        t0.[absent_5th] AS [absent_5th],
+        t0.[every_start] AS [every_start],
         t2.[Name] AS [name],
         t2.[preferred_name] AS [preferred_name],
         t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],

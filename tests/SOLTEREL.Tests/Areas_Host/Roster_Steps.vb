@@ -71,7 +71,7 @@ Module Roster_Steps
         If TypeOf window Is Email_Reminder_Create Then Return True ' it makes the emails in its Shown event and closes itself
         If TypeOf window Is Email_Reminder Then window.BeginInvoke(New MethodInvoker(Sub() Reminder(CType(window, Email_Reminder)))) : Return True
         If TypeOf window Is Pre_Flight_Create_Roster Then Return True ' it builds the roster in its Shown event and closes itself
-        If TypeOf window Is Pre_Flight_Roster_Church OrElse TypeOf window Is Preflight_Expired_Events Then window.BeginInvoke(New MethodInvoker(Sub() Pre_Flight(window))) : Return True
+        If TypeOf window Is Pre_Flight_Roster_Church OrElse TypeOf window Is Preflight_Expired_Events OrElse TypeOf window Is Pre_Flight_Event_Duty Then window.BeginInvoke(New MethodInvoker(Sub() Pre_Flight(window))) : Return True
         If TypeOf window Is Roster_Comment Then
             Dim comment = CType(window, Roster_Comment)
             window.BeginInvoke(New MethodInvoker(Sub()
@@ -145,7 +145,9 @@ Module Roster_Steps
     ''' <summary>
     ''' The pre-flight options of a report: Process pressed first with nothing chosen (the dialog refuses), then the
     ''' first event, every duty and the whole date range (Church Roster), or the first compliance and event with
-    ''' the days emptied, then those of the option line (Expiring Events), and Process pressed again.
+    ''' the days emptied, then those of the option line (Expiring Events), and Process pressed again. The event and
+    ''' duty options (Absence ...): the first event ticked, its duties untagged and Process pressed (refused), then
+    ''' the duties tagged again.
     ''' </summary>
     Private Sub Pre_Flight(window As Form)
         Dim process = Sub() Press(window.Controls.Find("btn_Process", True)(0))
@@ -168,6 +170,13 @@ Module Roster_Steps
             church.start.SelectedIndex = 0
             church.Finish.SelectedIndex = church.Finish.Items.Count - 1
             Say("PREFLIGHT " & String.Join("|", church.Duty.Items.Cast(Of Object)) & " / " & String.Join("|", church.start.Items.Cast(Of Object)))
+        ElseIf TypeOf window Is Pre_Flight_Event_Duty Then
+            Dim event_duty = CType(window, Pre_Flight_Event_Duty)
+            event_duty.Project.SetItemChecked(0, True) ' ticks the event's duties too
+            Press(event_duty.btn_untag)
+            process()
+            Press(event_duty.Btn_Tag)
+            Say("PREFLIGHT " & String.Join("|", event_duty.Duty.Items.Cast(Of Object)))
         Else
             Dim expired = CType(window, Preflight_Expired_Events)
             expired.Project.SelectedIndex = 0
