@@ -296,10 +296,10 @@ Public Class Asset_Load
 
             End Try
 
-            ' pass1 is 0 on Load and -1 on Cancel. The form is hidden, not closed, so its instance
-            ' and selections stay for the next showing.
+            ' pass1 is 0 on Load and -1 on Cancel. Closing a modal dialog keeps its instance and
+            ' selections for the next showing.
             pass1 = 0
-            Me.Hide()
+            Me.Close()
 
         Catch ex As Exception
             st = ""
@@ -309,7 +309,7 @@ Public Class Asset_Load
 
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         pass1 = -1
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub Load_Borrow_Return_Shown(sender As Object, e As EventArgs) Handles Me.Shown

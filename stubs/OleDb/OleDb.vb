@@ -215,7 +215,16 @@ Public Module OleDb
         Protected Overrides Function ExecuteDbDataReader(behavior As CommandBehavior) As DbDataReader
             Dim c As SqliteCommand = Build()
             Dim closeConnection As Boolean = (behavior And CommandBehavior.CloseConnection) <> 0
-            Return New OleDbDataReader(c.ExecuteReader(behavior And Not CommandBehavior.CloseConnection), c, If(closeConnection, _connection, Nothing))
+            Dim inner As SqliteDataReader
+            Try
+                inner = c.ExecuteReader(behavior And Not CommandBehavior.CloseConnection)
+            Catch ex As SqliteException When Text.RegularExpressions.Regex.IsMatch(ex.Message, "no such column: \w+\.")
+                ' Jet finds a field named with its table (tbl.field) through a saved query over that table: the field alone here.
+                Dim table As String = Text.RegularExpressions.Regex.Match(ex.Message, "no such column: (\w+)\.").Groups(1).Value
+                c.CommandText = Text.RegularExpressions.Regex.Replace(c.CommandText, "\b" & table & "\.", "", Text.RegularExpressions.RegexOptions.IgnoreCase)
+                inner = c.ExecuteReader(behavior And Not CommandBehavior.CloseConnection)
+            End Try
+            Return New OleDbDataReader(inner, c, If(closeConnection, _connection, Nothing))
         End Function
 
         ''' <summary>The SQLite command for this one: the SQL translated, and the parameters bound by position (as OLE DB
