@@ -16,6 +16,21 @@ Public Class Email_Tests
         Return run
     End Function
 
+    ''' <summary>The installation's email queue and history folders, the sender's settings and an attachment (roster.txt).</summary>
+    Private Shared Sub Email_Setup(run As Areas_Run)
+        For Each folder In {"Email_To_Send", "Email_Current_Edit"}
+            Directory.CreateDirectory(run.Data & "Local_settings/Email_Queue/" & folder)
+        Next
+        Directory.CreateDirectory(run.Data & "Training/email_history")
+        IO.File.WriteAllText(run.Root & "roster.txt", "June roster")
+        Using setup As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & run.App & "master/SOLTEREL_Global.Pas")
+            setup.Open()
+            Using command As New OleDb.OleDbCommand("UPDATE [tbl_email_setup] SET [SMTP] = '127.0.0.1', [Port] = 25, [Email_Address] = 'office@church.test', [Your_Name] = 'Church Office', [Server_Authentication] = '0', [Auto_Port_SSL] = '0'", setup)
+                command.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The main window's groups panel hands the chosen group to the flexible email and SMS windows (issue 11: they open
     ''' without error), which load its people as they open: a line a person with the address or mobile found for each.
@@ -43,19 +58,29 @@ Public Class Email_Tests
     <Fact>
     Public Sub Email_manager_queues_a_merged_email_with_its_attachment_for_each_person()
         Using run = Choir()
-            Directory.CreateDirectory(run.Data & "Local_settings/Email_Queue/Email_To_Send") ' the installation's email queue and history folders
-            Directory.CreateDirectory(run.Data & "Training/email_history")
-            IO.File.WriteAllText(run.Root & "roster.txt", "June roster")
-            Using setup As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & run.App & "master/SOLTEREL_Global.Pas")
-                setup.Open()
-                Using command As New OleDb.OleDbCommand("UPDATE [tbl_email_setup] SET [SMTP] = '127.0.0.1', [Port] = 25, [Email_Address] = 'office@church.test', [Your_Name] = 'Church Office', [Server_Authentication] = '0', [Auto_Port_SSL] = '0'", setup)
-                    command.ExecuteNonQuery()
-                End Using
-            End Using
+            Email_Setup(run)
             Dim output As String = run.Run(0, "email manager", "Choir news", "Dear [Given], see the roster.", run.Root & "roster.txt")
             Assert.Contains("MESSAGE Please enter a subject for this email before sending it.", output)
             Assert.Contains("QUEUED Mary Smith <mary@church.test>|Choir news|Dear Mary, see the roster.|roster.txt June roster", output)
             Assert.Contains("QUEUED Bob Jones <bob@church.test>|Choir news|Dear Bob, see the roster.|roster.txt June roster", output)
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Email Signature Designer (entry 48): a signature saved under a name (an empty name refused first), set as the
+    ''' default in the Email Manager, then carried at the end of each person's queued email.
+    ''' </summary>
+    <Fact>
+    Public Sub A_saved_default_signature_ends_each_queued_email()
+        Using run = Choir()
+            Email_Setup(run)
+            Dim output As String = run.Run(48, "signature", "Pastor", "Rev. Ann Lee, St Mark's", "Choir news", "Dear [Given], see the roster.", run.Root & "roster.txt")
+            Assert.Contains("MESSAGE Please enter the file name to save this Signature document under.", output)
+            Assert.Contains("SAVED Pastor.Eso | ", output)
+            Assert.Contains("DEFAULT Pastor", output)
+            Assert.Matches("QUEUED Mary Smith <mary@church.test>\|Choir news\|Dear Mary, see the roster\.\s*Rev\. Ann Lee, St Mark's\|", output)
+            Assert.Matches("QUEUED Bob Jones <bob@church.test>\|Choir news\|Dear Bob, see the roster\.\s*Rev\. Ann Lee, St Mark's\|", output)
             Assert.DoesNotContain("ERROR", output)
         End Using
     End Sub

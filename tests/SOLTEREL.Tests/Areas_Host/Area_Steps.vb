@@ -58,6 +58,7 @@ Module Area_Steps
             Case "help" : Toolbar_Steps.Help()
             Case "print" : Report_Steps.Create(job(2))
             Case "email manager" : Email_Steps.Manager(job)
+            Case "signature" : Signature_Steps.Design(job)
         End Select
     End Sub
 
@@ -70,6 +71,7 @@ Module Area_Steps
         If Venue_Steps.Answer(window) OrElse Class_Steps.Answer(window) Then Return True
         If Working(window) Then Return True
         If Email_Steps.Answer(window) Then Return True
+        If Signature_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True
