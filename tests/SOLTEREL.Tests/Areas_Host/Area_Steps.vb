@@ -59,6 +59,7 @@ Module Area_Steps
             Case "print" : Report_Steps.Create(job(2))
             Case "email manager" : Email_Steps.Manager(job)
             Case "assets" : Asset_Steps.Manage(job.Skip(2).ToArray())
+            Case "signature" : Signature_Steps.Design(job)
         End Select
     End Sub
 
@@ -71,6 +72,7 @@ Module Area_Steps
         If Venue_Steps.Answer(window) OrElse Class_Steps.Answer(window) Then Return True
         If Working(window) Then Return True
         If Email_Steps.Answer(window) Then Return True
+        If Signature_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))
             Return True
