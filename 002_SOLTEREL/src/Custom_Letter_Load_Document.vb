@@ -6,7 +6,7 @@ Public Class Custom_Letter_Load_Document
 
         ' Disposing on every close makes each instance single-use; results go back only through
         ' pass1 and PassA, not this form's controls.
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
 
     End Sub
 

@@ -2,7 +2,7 @@ Imports System.IO
 Public Class Custom_Letter_Save
     Dim save_mode As Integer
     Private Sub Custom_save_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
     Public Sub New()
         Common_Scaling.Scale_Mode_Auto_Set(Me)

@@ -1,0 +1,53 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 23: the Custom Letter Writer (main-menu entry 23): a letter typed with a merge field, saved under a name, a new
+''' letter begun, then the saved one reopened.
+''' </summary>
+Module Letter_Steps
+    Private name As String
+
+    ''' <summary>A menu item's click as the user gives it (the menu is not shown under Xvfb).</summary>
+    Private Sub Click(item As ToolStripItem)
+        GetType(ToolStripItem).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Input: the letter's text before its merge field ([Primary_Adult_Name], from the field menu), then the name saved under.</summary>
+    Public Sub Write(input As String())
+        name = input(1)
+        Dim form = Opened(Of Custom_Letter)()
+        Dim letter = CType(form.Controls.Find("Custom_Text", True)(0), RichTextBox) ' the editor (a private field of the form)
+        letter.Text = input(0)
+        letter.SelectionStart = letter.Text.Length
+        Click(form.ContextMenu_Images_Copy)
+        Click(form.Custom_Save_Record)
+        Pump(2)
+        Say("SAVED " & form.Text)
+        Click(form.ToolStripButton_New)
+        Say("NEW '" & letter.Text & "'")
+        Click(form.ToolStripButton_open)
+        Pump(2)
+        Say("OPENED " & form.Text & " | " & letter.Text)
+    End Sub
+
+    ''' <summary>The letter's dialogs: the name typed and saved, the letter chosen and retrieved.</summary>
+    Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Custom_Letter_Save Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim save = CType(window, Custom_Letter_Save)
+                                                     save.File_name.Text = name
+                                                     Registry_Steps.Press(save.btn_save)
+                                                 End Sub))
+        ElseIf TypeOf window Is Custom_Letter_Load_Document Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim load = CType(window, Custom_Letter_Load_Document)
+                                                     Say("LETTERS " & String.Join("|", load.Available_Records.Items.Cast(Of Object)))
+                                                     load.Available_Records.SelectedItem = name
+                                                     Registry_Steps.Press(load.btn_Retrieve)
+                                                 End Sub))
+        Else
+            Return False
+        End If
+        Return True
+    End Function
+End Module
