@@ -60,6 +60,7 @@ Module Area_Steps
             Case "email manager" : Email_Steps.Manager(job)
             Case "assets" : Asset_Steps.Manage(job.Skip(2).ToArray())
             Case "signature" : Signature_Steps.Design(job)
+            Case "letter" : Letter_Steps.Write(job.Skip(2).ToArray())
         End Select
     End Sub
 
@@ -81,6 +82,7 @@ Module Area_Steps
         If Roster_Steps.Answer(window) Then Return True
         If Toolbar_Steps.Answer(window) Then Return True
         If Asset_Steps.Answer(window) Then Return True
+        If Letter_Steps.Answer(window) Then Return True
         Return False
     End Function
 
