@@ -512,7 +512,7 @@ Partial Public Class Custom_Directory
                 ' pass1 is set to 1 before the dialog. Custom_save sets it to 0 when the user
                 ' cancels.
                 pass1 = 1
-                Custom_save.ShowDialog()
+                Custom_save.ShowDialog() : Custom_save.Dispose()
                 If pass1 = 0 Then
                     save_canceled = True
                     Exit Sub
@@ -536,7 +536,7 @@ Partial Public Class Custom_Directory
                 Exit Sub
             End If
             pass1 = 1
-            Custom_save.ShowDialog()
+            Custom_save.ShowDialog() : Custom_save.Dispose()
             If pass1 = 0 Then
                 save_canceled = True
                 Exit Sub

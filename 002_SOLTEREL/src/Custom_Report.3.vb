@@ -56,7 +56,7 @@ Partial Public Class Custom_Report
         Try
             ' Paints the form before the modal startup dialog blocks the UI thread.
             Me.Refresh()
-            Report_Startup.ShowDialog()
+            Report_Startup.ShowDialog() : Report_Startup.Dispose()
             ' pass4 = -1 means the startup dialog picked a report. Its name is left in PassB.
             If pass4 = -1 Then
 

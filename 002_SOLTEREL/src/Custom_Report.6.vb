@@ -175,7 +175,7 @@ Partial Public Class Custom_Report
                 PassA = Current_file
             Else
                 pass1 = 2
-                Custom_save.ShowDialog()
+                Custom_save.ShowDialog() : Custom_save.Dispose()
 
                 If pass1 = 0 Then
                     save_canceled = True
@@ -209,7 +209,7 @@ Partial Public Class Custom_Report
 
             ' Save As always asks for a name, even when a current file exists.
             pass1 = 2
-            Custom_save.ShowDialog()
+            Custom_save.ShowDialog() : Custom_save.Dispose()
 
             If pass1 = 0 Then
                 save_canceled = True

@@ -1,8 +1,5 @@
 Imports System.IO
 Public Class Custom_save
-    Private Sub Custom_save_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
-    End Sub
     Public Sub New()
         Call Scale_Mode_Auto_Set(Me)
         InitializeComponent()

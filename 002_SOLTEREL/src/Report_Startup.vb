@@ -1,12 +1,9 @@
 ''' <summary>
-''' Startup chooser. The result is left in Startup_Shutdown.pass4, pass2 and PassB, because the form
-''' disposes itself on closing.
+''' Startup chooser. The result is left in Startup_Shutdown.pass4, pass2 and PassB; the caller disposes
+''' the form once its dialog returns.
 ''' </summary>
 Public Class Report_Startup
 
-    Private Sub Report_Startup_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
-    End Sub
     Private Sub btn_Create_Click(sender As Object, e As EventArgs) Handles btn_Create.Click
 
         Me.Close()

@@ -69,4 +69,16 @@ Public Class Report_Tests
             Assert.DoesNotContain("ERROR", output)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Custom_Report_Designer_saves_the_designed_report_and_runs_it_on_the_families()
+        Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            Dim output As String = run.Run(22, "custom report", "Names")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("DIALOG Report_Startup", output) ' the startup and save dialogs show and end (Mono threw on them)
+            Assert.Contains("SAVED Names.CsR", output) ' Surname, Primary Adult Name and the page header chosen
+            Assert.Contains("MESSAGE Please enter the amount of families", output) ' a preview run with no amount
+            Assert.Contains("PAGE 1 Brown|Ann|Smith|John", output)
+        End Using
+    End Sub
 End Class

@@ -4337,6 +4337,8 @@ CREATE VIEW [qry_group_edit_load_family] AS
         t0.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
         t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Primary_Name] AS [Primary_Name],
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
@@ -4352,6 +4354,8 @@ CREATE VIEW [qry_group_edit_load_family2] AS
         t0.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
         t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Primary_Name] AS [Primary_Name],
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]

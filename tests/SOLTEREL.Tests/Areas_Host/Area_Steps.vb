@@ -58,6 +58,7 @@ Module Area_Steps
             Case "help" : Toolbar_Steps.Help()
             Case "print" : Report_Steps.Create(job(2))
             Case "email manager" : Email_Steps.Manager(job)
+            Case "custom report" : Custom_Steps.Design(job(2))
         End Select
     End Sub
 
@@ -77,6 +78,7 @@ Module Area_Steps
         If ChildSafe_Steps.Answer(window) Then Return True
         If Roster_Steps.Answer(window) Then Return True
         If Toolbar_Steps.Answer(window) Then Return True
+        If Custom_Steps.Answer(window) Then Return True
         Return False
     End Function
 

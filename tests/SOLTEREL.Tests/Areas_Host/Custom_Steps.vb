@@ -1,0 +1,54 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 22: the Custom Report Designer (entry 22). Its startup dialog is closed (a new report), its objects dialog is
+''' answered with two data fields and the page header; the report is saved under job line 3 and previewed on the first
+''' families (once with no amount entered), and the viewer's pages are printed.
+''' </summary>
+Module Custom_Steps
+    ''' <summary>Saves the designed report as <paramref name="name"/>, prints the files saved under that name, and previews it.</summary>
+    Public Sub Design(name As String)
+        Dim window = Opened(Of SOLTEREL.Custom_Report)()
+        Pump(5)
+        Say("OBJECTS " & String.Join("|", Enumerable.Range(0, Objects.Length).Where(Function(i) Objects(i).status = -1)))
+        window.Custom_Save_As.PerformClick()
+        Pump(5)
+        Say("SAVED " & String.Join("|", IO.Directory.GetFiles(Church_Path.Replace("\", "/"), name & ".*", IO.SearchOption.AllDirectories).Select(AddressOf IO.Path.GetFileName)))
+        window.ToolStripButton_preview.PerformClick()
+        Pump(5)
+    End Sub
+
+    ''' <summary>Answers the designer's dialogs; False for any other.</summary>
+    Public Function Answer(window As Form) As Boolean
+        Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        If job.ElementAtOrDefault(1) <> "custom report" Then Return False ' the objects dialog shows as the area opens
+        If TypeOf window Is Report_Objects Then
+            Dim objects = CType(window, Report_Objects)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     For Each item In {"Surname", "Primary Adult Name"}
+                                                         objects.Data_Objects.SetItemChecked(objects.Data_Objects.FindStringExact(item), True)
+                                                     Next
+                                                     objects.Page_objects.SetItemChecked(objects.Page_objects.FindStringExact("Page Header"), True)
+                                                     objects.Btn_Close.PerformClick()
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is Custom_save Then
+            CType(window, Custom_save).File_name.Text = job(2)
+            window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Custom_save).btn_save.PerformClick))
+            Return True
+        End If
+        If TypeOf window Is custom_Preview Then
+            Dim preview = CType(window, custom_Preview)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     preview.preview_amount_in.Text = ""
+                                                     preview.btn_preview_run.PerformClick() ' no amount yet: the code asks for one
+                                                     preview.preview_amount_in.Text = "2"
+                                                     preview.btn_preview_run.PerformClick()
+                                                     preview.btn_Cancel.PerformClick()
+                                                 End Sub))
+            Return True
+        End If
+        Return False ' the viewer's pages are printed by Registry_Steps
+    End Function
+End Module
