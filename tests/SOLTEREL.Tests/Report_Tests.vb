@@ -81,4 +81,14 @@ Public Class Report_Tests
             Assert.Contains("PAGE 1 Brown|Ann|Smith|John", output)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Custom_Directory_Designer_saves_the_designed_directory_and_runs_it_on_the_families()
+        Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            Dim output As String = run.Run(17, "custom directory", "Families")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("SAVED Families.CsD", output) ' Surname and Adult Names Combined chosen at its startup
+            Assert.Contains("PAGE 1 Brown|Ann|Smith|John & Mary|Page: 1", output)
+        End Using
+    End Sub
 End Class

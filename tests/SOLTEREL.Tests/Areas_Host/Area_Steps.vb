@@ -58,7 +58,7 @@ Module Area_Steps
             Case "help" : Toolbar_Steps.Help()
             Case "print" : Report_Steps.Create(job(2))
             Case "email manager" : Email_Steps.Manager(job)
-            Case "custom report" : Custom_Steps.Design(job(2))
+            Case "custom report", "custom directory" : Custom_Steps.Design(job(2))
         End Select
     End Sub
 

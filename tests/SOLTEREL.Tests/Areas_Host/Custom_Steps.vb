@@ -1,27 +1,28 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 22: the Custom Report Designer (entry 22). Its startup dialog is closed (a new report), its objects dialog is
-''' answered with two data fields and the page header; the report is saved under job line 3 and previewed on the first
-''' families (once with no amount entered), and the viewer's pages are printed.
+''' Issue 22: the Custom Report Designer (entry 22) and Custom Directory Designer (entry 17). The report's startup dialog
+''' is closed (a new report) and its objects dialog answered with two data fields and the page header; the directory's
+''' startup creates one with the surname and adults' names. Each is saved under job line 3 and previewed on the first
+''' families (once with no amount entered); Registry_Steps prints the viewer's pages.
 ''' </summary>
 Module Custom_Steps
     ''' <summary>Saves the designed report as <paramref name="name"/>, prints the files saved under that name, and previews it.</summary>
     Public Sub Design(name As String)
-        Dim window = Opened(Of SOLTEREL.Custom_Report)()
+        Dim report = Opened(Of SOLTEREL.Custom_Report)(), directory = Opened(Of Custom_Directory)() ' the report or the directory designer
         Pump(5)
         Say("OBJECTS " & String.Join("|", Enumerable.Range(0, Objects.Length).Where(Function(i) Objects(i).status = -1)))
-        window.Custom_Save_As.PerformClick()
+        Call If(report IsNot Nothing, report.Custom_Save_As, directory.Custom_Save_As).PerformClick()
         Pump(5)
         Say("SAVED " & String.Join("|", IO.Directory.GetFiles(Church_Path.Replace("\", "/"), name & ".*", IO.SearchOption.AllDirectories).Select(AddressOf IO.Path.GetFileName)))
-        window.ToolStripButton_preview.PerformClick()
+        Call If(report IsNot Nothing, report.ToolStripButton_preview, directory.ToolStripButton_preview).PerformClick()
         Pump(5)
     End Sub
 
     ''' <summary>Answers the designer's dialogs; False for any other.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
-        If job.ElementAtOrDefault(1) <> "custom report" Then Return False ' the objects dialog shows as the area opens
+        If Not {"custom report", "custom directory"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the objects dialog shows as the area opens
         If TypeOf window Is Report_Objects Then
             Dim objects = CType(window, Report_Objects)
             window.BeginInvoke(New MethodInvoker(Sub()
@@ -31,6 +32,12 @@ Module Custom_Steps
                                                      objects.Page_objects.SetItemChecked(objects.Page_objects.FindStringExact("Page Header"), True)
                                                      objects.Btn_Close.PerformClick()
                                                  End Sub))
+            Return True
+        End If
+        If TypeOf window Is Directory_Startup Then
+            Dim start = CType(window, Directory_Startup)
+            start.Surname.Checked = True : start.Adults_combined.Checked = True
+            window.BeginInvoke(New MethodInvoker(AddressOf start.btn_Create.PerformClick))
             Return True
         End If
         If TypeOf window Is Custom_save Then
