@@ -61,6 +61,7 @@ Module Area_Steps
             Case "assets" : Asset_Steps.Manage(job.Skip(2).ToArray())
             Case "signature" : Signature_Steps.Design(job)
             Case "letter" : Letter_Steps.Write(job.Skip(2).ToArray())
+            Case "custom report", "custom directory" : Custom_Steps.Design(job(2))
         End Select
     End Sub
 
@@ -83,6 +84,7 @@ Module Area_Steps
         If Toolbar_Steps.Answer(window) Then Return True
         If Asset_Steps.Answer(window) Then Return True
         If Letter_Steps.Answer(window) Then Return True
+        If Custom_Steps.Answer(window) Then Return True
         Return False
     End Function
 
