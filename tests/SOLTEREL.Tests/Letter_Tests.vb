@@ -4,9 +4,12 @@
 Public Class Letter_Tests
 
     <Fact>
-    Public Sub A_letter_with_a_merge_field_is_saved_under_a_name_and_reopened()
-        Using run As New Areas_Run({"Smith", "John"})
+    Public Sub A_letter_with_a_merge_field_is_saved_reopened_and_merged_for_two_tagged_families()
+        Using run As New Areas_Run({"Smith", "John"}, {"Brown", "Ann"}, {"Green", "Tom"})
             Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the letters' folder as the writer spells it
+            For Each family In {"1, 'Smith'", "2, 'Brown'", "3, 'Green'"} ' the families the Preview lists (no privacy condition)
+                run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Condition]) VALUES (" & family & ", 0)")
+            Next
             Dim output As String = run.Run(23, "letter", "Dear ", "Welcome Letter")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
@@ -14,6 +17,10 @@ Public Class Letter_Tests
             Assert.Contains("NEW ''", output)
             Assert.Contains("LETTERS Welcome Letter", output)
             Assert.Matches("OPENED .*\(Welcome Letter\) \| Dear \[Primary_Adult_Name\]", output)
+            Assert.Contains("PAGE 1 Dear Ann|", output) ' the tagged families merged, by surname
+            Assert.Contains("PAGE 2 Dear John|", output)
+            Assert.DoesNotContain("Dear Tom", output)
+            Assert.Contains("PREVIEW CLOSED", output)
         End Using
     End Sub
 End Class

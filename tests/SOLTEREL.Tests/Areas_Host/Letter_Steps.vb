@@ -2,7 +2,7 @@ Imports SOLTEREL
 
 ''' <summary>
 ''' Issue 23: the Custom Letter Writer (main-menu entry 23): a letter typed with a merge field, saved under a name, a new
-''' letter begun, then the saved one reopened.
+''' letter begun, the saved one reopened, then merged for two of three families, tagged in its Preview.
 ''' </summary>
 Module Letter_Steps
     Private name As String
@@ -28,9 +28,12 @@ Module Letter_Steps
         Click(form.ToolStripButton_open)
         Pump(2)
         Say("OPENED " & form.Text & " | " & letter.Text)
+        Click(form.ToolStripButton_preview)
+        Pump(2)
+        Say("PREVIEW CLOSED")
     End Sub
 
-    ''' <summary>The letter's dialogs: the name typed and saved, the letter chosen and retrieved.</summary>
+    ''' <summary>The letter's dialogs: the name typed and saved, the letter chosen and retrieved, Smith and Brown tagged and previewed.</summary>
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Custom_Letter_Save Then
             window.BeginInvoke(New MethodInvoker(Sub()
@@ -44,6 +47,15 @@ Module Letter_Steps
                                                      Say("LETTERS " & String.Join("|", load.Available_Records.Items.Cast(Of Object)))
                                                      load.Available_Records.SelectedItem = name
                                                      Registry_Steps.Press(load.btn_Retrieve)
+                                                 End Sub))
+        ElseIf TypeOf window Is Custom_Letter_Preview Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim preview = CType(window, Custom_Letter_Preview)
+                                                     For Each family In {"Smith", "Brown"} ' Green is left untagged
+                                                         preview.Available_Members.SetItemChecked(preview.Available_Members.FindString(family), True)
+                                                     Next
+                                                     Registry_Steps.Press(preview.btn_preview_tag)
+                                                     Registry_Steps.Press(preview.btn_Cancel)
                                                  End Sub))
         Else
             Return False
