@@ -18,7 +18,7 @@ Public Class Cloud_Load
     End Sub
 
     Private Sub DropBox_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
     Public Sub New()
         Call Scale_Mode_Auto_Set(Me)
@@ -46,32 +46,32 @@ Public Class Cloud_Load
             Me.Refresh()
             Application.DoEvents()
             If Test_Ready() = 0 Then
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
             If Update_Files() = 0 Then
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
             If choose_church() = 0 Then
                 ' These steps do not clear Cloud_Active themselves, so it is cleared here.
                 ' Test_Ready and Update_Files clear it on their own failure paths.
                 Cloud_Active = 0
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
             If update_data() = 0 Then
                 Cloud_Active = 0
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
             If Test_Family_DB() = 0 Then
                 Cloud_Active = 0
-                Me.Dispose()
+                Me.Close()
             End If
             If Test_Global_DB() = 0 Then
                 Cloud_Active = 0
-                Me.Dispose()
+                Me.Close()
             End If
             Call Get_Extra_allowed()
             ' A short pause before closing, with timer() counting seconds. For example, starting
@@ -82,10 +82,10 @@ Public Class Cloud_Load
             Do While i >= timer()
                 Application.DoEvents()
             Loop
-            Me.Dispose()
+            Me.Close()
         Catch ex As System.Exception
             Call err("Loading Cloud Records", ex, "", 0)
-            Me.Dispose()
+            Me.Close()
         End Try
     End Sub
 

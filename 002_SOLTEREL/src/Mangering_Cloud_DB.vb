@@ -153,7 +153,7 @@ Module Mangering_Cloud_DB
             ' And binds tighter than Or, so this runs when the New ID file exists and either no
             ' upload is pending and no reboot is active, or an update is forced.
             If Is_New_ID_Active() = True AndAlso (See_If_Cloud_Updates_Waiting() = False And Cloud_Reboot_Active = False Or Cloud_Force_Update = True) Then
-                waiting_for_Update = Local_Path & "Cloud\" & Cloud_church_pos & "_Waiting_For_Upload.dat"
+                waiting_for_Update = local_setting_path & "Cloud_Update_Id.Dat" ' the number of the guest's last update sent (Check_Saving_Cloud_File)
                 If System.IO.File.Exists(waiting_for_Update) = True Then
                     reader = New StreamReader(waiting_for_Update)
                     Update_needed = Val(reader.ReadLine())

@@ -1,0 +1,79 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 26: Cloud mode. The start's Cloud option is answered Cloud (Cloud_Load then unpacks the church office's files and
+''' closes itself). Entry 2's family search finds job line 3 and opens that family (Open pressed first with none chosen).
+''' Job "sync": line 4 is the member added to the family, line 5 a folder of files that the office publishes meanwhile
+''' (copied into the Cloud folder as Dropbox brings them), each line after the answer to the prompt of one press of the
+''' toolbar's Sync Now. Job "synced": prints the family opened.
+''' </summary>
+Module Cloud_Steps
+    Private ReadOnly Property Job As String()
+        Get
+            Return CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        End Get
+    End Property
+    Private presses As Integer
+
+    Public Function Answer(window As Form) As Boolean
+        If Job.ElementAtOrDefault(1) <> "sync" AndAlso Job.ElementAtOrDefault(1) <> "synced" Then Return False
+        If TypeOf window Is Cloud_Load OrElse TypeOf window Is Cloud_Upload_Sync Then Return True ' they close themselves when done
+        If TypeOf window Is Cloud_Option Then
+            window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Cloud_Option).btn_Cloud.PerformClick))
+            Return True
+        End If
+        If TypeOf window Is Editor_Search Then
+            Dim search = CType(window, Editor_Search)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     search.Available_Members.SelectedIndex = -1
+                                                     search.btn_address_open.PerformClick() ' nothing chosen yet
+                                                     search.Find.Text = Job(2)
+                                                     search.btn_search.PerformClick()
+                                                     search.btn_address_open.PerformClick()
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is Message_Update_Needed_On_Line Then
+            Dim prompt = CType(window, Message_Update_Needed_On_Line)
+            Dim reply As String = Job(4 + presses)
+            Say("SYNC PROMPT answered " & reply)
+            window.BeginInvoke(New MethodInvoker(AddressOf If(reply = "Yes", prompt.Btn_Yes, prompt.Btn_No).PerformClick))
+            Return True
+        End If
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' The family opened in the Editor gets a new member (a new person: a new id in Cloud mode) and is saved and closed;
+    ''' the office's new files arrive; then Sync Now is pressed once per answer.
+    ''' </summary>
+    Public Sub Sync()
+        Synced()
+        Dim editor As Editor = Opened(Of Editor)()
+        editor.Adult_list.SelectedIndex = -1 ' a new person, not a new name for the one chosen
+        editor.Child_list.SelectedIndex = -1
+        editor.Enter_Name.Text = Job(3)
+        GetType(Editor).GetMethod("Enter_Name_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(editor, {editor.Enter_Name, New KeyEventArgs(Keys.Enter)})
+        Pump(3)
+        editor.Tool_Save.PerformClick()
+        Pump(5)
+        editor.Tool_Close.PerformClick()
+        Pump(5)
+        Say("NEW ID " & IO.File.Exists(Local_Path & "Cloud\Church" & Cloud_church_pos & "\New_Id_Active.Dat"))
+        For Each published In IO.Directory.GetFiles(Job(4))
+            IO.File.Copy(published, Drop_Box_folder & IO.Path.GetFileName(published), True)
+        Next
+        For presses = 1 To Job.Length - 5
+            Say("SYNC NOW " & presses)
+            Global.SOLTEREL.My.MyProject.Forms.MainMenu.Cloud_Syn_Now.PerformClick()
+            Pump(5)
+        Next
+    End Sub
+
+    ''' <summary>Prints the mode, the church loaded and the family open in the Editor (surname|adults|children).</summary>
+    Public Sub Synced()
+        Dim editor As Editor = Opened(Of Editor)()
+        Say("CLOUD " & Cloud_Active & " " & Church_DB_Name & " | " & editor.Surname.Text & "|" & String.Join(",", editor.Adult_list.Items.Cast(Of Object)) &
+            "|" & String.Join(",", editor.Child_list.Items.Cast(Of Object)))
+    End Sub
+End Module

@@ -1,0 +1,123 @@
+Imports SOLTEREL
+Imports System.Globalization
+Imports System.Net.NetworkInformation
+
+''' <summary>
+''' Issue 26: the toolbar's Sync Now in Cloud mode, worked in Areas_Host (Cloud_Steps). 002 holds no code that publishes
+''' the church office's Cloud files (its Cloud Host program does that), so Publish lays them out in the plainest form the
+''' guest's code reads: the office's church database (002's schema) and the master Global database packed as the Cloud
+''' Host packs them, the church list with this computer registered, and the office's on-line mark.
+''' </summary>
+Public Class Cloud_Tests
+
+    <Fact>
+    Public Sub Sync_Now_in_Cloud_mode_sends_the_guests_new_person_and_restarts_into_the_offices_new_database()
+        Using run As New Areas_Run({"Smith", "John"}, {"Brown", "Ann"})
+            Dim cloud As String = Office_And_Guest(run)
+            ' The office's next publish, which Dropbox brings while the guest works: two of its records changed.
+            Dim office As String = run.Root & "office/"
+            Directory.CreateDirectory(office)
+            run.Execute("UPDATE [tbl_people] SET [Name] = 'Jon' WHERE [Name] = 'John'")
+            run.Execute("UPDATE [tbl_people] SET [Name] = 'Anne' WHERE [Name] = 'Ann'")
+            Package(run.Family_File, office & "1_Family_DB.Ntw")
+            IO.File.SetLastWriteTime(office & "1_Family_DB.Ntw", Date.Now.AddMinutes(1))
+            Dim output As String = run.Run(2, "sync", "john", "Mary", office, "No", "Yes")
+            Assert.Contains("MESSAGE Please select a family file to open first", output) ' Open pressed with no family chosen
+            Assert.Contains("CLOUD -1 Cloud Mode - St Test | Smith|John|", output)
+            Assert.Contains("NEW ID True", output) ' Mary's new person id marks the database as one to reload
+            Assert.Contains("SYNC NOW 1" & vbLf & "DIALOG Message_Update_Needed_On_Line Database Update Needed" & vbLf & "SYNC PROMPT answered No", output)
+            Assert.Contains("SYNC PROMPT answered Yes", output)
+            Assert.DoesNotContain("DONE", output) ' Yes restarted the program
+            ' Leaving sent the session, Mary with it, to the office (whose Cloud Host takes it from the Upload folder)
+            Dim sent = Directory.GetFiles(cloud & "Upload", "*.CLT")
+            Assert.Single(sent)
+            Assert.Contains("1_" & Address & "_", sent(0))
+            IO.File.Delete(sent(0))
+            Dim synced As String = run.Run(2, "synced", "jon")
+            Assert.DoesNotContain("DIALOG Cloud_Option", synced) ' the restart goes straight back into Cloud mode
+            Assert.Contains("CLOUD -1 Cloud Mode - St Test | Smith|Jon|", synced)
+            Dim names = Job_Host_Run.Query(run.Data & "Cloud/Church1/" & Family_DB, "SELECT [Name] FROM [tbl_people] ORDER BY [Person_ID]")
+            Assert.Equal({"Jon", "Anne"}, names.Select(Function(n) CStr(n(0))))
+            Assert.DoesNotContain("ERROR", output & synced)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cloud_mode_is_refused_for_a_wrong_password_or_an_unregistered_computer_and_the_local_database_opens()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim cloud As String = Office_And_Guest(run)
+            IO.File.WriteAllLines(run.Data & "Local_settings/Cloud_Active.dat", {run.Root & "Dropbox/", "wrong", "1", "Ann Office"})
+            Dim output As String = run.Run(2, "synced", "john")
+            Assert.Contains("MESSAGE Unable to load in Cloud records as you have the incorrect password.", output)
+            Assert.Contains("CLOUD 0 Training Mode | Smith|John|", output)
+            IO.File.WriteAllLines(run.Data & "Local_settings/Cloud_Active.dat", {run.Root & "Dropbox/", "secret", "1", "Ann Office"})
+            Dim names = IO.File.ReadAllLines(cloud & "Church_Names.dat")
+            names(1) = "CLD-" & password_encrypt("0A0B0C0D0E0F", 0) ' another computer
+            IO.File.WriteAllLines(cloud & "Church_Names.dat", names)
+            output &= run.Run(2, "synced", "john")
+            Assert.Contains("DIALOG Message_Registration Church office yet to accept this computers registration", output)
+            Assert.Equal(2, Split(output, "CLOUD 0 Training Mode | Smith|John|").Length - 1)
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
+
+    ''' <summary>The office's database (its families and the person ids it has given) published, and this computer its Cloud guest.</summary>
+    Private Shared Function Office_And_Guest(run As Areas_Run) As String
+        run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
+        run.Execute("INSERT INTO [tbl_id_person] ([Id_found]) VALUES (1), (2)")
+        Dim cloud As String = Guest(run)
+        Publish(run, cloud, run.Family_File)
+        Return cloud
+    End Function
+
+    ''' <summary>
+    ''' This computer as a Cloud guest: the settings that Cloud Guest Configuration saves (Settings_Tests), the folders an
+    ''' installation lays out for the guest's copies; returns the shared folder's Cloud data folder.
+    ''' </summary>
+    Private Shared Function Guest(run As Areas_Run) As String
+        Dim shared_folder As String = run.Root & "Dropbox/" ' as its Browse button gives it
+        IO.File.WriteAllLines(run.Data & "Local_settings/Cloud_Active.dat", {shared_folder, "secret", "1", "Ann Office"})
+        For Each folder In {"Local_settings/Cloud_Guest/Edit_File", "Local_settings/Cloud_Guest/Unpack", "Local_settings/Cloud_Guest/Sessions",
+                            "Local_settings/Cloud_Guest/Sessions_Archive", "Local_settings/Cloud_Guest/Log", "Cloud/Church1/Portrait",
+                            "Cloud/Church1/Nbook", "Cloud/Global"}
+            Directory.CreateDirectory(run.Data & folder)
+        Next
+        Return shared_folder & PC_Cloud_Folder & "/"
+    End Function
+
+    ''' <summary>
+    ''' The church office's Cloud files as its Cloud Host writes them: each database zipped with the upper-cased Cloud
+    ''' password and its third byte marked, the church list (name,position; CLD- this computer's network address, FMT- the
+    ''' date order, VRS- the host's version), the office on line for the next hour, the list of other files published
+    ''' (none), and the update completed.
+    ''' </summary>
+    Private Shared Sub Publish(run As Areas_Run, cloud As String, church As String)
+        Directory.CreateDirectory(cloud)
+        Package(church, cloud & "1_Family_DB.Ntw")
+        Package(run.App & "master/" & Global_DB, cloud & "Global_DB.Ntw")
+        IO.File.WriteAllLines(cloud & "Church_Names.dat", {"St Test,1", "CLD-" & password_encrypt(Address, 0), "FMT-" & If(IsDate("31/01/2013"), 1, 2), "VRS-" & Str(Current_Host_Version)})
+        IO.File.WriteAllText(cloud & "Church_Online.dat", Date.UtcNow.AddHours(1).ToOADate().ToString(CultureInfo.InvariantCulture))
+        IO.File.WriteAllText(cloud & "Last_Update.dat", "") ' no portraits, notes, letters... published
+        IO.File.WriteAllText(cloud & "Update_completed.dat", "")
+    End Sub
+
+    ''' <summary>This computer's network address, which the guest registers with the office.</summary>
+    Private Shared ReadOnly Property Address As String
+        Get
+            Return NetworkInterface.GetAllNetworkInterfaces().Select(Function(n) n.GetPhysicalAddress().ToString()).First(Function(a) a.Trim("0"c) <> "")
+        End Get
+    End Property
+
+    Private Shared Sub Package(database As String, package_file As String)
+        Dim staged As String = package_file & ".db/"
+        Directory.CreateDirectory(staged)
+        IO.File.Copy(database, staged & IO.Path.GetFileName(database))
+        Dim zip As New Xceed.Zip.ZipArchive(New Xceed.FileSystem.DiskFile(package_file)) With {.DefaultEncryptionPassword = "SECRET"}
+        Call New Xceed.FileSystem.DiskFile(staged & IO.Path.GetFileName(database)).CopyTo(zip, True)
+        Directory.Delete(staged, True)
+        Using stream As New IO.FileStream(package_file, IO.FileMode.Open)
+            stream.Position = 2
+            stream.WriteByte(AscW("M"c))
+        End Using
+    End Sub
+End Class
