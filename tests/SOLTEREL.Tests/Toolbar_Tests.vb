@@ -38,7 +38,7 @@ Public Class Toolbar_Tests
             run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
             run.Execute("UPDATE [tbl_personal_details] SET [Gender] = [Person_ID] WHERE [Person_ID] < 3") ' John male, Mary female
             run.Execute("UPDATE [tbl_personal_details] SET [Birthdate] = ? WHERE [Person_ID] = 3", "3/03/2019") ' Ann a child
-            ' The dashboard's settings with its gauges off at the start (their charts need Mono's DataVisualization, which it lacks)
+            ' The dashboard's settings with its gauges off at the start (Dashboard_Tests shows them)
             IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "2", "0", "0"})
             Dim output As String = run.Run(41, "dashboard")
             Assert.DoesNotContain("ERROR", output)

@@ -1,0 +1,26 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 22: the Dashboard's gauges and charts (on the chart stand-in), worked in Areas_Host (Dashboard_Steps) on 002
+''' started as the installation leaves it.
+''' </summary>
+Public Class Dashboard_Tests
+
+    <Fact>
+    Public Sub Dashboard_gauges_at_its_start_and_its_church_chart_show_the_figures_computed_from_the_people()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
+            run.Execute("UPDATE [tbl_personal_details] SET [Gender] = [Person_ID] WHERE [Person_ID] < 3") ' John male, Mary female
+            run.Execute("UPDATE [tbl_personal_details] SET [Birthdate] = ? WHERE [Person_ID] = 3", "3/03/2019") ' Ann a child
+            ' Gauges shown at the start on one scale: Total People, Adults, Children; the chart a pie
+            IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "1", "2", "0", "5"})
+            Dim output As String = run.Run(41, "charts")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.True(output.IndexOf("DIALOG Dashboard_Gauge_Church") < output.IndexOf("OPEN "), output) ' at the Dashboard's start
+            Assert.Contains("GAUGES 3/50|2/50|1/50", output) ' one scale for all three
+            Assert.Contains("CHART gauges  Column: 0 - 5=0|5 - 10=1|10 - 15=0|", output) ' Ann is 7; no birth date for the Smiths
+            Assert.Contains("CHART church Church Analysis Pie: Total People=3|Adults=2|Children=1|Adult Male=1|Adult Female=1|", output)
+            Assert.Contains("CHART church Church Analysis Bar: Total People=3|Adults=2|", output) ' redrawn as the type is changed
+        End Using
+    End Sub
+End Class
