@@ -21,6 +21,7 @@ Public Class Dashboard_Tests
             Assert.Contains("CHART gauges  Column: 0 - 5=0|5 - 10=1|10 - 15=0|", output) ' Ann is 7; no birth date for the Smiths
             Assert.Contains("CHART church Church Analysis Pie: Total People=3|Adults=2|Children=1|Adult Male=1|Adult Female=1|", output)
             Assert.Contains("CHART church Church Analysis Bar: Total People=3|Adults=2|", output) ' redrawn as the type is changed
+            Assert.Contains("DASHBOARD enabled True", output) ' the chart closed
         End Using
     End Sub
 End Class

@@ -63,6 +63,7 @@ Module Area_Steps
             Case "letter" : Letter_Steps.Write(job.Skip(2).ToArray())
             Case "custom report", "custom directory" : Custom_Steps.Design(job(2))
             Case "charts" : Dashboard_Steps.Charts()
+            Case "custom open" : Custom_Open_Steps.Open()
         End Select
     End Sub
 
@@ -87,6 +88,7 @@ Module Area_Steps
         If Letter_Steps.Answer(window) Then Return True
         If Custom_Steps.Answer(window) Then Return True
         If Dashboard_Steps.Answer(window) Then Return True
+        If Custom_Open_Steps.Answer(window) Then Return True
         Return False
     End Function
 

@@ -12,6 +12,7 @@ Module Dashboard_Steps
         Pump(5)
         Class_Steps.Press(board.btn_Chart1)
         Pump(5)
+        Say("DASHBOARD enabled " & board.Enabled)
         Class_Steps.Press(board.btn_Gauge1)
         Pump(5)
     End Sub

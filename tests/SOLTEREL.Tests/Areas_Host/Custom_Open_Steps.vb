@@ -1,0 +1,45 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 22: the Custom Report Designer's Open: a report saved before (job line 3) chosen in its Open window (Retrieve
+''' pressed once with none chosen), its objects printed as they reload, then previewed on the first two families.
+''' </summary>
+Module Custom_Open_Steps
+    ''' <summary>Presses the designer's Open, then prints the loaded report's caption and chosen objects, and previews it.</summary>
+    Public Sub Open()
+        Dim report = Opened(Of SOLTEREL.Custom_Report)()
+        Pump(5)
+        report.ToolStripButton_open.PerformClick()
+        Pump(5)
+        Say("LOADED " & report.Text & " | " & String.Join("|", Enumerable.Range(0, Objects.Length).Where(Function(i) Objects(i).status = -1)) & " | enabled " & report.Enabled)
+        report.ToolStripButton_preview.PerformClick()
+        Pump(5)
+    End Sub
+
+    ''' <summary>Answers the Open window and the preview; False for any other.</summary>
+    Public Function Answer(window As Form) As Boolean
+        Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        If job.ElementAtOrDefault(1) <> "custom open" Then Return False
+        If TypeOf window Is Custom_load Then
+            Dim open = CType(window, Custom_load)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Say("LISTED " & String.Join("|", open.Available_Records.Items.Cast(Of Object)))
+                                                     Class_Steps.Press(open.btn_Retrieve) ' none chosen yet
+                                                     open.Available_Records.SelectedIndex = open.Available_Records.FindStringExact(job(2))
+                                                     Class_Steps.Press(open.btn_Retrieve)
+                                                     If Not open.IsDisposed Then Class_Steps.Press(open.btn_Cancel)
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is custom_Preview Then
+            Dim preview = CType(window, custom_Preview)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     preview.preview_amount_in.Text = "2"
+                                                     preview.btn_preview_run.PerformClick()
+                                                     preview.btn_Cancel.PerformClick()
+                                                 End Sub))
+            Return True
+        End If
+        Return False ' the viewer's pages are printed by Registry_Steps
+    End Function
+End Module

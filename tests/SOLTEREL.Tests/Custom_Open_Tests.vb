@@ -1,0 +1,21 @@
+Imports SOLTEREL
+
+''' <summary>Issue 22: the Custom Report Designer opens a report saved before, worked in Areas_Host (Custom_Open_Steps).</summary>
+Public Class Custom_Open_Tests
+
+    <Fact>
+    Public Sub Custom_Report_Designer_opens_a_saved_report_with_its_fields_and_runs_it()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
+            Directory.CreateDirectory(run.Data & "Local_settings/Custom_Templates")
+            Process.Start("ln", "-s Custom " & run.Data & "Training/custom").WaitForExit() ' the designer's spelling (start.sh links it)
+            Assert.Contains("SAVED Names.CsR", run.Run(22, "custom report", "Names")) ' designed and saved as the designer's own test does
+            Dim output As String = run.Run(22, "custom open", "Names")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("LISTED Names", output)
+            Assert.Contains("MESSAGE Please select which Custom Report that you wish to load", output) ' Retrieve with none chosen
+            Assert.Contains("(Names) | 0|2|101 | enabled True", output) ' its two fields and page header, as saved
+            Assert.Contains("PAGE 1 Brown|Ann|Smith|John", output.Substring(output.IndexOf("LOADED")))
+        End Using
+    End Sub
+End Class
