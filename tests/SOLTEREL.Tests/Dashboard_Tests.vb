@@ -19,9 +19,24 @@ Public Class Dashboard_Tests
             Assert.True(output.IndexOf("DIALOG Dashboard_Gauge_Church") < output.IndexOf("OPEN "), output) ' at the Dashboard's start
             Assert.Contains("GAUGES 3/50|2/50|1/50", output) ' one scale for all three
             Assert.Contains("CHART gauges  Column: 0 - 5=0|5 - 10=1|10 - 15=0|", output) ' Ann is 7; no birth date for the Smiths
-            Assert.Contains("CHART church Church Analysis Pie: Total People=3|Adults=2|Children=1|Adult Male=1|Adult Female=1|", output)
-            Assert.Contains("CHART church Church Analysis Bar: Total People=3|Adults=2|", output) ' redrawn as the type is changed
+            Assert.Contains("CHART chart Church Analysis Pie: Total People=3|Adults=2|Children=1|Adult Male=1|Adult Female=1|", output)
+            Assert.Contains("CHART chart Church Analysis Bar: Total People=3|Adults=2|", output) ' redrawn as the type is changed
             Assert.Contains("DASHBOARD enabled True", output) ' the chart closed
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Dashboard_groups_chart_shows_the_ticked_groups_counts_and_refuses_none()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
+            run.Execute("INSERT INTO [tbl_group_setup] ([Group_Id], [group1]) VALUES (1, 'Choir'), (2, 'Youth')")
+            run.Execute("INSERT INTO [tbl_group] ([Group_ID], [Person_ID]) VALUES (1, 1), (1, 3), (2, 3)")
+            IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "2", "0", "4"})
+            Dim output As String = run.Run(41, "group charts")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("GROUPS Choir=2|Youth=1", output) ' the Individual Group analysis the chart takes its groups from
+            Assert.Matches("CHART chart Individual Group Column: Choir=2\r?\n", output) ' Youth unticked
+            Assert.Contains("MESSAGE No groups are available for charting", output) ' none ticked the second time
         End Using
     End Sub
 End Class

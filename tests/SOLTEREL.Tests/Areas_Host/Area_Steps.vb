@@ -63,6 +63,7 @@ Module Area_Steps
             Case "letter" : Letter_Steps.Write(job.Skip(2).ToArray())
             Case "custom report", "custom directory" : Custom_Steps.Design(job(2))
             Case "charts" : Dashboard_Steps.Charts()
+            Case "group charts" : Dashboard_Steps.Group_Charts()
             Case "custom open" : Custom_Open_Steps.Open()
         End Select
     End Sub

@@ -17,6 +17,26 @@ Module Dashboard_Steps
         Pump(5)
     End Sub
 
+    Private groups_chosen As Integer
+
+    ''' <summary>
+    ''' The groups chart: the Dashboard's group page, its Individual Group analysis, and its Chart button pressed twice: the
+    ''' groups window answered first with the last group unticked, then with none ticked.
+    ''' </summary>
+    Public Sub Group_Charts()
+        Dim board = Opened(Of Dashboard)()
+        Pump(5)
+        GetType(Dashboard).GetMethod("Menu4_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board, {board, EventArgs.Empty})
+        Pump(3)
+        board.Group_Choice.SelectedIndex = board.Group_Choice.FindStringExact("Individual Group")
+        Pump(3)
+        Say("GROUPS " & String.Join("|", board.Group_Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value)))
+        For i = 1 To 2
+            Class_Steps.Press(board.Button2)
+            Pump(5)
+        Next
+    End Sub
+
     Private Sub Say_Chart(name As String, chart As Chart)
         For Each s As Series In chart.Series
             Say("CHART " & name & " " & String.Join(",", chart.Titles.Cast(Of Title).Select(Function(t) t.Text)) & " " & s.ChartType.ToString() & ": " &
@@ -27,7 +47,7 @@ Module Dashboard_Steps
     ''' <summary>Answers the Dashboard's analysis windows (they close themselves), its gauges and its chart.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
-        If job.ElementAtOrDefault(1) <> "charts" Then Return False
+        If job.ElementAtOrDefault(1) <> "charts" AndAlso job.ElementAtOrDefault(1) <> "group charts" Then Return False
         If TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Dashboard_Analysing_Records Then Return True
         Dim gauges = TryCast(window, Dashboard_Gauge_Church)
         If gauges IsNot Nothing Then
@@ -38,14 +58,31 @@ Module Dashboard_Steps
                                                  End Sub))
             Return True
         End If
+        Dim groups = TryCast(window, Dashboard_Chart_Groups)
+        If groups IsNot Nothing Then
+            groups_chosen += 1
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Say("CHOOSE " & String.Join("|", groups.groups.Items.Cast(Of Object)))
+                                                     For i = If(groups_chosen = 1, groups.groups.Items.Count - 1, 0) To groups.groups.Items.Count - 1
+                                                         groups.groups.SetItemChecked(i, False)
+                                                     Next
+                                                     Class_Steps.Press(groups.btn_Process)
+                                                 End Sub))
+            Return True
+        End If
         Dim chart = TryCast(window, Dashboard_Chart)
         If chart Is Nothing Then Return False
-        window.BeginInvoke(New MethodInvoker(Sub()
-                                                 Say_Chart("church", chart.Chart1)
-                                                 chart.Chart_type.SelectedIndex = chart.Chart_type.FindStringExact("Bar")
-                                                 Say_Chart("church", chart.Chart1)
-                                                 Class_Steps.Press(chart.btn_button)
-                                             End Sub))
+        Dim drawn = GetType(Dashboard_Chart).GetField("form_loading", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim wait As New Timer With {.Interval = 300} ' until its Shown has asked for the groups and drawn the chart
+        AddHandler wait.Tick, Sub()
+                                  If CInt(drawn.GetValue(chart)) = 0 Then Return
+                                  wait.Dispose()
+                                  Say_Chart("chart", chart.Chart1)
+                                  chart.Chart_type.SelectedIndex = chart.Chart_type.FindStringExact("Bar")
+                                  Say_Chart("chart", chart.Chart1)
+                                  Class_Steps.Press(chart.btn_button)
+                              End Sub
+        wait.Start()
         Return True
     End Function
 End Module
