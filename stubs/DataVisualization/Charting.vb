@@ -219,7 +219,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                     g.FillRectangle(b, plot)
                 End Using
             End If
-            g.DrawString(area.AxisY.Title, Font, Brushes.Black, bounds.Left + 2, plot.Top)
+            g.DrawString(area.AxisY.Title, Font, Brushes.Black, bounds.Left + 2, plot.Top + plot.Height \ 2)
             g.DrawString(area.AxisX.Title, Font, Brushes.Black, plot.Left + plot.Width \ 2, plot.Bottom + 20)
             For Each s In Series
                 If s.Points.Count = 0 Then Continue For
