@@ -165,7 +165,7 @@ Public Class Roll_Finance_Weekly_Tests
             run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (7, 1, '12.5')")
             run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (8, 1, '20')")
             run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (8, 3, '7')")
-            ' The dashboard's settings with the gauges not shown at its start (their window's chart has no Mono implementation).
+            ' The dashboard's settings with the gauges not shown at its start (Dashboard_Tests shows them).
             IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "2", "0", "0"})
             Dim output = run.Run(41, "dashboard finance", "2", "1") ' Mary, who gave nothing, then John
             Assert.DoesNotContain("ERROR", output)
