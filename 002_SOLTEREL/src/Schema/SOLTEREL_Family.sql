@@ -6831,4 +6831,4 @@ CREATE VIEW [qry_weekly_output_anlaysis] AS
         t1.[group_id] AS [group_id],
         t0.[Weekly_date] AS [Weekly_date],
         t0.[Weekly_project_id] AS [Weekly_project_id]
-    FROM (([tbl_weekly_date] AS t0 LEFT JOIN [tbl_weekly_group] AS t1 ON t0.[Weekly_project_id] = t1.[weekly_project_id]) LEFT JOIN [tbl_weekly_amount] AS t2 ON t1.[group_id] = t2.[Group_id]);
+    FROM (([tbl_weekly_date] AS t0 LEFT JOIN [tbl_weekly_group] AS t1 ON t0.[Weekly_project_id] = t1.[weekly_project_id]) LEFT JOIN [tbl_weekly_amount] AS t2 ON t1.[group_id] = t2.[Group_id] AND t0.[Weekly_date_id] = t2.[date_id]);

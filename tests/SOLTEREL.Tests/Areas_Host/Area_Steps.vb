@@ -64,6 +64,7 @@ Module Area_Steps
             Case "custom report", "custom directory" : Custom_Steps.Design(job(2))
             Case "charts" : Dashboard_Steps.Charts()
             Case "group charts" : Dashboard_Steps.Group_Charts()
+            Case "weekly chart" : Dashboard_Steps.Weekly_Chart()
             Case "custom open" : Custom_Open_Steps.Open()
         End Select
     End Sub

@@ -37,6 +37,24 @@ Module Dashboard_Steps
         Next
     End Sub
 
+    ''' <summary>
+    ''' The weekly chart: the Dashboard's weekly page over all its dates, its Chart button, the weekly window answered for
+    ''' averages; the chart then switched from finance to attendance.
+    ''' </summary>
+    Public Sub Weekly_Chart()
+        Dim board = Opened(Of Dashboard)()
+        Pump(5)
+        GetType(Dashboard).GetMethod("Menu7_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board, {board, EventArgs.Empty})
+        Pump(3)
+        board.Weekly_to.SelectedIndex = board.Weekly_to.Items.Count - 1
+        board.Weekly_from.SelectedIndex = 0
+        Pump(3)
+        Dim rows = Function(grid As DataGridView) String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value & ";" & r.Cells(2).Value))
+        Say("WEEKLY " & rows(CType(board.Controls.Find("Finance_Cat", True)(0), DataGridView)) & " / " & rows(CType(board.Controls.Find("Att_Cat", True)(0), DataGridView)))
+        Class_Steps.Press(board.Button4)
+        Pump(5)
+    End Sub
+
     Private Sub Say_Chart(name As String, chart As Chart)
         For Each s As Series In chart.Series
             Say("CHART " & name & " " & String.Join(",", chart.Titles.Cast(Of Title).Select(Function(t) t.Text)) & " " & s.ChartType.ToString() & ": " &
@@ -47,7 +65,7 @@ Module Dashboard_Steps
     ''' <summary>Answers the Dashboard's analysis windows (they close themselves), its gauges and its chart.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
-        If job.ElementAtOrDefault(1) <> "charts" AndAlso job.ElementAtOrDefault(1) <> "group charts" Then Return False
+        If Not {"charts", "group charts", "weekly chart"}.Contains(job.ElementAtOrDefault(1)) Then Return False
         If TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Dashboard_Analysing_Records Then Return True
         Dim gauges = TryCast(window, Dashboard_Gauge_Church)
         If gauges IsNot Nothing Then
@@ -70,15 +88,24 @@ Module Dashboard_Steps
                                                  End Sub))
             Return True
         End If
+        Dim weekly = TryCast(window, Dashboard_Chart_weekly)
+        If weekly IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     weekly.Average_A.Checked = True
+                                                     Class_Steps.Press(weekly.btn_Process)
+                                                 End Sub))
+            Return True
+        End If
         Dim chart = TryCast(window, Dashboard_Chart)
         If chart Is Nothing Then Return False
+        Dim weekly_job = job(1) = "weekly chart"
         Dim drawn = GetType(Dashboard_Chart).GetField("form_loading", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim wait As New Timer With {.Interval = 300} ' until its Shown has asked for the groups and drawn the chart
         AddHandler wait.Tick, Sub()
                                   If CInt(drawn.GetValue(chart)) = 0 Then Return
                                   wait.Dispose()
                                   Say_Chart("chart", chart.Chart1)
-                                  chart.Chart_type.SelectedIndex = chart.Chart_type.FindStringExact("Bar")
+                                  If weekly_job Then chart.Chart_To_Do.SelectedIndex = chart.Chart_To_Do.FindStringExact("Attendance") Else chart.Chart_type.SelectedIndex = chart.Chart_type.FindStringExact("Bar")
                                   Say_Chart("chart", chart.Chart1)
                                   Class_Steps.Press(chart.btn_button)
                               End Sub
