@@ -2,8 +2,9 @@ Imports SOLTEREL
 Imports System.Windows.Forms.DataVisualization.Charting
 
 ''' <summary>
-''' Issue 22: the Dashboard's gauges (shown at its start when Dashboard.dat asks) and its church chart, opened with the
-''' Chart button; each prints what its chart's series holds, the chart's type changed once as a user picks it.
+''' Issue 22: the Dashboard's gauges (shown at its start when Dashboard.dat asks) and its church, groups and weekly charts,
+''' opened with their pages' Chart buttons; each prints what its chart's series holds, then the chart's type (or, weekly,
+''' its figures) changed once as a user picks it.
 ''' </summary>
 Module Dashboard_Steps
     ''' <summary>The church chart: the Dashboard's Chart button pressed, then the Gauge button for the gauges again.</summary>
