@@ -64,6 +64,10 @@ Module Area_Steps
             Case "custom report", "custom directory" : Custom_Steps.Design(job(2))
             Case "sync" : Cloud_Steps.Sync()
             Case "synced" : Cloud_Steps.Synced()
+            Case "charts" : Dashboard_Steps.Charts()
+            Case "group charts" : Dashboard_Steps.Group_Charts()
+            Case "weekly chart" : Dashboard_Steps.Weekly_Chart()
+            Case "custom open" : Custom_Open_Steps.Open()
         End Select
     End Sub
 
@@ -88,6 +92,8 @@ Module Area_Steps
         If Letter_Steps.Answer(window) Then Return True
         If Custom_Steps.Answer(window) Then Return True
         If Cloud_Steps.Answer(window) Then Return True
+        If Dashboard_Steps.Answer(window) Then Return True
+        If Custom_Open_Steps.Answer(window) Then Return True
         Return False
     End Function
 

@@ -1,0 +1,116 @@
+Imports SOLTEREL
+Imports System.Windows.Forms.DataVisualization.Charting
+
+''' <summary>
+''' Issue 22: the Dashboard's gauges (shown at its start when Dashboard.dat asks) and its church, groups and weekly charts,
+''' opened with their pages' Chart buttons; each prints what its chart's series holds, then the chart's type (or, weekly,
+''' its figures) changed once as a user picks it.
+''' </summary>
+Module Dashboard_Steps
+    ''' <summary>The church chart: the Dashboard's Chart button pressed, then the Gauge button for the gauges again.</summary>
+    Public Sub Charts()
+        Dim board = Opened(Of Dashboard)()
+        Pump(5)
+        Class_Steps.Press(board.btn_Chart1)
+        Pump(5)
+        Say("DASHBOARD enabled " & board.Enabled)
+        Class_Steps.Press(board.btn_Gauge1)
+        Pump(5)
+    End Sub
+
+    Private groups_chosen As Integer
+
+    ''' <summary>
+    ''' The groups chart: the Dashboard's group page, its Individual Group analysis, and its Chart button pressed twice: the
+    ''' groups window answered first with the last group unticked, then with none ticked.
+    ''' </summary>
+    Public Sub Group_Charts()
+        Dim board = Opened(Of Dashboard)()
+        Pump(5)
+        GetType(Dashboard).GetMethod("Menu4_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board, {board, EventArgs.Empty})
+        Pump(3)
+        board.Group_Choice.SelectedIndex = board.Group_Choice.FindStringExact("Individual Group")
+        Pump(3)
+        Say("GROUPS " & String.Join("|", board.Group_Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value)))
+        For i = 1 To 2
+            Class_Steps.Press(board.Button2)
+            Pump(5)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The weekly chart: the Dashboard's weekly page over all its dates, its Chart button, the weekly window answered for
+    ''' averages; the chart then switched from finance to attendance.
+    ''' </summary>
+    Public Sub Weekly_Chart()
+        Dim board = Opened(Of Dashboard)()
+        Pump(5)
+        GetType(Dashboard).GetMethod("Menu7_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board, {board, EventArgs.Empty})
+        Pump(3)
+        board.Weekly_to.SelectedIndex = board.Weekly_to.Items.Count - 1
+        board.Weekly_from.SelectedIndex = 0
+        Pump(3)
+        Dim rows = Function(grid As DataGridView) String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value & ";" & r.Cells(2).Value))
+        Say("WEEKLY " & rows(CType(board.Controls.Find("Finance_Cat", True)(0), DataGridView)) & " / " & rows(CType(board.Controls.Find("Att_Cat", True)(0), DataGridView)))
+        Class_Steps.Press(board.Button4)
+        Pump(5)
+    End Sub
+
+    Private Sub Say_Chart(name As String, chart As Chart)
+        For Each s As Series In chart.Series
+            Say("CHART " & name & " " & String.Join(",", chart.Titles.Cast(Of Title).Select(Function(t) t.Text)) & " " & s.ChartType.ToString() & ": " &
+                String.Join("|", s.Points.Cast(Of DataPoint).Select(Function(p) p.AxisLabel & "=" & p.YValues(0))))
+        Next
+    End Sub
+
+    ''' <summary>Answers the Dashboard's analysis windows (they close themselves), its gauges and its chart.</summary>
+    Public Function Answer(window As Form) As Boolean
+        Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        If Not {"charts", "group charts", "weekly chart"}.Contains(job.ElementAtOrDefault(1)) Then Return False
+        If TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Dashboard_Analysing_Records Then Return True
+        Dim gauges = TryCast(window, Dashboard_Gauge_Church)
+        If gauges IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Say_Chart("gauges", gauges.Chart1)
+                                                     Say("GAUGES " & String.Join("|", {gauges.SpeedoMeter1, gauges.SpeedoMeter2, gauges.SpeedoMeter3}.Select(Function(m) m.Value & "/" & m.Maximum)))
+                                                     Class_Steps.Press(gauges.btn_button)
+                                                 End Sub))
+            Return True
+        End If
+        Dim groups = TryCast(window, Dashboard_Chart_Groups)
+        If groups IsNot Nothing Then
+            groups_chosen += 1
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Say("CHOOSE " & String.Join("|", groups.groups.Items.Cast(Of Object)))
+                                                     For i = If(groups_chosen = 1, groups.groups.Items.Count - 1, 0) To groups.groups.Items.Count - 1
+                                                         groups.groups.SetItemChecked(i, False)
+                                                     Next
+                                                     Class_Steps.Press(groups.btn_Process)
+                                                 End Sub))
+            Return True
+        End If
+        Dim weekly = TryCast(window, Dashboard_Chart_weekly)
+        If weekly IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     weekly.Average_A.Checked = True
+                                                     Class_Steps.Press(weekly.btn_Process)
+                                                 End Sub))
+            Return True
+        End If
+        Dim chart = TryCast(window, Dashboard_Chart)
+        If chart Is Nothing Then Return False
+        Dim weekly_job = job(1) = "weekly chart"
+        Dim drawn = GetType(Dashboard_Chart).GetField("form_loading", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim wait As New Timer With {.Interval = 300} ' until its Shown has asked for the groups and drawn the chart
+        AddHandler wait.Tick, Sub()
+                                  If CInt(drawn.GetValue(chart)) = 0 Then Return
+                                  wait.Dispose()
+                                  Say_Chart("chart", chart.Chart1)
+                                  If weekly_job Then chart.Chart_To_Do.SelectedIndex = chart.Chart_To_Do.FindStringExact("Attendance") Else chart.Chart_type.SelectedIndex = chart.Chart_type.FindStringExact("Bar")
+                                  Say_Chart("chart", chart.Chart1)
+                                  Class_Steps.Press(chart.btn_button)
+                              End Sub
+        wait.Start()
+        Return True
+    End Function
+End Module

@@ -1,0 +1,58 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 22: the Dashboard's gauges and charts (on the chart stand-in), worked in Areas_Host (Dashboard_Steps) on 002
+''' started as the installation leaves it.
+''' </summary>
+Public Class Dashboard_Tests
+
+    <Fact>
+    Public Sub Dashboard_gauges_at_its_start_and_its_church_chart_show_the_figures_computed_from_the_people()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
+            run.Execute("UPDATE [tbl_personal_details] SET [Gender] = [Person_ID] WHERE [Person_ID] < 3") ' John male, Mary female
+            run.Execute("UPDATE [tbl_personal_details] SET [Birthdate] = ? WHERE [Person_ID] = 3", "3/03/2019") ' Ann a child
+            ' Gauges shown at the start on one scale: Total People, Adults, Children; the chart a pie
+            IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "1", "2", "0", "5"})
+            Dim output As String = run.Run(41, "charts")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.True(output.IndexOf("DIALOG Dashboard_Gauge_Church") < output.IndexOf("OPEN "), output) ' at the Dashboard's start
+            Assert.Contains("GAUGES 3/50|2/50|1/50", output) ' one scale for all three
+            Assert.Contains("CHART gauges  Column: 0 - 5=0|5 - 10=1|10 - 15=0|", output) ' Ann is 7; no birth date for the Smiths
+            Assert.Contains("CHART chart Church Analysis Pie: Total People=3|Adults=2|Children=1|Adult Male=1|Adult Female=1|", output)
+            Assert.Contains("CHART chart Church Analysis Bar: Total People=3|Adults=2|", output) ' redrawn as the type is changed
+            Assert.Contains("DASHBOARD enabled True", output) ' the chart closed
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Dashboard_groups_chart_shows_the_ticked_groups_counts_and_refuses_none()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
+            run.Execute("INSERT INTO [tbl_group_setup] ([Group_Id], [group1]) VALUES (1, 'Choir'), (2, 'Youth')")
+            run.Execute("INSERT INTO [tbl_group] ([Group_ID], [Person_ID]) VALUES (1, 1), (1, 3), (2, 3)")
+            IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "2", "0", "4"})
+            Dim output As String = run.Run(41, "group charts")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("GROUPS Choir=2|Youth=1", output) ' the Individual Group analysis the chart takes its groups from
+            Assert.Matches("CHART chart Individual Group Column: Choir=2\r?\n", output) ' Youth unticked
+            Assert.Contains("MESSAGE No groups are available for charting", output) ' none ticked the second time
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Dashboard_weekly_chart_shows_each_figures_average_over_the_dates()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Execute("INSERT INTO [tbl_weekly_project] ([Weekly_project_id], [Weekly_project], [Position1]) VALUES (1, 'Sunday', 1)")
+            run.Execute("INSERT INTO [tbl_weekly_group] ([group_id], [weekly_project_id], [group1], [group_type], [Position1]) VALUES (1, 1, 'Offering', 1, 1), (2, 1, 'Adults', 2, 2)")
+            run.Execute("INSERT INTO [tbl_weekly_date] ([Weekly_date_id], [Weekly_project_id], [Weekly_date]) VALUES (1, 1, #2026-12-06#), (2, 1, #2026-12-13#)")
+            run.Execute("INSERT INTO [tbl_weekly_amount] ([date_id], [Group_id], [amount]) VALUES (1, 1, 100), (1, 2, 40), (2, 1, 50), (2, 2, 20)")
+            IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "2", "0", "4"})
+            Dim output As String = run.Run(41, "weekly chart").Replace("¤", "$")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("WEEKLY Offering=$150.00;$75.00 / Adults=60;30", output) ' each Sunday's figures counted once
+            Assert.Contains("Weekly Financial Analysis 12/06/2026 to 12/13/2026 (Average Analysis) Column: Offering=75", output)
+            Assert.Contains("Weekly Attendance Analysis 12/06/2026 to 12/13/2026 (Average Analysis) Column: Adults=30", output) ' switched to
+        End Using
+    End Sub
+End Class
