@@ -75,7 +75,7 @@ Public Class Backup
                 PassA = upload_file
                 Backup_Upload_Progress.ShowDialog()
                 clean_upload()
-                Me.Dispose()
+                BeginInvoke(New MethodInvoker(AddressOf Close)) ' once its dialog runs: Mono fails a dialog closed and disposed in Load
             End If
             Exit Sub
         Catch ex As Exception
@@ -447,7 +447,7 @@ Public Class Backup
             pass1 = False
             A_Remote.ShowDialog()
             ' Any result from A_Remote other than 1 abandons the upload and closes this form.
-            If pass1 <> 1 Then clean_upload() : Me.Dispose() : Exit Sub
+            If pass1 <> 1 Then clean_upload() : BeginInvoke(New MethodInvoker(AddressOf Close)) : Exit Sub
             Dim Pth As String = local_setting_path
             ' The upload name is PassC, an underscore, then the time as
             ' day_month_year_hour_minute_second, plus ".zip". The same name without ".zip" goes to

@@ -32,7 +32,7 @@ Public Class Backup_Upload_Progress
     ' On a failed connection the form closes here without calling Disconnect.
     If FTP_Failed = -1 Then
      MsgBox("Unable to connect to the Pastoral Care Server, Download failed", vbInformation, PC)
-     Me.Dispose()
+     Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown
      Exit Sub
     End If
     ChangeCurrentFolder(Update_folder_User_Uploads)
@@ -44,11 +44,11 @@ Public Class Backup_Upload_Progress
     End If
     ReceiveFile(PassD)
     Disconnect()
-    Me.Dispose()
+    Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown
    Catch ex As Exception
     Disconnect()
     MsgBox("The following error occurred while attempting to download the backup file from the Pastoral Care server" + vbCr + vbCr + ex.Message, vbInformation, PC)
-    Me.Dispose()
+    Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown
    End Try
   Else
    Try
@@ -56,7 +56,7 @@ Public Class Backup_Upload_Progress
     Sync_Progress_Bar()
     If FTP_Failed = -1 Then
      MsgBox("Unable to connect to the Pastoral Care Server, upload failed", vbInformation, PC)
-     Me.Dispose()
+     Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown
      Exit Sub
     End If
     ChangeCurrentFolder(Update_folder_User_Uploads)
@@ -73,11 +73,11 @@ Public Class Backup_Upload_Progress
      Disconnect()
     End If
     MsgBox("Success! The backup file has been uploaded to the Pastoral Care Server." & Carriage_R_D & "Please Update your Helpdesk Ticket to inform the Pastoral Care Staff that your data has now been uploaded and is waiting for analysis.", vbInformation, PC)
-    Me.Dispose()
+    Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown
    Catch ex As Exception
     Disconnect()
     MsgBox("The following error occurred while attempting to upload the backup file to the Pastoral Care server" + vbCr + vbCr + ex.Message, vbInformation, PC)
-    Me.Dispose()
+    Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown
    End Try
   End If
  End Sub

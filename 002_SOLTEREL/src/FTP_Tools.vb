@@ -39,6 +39,20 @@ Module FTP_Tools
         End If
     End Sub
 
+    ''' <summary>
+    ''' Connects to the named update server, or to the one Update_Server.dat beside the program
+    ''' names as host or host:port, so a run can point it at this machine.
+    ''' </summary>
+    Private Sub Connect_Server(host As String)
+        Dim setting As String = root_path & "Update_Server.dat"
+        If File.Exists(setting) Then
+            Dim parts() As String = Trim(File.ReadAllLines(setting)(0)).Split(":"c)
+            m_client.Connect(parts(0), If(parts.Length > 1, CInt(parts(1)), 21))
+        Else
+            m_client.Connect(host)
+        End If
+    End Sub
+
     Public Sub Connect(ByVal provider As Integer)
         Dim the_username As String
         Dim the_password As String
@@ -52,7 +66,7 @@ Module FTP_Tools
 
         If provider = 3 Then
             Try
-                m_client.Connect("ftp.vendor-files.example")
+                Connect_Server("ftp.vendor-files.example")
                 the_username = "download@vendor-files.example"
                 the_password = "DOWNLOAD_PASSWORD_PLACEHOLDER"
                 m_client.Login(the_username, the_password)
@@ -63,7 +77,7 @@ Module FTP_Tools
 
         If provider = 4 Then
             Try
-                m_client.Connect("ftp.vendor-files.example")
+                Connect_Server("ftp.vendor-files.example")
                 the_username = "upload@vendor-files.example"
                 the_password = "UPLOAD_PASSWORD_PLACEHOLDER"
                 m_client.Login(the_username, the_password)

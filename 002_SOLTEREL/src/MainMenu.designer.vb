@@ -1748,7 +1748,7 @@ Partial Class MainMenu
         '
         'ToolStripDropDownButton_Toolbox
         '
-        Me.ToolStripDropDownButton_Toolbox.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator9, Me.Context_Undo2, Me.Context_Redo2, Me.ToolStripSeparator10, Me.Context_Search2, Me.Context_Colour2, Me.Context_Background2, Me.ToolStripSeparator12, Me.Context_Undo3, Me.Context_Redo3, Me.ToolStripMenuItem_Family, Me.ToolStripMenuItem_Groups, Me.ToolStripMenuItem_QuickDate, Me.ToolStripMenuItem_Scribble, Me.ToolStripMenuItem_Manual, Me.ToolStripMenuItem_Navigate, Me.ToolStripMenuItem_Exit, Me.ToolStripMenuItem1, Me.ToolStripSeparator15, Me.ToolStripMenuItem3, Me.ToolStripMenuItem4, Me.ToolStripSeparator17, Me.ToolStripMenuItem5, Me.Drop_Tool_About, Me.ToolStripMenuItem6})
+        Me.ToolStripDropDownButton_Toolbox.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator9, Me.Context_Undo2, Me.Context_Redo2, Me.ToolStripSeparator10, Me.Context_Search2, Me.Context_Colour2, Me.Context_Background2, Me.ToolStripSeparator12, Me.Context_Undo3, Me.Context_Redo3, Me.ToolStripMenuItem_Family, Me.ToolStripMenuItem_Groups, Me.ToolStripMenuItem_QuickDate, Me.ToolStripMenuItem_Scribble, Me.ToolStripMenuItem_Manual, Me.ToolStripMenuItem_Navigate, Me.ToolStripMenuItem_Exit, Me.ToolStripMenuItem4, Me.ToolStripSeparator17, Me.ToolStripMenuItem5, Me.Drop_Tool_About, Me.ToolStripMenuItem6})
         Me.ToolStripDropDownButton_Toolbox.AutoSize = False
         Me.ToolStripDropDownButton_Toolbox.Size = New System.Drawing.Size(58, 51)
         Me.ToolStripDropDownButton_Toolbox.Text = "Tool&Box"
@@ -1860,13 +1860,14 @@ Partial Class MainMenu
         '
         'ToolStripButton_Update
         '
-        Me.ToolStripButton_Update.Text = "ToolStripButton Update"
+        Me.ToolStripButton_Update.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripSeparator15, Me.ToolStripMenuItem3})
+        Me.ToolStripButton_Update.Text = "Update"
         Me.ToolStripButton_Update.Name = "ToolStripButton_Update"
         '
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Size = New System.Drawing.Size(203, 22)
-        Me.ToolStripMenuItem1.Text = "Family "
+        Me.ToolStripMenuItem1.Text = "Check for Updates"
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
         '
         'ToolStripSeparator15
@@ -1877,7 +1878,7 @@ Partial Class MainMenu
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Size = New System.Drawing.Size(215, 22)
-        Me.ToolStripMenuItem3.Text = " Teachers"
+        Me.ToolStripMenuItem3.Text = "Update Dropbox"
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
         '
         'Venue_Btn

@@ -1,0 +1,55 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issues 25 and 26: the upload to support and the update check, against an FTP server on this machine (Debian's
+''' pyftpdlib, with the user and password that FTP_Tools.Connect sends), which Update_Server.dat beside the program names.
+''' </summary>
+Public Class Ftp_Tests
+
+    ''' <summary>Serves <paramref name="folder"/> on a free port for the user and names it in the program's Update_Server.dat.</summary>
+    Private Shared Function Serve(run As Areas_Run, folder As String, user As String, password As String) As Process
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim port As Integer = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+        free.Stop()
+        IO.File.WriteAllText(run.App & "Update_Server.dat", "127.0.0.1:" & port)
+        Dim server = Process.Start(New ProcessStartInfo("/usr/bin/python3", $"-m pyftpdlib -i 127.0.0.1 -p {port} -w -d {folder} -u {user} -P {password}") With {.UseShellExecute = False, .RedirectStandardError = True})
+        server.BeginErrorReadLine() ' its log, not kept
+        For wait As Integer = 1 To 50
+            Try
+                Using probe As New Net.Sockets.TcpClient("127.0.0.1", port)
+                End Using
+                Exit For
+            Catch ex As Net.Sockets.SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        Return server
+    End Function
+
+    <Fact>
+    Public Sub Upload_Data_sends_a_new_backup_named_as_support_asked_to_the_server()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            Dim served As String = run.Root & "ftp/"
+            Directory.CreateDirectory(served & "user_family_data_upload")
+            Dim server = Serve(run, served, "upload@vendor-files.example", "UPLOAD_PASSWORD_PLACEHOLDER")
+            Dim output As String
+            Try
+                output = run.Run(46, "upload", "", "StTest42")
+            Finally
+                server.Kill()
+            End Try
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Please enter the name support gave you", output) ' the empty name refused
+            Assert.Contains("MESSAGE Success! The backup file has been uploaded to the Pastoral Care Server.", output)
+            Assert.Contains("LEFT " & vbLf, output.Replace(vbCr, "")) ' the local copy went once sent
+            Dim sent As String = Directory.GetFiles(served & "user_family_data_upload").Single()
+            Assert.Matches("StTest42_\d\d_\d\d_\d{4}_\d\d_\d\d_\d\d\.zip$", sent)
+            Dim copy As String = run.Root & Family_DB
+            Using zipped = New Xceed.Zip.ZipArchive(New Xceed.FileSystem.DiskFile(sent)).GetFile(Family_DB).OpenRead(), target = IO.File.Create(copy)
+                zipped.CopyTo(target)
+            End Using
+            Assert.Equal({"John", "Mary", "Ann"}, Job_Host_Run.Query(copy, "SELECT [Name] FROM [tbl_people] ORDER BY [Person_ID]").Select(Function(r) CStr(r(0))))
+        End Using
+    End Sub
+End Class
