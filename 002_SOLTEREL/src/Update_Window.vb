@@ -53,11 +53,11 @@ Show_Again:
         Else
             pass1 = 2
         End If
-        Dispose()
+        Close() ' FormClosed disposes it (Mono fails a dialog disposed while it runs)
     End Sub
 
     Private Sub btn_ask_Click(sender As Object, e As EventArgs) Handles btn_ask.Click
         pass1 = 2
-        Dispose()
+        Close() ' likewise
     End Sub
 End Class

@@ -52,4 +52,33 @@ Public Class Ftp_Tests
             Assert.Equal({"John", "Mary", "Ann"}, Job_Host_Run.Query(copy, "SELECT [Name] FROM [tbl_people] ORDER BY [Person_ID]").Select(Function(r) CStr(r(0))))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Check_for_Updates_offers_only_a_newer_edition_from_the_server_and_says_when_it_cannot_reach_it()
+        Using run As New Areas_Run({"Smith", "John"}, {"Brown", "Ann"})
+            Dim served As String = run.Root & "ftp/"
+            Directory.CreateDirectory(served & "SOLTEREL")
+            Directory.CreateDirectory(run.Data & "Update") ' as Networking_Make_Network lays it out
+            Dim server = Serve(run, served, "download@vendor-files.example", "DOWNLOAD_PASSWORD_PLACEHOLDER")
+            Dim latest, newer As String
+            Try
+                IO.File.WriteAllLines(served & "SOLTEREL/" & Update_File_Info, {"CLOUD_HOST", "3", "PC", "0"}) ' this build's own edition
+                latest = run.Run(0, "update")
+                IO.File.WriteAllLines(served & "SOLTEREL/" & Update_File_Info, {"PC", "7"})
+                newer = run.Run(0, "update")
+            Finally
+                server.Kill()
+            End Try
+            Dim down As String = run.Run(0, "update")
+            Assert.DoesNotContain("ERROR", latest & newer & down)
+            Assert.Contains("MESSAGE You have the latest edition of Pastoral Care.", latest)
+            Assert.Contains("FETCHED True edition 0 proceed False", latest)
+            Assert.DoesNotContain("OFFERED", latest)
+            Assert.Contains("OFFERED 14.0.0.007", newer) ' left for later: the updater does not run
+            Assert.DoesNotContain("latest edition", newer)
+            Assert.Contains("FETCHED True edition 0 proceed False", newer)
+            Assert.Contains("MESSAGE Unable to connect to the Pastoral Care update server.", down)
+            Assert.DoesNotContain("OFFERED", down)
+        End Using
+    End Sub
 End Class
