@@ -28,7 +28,7 @@ Public Class Ftp_Tests
     End Function
 
     <Fact>
-    Public Sub Upload_Data_sends_a_new_backup_named_as_support_asked_to_the_server()
+    Public Sub Upload_Data_sends_a_new_backup_named_as_support_asked_to_the_server_and_keeps_it_when_the_server_is_down()
         Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
             Dim served As String = run.Root & "ftp/"
             Directory.CreateDirectory(served & "user_family_data_upload")
@@ -38,11 +38,16 @@ Public Class Ftp_Tests
                 output = run.Run(46, "upload", "", "StTest42")
             Finally
                 server.Kill()
+                server.WaitForExit()
             End Try
+            Dim failed As String = run.Run(46, "upload", "StTest43") ' the server gone
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("MESSAGE Please enter the name support gave you", output) ' the empty name refused
             Assert.Contains("MESSAGE Success! The backup file has been uploaded to the Pastoral Care Server.", output)
             Assert.Contains("LEFT " & vbLf, output.Replace(vbCr, "")) ' the local copy went once sent
+            Assert.DoesNotContain("ERROR", failed)
+            Assert.Contains("MESSAGE Unable to connect to the Pastoral Care Server, upload failed", failed)
+            Assert.Matches("LEFT StTest43_\S+\.zip", failed) ' a failed upload keeps its local copy
             Dim sent As String = Directory.GetFiles(served & "user_family_data_upload").Single()
             Assert.Matches("StTest42_\d\d_\d\d_\d{4}_\d\d_\d\d_\d\d\.zip$", sent)
             Dim copy As String = run.Root & Family_DB
@@ -68,6 +73,7 @@ Public Class Ftp_Tests
                 newer = run.Run(0, "update")
             Finally
                 server.Kill()
+                server.WaitForExit()
             End Try
             Dim down As String = run.Run(0, "update")
             Assert.DoesNotContain("ERROR", latest & newer & down)
