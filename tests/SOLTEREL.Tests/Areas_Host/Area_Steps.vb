@@ -68,6 +68,8 @@ Module Area_Steps
             Case "group charts" : Dashboard_Steps.Group_Charts()
             Case "weekly chart" : Dashboard_Steps.Weekly_Chart()
             Case "custom open" : Custom_Open_Steps.Open()
+            Case "upload" : Ftp_Steps.Upload()
+            Case "update" : Ftp_Steps.Update()
         End Select
     End Sub
 
@@ -94,6 +96,7 @@ Module Area_Steps
         If Cloud_Steps.Answer(window) Then Return True
         If Dashboard_Steps.Answer(window) Then Return True
         If Custom_Open_Steps.Answer(window) Then Return True
+        If Ftp_Steps.Answer(window) Then Return True
         Return False
     End Function
 
