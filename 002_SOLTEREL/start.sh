@@ -12,7 +12,7 @@ data="${1:-/tmp/solterel/}"
 cd "$root/002_SOLTEREL/src/bin/Release"
 echo "$data" > local_data_drive.dat
 pc="$data/Pastoral_Care_14_Data"
-mkdir -p "$pc/Local_settings" "$pc/Global" "$pc/Church1" "$pc/Training/Global"
+mkdir -p "$pc/Local_settings" "$pc/Global" "$pc/Church1" "$pc/Training/Global" "$pc/Update"
 # The church folders an installation lays out (Networking_Make_Network), which backups, histories and letters write into.
 for church in Church1 Training; do
   for f in Backup1 Backup2 Backup3 Backup4 Backup5 Compact/Backup Nbook Portrait Email_History Roster_History Sms_History Audio Custom/Export Export Reports CarePlus Letter Email Email_Signature SMS Logo; do mkdir -p "$pc/$church/$f"; done
