@@ -35,11 +35,11 @@ Public Class Manage_Teacher_Filter
         pass7 = CInt(Missing_Mobile.Checked)
         pass8 = CInt(Missing_Email.Checked)
         pass28 = 0
-        Me.Hide()
+        Me.Close() ' ends the dialog (on Mono Hide leaves ShowDialog waiting)
     End Sub
 
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         pass28 = -1
-        Me.Hide()
+        Me.Close() ' ends the dialog (on Mono Hide leaves ShowDialog waiting)
     End Sub
 End Class

@@ -14,7 +14,7 @@ Partial Public Class Teacher_Child_Safe
         If change = -1 Then
             Save_Record(Current_person_id)
         End If
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
 
     Private Sub Teacher_Child_Safe_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown

@@ -6502,12 +6502,14 @@ CREATE VIEW [qry_sign_sms_email_load] AS
 
 CREATE VIEW [qry_sign_teacher_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Name] AS [Name],
+        t1.[Name] AS [Name],
         t0.[person_id] AS [person_id],
-        t0.[Surname] AS [Surname],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Surname] AS [Surname],
         t0.[surname_id] AS [surname_id],
         t0.[Teacher_Id] AS [Teacher_Id]
-    FROM [tbl_sign_teacher] AS t0;
+    FROM ([tbl_sign_teacher] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[person_id] = t2.[Person_ID];
 
 CREATE VIEW [qry_sign_teacher_load_with_class] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -18,6 +18,7 @@ Module Area_Steps
             Case "reports" : Roster_Steps.Report(job.Skip(2).ToArray())
             Case "notes" : Roster_Steps.Notes(job.Skip(2).ToArray())
             Case "childsafe" : ChildSafe_Steps.Records(job.Skip(2).ToArray())
+            Case "teacher safe" : Safe_Steps.Teachers(job.Skip(2).ToArray())
             Case "lend" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()
             Case "export" : Export_Steps.Family_File(job(2))
             Case "smartphone" : Export_Steps.Smartphone(job(2))
@@ -73,6 +74,7 @@ Module Area_Steps
         If Library_Steps.Answer(window) OrElse Export_Steps.Answer(window) Then Return True
         If Venue_Steps.Answer(window) OrElse Class_Steps.Answer(window) Then Return True
         If Working(window) Then Return True
+        If Safe_Steps.Answer(window) Then Return True
         If Email_Steps.Answer(window) Then Return True
         If Signature_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then

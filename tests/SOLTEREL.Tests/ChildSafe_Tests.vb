@@ -1,0 +1,40 @@
+''' <summary>
+''' Issue 17: a teacher's child-safe records (Classroom, entry 51 → Manage Teachers → Child Safe) and the Child Safe
+''' area's reports (entry 7), run in Areas_Host from 002's start on a training database holding Smith (John, Mary)
+''' and Brown (Ann) and the compliance Youth Leaders (risks Low and High, the event Police Check Expires).
+''' </summary>
+Public Class ChildSafe_Tests
+
+    Private Shared Function Compliance() As Areas_Run
+        Dim run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+        run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith')")
+        run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (2, 'Brown')")
+        run.Execute("INSERT INTO [tbl_careplus_compliance] ([compliance_id], [compliance]) VALUES (1, 'Youth Leaders')")
+        run.Execute("INSERT INTO [tbl_careplus_risk] ([compliance_id], [Risk_id], [Risk]) VALUES (1, 1, 'Low')")
+        run.Execute("INSERT INTO [tbl_careplus_risk] ([compliance_id], [Risk_id], [Risk]) VALUES (1, 2, 'High')")
+        run.Execute("INSERT INTO [tbl_careplus_event] ([compliance_id], [event_id], [event]) VALUES (1, 1, 'Police Check Expires')")
+        Return run
+    End Function
+
+    <Fact>
+    Public Sub A_teacher_s_child_safe_records_are_saved_on_close_and_loaded_back_a_wrong_date_refused()
+        Using run = Compliance()
+            run.Execute("INSERT INTO [tbl_sign_department] ([Department_id], [Department], [Admin_password]) VALUES (1, 'Sunday School', '1234')") ' the Classroom Manager set up
+            run.Execute("INSERT INTO [tbl_sign_class] ([Class_id], [Department_id], [Class_G]) VALUES (1, 1, 'Juniors')")
+            For Each teacher In {1, 3} ' John and Ann, as Create a Teacher leaves them
+                run.Execute("INSERT INTO [tbl_Sign_Teacher] ([person_id], [Teacher_Id]) VALUES (?, ?)", teacher, teacher)
+            Next
+            Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the spelling the Classroom Manager's report tree reads
+            Dim output As String = run.Run(51, "teacher safe", "Smith John|High|45/45/2027;2027-03-01", "Brown Ann|Low|2027-06-30")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("TEACHERS Smith John|Brown Ann", output)
+            Assert.Contains("MESSAGE The entered date is not in a correct date format.", output)
+            Assert.Matches("SAFE Child Safe Records For John Smith \| High \| Police Check Expires \S*2027\r?\n", output)
+            Assert.Matches("SAFE Child Safe Records For Ann Brown \| Low \| Police Check Expires \S*2027\r?\n", output)
+            Dim stored = run.Query("SELECT [person_id], [event_id], [event_date] FROM [tbl_careplus_store_event] ORDER BY [person_id]")
+            Assert.Equal({"1 1 " & New Date(2027, 3, 1).ToString(), "3 1 " & New Date(2027, 6, 30).ToString()}, stored.Select(Function(r) String.Join(" ", r)))
+            Assert.Equal({"1 2", "3 1"}, run.Query("SELECT [person_id], [risk_id] FROM [tbl_careplus_store_risk] ORDER BY [person_id]").Select(Function(r) String.Join(" ", r)))
+        End Using
+    End Sub
+End Class
