@@ -1,6 +1,10 @@
 Public Class ChildSafe_Analysis_Report
 
     Private pos As Integer = -1
+
+    Public Sub New()
+        InitializeComponent() ' the designer's layout, which nothing else builds
+    End Sub
     ''' <summary>
     ''' Runs once before any FetchData call. It builds the date filter clauses, reloads the data and
     ''' prepares the stats arrays that the first FetchData call fills.

@@ -37,4 +37,27 @@ Public Class ChildSafe_Tests
             Assert.Equal({"1 2", "3 1"}, run.Query("SELECT [person_id], [risk_id] FROM [tbl_careplus_store_risk] ORDER BY [person_id]").Select(Function(r) String.Join(" ", r)))
         End Using
     End Sub
+
+    ''' <summary>John (High, his check due 1 March 2027) and Ann (Low, 30 June 2027) on the compliance.</summary>
+    Private Shared Function Records() As Areas_Run
+        Dim run = Compliance()
+        For Each p In {New With {.Id = 1, .Risk = 2, .Due = New Date(2027, 3, 1)}, New With {.Id = 3, .Risk = 1, .Due = New Date(2027, 6, 30)}}
+            run.Execute("INSERT INTO [tbl_careplus_store_active_people] ([compliance_id], [person_id]) VALUES (1, ?)", p.Id)
+            run.Execute("INSERT INTO [tbl_careplus_store_risk] ([compliance_id], [person_id], [risk_id]) VALUES (1, ?, ?)", p.Id, p.Risk)
+            run.Execute("INSERT INTO [tbl_careplus_store_event] ([compliance_id], [event_id], [person_id], [event_date]) VALUES (1, 1, ?, ?)", p.Id, p.Due)
+        Next
+        Return run
+    End Function
+
+    <Fact>
+    Public Sub The_child_safe_and_statistics_reports_print_each_person_s_flags_and_events_and_their_counts_a_report_not_chosen_refused()
+        Using run = Records()
+            Dim output As String = run.Run(7, "safe reports", "Build Child Safe Report", "Child Safe Statistics")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("MESSAGE Please select a report to run before continuing", output)
+            Assert.Contains("PAGE 1 Brown|Ann|Low|Risk Rating :|06/30/2027|Police Check Expires:|Smith|John|High|Risk Rating :|03/01/2027|Police Check Expires:|Page: 1", output) ' 900
+            Assert.Contains("PAGE 1 Child Safe Analysis Report|Total People Found|Amount|%|Amount|%|(Risk) Low|1|50|(Risk) High|1|50|(Event) Police Check Expires|2|100|Notes Attached |0|0|", output) ' 904
+        End Using
+    End Sub
 End Class

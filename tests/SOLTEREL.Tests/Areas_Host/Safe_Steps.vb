@@ -50,8 +50,45 @@ Module Safe_Steps
         Roster_Steps.Press(form.Btn_Close)
     End Sub
 
+    ''' <summary>
+    ''' Child Safe reports: the Reports tab chosen and Process pressed with no report chosen (the code refuses), then
+    ''' each input line names a report of the tree, chosen and processed; its dialog gets the first compliance with
+    ''' every personal detail, flag, event and option of its lists ticked.
+    ''' </summary>
+    Public Sub Reports(lines As String())
+        Dim form = Opened(Of ChildSafe)()
+        form.Item_list.SelectedIndex = 1
+        Selected_report_To_run = 0
+        Roster_Steps.Press(form.ToolStripButton_process)
+        For Each line In lines
+            form.Report_tree.SelectedNode = form.Report_tree.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = line)
+            Say("REPORT " & line & " " & Selected_report_To_run)
+            Roster_Steps.Press(form.ToolStripButton_process)
+            Pump(5)
+        Next
+    End Sub
+
+    Private Sub Content(dialog As PreFlight_Statistics_Filters)
+        If dialog.Project.SelectedIndex = -1 Then dialog.Project.SelectedIndex = 0
+        For Each list In dialog.Controls.OfType(Of CheckedListBox)()
+            For i As Integer = 0 To list.Items.Count - 1
+                list.SetItemChecked(i, True)
+            Next
+        Next
+        Dim options = dialog.Controls.OfType(Of FlowLayoutPanel)().FirstOrDefault()
+        If options IsNot Nothing Then
+            For Each box In options.Controls.OfType(Of CheckBox)()
+                box.Checked = True
+            Next
+        End If
+        Say("PREFLIGHT " & dialog.GetType().Name & " " & dialog.Project.Text)
+        Roster_Steps.Press(dialog.btn_Process)
+    End Sub
+
     Public Function Answer(window As Form) As Boolean
-        If TypeOf window Is Manage_Teacher_Filter Then
+        If TypeOf window Is PreFlight_Statistics_Filters Then
+            window.BeginInvoke(New MethodInvoker(Sub() Content(CType(window, PreFlight_Statistics_Filters))))
+        ElseIf TypeOf window Is Manage_Teacher_Filter Then
             window.BeginInvoke(New MethodInvoker(Sub() Roster_Steps.Press(CType(window, Manage_Teacher_Filter).Btn_Load)))
         ElseIf TypeOf window Is Manage_Teacher Then
             Dim form = CType(window, Manage_Teacher)
