@@ -106,6 +106,17 @@ Public Class PreFlight_Columns_Report
         Text = "Child Safe Column Report"
         Access_CarePlus_Column = Me
     End Sub
+
+    ''' <summary>The columns chosen, list by list, for place_flat_variables: Global_listbox items with the id, then the kind (1 personal, 2 flag, 3 procedure, 4 event, 5 comment).</summary>
+    Private Sub Columns_Chosen(sender As Object, e As EventArgs) Handles btn_Process.Click
+        Global_listbox.Items.Clear()
+        Dim lists() As CheckedListBox = {custom_personal, custom_flags, custom_procedure, custom_events, custom_comments}
+        For kind As Integer = 1 To lists.Length
+            For Each i As Integer In lists(kind - 1).CheckedIndices
+                ListBuild2(Global_listbox, ListDesc(lists(kind - 1), i), ListItemD(lists(kind - 1), i), kind)
+            Next
+        Next
+    End Sub
 End Class
 
 ''' <summary>The filters and flags of a Child Safe export (903), read by Build_Export_Module.</summary>

@@ -75,6 +75,13 @@ Module Safe_Steps
                 list.SetItemChecked(i, True)
             Next
         Next
+        Dim columns = TryCast(dialog, PreFlight_Columns_Report)
+        If columns IsNot Nothing Then ' two columns: the risk and the event
+            columns.custom_personal.Items.Cast(Of Object).ToList().ForEach(Sub(i) columns.custom_personal.SetItemChecked(columns.custom_personal.Items.IndexOf(i), False))
+            columns.custom_flags.SetItemChecked(1, False)
+            columns.custom_flags.SetItemChecked(2, False)
+            columns.design_choice.SelectedIndex = 1
+        End If
         Dim options = dialog.Controls.OfType(Of FlowLayoutPanel)().FirstOrDefault()
         If options IsNot Nothing Then
             For Each box In options.Controls.OfType(Of CheckBox)()
