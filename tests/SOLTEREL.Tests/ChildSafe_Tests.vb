@@ -50,15 +50,19 @@ Public Class ChildSafe_Tests
     End Function
 
     <Fact>
-    Public Sub The_child_safe_column_and_statistics_reports_print_each_person_s_flags_and_events_and_their_counts_a_report_not_chosen_refused()
+    Public Sub The_child_safe_reports_print_the_records_of_the_two_people_a_report_not_chosen_refused()
         Using run = Records()
-            Dim output As String = run.Run(7, "safe reports", "Build Child Safe Report", "Child Safe Statistics", "Build Child Safe Column Report")
+            For Each folder In {"Training/custom", "Training/letter", "Local_settings/Custom_Templates"} ' the custom reports' and letters' folders, which the standard report tree lists
+                Directory.CreateDirectory(run.Data & folder)
+            Next
+            Dim output As String = run.Run(7, "safe reports", "Build Child Safe Report", "Child Safe Statistics", "Build Child Safe Column Report", "standard:Check List 1", "Run Standard Pastoral Care Report")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.Contains("MESSAGE Please select a report to run before continuing", output)
             Assert.Contains("PAGE 1 Brown|Ann|Low|Risk Rating :|06/30/2027|Police Check Expires:|Smith|John|High|Risk Rating :|03/01/2027|Police Check Expires:|Page: 1", output) ' 900
             Assert.Contains("PAGE 1 Child Safe Analysis Report|Total People Found|Amount|%|Amount|%|(Risk) Low|1|50|(Risk) High|1|50|(Event) Police Check Expires|2|100|Notes Attached |0|0|", output) ' 904
             Assert.Contains("PAGE 1 Brown|Ann|Low|06/30/2027|Smith|John|High|03/01/2027|Page: 1", output) ' 901, with the risk and event columns chosen
+            Assert.Contains("PAGE 1 Check List 1|Brown|Ann|Smith|John|Page: 1", output) ' 902: a standard report of those with Child Safe records (Mary has none)
         End Using
     End Sub
 End Class

@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 17's steps beyond the Child Safe area's records: a teacher's child-safe records (Classroom, entry 51).</summary>
+''' <summary>Issue 17's steps beyond the Child Safe area's records: a teacher's child-safe records (Classroom, entry 51) and the area's reports (entry 7).</summary>
 Module Safe_Steps
     Private teacher_lines As String()
     Private reading As Boolean
@@ -53,7 +53,8 @@ Module Safe_Steps
     ''' <summary>
     ''' Child Safe reports: the Reports tab chosen and Process pressed with no report chosen (the code refuses), then
     ''' each input line names a report of the tree, chosen and processed; its dialog gets the first compliance with
-    ''' every personal detail, flag, event and option of its lists ticked.
+    ''' every personal detail, flag, event and option of its lists ticked (the column report: the risk and event
+    ''' columns only). A line "standard:NAME" names the standard report that report 902's dialog runs.
     ''' </summary>
     Public Sub Reports(lines As String())
         Dim form = Opened(Of ChildSafe)()
@@ -61,6 +62,7 @@ Module Safe_Steps
         Selected_report_To_run = 0
         Roster_Steps.Press(form.ToolStripButton_process)
         For Each line In lines
+            If line.StartsWith("standard:") Then standard_report = line.Substring(9) : Continue For
             form.Report_tree.SelectedNode = form.Report_tree.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = line)
             Say("REPORT " & line & " " & Selected_report_To_run)
             Roster_Steps.Press(form.ToolStripButton_process)
@@ -92,8 +94,28 @@ Module Safe_Steps
         Roster_Steps.Press(dialog.btn_Process)
     End Sub
 
+    ''' <summary>Report 902: the standard report named by a "standard:" line chosen in the dialog's tree and run on the people with Child Safe records; then the dialog closed.</summary>
+    Private Sub Standard(dialog As PreFlight_Standard_Report)
+        Dim all As New List(Of TreeNode)
+        Dim walk As Action(Of TreeNodeCollection) = Sub(nodes)
+                                                        For Each n As TreeNode In nodes
+                                                            all.Add(n) : walk(n.Nodes)
+                                                        Next
+                                                    End Sub
+        walk(dialog.Report_tree.Nodes)
+        dialog.Report_tree.SelectedNode = all.First(Function(n) n.Text = standard_report)
+        Say("STANDARD " & standard_report & " " & Selected_report_To_run)
+        Roster_Steps.Press(dialog.btn_Process)
+        Roster_Steps.Press(dialog.btn_Cancel)
+        If Not dialog.IsDisposed Then dialog.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
+    End Sub
+
+    Public standard_report As String
+
     Public Function Answer(window As Form) As Boolean
-        If TypeOf window Is PreFlight_Statistics_Filters Then
+        If TypeOf window Is PreFlight_Standard_Report Then
+            Class_Steps.Later(window, Sub() Standard(CType(window, PreFlight_Standard_Report)))
+        ElseIf TypeOf window Is PreFlight_Statistics_Filters Then
             window.BeginInvoke(New MethodInvoker(Sub() Content(CType(window, PreFlight_Statistics_Filters))))
         ElseIf TypeOf window Is Manage_Teacher_Filter Then
             window.BeginInvoke(New MethodInvoker(Sub() Roster_Steps.Press(CType(window, Manage_Teacher_Filter).Btn_Load)))
