@@ -1,6 +1,6 @@
 ''' <summary>
 ''' This form collects report filters and field choices into the shared Pass variables. It then
-''' hides and leaves the caller to read them.
+''' closes and leaves the caller to read them.
 ''' </summary>
 Public Class Asset_PreFlight_Full_Report
     Dim loaded As Integer
@@ -94,10 +94,9 @@ Public Class Asset_PreFlight_Full_Report
     End Sub
 
     Private Sub btn_Cancel_Click(sender As System.Object, e As System.EventArgs) Handles btn_Cancel.Click
-        ' The form is hidden, not closed, so the same instance keeps the user's choices for the
-        ' next showing.
+        ' Closing a modal dialog keeps its instance, and the user's choices, for the next showing.
         pass1 = -1
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub Load_Borrow_Return_Shown(sender As Object, e As System.EventArgs) Handles MyBase.Shown
@@ -407,7 +406,7 @@ Public Class Asset_PreFlight_Full_Report
             ' A pass1 of 0 tells the caller to go on with the report. btn_Cancel_Click sets -1
             ' instead.
             pass1 = 0
-            Me.Hide()
+            Me.Close()
             Exit Sub
         Catch Ex As Exception
             Dim strCurrentProcedure As String = ""

@@ -59,6 +59,9 @@ Module Area_Steps
             Case "print" : Report_Steps.Create(job(2))
             Case "email manager" : Email_Steps.Manager(job)
             Case "assets" : Asset_Steps.Manage(job.Skip(2).ToArray())
+            Case "depreciate" : Asset_Steps2.Depreciate(job.Skip(2).ToArray())
+            Case "holders" : Asset_Steps2.Holders(job.Skip(2).ToArray())
+            Case "asset reports" : Asset_Steps2.Reports(job.Skip(2).ToArray())
             Case "signature" : Signature_Steps.Design(job)
             Case "letter" : Letter_Steps.Write(job.Skip(2).ToArray())
             Case "custom report", "custom directory" : Custom_Steps.Design(job(2))
@@ -83,6 +86,7 @@ Module Area_Steps
         If Roster_Steps.Answer(window) Then Return True
         If Toolbar_Steps.Answer(window) Then Return True
         If Asset_Steps.Answer(window) Then Return True
+        If Asset_Steps2.Answer(window) Then Return True
         If Letter_Steps.Answer(window) Then Return True
         If Custom_Steps.Answer(window) Then Return True
         Return False

@@ -1,0 +1,155 @@
+Imports SOLTEREL
+
+''' <summary>The Asset Manager's depreciation, its search for the person who holds an asset, its reports, and the Asset Setup (entry 53, its job's lines read as it opens).</summary>
+Module Asset_Steps2
+    Private input As String()
+    Private line As String()
+    Private holder As String
+
+    Private Sub Press(c As Control)
+        Registry_Steps.Press(c)
+    End Sub
+
+    ''' <summary>A form shown again (a dialog the code keeps) is answered anew.</summary>
+    Private Sub Answer_Again(Of T As Form)()
+        Dim seen = CType(GetType(Areas_Host).GetField("answered", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), HashSet(Of Form))
+        seen.RemoveWhere(Function(f) TypeOf f Is T)
+    End Sub
+
+    Private Sub Listed(form As A_Assets, title As String)
+        Say(title & " " & String.Join("|", form.Record.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value & "=" & r.Cells(10).Value & "@" & r.Cells(7).Value)))
+    End Sub
+
+    ''' <summary>
+    ''' Depreciation: every asset loaded; each input line "tag" presses Tag All, any other line (percent|below $|older than years|D or A|R to round,
+    ''' an empty percent refused and then cancelled) presses Depreciation and fills its dialog, answering Yes to its confirmation. Then loaded again.
+    ''' </summary>
+    Public Sub Depreciate(words As String())
+        input = words
+        Reply = "Yes"
+        Dim form = Opened(Of A_Assets)()
+        form.ToolStripButton_Load.PerformClick()
+        Pump(5)
+        For Each l In input
+            If l = "tag" Then Press(form.btn_tag) : Continue For
+            line = l.Split("|"c)
+            form.ToolStripButton_Depreciation.PerformClick()
+            Pump(5)
+            Listed(form, "VALUES")
+        Next
+        line = Nothing
+        Answer_Again(Of Asset_Load)()
+        form.ToolStripButton_Load.PerformClick()
+        Pump(5)
+        Listed(form, "RELOADED")
+    End Sub
+
+    Private Sub Depreciation(window As Asset_Depreciate_Change)
+        window.Asset_percentage.Text = line(0)
+        window.Asset_Dollar.Text = line(1)
+        window.Asset_Aquisition.Text = line(2)
+        If line(3) = "A" Then window.O_A.Checked = True Else window.O_D.Checked = True
+        window.CheckBox1.Checked = line.ElementAtOrDefault(4) = "R"
+        Press(window.btn_Ok)
+        If line(0) = "" Then Press(window.Btn_Cancel)
+    End Sub
+
+    ''' <summary>Who holds an asset: per input line (a family member "Surname Given", or "@name" from the people holding assets) Load, Find People, then the assets listed.</summary>
+    Public Sub Holders(words As String())
+        Dim form = Opened(Of A_Assets)()
+        For Each person In words
+            holder = person
+            Answer_Again(Of Asset_Load)()
+            form.ToolStripButton_Load.PerformClick()
+            Pump(5)
+            Listed(form, "HELD")
+        Next
+    End Sub
+
+    Private Sub Find(window As Asset_Load)
+        Press(window.Btn_Find_People)
+        Say("USED BY " & window.Used_By_Search.Text)
+        Press(window.Btn_Load)
+    End Sub
+
+    Private Sub Pick(window As Asset_Find_Person)
+        Say("HOLDING " & String.Join("|", window.attached.Items.Cast(Of Object)))
+        If holder.StartsWith("@") Then
+            window.attached.SelectedIndex = window.attached.FindStringExact(holder.Substring(1))
+        Else
+            Dim name = holder.Split(" "c)
+            window.Group_Filter.SelectedIndex = 0
+            window.Available_Members.SelectedIndex = window.Available_Members.FindString(name(0) & Chr(160))
+            window.Family_Members.SelectedIndex = window.Family_Members.FindStringExact(name(1))
+        End If
+        Press(window.btn_Connect)
+    End Sub
+
+    ''' <summary>Reports: per input line (a report's tree key|used-by search|fields to leave out, comma separated) the report chosen on the Reports list and processed.</summary>
+    Public Sub Reports(words As String())
+        Dim form = Opened(Of A_Assets)()
+        form.Item_list.SelectedIndex = 1
+        Pump(2)
+        Dim shown As IntPtr = form.Report_tree.Handle ' a node selected before the tree has a handle is not reported
+        For Each l In words
+            line = l.Split("|"c)
+            Answer_Again(Of Asset_PreFlight_Full_Report)()
+            form.Report_tree.SelectedNode = form.Report_tree.Nodes.Find(line(0), True)(0)
+            Pump(1)
+            Say("REPORT " & form.Report_tree.SelectedNode.Text & " process " & form.ToolStripButton_process.Enabled)
+            form.ToolStripButton_process.PerformClick()
+            Pump(5)
+        Next
+    End Sub
+
+    Private Sub Preflight(window As Form)
+        CType(window.Controls.Find("Used_By_Search", True)(0), TextBox).Text = line.ElementAtOrDefault(1)
+        Dim fields = TryCast(window.Controls.Find("Fields_Include", True).FirstOrDefault(), CheckedListBox)
+        For Each left_out In If(line.ElementAtOrDefault(2), "").Split({","c}, StringSplitOptions.RemoveEmptyEntries)
+            fields.SetItemChecked(fields.FindStringExact(left_out), False)
+        Next
+        Press(CType(window.Controls.Find("btn_Process", True)(0), Button))
+    End Sub
+
+    ''' <summary>Asset Setup: each input line list|entry (0 categories, 1 locations, 2 statuses) added, "delete" with none chosen; the lists printed, then Close.</summary>
+    Private Sub Setup(window As Assets_setup)
+        Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        For Each l In job.Skip(2)
+            If l = "delete" Then Press(window.Btn_Delete) : Continue For
+            Dim entry = l.Split("|"c)
+            window.List_Type.SelectedIndex = CInt(entry(0))
+            window.Item_In.Text = entry(1)
+            Press(window.Btn_Add)
+        Next
+        For k As Integer = 0 To 2
+            window.List_Type.SelectedIndex = k
+            Say("LIST " & k & " " & String.Join("|", window.Item_List.Items.Cast(Of Object)))
+        Next
+        Press(window.Btn_Close)
+    End Sub
+
+    Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Asset_Depreciate_Change AndAlso line IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(Sub() Depreciation(CType(window, Asset_Depreciate_Change))))
+        ElseIf TypeOf window Is Asset_Load AndAlso holder IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(Sub() Find(CType(window, Asset_Load))))
+        ElseIf TypeOf window Is Asset_Load AndAlso input IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Asset_Load).Btn_Load.PerformClick))
+        ElseIf TypeOf window Is Asset_Find_Person AndAlso holder IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(Sub() Pick(CType(window, Asset_Find_Person))))
+        ElseIf window.GetType().Name.StartsWith("Asset_PreFlight_") AndAlso line IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(Sub() Preflight(window)))
+        ElseIf TypeOf window Is Assets_setup Then ' opened by the entry itself, before any step runs; worked once its Load (held by a help notice) has filled it
+            Dim ready As New Timer With {.Interval = 300}
+            AddHandler ready.Tick, Sub()
+                                       If CType(window, Assets_setup).List_Type.Items.Count = 0 Then Return
+                                       ready.Dispose()
+                                       Setup(CType(window, Assets_setup))
+                                   End Sub
+            ready.Start()
+        Else
+            Return False
+        End If
+        Return True
+    End Function
+End Module

@@ -1,0 +1,86 @@
+''' <summary>Issue 19: the Asset Manager's depreciation, who holds an asset, its reports (entry 49) and the Asset Setup (entry 53), in Areas_Host from 002's start.</summary>
+Public Class Asset_Tests2
+    Private Shared Function With_Assets(ParamArray assets As String()) As Areas_Run
+        Dim run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+        run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
+        For Each asset In assets ' id|title|value|used by|acquisition
+            Dim a = asset.Split("|"c)
+            run.Execute("INSERT INTO [tbl_asset] ([Asset_Id], [Asset], [Asset_Value], [Used_BY], [Acquisition]) VALUES (?, ?, ?, ?, ?)", CInt(a(0)), a(1), CDec(a(2)), a(3), a(4))
+        Next
+        Return run
+    End Function
+
+    Private Shared Sub Ran(output As String)
+        Assert.False(output.Contains("ERROR") OrElse output.Contains("EXCEPTION") OrElse Not output.Contains("DONE"), output)
+    End Sub
+
+    Private Shared Function Values(run As Areas_Run) As String()
+        Return run.Query("SELECT [Asset_Id], [Asset_Value] FROM [tbl_asset] ORDER BY [Asset_Id]").Select(Function(r) CStr(r(0) & " " & r(1))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub Depreciation_reduces_the_tagged_assets_by_the_percentage_and_writes_off_those_below_the_limit()
+        Using run = With_Assets("1|Projector|200||", "2|Lectern|50||")
+            Dim output = run.Run(49, "depreciate", "tag", "|50|100|D", "10|50|100|D")
+            Ran(output)
+            Assert.Contains("MESSAGE Please enter a percentage value greater than 0%", output) ' an empty percentage is refused
+            Assert.Contains("MESSAGE Please confirm you wish to Depreciate 2 Asset items", output)
+            Assert.Contains("MESSAGE All Depreciation changes are now completed", output)
+            Assert.Contains("RELOADED Lectern=¤0.00@|Projector=¤180.00@", output)
+            Assert.Equal({"1 180", "2 0"}, Values(run))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Depreciation_needs_a_tagged_asset_appreciates_rounded_and_writes_off_assets_older_than_the_age_given()
+        Using run = With_Assets("1|Chairs|99||2025-06-01", "2|Organ|1000||2010-06-01")
+            Dim output = run.Run(49, "depreciate", "10|1|5|D", "tag", "15|1|5|A|R", "10|1|5|D")
+            Ran(output)
+            Assert.Contains("MESSAGE Please Tag at least one Asset for changing the Depreciation amount", output)
+            Assert.Contains("MESSAGE Please confirm you wish to Appreciate 2 Asset items", output)
+            Assert.Equal({"1 102.6", "2 0"}, Values(run)) ' 99 + 15% rounded to 114, less 10%; the organ, 16 years old, written off
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Find_People_lists_the_assets_that_the_person_chosen_holds()
+        Using run = With_Assets("1|Projector|200|John Smith|", "2|Lectern|50|Ann Brown|", "3|Hymn Book|10||")
+            Dim output = run.Run(49, "holders", "Smith John", "@Ann Brown", "Smith Mary")
+            Ran(output)
+            Assert.Contains("HOLDING John Smith|Ann Brown", output) ' the people holding assets
+            Assert.Contains("USED BY John Smith", output)
+            Assert.Contains("HELD Projector=¤200.00@John Smith", output)
+            Assert.Contains("HELD Lectern=¤50.00@Ann Brown", output)
+            Assert.Contains("MESSAGE No Assets are available to be displayed.", output) ' Mary holds none
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Full_Asset_Report_prints_each_asset_with_the_fields_ticked_and_filters_by_who_holds_it()
+        Using run = With_Assets("1|Projector|200|John Smith|", "2|Lectern|50|Ann Brown|")
+            Dim output = run.Run(49, "asset reports", "R1401||", "R1401|ann brown|Value,Notes")
+            Ran(output)
+            Dim pages = output.Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("PAGE ")).ToArray()
+            Assert.Equal(2, pages.Length)
+            Assert.Contains("Projector", pages(0))
+            Assert.Contains("Used By: John Smith", pages(0))
+            Assert.Contains("Value: 200", pages(0))
+            Assert.Contains("Lectern", pages(1))
+            Assert.DoesNotContain("Projector", pages(1))
+            Assert.DoesNotContain("Value:", pages(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Asset_Setup_adds_categories_locations_and_statuses_and_refuses_to_delete_with_none_chosen()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output = run.Run(53, "setup", "0|Audio", "0|  ", "0|Furniture", "1|Hall", "2|In use", "delete")
+            Ran(output)
+            Assert.Contains("LIST 0 Audio|Furniture", output) ' the blank entry is not added
+            Assert.Contains("LIST 1 Hall", output)
+            Assert.Contains("LIST 2 In use", output)
+            Assert.Contains("MESSAGE Please select which item that you wish to remove first", output)
+            Assert.Equal({"1 Audio", "2 Furniture"}, run.Query("SELECT [Category_id], [Category] FROM [tbl_asset_category_setup] ORDER BY [Category_id]").Select(Function(r) String.Join(" ", r)))
+        End Using
+    End Sub
+End Class
