@@ -133,10 +133,10 @@ Public Class Asset_PreFlight_Column_Report
         End Try
     End Sub
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
-        ' -1 tells the caller that nothing was chosen. Hiding rather than closing keeps this form
-        ' and its choices for the next showing.
+        ' -1 tells the caller that nothing was chosen. Closing a modal dialog keeps this form and
+        ' its choices for the next showing.
         Pass1 = -1
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub Load_Borrow_Return_Shown(sender As Object, e As EventArgs) Handles Me.Shown
@@ -502,10 +502,10 @@ Public Class Asset_PreFlight_Column_Report
                 Asset_Pre_Tag_Active = 0
             End If
 
-            ' 0 after hiding tells the caller to run the report, while btn_Cancel_Click leaves -1
+            ' 0 after closing tells the caller to run the report, while btn_Cancel_Click leaves -1
             ' instead.
             PASS1 = 0
-            Me.Hide()
+            Me.Close()
         Catch ex As Exception
             Dim TR = ""
             ' On an error the form is not hidden, so the user stays on it with all choices kept.

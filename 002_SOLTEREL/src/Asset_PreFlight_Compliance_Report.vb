@@ -77,7 +77,7 @@ Public Class Asset_PreFlight_Compliance_Report
 
     Private Sub btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Cancel.Click
         pass1 = -1
-        Me.Hide()
+        Me.Close()
     End Sub
 
     ''' <summary>
@@ -395,7 +395,7 @@ Public Class Asset_PreFlight_Compliance_Report
             pass1 = 0
             'preflight end
 
-            Me.Hide()
+            Me.Close()
 
         Catch ex As Exception
             Call err("Run Preflight compliance filters", ex, "", 0)

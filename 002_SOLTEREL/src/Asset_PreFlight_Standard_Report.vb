@@ -78,7 +78,7 @@ Public Class Asset_PreFlight_Standard_Report
 
         ' -1 tells the caller the report was cancelled.
         pass1 = -1
-        Me.Hide()
+        Me.Close()
 
     End Sub
 
@@ -395,9 +395,9 @@ Public Class Asset_PreFlight_Standard_Report
                 Asset_Pre_Tag_Active = 0
             End If
 
-            ' pass1 = 0 tells the caller to continue. Cancel hides the form with -1 instead.
+            ' pass1 = 0 tells the caller to continue. Cancel closes the form with -1 instead.
             pass1 = 0  'load stage
-            Me.Hide()
+            Me.Close()
             Exit Sub
 
         Catch ex As Exception

@@ -66,10 +66,10 @@ Public Class Asset_PreFlight_Value_Report
         End Try
     End Sub
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
-        ' pass1 = -1 tells the caller the dialog was cancelled. The form is hidden rather than
-        ' closed, so its state survives.
+        ' pass1 = -1 tells the caller the dialog was cancelled. Closing a modal dialog keeps the
+        ' form, so its state survives.
         pass1 = -1
-        Me.Hide()
+        Me.Close()
     End Sub
     Private Sub Load_Borrow_Return_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         ' loaded is set only after the first Show. Radio changes made during Load are therefore
@@ -331,7 +331,7 @@ Public Class Asset_PreFlight_Value_Report
 
             ' pass1 = 0 tells the caller to continue with the filters in PassA to PassE.
             pass1 = 0
-            Me.Hide()
+            Me.Close()
 
         Catch ex As Exception
             Dim results As String = ""

@@ -72,6 +72,27 @@ Public Class Asset_Tests2
     End Sub
 
     <Fact>
+    Public Sub Asset_reports_need_a_column_chosen_list_the_compliance_due_and_total_by_category_and_value()
+        Using run = With_Assets("1|Projector|200|John Smith|", "2|Lectern|50|Ann Brown|", "3|Speaker|80||")
+            run.Execute("INSERT INTO [tbl_asset_category_setup] ([Category_id], [Category]) VALUES (1, 'Audio'), (2, 'Furniture')")
+            run.Execute("UPDATE [tbl_asset] SET [Category_id] = 1 WHERE [Asset_Id] <> 2")
+            run.Execute("UPDATE [tbl_asset] SET [Category_id] = 2, [compliance] = '2099-06-01' WHERE [Asset_Id] = 2")
+            run.Execute("UPDATE [tbl_asset] SET [compliance] = '2026-01-05' WHERE [Asset_Id] = 1")
+            Dim output = run.Run(49, "asset reports", "R1402|||Used By,Value", "R1414||||days_Alert=30", "R1411||", "R1415||")
+            Ran(output)
+            Dim pages = output.Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("PAGE ")).ToArray()
+            Assert.Equal(4, pages.Length)
+            Assert.Contains("MESSAGE Please select at least one column to add a data field to before running the report.", output)
+            Assert.Contains("Asset|Used By|Value|Lectern|¤50.00|Ann Brown|Projector|¤200.00|John Smith|Speaker|¤80.00|", pages(0))
+            Assert.Contains("|Projector|", pages(1)) ' due within 30 days (overdue); the lectern's is decades away, the speaker has none
+            Assert.DoesNotContain("Lectern", pages(1))
+            Assert.DoesNotContain("Speaker", pages(1))
+            Assert.Contains("|Audio|2|¤280.00|2|1|Furniture|1|¤50.00|1|1|", pages(2))
+            Assert.Contains("|¤330.00|Total Value:|", pages(3))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Asset_Setup_adds_categories_locations_and_statuses_and_refuses_to_delete_with_none_chosen()
         Using run As New Areas_Run({"Smith", "John"})
             Dim output = run.Run(53, "setup", "0|Audio", "0|  ", "0|Furniture", "1|Hall", "2|In use", "delete")

@@ -10,10 +10,10 @@ Module Asset_Steps2
         Registry_Steps.Press(c)
     End Sub
 
-    ''' <summary>A form shown again (a dialog the code keeps) is answered anew.</summary>
-    Private Sub Answer_Again(Of T As Form)()
+    ''' <summary>The forms whose type name starts with name, shown again (dialogs the code keeps), are answered anew.</summary>
+    Private Sub Answer_Again(name As String)
         Dim seen = CType(GetType(Areas_Host).GetField("answered", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), HashSet(Of Form))
-        seen.RemoveWhere(Function(f) TypeOf f Is T)
+        seen.RemoveWhere(Function(f) f.GetType().Name.StartsWith(name))
     End Sub
 
     Private Sub Listed(form As A_Assets, title As String)
@@ -38,7 +38,7 @@ Module Asset_Steps2
             Listed(form, "VALUES")
         Next
         line = Nothing
-        Answer_Again(Of Asset_Load)()
+        Answer_Again("Asset_Load")
         form.ToolStripButton_Load.PerformClick()
         Pump(5)
         Listed(form, "RELOADED")
@@ -59,7 +59,7 @@ Module Asset_Steps2
         Dim form = Opened(Of A_Assets)()
         For Each person In words
             holder = person
-            Answer_Again(Of Asset_Load)()
+            Answer_Again("Asset_Load")
             form.ToolStripButton_Load.PerformClick()
             Pump(5)
             Listed(form, "HELD")
@@ -85,7 +85,7 @@ Module Asset_Steps2
         Press(window.btn_Connect)
     End Sub
 
-    ''' <summary>Reports: per input line (a report's tree key|used-by search|fields to leave out, comma separated) the report chosen on the Reports list and processed.</summary>
+    ''' <summary>Reports: per input line (a report's tree key|used-by search|fields to leave out|its columns' fields|then any box=text; all but the key may be empty, and lists are comma separated) the report chosen on the Reports list and processed.</summary>
     Public Sub Reports(words As String())
         Dim form = Opened(Of A_Assets)()
         form.Item_list.SelectedIndex = 1
@@ -93,7 +93,7 @@ Module Asset_Steps2
         Dim shown As IntPtr = form.Report_tree.Handle ' a node selected before the tree has a handle is not reported
         For Each l In words
             line = l.Split("|"c)
-            Answer_Again(Of Asset_PreFlight_Full_Report)()
+            Answer_Again("Asset_PreFlight_")
             form.Report_tree.SelectedNode = form.Report_tree.Nodes.Find(line(0), True)(0)
             Pump(1)
             Say("REPORT " & form.Report_tree.SelectedNode.Text & " process " & form.ToolStripButton_process.Enabled)
@@ -108,7 +108,17 @@ Module Asset_Steps2
         For Each left_out In If(line.ElementAtOrDefault(2), "").Split({","c}, StringSplitOptions.RemoveEmptyEntries)
             fields.SetItemChecked(fields.FindStringExact(left_out), False)
         Next
-        Press(CType(window.Controls.Find("btn_Process", True)(0), Button))
+        For Each setting In line.Skip(4) ' box=text
+            window.Controls.Find(setting.Split("="c)(0), True)(0).Text = setting.Split("="c)(1)
+        Next
+        Dim process = CType(window.Controls.Find("btn_Process", True)(0), Button)
+        Dim columns = If(line.ElementAtOrDefault(3), "").Split({","c}, StringSplitOptions.RemoveEmptyEntries)
+        If columns.Length > 0 Then Press(process) ' with no column chosen yet: refused
+        For i As Integer = 0 To columns.Length - 1
+            Dim column = CType(window.Controls.Find("Column" & i + 1, True)(0), ComboBox)
+            column.SelectedIndex = column.FindStringExact(columns(i))
+        Next
+        Press(process)
     End Sub
 
     ''' <summary>Asset Setup: each input line list|entry (0 categories, 1 locations, 2 statuses) added, "delete" with none chosen; the lists printed, then Close.</summary>
