@@ -122,7 +122,7 @@ Public Class Asset_PreFlight_Labels_Report
         ' -1 marks Cancel, and Continue sets 0.
         pass1 = -1
 
-        Me.Hide()
+        Me.Close()
 
     End Sub
 
@@ -519,8 +519,8 @@ Public Class Asset_PreFlight_Labels_Report
             ' pass1 is 0 (False) after Continue and -1 after Cancel, which is how the two ways out
             ' differ.
             pass1 = False
-            ' The form is hidden, not closed, so the instance and its ticks stay in place.
-            Me.Hide()
+            ' Closing a modal dialog keeps the instance, and its ticks stay in place.
+            Me.Close()
 
         Catch ex As Exception
 

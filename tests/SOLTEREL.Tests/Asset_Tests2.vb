@@ -58,10 +58,11 @@ Public Class Asset_Tests2
     <Fact>
     Public Sub Full_Asset_Report_prints_each_asset_with_the_fields_ticked_and_filters_by_who_holds_it()
         Using run = With_Assets("1|Projector|200|John Smith|", "2|Lectern|50|Ann Brown|")
-            Dim output = run.Run(49, "asset reports", "R1401||", "R1401|ann brown|Value,Notes")
+            Dim output = run.Run(49, "asset reports", "R1401||", "R1401|@Ann Brown|Value,Notes")
             Ran(output)
             Dim pages = output.Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("PAGE ")).ToArray()
             Assert.Equal(2, pages.Length)
+            Assert.Contains("USED BY Ann Brown", output) ' Find People of the report's filter
             Assert.Contains("Projector", pages(0))
             Assert.Contains("Used By: John Smith", pages(0))
             Assert.Contains("Value: 200", pages(0))
@@ -72,13 +73,13 @@ Public Class Asset_Tests2
     End Sub
 
     <Fact>
-    Public Sub Asset_reports_need_a_column_chosen_list_the_compliance_due_and_total_by_category_and_value()
+    Public Sub Asset_reports_need_a_column_chosen_list_the_compliance_due_total_by_category_and_value_and_need_labels_set_up()
         Using run = With_Assets("1|Projector|200|John Smith|", "2|Lectern|50|Ann Brown|", "3|Speaker|80||")
             run.Execute("INSERT INTO [tbl_asset_category_setup] ([Category_id], [Category]) VALUES (1, 'Audio'), (2, 'Furniture')")
             run.Execute("UPDATE [tbl_asset] SET [Category_id] = 1 WHERE [Asset_Id] <> 2")
             run.Execute("UPDATE [tbl_asset] SET [Category_id] = 2, [compliance] = '2099-06-01' WHERE [Asset_Id] = 2")
             run.Execute("UPDATE [tbl_asset] SET [compliance] = '2026-01-05' WHERE [Asset_Id] = 1")
-            Dim output = run.Run(49, "asset reports", "R1402|||Used By,Value", "R1414||||days_Alert=30", "R1411||", "R1415||")
+            Dim output = run.Run(49, "asset reports", "R1402|||Used By,Value", "R1414||||days_Alert=30", "R1411||", "R1415||", "R1416||")
             Ran(output)
             Dim pages = output.Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("PAGE ")).ToArray()
             Assert.Equal(4, pages.Length)
@@ -89,6 +90,8 @@ Public Class Asset_Tests2
             Assert.DoesNotContain("Speaker", pages(1))
             Assert.Contains("|Audio|2|¤280.00|2|1|Furniture|1|¤50.00|1|1|", pages(2))
             Assert.Contains("|¤330.00|Total Value:|", pages(3))
+            Assert.Contains("MESSAGE Labels are yet to be setup in the global setup area of Pastoral Care", output) ' tag labels: none set up, so only Cancel
+            Assert.Contains("NO PROCESS", output)
         End Using
     End Sub
 

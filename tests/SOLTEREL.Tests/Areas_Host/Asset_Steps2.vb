@@ -85,7 +85,7 @@ Module Asset_Steps2
         Press(window.btn_Connect)
     End Sub
 
-    ''' <summary>Reports: per input line (a report's tree key|used-by search|fields to leave out|its columns' fields|then any box=text; all but the key may be empty, and lists are comma separated) the report chosen on the Reports list and processed.</summary>
+    ''' <summary>Reports: per input line (a report's tree key|used-by search (@name: chosen with Find People)|fields to leave out|its columns' fields|then any box=text; all but the key may be empty, and lists are comma separated) the report chosen on the Reports list and processed.</summary>
     Public Sub Reports(words As String())
         Dim form = Opened(Of A_Assets)()
         form.Item_list.SelectedIndex = 1
@@ -103,7 +103,14 @@ Module Asset_Steps2
     End Sub
 
     Private Sub Preflight(window As Form)
-        CType(window.Controls.Find("Used_By_Search", True)(0), TextBox).Text = line.ElementAtOrDefault(1)
+        Dim used_by = CType(window.Controls.Find("Used_By_Search", True).FirstOrDefault(), TextBox) ' the labels' filter has none
+        If used_by IsNot Nothing AndAlso line(1).StartsWith("@") Then ' chosen with Find People from the people holding assets
+            holder = line(1).Substring(1)
+            Press(CType(window.Controls.Find("Btn_Find_People", True)(0), Button))
+            Say("USED BY " & used_by.Text)
+        ElseIf used_by IsNot Nothing Then
+            used_by.Text = line(1)
+        End If
         Dim fields = TryCast(window.Controls.Find("Fields_Include", True).FirstOrDefault(), CheckedListBox)
         For Each left_out In If(line.ElementAtOrDefault(2), "").Split({","c}, StringSplitOptions.RemoveEmptyEntries)
             fields.SetItemChecked(fields.FindStringExact(left_out), False)
@@ -112,6 +119,7 @@ Module Asset_Steps2
             window.Controls.Find(setting.Split("="c)(0), True)(0).Text = setting.Split("="c)(1)
         Next
         Dim process = CType(window.Controls.Find("btn_Process", True)(0), Button)
+        If Not process.Enabled Then Say("NO PROCESS") : Press(CType(window.Controls.Find("btn_Cancel", True)(0), Button)) : Return
         Dim columns = If(line.ElementAtOrDefault(3), "").Split({","c}, StringSplitOptions.RemoveEmptyEntries)
         If columns.Length > 0 Then Press(process) ' with no column chosen yet: refused
         For i As Integer = 0 To columns.Length - 1
@@ -145,10 +153,22 @@ Module Asset_Steps2
             window.BeginInvoke(New MethodInvoker(Sub() Find(CType(window, Asset_Load))))
         ElseIf TypeOf window Is Asset_Load AndAlso input IsNot Nothing Then
             window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Asset_Load).Btn_Load.PerformClick))
+        ElseIf TypeOf window Is Asset_Find_Used_By AndAlso holder IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim pick = CType(window, Asset_Find_Used_By)
+                                                     pick.Available_Members.SelectedIndex = pick.Available_Members.FindStringExact(holder)
+                                                     Press(pick.btn_Connect)
+                                                 End Sub))
         ElseIf TypeOf window Is Asset_Find_Person AndAlso holder IsNot Nothing Then
             window.BeginInvoke(New MethodInvoker(Sub() Pick(CType(window, Asset_Find_Person))))
-        ElseIf window.GetType().Name.StartsWith("Asset_PreFlight_") AndAlso line IsNot Nothing Then
-            window.BeginInvoke(New MethodInvoker(Sub() Preflight(window)))
+        ElseIf window.GetType().Name.StartsWith("Asset_PreFlight_") AndAlso line IsNot Nothing Then ' worked once no notice of its Load is open
+            Dim ready As New Timer With {.Interval = 300}
+            AddHandler ready.Tick, Sub()
+                                       If Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().Name = "MessageBoxForm") Then Return
+                                       ready.Dispose()
+                                       Preflight(window)
+                                   End Sub
+            ready.Start()
         ElseIf TypeOf window Is Assets_setup Then ' opened by the entry itself, before any step runs; worked once its Load (held by a help notice) has filled it
             Dim ready As New Timer With {.Interval = 300}
             AddHandler ready.Tick, Sub()
