@@ -43,14 +43,16 @@ Public Class Asset_Tests2
     End Sub
 
     <Fact>
-    Public Sub Find_People_lists_the_assets_that_the_person_chosen_holds()
+    Public Sub Find_People_gives_a_new_asset_its_holder_and_lists_the_assets_that_the_person_chosen_holds()
         Using run = With_Assets("1|Projector|200|John Smith|", "2|Lectern|50|Ann Brown|", "3|Hymn Book|10||")
-            Dim output = run.Run(49, "holders", "Smith John", "@Ann Brown", "Smith Mary")
+            Dim output = run.Run(49, "holders", "+Hymnals|Brown Ann", "Smith John", "@Ann Brown", "Smith Mary")
             Ran(output)
-            Assert.Contains("HOLDING John Smith|Ann Brown", output) ' the people holding assets
+            Assert.Contains("HOLDING John Smith|Ann Brown", output) ' the people holding assets, each once
+            Assert.DoesNotContain("Ann Brown|Ann Brown", output)
             Assert.Contains("USED BY John Smith", output)
             Assert.Contains("HELD Projector=¤200.00@John Smith", output)
-            Assert.Contains("HELD Lectern=¤50.00@Ann Brown", output)
+            Assert.Contains("ADD Hymnals USED BY Ann Brown", output) ' a new asset's holder found with Find People
+            Assert.Contains("HELD Hymnals=¤0.00@Ann Brown|Lectern=¤50.00@Ann Brown", output)
             Assert.Contains("MESSAGE No Assets are available to be displayed.", output) ' Mary holds none
         End Using
     End Sub

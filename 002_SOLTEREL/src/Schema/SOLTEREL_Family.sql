@@ -3220,8 +3220,7 @@ CREATE VIEW [qry_asset_stocktake_load_dates] AS
     FROM [tbl_asset_stock_date] AS t0;
 
 CREATE VIEW [qry_asset_used_by] AS
-    SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Used_BY] AS [Used_BY]
+    SELECT DISTINCT t0.[Used_BY] AS [Used_BY]
     FROM [tbl_asset] AS t0;
 
 CREATE VIEW [qry_birthdate_report] AS

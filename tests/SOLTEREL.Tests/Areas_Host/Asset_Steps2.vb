@@ -5,6 +5,7 @@ Module Asset_Steps2
     Private input As String()
     Private line As String()
     Private holder As String
+    Private adding As String
 
     Private Sub Press(c As Control)
         Registry_Steps.Press(c)
@@ -54,16 +55,37 @@ Module Asset_Steps2
         If line(0) = "" Then Press(window.Btn_Cancel)
     End Sub
 
-    ''' <summary>Who holds an asset: per input line (a family member "Surname Given", or "@name" from the people holding assets) Load, Find People, then the assets listed.</summary>
+    ''' <summary>
+    ''' Who holds an asset: per input line (a family member "Surname Given", or "@name" from the people holding assets) Load, Find People,
+    ''' then the assets listed; a line "+title|Surname Given" adds that asset with the person found by Find People as its holder.
+    ''' </summary>
     Public Sub Holders(words As String())
         Dim form = Opened(Of A_Assets)()
         For Each person In words
+            If person.StartsWith("+") Then ' a new asset given to its holder
+                adding = person.Substring(1).Split("|"c)(0)
+                holder = person.Split("|"c)(1)
+                Answer_Again("Asset_Add")
+                form.ToolStripButton_Add.PerformClick()
+                Pump(5)
+                adding = Nothing
+                Continue For
+            End If
             holder = person
             Answer_Again("Asset_Load")
             form.ToolStripButton_Load.PerformClick()
             Pump(5)
             Listed(form, "HELD")
         Next
+    End Sub
+
+    Private Sub Add(window As Asset_Add)
+        Press(window.Btn_Find_People)
+        Say("ADD " & adding & " USED BY " & window.Asset_Used_By.Text)
+        window.Asset_Product.Text = adding
+        Press(window.btn_Save)
+        window.Asset_Product.Text = ""
+        window.Btn_Close.PerformClick()
     End Sub
 
     Private Sub Find(window As Asset_Load)
@@ -149,6 +171,8 @@ Module Asset_Steps2
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Asset_Depreciate_Change AndAlso line IsNot Nothing Then
             window.BeginInvoke(New MethodInvoker(Sub() Depreciation(CType(window, Asset_Depreciate_Change))))
+        ElseIf TypeOf window Is Asset_Add AndAlso adding IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(Sub() Add(CType(window, Asset_Add))))
         ElseIf TypeOf window Is Asset_Load AndAlso holder IsNot Nothing Then
             window.BeginInvoke(New MethodInvoker(Sub() Find(CType(window, Asset_Load))))
         ElseIf TypeOf window Is Asset_Load AndAlso input IsNot Nothing Then
