@@ -153,8 +153,7 @@ Module Asset_Steps2
 
     ''' <summary>Asset Setup: each input line list|entry (0 categories, 1 locations, 2 statuses) added, "delete" with none chosen; the lists printed, then Close.</summary>
     Private Sub Setup(window As Assets_setup)
-        Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
-        For Each l In job.Skip(2)
+        For Each l In Job().Skip(2)
             If l = "delete" Then Press(window.Btn_Delete) : Continue For
             Dim entry = l.Split("|"c)
             window.List_Type.SelectedIndex = CInt(entry(0))
@@ -167,6 +166,11 @@ Module Asset_Steps2
         Next
         Press(window.Btn_Close)
     End Sub
+
+    ''' <summary>job.txt's lines (the entry, the job's name, its input).</summary>
+    Private Function Job() As String()
+        Return CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+    End Function
 
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Asset_Depreciate_Change AndAlso line IsNot Nothing Then
@@ -193,7 +197,7 @@ Module Asset_Steps2
                                        Preflight(window)
                                    End Sub
             ready.Start()
-        ElseIf TypeOf window Is Assets_setup Then ' opened by the entry itself, before any step runs; worked once its Load (held by a help notice) has filled it
+        ElseIf TypeOf window Is Assets_setup AndAlso Job().ElementAtOrDefault(1) = "setup" Then ' opened by the entry itself, before any step runs; worked once its Load (held by a help notice) has filled it
             Dim ready As New Timer With {.Interval = 300}
             AddHandler ready.Tick, Sub()
                                        If CType(window, Assets_setup).List_Type.Items.Count = 0 Then Return
