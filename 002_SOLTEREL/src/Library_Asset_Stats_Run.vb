@@ -1,6 +1,6 @@
 Public Class Library_Asset_Stats_Run
     Private Sub Library_Asset_Stats_Run_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
     Sub New()
 
@@ -84,12 +84,12 @@ Public Class Library_Asset_Stats_Run
             Next
 
 
-            Me.Dispose()
+            Close() ' Mono fails a dialog disposed in Shown
         Catch ex As Exception
             Dim mes As String = ""
             err("Library Assets Stats Run", ex, mes, 0)
 
-            Me.Dispose()
+            Close() ' Mono fails a dialog disposed in Shown
         End Try
     End Sub
 End Class

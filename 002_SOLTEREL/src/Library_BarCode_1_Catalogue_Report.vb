@@ -29,6 +29,11 @@ Public Class Library_BarCode_1_Catalogue_Report
     ''' </summary>
     Private Resource_active As Integer
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     '1. The setup for each sub-report file(s) follows the main report cycle:   Report Start, Report Fetch, group(s), 'Detail'
     '2. The 'group(s)' are NOT always used - not always required
     '3. Ignore remaining sections for this template file

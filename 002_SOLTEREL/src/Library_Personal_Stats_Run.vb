@@ -1,6 +1,6 @@
 Public Class Library_Personal_Stats_Run
     Private Sub Library_Asset_Stats_Run_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
     Public Sub New()
         Scale_Mode_Auto_Set(Me)
@@ -62,11 +62,11 @@ Public Class Library_Personal_Stats_Run
             Next
 
 
-            Me.Dispose()
+            Close() ' Mono fails a dialog disposed in Shown
         Catch ex As Exception
             Dim EM As String = ""
             err("Library Personal Stats Run", ex, EM, 0)
-            Me.Dispose()
+            Close() ' Mono fails a dialog disposed in Shown
         End Try
 
     End Sub

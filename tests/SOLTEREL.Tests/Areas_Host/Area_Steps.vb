@@ -62,6 +62,7 @@ Module Area_Steps
             Case "signature" : Signature_Steps.Design(job)
             Case "letter" : Letter_Steps.Write(job.Skip(2).ToArray())
             Case "custom report", "custom directory" : Custom_Steps.Design(job(2))
+            Case "library reports" : Library_Report_Steps.Run(job.Skip(2).ToArray())
         End Select
     End Sub
 
@@ -85,6 +86,7 @@ Module Area_Steps
         If Asset_Steps.Answer(window) Then Return True
         If Letter_Steps.Answer(window) Then Return True
         If Custom_Steps.Answer(window) Then Return True
+        If Library_Report_Steps.Answer(window) Then Return True
         Return False
     End Function
 

@@ -1,0 +1,64 @@
+''' <summary>
+''' Issue 19: the Library Manager's reports (main-menu entry "Library Manager", its Reports list), run in Areas_Host from
+''' 002's start on a library of two assets (one on loan and tagged for bar code printing): each report's pre-flight
+''' filters ticked as a user ticks them, its pages read back.
+''' </summary>
+Public Class Library_Report_Tests
+    Private Shared Function Library() As Areas_Run
+        Dim run As New Areas_Run({"Smith", "John", "Mary"})
+        run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (1, 'Smith', 'John')")
+        run.Execute("INSERT INTO [tbl_library_name] ([library_ID], [library_name], [borrow_amount], [Position1]) VALUES (1, 'Church Library', 5, 1)")
+        run.Execute("INSERT INTO [tbl_library_resource] ([library_id], [resource_id], [resource], [borrowing_period]) VALUES (1, 1, 'Books', 14)")
+        run.Execute("INSERT INTO [tbl_library_asset] ([Asset_id], [Library_id], [resource_id], [Title], [Author], [loan_days], [Status], [Bar_Code_print], [Borrowed_Amount]) VALUES (1, 1, 1, 'Bible Atlas', 'Adams', '14', 1, 0, 3)")
+        run.Execute("INSERT INTO [tbl_library_asset] ([Asset_id], [Library_id], [resource_id], [Title], [Author], [loan_days], [Status], [Bar_Code_print], [Borrowed_Amount]) VALUES (2, 1, 1, 'Hymn Book', 'Baker', '7', 2, 1, 1)")
+        Return run
+    End Function
+
+    Private Shared Sub No_Error(output As String)
+        Assert.False(output.Contains("ERROR") OrElse output.Contains("EXCEPTION") OrElse Not output.Contains("DONE"), output)
+    End Sub
+
+    <Fact>
+    Public Sub Catalogue_prints_each_asset_with_the_fields_ticked()
+        Using run = Library()
+            Dim output As String = run.Run(8, "library reports", "R1001|Author|Status|O_ID")
+            No_Error(output)
+            Assert.Contains("PAGE 1 Library Catalogue - Church Library|Bible Atlas|1|Author:|Status:|ID:|Adams|On Shelf|Hymn Book|2|Author:|Status:|ID:|Baker|On Loan|", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Barcode_reports_print_each_asset_with_its_bar_code()
+        Using run = Library()
+            Dim output As String = run.Run(8, "library reports", "R1013|Author|O_ID", "R1014|O_ID", "R1015|O_ID", "R1016|O_ID")
+            No_Error(output)
+            Assert.Contains("PAGE 1 Barcode Report 1 - Church Library|Bible Atlas|1|Author:|ID:|Adams|1X|Hymn Book|2|Author:|ID:|Baker|2X|", output)
+            Assert.Contains("PAGE 1 Barcode Report 2 - Church Library|Bible Atlas|1|ID:|Asset Type:|Books|1X|Hymn Book|2|ID:|Asset Type:|Books|2X|", output)
+            Assert.Contains("PAGE 1 Barcode Report 3 - Church Library|Bible Atlas|1|ID:|Asset Type:|Books|1X|Category:|Hymn Book|2|ID:|Asset Type:|Books|2X|", output)
+            Assert.Contains("PAGE 1 Barcode Report 4 - Church Library|1|ID:|1X|2|ID:|2X|", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Statistics_count_each_assets_borrowings_and_each_persons_loans()
+        Using run = Library()
+            For Each loan In {"1 1", "2 1", "1 2"} ' asset, person: John borrowed both, Mary the atlas
+                run.Execute("INSERT INTO [tbl_library_history] ([asset_id], [Person_id], [Loan_Date], [Loan_Return]) VALUES (?, ?, ?, ?)", CInt(loan.Split(" "c)(0)), CInt(loan.Split(" "c)(1)), Today.AddDays(-20), Today.AddDays(-10))
+            Next
+            Dim output As String = run.Run(8, "library reports", "R1012|O_ID", "R1020")
+            No_Error(output)
+            Assert.Contains("PAGE 1 Library Asset Statistics (Borrowed Amount) - Church Library|Borrowed|ID|Title|Bible Atlas|1|3|Hymn Book|2|1|", output)
+            Assert.Contains("PAGE 1 Library Personal Statistics - Church Library|Borrowed|Surname|Given|John|Smith|2|Mary|Smith|1|", output) ' given, surname, loans
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Status_and_bar_code_tag_filters_leave_out_the_other_assets()
+        Using run = Library()
+            Dim output As String = run.Run(8, "library reports", "R1001|On Shelf", "R1016|Barcode_tag")
+            No_Error(output)
+            Assert.Contains("PAGE 1 Library Catalogue - Church Library|Bible Atlas|1|ID:|Page: 1", output)
+            Assert.Contains("PAGE 1 Barcode Report 4 - Church Library|2|ID:|2X|Page: 1", output)
+        End Using
+    End Sub
+End Class
