@@ -40,6 +40,23 @@ Public Class Library_Report_Tests
     End Sub
 
     <Fact>
+    Public Sub Name_tag_label_reports_print_a_bar_code_label_for_each_asset()
+        Using run = Library()
+            Dim global_file As String = run.Data & "Training/Global/" & SOLTEREL.Global_DB
+            IO.File.Copy(run.App & "master/" & SOLTEREL.Global_DB, global_file)
+            Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & global_file)
+                con.Open()
+                Start_Tests.Run(con, "INSERT INTO [tbl_tag_master_list] ([ID], [Position1], [tag_Name]) VALUES (1, 1, 'Badge')")
+                Start_Tests.Run(con, "INSERT INTO [tbl_tag_data] ([ID], [Label_amount], [Height], [width], [Gap_down], [Gap_Across], [Page_Top], [Page_Left]) VALUES (1, 2, 30, 80, '5', '5', 10, 10)")
+            End Using
+            Dim output As String = run.Run(8, "library reports", "R1017|O_ID", "R1018|O_ID")
+            No_Error(output)
+            Assert.Contains("PAGE 1 1  Bible Atlas|1X|ID:|2  Hymn Book|2X|ID:", output) ' two labels across: id and title, bar code
+            Assert.Contains("PAGE 1 1|1X|ID:|2|2X|ID:", output)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Statistics_count_each_assets_borrowings_and_each_persons_loans()
         Using run = Library()
             For Each loan In {"1 1", "2 1", "1 2"} ' asset, person: John borrowed both, Mary the atlas

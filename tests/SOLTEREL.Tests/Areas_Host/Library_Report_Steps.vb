@@ -16,7 +16,7 @@ Module Library_Report_Steps
         Dim seen = CType(GetType(Areas_Host).GetField("answered", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), HashSet(Of Form))
         For Each line In lines
             ticks = line.Split("|"c)
-            seen.RemoveWhere(Function(f) f.GetType().Name.StartsWith("PreFlight_")) ' one window each, shown again for the next report
+            seen.RemoveWhere(Function(f) f.GetType().Name.StartsWith("PreFlight_") OrElse TypeOf f Is Pre_flight_Labels) ' one window each, shown again for the next report
             form.Report_tree.SelectedNode = form.Report_tree.Nodes.Find(ticks(0), True)(0)
             Pump(1)
             Say("REPORT " & ticks(0) & " " & form.Report_tree.SelectedNode.Text & " process " & form.ToolStripButton_Process.Enabled)
@@ -49,10 +49,11 @@ Module Library_Report_Steps
         Registry_Steps.Press(all.First(Function(c) c.Name = "btn_Process"))
     End Sub
 
-    ''' <summary>The library's pre-flight windows are answered with the job's ticks; the statistics window works and closes itself.</summary>
+    ''' <summary>The library's pre-flight windows are answered with the job's ticks; the labels window's first name tag taken; the statistics window works and closes itself.</summary>
     Public Function Answer(window As Form) As Boolean
         If ticks Is Nothing Then Return False
         If window.GetType().Name.StartsWith("PreFlight_") Then window.BeginInvoke(New MethodInvoker(Sub() Filters(window))) : Return True
+        If TypeOf window Is Pre_flight_Labels Then window.BeginInvoke(New MethodInvoker(Sub() Registry_Steps.Press(CType(window, Pre_flight_Labels).Btn_ok))) : Return True ' the first name tag, first position
         Return TypeOf window Is Library_Asset_Stats_Run
     End Function
 End Module
