@@ -70,10 +70,15 @@ Public Class Library_Report_Tests
     End Sub
 
     <Fact>
-    Public Sub Status_and_bar_code_tag_filters_leave_out_the_other_assets()
+    Public Sub Filters_leave_out_the_other_assets_and_labels_wait_for_a_name_tag()
         Using run = Library()
-            Dim output As String = run.Run(8, "library reports", "R1001|On Shelf", "R1016|Barcode_tag")
+            run.Execute("INSERT INTO [tbl_library_catagory] ([catagory_id], [library_id], [catagory], [Position1]) VALUES (1, 1, 'Maps', 1)")
+            run.Execute("INSERT INTO [tbl_library_asset_catagory] ([asset_id], [catagory_id], [Library_id], [catagory]) VALUES (1, 1, 1, 'Maps')")
+            Dim output As String = run.Run(8, "library reports", "R1001|On Shelf", "R1016|Barcode_tag", "R1014|Maps", "R1018")
             No_Error(output)
+            Assert.Contains("PAGE 1 Barcode Report 2 - Church Library|Bible Atlas|1|ID:|Asset Type:|Books|1X|Page: 1", output) ' the category's asset alone
+            Assert.Contains("MESSAGE Unable to run this report as the Name Tags are yet to be setup in the global setup area of Pastoral Care", output)
+            Assert.Equal(3, output.Split({"PAGE 1 "}, StringSplitOptions.None).Length - 1) ' no labels run
             Assert.Contains("PAGE 1 Library Catalogue - Church Library|Bible Atlas|1|ID:|Page: 1", output)
             Assert.Contains("PAGE 1 Barcode Report 4 - Church Library|2|ID:|2X|Page: 1", output)
         End Using

@@ -49,11 +49,22 @@ Module Library_Report_Steps
         Registry_Steps.Press(all.First(Function(c) c.Name = "btn_Process"))
     End Sub
 
-    ''' <summary>The library's pre-flight windows are answered with the job's ticks; the labels window's first name tag taken; the statistics window works and closes itself.</summary>
+    ''' <summary>The library's pre-flight windows are answered with the job's ticks; the labels window's first name tag taken (cancelled if it refuses); the statistics window works and closes itself.</summary>
     Public Function Answer(window As Form) As Boolean
         If ticks Is Nothing Then Return False
         If window.GetType().Name.StartsWith("PreFlight_") Then window.BeginInvoke(New MethodInvoker(Sub() Filters(window))) : Return True
-        If TypeOf window Is Pre_flight_Labels Then window.BeginInvoke(New MethodInvoker(Sub() Registry_Steps.Press(CType(window, Pre_flight_Labels).Btn_ok))) : Return True ' the first name tag, first position
+        If TypeOf window Is Pre_flight_Labels Then
+            Dim labels = CType(window, Pre_flight_Labels)
+            Dim wait As New Timer With {.Interval = 300} ' until its Load's own message (no name tags yet) is answered
+            AddHandler wait.Tick, Sub()
+                                      If Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().Name = "MessageBoxForm") Then Return
+                                      wait.Dispose()
+                                      Registry_Steps.Press(labels.Btn_ok) ' the first name tag, first position
+                                      If labels.Visible Then Registry_Steps.Press(labels.Btn_Cancel) ' refused: cancelled, as a user would
+                                  End Sub
+            wait.Start()
+            Return True
+        End If
         Return TypeOf window Is Library_Asset_Stats_Run
     End Function
 End Module
