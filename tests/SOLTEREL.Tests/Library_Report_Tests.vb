@@ -57,6 +57,17 @@ Public Class Library_Report_Tests
     End Sub
 
     <Fact>
+    Public Sub Person_bar_code_reports_print_each_borrowers_card_code()
+        Using run = Library()
+            Dim output As String = run.Run(8, "library reports", "R1024", "R1025", "R1026")
+            No_Error(output)
+            Assert.Contains("PAGE 1 Barcode 1|Smith|John|1P|Smith|Mary|2P|", output) ' the codes the lending window scans
+            Assert.Contains("PAGE 1 Barcode 3|Smith John|1P|Smith Mary|2P|", output)
+            Assert.Contains("PAGE 1 Barcode 4|Smith|1P|John|Smith|2P|Mary|", output)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Statistics_count_each_assets_borrowings_and_each_persons_loans()
         Using run = Library()
             For Each loan In {"1 1", "2 1", "1 2"} ' asset, person: John borrowed both, Mary the atlas
