@@ -2,7 +2,7 @@
 ''' Loans several assets by bar code, as Library_Manage_BarCode_Return returns them: a person card
 ''' (id then "P" or "$") chooses the borrower, then each asset code (id then "X") is loaned to them
 ''' for the asset's loan days, else the library's borrowing period: a loan row, a history row
-''' (id from get_unique_id 58), status On Loan, their reserve cleared. pass4 comes back -1 when
+''' (id from get_unique_id 58), the asset's borrowed count up one, status On Loan, their reserve cleared. pass4 comes back -1 when
 ''' something was loaned.
 ''' </summary>
 Public Class Library_Manage_BarCode_Loan
@@ -95,7 +95,7 @@ Public Class Library_Manage_BarCode_Loan
         DeleteAllRowsSE()
         SaveSE()
         OpenSE("SELECT * FROM [Tbl_Library_asset] WHERE [asset_id] =" & asset_id & ";")
-        If MaxRowSE > -1 Then EditSE("Status", 0, 2) : SaveSE()
+        If MaxRowSE > -1 Then EditSE("borrowed_amount", 0, ViewSE("borrowed_amount", 0) + 1) : EditSE("Status", 0, 2) : SaveSE()
         Show_Result(last_asset, title & " - due " & Date_Short_Time(Today.AddDays(days)), False)
         pass4 = -1
     End Sub

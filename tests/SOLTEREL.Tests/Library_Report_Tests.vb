@@ -70,12 +70,13 @@ Public Class Library_Report_Tests
     <Fact>
     Public Sub Statistics_count_each_assets_borrowings_and_each_persons_loans()
         Using run = Library()
-            For Each loan In {"1 1", "2 1", "1 2"} ' asset, person: John borrowed both, Mary the atlas
-                run.Execute("INSERT INTO [tbl_library_history] ([asset_id], [Person_id], [Loan_Date], [Loan_Return]) VALUES (?, ?, ?, ?)", CInt(loan.Split(" "c)(0)), CInt(loan.Split(" "c)(1)), Today.AddDays(-20), Today.AddDays(-10))
-            Next
+            run.Execute("UPDATE [tbl_library_asset] SET [Status] = 1") ' both on the shelf, borrowed 3 and 1 times before
+            run.Execute("INSERT INTO [tbl_library_history] ([asset_id], [Person_id], [Loan_Date], [Loan_Return]) VALUES (2, 1, ?, ?)", Today.AddDays(-20), Today.AddDays(-10))
+            Dim lent As String = run.Run(8, "lend", "1P", "1X", "2P", "2X") ' John borrows the atlas, Mary the hymn book
+            Assert.Contains("SCAN 2X | Mary Smith | Hymn Book - due", lent)
             Dim output As String = run.Run(8, "library reports", "R1012|O_ID", "R1020")
             No_Error(output)
-            Assert.Contains("PAGE 1 Library Asset Statistics (Borrowed Amount) - Church Library|Borrowed|ID|Title|Bible Atlas|1|3|Hymn Book|2|1|", output)
+            Assert.Contains("PAGE 1 Library Asset Statistics (Borrowed Amount) - Church Library|Borrowed|ID|Title|Bible Atlas|1|4|Hymn Book|2|2|", output)
             Assert.Contains("PAGE 1 Library Personal Statistics - Church Library|Borrowed|Surname|Given|John|Smith|2|Mary|Smith|1|", output) ' given, surname, loans
         End Using
     End Sub
