@@ -68,6 +68,20 @@ Public Class Library_Report_Tests
     End Sub
 
     <Fact>
+    Public Sub Asset_listings_print_each_asset_in_their_columns()
+        Using run = Library()
+            Dim output As String = run.Run(8, "library reports", "R1002", "R1003", "R1004", "R1005", "R1006", "R1007")
+            No_Error(output)
+            Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status:|Title|Author|Bible Atlas|1|Adams|On Shelf|Hymn Book|2|Baker|On Loan|", output)
+            Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status:|Title|Asset Type|Added Date|Bible Atlas|1|Books|On Shelf|Hymn Book|2|Books|On Loan|", output)
+            Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status:|Title|Category|Bible Atlas|1|On Shelf|Hymn Book|2|On Loan|", output)
+            Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Title|Added|Copy|Loan (Days)|Bible Atlas|1|Primary|14|Hymn Book|2|Primary|7|", output)
+            Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status|Title|Author|Asset Type|Copy|Loan (Days)|Bible Atlas|1|Adams|On Shelf|Books|Primary|14|Hymn Book|2|Baker|On Loan|Books|Primary|7|", output)
+            Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status|Title|Comment|Bible Atlas|1|On Shelf|Hymn Book|2|On Loan|", output)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Statistics_count_each_assets_borrowings_and_each_persons_loans()
         Using run = Library()
             run.Execute("UPDATE [tbl_library_asset] SET [Status] = 1") ' both on the shelf, borrowed 3 and 1 times before
