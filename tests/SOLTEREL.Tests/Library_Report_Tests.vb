@@ -82,6 +82,19 @@ Public Class Library_Report_Tests
     End Sub
 
     <Fact>
+    Public Sub Loan_report_lists_each_loan_by_due_date_with_its_borrower()
+        Using run = Library()
+            run.Execute("INSERT INTO [tbl_library_loan] ([asset_id], [person_id], [Loan_Date], [loan_days]) VALUES (2, 1, ?, 7)", Today.AddDays(-3))
+            run.Execute("INSERT INTO [tbl_library_loan] ([asset_id], [person_id], [Loan_Date], [loan_days]) VALUES (1, 2, ?, 2)", Today.AddDays(-1))
+            Dim output As String = run.Run(8, "library reports", "R1008|O_Due")
+            No_Error(output)
+            Dim format As String = If(IsDate("31/01/2013"), "dd/MM/yyyy", "MM/dd/yyyy") ' as the program picks its date format from the culture
+            Dim d = Function(days As Integer) Today.AddDays(days).ToString(format, Globalization.CultureInfo.InvariantCulture)
+            Assert.Contains("PAGE 1 Library Assets on Loan - Church Library|ID:|Title|Borrowed|Asset Type|Due|Borrowed By|Bible Atlas|1|" & d(-1) & "|Books|" & d(1) & "|Mary Smith|Hymn Book|2|" & d(-3) & "|Books|" & d(4) & "|John Smith|Page: 1", output)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Statistics_count_each_assets_borrowings_and_each_persons_loans()
         Using run = Library()
             run.Execute("UPDATE [tbl_library_asset] SET [Status] = 1") ' both on the shelf, borrowed 3 and 1 times before
