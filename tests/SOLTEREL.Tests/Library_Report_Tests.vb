@@ -95,6 +95,24 @@ Public Class Library_Report_Tests
     End Sub
 
     <Fact>
+    Public Sub Reserve_and_history_reports_list_each_reservation_and_past_loan_with_its_borrower()
+        Using run = Library()
+            run.Execute("INSERT INTO [tbl_library_on_hold] ([asset_id], [Person_id], [surname_id], [name], [surname], [on_hold_date]) VALUES (2, 2, 1, 'Mary', 'Smith', ?)", Today.AddDays(-2))
+            run.Execute("INSERT INTO [tbl_library_on_hold] ([asset_id], [Person_id], [surname_id], [name], [surname], [on_hold_date], [phone_call]) VALUES (1, 1, 1, 'John', 'Smith', ?, ?)", Today.AddDays(-1), Today)
+            run.Execute("INSERT INTO [tbl_library_history] ([asset_id], [Person_id], [Loan_Date], [Loan_Return]) VALUES (2, 1, ?, ?)", Today.AddDays(-20), Today.AddDays(-10))
+            run.Execute("INSERT INTO [tbl_library_history] ([asset_id], [Person_id], [Loan_Date]) VALUES (1, 2, ?)", Today.AddDays(-5))
+            Dim output As String = run.Run(8, "library reports", "R1009", "R1010")
+            No_Error(output)
+            Dim format As String = If(IsDate("31/01/2013"), "dd/MM/yyyy", "MM/dd/yyyy") ' as the program picks its date format from the culture
+            Dim d = Function(days As Integer) Today.AddDays(days).ToString(format, Globalization.CultureInfo.InvariantCulture)
+            Assert.Contains("PAGE 1 Library Assets Reserved - Church Library|", output)
+            Assert.Contains("|John Smith|On Shelf|N|No|No|" & d(0) & "|Hymn Book|2|", output) ' reserved for, status, copy on shelf, email, SMS, phoned
+            Assert.Contains("|Mary Smith|On Loan|N|No|No|No|Page: 1", output)
+            Assert.Contains("PAGE 1 Library Assets History - Church Library|ID:|Title|Borrowed|Returned|Borrowed By|Period(days)|Bible Atlas|1|" & d(-5) & "|Mary Smith|Hymn Book|2|" & d(-20) & "|11|" & d(-10) & "|John Smith|Page: 1", output)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Statistics_count_each_assets_borrowings_and_each_persons_loans()
         Using run = Library()
             run.Execute("UPDATE [tbl_library_asset] SET [Status] = 1") ' both on the shelf, borrowed 3 and 1 times before

@@ -4632,8 +4632,19 @@ CREATE VIEW [qry_library_asset_history] AS
     FROM ((([tbl_library_asset] AS t0 LEFT JOIN [tbl_library_history] AS t1 ON t0.[Asset_id] = t1.[asset_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_people] AS t3 ON t1.[Person_id] = t3.[Person_ID]);
 
 CREATE VIEW [qry_library_asset_history_report] AS
-    SELECT t0.*
-    FROM [tbl_library_asset] AS t0;
+    SELECT t0.*,
+        t1.[Title] AS [Title],
+        t1.[Library_id] AS [library_id],
+        t1.[resource_id] AS [resource_id],
+        t1.[edition] AS [edition],
+        t2.[Name] AS [Name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Surname_ID] AS [Surname_id],
+        t2.[Position1] AS [Position1],
+        t3.[Surname] AS [Surname],
+        t4.[Primary_Name] AS [Primary_name]
+    FROM ((([tbl_library_history] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t3 ON t0.[Person_id] = t3.[Person_ID]) LEFT JOIN [tbl_surname] AS t4 ON t2.[Surname_ID] = t4.[Surname_ID];
 
 CREATE VIEW [qry_library_asset_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4784,8 +4795,14 @@ CREATE VIEW [qry_library_on_loan_total] AS
     FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]);
 
 CREATE VIEW [qry_library_reserve_report] AS
-    SELECT t0.*
-    FROM [tbl_library_name] AS t0;
+    SELECT t0.*,
+        t1.[Title] AS [Title],
+        t1.[Library_id] AS [library_id],
+        t1.[resource_id] AS [resource_id],
+        t1.[Status] AS [status],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden]
+    FROM (([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_library_reserved_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
