@@ -75,6 +75,7 @@ Module Area_Steps
             Case "custom open" : Custom_Open_Steps.Open()
             Case "upload" : Ftp_Steps.Upload()
             Case "update" : Ftp_Steps.Update()
+            Case "library reports" : Library_Report_Steps.Run(job.Skip(2).ToArray())
         End Select
     End Sub
 
@@ -104,6 +105,7 @@ Module Area_Steps
         If Dashboard_Steps.Answer(window) Then Return True
         If Custom_Open_Steps.Answer(window) Then Return True
         If Ftp_Steps.Answer(window) Then Return True
+        If Library_Report_Steps.Answer(window) Then Return True
         Return False
     End Function
 
