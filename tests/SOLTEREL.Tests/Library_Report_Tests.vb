@@ -140,4 +140,19 @@ Public Class Library_Report_Tests
             Assert.Contains("PAGE 1 Barcode Report 4 - Church Library|2|ID:|2X|Page: 1", output)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Individual_report_from_the_tree_lists_each_borrowers_loans_and_history()
+        Using run = Library()
+            run.Execute("INSERT INTO [tbl_library_loan] ([asset_id], [person_id], [Loan_Date], [loan_days]) VALUES (2, 2, ?, 7)", Today.AddDays(-3))
+            run.Execute("INSERT INTO [tbl_library_history] ([asset_id], [Person_id], [Loan_Date], [Loan_Return]) VALUES (1, 1, ?, ?)", Today.AddDays(-20), Today.AddDays(-10))
+            Dim output As String = run.Run(8, "library reports", "R1019", "R1019|CheckBox1|CheckBox4")
+            No_Error(output)
+            Assert.Contains("MESSAGE Please select an item to do a report on before continuing", output) ' nothing ticked: refused, cancelled
+            Dim format As String = If(IsDate("31/01/2013"), "dd/MM/yyyy", "MM/dd/yyyy") ' as the program picks its date format from the culture
+            Dim d = Function(days As Integer) Today.AddDays(days).ToString(format, Globalization.CultureInfo.InvariantCulture)
+            Assert.Contains("PAGE 1 Smith|John|Loan History|Title|Asset Id|Period|Borrowed|Returned|ISBN|1|" & d(-20) & "|" & d(-10) & "|Bible Atlas|11|" &
+                            "Smith|Mary|Assets on Loan|Asset Id|Borrowed|Due Back|Title|ISBN|2|" & d(-3) & "|" & d(4) & "|Hymn Book|Page: 1", output) ' each borrower with their own rows
+        End Using
+    End Sub
 End Class

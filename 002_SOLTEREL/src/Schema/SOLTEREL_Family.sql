@@ -4761,14 +4761,14 @@ CREATE VIEW [qry_library_on_loan] AS
         t0.[asset_id] AS [asset_id],
         t1.[ISBN] AS [ISBN],
         t1.[Library_id] AS [Library_id],
-        t2.[Loan_Date] AS [Loan_Date],
-        t1.[Loan_days] AS [Loan_days],
-        t0.[name] AS [name],
-        t0.[Person_id] AS [Person_id],
-        t0.[surname] AS [surname],
-        t0.[surname_id] AS [surname_id],
-        t1.[title] AS [title]
-    FROM (([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]) LEFT JOIN [tbl_library_loan] AS t2 ON t0.[asset_id] = t2.[asset_id]);
+        t0.[Loan_Date] AS [Loan_Date],
+        t0.[loan_days] AS [Loan_days],
+        t3.[Name] AS [name],
+        t0.[person_id] AS [Person_id],
+        t2.[Surname] AS [surname],
+        t2.[Surname_id] AS [surname_id],
+        t1.[Title] AS [title]
+    FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_people] AS t3 ON t0.[person_id] = t3.[Person_ID];
 
 CREATE VIEW [qry_library_on_loan_report] AS
     SELECT t0.*,

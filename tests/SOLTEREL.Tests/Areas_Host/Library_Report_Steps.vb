@@ -16,7 +16,7 @@ Module Library_Report_Steps
         Dim seen = CType(GetType(Areas_Host).GetField("answered", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), HashSet(Of Form))
         For Each line In lines
             ticks = line.Split("|"c)
-            seen.RemoveWhere(Function(f) f.GetType().Name.StartsWith("PreFlight_") OrElse TypeOf f Is Pre_flight_Labels) ' one window each, shown again for the next report
+            seen.RemoveWhere(Function(f) f.GetType().Name.StartsWith("PreF") OrElse TypeOf f Is Pre_flight_Labels) ' one window each, shown again for the next report
             form.Report_tree.SelectedNode = form.Report_tree.Nodes.Find(ticks(0), True)(0)
             Pump(1)
             Say("REPORT " & ticks(0) & " " & form.Report_tree.SelectedNode.Text & " process " & form.ToolStripButton_Process.Enabled)
@@ -47,12 +47,13 @@ Module Library_Report_Steps
             button.Checked = True
         Next
         Registry_Steps.Press(all.First(Function(c) c.Name = "btn_Process"))
+        If window.Visible AndAlso TypeOf window Is PreFight_Library_Person Then Registry_Steps.Press(all.First(Function(c) c.Name = "btn_Cancel")) ' refused: cancelled
     End Sub
 
     ''' <summary>The library's pre-flight windows are answered with the job's ticks; the labels window's first name tag taken (cancelled if it refuses); the statistics window works and closes itself.</summary>
     Public Function Answer(window As Form) As Boolean
         If ticks Is Nothing Then Return False
-        If window.GetType().Name.StartsWith("PreFlight_") Then window.BeginInvoke(New MethodInvoker(Sub() Filters(window))) : Return True
+        If window.GetType().Name.StartsWith("PreF") Then window.BeginInvoke(New MethodInvoker(Sub() Filters(window))) : Return True
         If TypeOf window Is Pre_flight_Labels Then
             Dim labels = CType(window, Pre_flight_Labels)
             Dim wait As New Timer With {.Interval = 300} ' until its Load's own message (no name tags yet) is answered
