@@ -109,4 +109,18 @@ Public Class Asset_Tests2
             Assert.Equal({"1 Audio", "2 Furniture"}, run.Query("SELECT [Category_id], [Category] FROM [tbl_asset_category_setup] ORDER BY [Category_id]").Select(Function(r) String.Join(" ", r)))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Stocktake_marks_the_assets_located_refuses_a_date_used_and_its_report_lists_each_asset()
+        Using run = With_Assets("1|Projector|200|John Smith|", "2|Lectern|50|Ann Brown|")
+            run.Execute("UPDATE [tbl_asset] SET [added] = ?", Today.AddDays(-30))
+            Dim output = run.Run(49, "stocktake", "Projector")
+            Ran(output)
+            Assert.Contains("STOCK Lectern=0|Projector=True", output) ' the projector marked Located with Enter
+            Assert.Contains("MESSAGE Stocktake records have been saved", output)
+            Assert.Contains("MESSAGE This date has already been used.", output) ' a second stocktake of the same date refused
+            Assert.Equal({"1"}, run.Query("SELECT [Asset_id] FROM [tbl_Asset_Stock]").Select(Function(r) CStr(r(0))))
+            Assert.Contains("|Asset|Located|Lectern|[ ] |Projector|[x] |1|Total Assets Located:|Total Not Located:|1|Page: 1", output)
+        End Using
+    End Sub
 End Class

@@ -62,6 +62,7 @@ Module Area_Steps
             Case "depreciate" : Asset_Steps2.Depreciate(job.Skip(2).ToArray())
             Case "holders" : Asset_Steps2.Holders(job.Skip(2).ToArray())
             Case "asset reports" : Asset_Steps2.Reports(job.Skip(2).ToArray())
+            Case "stocktake" : Asset_Steps2.Stocktake(job.Skip(2).ToArray())
             Case "signature" : Signature_Steps.Design(job)
             Case "letter" : Letter_Steps.Write(job.Skip(2).ToArray())
             Case "custom report", "custom directory" : Custom_Steps.Design(job(2))

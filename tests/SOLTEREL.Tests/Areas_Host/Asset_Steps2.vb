@@ -151,6 +151,41 @@ Module Asset_Steps2
         Press(process)
     End Sub
 
+    Private located As String()
+
+    ''' <summary>
+    ''' Stocktake: Stocktake pressed and a new stocktake of today loaded with every asset; the assets named (input) marked
+    ''' Located with the Enter key, as its label says, and saved. Stocktake pressed again on the same date (refused), cancelled.
+    ''' Then the Stocktake report (1417) of that date.
+    ''' </summary>
+    Public Sub Stocktake(words As String())
+        located = words
+        Dim form = Opened(Of A_Assets)()
+        form.ToolStripButton_Stocktake.PerformClick()
+        Pump(5)
+        Answer_Again("Asset_StockTake_Load")
+        form.ToolStripButton_Stocktake.PerformClick() ' the same date again
+        Pump(5)
+        located = Nothing
+        Reports({"R1417"})
+    End Sub
+
+    Private Sub Stock_Load(window As Asset_StockTake_Load)
+        Press(window.Btn_Load)
+        If window.Visible Then Press(window.btn_Cancel) ' refused: cancelled
+    End Sub
+
+    Private Sub Stock(window As Asset_Stocktake)
+        Dim grid = window.Record
+        For Each row As DataGridViewRow In grid.Rows
+            If Not located.Any(Function(a) CStr(row.Cells(1).Value).Contains(a)) Then Continue For
+            grid.CurrentCell = row.Cells(1)
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New KeyEventArgs(Keys.Return)})
+        Next
+        Say("STOCK " & String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & "=" & r.Cells(3).Value)))
+        Press(window.Btn_Save)
+    End Sub
+
     ''' <summary>Asset Setup: each input line list|entry (0 categories, 1 locations, 2 statuses) added, "delete" with none chosen; the lists printed, then Close.</summary>
     Private Sub Setup(window As Assets_setup)
         For Each l In Job().Skip(2)
@@ -189,6 +224,18 @@ Module Asset_Steps2
                                                  End Sub))
         ElseIf TypeOf window Is Asset_Find_Person AndAlso holder IsNot Nothing Then
             window.BeginInvoke(New MethodInvoker(Sub() Pick(CType(window, Asset_Find_Person))))
+        ElseIf TypeOf window Is Asset_StockTake_Load AndAlso located IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(Sub() Stock_Load(CType(window, Asset_StockTake_Load))))
+        ElseIf TypeOf window Is Asset_Stocktake AndAlso located IsNot Nothing Then ' worked once its Shown has filled it
+            Dim ready As New Timer With {.Interval = 300}
+            AddHandler ready.Tick, Sub()
+                                       If CType(window, Asset_Stocktake).Record.Rows.Count = 0 Then Return
+                                       ready.Dispose()
+                                       Stock(CType(window, Asset_Stocktake))
+                                   End Sub
+            ready.Start()
+        ElseIf TypeOf window Is Asset_PreFlight_StockTake AndAlso line IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(Sub() Press(CType(window, Asset_PreFlight_StockTake).Btn_Load)))
         ElseIf window.GetType().Name.StartsWith("Asset_PreFlight_") AndAlso line IsNot Nothing Then ' worked once no notice of its Load is open
             Dim ready As New Timer With {.Interval = 300}
             AddHandler ready.Tick, Sub()
