@@ -303,7 +303,8 @@ Public Class Asset_StockTake_Load
 
             ' pass1 is 0 when the filters were accepted and -1 after Cancel.
             pass1 = 0
-            Me.Close()
+            ' Hidden rather than closed, so FormClosing does not run here.
+            Me.Hide()
             Asset_Stocktake.ShowDialog()
         Catch ex As Exception
             err_text = ""
@@ -313,12 +314,11 @@ Public Class Asset_StockTake_Load
 
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         pass1 = -1
-        Me.Close()
+        Me.Hide()
     End Sub
 
     Private Sub Load_Borrow_Return_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         loaded = -1
-        unloading = 0 ' closed (not hidden) by Process and Cancel: shown again, the radio buttons save the choice again
     End Sub
 
     Private Sub Btn_help_Click(sender As Object, e As EventArgs) Handles Btn_help.Click
