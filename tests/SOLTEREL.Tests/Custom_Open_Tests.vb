@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 22: the Custom Report Designer opens a report saved before, worked in Areas_Host (Custom_Open_Steps).</summary>
+''' <summary>Issue 22: the Custom Report and Directory Designers open a report or directory saved before, worked in Areas_Host (Custom_Open_Steps).</summary>
 Public Class Custom_Open_Tests
 
     <Fact>
@@ -16,6 +16,22 @@ Public Class Custom_Open_Tests
             Assert.Contains("MESSAGE Please select which Custom Report that you wish to load", output) ' Retrieve with none chosen
             Assert.Contains("(Names) | 0|2|101 | enabled True", output) ' its two fields and page header, as saved
             Assert.Contains("PAGE 1 Brown|Ann|Smith|John", output.Substring(output.IndexOf("LOADED")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Custom_Directory_Designer_opens_a_saved_directory_and_runs_it()
+        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
+            Directory.CreateDirectory(run.Data & "Local_settings/Custom_Templates")
+            Process.Start("ln", "-s Custom " & run.Data & "Training/custom").WaitForExit() ' as start.sh links it
+            Assert.Contains("SAVED Families.CsD", run.Run(17, "custom directory", "Families"))
+            Dim output As String = run.Run(17, "directory open", "Families")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("LISTED Families", output)
+            Assert.Contains("MESSAGE Please select which Custom Directory that you wish to load", output)
+            Assert.Contains("(Families) | 0|1 | enabled True", output) ' the surname and adults' names, as saved
+            Assert.Contains("PAGE 1 Brown|Ann|Smith|John & Mary|Page: 1", output.Substring(output.IndexOf("LOADED")))
         End Using
     End Sub
 End Class

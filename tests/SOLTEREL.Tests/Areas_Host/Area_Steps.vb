@@ -66,6 +66,8 @@ Module Area_Steps
             Case "group charts" : Dashboard_Steps.Group_Charts()
             Case "weekly chart" : Dashboard_Steps.Weekly_Chart()
             Case "custom open" : Custom_Open_Steps.Open()
+            Case "directory open" : Custom_Open_Steps.Open()
+            Case "chart file" : Report_Steps.File_Answer = job(2) : Dashboard_Steps.Charts()
         End Select
     End Sub
 

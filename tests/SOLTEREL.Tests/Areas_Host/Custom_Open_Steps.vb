@@ -1,25 +1,28 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 22: the Custom Report Designer's Open: a report saved before (job line 3) chosen in its Open window (Retrieve
-''' pressed once with none chosen), its objects printed as they reload, then previewed on the first two families.
+''' Issue 22: the Custom Report (and Directory) Designer's Open: a report or directory saved before (job line 3) chosen in
+''' its Open window (Retrieve pressed once with none chosen), its objects printed as they reload, then previewed on the
+''' first two families. The directory's startup dialog is cancelled first.
 ''' </summary>
 Module Custom_Open_Steps
     ''' <summary>Presses the designer's Open, then prints the loaded report's caption and chosen objects, and previews it.</summary>
     Public Sub Open()
-        Dim report = Opened(Of SOLTEREL.Custom_Report)()
+        Dim report = Opened(Of SOLTEREL.Custom_Report)(), directory = Opened(Of Custom_Directory)() ' the report or the directory designer
+        Dim window As Form = If(CType(report, Form), directory)
         Pump(5)
-        report.ToolStripButton_open.PerformClick()
+        Call If(report IsNot Nothing, report.ToolStripButton_open, directory.ToolStripButton_open).PerformClick()
         Pump(5)
-        Say("LOADED " & report.Text & " | " & String.Join("|", Enumerable.Range(0, Objects.Length).Where(Function(i) Objects(i).status = -1)) & " | enabled " & report.Enabled)
-        report.ToolStripButton_preview.PerformClick()
+        Say("LOADED " & window.Text & " | " & String.Join("|", Enumerable.Range(0, Objects.Length).Where(Function(i) Objects(i).status = -1)) & " | enabled " & window.Enabled)
+        Call If(report IsNot Nothing, report.ToolStripButton_preview, directory.ToolStripButton_preview).PerformClick()
         Pump(5)
     End Sub
 
     ''' <summary>Answers the Open window and the preview; False for any other.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
-        If job.ElementAtOrDefault(1) <> "custom open" Then Return False
+        If job.ElementAtOrDefault(1) <> "custom open" AndAlso job.ElementAtOrDefault(1) <> "directory open" Then Return False
+        If TypeOf window Is Directory_Startup Then window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Directory_Startup).btn_cancel.PerformClick)) : Return True
         If TypeOf window Is Custom_load Then
             Dim open = CType(window, Custom_load)
             window.BeginInvoke(New MethodInvoker(Sub()
