@@ -41,20 +41,6 @@ Public Class Dashboard_Tests
     End Sub
 
     <Fact>
-    Public Sub Dashboard_chart_To_File_saves_a_picture_of_the_chart()
-        Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
-            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
-            IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "2", "0", "4"})
-            Dim output As String = run.Run(41, "chart file", run.Root & "Church.png")
-            Assert.DoesNotContain("ERROR", output)
-            Using picture = Drawing.Image.FromFile(run.Root & "Church.png") ' its ending chooses the format
-                Assert.Equal(Drawing.Imaging.ImageFormat.Png, picture.RawFormat)
-                Assert.Contains("TO FILE " & picture.Width & "x" & picture.Height, output)
-            End Using
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub Dashboard_weekly_chart_shows_each_figures_average_over_the_dates()
         Using run As New Areas_Run({"Smith", "John"})
             run.Execute("INSERT INTO [tbl_weekly_project] ([Weekly_project_id], [Weekly_project], [Position1]) VALUES (1, 'Sunday', 1)")

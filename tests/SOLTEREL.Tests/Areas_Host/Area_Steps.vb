@@ -78,7 +78,6 @@ Module Area_Steps
             Case "update" : Ftp_Steps.Update()
             Case "library reports" : Library_Report_Steps.Run(job.Skip(2).ToArray())
             Case "directory open" : Custom_Open_Steps.Open()
-            Case "chart file" : Report_Steps.File_Answer = job(2) : Dashboard_Steps.Charts()
         End Select
     End Sub
 

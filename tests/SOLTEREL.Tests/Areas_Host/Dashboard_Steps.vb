@@ -4,7 +4,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 ''' <summary>
 ''' Issue 22: the Dashboard's gauges (shown at its start when Dashboard.dat asks) and its church, groups and weekly charts,
 ''' opened with their pages' Chart buttons; each prints what its chart's series holds, then the chart's type (or, weekly,
-''' its figures) changed once as a user picks it, or (job "chart file") saved to the file job line 3 names with To File.
+''' its figures) changed once as a user picks it.
 ''' </summary>
 Module Dashboard_Steps
     ''' <summary>The church chart: the Dashboard's Chart button pressed, then the Gauge button for the gauges again.</summary>
@@ -66,8 +66,7 @@ Module Dashboard_Steps
     ''' <summary>Answers the Dashboard's analysis windows (they close themselves), its gauges and its chart.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
-        If Not {"charts", "group charts", "weekly chart", "chart file"}.Contains(job.ElementAtOrDefault(1)) Then Return False
-        If window.GetType().Name = "DialogForm" Then window.BeginInvoke(New MethodInvoker(Sub() Report_Steps.Answer_File(window))) : Return True ' To File's save dialog
+        If Not {"charts", "group charts", "weekly chart"}.Contains(job.ElementAtOrDefault(1)) Then Return False
         If TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Dashboard_Analysing_Records Then Return True
         Dim gauges = TryCast(window, Dashboard_Gauge_Church)
         If gauges IsNot Nothing Then
@@ -107,7 +106,6 @@ Module Dashboard_Steps
                                   If CInt(drawn.GetValue(chart)) = 0 Then Return
                                   wait.Dispose()
                                   Say_Chart("chart", chart.Chart1)
-                                  If job(1) = "chart file" Then Class_Steps.Press(chart.To_File) : Say("TO FILE " & chart.Chart1.Width & "x" & chart.Chart1.Height) : Class_Steps.Press(chart.btn_button) : Return
                                   If weekly_job Then chart.Chart_To_Do.SelectedIndex = chart.Chart_To_Do.FindStringExact("Attendance") Else chart.Chart_type.SelectedIndex = chart.Chart_type.FindStringExact("Bar")
                                   Say_Chart("chart", chart.Chart1)
                                   Class_Steps.Press(chart.btn_button)

@@ -64,7 +64,7 @@ Module Report_Steps
         Return True
     End Function
     ''' <summary>Types File_Answer (a name in the folder the dialog opens in) into a file dialog's name box and presses its Save or Open button.</summary>
-    Friend Sub Answer_File(window As Form)
+    Private Sub Answer_File(window As Form)
         Dim all As New List(Of Control)
         Dim walk As Action(Of Control) = Sub(c)
                                              all.Add(c)
