@@ -1073,6 +1073,7 @@ Module CommonClass
             OpenSE(Table_To_Open)
             For rec = 0 To MaxRowSE
                 cnt = 0
+                a = 0
                 ' Any error in the match step is swallowed and leaves cnt at 0, so the row is
                 ' deleted below. With an empty list, Items(a) throws for any a, so every row is
                 ' deleted.

@@ -6,7 +6,8 @@ Module Roll_Report_Tree_Build
     ''' the totals, 804 the last attendance, 805 the look back analysis.
     ''' </summary>
     Public Sub Build_Roll_Report_tree(ByVal Report_tree As System.Windows.Forms.TreeView, ByVal imagelist1 As System.Windows.Forms.ImageList)
-        Access_Form_Page = Format_Page ' the reports' format options, as the other areas' tree builders set it
+        Access_Form_Page = Format_Page ' the reports' format and sort options, as the other areas' tree builders set them
+        Access_Form_Sort = Format_Sort
         Report_tree.BeginUpdate()
         Report_tree.Nodes.Clear()
         Report_tree.Nodes.Add("F", "Attendance Records")

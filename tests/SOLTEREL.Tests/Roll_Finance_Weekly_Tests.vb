@@ -18,11 +18,25 @@ Public Class Roll_Finance_Weekly_Tests
     End Function
 
     <Fact>
+    Public Sub Setup_makes_renames_and_deletes_the_projects_of_each_area_and_a_weekly_projects_groups()
+        Using run = Families()
+            Dim output = run.Run(29, "")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Equal("ROLL Youth Group|Choir / Youth Group", Line(output, "ROLL"))
+            Assert.Equal("FINANCE Offering", Line(output, "FINANCE"))
+            Assert.Equal("WEEKLY Sunday / Attendance: Adults|Attendance: Visitors", Line(output, "WEEKLY"))
+            Dim rows = Function(sql As String) String.Join("|", run.Query(sql).Select(Function(r) String.Join(":", r)))
+            Assert.Equal("2:Youth Group:1|3:Choir:2", rows("SELECT [Roll_project_id], [Roll_project], [Position1] FROM [tbl_roll_project]"))
+            Assert.Equal("1:Offering:1", rows("SELECT [finance_project_id], [finance_project], [Position1] FROM [tbl_finance_project]"))
+            Assert.Equal("1:Sunday:1", rows("SELECT [Weekly_project_id], [Weekly_project], [Position1] FROM [tbl_weekly_project]"))
+            Assert.Equal("2:1:Adults:2|3:1:Visitors:2", rows("SELECT [group_id], [weekly_project_id], [group1], [group_type] FROM [tbl_weekly_group]"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Roll_marks_two_people_present_or_absent_on_a_new_date_and_reopens_them()
         Using run = Families()
-            run.Execute("INSERT INTO [tbl_roll_project] ([Roll_project_id], [Roll_project], [Position1]) VALUES (1, 'Sunday', 1)")
-            run.Execute("INSERT INTO [tbl_roll_setup] ([roll_project_id], [service1], [service2], [absent1], [Location1], [Location2], [Location8]) VALUES (1, 'Morning', 'Evening', 'Sick', '1', '2', '3')")
-            Dim output = run.Run(3, "roll", "2026-12-13", "0|1", "1|2")
+            Dim output = run.Run(0, "roll", "0|Sunday|Morning|Evening||||||Sick", "2026-12-13", "0|1", "1|2") ' the project made in Setup
             Assert.DoesNotContain("ERROR", output)
             Assert.Equal("EVENTS Morning|Evening|Sick", Line(output, "EVENTS"))
             Assert.Contains("MESSAGE Please select a person", output)
@@ -30,17 +44,17 @@ Public Class Roll_Finance_Weekly_Tests
             Assert.Equal("REOPENED Brown Ann|Smith Mary / Smith John", Line(output, "REOPENED"))
             Dim rows = run.Query("SELECT [person_id], [Attendance] FROM [tbl_roll_attendance] ORDER BY [person_id]")
             Assert.Equal("2:32896|3:640", String.Join("|", rows.Select(Function(r) r(0) & ":" & r(1))))
+            Assert.Equal("CLOSED True | main menu shown True", Line(output, "CLOSED"))
         End Using
     End Sub
 
     <Fact>
     Public Sub Finance_records_giving_by_PIN_for_two_people_and_reopens_the_total()
         Using run = Families()
-            run.Execute("INSERT INTO [tbl_finance_project] ([finance_project_id], [finance_project], [Position1]) VALUES (1, 'Offering', 1)")
             For Each pin In {({1, 101}), ({2, 102}), ({3, 103})}
                 run.Execute("INSERT INTO [tbl_pin] ([Person_id], [personal_pin]) VALUES (?, ?)", pin(0), pin(1))
             Next
-            Dim output = run.Run(4, "finance", "2026-12-13", "103|20", "999|5", "101|12.50")
+            Dim output = run.Run(0, "finance", "1|Offering", "2026-12-13", "103|20", "999|5", "101|12.50")
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("MESSAGE Unable to find the P.I.N. number entered", output)
             Assert.Equal("REOPENED Smith John;101;12.50|Smith Mary;102;|Brown Ann;103;20.00 / Total received for 12/13/2026 = 32.50", Line(output, "REOPENED").Replace("¤", "").Replace("$", ""))
@@ -51,11 +65,7 @@ Public Class Roll_Finance_Weekly_Tests
     <Fact>
     Public Sub Weekly_figures_entered_for_a_date_are_reopened_and_totalled_by_the_monthly_analysis()
         Using run = Families()
-            run.Execute("INSERT INTO [tbl_weekly_project] ([Weekly_project_id], [Weekly_project], [Position1]) VALUES (1, 'Sunday', 1)")
-            For Each group In {({1, "Offering", 1}), ({2, "Building", 1}), ({3, "Adults", 2}), ({4, "Children", 2})}
-                run.Execute("INSERT INTO [tbl_weekly_group] ([group_id], [weekly_project_id], [group1], [group_type], [Position1]) VALUES (?, 1, ?, ?, ?)", group(0), group(1), group(2), group(0))
-            Next
-            Dim output = run.Run(5, "weekly", Date.Today.ToString("yyyy-MM-dd"), "250|120000|80.50", "45|12") ' this year, which the analysis shows
+            Dim output = run.Run(0, "weekly", "2|Sunday|Offering;1|Building;1|Adults;2|Children;2", Date.Today.ToString("yyyy-MM-dd"), "250|120000|80.50", "45|12") ' this year, which the analysis shows
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("MESSAGE Please enter an amount under $99,9999", output) ' 120000 refused, 80.50 entered in its place
             Assert.StartsWith("REOPENED Offering;$250.00;1|Building;$80.50;2 / Adults;45;3|Children;12;4 / ", Line(output, "REOPENED").Replace("¤", "$"))
@@ -69,9 +79,7 @@ Public Class Roll_Finance_Weekly_Tests
     <Fact>
     Public Sub Roll_setup_names_the_events_and_absence_in_the_order_chosen_and_the_roll_lists_them_so()
         Using run = Families()
-            run.Execute("INSERT INTO [tbl_roll_project] ([Roll_project_id], [Roll_project], [Position1]) VALUES (1, 'Sunday', 1)")
-            run.Execute("INSERT INTO [tbl_roll_setup] ([roll_project_id], [service1], [Location1]) VALUES (1, 'Morning', '1')")
-            Dim output = run.Run(0, "roll setup", "Morning Service", "Evening", "Away")
+            Dim output = run.Run(0, "roll setup", "0|Sunday|Morning", "Morning Service", "Evening", "Away")
             Assert.DoesNotContain("ERROR", output)
             Assert.Equal("PROJECTS Sunday / Morning", Line(output, "PROJECTS"))
             Assert.Contains("MESSAGE For changing the display order within the Roll program you need to have a total of two or more", output) ' one name only
@@ -85,12 +93,10 @@ Public Class Roll_Finance_Weekly_Tests
     <Fact>
     Public Sub Roll_unmarking_a_person_deletes_their_record_and_a_used_date_is_refused_as_new()
         Using run = Families()
-            run.Execute("INSERT INTO [tbl_roll_project] ([Roll_project_id], [Roll_project], [Position1]) VALUES (1, 'Sunday', 1)")
-            run.Execute("INSERT INTO [tbl_roll_setup] ([roll_project_id], [service1], [service2], [Location1], [Location2]) VALUES (1, 'Morning', 'Evening', '1', '2')")
             run.Execute("INSERT INTO [tbl_roll_date] ([Roll_date_id], [roll_project_id], [roll_date]) VALUES (5, 1, #2026-12-06#)")
             run.Execute("INSERT INTO [tbl_roll_attendance] ([person_id], [roll_date_id], [Attendance]) VALUES (3, 5, '640')") ' Ann: Morning
             run.Execute("INSERT INTO [tbl_roll_attendance] ([person_id], [roll_date_id], [Attendance]) VALUES (1, 5, '32896')") ' John: Evening
-            Dim output = run.Run(3, "roll again", "2026-12-06")
+            Dim output = run.Run(0, "roll again", "0|Sunday|Morning|Evening", "2026-12-06")
             Assert.DoesNotContain("ERROR", output)
             Assert.Equal("PRESENT Brown Ann|Smith John", Line(output, "PRESENT"))
             Assert.Equal("MARKED Smith John / Brown Ann|Smith Mary", Line(output, "MARKED"))
@@ -103,14 +109,13 @@ Public Class Roll_Finance_Weekly_Tests
     <Fact>
     Public Sub Finance_amounts_changed_on_a_reopened_date_update_their_records_and_a_zero_deletes_one()
         Using run = Families()
-            run.Execute("INSERT INTO [tbl_finance_project] ([finance_project_id], [finance_project], [Position1]) VALUES (1, 'Offering', 1)")
             For Each pin In {({1, 101}), ({2, 102}), ({3, 103})}
                 run.Execute("INSERT INTO [tbl_pin] ([Person_id], [personal_pin]) VALUES (?, ?)", pin(0), pin(1))
             Next
             run.Execute("INSERT INTO [tbl_finance_date] ([Finance_date_id], [Finance_project_id], [finance_date]) VALUES (7, 1, #2026-12-06#)")
             run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (7, 1, '12.5')")
             run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (7, 3, '20')")
-            Dim output = run.Run(4, "finance again", "101|0", "103|35")
+            Dim output = run.Run(0, "finance again", "1|Offering", "101|0", "103|35")
             Assert.DoesNotContain("ERROR", output)
             Assert.Equal("LOADED Brown Ann;103;$20.00|Smith John;101;$12.50|Smith Mary;102;", Line(output, "LOADED").Replace("¤", "$")) ' name order
             Assert.Equal("REOPENED Brown Ann;103;$35.00|Smith John;101;|Smith Mary;102;", Line(output, "REOPENED").Replace("¤", "$"))
@@ -121,13 +126,11 @@ Public Class Roll_Finance_Weekly_Tests
     <Fact>
     Public Sub Roll_report_prints_who_attended_each_date_from_the_marked_roll()
         Using run = Families()
-            run.Execute("INSERT INTO [tbl_roll_project] ([Roll_project_id], [Roll_project], [Position1]) VALUES (1, 'Sunday', 1)")
-            run.Execute("INSERT INTO [tbl_roll_setup] ([roll_project_id], [service1], [service2], [absent1], [Location1], [Location2], [Location8]) VALUES (1, 'Morning', 'Evening', 'Sick', '1', '2', '3')")
             run.Execute("INSERT INTO [tbl_roll_date] ([Roll_date_id], [roll_project_id], [roll_date]) VALUES (5, 1, #2026-12-06#)")
             run.Execute("INSERT INTO [tbl_roll_date] ([Roll_date_id], [roll_project_id], [roll_date]) VALUES (6, 1, #2026-12-13#)")
             run.Execute("INSERT INTO [tbl_roll_attendance] ([person_id], [roll_date_id], [Attendance]) VALUES (3, 5, '640')") ' Ann: Morning
             run.Execute("INSERT INTO [tbl_roll_attendance] ([person_id], [roll_date_id], [Attendance]) VALUES (1, 6, '32896')") ' John: Evening
-            Dim output = run.Run(3, "roll report", "R802") ' attendance over a period
+            Dim output = run.Run(0, "roll report", "0|Sunday|Morning|Evening||||||Sick", "R802") ' attendance over a period
             Assert.DoesNotContain("ERROR", output)
             Dim page = Line(output, "PAGE 1")
             Assert.Contains("|12/06/2026|", page)
@@ -138,7 +141,6 @@ Public Class Roll_Finance_Weekly_Tests
     <Fact>
     Public Sub Finance_analysis_of_a_person_prints_their_giving_over_the_dates_chosen()
         Using run = Families()
-            run.Execute("INSERT INTO [tbl_finance_project] ([finance_project_id], [finance_project], [Position1]) VALUES (1, 'Offering', 1)")
             For Each pin In {({1, 101}), ({2, 102}), ({3, 103})}
                 run.Execute("INSERT INTO [tbl_pin] ([Person_id], [personal_pin]) VALUES (?, ?)", pin(0), pin(1))
             Next
@@ -147,7 +149,7 @@ Public Class Roll_Finance_Weekly_Tests
             run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (7, 1, '12.5')")
             run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (8, 1, '20')")
             run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (8, 3, '7')")
-            Dim output = run.Run(4, "finance analysis", "0") ' John, the first in P.I.N. order
+            Dim output = run.Run(0, "finance analysis", "1|Offering", "0") ' John, the first in P.I.N. order
             Assert.DoesNotContain("ERROR", output)
             Assert.EndsWith("|Smith John|Total Amount Received|Average Amount|Lowest Non Zero Amount Received|Highest Amount Received|Start Date|End Date|Number of Records|12/06/2026|$16.25|$12.50|$20.00|$32.50|12/13/2026|2|12/06/2026|$12.50|12/13/2026|$20.00|Page: 1", Line(output, "PAGE 1").Replace("¤", "$"))
         End Using
@@ -156,7 +158,6 @@ Public Class Roll_Finance_Weekly_Tests
     <Fact>
     Public Sub Dashboard_finance_lists_each_giver_and_analyses_the_one_double_clicked()
         Using run = Families()
-            run.Execute("INSERT INTO [tbl_finance_project] ([finance_project_id], [finance_project], [Position1]) VALUES (1, 'Offering', 1)")
             For Each pin In {({1, 101}), ({2, 102}), ({3, 103})}
                 run.Execute("INSERT INTO [tbl_pin] ([Person_id], [personal_pin]) VALUES (?, ?)", pin(0), pin(1))
             Next
@@ -167,7 +168,7 @@ Public Class Roll_Finance_Weekly_Tests
             run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (8, 3, '7')")
             ' The dashboard's settings with the gauges not shown at its start (Dashboard_Tests shows them).
             IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "2", "0", "0"})
-            Dim output = run.Run(41, "dashboard finance", "2", "1") ' Mary, who gave nothing, then John
+            Dim output = run.Run(0, "dashboard finance", "1|Offering", "2", "1") ' Mary, who gave nothing, then John
             Assert.DoesNotContain("ERROR", output)
             Assert.Equal("FINANCE 103;Brown;Ann;$7.00;$7.00;1|101;Smith;John;$32.50;$16.25;2|102;Smith;Mary;$0.00;$0.00;0 / $39.50", Line(output, "FINANCE").Replace("¤", "$"))
             Assert.Contains("MESSAGE There are no records to show.", output)

@@ -43,7 +43,8 @@ Module Roll_Steps
             Return True
         End If
         If TypeOf window Is Roll_Weekly_Finance_Setup Then
-            window.BeginInvoke(New MethodInvoker(Sub() Setup(CType(window, Roll_Weekly_Finance_Setup))))
+            Dim form = CType(window, Roll_Weekly_Finance_Setup)
+            window.BeginInvoke(New MethodInvoker(Sub() If make_input IsNot Nothing Then Make(form) Else If setup_input IsNot Nothing Then Setup(form) Else Projects(form)))
             Return True
         End If
         If TypeOf window Is Roll_display_Order Then
@@ -53,15 +54,75 @@ Module Roll_Steps
         Return TypeOf window Is Build_Master_Table_Progress
     End Function
 
-    Private setup_input As String()
+    Private setup_input, make_input As String()
 
     ''' <summary>
-    ''' Roll - Finance - Weekly Statistics setup: opened from the main menu's setup list; the input lines are the names of
-    ''' events 1 and 2 and absence 1 of the first roll project. Display Order is pressed first with one name (the
-    ''' code refuses), then with the three names; then the setup is closed and the Roll area opened, printing its items.
+    ''' Makes the projects that input line 1 names (projects split by "/", each area|name|then a roll project's event and
+    ''' absence names, or a weekly project's groups as name;kind) in Setup > Roll - Finance - Weekly Statistics, then
+    ''' opens main-menu entry <paramref name="entry"/>; returns the input lines after it.
+    ''' </summary>
+    Private Function Made(entry As Integer, input As String()) As String()
+        make_input = input(0).Split("/"c)
+        Main_Menu_Activate_Program(29)
+        Pump(5)
+        make_input = Nothing
+        If entry > 0 Then Main_Menu_Activate_Program(entry)
+        Pump(10)
+        Return input.Skip(1).ToArray()
+    End Function
+
+    ''' <summary>The setup window: each project of make_input made with New, its names typed in or its groups added; closed.</summary>
+    Private Sub Make(form As Roll_Weekly_Finance_Setup)
+        Dim boxes = {form.Service1, form.Service2, form.Service3, form.Service4, form.Service5, form.Service6, form.Service7, form.Absent1, form.Absent2, form.Absent3, form.Absent4}
+        For Each project In make_input.Select(Function(p) p.Split("|"c))
+            form.Area.SelectedIndex = CInt(project(0))
+            form.Project_Name.Text = project(1)
+            form.btn_New.PerformClick()
+            For i As Integer = 2 To project.Length - 1
+                If project(0) = "0" Then boxes(i - 2).Text = project(i) : Continue For
+                form.Group_Name.Text = project(i).Split(";"c)(0)
+                form.Group_Type.SelectedIndex = CInt(project(i).Split(";"c)(1)) - 1
+                form.btn_Group_Add.PerformClick()
+            Next
+        Next
+        form.btn_Close.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' The setup window worked as a user makes, renames and removes projects: three roll projects made, the second
+    ''' renamed, the first deleted; a finance project made; a weekly project made with two giving groups and one of
+    ''' attendance, the second giving group renamed and made one of attendance, the first removed. Prints each list, then
+    ''' closes.
+    ''' </summary>
+    Private Sub Projects(form As Roll_Weekly_Finance_Setup)
+        For Each name In {"Sunday", "Youth", "Choir"}
+            form.Project_Name.Text = name : form.btn_New.PerformClick()
+        Next
+        form.Project.SelectedIndex = 1 : form.Project_Name.Text = "Youth Group" : form.btn_Rename.PerformClick()
+        form.Project.SelectedIndex = 0 : form.btn_Delete.PerformClick()
+        Say("ROLL " & String.Join("|", form.Project.Items.Cast(Of Object)) & " / " & form.Project_Name.Text)
+        form.Area.SelectedIndex = 1
+        form.Project_Name.Text = "Offering" : form.btn_New.PerformClick()
+        Say("FINANCE " & String.Join("|", form.Project.Items.Cast(Of Object)))
+        form.Area.SelectedIndex = 2
+        form.Project_Name.Text = "Sunday" : form.btn_New.PerformClick()
+        For Each name In {"Offering", "Adults", "Building"}
+            form.Group_Name.Text = name : form.Group_Type.SelectedIndex = If(name = "Adults", 1, 0) : form.btn_Group_Add.PerformClick()
+        Next
+        form.Groups.SelectedIndex = 1 : form.Group_Name.Text = "Visitors" : form.Group_Type.SelectedIndex = 1 : form.btn_Group_Rename.PerformClick() ' Building
+        form.Groups.SelectedIndex = 0 : form.btn_Group_Delete.PerformClick()
+        Say("WEEKLY " & String.Join("|", form.Project.Items.Cast(Of Object)) & " / " & String.Join("|", form.Groups.Items.Cast(Of Object)))
+        form.btn_Close.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Roll - Finance - Weekly Statistics setup: the roll project of input line 1 made; then opened again from the main
+    ''' menu's setup list; the input lines after it are the names of events 1 and 2 and absence 1 of the project. Display
+    ''' Order is pressed first with one name (the code refuses), then with the three names; then the setup is closed and
+    ''' the Roll area opened, printing its items.
     ''' </summary>
     Public Sub Setup_Job(input As String())
-        setup_input = input
+        setup_input = Made(0, input)
         Main_Menu_Activate_Program(29)
         Pump(5)
         Main_Menu_Activate_Program(3)
@@ -103,6 +164,7 @@ Module Roll_Steps
     ''' reopened with View / Alter, printing who is present and absent.
     ''' </summary>
     Public Sub Roll(input As String())
+        input = Made(3, input)
         Dim form = Opened(Of SOLTEREL.Roll)()
         Reply = "Yes"
         Say("EVENTS " & String.Join("|", form.attendance.Items.Cast(Of Object)))
@@ -126,6 +188,9 @@ Module Roll_Steps
         form.ToolStripButton_Load.PerformClick()
         Pump(10)
         Say("REOPENED " & String.Join("|", form.with_att.Items.Cast(Of Object)) & " / " & String.Join("|", form.with_none.Items.Cast(Of Object)))
+        form.ToolStripButton_Close.PerformClick()
+        Pump(5)
+        Say("CLOSED " & form.IsDisposed & " | main menu shown " & Global.SOLTEREL.My.MyProject.Forms.MainMenu.Visible)
     End Sub
 
     ''' <summary>
@@ -133,6 +198,7 @@ Module Roll_Steps
     ''' attendance unticked (back to absent); saved (Yes); then the same date tried again as a new date.
     ''' </summary>
     Public Sub Roll_Again(input As String())
+        input = Made(3, input)
         Dim form = Opened(Of SOLTEREL.Roll)()
         Reply = "Yes"
         form.View_Record.Checked = True
@@ -165,6 +231,7 @@ Module Roll_Steps
     ''' typed and entered as the keyboard does; saved (Yes); the date reopened, printing the grid and its total.
     ''' </summary>
     Public Sub Finance(input As String())
+        input = Made(4, input)
         Dim form = Opened(Of SOLTEREL.Finance)()
         Reply = "Yes"
         form.add_date.Value = Date.Parse(input(0))
@@ -191,6 +258,7 @@ Module Roll_Steps
     ''' Finance; saved (Yes); the date reopened again, printing the grid.
     ''' </summary>
     Public Sub Finance_Again(input As String())
+        input = Made(4, input)
         Dim form = Opened(Of SOLTEREL.Finance)()
         Reply = "Yes"
         form.Name_Order.Checked = True
@@ -233,6 +301,7 @@ Module Roll_Steps
     ''' the date reopened, printing both grids and their totals; then the monthly total analysis (report 700) run.
     ''' </summary>
     Public Sub Weekly(input As String())
+        input = Made(5, input)
         Dim form = Opened(Of SOLTEREL.Weekly)()
         Reply = "Yes"
         form.add_date.Value = Date.Parse(input(0))
@@ -274,6 +343,7 @@ Module Roll_Steps
     ''' Process pressed; its options dialog is answered with every attendance ticked; the viewer's pages are printed.
     ''' </summary>
     Public Sub Roll_Report(input As String())
+        input = Made(3, input)
         Dim form = Opened(Of SOLTEREL.Roll)()
         form.Item_list.SelectedIndex = 1
         form.Report_tree.SelectedNode = form.Report_tree.Nodes.Find(input(0), True).First()
@@ -286,6 +356,7 @@ Module Roll_Steps
     ''' first) chosen and Analysis pressed; the period dialog is answered with all dates; the viewer's pages are printed.
     ''' </summary>
     Public Sub Finance_Analysis(input As String())
+        input = Made(4, input)
         Dim form = Opened(Of SOLTEREL.Finance)()
         form.View_Record.Checked = True
         form.ToolStripButton_Load.PerformClick()
@@ -302,6 +373,7 @@ Module Roll_Steps
     ''' analysis window prints itself, see Answer).
     ''' </summary>
     Public Sub Dashboard_Finance(input As String())
+        input = Made(41, input)
         Dim form = Opened(Of Dashboard)()
         Dim raise = Function(name As String) GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         raise("OnClick").Invoke(form.Menu6, {EventArgs.Empty})
