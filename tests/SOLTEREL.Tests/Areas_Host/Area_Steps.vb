@@ -72,7 +72,7 @@ Module Area_Steps
             Case "synced" : Cloud_Steps.Synced()
             Case "charts" : Dashboard_Steps.Charts()
             Case "group charts" : Dashboard_Steps.Group_Charts()
-            Case "weekly chart" : Dashboard_Steps.Weekly_Chart()
+            Case "weekly chart" : Dashboard_Steps.Weekly_Chart(job.Skip(2).ToArray())
             Case "custom open" : Custom_Open_Steps.Open()
             Case "upload" : Ftp_Steps.Upload()
             Case "update" : Ftp_Steps.Update()

@@ -39,10 +39,12 @@ Module Dashboard_Steps
     End Sub
 
     ''' <summary>
-    ''' The weekly chart: the Dashboard's weekly page over all its dates, its Chart button, the weekly window answered for
-    ''' averages; the chart then switched from finance to attendance.
+    ''' The weekly chart: the weekly project of input line 1 made in Setup (Roll_Steps.Made); the Dashboard's weekly page
+    ''' over all its dates, its Chart button, the weekly window answered for averages; the chart then switched from finance
+    ''' to attendance.
     ''' </summary>
-    Public Sub Weekly_Chart()
+    Public Sub Weekly_Chart(input As String())
+        Roll_Steps.Made(41, input)
         Dim board = Opened(Of Dashboard)()
         Pump(5)
         GetType(Dashboard).GetMethod("Menu7_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board, {board, EventArgs.Empty})

@@ -61,7 +61,7 @@ Module Roll_Steps
     ''' absence names, or a weekly project's groups as name;kind) in Setup > Roll - Finance - Weekly Statistics, then
     ''' opens main-menu entry <paramref name="entry"/>; returns the input lines after it.
     ''' </summary>
-    Private Function Made(entry As Integer, input As String()) As String()
+    Public Function Made(entry As Integer, input As String()) As String()
         make_input = input(0).Split("/"c)
         Main_Menu_Activate_Program(29)
         Pump(5)
