@@ -154,7 +154,7 @@ Public Class MainMenu
                     Pre_DB_Upgrade = "Pre_Family_DB_Convert.pas"
                     Church_Path = To_path
 
-                    Data_Base = "SOLTEREL_Family.pas"
+                    Data_Base = "SOLTEREL_Family.Pas"
 
 
                     Try
@@ -218,7 +218,7 @@ Public Class MainMenu
                         To_path = Global_path
                         From_path = global_From_path
                         Pre_DB_Upgrade = "Pre_Global_DB_Convert.pas"
-                        Data_Base = "SOLTEREL_Global.pas"
+                        Data_Base = "SOLTEREL_Global.Pas"
 
                         Try
                             If IO.File.Exists(To_path + "Cloud_Change.dat") = False Then
@@ -409,16 +409,16 @@ Public Class MainMenu
         End If
 
         If edition_converted = 11 Then
-            Data_Base_Old = "PC11_Records.pas"
+            Data_Base_Old = "PC11_records.pas"
         End If
 
         If edition_converted = 10 Then
-            Data_Base_Old = "PC10_Records.pas"
+            Data_Base_Old = "PC10_records.pas"
 
         End If
 
         If edition_converted = 9 Then
-            Data_Base_Old = "PC9_Records.pas"
+            Data_Base_Old = "PC9_records.pas"
         End If
 
 
@@ -690,7 +690,7 @@ Public Class MainMenu
     ''' </summary>
     Public Function Test_For_Edition(ByRef fl As String) As Integer
 
-        If IO.File.Exists(fl + "Church1\PC13_Family.pas") Then
+        If IO.File.Exists(fl + "Church1\PC13_family.pas") Then
             edition_converted = 13
             ' From_path drops the trailing backslash so it matches the auto-found form.
             From_path = Left1(fl, Len(fl) - 1)
@@ -702,13 +702,13 @@ Public Class MainMenu
         End If
 
 
-        If IO.File.Exists(fl + "Pastoral_Care_13_Data\Church1\PC13_Family.pas") Then
+        If IO.File.Exists(fl + "Pastoral_Care_13_Data\Church1\PC13_family.pas") Then
             edition_converted = 13
             From_path = fl + "Pastoral_Care_13_Data"
             Return True
         End If
 
-        If IO.File.Exists(fl + "PC_13\Church1\PC13_Family.pas") Then
+        If IO.File.Exists(fl + "PC_13\Church1\PC13_family.pas") Then
             edition_converted = 13
             From_path = fl + "PC_13"
             previous_on_network = -1
@@ -716,7 +716,7 @@ Public Class MainMenu
         End If
 
 
-        If IO.File.Exists(fl + "Church1\PC12_Family.pas") Then
+        If IO.File.Exists(fl + "Church1\PC12_family.pas") Then
             edition_converted = 12
             From_path = Left1(fl, Len(fl) - 1)
             If InStr(UCase(fl), "PC_12") > 0 Then
@@ -726,13 +726,13 @@ Public Class MainMenu
         End If
 
 
-        If IO.File.Exists(fl + "Pastoral_Care_12_Data\Church1\PC12_Family.pas") Then
+        If IO.File.Exists(fl + "Pastoral_Care_12_Data\Church1\PC12_family.pas") Then
             edition_converted = 12
             From_path = fl + "Pastoral_Care_12_Data"
             Return True
         End If
 
-        If IO.File.Exists(fl + "PC_12\Church1\PC12_Family.pas") Then
+        If IO.File.Exists(fl + "PC_12\Church1\PC12_family.pas") Then
             edition_converted = 12
             From_path = fl + "PC_12"
             previous_on_network = -1

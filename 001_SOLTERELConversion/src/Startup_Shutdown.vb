@@ -130,7 +130,7 @@ Module Startup_Shutdown
         system_Dir = Environment.SystemDirectory
         ' Takes the first three characters of the system directory, so "C:\Windows\system32" gives
         ' "C:\".
-        system_drive = system_Dir.Substring(0, 3)
+        system_drive = Left(system_Dir, 3)
         local_PC_Data_Folder_path1 = system_drive & "Pastoral_Care_Data\"
         pth = Application.StartupPath & "\" & "USB_Deployment.Dat"
         If System.IO.File.Exists(pth) = True Then

@@ -733,17 +733,17 @@ Public Class Upgrade_DB
 
         End If
         ' With no master, Original_DB is copied back to the church folder and the program ends.
-        If File.Exists(root_path & "Master\" & Data_Base) = False Then
+        If File.Exists(root_path & "master\" & Data_Base) = False Then
             File.Copy(Original_DB, Church_Path & Data_Base)
             MsgBox("Unable to access the master database file because it has been deleted from your system, please reload " & Pc & " again from the installation CD to recover the master database file.", MsgBoxStyle.Information, Pc)
             End
         End If
 
 
-        File.Copy(root_path & "Master\" & Data_Base, To_path & Data_Base)
+        File.Copy(root_path & "master\" & Data_Base, To_path & Data_Base)
         ' An existing global database is kept. It is only taken from the master when missing.
         If File.Exists(Global_path & Global_DB) = False Then
-            File.Copy(root_path & "Master\" & Global_DB, Global_path & Global_DB)
+            File.Copy(root_path & "master\" & Global_DB, Global_path & Global_DB)
         End If
     End Sub
     ''' <summary>

@@ -21,13 +21,16 @@ Public Class ConversionTests
             "CREATE TABLE Tbl_people (Dummy_Key INTEGER PRIMARY KEY AUTOINCREMENT, Person_ID LONG, Surname_ID LONG, Name TEXT, Position LONG)",
             "INSERT INTO Tbl_people (Person_ID, Surname_ID, Name, Position) VALUES (11, 7, 'Anne', 2)",
             "INSERT INTO Tbl_people (Person_ID, Surname_ID, Name, Position) VALUES (12, 7, 'Ben', 3)")
-        AlsoAs(IO.Path.Combine(old, "Church1", "PC13_family.pas"), "PC13_Family.pas")
         MakeOldDatabase(IO.Path.Combine(old, "Global", "PC13_Global.pas"), OldStartup,
             "INSERT INTO TBL_Startup (Security, Encrpted_Notebook, Version) VALUES (False, False, '13')",
             "CREATE TABLE Tbl_Label_Master_List (Dummy_Key INTEGER PRIMARY KEY AUTOINCREMENT, ID LONG, Label_Name TEXT)",
             "INSERT INTO Tbl_Label_Master_List (ID, Label_Name) VALUES (1, 'Avery 16')")
         IO.Directory.CreateDirectory(IO.Path.Combine(data, "Church1"))
         IO.Directory.CreateDirectory(IO.Path.Combine(data, "Global"))
+        ' The current databases stand there already, as the main program's first start copies them from master\.
+        Dim master As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master")
+        IO.File.Copy(IO.Path.Combine(master, "SOLTEREL_Family.Pas"), IO.Path.Combine(data, "Church1", "SOLTEREL_Family.Pas"))
+        IO.File.Copy(IO.Path.Combine(master, "SOLTEREL_Global.Pas"), IO.Path.Combine(data, "Global", "SOLTEREL_Global.Pas"))
 
         Using driver As New DialogDriver
             Dim menu As MainMenu = StartMainMenu(data, driver)
@@ -40,13 +43,24 @@ Public Class ConversionTests
             menu.Dispose()
         End Using
 
-        Dim family As String = IO.Path.Combine(data, "Church1", "SOLTEREL_Family.pas")
+        Dim family As String = IO.Path.Combine(data, "Church1", "SOLTEREL_Family.Pas")
         Dim people As DataTable = Query(family, "SELECT Person_ID, Name, Position1, Preferred_Name FROM tbl_people ORDER BY Person_ID")
         Assert.Equal({"Anne|2", "Ben|3"}, people.Rows.Cast(Of DataRow).Select(Function(r) r("Name") & "|" & r("Position1")).ToArray())
         Assert.Equal("Smith", Query(family, "SELECT Surname FROM tbl_surname WHERE Surname_ID = 7").Rows(0)(0))
-        Dim labels As DataTable = Query(IO.Path.Combine(data, "Global", "SOLTEREL_Global.pas"), "SELECT Label_Name, Position1 FROM tbl_label_master_list")
+        Dim labels As DataTable = Query(IO.Path.Combine(data, "Global", "SOLTEREL_Global.Pas"), "SELECT Label_Name, Position1 FROM tbl_label_master_list")
         Assert.Equal("Avery 16", labels.Rows(0)("Label_Name"))
         Assert.True(IO.File.Exists(IO.Path.Combine(data, "Church1", "Loaded.dat")))
+    End Sub
+
+    ''' <summary>The data folder comes from local_data_drive.dat beside the program, also where the system folder is
+    ''' unknown (Environment.SystemDirectory is "" under Mono).</summary>
+    <Fact>
+    Public Sub Data_folder_is_read_from_local_data_drive_dat()
+        Dim root As String = NewFolder() & "/"
+        IO.File.WriteAllText(root & "local_data_drive.dat", "/srv/church/" & vbLf)
+        SetGlobal("root_path", root)
+        GetType(MainMenu).Assembly.GetType("SOLTEREL_Conversion.Startup_Shutdown").GetMethod("find_local_drive").Invoke(Nothing, Nothing)
+        Assert.Equal("/srv/church/", Shared_Value("local_data_drive"))
     End Sub
 
     ''' <summary>An edition 10 records file (one database for everything): the people are mirrored and each person and
@@ -61,7 +75,6 @@ Public Class ConversionTests
             "INSERT INTO Tbl_surname (Surname_ID, Surname) VALUES (5, 'Jones')",
             "CREATE TABLE Tbl_people (Dummy_Key INTEGER PRIMARY KEY AUTOINCREMENT, Person_ID LONG, Surname_ID LONG, Name TEXT)",
             "INSERT INTO Tbl_people (Person_ID, Surname_ID, Name) VALUES (21, 5, 'Cara')")
-        AlsoAs(IO.Path.Combine(root, "Pastoral_Care_10_Data", "Church1", "PC10_records.pas"), "PC10_Records.pas")
         IO.Directory.CreateDirectory(IO.Path.Combine(data, "Church1"))
         IO.Directory.CreateDirectory(IO.Path.Combine(data, "Global"))
 
@@ -76,7 +89,7 @@ Public Class ConversionTests
             menu.Dispose()
         End Using
 
-        Dim family As String = IO.Path.Combine(data, "Church1", "SOLTEREL_Family.pas")
+        Dim family As String = IO.Path.Combine(data, "Church1", "SOLTEREL_Family.Pas")
         Assert.Equal(5, Query(family, "SELECT Surname_ID FROM tbl_people_mirror WHERE Person_ID = 21").Rows(0)(0))
         Assert.Equal(1, Query(family, "SELECT * FROM tbl_personal_details WHERE Person_ID = 21").Rows.Count)
         Assert.Equal(1, Query(family, "SELECT * FROM tbl_address WHERE Surname_ID = 5").Rows.Count)
@@ -87,7 +100,7 @@ Public Class ConversionTests
     <Fact>
     Public Sub Manual_choice_finds_the_edition_in_the_chosen_folder_and_refuses_an_empty_one()
         Dim root As String = NewFolder()
-        MakeOldDatabase(IO.Path.Combine(root, "PC_12", "Church1", "PC12_Family.pas"), OldStartup)
+        MakeOldDatabase(IO.Path.Combine(root, "PC_12", "Church1", "PC12_family.pas"), OldStartup)
         Using driver As New DialogDriver
             Dim menu As MainMenu = StartMainMenu(IO.Path.Combine(root, "Pastoral_Care_14_Data"), driver)
             SetGlobal("previous_on_network", 0)
@@ -123,7 +136,6 @@ Public Class ConversionTests
         Dim root As String = NewFolder()
         Dim data As String = IO.Path.Combine(root, "Pastoral_Care_14_Data")
         MakeOldDatabase(IO.Path.Combine(root, "PC_13", "Church1", "PC13_family.pas"), OldStartup)
-        AlsoAs(IO.Path.Combine(root, "PC_13", "Church1", "PC13_family.pas"), "PC13_Family.pas")
         IO.Directory.CreateDirectory(IO.Path.Combine(data, "Church2"))
         Using driver As New DialogDriver With {.ChurchIndex = 1}
             Dim menu As MainMenu = StartMainMenu(data, driver)
@@ -132,7 +144,7 @@ Public Class ConversionTests
             Control(menu, "btn_conversion").Enabled = True
             CType(Control(menu, "btn_conversion"), Button).PerformClick()
             Assert.Contains(driver.Messages, Function(m) m.StartsWith("No database exists"))
-            Assert.False(IO.File.Exists(IO.Path.Combine(data, "Church2", "SOLTEREL_Family.pas")))
+            Assert.False(IO.File.Exists(IO.Path.Combine(data, "Church2", "SOLTEREL_Family.Pas")))
             menu.Dispose()
         End Using
     End Sub

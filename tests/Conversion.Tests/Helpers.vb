@@ -25,12 +25,6 @@ Module Helpers
         End Using
     End Sub
 
-    ''' <summary>The same old file under a second spelling: the program looks for PC13_Family.pas in one place and opens
-    ''' PC13_family.pas in another, which a case-sensitive file system tells apart.</summary>
-    Sub AlsoAs(file As String, otherName As String)
-        IO.File.Copy(file, IO.Path.Combine(IO.Path.GetDirectoryName(file), otherName))
-    End Sub
-
     Function Query(file As String, sql As String) As DataTable
         Dim table As New DataTable
         Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
