@@ -30,4 +30,7 @@ mkdir -p /tmp/solterel-gateway
 tail -f /dev/null | mono "$root/stubs/SmsGateway/bin/Release/SmsGateway.exe" 8027 /tmp/solterel-gateway &
 trap 'pkill -P $$ tail' EXIT
 echo http://127.0.0.1:8027/ > Sms_Gateway.dat
+# As an installation does, the conversion (001), email queue (006) and SMS queue programs stand beside SOLTEREL.exe,
+# where it starts them (root_path); they read the same local_data_drive.dat and Sms_Gateway.dat.
+for p in 001_SOLTERELConversion/src 006_SOLTERELEmailQueue/src SmsQueue; do cp "$root/$p/bin/Release/"SOLTEREL_*.exe* .; done
 MONO_IOMAP=all xvfb-run -a mono SOLTEREL.exe

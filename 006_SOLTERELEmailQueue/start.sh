@@ -11,4 +11,4 @@ mkdir -p "$Q/Email_To_Send" "$Q/Email_Error_Send" "$Q/Email_Queue_Edit" "$Q/Emai
 cd "$root/006_SOLTERELEmailQueue/src/bin/Release"
 echo "$D/" > local_data_drive.dat
 printf '%s\n' 127.0.0.1 0 "" "" 0 0 0 0 0 25 0 office@example.org "Church Office" 0 0 0 0 0 0 "" 0 0 > "$Q/Email_Setup.dat"
-MONO_IOMAP=all exec xvfb-run -a mono SOLTERELEmailQueue.exe
+MONO_IOMAP=all exec xvfb-run -a mono SOLTEREL_Email_Queue.exe
