@@ -33,4 +33,7 @@ echo http://127.0.0.1:8027/ > Sms_Gateway.dat
 # As an installation does, the conversion (001), email queue (006) and SMS queue programs stand beside SOLTEREL.exe,
 # where it starts them (root_path); they read the same local_data_drive.dat and Sms_Gateway.dat.
 for p in 001_SOLTERELConversion/src 006_SOLTERELEmailQueue/src SmsQueue; do cp "$root/$p/bin/Release/"SOLTEREL_*.exe* .; done
+# Mono runs a .exe that Process.Start is given, but takes the folder of root_path & name (".../Release\X.exe") to be the
+# one above, where it doesn't find the program's assemblies: MONO_PATH names this folder to the programs 002 starts.
+export MONO_PATH="$PWD"
 MONO_IOMAP=all xvfb-run -a mono SOLTEREL.exe
