@@ -142,7 +142,8 @@ CREATE TABLE [tbl_asset_category_setup] (
     [Category] TEXT,
     [compliance] TEXT,
     [Serial] TEXT,
-    [Used_by] TEXT
+    [Used_by] TEXT,
+    [position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_asset_compliance] (
@@ -183,7 +184,8 @@ CREATE TABLE [tbl_asset_status_setup] (
     [compliance] TEXT,
     [Serial] TEXT,
     [Status] TEXT,
-    [Used_by] TEXT
+    [Used_by] TEXT,
+    [position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_asset_stock] (
@@ -591,7 +593,10 @@ CREATE TABLE [tbl_family_date] (
 CREATE TABLE [tbl_family_date_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Family_Date_Id] LONG DEFAULT 0,
-    [Family_Date] DATETIME
+    [Family_Date] DATETIME,
+    [fam_date_id] LONG DEFAULT 0,
+    [Date_Description] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_family_group] (
@@ -605,7 +610,9 @@ CREATE TABLE [tbl_family_group] (
 CREATE TABLE [tbl_family_group_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Family_Group_Id] LONG DEFAULT 0,
-    [Family_Group] TEXT
+    [Family_Group] TEXT,
+    [Group1] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_file_memo] (
@@ -672,7 +679,8 @@ CREATE TABLE [tbl_flexi_description] (
 CREATE TABLE [tbl_flexi_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Flexi_Id] LONG DEFAULT 0,
-    [Flexi] TEXT
+    [Flexi] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_format_default] (
@@ -1332,7 +1340,10 @@ CREATE TABLE [tbl_individual_date] (
 CREATE TABLE [tbl_individual_date_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Individual_Date_Id] LONG DEFAULT 0,
-    [Individual_Date] DATETIME
+    [Individual_Date] DATETIME,
+    [in_date_id] LONG DEFAULT 0,
+    [Date_Description] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_last_portrait] (
@@ -1515,7 +1526,8 @@ CREATE TABLE [tbl_medical] (
 CREATE TABLE [tbl_medical_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Medical_Id] LONG DEFAULT 0,
-    [Medical] TEXT
+    [Medical] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_ministry] (
@@ -1530,7 +1542,8 @@ CREATE TABLE [tbl_ministry] (
 CREATE TABLE [tbl_ministry_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Ministry_Id] LONG DEFAULT 0,
-    [Ministry] TEXT
+    [Ministry] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_occupation] (
@@ -1861,7 +1874,9 @@ CREATE TABLE [tbl_relationship_setup] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [not_active] LONG DEFAULT 0,
     [Position1] LONG DEFAULT 0,
-    [postcode] TEXT
+    [postcode] TEXT,
+    [Relationship_ID] LONG DEFAULT 0,
+    [relationship] TEXT
 );
 
 CREATE TABLE [tbl_roll_attendance] (
@@ -2818,7 +2833,8 @@ CREATE TABLE [tbl_surname] (
 CREATE TABLE [tbl_title] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [title_id] LONG DEFAULT 0,
-    [Title] TEXT
+    [Title] TEXT,
+    [Position1] LONG DEFAULT 0
 );
 
 CREATE TABLE [tbl_transferred] (
@@ -3166,7 +3182,8 @@ CREATE VIEW [qry_asset_category_list] AS
         t0.[Category_id] AS [Category_id],
         t0.[compliance] AS [compliance],
         t0.[Serial] AS [Serial],
-        t0.[Used_by] AS [Used_by]
+        t0.[Used_by] AS [Used_by],
+        t0.[position1] AS [position1]
     FROM [tbl_asset_category_setup] AS t0;
 
 CREATE VIEW [qry_asset_load] AS
@@ -3210,7 +3227,8 @@ CREATE VIEW [qry_asset_status_list] AS
         t0.[Serial] AS [Serial],
         t0.[Status] AS [Status],
         t0.[Status_id] AS [Status_id],
-        t0.[Used_by] AS [Used_by]
+        t0.[Used_by] AS [Used_by],
+        t0.[position1] AS [position1]
     FROM [tbl_asset_status_setup] AS t0;
 
 CREATE VIEW [qry_asset_stocktake_load_dates] AS
@@ -3645,30 +3663,32 @@ CREATE VIEW [qry_family_date_all] AS
 CREATE VIEW [qry_family_date_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Date_Description] AS [Date_Description],
-        t0.[fam_date_id] AS [fam_date_id]
-    FROM [tbl_family_date] AS t0;
+        t0.[fam_date_id] AS [fam_date_id],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_family_date_setup] AS t0 ORDER BY t0.[Position1];
 
 CREATE VIEW [qry_family_date_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Date_Description] AS [Date_Description],
+        t1.[Date_Description] AS [Date_Description],
         t0.[Family_date] AS [Family_date],
         t0.[family_date_ID] AS [family_date_ID],
         t0.[Family_Date_tagged] AS [Family_Date_tagged],
         t0.[Surname_ID] AS [Surname_ID]
-    FROM [tbl_family_date] AS t0;
+    FROM [tbl_family_date] AS t0 LEFT JOIN [tbl_family_date_setup] AS t1 ON t0.[family_date_ID] = t1.[fam_date_id];
 
 CREATE VIEW [qry_family_group_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[family_group_ID] AS [family_group_ID],
-        t0.[Group1] AS [Group1]
-    FROM [tbl_family_group] AS t0;
+        t0.[Family_Group_Id] AS [family_group_ID],
+        t0.[Group1] AS [Group1],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_family_group_setup] AS t0 ORDER BY t0.[Position1];
 
 CREATE VIEW [qry_family_group_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[family_group_ID] AS [family_group_ID],
-        t0.[Group1] AS [Group1],
+        t1.[Group1] AS [Group1],
         t0.[Surname_ID] AS [Surname_ID]
-    FROM [tbl_family_group] AS t0;
+    FROM [tbl_family_group] AS t0 LEFT JOIN [tbl_family_group_setup] AS t1 ON t0.[family_group_ID] = t1.[Family_Group_Id];
 
 CREATE VIEW [qry_filter10_occupation] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4262,17 +4282,18 @@ CREATE VIEW [qry_flexi_description_list] AS
 CREATE VIEW [qry_flexi_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Flexi] AS [Flexi],
-        t0.[Flexi_Id] AS [Flexi_Id]
-    FROM [tbl_flexi_setup] AS t0;
+        t0.[Flexi_Id] AS [Flexi_Id],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_flexi_setup] AS t0 ORDER BY t0.[Position1];
 
 CREATE VIEW [qry_flexi_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[flexi] AS [flexi],
+        t1.[Flexi] AS [flexi],
         t0.[Flexi_Field] AS [Flexi_Field],
         t0.[flexi_id] AS [flexi_id],
         t0.[Flexi_tagged] AS [Flexi_tagged],
         t0.[Person_ID] AS [Person_ID]
-    FROM [tbl_flexi] AS t0;
+    FROM [tbl_flexi] AS t0 LEFT JOIN [tbl_flexi_setup] AS t1 ON t0.[flexi_id] = t1.[Flexi_Id];
 
 CREATE VIEW [qry_group_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4431,10 +4452,10 @@ CREATE VIEW [qry_group_list] AS
 
 CREATE VIEW [qry_group_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Group1] AS [Group1],
+        t1.[group1] AS [Group1],
         t0.[Group_ID] AS [Group_ID],
         t0.[Person_ID] AS [Person_ID]
-    FROM [tbl_group] AS t0;
+    FROM [tbl_group] AS t0 LEFT JOIN [tbl_group_setup] AS t1 ON t0.[Group_ID] = t1.[Group_Id];
 
 CREATE VIEW [qry_group_setup] AS
     SELECT t0.*
@@ -4450,17 +4471,18 @@ CREATE VIEW [qry_in_date_all] AS
 CREATE VIEW [qry_individual_date_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Date_Description] AS [Date_Description],
-        t0.[in_date_id] AS [in_date_id]
-    FROM [tbl_individual_date] AS t0;
+        t0.[in_date_id] AS [in_date_id],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_individual_date_setup] AS t0 ORDER BY t0.[Position1];
 
 CREATE VIEW [qry_individual_date_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Date_Description] AS [Date_Description],
+        t1.[Date_Description] AS [Date_Description],
         t0.[In_Date] AS [In_Date],
         t0.[in_date_id] AS [in_date_id],
         t0.[In_Date_Tagged] AS [In_Date_Tagged],
         t0.[Person_ID] AS [Person_ID]
-    FROM [tbl_individual_date] AS t0;
+    FROM [tbl_individual_date] AS t0 LEFT JOIN [tbl_individual_date_setup] AS t1 ON t0.[in_date_id] = t1.[in_date_id];
 
 CREATE VIEW [qry_legend_email_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4943,16 +4965,17 @@ CREATE VIEW [qry_medical_all] AS
 CREATE VIEW [qry_medical_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Medical] AS [Medical],
-        t0.[Medical_Id] AS [Medical_Id]
-    FROM [tbl_medical_setup] AS t0;
+        t0.[Medical_Id] AS [Medical_Id],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_medical_setup] AS t0 ORDER BY t0.[Position1];
 
 CREATE VIEW [qry_medical_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Medical] AS [Medical],
+        t1.[Medical] AS [Medical],
         t0.[Medical_ID] AS [Medical_ID],
         t0.[Medical_Notes] AS [Medical_Notes],
         t0.[Person_ID] AS [Person_ID]
-    FROM [tbl_medical] AS t0;
+    FROM [tbl_medical] AS t0 LEFT JOIN [tbl_medical_setup] AS t1 ON t0.[Medical_ID] = t1.[Medical_Id];
 
 CREATE VIEW [qry_ministry_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4964,16 +4987,17 @@ CREATE VIEW [qry_ministry_all] AS
 CREATE VIEW [qry_ministry_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Ministry] AS [Ministry],
-        t0.[Ministry_Id] AS [Ministry_Id]
-    FROM [tbl_ministry_setup] AS t0;
+        t0.[Ministry_Id] AS [Ministry_Id],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_ministry_setup] AS t0 ORDER BY t0.[Position1];
 
 CREATE VIEW [qry_ministry_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[ministry] AS [ministry],
+        t1.[Ministry] AS [ministry],
         t0.[Ministry_ID] AS [Ministry_ID],
         t0.[Ministry_Type] AS [Ministry_Type],
         t0.[Person_ID] AS [Person_ID]
-    FROM [tbl_ministry] AS t0;
+    FROM [tbl_ministry] AS t0 LEFT JOIN [tbl_ministry_setup] AS t1 ON t0.[Ministry_ID] = t1.[Ministry_Id];
 
 CREATE VIEW [qry_move_up_down] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4985,8 +5009,9 @@ CREATE VIEW [qry_move_up_down] AS
 CREATE VIEW [qry_occupation_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[occupation] AS [occupation],
-        t0.[occupation_id] AS [occupation_id]
-    FROM [tbl_occupation_setup] AS t0;
+        t0.[occupation_id] AS [occupation_id],
+        t0.[position1] AS [Position1]
+    FROM [tbl_occupation_setup] AS t0 ORDER BY t0.[position1];
 
 CREATE VIEW [qry_occupation_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5223,16 +5248,17 @@ CREATE VIEW [qry_relationship_all] AS
 CREATE VIEW [qry_relationship_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[relationship] AS [relationship],
-        t0.[Relationship_ID] AS [Relationship_ID]
-    FROM [tbl_relationship] AS t0;
+        t0.[Relationship_ID] AS [Relationship_ID],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_relationship_setup] AS t0 ORDER BY t0.[Position1];
 
 CREATE VIEW [qry_relationship_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Person_ID] AS [Person_ID],
-        t0.[relationship] AS [relationship],
+        t1.[relationship] AS [relationship],
         t0.[Relationship_ID] AS [Relationship_ID],
         t0.[Relationship_Key_id] AS [Relationship_Key_id]
-    FROM [tbl_relationship] AS t0;
+    FROM [tbl_relationship] AS t0 LEFT JOIN [tbl_relationship_setup] AS t1 ON t0.[Relationship_ID] = t1.[Relationship_ID];
 
 -- Two names: tbl_relationship_people keeps Person_Connected_ID (the editor writes it); the reports and the editor
 -- read the connected person as Relationship_People_id, which these views also give.
@@ -6664,16 +6690,17 @@ CREATE VIEW [qry_status_list] AS
 CREATE VIEW [qry_status_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Person_ID] AS [Person_ID],
-        t0.[status] AS [status],
+        t1.[Status] AS [status],
         t0.[Status_ID] AS [Status_ID]
-    FROM [tbl_status] AS t0;
+    FROM [tbl_status] AS t0 LEFT JOIN [tbl_status_setup] AS t1 ON t0.[Status_ID] = t1.[Status_Id];
 
 CREATE VIEW [qry_suburb_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[postcode] AS [postcode],
         t0.[suburb] AS [suburb],
-        t0.[suburb_id] AS [suburb_id]
-    FROM [tbl_suburb_setup] AS t0;
+        t0.[suburb_id] AS [suburb_id],
+        t0.[position1] AS [Position1]
+    FROM [tbl_suburb_setup] AS t0 ORDER BY t0.[position1];
 
 CREATE VIEW [qry_suburb_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6687,8 +6714,9 @@ CREATE VIEW [qry_suburb_load] AS
 CREATE VIEW [qry_title_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Title] AS [Title],
-        t0.[title_id] AS [title_id]
-    FROM [tbl_title] AS t0;
+        t0.[title_id] AS [title_id],
+        t0.[Position1] AS [Position1]
+    FROM [tbl_title] AS t0 ORDER BY t0.[Position1];
 
 CREATE VIEW [qry_venue_booking_find_administrator_name] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
