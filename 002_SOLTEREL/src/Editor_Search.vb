@@ -249,7 +249,7 @@ Public Class Editor_Search
                 Exit Sub
             End If
 
-            pass1 = ListItemD(Available_Members, 1)
+            pass1 = ListItemD(Available_Members, -1)
             PassA = Available_Members.Items(Available_Members.SelectedIndex).ToString
             Pastoral_Visitation_Request.ShowDialog()
 
@@ -284,7 +284,7 @@ Public Class Editor_Search
         pass1 = 0
         Sms_Mode = 3
         PassA = ListDesc(Available_Members, -1)
-        pass2 = ListItemD(Available_Members, 1)
+        pass2 = ListItemD(Available_Members, -1)
 
         B_Flexible_Sms_Control.ShowDialog()
 
@@ -305,7 +305,7 @@ Public Class Editor_Search
         pass1 = 0
         Email_Mode = 3
         PassA = ListDesc(Available_Members, -1)
-        pass2 = ListItemD(Available_Members, 1)
+        pass2 = ListItemD(Available_Members, -1)
 
         B_Flexible_Email_Control.ShowDialog()
 
@@ -319,7 +319,7 @@ Public Class Editor_Search
             Exit Sub
         End If
         PassA = Available_Members.SelectedItem.ToString
-        pass2 = ListItemD(Available_Members, 1)
+        pass2 = ListItemD(Available_Members, -1)
 
         Mapping_Control.ShowDialog()
 
