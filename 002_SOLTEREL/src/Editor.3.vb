@@ -227,7 +227,7 @@ add_child:
                             Group_list, Active_list, Potential_list, Medical_list, Relationship_list, In_date_list, flexi_list, Sms_list, Email_list, String_Data, Integer_Data))
             list_box.SelectedIndex = list_box.Items.Count - 1
             list_box.Items.Insert(B_position, list_box.SelectedItem)
-            list_box.Items.RemoveAt(list_box.SelectedIndex)
+            list_box.Items.RemoveAt(list_box.Items.Count - 1)
             text_box.Text = ""
             ' The selection is put back only if the rebuilt entry was the selected one before the
             ' update.

@@ -30,10 +30,10 @@ E201:
         list_box.Items.RemoveAt(list_box.SelectedIndex) ' REMOVE THE ITEM TO BE EDITTED
         list_box.Items.Add(New Editor_Data_Control.Family_ItemData(old_name, Status_list, Group_list, flexi_list, String_Data, integer_data))
         list_box.SelectedIndex = (list_box.Items.Count - 1) ' GO TO JUST ADDED ITEM AT END
-        ' The selection is on the new item at the end, so inserting its copy at m pushes it one
-        ' place down. The next line removes it, leaving the rebuilt item where the edited one was.
+        ' Inserting its copy at m pushes the new item at the end one place down. The next line
+        ' removes that last item, leaving the rebuilt item where the edited one was.
         list_box.Items.Insert(m, list_box.SelectedItem) ' INSERT IT WHERE EDITTED ITEM WAS
-        list_box.Items.RemoveAt(list_box.SelectedIndex) ' REMOVE TEMP ITEM WHICH IS NOW LAST ITEM UP FROM EDITTED ITEM
+        list_box.Items.RemoveAt(list_box.Items.Count - 1) ' REMOVE TEMP ITEM WHICH IS NOW LAST ITEM UP FROM EDITTED ITEM
 
         ' Ends with no selection and an empty text box, ready for the next edit.
         list_box.SelectedIndex = m

@@ -575,7 +575,7 @@ go_to_children:
                 End If
 
 
-                ' The rebuilt item is appended and selected, then put back at pos and the selected
+                ' The rebuilt item is appended and selected, then put back at pos and the last
                 ' entry removed, so the person keeps their place in the list. The last RemoveAt
                 ' must drop the appended copy, not the one at pos. Each step moves the selection
                 ' and raises SelectedIndexChanged, which the caller blocks with updating_list.
@@ -587,7 +587,7 @@ go_to_children:
 
                 'select newname
                 list_box.Items.Insert(pos, list_box.SelectedItem)
-                list_box.Items.RemoveAt(list_box.SelectedIndex)
+                list_box.Items.RemoveAt(list_box.Items.Count - 1)
 
                 text_box.Text = ""
 
