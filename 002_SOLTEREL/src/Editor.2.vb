@@ -64,6 +64,7 @@ Partial Public Class Editor
             Background_Family_color = Color.DarkTurquoise
 
             Call Change_To_Arial_10_Font(User_Family_Members)
+            User_Family_Members.DefaultCellStyle.Font = User_Family_Members.Font
 
             User_Family_Members.ColumnHeadersVisible = False
             User_Family_Members.GridColor = Color.LightGray
@@ -181,6 +182,9 @@ Partial Public Class Editor
     Sub Setup_Family_Editor(ByVal family_condition As System.Windows.Forms.ComboBox, ByVal Main_Tab As System.Windows.Forms.TabControl)
         'setup comboboxes.
         Call Change_To_Arial_10_Font(Grid_Master_Menu)
+        ' The cells take the Arial too: the designer's cell font (Microsoft Sans Serif, another
+        ' font where it is missing) may not fit the 20 pixel rows, and Mono then draws no text.
+        Grid_Master_Menu.DefaultCellStyle.Font = Grid_Master_Menu.Font
         Grid_Master_Menu.ColumnHeadersVisible = False
         Grid_Master_Menu.GridColor = Color.LightGray
 
