@@ -108,6 +108,33 @@ Public Class Families_Tests
         Console.WriteLine("NEXT " & editor.Surname.Text & "|" & String.Join(",", editor.Adult_list.Items.Cast(Of Object)) & "|" & editor.Family_Phone.Text)
     End Sub
 
+    <Fact>
+    Public Sub Editing_the_first_of_two_adults_and_saving_keeps_both()
+        Dim root As String = Nothing
+        Dim output As String = Start_Tests.Start_Program(root, GetType(Families_Tests).FullName & " Edit_First_Adult")
+        Assert.Contains("PEOPLE Olaf:0400 111|Greta:", output) ' Greta was rebuilt away under Mono (issue 34)
+        Assert.DoesNotContain("ERROR", output)
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>Add a Family: Olaf and Greta saved, then Olaf chosen, his mobile typed and the family saved again.</summary>
+    Public Shared Sub Edit_First_Adult(menu As MainMenu)
+        Start_Host.Start_Host.Job_Answer = AddressOf Yes_To_Adult
+        Choose(menu, menu.menu_List0, "Add a Family")
+        Dim editor As Editor = Application.OpenForms.OfType(Of Editor)().First()
+        editor.Surname.Text = "Lindqvist"
+        Type_Name(editor, "Olaf")
+        Type_Name(editor, "Greta")
+        editor.Tool_Save.PerformClick()
+        Pump(500)
+        editor.Adult_list.SelectedIndex = 0
+        Pump(300)
+        editor.Mobile_Phone.Text = "0400 111"
+        editor.Tool_Save.PerformClick()
+        Pump(500)
+        Console.WriteLine("PEOPLE " & String.Join("|", Query("SELECT p.[Name], d.[Mobile_phone] FROM [tbl_people] AS p LEFT JOIN [tbl_personal_details] AS d ON p.[Person_ID] = d.[Person_ID] ORDER BY p.[Position1]").Select(Function(r) r(0) & ":" & r(1))))
+    End Sub
+
     ''' <summary>The saved family read back from the database: surname, street, phone, email, adults, children.</summary>
     Private Shared Function Family_Line(id As Integer) As String
         Dim family = Query("SELECT [res_street], [phone], [family_email] FROM [tbl_address] WHERE [surname_id] = " & id)(0)

@@ -15,15 +15,18 @@ Public Class Groups_Tests
         Assert.Contains("PEOPLE Brown Ann|Smith John|Smith Mary", output)
         Assert.Contains("GROUPS Mary: Individual Group Choir,Individual Group Youth", output)
         Assert.Contains("GROUPS Ann: Individual Group Choir", output)
-        Assert.Contains("MEMBERS Choir: Brown Ann|Smith Mary", output)
+        Assert.Contains("MEMBERS Choir Members: Brown Ann|Smith Mary", output) ' the window is titled with the group's name
         Assert.DoesNotContain("ERROR", output)
         Directory.Delete(root, True)
     End Sub
 
     ''' <summary>The job "People To Group Relationship": Mary is in Choir and Youth, Ann in Choir.</summary>
     Public Shared Sub People_In_Groups(menu As MainMenu)
-        For Each member In {({1, 2, 1, "Choir"}), ({2, 2, 1, "Youth"}), ({1, 3, 2, "Choir"})}
-            Families_Tests.Query("INSERT INTO [tbl_group] ([Group_ID], [Person_ID], [surname_id], [Group1]) VALUES (" & member(0) & ", " & member(1) & ", " & member(2) & ", '" & member(3) & "')")
+        For Each setup In {"1, 'Choir'", "2, 'Youth'"}
+            Families_Tests.Query("INSERT INTO [tbl_group_setup] ([Group_Id], [group1]) VALUES (" & setup & ")")
+        Next
+        For Each member In {({1, 2, 1}), ({2, 2, 1}), ({1, 3, 2})} ' the Editor saves a person's group ids alone; the names are the setup's (issue 34)
+            Families_Tests.Query("INSERT INTO [tbl_group] ([Group_ID], [Person_ID], [surname_id]) VALUES (" & member(0) & ", " & member(1) & ", " & member(2) & ")")
         Next
         Families_Tests.Choose(menu, menu.menu_List1, "People To Group Relationship")
         Dim window As People_To_Group = Application.OpenForms.OfType(Of People_To_Group)().First()
@@ -48,7 +51,7 @@ Public Class Groups_Tests
         Next
         window.Display_group.PerformClick() ' Ann's group: Choir
         Families_Tests.Pump(500)
-        Console.WriteLine("MEMBERS " & members.Replace(" Members:", ":"))
+        Console.WriteLine("MEMBERS " & members)
     End Sub
 
     <Fact>

@@ -84,6 +84,50 @@ Public Class Visitation_Tests
         Directory.Delete(FilePath.GetFullPath(data & "../../"), True)
     End Sub
 
+    <Fact>
+    Public Sub A_request_made_from_Family_Search_is_filed_against_the_family_chosen()
+        Dim root As String = Nothing
+        Dim output As String = Start_Tests.Start_Program(root, GetType(Visitation_Tests).FullName & " Search_Request", {"Abbott", "Adam", "Alice"}, {"Baker", "Bob", "Beth"})
+        Assert.Contains("FOR Abbott A && A", output)
+        Assert.Contains("REQUESTS 1", output) ' Baker's id (2) before issue 34: the search took the list's second family
+        Assert.DoesNotContain("ERROR", output)
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>Family Search: Abbott chosen, Visitation, a request assigned to the Elders' member Bob; the search closed.</summary>
+    Public Shared Sub Search_Request(menu As MainMenu)
+        Families_Tests.Query("INSERT INTO [tbl_visitation_setup] ([Team_Id], [Team], [Team_position]) VALUES (1, 'Elders', 1)")
+        Families_Tests.Query("INSERT INTO [tbl_visitation_team_members] ([Person_id], [team_id], [position1]) VALUES (3, 1, 1)")
+        Dim answered As New HashSet(Of Form)
+        Start_Host.Start_Host.Job_Answer =
+            Function(window As Form) As Boolean
+                If Not (TypeOf window Is Editor_Search OrElse TypeOf window Is Pastoral_Visitation_Request) Then Return False
+                If Not answered.Add(window) Then Return True
+                Dim search = TryCast(window, Editor_Search)
+                If search IsNot Nothing Then
+                    search.BeginInvoke(New MethodInvoker(Sub()
+                                                             search.Available_Members.SelectedIndex = 0
+                                                             search.Btn_Family_Visitation.PerformClick()
+                                                             search.Button2.PerformClick()
+                                                         End Sub))
+                    Return True
+                End If
+                Dim request = CType(window, Pastoral_Visitation_Request)
+                request.BeginInvoke(New MethodInvoker(Sub()
+                                                          Console.WriteLine("FOR " & request.Family_label.Text)
+                                                          request.visit_Team.SelectedIndex = 0
+                                                          Dim members = CType(request.Controls.Find("Team_member", True)(0), DataGridView)
+                                                          members.CurrentCell = members.Rows(0).Cells(1)
+                                                          request.btn_Request.PerformClick()
+                                                          request.Btn_Close.PerformClick()
+                                                      End Sub))
+                Return True
+            End Function
+        Families_Tests.Choose(menu, menu.menu_List0, "Search For a Family")
+        Start_Host.Start_Host.Job_Answer = Nothing
+        Console.WriteLine("REQUESTS " & String.Join("|", Families_Tests.Query("SELECT [surname_id] FROM [tbl_visitation_request]").Select(Function(r) r(0))))
+    End Sub
+
     ''' <summary>A fresh installation (Areas_Run.Install), its training database holding Smith (John, Mary) and Brown (Ann); returns the data folder.</summary>
     Friend Shared Function Lay_Out() As String
         Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
