@@ -582,6 +582,8 @@ Partial Public Class Library
             ' Values are added by position and must follow the column order of the record grid.
             Record.Rows.Add(i_New, Asset_length_text, Asset_Edition_text, Asset_type_text, Asset_catagory_text, Asset_Status_text, Asset_Title_text, Asset_Author_text, Asset_Status_text_Name, Asset_Loan_Date, Asset_Due_Back, Asset_Num_days, Asset_Num_wait, Asset_Person_Details1, Asset_Num_auth_total1, Asset_Num_auth_total2, Asset_Date_text, Asset_Comment_text)
         Next
+        ' The first asset is selected as its row is added, before Mono fills the row's cells: its loan period is read again.
+        If Assets_for_loaning_n.CurrentRow IsNot Nothing Then Assets_for_loaning_n_SelectionChanged(Nothing, EventArgs.Empty)
 
 
         CommonSub.CursorFree()

@@ -241,6 +241,7 @@ Partial Public Class Library
 
             'Update reserve listing
             People_SelectedIndexChanged(sender, Dummy)
+            Totals_Update(1)
             ' The grid cell is set directly so the status shows without reloading the assets.
             Assets_for_loaning_n.Rows(Assets_for_loaning_n.CurrentRow.Index).Cells.Item(2).Value = "On Loan"
 

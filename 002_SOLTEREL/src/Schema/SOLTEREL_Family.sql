@@ -3071,18 +3071,18 @@ CREATE VIEW [qry_alert_careplus] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Archive] AS [Archive],
         t4.[compliance] AS [compliance],
-        t2.[compliance_id] AS [compliance_id],
+        t0.[compliance_id] AS [compliance_id],
         t3.[Condition] AS [Condition],
         t1.[Decease] AS [Decease],
         t5.[event] AS [event],
-        t2.[event_date] AS [event_date],
-        t2.[event_id] AS [event_id],
-        t0.[Name] AS [Name],
-        t0.[Person_id] AS [Person_id],
+        t0.[event_date] AS [event_date],
+        t0.[event_id] AS [event_id],
+        t1.[Name] AS [Name],
+        t0.[person_id] AS [Person_id],
         t1.[Prospect] AS [Prospect],
-        t0.[surname] AS [surname],
-        t0.[Surname_id] AS [Surname_id]
-    FROM ((((([tbl_alert_venue] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_careplus_store_event] AS t2 ON t0.[Person_id] = t2.[person_id]) LEFT JOIN [tbl_surname] AS t3 ON t0.[Surname_id] = t3.[Surname_ID]) LEFT JOIN [tbl_careplus_compliance] AS t4 ON t2.[compliance_id] = t4.[compliance_id]) LEFT JOIN [tbl_careplus_event] AS t5 ON t2.[event_id] = t5.[event_id]);
+        t3.[Surname] AS [surname],
+        t1.[Surname_ID] AS [Surname_id]
+    FROM (((([tbl_careplus_store_event] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t1.[Surname_ID] = t3.[Surname_ID]) LEFT JOIN [tbl_careplus_compliance] AS t4 ON t0.[compliance_id] = t4.[compliance_id]) LEFT JOIN [tbl_careplus_event] AS t5 ON t0.[compliance_id] = t5.[compliance_id] AND t0.[event_id] = t5.[event_id]);
 
 CREATE VIEW [qry_alert_careplus_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3092,7 +3092,7 @@ CREATE VIEW [qry_alert_careplus_load] AS
         t0.[Display_Alert] AS [Display_Alert],
         t2.[event] AS [event],
         t0.[Events_Id] AS [Events_Id]
-    FROM (([tbl_alerts_careplus] AS t0 LEFT JOIN [tbl_careplus_compliance] AS t1 ON t0.[Compliance_id] = t1.[compliance_id]) LEFT JOIN [tbl_careplus_event] AS t2 ON t0.[Compliance_id] = t2.[compliance_id]);
+    FROM (([tbl_alerts_careplus] AS t0 LEFT JOIN [tbl_careplus_compliance] AS t1 ON t0.[Compliance_id] = t1.[compliance_id]) LEFT JOIN [tbl_careplus_event] AS t2 ON t0.[Compliance_id] = t2.[compliance_id] AND t0.[Events_Id] = t2.[event_id]);
 
 CREATE VIEW [qry_alert_family_date] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4686,18 +4686,18 @@ CREATE VIEW [qry_library_assets_on_hold] AS
         t0.[asset_id] AS [asset_id],
         t1.[Library_id] AS [Library_id],
         t2.[Loan_date] AS [Loan_date],
-        t1.[Loan_days] AS [Loan_days],
+        t1.[loan_days] AS [Loan_days],
         t0.[Person_id] AS [Person_id],
-        t1.[title] AS [title]
-    FROM (([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]) LEFT JOIN [tbl_library_duplicate] AS t2 ON t0.[asset_id] = t2.[asset_id]);
+        t1.[Title] AS [title]
+    FROM (([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_library_duplicate] AS t2 ON t0.[asset_id] = t2.[asset_id]);
 
 CREATE VIEW [qry_library_assets_on_loan] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[asset_id] AS [asset_id],
-        t2.[Library_id] AS [Library_id],
+        t1.[Library_id] AS [Library_id],
         t0.[person_id] AS [person_id],
         t1.[Title] AS [Title]
-    FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_library_asset_catagory] AS t2 ON t0.[asset_id] = t2.[asset_id]);
+    FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]);
 
 CREATE VIEW [qry_library_catagory_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4710,7 +4710,7 @@ CREATE VIEW [qry_library_check_loan_amount] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Library_id] AS [Library_id],
         t0.[person_id] AS [person_id]
-    FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]);
+    FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]);
 
 CREATE VIEW [qry_library_loan_check] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4718,6 +4718,8 @@ CREATE VIEW [qry_library_loan_check] AS
         t0.[Loan_Date] AS [Loan_Date],
         t0.[loan_days] AS [loan_days],
         t2.[Name] AS [Name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[person_id] AS [person_id],
         t1.[Surname] AS [Surname]
     FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
@@ -4754,7 +4756,7 @@ CREATE VIEW [qry_library_on_hold_people_family_details] AS
 CREATE VIEW [qry_library_on_hold_total] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Library_id] AS [Library_id]
-    FROM ([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]);
+    FROM ([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]);
 
 CREATE VIEW [qry_library_on_loan] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4791,7 +4793,7 @@ CREATE VIEW [qry_library_on_loan_total] AS
         t1.[Library_id] AS [Library_id],
         t0.[Loan_Date] AS [Loan_Date],
         t0.[loan_days] AS [loan_days]
-    FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]);
+    FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]);
 
 CREATE VIEW [qry_library_reserve_report] AS
     SELECT t0.*,
@@ -4814,11 +4816,11 @@ CREATE VIEW [qry_library_reserved_load] AS
         t0.[Person_id] AS [Person_id],
         t0.[phone_call] AS [phone_call],
         t0.[sms_sent] AS [sms_sent],
-        t1.[status] AS [status],
+        t1.[Status] AS [status],
         t0.[surname] AS [surname],
         t0.[surname_id] AS [surname_id],
-        t1.[title] AS [title]
-    FROM ([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[asset_id] = t1.[asset_id]);
+        t1.[Title] AS [title]
+    FROM ([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]);
 
 CREATE VIEW [qry_library_resource_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5909,12 +5911,19 @@ CREATE VIEW [qry_roster_not_allowed] AS
 
 CREATE VIEW [qry_roster_participation] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t1.[Date1] AS [Date1],
-        t0.[person_id] AS [person_id],
-        t0.[position1] AS [position1],
-        t0.[primary_name] AS [primary_name],
-        t0.[Surname] AS [Surname]
-    FROM ([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_date] AS t1 ON t0.[Roster_Project_id] = t1.[Roster_Project_Id]);
+        t2.[Date1] AS [Date1],
+        t1.[person_id] AS [person_id],
+        pp.[Position1] AS [position1],
+        ps.[Primary_Name] AS [primary_name],
+        ps.[Surname] AS [Surname],
+        t3.[Roster_Project_id] AS [Roster_project_id],
+        t1.[duty_id] AS [Duty_id],
+        pp.[Name] AS [Name],
+        pp.[preferred_name] AS [preferred_name],
+        pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        pd.[other_surname] AS [other_surname],
+        pd.[surname_hidden] AS [surname_hidden]
+    FROM ((((([tbl_roster_build] AS t0 INNER JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id]) INNER JOIN [tbl_roster_date] AS t2 ON t0.[Date_id] = t2.[Date_id]) INNER JOIN [tbl_roster_duty] AS t3 ON t1.[duty_id] = t3.[Duty_Id]) LEFT JOIN [tbl_people] AS pp ON t1.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t1.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_participation_reminder] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5949,8 +5958,14 @@ CREATE VIEW [qry_roster_participation_sub] AS
 
 CREATE VIEW [qry_roster_participation_sub_stats] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[person_id] AS [person_id]
-    FROM [tbl_roster_duty] AS t0;
+        t1.[person_id] AS [person_id],
+        t2.[Date1] AS [Date1],
+        t3.[Roster_Project_id] AS [Roster_project_id],
+        t4.[Roster_Project] AS [roster_project],
+        t1.[duty_id] AS [Duty_id],
+        t3.[duty] AS [duty]
+    FROM (((([tbl_roster_build] AS t0 INNER JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id]) INNER JOIN [tbl_roster_date] AS t2 ON t0.[Date_id] = t2.[Date_id]) INNER JOIN [tbl_roster_duty] AS t3 ON t1.[duty_id] = t3.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t4 ON t3.[Roster_Project_id] = t4.[roster_project_id])
+    ORDER BY t4.[position1], t3.[position1], t1.[duty_id];
 
 CREATE VIEW [qry_roster_print_history] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
