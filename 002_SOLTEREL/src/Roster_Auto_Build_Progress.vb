@@ -2091,8 +2091,8 @@ nextsub:
         list_box.Items.Add(New Common_ListItem.ItemData(text_1, new_data))
         list_box.SelectedIndex = list_box.Items.Count - 1
         list_box.Items.Insert(pos, list_box.SelectedItem)
-
-        list_box.Items.RemoveAt(list_box.SelectedIndex)
+        ' The copy added last is removed (Mono's selection does not move down with the insert).
+        list_box.Items.RemoveAt(list_box.Items.Count - 1)
         list_box.SelectedIndex = pos
         list_box.SelectedIndex = -1
     End Sub

@@ -5351,17 +5351,17 @@ CREATE VIEW [qry_roster_association_get_people2] AS
 
 CREATE VIEW [qry_roster_auto_build_associate] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t1.[Duty_Id] AS [Duty_Id],
+        t1.[duty_id] AS [Duty_Id],
         t0.[Roster_people_id] AS [Roster_people_id],
         t2.[to_be_connected] AS [to_be_connected]
-    FROM (([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_comment] AS t1 ON t0.[Date_id] = t1.[date_id]) LEFT JOIN [tbl_roster_to_connected] AS t2 ON t0.[Roster_people_id] = t2.[roster_people_id]);
+    FROM (([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id]) LEFT JOIN [tbl_roster_to_connected] AS t2 ON t0.[Roster_people_id] = t2.[roster_people_id]);
 
 CREATE VIEW [qry_roster_auto_build_history] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Date1] AS [Date1],
-        t2.[Duty_Id] AS [Duty_Id],
+        t2.[duty_id] AS [Duty_Id],
         t0.[Roster_people_id] AS [Roster_people_id]
-    FROM (([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_date] AS t1 ON t0.[Date_id] = t1.[Date_id]) LEFT JOIN [tbl_roster_comment] AS t2 ON t0.[Date_id] = t2.[date_id]);
+    FROM (([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_date] AS t1 ON t0.[Date_id] = t1.[Date_id]) LEFT JOIN [tbl_roster_people] AS t2 ON t0.[Roster_people_id] = t2.[Roster_people_id]);
 
 CREATE VIEW [qry_roster_auto_build_history_team] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5426,21 +5426,22 @@ CREATE VIEW [qry_roster_build_clear] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Date1] AS [Date1],
         t0.[Date_id] AS [Date_id],
-        t2.[Duty_Id] AS [Duty_Id],
+        t2.[duty_id] AS [Duty_Id],
         t0.[Roster_people_id] AS [Roster_people_id],
         t0.[team_memory1] AS [team_memory1],
         t0.[team_memory2] AS [team_memory2],
         t0.[team_memory3] AS [team_memory3],
         t0.[team_memory4] AS [team_memory4],
         t0.[team_memory5] AS [team_memory5]
-    FROM (([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_date] AS t1 ON t0.[Date_id] = t1.[Date_id]) LEFT JOIN [tbl_roster_comment] AS t2 ON t0.[Date_id] = t2.[date_id]);
+    FROM (([tbl_roster_build] AS t0 LEFT JOIN [tbl_roster_date] AS t1 ON t0.[Date_id] = t1.[Date_id]) LEFT JOIN [tbl_roster_people] AS t2 ON t0.[Roster_people_id] = t2.[Roster_people_id]);
 
 CREATE VIEW [qry_roster_build_find_date_id] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Date1] AS [Date1],
         t0.[Date_id] AS [Date_id],
         t1.[Duty_Id] AS [Duty_Id]
-    FROM ([tbl_roster_date] AS t0 LEFT JOIN [tbl_roster_comment] AS t1 ON t0.[Date_id] = t1.[date_id]);
+    FROM ([tbl_roster_date] AS t0 INNER JOIN [tbl_roster_duty] AS t1 ON t0.[Roster_Project_Id] = t1.[Roster_Project_id])
+    ORDER BY t0.[Date1];
 
 CREATE VIEW [qry_roster_build_priotity] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6080,7 +6081,8 @@ CREATE VIEW [qry_roster_sort_list] AS
         t0.[ItemData] AS [ItemData],
         t0.[List] AS [List],
         t0.[primary_sort_order] AS [primary_sort_order]
-    FROM [tbl_roster_sort_list] AS t0;
+    FROM [tbl_roster_sort_list] AS t0
+    ORDER BY t0.[Count1], t0.[primary_sort_order];
 
 CREATE VIEW [qry_roster_team_leader_setup] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
