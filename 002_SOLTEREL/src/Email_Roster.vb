@@ -193,6 +193,7 @@ Public Class Email_Roster
             Next
             Roster_Start_Date = ListDesc(start, -1)
             Roster_Finish_Date = ListDesc(Finish, -1)
+            Roster_Output_Project = project_id
             Roster_Project_Report.Items.Clear()
             For r = 0 To Project.Items.Count - 1
                 If Project.GetItemChecked(r) Then ListBuild(Roster_Project_Report, ListDesc(Project, r), ListItemD(Project, r))

@@ -331,6 +331,7 @@ Public Class Email_Roster_Options
     Private Sub Email_Roster_Options_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown
 
         loaded = True
+        Roster_Load_Filters_Teams()
 
     End Sub
 
