@@ -52,6 +52,9 @@ Public Class Alert_Display
 
         ' Each collector is given the running alert count and its grid. The count is tested at the
         ' end of Load.
+        ' The Child Safe collector also gives each alert's days and display flag, as the Dashboard's grid holds them (Mono
+        ' refuses values beyond a grid's columns).
+        CarePlus_Alert_Displays.Columns.Add(New DataGridViewTextBoxColumn With {.Name = "Display_Alert", .Visible = False})
         Call Collect_Careplus_Alerts(number_of_alerts, CarePlus_Alert_Displays)
 
         ' The venue grid is filled by two collectors, booking alerts and then reminders.
