@@ -38,6 +38,18 @@ Public Class ChildSafe_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub A_child_safe_alert_shows_at_the_next_start_for_a_check_due_within_the_alert_s_days()
+        Using run = Compliance()
+            Dim records As String = run.Run(7, "childsafe", "Smith Mary|High|" & Today.AddDays(5).ToString("yyyy-MM-dd"), "Brown Ann|Low|" & Today.AddDays(30).ToString("yyyy-MM-dd"), "schedule|7")
+            Assert.DoesNotContain("ERROR", records)
+            Assert.Contains("ALERTS Youth Leaders;Police Check Expires;7", records)
+            Dim start As String = run.Run(7)
+            Assert.DoesNotContain("ERROR", start)
+            Assert.Contains("CHILD SAFE ALERTS Youth Leaders\Police Check Expires 1", start) ' Mary's, not Ann's (due in 30 days)
+        End Using
+    End Sub
+
     ''' <summary>John (High, his check due 1 March 2027) and Ann (Low, 30 June 2027) on the compliance.</summary>
     Private Shared Function Records() As Areas_Run
         Dim run = Compliance()

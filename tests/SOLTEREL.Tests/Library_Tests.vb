@@ -48,6 +48,25 @@ Public Class Library_Tests
             Assert.False(IsDBNull(run.Query("SELECT [phone_call] FROM [tbl_library_on_hold]").Single()(0)))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub An_asset_on_loan_is_reserved_and_each_person_s_lists_and_the_counters_show_it()
+        Using run As New Areas_Run({"Smith", "John", "Mary"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (1, 'Smith', 'John')")
+            run.Execute("INSERT INTO [tbl_library_name] ([library_ID], [library_name], [borrow_amount], [Position1]) VALUES (1, 'Church Library', 5, 1)")
+            run.Execute("INSERT INTO [tbl_library_resource] ([library_id], [resource_id], [resource], [borrowing_period]) VALUES (1, 1, 'Books', 14)")
+            run.Execute("INSERT INTO [tbl_library_asset] ([Asset_id], [Library_id], [resource_id], [Title], [loan_days], [Status]) VALUES (1, 1, 1, 'Bible Atlas', '14', 1)")
+            Dim output As String = run.Run(8, "loan reserve", "Smith John", "Smith Mary")
+            Assert.False(output.Contains("ERROR") OrElse output.Contains("EXCEPTION"), output)
+            Assert.Contains("PERIOD 14", output) ' the asset's own loan days
+            Assert.Contains("MESSAGE Asset 'Bible Atlas' has now been loaned to John Smith", output)
+            Assert.Contains("MESSAGE The asset 'Bible Atlas' has now been 'Reserved' for Mary Smith.    Currently this asset is on loan to John Smith and is due back on the ", output)
+            Assert.Contains("LISTS Smith John | Bible Atlas | ", output)
+            Assert.Contains("LISTS Smith Mary |  | Bible Atlas", output)
+            Assert.Contains("COUNTERS 1 1", output)
+            Assert.Equal("1 2", String.Join(" ", run.Query("SELECT [asset_id], [Person_id] FROM [tbl_library_on_hold]").Single()))
+        End Using
+    End Sub
 End Class
 
 ''' <summary>Issue 19: the Library Manager's catalogue (Add), run in Areas_Host from 002's start.</summary>

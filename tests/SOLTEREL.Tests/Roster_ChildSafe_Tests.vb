@@ -17,6 +17,22 @@ Public Class Roster_ChildSafe_Tests
         Return run
     End Function
 
+    ''' <summary>The email queue's folders, John's and Mary's addresses, and the email setup's one row.</summary>
+    Private Shared Sub Email_Setup(run As Areas_Run)
+        For Each folder In {"Email_To_Send", "Email_Current_Edit"} ' the email queue's folders, as the installation lays them out
+            Directory.CreateDirectory(run.Data & "Local_settings/Email_Queue/" & folder)
+        Next
+        Directory.CreateDirectory(run.Data & "Training/email_history")
+        run.Execute("UPDATE [tbl_personal_details] SET [Personal_Email] = ? WHERE [Person_ID] = ?", "john@church.test", 1)
+        run.Execute("UPDATE [tbl_personal_details] SET [Personal_Email] = ? WHERE [Person_ID] = ?", "mary@church.test", 2)
+        Dim global_file As String = run.Data & "Training/Global/" & SOLTEREL.Global_DB
+        IO.File.Copy(run.App & "master/" & SOLTEREL.Global_DB, global_file)
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & global_file)
+            con.Open()
+            Call New OleDb.OleDbCommand("UPDATE [Tbl_Email_Setup] SET [SMTP] = '127.0.0.1', [Port] = 25, [Email_Address] = 'office@church.test', [Your_Name] = 'Ann Office', [Server_Authentication] = '0'", con).ExecuteNonQuery() ' the email setup's one row
+        End Using
+    End Sub
+
     ''' <summary>The installation with its two families and their surnames.</summary>
     Private Shared Function Families() As Areas_Run
         Dim run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
@@ -58,18 +74,7 @@ Public Class Roster_ChildSafe_Tests
             run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 2)")
             run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (13, 2)")
             run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (12, 1)")
-            For Each folder In {"Email_To_Send", "Email_Current_Edit"} ' the email queue's folders, as the installation lays them out
-                Directory.CreateDirectory(run.Data & "Local_settings/Email_Queue/" & folder)
-            Next
-            Directory.CreateDirectory(run.Data & "Training/email_history")
-            run.Execute("UPDATE [tbl_personal_details] SET [Personal_Email] = ? WHERE [Person_ID] = ?", "john@church.test", 1)
-            run.Execute("UPDATE [tbl_personal_details] SET [Personal_Email] = ? WHERE [Person_ID] = ?", "mary@church.test", 2)
-            Dim global_file As String = run.Data & "Training/Global/" & SOLTEREL.Global_DB
-            IO.File.Copy(run.App & "master/" & SOLTEREL.Global_DB, global_file)
-            Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & global_file)
-                con.Open()
-                Call New OleDb.OleDbCommand("UPDATE [Tbl_Email_Setup] SET [SMTP] = '127.0.0.1', [Port] = 25, [Email_Address] = 'office@church.test', [Your_Name] = 'Ann Office', [Server_Authentication] = '0'", con).ExecuteNonQuery() ' the email setup's one row
-            End Using
+            Email_Setup(run)
             Dim output As String = run.Run(6, "email", "Roster reminder", "Dear [Given], you are on [Roster_Event_Duty]")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
@@ -81,6 +86,38 @@ Public Class Roster_ChildSafe_Tests
             Assert.All(queued, Sub(q) Assert.Contains("To: John Smith <john@church.test>", q))
             Assert.Contains("Subject: Roster reminder", queued(0))
             Assert.Contains("Dear John, you are on Sunday Service \ Welcomers", queued(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Auto_build_fills_each_date_s_duty_least_rostered_first_and_reports_how_often_each_is_on()
+        Using run = Roster_Run()
+            Dim output As String = run.Run(6, "auto build")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE You have chosen to build a roster from scratch", output)
+            Dim rows = run.Query("SELECT [Date_id], [Roster_people_id] FROM [tbl_roster_build] ORDER BY [Date_id], [Roster_people_id]")
+            Assert.Equal({"1 11", "1 12", "2 11", "2 13"}, rows.Select(Function(r) String.Join(" ", r))) ' the second date: Ann, not yet on, first
+            Assert.Contains("PAGE 1 Ann|Sunday Service \ Welcomers|Brown|1 X|Smith|John|Sunday Service \ Welcomers|2 X|Smith|Mary|Sunday Service \ Welcomers|1 X|Page: 1", output) ' how often each is on
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Roster_emails_are_queued_for_the_rostered_people_with_no_other_roster_report_run_first()
+        Using run = Roster_Run()
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 1)")
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (13, 2)")
+            run.Execute("INSERT INTO [tbl_roster_master_duty] ([master_duty_id], [master_duty]) VALUES (1, 'Welcomers')") ' the duty's name, as the settings keep it
+            run.Execute("UPDATE [tbl_roster_duty] SET [master_duty_id] = 1")
+            Email_Setup(run)
+            Dim output As String = run.Run(6, "email roster", "Your roster", "Dear all, your roster is attached.")
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("SEND Smith John john@church.test", output) ' Ann has no address
+            Assert.Contains("MESSAGE The emails have been created and sent to the email 'Queue'", output)
+            Dim queued = Directory.GetFiles(run.Data & "Local_settings/Email_Queue/Email_To_Send", "*.Qml").Select(Function(f) IO.File.ReadAllText(f)).ToList()
+            Assert.Single(queued)
+            Assert.Contains("To: John Smith <john@church.test>", queued(0))
+            Assert.Contains("Subject: Your roster", queued(0))
         End Using
     End Sub
 

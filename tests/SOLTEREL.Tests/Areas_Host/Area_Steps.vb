@@ -77,6 +77,9 @@ Module Area_Steps
             Case "upload" : Ftp_Steps.Upload()
             Case "update" : Ftp_Steps.Update()
             Case "library reports" : Library_Report_Steps.Run(job.Skip(2).ToArray())
+            Case "loan reserve" : Library_Steps.Loan_And_Reserve(job.Skip(2).ToArray())
+            Case "auto build" : Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem_Auto_Build)
+            Case "email roster" : Roster_Steps.Email_Roster(job.Skip(2).ToArray())
             Case "directory open" : Custom_Open_Steps.Open()
         End Select
     End Sub

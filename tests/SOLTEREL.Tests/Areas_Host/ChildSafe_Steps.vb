@@ -66,6 +66,7 @@ Module ChildSafe_Steps
 
     ''' <summary>Answers the Child Safe dialogs the steps open; False leaves the dialog to Areas_Host.</summary>
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Alert_Display Then Say("CHILD SAFE ALERTS " & String.Join("|", CType(window, Alert_Display).CarePlus_Alert_Displays.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value))) ' the start's alerts, then closed
         If TypeOf window Is ChildSafe_Load_Records Then
             Dim load = CType(window, ChildSafe_Load_Records)
             window.BeginInvoke(New MethodInvoker(Sub()

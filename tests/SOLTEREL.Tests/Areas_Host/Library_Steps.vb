@@ -69,6 +69,27 @@ Module Library_Steps
         window.Btn_Close.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Borrow / Return: Load (the first asset current), its loan period printed; the first person of the input chosen and Loan
+    ''' pressed, then the second chosen and Reserve pressed for the same asset. Prints each person's loaned and reserved lists
+    ''' and the On Loan and Reserve's counters.
+    ''' </summary>
+    Public Sub Loan_And_Reserve(people As String())
+        Load_Library()
+        Dim form = Opened(Of Library)()
+        Dim choose = Sub(name As String) form.People.SelectedIndex = form.People.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString().Trim() = name)
+        Say("PERIOD " & form.loan_days.Text)
+        choose(people(0))
+        Roster_Steps.Press(form.btn_Loan)
+        choose(people(1))
+        Roster_Steps.Press(form.btn_on_hold)
+        For Each person In people
+            choose(person)
+            Say("LISTS " & person & " | " & String.Join(",", form.Assets_borrowed.Items.Cast(Of Object)) & " | " & String.Join(",", form.assets_on_hold.Items.Cast(Of Object)))
+        Next
+        Say("COUNTERS " & form.on_loan_total.Text & " " & form.on_hold_total.Text)
+    End Sub
+
     ''' <summary>The load dialog is answered Load; the master table's progress window works and closes itself.</summary>
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Library_On_Hold_Next_Person Then window.BeginInvoke(New MethodInvoker(Sub() Next_Person(CType(window, Library_On_Hold_Next_Person)))) : Return True

@@ -38,6 +38,50 @@ Module Roster_Steps
 
     Private mail As String()
 
+    ''' <summary>
+    ''' Email - Create & Send Roster (no report run before it): the first event and its first duty ticked, every date taken, the
+    ''' subject and text of the input's two lines given and Create Emails pressed; the roster options are taken as they stand.
+    ''' Prints who is listed to receive it.
+    ''' </summary>
+    Public Sub Email_Roster(text As String())
+        mail = text
+        Press(Opened(Of Rosters)().EmailPersonalRosterToolStripMenuItem)
+    End Sub
+
+    Private Sub Send_Roster(dialog As Email_Roster)
+        dialog.Project.SetItemChecked(0, True)
+        dialog.Duty.SetItemChecked(0, True)
+        dialog.start.SelectedIndex = 0
+        dialog.Finish.SelectedIndex = dialog.Finish.Items.Count - 1
+        Say("SEND " & String.Join("|", dialog.Send_Email.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value & " " & r.Cells(6).Value)))
+        dialog.Subject.Text = mail(0)
+        dialog.Email_Text.Text = mail(1)
+        Press(dialog.btn_Create)
+        Press(dialog.btn_Close)
+    End Sub
+
+    ''' <summary>Runs the step once the dialog's lists are loaded (its Load may still show its help message): else looks again shortly.</summary>
+    Private Sub When_Loaded(ready As Func(Of Boolean), work As Action)
+        If ready() Then work() : Return
+        Dim later As New Timer With {.Interval = 300}
+        AddHandler later.Tick, Sub()
+                                   later.Stop()
+                                   When_Loaded(ready, work)
+                               End Sub
+        later.Start()
+    End Sub
+
+    ''' <summary>Auto Build: the open event's first duty ticked, every date taken, Build pressed (Yes to building from scratch), then Close.</summary>
+    Private Sub Auto_Build(dialog As Roster_Auto_Build)
+        dialog.Order.SetItemChecked(0, True)
+        dialog.start.SelectedIndex = 0
+        dialog.finish.SelectedIndex = dialog.finish.Items.Count - 1
+        Reply = "Yes"
+        Press(dialog.btn_Build)
+        Reply = "No"
+        Press(dialog.Btn_Close)
+    End Sub
+
     Private Sub Reminder(dialog As Email_Reminder)
         If dialog.Project.Items.Count = 0 Then ' still loading (its help message is up): look again shortly
             Dim later As New Timer With {.Interval = 300}
@@ -71,6 +115,10 @@ Module Roster_Steps
         If TypeOf window Is Email_Reminder_Create Then Return True ' it makes the emails in its Shown event and closes itself
         If TypeOf window Is Email_Reminder Then window.BeginInvoke(New MethodInvoker(Sub() Reminder(CType(window, Email_Reminder)))) : Return True
         If TypeOf window Is Pre_Flight_Create_Roster Then Return True ' it builds the roster in its Shown event and closes itself
+        If TypeOf window Is Roster_Auto_Build_Progress OrElse TypeOf window Is Email_Roster_Create Then Return True ' they work in their Shown event and end themselves
+        If TypeOf window Is Roster_Auto_Build Then window.BeginInvoke(New MethodInvoker(Sub() Auto_Build(CType(window, Roster_Auto_Build)))) : Return True
+        If TypeOf window Is Email_Roster Then window.BeginInvoke(New MethodInvoker(Sub() When_Loaded(Function() CType(window, Email_Roster).Project.Items.Count > 0, Sub() Send_Roster(CType(window, Email_Roster))))) : Return True
+        If TypeOf window Is Email_Roster_Options Then window.BeginInvoke(New MethodInvoker(Sub() Press(CType(window, Email_Roster_Options).btn_Process))) : Return True
         If TypeOf window Is Pre_Flight_Roster_Church OrElse TypeOf window Is Preflight_Expired_Events OrElse TypeOf window Is Pre_Flight_Event_Duty Then window.BeginInvoke(New MethodInvoker(Sub() Pre_Flight(window))) : Return True
         If TypeOf window Is Roster_Comment Then
             Dim comment = CType(window, Roster_Comment)
