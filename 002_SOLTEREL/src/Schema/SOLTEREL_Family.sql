@@ -3078,6 +3078,8 @@ CREATE VIEW [qry_alert_careplus] AS
         t0.[event_date] AS [event_date],
         t0.[event_id] AS [event_id],
         t1.[Name] AS [Name],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[person_id] AS [Person_id],
         t1.[Prospect] AS [Prospect],
         t3.[Surname] AS [surname],
