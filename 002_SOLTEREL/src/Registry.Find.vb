@@ -748,6 +748,7 @@ Partial Public Class Registry_Find
                 Commitment_find.Rows(vRow).Cells(5).Value = ViewSV("Commitment_Record_id", I)
             Next
             btn_Commitment_findagain.Enabled = False
+            Find_Tab_SelectedIndexChanged(Find_Tab, EventArgs.Empty) ' Open follows the rows found, as a change of tab sets it
         Catch ex As Exception
             err("Registry Find load Commitment", ex, "", 0)
         End Try
@@ -770,6 +771,7 @@ Partial Public Class Registry_Find
                 Marriage_Find.Rows(vRow).Cells(6).Value = ViewSV("Marriage_Record_id", I)
             Next
             Btn_Marriage_Find_Again.Enabled = False
+            Find_Tab_SelectedIndexChanged(Find_Tab, EventArgs.Empty) ' Open follows the rows found, as a change of tab sets it
         Catch ex As Exception
             err("Registry Find load Wedding", ex, "", 0)
         End Try
@@ -793,6 +795,7 @@ Partial Public Class Registry_Find
                 Funeral_Find.Rows(vRow).Cells(5).Value = ViewSV("Funeral_Record_id", I)
             Next
             Btn_Funeral_Find_Again.Enabled = False
+            Find_Tab_SelectedIndexChanged(Find_Tab, EventArgs.Empty) ' Open follows the rows found, as a change of tab sets it
         Catch ex As Exception
             err("Registry Find load Funerals", ex, "", 0)
         End Try

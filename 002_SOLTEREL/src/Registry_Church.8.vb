@@ -675,6 +675,13 @@ Partial Public Class Registry_Church
         Me.Close()
     End Sub
 
+    ''' <summary>Closing hands back to the main menu, as the other areas do, with this user's record locks released.</summary>
+    Private Sub Registry_Church_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Unlock_All_Network_Locks()
+        unload_PreFlight()
+        Return_To_Main_Menu(Me)
+    End Sub
+
     Private Sub ToolStripButton_Help_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Help.Click
         LoadHelpButton(Me.Tag)
     End Sub

@@ -70,4 +70,9 @@ Public Class View_Saved_Reports
     Private Sub T_Close_Click(sender As Object, e As EventArgs) Handles T_Close.Click
         Close()
     End Sub
+
+    ''' <summary>Closing hands back to the main menu that opened it, as the other areas do.</summary>
+    Private Sub View_Saved_Reports_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Return_To_Main_Menu(Me)
+    End Sub
 End Class

@@ -5,12 +5,12 @@
 Public Class Registry_Tests
 
     <Fact>
-    Public Sub A_wedding_is_refused_without_its_names_then_two_are_saved_and_the_first_found_again()
+    Public Sub A_wedding_is_refused_without_its_names_then_two_are_saved_stepped_back_to_and_found_by_use()
         Using run As New Areas_Run({"Smith", "John"})
             Dim output As String = run.Run(39, "marriage",
                 "|Peter|White|Sue|01/05/2026|Eve Witness|Fay Witness",
                 "Smith|John|Brown|Mary|12/03/2026|Ann Witness|Bob Witness",
-                "Jones|Peter|White|Sue|20/06/2026|Cat Witness|Dan Witness")
+                "Jones|Peter|White|Sue|06/20/2026|Cat Witness|Dan Witness") ' month first, as this machine's culture writes dates
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             ' The code refuses a wedding without the groom's surname, and keeps it on screen.
@@ -18,6 +18,10 @@ Public Class Registry_Tests
             Dim rows = run.Query("SELECT [Groom_Surname], [Bride_Surname], [Witness1], [Witness2] FROM [Tbl_Registry_Marriage_Table] ORDER BY [Marriage_Record_id]")
             Assert.Equal({"Smith Brown Ann Witness Bob Witness", "Jones White Cat Witness Dan Witness"}, rows.Select(Function(r) String.Join(" ", r)))
             Assert.Contains("PREVIOUS Smith & Brown Ann Witness", output)
+            ' Issue 36: typed, saved and found through controls a user can reach (none covered, hidden or off the window).
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Contains("FIND Jones White", output)
+            Assert.Contains("FOUND 1 Jones & White Cat Witness", output)
         End Using
     End Sub
 

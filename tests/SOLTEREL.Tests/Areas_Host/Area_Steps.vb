@@ -112,25 +112,33 @@ Module Area_Steps
     End Function
 
     ''' <summary>
-    ''' Registry: each input line a wedding (groom surname|given|bride surname|given|date|witness 1|witness 2) entered on
-    ''' the Marriage tab and saved with New (the tab is then cleared for the next); the last one saved with Save.
+    ''' Registry: each input line a wedding (groom surname|given|bride surname|given|date|witness 1|witness 2) typed on
+    ''' the Weddings tab (the groom's and bride's names on their tabs) and saved with New (the tab is then cleared for the
+    ''' next); the last one saved with Save. Then Previous, and Find of the wedding of "Jones" opened. Only controls a user
+    ''' can reach are worked (Use_Steps).
     ''' </summary>
     Private Sub Marriages(weddings As String())
         Dim form = Opened(Of Registry_Church)()
-        form.btn_Marriage.PerformClick()
+        Click_On(form.btn_Marriage)
         For i As Integer = 0 To weddings.Length - 1
             Dim w = weddings(i).Split("|"c)
-            form.Groom_Surname.Text = w(0) : form.Groom_Given.Text = w(1)
-            form.Bride_Surname.Text = w(2) : form.Bride_Given.Text = w(3)
-            form.Marriage_date.Text = w(4)
-            form.Marriage_Witness1.Text = w(5) : form.Marriage_Witness2.Text = w(6)
-            If i < weddings.Length - 1 Then form.Tool_New.PerformClick() Else form.ToolButton_Save.PerformClick()
+            Click_On(form.Marriage_Tab, form.Tab_Groom)
+            Type_In(form.Groom_Surname, w(0)) : Type_In(form.Groom_Given, w(1))
+            Click_On(form.Marriage_Tab, form.Tab_Bride)
+            Type_In(form.Bride_Surname, w(2)) : Type_In(form.Bride_Given, w(3))
+            Type_In(form.Marriage_date, w(4))
+            Type_In(form.Marriage_Witness1, w(5)) : Type_In(form.Marriage_Witness2, w(6))
+            Click_On(If(i < weddings.Length - 1, form.Tool_New, form.ToolButton_Save))
             Pump(2)
             Say("SAVED " & i & " tab " & form.Registry_Main_Tab.SelectedIndex & " groom '" & form.Groom_Surname.Text & "'")
         Next
-        form.Tool_Previous.PerformClick()
+        Click_On(form.Tool_Previous)
         Pump(2)
         Say("PREVIOUS " & form.Groom_Surname.Text & " & " & form.Bride_Surname.Text & " " & form.Marriage_Witness1.Text)
+        Registry_Steps.Wedding_Search = "jones"
+        Click_On(form.Tool_Find)
+        Pump(2)
+        Say("FOUND " & form.Registry_Main_Tab.SelectedIndex & " " & form.Groom_Surname.Text & " & " & form.Bride_Surname.Text & " " & form.Marriage_Witness1.Text)
     End Sub
 
     ''' <summary>

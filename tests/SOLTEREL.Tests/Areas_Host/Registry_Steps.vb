@@ -77,6 +77,18 @@ Module Registry_Steps
         Pump(2)
     End Sub
 
+    ''' <summary>The wedding Find looks for (Weddings tab, its text search), opened as a user opens it.</summary>
+    Public Wedding_Search As String
+
+    Private Sub Find_Wedding(find As Registry_Find)
+        Click_On(find.Find_Tab, find.Tab_Marriage)
+        Type_In(find.Marriage_Search, Wedding_Search)
+        Click_On(find.Btn_Marriage_Find_Again)
+        Say("FIND " & String.Join("|", find.Marriage_Find.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value & " " & r.Cells(4).Value)))
+        find.Marriage_Find.CurrentCell = find.Marriage_Find.Rows(0).Cells(2)
+        Click_On(find.btn_address_open)
+    End Sub
+
     Private Sub Map_From(find As Registry_Find)
         find.Find_Tab.SelectedIndex = 1
         Press(find.Btn_Marriage_Find_Again)
@@ -126,6 +138,7 @@ Module Registry_Steps
             window.BeginInvoke(New MethodInvoker(Sub()
                                                      Dim find = CType(window, Registry_Find)
                                                      If mapping Then Map_From(find) : Return
+                                                     If Wedding_Search IsNot Nothing Then Find_Wedding(find) : Return
                                                      find.Find_Tab.SelectedIndex = 0
                                                      find.Comm_Search.Text = "smith"
                                                      Press(find.btn_Commitment_findagain)
