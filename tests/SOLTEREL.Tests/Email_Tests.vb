@@ -64,6 +64,9 @@ Public Class Email_Tests
             Assert.Contains("QUEUED Mary Smith <mary@church.test>|Choir news|Dear Mary, see the roster.|roster.txt June roster", output)
             Assert.Contains("QUEUED Bob Jones <bob@church.test>|Choir news|Dear Bob, see the roster.|roster.txt June roster", output)
             Assert.DoesNotContain("ERROR", output)
+            ' Issue 36: the people ticked in the grid, the pages and their boxes worked as a user reaches them.
+            Assert.Contains("GRID usable", output)
+            Assert.DoesNotContain("UNUSABLE", output)
         End Using
     End Sub
 

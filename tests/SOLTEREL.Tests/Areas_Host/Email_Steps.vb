@@ -7,26 +7,32 @@ Module Email_Steps
     ''' <summary>
     ''' Email Manager (main-menu entry 11): loads everyone one person a line, creates once with no subject (refused), then
     ''' with the subject (job line 3), the text (line 4) and the attachment (line 5, chosen in the file dialog) queued
-    ''' for 006 (Create only); prints each queued email as 006 reads it.
+    ''' for 006 (Create only); prints each queued email as 006 reads it. Only controls a user can reach are worked (Use_Steps).
     ''' </summary>
     Public Sub Manager(job As String())
         Messages_Steps.Menu_Entry(11)
         Pump(10)
         Dim form = Opened(Of A_Main_Email_control)()
-        Dim field = Function(name As String) form.Controls.Find(name, True)(0)
-        CType(field("Mode_Family"), RadioButton).Checked = True ' a person a line, chosen as a user clicks it
-        CType(field("mode_individual"), RadioButton).Checked = True
-        Press(form, "ToolStripButton_Load_Click")
-        For Each row As DataGridViewRow In CType(field("Email_List"), DataGridView).Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow)
+        Click_On(form.Mode_Family)
+        Click_On(form.mode_individual) ' a person a line
+        Click_On(form.ToolStripButton_Load)
+        Pump(3)
+        Dim grid = CType(form.Controls.Find("Email_List", True)(0), DataGridView)
+        Say("GRID " & If(Unusable(grid), "usable"))
+        For Each row As DataGridViewRow In grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow)
             Say("ROW " & String.Join("|", row.Cells.Cast(Of DataGridViewCell).Take(5).Select(Function(c) c.Value)))
         Next
-        CType(field("Item_list"), ListBox).SelectedIndex = 1 ' the Compose Email page
-        field("Email_Text").Text = job(3)
-        Press(form, "Create_only_Click")
-        field("Subject").Text = job(2)
+        Choose(form.Item_list, 1) ' the Compose Email page
+        Type_In(form.Email_Text, job(3))
+        Click_On(form.ToolStripDropDownButton1, form.Create_only)
+        Pump(3)
+        Type_In(form.Subject, job(2))
+        Choose(form.Item_list, 2) ' the Add Attachments page
         attachment = job(4)
-        Press(form, "bnt_Attachment_Click")
-        Press(form, "Create_only_Click")
+        Click_On(form.bnt_Attachment)
+        Pump(3)
+        Click_On(form.ToolStripDropDownButton1, form.Create_only)
+        Pump(3)
         For Each file In IO.Directory.GetFiles(Email_To_Send_Path, "*.Qml").OrderBy(Function(f) f)
             Dim mail As New MailBee.Mime.MailMessage
             mail.LoadMessage(file)
@@ -34,10 +40,6 @@ Module Email_Steps
         Next
     End Sub
 
-    Private Sub Press(form As Form, handler As String)
-        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
-        Pump(3)
-    End Sub
     ''' <summary>
     ''' The main window's groups panel: the first group of "Individual Group" chosen and its Email (or SMS) button
     ''' pressed, as a user does; the flexible window it opens is worked by Flexible.

@@ -7,27 +7,33 @@ Module Use_Steps
 
     ''' <summary>Why a user can't work the control, or Nothing.</summary>
     Public Function Unusable(c As Control) As String
-        If Not c.Visible Then Return "hidden"
-        If Not c.Enabled Then Return "disabled"
-        Dim child As Control = c
-        While child.Parent IsNot Nothing
-            Dim parent As Control = child.Parent
-            Dim area = parent.RectangleToClient(c.RectangleToScreen(c.ClientRectangle))
-            If Not parent.ClientRectangle.Contains(area) Then Return "outside " & parent.Name
-            For i As Integer = 0 To parent.Controls.GetChildIndex(child) - 1 ' the controls in front of it
-                Dim front As Control = parent.Controls(i)
-                If front.Visible AndAlso front.Bounds.IntersectsWith(child.Bounds) Then Return "covered by " & front.Name
-            Next
-            child = parent
-        End While
-        Return Nothing
+        Return Unusable(c, c.ClientRectangle)
     End Function
 
     Public Function Unusable(item As ToolStripItem) As String
         If Not item.Available Then Return "hidden"
         If Not item.Enabled Then Return "disabled"
         If item.IsOnOverflow OrElse item.Placement <> ToolStripItemPlacement.Main Then Return "in the overflow"
-        Return Unusable(item.Owner)
+        Return Unusable(item.Owner, item.Bounds)
+    End Function
+
+    ''' <summary>Why a user can't reach the part (in its client coordinates) of the control, or Nothing.</summary>
+    Private Function Unusable(c As Control, part As System.Drawing.Rectangle) As String
+        If Not c.Visible Then Return "hidden"
+        If Not c.Enabled Then Return "disabled"
+        Dim shown = c.RectangleToScreen(part)
+        Dim child As Control = c
+        While child.Parent IsNot Nothing
+            Dim parent As Control = child.Parent
+            Dim area = parent.RectangleToClient(shown)
+            If Not parent.ClientRectangle.Contains(area) Then Return "outside " & parent.Name
+            For i As Integer = 0 To parent.Controls.GetChildIndex(child) - 1 ' the controls in front of it
+                Dim front As Control = parent.Controls(i)
+                If front.Visible AndAlso front.Bounds.IntersectsWith(area) Then Return "covered by " & front.Name
+            Next
+            child = parent
+        End While
+        Return Nothing
     End Function
 
     Private Function Usable(name As String, why As String) As Boolean
@@ -52,6 +58,19 @@ Module Use_Steps
     Public Sub Click_On(item As ToolStripItem)
         If Not Usable(item.Name, Unusable(item)) Then Return
         item.PerformClick()
+    End Sub
+
+    ''' <summary>A drop-down button's menu item chosen.</summary>
+    Public Sub Click_On(menu As ToolStripDropDownItem, item As ToolStripItem)
+        If Not Usable(menu.Name, Unusable(menu)) OrElse Not Usable(item.Name, If(item.Enabled, Nothing, "disabled")) Then Return
+        item.PerformClick()
+    End Sub
+
+    ''' <summary>A list's line clicked.</summary>
+    Public Sub Choose(list As ListControl, index As Integer)
+        If Not Usable(list.Name, Unusable(list)) Then Return
+        list.SelectedIndex = index
+        Pump(1)
     End Sub
 
     ''' <summary>A tab's header clicked.</summary>
