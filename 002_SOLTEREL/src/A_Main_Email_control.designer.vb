@@ -693,52 +693,52 @@ Partial Class A_Main_Email_control
         'Email_Priotity
         '
         Me.Email_Priotity.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.Email_Priotity.Location = New System.Drawing.Point(590, 115)
         Me.Email_Priotity.Size = New System.Drawing.Size(100, 24)
+        Me.Email_Priotity.Location = New System.Drawing.Point(590, 89)
         Me.Email_Priotity.Name = "Email_Priotity"
         '
         'Label2
         '
         Me.Label2.Text = "Priority"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Label2.Location = New System.Drawing.Point(526, 116)
         Me.Label2.Size = New System.Drawing.Size(60, 22)
+        Me.Label2.Location = New System.Drawing.Point(526, 90)
         Me.Label2.Name = "Label2"
         '
         'Send_Method
         '
-        Me.Send_Method.Location = New System.Drawing.Point(120, 143)
         Me.Send_Method.Size = New System.Drawing.Size(250, 24)
         Me.Send_Method.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Send_Method.Location = New System.Drawing.Point(120, 117)
         Me.Send_Method.Name = "Send_Method"
         '
         'Label1
         '
         Me.Label1.Text = "Subject"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Label1.Location = New System.Drawing.Point(6, 116)
         Me.Label1.Size = New System.Drawing.Size(110, 22)
+        Me.Label1.Location = New System.Drawing.Point(6, 90)
         Me.Label1.Name = "Label1"
         '
         'ReadReceipt
         '
         Me.ReadReceipt.Text = "Read Receipt"
-        Me.ReadReceipt.Location = New System.Drawing.Point(700, 116)
         Me.ReadReceipt.Size = New System.Drawing.Size(120, 22)
+        Me.ReadReceipt.Location = New System.Drawing.Point(700, 90)
         Me.ReadReceipt.Name = "ReadReceipt"
         '
         'Subject
         '
-        Me.Subject.Location = New System.Drawing.Point(120, 116)
         Me.Subject.Size = New System.Drawing.Size(400, 22)
+        Me.Subject.Location = New System.Drawing.Point(120, 90)
         Me.Subject.Name = "Subject"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(6, 144)
         Me.Label3.Size = New System.Drawing.Size(110, 22)
         Me.Label3.Text = "Create Method"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label3.Location = New System.Drawing.Point(6, 118)
         Me.Label3.Name = "Label3"
         '
         'Email_Button_Bar
@@ -749,8 +749,8 @@ Partial Class A_Main_Email_control
         'Email_Text
         '
         Me.Email_Text.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Email_Text.Location = New System.Drawing.Point(0, 202)
-        Me.Email_Text.Size = New System.Drawing.Size(1000, 368)
+        Me.Email_Text.Location = New System.Drawing.Point(0, 176)
+        Me.Email_Text.Size = New System.Drawing.Size(1000, 394)
         Me.Email_Text.Name = "Email_Text"
         '
         'TabPage3
@@ -807,7 +807,7 @@ Partial Class A_Main_Email_control
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpToolStripMenuItem, Me.FileToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Size = New System.Drawing.Size(1008, 24)
         Me.MenuStrip1.Text = "MenuStrip1"
@@ -1179,8 +1179,8 @@ Partial Class A_Main_Email_control
         '
         Me.Signature_Label.Text = ""
         Me.Signature_Label.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Signature_Label.Location = New System.Drawing.Point(380, 144)
         Me.Signature_Label.Size = New System.Drawing.Size(240, 22)
+        Me.Signature_Label.Location = New System.Drawing.Point(380, 118)
         Me.Signature_Label.Name = "Signature_Label"
         '
         'btn_untag
@@ -1279,8 +1279,6 @@ Partial Class A_Main_Email_control
         '
         'Panel1
         '
-        Me.Panel1.Controls.Add(Me.Label2)
-        Me.Panel1.Controls.Add(Me.Label3)
         Me.Panel1.Location = New System.Drawing.Point(580, 435)
         Me.Panel1.Size = New System.Drawing.Size(215, 72)
         Me.Panel1.Name = "Panel1"
@@ -1316,8 +1314,8 @@ Partial Class A_Main_Email_control
         Me.Exchange_panel.Controls.Add(Me.Prayer_Month)
         Me.Exchange_panel.Controls.Add(Me.Exchange_Prayer)
         Me.Exchange_panel.Visible = False
-        Me.Exchange_panel.Location = New System.Drawing.Point(120, 170)
         Me.Exchange_panel.Size = New System.Drawing.Size(616, 28)
+        Me.Exchange_panel.Location = New System.Drawing.Point(120, 144)
         Me.Exchange_panel.Name = "Exchange_panel"
         '
         'Button_Prayer_Setup
@@ -1347,6 +1345,7 @@ Partial Class A_Main_Email_control
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "A_Main_Email_control"
+        Me.Tag = "0"
         Me.Text = "Email"
         CType(Me.Email_List2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Email_List, System.ComponentModel.ISupportInitialize).EndInit()

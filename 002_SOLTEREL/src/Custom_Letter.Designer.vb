@@ -272,7 +272,7 @@ Partial Class Custom_Letter
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Close, Me.ToolStripSeparator5, Me.ToolStripSeparator4, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripButton_Help, Me.ToolStripDropDownButton2, Me.ToolStripDropDownButton_colour, Me.ToolStripButton3_Image, Me.ToolStripSeparator14, Me.ToolStripButton3_Cut, Me.ToolStripButton1_Copy, Me.ToolStripButton_Paste, Me.ToolStripSeparator1, Me.ToolStripButton_New, Me.ToolStripButton_open, Me.ToolStripSeparator2, Me.ToolStripButton_preview, Me.ToolStripSeparator3, Me.ToolStripButton_object, Me.ToolStripButton_page_setup, Me.ToolStripSeparator6, Me.RemovalFilterToolStripMenuItem, Me.ToolStripSeparator7, Me.DontPrintIfToolStripMenuItem, Me.menuItem21, Me.menuItem24, Me.ToolStripSeparator8, Me.mnuTable_Properties, Me.ToolStripSeparator11, Me.Save_dropdown_menu})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Close, Me.ToolStripSeparator5, Me.ToolStripButton_New, Me.ToolStripButton_open, Me.Save_dropdown_menu, Me.ToolStripSeparator1, Me.ToolStripButton3_Cut, Me.ToolStripButton1_Copy, Me.ToolStripButton_Paste, Me.ToolStripSeparator14, Me.ToolStripDropDownButton_colour, Me.ToolStripButton3_Image, Me.mnuTable, Me.ToolStripDropDownButton2, Me.ToolStripSeparator2, Me.ToolStripButton_object, Me.RemovalFilterToolStripMenuItem, Me.DontPrintIfToolStripMenuItem, Me.ToolStripSeparator6, Me.ToolStripButton_preview, Me.ToolStripButton_page_setup, Me.ToolStripSeparator3, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripButton_Help})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Size = New System.Drawing.Size(1008, 54)
         Me.ToolStrip1.Text = "ToolStrip1"
@@ -297,7 +297,7 @@ Partial Class Custom_Letter
         '
         'ToolStripDropDownButton_Toolbox
         '
-        Me.ToolStripDropDownButton_Toolbox.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_Family, Me.ToolStripMenuItem_Groups, Me.ToolStripMenuItem_QuickDate, Me.ToolStripSeparator9, Me.ToolStripMenuItem_Scribble, Me.ToolStripSeparator10, Me.ToolStripMenuItem_Manual, Me.ToolStripSeparator12, Me.ToolStripMenuItem_Navigate, Me.ToolStripMenuItem_Exit, Me.ToolStripMenuItem4, Me.ToolStripMenuItem3, Me.ToolStripMenuItem1, Me.ToolStripSeparator17, Me.Context_Search, Me.Context_Colour, Me.Context_Background, Me.ToolStripMenuItem5, Me.ToolStripSeparator15, Me.ToolStripMenuItem6})
+        Me.ToolStripDropDownButton_Toolbox.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_Family, Me.ToolStripMenuItem_Groups, Me.ToolStripMenuItem_QuickDate, Me.ToolStripSeparator9, Me.ToolStripMenuItem_Scribble, Me.ToolStripSeparator10, Me.ToolStripMenuItem_Manual, Me.ToolStripMenuItem6, Me.ToolStripSeparator12, Me.ToolStripMenuItem_Navigate, Me.ToolStripMenuItem_Exit, Me.ToolStripSeparator17, Me.Context_Search, Me.Context_Colour, Me.Context_Background, Me.ToolStripMenuItem5, Me.ToolStripSeparator15})
         Me.ToolStripDropDownButton_Toolbox.AutoSize = False
         Me.ToolStripDropDownButton_Toolbox.Size = New System.Drawing.Size(58, 51)
         Me.ToolStripDropDownButton_Toolbox.Text = "Tool&Box"
@@ -369,7 +369,7 @@ Partial Class Custom_Letter
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem, Me.mnuTable, Me.mnuTable_Insert, Me.mnuTable_Insert_Table, Me.mnuTable_Insert_ColumnToTheLeft, Me.mnuTable_Insert_ColumnToTheRight, Me.mnuTable_Insert_RowAbove, Me.mnuTable_Insert_RowBelow, Me.mnuTable_Delete, Me.mnuTable_Delete_Table, Me.mnuTable_Delete_Column, Me.mnuTable_Delete_Rows, Me.mnuTable_Delete_Cells, Me.mnuTable_Delete_Cells_shiftLeft, Me.mnuTable_Delete_Cells_entireRow, Me.mnuTable_Delete_Cells_entireColumn, Me.mnuTable_Select, Me.mnuTable_Select_Table, Me.mnuTable_Select_Row, Me.mnuTable_Select_Column, Me.mnuTable_Select_Cell, Me.mnuTable_Split, Me.mnuTable_Split_Above, Me.mnuTable_Split_Below})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Size = New System.Drawing.Size(1008, 24)
         Me.MenuStrip1.Text = "MenuStrip1"
@@ -379,14 +379,14 @@ Partial Class Custom_Letter
         '
         Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitToolStripMenuItem, Me.DeleteToolStripMenuItem})
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
-        Me.FileToolStripMenuItem.Text = "File"
+        Me.FileToolStripMenuItem.Text = "&File"
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         '
         'HelpToolStripMenuItem
         '
         Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem, Me.HelpContentsToolStripMenuItem, Me.HelpIndexToolStripMenuItem, Me.FenviVioManualToolStripMenuItem, Me.ToolStripSeparator13, Me.AboutFenviVioToolStripMenuItem, Me.Getting_Started_Menu})
         Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
-        Me.HelpToolStripMenuItem.Text = "Help"
+        Me.HelpToolStripMenuItem.Text = "&Help"
         Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
         '
         'AboutToolStripMenuItem
@@ -427,7 +427,7 @@ Partial Class Custom_Letter
         'ExitToolStripMenuItem
         '
         Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(92, 22)
-        Me.ExitToolStripMenuItem.Text = "Exit"
+        Me.ExitToolStripMenuItem.Text = "E&xit"
         Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
         '
         'ToolStripDropDownButton2
@@ -459,22 +459,22 @@ Partial Class Custom_Letter
         'ToolStripDropDownButton_colour
         '
         Me.ToolStripDropDownButton_colour.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TextColourToolStripMenuItem, Me.TextBackgroundColourToolStripMenuItem})
-        Me.ToolStripDropDownButton_colour.Text = "ToolStripDropDownButton colour"
+        Me.ToolStripDropDownButton_colour.Text = "Colour"
         Me.ToolStripDropDownButton_colour.Name = "ToolStripDropDownButton_colour"
         '
         'TextColourToolStripMenuItem
         '
-        Me.TextColourToolStripMenuItem.Text = "TextColourToolStripMenuItem"
+        Me.TextColourToolStripMenuItem.Text = "Text Colour"
         Me.TextColourToolStripMenuItem.Name = "TextColourToolStripMenuItem"
         '
         'TextBackgroundColourToolStripMenuItem
         '
-        Me.TextBackgroundColourToolStripMenuItem.Text = "TextBackgroundColourToolStripMenuItem"
+        Me.TextBackgroundColourToolStripMenuItem.Text = "Text Background Colour"
         Me.TextBackgroundColourToolStripMenuItem.Name = "TextBackgroundColourToolStripMenuItem"
         '
         'ToolStripButton3_Image
         '
-        Me.ToolStripButton3_Image.Text = "ToolStripButton3 Image"
+        Me.ToolStripButton3_Image.Text = "&Image"
         Me.ToolStripButton3_Image.Name = "ToolStripButton3_Image"
         '
         'ToolStripSeparator14
@@ -484,17 +484,17 @@ Partial Class Custom_Letter
         '
         'ToolStripButton3_Cut
         '
-        Me.ToolStripButton3_Cut.Text = "ToolStripButton3 Cut"
+        Me.ToolStripButton3_Cut.Text = "Cu&t"
         Me.ToolStripButton3_Cut.Name = "ToolStripButton3_Cut"
         '
         'ToolStripButton1_Copy
         '
-        Me.ToolStripButton1_Copy.Text = "ToolStripButton1 Copy"
+        Me.ToolStripButton1_Copy.Text = "Cop&y"
         Me.ToolStripButton1_Copy.Name = "ToolStripButton1_Copy"
         '
         'ToolStripButton_Paste
         '
-        Me.ToolStripButton_Paste.Text = "ToolStripButton Paste"
+        Me.ToolStripButton_Paste.Text = "P&aste"
         Me.ToolStripButton_Paste.Name = "ToolStripButton_Paste"
         '
         'ToolStripSeparator1
@@ -555,91 +555,91 @@ Partial Class Custom_Letter
         '
         'ToolStripButton_object
         '
-        Me.ToolStripButton_object.Text = "ToolStripButton object"
+        Me.ToolStripButton_object.Text = "&Objects"
         Me.ToolStripButton_object.Name = "ToolStripButton_object"
         '
         'ToolStripButton_page_setup
         '
-        Me.ToolStripButton_page_setup.Text = "ToolStripButton page setup"
+        Me.ToolStripButton_page_setup.Text = "Page &Setup"
         Me.ToolStripButton_page_setup.Name = "ToolStripButton_page_setup"
         '
         'ContextMenu_Objects
         '
-        Me.ContextMenu_Objects.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContextMenu_Images_Cut, Me.ContextMenu_Images_Copy, Me.ContextMenu_Images_Paste, Me.ContextMenu_Images_FormatImage, Me.FirstSecondAdultNameSurnameToolStripMenuItem, Me.TitlesFirstDecondAdultNameSurnameToolStripMenuItem, Me.TitlesFirstSecondAdultInitialSurnameToolStripMenuItem, Me.FirstAdultToolStripMenuItem, Me.SecondaryAdultTitleToolStripMenuItem, Me.ChildrensNamesToolStripMenuItem, Me.StreetAddressToolStripMenuItem, Me.StreetAddressLine2ToolStripMenuItem, Me.SuburbPostCodeToolStripMenuItem, Me.FamilyToolStripMenuItem, Me.ComputerDateToolStripMenuItem})
+        Me.ContextMenu_Objects.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContextMenu_Images_Cut, Me.ContextMenu_Images_Copy, Me.ContextMenu_Images_Paste, Me.ContextMenu_Images_FormatImage, Me.FirstSecondAdultNameSurnameToolStripMenuItem, Me.TitlesFirstDecondAdultNameSurnameToolStripMenuItem, Me.TitlesFirstSecondAdultInitialSurnameToolStripMenuItem, Me.FirstAdultToolStripMenuItem, Me.SecondaryAdultTitleToolStripMenuItem, Me.ChildrensNamesToolStripMenuItem, Me.StreetAddressToolStripMenuItem, Me.StreetAddressLine2ToolStripMenuItem, Me.SuburbPostCodeToolStripMenuItem, Me.ToolStripMenuItem4, Me.ToolStripMenuItem3, Me.ToolStripMenuItem1, Me.FamilyToolStripMenuItem, Me.ComputerDateToolStripMenuItem})
         '
         'ContextMenu_Images_Cut
         '
-        Me.ContextMenu_Images_Cut.Text = "ContextMenu Images Cut"
+        Me.ContextMenu_Images_Cut.Text = "Cut"
         Me.ContextMenu_Images_Cut.Name = "ContextMenu_Images_Cut"
         '
         'ContextMenu_Images_Copy
         '
-        Me.ContextMenu_Images_Copy.Text = "ContextMenu Images Copy"
+        Me.ContextMenu_Images_Copy.Text = "Copy"
         Me.ContextMenu_Images_Copy.Name = "ContextMenu_Images_Copy"
         '
         'ContextMenu_Images_Paste
         '
-        Me.ContextMenu_Images_Paste.Text = "ContextMenu Images Paste"
+        Me.ContextMenu_Images_Paste.Text = "Paste"
         Me.ContextMenu_Images_Paste.Name = "ContextMenu_Images_Paste"
         '
         'ContextMenu_Images_FormatImage
         '
-        Me.ContextMenu_Images_FormatImage.Text = "ContextMenu Images FormatImage"
+        Me.ContextMenu_Images_FormatImage.Text = "Primary && Secondary Adult Name"
         Me.ContextMenu_Images_FormatImage.Name = "ContextMenu_Images_FormatImage"
         '
         'FirstSecondAdultNameSurnameToolStripMenuItem
         '
-        Me.FirstSecondAdultNameSurnameToolStripMenuItem.Text = "FirstSecondAdultNameSurnameToolStripMenuItem"
+        Me.FirstSecondAdultNameSurnameToolStripMenuItem.Text = "Primary && Secondary Adult Name && Surname"
         Me.FirstSecondAdultNameSurnameToolStripMenuItem.Name = "FirstSecondAdultNameSurnameToolStripMenuItem"
         '
         'TitlesFirstDecondAdultNameSurnameToolStripMenuItem
         '
-        Me.TitlesFirstDecondAdultNameSurnameToolStripMenuItem.Text = "TitlesFirstDecondAdultNameSurnameToolStripMenuItem"
+        Me.TitlesFirstDecondAdultNameSurnameToolStripMenuItem.Text = "Titles && Primary && Secondary Adult Name && Surname"
         Me.TitlesFirstDecondAdultNameSurnameToolStripMenuItem.Name = "TitlesFirstDecondAdultNameSurnameToolStripMenuItem"
         '
         'TitlesFirstSecondAdultInitialSurnameToolStripMenuItem
         '
-        Me.TitlesFirstSecondAdultInitialSurnameToolStripMenuItem.Text = "TitlesFirstSecondAdultInitialSurnameToolStripMenuItem"
+        Me.TitlesFirstSecondAdultInitialSurnameToolStripMenuItem.Text = "Titles && Primary && Secondary Adult Initial && Surname"
         Me.TitlesFirstSecondAdultInitialSurnameToolStripMenuItem.Name = "TitlesFirstSecondAdultInitialSurnameToolStripMenuItem"
         '
         'FirstAdultToolStripMenuItem
         '
-        Me.FirstAdultToolStripMenuItem.Text = "FirstAdultToolStripMenuItem"
+        Me.FirstAdultToolStripMenuItem.Text = "Primary Adult Title"
         Me.FirstAdultToolStripMenuItem.Name = "FirstAdultToolStripMenuItem"
         '
         'SecondaryAdultTitleToolStripMenuItem
         '
-        Me.SecondaryAdultTitleToolStripMenuItem.Text = "SecondaryAdultTitleToolStripMenuItem"
+        Me.SecondaryAdultTitleToolStripMenuItem.Text = "Secondary Adult Title"
         Me.SecondaryAdultTitleToolStripMenuItem.Name = "SecondaryAdultTitleToolStripMenuItem"
         '
         'ChildrensNamesToolStripMenuItem
         '
-        Me.ChildrensNamesToolStripMenuItem.Text = "ChildrensNamesToolStripMenuItem"
+        Me.ChildrensNamesToolStripMenuItem.Text = "Childrens Names"
         Me.ChildrensNamesToolStripMenuItem.Name = "ChildrensNamesToolStripMenuItem"
         '
         'StreetAddressToolStripMenuItem
         '
-        Me.StreetAddressToolStripMenuItem.Text = "StreetAddressToolStripMenuItem"
+        Me.StreetAddressToolStripMenuItem.Text = "Street Address"
         Me.StreetAddressToolStripMenuItem.Name = "StreetAddressToolStripMenuItem"
         '
         'StreetAddressLine2ToolStripMenuItem
         '
-        Me.StreetAddressLine2ToolStripMenuItem.Text = "StreetAddressLine2ToolStripMenuItem"
+        Me.StreetAddressLine2ToolStripMenuItem.Text = "Street Line 2"
         Me.StreetAddressLine2ToolStripMenuItem.Name = "StreetAddressLine2ToolStripMenuItem"
         '
         'SuburbPostCodeToolStripMenuItem
         '
-        Me.SuburbPostCodeToolStripMenuItem.Text = "SuburbPostCodeToolStripMenuItem"
+        Me.SuburbPostCodeToolStripMenuItem.Text = "Suburb"
         Me.SuburbPostCodeToolStripMenuItem.Name = "SuburbPostCodeToolStripMenuItem"
         '
         'FamilyToolStripMenuItem
         '
-        Me.FamilyToolStripMenuItem.Text = "FamilyToolStripMenuItem"
+        Me.FamilyToolStripMenuItem.Text = "&& Family"
         Me.FamilyToolStripMenuItem.Name = "FamilyToolStripMenuItem"
         '
         'ComputerDateToolStripMenuItem
         '
-        Me.ComputerDateToolStripMenuItem.Text = "ComputerDateToolStripMenuItem"
+        Me.ComputerDateToolStripMenuItem.Text = "Computer Date"
         Me.ComputerDateToolStripMenuItem.Name = "ComputerDateToolStripMenuItem"
         '
         'ToolStripSeparator6
@@ -649,7 +649,7 @@ Partial Class Custom_Letter
         '
         'RemovalFilterToolStripMenuItem
         '
-        Me.RemovalFilterToolStripMenuItem.Text = "RemovalFilterToolStripMenuItem"
+        Me.RemovalFilterToolStripMenuItem.Text = "Removal Filter"
         Me.RemovalFilterToolStripMenuItem.Name = "RemovalFilterToolStripMenuItem"
         '
         'ToolStripSeparator7
@@ -659,29 +659,31 @@ Partial Class Custom_Letter
         '
         'DontPrintIfToolStripMenuItem
         '
-        Me.DontPrintIfToolStripMenuItem.Text = "DontPrintIfToolStripMenuItem"
+        Me.DontPrintIfToolStripMenuItem.Text = "Don't Print If"
         Me.DontPrintIfToolStripMenuItem.Name = "DontPrintIfToolStripMenuItem"
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(882, 523)
-        Me.Button1.Size = New System.Drawing.Size(92, 23)
-        Me.Button1.Text = "Button1"
+        Me.Button1.Location = New System.Drawing.Point(0, 80)
+        Me.Button1.Size = New System.Drawing.Size(1, 1)
+        Me.Button1.Text = ""
         Me.Button1.Name = "Button1"
         '
         'mnuTable
         '
-        Me.mnuTable.Text = "mnuTable"
+        Me.mnuTable.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Insert, Me.mnuTable_Delete, Me.mnuTable_Select, Me.mnuTable_Split, Me.mnuTable_Properties})
+        Me.mnuTable.Text = "&Table"
         Me.mnuTable.Name = "mnuTable"
         '
         'mnuTable_Insert
         '
-        Me.mnuTable_Insert.Text = "mnuTable Insert"
+        Me.mnuTable_Insert.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Insert_Table, Me.menuItem21, Me.mnuTable_Insert_ColumnToTheLeft, Me.mnuTable_Insert_ColumnToTheRight, Me.menuItem24, Me.mnuTable_Insert_RowAbove, Me.mnuTable_Insert_RowBelow})
+        Me.mnuTable_Insert.Text = "&Insert"
         Me.mnuTable_Insert.Name = "mnuTable_Insert"
         '
         'mnuTable_Insert_Table
         '
-        Me.mnuTable_Insert_Table.Text = "mnuTable Insert Table"
+        Me.mnuTable_Insert_Table.Text = "&Table..."
         Me.mnuTable_Insert_Table.Name = "mnuTable_Insert_Table"
         '
         'menuItem21
@@ -690,12 +692,12 @@ Partial Class Custom_Letter
         '
         'mnuTable_Insert_ColumnToTheLeft
         '
-        Me.mnuTable_Insert_ColumnToTheLeft.Text = "mnuTable Insert ColumnToTheLeft"
+        Me.mnuTable_Insert_ColumnToTheLeft.Text = "Column to the &Left"
         Me.mnuTable_Insert_ColumnToTheLeft.Name = "mnuTable_Insert_ColumnToTheLeft"
         '
         'mnuTable_Insert_ColumnToTheRight
         '
-        Me.mnuTable_Insert_ColumnToTheRight.Text = "mnuTable Insert ColumnToTheRight"
+        Me.mnuTable_Insert_ColumnToTheRight.Text = "Column to the &Right"
         Me.mnuTable_Insert_ColumnToTheRight.Name = "mnuTable_Insert_ColumnToTheRight"
         '
         'menuItem24
@@ -704,92 +706,96 @@ Partial Class Custom_Letter
         '
         'mnuTable_Insert_RowAbove
         '
-        Me.mnuTable_Insert_RowAbove.Text = "mnuTable Insert RowAbove"
+        Me.mnuTable_Insert_RowAbove.Text = "Row &Above"
         Me.mnuTable_Insert_RowAbove.Name = "mnuTable_Insert_RowAbove"
         '
         'mnuTable_Insert_RowBelow
         '
-        Me.mnuTable_Insert_RowBelow.Text = "mnuTable Insert RowBelow"
+        Me.mnuTable_Insert_RowBelow.Text = "Row &Below"
         Me.mnuTable_Insert_RowBelow.Name = "mnuTable_Insert_RowBelow"
         '
         'mnuTable_Delete
         '
-        Me.mnuTable_Delete.Text = "mnuTable Delete"
+        Me.mnuTable_Delete.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Delete_Table, Me.mnuTable_Delete_Column, Me.mnuTable_Delete_Rows, Me.mnuTable_Delete_Cells})
+        Me.mnuTable_Delete.Text = "&Delete"
         Me.mnuTable_Delete.Name = "mnuTable_Delete"
         '
         'mnuTable_Delete_Table
         '
-        Me.mnuTable_Delete_Table.Text = "mnuTable Delete Table"
+        Me.mnuTable_Delete_Table.Text = "&Table"
         Me.mnuTable_Delete_Table.Name = "mnuTable_Delete_Table"
         '
         'mnuTable_Delete_Column
         '
-        Me.mnuTable_Delete_Column.Text = "mnuTable Delete Column"
+        Me.mnuTable_Delete_Column.Text = "&Columns"
         Me.mnuTable_Delete_Column.Name = "mnuTable_Delete_Column"
         '
         'mnuTable_Delete_Rows
         '
-        Me.mnuTable_Delete_Rows.Text = "mnuTable Delete Rows"
+        Me.mnuTable_Delete_Rows.Text = "&Rows"
         Me.mnuTable_Delete_Rows.Name = "mnuTable_Delete_Rows"
         '
         'mnuTable_Delete_Cells
         '
-        Me.mnuTable_Delete_Cells.Text = "mnuTable Delete Cells"
+        Me.mnuTable_Delete_Cells.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Delete_Cells_shiftLeft, Me.mnuTable_Delete_Cells_entireRow, Me.mnuTable_Delete_Cells_entireColumn})
+        Me.mnuTable_Delete_Cells.Text = "C&ells"
         Me.mnuTable_Delete_Cells.Name = "mnuTable_Delete_Cells"
         '
         'mnuTable_Delete_Cells_shiftLeft
         '
-        Me.mnuTable_Delete_Cells_shiftLeft.Text = "mnuTable Delete Cells shiftLeft"
+        Me.mnuTable_Delete_Cells_shiftLeft.Text = "Shift Cells &Left"
         Me.mnuTable_Delete_Cells_shiftLeft.Name = "mnuTable_Delete_Cells_shiftLeft"
         '
         'mnuTable_Delete_Cells_entireRow
         '
-        Me.mnuTable_Delete_Cells_entireRow.Text = "mnuTable Delete Cells entireRow"
+        Me.mnuTable_Delete_Cells_entireRow.Text = "Delete Entire &Row"
         Me.mnuTable_Delete_Cells_entireRow.Name = "mnuTable_Delete_Cells_entireRow"
         '
         'mnuTable_Delete_Cells_entireColumn
         '
-        Me.mnuTable_Delete_Cells_entireColumn.Text = "mnuTable Delete Cells entireColumn"
+        Me.mnuTable_Delete_Cells_entireColumn.Text = "Delete Entire &Column"
         Me.mnuTable_Delete_Cells_entireColumn.Name = "mnuTable_Delete_Cells_entireColumn"
         '
         'mnuTable_Select
         '
-        Me.mnuTable_Select.Text = "mnuTable Select"
+        Me.mnuTable_Select.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Select_Table, Me.mnuTable_Select_Row, Me.mnuTable_Select_Column, Me.mnuTable_Select_Cell})
+        Me.mnuTable_Select.Text = "&Select"
         Me.mnuTable_Select.Name = "mnuTable_Select"
         '
         'mnuTable_Select_Table
         '
-        Me.mnuTable_Select_Table.Text = "mnuTable Select Table"
+        Me.mnuTable_Select_Table.Text = "&Table"
         Me.mnuTable_Select_Table.Name = "mnuTable_Select_Table"
         '
         'mnuTable_Select_Row
         '
-        Me.mnuTable_Select_Row.Text = "mnuTable Select Row"
+        Me.mnuTable_Select_Row.Text = "&Row"
         Me.mnuTable_Select_Row.Name = "mnuTable_Select_Row"
         '
         'mnuTable_Select_Column
         '
-        Me.mnuTable_Select_Column.Text = "mnuTable Select Column"
+        Me.mnuTable_Select_Column.Text = "&Column"
         Me.mnuTable_Select_Column.Name = "mnuTable_Select_Column"
         '
         'mnuTable_Select_Cell
         '
-        Me.mnuTable_Select_Cell.Text = "mnuTable Select Cell"
+        Me.mnuTable_Select_Cell.Text = "C&ell"
         Me.mnuTable_Select_Cell.Name = "mnuTable_Select_Cell"
         '
         'mnuTable_Split
         '
-        Me.mnuTable_Split.Text = "mnuTable Split"
+        Me.mnuTable_Split.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Split_Above, Me.mnuTable_Split_Below})
+        Me.mnuTable_Split.Text = "S&plit Table"
         Me.mnuTable_Split.Name = "mnuTable_Split"
         '
         'mnuTable_Split_Above
         '
-        Me.mnuTable_Split_Above.Text = "mnuTable Split Above"
+        Me.mnuTable_Split_Above.Text = "&Above"
         Me.mnuTable_Split_Above.Name = "mnuTable_Split_Above"
         '
         'mnuTable_Split_Below
         '
-        Me.mnuTable_Split_Below.Text = "mnuTable Split Below"
+        Me.mnuTable_Split_Below.Text = "&Below"
         Me.mnuTable_Split_Below.Name = "mnuTable_Split_Below"
         '
         'ToolStripSeparator8
@@ -799,25 +805,25 @@ Partial Class Custom_Letter
         '
         'mnuTable_Properties
         '
-        Me.mnuTable_Properties.Text = "mnuTable Properties"
+        Me.mnuTable_Properties.Text = "Table &Properties..."
         Me.mnuTable_Properties.Name = "mnuTable_Properties"
         '
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Size = New System.Drawing.Size(203, 22)
-        Me.ToolStripMenuItem4.Text = "Venue Booking Calendar"
+        Me.ToolStripMenuItem4.Text = "PostCode"
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Size = New System.Drawing.Size(215, 22)
-        Me.ToolStripMenuItem3.Text = " Teachers"
+        Me.ToolStripMenuItem3.Text = "State"
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
         '
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Size = New System.Drawing.Size(203, 22)
-        Me.ToolStripMenuItem1.Text = "Family "
+        Me.ToolStripMenuItem1.Text = "Country"
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
         '
         'ToolStripSeparator11
@@ -909,12 +915,12 @@ Partial Class Custom_Letter
         '
         'Context_Colour
         '
-        Me.Context_Colour.Text = "Context Colour"
+        Me.Context_Colour.Text = "Text Colour"
         Me.Context_Colour.Name = "Context_Colour"
         '
         'Context_Background
         '
-        Me.Context_Background.Text = "Context Background"
+        Me.Context_Background.Text = "Text Background Colour"
         Me.Context_Background.Name = "Context_Background"
         '
         'ToolStripMenuItem5

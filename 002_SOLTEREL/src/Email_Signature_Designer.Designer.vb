@@ -218,7 +218,7 @@ Partial Class Email_Signature_Designer
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator7, Me.mnuTable, Me.mnuTable_Insert, Me.mnuTable_Insert_Table, Me.menuItem21, Me.mnuTable_Insert_ColumnToTheLeft, Me.mnuTable_Insert_ColumnToTheRight, Me.menuItem24, Me.mnuTable_Insert_RowAbove, Me.mnuTable_Insert_RowBelow, Me.mnuTable_Delete, Me.mnuTable_Delete_Table, Me.mnuTable_Delete_Column, Me.mnuTable_Delete_Rows, Me.mnuTable_Delete_Cells, Me.mnuTable_Delete_Cells_shiftLeft, Me.mnuTable_Delete_Cells_entireRow, Me.mnuTable_Delete_Cells_entireColumn, Me.mnuTable_Select, Me.mnuTable_Select_Table, Me.mnuTable_Select_Row, Me.mnuTable_Select_Column, Me.mnuTable_Select_Cell, Me.mnuTable_Split, Me.mnuTable_Split_Above, Me.mnuTable_Split_Below, Me.ToolStripSeparator6, Me.mnuTable_Properties, Me.ToolStripDropDownButton_colour, Me.ToolStripDropDownButton2, Me.ToolStripButton1_Clear, Me.ToolStripDropDown_HyperLink, Me.ToolStripButton3_Image, Me.ToolStripSeparator14, Me.ToolStripButton_Close, Me.ToolStripButton1_save, Me.ToolStripButton2_retrieve, Me.ToolStripSeparator1, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripButton_Help, Me.ToolStripButton1_new, Me.ToolStripSeparator2})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Close, Me.ToolStripSeparator14, Me.ToolStripButton1_new, Me.ToolStripButton2_retrieve, Me.ToolStripButton1_save, Me.ToolStripSeparator1, Me.ToolStripButton3_Image, Me.ToolStripDropDown_HyperLink, Me.mnuTable, Me.ToolStripDropDownButton_colour, Me.ToolStripDropDownButton2, Me.ToolStripSeparator7, Me.ToolStripButton1_Clear, Me.ToolStripSeparator2, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripButton_Help})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Size = New System.Drawing.Size(1008, 54)
         Me.ToolStrip1.Text = "ToolStrip1"
@@ -226,17 +226,19 @@ Partial Class Email_Signature_Designer
         '
         'mnuTable
         '
-        Me.mnuTable.Text = "mnuTable"
+        Me.mnuTable.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Insert, Me.mnuTable_Delete, Me.mnuTable_Select, Me.mnuTable_Split, Me.ToolStripSeparator6, Me.mnuTable_Properties})
+        Me.mnuTable.Text = "&Table"
         Me.mnuTable.Name = "mnuTable"
         '
         'mnuTable_Insert
         '
-        Me.mnuTable_Insert.Text = "mnuTable Insert"
+        Me.mnuTable_Insert.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Insert_Table, Me.menuItem21, Me.mnuTable_Insert_ColumnToTheLeft, Me.mnuTable_Insert_ColumnToTheRight, Me.menuItem24, Me.mnuTable_Insert_RowAbove, Me.mnuTable_Insert_RowBelow})
+        Me.mnuTable_Insert.Text = "&Insert"
         Me.mnuTable_Insert.Name = "mnuTable_Insert"
         '
         'mnuTable_Insert_Table
         '
-        Me.mnuTable_Insert_Table.Text = "mnuTable Insert Table"
+        Me.mnuTable_Insert_Table.Text = "&Table..."
         Me.mnuTable_Insert_Table.Name = "mnuTable_Insert_Table"
         '
         'menuItem21
@@ -245,12 +247,12 @@ Partial Class Email_Signature_Designer
         '
         'mnuTable_Insert_ColumnToTheLeft
         '
-        Me.mnuTable_Insert_ColumnToTheLeft.Text = "mnuTable Insert ColumnToTheLeft"
+        Me.mnuTable_Insert_ColumnToTheLeft.Text = "Column to the &Left"
         Me.mnuTable_Insert_ColumnToTheLeft.Name = "mnuTable_Insert_ColumnToTheLeft"
         '
         'mnuTable_Insert_ColumnToTheRight
         '
-        Me.mnuTable_Insert_ColumnToTheRight.Text = "mnuTable Insert ColumnToTheRight"
+        Me.mnuTable_Insert_ColumnToTheRight.Text = "Column to the &Right"
         Me.mnuTable_Insert_ColumnToTheRight.Name = "mnuTable_Insert_ColumnToTheRight"
         '
         'menuItem24
@@ -259,118 +261,122 @@ Partial Class Email_Signature_Designer
         '
         'mnuTable_Insert_RowAbove
         '
-        Me.mnuTable_Insert_RowAbove.Text = "mnuTable Insert RowAbove"
+        Me.mnuTable_Insert_RowAbove.Text = "Row &Above"
         Me.mnuTable_Insert_RowAbove.Name = "mnuTable_Insert_RowAbove"
         '
         'mnuTable_Insert_RowBelow
         '
-        Me.mnuTable_Insert_RowBelow.Text = "mnuTable Insert RowBelow"
+        Me.mnuTable_Insert_RowBelow.Text = "Row &Below"
         Me.mnuTable_Insert_RowBelow.Name = "mnuTable_Insert_RowBelow"
         '
         'mnuTable_Delete
         '
-        Me.mnuTable_Delete.Text = "mnuTable Delete"
+        Me.mnuTable_Delete.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Delete_Table, Me.mnuTable_Delete_Column, Me.mnuTable_Delete_Rows, Me.mnuTable_Delete_Cells})
+        Me.mnuTable_Delete.Text = "&Delete"
         Me.mnuTable_Delete.Name = "mnuTable_Delete"
         '
         'mnuTable_Delete_Table
         '
-        Me.mnuTable_Delete_Table.Text = "mnuTable Delete Table"
+        Me.mnuTable_Delete_Table.Text = "&Table"
         Me.mnuTable_Delete_Table.Name = "mnuTable_Delete_Table"
         '
         'mnuTable_Delete_Column
         '
-        Me.mnuTable_Delete_Column.Text = "mnuTable Delete Column"
+        Me.mnuTable_Delete_Column.Text = "&Columns"
         Me.mnuTable_Delete_Column.Name = "mnuTable_Delete_Column"
         '
         'mnuTable_Delete_Rows
         '
-        Me.mnuTable_Delete_Rows.Text = "mnuTable Delete Rows"
+        Me.mnuTable_Delete_Rows.Text = "&Rows"
         Me.mnuTable_Delete_Rows.Name = "mnuTable_Delete_Rows"
         '
         'mnuTable_Delete_Cells
         '
-        Me.mnuTable_Delete_Cells.Text = "mnuTable Delete Cells"
+        Me.mnuTable_Delete_Cells.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Delete_Cells_shiftLeft, Me.mnuTable_Delete_Cells_entireRow, Me.mnuTable_Delete_Cells_entireColumn})
+        Me.mnuTable_Delete_Cells.Text = "C&ells"
         Me.mnuTable_Delete_Cells.Name = "mnuTable_Delete_Cells"
         '
         'mnuTable_Delete_Cells_shiftLeft
         '
-        Me.mnuTable_Delete_Cells_shiftLeft.Text = "mnuTable Delete Cells shiftLeft"
+        Me.mnuTable_Delete_Cells_shiftLeft.Text = "Shift Cells &Left"
         Me.mnuTable_Delete_Cells_shiftLeft.Name = "mnuTable_Delete_Cells_shiftLeft"
         '
         'mnuTable_Delete_Cells_entireRow
         '
-        Me.mnuTable_Delete_Cells_entireRow.Text = "mnuTable Delete Cells entireRow"
+        Me.mnuTable_Delete_Cells_entireRow.Text = "Delete Entire &Row"
         Me.mnuTable_Delete_Cells_entireRow.Name = "mnuTable_Delete_Cells_entireRow"
         '
         'mnuTable_Delete_Cells_entireColumn
         '
-        Me.mnuTable_Delete_Cells_entireColumn.Text = "mnuTable Delete Cells entireColumn"
+        Me.mnuTable_Delete_Cells_entireColumn.Text = "Delete Entire &Column"
         Me.mnuTable_Delete_Cells_entireColumn.Name = "mnuTable_Delete_Cells_entireColumn"
         '
         'mnuTable_Select
         '
-        Me.mnuTable_Select.Text = "mnuTable Select"
+        Me.mnuTable_Select.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Select_Table, Me.mnuTable_Select_Row, Me.mnuTable_Select_Column, Me.mnuTable_Select_Cell})
+        Me.mnuTable_Select.Text = "&Select"
         Me.mnuTable_Select.Name = "mnuTable_Select"
         '
         'mnuTable_Select_Table
         '
-        Me.mnuTable_Select_Table.Text = "mnuTable Select Table"
+        Me.mnuTable_Select_Table.Text = "&Table"
         Me.mnuTable_Select_Table.Name = "mnuTable_Select_Table"
         '
         'mnuTable_Select_Row
         '
-        Me.mnuTable_Select_Row.Text = "mnuTable Select Row"
+        Me.mnuTable_Select_Row.Text = "&Row"
         Me.mnuTable_Select_Row.Name = "mnuTable_Select_Row"
         '
         'mnuTable_Select_Column
         '
-        Me.mnuTable_Select_Column.Text = "mnuTable Select Column"
+        Me.mnuTable_Select_Column.Text = "&Column"
         Me.mnuTable_Select_Column.Name = "mnuTable_Select_Column"
         '
         'mnuTable_Select_Cell
         '
-        Me.mnuTable_Select_Cell.Text = "mnuTable Select Cell"
+        Me.mnuTable_Select_Cell.Text = "C&ell"
         Me.mnuTable_Select_Cell.Name = "mnuTable_Select_Cell"
         '
         'mnuTable_Split
         '
-        Me.mnuTable_Split.Text = "mnuTable Split"
+        Me.mnuTable_Split.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Split_Above, Me.mnuTable_Split_Below})
+        Me.mnuTable_Split.Text = "S&plit Table"
         Me.mnuTable_Split.Name = "mnuTable_Split"
         '
         'mnuTable_Split_Above
         '
-        Me.mnuTable_Split_Above.Text = "mnuTable Split Above"
+        Me.mnuTable_Split_Above.Text = "&Above"
         Me.mnuTable_Split_Above.Name = "mnuTable_Split_Above"
         '
         'mnuTable_Split_Below
         '
-        Me.mnuTable_Split_Below.Text = "mnuTable Split Below"
+        Me.mnuTable_Split_Below.Text = "&Below"
         Me.mnuTable_Split_Below.Name = "mnuTable_Split_Below"
         '
         'ToolStripSeparator6
         '
-        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 6)
         Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
         '
         'mnuTable_Properties
         '
-        Me.mnuTable_Properties.Text = "mnuTable Properties"
+        Me.mnuTable_Properties.Text = "Table &Properties..."
         Me.mnuTable_Properties.Name = "mnuTable_Properties"
         '
         'ToolStripDropDownButton_colour
         '
         Me.ToolStripDropDownButton_colour.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TextColourToolStripMenuItem, Me.TextBackgroundColourToolStripMenuItem})
-        Me.ToolStripDropDownButton_colour.Text = "ToolStripDropDownButton colour"
+        Me.ToolStripDropDownButton_colour.Text = "Colour"
         Me.ToolStripDropDownButton_colour.Name = "ToolStripDropDownButton_colour"
         '
         'TextColourToolStripMenuItem
         '
-        Me.TextColourToolStripMenuItem.Text = "TextColourToolStripMenuItem"
+        Me.TextColourToolStripMenuItem.Text = "Text Colour"
         Me.TextColourToolStripMenuItem.Name = "TextColourToolStripMenuItem"
         '
         'TextBackgroundColourToolStripMenuItem
         '
-        Me.TextBackgroundColourToolStripMenuItem.Text = "TextBackgroundColourToolStripMenuItem"
+        Me.TextBackgroundColourToolStripMenuItem.Text = "Text Background Colour"
         Me.TextBackgroundColourToolStripMenuItem.Name = "TextBackgroundColourToolStripMenuItem"
         '
         'ToolStripDropDownButton2
@@ -409,7 +415,7 @@ Partial Class Email_Signature_Designer
         'ToolStripDropDown_HyperLink
         '
         Me.ToolStripDropDown_HyperLink.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Create_Hyperlink, Me.Edit_hyperlink, Me.View_HyperLinks})
-        Me.ToolStripDropDown_HyperLink.Text = "ToolStripDropDown HyperLink"
+        Me.ToolStripDropDown_HyperLink.Text = "Hyperlink"
         Me.ToolStripDropDown_HyperLink.Name = "ToolStripDropDown_HyperLink"
         '
         'Create_Hyperlink
@@ -419,17 +425,17 @@ Partial Class Email_Signature_Designer
         '
         'Edit_hyperlink
         '
-        Me.Edit_hyperlink.Text = "Edit hyperlink"
+        Me.Edit_hyperlink.Text = "Edit Hyperlink"
         Me.Edit_hyperlink.Name = "Edit_hyperlink"
         '
         'View_HyperLinks
         '
-        Me.View_HyperLinks.Text = "View HyperLinks"
+        Me.View_HyperLinks.Text = "Turn Hyperlink View 'OFF'"
         Me.View_HyperLinks.Name = "View_HyperLinks"
         '
         'ToolStripButton3_Image
         '
-        Me.ToolStripButton3_Image.Text = "ToolStripButton3 Image"
+        Me.ToolStripButton3_Image.Text = "&Image"
         Me.ToolStripButton3_Image.Name = "ToolStripButton3_Image"
         '
         'ToolStripSeparator14
@@ -489,12 +495,12 @@ Partial Class Email_Signature_Designer
         '
         'Context_Colour
         '
-        Me.Context_Colour.Text = "Context Colour"
+        Me.Context_Colour.Text = "Text Colour"
         Me.Context_Colour.Name = "Context_Colour"
         '
         'Context_Background
         '
-        Me.Context_Background.Text = "Context Background"
+        Me.Context_Background.Text = "Text Background Colour"
         Me.Context_Background.Name = "Context_Background"
         '
         'ToolStripButton_Close
@@ -610,7 +616,7 @@ Partial Class Email_Signature_Designer
         '
         'ToolStripButton1_new
         '
-        Me.ToolStripButton1_new.Text = "ToolStripButton1 new"
+        Me.ToolStripButton1_new.Text = "&New"
         Me.ToolStripButton1_new.Name = "ToolStripButton1_new"
         '
         'MenuStrip1

@@ -296,6 +296,7 @@ Partial Class Export_Notice
         Me.Controls.Add(Me.RulerBar1)
         Me.Controls.Add(Me.ToolStrip3)
         Me.Name = "Export_Notice"
+        Me.Tag = "54"
         Me.Text = "Export Notice"
         Me.ToolStrip3.ResumeLayout(False)
         Me.ToolStrip3.PerformLayout()

@@ -2704,6 +2704,7 @@ Partial Class Global_setup
         Me.Controls.Add(Me.Church7)
         Me.Controls.Add(Me.Church6)
         Me.Name = "Global_setup"
+        Me.Tag = "0"
         Me.Text = "Global setup"
         CType(Me.Mapping_landmark, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Email_tracking, System.ComponentModel.ISupportInitialize).EndInit()

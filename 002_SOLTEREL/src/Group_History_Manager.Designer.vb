@@ -41,6 +41,7 @@ Partial Class Group_History_Manager
         Me.Controls.Add(Me.Btn_Close)
         Me.KeyPreview = True
         Me.Name = "Group_History_Manager"
+        Me.Tag = "13"
         Me.Text = "Group History Manager"
         Me.ResumeLayout(False)
     End Sub

@@ -1971,6 +1971,7 @@ Partial Class MainMenu
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "MainMenu"
+        Me.Tag = "0"
         Me.Text = "Main Menu"
         CType(Me.Email_List, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.visitation_list, System.ComponentModel.ISupportInitialize).EndInit()

@@ -63,6 +63,7 @@ Partial Class School_Year_Manager
         Me.Controls.Add(Me.Btn_Close)
         Me.KeyPreview = True
         Me.Name = "School_Year_Manager"
+        Me.Tag = "0"
         Me.Text = "School Year Manager"
         CType(Me.Students, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
