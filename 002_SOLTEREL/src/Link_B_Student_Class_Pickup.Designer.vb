@@ -90,158 +90,158 @@ Partial Class Link_B_Student_Class_Pickup
         '
         'Btn_Close
         '
-        Me.Btn_Close.Location = New System.Drawing.Point(834, 549)
-        Me.Btn_Close.Size = New System.Drawing.Size(110, 43)
         Me.Btn_Close.Text = "&Close"
         Me.Btn_Close.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Btn_Close.Location = New System.Drawing.Point(850, 549)
+        Me.Btn_Close.Size = New System.Drawing.Size(110, 43)
         Me.Btn_Close.Name = "Btn_Close"
         '
         'btn_filters_Parent
         '
         Me.btn_filters_Parent.Location = New System.Drawing.Point(211, 6)
-        Me.btn_filters_Parent.Size = New System.Drawing.Size(33, 33)
         Me.btn_filters_Parent.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_filters_Parent.Text = "btn filters Parent"
+        Me.btn_filters_Parent.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.btn_filters_Parent, "Filter Families")
         Me.btn_filters_Parent.Name = "btn_filters_Parent"
         '
         'Btn_Create_Link
         '
-        Me.Btn_Create_Link.Location = New System.Drawing.Point(718, 549)
-        Me.Btn_Create_Link.Size = New System.Drawing.Size(110, 43)
         Me.Btn_Create_Link.Text = "C&reate" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Pickup"
         Me.Btn_Create_Link.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Btn_Create_Link.Location = New System.Drawing.Point(734, 549)
+        Me.Btn_Create_Link.Size = New System.Drawing.Size(110, 43)
         Me.Btn_Create_Link.Name = "Btn_Create_Link"
         '
         'btn_Filter_Student
         '
         Me.btn_Filter_Student.Location = New System.Drawing.Point(209, 6)
-        Me.btn_Filter_Student.Size = New System.Drawing.Size(33, 33)
         Me.btn_Filter_Student.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Filter_Student.Text = "btn Filter Student"
+        Me.btn_Filter_Student.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.btn_Filter_Student, "Filter Families")
         Me.btn_Filter_Student.Name = "btn_Filter_Student"
         '
         'Btn_help
         '
-        Me.Btn_help.Location = New System.Drawing.Point(602, 548)
-        Me.Btn_help.Size = New System.Drawing.Size(110, 43)
         Me.Btn_help.Text = "&Help"
         Me.Btn_help.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Btn_help.Location = New System.Drawing.Point(618, 549)
+        Me.Btn_help.Size = New System.Drawing.Size(110, 43)
         Me.Btn_help.Name = "Btn_help"
         '
         'btn_Student_Properties
         '
         Me.btn_Student_Properties.Location = New System.Drawing.Point(2, 3)
-        Me.btn_Student_Properties.Size = New System.Drawing.Size(33, 33)
         Me.btn_Student_Properties.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Student_Properties.Text = "btn Student Properties"
+        Me.btn_Student_Properties.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.btn_Student_Properties, "Student Properties")
         Me.btn_Student_Properties.Name = "btn_Student_Properties"
         '
         'btn_Student_Visitor_Properties
         '
-        Me.btn_Student_Visitor_Properties.Location = New System.Drawing.Point(37, 3)
-        Me.btn_Student_Visitor_Properties.Size = New System.Drawing.Size(33, 33)
         Me.btn_Student_Visitor_Properties.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Student_Visitor_Properties.Text = "btn Student Visitor Properties"
+        Me.btn_Student_Visitor_Properties.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.btn_Student_Visitor_Properties, "Visiting Student Properties")
+        Me.btn_Student_Visitor_Properties.Location = New System.Drawing.Point(37, 3)
         Me.btn_Student_Visitor_Properties.Name = "btn_Student_Visitor_Properties"
         '
         'Btn_Visitor_Properties
         '
         Me.Btn_Visitor_Properties.Location = New System.Drawing.Point(38, 3)
-        Me.Btn_Visitor_Properties.Size = New System.Drawing.Size(33, 33)
         Me.Btn_Visitor_Properties.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Btn_Visitor_Properties.Text = "Btn Visitor Properties"
+        Me.Btn_Visitor_Properties.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.Btn_Visitor_Properties, "Pickup Properties")
         Me.Btn_Visitor_Properties.Name = "Btn_Visitor_Properties"
         '
         'Btn_Family_File_Pickup_Properties
         '
-        Me.Btn_Family_File_Pickup_Properties.Location = New System.Drawing.Point(90, 3)
-        Me.Btn_Family_File_Pickup_Properties.Size = New System.Drawing.Size(33, 33)
         Me.Btn_Family_File_Pickup_Properties.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Btn_Family_File_Pickup_Properties.Text = "Btn Family File Pickup Properties"
+        Me.Btn_Family_File_Pickup_Properties.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.Btn_Family_File_Pickup_Properties, "Pickup Properties")
+        Me.Btn_Family_File_Pickup_Properties.Location = New System.Drawing.Point(2, 3)
         Me.Btn_Family_File_Pickup_Properties.Name = "Btn_Family_File_Pickup_Properties"
         '
         'btn_Student_Add
         '
-        Me.btn_Student_Add.Location = New System.Drawing.Point(10, 25)
-        Me.btn_Student_Add.Size = New System.Drawing.Size(107, 33)
-        Me.btn_Student_Add.Text = "New Visitor"
         Me.btn_Student_Add.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_Student_Add.Text = "New Visitor"
+        Me.btn_Student_Add.Size = New System.Drawing.Size(107, 33)
+        Me.btn_Student_Add.Location = New System.Drawing.Point(9, 6)
         Me.btn_Student_Add.Name = "btn_Student_Add"
         '
         'Btn_Visitor_Add
         '
         Me.Btn_Visitor_Add.Location = New System.Drawing.Point(9, 6)
-        Me.Btn_Visitor_Add.Size = New System.Drawing.Size(107, 33)
-        Me.Btn_Visitor_Add.Text = "New Visitor"
         Me.Btn_Visitor_Add.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Btn_Visitor_Add.Text = "New Visitor"
+        Me.Btn_Visitor_Add.Size = New System.Drawing.Size(107, 33)
         Me.Btn_Visitor_Add.Name = "Btn_Visitor_Add"
         '
         'btn_Student_Visitor_Delete
         '
-        Me.btn_Student_Visitor_Delete.Location = New System.Drawing.Point(2, 3)
-        Me.btn_Student_Visitor_Delete.Size = New System.Drawing.Size(33, 33)
         Me.btn_Student_Visitor_Delete.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Student_Visitor_Delete.Text = "btn Student Visitor Delete"
+        Me.btn_Student_Visitor_Delete.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.btn_Student_Visitor_Delete, "Delete Visitor")
+        Me.btn_Student_Visitor_Delete.Location = New System.Drawing.Point(2, 3)
         Me.btn_Student_Visitor_Delete.Name = "btn_Student_Visitor_Delete"
         '
         'Btn_Visitor_Delete
         '
         Me.Btn_Visitor_Delete.Location = New System.Drawing.Point(3, 3)
-        Me.Btn_Visitor_Delete.Size = New System.Drawing.Size(33, 33)
         Me.Btn_Visitor_Delete.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Btn_Visitor_Delete.Text = "Btn Visitor Delete"
+        Me.Btn_Visitor_Delete.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.Btn_Visitor_Delete, "Delete Pickup")
         Me.Btn_Visitor_Delete.Name = "Btn_Visitor_Delete"
         '
         'Student_DB
         '
-        Me.Student_DB.Location = New System.Drawing.Point(12, 60)
-        Me.Student_DB.Size = New System.Drawing.Size(180, 150)
+        Me.Student_DB.Location = New System.Drawing.Point(9, 45)
+        Me.Student_DB.Size = New System.Drawing.Size(269, 420)
         Me.Student_DB.Name = "Student_DB"
         '
         'Student_Visitor
         '
-        Me.Student_Visitor.Location = New System.Drawing.Point(10, 95)
+        Me.Student_Visitor.Location = New System.Drawing.Point(9, 45)
         Me.Student_Visitor.Size = New System.Drawing.Size(269, 420)
         Me.Student_Visitor.Name = "Student_Visitor"
         '
         'Pickup_Family_File
         '
         Me.Pickup_Family_File.Location = New System.Drawing.Point(9, 45)
-        Me.Pickup_Family_File.Size = New System.Drawing.Size(269, 429)
+        Me.Pickup_Family_File.Size = New System.Drawing.Size(269, 420)
         Me.Pickup_Family_File.Name = "Pickup_Family_File"
         '
         'Pickup_Visitor
         '
         Me.Pickup_Visitor.Location = New System.Drawing.Point(9, 45)
-        Me.Pickup_Visitor.Size = New System.Drawing.Size(269, 429)
+        Me.Pickup_Visitor.Size = New System.Drawing.Size(269, 420)
         Me.Pickup_Visitor.Name = "Pickup_Visitor"
         '
         'Pickup_PC
         '
         Me.Pickup_PC.Location = New System.Drawing.Point(9, 45)
-        Me.Pickup_PC.Size = New System.Drawing.Size(269, 429)
+        Me.Pickup_PC.Size = New System.Drawing.Size(269, 420)
         Me.Pickup_PC.Name = "Pickup_PC"
         '
         'Btn_Pickup_From_DB
         '
         Me.Btn_Pickup_From_DB.Location = New System.Drawing.Point(2, 3)
-        Me.Btn_Pickup_From_DB.Size = New System.Drawing.Size(33, 33)
         Me.Btn_Pickup_From_DB.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Btn_Pickup_From_DB.Text = "Btn Pickup From DB"
+        Me.Btn_Pickup_From_DB.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.Btn_Pickup_From_DB, "Pickup Properties")
         Me.Btn_Pickup_From_DB.Name = "Btn_Pickup_From_DB"
         '
         'Class_Attach
         '
         Me.Class_Attach.CheckOnClick = True
-        Me.Class_Attach.Location = New System.Drawing.Point(297, 226)
-        Me.Class_Attach.Size = New System.Drawing.Size(269, 344)
+        Me.Class_Attach.Location = New System.Drawing.Point(9, 45)
+        Me.Class_Attach.Size = New System.Drawing.Size(269, 390)
         Me.Class_Attach.Name = "Class_Attach"
         '
         'Panel_Pickup_Family_File
         '
         Me.Panel_Pickup_Family_File.Controls.Add(Me.Btn_Family_File_Pickup_Properties)
-        Me.Panel_Pickup_Family_File.Location = New System.Drawing.Point(155, 3)
-        Me.Panel_Pickup_Family_File.Size = New System.Drawing.Size(125, 38)
+        Me.Panel_Pickup_Family_File.Location = New System.Drawing.Point(244, 3)
+        Me.Panel_Pickup_Family_File.Size = New System.Drawing.Size(44, 38)
         Me.Panel_Pickup_Family_File.Name = "Panel_Pickup_Family_File"
         '
         'Panel_Pickup_Visitors
@@ -270,68 +270,63 @@ Partial Class Link_B_Student_Class_Pickup
         '
         Me.Panel_Student_Visitor.Controls.Add(Me.btn_Student_Visitor_Properties)
         Me.Panel_Student_Visitor.Controls.Add(Me.btn_Student_Visitor_Delete)
-        Me.Panel_Student_Visitor.Location = New System.Drawing.Point(210, 53)
-        Me.Panel_Student_Visitor.Size = New System.Drawing.Size(81, 38)
+        Me.Panel_Student_Visitor.Location = New System.Drawing.Point(202, 3)
+        Me.Panel_Student_Visitor.Size = New System.Drawing.Size(76, 38)
         Me.Panel_Student_Visitor.Name = "Panel_Student_Visitor"
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.btn_Student_Add)
-        Me.GroupBox1.Controls.Add(Me.Student_Visitor)
-        Me.GroupBox1.Controls.Add(Me.Panel_Student_Visitor)
-        Me.GroupBox1.Controls.Add(Me.Student_Tab)
         Me.GroupBox1.Location = New System.Drawing.Point(332, 12)
         Me.GroupBox1.Size = New System.Drawing.Size(306, 531)
         Me.GroupBox1.Text = "Step 2 - Choose the Students"
+        Me.GroupBox1.Controls.Add(Me.Student_Tab)
         Me.GroupBox1.Name = "GroupBox1"
         '
         'Step2
         '
-        Me.Step2.Location = New System.Drawing.Point(202, 60)
-        Me.Step2.Size = New System.Drawing.Size(180, 150)
-        Me.Step2.Text = "Step2"
+        Me.Step2.Controls.Add(Me.Class_Tab)
+        Me.Step2.Controls.Add(Me.Department)
+        Me.Step2.Location = New System.Drawing.Point(654, 12)
+        Me.Step2.Size = New System.Drawing.Size(306, 531)
+        Me.Step2.Text = "Step 3 - Choose the Classes"
         Me.Step2.Name = "Step2"
         '
         'Step3
         '
-        Me.Step3.Controls.Add(Me.Pickup_Tab)
         Me.Step3.Location = New System.Drawing.Point(12, 12)
         Me.Step3.Size = New System.Drawing.Size(306, 531)
         Me.Step3.Text = "Step 1 - Choose the Pickup Person"
+        Me.Step3.Controls.Add(Me.Pickup_Tab)
         Me.Step3.Name = "Step3"
         '
         'Pickup_Tab
         '
-        Me.Pickup_Tab.Controls.Add(Me.TabPage2)
-        Me.Pickup_Tab.Controls.Add(Me.TabPage1)
-        Me.Pickup_Tab.Controls.Add(Me.TabPage3)
-        Me.Pickup_Tab.Controls.Add(Me.TabPage5)
-        Me.Pickup_Tab.Controls.Add(Me.TabPage6)
-        Me.Pickup_Tab.Controls.Add(Me.TabPage7)
         Me.Pickup_Tab.Location = New System.Drawing.Point(6, 25)
         Me.Pickup_Tab.Size = New System.Drawing.Size(294, 500)
+        Me.Pickup_Tab.Controls.Add(Me.TabPage1)
+        Me.Pickup_Tab.Controls.Add(Me.TabPage2)
+        Me.Pickup_Tab.Controls.Add(Me.TabPage3)
         Me.Pickup_Tab.Name = "Pickup_Tab"
         '
         'TabPage2
         '
-        Me.TabPage2.Controls.Add(Me.btn_filters_Parent)
-        Me.TabPage2.Controls.Add(Me.Pickup_PC)
-        Me.TabPage2.Controls.Add(Me.Panel_Pickup_PC)
         Me.TabPage2.Location = New System.Drawing.Point(4, 25)
         Me.TabPage2.Size = New System.Drawing.Size(286, 471)
         Me.TabPage2.Text = "All Families"
+        Me.TabPage2.Controls.Add(Me.btn_filters_Parent)
+        Me.TabPage2.Controls.Add(Me.Panel_Pickup_PC)
+        Me.TabPage2.Controls.Add(Me.Pickup_PC)
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'TabPage1
         '
-        Me.TabPage1.Controls.Add(Me.Pickup_Family_File)
-        Me.TabPage1.Controls.Add(Me.Panel_Pickup_Family_File)
-        Me.TabPage1.Controls.Add(Me.Panel1)
-        Me.TabPage1.Controls.Add(Me.Label1)
         Me.TabPage1.Location = New System.Drawing.Point(4, 25)
         Me.TabPage1.Size = New System.Drawing.Size(286, 471)
         Me.TabPage1.Text = "Pickups"
+        Me.TabPage1.Controls.Add(Me.Label1)
+        Me.TabPage1.Controls.Add(Me.Panel_Pickup_Family_File)
+        Me.TabPage1.Controls.Add(Me.Pickup_Family_File)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.UseVisualStyleBackColor = True
         '
@@ -348,114 +343,127 @@ Partial Class Link_B_Student_Class_Pickup
         '
         'Student_Tab
         '
-        Me.Student_Tab.Controls.Add(Me.TabPage4)
-        Me.Student_Tab.Controls.Add(Me.TabPage8)
         Me.Student_Tab.Location = New System.Drawing.Point(6, 25)
         Me.Student_Tab.Size = New System.Drawing.Size(294, 500)
+        Me.Student_Tab.Controls.Add(Me.TabPage8)
+        Me.Student_Tab.Controls.Add(Me.TabPage4)
+        Me.Student_Tab.Controls.Add(Me.TabPage5)
         Me.Student_Tab.Name = "Student_Tab"
         '
         'TabPage4
         '
-        Me.TabPage4.Controls.Add(Me.btn_Filter_Student)
-        Me.TabPage4.Controls.Add(Me.Panel_Student_DB)
         Me.TabPage4.Location = New System.Drawing.Point(4, 25)
         Me.TabPage4.Size = New System.Drawing.Size(286, 471)
         Me.TabPage4.Text = "All Families"
+        Me.TabPage4.Controls.Add(Me.btn_Filter_Student)
+        Me.TabPage4.Controls.Add(Me.Panel_Student_DB)
+        Me.TabPage4.Controls.Add(Me.Student_DB)
         Me.TabPage4.Name = "TabPage4"
         Me.TabPage4.UseVisualStyleBackColor = True
         '
         'TabPage5
         '
-        Me.TabPage5.Controls.Add(Me.Label2)
-        Me.TabPage5.Controls.Add(Me.Label5)
-        Me.TabPage5.Text = "Flexi"
+        Me.TabPage5.Controls.Add(Me.Panel_Student_Visitor)
+        Me.TabPage5.Controls.Add(Me.btn_Student_Add)
+        Me.TabPage5.Controls.Add(Me.Student_Visitor)
+        Me.TabPage5.Text = "Visiting"
         Me.TabPage5.Name = "TabPage5"
         Me.TabPage5.UseVisualStyleBackColor = True
         '
         'Class_Tab
         '
-        Me.Class_Tab.Location = New System.Drawing.Point(392, 60)
-        Me.Class_Tab.Size = New System.Drawing.Size(180, 150)
+        Me.Class_Tab.Controls.Add(Me.TabPage6)
+        Me.Class_Tab.Controls.Add(Me.TabPage7)
+        Me.Class_Tab.Location = New System.Drawing.Point(6, 56)
+        Me.Class_Tab.Size = New System.Drawing.Size(294, 469)
         Me.Class_Tab.Name = "Class_Tab"
         '
         'TabPage6
         '
-        Me.TabPage6.Controls.Add(Me.Label4)
-        Me.TabPage6.Text = "Fam Grp"
+        Me.TabPage6.Controls.Add(Me.Panel1)
+        Me.TabPage6.Controls.Add(Me.Class_Attach)
+        Me.TabPage6.Text = "Classes"
         Me.TabPage6.Name = "TabPage6"
         Me.TabPage6.UseVisualStyleBackColor = True
         '
         'Panel1
         '
-        Me.Panel1.Location = New System.Drawing.Point(580, 435)
-        Me.Panel1.Size = New System.Drawing.Size(215, 72)
+        Me.Panel1.Controls.Add(Me.Btn_Class_Properties)
+        Me.Panel1.Location = New System.Drawing.Point(244, 3)
+        Me.Panel1.Size = New System.Drawing.Size(44, 38)
         Me.Panel1.Name = "Panel1"
         '
         'Btn_Class_Properties
         '
-        Me.Btn_Class_Properties.Location = New System.Drawing.Point(251, 32)
-        Me.Btn_Class_Properties.Size = New System.Drawing.Size(33, 33)
         Me.Btn_Class_Properties.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Btn_Class_Properties.Text = "Btn Class Properties"
+        Me.Btn_Class_Properties.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.Btn_Class_Properties, "Class Properties")
+        Me.Btn_Class_Properties.Location = New System.Drawing.Point(2, 3)
         Me.Btn_Class_Properties.Name = "Btn_Class_Properties"
         '
         'TabPage7
         '
-        Me.TabPage7.Text = "Fam Dt"
+        Me.TabPage7.Controls.Add(Me.Btn_Teachers_properties)
+        Me.TabPage7.Controls.Add(Me.Class_Teacher)
+        Me.TabPage7.Controls.Add(Me.Btn_Class_Student_Properties)
+        Me.TabPage7.Controls.Add(Me.Class_Students)
+        Me.TabPage7.Controls.Add(Me.Btn_Class_Properties2)
+        Me.TabPage7.Controls.Add(Me.Label2)
+        Me.TabPage7.Controls.Add(Me.Class_List)
+        Me.TabPage7.Text = "Class List"
         Me.TabPage7.Name = "TabPage7"
         Me.TabPage7.UseVisualStyleBackColor = True
         '
         'Class_Students
         '
-        Me.Class_Students.Location = New System.Drawing.Point(582, 60)
-        Me.Class_Students.Size = New System.Drawing.Size(180, 150)
+        Me.Class_Students.Location = New System.Drawing.Point(9, 206)
+        Me.Class_Students.Size = New System.Drawing.Size(269, 110)
         Me.Class_Students.Name = "Class_Students"
         '
         'Class_List
         '
-        Me.Class_List.Location = New System.Drawing.Point(12, 92)
-        Me.Class_List.Size = New System.Drawing.Size(180, 150)
+        Me.Class_List.Location = New System.Drawing.Point(9, 45)
+        Me.Class_List.Size = New System.Drawing.Size(269, 120)
         Me.Class_List.Name = "Class_List"
         '
         'Label3
         '
-        Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(28, 548)
-        Me.Label3.Size = New System.Drawing.Size(104, 13)
         Me.Label3.Text = "(v) = Visiting Student"
+        Me.Label3.Location = New System.Drawing.Point(28, 548)
+        Me.Label3.Size = New System.Drawing.Size(200, 16)
         Me.Label3.Name = "Label3"
         '
         'Label2
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(3, 248)
-        Me.Label2.Size = New System.Drawing.Size(221, 16)
-        Me.Label2.Text = "Pre Defined Flexi Field Descriptions"
+        Me.Label2.Location = New System.Drawing.Point(9, 12)
+        Me.Label2.Size = New System.Drawing.Size(200, 18)
+        Me.Label2.Text = "Classes"
         Me.Label2.Name = "Label2"
         '
         'Btn_Class_Properties2
         '
-        Me.Btn_Class_Properties2.Location = New System.Drawing.Point(202, 92)
-        Me.Btn_Class_Properties2.Size = New System.Drawing.Size(180, 23)
-        Me.Btn_Class_Properties2.Text = "Btn Class Properties2"
+        Me.Btn_Class_Properties2.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.Btn_Class_Properties2, "Class Properties")
+        Me.Btn_Class_Properties2.Location = New System.Drawing.Point(245, 6)
         Me.Btn_Class_Properties2.Name = "Btn_Class_Properties2"
         '
         'TabPage8
         '
+        Me.TabPage8.Location = New System.Drawing.Point(4, 25)
+        Me.TabPage8.Size = New System.Drawing.Size(286, 471)
+        Me.TabPage8.Text = "Students"
         Me.TabPage8.Controls.Add(Me.Panel_Link_Files)
         Me.TabPage8.Controls.Add(Me.Btn_All_link_filter)
         Me.TabPage8.Controls.Add(Me.Label_All_Student)
         Me.TabPage8.Controls.Add(Me.Label_no_pickup)
-        Me.TabPage8.Location = New System.Drawing.Point(4, 25)
-        Me.TabPage8.Size = New System.Drawing.Size(286, 471)
-        Me.TabPage8.Text = "Students"
+        Me.TabPage8.Controls.Add(Me.Link_files)
         Me.TabPage8.Name = "TabPage8"
         Me.TabPage8.UseVisualStyleBackColor = True
         '
         'Link_files
         '
-        Me.Link_files.Location = New System.Drawing.Point(392, 92)
-        Me.Link_files.Size = New System.Drawing.Size(180, 150)
+        Me.Link_files.Location = New System.Drawing.Point(9, 45)
+        Me.Link_files.Size = New System.Drawing.Size(269, 420)
         Me.Link_files.Name = "Link_files"
         '
         'Panel_Link_Files
@@ -468,53 +476,52 @@ Partial Class Link_B_Student_Class_Pickup
         'Btn_All_Link_Filters
         '
         Me.Btn_All_Link_Filters.Location = New System.Drawing.Point(1, 3)
-        Me.Btn_All_Link_Filters.Size = New System.Drawing.Size(33, 33)
         Me.Btn_All_Link_Filters.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Btn_All_Link_Filters.Text = "Btn All Link Filters"
+        Me.Btn_All_Link_Filters.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.Btn_All_Link_Filters, "Student Properties")
         Me.Btn_All_Link_Filters.Name = "Btn_All_Link_Filters"
         '
         'Class_Teacher
         '
-        Me.Class_Teacher.Location = New System.Drawing.Point(582, 92)
-        Me.Class_Teacher.Size = New System.Drawing.Size(180, 150)
+        Me.Class_Teacher.Location = New System.Drawing.Point(9, 358)
+        Me.Class_Teacher.Size = New System.Drawing.Size(269, 80)
         Me.Class_Teacher.Name = "Class_Teacher"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(11, 14)
-        Me.Label1.Size = New System.Drawing.Size(206, 18)
         Me.Label1.Text = "All Pickup People"
+        Me.Label1.Location = New System.Drawing.Point(11, 14)
+        Me.Label1.Size = New System.Drawing.Size(200, 18)
         Me.Label1.Name = "Label1"
         '
         'Btn_Class_Student_Properties
         '
-        Me.Btn_Class_Student_Properties.Location = New System.Drawing.Point(12, 124)
-        Me.Btn_Class_Student_Properties.Size = New System.Drawing.Size(180, 23)
-        Me.Btn_Class_Student_Properties.Text = "Btn Class Student Properties"
+        Me.Btn_Class_Student_Properties.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.Btn_Class_Student_Properties, "Student Properties")
+        Me.Btn_Class_Student_Properties.Location = New System.Drawing.Point(245, 170)
         Me.Btn_Class_Student_Properties.Name = "Btn_Class_Student_Properties"
         '
         'Btn_Teachers_properties
         '
-        Me.Btn_Teachers_properties.Location = New System.Drawing.Point(202, 124)
-        Me.Btn_Teachers_properties.Size = New System.Drawing.Size(180, 23)
-        Me.Btn_Teachers_properties.Text = "Btn Teachers properties"
+        Me.Btn_Teachers_properties.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.Btn_Teachers_properties, "Teacher Properties")
+        Me.Btn_Teachers_properties.Location = New System.Drawing.Point(245, 322)
         Me.Btn_Teachers_properties.Name = "Btn_Teachers_properties"
         '
         'Tab3_Select
         '
-        Me.Tab3_Select.AutoSize = True
         Me.Tab3_Select.Checked = True
-        Me.Tab3_Select.Location = New System.Drawing.Point(30, 668)
-        Me.Tab3_Select.Size = New System.Drawing.Size(378, 20)
         Me.Tab3_Select.Text = "Automatically select step 3 tab after selecting step 1 student"
+        Me.Tab3_Select.Location = New System.Drawing.Point(28, 568)
+        Me.Tab3_Select.Size = New System.Drawing.Size(360, 20)
         Me.Tab3_Select.Name = "Tab3_Select"
         '
         'Btn_All_link_filter
         '
         Me.Btn_All_link_filter.Location = New System.Drawing.Point(209, 6)
-        Me.Btn_All_link_filter.Size = New System.Drawing.Size(33, 33)
         Me.Btn_All_link_filter.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Btn_All_link_filter.Text = "Btn All link filter"
+        Me.Btn_All_link_filter.Size = New System.Drawing.Size(33, 33)
+        Me.ToolTip1.SetToolTip(Me.Btn_All_link_filter, "Filter Students")
         Me.Btn_All_link_filter.Name = "Btn_All_link_filter"
         '
         'Label_All_Student
@@ -528,15 +535,14 @@ Partial Class Link_B_Student_Class_Pickup
         '
         Me.Label_no_pickup.Location = New System.Drawing.Point(10, 27)
         Me.Label_no_pickup.Size = New System.Drawing.Size(190, 18)
-        Me.Label_no_pickup.Text = "Label no pickup"
+        Me.Label_no_pickup.Text = ""
         Me.Label_no_pickup.Name = "Label_no_pickup"
         '
         'Dont_Exit
         '
-        Me.Dont_Exit.AutoSize = True
-        Me.Dont_Exit.Location = New System.Drawing.Point(396, 560)
-        Me.Dont_Exit.Size = New System.Drawing.Size(188, 20)
         Me.Dont_Exit.Text = "Dont Exit after Creating Link"
+        Me.Dont_Exit.Location = New System.Drawing.Point(396, 560)
+        Me.Dont_Exit.Size = New System.Drawing.Size(200, 20)
         Me.Dont_Exit.Name = "Dont_Exit"
         '
         'Label4
@@ -557,8 +563,8 @@ Partial Class Link_B_Student_Class_Pickup
         'Department
         '
         Me.Department.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.Department.Location = New System.Drawing.Point(297, 196)
-        Me.Department.Size = New System.Drawing.Size(269, 24)
+        Me.Department.Location = New System.Drawing.Point(9, 25)
+        Me.Department.Size = New System.Drawing.Size(288, 24)
         Me.Department.Name = "Department"
         '
         'ToolTip1
@@ -568,30 +574,19 @@ Partial Class Link_B_Student_Class_Pickup
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 650)
-        Me.Controls.Add(Me.Btn_Close)
-        Me.Controls.Add(Me.Btn_Create_Link)
-        Me.Controls.Add(Me.Btn_help)
-        Me.Controls.Add(Me.Student_DB)
-        Me.Controls.Add(Me.Class_Attach)
-        Me.Controls.Add(Me.GroupBox1)
-        Me.Controls.Add(Me.Step2)
-        Me.Controls.Add(Me.Step3)
-        Me.Controls.Add(Me.Class_Tab)
-        Me.Controls.Add(Me.Btn_Class_Properties)
-        Me.Controls.Add(Me.Class_Students)
-        Me.Controls.Add(Me.Class_List)
-        Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.Btn_Class_Properties2)
-        Me.Controls.Add(Me.Link_files)
-        Me.Controls.Add(Me.Class_Teacher)
-        Me.Controls.Add(Me.Btn_Class_Student_Properties)
-        Me.Controls.Add(Me.Btn_Teachers_properties)
+        Me.ClientSize = New System.Drawing.Size(972, 600)
         Me.Controls.Add(Me.Tab3_Select)
+        Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Dont_Exit)
-        Me.Controls.Add(Me.Department)
+        Me.Controls.Add(Me.Btn_help)
+        Me.Controls.Add(Me.Btn_Create_Link)
+        Me.Controls.Add(Me.Btn_Close)
+        Me.Controls.Add(Me.Step2)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.Step3)
         Me.Name = "Link_B_Student_Class_Pickup"
-        Me.Text = "Link B Student Class Pickup"
+        Me.Tag = "0"
+        Me.Text = "Student / Class / Pickup Link"
         Me.Panel_Pickup_Family_File.ResumeLayout(False)
         Me.Panel_Pickup_Family_File.PerformLayout()
         Me.Panel_Pickup_Visitors.ResumeLayout(False)
