@@ -541,6 +541,9 @@ Partial Class A_Main_Email_control
         Me.Email_List2.Size = New System.Drawing.Size(989, 405)
         Me.Email_List2.Visible = False
         Me.Email_List2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Email_List2.AllowUserToAddRows = False
+        Me.Email_List2.AllowUserToDeleteRows = False
+        Me.Email_List2.RowHeadersVisible = False
         Me.Email_List2.Name = "Email_List2"
         '
         'Item_list
@@ -611,6 +614,9 @@ Partial Class A_Main_Email_control
         Me.Email_List.Location = New System.Drawing.Point(5, 155)
         Me.Email_List.Size = New System.Drawing.Size(989, 405)
         Me.Email_List.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Email_List.AllowUserToAddRows = False
+        Me.Email_List.AllowUserToDeleteRows = False
+        Me.Email_List.RowHeadersVisible = False
         Me.Email_List.Name = "Email_List"
         '
         'btn_edit

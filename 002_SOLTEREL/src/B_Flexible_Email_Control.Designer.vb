@@ -278,38 +278,43 @@ Partial Class B_Flexible_Email_Control
         Me.TabControl.Controls.Add(Me.TabPage1)
         Me.TabControl.Controls.Add(Me.TabPage2)
         Me.TabControl.Controls.Add(Me.TabPage3)
-        Me.TabControl.Location = New System.Drawing.Point(0, 87)
         Me.TabControl.Multiline = True
-        Me.TabControl.Size = New System.Drawing.Size(1008, 598)
+        Me.TabControl.Location = New System.Drawing.Point(0, 82)
+        Me.TabControl.Size = New System.Drawing.Size(1008, 604)
+        Me.TabControl.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.TabControl.Name = "TabControl"
         '
         'TabPage1
         '
-        Me.TabPage1.Controls.Add(Me.manual_group)
-        Me.TabPage1.Controls.Add(Me.Label2)
-        Me.TabPage1.Controls.Add(Me.btn_edit)
-        Me.TabPage1.Controls.Add(Me.Tag_Amount)
-        Me.TabPage1.Controls.Add(Me.Tag_label)
-        Me.TabPage1.Controls.Add(Me.Label1)
-        Me.TabPage1.Controls.Add(Me.Label3)
-        Me.TabPage1.Controls.Add(Me.btn_List)
-        Me.TabPage1.Controls.Add(Me.btn_untag)
-        Me.TabPage1.Controls.Add(Me.btn_tag)
         Me.TabPage1.Location = New System.Drawing.Point(4, 24)
         Me.TabPage1.Size = New System.Drawing.Size(1000, 570)
         Me.TabPage1.Text = "Collect"
+        Me.TabPage1.Controls.Add(Me.btn_untag)
+        Me.TabPage1.Controls.Add(Me.btn_tag)
+        Me.TabPage1.Controls.Add(Me.Visit_Address)
+        Me.TabPage1.Controls.Add(Me.Visit_label)
+        Me.TabPage1.Controls.Add(Me.Duplicate_Email)
+        Me.TabPage1.Controls.Add(Me.No_Email_address)
+        Me.TabPage1.Controls.Add(Me.btn_List)
+        Me.TabPage1.Controls.Add(Me.Tag_Amount)
+        Me.TabPage1.Controls.Add(Me.Tag_label)
+        Me.TabPage1.Controls.Add(Me.Email_List)
+        Me.TabPage1.Controls.Add(Me.btn_edit)
+        Me.TabPage1.Controls.Add(Me.Label1)
+        Me.TabPage1.Controls.Add(Me.manual_group)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.UseVisualStyleBackColor = True
         '
         'manual_group
         '
+        Me.manual_group.Location = New System.Drawing.Point(5, 3)
+        Me.manual_group.Size = New System.Drawing.Size(476, 146)
         Me.manual_group.Controls.Add(Me.Other_Surname)
+        Me.manual_group.Controls.Add(Me.Hidden_Email)
         Me.manual_group.Controls.Add(Me.btn_down)
         Me.manual_group.Controls.Add(Me.btn_up)
         Me.manual_group.Controls.Add(Me.Order)
-        Me.manual_group.Location = New System.Drawing.Point(5, 3)
-        Me.manual_group.Size = New System.Drawing.Size(476, 146)
-        Me.manual_group.Text = "Order to find phone numbers"
+        Me.manual_group.Text = "Order to find email addresses"
         Me.manual_group.Name = "manual_group"
         '
         'Other_Surname
@@ -322,9 +327,9 @@ Partial Class B_Flexible_Email_Control
         '
         'Hidden_Email
         '
-        Me.Hidden_Email.Location = New System.Drawing.Point(12, 60)
-        Me.Hidden_Email.AutoSize = True
-        Me.Hidden_Email.Text = "Hidden Email"
+        Me.Hidden_Email.Location = New System.Drawing.Point(261, 28)
+        Me.Hidden_Email.Size = New System.Drawing.Size(199, 20)
+        Me.Hidden_Email.Text = "Allow hidden email addresses"
         Me.Hidden_Email.Name = "Hidden_Email"
         '
         'btn_down
@@ -351,72 +356,91 @@ Partial Class B_Flexible_Email_Control
         '
         'TabPage2
         '
-        Me.TabPage2.Controls.Add(Me.Error_Label)
-        Me.TabPage2.Controls.Add(Me.ToolStrip3)
         Me.TabPage2.Location = New System.Drawing.Point(4, 24)
         Me.TabPage2.Size = New System.Drawing.Size(1000, 570)
-        Me.TabPage2.Text = "Create"
+        Me.TabPage2.Controls.Add(Me.Email_Text)
+        Me.TabPage2.Controls.Add(Me.Signature_Label)
+        Me.TabPage2.Controls.Add(Me.ReadReceipt)
+        Me.TabPage2.Controls.Add(Me.Email_Priotity)
+        Me.TabPage2.Controls.Add(Me.Label2)
+        Me.TabPage2.Controls.Add(Me.Send_Method)
+        Me.TabPage2.Controls.Add(Me.Label3)
+        Me.TabPage2.Controls.Add(Me.Subject)
+        Me.TabPage2.Controls.Add(Me.Error_Label)
+        Me.TabPage2.Controls.Add(Me.Email_Button_Bar)
+        Me.TabPage2.Controls.Add(Me.ToolStrip3)
+        Me.TabPage2.Text = "Compose Email"
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'Label2
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(372, 8)
-        Me.Label2.Size = New System.Drawing.Size(65, 16)
-        Me.Label2.Text = "Email List"
+        Me.Label2.Location = New System.Drawing.Point(526, 90)
+        Me.Label2.Size = New System.Drawing.Size(60, 22)
+        Me.Label2.Text = "Priority"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label2.Name = "Label2"
         '
         'Email_Priotity
         '
-        Me.Email_Priotity.Location = New System.Drawing.Point(202, 60)
-        Me.Email_Priotity.Size = New System.Drawing.Size(180, 23)
+        Me.Email_Priotity.Location = New System.Drawing.Point(590, 89)
+        Me.Email_Priotity.Size = New System.Drawing.Size(100, 24)
+        Me.Email_Priotity.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Email_Priotity.Name = "Email_Priotity"
         '
         'TabPage3
         '
         Me.TabPage3.Location = New System.Drawing.Point(4, 24)
         Me.TabPage3.Size = New System.Drawing.Size(1000, 607)
-        Me.TabPage3.Text = "Edit"
+        Me.TabPage3.Controls.Add(Me.btn_details_edit)
+        Me.TabPage3.Controls.Add(Me.Personal_details)
+        Me.TabPage3.Controls.Add(Me.Email_Letter)
+        Me.TabPage3.Controls.Add(Me.custom_Letter)
+        Me.TabPage3.Controls.Add(Me.btn_Remove)
+        Me.TabPage3.Controls.Add(Me.Attachment_list)
+        Me.TabPage3.Controls.Add(Me.bnt_Attachment)
+        Me.TabPage3.Text = "Add Attachments"
         Me.TabPage3.Name = "TabPage3"
         Me.TabPage3.UseVisualStyleBackColor = True
         '
         'btn_edit
         '
-        Me.btn_edit.Location = New System.Drawing.Point(882, 31)
-        Me.btn_edit.Size = New System.Drawing.Size(110, 43)
         Me.btn_edit.Text = "Edit"
         Me.btn_edit.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_edit.Location = New System.Drawing.Point(766, 24)
+        Me.btn_edit.Size = New System.Drawing.Size(80, 40)
         Me.btn_edit.Name = "btn_edit"
         '
         'Email_List
         '
-        Me.Email_List.Location = New System.Drawing.Point(12, 84)
         Me.Email_List.ReadOnly = True
-        Me.Email_List.Size = New System.Drawing.Size(827, 242)
+        Me.Email_List.Location = New System.Drawing.Point(5, 155)
+        Me.Email_List.Size = New System.Drawing.Size(989, 405)
+        Me.Email_List.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Email_List.AllowUserToAddRows = False
+        Me.Email_List.AllowUserToDeleteRows = False
+        Me.Email_List.RowHeadersVisible = False
         Me.Email_List.Name = "Email_List"
         '
         'Tag_Amount
         '
-        Me.Tag_Amount.AutoSize = True
-        Me.Tag_Amount.Location = New System.Drawing.Point(906, 132)
-        Me.Tag_Amount.Size = New System.Drawing.Size(15, 16)
         Me.Tag_Amount.Text = "0"
+        Me.Tag_Amount.Location = New System.Drawing.Point(762, 132)
+        Me.Tag_Amount.Size = New System.Drawing.Size(30, 16)
         Me.Tag_Amount.Name = "Tag_Amount"
         '
         'Tag_label
         '
-        Me.Tag_label.AutoSize = True
-        Me.Tag_label.Location = New System.Drawing.Point(808, 132)
-        Me.Tag_label.Size = New System.Drawing.Size(101, 16)
         Me.Tag_label.Text = "Tagged Total ="
+        Me.Tag_label.Location = New System.Drawing.Point(660, 132)
+        Me.Tag_label.Size = New System.Drawing.Size(100, 16)
         Me.Tag_label.Name = "Tag_label"
         '
         'ReadReceipt
         '
-        Me.ReadReceipt.Location = New System.Drawing.Point(392, 60)
-        Me.ReadReceipt.AutoSize = True
-        Me.ReadReceipt.Text = "ReadReceipt"
+        Me.ReadReceipt.Location = New System.Drawing.Point(700, 90)
+        Me.ReadReceipt.Size = New System.Drawing.Size(120, 22)
+        Me.ReadReceipt.Text = "Read Receipt"
         Me.ReadReceipt.Name = "ReadReceipt"
         '
         'Email_Button_Bar
@@ -426,43 +450,45 @@ Partial Class B_Flexible_Email_Control
         '
         'Email_Text
         '
-        Me.Email_Text.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Email_Text.Location = New System.Drawing.Point(0, 146)
+        Me.Email_Text.Size = New System.Drawing.Size(1000, 424)
+        Me.Email_Text.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Email_Text.Name = "Email_Text"
         '
         'Label1
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(7, 364)
-        Me.Label1.Size = New System.Drawing.Size(181, 16)
-        Me.Label1.Text = "People without Mobile Phone"
+        Me.Label1.Location = New System.Drawing.Point(5, 150)
+        Me.Label1.Size = New System.Drawing.Size(300, 4)
+        Me.Label1.Text = ""
         Me.Label1.Name = "Label1"
         '
         'Subject
         '
-        Me.Subject.Location = New System.Drawing.Point(582, 60)
-        Me.Subject.Size = New System.Drawing.Size(180, 23)
+        Me.Subject.Location = New System.Drawing.Point(120, 90)
+        Me.Subject.Size = New System.Drawing.Size(400, 22)
         Me.Subject.Name = "Subject"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(367, 548)
-        Me.Label3.Size = New System.Drawing.Size(132, 20)
-        Me.Label3.Text = "Average Adult Age ="
+        Me.Label3.Location = New System.Drawing.Point(6, 90)
+        Me.Label3.Size = New System.Drawing.Size(110, 22)
+        Me.Label3.Text = "Subject"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label3.Name = "Label3"
         '
         'Item_list
         '
-        Me.Item_list.Location = New System.Drawing.Point(75, 33)
-        Me.Item_list.Size = New System.Drawing.Size(181, 34)
+        Me.Item_list.Location = New System.Drawing.Point(68, 3)
+        Me.Item_list.Size = New System.Drawing.Size(155, 49)
+        Me.Item_list.IntegralHeight = False
         Me.Item_list.Name = "Item_list"
         '
         'ToolStrip3
         '
-        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Given, Me.ToolStripButton_Surname, Me.ToolStripSeparator11, Me.ToolStripButton1_Clear, Me.ToolStripButton_retrieve, Me.ToolStripDropDownButton2, Me.ToolStripSeparator3, Me.ToolStripDropDown_HyperLink, Me.ToolStripButton_Save, Me.ToolStripButton_Signature, Me.ToolStripButton_CC})
-        Me.ToolStrip3.Location = New System.Drawing.Point(0, 0)
-        Me.ToolStrip3.Size = New System.Drawing.Size(1000, 54)
+        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1_Clear, Me.ToolStripButton_retrieve, Me.ToolStripButton_Save, Me.ToolStripSeparator3, Me.ToolStripButton_Given, Me.ToolStripButton_Surname, Me.ToolStripButton_CC, Me.ToolStripButton_Signature, Me.ToolStripSeparator11, Me.ToolStripButton3_Image, Me.ToolStripDropDown_HyperLink, Me.mnuTable, Me.ToolStripDropDownButton_colour, Me.ToolStripDropDownButton2})
         Me.ToolStrip3.Text = "ToolStrip3"
+        Me.ToolStrip3.Size = New System.Drawing.Size(1000, 54)
+        Me.ToolStrip3.Dock = System.Windows.Forms.DockStyle.Top
         Me.ToolStrip3.Name = "ToolStrip3"
         '
         'ToolStripButton_Given
@@ -491,22 +517,24 @@ Partial Class B_Flexible_Email_Control
         '
         'ToolStripButton3_Image
         '
-        Me.ToolStripButton3_Image.Text = "ToolStripButton3 Image"
+        Me.ToolStripButton3_Image.Text = "&Image"
         Me.ToolStripButton3_Image.Name = "ToolStripButton3_Image"
         '
         'mnuTable
         '
-        Me.mnuTable.Text = "mnuTable"
+        Me.mnuTable.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Insert, Me.mnuTable_Delete, Me.mnuTable_Select, Me.mnuTable_Split, Me.ToolStripSeparator6, Me.mnuTable_Properties})
+        Me.mnuTable.Text = "&Table"
         Me.mnuTable.Name = "mnuTable"
         '
         'mnuTable_Insert
         '
-        Me.mnuTable_Insert.Text = "mnuTable Insert"
+        Me.mnuTable_Insert.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Insert_Table, Me.menuItem21, Me.mnuTable_Insert_ColumnToTheLeft, Me.mnuTable_Insert_ColumnToTheRight, Me.menuItem24, Me.mnuTable_Insert_RowAbove, Me.mnuTable_Insert_RowBelow})
+        Me.mnuTable_Insert.Text = "&Insert"
         Me.mnuTable_Insert.Name = "mnuTable_Insert"
         '
         'mnuTable_Insert_Table
         '
-        Me.mnuTable_Insert_Table.Text = "mnuTable Insert Table"
+        Me.mnuTable_Insert_Table.Text = "&Table..."
         Me.mnuTable_Insert_Table.Name = "mnuTable_Insert_Table"
         '
         'menuItem21
@@ -515,12 +543,12 @@ Partial Class B_Flexible_Email_Control
         '
         'mnuTable_Insert_ColumnToTheLeft
         '
-        Me.mnuTable_Insert_ColumnToTheLeft.Text = "mnuTable Insert ColumnToTheLeft"
+        Me.mnuTable_Insert_ColumnToTheLeft.Text = "Column to the &Left"
         Me.mnuTable_Insert_ColumnToTheLeft.Name = "mnuTable_Insert_ColumnToTheLeft"
         '
         'mnuTable_Insert_ColumnToTheRight
         '
-        Me.mnuTable_Insert_ColumnToTheRight.Text = "mnuTable Insert ColumnToTheRight"
+        Me.mnuTable_Insert_ColumnToTheRight.Text = "Column to the &Right"
         Me.mnuTable_Insert_ColumnToTheRight.Name = "mnuTable_Insert_ColumnToTheRight"
         '
         'menuItem24
@@ -529,169 +557,174 @@ Partial Class B_Flexible_Email_Control
         '
         'mnuTable_Insert_RowAbove
         '
-        Me.mnuTable_Insert_RowAbove.Text = "mnuTable Insert RowAbove"
+        Me.mnuTable_Insert_RowAbove.Text = "Row &Above"
         Me.mnuTable_Insert_RowAbove.Name = "mnuTable_Insert_RowAbove"
         '
         'mnuTable_Insert_RowBelow
         '
-        Me.mnuTable_Insert_RowBelow.Text = "mnuTable Insert RowBelow"
+        Me.mnuTable_Insert_RowBelow.Text = "Row &Below"
         Me.mnuTable_Insert_RowBelow.Name = "mnuTable_Insert_RowBelow"
         '
         'mnuTable_Delete
         '
-        Me.mnuTable_Delete.Text = "mnuTable Delete"
+        Me.mnuTable_Delete.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Delete_Table, Me.mnuTable_Delete_Column, Me.mnuTable_Delete_Rows, Me.mnuTable_Delete_Cells})
+        Me.mnuTable_Delete.Text = "&Delete"
         Me.mnuTable_Delete.Name = "mnuTable_Delete"
         '
         'mnuTable_Delete_Table
         '
-        Me.mnuTable_Delete_Table.Text = "mnuTable Delete Table"
+        Me.mnuTable_Delete_Table.Text = "&Table"
         Me.mnuTable_Delete_Table.Name = "mnuTable_Delete_Table"
         '
         'mnuTable_Delete_Column
         '
-        Me.mnuTable_Delete_Column.Text = "mnuTable Delete Column"
+        Me.mnuTable_Delete_Column.Text = "&Columns"
         Me.mnuTable_Delete_Column.Name = "mnuTable_Delete_Column"
         '
         'mnuTable_Delete_Rows
         '
-        Me.mnuTable_Delete_Rows.Text = "mnuTable Delete Rows"
+        Me.mnuTable_Delete_Rows.Text = "&Rows"
         Me.mnuTable_Delete_Rows.Name = "mnuTable_Delete_Rows"
         '
         'mnuTable_Delete_Cells
         '
-        Me.mnuTable_Delete_Cells.Text = "mnuTable Delete Cells"
+        Me.mnuTable_Delete_Cells.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Delete_Cells_shiftLeft, Me.mnuTable_Delete_Cells_entireRow, Me.mnuTable_Delete_Cells_entireColumn})
+        Me.mnuTable_Delete_Cells.Text = "C&ells"
         Me.mnuTable_Delete_Cells.Name = "mnuTable_Delete_Cells"
         '
         'mnuTable_Delete_Cells_shiftLeft
         '
-        Me.mnuTable_Delete_Cells_shiftLeft.Text = "mnuTable Delete Cells shiftLeft"
+        Me.mnuTable_Delete_Cells_shiftLeft.Text = "Shift Cells &Left"
         Me.mnuTable_Delete_Cells_shiftLeft.Name = "mnuTable_Delete_Cells_shiftLeft"
         '
         'mnuTable_Delete_Cells_entireRow
         '
-        Me.mnuTable_Delete_Cells_entireRow.Text = "mnuTable Delete Cells entireRow"
+        Me.mnuTable_Delete_Cells_entireRow.Text = "Delete Entire &Row"
         Me.mnuTable_Delete_Cells_entireRow.Name = "mnuTable_Delete_Cells_entireRow"
         '
         'mnuTable_Delete_Cells_entireColumn
         '
-        Me.mnuTable_Delete_Cells_entireColumn.Text = "mnuTable Delete Cells entireColumn"
+        Me.mnuTable_Delete_Cells_entireColumn.Text = "Delete Entire &Column"
         Me.mnuTable_Delete_Cells_entireColumn.Name = "mnuTable_Delete_Cells_entireColumn"
         '
         'mnuTable_Select
         '
-        Me.mnuTable_Select.Text = "mnuTable Select"
+        Me.mnuTable_Select.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Select_Table, Me.mnuTable_Select_Row, Me.mnuTable_Select_Column, Me.mnuTable_Select_Cell})
+        Me.mnuTable_Select.Text = "&Select"
         Me.mnuTable_Select.Name = "mnuTable_Select"
         '
         'mnuTable_Select_Table
         '
-        Me.mnuTable_Select_Table.Text = "mnuTable Select Table"
+        Me.mnuTable_Select_Table.Text = "&Table"
         Me.mnuTable_Select_Table.Name = "mnuTable_Select_Table"
         '
         'mnuTable_Select_Row
         '
-        Me.mnuTable_Select_Row.Text = "mnuTable Select Row"
+        Me.mnuTable_Select_Row.Text = "&Row"
         Me.mnuTable_Select_Row.Name = "mnuTable_Select_Row"
         '
         'mnuTable_Select_Column
         '
-        Me.mnuTable_Select_Column.Text = "mnuTable Select Column"
+        Me.mnuTable_Select_Column.Text = "&Column"
         Me.mnuTable_Select_Column.Name = "mnuTable_Select_Column"
         '
         'mnuTable_Select_Cell
         '
-        Me.mnuTable_Select_Cell.Text = "mnuTable Select Cell"
+        Me.mnuTable_Select_Cell.Text = "C&ell"
         Me.mnuTable_Select_Cell.Name = "mnuTable_Select_Cell"
         '
         'mnuTable_Split
         '
-        Me.mnuTable_Split.Text = "mnuTable Split"
+        Me.mnuTable_Split.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Split_Above, Me.mnuTable_Split_Below})
+        Me.mnuTable_Split.Text = "S&plit Table"
         Me.mnuTable_Split.Name = "mnuTable_Split"
         '
         'mnuTable_Split_Above
         '
-        Me.mnuTable_Split_Above.Text = "mnuTable Split Above"
+        Me.mnuTable_Split_Above.Text = "&Above"
         Me.mnuTable_Split_Above.Name = "mnuTable_Split_Above"
         '
         'mnuTable_Split_Below
         '
-        Me.mnuTable_Split_Below.Text = "mnuTable Split Below"
+        Me.mnuTable_Split_Below.Text = "&Below"
         Me.mnuTable_Split_Below.Name = "mnuTable_Split_Below"
         '
         'ToolStripSeparator6
         '
-        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 6)
         Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
         '
         'mnuTable_Properties
         '
-        Me.mnuTable_Properties.Text = "mnuTable Properties"
+        Me.mnuTable_Properties.Text = "Table &Properties..."
         Me.mnuTable_Properties.Name = "mnuTable_Properties"
         '
         'ToolStripDropDownButton_colour
         '
         Me.ToolStripDropDownButton_colour.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TextColourToolStripMenuItem, Me.TextBackgroundColourToolStripMenuItem})
-        Me.ToolStripDropDownButton_colour.Text = "ToolStripDropDownButton colour"
+        Me.ToolStripDropDownButton_colour.Text = "Colour"
         Me.ToolStripDropDownButton_colour.Name = "ToolStripDropDownButton_colour"
         '
         'TextColourToolStripMenuItem
         '
-        Me.TextColourToolStripMenuItem.Text = "TextColourToolStripMenuItem"
+        Me.TextColourToolStripMenuItem.Text = "Text Colour"
         Me.TextColourToolStripMenuItem.Name = "TextColourToolStripMenuItem"
         '
         'TextBackgroundColourToolStripMenuItem
         '
-        Me.TextBackgroundColourToolStripMenuItem.Text = "TextBackgroundColourToolStripMenuItem"
+        Me.TextBackgroundColourToolStripMenuItem.Text = "Text Background Colour"
         Me.TextBackgroundColourToolStripMenuItem.Name = "TextBackgroundColourToolStripMenuItem"
         '
         'Attachment_list
         '
         Me.Attachment_list.Location = New System.Drawing.Point(122, 12)
-        Me.Attachment_list.Size = New System.Drawing.Size(597, 148)
+        Me.Attachment_list.Size = New System.Drawing.Size(597, 240)
         Me.Attachment_list.Name = "Attachment_list"
         '
         'btn_Remove
         '
-        Me.btn_Remove.Location = New System.Drawing.Point(299, 333)
-        Me.btn_Remove.Size = New System.Drawing.Size(110, 43)
         Me.btn_Remove.Text = "Remove"
         Me.btn_Remove.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_Remove.Location = New System.Drawing.Point(6, 61)
+        Me.btn_Remove.Size = New System.Drawing.Size(110, 43)
         Me.btn_Remove.Name = "btn_Remove"
         '
         'bnt_Attachment
         '
-        Me.bnt_Attachment.Location = New System.Drawing.Point(6, 12)
-        Me.bnt_Attachment.Size = New System.Drawing.Size(110, 43)
         Me.bnt_Attachment.Text = "&Attachment"
         Me.bnt_Attachment.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bnt_Attachment.Location = New System.Drawing.Point(6, 12)
+        Me.bnt_Attachment.Size = New System.Drawing.Size(110, 43)
         Me.bnt_Attachment.Name = "bnt_Attachment"
         '
         'Error_Label
         '
-        Me.Error_Label.Location = New System.Drawing.Point(380, 0)
-        Me.Error_Label.Size = New System.Drawing.Size(624, 54)
-        Me.Error_Label.Text = "Error Label"
+        Me.Error_Label.Location = New System.Drawing.Point(526, 118)
+        Me.Error_Label.Size = New System.Drawing.Size(470, 22)
+        Me.Error_Label.Text = ""
         Me.Error_Label.Name = "Error_Label"
         '
         'Send_Method
         '
-        Me.Send_Method.Location = New System.Drawing.Point(12, 92)
-        Me.Send_Method.Size = New System.Drawing.Size(180, 23)
+        Me.Send_Method.Location = New System.Drawing.Point(120, 117)
+        Me.Send_Method.Size = New System.Drawing.Size(250, 24)
+        Me.Send_Method.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Send_Method.Name = "Send_Method"
         '
         'btn_List
         '
-        Me.btn_List.Location = New System.Drawing.Point(766, 31)
-        Me.btn_List.Size = New System.Drawing.Size(110, 43)
         Me.btn_List.Text = "Lists"
         Me.btn_List.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_List.Location = New System.Drawing.Point(680, 24)
+        Me.btn_List.Size = New System.Drawing.Size(80, 40)
         Me.btn_List.Name = "btn_List"
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator14, Me.ToolStripButton3_Image, Me.mnuTable, Me.mnuTable_Insert, Me.mnuTable_Insert_Table, Me.menuItem21, Me.mnuTable_Insert_ColumnToTheLeft, Me.mnuTable_Insert_ColumnToTheRight, Me.menuItem24, Me.mnuTable_Insert_RowAbove, Me.mnuTable_Insert_RowBelow, Me.mnuTable_Delete, Me.mnuTable_Delete_Table, Me.mnuTable_Delete_Column, Me.mnuTable_Delete_Rows, Me.mnuTable_Delete_Cells, Me.mnuTable_Delete_Cells_shiftLeft, Me.mnuTable_Delete_Cells_entireRow, Me.mnuTable_Delete_Cells_entireColumn, Me.mnuTable_Select, Me.mnuTable_Select_Table, Me.mnuTable_Select_Row, Me.mnuTable_Select_Column, Me.mnuTable_Select_Cell, Me.mnuTable_Split, Me.mnuTable_Split_Above, Me.mnuTable_Split_Below, Me.ToolStripSeparator6, Me.mnuTable_Properties, Me.ToolStripDropDownButton_colour, Me.ToolStripButton_Close, Me.ToolStripSeparator5, Me.ToolStripLabel1, Me.ToolStripSeparator1, Me.ToolStripButton_Load, Me.ToolStripDropDownButton1, Me.ToolStripButton1_tracking, Me.ToolStripSeparator4, Me.ToolStripButton_Queue, Me.ToolStripSeparator2, Me.ToolStripButton_Help, Me.ToolStripSeparator7})
-        Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Close, Me.ToolStripSeparator5, Me.ToolStripLabel1, Me.ToolStripSeparator1, Me.ToolStripDropDownButton1, Me.ToolStripSeparator14, Me.ToolStripButton_Load, Me.ToolStripSeparator4, Me.ToolStripButton1_tracking, Me.ToolStripButton_Queue, Me.ToolStripSeparator2, Me.ToolStripButton_Help, Me.ToolStripSeparator7})
         Me.ToolStrip1.Size = New System.Drawing.Size(1008, 54)
         Me.ToolStrip1.Text = "ToolStrip1"
+        Me.ToolStrip1.Dock = System.Windows.Forms.DockStyle.Top
         Me.ToolStrip1.Name = "ToolStrip1"
         '
         'ToolStripButton_Close
@@ -709,8 +742,7 @@ Partial Class B_Flexible_Email_Control
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.AutoSize = False
-        Me.ToolStripLabel1.Size = New System.Drawing.Size(182, 51)
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Size = New System.Drawing.Size(200, 51)
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
         '
         'ToolStripSeparator1
@@ -736,13 +768,13 @@ Partial Class B_Flexible_Email_Control
         'Create_and_Send
         '
         Me.Create_and_Send.Size = New System.Drawing.Size(308, 22)
-        Me.Create_and_Send.Text = "Send to SMS Queue then Dispatch them"
+        Me.Create_and_Send.Text = "Send to Email Queue then Dispatch them"
         Me.Create_and_Send.Name = "Create_and_Send"
         '
         'Create_only
         '
         Me.Create_only.Size = New System.Drawing.Size(308, 22)
-        Me.Create_only.Text = "Send && Hold in SMS Queue"
+        Me.Create_only.Text = "Send && Hold in Email Queue"
         Me.Create_only.Name = "Create_only"
         '
         'ToolStripButton1_tracking
@@ -789,7 +821,7 @@ Partial Class B_Flexible_Email_Control
         '
         'ToolStripButton_retrieve
         '
-        Me.ToolStripButton_retrieve.Text = "ToolStripButton retrieve"
+        Me.ToolStripButton_retrieve.Text = "&Retrieve"
         Me.ToolStripButton_retrieve.Name = "ToolStripButton_retrieve"
         '
         'ToolStripDropDownButton2
@@ -823,7 +855,7 @@ Partial Class B_Flexible_Email_Control
         'ToolStripDropDown_HyperLink
         '
         Me.ToolStripDropDown_HyperLink.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Create_Hyperlink, Me.Edit_hyperlink, Me.View_HyperLinks})
-        Me.ToolStripDropDown_HyperLink.Text = "ToolStripDropDown HyperLink"
+        Me.ToolStripDropDown_HyperLink.Text = "Hyperlink"
         Me.ToolStripDropDown_HyperLink.Name = "ToolStripDropDown_HyperLink"
         '
         'Create_Hyperlink
@@ -833,12 +865,12 @@ Partial Class B_Flexible_Email_Control
         '
         'Edit_hyperlink
         '
-        Me.Edit_hyperlink.Text = "Edit hyperlink"
+        Me.Edit_hyperlink.Text = "Edit Hyperlink"
         Me.Edit_hyperlink.Name = "Edit_hyperlink"
         '
         'View_HyperLinks
         '
-        Me.View_HyperLinks.Text = "View HyperLinks"
+        Me.View_HyperLinks.Text = "Turn Hyperlink View 'OFF'"
         Me.View_HyperLinks.Name = "View_HyperLinks"
         '
         'EditUserDictionaryToolStripMenuItem
@@ -849,9 +881,9 @@ Partial Class B_Flexible_Email_Control
         '
         'No_Email_address
         '
-        Me.No_Email_address.Location = New System.Drawing.Point(202, 92)
-        Me.No_Email_address.AutoSize = True
-        Me.No_Email_address.Text = "No Email address"
+        Me.No_Email_address.Location = New System.Drawing.Point(490, 78)
+        Me.No_Email_address.Size = New System.Drawing.Size(300, 20)
+        Me.No_Email_address.Text = "Display People with no Email Address"
         Me.No_Email_address.Name = "No_Email_address"
         '
         'ToolStripSeparator7
@@ -861,35 +893,37 @@ Partial Class B_Flexible_Email_Control
         '
         'Email_Letter
         '
-        Me.Email_Letter.Location = New System.Drawing.Point(392, 92)
-        Me.Email_Letter.Size = New System.Drawing.Size(180, 150)
+        Me.Email_Letter.Location = New System.Drawing.Point(122, 296)
+        Me.Email_Letter.Size = New System.Drawing.Size(400, 150)
+        Me.Email_Letter.Enabled = False
         Me.Email_Letter.Name = "Email_Letter"
         '
         'custom_Letter
         '
-        Me.custom_Letter.Location = New System.Drawing.Point(582, 92)
-        Me.custom_Letter.AutoSize = True
-        Me.custom_Letter.Text = "custom Letter"
+        Me.custom_Letter.Location = New System.Drawing.Point(122, 270)
+        Me.custom_Letter.Size = New System.Drawing.Size(300, 22)
+        Me.custom_Letter.Text = "Attach a Letter"
         Me.custom_Letter.Name = "custom_Letter"
         '
         'btn_details_edit
         '
-        Me.btn_details_edit.Location = New System.Drawing.Point(12, 124)
-        Me.btn_details_edit.Size = New System.Drawing.Size(180, 23)
-        Me.btn_details_edit.Text = "btn details edit"
+        Me.btn_details_edit.Location = New System.Drawing.Point(430, 454)
+        Me.btn_details_edit.Size = New System.Drawing.Size(110, 34)
+        Me.btn_details_edit.Text = "Edit"
+        Me.btn_details_edit.Enabled = False
         Me.btn_details_edit.Name = "btn_details_edit"
         '
         'Personal_details
         '
-        Me.Personal_details.Location = New System.Drawing.Point(202, 124)
-        Me.Personal_details.AutoSize = True
-        Me.Personal_details.Text = "Personal details"
+        Me.Personal_details.Location = New System.Drawing.Point(122, 460)
+        Me.Personal_details.Size = New System.Drawing.Size(300, 22)
+        Me.Personal_details.Text = "Attach a Personal Details Report"
         Me.Personal_details.Name = "Personal_details"
         '
         'ToolStripButton_Save
         '
         Me.ToolStripButton_Save.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Tool_Save_Record, Me.Tool_Save_As})
-        Me.ToolStripButton_Save.Text = "ToolStripButton Save"
+        Me.ToolStripButton_Save.Text = "Sa&ve"
         Me.ToolStripButton_Save.Name = "ToolStripButton_Save"
         '
         'Tool_Save_Record
@@ -966,87 +1000,68 @@ Partial Class B_Flexible_Email_Control
         '
         'Visit_Address
         '
-        Me.Visit_Address.Location = New System.Drawing.Point(392, 124)
-        Me.Visit_Address.Size = New System.Drawing.Size(180, 23)
+        Me.Visit_Address.Location = New System.Drawing.Point(590, 25)
+        Me.Visit_Address.Size = New System.Drawing.Size(80, 24)
+        Me.Visit_Address.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Visit_Address.Name = "Visit_Address"
         '
         'Visit_label
         '
-        Me.Visit_label.Location = New System.Drawing.Point(582, 124)
-        Me.Visit_label.AutoSize = True
-        Me.Visit_label.Text = "Visit label"
+        Me.Visit_label.Location = New System.Drawing.Point(490, 26)
+        Me.Visit_label.Size = New System.Drawing.Size(96, 22)
+        Me.Visit_label.Text = "Address"
+        Me.Visit_label.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Visit_label.Name = "Visit_label"
         '
         'Signature_Label
         '
-        Me.Signature_Label.Location = New System.Drawing.Point(12, 156)
-        Me.Signature_Label.AutoSize = True
-        Me.Signature_Label.Text = "Signature Label"
+        Me.Signature_Label.Location = New System.Drawing.Point(380, 118)
+        Me.Signature_Label.Size = New System.Drawing.Size(140, 22)
+        Me.Signature_Label.Text = ""
         Me.Signature_Label.Name = "Signature_Label"
         '
         'ToolStripButton_Signature
         '
-        Me.ToolStripButton_Signature.Text = "ToolStripButton Signature"
+        Me.ToolStripButton_Signature.Text = "Signature"
         Me.ToolStripButton_Signature.Name = "ToolStripButton_Signature"
         '
         'btn_untag
         '
-        Me.btn_untag.Location = New System.Drawing.Point(968, 128)
         Me.btn_untag.Size = New System.Drawing.Size(24, 24)
         Me.btn_untag.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_untag.Text = "btn untag"
+        Me.btn_untag.Location = New System.Drawing.Point(826, 128)
         Me.btn_untag.Name = "btn_untag"
         '
         'btn_tag
         '
-        Me.btn_tag.Location = New System.Drawing.Point(945, 128)
         Me.btn_tag.Size = New System.Drawing.Size(24, 24)
         Me.btn_tag.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_tag.Text = "btn tag"
+        Me.btn_tag.Location = New System.Drawing.Point(800, 128)
         Me.btn_tag.Name = "btn_tag"
         '
         'Duplicate_Email
         '
-        Me.Duplicate_Email.Location = New System.Drawing.Point(202, 156)
-        Me.Duplicate_Email.AutoSize = True
-        Me.Duplicate_Email.Text = "Duplicate Email"
+        Me.Duplicate_Email.Location = New System.Drawing.Point(490, 102)
+        Me.Duplicate_Email.Size = New System.Drawing.Size(200, 20)
+        Me.Duplicate_Email.Text = "Don't load duplicates"
         Me.Duplicate_Email.Name = "Duplicate_Email"
         '
         'ToolStripButton_CC
         '
-        Me.ToolStripButton_CC.Text = "ToolStripButton CC"
+        Me.ToolStripButton_CC.Text = "&CC"
         Me.ToolStripButton_CC.Name = "ToolStripButton_CC"
         '
         'B_Flexible_Email_Control
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 650)
+        Me.ClientSize = New System.Drawing.Size(1008, 690)
         Me.Controls.Add(Me.TabControl)
-        Me.Controls.Add(Me.Hidden_Email)
-        Me.Controls.Add(Me.Email_Priotity)
-        Me.Controls.Add(Me.Email_List)
-        Me.Controls.Add(Me.ReadReceipt)
-        Me.Controls.Add(Me.Subject)
         Me.Controls.Add(Me.Item_list)
-        Me.Controls.Add(Me.Attachment_list)
-        Me.Controls.Add(Me.btn_Remove)
-        Me.Controls.Add(Me.bnt_Attachment)
-        Me.Controls.Add(Me.Send_Method)
-        Me.Controls.Add(Me.No_Email_address)
-        Me.Controls.Add(Me.Email_Letter)
-        Me.Controls.Add(Me.custom_Letter)
-        Me.Controls.Add(Me.btn_details_edit)
-        Me.Controls.Add(Me.Personal_details)
-        Me.Controls.Add(Me.Visit_Address)
-        Me.Controls.Add(Me.Visit_label)
-        Me.Controls.Add(Me.Signature_Label)
-        Me.Controls.Add(Me.Duplicate_Email)
-        Me.Controls.Add(Me.Email_Text)
-        Me.Controls.Add(Me.Email_Button_Bar)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Name = "B_Flexible_Email_Control"
-        Me.Text = "B Flexible Email Control"
+        Me.Tag = "0"
+        Me.Text = "Group Email"
         CType(Me.Email_List, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabControl.ResumeLayout(False)
         Me.TabControl.PerformLayout()

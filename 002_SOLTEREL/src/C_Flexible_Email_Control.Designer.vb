@@ -259,80 +259,94 @@ Partial Class C_Flexible_Email_Control
         Me.TabControl.Controls.Add(Me.TabPage1)
         Me.TabControl.Controls.Add(Me.TabPage2)
         Me.TabControl.Controls.Add(Me.TabPage3)
-        Me.TabControl.Location = New System.Drawing.Point(0, 64)
         Me.TabControl.Multiline = True
-        Me.TabControl.Size = New System.Drawing.Size(940, 553)
+        Me.TabControl.Location = New System.Drawing.Point(0, 82)
+        Me.TabControl.Size = New System.Drawing.Size(940, 537)
+        Me.TabControl.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.TabControl.Name = "TabControl"
         '
         'TabPage1
         '
-        Me.TabPage1.Controls.Add(Me.Label2)
-        Me.TabPage1.Controls.Add(Me.Tag_Amount)
-        Me.TabPage1.Controls.Add(Me.Tag_label)
-        Me.TabPage1.Controls.Add(Me.Label1)
-        Me.TabPage1.Controls.Add(Me.Label3)
-        Me.TabPage1.Controls.Add(Me.Label4)
-        Me.TabPage1.Controls.Add(Me.btn_untag)
-        Me.TabPage1.Controls.Add(Me.btn_tag)
         Me.TabPage1.Location = New System.Drawing.Point(4, 24)
         Me.TabPage1.Size = New System.Drawing.Size(932, 525)
         Me.TabPage1.Text = "Collect"
+        Me.TabPage1.Controls.Add(Me.btn_untag)
+        Me.TabPage1.Controls.Add(Me.btn_tag)
+        Me.TabPage1.Controls.Add(Me.Email_List)
+        Me.TabPage1.Controls.Add(Me.Email_Without)
+        Me.TabPage1.Controls.Add(Me.Label1)
+        Me.TabPage1.Controls.Add(Me.Tag_Amount)
+        Me.TabPage1.Controls.Add(Me.Tag_label)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.UseVisualStyleBackColor = True
         '
         'TabPage2
         '
-        Me.TabPage2.Controls.Add(Me.Error_Label)
-        Me.TabPage2.Controls.Add(Me.ToolStrip3)
         Me.TabPage2.Location = New System.Drawing.Point(4, 24)
         Me.TabPage2.Size = New System.Drawing.Size(932, 525)
-        Me.TabPage2.Text = "Create"
+        Me.TabPage2.Text = "Compose Email"
+        Me.TabPage2.Controls.Add(Me.Email_Text)
+        Me.TabPage2.Controls.Add(Me.Signature_Label)
+        Me.TabPage2.Controls.Add(Me.ReadReceipt)
+        Me.TabPage2.Controls.Add(Me.Email_Priotity)
+        Me.TabPage2.Controls.Add(Me.Label2)
+        Me.TabPage2.Controls.Add(Me.Send_Method)
+        Me.TabPage2.Controls.Add(Me.Label4)
+        Me.TabPage2.Controls.Add(Me.Label3)
+        Me.TabPage2.Controls.Add(Me.Subject)
+        Me.TabPage2.Controls.Add(Me.Error_Label)
+        Me.TabPage2.Controls.Add(Me.Email_Button_Bar)
+        Me.TabPage2.Controls.Add(Me.ToolStrip3)
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(367, 528)
-        Me.Label2.Size = New System.Drawing.Size(132, 20)
-        Me.Label2.Text = "Average Child Age ="
+        Me.Label2.Location = New System.Drawing.Point(526, 90)
+        Me.Label2.Size = New System.Drawing.Size(60, 22)
+        Me.Label2.Text = "Priority"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label2.Name = "Label2"
         '
         'Email_Priotity
         '
-        Me.Email_Priotity.Location = New System.Drawing.Point(12, 60)
-        Me.Email_Priotity.Size = New System.Drawing.Size(180, 23)
+        Me.Email_Priotity.Location = New System.Drawing.Point(590, 89)
+        Me.Email_Priotity.Size = New System.Drawing.Size(100, 24)
+        Me.Email_Priotity.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Email_Priotity.Name = "Email_Priotity"
         '
         'TabPage3
         '
         Me.TabPage3.Location = New System.Drawing.Point(4, 24)
         Me.TabPage3.Size = New System.Drawing.Size(1000, 607)
-        Me.TabPage3.Text = "Edit"
+        Me.TabPage3.Controls.Add(Me.btn_Remove)
+        Me.TabPage3.Controls.Add(Me.Attachment_list)
+        Me.TabPage3.Controls.Add(Me.bnt_Attachment)
+        Me.TabPage3.Text = "Add Attachments"
         Me.TabPage3.Name = "TabPage3"
         Me.TabPage3.UseVisualStyleBackColor = True
         '
         'Tag_Amount
         '
         Me.Tag_Amount.AutoSize = True
-        Me.Tag_Amount.Location = New System.Drawing.Point(835, 8)
         Me.Tag_Amount.Size = New System.Drawing.Size(15, 16)
         Me.Tag_Amount.Text = "0"
+        Me.Tag_Amount.Location = New System.Drawing.Point(835, 8)
         Me.Tag_Amount.Name = "Tag_Amount"
         '
         'Tag_label
         '
         Me.Tag_label.AutoSize = True
-        Me.Tag_label.Location = New System.Drawing.Point(728, 8)
         Me.Tag_label.Size = New System.Drawing.Size(101, 16)
         Me.Tag_label.Text = "Tagged Total ="
+        Me.Tag_label.Location = New System.Drawing.Point(728, 8)
         Me.Tag_label.Name = "Tag_label"
         '
         'ReadReceipt
         '
-        Me.ReadReceipt.Location = New System.Drawing.Point(202, 60)
-        Me.ReadReceipt.AutoSize = True
-        Me.ReadReceipt.Text = "ReadReceipt"
+        Me.ReadReceipt.Location = New System.Drawing.Point(700, 90)
+        Me.ReadReceipt.Size = New System.Drawing.Size(120, 22)
+        Me.ReadReceipt.Text = "Read Receipt"
         Me.ReadReceipt.Name = "ReadReceipt"
         '
         'Email_Button_Bar
@@ -342,43 +356,46 @@ Partial Class C_Flexible_Email_Control
         '
         'Email_Text
         '
-        Me.Email_Text.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Email_Text.Location = New System.Drawing.Point(0, 146)
+        Me.Email_Text.Size = New System.Drawing.Size(932, 360)
+        Me.Email_Text.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Email_Text.Name = "Email_Text"
         '
         'Label1
         '
         Me.Label1.AutoSize = True
         Me.Label1.Location = New System.Drawing.Point(7, 364)
-        Me.Label1.Size = New System.Drawing.Size(181, 16)
-        Me.Label1.Text = "People without Mobile Phone"
+        Me.Label1.Size = New System.Drawing.Size(250, 16)
+        Me.Label1.Text = "People without Email Address"
         Me.Label1.Name = "Label1"
         '
         'Subject
         '
-        Me.Subject.Location = New System.Drawing.Point(392, 60)
-        Me.Subject.Size = New System.Drawing.Size(180, 23)
+        Me.Subject.Location = New System.Drawing.Point(120, 90)
+        Me.Subject.Size = New System.Drawing.Size(400, 22)
         Me.Subject.Name = "Subject"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(367, 548)
-        Me.Label3.Size = New System.Drawing.Size(132, 20)
-        Me.Label3.Text = "Average Adult Age ="
+        Me.Label3.Location = New System.Drawing.Point(6, 90)
+        Me.Label3.Size = New System.Drawing.Size(110, 22)
+        Me.Label3.Text = "Subject"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label3.Name = "Label3"
         '
         'Item_list
         '
-        Me.Item_list.Location = New System.Drawing.Point(74, 10)
-        Me.Item_list.Size = New System.Drawing.Size(181, 34)
+        Me.Item_list.Location = New System.Drawing.Point(68, 3)
+        Me.Item_list.Size = New System.Drawing.Size(155, 49)
+        Me.Item_list.IntegralHeight = False
         Me.Item_list.Name = "Item_list"
         '
         'ToolStrip3
         '
-        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Given, Me.ToolStripButton_Surname, Me.ToolStripSeparator11, Me.ToolStripButton1_Clear, Me.ToolStripButton_retrieve, Me.ToolStripDropDownButton2, Me.ToolStripSeparator3, Me.ToolStripDropDown_HyperLink, Me.ToolStripButton_Save, Me.ToolStripButton_Signature, Me.ToolStripButton_CC})
-        Me.ToolStrip3.Location = New System.Drawing.Point(0, 0)
-        Me.ToolStrip3.Size = New System.Drawing.Size(932, 54)
+        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1_Clear, Me.ToolStripButton_retrieve, Me.ToolStripButton_Save, Me.ToolStripSeparator3, Me.ToolStripButton_Given, Me.ToolStripButton_Surname, Me.ToolStripButton_CC, Me.ToolStripButton_Signature, Me.ToolStripSeparator11, Me.ToolStripButton3_Image, Me.ToolStripDropDown_HyperLink, Me.mnuTable, Me.ToolStripDropDownButton_colour, Me.ToolStripDropDownButton2})
         Me.ToolStrip3.Text = "ToolStrip3"
+        Me.ToolStrip3.Size = New System.Drawing.Size(932, 54)
+        Me.ToolStrip3.Dock = System.Windows.Forms.DockStyle.Top
         Me.ToolStrip3.Name = "ToolStrip3"
         '
         'ToolStripButton_Given
@@ -407,22 +424,24 @@ Partial Class C_Flexible_Email_Control
         '
         'ToolStripButton3_Image
         '
-        Me.ToolStripButton3_Image.Text = "ToolStripButton3 Image"
+        Me.ToolStripButton3_Image.Text = "&Image"
         Me.ToolStripButton3_Image.Name = "ToolStripButton3_Image"
         '
         'mnuTable
         '
-        Me.mnuTable.Text = "mnuTable"
+        Me.mnuTable.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Insert, Me.mnuTable_Delete, Me.mnuTable_Select, Me.mnuTable_Split, Me.ToolStripSeparator6, Me.mnuTable_Properties})
+        Me.mnuTable.Text = "&Table"
         Me.mnuTable.Name = "mnuTable"
         '
         'mnuTable_Insert
         '
-        Me.mnuTable_Insert.Text = "mnuTable Insert"
+        Me.mnuTable_Insert.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Insert_Table, Me.menuItem21, Me.mnuTable_Insert_ColumnToTheLeft, Me.mnuTable_Insert_ColumnToTheRight, Me.menuItem24, Me.mnuTable_Insert_RowAbove, Me.mnuTable_Insert_RowBelow})
+        Me.mnuTable_Insert.Text = "&Insert"
         Me.mnuTable_Insert.Name = "mnuTable_Insert"
         '
         'mnuTable_Insert_Table
         '
-        Me.mnuTable_Insert_Table.Text = "mnuTable Insert Table"
+        Me.mnuTable_Insert_Table.Text = "&Table..."
         Me.mnuTable_Insert_Table.Name = "mnuTable_Insert_Table"
         '
         'menuItem21
@@ -431,12 +450,12 @@ Partial Class C_Flexible_Email_Control
         '
         'mnuTable_Insert_ColumnToTheLeft
         '
-        Me.mnuTable_Insert_ColumnToTheLeft.Text = "mnuTable Insert ColumnToTheLeft"
+        Me.mnuTable_Insert_ColumnToTheLeft.Text = "Column to the &Left"
         Me.mnuTable_Insert_ColumnToTheLeft.Name = "mnuTable_Insert_ColumnToTheLeft"
         '
         'mnuTable_Insert_ColumnToTheRight
         '
-        Me.mnuTable_Insert_ColumnToTheRight.Text = "mnuTable Insert ColumnToTheRight"
+        Me.mnuTable_Insert_ColumnToTheRight.Text = "Column to the &Right"
         Me.mnuTable_Insert_ColumnToTheRight.Name = "mnuTable_Insert_ColumnToTheRight"
         '
         'menuItem24
@@ -445,161 +464,166 @@ Partial Class C_Flexible_Email_Control
         '
         'mnuTable_Insert_RowAbove
         '
-        Me.mnuTable_Insert_RowAbove.Text = "mnuTable Insert RowAbove"
+        Me.mnuTable_Insert_RowAbove.Text = "Row &Above"
         Me.mnuTable_Insert_RowAbove.Name = "mnuTable_Insert_RowAbove"
         '
         'mnuTable_Insert_RowBelow
         '
-        Me.mnuTable_Insert_RowBelow.Text = "mnuTable Insert RowBelow"
+        Me.mnuTable_Insert_RowBelow.Text = "Row &Below"
         Me.mnuTable_Insert_RowBelow.Name = "mnuTable_Insert_RowBelow"
         '
         'mnuTable_Delete
         '
-        Me.mnuTable_Delete.Text = "mnuTable Delete"
+        Me.mnuTable_Delete.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Delete_Table, Me.mnuTable_Delete_Column, Me.mnuTable_Delete_Rows, Me.mnuTable_Delete_Cells})
+        Me.mnuTable_Delete.Text = "&Delete"
         Me.mnuTable_Delete.Name = "mnuTable_Delete"
         '
         'mnuTable_Delete_Table
         '
-        Me.mnuTable_Delete_Table.Text = "mnuTable Delete Table"
+        Me.mnuTable_Delete_Table.Text = "&Table"
         Me.mnuTable_Delete_Table.Name = "mnuTable_Delete_Table"
         '
         'mnuTable_Delete_Column
         '
-        Me.mnuTable_Delete_Column.Text = "mnuTable Delete Column"
+        Me.mnuTable_Delete_Column.Text = "&Columns"
         Me.mnuTable_Delete_Column.Name = "mnuTable_Delete_Column"
         '
         'mnuTable_Delete_Rows
         '
-        Me.mnuTable_Delete_Rows.Text = "mnuTable Delete Rows"
+        Me.mnuTable_Delete_Rows.Text = "&Rows"
         Me.mnuTable_Delete_Rows.Name = "mnuTable_Delete_Rows"
         '
         'mnuTable_Delete_Cells
         '
-        Me.mnuTable_Delete_Cells.Text = "mnuTable Delete Cells"
+        Me.mnuTable_Delete_Cells.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Delete_Cells_shiftLeft, Me.mnuTable_Delete_Cells_entireRow, Me.mnuTable_Delete_Cells_entireColumn})
+        Me.mnuTable_Delete_Cells.Text = "C&ells"
         Me.mnuTable_Delete_Cells.Name = "mnuTable_Delete_Cells"
         '
         'mnuTable_Delete_Cells_shiftLeft
         '
-        Me.mnuTable_Delete_Cells_shiftLeft.Text = "mnuTable Delete Cells shiftLeft"
+        Me.mnuTable_Delete_Cells_shiftLeft.Text = "Shift Cells &Left"
         Me.mnuTable_Delete_Cells_shiftLeft.Name = "mnuTable_Delete_Cells_shiftLeft"
         '
         'mnuTable_Delete_Cells_entireRow
         '
-        Me.mnuTable_Delete_Cells_entireRow.Text = "mnuTable Delete Cells entireRow"
+        Me.mnuTable_Delete_Cells_entireRow.Text = "Delete Entire &Row"
         Me.mnuTable_Delete_Cells_entireRow.Name = "mnuTable_Delete_Cells_entireRow"
         '
         'mnuTable_Delete_Cells_entireColumn
         '
-        Me.mnuTable_Delete_Cells_entireColumn.Text = "mnuTable Delete Cells entireColumn"
+        Me.mnuTable_Delete_Cells_entireColumn.Text = "Delete Entire &Column"
         Me.mnuTable_Delete_Cells_entireColumn.Name = "mnuTable_Delete_Cells_entireColumn"
         '
         'mnuTable_Select
         '
-        Me.mnuTable_Select.Text = "mnuTable Select"
+        Me.mnuTable_Select.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Select_Table, Me.mnuTable_Select_Row, Me.mnuTable_Select_Column, Me.mnuTable_Select_Cell})
+        Me.mnuTable_Select.Text = "&Select"
         Me.mnuTable_Select.Name = "mnuTable_Select"
         '
         'mnuTable_Select_Table
         '
-        Me.mnuTable_Select_Table.Text = "mnuTable Select Table"
+        Me.mnuTable_Select_Table.Text = "&Table"
         Me.mnuTable_Select_Table.Name = "mnuTable_Select_Table"
         '
         'mnuTable_Select_Row
         '
-        Me.mnuTable_Select_Row.Text = "mnuTable Select Row"
+        Me.mnuTable_Select_Row.Text = "&Row"
         Me.mnuTable_Select_Row.Name = "mnuTable_Select_Row"
         '
         'mnuTable_Select_Column
         '
-        Me.mnuTable_Select_Column.Text = "mnuTable Select Column"
+        Me.mnuTable_Select_Column.Text = "&Column"
         Me.mnuTable_Select_Column.Name = "mnuTable_Select_Column"
         '
         'mnuTable_Select_Cell
         '
-        Me.mnuTable_Select_Cell.Text = "mnuTable Select Cell"
+        Me.mnuTable_Select_Cell.Text = "C&ell"
         Me.mnuTable_Select_Cell.Name = "mnuTable_Select_Cell"
         '
         'mnuTable_Split
         '
-        Me.mnuTable_Split.Text = "mnuTable Split"
+        Me.mnuTable_Split.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Split_Above, Me.mnuTable_Split_Below})
+        Me.mnuTable_Split.Text = "S&plit Table"
         Me.mnuTable_Split.Name = "mnuTable_Split"
         '
         'mnuTable_Split_Above
         '
-        Me.mnuTable_Split_Above.Text = "mnuTable Split Above"
+        Me.mnuTable_Split_Above.Text = "&Above"
         Me.mnuTable_Split_Above.Name = "mnuTable_Split_Above"
         '
         'mnuTable_Split_Below
         '
-        Me.mnuTable_Split_Below.Text = "mnuTable Split Below"
+        Me.mnuTable_Split_Below.Text = "&Below"
         Me.mnuTable_Split_Below.Name = "mnuTable_Split_Below"
         '
         'ToolStripSeparator6
         '
-        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 6)
         Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
         '
         'mnuTable_Properties
         '
-        Me.mnuTable_Properties.Text = "mnuTable Properties"
+        Me.mnuTable_Properties.Text = "Table &Properties..."
         Me.mnuTable_Properties.Name = "mnuTable_Properties"
         '
         'ToolStripDropDownButton_colour
         '
         Me.ToolStripDropDownButton_colour.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TextColourToolStripMenuItem, Me.TextBackgroundColourToolStripMenuItem})
-        Me.ToolStripDropDownButton_colour.Text = "ToolStripDropDownButton colour"
+        Me.ToolStripDropDownButton_colour.Text = "Colour"
         Me.ToolStripDropDownButton_colour.Name = "ToolStripDropDownButton_colour"
         '
         'TextColourToolStripMenuItem
         '
-        Me.TextColourToolStripMenuItem.Text = "TextColourToolStripMenuItem"
+        Me.TextColourToolStripMenuItem.Text = "Text Colour"
         Me.TextColourToolStripMenuItem.Name = "TextColourToolStripMenuItem"
         '
         'TextBackgroundColourToolStripMenuItem
         '
-        Me.TextBackgroundColourToolStripMenuItem.Text = "TextBackgroundColourToolStripMenuItem"
+        Me.TextBackgroundColourToolStripMenuItem.Text = "Text Background Colour"
         Me.TextBackgroundColourToolStripMenuItem.Name = "TextBackgroundColourToolStripMenuItem"
         '
         'Attachment_list
         '
         Me.Attachment_list.Location = New System.Drawing.Point(122, 12)
-        Me.Attachment_list.Size = New System.Drawing.Size(597, 148)
+        Me.Attachment_list.Size = New System.Drawing.Size(597, 240)
         Me.Attachment_list.Name = "Attachment_list"
         '
         'btn_Remove
         '
-        Me.btn_Remove.Location = New System.Drawing.Point(299, 333)
-        Me.btn_Remove.Size = New System.Drawing.Size(110, 43)
         Me.btn_Remove.Text = "Remove"
         Me.btn_Remove.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_Remove.Location = New System.Drawing.Point(6, 61)
+        Me.btn_Remove.Size = New System.Drawing.Size(110, 43)
         Me.btn_Remove.Name = "btn_Remove"
         '
         'bnt_Attachment
         '
-        Me.bnt_Attachment.Location = New System.Drawing.Point(6, 12)
-        Me.bnt_Attachment.Size = New System.Drawing.Size(110, 43)
         Me.bnt_Attachment.Text = "&Attachment"
         Me.bnt_Attachment.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bnt_Attachment.Location = New System.Drawing.Point(6, 12)
+        Me.bnt_Attachment.Size = New System.Drawing.Size(110, 43)
         Me.bnt_Attachment.Name = "bnt_Attachment"
         '
         'Error_Label
         '
-        Me.Error_Label.Location = New System.Drawing.Point(379, 0)
-        Me.Error_Label.Size = New System.Drawing.Size(553, 54)
-        Me.Error_Label.Text = "Error Label"
+        Me.Error_Label.Location = New System.Drawing.Point(526, 118)
+        Me.Error_Label.Size = New System.Drawing.Size(400, 22)
+        Me.Error_Label.Text = ""
         Me.Error_Label.Name = "Error_Label"
         '
         'Send_Method
         '
-        Me.Send_Method.Location = New System.Drawing.Point(582, 60)
-        Me.Send_Method.Size = New System.Drawing.Size(180, 23)
+        Me.Send_Method.Location = New System.Drawing.Point(120, 117)
+        Me.Send_Method.Size = New System.Drawing.Size(250, 24)
+        Me.Send_Method.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Send_Method.Name = "Send_Method"
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator14, Me.ToolStripButton3_Image, Me.mnuTable, Me.mnuTable_Insert, Me.mnuTable_Insert_Table, Me.menuItem21, Me.mnuTable_Insert_ColumnToTheLeft, Me.mnuTable_Insert_ColumnToTheRight, Me.menuItem24, Me.mnuTable_Insert_RowAbove, Me.mnuTable_Insert_RowBelow, Me.mnuTable_Delete, Me.mnuTable_Delete_Table, Me.mnuTable_Delete_Column, Me.mnuTable_Delete_Rows, Me.mnuTable_Delete_Cells, Me.mnuTable_Delete_Cells_shiftLeft, Me.mnuTable_Delete_Cells_entireRow, Me.mnuTable_Delete_Cells_entireColumn, Me.mnuTable_Select, Me.mnuTable_Select_Table, Me.mnuTable_Select_Row, Me.mnuTable_Select_Column, Me.mnuTable_Select_Cell, Me.mnuTable_Split, Me.mnuTable_Split_Above, Me.mnuTable_Split_Below, Me.ToolStripSeparator6, Me.mnuTable_Properties, Me.ToolStripDropDownButton_colour, Me.ToolStripButton_Close, Me.ToolStripSeparator5, Me.ToolStripLabel1, Me.ToolStripSeparator1, Me.ToolStripButton_Load, Me.ToolStripDropDownButton1, Me.ToolStripButton1_tracking, Me.ToolStripSeparator4, Me.ToolStripButton_Queue, Me.ToolStripSeparator2, Me.ToolStripButton_Help})
-        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Close, Me.ToolStripSeparator5, Me.ToolStripLabel1, Me.ToolStripSeparator1, Me.ToolStripDropDownButton1, Me.ToolStripSeparator14, Me.ToolStripButton1_tracking, Me.ToolStripButton_Queue, Me.ToolStripSeparator2, Me.ToolStripButton_Help})
         Me.ToolStrip1.Size = New System.Drawing.Size(940, 54)
         Me.ToolStrip1.Text = "ToolStrip1"
+        Me.ToolStrip1.Dock = System.Windows.Forms.DockStyle.Top
         Me.ToolStrip1.Name = "ToolStrip1"
         '
         'ToolStripButton_Close
@@ -617,8 +641,7 @@ Partial Class C_Flexible_Email_Control
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.AutoSize = False
-        Me.ToolStripLabel1.Size = New System.Drawing.Size(182, 51)
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Size = New System.Drawing.Size(200, 51)
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
         '
         'ToolStripSeparator1
@@ -644,13 +667,13 @@ Partial Class C_Flexible_Email_Control
         'Create_and_Send
         '
         Me.Create_and_Send.Size = New System.Drawing.Size(308, 22)
-        Me.Create_and_Send.Text = "Send to SMS Queue then Dispatch them"
+        Me.Create_and_Send.Text = "Send to Email Queue then Dispatch them"
         Me.Create_and_Send.Name = "Create_and_Send"
         '
         'Create_only
         '
         Me.Create_only.Size = New System.Drawing.Size(308, 22)
-        Me.Create_only.Text = "Send && Hold in SMS Queue"
+        Me.Create_only.Text = "Send && Hold in Email Queue"
         Me.Create_only.Name = "Create_only"
         '
         'ToolStripButton1_tracking
@@ -697,7 +720,7 @@ Partial Class C_Flexible_Email_Control
         '
         'ToolStripButton_retrieve
         '
-        Me.ToolStripButton_retrieve.Text = "ToolStripButton retrieve"
+        Me.ToolStripButton_retrieve.Text = "&Retrieve"
         Me.ToolStripButton_retrieve.Name = "ToolStripButton_retrieve"
         '
         'ToolStripDropDownButton2
@@ -731,7 +754,7 @@ Partial Class C_Flexible_Email_Control
         'ToolStripDropDown_HyperLink
         '
         Me.ToolStripDropDown_HyperLink.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Create_Hyperlink, Me.Edit_hyperlink, Me.View_HyperLinks})
-        Me.ToolStripDropDown_HyperLink.Text = "ToolStripDropDown HyperLink"
+        Me.ToolStripDropDown_HyperLink.Text = "Hyperlink"
         Me.ToolStripDropDown_HyperLink.Name = "ToolStripDropDown_HyperLink"
         '
         'Create_Hyperlink
@@ -741,12 +764,12 @@ Partial Class C_Flexible_Email_Control
         '
         'Edit_hyperlink
         '
-        Me.Edit_hyperlink.Text = "Edit hyperlink"
+        Me.Edit_hyperlink.Text = "Edit Hyperlink"
         Me.Edit_hyperlink.Name = "Edit_hyperlink"
         '
         'View_HyperLinks
         '
-        Me.View_HyperLinks.Text = "View HyperLinks"
+        Me.View_HyperLinks.Text = "Turn Hyperlink View 'OFF'"
         Me.View_HyperLinks.Name = "View_HyperLinks"
         '
         'EditUserDictionaryToolStripMenuItem
@@ -758,7 +781,7 @@ Partial Class C_Flexible_Email_Control
         'ToolStripButton_Save
         '
         Me.ToolStripButton_Save.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Tool_Save_Record, Me.Tool_Save_As})
-        Me.ToolStripButton_Save.Text = "ToolStripButton Save"
+        Me.ToolStripButton_Save.Text = "Sa&ve"
         Me.ToolStripButton_Save.Name = "ToolStripButton_Save"
         '
         'Tool_Save_Record
@@ -835,23 +858,31 @@ Partial Class C_Flexible_Email_Control
         '
         'Email_List
         '
-        Me.Email_List.Location = New System.Drawing.Point(12, 84)
         Me.Email_List.ReadOnly = True
-        Me.Email_List.Size = New System.Drawing.Size(827, 242)
+        Me.Email_List.Location = New System.Drawing.Point(8, 30)
+        Me.Email_List.Size = New System.Drawing.Size(916, 327)
+        Me.Email_List.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewCheckBoxColumn2, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.Column2})
+        Me.Email_List.AllowUserToAddRows = False
+        Me.Email_List.AllowUserToDeleteRows = False
+        Me.Email_List.RowHeadersVisible = False
         Me.Email_List.Name = "Email_List"
         '
         'Label4
         '
-        Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(379, 8)
-        Me.Label4.Size = New System.Drawing.Size(114, 16)
-        Me.Label4.Text = "Records To Load"
+        Me.Label4.Location = New System.Drawing.Point(6, 118)
+        Me.Label4.Size = New System.Drawing.Size(110, 22)
+        Me.Label4.Text = "Create Method"
+        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label4.Name = "Label4"
         '
         'Email_Without
         '
-        Me.Email_Without.Location = New System.Drawing.Point(12, 92)
-        Me.Email_Without.Size = New System.Drawing.Size(180, 150)
+        Me.Email_Without.Location = New System.Drawing.Point(7, 383)
+        Me.Email_Without.Size = New System.Drawing.Size(916, 100)
+        Me.Email_Without.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2})
+        Me.Email_Without.AllowUserToAddRows = False
+        Me.Email_Without.AllowUserToDeleteRows = False
+        Me.Email_Without.RowHeadersVisible = False
         Me.Email_Without.Name = "Email_Without"
         '
         'DataGridViewTextBoxColumn1
@@ -870,14 +901,14 @@ Partial Class C_Flexible_Email_Control
         '
         'Signature_Label
         '
-        Me.Signature_Label.Location = New System.Drawing.Point(202, 92)
-        Me.Signature_Label.AutoSize = True
-        Me.Signature_Label.Text = "Signature Label"
+        Me.Signature_Label.Location = New System.Drawing.Point(380, 118)
+        Me.Signature_Label.Size = New System.Drawing.Size(140, 22)
+        Me.Signature_Label.Text = ""
         Me.Signature_Label.Name = "Signature_Label"
         '
         'ToolStripButton_Signature
         '
-        Me.ToolStripButton_Signature.Text = "ToolStripButton Signature"
+        Me.ToolStripButton_Signature.Text = "Signature"
         Me.ToolStripButton_Signature.Name = "ToolStripButton_Signature"
         '
         'DataGridViewCheckBoxColumn2
@@ -902,54 +933,41 @@ Partial Class C_Flexible_Email_Control
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Mobile"
         Me.Column2.ReadOnly = True
         Me.Column2.Width = 500
+        Me.Column2.HeaderText = "Email Address"
         Me.Column2.Name = "Column2"
         '
         'btn_untag
         '
+        Me.btn_untag.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btn_untag.Location = New System.Drawing.Point(900, 3)
         Me.btn_untag.Size = New System.Drawing.Size(24, 24)
-        Me.btn_untag.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_untag.Text = "btn untag"
         Me.btn_untag.Name = "btn_untag"
         '
         'btn_tag
         '
+        Me.btn_tag.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btn_tag.Location = New System.Drawing.Point(877, 3)
         Me.btn_tag.Size = New System.Drawing.Size(24, 24)
-        Me.btn_tag.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_tag.Text = "btn tag"
         Me.btn_tag.Name = "btn_tag"
         '
         'ToolStripButton_CC
         '
-        Me.ToolStripButton_CC.Text = "ToolStripButton CC"
+        Me.ToolStripButton_CC.Text = "&CC"
         Me.ToolStripButton_CC.Name = "ToolStripButton_CC"
         '
         'C_Flexible_Email_Control
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 650)
+        Me.ClientSize = New System.Drawing.Size(940, 619)
         Me.Controls.Add(Me.TabControl)
-        Me.Controls.Add(Me.Email_Priotity)
-        Me.Controls.Add(Me.ReadReceipt)
-        Me.Controls.Add(Me.Subject)
         Me.Controls.Add(Me.Item_list)
-        Me.Controls.Add(Me.Attachment_list)
-        Me.Controls.Add(Me.btn_Remove)
-        Me.Controls.Add(Me.bnt_Attachment)
-        Me.Controls.Add(Me.Send_Method)
-        Me.Controls.Add(Me.Email_List)
-        Me.Controls.Add(Me.Email_Without)
-        Me.Controls.Add(Me.Signature_Label)
-        Me.Controls.Add(Me.Email_Text)
-        Me.Controls.Add(Me.Email_Button_Bar)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Name = "C_Flexible_Email_Control"
-        Me.Text = "C Flexible Email Control"
+        Me.Tag = "0"
+        Me.Text = "Email"
         CType(Me.Email_List, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Email_Without, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabControl.ResumeLayout(False)

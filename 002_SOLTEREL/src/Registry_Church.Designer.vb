@@ -518,7 +518,7 @@ Partial Class Registry_Church
         '
         Me.btn_Commitment.AutoSize = False
         Me.btn_Commitment.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.btn_Commitment.Size = New System.Drawing.Size(94, 51)
+        Me.btn_Commitment.Size = New System.Drawing.Size(100, 51)
         Me.btn_Commitment.Text = "Commitment"
         Me.btn_Commitment.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btn_Commitment.Name = "btn_Commitment"

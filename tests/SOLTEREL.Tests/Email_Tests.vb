@@ -41,6 +41,7 @@ Public Class Email_Tests
             Dim output As String = run.Run(0, "group email")
             Assert.Contains("ROW True|Personal Email|Smith|Mary|mary@church.test", output)
             Assert.Contains("ROW True|Personal Email|Jones|Bob|bob@church.test", output)
+            Assert.Contains("GRID usable", output) ' issue 36: not covered by the tabs
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             output = run.Run(0, "group sms")

@@ -68,6 +68,7 @@ Module Email_Steps
             Return
         End If
         Dim grid = CType(window.Controls.Find(If(TypeOf window Is B_Flexible_Email_Control, "Email_List", "Sms_List"), True).FirstOrDefault(), DataGridView)
+        Say("GRID " & If(Unusable(grid), "usable")) ' issue 36: the people a user ticks can be reached
         For Each row As DataGridViewRow In grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow)
             Say("ROW " & String.Join("|", row.Cells.Cast(Of DataGridViewCell).Take(5).Select(Function(c) c.Value)))
         Next
