@@ -599,4 +599,15 @@ Partial Public Class Link_B_Student_Class_Pickup
             err("Sign In/Out Link 2 Create Link Student on line setup ", ex, ST2, 0)
         End Try
     End Sub
+    ''' <summary>
+    ''' A ticked pickup person lets the link be created again, as Link_C_Pickup_Student's lists do: Student_DB_Change
+    ''' disables Create while no pickup is ticked. ItemCheck comes before CheckedItems changes, so the tick being
+    ''' taken off is left out of the count.
+    ''' </summary>
+    Private Sub Pickup_ItemCheck(sender As Object, e As ItemCheckEventArgs) Handles Pickup_PC.ItemCheck, Pickup_Family_File.ItemCheck, Pickup_Visitor.ItemCheck
+        Dim ticked As Integer = Pickup_PC.CheckedItems.Count + Pickup_Family_File.CheckedItems.Count + Pickup_Visitor.CheckedItems.Count
+        If e.CurrentValue = CheckState.Checked Then ticked -= 1
+        Btn_Create_Link.Enabled = ticked > 0 Or e.NewValue = CheckState.Checked
+    End Sub
+
 End Class

@@ -19,6 +19,7 @@ Public Class Classroom_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.Contains("MESSAGE Please choose a student first before continuing to create a link", output)
+            Assert.DoesNotContain("UNUSABLE", output) ' issue 36: the students, classes and pickups reached on their steps' tabs
             Dim links = run.Query("SELECT p.[Name], c.[Class_G] FROM (([tbl_sign_link_class1] AS l INNER JOIN [tbl_sign_student_online] AS s ON l.[Student_ID] = s.[Student_Id]) INNER JOIN [tbl_people] AS p ON s.[person_id] = p.[Person_ID]) INNER JOIN [tbl_sign_class] AS c ON l.[Class_Id] = c.[Class_id] ORDER BY p.[Name]")
             Assert.Equal({"Mary Juniors", "Tom Seniors"}, links.Select(Function(r) r(0) & " " & r(1)))
             Dim pickups = run.Query("SELECT p.[Name], a.[Name] FROM (([tbl_sign_link_pickup1] AS l INNER JOIN [tbl_sign_student_online] AS s ON l.[Student_ID] = s.[Student_Id]) INNER JOIN [tbl_people] AS p ON s.[person_id] = p.[Person_ID]) INNER JOIN ([tbl_sign_parent_online] AS o INNER JOIN [tbl_people] AS a ON o.[Person_id] = a.[Person_ID]) ON l.[Adult_Id] = o.[Adult_ID] ORDER BY p.[Name]")

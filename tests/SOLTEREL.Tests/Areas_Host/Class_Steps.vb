@@ -35,20 +35,20 @@ Module Class_Steps
     ''' chosen in the lists and linked with Create Link.
     ''' </summary>
     Public Sub Link(form As Link_B_Student_Class_Pickup)
-        Press(form.Btn_Create_Link)
-        form.Department.SelectedIndex = 0
-        For Each line In Input
+        Click_On(form.Btn_Create_Link)
+        Click_On(form.Dont_Exit) ' the window stays open for the next link
+        Choose(form.Department, 0)
+        For Each line In Input ' issue 36: each list reached on its step's tab, as a user reaches it (Use_Steps)
             Dim l = line.Split("|"c)
-            form.Student_DB.SelectedIndex = Pick(form.Student_DB, l(0))
+            Click_On(form.Student_Tab, form.TabPage4)
+            Choose(form.Student_DB, Pick(form.Student_DB, l(0)))
             Pump(2)
-            For i As Integer = 0 To form.Class_Attach.Items.Count - 1
-                form.Class_Attach.SetItemChecked(i, form.Class_Attach.Items(i).ToString() = l(1))
-            Next
-            For i As Integer = 0 To form.Pickup_PC.Items.Count - 1
-                form.Pickup_PC.SetItemChecked(i, form.Pickup_PC.Items(i).ToString().Contains(l(2)))
-            Next
+            Click_On(form.Class_Tab, form.TabPage6)
+            Tick(form.Class_Attach, Function(item) item = l(1))
+            Click_On(form.Pickup_Tab, form.TabPage2)
+            Tick(form.Pickup_PC, Function(item) item.Contains(l(2)))
             Say("LINK " & line)
-            Press(form.Btn_Create_Link)
+            Click_On(form.Btn_Create_Link)
             Pump(2)
         Next
         Say("LINKED " & String.Join("|", form.Link_files.Items.Cast(Of Object)))

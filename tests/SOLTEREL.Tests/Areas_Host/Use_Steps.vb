@@ -73,6 +73,14 @@ Module Use_Steps
         Pump(1)
     End Sub
 
+    ''' <summary>Each line of a checked list ticked where it is wanted, and unticked elsewhere.</summary>
+    Public Sub Tick(list As CheckedListBox, wanted As Func(Of String, Boolean))
+        If Not Usable(list.Name, Unusable(list)) Then Return
+        For i As Integer = 0 To list.Items.Count - 1
+            list.SetItemChecked(i, wanted(list.Items(i).ToString()))
+        Next
+    End Sub
+
     ''' <summary>A tab's header clicked.</summary>
     Public Sub Click_On(tabs As TabControl, page As TabPage)
         If Not Usable(tabs.Name, Unusable(tabs)) Then Return
