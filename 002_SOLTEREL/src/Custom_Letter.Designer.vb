@@ -272,7 +272,7 @@ Partial Class Custom_Letter
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Close, Me.ToolStripSeparator5, Me.ToolStripButton_New, Me.ToolStripButton_open, Me.Save_dropdown_menu, Me.ToolStripSeparator1, Me.ToolStripButton3_Cut, Me.ToolStripButton1_Copy, Me.ToolStripButton_Paste, Me.ToolStripSeparator14, Me.ToolStripDropDownButton_colour, Me.ToolStripButton3_Image, Me.mnuTable, Me.ToolStripDropDownButton2, Me.ToolStripSeparator2, Me.ToolStripButton_object, Me.RemovalFilterToolStripMenuItem, Me.DontPrintIfToolStripMenuItem, Me.ToolStripSeparator6, Me.ToolStripButton_preview, Me.ToolStripButton_page_setup, Me.ToolStripSeparator3, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripButton_Help})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Close, Me.ToolStripSeparator5, Me.ToolStripButton_New, Me.ToolStripButton_open, Me.Save_dropdown_menu, Me.ToolStripSeparator1, Me.ToolStripButton3_Cut, Me.ToolStripButton1_Copy, Me.ToolStripButton_Paste, Me.ToolStripSeparator14, Me.ToolStripDropDownButton_colour, Me.ToolStripButton3_Image, Me.mnuTable, Me.ToolStripDropDownButton2, Me.ToolStripSeparator2, Me.ToolStripButton_object, Me.ToolStripButton_preview, Me.ToolStripButton_page_setup, Me.ToolStripSeparator3, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripButton_Help})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Size = New System.Drawing.Size(1008, 54)
         Me.ToolStrip1.Text = "ToolStrip1"
@@ -280,9 +280,9 @@ Partial Class Custom_Letter
         '
         'ToolStripButton_Close
         '
-        Me.ToolStripButton_Close.AutoSize = False
-        Me.ToolStripButton_Close.Size = New System.Drawing.Size(58, 51)
         Me.ToolStripButton_Close.Text = "&Close"
+        Me.ToolStripButton_Close.AutoSize = False
+        Me.ToolStripButton_Close.Size = New System.Drawing.Size(54, 51)
         Me.ToolStripButton_Close.Name = "ToolStripButton_Close"
         '
         'ToolStripSeparator5
@@ -298,9 +298,9 @@ Partial Class Custom_Letter
         'ToolStripDropDownButton_Toolbox
         '
         Me.ToolStripDropDownButton_Toolbox.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_Family, Me.ToolStripMenuItem_Groups, Me.ToolStripMenuItem_QuickDate, Me.ToolStripSeparator9, Me.ToolStripMenuItem_Scribble, Me.ToolStripSeparator10, Me.ToolStripMenuItem_Manual, Me.ToolStripMenuItem6, Me.ToolStripSeparator12, Me.ToolStripMenuItem_Navigate, Me.ToolStripMenuItem_Exit, Me.ToolStripSeparator17, Me.Context_Search, Me.Context_Colour, Me.Context_Background, Me.ToolStripMenuItem5, Me.ToolStripSeparator15})
-        Me.ToolStripDropDownButton_Toolbox.AutoSize = False
-        Me.ToolStripDropDownButton_Toolbox.Size = New System.Drawing.Size(58, 51)
         Me.ToolStripDropDownButton_Toolbox.Text = "Tool&Box"
+        Me.ToolStripDropDownButton_Toolbox.AutoSize = False
+        Me.ToolStripDropDownButton_Toolbox.Size = New System.Drawing.Size(64, 51)
         Me.ToolStripDropDownButton_Toolbox.Name = "ToolStripDropDownButton_Toolbox"
         '
         'ToolStripMenuItem_Family
@@ -362,9 +362,9 @@ Partial Class Custom_Letter
         '
         'ToolStripButton_Help
         '
-        Me.ToolStripButton_Help.AutoSize = False
-        Me.ToolStripButton_Help.Size = New System.Drawing.Size(58, 51)
         Me.ToolStripButton_Help.Text = "&Help"
+        Me.ToolStripButton_Help.AutoSize = False
+        Me.ToolStripButton_Help.Size = New System.Drawing.Size(50, 51)
         Me.ToolStripButton_Help.Name = "ToolStripButton_Help"
         '
         'MenuStrip1
@@ -433,9 +433,9 @@ Partial Class Custom_Letter
         'ToolStripDropDownButton2
         '
         Me.ToolStripDropDownButton2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Speller_Switch, Me.ToolStripMenuItem2, Me.EditUserDictionaryToolStripMenuItem})
-        Me.ToolStripDropDownButton2.AutoSize = False
-        Me.ToolStripDropDownButton2.Size = New System.Drawing.Size(58, 51)
         Me.ToolStripDropDownButton2.Text = "Spe&ll"
+        Me.ToolStripDropDownButton2.AutoSize = False
+        Me.ToolStripDropDownButton2.Size = New System.Drawing.Size(54, 51)
         Me.ToolStripDropDownButton2.Name = "ToolStripDropDownButton2"
         '
         'Speller_Switch
@@ -460,6 +460,8 @@ Partial Class Custom_Letter
         '
         Me.ToolStripDropDownButton_colour.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TextColourToolStripMenuItem, Me.TextBackgroundColourToolStripMenuItem})
         Me.ToolStripDropDownButton_colour.Text = "Colour"
+        Me.ToolStripDropDownButton_colour.AutoSize = False
+        Me.ToolStripDropDownButton_colour.Size = New System.Drawing.Size(64, 51)
         Me.ToolStripDropDownButton_colour.Name = "ToolStripDropDownButton_colour"
         '
         'TextColourToolStripMenuItem
@@ -475,6 +477,8 @@ Partial Class Custom_Letter
         'ToolStripButton3_Image
         '
         Me.ToolStripButton3_Image.Text = "&Image"
+        Me.ToolStripButton3_Image.AutoSize = False
+        Me.ToolStripButton3_Image.Size = New System.Drawing.Size(54, 51)
         Me.ToolStripButton3_Image.Name = "ToolStripButton3_Image"
         '
         'ToolStripSeparator14
@@ -485,16 +489,22 @@ Partial Class Custom_Letter
         'ToolStripButton3_Cut
         '
         Me.ToolStripButton3_Cut.Text = "Cu&t"
+        Me.ToolStripButton3_Cut.AutoSize = False
+        Me.ToolStripButton3_Cut.Size = New System.Drawing.Size(44, 51)
         Me.ToolStripButton3_Cut.Name = "ToolStripButton3_Cut"
         '
         'ToolStripButton1_Copy
         '
         Me.ToolStripButton1_Copy.Text = "Cop&y"
+        Me.ToolStripButton1_Copy.AutoSize = False
+        Me.ToolStripButton1_Copy.Size = New System.Drawing.Size(48, 51)
         Me.ToolStripButton1_Copy.Name = "ToolStripButton1_Copy"
         '
         'ToolStripButton_Paste
         '
         Me.ToolStripButton_Paste.Text = "P&aste"
+        Me.ToolStripButton_Paste.AutoSize = False
+        Me.ToolStripButton_Paste.Size = New System.Drawing.Size(50, 51)
         Me.ToolStripButton_Paste.Name = "ToolStripButton_Paste"
         '
         'ToolStripSeparator1
@@ -504,16 +514,16 @@ Partial Class Custom_Letter
         '
         'ToolStripButton_New
         '
-        Me.ToolStripButton_New.AutoSize = False
-        Me.ToolStripButton_New.Size = New System.Drawing.Size(58, 51)
         Me.ToolStripButton_New.Text = "&New"
+        Me.ToolStripButton_New.AutoSize = False
+        Me.ToolStripButton_New.Size = New System.Drawing.Size(50, 51)
         Me.ToolStripButton_New.Name = "ToolStripButton_New"
         '
         'ToolStripButton_open
         '
-        Me.ToolStripButton_open.AutoSize = False
-        Me.ToolStripButton_open.Size = New System.Drawing.Size(58, 51)
         Me.ToolStripButton_open.Text = "&Open"
+        Me.ToolStripButton_open.AutoSize = False
+        Me.ToolStripButton_open.Size = New System.Drawing.Size(54, 51)
         Me.ToolStripButton_open.Name = "ToolStripButton_open"
         '
         'ToolStripSeparator2
@@ -523,9 +533,9 @@ Partial Class Custom_Letter
         '
         'ToolStripButton_preview
         '
-        Me.ToolStripButton_preview.AutoSize = False
-        Me.ToolStripButton_preview.Size = New System.Drawing.Size(58, 51)
         Me.ToolStripButton_preview.Text = "&Preview"
+        Me.ToolStripButton_preview.AutoSize = False
+        Me.ToolStripButton_preview.Size = New System.Drawing.Size(64, 51)
         Me.ToolStripButton_preview.Name = "ToolStripButton_preview"
         '
         'Letter_Button_Bar
@@ -556,16 +566,20 @@ Partial Class Custom_Letter
         'ToolStripButton_object
         '
         Me.ToolStripButton_object.Text = "&Objects"
+        Me.ToolStripButton_object.AutoSize = False
+        Me.ToolStripButton_object.Size = New System.Drawing.Size(64, 51)
         Me.ToolStripButton_object.Name = "ToolStripButton_object"
         '
         'ToolStripButton_page_setup
         '
         Me.ToolStripButton_page_setup.Text = "Page &Setup"
+        Me.ToolStripButton_page_setup.AutoSize = False
+        Me.ToolStripButton_page_setup.Size = New System.Drawing.Size(94, 51)
         Me.ToolStripButton_page_setup.Name = "ToolStripButton_page_setup"
         '
         'ContextMenu_Objects
         '
-        Me.ContextMenu_Objects.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContextMenu_Images_Cut, Me.ContextMenu_Images_Copy, Me.ContextMenu_Images_Paste, Me.ContextMenu_Images_FormatImage, Me.FirstSecondAdultNameSurnameToolStripMenuItem, Me.TitlesFirstDecondAdultNameSurnameToolStripMenuItem, Me.TitlesFirstSecondAdultInitialSurnameToolStripMenuItem, Me.FirstAdultToolStripMenuItem, Me.SecondaryAdultTitleToolStripMenuItem, Me.ChildrensNamesToolStripMenuItem, Me.StreetAddressToolStripMenuItem, Me.StreetAddressLine2ToolStripMenuItem, Me.SuburbPostCodeToolStripMenuItem, Me.ToolStripMenuItem4, Me.ToolStripMenuItem3, Me.ToolStripMenuItem1, Me.FamilyToolStripMenuItem, Me.ComputerDateToolStripMenuItem})
+        Me.ContextMenu_Objects.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContextMenu_Images_Cut, Me.ContextMenu_Images_Copy, Me.ContextMenu_Images_Paste, Me.ContextMenu_Images_FormatImage, Me.FirstSecondAdultNameSurnameToolStripMenuItem, Me.TitlesFirstDecondAdultNameSurnameToolStripMenuItem, Me.TitlesFirstSecondAdultInitialSurnameToolStripMenuItem, Me.FirstAdultToolStripMenuItem, Me.SecondaryAdultTitleToolStripMenuItem, Me.ChildrensNamesToolStripMenuItem, Me.StreetAddressToolStripMenuItem, Me.StreetAddressLine2ToolStripMenuItem, Me.SuburbPostCodeToolStripMenuItem, Me.ToolStripMenuItem4, Me.ToolStripMenuItem3, Me.ToolStripMenuItem1, Me.FamilyToolStripMenuItem, Me.ComputerDateToolStripMenuItem, Me.ToolStripSeparator6, Me.RemovalFilterToolStripMenuItem, Me.DontPrintIfToolStripMenuItem})
         '
         'ContextMenu_Images_Cut
         '
@@ -644,7 +658,7 @@ Partial Class Custom_Letter
         '
         'ToolStripSeparator6
         '
-        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 6)
         Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
         '
         'RemovalFilterToolStripMenuItem
@@ -673,6 +687,8 @@ Partial Class Custom_Letter
         '
         Me.mnuTable.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTable_Insert, Me.mnuTable_Delete, Me.mnuTable_Select, Me.mnuTable_Split, Me.mnuTable_Properties})
         Me.mnuTable.Text = "&Table"
+        Me.mnuTable.AutoSize = False
+        Me.mnuTable.Size = New System.Drawing.Size(50, 51)
         Me.mnuTable.Name = "mnuTable"
         '
         'mnuTable_Insert
@@ -846,9 +862,9 @@ Partial Class Custom_Letter
         'Save_dropdown_menu
         '
         Me.Save_dropdown_menu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Custom_Save_Record, Me.Custom_Save_As, Me.ToolStripSeparator18, Me.Context_Cut, Me.Context_Copy, Me.Context_Paste, Me.ToolStripSeparator16, Me.Context_Undo, Me.Context_Redo})
-        Me.Save_dropdown_menu.AutoSize = False
-        Me.Save_dropdown_menu.Size = New System.Drawing.Size(58, 51)
         Me.Save_dropdown_menu.Text = "Sa&ve"
+        Me.Save_dropdown_menu.AutoSize = False
+        Me.Save_dropdown_menu.Size = New System.Drawing.Size(56, 51)
         Me.Save_dropdown_menu.Name = "Save_dropdown_menu"
         '
         'Custom_Save_Record
@@ -954,6 +970,7 @@ Partial Class Custom_Letter
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "Custom_Letter"
+        Me.Tag = "0"
         Me.Text = "Custom Letter"
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()

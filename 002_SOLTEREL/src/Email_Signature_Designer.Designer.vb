@@ -721,6 +721,7 @@ Partial Class Email_Signature_Designer
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "Email_Signature_Designer"
+        Me.Tag = "0"
         Me.Text = "Email Signature Designer"
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()
