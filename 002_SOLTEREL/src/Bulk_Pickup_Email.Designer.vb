@@ -157,9 +157,9 @@ Partial Class Bulk_Pickup_Email
         'ToolStrip1
         '
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Close, Me.ToolStripSeparator5, Me.ToolStripDropDownButton1, Me.ToolStripSeparator4, Me.ToolStripButton1_tracking, Me.ToolStripButton_Signature, Me.ToolStripButton_Queue, Me.ToolStripButton1, Me.ToolStripSeparator2, Me.ToolStripDropDownButton2, Me.ToolStripSeparator7, Me.ToolStripButton_Help, Me.ToolStripButton_CC})
-        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Size = New System.Drawing.Size(956, 54)
         Me.ToolStrip1.Text = "ToolStrip1"
+        Me.ToolStrip1.Dock = System.Windows.Forms.DockStyle.Top
         Me.ToolStrip1.Name = "ToolStrip1"
         '
         'ToolStripButton_Close
@@ -185,13 +185,13 @@ Partial Class Bulk_Pickup_Email
         'Create_and_Send
         '
         Me.Create_and_Send.Size = New System.Drawing.Size(308, 22)
-        Me.Create_and_Send.Text = "Send to SMS Queue then Dispatch them"
+        Me.Create_and_Send.Text = "Send to Email Queue then Dispatch them"
         Me.Create_and_Send.Name = "Create_and_Send"
         '
         'Create_only
         '
         Me.Create_only.Size = New System.Drawing.Size(308, 22)
-        Me.Create_only.Text = "Send && Hold in SMS Queue"
+        Me.Create_only.Text = "Send && Hold in Email Queue"
         Me.Create_only.Name = "Create_only"
         '
         'ToolStripSeparator4
@@ -208,7 +208,7 @@ Partial Class Bulk_Pickup_Email
         '
         'ToolStripButton_Signature
         '
-        Me.ToolStripButton_Signature.Text = "ToolStripButton Signature"
+        Me.ToolStripButton_Signature.Text = "Signature"
         Me.ToolStripButton_Signature.Name = "ToolStripButton_Signature"
         '
         'ToolStripButton_Queue
@@ -270,40 +270,42 @@ Partial Class Bulk_Pickup_Email
         '
         'Email_Button_Bar
         '
-        Me.Email_Button_Bar.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Email_Button_Bar.Dock = System.Windows.Forms.DockStyle.None
+        Me.Email_Button_Bar.Location = New System.Drawing.Point(316, 400)
+        Me.Email_Button_Bar.Size = New System.Drawing.Size(572, 28)
         Me.Email_Button_Bar.Name = "Email_Button_Bar"
         '
         'Email_Text
         '
-        Me.Email_Text.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Email_Text.Location = New System.Drawing.Point(316, 430)
+        Me.Email_Text.Size = New System.Drawing.Size(572, 236)
         Me.Email_Text.Name = "Email_Text"
         '
         'Signature_Label
         '
-        Me.Signature_Label.Location = New System.Drawing.Point(12, 60)
-        Me.Signature_Label.AutoSize = True
-        Me.Signature_Label.Text = "Signature Label"
+        Me.Signature_Label.Location = New System.Drawing.Point(316, 378)
+        Me.Signature_Label.Size = New System.Drawing.Size(572, 20)
+        Me.Signature_Label.Text = ""
         Me.Signature_Label.Name = "Signature_Label"
         '
         'Subject
         '
-        Me.Subject.Location = New System.Drawing.Point(202, 60)
-        Me.Subject.Size = New System.Drawing.Size(180, 23)
+        Me.Subject.Location = New System.Drawing.Point(380, 352)
+        Me.Subject.Size = New System.Drawing.Size(300, 22)
         Me.Subject.Name = "Subject"
         '
         'Label1
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(12, 96)
-        Me.Label1.Size = New System.Drawing.Size(109, 16)
-        Me.Label1.Text = "Groups Selected"
+        Me.Label1.Location = New System.Drawing.Point(316, 354)
+        Me.Label1.Size = New System.Drawing.Size(60, 20)
+        Me.Label1.Text = "Subject"
         Me.Label1.Name = "Label1"
         '
         'ReadReceipt
         '
-        Me.ReadReceipt.Location = New System.Drawing.Point(392, 60)
-        Me.ReadReceipt.AutoSize = True
-        Me.ReadReceipt.Text = "ReadReceipt"
+        Me.ReadReceipt.Location = New System.Drawing.Point(690, 352)
+        Me.ReadReceipt.Size = New System.Drawing.Size(120, 22)
+        Me.ReadReceipt.Text = "Read Receipt"
         Me.ReadReceipt.Name = "ReadReceipt"
         '
         'Timer1
@@ -362,122 +364,118 @@ Partial Class Bulk_Pickup_Email
         '
         'Context_Colour
         '
-        Me.Context_Colour.Text = "Context Colour"
+        Me.Context_Colour.Text = "Text Colour"
         Me.Context_Colour.Name = "Context_Colour"
         '
         'Context_Background
         '
-        Me.Context_Background.Text = "Context Background"
+        Me.Context_Background.Text = "Text Background Colour"
         Me.Context_Background.Name = "Context_Background"
         '
         'Send_Email_Grid
         '
         Me.Send_Email_Grid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewCheckBoxColumn1, Me.Column1, Me.Column2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn1, Me.Column3})
-        Me.Send_Email_Grid.Location = New System.Drawing.Point(582, 60)
-        Me.Send_Email_Grid.Size = New System.Drawing.Size(180, 150)
+        Me.Send_Email_Grid.Location = New System.Drawing.Point(316, 62)
+        Me.Send_Email_Grid.Size = New System.Drawing.Size(572, 250)
         Me.Send_Email_Grid.Name = "Send_Email_Grid"
         '
         'btn_untag
         '
-        Me.btn_untag.Location = New System.Drawing.Point(129, 636)
-        Me.btn_untag.Size = New System.Drawing.Size(110, 43)
-        Me.btn_untag.Text = "Clear All"
         Me.btn_untag.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_untag.Location = New System.Drawing.Point(407, 318)
+        Me.btn_untag.Size = New System.Drawing.Size(85, 28)
+        Me.btn_untag.Text = "Untag All"
         Me.btn_untag.Name = "btn_untag"
         '
         'btn_tag
         '
-        Me.btn_tag.Location = New System.Drawing.Point(15, 636)
-        Me.btn_tag.Size = New System.Drawing.Size(110, 43)
-        Me.btn_tag.Text = "Select All"
         Me.btn_tag.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_tag.Location = New System.Drawing.Point(316, 318)
+        Me.btn_tag.Size = New System.Drawing.Size(85, 28)
+        Me.btn_tag.Text = "Tag All"
         Me.btn_tag.Name = "btn_tag"
         '
         'chk_Duplicates
         '
-        Me.chk_Duplicates.Location = New System.Drawing.Point(12, 92)
-        Me.chk_Duplicates.AutoSize = True
-        Me.chk_Duplicates.Text = "chk Duplicates"
+        Me.chk_Duplicates.Location = New System.Drawing.Point(12, 376)
+        Me.chk_Duplicates.Size = New System.Drawing.Size(292, 22)
+        Me.chk_Duplicates.Text = "Send once to each person"
         Me.chk_Duplicates.Name = "chk_Duplicates"
         '
         'All_Class
         '
-        Me.All_Class.AutoSize = True
         Me.All_Class.Checked = True
-        Me.All_Class.Location = New System.Drawing.Point(12, 12)
-        Me.All_Class.Size = New System.Drawing.Size(194, 20)
-        Me.All_Class.Text = "View All Students in Classes"
+        Me.All_Class.Location = New System.Drawing.Point(12, 92)
+        Me.All_Class.Size = New System.Drawing.Size(200, 22)
+        Me.All_Class.Text = "All Classes"
         Me.All_Class.Name = "All_Class"
         '
         'Class_Active
         '
-        Me.Class_Active.Location = New System.Drawing.Point(10, 83)
-        Me.Class_Active.Size = New System.Drawing.Size(269, 324)
+        Me.Class_Active.Location = New System.Drawing.Point(12, 118)
+        Me.Class_Active.Size = New System.Drawing.Size(292, 200)
         Me.Class_Active.Name = "Class_Active"
         '
         'Tag_label
         '
-        Me.Tag_label.AutoSize = True
         Me.Tag_label.Text = "Tagged Total ="
-        Me.Tag_label.Location = New System.Drawing.Point(202, 92)
+        Me.Tag_label.Location = New System.Drawing.Point(520, 324)
+        Me.Tag_label.Size = New System.Drawing.Size(100, 16)
         Me.Tag_label.Name = "Tag_label"
         '
         'Tag_Amount
         '
-        Me.Tag_Amount.AutoSize = True
-        Me.Tag_Amount.Location = New System.Drawing.Point(186, 706)
-        Me.Tag_Amount.Size = New System.Drawing.Size(15, 16)
         Me.Tag_Amount.Text = "0"
+        Me.Tag_Amount.Location = New System.Drawing.Point(622, 324)
+        Me.Tag_Amount.Size = New System.Drawing.Size(40, 16)
         Me.Tag_Amount.Name = "Tag_Amount"
         '
         'Btn_Pickup_Properties
         '
-        Me.Btn_Pickup_Properties.Location = New System.Drawing.Point(533, 34)
-        Me.Btn_Pickup_Properties.Size = New System.Drawing.Size(33, 33)
         Me.Btn_Pickup_Properties.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Btn_Pickup_Properties.Text = "Btn Pickup Properties"
+        Me.Btn_Pickup_Properties.Location = New System.Drawing.Point(271, 400)
+        Me.Btn_Pickup_Properties.Size = New System.Drawing.Size(33, 33)
         Me.Btn_Pickup_Properties.Name = "Btn_Pickup_Properties"
         '
         'missing_label
         '
-        Me.missing_label.Location = New System.Drawing.Point(392, 92)
-        Me.missing_label.AutoSize = True
-        Me.missing_label.Text = "missing label"
+        Me.missing_label.Location = New System.Drawing.Point(12, 408)
+        Me.missing_label.Size = New System.Drawing.Size(250, 20)
+        Me.missing_label.Text = "Without an email address"
         Me.missing_label.Name = "missing_label"
         '
         'Pickups_Missing
         '
-        Me.Pickups_Missing.Location = New System.Drawing.Point(582, 92)
-        Me.Pickups_Missing.Size = New System.Drawing.Size(180, 150)
+        Me.Pickups_Missing.Location = New System.Drawing.Point(12, 436)
+        Me.Pickups_Missing.Size = New System.Drawing.Size(292, 230)
         Me.Pickups_Missing.Name = "Pickups_Missing"
         '
         'Department
         '
         Me.Department.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.Department.Location = New System.Drawing.Point(10, 43)
-        Me.Department.Size = New System.Drawing.Size(269, 24)
+        Me.Department.Location = New System.Drawing.Point(12, 62)
+        Me.Department.Size = New System.Drawing.Size(292, 24)
         Me.Department.Name = "Department"
         '
         'Label2
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(364, 96)
-        Me.Label2.Size = New System.Drawing.Size(210, 16)
-        Me.Label2.Text = "Groups with people in both groups"
+        Me.Label2.Location = New System.Drawing.Point(12, 326)
+        Me.Label2.Size = New System.Drawing.Size(200, 20)
+        Me.Label2.Text = "Order By.."
         Me.Label2.Name = "Label2"
         '
         'Class_Sort
         '
-        Me.Class_Sort.Location = New System.Drawing.Point(12, 124)
-        Me.Class_Sort.AutoSize = True
-        Me.Class_Sort.Text = "Class Sort"
+        Me.Class_Sort.Location = New System.Drawing.Point(156, 350)
+        Me.Class_Sort.Size = New System.Drawing.Size(140, 22)
+        Me.Class_Sort.Text = "Sort by Class"
         Me.Class_Sort.Name = "Class_Sort"
         '
         'Name_Sort
         '
-        Me.Name_Sort.Location = New System.Drawing.Point(202, 124)
-        Me.Name_Sort.AutoSize = True
-        Me.Name_Sort.Text = "Name Sort"
+        Me.Name_Sort.Location = New System.Drawing.Point(12, 350)
+        Me.Name_Sort.Size = New System.Drawing.Size(140, 22)
+        Me.Name_Sort.Text = "Sort by Name"
         Me.Name_Sort.Name = "Name_Sort"
         '
         'DataGridViewCheckBoxColumn1
@@ -532,31 +530,31 @@ Partial Class Bulk_Pickup_Email
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 650)
-        Me.Controls.Add(Me.Temp_color)
-        Me.Controls.Add(Me.Signature_Label)
-        Me.Controls.Add(Me.Subject)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.ReadReceipt)
-        Me.Controls.Add(Me.Send_Email_Grid)
-        Me.Controls.Add(Me.btn_untag)
-        Me.Controls.Add(Me.btn_tag)
-        Me.Controls.Add(Me.chk_Duplicates)
-        Me.Controls.Add(Me.All_Class)
-        Me.Controls.Add(Me.Class_Active)
-        Me.Controls.Add(Me.Tag_label)
-        Me.Controls.Add(Me.Tag_Amount)
-        Me.Controls.Add(Me.Btn_Pickup_Properties)
-        Me.Controls.Add(Me.missing_label)
-        Me.Controls.Add(Me.Pickups_Missing)
-        Me.Controls.Add(Me.Department)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Class_Sort)
-        Me.Controls.Add(Me.Name_Sort)
+        Me.ClientSize = New System.Drawing.Size(900, 680)
         Me.Controls.Add(Me.Email_Text)
         Me.Controls.Add(Me.Email_Button_Bar)
+        Me.Controls.Add(Me.Signature_Label)
+        Me.Controls.Add(Me.ReadReceipt)
+        Me.Controls.Add(Me.Subject)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Tag_Amount)
+        Me.Controls.Add(Me.Tag_label)
+        Me.Controls.Add(Me.btn_untag)
+        Me.Controls.Add(Me.btn_tag)
+        Me.Controls.Add(Me.Send_Email_Grid)
+        Me.Controls.Add(Me.Pickups_Missing)
+        Me.Controls.Add(Me.Btn_Pickup_Properties)
+        Me.Controls.Add(Me.missing_label)
+        Me.Controls.Add(Me.chk_Duplicates)
+        Me.Controls.Add(Me.Class_Sort)
+        Me.Controls.Add(Me.Name_Sort)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Class_Active)
+        Me.Controls.Add(Me.All_Class)
+        Me.Controls.Add(Me.Department)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Name = "Bulk_Pickup_Email"
+        Me.Tag = "0"
         Me.Text = "Bulk Pickup Email"
         CType(Me.Send_Email_Grid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ToolStrip1.ResumeLayout(False)
