@@ -41,6 +41,7 @@ Public Class Email_Tests
             Dim output As String = run.Run(0, "group email")
             Assert.Contains("ROW True|Personal Email|Smith|Mary|mary@church.test", output)
             Assert.Contains("ROW True|Personal Email|Jones|Bob|bob@church.test", output)
+            Assert.Contains("GRID usable", output) ' issue 36: not covered by the tabs
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             output = run.Run(0, "group sms")
@@ -64,6 +65,9 @@ Public Class Email_Tests
             Assert.Contains("QUEUED Mary Smith <mary@church.test>|Choir news|Dear Mary, see the roster.|roster.txt June roster", output)
             Assert.Contains("QUEUED Bob Jones <bob@church.test>|Choir news|Dear Bob, see the roster.|roster.txt June roster", output)
             Assert.DoesNotContain("ERROR", output)
+            ' Issue 36: the people ticked in the grid, the pages and their boxes worked as a user reaches them.
+            Assert.Contains("GRID usable", output)
+            Assert.DoesNotContain("UNUSABLE", output)
         End Using
     End Sub
 
