@@ -18,7 +18,11 @@ Public Class Settings_Tests
             Dim names = Job_Host_Run.Query(global_file, "SELECT [church1], [church2], [church3] FROM [Church_DB_Names]")
             Assert.Equal({"St Peter", "St Paul", "Church 3"}, names(0).Select(Function(n) CStr(n)))
             Dim mail = Job_Host_Run.Query(global_file, "SELECT [SMTP], [Email_Address], [Your_Name], [Port] FROM [Tbl_Email_Setup]")
-            Assert.Equal({"127.0.0.1", "office@church.test", "Church Office", "25"}, mail(0).Select(Function(n) CStr(n)))
+            Assert.Equal({"127.0.0.1", "office@church.test", "Church Office", "2525"}, mail(0).Select(Function(n) CStr(n)))
+            ' Issue 36: typed through controls a user can reach on the pages the options list shows, and read back when opened again.
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Contains("NAMES St Peter|St Paul|Church 3", output)
+            Assert.Contains("EMAIL 127.0.0.1|2525|office@church.test|Church Office", output)
         End Using
     End Sub
 

@@ -30,7 +30,7 @@ Module Area_Steps
             Case "vision" : Setup_Steps.Vision_Reopen()
             Case "network" : Setup_Steps.Network_Reopen()
             Case "toolbar" : Setup_Steps.Toolbar()
-            Case "global" : Say("CHURCHES " & String.Join("|", Church_Names) & " | " & Global.SOLTEREL.My.MyProject.Forms.MainMenu.Text)
+            Case "global" : Say("CHURCHES " & String.Join("|", Church_Names) & " | " & Global.SOLTEREL.My.MyProject.Forms.MainMenu.Text) : Setup_Steps.Global_Reopen()
             Case "weekly" : Roll_Steps.Weekly(job.Skip(2).ToArray())
             Case "roll setup" : Roll_Steps.Setup_Job(job.Skip(2).ToArray())
             Case "roll again" : Roll_Steps.Roll_Again(job.Skip(2).ToArray())

@@ -74,25 +74,52 @@ Module Setup_Steps
         End While
     End Sub
 
+    Private globals As Integer
+
     ''' <summary>
-    ''' Global Settings: job lines 3 on are the church names typed into Church1, Church2...; an SMTP server is given
-    ''' without the sender's address (the window refuses to close), then the address and name are given and it closes.
+    ''' Global Settings, worked through controls a user can reach (Use_Steps): job lines 3 on are the church names typed
+    ''' into Church1, Church2... on Database Titles; on Email Configuration an SMTP server is given without the sender's
+    ''' address (the window refuses to close), then the port, address and name, and Close. Opened again, it prints the
+    ''' church names and email settings it shows (NAMES, EMAIL) and closes.
     ''' </summary>
     Private Sub Global_Settings(window As Global_setup)
+        globals += 1
         Pump(3)
         Dim names As TextBox() = {window.Church1, window.Church2, window.Church3}
-        For i As Integer = 2 To Job.Length - 1
-            names(i - 2).Text = Job(i)
-        Next
-        window.smtp.Text = "127.0.0.1"
-        window.Btn_Close.PerformClick()
+        Choose(window.Item_list, Page(window, "Database Titles"))
+        If globals = 2 Then Say("NAMES " & String.Join("|", names.Select(Function(n) n.Text)))
+        If globals = 1 Then
+            For i As Integer = 2 To Job.Length - 1
+                Type_In(names(i - 2), Job(i))
+            Next
+        End If
+        Choose(window.Item_list, Page(window, "Email Configuration"))
+        If globals = 2 Then
+            Say("EMAIL " & String.Join("|", {window.smtp.Text, window.Port.Text, window.Email_Address.Text, window.Email_Name.Text}))
+            Click_On(window.Btn_Close)
+            Return
+        End If
+        Type_In(window.smtp, "127.0.0.1")
+        Click_On(window.Btn_Close)
         Pump(3)
         Say("STILL OPEN " & window.Visible)
-        window.Email_Address.Text = "office@church.test"
-        window.Email_Name.Text = "Church Office"
-        window.Port.Text = "25"
-        window.Btn_Close.PerformClick()
+        Type_In(window.Port, "2525")
+        Type_In(window.Email_Address, "office@church.test")
+        Type_In(window.Email_Name, "Church Office")
+        Click_On(window.Btn_Close)
     End Sub
+
+    ''' <summary>The line of the options list that shows the page.</summary>
+    Private Function Page(window As Global_setup, title As String) As Integer
+        Return window.Item_list.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToList().IndexOf(title)
+    End Function
+
+    ''' <summary>Opens Global Settings again from the main menu.</summary>
+    Public Sub Global_Reopen()
+        Main_Menu_Activate_Program(33)
+        Pump(5)
+    End Sub
+
     Private networks As Integer
 
     ''' <summary>
