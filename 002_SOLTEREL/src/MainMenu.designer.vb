@@ -525,21 +525,21 @@ Partial Class MainMenu
         '
         'HelpToolStripMenuItem
         '
-        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem, Me.HelpContentsToolStripMenuItem, Me.HelpIndexToolStripMenuItem, Me.FenviVioManualToolStripMenuItem, Me.AboutFenviVioToolStripMenuItem, Me.Getting_Started_Menu, Me.ToolStripSeparator13, Me.Context_Search3, Me.Context_Colour3, Me.Context_Background3})
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem, Me.HelpContentsToolStripMenuItem, Me.HelpIndexToolStripMenuItem, Me.FenviVioManualToolStripMenuItem, Me.AboutFenviVioToolStripMenuItem, Me.Getting_Started_Menu})
         Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.HelpToolStripMenuItem.Text = "Help"
         Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Exit, Me.ToolStripButton_Manual, Me.ToolStripSeparator4, Me.ToolStripButton_Registration, Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripDropDownButton1, Me.ToolStripSeparator1, Me.ToolStripLabel1, Me.Cloud_DB, Me.ToolStripSeparator7, Me.Context_Undo1, Me.Context_Redo1, Me.Dashboard_btn, Me.Dashboard_separator, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripSeparator5, Me.ToolStripSeparator6, Me.ToolStripSeparator2, Me.ToolStripDropDownButton_Help, Me.ToolStripSeparator14, Me.GettingStartedToolStripMenuItem, Me.Cloud_Syn_Now, Me.ToolStripButton_Update, Me.Venue_Btn, Me.ToolStripSeparator16, Me.ToolStripButton_Tutor})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Exit, Me.ToolStripButton_Manual, Me.ToolStripSeparator4, Me.ToolStripButton_Registration, Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripDropDownButton1, Me.ToolStripSeparator1, Me.ToolStripLabel1, Me.Cloud_DB, Me.Dashboard_btn, Me.Dashboard_separator, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripSeparator5, Me.ToolStripSeparator6, Me.ToolStripSeparator2, Me.ToolStripDropDownButton_Help, Me.ToolStripSeparator14, Me.GettingStartedToolStripMenuItem, Me.Cloud_Syn_Now, Me.ToolStripButton_Update, Me.Venue_Btn, Me.ToolStripSeparator16, Me.ToolStripButton_Tutor})
         Me.ToolStrip1.Text = "ToolStrip1"
         Me.ToolStrip1.Dock = System.Windows.Forms.DockStyle.Top
         Me.ToolStrip1.Name = "ToolStrip1"
         '
         'ToolStripButton_Exit
         '
-        Me.ToolStripButton_Exit.Text = "ToolStripButton Exit"
+        Me.ToolStripButton_Exit.Text = "Exit"
         Me.ToolStripButton_Exit.Name = "ToolStripButton_Exit"
         '
         'ToolStripSeparator3
@@ -549,21 +549,16 @@ Partial Class MainMenu
         '
         'ToolStripButton_Manual
         '
-        Me.ToolStripButton_Manual.AutoSize = False
-        Me.ToolStripButton_Manual.Size = New System.Drawing.Size(50, 51)
-        Me.ToolStripButton_Manual.Text = "Portrait"
+        Me.ToolStripButton_Manual.Text = "Manual"
         Me.ToolStripButton_Manual.Name = "ToolStripButton_Manual"
         '
         'ToolStripSeparator4
         '
-        Me.ToolStripSeparator4.Size = New System.Drawing.Size(6, 54)
         Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
         '
         'ToolStripButton_Registration
         '
-        Me.ToolStripButton_Registration.AutoSize = False
-        Me.ToolStripButton_Registration.Size = New System.Drawing.Size(74, 51)
-        Me.ToolStripButton_Registration.Text = "Library"
+        Me.ToolStripButton_Registration.Text = "Registration"
         Me.ToolStripButton_Registration.Name = "ToolStripButton_Registration"
         '
         'TabControl1
@@ -830,6 +825,7 @@ Partial Class MainMenu
         '
         Me.TextControl.Location = New System.Drawing.Point(8, 40)
         Me.TextControl.Size = New System.Drawing.Size(650, 520)
+        Me.TextControl.ContextMenuStrip = Me.ContextMenu_Clipboard3
         Me.TextControl.Name = "TextControl"
         '
         'ButtonBar1
@@ -1009,6 +1005,7 @@ Partial Class MainMenu
         '
         Me.Email_Text.Location = New System.Drawing.Point(215, 88)
         Me.Email_Text.Size = New System.Drawing.Size(430, 420)
+        Me.Email_Text.ContextMenuStrip = Me.ContextMenu_Clipboard2
         Me.Email_Text.Name = "Email_Text"
         '
         'Subject
@@ -1033,7 +1030,7 @@ Partial Class MainMenu
         '
         'ToolStrip3
         '
-        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator3, Me.ToolStripButton_Given, Me.ToolStripButton_Surname, Me.ToolStripSeparator11, Me.ToolStripButton1_Clear, Me.ToolStripDropDownButton2, Me.ToolStripSeparator8, Me.Context_Search1})
+        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator3, Me.ToolStripButton_Given, Me.ToolStripButton_Surname, Me.ToolStripSeparator11, Me.ToolStripButton1_Clear, Me.ToolStripDropDownButton2})
         Me.ToolStrip3.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip3.Size = New System.Drawing.Size(1000, 54)
         Me.ToolStrip3.Text = "ToolStrip3"
@@ -1107,6 +1104,7 @@ Partial Class MainMenu
         '
         Me.Sms_Text.Location = New System.Drawing.Point(215, 30)
         Me.Sms_Text.Size = New System.Drawing.Size(430, 200)
+        Me.Sms_Text.ContextMenuStrip = Me.ContextMenu_Clipboard1
         Me.Sms_Text.Name = "Sms_Text"
         '
         'ToolStrip2
@@ -1116,15 +1114,12 @@ Partial Class MainMenu
         '
         'ToolStripButton1
         '
-        Me.ToolStripButton1.AutoSize = False
-        Me.ToolStripButton1.Size = New System.Drawing.Size(58, 51)
-        Me.ToolStripButton1.Text = "Birth&Date"
+        Me.ToolStripButton1.Text = "[Given]"
         Me.ToolStripButton1.Name = "ToolStripButton1"
         '
         'ToolStripButton2
         '
-        Me.ToolStripButton2.Size = New System.Drawing.Size(36, 51)
-        Me.ToolStripButton2.Text = "SMS"
+        Me.ToolStripButton2.Text = "[Surname]"
         Me.ToolStripButton2.Name = "ToolStripButton2"
         '
         'ToolStripSeparator11
@@ -1220,19 +1215,17 @@ Partial Class MainMenu
         'ToolStripDropDownButton1
         '
         Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.speller_switch2, Me.spell_options})
-        Me.ToolStripDropDownButton1.AutoSize = False
-        Me.ToolStripDropDownButton1.Size = New System.Drawing.Size(58, 51)
-        Me.ToolStripDropDownButton1.Text = "&Send"
+        Me.ToolStripDropDownButton1.Text = "Spell"
         Me.ToolStripDropDownButton1.Name = "ToolStripDropDownButton1"
         '
         'speller_switch2
         '
-        Me.speller_switch2.Text = "speller switch2"
+        Me.speller_switch2.Text = "Turn Spell Check 'OFF'"
         Me.speller_switch2.Name = "speller_switch2"
         '
         'spell_options
         '
-        Me.spell_options.Text = "spell options"
+        Me.spell_options.Text = "Spell Options"
         Me.spell_options.Name = "spell_options"
         '
         'Spell_Image
@@ -1246,7 +1239,7 @@ Partial Class MainMenu
         '
         'EditUserDictionaryToolStripMenuItem1
         '
-        Me.EditUserDictionaryToolStripMenuItem1.Text = "EditUserDictionaryToolStripMenuItem1"
+        Me.EditUserDictionaryToolStripMenuItem1.Text = "Edit User Dictionary"
         Me.EditUserDictionaryToolStripMenuItem1.Name = "EditUserDictionaryToolStripMenuItem1"
         '
         'Btn_Send_Sms
@@ -1276,7 +1269,6 @@ Partial Class MainMenu
         '
         'ToolStripSeparator1
         '
-        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 54)
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         '
         'AboutFenviVioToolStripMenuItem
@@ -1542,14 +1534,13 @@ Partial Class MainMenu
         '
         'ToolStripLabel1
         '
-        Me.ToolStripLabel1.AutoSize = False
-        Me.ToolStripLabel1.Size = New System.Drawing.Size(182, 51)
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
         '
         'Cloud_DB
         '
-        Me.Cloud_DB.Text = "Cloud DB"
+        Me.Cloud_DB.Text = "Cloud Sync"
+        Me.Cloud_DB.Visible = False
         Me.Cloud_DB.Name = "Cloud_DB"
         '
         'syn_label
@@ -1573,65 +1564,65 @@ Partial Class MainMenu
         '
         'ContextMenu_Clipboard1
         '
-        Me.ContextMenu_Clipboard1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Context_Cut1, Me.Context_Copy1, Me.Context_Paste1})
+        Me.ContextMenu_Clipboard1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Context_Cut1, Me.Context_Copy1, Me.Context_Paste1, Me.ToolStripSeparator7, Me.Context_Undo1, Me.Context_Redo1, Me.ToolStripSeparator8, Me.Context_Search1})
         '
         'Context_Cut1
         '
-        Me.Context_Cut1.Text = "Context Cut1"
+        Me.Context_Cut1.Text = "Cut"
         Me.Context_Cut1.Name = "Context_Cut1"
         '
         'Context_Copy1
         '
-        Me.Context_Copy1.Text = "Context Copy1"
+        Me.Context_Copy1.Text = "Copy"
         Me.Context_Copy1.Name = "Context_Copy1"
         '
         'Context_Paste1
         '
-        Me.Context_Paste1.Text = "Context Paste1"
+        Me.Context_Paste1.Text = "Paste"
         Me.Context_Paste1.Name = "Context_Paste1"
         '
         'ToolStripSeparator7
         '
-        Me.ToolStripSeparator7.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator7.Size = New System.Drawing.Size(6, 6)
         Me.ToolStripSeparator7.Name = "ToolStripSeparator7"
         '
         'Context_Undo1
         '
-        Me.Context_Undo1.Text = "Context Undo1"
+        Me.Context_Undo1.Text = "Undo"
         Me.Context_Undo1.Name = "Context_Undo1"
         '
         'Context_Redo1
         '
-        Me.Context_Redo1.Text = "Context Redo1"
+        Me.Context_Redo1.Text = "Redo"
         Me.Context_Redo1.Name = "Context_Redo1"
         '
         'ToolStripSeparator8
         '
-        Me.ToolStripSeparator8.Size = New System.Drawing.Size(6, 54)
+        Me.ToolStripSeparator8.Size = New System.Drawing.Size(6, 6)
         Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
         '
         'Context_Search1
         '
-        Me.Context_Search1.Text = "Context Search1"
+        Me.Context_Search1.Text = "Search"
         Me.Context_Search1.Name = "Context_Search1"
         '
         'ContextMenu_Clipboard2
         '
-        Me.ContextMenu_Clipboard2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Context_Cut2, Me.Context_Copy2, Me.Context_Paste2})
+        Me.ContextMenu_Clipboard2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Context_Cut2, Me.Context_Copy2, Me.Context_Paste2, Me.ToolStripSeparator9, Me.Context_Undo2, Me.Context_Redo2, Me.ToolStripSeparator10, Me.Context_Search2, Me.Context_Colour2, Me.Context_Background2})
         '
         'Context_Cut2
         '
-        Me.Context_Cut2.Text = "Context Cut2"
+        Me.Context_Cut2.Text = "Cut"
         Me.Context_Cut2.Name = "Context_Cut2"
         '
         'Context_Copy2
         '
-        Me.Context_Copy2.Text = "Context Copy2"
+        Me.Context_Copy2.Text = "Copy"
         Me.Context_Copy2.Name = "Context_Copy2"
         '
         'Context_Paste2
         '
-        Me.Context_Paste2.Text = "Context Paste2"
+        Me.Context_Paste2.Text = "Paste"
         Me.Context_Paste2.Name = "Context_Paste2"
         '
         'ToolStripSeparator9
@@ -1641,12 +1632,12 @@ Partial Class MainMenu
         '
         'Context_Undo2
         '
-        Me.Context_Undo2.Text = "Context Undo2"
+        Me.Context_Undo2.Text = "Undo"
         Me.Context_Undo2.Name = "Context_Undo2"
         '
         'Context_Redo2
         '
-        Me.Context_Redo2.Text = "Context Redo2"
+        Me.Context_Redo2.Text = "Redo"
         Me.Context_Redo2.Name = "Context_Redo2"
         '
         'ToolStripSeparator10
@@ -1656,36 +1647,36 @@ Partial Class MainMenu
         '
         'Context_Search2
         '
-        Me.Context_Search2.Text = "Context Search2"
+        Me.Context_Search2.Text = "Search"
         Me.Context_Search2.Name = "Context_Search2"
         '
         'Context_Colour2
         '
-        Me.Context_Colour2.Text = "Context Colour2"
+        Me.Context_Colour2.Text = "Text Colour"
         Me.Context_Colour2.Name = "Context_Colour2"
         '
         'Context_Background2
         '
-        Me.Context_Background2.Text = "Context Background2"
+        Me.Context_Background2.Text = "Text Background Colour"
         Me.Context_Background2.Name = "Context_Background2"
         '
         'ContextMenu_Clipboard3
         '
-        Me.ContextMenu_Clipboard3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Context_Cut3, Me.Context_Copy3, Me.Context_Paste3})
+        Me.ContextMenu_Clipboard3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Context_Cut3, Me.Context_Copy3, Me.Context_Paste3, Me.ToolStripSeparator12, Me.Context_Undo3, Me.Context_Redo3, Me.ToolStripSeparator13, Me.Context_Search3, Me.Context_Colour3, Me.Context_Background3})
         '
         'Context_Cut3
         '
-        Me.Context_Cut3.Text = "Context Cut3"
+        Me.Context_Cut3.Text = "Cut"
         Me.Context_Cut3.Name = "Context_Cut3"
         '
         'Context_Copy3
         '
-        Me.Context_Copy3.Text = "Context Copy3"
+        Me.Context_Copy3.Text = "Copy"
         Me.Context_Copy3.Name = "Context_Copy3"
         '
         'Context_Paste3
         '
-        Me.Context_Paste3.Text = "Context Paste3"
+        Me.Context_Paste3.Text = "Paste"
         Me.Context_Paste3.Name = "Context_Paste3"
         '
         'ToolStripSeparator12
@@ -1695,12 +1686,12 @@ Partial Class MainMenu
         '
         'Context_Undo3
         '
-        Me.Context_Undo3.Text = "Context Undo3"
+        Me.Context_Undo3.Text = "Undo"
         Me.Context_Undo3.Name = "Context_Undo3"
         '
         'Context_Redo3
         '
-        Me.Context_Redo3.Text = "Context Redo3"
+        Me.Context_Redo3.Text = "Redo"
         Me.Context_Redo3.Name = "Context_Redo3"
         '
         'ToolStripSeparator13
@@ -1710,17 +1701,17 @@ Partial Class MainMenu
         '
         'Context_Search3
         '
-        Me.Context_Search3.Text = "Context Search3"
+        Me.Context_Search3.Text = "Search"
         Me.Context_Search3.Name = "Context_Search3"
         '
         'Context_Colour3
         '
-        Me.Context_Colour3.Text = "Context Colour3"
+        Me.Context_Colour3.Text = "Text Colour"
         Me.Context_Colour3.Name = "Context_Colour3"
         '
         'Context_Background3
         '
-        Me.Context_Background3.Text = "Context Background3"
+        Me.Context_Background3.Text = "Text Background Colour"
         Me.Context_Background3.Name = "Context_Background3"
         '
         'Display_Full_Name
@@ -1739,7 +1730,7 @@ Partial Class MainMenu
         '
         'Dashboard_btn
         '
-        Me.Dashboard_btn.Text = "Dashboard btn"
+        Me.Dashboard_btn.Text = "Dashboard"
         Me.Dashboard_btn.Name = "Dashboard_btn"
         '
         'Dashboard_separator
@@ -1748,9 +1739,7 @@ Partial Class MainMenu
         '
         'ToolStripDropDownButton_Toolbox
         '
-        Me.ToolStripDropDownButton_Toolbox.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator9, Me.Context_Undo2, Me.Context_Redo2, Me.ToolStripSeparator10, Me.Context_Search2, Me.Context_Colour2, Me.Context_Background2, Me.ToolStripSeparator12, Me.Context_Undo3, Me.Context_Redo3, Me.ToolStripMenuItem_Family, Me.ToolStripMenuItem_Groups, Me.ToolStripMenuItem_QuickDate, Me.ToolStripMenuItem_Scribble, Me.ToolStripMenuItem_Manual, Me.ToolStripMenuItem_Navigate, Me.ToolStripMenuItem_Exit, Me.ToolStripMenuItem4, Me.ToolStripSeparator17, Me.ToolStripMenuItem5, Me.Drop_Tool_About, Me.ToolStripMenuItem6})
-        Me.ToolStripDropDownButton_Toolbox.AutoSize = False
-        Me.ToolStripDropDownButton_Toolbox.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripDropDownButton_Toolbox.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_Family, Me.ToolStripMenuItem_Groups, Me.ToolStripMenuItem_QuickDate, Me.ToolStripMenuItem_Scribble, Me.ToolStripMenuItem_Manual, Me.ToolStripMenuItem_Navigate, Me.ToolStripMenuItem_Exit, Me.ToolStripMenuItem4, Me.ToolStripSeparator17, Me.ToolStripMenuItem5, Me.Drop_Tool_About, Me.ToolStripMenuItem6})
         Me.ToolStripDropDownButton_Toolbox.Text = "Tool&Box"
         Me.ToolStripDropDownButton_Toolbox.Name = "ToolStripDropDownButton_Toolbox"
         '
@@ -1774,7 +1763,6 @@ Partial Class MainMenu
         '
         'ToolStripSeparator5
         '
-        Me.ToolStripSeparator5.Size = New System.Drawing.Size(6, 54)
         Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
         '
         'ToolStripMenuItem_Scribble
@@ -1785,7 +1773,6 @@ Partial Class MainMenu
         '
         'ToolStripSeparator6
         '
-        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 54)
         Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
         '
         'ToolStripMenuItem_Manual
@@ -1796,7 +1783,6 @@ Partial Class MainMenu
         '
         'ToolStripSeparator2
         '
-        Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 54)
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
         '
         'ToolStripMenuItem_Navigate
@@ -1830,32 +1816,32 @@ Partial Class MainMenu
         'ToolStripDropDownButton_Help
         '
         Me.ToolStripDropDownButton_Help.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Btn_Help_File, Me.Btn_Help_Remote})
-        Me.ToolStripDropDownButton_Help.Text = "ToolStripDropDownButton Help"
+        Me.ToolStripDropDownButton_Help.Text = "Help"
         Me.ToolStripDropDownButton_Help.Name = "ToolStripDropDownButton_Help"
         '
         'Btn_Help_File
         '
-        Me.Btn_Help_File.Text = "Btn Help File"
+        Me.Btn_Help_File.Text = "Help on this Window"
         Me.Btn_Help_File.Name = "Btn_Help_File"
         '
         'Btn_Help_Remote
         '
-        Me.Btn_Help_Remote.Text = "Btn Help Remote"
+        Me.Btn_Help_Remote.Text = "Remote Connection"
         Me.Btn_Help_Remote.Name = "Btn_Help_Remote"
         '
         'ToolStripSeparator14
         '
-        Me.ToolStripSeparator14.Size = New System.Drawing.Size(6, 54)
         Me.ToolStripSeparator14.Name = "ToolStripSeparator14"
         '
         'GettingStartedToolStripMenuItem
         '
-        Me.GettingStartedToolStripMenuItem.Text = "GettingStartedToolStripMenuItem"
+        Me.GettingStartedToolStripMenuItem.Text = "Getting Started"
         Me.GettingStartedToolStripMenuItem.Name = "GettingStartedToolStripMenuItem"
         '
         'Cloud_Syn_Now
         '
-        Me.Cloud_Syn_Now.Text = "Cloud Syn Now"
+        Me.Cloud_Syn_Now.Text = "Sync Now"
+        Me.Cloud_Syn_Now.Visible = False
         Me.Cloud_Syn_Now.Name = "Cloud_Syn_Now"
         '
         'ToolStripButton_Update
@@ -1883,7 +1869,7 @@ Partial Class MainMenu
         '
         'Venue_Btn
         '
-        Me.Venue_Btn.Text = "Venue Btn"
+        Me.Venue_Btn.Text = "Venues"
         Me.Venue_Btn.Name = "Venue_Btn"
         '
         'ToolStripSeparator16
@@ -1905,7 +1891,7 @@ Partial Class MainMenu
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Size = New System.Drawing.Size(225, 22)
-        Me.ToolStripMenuItem5.Text = "Student / Class / Pickup Link"
+        Me.ToolStripMenuItem5.Text = "Pastoral Care Web Site"
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
         '
         'Drop_Tool_About
@@ -1916,7 +1902,7 @@ Partial Class MainMenu
         '
         'ToolStripButton_Tutor
         '
-        Me.ToolStripButton_Tutor.Text = "ToolStripButton Tutor"
+        Me.ToolStripButton_Tutor.Text = "Tutor"
         Me.ToolStripButton_Tutor.Name = "ToolStripButton_Tutor"
         '
         'ToolStripMenuItem6
