@@ -4,7 +4,7 @@ Public Class DB_Convert
         ' Marks the dialog as cancelled; DB_to_convert is not set.
         pass1 = 1
 
-        Dispose()
+        Close()
 
     End Sub
     Private Sub btn_convert_Click(sender As Object, e As EventArgs) Handles btn_convert.Click
@@ -12,7 +12,7 @@ Public Class DB_Convert
         ' Gives 1 to 7 for a selection, 0 if nothing is selected.
         DB_to_convert = Church_Load.SelectedIndex + 1
 
-        Dispose()
+        Close()
 
     End Sub
     Public Sub New()
@@ -50,4 +50,7 @@ Public Class DB_Convert
 
     End Sub
 
+    Private Sub DB_Convert_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dispose()
+    End Sub
 End Class

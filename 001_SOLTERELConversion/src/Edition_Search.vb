@@ -12,8 +12,8 @@ Public Class Edition_Search
         Do Until ending_time < timer()
             Application.DoEvents()
         Loop
-        ' Disposing closes the window once the wait ends.
-        MyBase.Dispose()
+        ' Closing ends the dialog once the wait ends.
+        MyBase.Close()
     End Sub
 
     Private Sub Edition_Search_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed

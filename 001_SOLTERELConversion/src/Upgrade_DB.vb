@@ -506,7 +506,7 @@ Public Class Upgrade_DB
             End If
 
 
-            Dispose()
+            Close()
         Catch ex As Exception
             ' The stack trace is added to the message that Put_Back_old_DB shows before it ends
             ' the program.
@@ -1032,8 +1032,8 @@ Public Class Upgrade_DB
             ' Loaded stops the conversion from starting a second time if Shown is raised again.
             If Loaded = 0 Then
                 Loaded = -1
-                ' Queued, so that it runs once ShowDialog's loop is going: upgrade_now ends with Dispose, and Mono raises
-                ' Shown before that loop starts and then fails on the disposed form.
+                ' Queued, so that it runs once ShowDialog's loop is going: upgrade_now ends with Close, which FormClosed's Dispose
+                ' follows, and Mono raises Shown before that loop starts and then fails on the disposed form.
                 BeginInvoke(New MethodInvoker(AddressOf upgrade_now))
             End If
         Catch ex As Exception

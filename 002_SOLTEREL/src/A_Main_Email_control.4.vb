@@ -350,7 +350,7 @@ Partial Public Class A_Main_Email_control
             Email_Lists.ShowDialog()
 
             ' pass1 = 1 means a list was chosen. Only then are the grid and checkbox references
-            ' taken back and the dialog disposed.
+            ' taken back; the dialog is disposed either way.
             If pass1 = 1 Then
                 Text = "Email List Loaded: " + PassA
                 Email_List = Datagridview_Global
@@ -376,8 +376,8 @@ Partial Public Class A_Main_Email_control
                 by_pass_reset = -1
                 ToolStripButton_Load_Click(sender, Dummy)
                 by_pass_reset = 0
-                Email_Lists.Dispose()
             End If
+            Email_Lists.Dispose()
 
         Catch ex As Exception
             Dim strResume As String = ""

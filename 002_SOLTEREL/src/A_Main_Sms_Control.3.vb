@@ -49,11 +49,8 @@ Partial Public Class A_Main_Sms_Control
                 ToolStripButton_Load_Click(sender, Dummy)
                 by_pass_reset = 0
 
-                ' The dialog is disposed only after a list was loaded; a cancelled dialog is left
-                ' as it is.
-                Sms_Lists.Dispose()
-
             End If
+            Sms_Lists.Dispose()
         Catch ex As Exception
             Dim proc As String = ""
             err("SMS List Launch", ex, proc, 0)

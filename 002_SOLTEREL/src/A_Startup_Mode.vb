@@ -10,14 +10,14 @@ Public Class A_Startup_Mode
         CursorBusy()
         ' DoEvents lets the busy cursor show before the form is disposed.
         System.Windows.Forms.Application.DoEvents()
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
     Private Sub btn_purchased_Click(sender As System.Object, e As System.EventArgs) Handles btn_purchased.Click
 
         pass1 = 2
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

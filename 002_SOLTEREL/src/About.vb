@@ -58,17 +58,17 @@ Public Class About
         On Error Resume Next
         If unload_window = True Then
             If Server_Session_active = True Then
-                Me.Dispose() 'close me if a windows xp hidden server then do not fade on unloading
+                Me.Close() 'close me if a windows xp hidden server then do not fade on unloading
             Else
                 If Windows_XP_Active = True Then
-                    Me.Dispose() 'close me if a windows xp hidden server then do not fade on unloading
+                    Me.Close() 'close me if a windows xp hidden server then do not fade on unloading
                 Else
                     ' At 0.05 per 17 ms tick, a full fade-out takes 20 ticks, about 340 ms.
                     Me.Opacity -= 0.05
                     ' With transitions disabled, the window closes on the first tick after Close,
                     ' without fading.
-                    If Disable_splash_transition = False Then Timer1.Interval = 17.0 Else Me.Dispose() 'close me if the no fade system is set or windows xp is active ,  reduce the number the better the fade process
-                    If Me.Opacity <= 0.0 Then Me.Dispose() 'close me
+                    If Disable_splash_transition = False Then Timer1.Interval = 17.0 Else Me.Close() 'close me if the no fade system is set or windows xp is active ,  reduce the number the better the fade process
+                    If Me.Opacity <= 0.0 Then Me.Close() 'close me
                 End If
             End If
         Else
@@ -89,6 +89,9 @@ Public Class About
     End Sub
     Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
 
+    End Sub
+    Private Sub About_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dispose()
     End Sub
 End Class
 Module A_Useful_Info

@@ -81,7 +81,7 @@ Public Class Analysing_and_Fix_Issues
         CursorFree()
 
         ' The form closes itself once both passes are finished.
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

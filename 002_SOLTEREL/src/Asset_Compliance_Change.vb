@@ -16,7 +16,7 @@ Public Class Asset_Compliance_Change
 
     Private Sub Btn_Cancel_Click(sender As Object, e As EventArgs) Handles Btn_Cancel.Click
         Startup_Shutdown.pass1 = 1 ' reset, using 0 as an allocator if selected to apply them, any other number is negative
-        Dispose()
+        Close()
     End Sub
     Private Sub btn_Ok_Click(sender As Object, e As EventArgs) Handles btn_Ok.Click
         Try
@@ -26,11 +26,11 @@ Public Class Asset_Compliance_Change
             ' The count shown comes from pass3, which must already be set by the caller.
             If MsgBox("Please confirm you wish to change " & Startup_Shutdown.pass3 & " Asset items Compliance Dates to " & Startup_Shutdown.PassA, MsgBoxStyle.Critical + MsgBoxStyle.YesNo, Startup_Shutdown.Pc) = MsgBoxResult.No Then Exit Sub
             Startup_Shutdown.pass1 = 0
-            Dispose()
+            Close()
         Catch ex As Exception
             ' On error the dialog closes with pass1 left as it was.
             Error_Control.err("Asset Add New Compliance Date", ex, "", 0)
-            Dispose()
+            Close()
         End Try
     End Sub
 

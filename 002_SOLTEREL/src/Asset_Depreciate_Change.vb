@@ -17,7 +17,7 @@ Public Class Asset_Depreciate_Change
     End Sub
     Private Sub Btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Cancel.Click
         pass1 = 1
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btn_Ok_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Ok.Click
@@ -65,11 +65,11 @@ Public Class Asset_Depreciate_Change
 
             ' The caller reads pass1: 0 means the values were accepted and 1 means Cancel.
             pass1 = 0
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
             ' An empty acquisition age makes CInt throw, which ends up here and closes the dialog.
             Call err("Asset Depreciate", ex, "", 0)
-            Me.Dispose() : Exit Sub
+            Me.Close() : Exit Sub
         End Try
     End Sub
 

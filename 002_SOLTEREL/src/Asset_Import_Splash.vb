@@ -20,14 +20,12 @@ Public Class Asset_Import_Splash
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' -1 tells the caller the import was cancelled; Continue sets 0.
         pass1 = -1
-        'Free up any resources
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btn_continue_Click(sender As Object, e As EventArgs) Handles btn_continue.Click
         pass1 = 0
-        'Free up any resources
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 

@@ -35,7 +35,7 @@ Public Class Asset_New_Item
     Private Sub Btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Cancel.Click
         ' pass1 = 1 tells the caller the dialog was cancelled; OK sets it to 0.
         pass1 = 1
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btn_Ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Ok.Click
@@ -111,12 +111,12 @@ Public Class Asset_New_Item
             End If
             PassA = A_Item
             pass1 = 0
-            Me.Dispose()
+            Me.Close()
 
         Catch ex As Exception
 
             err("Asset Add New Item", ex)
-            Me.Dispose()
+            Me.Close()
 
         End Try
     End Sub

@@ -268,7 +268,7 @@ Public Class Asset_PreFlight_StockTake
                 End If
             End If
             pass1 = 0
-            Hide()
+            Close()
             Exit Sub
 
         Catch ex As Exception
@@ -280,7 +280,7 @@ Public Class Asset_PreFlight_StockTake
     Private Sub btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Cancel.Click
         pass1 = -1
 
-        Hide()
+        Close()
     End Sub
 
     Private Sub Load_Borrow_Return_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
@@ -289,6 +289,7 @@ Public Class Asset_PreFlight_StockTake
         ' settings file.
         loaded = -1
         pass17 = 0
+        unloading = 0 ' Process and Cancel close the form: shown again, the radio buttons save the choice again
         Asset_Pre_Tag_Active = 0
 
     End Sub

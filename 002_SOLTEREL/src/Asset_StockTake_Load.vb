@@ -303,8 +303,7 @@ Public Class Asset_StockTake_Load
 
             ' pass1 is 0 when the filters were accepted and -1 after Cancel.
             pass1 = 0
-            ' Hidden rather than closed, so FormClosing does not run here.
-            Me.Hide()
+            Me.Close()
             Asset_Stocktake.ShowDialog()
         Catch ex As Exception
             err_text = ""
@@ -314,11 +313,12 @@ Public Class Asset_StockTake_Load
 
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         pass1 = -1
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub Load_Borrow_Return_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         loaded = -1
+        unloading = 0 ' Process and Cancel close the form: shown again, the radio buttons save the choice again
     End Sub
 
     Private Sub Btn_help_Click(sender As Object, e As EventArgs) Handles Btn_help.Click

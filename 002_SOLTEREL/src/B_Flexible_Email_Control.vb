@@ -808,7 +808,7 @@ Public Class B_Flexible_Email_Control
             Else
                 MsgBox("No emails available from the family file", vbInformation, Pc)
                 exit_program = -1
-                MyBase.Dispose()
+                MyBase.Close()
             End If
 
         Catch ex As Exception
@@ -1926,8 +1926,8 @@ Public Class B_Flexible_Email_Control
                 ToolStripButton_Load_Click(sender, Dummy)
                 by_pass_reset = 0
 
-                Email_Lists.Dispose()
             End If
+            Email_Lists.Dispose()
             Exit Sub
 
         Catch ex As Exception

@@ -317,8 +317,8 @@ Partial Public Class B_Flexible_Sms_Control
                 by_pass_reset = 0
 
 
-                Sms_Lists.Dispose()
             End If
+            Sms_Lists.Dispose()
 
         Catch ex As Exception
             Dim er As String

@@ -5,12 +5,12 @@
 Public Class B_Registration_Option
     Private Sub Btn_Create_Click(sender As Object, e As EventArgs) Handles Btn_Create.Click
         pass1 = 1
-        MyBase.Dispose() ' Free resources etc.
+        MyBase.Close() ' Free resources etc.
     End Sub
 
     Private Sub btn_existing_Click(sender As Object, e As EventArgs) Handles btn_existing.Click
         pass1 = 2
-        MyBase.Dispose() ' Free resources etc.
+        MyBase.Close() ' Free resources etc.
     End Sub
 
     Private Sub Registration_Option_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
@@ -34,7 +34,7 @@ Public Class B_Registration_Option
 
     Private Sub btn_Return_Click_1(sender As Object, e As EventArgs) Handles btn_Return.Click
         pass1 = 3
-        MyBase.Dispose() ' Free resources etc.
+        MyBase.Close() ' Free resources etc.
 
     End Sub
 End Class

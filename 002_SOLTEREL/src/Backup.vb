@@ -407,7 +407,7 @@ Public Class Backup
                 PassA = Upload_Error_Report_Only_file
                 Backup_Upload_Progress.ShowDialog()
                 clean_upload()
-                Me.Dispose()
+                Me.Close()
                 CursorFree()
             Else
                 clean_upload()

@@ -18,7 +18,7 @@ Public Class C_Flexible_Sms_Create
 
 
     Private Sub Email_Send_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 
     Public Sub New()
@@ -223,7 +223,7 @@ Public Class C_Flexible_Sms_Create
                 Application.DoEvents()
             Loop
 
-            Me.Dispose()
+            Me.Close()
 
             CursorFree()
 
@@ -231,7 +231,7 @@ Public Class C_Flexible_Sms_Create
 
             Dim Err_msg As String = ""
             err("C SMS send window shown", Exception_err, Err_msg, 0)
-            Me.Dispose()
+            Me.Close()
 
         End Try
 

@@ -7,7 +7,7 @@ Imports System.windows.forms
 Public Class C_New_Registration_Message
     Private Sub btn_Return_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Return.Click
         pass1 = 3
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub New_Registration_Message_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Disposing here also covers a close that does not come through either button.
@@ -27,6 +27,6 @@ Public Class C_New_Registration_Message
 
     Private Sub btn_continue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_continue.Click
         pass1 = 1
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

@@ -21,7 +21,7 @@ Public Class ChildSafe_Documents_Zip
     End Sub
 
     Private Sub CarePlus_Documents_Zip_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 
     Public Sub New()
@@ -81,7 +81,7 @@ Public Class ChildSafe_Documents_Zip
             Catch ex As Exception
                 CursorFree()
                 MsgBox("The program was unable to make the zip file" & Carriage_R_D & "The following is the error message received" & Carriage_R_D & ex.Message, MsgBoxStyle.Information, Pc)
-                Dispose()
+                Close()
                 Exit Sub
             End Try
 
@@ -92,12 +92,12 @@ Public Class ChildSafe_Documents_Zip
             Application.DoEvents()
 
             MsgBox("Child Safe Documents Backup Completed", MsgBoxStyle.Information, Pc)
-            Dispose()
+            Close()
 
         Catch ex As Exception
             Dim User_message As String = ""
             err("Child Safe Backup Documents", ex, User_message, 0)        'Disk Full, Network Down, CD_Dvd read only so do not process any error message.
-            Dispose()
+            Close()
         End Try
 
     End Sub
@@ -127,13 +127,13 @@ Public Class ChildSafe_Documents_Zip
             Application.DoEvents()
 
             MsgBox("Child Safe Documents Restore Completed", MsgBoxStyle.Information, Pc)
-            Dispose()
+            Close()
 
 
         Catch ex As Exception
             Dim User_message As String = ""
             err("Child Safe Restore Documents", ex, User_message, 0)       'Disk Full, Network Down.
-            Dispose()
+            Close()
         End Try
 
 

@@ -75,7 +75,7 @@ Public Class ChildSafe_Password
             If attempts = 4 Then
                 pass = MsgBox("Only four attempts with a password are allowed to enter Child Safe", MsgBoxStyle.Information, Pc)
                 passwrd.Text = ""
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
             attempts = attempts + 1
@@ -85,7 +85,7 @@ Public Class ChildSafe_Password
         End If
 
         pass1 = -1
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
@@ -125,18 +125,21 @@ Public Class ChildSafe_Password
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub CarePlus_Password_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         If Users.Items.Count = 0 Then
             MsgBox("Currently no Passwords have been configured for Child Safe in the Child Safe setup area." & Carriage_R_D & "Please return to the Main Menu, then choose the Setup option and enter the Child Safe setup area to add a password." & Carriage_R_D & "Because of the sensitive nature of the material stored in the Child Safe program a further level of security is required.", MsgBoxStyle.Information, Pc)
-            Me.Dispose()
+            Me.Close()
             Exit Sub
         End If
     End Sub
 
     Private Sub passwrd_TextChanged(sender As Object, e As EventArgs) Handles passwrd.TextChanged
 
+    End Sub
+    Private Sub ChildSafe_Password_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 End Class

@@ -58,7 +58,7 @@ Public Class Cloud_DB_To_Load
     Private Sub btn_Process_Click(sender As Object, e As EventArgs) Handles btn_Process.Click
         Cloud_church_name = ListDesc(Church_Load, -1)
         Cloud_church_pos = ListItemD(Church_Load, -1)
-        Dispose()
+        Close()
     End Sub
 
     Private Sub Church_Load_DoubleClick(sender As Object, e As EventArgs) Handles Church_Load.DoubleClick

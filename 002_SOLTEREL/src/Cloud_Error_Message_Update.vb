@@ -56,9 +56,9 @@ Public Class Cloud_Error_Message_Update
             If Disable_splash_transition = 0 Then
                 Timer1.Interval = 17
             Else
-                Me.Dispose()
+                Me.Close()
             End If
-            If Me.Opacity <= 0 Then Me.Dispose()
+            If Me.Opacity <= 0 Then Me.Close()
         Else
             ' The fade-in only runs with transitions on, and the timer stops once the form is
             ' fully opaque.

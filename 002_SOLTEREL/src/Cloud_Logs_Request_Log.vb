@@ -19,7 +19,7 @@ Public Class Cloud_Logs_Request_Log
         If IO.File.Exists(Drop_Box_Upload_folder & Cloud_User_ID & "_Request.Inf") = True Then
             IO.File.Delete(Drop_Box_Upload_folder & Cloud_User_ID & "_Request.Inf")
         End If
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
     Sub New()
 
@@ -96,10 +96,10 @@ Public Class Cloud_Logs_Request_Log
             If pass3 = -1 Then
                 pass1 = -1
             End If
-            Dispose()
+            Close()
         Catch ex As Exception
             Cloud_message_Active = 0
-            Dispose()
+            Close()
         End Try
     End Sub
 

@@ -5,12 +5,12 @@ Public Class Cloud_Message
 
     Private Sub Btn_Close_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Close.Click
         pass1 = False
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         pass1 = True
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Cloud_Message_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

@@ -197,12 +197,12 @@ Public Class Cloud_Option
                 Me.Timer1.Interval = 17
             Else
                 ' With the transition disabled, the form closes on the first tick without fading.
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
 
             If Me.Opacity <= 0 Then
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
 

@@ -3,7 +3,7 @@ Public Class Cloud_Setup_Assistant
     Dim Dropbox_install As Integer
 
     Private Sub Setup_Wizard_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        MyBase.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 
     Private Sub Cloud_Setup_Assistant_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
@@ -142,7 +142,7 @@ Public Class Cloud_Setup_Assistant
             Exit Sub
         End If
         If pass1 = -1 Then
-            MyBase.Dispose()
+            MyBase.Close()
         End If
     End Sub
 

@@ -32,6 +32,6 @@ Public Class Common_Edit_Date
     ''' </summary>
     Private Sub Btn_Cancel_Click(sender As Object, e As EventArgs) Handles Btn_Cancel.Click
         pass1 = True
-        Dispose()
+        Close()
     End Sub
 End Class

@@ -20,10 +20,10 @@ Public Class Custom_Alignment
     End Sub
 
     Private Sub Alignment_Click(sender As Object, e As EventArgs) Handles Alignment.Click
-        ' pass1 gets the value stored with the clicked entry. The picker then disposes itself at
+        ' pass1 gets the value stored with the clicked entry. The picker then closes itself at
         ' once.
         pass1 = ListItemD(Alignment, Alignment.SelectedIndex)
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Alignment_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Alignment.SelectedIndexChanged

@@ -38,7 +38,7 @@ Public Class Custom_Alignment2
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         ' The form has no control box, so Cancel and OK are the only ways out.
         pass1 = 0
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Alignment_DoubleClick(sender As Object, e As EventArgs) Handles Alignment.DoubleClick
@@ -48,7 +48,7 @@ Public Class Custom_Alignment2
         Else
             pass1 = ListItemD(Alignment, Extra.SelectedIndex)
         End If
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>
@@ -78,7 +78,7 @@ Public Class Custom_Alignment2
         Else
             pass1 = ListItemD(Extra, Extra.SelectedIndex)
         End If
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Extra_GotFocus(sender As Object, e As EventArgs) Handles Extra.GotFocus
@@ -87,5 +87,8 @@ Public Class Custom_Alignment2
 
     Private Sub Extra_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Extra.SelectedIndexChanged
 
+    End Sub
+    Private Sub Custom_Alignment2_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dispose()
     End Sub
 End Class

@@ -214,7 +214,7 @@ Public Class Custom_Letter_Preview
     End Sub
 
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btn_help_Click(sender As Object, e As EventArgs) Handles btn_help.Click

@@ -13,7 +13,7 @@ Public Class D_Registration_Serial
 
     Private Sub btn_Return_Click(sender As Object, e As EventArgs) Handles btn_Return.Click
         pass1 = 3
-        MyBase.Dispose() ' Free resources etc.
+        MyBase.Close() ' Free resources etc.
     End Sub
 
     Private Sub btn_continue_Click(sender As Object, e As EventArgs) Handles btn_continue.Click
@@ -46,13 +46,13 @@ Public Class D_Registration_Serial
             ' clears it.
             If UCase(Left1(Serial_Number, 1)) = "A" Then Salvation_Army_Edition = True ' checks if special edition
 
-            ' disposes and begins processing
+            ' closes and begins processing
             pass1 = 1
-            MyBase.Dispose() ' Free resources etc.
+            MyBase.Close() ' Free resources etc.
 
         Catch ex As Exception
             Err("Registration Serial", ex, "", 0)
-            MyBase.Dispose() ' Free resources etc.
+            MyBase.Close() ' Free resources etc.
         End Try
     End Sub
 

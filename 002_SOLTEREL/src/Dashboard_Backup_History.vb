@@ -60,7 +60,7 @@ Public Class Dashboard_Backup_History
     End Sub
 
     Private Sub btn_close_Click(sender As Object, e As EventArgs) Handles btn_close.Click
-        Dispose()
+        Close()
 
     End Sub
 

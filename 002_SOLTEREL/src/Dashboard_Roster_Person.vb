@@ -14,11 +14,11 @@ Public Class Dashboard_Roster_Person
     Dim analysis_person_id As Integer
 
     ''' <summary>
-    ''' The form is hidden, not closed, so the same instance keeps its filled lists. With ControlBox
+    ''' Closing the dialog leaves the form undisposed, so the same instance keeps its filled lists. With ControlBox
     ''' off, this button is the only way out.
     ''' </summary>
     Private Sub btn_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_button.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub Dashboard_Roster_Day_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -113,7 +113,7 @@ Public Class Date_Filter_Smartphone
     Private Sub Date_Filter_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         If dont_adjust = True Then
             dont_adjust = 0
-            Me.Hide()
+            Me.Close()
 
             Exit Sub
         End If

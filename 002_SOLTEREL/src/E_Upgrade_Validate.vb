@@ -6,7 +6,7 @@ Public Class E_Upgrade_Validate
     Private Sub btn_Return_Click(sender As System.Object, e As System.EventArgs) Handles btn_Return.Click
 
         pass1 = 3
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
@@ -76,7 +76,7 @@ Public Class E_Upgrade_Validate
                 "The registration process will now continue", MsgBoxStyle.Information, Pc)
                 ' pass1 = 1 lets registration continue; Back sets 3 instead.
                 pass1 = 1
-                Me.Dispose()
+                Me.Close()
             Else
                 MsgBox("The Path you have provided is not the path to the data folders of a previous edition of Pastoral Care. " & _
                 "This registration process cannot continue until a previous legal edition is validated", MsgBoxStyle.Information, Pc)

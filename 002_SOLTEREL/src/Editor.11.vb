@@ -61,10 +61,10 @@ Partial Public Class Editor
                 ' pass1 -1 means the pre-fill dialog was accepted and its data should be loaded.
                 If pass1 = -1 Then
                     Load_Pre_New_Data()
-                    Editor_Pre_fill.Dispose()
                 Else
                     People_Editor_Buttons(0)
                 End If
+                Editor_Pre_fill.Dispose()
             End If
 
             Turn_Toolbar_On()

@@ -18,12 +18,12 @@ Public Class Editor_Import_Splash
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Cancel reports -1 to the caller through the shared Startup_Shutdown.pass1 field.
         Startup_Shutdown.pass1 = -1
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btn_continue_Click(sender As Object, e As EventArgs) Handles btn_continue.Click
         ' Continue reports 0 through the same field, so callers distinguish the choices.
         Startup_Shutdown.pass1 = 0
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

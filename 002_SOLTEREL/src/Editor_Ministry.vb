@@ -18,7 +18,7 @@ Public Class Editor_Ministry
         ' pass1 returns the choice: 1 for active (checked by default), 2 for potential. The
         ' control box is hidden, so OK is the shown way out.
         If active.Checked Then pass1 = 1 Else pass1 = 2
-        Dispose()
+        Close()
 
     End Sub
 End Class

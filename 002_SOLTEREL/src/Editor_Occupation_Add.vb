@@ -16,7 +16,7 @@ Public Class Editor_Occupation_Add
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         pass1 = 1
-        Dispose()
+        Close()
     End Sub
 
     Private Sub btn_Ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Ok.Click
@@ -61,10 +61,10 @@ Public Class Editor_Occupation_Add
 
             ' 0 means OK and 1 means cancel; the error path below leaves pass1 unchanged.
             pass1 = 0
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
             err("Editor occupation add window", ex, "", 0)
-            Me.Dispose()
+            Me.Close()
         End Try
 
 

@@ -1,7 +1,7 @@
 Public Class Editor_PIN_View
 
     Private Sub Editor_PIN_View_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
 
     End Sub
 
@@ -32,7 +32,7 @@ Public Class Editor_PIN_View
 
         Catch ex As Exception
             err("Editor Pin View window", ex, "", 0)
-            Me.Dispose()
+            Me.Close()
         End Try
     End Sub
 

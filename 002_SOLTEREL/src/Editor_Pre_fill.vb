@@ -2,8 +2,8 @@ Imports System.Data.OleDb
 ''' <summary>
 ''' Dialog that collects a surname, adult and child given names with per-person details, and the
 ''' family address and contacts. Each name row carries its person id, position number and detail
-''' array. Add only hides the form with pass1 = -1, so its controls stay available; Cancel disposes
-''' it.
+''' array. Add and Cancel close the form, Add with pass1 = -1; its caller reads its controls and
+''' then disposes it.
 ''' </summary>
 Public Class Editor_Pre_fill
     ''' <summary>
@@ -56,7 +56,7 @@ Public Class Editor_Pre_fill
 
     Private Sub btn_Skip_Click(sender As Object, e As EventArgs) Handles btn_Skip.Click
         ' This path leaves pass1 as it was; only Add sets -1.
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
@@ -314,11 +314,11 @@ Public Class Editor_Pre_fill
         ' Unsaved edits for the person on screen are stored first, or they would be lost.
         If change = -1 Then Update_Individual(0)
 
-        ' pass1 = -1 marks the pre fill as accepted. Hide keeps the form and its data alive,
-        ' unlike Cancel, which disposes it.
+        ' pass1 = -1 marks the pre fill as accepted. Closing a dialog keeps the form and its data
+        ' alive until the caller disposes it.
         pass1 = -1
 
-        Me.Hide()
+        Me.Close()
     End Sub
 
 

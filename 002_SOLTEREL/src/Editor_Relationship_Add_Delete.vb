@@ -161,7 +161,7 @@ Public Class Editor_Relationship_Add_Delete
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Available_Members_DoubleClick(sender As Object, e As EventArgs) Handles Available_Members.DoubleClick
@@ -263,7 +263,7 @@ Public Class Editor_Relationship_Add_Delete
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         change = 0 ' the user has elected to cancel and return to the previous relationship information
         pass1 = 0
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btn_up_Click(sender As Object, e As EventArgs) Handles btn_up.Click

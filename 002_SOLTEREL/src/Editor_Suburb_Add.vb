@@ -22,7 +22,7 @@ Public Class Editor_Suburb_Add
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' The caller reads pass1 = 1 as cancelled; PassA and PassB are not set here.
         Startup_Shutdown.pass1 = 1 ' cancel modal
-        Me.Dispose() ' cancel function
+        Me.Close() ' cancel function
     End Sub
 
     Private Sub btn_Ok_Click(sender As Object, e As EventArgs) Handles btn_Ok.Click
@@ -67,7 +67,7 @@ Public Class Editor_Suburb_Add
             PassA = temp1
             PassB = temp2
             pass1 = 0 ' clear modal on current/this form
-            Me.Dispose() 'then close
+            Me.Close() 'then close
         Catch ex As Exception
             err("Editor add suburb btn_ok", ex, "", 0)
         End Try

@@ -146,9 +146,9 @@ Public Class Email_CC_Control
                 End If
             Next
 
-            ' The form is hidden, not closed, so the caller can still read the shared table.
+            ' Closing the dialog leaves the form undisposed, so the caller can still read the shared table.
             ' Disposing the form empties it.
-            Hide()
+            Close()
         Catch ex As Exception
             Dim pass As String = ""
             err("Add CC list", ex, pass, 0)

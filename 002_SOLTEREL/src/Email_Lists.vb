@@ -39,7 +39,7 @@ Public Class Email_Lists
     End Sub
     Private Sub Btn_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Close.Click
         'This closes this form
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Btn_load_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_load.Click
@@ -61,9 +61,9 @@ Public Class Email_Lists
             Get_list_ID = Get_ID
             pass1 = 1
 
-            ' The form is hidden, not disposed, so a caller can still reach it after a list is
+            ' Closing the dialog leaves the form undisposed, so a caller can still reach it after a list is
             ' loaded.
-            Me.Hide()
+            Me.Close()
 
         Catch ex As Exception
             Call err("Email list load list", ex, "", 0)

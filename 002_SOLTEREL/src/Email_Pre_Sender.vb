@@ -60,7 +60,7 @@ Public Class Email_Pre_Sender
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         ' Pass1 = -1 tells the caller the send was cancelled. Continue never sets Pass1.
         Pass1 = -1
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Sender_Name_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Sender_Name.SelectedIndexChanged

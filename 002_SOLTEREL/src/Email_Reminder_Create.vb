@@ -312,7 +312,7 @@ exit_point9:
         Catch ex As Exception
             Error_Information = ""
             err("Roster Reminder Email send window shown", ex, Error_Information, 0)
-            Me.Dispose()
+            Me.Close()
         End Try
 
     End Sub

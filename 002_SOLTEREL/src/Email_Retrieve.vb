@@ -25,7 +25,7 @@ Public Class Email_Retrieve
 
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         pass1 = -1
-        Dispose()
+        Close()
     End Sub
 
     Private Sub btn_Retrieve_Click(sender As Object, e As EventArgs) Handles btn_Retrieve.Click
@@ -36,7 +36,7 @@ Public Class Email_Retrieve
         End If
         pass1 = 0
         PassA = Available_Records.SelectedItem.ToString
-        Dispose()
+        Close()
     End Sub
 
     Private Sub Available_Records_DoubleClick(sender As Object, e As EventArgs) Handles Available_Records.DoubleClick

@@ -33,7 +33,7 @@ Public Class Email_Roster_Create
     Dim Roster_Name As String
     Dim Cancel_Email As Integer
     Private Sub Email_Send_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
     Public Sub New()
         Common_Scaling.Scale_Mode_Auto_Set(Me)
@@ -331,13 +331,13 @@ Public Class Email_Roster_Create
             Do While T_Date_Str_Tracking >= timer
                 Application.DoEvents()
             Loop
-            Me.Dispose()
+            Me.Close()
             CursorFree()
         Catch ex As Exception
             Dim myFile As String = ""
             err("Roster Reminder Email send window shown", ex, myFile, 0)
 
-            Me.Dispose()
+            Me.Close()
         End Try
     End Sub
     ''' <summary>

@@ -69,8 +69,8 @@ Public Class email_Tracking_Control
 
 		Tracking_Datagridview_Global = email_tracking                                                                                       'Declare for printing
 
-		' Hide rather than Close keeps the form and its grid alive for printing and reuse.
-		Me.Hide()                                         'Unload this screen
+		' Closing the dialog leaves the form and its grid undisposed for printing and reuse.
+		Me.Close()                                         'Unload this screen
 	End Sub
 
     Private Sub email_tracking_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles email_tracking.CellContentClick

@@ -21,6 +21,6 @@ Public Class Error_Full
     End Sub
 
     Private Sub btn_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_close.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

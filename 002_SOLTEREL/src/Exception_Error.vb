@@ -53,7 +53,7 @@ Public Class Exception_Error
 
     Private Sub btn_continue_Click(sender As Object, e As EventArgs) Handles btn_continue.Click
         pass1 = -1
-        Dispose()
+        Close()
     End Sub
 
     Private Sub btn_exit_Click(sender As Object, e As EventArgs) Handles btn_exit.Click
@@ -72,7 +72,7 @@ Public Class Exception_Error
         Package_Up_Class_Portraits()
         Package_Up_Asset_Portraits()
 
-        Dispose()
+        Close()
     End Sub
 
     Private Sub btn_report_Click(sender As Object, e As EventArgs) Handles btn_report.Click

@@ -9,11 +9,11 @@ Public Class Exit_Message
             If Disable_splash_transition = 0 Then
                 Timer1.Interval = 17
             Else
-                Me.Dispose()
+                Me.Close()
             End If
 
             If Opacity <= 0.0 Then
-                Me.Dispose()
+                Me.Close()
             End If
         Else
             If Disable_splash_transition = 0 Then

@@ -36,7 +36,7 @@ Public Class Export_Communicator_progress
 
     Private Sub Export_Communicator_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Disposing on close releases the form, so each export needs a new instance.
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 
     Private Sub Export_Communicator_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -186,14 +186,14 @@ Public Class Export_Communicator_progress
             End If
             ' The form is disposed on both the normal and the error path, so it is used for one
             ' export only and then closed.
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
             Dim strValue As String
             strValue = ""
             ' Errors are reported and swallowed, so the owner form gets no exception from this
             ' window.
             Call err("Export Communicator shown window", ex, strValue, 0)
-            Me.Dispose()
+            Me.Close()
         End Try
     End Sub
     Private Sub Zip_up_file()

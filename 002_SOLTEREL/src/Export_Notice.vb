@@ -17,13 +17,13 @@ Public Class Export_Notice
 
                 If Len(Text_Notes.Text) > 0 Then Text_Notes.Save(filespec1, TXTextControl.StreamType.InternalFormat)
             End If
-            Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
 
         Catch ex As Exception
             Dim strMessage As String = ""
 
             Error_Control.err("Export Notice editor save", ex, strMessage, 0)
-            Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
         End Try
     End Sub
     Private Sub Scribble_Pad_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
@@ -69,7 +69,7 @@ Public Class Export_Notice
             Dim strMessage As String = ""
 
             Error_Control.err("Export Notice editor load", ex, strMessage, 0)
-            Dispose()
+            Close()
         End Try
     End Sub
     Private Sub Scribble_Pad_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown

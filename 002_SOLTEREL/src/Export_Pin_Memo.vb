@@ -24,12 +24,12 @@ Public Class Export_Pin_Memo
                 End If
             End If
             '
-            Me.Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
         Catch ex As Exception
             ' The form is still disposed on a failed save, so the window always closes and unsaved
             ' edits are lost.
             Call Error_Control.err("Export Memo save", ex, "", 0)
-            Me.Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
         End Try
     End Sub
 
@@ -73,8 +73,8 @@ Public Class Export_Pin_Memo
             change = 0
         Catch ex As Exception
             Call Error_Control.err("Export Memo load", ex, "", 0)
-            ' A failed load disposes the form rather than showing it half set up.
-            Me.Dispose()
+            ' A failed load closes the form rather than showing it half set up.
+            Me.Close()
         End Try
     End Sub
 

@@ -4,7 +4,7 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class F_Church_Name
     Private Sub btn_Return_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Return.Click
         pass1 = 3
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub Church_Name_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
@@ -43,11 +43,11 @@ Partial Public Class F_Church_Name
 
             save_church_details(cs1)
             pass1 = 1
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
             ' On failure the form still closes, and pass1 keeps whatever value it had before.
             err("Registration Saving Church Name", ex, "", 0)
-            Me.Dispose() 'closes and exits
+            Me.Close() 'closes and exits
         End Try
     End Sub
 
@@ -225,7 +225,7 @@ Partial Public Class F_Church_Name
         key_cd_serial = Serial_Number
         key_key = x2
         Engraved_Name = Trim(AA)
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub c_name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c_name.TextChanged

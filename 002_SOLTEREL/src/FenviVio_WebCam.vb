@@ -196,14 +196,14 @@ Public Class FenviVio_WebCam
         End Try
         ' -1 reports an accepted capture; Btn_Close sets 0.
         pass1 = -1
-        ' A running camera is kept by hiding the form so it can be shown again. Otherwise the form
-        ' is disposed, which runs CameraStop through the Disposed handler.
+        ' A running camera is kept by closing the form undisposed so it can be shown again.
+        ' Otherwise the form is also disposed, which runs CameraStop through the Disposed handler.
         If VideoSourcePlayer1.IsRunning = True Then
             Timer1.Enabled = False
-            Me.Hide()
+            Me.Close()
         Else
             Webcam_active = 0
-            MyBase.Dispose()
+            MyBase.Close() : MyBase.Dispose()
         End If
     End Sub
 
@@ -252,10 +252,10 @@ Public Class FenviVio_WebCam
         Application.DoEvents()
         If VideoSourcePlayer1.IsRunning = True Then
             Timer1.Enabled = False
-            Me.Hide()
+            Me.Close()
         Else
             Webcam_active = 0
-            MyBase.Dispose()
+            MyBase.Close() : MyBase.Dispose()
         End If
     End Sub
 

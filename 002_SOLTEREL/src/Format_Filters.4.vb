@@ -217,9 +217,9 @@ Partial Public Class Format_Filters
         ' This test reads List_Or_Plus, so the basic items must be collected first. A return of -1
         ' keeps the window open so the user can tick a condition.
         If Test_filters_in_play() = -1 Then Exit Sub
-        ' The form is hidden rather than closed, so the instance and every choice on it survive
+        ' Closing the dialog leaves the instance undisposed, so every choice on it survives
         ' until the next time it is shown.
-        Me.Hide()
+        Me.Close()
     End Sub
     Public Sub Collect_Basic_Filters()
 

@@ -135,9 +135,9 @@ Public Class Format_Filters_Tagging
         Else
             Format_Filter_Tagging_Active = 0
         End If
-        ' Hides rather than closes, so the checked people stay available for later filtering of
+        ' Closing the dialog leaves the form undisposed, so the checked people stay available for later filtering of
         ' listings.
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btn_tag_Click(sender As Object, e As EventArgs) Handles btn_tag.Click

@@ -5,7 +5,7 @@ Public Class G_Temporary_Registration
         ' Continue sets pass1 to 1, the same value the evaluation button and a validated upgrade
         ' set.
         pass1 = 1
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

@@ -54,7 +54,7 @@ Public Class General_Error
             End
         End If
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btn_Shutdown_Click(sender As Object, e As System.EventArgs) Handles btn_Shutdown.Click

@@ -26,7 +26,7 @@ Public Class Global_Email_Error
 
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
 
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

@@ -8,7 +8,7 @@ Public Class Group_History
     Dim history_person_id As Integer
 
     Private Sub Group_History_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-
+        Dispose()
     End Sub
 
     Private Sub Group_History_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
@@ -95,7 +95,7 @@ Public Class Group_History
             Next
             ' The form is disposed only after every empty row has been deleted, so an error leaves
             ' the dialog open.
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
             Dim emsg As String = ""
             Call err("Group History checking records to delete", ex, emsg, 0)

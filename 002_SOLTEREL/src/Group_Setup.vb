@@ -3,7 +3,7 @@ Public Class Group_Setup
     Dim cancel As Integer
 
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Group_Setup_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing

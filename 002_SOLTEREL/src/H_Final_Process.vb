@@ -44,8 +44,8 @@ Public Class H_Final_Process
         ' Set only after both checks are passed or accepted.
         pass1 = 1
 
-        ' The form has no control box, so this button is its own way out; disposing closes it.
-        Me.Dispose()
+        ' The form has no control box, so this button is its own way out; FormClosed disposes it.
+        Me.Close()
 
     End Sub
 

@@ -165,7 +165,7 @@ Public Class I_Online_Registration
 
 
             If pass1 = 1 Then
-                Me.Dispose()
+                Me.Close()
             End If
 
         Catch ex As Exception
@@ -179,7 +179,7 @@ Public Class I_Online_Registration
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 

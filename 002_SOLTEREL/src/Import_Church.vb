@@ -1,7 +1,7 @@
 Public Class Import_Church
     Private Sub btn_cancel_Click(sender As System.Object, e As System.EventArgs) Handles btn_cancel.Click
         pass1 = -1
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>
@@ -45,7 +45,7 @@ Public Class Import_Church
             pass1 = CType(Church_Load.SelectedItem, Common_ListItem.ItemData).Value1
         End If
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Church_Load_DoubleClick(sender As System.Object, e As System.EventArgs) Handles Church_Load.DoubleClick

@@ -17,7 +17,7 @@ Imports SOLTEREL.Error_Control
 Public Class Import_Data
 
     Private Sub Import_Data_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 
     Public Sub New()
@@ -39,7 +39,7 @@ Public Class Import_Data
             ' pass1 is set to -1 before the form closes, so it no longer holds the chosen church
             ' position.
             pass1 = -1
-            Dispose()
+            Close()
             Return
         End If
         open_import_DB() ' This is the way you opened the import database.
@@ -287,7 +287,7 @@ Public Class Import_Data
 
     Private Sub Btn_cancel_Click(sender As Object, e As EventArgs) Handles Btn_cancel.Click
 
-        Dispose()
+        Close()
 
     End Sub
 
@@ -394,7 +394,7 @@ Public Class Import_Data
 
         ' Both import blocks catch their own errors, so a failure while copying the other lists
         ' still lets the flexi copy run, and the form always closes here.
-        Dispose()
+        Close()
 
     End Sub
 

@@ -47,7 +47,7 @@ Public Class J_FTP_Progress
                     MsgBox("A test performed on the registration information sent found your registration information didnt get all uploaded, it is recommended that you try again, if it fails again then please send us your registration details either by web site registration or sending us your registration by post", MsgBoxStyle.Information, Pc)
                     ' pass1 tells the caller the outcome: 2 means failed and 1 means registered.
                     pass1 = 2
-                    Call Me.Dispose()
+                    Call Me.Close()
                 Else
                     Call CommonSub.CursorFree()
                     ProgressBar1.Style = ProgressBarStyle.Blocks
@@ -55,7 +55,7 @@ Public Class J_FTP_Progress
                     MsgBox("Success - Your registration has been submitted." & Carriage_R_D & "Your permanent registration details will be emailed to..." & Carriage_R_D & PassF & Carriage_R_D & "Once we process your registration manually.", MsgBoxStyle.Information, Pc)
                     registration_complete = -1
                     pass1 = 1
-                    Call Me.Dispose()
+                    Call Me.Close()
                 End If
             End If
 
@@ -67,7 +67,7 @@ Public Class J_FTP_Progress
             pass1 = 2
             a = "Unable to connect to the internet to upload your registration details. Please send us your registration details either by web registration or sending us your registration by post"
             err("Online Registration", ex, a, 0)
-            Call Me.Dispose()
+            Call Me.Close()
             Exit Sub
         End Try
         ' Stops normal completion from falling through into the connect_failure handler.
@@ -80,7 +80,7 @@ connect_failure:
         ProgressBar1.Value = 0
         pass1 = 2
         MsgBox("Unable to connect to the internet to upload your registration details. Please send us your registration details either by web registration or sending us your registration by post", MsgBoxStyle.Information, Pc)
-        Call Me.Dispose()
+        Call Me.Close()
         Exit Sub
     End Sub
 

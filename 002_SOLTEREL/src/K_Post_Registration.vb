@@ -1,7 +1,7 @@
 Public Class K_Post_Registration
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btn_close.Click
         ' The form has no control box, so this button is the normal way to close it.
-        Me.Dispose()
+        Me.Close()
     End Sub
     Public Sub New()
 
@@ -200,5 +200,8 @@ Public Class K_Post_Registration
 
     Private Sub postcode_TextChanged(sender As Object, e As EventArgs) Handles postcode.TextChanged
 
+    End Sub
+    Private Sub K_Post_Registration_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dispose()
     End Sub
 End Class

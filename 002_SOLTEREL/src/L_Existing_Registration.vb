@@ -3,7 +3,7 @@ Imports System.IO
 Public Class L_Existing_Registration
     Private Sub btn_Return_Click(sender As Object, e As EventArgs) Handles btn_Return.Click
         pass1 = 3
-        Dispose()
+        Close()
     End Sub
 
     Private Sub btn_continue_Click(sender As Object, ze As EventArgs) Handles btn_continue.Click
@@ -226,7 +226,7 @@ Public Class L_Existing_Registration
                 N_Temporary_Registration.ShowDialog()
                 temp_edition_active = -1
             End If
-            Dispose()
+            Close()
         Catch ex As Exception
             err("Existing Registration", ex, "", 0)
         End Try

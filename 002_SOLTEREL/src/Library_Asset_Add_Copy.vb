@@ -108,6 +108,6 @@ Public Class Library_Asset_Add_Copy
 
     Private Sub Btn_Cancel_Click(sender As Object, e As EventArgs) Handles Btn_Cancel.Click
         pass6 = -1      '-1 indicates that the user has cancelled out of the assetcopy screen
-        Dispose()
+        Close()
     End Sub
 End Class

@@ -46,11 +46,11 @@ Public Class Library_Duplicate_Asset_Available
         ' The caller reads pass1 after the dialog closes: -1 means No, 0 means go on with the
         ' reservation.
         pass1 = -1
-        Dispose()
+        Close()
     End Sub
 
     Private Sub Btn_Yes_Click(sender As Object, e As EventArgs) Handles Btn_Yes.Click
         pass1 = 0
-        Dispose()
+        Close()
     End Sub
 End Class

@@ -25,15 +25,15 @@ Public Class Library_Import_Splash
         ' Cancel stores -1 in pass1 and Continue stores 0, so the import routine can tell the
         ' choices apart.
         pass1 = -1
-        Dispose()
+        Close()
 
     End Sub
 
     Private Sub btn_continue_Click(sender As Object, e As EventArgs) Handles btn_continue.Click
 
-        ' Set before Dispose, which closes the dialog.
+        ' Set before Close, which ends the dialog.
         pass1 = 0
-        Dispose()
+        Close()
 
     End Sub
 End Class

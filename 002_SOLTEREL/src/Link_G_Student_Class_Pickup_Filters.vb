@@ -31,11 +31,11 @@ Public Class Link_G_Student_Class_Pickup_Filters
         If Option_4.Checked Then pass1 = 4
         pass3 = CInt(No_Pickups.Checked)
         pass4 = 0
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         pass4 = -1
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

@@ -24,6 +24,6 @@ Public Class M_Full_Registration
     Private Sub btn_Enter_Click(sender As Object, e As EventArgs) Handles btn_Enter.Click
         MsgBox("To complete the Registration Process you will need to exit the program and then restart Pastoral Care.", MsgBoxStyle.Information, Pc)
         pass1 = 1
-        Dispose()
+        Close()
     End Sub
 End Class

@@ -26,7 +26,7 @@ Public Class Make_Booking_Shared
     End Sub
     Private Sub Make_Booking_Conflict_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' The form is disposed on every close, so the same instance cannot be shown again.
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
     Private Sub Make_Booking_Conflict_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Help_Setup.LoadHelpKey(e, Me.Tag)
@@ -41,10 +41,10 @@ Public Class Make_Booking_Shared
         Find_Shared_Bookings()
 
         ' if no bookings exist no need for this screen to proceed 
-        ' So dispose if no shared bookings exist
+        ' So close if no shared bookings exist
         If No_bookings_found = -1 Then
             ' Covers the case where the search set No_bookings_found to -1.
-            Dispose()
+            Close()
         End If
     End Sub
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click

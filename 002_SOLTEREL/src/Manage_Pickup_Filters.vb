@@ -19,13 +19,13 @@ Public Class Manage_Pickup_Filters
     Private Sub Btn_Load_Click(sender As Object, e As EventArgs) Handles Btn_Load.Click
         pass2 = Array.FindIndex(Filters(), Function(r) r.Checked)
         pass28 = 0
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         Filters()(Filter_Before).Checked = True
         pass2 = Filter_Before
         pass28 = -1
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

@@ -75,7 +75,7 @@ Public Class Manage_Student
             Format_Filters_Tagging.Dispose()
         End If
         Manage_Student_Filters.Dispose()
-        MyBase.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 
     Private Sub Manage_Class_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -121,7 +121,7 @@ Public Class Manage_Student
         Manage_Student_Filters.ShowDialog()
         ' The filter dialog was cancelled, so the screen closes without loading a list.
         If pass28 = TRUE Then
-            Me.Dispose()
+            Me.Close()
             Exit Sub
         End If
         ' The filter dialog hands back its choices in the shared pass variables; they are copied

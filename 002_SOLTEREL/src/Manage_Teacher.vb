@@ -34,7 +34,7 @@ Public Class Manage_Teacher
         Class_Common.Closedown_Teachers_Window()
         Property_Teacher_Add.Dispose()
         Manage_Teacher_Filter.Dispose()
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
     Private Sub Sign_Link_Class_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Help_Setup.LoadHelpKey(e, Me.Tag)
@@ -194,7 +194,7 @@ L0:
             ' pass28 is preset to -1. If the dialog leaves it there, the form is disposed without
             ' loading.
             If pass28 = -1 Then
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
             ' pass5 to pass8 carry the filter choices back from Manage_Teacher_Filter.

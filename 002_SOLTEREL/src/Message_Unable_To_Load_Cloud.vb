@@ -40,6 +40,6 @@ Public Class Message_Unable_To_Load_Cloud
     Private Sub Btn_Try_Again_Click(sender As Object, e As EventArgs) Handles Btn_Try_Again.Click
         ' Close leaves pass1 unchanged, so setting it to -1 is what marks Try Again apart.
         pass1 = -1
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

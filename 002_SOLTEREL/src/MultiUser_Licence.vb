@@ -17,10 +17,10 @@ Public Class MultiUser_Licence
                 Timer1.Interval = 17
             Else
                 ' With the fade off, the window closes on the first tick after Close.
-                Me.Dispose()
+                Me.Close()
             End If
             If Me.Opacity <= 0 Then
-                Me.Dispose()
+                Me.Close()
             End If
             Exit Sub
         End If
@@ -58,5 +58,8 @@ Public Class MultiUser_Licence
 
     Private Sub Label1_Click(sender As Object, e As EventArgs) Handles Label1.Click
 
+    End Sub
+    Private Sub MultiUser_Licence_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dispose()
     End Sub
 End Class

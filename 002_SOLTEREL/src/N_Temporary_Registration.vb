@@ -4,7 +4,7 @@ Public Class N_Temporary_Registration
     ''' ControlBox is False, so this button is the way to leave the dialog.
     ''' </summary>
     Private Sub btn_Enter_Click(sender As Object, e As EventArgs) Handles btn_Enter.Click
-        Dispose()
+        Close()
     End Sub
 
     Private Sub btn_Online_Click(sender As Object, e As EventArgs) Handles btn_Online.Click

@@ -175,7 +175,7 @@ pass1:
             MsgBox(Pointer1 & Pointer2 & Pointer3, vbInformation, Pc)
 
             pass1 = -1
-            Me.Dispose()
+            Me.Close()
             Exit Sub
 
         Catch ex As Exception
@@ -267,7 +267,7 @@ pass1:
             OutputFile.Dispose()
 
             pass1 = -1
-            Me.Dispose()
+            Me.Close()
             Exit Sub
 
         Catch ex As Exception

@@ -310,9 +310,9 @@ Public Class Networking_Make_Network
         While wait_value >= timer()
             Application.DoEvents()
         End While
-        ' Disposing the form closes it. The DoEvents after it lets pending window messages finish
+        ' Closing the form disposes it (FormClosing). The DoEvents after it lets pending window messages finish
         ' before the handler returns.
-        MyBase.Dispose()
+        MyBase.Close()
         Application.DoEvents()
     End Sub
     ''' <summary>

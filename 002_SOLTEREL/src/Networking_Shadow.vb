@@ -23,7 +23,7 @@ Public Class Networking_Shadow
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub O_Portraits_CheckedChanged(sender As Object, e As EventArgs) Handles O_Portraits.CheckedChanged

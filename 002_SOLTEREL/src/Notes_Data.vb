@@ -142,9 +142,9 @@ Public Class Notes_Data
             Me.Left = (Screen.PrimaryScreen.Bounds.Width - Me.Width) / 2
             Me.Top = ((Screen.PrimaryScreen.Bounds.Height - Me.Height) / 2) - 20
         Else
-            Me.Hide()
+            Me.Close()
         End If
-        ' Cleared so that the next Shown centres the form again and does not hide it.
+        ' Cleared so that the next Shown centres the form again and does not close it.
         dont_adjust = False
     End Sub
     Private Sub visitation_CheckedChanged(sender As Object, e As EventArgs) Handles visitation.CheckedChanged

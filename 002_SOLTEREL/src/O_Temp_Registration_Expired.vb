@@ -39,7 +39,7 @@ Public Class O_Temp_Registration_Expired
 
     Private Sub btn_Enter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Enter.Click
 
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

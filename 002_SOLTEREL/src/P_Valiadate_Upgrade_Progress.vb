@@ -26,7 +26,7 @@ Public Class P_Valiadate_Upgrade_Progress
                 Application.DoEvents()
             Loop
 
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
 

@@ -6,7 +6,7 @@ Imports MailBee.SmtpMail
 Public Class Pickup_Plus_Bulk_Email_Create
 
     Private Sub Email_Send_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 
     Dim fmt As String = "00000000.##"
@@ -242,12 +242,12 @@ Public Class Pickup_Plus_Bulk_Email_Create
             Do Until cnt < CommonFunction.timer()
                 Application.DoEvents()
             Loop
-            Me.Dispose()
+            Me.Close()
             CursorFree()
         Catch ex As Exception
             Dim fin As String = ""
             Call err("Pickup Email Email send window shown", ex, fin, 0)
-            Me.Dispose()
+            Me.Close()
         End Try
     End Sub
 

@@ -22,7 +22,7 @@ Public Class Pickup_Plus_Bulk_SMS_Create
 
     Private Sub Email_Send_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Pickup_Adult_Send_option = 0
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 
     Public Sub New()
@@ -230,13 +230,13 @@ Public Class Pickup_Plus_Bulk_SMS_Create
                 Application.DoEvents()
             Loop
 
-            Me.Dispose()
+            Me.Close()
 
             CursorFree()
         Catch ex As Exception
             error_message = ""
             Error_Control.err("Pickup SMS send window shown", ex, error_message, 0)
-            Me.Dispose()
+            Me.Close()
         End Try
 
     End Sub

@@ -81,15 +81,15 @@ Public Class Pre_Flight_Class2_Common
         pass25 = 0
         pass26 = 0
 
-        ' Hiding keeps this instance, so the selections and the loaded flag remain for the next
+        ' Closing the dialog keeps this instance undisposed, so the selections and the loaded flag remain for the next
         ' showing.
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         ' -1 in pass1 marks the run as cancelled.
         pass1 = -1
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub All_Class_CheckedChanged(sender As Object, e As EventArgs) Handles All_Class.CheckedChanged

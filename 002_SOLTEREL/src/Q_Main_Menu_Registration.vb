@@ -79,7 +79,7 @@ Public Class Q_Main_Menu_Registration
                         If UCase(mem_church) = UCase(Trim(c_name.Text)) Then
                             If UCase(mem_key) = UCase(Trim(reg_key.Text)) Then
                                 If UCase(Me.perm_key) = UCase(Trim(permanent_key.Text)) Then
-                                    Me.Dispose()
+                                    Me.Close()
                                     Exit Sub
                                 End If
                             End If
@@ -330,11 +330,11 @@ Public Class Q_Main_Menu_Registration
             If Full_Key = -1 Then
                 M_Full_Registration.ShowDialog()
                 temp_edition_active = 0
-                Me.Dispose()
+                Me.Close()
             Else
                 N_Temporary_Registration.ShowDialog()
                 temp_edition_active = -1
-                Me.Dispose()
+                Me.Close()
             End If
         Catch ex As Exception
 

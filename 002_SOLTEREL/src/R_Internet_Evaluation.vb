@@ -12,7 +12,7 @@ Public Class R_Internet_Evaluation
     End Sub
     Private Sub btn_Enter_Click(sender As Object, e As EventArgs) Handles btn_Enter.Click
         MsgBox("You are now entering Training Mode with a Sample Church Database.", MsgBoxStyle.Information, Startup_Shutdown.Pc)
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub Internet_Evaluation_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()

@@ -40,7 +40,7 @@ Public Class Registry_New_Item
     Private Sub Btn_Cancel_Click(sender As Object, e As EventArgs) Handles Btn_Cancel.Click
         ' pass1 = 1 tells the caller the entry was cancelled. The OK path sets it to 0.
         pass1 = 1
-        Dispose()
+        Close()
     End Sub
 
     ''' <summary>
@@ -131,11 +131,11 @@ Public Class Registry_New_Item
             End If
             PassA = value
             pass1 = 0
-            Dispose()
+            Close()
         Catch ex As Exception
             ' On any error the form closes with pass1 and PassA left unchanged.
             Error_Control.err("Registry Add New Item", ex, "", 0)
-            Dispose()
+            Close()
         End Try
     End Sub
 

@@ -446,10 +446,10 @@ Public Class Report_Viewer
             Select Case Report_Mode_Operation
                 Case 1              'general report
                     load_report(Report_Viewer2, Result)
-                    ' load_report returns -1 when the report must not run; the form is disposed
+                    ' load_report returns -1 when the report must not run; the form closes
                     ' without showing anything.
                     If Result = -1 Then
-                        Me.Dispose()
+                        T_Close.Enabled = True : Me.Close()
                         Exit Sub
                     End If
                 Case 2               ' this is a group  Visitation Report 

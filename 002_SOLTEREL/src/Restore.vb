@@ -10,7 +10,7 @@ Public Class Restore
     Private Memory_Browse_folder As String
 
     Private Sub btn_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_close.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Restore_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

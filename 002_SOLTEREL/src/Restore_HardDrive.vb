@@ -4,7 +4,7 @@ Public Class Restore_HardDrive
     Private bck_path As String
     Private Sub btn_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_close.Click
         pass1 = 1
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Restore_HardDrive_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
@@ -92,7 +92,7 @@ Public Class Restore_HardDrive
         ' PassA arrives holding a folder when pass1 is -1, and leaves holding the full path of the
         ' chosen file.
         PassA = CType(HD.SelectedItem, ItemData3).Value1
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub HD_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles HD.DoubleClick

@@ -25,7 +25,7 @@ Public Class Roll_Transfer
     ''' Disposes on close, so the form cannot be shown again after it closes.
     ''' </summary>
     Private Sub Roll_Transfer_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
     Private Sub Roll_Transfer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         LoadHelpKey(e, Me.Tag)
@@ -172,7 +172,7 @@ Public Class Roll_Transfer
             ' else loads.
             If project.Items.Count = 0 Then
                 MsgBox("You are unable to access the Transfer function as no weekly statistics projects have been setup yet", MsgBoxStyle.Information, Pc)
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
 
@@ -329,7 +329,7 @@ Public Class Roll_Transfer
             ' With no people there is nothing to count, so the form closes.
             If Master_Table.Rows.Count = 0 Then
                 MsgBox("No people found for doing an analysis on", MsgBoxStyle.Information, Pc)
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
 

@@ -85,7 +85,7 @@ Public Class Roster_Auto_Build_Progress
             Catch ex As Exception
             End Try
         End If
-        Me.Dispose()
+        Me.Close()
         Exit Sub
     End Sub
 

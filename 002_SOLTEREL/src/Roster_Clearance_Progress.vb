@@ -53,7 +53,7 @@ Public Class Roster_Clearance_Progress
             End Try
         End If
 
-        Me.Dispose()                                                                'Clear from memory
+        Me.Close()                                                                'Clear from memory
 
     End Sub
     Sub Create_Cloud_AutoBuild_Roster_Duty_Update(Data_To_Save As String)           'ROSTER        adds to an existing file 

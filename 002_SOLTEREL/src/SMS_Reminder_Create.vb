@@ -20,7 +20,7 @@ Public Class SMS_Reminder_Create
     Dim first_time_created As Integer
 
     Private Sub Email_Send_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        MyBase.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 
     Public Sub New()
@@ -195,14 +195,14 @@ Public Class SMS_Reminder_Create
                 Application.DoEvents()
             Loop
 
-            MyBase.Dispose()
+            MyBase.Close()
             CursorFree()
         Catch ex As Exception
             Dim ErrorText As String = ""
             ' On failure the error is reported and the window disposed. Queue files already
             ' written stay in place.
             err("Roster Reminder SMS send window shown", ex, ErrorText, 0)
-            MyBase.Dispose()
+            MyBase.Close()
             Exit Sub
         End Try
     End Sub

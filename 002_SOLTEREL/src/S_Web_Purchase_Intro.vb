@@ -17,7 +17,7 @@ Public Class S_Web_Purchase_Intro
     Private Sub btn_purchased_Click(sender As Object, e As EventArgs) Handles btn_purchased.Click
         ' Not Evaluation Serial Number - Purchased Serial Number
         Startup_Shutdown.pass1 = 1
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub S_Web_Purchase_Intro_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
@@ -31,6 +31,6 @@ Public Class S_Web_Purchase_Intro
     Private Sub btn_Evaluation_Click(sender As Object, e As EventArgs) Handles btn_Evaluation.Click
         ' 2 means still waiting for a serial number.
         Startup_Shutdown.pass1 = 2
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

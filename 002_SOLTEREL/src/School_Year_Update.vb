@@ -101,11 +101,11 @@ Public Class School_Year_Update
                 new_time = CInt(timer())
             Loop
             System.Windows.Forms.Application.DoEvents()
-            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
+            Me.Close()
         Catch ex As Exception
             Dim add_on As String = ""
             Call err("School year update", ex, add_on, 0)
-            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
+            Me.Close()
         End Try
 
     End Sub

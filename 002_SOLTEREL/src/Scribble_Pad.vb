@@ -34,13 +34,13 @@ Public Class Scribble_Pad
             End If
 
             ' The form is disposed on both the success and the error path.
-            Me.Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
 
         Catch ex As Exception
 
             Dim Err_mod As String = ""
             err("Scribble Pad Save", ex, Err_mod, 0)
-            Me.Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
 
         End Try
 
@@ -111,7 +111,7 @@ Public Class Scribble_Pad
 
             Dim Err_mod As String = ""
             err("Scribble load", ex, Err_mod, 0)
-            Me.Dispose()
+            Me.Close()
 
 
         End Try

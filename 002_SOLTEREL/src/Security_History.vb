@@ -1,6 +1,6 @@
 Public Class Security_History
     Private Sub btn_close_Click(sender As Object, e As EventArgs) Handles btn_close.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Public Sub New()
@@ -46,5 +46,8 @@ Public Class Security_History
         End Try
 
 
+    End Sub
+    Private Sub Security_History_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dispose()
     End Sub
 End Class

@@ -57,7 +57,7 @@ Public Class Set_Dafault
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         ' Only Close sets pass1 to -1; Activate and Deactivate leave it unchanged.
         pass1 = -1
-        MyBase.Dispose()
+        MyBase.Close()
     End Sub
 
 

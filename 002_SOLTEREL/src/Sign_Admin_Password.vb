@@ -36,7 +36,7 @@ Public Class Sign_Admin_Password
             End If
             pass1 = 0
             Sign_Pin_Admin_Active = True
-            Me.Dispose()
+            Me.Close()
 
         Else
             MsgBox("Incorrect Password Entered.", MsgBoxStyle.Information, Pc)

@@ -44,7 +44,7 @@ Public Class Signature_Load
 
         pass1 = -1
 
-        Dispose()
+        Close()
 
     End Sub
 
@@ -66,7 +66,7 @@ Public Class Signature_Load
         PassA = Available_Records.SelectedItem.ToString
 
 
-        Dispose()
+        Close()
 
 
     End Sub

@@ -76,10 +76,10 @@ Public Class Sms_Birthdate
             SMS_Birthdate_Do_Not_load = 0
         End If
 
-        ' 0 marks a confirmed load and Cancel sets -1. Hide leaves the form alive instead of
-        ' closing it.
+        ' 0 marks a confirmed load and Cancel sets -1. Closing the dialog leaves the form
+        ' undisposed.
         pass1 = 0
-        Me.Hide()
+        Me.Close()
 
     End Sub
 

@@ -46,7 +46,7 @@ Public Class Sms_Lists
     End Sub
     Private Sub Btn_Close_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Close.Click
         ' ControlBox is off, so this button is the window's close path.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Btn_load_Click(sender As System.Object, e As System.EventArgs) Handles Btn_load.Click
@@ -71,9 +71,9 @@ Public Class Sms_Lists
             Sms_Mode = 4
             Get_list_ID = order
             pass1 = 1
-            ' The window is hidden rather than disposed, so pass1, Get_list_ID and Sms_Mode stay
+            ' Closing the dialog leaves the window undisposed, so pass1, Get_list_ID and Sms_Mode stay
             ' set.
-            Me.Hide()
+            Me.Close()
         Catch ex As Exception
             err("SMS list load list", ex, "", 0)
         End Try

@@ -50,7 +50,7 @@ Public Class Sms_Low_Amt
 
 #Region "Btn_Close_Click"
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 #End Region
 

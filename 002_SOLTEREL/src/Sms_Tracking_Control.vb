@@ -69,7 +69,7 @@ Public Class Sms_Tracking_Control
         ' saving.
         Tracking_Datagridview_Global = Sms_tracking
 
-        Me.Hide()
+        Me.Close()
 
     End Sub
 

@@ -150,7 +150,7 @@ Public Class Startup_A_Registration
 
 
         'close registration screen
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>

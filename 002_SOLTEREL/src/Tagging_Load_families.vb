@@ -109,7 +109,7 @@ Public Class Tagging_Load_families
             ' Groups are saved only when the id changes, so the last group needs this final save.
             Call Save_info(first_name1_txt, first_name2_txt, surname_txt, stripe_id, family_exists)
 
-            Dispose()
+            Close()
 
         Catch ex As Exception
 
@@ -177,4 +177,7 @@ Public Class Tagging_Load_families
 
     End Sub
 
+    Private Sub Tagging_Load_families_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
+    End Sub
 End Class

@@ -21,7 +21,7 @@ Public Class Test_Email_Error
     End Sub
 
     Private Sub Btn_Close_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Close.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 End Class

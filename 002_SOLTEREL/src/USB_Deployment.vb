@@ -130,7 +130,7 @@ Public Class USB_Deployment
 
     Private Sub btn_close_Click(sender As Object, e As EventArgs) Handles btn_close.Click
 
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

@@ -13,7 +13,7 @@ Public Class USB_Progress
     Private Sub USB_Progress_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Disposing here frees the form on close, so the instance cannot be shown again
         ' afterwards.
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 
     Sub copy_usb_suport_files(ByVal program_p As String)
@@ -219,7 +219,7 @@ Public Class USB_Progress
                 ' already copied remain on the stick.
                 If Pause1 = -1 Then
                     MsgBox("USB Deployment Canceled", MsgBoxStyle.Information, Pc)
-                    Me.Dispose()
+                    Me.Close()
                     Exit Sub
                 End If
 
@@ -231,7 +231,7 @@ Public Class USB_Progress
 
                     If Pause1 = -1 Then
                         MsgBox("USB Deployment Canceled", MsgBoxStyle.Information, Pc)
-                        Me.Dispose()
+                        Me.Close()
                         Exit Sub
                     End If
                     If USB_Deployment_error = True Then GoTo 10
@@ -241,7 +241,7 @@ Public Class USB_Progress
 
                     If Pause1 = -1 Then
                         MsgBox("USB Deployment Canceled", MsgBoxStyle.Information, Pc)
-                        Me.Dispose()
+                        Me.Close()
                         Exit Sub
                     End If
                     If USB_Deployment_error = True Then GoTo 10
@@ -250,7 +250,7 @@ Public Class USB_Progress
 
                     If Pause1 = -1 Then
                         MsgBox("USB Deployment Canceled", MsgBoxStyle.Information, Pc)
-                        Me.Dispose()
+                        Me.Close()
                         Exit Sub
                     End If
                     If USB_Deployment_error = True Then GoTo 10
@@ -259,7 +259,7 @@ Public Class USB_Progress
 
                     If Pause1 = -1 Then
                         MsgBox("USB Deployment Canceled", MsgBoxStyle.Information, Pc)
-                        Me.Dispose()
+                        Me.Close()
                         Exit Sub
                     End If
                     If USB_Deployment_error = True Then GoTo 10
@@ -268,7 +268,7 @@ Public Class USB_Progress
 
                     If Pause1 = -1 Then
                         MsgBox("USB Deployment Canceled", MsgBoxStyle.Information, Pc)
-                        Me.Dispose()
+                        Me.Close()
                         Exit Sub
                     End If
                     If USB_Deployment_error = True Then GoTo 10
@@ -284,7 +284,7 @@ Public Class USB_Progress
 
                     If Pause1 = -1 Then
                         MsgBox("USB Deployment Canceled", MsgBoxStyle.Information, Pc)
-                        Me.Dispose()
+                        Me.Close()
                         Exit Sub
                     End If
                     If USB_Deployment_error = True Then GoTo 10
@@ -334,13 +334,13 @@ Public Class USB_Progress
                 End If
 
 10:
-                Me.Dispose()
+                Me.Close()
 
             End If
 
         Catch ex As Exception
             err("USB Progress", ex, "", 0)
-            Me.Dispose()
+            Me.Close()
 
 
         End Try

@@ -52,7 +52,7 @@ Public Class USB_Specs
     End Sub
 
     Private Sub btn_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_close.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 End Class

@@ -32,13 +32,13 @@ Public Class Unlock_DB_Lock
         pass1 = 0
         MsgBox("Unable to remove the lock, it is suggested you confirm no other user is on the network using Pastoral Care as well as rebooting this computer then try removing the lock again", MsgBoxStyle.Information, Pc)
       End Try
-      Call Me.Dispose()
+      Call Me.Close()
     End If
   End Sub
 
   Private Sub Btn_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Close.Click
     pass1 = 0
-    Call Me.Dispose()
+    Call Me.Close()
   End Sub
 
   Private Sub Unlock_DB_Lock_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown

@@ -41,7 +41,7 @@ Public Class Unlock_Global_Lock
 
                 MsgBox("Unable to remove the lock, it is suggested you confirm no other user is on the network using Pastoral Care as well as rebooting this computer then try removing the lock again", MsgBoxStyle.Information, Pc)
             End Try
-            Me.Dispose()
+            Me.Close()
 
         End If
     End Sub
@@ -50,7 +50,7 @@ Public Class Unlock_Global_Lock
         ' Exit reports the lock as still in place.
         pass1 = 0
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Unlock_Global_Lock_Shown(sender As System.Object, e As System.EventArgs) _

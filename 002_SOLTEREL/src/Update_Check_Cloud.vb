@@ -64,9 +64,9 @@ Public Class Update_Check_Cloud
             If Startup_Shutdown.Disable_splash_transition = 0 Then
                 Timer1.Interval = 17
             Else
-                Me.Dispose()
+                Me.Close()
             End If
-            If Me.Opacity <= 0 Then Me.Dispose()
+            If Me.Opacity <= 0 Then Me.Close()
             Exit Sub
         End If
         If Startup_Shutdown.Disable_splash_transition = 0 Then
@@ -110,7 +110,7 @@ Public Class Update_Check_Cloud
         ProgressBar1.Enabled = False
         MsgBox("For an unknown reason Pastoral Care is unable to receive the new database from the church office." & Startup_Shutdown.Carriage_R_D & "It is recommended firstly that after exiting this message an option will be given to `Update Now' the local database, please use this option." & Startup_Shutdown.Carriage_R_D & "Secondly if that fails arrange to have the 'Refresh' option activated in the Pastoral Care Cloud Host program which runs at the church office and then re-enter Pastoral Care on this workstation to resolve any issues of syncing the church office database with the one on this workstation.", MsgBoxStyle.Information, Startup_Shutdown.Pc)
         Startup_Shutdown.pass1 = 2
-        Me.Dispose()
+        Me.Close()
         Exit Sub
     End Sub
 

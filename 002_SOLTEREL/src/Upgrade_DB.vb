@@ -238,7 +238,7 @@ Public Class Upgrade_DB
                 Me.Focus()
                 MsgBox("Your Global Database has been successfully upgraded", MsgBoxStyle.Information, Pc)
             End If
-            MyBase.Dispose()
+            MyBase.Close()
         Catch ex As System.Exception
             ' The message and stack trace go into the restore notice shown to the user.
             sql = ex.Message & vbCr & vbCr & ex.StackTrace
@@ -699,7 +699,9 @@ Public Class Upgrade_DB
                 Pre_DB_Upgrade = "Pre_Global_DB_Upgrade.pas"
             End If
             Inform_Cloud_Aware_Has_changed()
-            upgrade_now()
+            ' Queued, so that it runs once ShowDialog's loop is going: upgrade_now ends with Close, which FormClosed's
+            ' Dispose follows, and Mono fails a dialog disposed in Shown.
+            BeginInvoke(New MethodInvoker(AddressOf upgrade_now))
         End If
     End Sub
     Private Sub Current_Table_Click(sender As Object, e As EventArgs) Handles Current_Table.Click

@@ -186,7 +186,7 @@ Public Class Venue_Setup_People
         ' instead.
         pass1 = True
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Available_Members_ItemCheck(sender As System.Object, e As System.Windows.Forms.ItemCheckEventArgs) Handles Available_Members.ItemCheck

@@ -101,7 +101,7 @@ Public Class Visitation_Load_data
                 Save_info(c_nm1, c_nm2, c_surname, c_tg)
             End If
 
-            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
+            Me.Close()
         Catch ex As Exception
             Dim progress As String = ""
             err("visitation load data window", ex, progress)
@@ -185,4 +185,7 @@ Public Class Visitation_Load_data
 
     End Sub
 
+    Private Sub Visitation_Load_data_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
+    End Sub
 End Class

@@ -2,7 +2,7 @@ Imports VB = Microsoft.VisualBasic
 Public Class Wi_Fi_Error
 
     Private Sub btn_continue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_continue.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btn_Shutdown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Shutdown.Click

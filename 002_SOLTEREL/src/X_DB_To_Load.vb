@@ -52,7 +52,7 @@ Public Class X_DB_To_Load
         ' At startup, cancelling ends the whole program. When switching, it only closes the
         ' dialog.
         If pass1 = -2 Then
-            Dispose()
+            Close()
         Else
             End
         End If
@@ -80,7 +80,7 @@ Public Class X_DB_To_Load
         CursorBusy()
         ' The caller reads the chosen church from pass1 after the dialog closes.
         pass1 = DirectCast(Church_Load.SelectedItem, Common_ListItem.ItemData).Value1 'Gives X_DB_To_Load data
-        Dispose() '(Drops back to sub startup in startup_shutdown)
+        Close() '(Drops back to sub startup in startup_shutdown)
 
     End Sub
 

@@ -43,7 +43,7 @@ Public Class X_Registration_Programmers_Control
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

@@ -292,10 +292,10 @@ Public Class custom_Preview
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         Custom_Preview_Test = 0
         dont_load_startup_again = -1
-        ' Hide instead of Close keeps the chosen group, ticks and options. Resetting loaded to 0
+        ' Closing the dialog leaves the form undisposed, keeping the chosen group, ticks and options. Resetting loaded to 0
         ' lets Shown's setup run again.
         loaded = 0    'load later
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btn_help_Click(sender As Object, e As EventArgs) Handles btn_help.Click

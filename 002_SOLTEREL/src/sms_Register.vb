@@ -26,7 +26,7 @@ Public Class sms_Register
     End Sub
 
     Private Sub btn_close_Click(sender As Object, e As EventArgs) Handles btn_close.Click
-        Dispose()
+        Close()
     End Sub
 
     Private Sub btn_Account_Click(sender As Object, e As EventArgs) Handles btn_Account.Click

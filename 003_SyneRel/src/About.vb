@@ -47,16 +47,16 @@ Public Class About
         On Error Resume Next
         If unload_window = True Then
             If Server_Session_Active = True Then
-                Me.Dispose()
+                Me.Close()
             ElseIf Windows_XP_Active = True Then
-                Me.Dispose()
+                Me.Close()
             Else
                 Me.Opacity = Me.Opacity - 0.05
                 Timer1.Interval = 17
                 ' The fade-out lasts 20 ticks from full opacity, or fewer if closing starts mid
                 ' fade-in.
                 If Me.Opacity <= 0 Then
-                    Me.Dispose()
+                    Me.Close()
                 End If
             End If
         Else
@@ -79,5 +79,8 @@ Public Class About
 
     Private Sub label_version_Click(sender As System.Object, e As System.EventArgs) Handles label_version.Click
 
+    End Sub
+    Private Sub About_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dispose()
     End Sub
 End Class

@@ -46,14 +46,14 @@ Public Class Exception_Error
         pass1 = -1
         MsgBox("This program is now going to shutdown", vbInformation, Pc)
         End
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>
-    ''' Disposing the form closes the dialog without ending the program.
+    ''' Closing the form ends the dialog without ending the program.
     ''' </summary>
     Private Sub btn_exit_Click(sender As Object, e As EventArgs) Handles btn_exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btn_report_Click(sender As Object, e As EventArgs) Handles btn_report.Click

@@ -26,7 +26,7 @@ Public Class General_Error
             End
         End If
         ' Closes only this dialog, so the program keeps running.
-        Dispose()
+        Close()
     End Sub
 
     Private Sub btn_Shutdown_Click(sender As Object, e As EventArgs) Handles btn_exit.Click

@@ -11,7 +11,7 @@ Public Class Email_Send
     Dim History_message As String
     Dim Message_Variable_Plain_Text As String
     Private Sub Email_Send_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Shown closes it, and ShowDialog fails on a form disposed there
     End Sub
     Sub New()
 
@@ -192,7 +192,7 @@ Public Class Email_Send
                 Loop
                 Send_Email_Now(mailer)
                 Application.DoEvents()
-                Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
+                Me.Close()
                 Exit Sub
             End If
 
@@ -405,13 +405,13 @@ Public Class Email_Send
             Do Until timer_length < timer()
                 Application.DoEvents()
             Loop
-            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
+            Me.Close()
             CursorFree()
         Catch ex1 As Exception
             Dim tc As String
             tc = ""
             err("Email Send Window Shown", ex1, tc, 0)
-            Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
+            Me.Close()
             Exit Sub
         End Try
     End Sub

@@ -41,9 +41,9 @@ Public Class General_Error
             End
         End If
 
-        ' Disposing closes the dialog and releases its controls. This is the only non-fatal way
+        ' Closing ends the dialog. This is the only non-fatal way
         ' out.
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

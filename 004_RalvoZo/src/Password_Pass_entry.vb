@@ -5,7 +5,7 @@ Public Class Password_Pass_entry
     Private Sub btn_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ok.Click
         If UCase(Password_entry) = UCase(Trim(pass.Text)) Then
             pass1 = -1
-            Me.Dispose()
+            Me.Close()
         Else
             MsgBox("Incorrect Password", MsgBoxStyle.Information, Pc)
             pass.Text = ""
@@ -14,12 +14,12 @@ Public Class Password_Pass_entry
         If cnt = 4 Then 'In case SOLTEREL gets in a loop where it doesn't exit.. SOLTEREL forces shut down.
             MsgBox("No more password attempts are allowed", MsgBoxStyle.Information, Pc)
             pass1 = 0
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         pass1 = 0
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub pass_KeyPress(sender As Object, e As KeyPressEventArgs) Handles pass.KeyPress
@@ -44,5 +44,8 @@ Public Class Password_Pass_entry
     Private Sub Password_Pass_entry_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Top = Me.Top + 20
         Me.Left = Me.Left - 23
+    End Sub
+    Private Sub Password_Pass_entry_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dispose()
     End Sub
 End Class

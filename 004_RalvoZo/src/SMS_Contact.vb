@@ -82,9 +82,8 @@ Public Class SMS_Contact
             MsgBox("The SMS message didn't work. Please confirm your username and password setup values. To confirm that you have the correct username and password go to www.smsglobal.com and login with your details." & Carriage_R_D & "The message sent back from the Smsglobal server when attempting to send a test sms message was-" & Carriage_R_D & V, MsgBoxStyle.Information, Pc)
         End If
 
-        ' The form has no control box, so this is the only way it closes. The close waits for the
-        ' Shown event to end, since a window disposed within its own Shown fails under Mono.
-        Me.BeginInvoke(New MethodInvoker(AddressOf Dispose))
+        ' The form has no control box, so this is the only way it closes.
+        Me.Close()
 
     End Sub
 

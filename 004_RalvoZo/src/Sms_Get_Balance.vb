@@ -45,7 +45,7 @@ Public Class Sms_Get_Balance
             If NewCheck = -1 Then
                 MsgBox("A connection is unable to be established with SmsGlobal for sending messages." & Carriage_R_D & "The cause for this could be -" & Carriage_R & "1) The Internet is currently down on this computer" & Carriage_R & "2) Incorrect UserName and Password has been entered" & Carriage_R & "3) Smsglobal is currently doing maintenance on their servers and they are 'Off Line' for a short period" & Carriage_R_D & "Please wait a few minutes, exit this SMS area then renter to attempt to establish a connection again.", MsgBoxStyle.Information, Pc)
                 pass1 = -1
-                BeginInvoke(New MethodInvoker(AddressOf Dispose))
+                Close()
             Else
 
                 pass1 = 0
@@ -64,7 +64,7 @@ Public Class Sms_Get_Balance
                 Loop
 
                 CursorFree()
-                BeginInvoke(New MethodInvoker(AddressOf Dispose))
+                Close()
             End If
         Catch ex As Exception
             Error_Control.err("SMS get balance", ex, "", 0)

@@ -36,6 +36,6 @@ Public Class Sms_Low_Amt
     End Sub
 
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
-        Dispose()
+        Close()
     End Sub
 End Class

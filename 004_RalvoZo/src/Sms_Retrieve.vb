@@ -30,7 +30,7 @@ Public Class Sms_Retrieve
 #Region "Code"
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
         pass1 = -1
-        Dispose()
+        Close()
     End Sub
 
     Private Sub btn_Retrieve_Click(sender As Object, e As EventArgs) Handles btn_Retrieve.Click
@@ -39,7 +39,7 @@ Public Class Sms_Retrieve
         Else
             pass1 = 0
             PassA = Available_Records.SelectedItem.ToString
-            Dispose()
+            Close()
         End If
 
 

@@ -91,11 +91,11 @@ Public Class Sms_Send
                 Sms_Error_catch.error_box.Items.AddRange(Failed.ToArray)
                 Sms_Error_catch.ShowDialog()
             End If
-            BeginInvoke(New MethodInvoker(AddressOf Dispose))
+            Close()
         Catch ex As Exception
             CursorFree()
             err("SMS send window shown", ex, "", 0)
-            BeginInvoke(New MethodInvoker(AddressOf Dispose))
+            Close()
         End Try
     End Sub
 

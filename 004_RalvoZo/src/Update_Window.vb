@@ -48,16 +48,16 @@ Public Class Update_Window
         ' counts as postponing.
         If MsgBox("Updates are provided over the Internet, if any issues occur while updating the program then reboot this workstation and then run the update program again." & Carriage_R_D & "Communicator is now going to shut down so the program can be updated." & Carriage_R_D & "Communicator will start again after the update has been installed.", MsgBoxStyle.Information Or MsgBoxStyle.OkCancel, Pc) = MsgBoxResult.Cancel Then
             pass1 = 2
-            Dispose()
+            Close()
             Exit Sub
         End If
         pass1 = 1
-        Dispose()
+        Close()
 
     End Sub
 
     Private Sub btn_ask_Click(sender As Object, e As EventArgs) Handles btn_ask.Click
         pass1 = 2
-        Dispose()
+        Close()
     End Sub
 End Class

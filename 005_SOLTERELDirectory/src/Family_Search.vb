@@ -32,7 +32,7 @@ Public Class Family_Search
         Else
             pass1 = -1
         End If
-        Me.Dispose()
+        Me.Close()
 
     End Sub
     Sub load_address_book()
@@ -146,7 +146,7 @@ Public Class Family_Search
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btn_address_sms_Click(sender As Object, e As EventArgs) Handles btn_address_sms.Click
@@ -156,7 +156,7 @@ Public Class Family_Search
         Else
             pass1 = -1
         End If
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
@@ -167,7 +167,7 @@ Public Class Family_Search
         Else
             pass1 = -1
         End If
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

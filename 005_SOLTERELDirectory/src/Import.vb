@@ -108,7 +108,7 @@ Public Class Import
 
             ' On abort, Data_path is left untouched.
             If aborted_import = -1 Then
-                BeginInvoke(New MethodInvoker(AddressOf Dispose))
+                Close()
                 Exit Sub
             End If
 
@@ -118,7 +118,7 @@ Public Class Import
             If Zip_Password_active <> 0 Then
                 If CountFiles(upload_path, "*.*") = 0 Then
                     MsgBox("Incorrect Password has been entered", MsgBoxStyle.Information, Pc)
-                    BeginInvoke(New MethodInvoker(AddressOf Dispose))
+                    Close()
                     Exit Sub
                 End If
             End If
@@ -132,7 +132,7 @@ Public Class Import
             ' together.
             If f = 1 Then
                 MsgBox("The data imported was an incomplete Directory import file, please obtain a new import file to load into the program", MsgBoxStyle.Information, Pc)
-                BeginInvoke(New MethodInvoker(AddressOf Dispose))
+                Close()
                 Exit Sub
             End If
 
@@ -175,7 +175,7 @@ Public Class Import
             ' pass1 is set to -1 only after the new data is installed.
             pass1 = -1
             MsgBox("The new Directory data has been installed", MsgBoxStyle.Information, Pc)
-            BeginInvoke(New MethodInvoker(AddressOf Dispose))
+            Close()
         Catch ex As Exception
 
             MsgBox("The program was unable to open the import file" & Carriage_R_D & "The following is the error message received" & Carriage_R_D & ex.Message, MsgBoxStyle.Information, Pc)

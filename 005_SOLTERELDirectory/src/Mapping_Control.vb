@@ -21,7 +21,7 @@ Public Class Mapping_Control
 
     Private Sub Mapping_Control_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Load and Shown close it, and ShowDialog fails on a form disposed there
     End Sub
     Private Sub Mapping_Control_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
@@ -49,7 +49,7 @@ Public Class Mapping_Control
             If family_File = 0 Then
 
                 MsgBox("No details exists to show the map for this family file", MsgBoxStyle.Information, Pc)
-                Dispose()
+                Close()
 
             End If
 
@@ -96,7 +96,7 @@ config_map_reload:
 
                 If pass1 = -1 Then
 
-                    Dispose()
+                    Close()
                     Exit Sub
 
                 End If
@@ -118,7 +118,7 @@ config_map_reload:
 
                 MsgBox("Currently no data exists within this Directory Program." & Carriage_R_D & "An import file can be obtained from the church office." & Carriage_R_D & "The Pastoral Care Directory program is free to distribute to everyone within the church that has purchased Pastoral Care", MsgBoxStyle.Information, Pc)
 
-                Dispose()
+                Close()
                 Exit Sub
 
             End If
