@@ -53,6 +53,52 @@ Public Class Families_Tests
     End Sub
 
     <Fact>
+    Public Sub Add_a_Family_through_its_pre_fill_Add_and_the_Editors_Save_saves_the_family()
+        Dim root As String = Nothing
+        Dim output As String = Start_Tests.Start_Program(root, GetType(Families_Tests).FullName & " Pre_Fill_Family")
+        Assert.Contains("EDITOR True Brown|3 Oak Rd|Tom,Sue", output) ' the Editor under the pre fill takes clicks again, filled from it
+        Assert.Contains("SAVED Brown|3 Oak Rd|555 4321|brown@church.test|Tom,Sue|", output)
+        Assert.DoesNotContain("ERROR", output)
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>The job "Add a Family" through its pre fill: the surname, address and two adults entered there, Add, then the Editor's Save.</summary>
+    Public Shared Sub Pre_Fill_Family(menu As MainMenu)
+        Dim filled As Boolean = False
+        Start_Host.Start_Host.Job_Answer =
+            Function(window As Form) As Boolean
+                If Yes_To_Adult(window) Then Return True
+                Dim prefill = TryCast(window, Editor_Pre_fill)
+                If prefill Is Nothing Then Return False
+                If Not filled Then
+                    filled = True
+                    prefill.BeginInvoke(New MethodInvoker(
+                        Sub()
+                            prefill.Surname.Text = "Brown"
+                            prefill.Residential_street.Text = "3 Oak Rd"
+                            prefill.Family_Phone.Text = "555 4321"
+                            prefill.Family_email.Text = "brown@church.test"
+                            prefill.Enter_Name.Focus() ' the name box clicked into: no one's details are open
+                            For Each name In {"Tom", "Sue"}
+                                prefill.Enter_Name.Text = name
+                                Handler(prefill, "Enter_Name_KeyDown").Invoke(prefill, {prefill.Enter_Name, New KeyEventArgs(Keys.Enter)})
+                                Pump(300)
+                            Next
+                            prefill.btn_prefill.PerformClick()
+                        End Sub))
+                End If
+                Return True
+            End Function
+        Choose(menu, menu.menu_List0, "Add a Family")
+        Start_Host.Start_Host.Job_Answer = Nothing
+        Dim editor As Editor = Application.OpenForms.OfType(Of Editor)().First()
+        Console.WriteLine("EDITOR " & editor.Enabled & " " & editor.Surname.Text & "|" & editor.Residential_street.Text & "|" & String.Join(",", editor.Adult_list.Items.Cast(Of Object)))
+        editor.Tool_Save.PerformClick()
+        Pump(500)
+        Console.WriteLine("SAVED " & Family_Line(CInt(Query("SELECT [Surname_ID] FROM [tbl_surname] WHERE [Surname] = 'Brown'")(0)(0))))
+    End Sub
+
+    <Fact>
     Public Sub Search_For_a_Family_finds_by_given_name_opens_edits_saves_and_navigates()
         Dim root As String = Nothing
         Dim output As String = Start_Tests.Start_Program(root, GetType(Families_Tests).FullName & " Search_Family", {"Smith", "John", "Mary"}, {"Brown", "Ann"})

@@ -45,6 +45,7 @@ Public Class Job_Host_Run
         Using host As Process = Process.Start(start)
             Dim reading = host.StandardOutput.ReadToEndAsync()
             If Not host.WaitForExit(120000) Then host.Kill() ' a window left unanswered holds the host
+            Assert.DoesNotContain("STRANDED", reading.Result) ' a dialog that left the window under it disabled
             Return reading.Result
         End Using
     End Function

@@ -51,6 +51,8 @@ Public Class Layouts_Tests
         Assert.Contains("OPENED " & form, lines)
         Assert.Empty(lines.Where(Function(l) l.StartsWith("ERROR " & form & " ")))
         Assert.Contains("CLOSED " & form & " True", lines)
+        Dim from As Integer = Array.IndexOf(lines, "OPENED " & form) ' no window left disabled by it or its dialogs
+        Assert.Empty(lines.Skip(from + 1).TakeWhile(Function(l) Not l.StartsWith("OPENED ")).Where(Function(l) l.StartsWith("STRANDED ")))
     End Sub
 
     ''' <summary>A custom report's personal details section, and its floating sub-reports, fill a row a person from the family file, a detail the person hid left out.</summary>

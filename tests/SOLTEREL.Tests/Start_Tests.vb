@@ -51,6 +51,7 @@ Public Class Start_Tests
             If Not host.WaitForExit(120000) Then host.Kill() ' a window left unanswered holds the start
             Start_Program = reading.Result
         End Using
+        Assert.DoesNotContain("STRANDED", Start_Program) ' a dialog that left the window under it disabled
     End Function
 
     ''' <summary>Each family (its surname and address records and its people): its surname, then its members' given names (the first at position 1).</summary>

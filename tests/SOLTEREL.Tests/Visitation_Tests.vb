@@ -108,6 +108,7 @@ Public Class Visitation_Tests
         Using host As Process = Process.Start(start)
             Dim reading = host.StandardOutput.ReadToEndAsync()
             If Not host.WaitForExit(180000) Then host.Kill()
+            Assert.DoesNotContain("STRANDED", reading.Result) ' a dialog that left the window under it disabled
             Return reading.Result
         End Using
     End Function

@@ -3,7 +3,7 @@ Imports SOLTEREL
 ''' <summary>
 ''' Starts 002 as Start_Host does, then opens the main-menu area that job.txt beside the .exe names (its first line: the
 ''' menu entry's number, as MainMenu runs it through Main_Menu_Activate_Program) and works it as the job's steps say.
-''' Message boxes are answered OK or No (Yes where a step asks), any other dialog is closed. Prints each dialog, message
+''' Message boxes are answered OK or No (Yes where a step asks), any other dialog by its own button (Dialog_Answers). Prints each dialog, message
 ''' and error seen, the windows the area opened, and what the steps read back.
 ''' </summary>
 Module Areas_Host
@@ -45,6 +45,7 @@ Module Areas_Host
         End Try
         Pump(5)
         answer.Stop()
+        Check_Stranded(True)
         Say("DONE")
         Environment.Exit(0)
     End Sub
@@ -66,6 +67,7 @@ Module Areas_Host
     End Function
 
     Private Sub Answer_Dialogs(sender As Object, e As EventArgs)
+        Check_Stranded()
         For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not window.Visible OrElse Not window.Modal OrElse answered.Contains(window) Then Continue For
             answered.Add(window)
@@ -76,7 +78,7 @@ Module Areas_Host
                 window.BeginInvoke(New MethodInvoker(AddressOf CType(window, R_Internet_Evaluation).btn_Enter.PerformClick))
             ElseIf TypeOf window Is General_Error Then
                 Say("ERROR " & PassA & ": " & PassB)
-                window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
+                Press_Own_Button(window)
             ElseIf window.GetType().Name = "MessageBoxForm" Then
                 Dim text = CStr(window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(window))
                 Say("MESSAGE " & Replace(Replace(text, vbCr, " "), vbLf, " "))
@@ -84,7 +86,7 @@ Module Areas_Host
                 If button Is Nothing Then button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "No")
                 If button IsNot Nothing Then window.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick)) Else window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
             ElseIf Not Area_Steps.Answer(window) Then
-                window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
+                Press_Own_Button(window)
             End If
         Next
     End Sub

@@ -38,6 +38,7 @@ Module Jobs_Host
         End Select
         Pump(10)
         answer.Stop()
+        Check_Stranded(True)
         Say("DONE")
         Environment.Exit(0)
     End Sub
@@ -55,6 +56,7 @@ Module Jobs_Host
     End Sub
 
     Private Sub Answer_Dialogs(sender As Object, e As EventArgs)
+        Check_Stranded()
         For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not window.Visible OrElse Not window.Modal OrElse answered.Contains(window) Then Continue For
             If TypeOf window Is Backup_Restore_Progress Then Continue For ' works in its own Shown and closes itself
@@ -66,7 +68,7 @@ Module Jobs_Host
                 Later(window, AddressOf CType(window, R_Internet_Evaluation).btn_Enter.PerformClick)
             ElseIf TypeOf window Is General_Error Then
                 Say("ERROR " & PassA & ": " & PassB)
-                Later(window, AddressOf window.Close)
+                Press_Own_Button(window)
             ElseIf window.GetType().Name = "MessageBoxForm" Then
                 Dim text = CStr(window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(window))
                 Say("MESSAGE " & Replace(Replace(text, vbCr, " "), vbLf, " "))
@@ -124,7 +126,7 @@ Module Jobs_Host
                                   Find(Of Button)(window, "Btn_Clear").PerformClick()
                               End Sub)
             Else
-                Later(window, AddressOf window.Close)
+                Press_Own_Button(window)
             End If
         Next
     End Sub

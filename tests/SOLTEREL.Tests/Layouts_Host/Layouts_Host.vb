@@ -150,6 +150,7 @@ Module Layouts_Host
             Next
             Pump(300)
         Next
+        Check_Stranded(True)
         Console.Out.Flush()
         Environment.Exit(0)
     End Sub
@@ -162,6 +163,7 @@ Module Layouts_Host
     End Sub
 
     Private Sub Answer_Dialogs(sender As Object, e As EventArgs)
+        Check_Stranded()
         ' The close control's handler had its time: the form is still there.
         If Shown IsNot Nothing AndAlso Clicked_At <> Nothing AndAlso (Shown.IsDisposed OrElse Not Shown.Visible OrElse Now > Clicked_At.AddSeconds(4)) Then
             Dim window As Form = Shown
@@ -185,7 +187,7 @@ Module Layouts_Host
                 window.BeginInvoke(New MethodInvoker(AddressOf CType(window, R_Internet_Evaluation).btn_Enter.PerformClick))
             ElseIf TypeOf window Is General_Error Then
                 Console.WriteLine("ERROR " & Target & " " & PassA & ": " & PassB)
-                window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
+                Press_Own_Button(window)
             ElseIf window.GetType().Name = "MessageBoxForm" Then
                 Dim text = window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(window)
                 Console.WriteLine("MESSAGE " & Target & " " & Replace(Replace(CStr(text), vbCr, " "), vbLf, " "))
@@ -193,7 +195,7 @@ Module Layouts_Host
                 If no Is Nothing Then no = window.Controls.OfType(Of Button).FirstOrDefault()
                 window.BeginInvoke(New MethodInvoker(AddressOf no.PerformClick))
             Else
-                window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
+                Press_Own_Button(window)
             End If
         Next
     End Sub

@@ -3,8 +3,8 @@ Imports SOLTEREL
 ''' <summary>
 ''' Starts 002 as its MyApplication does (MainMenu made through My.Forms runs Startup_Shutdown.main
 ''' in its constructor, then shows and loads), answering the first-run windows as a user does:
-''' Evaluation, then Enter Pastoral Care; message boxes are answered No or OK, any other dialog is
-''' closed. Prints what the start leaves: the dialogs seen, the errors reported, the database
+''' Evaluation, then Enter Pastoral Care; message boxes are answered No or OK, any other dialog by
+''' its own button (Dialog_Answers). Prints what the start leaves: the dialogs seen, the errors reported, the database
 ''' loaded, the four menu lists and the address book.
 ''' </summary>
 Public Module Start_Host
@@ -20,6 +20,7 @@ Public Module Start_Host
             Threading.Thread.Sleep(100)
         Next
         answer.Stop()
+        Check_Stranded(True)
         Console.WriteLine("DATABASE " & Church_DB_Name & " | " & Engraved_Name)
         Console.WriteLine("ENABLED " & menu.Enabled)
         For Each list In {menu.menu_List0, menu.menu_List1, menu.menu_List2, menu.menu_List3}
@@ -37,6 +38,7 @@ Public Module Start_Host
                 Console.WriteLine("ERROR job: " & ex.ToString().Replace(vbLf, " "))
             End Try
         End If
+        Check_Stranded(True)
         Console.Out.Flush()
         Environment.Exit(0)
     End Sub
@@ -45,6 +47,7 @@ Public Module Start_Host
     Public Job_Answer As Func(Of Form, Boolean)
 
     Private Sub Answer_Dialogs(sender As Object, e As EventArgs)
+        Check_Stranded()
         For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not window.Visible OrElse Not window.Modal Then Continue For
             If Job_Answer IsNot Nothing AndAlso Job_Answer(window) Then Continue For
@@ -55,14 +58,14 @@ Public Module Start_Host
                 Later(window, AddressOf CType(window, R_Internet_Evaluation).btn_Enter.PerformClick)
             ElseIf TypeOf window Is General_Error Then
                 Console.WriteLine("ERROR " & PassA & ": " & PassB)
-                Later(window, AddressOf window.Close)
+                Press_Own_Button(window)
             ElseIf window.GetType().Name = "MessageBoxForm" Then
                 Dim text = window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(window)
                 Console.WriteLine("MESSAGE " & Replace(Replace(CStr(text), vbCr, " "), vbLf, " "))
                 Dim no As Button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "No")
                 If no IsNot Nothing Then Later(window, AddressOf no.PerformClick) Else Later(window, AddressOf window.Close)
             Else
-                Later(window, AddressOf window.Close)
+                Press_Own_Button(window)
             End If
         Next
     End Sub

@@ -40,6 +40,7 @@ Module Visit_Roll_Roster_Host
         Catch ex As Exception
             Console.WriteLine("EXCEPTION " & ex.ToString())
         End Try
+        Check_Stranded(True)
         Console.WriteLine("DONE")
         Console.Out.Flush()
         Environment.Exit(0)
@@ -102,6 +103,7 @@ Module Visit_Roll_Roster_Host
     End Sub
 
     Private Sub Answer_Dialogs(sender As Object, e As EventArgs)
+        Check_Stranded()
         For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not window.Visible OrElse Not window.Modal OrElse Answered.Contains(window) Then Continue For
             Dim name As String = window.GetType().Name
@@ -112,10 +114,10 @@ Module Visit_Roll_Roster_Host
                 Later(window, AddressOf CType(window, R_Internet_Evaluation).btn_Enter.PerformClick)
             ElseIf TypeOf window Is Error_Oops Then
                 Console.WriteLine("ERROR " & String.Join(" ", window.Controls.Cast(Of Control).Select(Function(c) c.Text)))
-                Later(window, AddressOf window.Close)
+                Press_Own_Button(window)
             ElseIf TypeOf window Is General_Error Then
                 Console.WriteLine("ERROR " & PassA & ": " & PassB)
-                Later(window, AddressOf window.Close)
+                Press_Own_Button(window)
             ElseIf name = "MessageBoxForm" Then
                 Dim text = window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(window)
                 Console.WriteLine("MESSAGE " & Replace(Replace(CStr(text), vbCr, " "), vbLf, " "))
@@ -126,7 +128,7 @@ Module Visit_Roll_Roster_Host
                 Dim act = Answers(name)
                 Later(window, Sub() act(window))
             ElseIf Starting Then
-                Later(window, AddressOf window.Close)
+                Press_Own_Button(window)
             Else
                 Continue For ' a progress window closes itself
             End If
