@@ -85,4 +85,7 @@ Public Class Analysing_and_Fix_Issues
 
     End Sub
 
+    Private Sub Analysing_and_Fix_Issues_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
+    End Sub
 End Class

@@ -76,4 +76,7 @@ Public Class Anydesk_Download
     Private Sub done_s_Click(sender As Object, e As EventArgs) Handles done_s.Click
 
     End Sub
+    Private Sub Anydesk_Download_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
+    End Sub
 End Class

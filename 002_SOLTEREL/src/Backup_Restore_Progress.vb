@@ -1,7 +1,8 @@
 ''' <summary>
 ''' One-shot progress window. zipp.Mode 1 stages files with prepare_backup and then zips them; any
 ''' other mode extracts and restores. The form closes itself on every path (Mono's ShowDialog fails on a
-''' form disposed inside its own Shown), and the next showing runs afresh.
+''' form disposed inside its own Shown) and FormClosed disposes it once the dialog ends, so the next showing
+''' is a new form whose Shown runs (Mono raises no second Shown on a form closed in its Shown).
 ''' </summary>
 Public Class Backup_Restore_Progress
     ''' <summary>
@@ -319,4 +320,7 @@ Public Class Backup_Restore_Progress
             prepare_backup = -1
         End Try
     End Function
+    Private Sub Backup_Restore_Progress_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
+    End Sub
 End Class

@@ -157,4 +157,7 @@ Public Class Load_Families_SmartPhone
     Private Sub ProgressBar_Click(sender As Object, e As EventArgs) Handles ProgressBar.Click
 
     End Sub
+    Private Sub Load_Families_SmartPhone_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
+    End Sub
 End Class

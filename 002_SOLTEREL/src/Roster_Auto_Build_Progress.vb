@@ -2107,4 +2107,7 @@ nextsub:
     Private Sub Progress_Label_Click(sender As Object, e As EventArgs) Handles Progress_Label.Click
 
     End Sub
+    Private Sub Roster_Auto_Build_Progress_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
+    End Sub
 End Class

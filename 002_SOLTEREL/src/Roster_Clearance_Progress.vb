@@ -154,4 +154,7 @@ Public Class Roster_Clearance_Progress
     End Sub
 
 
+    Private Sub Roster_Clearance_Progress_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
+    End Sub
 End Class

@@ -110,4 +110,7 @@ Public Class School_Year_Update
 
     End Sub
 
+    Private Sub School_Year_Update_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
+    End Sub
 End Class

@@ -70,4 +70,7 @@ Public Class Sms_Get_Balance
             Error_Control.err("SMS get balance", ex, "", 0)
         End Try
     End Sub
+    Private Sub Sms_Get_Balance_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
+    End Sub
 End Class

@@ -18,6 +18,7 @@ Public Class Job_Tests
         Next
         Pump()
         Boxes.Dispose()
+        Assert.DoesNotContain(Boxes.Messages, Function(m) m.StartsWith("STRANDED")) ' a dialog that left the window under it disabled
     End Sub
 
     ''' <summary>Clicks a main menu button and gives back the window it opens.</summary>
@@ -57,6 +58,8 @@ Public Class Job_Tests
     Public Sub Sms_goes_to_the_gateway_with_the_balance_read_first_and_into_the_history()
         Dim menu = Open(Of SMS_Main_Menu)("ToolStripButton_Sms")
         Assert.True(Pump_Until(Function() CSng(G("Sms_Credit_Available")) = 5.0F))
+        Pump()
+        Assert.True(menu.Enabled) ' the balance window gone, the SMS window takes clicks again
         Ctl(Of CheckBox)(menu, "Include_Lists").Checked = False
         Ctl(Of TXTextControl.TextControl)(menu, "Sms_Text").Text = "Hi [Given], choir at 7"
         Run(menu, "Create_Sms_Now")

@@ -113,13 +113,14 @@ End Module
 
 ''' <summary>
 ''' Answers the program's message boxes (Yes, which also closes an OK box) and keeps their text, and its error
-''' windows likewise; a form named in Answers gets that action when it opens. Runs on the test's thread while the program waits in a dialog.
+''' windows likewise (by their own button); a window left disabled once no dialog is open is kept as STRANDED; a form named in Answers gets that action when it opens. Runs on the test's thread while the program waits in a dialog.
 ''' </summary>
 Public Class Dialogs
     Implements IDisposable
     Public ReadOnly Messages As New List(Of String)
     Public ReadOnly Answers As New Dictionary(Of String, Action(Of Form))
     Private ReadOnly Tick As New Timer With {.Interval = 100}
+    Private grey As Integer
 
     Public Sub New()
         AddHandler Tick.Tick, AddressOf On_Tick
@@ -127,6 +128,10 @@ Public Class Dialogs
     End Sub
 
     Private Sub On_Tick(sender As Object, e As EventArgs)
+        ' Once no dialog is open, every window on screen takes clicks again: one still disabled three ticks on was stranded.
+        Dim shown = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
+        grey = If(shown.Any(Function(f) f.Modal) OrElse shown.All(Function(f) f.Enabled), 0, grey + 1)
+        If grey = 3 Then Messages.Add("STRANDED " & String.Join(" ", shown.Where(Function(f) Not f.Enabled).Select(Function(f) f.GetType().Name)))
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Visible Then Continue For
             Dim name = f.GetType().Name
@@ -136,7 +141,8 @@ Public Class Dialogs
                 f.DialogResult = DialogResult.Yes
             ElseIf name = "General_Error" OrElse name = "Exception_Error" Then
                 Messages.Add("Error in " & CStr(G("PassA")) & ": " & CStr(G("PassB")))
-                f.Close()
+                Dim own = CType(f.Controls.Find(If(name = "General_Error", "btn_continue", "btn_exit"), True)(0), Button) ' its way back to the program
+                f.BeginInvoke(New Action(AddressOf own.PerformClick))
             ElseIf Answers.ContainsKey(name) Then
                 Dim answer = Answers(name)
                 Answers.Remove(name)
