@@ -13,6 +13,7 @@ Module Ui
     Private ReadOnly Dialogs As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private host As Control
     Private ReadOnly seen As New HashSet(Of Form)
+    Private grey As Integer
     Private imported As Boolean
     Public DataDrive As String
 
@@ -51,6 +52,10 @@ Module Ui
     ''' the tick after it is first seen (when its Shown has run), then closed.
     ''' </summary>
     Private Sub Answer_Dialogs(sender As Object, e As EventArgs)
+        ' Once no dialog is open, every window on screen takes clicks again: one still disabled three ticks on was stranded.
+        Dim shown = Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible).ToList()
+        grey = If(shown.Any(Function(x) x.Modal) OrElse shown.All(Function(x) x.Enabled), 0, grey + 1)
+        If grey = 3 Then Messages.Add("STRANDED " & String.Join(" ", shown.Where(Function(x) Not x.Enabled).Select(Function(x) x.GetType().Name)))
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then
@@ -60,6 +65,7 @@ Module Ui
                 ' The program's error window: the error is kept as a message that no test expects.
                 Messages.Add("Error in " & CType(f, General_Error).area.Text & ": " & CType(f, General_Error).message.Text)
                 f.Close()
+
             Else
                 Dim expected = Dialogs.FirstOrDefault(Function(d) d.Key Is f.GetType())
                 If expected.Key IsNot Nothing AndAlso Not seen.Add(f) Then
@@ -74,6 +80,7 @@ Module Ui
     Public Sub Run(a As Action)
         EnsureThread()
         host.Invoke(a)
+        Assert.DoesNotContain(Messages, Function(m) m.StartsWith("STRANDED")) ' a dialog that left the window under it disabled
     End Sub
 
     ''' <summary>On the window thread: the next dialog of type T shown gets the check, then is closed.</summary>

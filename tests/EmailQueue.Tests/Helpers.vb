@@ -149,6 +149,9 @@ Public Class Dialogs
 
     Private Sub Tick(sender As Object, e As EventArgs) Handles _timer.Tick
         Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
+        ' Once no dialog is open, every window on screen takes clicks again: one still disabled three ticks on was stranded.
+        _grey = If(open.Any(Function(x) x.Modal) OrElse open.All(Function(x) x.Enabled), 0, _grey + 1)
+        If _grey = 3 AndAlso _failure Is Nothing Then _failure = New Exception("STRANDED " & String.Join(" ", open.Where(Function(x) Not x.Enabled).Select(Function(x) x.GetType().Name)))
         For Each f In open
             If _done.Contains(f) Then Continue For
             Dim name = f.GetType().Name
@@ -160,7 +163,8 @@ Public Class Dialogs
             ElseIf name = "General_Error" Then
                 _done.Add(f)
                 Errors.Add(PassA & ": " & PassB)
-                f.Close()
+                Dim own = CType(f.Controls.Find("btn_continue", True)(0), Button) ' its own way back to the program
+                f.BeginInvoke(New MethodInvoker(AddressOf own.PerformClick))
             ElseIf _steps.ContainsKey(name) AndAlso f Is open.Last() AndAlso Settled(f) Then
                 _done.Add(f)
                 ' Run from the message loop, not inside this tick, so the timer keeps ticking in the dialogs the steps open.
@@ -182,6 +186,7 @@ Public Class Dialogs
         If _failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(_failure).Throw()
     End Sub
     Private _failure As Exception
+    Private _grey As Integer
     Private ReadOnly _seen As New Dictionary(Of Form, Date)
 
     ''' <summary>A form's steps wait until it is the last one open and has been shown for a moment, so that its own Shown handler has run.</summary>

@@ -24,7 +24,9 @@ Module Setup_Steps
                 If TypeOf window Is Q_Main_Menu_Registration Then steps = Sub() Registration(CType(window, Q_Main_Menu_Registration))
                 If TypeOf window Is About Then steps = Sub() About_Window(CType(window, About))
             Case "security" : If TypeOf window Is Security_setup Then steps = Sub() Security(CType(window, Security_setup))
-            Case "cloud" : If TypeOf window Is Cloud_Setup Then steps = Sub() Cloud(CType(window, Cloud_Setup))
+            Case "cloud"
+                If TypeOf window Is Cloud_Setup Then steps = Sub() Cloud(CType(window, Cloud_Setup))
+                If TypeOf window Is Cloud_Message Then steps = AddressOf CType(window, Cloud_Message).Btn_Close.PerformClick ' Continue: Cloud mode wanted
             Case "locks" : If TypeOf window Is Network_locks Then steps = Sub() CType(window, Network_locks).btn_close.PerformClick()
         End Select
         If steps Is Nothing Then Return False
