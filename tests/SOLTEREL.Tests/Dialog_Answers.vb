@@ -13,8 +13,17 @@ Public Module Dialog_Answers
 
     ''' <summary>Presses the dialog's own button once this tick is over; closes it only when it has none, and says so.</summary>
     Public Sub Press_Own_Button(window As Form)
-        ' Not while a message of its own is on top of it, nor again while its last press is still being handled.
+        ' Not a dialog with a message of its own on top of it, nor again while its last press is still being handled.
         If Not window.Enabled OrElse (pressed.ContainsKey(window) AndAlso Now < pressed(window).AddSeconds(2)) Then Return
+        ' A progress window closes itself while a user waits; one still open after 20 seconds is reported and closed.
+        If window.GetType().Name.EndsWith("_Progress") Then
+            If Not pressed.ContainsKey(window) Then pressed(window) = Now.AddSeconds(18) : Return
+            If Now < pressed(window) Then Return
+            pressed(window) = Now.AddDays(1)
+            Tell("STUCK " & window.GetType().Name)
+            window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
+            Return
+        End If
         pressed(window) = Now
         Dim press As MethodInvoker = Nothing
         Dim own As IButtonControl = If(window.CancelButton, window.AcceptButton)
