@@ -81,8 +81,11 @@ Public Class Analysing_and_Fix_Issues
         CursorFree()
 
         ' The form closes itself once both passes are finished.
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
+    Private Sub Analysing_and_Fix_Issues_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
+    End Sub
 End Class

@@ -53,7 +53,7 @@ Public Class Roster_Clearance_Progress
             End Try
         End If
 
-        Me.Dispose()                                                                'Clear from memory
+        Me.Close()                                                                'Clear from memory
 
     End Sub
     Sub Create_Cloud_AutoBuild_Roster_Duty_Update(Data_To_Save As String)           'ROSTER        adds to an existing file 
@@ -154,4 +154,7 @@ Public Class Roster_Clearance_Progress
     End Sub
 
 
+    Private Sub Roster_Clearance_Progress_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
+    End Sub
 End Class
