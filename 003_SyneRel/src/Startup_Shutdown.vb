@@ -1148,9 +1148,9 @@ Module Startup_Shutdown
     Public Auto_Start As Integer
     Public min_Start As Integer
     Public cloud_password As String
-    Public updated_record() As Integer
-    Public updated_church_names() As String
-    Public updated_extra() As Integer
+    Public updated_record(7) As Integer
+    Public updated_church_names(7) As String
+    Public updated_extra(5) As Integer
     Public Data_Folder As String
     Public Force_Refresh As Integer
     Public Process_Records(5000) As String

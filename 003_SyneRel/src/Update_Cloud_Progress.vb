@@ -59,6 +59,11 @@ Public Class Update_Cloud_Progress
                 Me.TopMost = True
             End If
             Me.Refresh()
+            ' 002's Cloud guests wait while this file is there (Test_Ready); Finally removes it.
+            Try
+                File.WriteAllText(Drop_Box_folder + "Update_In_Process.dat", "")
+            Catch ex As Exception
+            End Try
 
 
             '' if batched clsoe the currently open databases
@@ -380,6 +385,7 @@ Note_File:
 
 
             See_what_Files_Need_Deleting()
+            Note_Update_Completed()
 
 
             m = timer
@@ -400,7 +406,31 @@ Note_File:
             err("Update Cloud Progress", ex, "", 0)
             Me.Dispose()
 
+        Finally
+            If File.Exists(Drop_Box_folder + "Update_In_Process.dat") Then File.Delete(Drop_Box_folder + "Update_In_Process.dat")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes what 002's Cloud guests read beside the archives: Last_Update.dat, the areas published
+    ''' (Get_Extra_allowed: the church number before Portrait or Nbook; Letters, Reports, Emails, SMS,
+    ''' Audio); Church_Online.dat, the UTC OLE date until which the office counts as on line (one update
+    ''' interval ahead) and this computer's address (Cloud_Test_folder2); and Update_completed.dat.
+    ''' </summary>
+    Sub Note_Update_Completed()
+        Dim areas As New List(Of String)
+        For k = 1 To 7
+            If Backup_Data(k - 1, 0) = -1 And Backup_Data(k - 1, 1) = -1 Then areas.Add(k & "_Portrait")
+            If Backup_Data(k - 1, 0) = -1 And Backup_Data(k - 1, 2) = -1 Then areas.Add(k & "_Nbook")
+        Next
+        Dim other_areas() As String = {"Letters", "Reports", "Emails", "SMS", "Audio"}
+        For n = 0 To 4
+            If Other_Data(n) = -1 Then areas.Add(other_areas(n))
+        Next
+        File.WriteAllLines(Drop_Box_folder + "Last_Update.dat", areas)
+        File.WriteAllLines(Drop_Box_folder + "Church_Online.dat", {Now.ToUniversalTime.AddMinutes(delay_time).ToOADate.ToString(Globalization.CultureInfo.InvariantCulture), getMacAddress()})
+        Online_Has_Been_Activated = -1
+        File.WriteAllText(Drop_Box_folder + "Update_completed.dat", CStr(Now))
     End Sub
 
     ''' <summary>
