@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Roster changes sent by a Pastoral Care computer (dispatched by A_Roster_Control): the duty build
-''' (13, 16, 17), the teams (28 to 34) and the roster setup lists (45 to 52). Fields arrive in New_Data
+''' (13 to 19; no computer sends 20), the teams (28 to 34) and the roster setup lists (45 to 52). Fields arrive in New_Data
 ''' split by ChrW(9786); lists inside a field are split by "#", names by Chr(179). Ids made on that
 ''' computer are mapped to the ids made here through the *_two_id tables (B_Control_Centre_New_Id).
 ''' </summary>
@@ -36,6 +36,32 @@ Module Roster_Duty_Teams_Setup
         SaveSE()
     End Sub
 
+    ''' <summary>Puts a person on a date's build, with the team (when not 0) in a free slot of their row.</summary>
+    Private Sub Add_To_Build(person As Integer, team As Integer, date_id As Integer)
+        Dim r As Integer = Row_Of("roster_people_id", person, "date_id", date_id)
+        If r = -1 Then
+            AddRowSE()
+            RowDataSE("roster_people_id", person)
+            RowDataSE("date_id", date_id)
+            If team > 0 Then RowDataSE("team_memory1", team)
+            UpdateRowSE()
+        ElseIf team > 0 Then
+            Dim free As Integer = 0
+            For s As Integer = 5 To 1 Step -1
+                Dim t As Integer = CInt(Val(MNS(ViewSE("team_memory" & s, r))))
+                If t = team Then free = -1 : Exit For
+                If t = 0 Then free = s
+            Next
+            If free > 0 Then EditSE("team_memory" & free, r, team)
+        End If
+    End Sub
+
+    ''' <summary>A date of a sent " AND ([date1] >=#05/01/2016# ..." clause (month, day, year as the sender's DB_Date_Format gives them).</summary>
+    Private Function Sent_Date(clause As String, n As Integer) As Date
+        Dim parts() As String = clause.Split("#"c)(2 * n + 1).Split(New Char() {"/"c, "."c, "-"c})
+        Return New Date(CInt(parts(2)), CInt(parts(0)), CInt(parts(1)))
+    End Function
+
     Public Sub Check_Update_Roster_Duty_Update(ByVal User_Name As String, ByVal File_Name As String, ByVal Roster_Function As Integer)
         Try
             Select Case Roster_Function
@@ -46,22 +72,40 @@ Module Roster_Duty_Teams_Setup
                     Dim team As Integer = Get_Correct_Roster_Team_id(CInt(Val(New_Data(3))))
                     Dim date_id As Integer = Get_Correct_Roster_Date_id(CInt(Val(New_Data(5))))
                     OpenSE("tbl_roster_build")
-                    Dim r As Integer = Row_Of("roster_people_id", person, "date_id", date_id)
-                    If r = -1 Then
-                        AddRowSE()
-                        RowDataSE("roster_people_id", person)
-                        RowDataSE("date_id", date_id)
-                        If typ = 1 Then RowDataSE("team_memory1", team)
-                        UpdateRowSE()
-                    ElseIf typ = 1 Then
-                        Dim free As Integer = 0
-                        For s As Integer = 5 To 1 Step -1
-                            Dim t As Integer = CInt(Val(MNS(ViewSE("team_memory" & s, r))))
-                            If t = team Then free = -1 : Exit For
-                            If t = 0 Then free = s
+                    Add_To_Build(person, If(typ = 1, team, 0), date_id)
+                    SaveSE()
+                Case 14
+                    ' 0, duty id, "", comment, project id, date id: the first such comment of that date and duty goes
+                    OpenSE("tbl_roster_comment")
+                    Dim date_id As Integer = Get_Correct_Roster_Date_id(CInt(Val(New_Data(6))))
+                    Dim duty As Integer = Get_Correct_Roster_Duty_id(CInt(Val(New_Data(2))))
+                    For r As Integer = 0 To MaxRowSE
+                        If Dtset_S_E.Tables("QRY_1").Rows(r).RowState = DataRowState.Deleted Then Continue For
+                        If Val(MNS(ViewSE("date_id", r))) = date_id AndAlso Val(MNS(ViewSE("duty_id", r))) = duty AndAlso MNS(ViewSE("comment", r)) = New_Data(4) Then
+                            DeleteRowSE(r)
+                            SaveSE()
+                            Exit For
+                        End If
+                    Next
+                Case 15
+                    ' roster person id, duty id, the "#" ids of the others on that date, "", project id, date id: the person
+                    ' leaves the date's build, and their teams leave the others' rows
+                    Dim date_id As Integer = Get_Correct_Roster_Date_id(CInt(Val(New_Data(6))))
+                    OpenSE("tbl_roster_build")
+                    Dim r As Integer = Row_Of("roster_people_id", Get_Correct_Roster_Person_id(CInt(Val(New_Data(1)))), "date_id", date_id)
+                    If r = -1 Then Exit Select
+                    Dim teams As New List(Of Integer)
+                    For s As Integer = 1 To 5
+                        If Val(MNS(ViewSE("team_memory" & s, r))) > 0 Then teams.Add(CInt(Val(MNS(ViewSE("team_memory" & s, r)))))
+                    Next
+                    DeleteRowSE(r)
+                    For Each other As Integer In Ids(New_Data(3))
+                        r = Row_Of("roster_people_id", Get_Correct_Roster_Person_id(other), "date_id", date_id)
+                        If r = -1 Then Continue For
+                        For s As Integer = 1 To 5
+                            If teams.Contains(CInt(Val(MNS(ViewSE("team_memory" & s, r))))) Then EditSE("team_memory" & s, r, 0)
                         Next
-                        If free > 0 Then EditSE("team_memory" & free, r, team)
-                    End If
+                    Next
                     SaveSE()
                 Case 16
                     ' mode, duty id, comment, project id, date id
@@ -75,6 +119,29 @@ Module Roster_Duty_Teams_Setup
                 Case 17
                     ' people ids, team id, project id, date id: the team leaves that date's build
                     Remove_Team_From_Build(Get_Correct_Roster_Team_id(CInt(Val(New_Data(2)))), Get_Correct_Roster_Date_id(CInt(Val(New_Data(4)))))
+                Case 18
+                    ' duty id, the dates clause of the clearance: the build rows the sender's qry_roster_build_clear found go
+                    Dim duty As Integer = Get_Correct_Roster_Duty_id(CInt(Val(New_Data(1))))
+                    Dim first As Date = Sent_Date(New_Data(2), 0), last As Date = Sent_Date(New_Data(2), 1)
+                    OpenSV("qry_roster_build_clear")
+                    OpenSE("tbl_roster_build")
+                    For v As Integer = 0 To MaxRowSV
+                        If Val(MNS(ViewSV("Duty_Id", v))) <> duty OrElse IsDBNull(ViewSV("Date1", v)) Then Continue For
+                        If CDate(ViewSV("Date1", v)).Date < first OrElse CDate(ViewSV("Date1", v)).Date > last Then Continue For
+                        Dim r As Integer = Row_Of("roster_people_id", CInt(Val(MNS(ViewSV("Roster_people_id", v)))), "date_id", CInt(Val(MNS(ViewSV("Date_id", v)))))
+                        If r > -1 Then DeleteRowSE(r)
+                    Next
+                    SaveSE()
+                Case 19
+                    ' team id, project id, date id: the auto build put everyone qry_roster_load_people_team finds for the team on that date
+                    Dim team As Integer = Get_Correct_Roster_Team_id(CInt(Val(New_Data(1))))
+                    Dim date_id As Integer = Get_Correct_Roster_Date_id(CInt(Val(New_Data(3))))
+                    OpenSV("qry_roster_load_people_team")
+                    OpenSE("tbl_roster_build")
+                    For v As Integer = 0 To MaxRowSV
+                        If Val(MNS(ViewSV("team_id", v))) = team Then Add_To_Build(CInt(Val(MNS(ViewSV("roster_people_id", v)))), team, date_id)
+                    Next
+                    SaveSE()
             End Select
         Catch ex As Exception
             Error_Record(1167, ex)

@@ -270,6 +270,38 @@ Public Class Host_Jobs_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Roster_build_changes_sent_from_the_rosters_and_the_auto_build_are_made_here()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master/SOLTEREL_Family.Pas"), DB_name_path)
+            host.Database(DB_name_path,
+                          "INSERT INTO tbl_roster_date (Date_id, Date1) VALUES (5, #05/01/2016#), (6, #06/05/2016#), (8, #07/03/2016#)",
+                          "INSERT INTO tbl_roster_people (duty_id, Roster_people_id) VALUES (7, 1), (7, 2), (7, 3)",
+                          "INSERT INTO tbl_roster_team (duty_id, team_id, team) VALUES (7, 4, 'Sound')",
+                          "INSERT INTO tbl_roster_comment (date_id, Duty_Id, comment) VALUES (5, 7, 'Bring radios'), (6, 7, 'Lock up'), (8, 7, 'Set up')",
+                          "INSERT INTO tbl_roster_build (Date_id, Roster_people_id, team_memory1) VALUES (5, 1, '4'), (5, 2, '4'), (6, 3, '0'), (8, 3, '0')")
+            Open_Database()
+            Mac_address = "902B345ED7BD"
+            ' As 002 writes them: the auto build puts team 4 on date 6; the roster removes person 1 from date 5 (person 2
+            ' still there) and the comment of date 5; the clearance empties July.
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "build.RSU",
+                               {String.Join(ChrW(9786), "19", "4", "3", "6"),
+                                String.Join(ChrW(9786), "15", "1", "7", "2#", "", "3", "5"),
+                                String.Join(ChrW(9786), "14", "0", "7", "", "Bring radios", "3", "5"),
+                                String.Join(ChrW(9786), "18", "7", " AND ([date1] >=#07/01/2016# AND [date1] <= #07/31/2016#) ")})
+            Process_postion = 0
+            A_Roster_Control.Manage_Roster_Records("Ann", "build.RSU")
+            Close_Database()
+
+            Assert.Equal({"5 2 0", "6 1 4", "6 2 4", "6 3 4"},
+                         host.Query(DB_name_path, "SELECT Date_id, Roster_people_id, team_memory1 FROM tbl_roster_build ORDER BY Date_id, Roster_people_id").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1) & " " & r(2)))
+            Assert.Equal({"Lock up", "Set up"}, host.Query(DB_name_path, "SELECT comment FROM tbl_roster_comment ORDER BY date_id").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+            Assert.Equal("Roster Records Updated - Updated by Ann", Process_Records(0))
+        End Using
+    End Sub
+
     Private Shared Function Grid(window As Windows.Forms.Form, name As String) As Windows.Forms.DataGridView
         Return CType(window.Controls.Find(name, True)(0), Windows.Forms.DataGridView)
     End Function
