@@ -253,7 +253,13 @@ Namespace MailBee.SmtpMail
             If Message.BodyHtmlText = "" Then
                 m.Body = plain
             Else
-                m.AlternateViews.Add(Mail.AlternateView.CreateAlternateViewFromString(plain, Text.Encoding.UTF8, "text/plain"))
+                ' Mono's SmtpClient opens the multipart/alternative part inside multipart/mixed only for a Body: with
+                ' attachments the plain text goes there, beside the HTML view.
+                If Message.Attachments.Any(Function(x) Not x.IsInline) Then
+                    m.Body = plain
+                Else
+                    m.AlternateViews.Add(Mail.AlternateView.CreateAlternateViewFromString(plain, Text.Encoding.UTF8, "text/plain"))
+                End If
                 Dim html = Mail.AlternateView.CreateAlternateViewFromString(Message.BodyHtmlText, Text.Encoding.UTF8, "text/html")
                 For Each a In Message.Attachments.Where(Function(x) x.IsInline)
                     html.LinkedResources.Add(New Mail.LinkedResource(New MemoryStream(a.Data), a.ContentType) With {.ContentId = a.ContentID})

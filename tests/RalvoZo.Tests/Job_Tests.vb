@@ -42,8 +42,16 @@ Public Class Job_Tests
         Assert.Equal({"ann@example.org"}, sent.To)
         Assert.Equal(CStr(G("Email_Address_D")), sent.From)
         Assert.Contains("Subject: Working bee", sent.Data)
-        Assert.Contains("notice.txt", sent.Data)
-        Assert.Contains("Dear Ann, see the notice.", sent.Data)
+        ' As a mail reader takes it apart: the text and the attached file.
+        Dim mail = MimeKit.MimeMessage.Load(New MemoryStream(Text.Encoding.UTF8.GetBytes(sent.Data)))
+        Assert.Contains("Dear Ann, see the notice.", mail.TextBody)
+        Assert.Contains("Dear Ann, see the notice.", mail.HtmlBody)
+        Dim part = CType(mail.Attachments.Single(), MimeKit.MimePart)
+        Assert.Equal("notice.txt", part.FileName)
+        Using content As New MemoryStream
+            part.Content.DecodeTo(content)
+            Assert.Equal("Working bee on Saturday", Text.Encoding.UTF8.GetString(content.ToArray()))
+        End Using
         Assert.Contains("Success - Emails have been sent", Boxes.Messages)
         Assert.Equal("1", File.ReadAllText(G("History_path") & "Email_History_pos.dat").Trim())
         Dim history As New Email_History
