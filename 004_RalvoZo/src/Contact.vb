@@ -159,9 +159,9 @@ Public Class Contact
 
                     Dim temp() As String = Split(file2.ReadLine, ",")
                     Dim r As Int32 = Contact_list.Rows.Add()
-                    Contact_list.Rows.Item(r).Cells(0).Value = Val(temp(0)) 'sms
-                    Contact_list.Rows.Item(r).Cells(1).Value = Val(temp(1)) 'mobile
-                    Contact_list.Rows.Item(r).Cells(2).Value = Val(temp(2)) 'email
+                    Contact_list.Rows.Item(r).Cells(0).Value = CBool(Val(temp(0))) 'sms
+                    Contact_list.Rows.Item(r).Cells(1).Value = CBool(Val(temp(1))) 'mobile
+                    Contact_list.Rows.Item(r).Cells(2).Value = CBool(Val(temp(2))) 'email
                     Contact_list.Rows.Item(r).Cells(3).Value = temp(3) 'given
                     Contact_list.Rows.Item(r).Cells(4).Value = temp(4) 'surname
                     Contact_list.Rows.Item(r).Cells(5).Value = temp(5) 'phone

@@ -337,7 +337,7 @@ Public Class Email_Main_Menu
                     Row_add = Contact_list.Rows.Add()
                     ' Val of field 2 feeds the tick column: -1 reads as ticked and 0 as not. Field
                     ' 7 goes to column 3, the column that must be non-empty to tick a contact.
-                    Contact_list.Rows(Row_add).Cells(0).Value = Val(comma1(2))
+                    Contact_list.Rows(Row_add).Cells(0).Value = CBool(Val(comma1(2)))
                     Contact_list.Rows(Row_add).Cells(1).Value = comma1(4)
                     Contact_list.Rows(Row_add).Cells(2).Value = comma1(3)
                     Contact_list.Rows(Row_add).Cells(3).Value = comma1(7)

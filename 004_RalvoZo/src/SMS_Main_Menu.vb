@@ -115,8 +115,8 @@ Public Class SMS_Main_Menu
                     'then only load the contact if it has either a phone or mobile number
 
                     MyIndex = Contact_list.Rows.Add()
-                    Contact_list.Rows(MyIndex).Cells(0).Value = Val(_line(0))
-                    Contact_list.Rows(MyIndex).Cells(1).Value = Val(_line(1))
+                    Contact_list.Rows(MyIndex).Cells(0).Value = CBool(Val(_line(0)))
+                    Contact_list.Rows(MyIndex).Cells(1).Value = CBool(Val(_line(1)))
                     Contact_list.Rows(MyIndex).Cells(2).Value = _line(4)
                     Contact_list.Rows(MyIndex).Cells(3).Value = _line(3)
                     Contact_list.Rows(MyIndex).Cells(4).Value = _line(5)

@@ -120,6 +120,14 @@ Public Class Job_Tests
         Assert.Equal(3, lines.Length)
         Assert.Equal("0,0,0,Bob,Ray,,0499000222,bob@example.org,Spare3,Spare3,Spare3", lines(1))
         Assert.Equal("0,-1,-1,Cal,Moss,,0411222333,cal@example.org,Spare3,Spare3,Spare3", lines(2))
+        ' Opened again, the window shows the Mobile and Email ticks as saved.
+        Dim ticks As List(Of String) = Nothing
+        Boxes.Answers("Contact") = Sub(f)
+                                       ticks = Ctl(Of DataGridView)(f, "Contact_list").Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).FormattedValue) & "," & CStr(r.Cells(2).FormattedValue)).ToList()
+                                       f.Close()
+                                   End Sub
+        Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton1_Contacts").PerformClick()
+        Assert.Equal({"True,True", "False,False", "True,True"}, ticks)
     End Sub
 
     <Fact>
