@@ -72,4 +72,44 @@ Module Directory_Common
         PictureBox1.SizeMode = PictureBoxSizeMode.CenterImage
     End Sub
 
+    ''' <summary>
+    ''' Hands a family (its 1-based record in Family_Details.dat; 0 for none) to RalvoZo's Email or SMS window the way that
+    ''' window opens a caller's list: the family's addresses (ext ".eml": the family email and each member's email) or
+    ''' mobiles (".sms") written as a list in lists_path, in the records of the main program's Communicator export (family
+    ''' row first, then the members), named in group_to_open.
+    ''' </summary>
+    Public Sub Family_To_List(ByVal record As Integer, ByVal ext As String)
+        group_to_open = ""
+        If record < 1 Then Exit Sub
+        Dim email As Boolean = ext = ".eml"
+        FileOpen(1, Data_path & "Family_Details.dat", OpenMode.Random, OpenAccess.Read, , Len(Fm_Details) + 420)
+        FileGet(1, Fm_Details, record)
+        FileClose(1)
+        Dim surname As String = ChkD(Fm_Details.F_Surname)
+        Dim rows As New List(Of String())
+        rows.Add({"-1", If(email, "Family Email", "Family Mobile"), "", ChkD(If(email, Fm_Details.F_Email, Fm_Details.F_Mobile))})
+        FileOpen(2, Data_path & "Personal_Details.dat", OpenMode.Random, OpenAccess.Read, , Len(Ps_Details))
+        For c As Integer = 0 To 50
+            If Fm_Details.P_Person_id(c) < 1 Then Continue For
+            FileGet(2, Ps_Details, Fm_Details.P_Position(c))
+            rows.Add({"0", If(email, "Personal Email", "Personal Mobile"), ChkD(Ps_Details.P_Name), ChkD(If(email, Ps_Details.P_email, Ps_Details.P_Mobile))})
+        Next
+        FileClose(2)
+        group_to_open = surname & " Family"
+        If File.Exists(lists_path & group_to_open & ext) Then File.Delete(lists_path & group_to_open & ext)
+        FileOpen(1, lists_path & group_to_open & ext, OpenMode.Random, OpenAccess.Write, , Len(Com_Send))
+        Dim position As Integer = 0
+        For Each row In rows.Where(Function(r) r(3) <> "")
+            Com_Send.tag = 0
+            Com_Send.family_group = CInt(row(0))
+            Com_Send.E_type = row(1)
+            Com_Send.E_Name = row(2)
+            Com_Send.E_Surname = surname
+            Com_Send.E_Data = row(3)
+            position += 1
+            FilePut(1, Com_Send, position)
+        Next
+        FileClose(1)
+    End Sub
+
 End Module

@@ -273,6 +273,7 @@ Public Class Family_View
         ' The SMS screen takes the family through pass1. The window size is saved before this form
         ' is disposed.
         pass1 = Family_File_index
+        Family_To_List(pass1, ".sms")
 
 
         Call Get_Window_Size(Me)
@@ -286,6 +287,7 @@ Public Class Family_View
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
 
         pass1 = Family_File_index
+        Family_To_List(pass1, ".eml")
 
         Call Get_Window_Size(Me)
         Dim Frm As New Email_Main_Menu
@@ -604,6 +606,7 @@ Public Class Family_View
 
                 Case 2
                     Family_File_index = pass1
+                    Family_To_List(pass1, ".sms")
                     Call Get_Window_Size(Me)
                     Dim Frm As New SMS_Main_Menu
                     Frm.Show()
@@ -611,6 +614,7 @@ Public Class Family_View
 
                 Case 3
                     Family_File_index = pass1
+                    Family_To_List(pass1, ".eml")
                     Call Get_Window_Size(Me)
                     Dim Frm As New Email_Main_Menu
                     Frm.Show()

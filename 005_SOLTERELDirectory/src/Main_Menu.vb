@@ -343,6 +343,7 @@ Public Class Main_Menu
     Private Sub btn_address_sms_Click(sender As Object, e As EventArgs) Handles btn_address_sms.Click
         ' pass1 is a 1-based record number. With nothing selected it is 0.
         pass1 = Address_Book.SelectedIndex + 1
+        Family_To_List(pass1, ".sms")
 
 
         ' Called before Hide, while the window still has its current bounds.
@@ -353,6 +354,7 @@ Public Class Main_Menu
     End Sub
     Private Sub btn_address_email_Click(sender As Object, e As EventArgs) Handles btn_address_email.Click
         pass1 = Address_Book.SelectedIndex + 1
+        Family_To_List(pass1, ".eml")
 
 
         Get_Window_Size(Me)

@@ -132,6 +132,41 @@ Public Class DirectoryJobs
     End Sub
 
     <Fact>
+    Public Sub Email_and_sms_of_a_family_open_with_its_addresses_and_mobiles()
+        Ui.EnsureImported()
+        Ui.Run(Sub()
+                   Dim m = Ui.MainMenu()
+                   m.Address_Book.SelectedIndex = 0
+                   m.btn_address_open.PerformClick()
+                   Dim mark = Ui.Messages.Count
+                   Application.OpenForms.OfType(Of Family_View).Single().ToolStripButton1.PerformClick()
+                   Dim email = Application.OpenForms.OfType(Of Email_Main_Menu).Single()
+                   Assert.Equal("Smith Family", email.Available_list.Text)
+                   Assert.Equal({"Smith Family  smiths@example.org", "Smith John john@example.org"}, Rows(email.Group_List))
+                   email.Close()
+                   ' A new user visits Setup before SMS is set up, then sends an SMS to the family.
+                   Dim s As New Setup
+                   s.Show()
+                   Ui.Pump()
+                   s.Close()
+                   m.btn_address_sms.PerformClick()
+                   Ui.Pump(1500)
+                   Dim sms = Application.OpenForms.OfType(Of SMS_Main_Menu).Single()
+                   Assert.Equal("Smith Family", sms.Available_list.Text)
+                   Assert.Equal({"Smith Family  0400 111 222", "Smith Mary 0412 333 444"}, Rows(sms.Group_List))
+                   sms.Sms_Text.Text = "Choir at 7"
+                   Ui.Pump(1500)
+                   sms.Close()
+                   Assert.DoesNotContain(Ui.Messages.Skip(mark), Function(x) x.StartsWith("Error in"))
+               End Sub)
+    End Sub
+
+    ''' <summary>Each row of a list grid: surname, given name and address or number.</summary>
+    Private Shared Function Rows(grid As DataGridView) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", {1, 2, 4}.Select(Function(c) Convert.ToString(r.Cells(c).Value)))).ToArray()
+    End Function
+
+    <Fact>
     Public Sub Notice_shows_the_exported_notice_and_setup_keeps_the_map_country_and_address_format()
         Ui.EnsureImported()
         Ui.Run(Sub()

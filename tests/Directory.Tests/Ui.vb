@@ -143,12 +143,12 @@ Module Ui
         ReDim fm.P_Person_id(50)
         FileOpen(1, c & "Family_Details.dat", OpenMode.Random, OpenAccess.Write, , Len(fm) + 420)
         FileOpen(2, c & "Personal_Details.dat", OpenMode.Random, OpenAccess.Write, , Len(ps))
-        Dim people = {New With {.Family = 1, .Id = 17, .Pos = 1, .Name = "John", .Email = "john@example.org"},
-                      New With {.Family = 1, .Id = 18, .Pos = 2, .Name = "Mary", .Email = ""},
-                      New With {.Family = 1, .Id = 19, .Pos = 3, .Name = "Tom", .Email = ""},
-                      New With {.Family = 2, .Id = 20, .Pos = 1, .Name = "Peter", .Email = ""}}
+        Dim people = {New With {.Family = 1, .Id = 17, .Pos = 1, .Name = "John", .Email = "john@example.org", .Mobile = ""},
+                      New With {.Family = 1, .Id = 18, .Pos = 2, .Name = "Mary", .Email = "", .Mobile = "0412 333 444"},
+                      New With {.Family = 1, .Id = 19, .Pos = 3, .Name = "Tom", .Email = "", .Mobile = ""},
+                      New With {.Family = 2, .Id = 20, .Pos = 1, .Name = "Peter", .Email = "", .Mobile = ""}}
         For Each p In people
-            ps = New personal_details_export With {.P_Name = p.Name, .P_email = p.Email, .P_position = p.Pos}
+            ps = New personal_details_export With {.P_Name = p.Name, .P_email = p.Email, .P_Mobile = p.Mobile, .P_position = p.Pos}
             FilePut(2, ps, Array.IndexOf(people, p) + 1)
         Next
         For family = 1 To 2
@@ -157,6 +157,8 @@ Module Ui
             fm.F_Name1 = If(family = 1, "John", "Peter")
             fm.F_Name2 = If(family = 1, "Mary", "")
             fm.F_Phone = If(family = 1, "5555 1234", "")
+            fm.F_Email = If(family = 1, "smiths@example.org", "")
+            fm.F_Mobile = If(family = 1, "0400 111 222", "")
             fm.F_Address1 = If(family = 1, "1 Church St", "2 Hill Rd")
             fm.F_suburb = "Sampleton"
             fm.F_postcode = "3999"
