@@ -39,8 +39,10 @@ Module Security_module
 
 		End Try
 	End Sub
+	' The key is the one the Cloud Host (003, Common_All) encodes with: the computers it lists in Church_Names.dat (CLD-)
+	' and the church key (IDC-) are decoded here.
 	Private Function EncryptText(ByVal strText As String)
-		Dim strKey As String = "YOUR_ENCRYPTION_KEY"
+		Dim strKey As String = "%&gkI(159:Srnv20"
 		Dim counter As Integer
 		Dim acharacter As Integer
 		Dim encryptedtext As String = ""
@@ -58,7 +60,7 @@ Module Security_module
 	End Function
 
 	Private Function DecryptText(ByVal strText As String)
-		Dim strKey As String = "YOUR_ENCRYPTION_KEY"
+		Dim strKey As String = "%&gkI(159:Srnv20"
 		Dim counter As Integer
 		Dim acharacter As Integer
 		Dim unencryptedtext As String = ""

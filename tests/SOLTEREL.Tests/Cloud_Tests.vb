@@ -3,10 +3,9 @@ Imports System.Globalization
 Imports System.Net.NetworkInformation
 
 ''' <summary>
-''' Issue 26: the toolbar's Sync Now in Cloud mode, worked in Areas_Host (Cloud_Steps). 002 holds no code that publishes
-''' the church office's Cloud files (its Cloud Host program does that), so Publish lays them out in the plainest form the
-''' guest's code reads: the office's church database (002's schema) and the master Global database packed as the Cloud
-''' Host packs them, the church list with this computer registered, and the office's on-line mark.
+''' Issue 26: the toolbar's Sync Now in Cloud mode, worked in Areas_Host (Cloud_Steps). The church office's Cloud files
+''' are published by its Cloud Host program (003, issue 40): Publish runs its Update Cloud Files Now on the office's
+''' church database (002's schema), and the guest reads them back from the shared folder.
 ''' </summary>
 Public Class Cloud_Tests
 
@@ -86,19 +85,39 @@ Public Class Cloud_Tests
     End Function
 
     ''' <summary>
-    ''' The church office's Cloud files as its Cloud Host writes them: each database zipped with the upper-cased Cloud
-    ''' password and its third byte marked, the church list (name,position; CLD- this computer's network address, FMT- the
-    ''' date order, VRS- the host's version), the office on line for the next hour, the list of other files published
-    ''' (none), and the update completed.
+    ''' The church office's Cloud files, published by its Cloud Host (003) as Update Cloud Files Now does from the tray menu:
+    ''' an installation beside the main program's (the church database as church 1, named in the office's Global database),
+    ''' the settings Cloud Setup saves (the shared folder, church 1 on the Cloud, password secret) and this computer among
+    ''' the office's Cloud users.
     ''' </summary>
     Private Shared Sub Publish(run As Areas_Run, cloud As String, church As String)
-        Directory.CreateDirectory(cloud)
-        Package(church, cloud & "1_Family_DB.Ntw")
-        Package(run.App & "master/" & Global_DB, cloud & "Global_DB.Ntw")
-        IO.File.WriteAllLines(cloud & "Church_Names.dat", {"St Test,1", "CLD-" & password_encrypt(Address, 0), "FMT-" & If(IsDate("31/01/2013"), 1, 2), "VRS-" & Str(Current_Host_Version)})
-        IO.File.WriteAllText(cloud & "Church_Online.dat", Date.UtcNow.AddHours(1).ToOADate().ToString(CultureInfo.InvariantCulture))
-        IO.File.WriteAllText(cloud & "Last_Update.dat", "") ' no portraits, notes, letters... published
-        IO.File.WriteAllText(cloud & "Update_completed.dat", "")
+        Dim office As String = run.Root & "office_host/"
+        Dim data As String = office & "Pastoral_Care_14_Data/"
+        SyneRel.Startup_Config.Set_Startup_Values()
+        For Each folder In {data & "Local_Settings", data & "Global", data & "Church1", data & "Cloud_Host/History", data & "Cloud_Host/Package",
+                            data & "Cloud_Host/Cloud_Host_Compile/Compact", run.Root & "Dropbox"}
+            Directory.CreateDirectory(folder)
+        Next
+        IO.File.WriteAllText(office & "local_data_drive.dat", office)
+        IO.File.Copy(church, data & "Church1/" & Family_DB)
+        IO.File.Copy(run.App & "master/" & Global_DB, data & "Global/" & Global_DB)
+        Job_Host_Run.Execute(data & "Global/" & Global_DB, "UPDATE [Church_DB_Names] SET [Church1] = 'St Test'")
+        Dim rec As Integer = FreeFile()
+        FileOpen(rec, data & "Local_Settings/Initial.Rec", OpenMode.Binary)
+        FilePut(rec, SyneRel.Startup_Shutdown.Edition_New, 1)
+        FileClose(rec)
+        IO.File.WriteAllLines(data & "Cloud_Host/Cloud_Host.dat", {run.Root & "Dropbox/", "30", "-1,0,0"}.Concat(Enumerable.Repeat("0,0,0", 6)).Concat({"0", "0", "0", "0", "0", "secret", "0"}))
+        IO.File.WriteAllLines(data & "Cloud_Host/Cloud_Users.dat", {"Guest," & Address})
+        SyneRel.Startup_Shutdown.DB_path = office
+        SyneRel.Startup_Shutdown.find_local_drive()
+        SyneRel.Startup_Shutdown.set_path1()
+        SyneRel.Startup_Shutdown.Setup_Registration_Status()
+        SyneRel.Startup_Shutdown.Load_In_Setups()
+        SyneRel.DB_Central_Control_Global.Open_Global_Database_first_Time()
+        Using host As New SyneRel.Startup_Background
+            host.Open_Window(New SyneRel.Update_Cloud_Progress)
+        End Using
+        Assert.True(IO.File.Exists(cloud & "1_Family_DB.Ntw") AndAlso IO.File.Exists(cloud & "Global_DB.Ntw") AndAlso IO.File.Exists(cloud & "Update_completed.dat"))
     End Sub
 
     ''' <summary>This computer's network address, which the guest registers with the office.</summary>
