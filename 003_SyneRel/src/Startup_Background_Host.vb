@@ -43,12 +43,19 @@ Partial Public Class Startup_Background
         Tray_Menu.Items.Add(text, Nothing, Sub() Open_Window(make()))
     End Sub
 
+    ''' <summary>
+    ''' Shows a window of the menu and waits until it is closed, disposed or hidden, the menu off meanwhile. Not ShowDialog:
+    ''' under Mono a window that disposes itself inside its own ShowDialog (the update windows do once their work is done)
+    ''' ends the program's message loop, and the tray icon with it.
+    ''' </summary>
     Public Sub Open_Window(window As Form)
-        Try
-            window.ShowDialog()
-        Catch ex As ObjectDisposedException
-            ' The update windows dispose themselves once their work is done; Mono's ShowDialog then says so.
-        End Try
+        Tray_Menu.Enabled = False
+        window.Show()
+        Do While Not window.IsDisposed AndAlso window.Visible
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Tray_Menu.Enabled = True
         Log_Processes()
     End Sub
 
