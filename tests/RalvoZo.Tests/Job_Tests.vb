@@ -43,8 +43,16 @@ Public Class Job_Tests
         Assert.Equal({"ann@example.org"}, sent.To)
         Assert.Equal(CStr(G("Email_Address_D")), sent.From)
         Assert.Contains("Subject: Working bee", sent.Data)
-        Assert.Contains("notice.txt", sent.Data)
-        Assert.Contains("Dear Ann, see the notice.", sent.Data)
+        ' As a mail reader takes it apart: the text and the attached file.
+        Dim mail = MimeKit.MimeMessage.Load(New MemoryStream(Text.Encoding.UTF8.GetBytes(sent.Data)))
+        Assert.Contains("Dear Ann, see the notice.", mail.TextBody)
+        Assert.Contains("Dear Ann, see the notice.", mail.HtmlBody)
+        Dim part = CType(mail.Attachments.Single(), MimeKit.MimePart)
+        Assert.Equal("notice.txt", part.FileName)
+        Using content As New MemoryStream
+            part.Content.DecodeTo(content)
+            Assert.Equal("Working bee on Saturday", Text.Encoding.UTF8.GetString(content.ToArray()))
+        End Using
         Assert.Contains("Success - Emails have been sent", Boxes.Messages)
         Assert.Equal("1", File.ReadAllText(G("History_path") & "Email_History_pos.dat").Trim())
         Dim history As New Email_History
@@ -115,6 +123,14 @@ Public Class Job_Tests
         Assert.Equal(3, lines.Length)
         Assert.Equal("0,0,0,Bob,Ray,,0499000222,bob@example.org,Spare3,Spare3,Spare3", lines(1))
         Assert.Equal("0,-1,-1,Cal,Moss,,0411222333,cal@example.org,Spare3,Spare3,Spare3", lines(2))
+        ' Opened again, the window shows the Mobile and Email ticks as saved.
+        Dim ticks As List(Of String) = Nothing
+        Boxes.Answers("Contact") = Sub(f)
+                                       ticks = Ctl(Of DataGridView)(f, "Contact_list").Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).FormattedValue) & "," & CStr(r.Cells(2).FormattedValue)).ToList()
+                                       f.Close()
+                                   End Sub
+        Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton1_Contacts").PerformClick()
+        Assert.Equal({"True,True", "False,False", "True,True"}, ticks)
     End Sub
 
     <Fact>
