@@ -270,7 +270,7 @@ Public Class Asset_Import
             '----- put it back in its original position
             Import.SelectedIndex = Import.Items.Count - 1
             Import.Items.Insert(i, Import.SelectedItem)
-            Import.Items.RemoveAt(Import.SelectedIndex)
+            Import.Items.RemoveAt(Import.Items.Count - 1)
             '----- now rehighlight it
             Import.SelectedIndex = i
 
@@ -361,7 +361,7 @@ Public Class Asset_Import
 
             ' The returned field is moved from the end of Available to the top.
             Available.Items.Insert(0, Available.SelectedItem)
-            Available.Items.RemoveAt(Available.SelectedIndex)
+            Available.Items.RemoveAt(Available.Items.Count - 1)
             Available.SelectedIndex = -1
 
             '------ remove the  link in the Import list and put back the original data
@@ -373,7 +373,7 @@ Public Class Asset_Import
             '----- put it back in its original position
             Import.SelectedIndex = Import.Items.Count - 1
             Import.Items.Insert(i, Import.SelectedItem)
-            Import.Items.RemoveAt(Import.SelectedIndex)
+            Import.Items.RemoveAt(Import.Items.Count - 1)
             '----- now rehighlight it
             Import.SelectedIndex = i
 

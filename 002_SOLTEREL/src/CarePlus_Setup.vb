@@ -1072,7 +1072,7 @@ Public Class CarePlus_Setup
                         list_box.Items.Add(New Careplus_Security_ItemData(Trim(text_box.Text), 0, Trim(text_box2.Text), permissions))
                         list_box.SelectedIndex = list_box.Items.Count() - 1
                         list_box.Items.Insert(selectedValue, list_box.SelectedItem)
-                        list_box.Items.RemoveAt(list_box.SelectedIndex)
+                        list_box.Items.RemoveAt(list_box.Items.Count - 1)
                         list_box.SelectedIndex = selectedValue
                         list_box.SelectedIndex = -1
                         text_box.Text = ""
@@ -1233,7 +1233,7 @@ Public Class CarePlus_Setup
             'Move an item to be edited from the bottom of the list to the position it was removed
             Users.Items.Insert(selectedValue, Users.SelectedItem)
             'Delete the item placed at the bottom of the list
-            Users.Items.RemoveAt(Users.SelectedIndex)
+            Users.Items.RemoveAt(Users.Items.Count - 1)
             'Return focus back to selected index
             Users.SelectedIndex = list_position
             security_change = 0

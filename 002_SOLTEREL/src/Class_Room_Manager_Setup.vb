@@ -149,7 +149,7 @@ Public Class Class_Room_Manager_Setup
                         list_Box.Items.Add(New Sign_Setup_ItemData(Trim(text_Box.Text), Tmp, class_G, Trim(Admin_password.Text)))
                         list_Box.SelectedIndex = list_Box.Items.Count - 1
                         list_Box.Items.Insert(current_position, list_Box.SelectedItem)
-                        list_Box.Items.RemoveAt(list_Box.SelectedIndex)
+                        list_Box.Items.RemoveAt(list_Box.Items.Count - 1)
                         list_Box.SelectedIndex = current_position
                         list_Box.SelectedIndex = -1
                         text_Box.text() = ""
@@ -257,7 +257,7 @@ Public Class Class_Room_Manager_Setup
             Department.SelectedIndex = Department.Items.Count - 1
 
             Department.Items.Insert(old_list_position, Department.SelectedItem)
-            Department.Items.RemoveAt(Department.SelectedIndex)
+            Department.Items.RemoveAt(Department.Items.Count - 1)
 
             Department.SelectedIndex = current_listbox_position
 

@@ -545,7 +545,7 @@ Module CommonClass
                     ' removes the copy now at 5.
                     list_box.SelectedIndex = list_box.Items.Count - 1
                     list_box.Items.Insert(Org_pos, list_box.SelectedItem)
-                    list_box.Items.RemoveAt(list_box.SelectedIndex)
+                    list_box.Items.RemoveAt(list_box.Items.Count - 1)
                     list_box.SelectedIndex = Org_pos
                     ' Clearing the selection after the edit makes the next Enter add a new item
                     ' rather than overwrite this one.
@@ -578,7 +578,7 @@ Module CommonClass
                     list_box.Items.Add(New ItemData(Trim(text_box.Text), id))
                     list_box.SelectedIndex = list_box.Items.Count - 1
                     list_box.Items.Insert(Org_pos, list_box.SelectedItem)
-                    list_box.Items.RemoveAt(list_box.SelectedIndex)
+                    list_box.Items.RemoveAt(list_box.Items.Count - 1)
                     list_box.SelectedIndex = Org_pos
                     list_box.SelectedIndex = -1
                     text_box.Text = ""
@@ -607,7 +607,7 @@ Module CommonClass
                     list_box.Items.Add(Trim(text_box.Text))
                     list_box.SelectedIndex = list_box.Items.Count - 1
                     list_box.Items.Insert(Org_pos, list_box.SelectedItem)
-                    list_box.Items.RemoveAt(list_box.SelectedIndex)
+                    list_box.Items.RemoveAt(list_box.Items.Count - 1)
                     list_box.SelectedIndex = Org_pos
                     list_box.SelectedIndex = -1
                     text_box.Text = ""
@@ -661,7 +661,7 @@ Module CommonClass
                     list_box.Items.Add(New ItemData4(des, id, Trim(text_box1.Text), Trim(Text_box2.Text)))
                     list_box.SelectedIndex = list_box.Items.Count - 1
                     list_box.Items.Insert(Org_pos, list_box.SelectedItem)
-                    list_box.Items.RemoveAt(list_box.SelectedIndex)
+                    list_box.Items.RemoveAt(list_box.Items.Count - 1)
                     list_box.SelectedIndex = Org_pos
                     list_box.SelectedIndex = -1
                     text_box1.Text = ""
@@ -697,7 +697,7 @@ Module CommonClass
                     ' The check state is set on the inserted copy at Org_pos before the trailing
                     ' copy is removed; otherwise the copy would start unchecked.
                     list_box.SetItemCheckState(Org_pos, checked)
-                    list_box.Items.RemoveAt(list_box.SelectedIndex)
+                    list_box.Items.RemoveAt(list_box.Items.Count - 1)
                     list_box.SelectedIndex = Org_pos
                     list_box.SelectedIndex = -1
                     text_box.Text = ""
@@ -1046,7 +1046,7 @@ Module CommonClass
             list_box.Items.Add(New ItemData2(des, id1, id2, dt))
             list_box.SelectedIndex = list_box.Items.Count - 1
             list_box.Items.Insert(Org_pos, list_box.SelectedItem)
-            list_box.Items.RemoveAt(list_box.SelectedIndex)
+            list_box.Items.RemoveAt(list_box.Items.Count - 1)
             list_box.SelectedIndex = Org_pos
         End If
     End Sub

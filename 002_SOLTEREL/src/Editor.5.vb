@@ -74,13 +74,12 @@ Partial Public Class Editor
             Dim value1 As Integer = DirectCast(list_box.Items(selected_index), Common_ListItem.ItemData10).Value1
 
             ' The new item is added at the end and selected, a second reference to it is inserted
-            ' at the old index, and the tail copy is removed through SelectedIndex. That last step
-            ' relies on the selection following the tail copy as the insert shifts it along.
+            ' at the old index, and the tail copy, now last, is removed.
             list_box.Items.RemoveAt(selected_index)
             list_box.Items.Add(New Common_ListItem.ItemData10(txt, value1, Dt))
             list_box.SelectedIndex = list_box.Items.Count - 1
             list_box.Items.Insert(selected_index, list_box.SelectedItem)
-            list_box.Items.RemoveAt(list_box.SelectedIndex)
+            list_box.Items.RemoveAt(list_box.Items.Count - 1)
             list_box.SelectedIndex = selected_index
         End If
     End Sub
@@ -99,7 +98,7 @@ Partial Public Class Editor
             list_box.Items.Add(New Common_ListItem.ItemData11(txt, value1, To_listbox))
             list_box.SelectedIndex = list_box.Items.Count - 1
             list_box.Items.Insert(selected_index, list_box.SelectedItem)
-            list_box.Items.RemoveAt(list_box.SelectedIndex)
+            list_box.Items.RemoveAt(list_box.Items.Count - 1)
             list_box.SelectedIndex = selected_index
         End If
     End Sub

@@ -153,11 +153,10 @@ E201:
             Else ' MEMBER SELECTED NOT REACHED THE TOP YET (ITS NOT POSITION 0)
 
                 Dim help As Integer = child_list.SelectedIndex - 1  ' SELECT PREVIOUS MEMBER ITEM POSITION
-                ' This relies on the selection staying on the original item when its copy is
-                ' inserted above it. RemoveAt then drops the original at its shifted index, and
-                ' the copy stays at help.
+                ' The copy inserted above pushes the original to help + 2, where it is removed,
+                ' and the copy stays at help.
                 child_list.Items.Insert(help, child_list.SelectedItem) ' INSERT MEMBER ITEM ABOVE PERVIOUS MEMBER ITEM
-                child_list.Items.RemoveAt(child_list.SelectedIndex) ' REMOVE MEMBER ITEM
+                child_list.Items.RemoveAt(help + 2) ' REMOVE MEMBER ITEM
                 child_list.SelectedIndex = help ' SELECT MEMBER ITEM
                 success = -1
 
@@ -172,7 +171,7 @@ E201:
 
                 Dim help As Integer = adult_list.SelectedIndex - 1  ' SELECT PREVIOUS ADULT ITEM POSITION
                 adult_list.Items.Insert(help, adult_list.SelectedItem) ' INSERT ADULT ITEM ABOVE PERVIOUS ADULT
-                adult_list.Items.RemoveAt(adult_list.SelectedIndex) ' REMOVE ADULT
+                adult_list.Items.RemoveAt(help + 2) ' REMOVE ADULT
                 adult_list.SelectedIndex = help
                 success = -1
                 ' An adult reaching index 0 becomes the new primary, and primary_name_Ch reports

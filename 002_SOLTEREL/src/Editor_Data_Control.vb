@@ -55,17 +55,16 @@ Module Editor_Data_Control
             End If
 
             ' Rebuilds the entry in place. The original is removed, the new item is appended and
-            ' selected, that item is inserted at the old index, and the selected tail copy is
-            ' removed. The insert shifts the selection along with the appended entry. Example:
-            ' with 3 items and index 1, removing leaves 2 and the append makes 3. The insert makes
-            ' 4 with the selection at 3, and removing 3 leaves the new item at index 1.
+            ' selected, that item is inserted at the old index, and the tail copy, now last, is
+            ' removed. Example: with 3 items and index 1, removing leaves 2 and the append makes
+            ' 3. The insert makes 4, and removing 3 leaves the new item at index 1.
             list_box.Items.RemoveAt(index)
             list_box.Items.Add _
             (New Family_ItemData(str, Status_list,
             Group_list, flexi_list, String_Data, Integer_Data))
             list_box.SelectedIndex = list_box.Items.Count - 1
             list_box.Items.Insert(index, list_box.SelectedItem)
-            list_box.Items.RemoveAt(list_box.SelectedIndex)
+            list_box.Items.RemoveAt(list_box.Items.Count - 1)
             text_box.Text = ""
         End If
     End Sub
@@ -103,7 +102,7 @@ Module Editor_Data_Control
             B_Group, b_Flexi, String_Data, Integer_Data))
             list_box.SelectedIndex = list_box.Items.Count - 1
             list_box.Items.Insert(index, list_box.SelectedItem)
-            list_box.Items.RemoveAt(list_box.SelectedIndex)
+            list_box.Items.RemoveAt(list_box.Items.Count - 1)
             list_box.SelectedIndex = index
             list_box.SelectedIndex = -1
             text_box.Text = ""
@@ -352,18 +351,18 @@ Module Editor_Data_Control
                     cont_Chk = -1
                 End If
             Else
-                ' Inserts a copy one place higher, then removes the original, which the selection
-                ' followed to its shifted index. C, D, E with E selected gives C, E, D.
+                ' Inserts a copy one place higher, then removes the original, pushed to index + 2.
+                ' C, D, E with E selected gives C, E, D.
                 index = child_list.SelectedIndex - 1
                 child_list.Items.Insert(index, (child_list.SelectedItem))
-                child_list.Items.RemoveAt(child_list.SelectedIndex)
+                child_list.Items.RemoveAt(index + 2)
                 child_list.SelectedIndex = index
                 cont_Chk = -1
             End If
         ElseIf adult_list.SelectedIndex > 0 Then
             index = adult_list.SelectedIndex - 1
             adult_list.Items.Insert(index, (adult_list.SelectedItem))
-            adult_list.Items.RemoveAt(adult_list.SelectedIndex)
+            adult_list.Items.RemoveAt(index + 2)
             adult_list.SelectedIndex = index
             cont_Chk = -1
             If adult_list.SelectedIndex = 0 Then

@@ -323,7 +323,7 @@ exit_open:  'drops here if security set off
                     People.Items.Add(New ItemData4(Memory_Name, Memory1, Memory2, Memory3))
                     People.SelectedIndex = People.Items.Count - 1
                     People.Items.Insert(item, People.SelectedItem)
-                    People.Items.RemoveAt(People.SelectedIndex)
+                    People.Items.RemoveAt(People.Items.Count - 1)
                     People.SelectedIndex = item
                     text_memory = 1
                     Resetting_people = 0
@@ -348,7 +348,7 @@ exit_open:  'drops here if security set off
                     People.Items.Add(New ItemData4(Memory_Name, Memory1, Memory2, Memory3))
                     People.SelectedIndex = People.Items.Count - 1
                     People.Items.Insert(item, People.SelectedItem)
-                    People.Items.RemoveAt(People.SelectedIndex)
+                    People.Items.RemoveAt(People.Items.Count - 1)
                     People.SelectedIndex = item
                     text_memory = 0
                     Resetting_people = 0

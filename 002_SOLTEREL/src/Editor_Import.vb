@@ -521,7 +521,7 @@ Public Class Editor_Import
 
             Import.Items.Insert(listitem2, Import.SelectedItem)
 
-            Import.Items.RemoveAt(Import.SelectedIndex)
+            Import.Items.RemoveAt(Import.Items.Count - 1)
 
             Import.SelectedIndex = listitem2
 
@@ -724,7 +724,7 @@ Public Class Editor_Import
             ' A returned field goes to the top of Available, not back to its first place.
             Available.Items.Insert(0, Available.SelectedItem)
 
-            Available.Items.RemoveAt(Available.SelectedIndex)
+            Available.Items.RemoveAt(Available.Items.Count - 1)
 
             Available.SelectedIndex = -1
 
@@ -741,7 +741,7 @@ Public Class Editor_Import
 
             Import.Items.Insert(listitem2, Import.SelectedItem)
 
-            Import.Items.RemoveAt(Import.SelectedIndex)
+            Import.Items.RemoveAt(Import.Items.Count - 1)
 
             Import.SelectedIndex = listitem2
 

@@ -650,7 +650,7 @@ Partial Public Class Format_Page
                 ' only after the last selection change.
                 title_list.SelectedIndex = title_list.Items.Count - 1
                 title_list.Items.Insert(place, title_list.SelectedItem)
-                title_list.Items.RemoveAt(title_list.SelectedIndex)
+                title_list.Items.RemoveAt(title_list.Items.Count - 1)
                 title_list.SelectedIndex = place
                 title_input.Text = ""
                 ' The edit finishes with no selection, so the next save appends a new title unless

@@ -408,9 +408,9 @@ Partial Public Class Global_setup
                 Audio_Notes.Items.Add(New ItemData3(Trim(Audio_in.Text), Bar_Item))
                 Audio_Notes.SelectedIndex = Audio_Notes.Items.Count - 1
                 ' The rebuilt entry is appended and selected first. Insert then puts it back at
-                ' index, and RemoveAt(SelectedIndex) drops the copy still selected at the end.
+                ' index, and RemoveAt drops the copy now at the end.
                 Audio_Notes.Items.Insert(index, Audio_Notes.SelectedItem)
-                Audio_Notes.Items.RemoveAt(Audio_Notes.SelectedIndex)
+                Audio_Notes.Items.RemoveAt(Audio_Notes.Items.Count - 1)
                 ' Selecting index and then -1 leaves nothing selected. SelectedIndexChanged then
                 ' disables audio_panel and Audio_in until another note is picked.
                 Audio_Notes.SelectedIndex = index

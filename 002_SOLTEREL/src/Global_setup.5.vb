@@ -532,9 +532,7 @@ Partial Public Class Global_setup
         Labels.Items.Add(New Label_ItemData(Trim(l_text_in.Text), label_item_id, Label_string, Label_integer))
         Labels.SelectedIndex = Labels.Items.Count - 1
         Labels.Items.Insert(pos, Labels.SelectedItem)
-        ' This relies on SelectedIndex still pointing at the appended copy after the insert at
-        ' pos.
-        Labels.Items.RemoveAt(Labels.SelectedIndex)
+        Labels.Items.RemoveAt(Labels.Items.Count - 1)
 
     End Sub
 
@@ -886,7 +884,7 @@ Partial Public Class Global_setup
         NameTag.Items.Add(New Label_ItemData(Trim(t_text_in.Text), Tag_item_id, Tag_string, Tag_integer))
         NameTag.SelectedIndex = NameTag.Items.Count - 1
         NameTag.Items.Insert(pos, NameTag.SelectedItem)
-        NameTag.Items.RemoveAt(NameTag.SelectedIndex)
+        NameTag.Items.RemoveAt(NameTag.Items.Count - 1)
 
     End Sub
 

@@ -315,7 +315,7 @@ Public Class Library_Import
             ' keeps the file's column order.
             Import.SelectedIndex = Import.Items.Count - 1
             Import.Items.Insert(idx, Import.SelectedItem)
-            Import.Items.RemoveAt(Import.SelectedIndex)
+            Import.Items.RemoveAt(Import.Items.Count - 1)
 
             Import.SelectedIndex = idx
 
@@ -411,7 +411,7 @@ Public Class Library_Import
 
             Available.SelectedIndex = Available.Items.Count - 1
             Available.Items.Insert(0, Available.SelectedItem)
-            Available.Items.RemoveAt(Available.SelectedIndex)
+            Available.Items.RemoveAt(Available.Items.Count - 1)
             Available.SelectedIndex = -1
 
             ' Now restore the data field to its original self
@@ -423,7 +423,7 @@ Public Class Library_Import
 
             Import.SelectedIndex = Import.Items.Count - 1
             Import.Items.Insert(idx, Import.SelectedItem)
-            Import.Items.RemoveAt(Import.SelectedIndex)
+            Import.Items.RemoveAt(Import.Items.Count - 1)
 
             Import.SelectedIndex = idx
 

@@ -201,7 +201,7 @@ Public Class Library_Setup
                         ' then cleared and the panel disabled.
                         list_box.SelectedIndex = list_box.Items.Count - 1
                         list_box.Items.Insert(pos, list_box.SelectedItem)
-                        list_box.Items.RemoveAt(list_box.SelectedIndex)
+                        list_box.Items.RemoveAt(list_box.Items.Count - 1)
                         list_box.SelectedIndex = pos
                         list_box.SelectedIndex = -1
                         text_box.Text = ""
@@ -364,7 +364,7 @@ Public Class Library_Setup
             Library_Project.Items.Add(New Library_Setup_ItemData(Name, lib_id, Assets, Category, Val(Borrow.Text)))
             Library_Project.SelectedIndex = Library_Project.Items.Count - 1
             Library_Project.Items.Insert(old_list, Library_Project.SelectedItem)
-            Library_Project.Items.RemoveAt(Library_Project.SelectedIndex)
+            Library_Project.Items.RemoveAt(Library_Project.Items.Count - 1)
             ' The user's current selection is restored while updating_list still suppresses the
             ' change handler.
             Library_Project.SelectedIndex = LastSelecteditem

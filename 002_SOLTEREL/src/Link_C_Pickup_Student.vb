@@ -124,7 +124,7 @@ Public Class Link_C_Pickup_Student
                 Dim NewIndex As Integer = 0
                 Pickup_Visitor.SelectedIndex = Pickup_Visitor.Items.Count - 1
                 Pickup_Visitor.Items.Insert(NewIndex, Pickup_Visitor.SelectedItem)
-                Pickup_Visitor.Items.RemoveAt(Pickup_Visitor.SelectedIndex)
+                Pickup_Visitor.Items.RemoveAt(Pickup_Visitor.Items.Count - 1)
                 Pickup_Visitor.SelectedIndex = NewIndex
             Else
                 Pickup_Visitor.SelectedIndex = 0
@@ -211,7 +211,7 @@ Public Class Link_C_Pickup_Student
                     Pickup_Visitor.Items.Add(New Common_ListItem.ItemData(PassA, Col3))
                     Pickup_Visitor.SelectedIndex = Pickup_Visitor.Items.Count - 1
                     Pickup_Visitor.Items.Insert(NewIndex, Pickup_Visitor.SelectedItem)
-                    Pickup_Visitor.Items.RemoveAt(Pickup_Visitor.SelectedIndex)
+                    Pickup_Visitor.Items.RemoveAt(Pickup_Visitor.Items.Count - 1)
                     Pickup_Visitor.SelectedIndex = NewIndex
                     Manage_load_Pickup_People(Pickup, Pickup_Filter)
                 End If
@@ -493,7 +493,7 @@ Public Class Link_C_Pickup_Student
                     ListBuild15(Pickup, PassA & " (v)", SelectID, Personid, SelectID2)
                     Pickup.SelectedIndex = Pickup.Items.Count - 1
                     Pickup.Items.Insert(NewIndex, Pickup.SelectedItem)
-                    Pickup.Items.RemoveAt(Pickup.SelectedIndex)
+                    Pickup.Items.RemoveAt(Pickup.Items.Count - 1)
                     Pickup.SelectedIndex = NewIndex
                     ListDesc(Pickup, -1)
                 End If

@@ -713,7 +713,7 @@ Public Class Link_E_Pickup
                 Dim from As Integer = 0
                 Pickup_Visitor.SelectedIndex = Pickup_Visitor.Items.Count - 1
                 Pickup_Visitor.Items.Insert(from, Pickup_Visitor.SelectedItem)
-                Pickup_Visitor.Items.RemoveAt(Pickup_Visitor.SelectedIndex)
+                Pickup_Visitor.Items.RemoveAt(Pickup_Visitor.Items.Count - 1)
                 Pickup_Visitor.SelectedIndex = from
                 Pickup_Visitor.SetItemChecked(from, True)
             Else

@@ -159,7 +159,7 @@ Module Manage_Common
                     ' below code sorting issue.
                     pickup.SelectedIndex = pickup.Items.Count - 1
                     pickup.Items.Insert(location, pickup.SelectedItem)
-                    pickup.Items.RemoveAt(pickup.SelectedIndex)
+                    pickup.Items.RemoveAt(pickup.Items.Count - 1)
                     pickup.SelectedIndex = location
                 End If
             End If

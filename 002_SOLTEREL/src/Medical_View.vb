@@ -285,9 +285,8 @@ Public Class Medical_View
             list_box.Items.Add(New ItemData10(SaveDesc, saveval1, savedt))
             list_box.SelectedIndex = list_box.Items.Count - 1
             list_box.Items.Insert(indx, list_box.SelectedItem)
-            ' After the insert, the selected item is the trailing copy at the end, so this removes
-            ' that copy and not the one just placed at indx.
-            list_box.Items.RemoveAt(list_box.SelectedIndex)
+            ' This removes the trailing copy at the end, not the one just placed at indx.
+            list_box.Items.RemoveAt(list_box.Items.Count - 1)
             list_box.SelectedIndex = indx
         End If
     End Sub

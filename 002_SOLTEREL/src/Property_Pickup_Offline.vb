@@ -502,7 +502,7 @@ Public Class Property_Pickup_Offline
                     ListBuild15(Student, PassA, F_Name, T_Name, A_Name)
                     Student.SelectedIndex = Student.Items.Count - 1
                     Student.Items.Insert(spot, Student.SelectedItem)
-                    Student.Items.RemoveAt(Student.SelectedIndex)
+                    Student.Items.RemoveAt(Student.Items.Count - 1)
                     Student.SelectedIndex = spot
 
                 End If

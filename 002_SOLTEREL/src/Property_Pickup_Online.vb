@@ -385,7 +385,7 @@ Public Class Property_Pickup_Online
                     'move item back to original position
                     Student.Items.Insert(index, Student.SelectedItem)
                     'delete from end of list
-                    Student.Items.RemoveAt(Student.SelectedIndex)
+                    Student.Items.RemoveAt(Student.Items.Count - 1)
                     'reselect the item
                     Student.SelectedIndex = index
                 End If

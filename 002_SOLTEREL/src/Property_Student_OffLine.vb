@@ -411,7 +411,7 @@ Public Class Property_Student_OffLine
                         CommonClass.ListBuild15(Pickup, PassA, link_id, person_id, parent_or_student)
                         Pickup.SelectedIndex = Pickup.Items.Count - 1
                         Pickup.Items.Insert(old_index, Pickup.SelectedItem)
-                        Pickup.Items.RemoveAt(Pickup.SelectedIndex)
+                        Pickup.Items.RemoveAt(Pickup.Items.Count - 1)
                         Pickup.SelectedIndex = old_index
                     End If
 

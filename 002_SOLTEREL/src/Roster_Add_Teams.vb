@@ -606,8 +606,8 @@ Public Class Roster_Add_Teams
                         SaveSE()
                         Dim hold As Integer = team_list.SelectedIndex
                         ' The item is removed and re-added so the ListBox shows the new name. The
-                        ' Insert at hold followed by RemoveAt of the selected copy relies on the
-                        ' selection following the appended item when Insert shifts it.
+                        ' Insert at hold followed by RemoveAt of the last item drops the appended
+                        ' copy.
                         Dim holdname As Integer = CType(team_list.Items.Item(team_list.SelectedIndex), ItemData).Value1
                         team_list.Items.RemoveAt(team_list.SelectedIndex)
                         team_list.Items.Add(New ItemData(Trim(Team_name.Text), holdname))
@@ -615,7 +615,7 @@ Public Class Roster_Add_Teams
                         team_list.SelectedIndex = team_list.Items.Count - 1
                         team_list.Items.Insert(hold, team_list.SelectedItem)
 
-                        team_list.Items.RemoveAt(team_list.SelectedIndex)
+                        team_list.Items.RemoveAt(team_list.Items.Count - 1)
                         team_list.SelectedIndex = hold
                         ' Ending with no selection means the next Enter in Team_name adds a team
                         ' rather than renaming one.

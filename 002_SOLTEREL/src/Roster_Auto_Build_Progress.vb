@@ -2092,7 +2092,7 @@ nextsub:
         list_box.SelectedIndex = list_box.Items.Count - 1
         list_box.Items.Insert(pos, list_box.SelectedItem)
 
-        list_box.Items.RemoveAt(list_box.SelectedIndex)
+        list_box.Items.RemoveAt(list_box.Items.Count - 1)
         list_box.SelectedIndex = pos
         list_box.SelectedIndex = -1
     End Sub

@@ -56,7 +56,7 @@ Module Roster_Module
                         selected_people.Items.Add(New Common_ListItem.ItemData(Trim(PassA), 0))
                         selected_people.SelectedIndex = selected_people.Items.Count - 1
                         selected_people.Items.Insert(pos, selected_people.SelectedItem)
-                        selected_people.Items.RemoveAt(selected_people.SelectedIndex)
+                        selected_people.Items.RemoveAt(selected_people.Items.Count - 1)
                         selected_people.SelectedIndex = pos
                     End If
                     adding_comment = 0

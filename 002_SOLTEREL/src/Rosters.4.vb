@@ -245,11 +245,11 @@ Partial Public Class Rosters
                         For counter_c = 0 To selected_people.Items.Count - 1
                             If ListItemD(selected_people, counter_c) > 0 Then
                                 ' The selected new comment is inserted before the first person row
-                                ' (id > 0), and the entry is then removed by SelectedIndex so
+                                ' (id > 0), and its copy at the end is then removed so
                                 ' comments stay ahead of people. If no person row exists, the
                                 ' comment stays last.
                                 selected_people.Items.Insert(counter_c, selected_people.SelectedItem) 'moving comment to the top of the list
-                                selected_people.Items.RemoveAt(selected_people.SelectedIndex) 'moving comment to the top of the list
+                                selected_people.Items.RemoveAt(selected_people.Items.Count - 1) 'moving comment to the top of the list
                                 Exit For
                             End If
                         Next
@@ -305,7 +305,7 @@ Partial Public Class Rosters
                         For counter_c = 0 To selected_people.Items.Count - 1
                             If ListItemD(selected_people, counter_c) > 0 Then
                                 selected_people.Items.Insert(counter_c, selected_people.SelectedItem) 'moving comment to the top of the list
-                                selected_people.Items.RemoveAt(selected_people.SelectedIndex) 'moving comment to the top of the list
+                                selected_people.Items.RemoveAt(selected_people.Items.Count - 1) 'moving comment to the top of the list
                                 Exit For
                             End If
                         Next
@@ -367,7 +367,7 @@ Partial Public Class Rosters
                             For counter_c = 0 To selected_people.Items.Count - 1
                                 If ListItemD(selected_people, counter_c) > 0 Then
                                     selected_people.Items.Insert(counter_c, selected_people.SelectedItem) 'moving comment to the top of the list
-                                    selected_people.Items.RemoveAt(selected_people.SelectedIndex) 'moving comment to the top of the list
+                                    selected_people.Items.RemoveAt(selected_people.Items.Count - 1) 'moving comment to the top of the list
                                     Exit For
                                 End If
                             Next

@@ -457,7 +457,7 @@ Module Save_Load_Rosters
                     If xhit <> q Then
                         Duty.SelectedIndex = q
                         Duty.Items.Insert(xhit, Duty.SelectedItem)
-                        Duty.Items.RemoveAt(Duty.SelectedIndex)
+                        Duty.Items.RemoveAt(If(xhit < q, q + 1, q))
                     End If
                     Duty.SetItemChecked(xhit, CBool(rosta))
                     Exit For
@@ -591,7 +591,7 @@ Module Save_Load_Rosters
                     If xhit <> q Then
                         Pre_Flight_Roster_Team_Setup.team_output.SelectedIndex = q
                         Pre_Flight_Roster_Team_Setup.team_output.Items.Insert(xhit, Pre_Flight_Roster_Team_Setup.team_output.SelectedItem)
-                        Pre_Flight_Roster_Team_Setup.team_output.Items.RemoveAt(Pre_Flight_Roster_Team_Setup.team_output.SelectedIndex)
+                        Pre_Flight_Roster_Team_Setup.team_output.Items.RemoveAt(If(xhit < q, q + 1, q))
                     End If
                     Pre_Flight_Roster_Team_Setup.team_output.SetItemChecked(xhit, CBool(rosta))
                     Exit For

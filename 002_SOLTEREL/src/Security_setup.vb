@@ -849,7 +849,7 @@ Public Class Security_setup
                         list_box.Items.Add(New Common_ListItem.ItemData(Trim(text_box.Text), position_id))
                         list_box.SelectedIndex = list_box.Items.Count - 1
                         list_box.Items.Insert(Old_position, list_box.SelectedItem)
-                        list_box.Items.RemoveAt(list_box.SelectedIndex)
+                        list_box.Items.RemoveAt(list_box.Items.Count - 1)
                         list_box.SelectedIndex = Old_position
                         list_box.SelectedIndex = -1
                         text_box.Text = ""

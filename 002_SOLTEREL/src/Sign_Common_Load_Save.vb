@@ -1016,7 +1016,7 @@ SkipAdd1:
                     student.SelectedIndex = student.Items.Count - 1
 
                     student.Items.Insert(n, student.SelectedItem)
-                    student.Items.RemoveAt(student.SelectedIndex)
+                    student.Items.RemoveAt(student.Items.Count - 1)
                     student.SelectedIndex = n
                 End If
 
@@ -1091,7 +1091,7 @@ SkipAdd1:
                     ListBuild15(pickup, PassA & " (v)", Adult_id, person_id, Mode)
                     pickup.SelectedIndex = pickup.Items.Count - 1
                     pickup.Items.Insert(n, pickup.SelectedItem)
-                    pickup.Items.RemoveAt(pickup.SelectedIndex)
+                    pickup.Items.RemoveAt(pickup.Items.Count - 1)
                     pickup.SelectedIndex = n
 
                 End If

@@ -273,7 +273,7 @@ Module Common_All
         If list1.SelectedIndex > 0 Then
             Dim a As Object = list1.SelectedIndex - 1
             list1.Items.Insert(a, list1.SelectedItem)
-            list1.Items.RemoveAt(list1.SelectedIndex)
+            list1.Items.RemoveAt(a + 2)
             list1.SelectedIndex = a
             If ChecksLater = -1 Then
                 list1.setItemChecked(list1.SelectedIndex, Checks)

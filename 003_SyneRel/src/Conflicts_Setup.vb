@@ -229,7 +229,7 @@ Public Class Conflicts_Setup
             Specific.SelectedIndex = Specific.Items.Count - 1
 
             Specific.Items.Insert(memory_postion, Specific.SelectedItem)
-            Specific.Items.RemoveAt(Specific.SelectedIndex)
+            Specific.Items.RemoveAt(Specific.Items.Count - 1)
 
             Specific.SelectedIndex = pos_memory
             Specific_change = 0
