@@ -230,8 +230,8 @@ add_child:
             list_box.Items.RemoveAt(list_box.Items.Count - 1)
             text_box.Text = ""
             ' The selection is put back only if the rebuilt entry was the selected one before the
-            ' update.
-            If repositioned_entry = True Then list_box.SelectedIndex = B_position
+            ' update; otherwise the list is left with none (Mono would keep it on the last entry).
+            list_box.SelectedIndex = If(repositioned_entry = True, B_position, -1)
         End If
     End Sub
 

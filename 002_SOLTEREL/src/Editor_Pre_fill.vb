@@ -577,8 +577,9 @@ go_to_children:
 
                 ' The rebuilt item is appended and selected, then put back at pos and the last
                 ' entry removed, so the person keeps their place in the list. The last RemoveAt
-                ' must drop the appended copy, not the one at pos. Each step moves the selection
-                ' and raises SelectedIndexChanged, which the caller blocks with updating_list.
+                ' must drop the appended copy, not the one at pos, and the list is left with no
+                ' selection (Mono would keep it on the last entry, which a move then takes). Each
+                ' step raises SelectedIndexChanged, which the caller blocks with updating_list.
                 list_box.Items.RemoveAt(pos)
 
                 list_box.Items.Add(New Editor_Class.Editor_Pre_ItemData(newname, Person_id, change_position, String_Data))
@@ -588,6 +589,7 @@ go_to_children:
                 'select newname
                 list_box.Items.Insert(pos, list_box.SelectedItem)
                 list_box.Items.RemoveAt(list_box.Items.Count - 1)
+                list_box.SelectedIndex = -1
 
                 text_box.Text = ""
 
