@@ -11,13 +11,13 @@ Public Class Family_File_Tests
         Dim root As String = Nothing
         Dim output As String = Start_Tests.Start_Program(root, GetType(Family_File_Tests).FullName & " Family_File_Job", {"Smith", "John", "Mary"}, {"Brown", "Ann"})
         Assert.Contains("LISTS Member|Visitor / Choir|Youth", output) ' the empty entry typed between them is not added
-        Assert.Contains("SAVED Member:1|Visitor:2 / Choir|Youth / Dr:1", output) ' the title list view lacked Position1 (issue 34)
+        Assert.Contains("SAVED Member:1|Visitor:2 / Choir|Youth / Dr:1|Mrs:2|Rev:3", output) ' the title list view lacked Position1; under Mono an edit removed the entry after it (issue 34)
         Assert.Contains("OFFERED Member|Visitor / Choir|Youth", output)
         Assert.DoesNotContain("ERROR", output)
         Directory.Delete(root, True)
     End Sub
 
-    ''' <summary>The job: statuses Member and Visitor (and an empty one), groups Choir and Youth, title Dr entered and saved; Smith's family opened in the Editor.</summary>
+    ''' <summary>The job: statuses Member and Visitor (and an empty one), groups Choir and Youth, titles Dr, Mr and Rev entered, Mr renamed Mrs, and saved; Smith's family opened in the Editor.</summary>
     Public Shared Sub Family_File_Job(menu As MainMenu)
         Start_Host.Start_Host.Job_Answer =
             Function(dialog As Form) As Boolean
@@ -36,7 +36,11 @@ Public Class Family_File_Tests
                                 Enter(setup, setup.Group_in, entry, "Group_in_KeyDown")
                             Next
                             Section(setup, "Title")
-                            Enter(setup, setup.Title_Setup_In, "Dr", "Title_Setup_In_KeyDown")
+                            For Each entry In {"Dr", "Mr", "Rev"}
+                                Enter(setup, setup.Title_Setup_In, entry, "Title_Setup_In_KeyDown")
+                            Next
+                            setup.Title_setup.SelectedIndex = 1 ' Mr picked and renamed Mrs
+                            Enter(setup, setup.Title_Setup_In, "Mrs", "Title_Setup_In_KeyDown")
                             Console.WriteLine("LISTS " & String.Join("|", setup.Status.Items.Cast(Of Object)) & " / " & String.Join("|", setup.Groups.Items.Cast(Of Object)))
                             setup.Btn_Close.PerformClick()
                         Catch ex As Exception
@@ -49,7 +53,7 @@ Public Class Family_File_Tests
         Start_Host.Start_Host.Job_Answer = Nothing
         Console.WriteLine("SAVED " & String.Join("|", Families_Tests.Query("SELECT [Status], [Position1] FROM [tbl_status_setup] ORDER BY [Position1]").Select(Function(r) r(0) & ":" & r(1))) &
                           " / " & String.Join("|", Families_Tests.Query("SELECT [group1] FROM [tbl_group_setup] ORDER BY [Position1]").Select(Function(r) r(0))) &
-                          " / " & String.Join("|", Families_Tests.Query("SELECT [Title], [Position1] FROM [tbl_title]").Select(Function(r) r(0) & ":" & r(1))))
+                          " / " & String.Join("|", Families_Tests.Query("SELECT [Title], [Position1] FROM [tbl_title] ORDER BY [Position1]").Select(Function(r) r(0) & ":" & r(1))))
         pass1 = 2
         pass2 = 1
         Dim editor As New Editor
