@@ -6,28 +6,44 @@
 # the folders it copies the databases into (Global, Church1, Training, Training/Global). The code spells the settings
 # folder Local_settings, Local_Settings and local_settings (one folder on Windows): the other two link to the first.
 # Usage, after `dotnet build Suite.slnx -c Release`: 002_SOLTEREL/start.sh [data folder, default /tmp/solterel/]
+# `002_SOLTEREL/start.sh --layout <data folder>` lays out the data folder only (003's start and the tests use it).
 set -eu
 root="$(cd "$(dirname "$0")/.." && pwd)"
-data="${1:-/tmp/solterel/}"
+layout_only=0; [ "${1:-}" = --layout ] && { layout_only=1; shift; }
+data="${1:-/tmp/solterel/}"; data="${data%/}/"
+pc="${data}Pastoral_Care_14_Data"
+mkdir -p "$pc"; cd "$pc"
+# The data folder as an installation lays it out: the tree Networking_Make_Network makes in a network folder (the shared
+# folders, Church1-7 and Training with their backup, history and portrait folders, Cloud_Host's), and the settings
+# folder's queues, previews and custom report templates (set_path1), which the code writes into and nothing makes.
+mkdir -p Local_settings/{Custom_Templates,Report_Preview,Report_Preview_User} \
+  Local_settings/Email_Queue/{Email_To_Send,Email_Error_Send,Email_Retrieve_View,Email_Current_Edit,Email_Queue_Edit,Email_Log/Email_Connection,Email_Log/Email_Failed} \
+  Local_settings/Sms_Queue/{Sms_To_Send,Sms_Error_Send,Sms_Log/Sms_Failed} \
+  Error_Log Update/RollBack{1..10} Audio Export Directory_Setup/Compile List_Setup/Compile Reports CarePlus Letter Global Images Custom/Export \
+  SMS Email Email_Signature Logo Smartphone/Template Training/{Audio,Custom/Export,Global,Export,Reports,CarePlus,Letter,Email,Email_Signature,SMS,Logo} \
+  Cloud_Host/{Backup,Cloud_Host_Compile/Compact,Cloud_Host_Update/{Conflict,Conflict_Unpack,Log,Manage_Records,Queue,Queue_Temp,Unpack},History,Package,Report_Preview_User}
+for church in Church{1..7} Training; do mkdir -p $church/{Compact/Backup,Nbook,Backup{1..5},Portrait,Roster_History,Sms_History,Email_History}; done
+# The other spellings the code gives these folders (one folder each on Windows) link to them.
+link() { [ -e "$2" ] || ln -s "$1" "$2"; }
+for spelling in Local_Settings local_settings; do link Local_settings $spelling; done
+for f in Export Images Letter Custom Logo; do link $f ${f,,}; done
+link List_Setup list_Setup; link Compile Directory_Setup/compile; link Compile List_Setup/compile
+for f in Global Export Letter Custom Reports Logo; do link $f Training/${f,,}; done
+for church in Church{1..7} Training; do
+  link Compact $church/compact; link Backup $church/Compact/backup; link Nbook $church/NBook; link Portrait $church/portrait
+  link Roster_History $church/Roster_history; link Sms_History $church/SMS_history
+  link Email_History $church/Email_history; link Email_History $church/email_history
+done
+[ -e Local_settings/Initial.Rec ] || printf '\xb9\xd4\x73\x56' > Local_settings/Initial.Rec
+[ $layout_only = 0 ] || exit 0
+# Beside SOLTEREL.exe: the data drive, and the SMS gateway stand-in (stubs/SmsGateway) that Sms_Gateway.dat names.
 cd "$root/002_SOLTEREL/src/bin/Release"
 echo "$data" > local_data_drive.dat
-pc="$data/Pastoral_Care_14_Data"
-mkdir -p "$pc/Local_settings" "$pc/Global" "$pc/Church1" "$pc/Training/Global" "$pc/Update"
-# The church folders an installation lays out (Networking_Make_Network), which backups, histories and letters write into.
-for church in Church1 Training; do
-  for f in Backup1 Backup2 Backup3 Backup4 Backup5 Compact/Backup Nbook Portrait Email_History Roster_History Sms_History Audio Custom/Export Export Reports CarePlus Letter Email Email_Signature SMS Logo; do mkdir -p "$pc/$church/$f"; done
-done
-for spelling in Local_Settings local_settings; do [ -e "$pc/$spelling" ] || ln -s Local_settings "$pc/$spelling"; done
-# Compact/Backup is spelled Compact\backup where a restore keeps the data it replaces.
-for church in Church1 Training; do [ -e "$pc/$church/Compact/backup" ] || ln -s Backup "$pc/$church/Compact/backup"; done
-# Letter and Custom are spelled letter and custom in places (the registry's letters, the report tree's custom reports).
-for church in Church1 Training; do for f in Letter Custom; do l=$(echo $f | tr A-Z a-z); [ -e "$pc/$church/$l" ] || ln -s $f "$pc/$church/$l"; done; done
-# The directory export writes the records into Directory_Setup\Compile and zips them from Directory_Setup\compile.
-mkdir -p "$pc/Directory_Setup/Compile"; [ -e "$pc/Directory_Setup/compile" ] || ln -s Compile "$pc/Directory_Setup/compile"
-[ -e "$pc/Local_settings/Initial.Rec" ] || printf '\xb9\xd4\x73\x56' > "$pc/Local_settings/Initial.Rec"
-# The SMS gateway stand-in (stubs/SmsGateway) that Sms_Gateway.dat names; it stops when its standard input ends.
 mkdir -p /tmp/solterel-gateway
+# The gateway stops when its standard input ends: keep it open while the program runs.
 tail -f /dev/null | mono "$root/stubs/SmsGateway/bin/Release/SmsGateway.exe" 8027 /tmp/solterel-gateway &
 trap 'pkill -P $$ tail' EXIT
 echo http://127.0.0.1:8027/ > Sms_Gateway.dat
-MONO_IOMAP=all xvfb-run -a mono SOLTEREL.exe
+# A user's culture (money in $, dates as 12/15/2026), a window manager (build/desktop.sh) on the Xvfb display.
+export LANG=en_US.UTF-8 MONO_IOMAP=all
+"$root/build/desktop.sh" mono SOLTEREL.exe

@@ -5,7 +5,7 @@
 # Usage, after `dotnet build Suite.slnx -c Release`: 005_SOLTERELDirectory/start.sh [data folder, default /tmp/directory-data/]
 set -eu
 root="$(cd "$(dirname "$0")/.." && pwd)"
-data="${1:-/tmp/directory-data/}"
+data="${1:-/tmp/directory-data/}"; data="${data%/}/"
 mkdir -p "$data" /tmp/directory-gateway /tmp/directory-run
 cd "$root/005_SOLTERELDirectory/src/bin/Release"
 echo "$data" > local_data_drive.dat
@@ -13,4 +13,6 @@ echo "$data" > local_data_drive.dat
 tail -f /dev/null | mono "$root/stubs/SmsGateway/bin/Release/SmsGateway.exe" 8026 /tmp/directory-gateway &
 trap 'pkill -P $$ tail' EXIT
 echo http://127.0.0.1:8026/ > Sms_Gateway.dat
-MONO_IOMAP=all xvfb-run -a env TMPDIR=/tmp/directory-run mono SOLTEREL_Directory.exe
+# A user's culture (money in $, dates as 12/15/2026), a window manager (build/desktop.sh) on the Xvfb display.
+export LANG=en_US.UTF-8 MONO_IOMAP=all TMPDIR=/tmp/directory-run
+"$root/build/desktop.sh" mono SOLTEREL_Directory.exe
