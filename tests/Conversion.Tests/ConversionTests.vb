@@ -26,8 +26,7 @@ Public Class ConversionTests
             "INSERT INTO TBL_Startup (Security, Encrpted_Notebook, Version) VALUES (False, False, '13')",
             "CREATE TABLE Tbl_Label_Master_List (Dummy_Key INTEGER PRIMARY KEY AUTOINCREMENT, ID LONG, Label_Name TEXT)",
             "INSERT INTO Tbl_Label_Master_List (ID, Label_Name) VALUES (1, 'Avery 16')")
-        IO.Directory.CreateDirectory(IO.Path.Combine(data, "Church1"))
-        IO.Directory.CreateDirectory(IO.Path.Combine(data, "Global"))
+        Install(root)
 
         Using driver As New DialogDriver
             Dim menu As MainMenu = StartMainMenu(data, driver)
@@ -62,8 +61,7 @@ Public Class ConversionTests
             "CREATE TABLE Tbl_people (Dummy_Key INTEGER PRIMARY KEY AUTOINCREMENT, Person_ID LONG, Surname_ID LONG, Name TEXT)",
             "INSERT INTO Tbl_people (Person_ID, Surname_ID, Name) VALUES (21, 5, 'Cara')")
         AlsoAs(IO.Path.Combine(root, "Pastoral_Care_10_Data", "Church1", "PC10_records.pas"), "PC10_Records.pas")
-        IO.Directory.CreateDirectory(IO.Path.Combine(data, "Church1"))
-        IO.Directory.CreateDirectory(IO.Path.Combine(data, "Global"))
+        Install(root)
 
         Using driver As New DialogDriver
             Dim menu As MainMenu = StartMainMenu(data, driver)
@@ -124,7 +122,7 @@ Public Class ConversionTests
         Dim data As String = IO.Path.Combine(root, "Pastoral_Care_14_Data")
         MakeOldDatabase(IO.Path.Combine(root, "PC_13", "Church1", "PC13_family.pas"), OldStartup)
         AlsoAs(IO.Path.Combine(root, "PC_13", "Church1", "PC13_family.pas"), "PC13_Family.pas")
-        IO.Directory.CreateDirectory(IO.Path.Combine(data, "Church2"))
+        Install(root)
         Using driver As New DialogDriver With {.ChurchIndex = 1}
             Dim menu As MainMenu = StartMainMenu(data, driver)
             Assert.NotEqual(0, menu.Test_For_Edition(root & "\"))

@@ -11,6 +11,15 @@ Module Helpers
         Return folder
     End Function
 
+    ''' <summary>The main program's installation in folder: its data folder as 002's start script lays it out (--layout).</summary>
+    Sub Install(folder As String)
+        Dim project As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.File.Exists(IO.Path.Combine(project, "002_SOLTEREL/start.sh"))
+            project = IO.Path.GetDirectoryName(project.TrimEnd("/"c))
+        Loop
+        Process.Start("bash", IO.Path.Combine(project, "002_SOLTEREL/start.sh") & " --layout " & folder).WaitForExit()
+    End Sub
+
     ''' <summary>An old-layout database: each entry is "CREATE TABLE ..." or an INSERT, run through the stand-in.</summary>
     Sub MakeOldDatabase(file As String, ParamArray statements As String())
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
@@ -55,7 +64,12 @@ Module Helpers
         SetGlobal("network_mode", 0)
         driver.Start()
         menu.Show()
-        Pump(1)
+        ' The start's search for an earlier edition runs when the window manager first activates the menu, and ends with
+        ' its message (found, or not found on this computer's data drive).
+        Dim until As Date = Now.AddSeconds(15)
+        Do While driver.Messages.Count = 0 AndAlso Now < until
+            Pump(0.1)
+        Loop
         Return menu
     End Function
 
@@ -96,7 +110,6 @@ Public Class DialogDriver
 
     Public ReadOnly Messages As New List(Of String)
     Public ChurchIndex As Integer = 0
-    Private ReadOnly activated As New List(Of Form)
     Private WithEvents ticker As New Timer With {.Interval = 100}
 
     Public Sub Start()
@@ -115,10 +128,6 @@ Public Class DialogDriver
             ElseIf TypeOf f Is SOLTEREL_Conversion.DB_Convert AndAlso f.Visible Then
                 CType(Control(f, "Church_Load"), ListBox).SelectedIndex = ChurchIndex
                 CType(Control(f, "btn_convert"), Button).PerformClick()
-            ElseIf TypeOf f Is SOLTEREL_Conversion.Edition_Search AndAlso f.Visible AndAlso Not activated.Contains(f) Then
-                ' No window manager here to activate a window that opens: do it as the user's click would.
-                activated.Add(f)
-                f.GetType().GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
             ElseIf TypeOf f Is SOLTEREL_Conversion.General_Error OrElse TypeOf f Is SOLTEREL_Conversion.Exception_Error Then
                 Messages.Add("error dialog: " & String.Join(" | ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
                 f.Dispose()

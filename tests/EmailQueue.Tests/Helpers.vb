@@ -24,10 +24,12 @@ Public Class QueueFolder
         SendFolder = IO.Path.Combine(Data, "Email_To_Send")
         ErrorFolder = IO.Path.Combine(Data, "Email_Error_Send")
         FailedLog = IO.Path.Combine(Data, "Email_Log", "Email_Failed")
-        For Each d In {SendFolder, ErrorFolder, FailedLog, IO.Path.Combine(Data, "Email_Log", "Email_Connection"), IO.Path.Combine(Data, "Email_Queue_Edit"),
-                       IO.Path.Combine(Root, "Pastoral_Care_14_Data", "Error_Log")}
-            Directory.CreateDirectory(d)
-        Next
+        ' The queue folders as the start script lays them out (006's start runs 002_SOLTEREL/start.sh --layout).
+        Dim project As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(IO.Path.Combine(project, "002_SOLTEREL/start.sh"))
+            project = IO.Path.GetDirectoryName(project.TrimEnd("/"c))
+        Loop
+        Process.Start("bash", IO.Path.Combine(project, "002_SOLTEREL/start.sh") & " --layout " & Root).WaitForExit()
         File.WriteAllText(_driveFile, Root & "/")
         ' Server, no authentication, port, no SSL, sender, no delay, no automatic send, the family database.
         File.WriteAllLines(IO.Path.Combine(Data, "Email_Setup.dat"), {"127.0.0.1", "0", "", "", "0", "0", "0", "0", "0", smtpPort.ToString(), "0",

@@ -202,7 +202,6 @@ Public Class Job_Tests
         File.WriteAllLines(Path.Combine(records, "SOLTEREL", "SOLTEREL_Versions.dat"), {"SOLTEREL", "90", "COMMUNICATOR", "7"})
         Dim server As New Ftp_Server(records)
         File.WriteAllText(CStr(G("root_path")) & "Update_Server.dat", "127.0.0.1:" & server.Port)
-        Directory.CreateDirectory(CStr(G("Update_Path")).Replace("\", "/"))
         Dim offered As String = Nothing
         Boxes.Answers("Update_Window") = Sub(f)
                                              offered = Ctl(Of Label)(f, "net_v").Text

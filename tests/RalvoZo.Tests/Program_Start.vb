@@ -70,7 +70,12 @@ Public Module Program
         Data = Path.Combine(Path.GetTempPath(), "ralvozo-" & Guid.NewGuid().ToString("N"))
         Dim folder = Path.Combine(Data, "Pastoral_Care_14_Data", "Pastoral_Care_Communicator")
         Directory.CreateDirectory(folder)
-        Directory.CreateDirectory(Path.Combine(Data, "Pastoral_Care_14_Data", "Local_settings"))
+        ' The data folder as the start script lays it out (its settings and update folders).
+        Dim project As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(project, "004_RalvoZo/start.sh"))
+            project = Path.GetDirectoryName(project.TrimEnd("/"c))
+        Loop
+        Process.Start("bash", Path.Combine(project, "004_RalvoZo/start.sh") & " --layout " & Data).WaitForExit()
         File.WriteAllText("local_data_drive.dat", Data & "/")
         File.WriteAllLines(Path.Combine(Data, "Pastoral_Care_14_Data", "Local_settings", "Update_contact.dat"), {"Tester", "Test Church", "tester@example.org"})
         File.WriteAllLines(Path.Combine(folder, "Update.dat"), {"0", "14"})

@@ -27,9 +27,9 @@ Public Class Areas_Run
 
     ''' <summary>
     ''' A fresh installation under root: the program's files and master\ in app\ (with the Master link the build lays out),
-    ''' local_data_drive.dat, the training church's folders as an installation lays them out (Networking_Make_Network makes
-    ''' the same; the code spells the settings folder three ways, one folder on Windows: the others link to it), a new
-    ''' installation (Initial.Rec holds Edition_New) whose user gave the contact details before, and the training database.
+    ''' local_data_drive.dat, the data folder as the start script lays it out (002_SOLTEREL/start.sh --layout: the churches'
+    ''' folders, the settings folder's queues and templates, the code's other spellings linked, Initial.Rec holding
+    ''' Edition_New), a user who gave the contact details before, and the training database.
     ''' </summary>
     Public Shared Sub Install(root As String)
         Dim app As String = root & "app/"
@@ -44,23 +44,18 @@ Public Class Areas_Run
         Next
         Process.Start("ln", "-s master " & app & "Master").WaitForExit()
         IO.File.WriteAllText(app & "local_data_drive.dat", root & "data/")
-        For Each folder In {"Local_settings", "Global", "Church1", "Training/Global", "Training/Backup1", "Training/Backup2", "Training/Backup3",
-                            "Training/Backup4", "Training/Backup5", "Training/Compact/Backup", "Training/Nbook", "Training/Portrait",
-                            "Training/Email_History", "Training/Roster_History", "Training/Sms_History", "Training/Audio", "Training/Custom/Export",
-                            "Training/Export", "Training/Reports", "Training/CarePlus", "Training/Letter", "Training/Email",
-                            "Training/Email_Signature", "Training/SMS", "Training/Logo"}
-            Directory.CreateDirectory(data & folder)
-        Next
-        For Each spelling In {"Local_Settings", "local_settings"}
-            Process.Start("ln", "-s Local_settings " & data & spelling).WaitForExit()
-        Next
-        Process.Start("ln", "-s Backup " & data & "Training/Compact/backup").WaitForExit() ' the restore's spelling of it
-        Dim rec As Integer = FreeFile()
-        FileOpen(rec, data & "Local_settings/Initial.Rec", OpenMode.Binary)
-        FilePut(rec, Edition_New, 1)
-        FileClose(rec)
+        Layout("002_SOLTEREL/start.sh", root & "data/")
         IO.File.WriteAllLines(data & "Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
         IO.File.Copy(app & "master/" & Family_DB, data & "Training/" & Family_DB)
+    End Sub
+
+    ''' <summary>Lays out a data folder as the start script (a path from the project's root) does with --layout.</summary>
+    Public Shared Sub Layout(script As String, folder As String)
+        Dim project As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.File.Exists(FilePath.Combine(project, script))
+            project = FilePath.GetDirectoryName(project.TrimEnd("/"c))
+        Loop
+        Process.Start("bash", FilePath.Combine(project, script) & " --layout " & folder).WaitForExit()
     End Sub
 
     ''' <summary>The training database, which the start opens.</summary>

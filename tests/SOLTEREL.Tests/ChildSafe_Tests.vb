@@ -24,7 +24,6 @@ Public Class ChildSafe_Tests
             For Each teacher In {1, 3} ' John and Ann, as Create a Teacher leaves them
                 run.Execute("INSERT INTO [tbl_Sign_Teacher] ([person_id], [Teacher_Id]) VALUES (?, ?)", teacher, teacher)
             Next
-            Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the spelling the Classroom Manager's report tree reads
             Dim output As String = run.Run(51, "teacher safe", "Smith John|High|45/45/2027;2027-03-01", "Brown Ann|Low|2027-06-30")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
@@ -52,9 +51,6 @@ Public Class ChildSafe_Tests
     <Fact>
     Public Sub The_child_safe_reports_print_the_records_of_the_two_people_a_report_not_chosen_refused()
         Using run = Records()
-            For Each folder In {"Training/custom", "Training/letter", "Local_settings/Custom_Templates"} ' the custom reports' and letters' folders, which the standard report tree lists
-                Directory.CreateDirectory(run.Data & folder)
-            Next
             Dim output As String = run.Run(7, "safe reports", "Build Child Safe Report", "Child Safe Statistics", "Build Child Safe Column Report", "standard:Check List 1", "Run Standard Pastoral Care Report")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)

@@ -14,7 +14,6 @@ Public Class Classroom_Tests
             For Each family In {({1, "Smith", "John"}), ({2, "Brown", "Ann"})} ' the families' rows, which the people lists read
                 run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (?, ?, ?)", family(0), family(1), family(2))
             Next
-            Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the spelling the report tree reads
             output = run.Run(51, "link", "Mary|Juniors|John", "Tom|Seniors|Ann")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
@@ -112,6 +111,5 @@ Public Class Classroom_Tests
             run.Execute("INSERT INTO [tbl_sign_parent_online] ([Person_id], [Adult_ID], [PIN]) VALUES (?, ?, ?)", family(3), id, If(id = 1, "4321", "8765"))
             run.Execute("INSERT INTO [tbl_sign_link_pickup1] ([Adult_Id], [Student_ID]) VALUES (?, ?)", id, id)
         Next
-        Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the spelling the report tree reads
     End Sub
 End Class

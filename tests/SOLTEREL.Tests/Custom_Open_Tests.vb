@@ -7,8 +7,6 @@ Public Class Custom_Open_Tests
     Public Sub Custom_Report_Designer_opens_a_saved_report_with_its_fields_and_runs_it()
         Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
             run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
-            Directory.CreateDirectory(run.Data & "Local_settings/Custom_Templates")
-            Process.Start("ln", "-s Custom " & run.Data & "Training/custom").WaitForExit() ' the designer's spelling (start.sh links it)
             Assert.Contains("SAVED Names.CsR", run.Run(22, "custom report", "Names")) ' designed and saved as the designer's own test does
             Dim output As String = run.Run(22, "custom open", "Names")
             Assert.DoesNotContain("ERROR", output)
@@ -23,8 +21,6 @@ Public Class Custom_Open_Tests
     Public Sub Custom_Directory_Designer_opens_a_saved_directory_and_runs_it()
         Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
             run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
-            Directory.CreateDirectory(run.Data & "Local_settings/Custom_Templates")
-            Process.Start("ln", "-s Custom " & run.Data & "Training/custom").WaitForExit() ' as start.sh links it
             Assert.Contains("SAVED Families.CsD", run.Run(17, "custom directory", "Families"))
             Dim output As String = run.Run(17, "directory open", "Families")
             Assert.DoesNotContain("ERROR", output)

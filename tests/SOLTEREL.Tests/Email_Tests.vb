@@ -4,7 +4,6 @@ Public Class Email_Tests
     ''' <summary>The Choir group (Mary, Bob) of the training database, each with a personal email address.</summary>
     Private Shared Function Choir() As Areas_Run
         Dim run As New Areas_Run({"Smith", "John", "Mary"}, {"Jones", "Bob"})
-        Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the letters' folder as the email windows spell it (start.sh links it)
         For Each family In {"1, 'Smith'", "2, 'Jones'"} ' the families the master table lists (no privacy condition)
             run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Condition]) VALUES (" & family & ", 0)")
         Next
@@ -16,12 +15,8 @@ Public Class Email_Tests
         Return run
     End Function
 
-    ''' <summary>The installation's email queue and history folders, the sender's settings and an attachment (roster.txt).</summary>
+    ''' <summary>The sender's settings and an attachment (roster.txt).</summary>
     Private Shared Sub Email_Setup(run As Areas_Run)
-        For Each folder In {"Email_To_Send", "Email_Current_Edit"}
-            Directory.CreateDirectory(run.Data & "Local_settings/Email_Queue/" & folder)
-        Next
-        Directory.CreateDirectory(run.Data & "Training/email_history")
         IO.File.WriteAllText(run.Root & "roster.txt", "June roster")
         Using setup As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & run.App & "master/SOLTEREL_Global.Pas")
             setup.Open()

@@ -28,8 +28,6 @@ Public Class Directory_Export_Tests
             For Each family In {"1 Smith", "2 Brown"}
                 run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (?, ?)", CInt(family.Split(" "c)(0)), family.Split(" "c)(1))
             Next
-            Directory.CreateDirectory(run.Data & "Directory_Setup/Compile")
-            Process.Start("ln", "-s Compile " & run.Data & "Directory_Setup/compile").WaitForExit() ' the code spells it both ways
             Dim file As String = run.Root & "directory.zip"
             Dim output As String = run.Run(21, "directory", file)
             Assert.DoesNotContain("ERROR", output)

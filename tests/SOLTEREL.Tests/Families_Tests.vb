@@ -38,7 +38,6 @@ Public Class Families_Tests
         Dim id As Integer = CInt(Query("SELECT [Surname_ID] FROM [tbl_surname] WHERE [Surname] = 'Green'")(0)(0))
         Console.WriteLine("SAVED " & Family_Line(id))
         editor.Tool_Close.PerformClick()
-        Handler(menu, "MainMenu_Activated").Invoke(menu, {menu, EventArgs.Empty}) ' the main menu, shown again, is activated (Xvfb runs no window manager)
         Pump(1000)
         Console.WriteLine("ADDRESS " & String.Join("|", menu.Address_Book.Items.Cast(Of Object)))
         ' Reopened as the program opens a family it found (pass1 2, pass2 its id).

@@ -63,7 +63,6 @@ Public Class Ftp_Tests
         Using run As New Areas_Run({"Smith", "John"}, {"Brown", "Ann"})
             Dim served As String = run.Root & "ftp/"
             Directory.CreateDirectory(served & "SOLTEREL")
-            Directory.CreateDirectory(run.Data & "Update") ' as Networking_Make_Network lays it out
             Dim server = Serve(run, served, "download@vendor-files.example", "DOWNLOAD_PASSWORD_PLACEHOLDER")
             Dim latest, newer As String
             Try

@@ -14,7 +14,6 @@ Public Class Layouts_Tests
         Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
         Dim app As String = root & "app/"
         Areas_Run.Install(root)
-        Process.Start("ln", "-s Letter " & root & "data/Pastoral_Care_14_Data/Training/letter").WaitForExit()
 
         Dim start As New ProcessStartInfo("mono", """" & app & "Layouts_Host.exe""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = app}
         start.EnvironmentVariables("MONO_IOMAP") = "all"

@@ -6,7 +6,6 @@ Public Class Letter_Tests
     <Fact>
     Public Sub A_letter_with_a_merge_field_is_saved_reopened_and_merged_for_two_tagged_families()
         Using run As New Areas_Run({"Smith", "John"}, {"Brown", "Ann"}, {"Green", "Tom"})
-            Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the letters' folder as the writer spells it
             For Each family In {"1, 'Smith'", "2, 'Brown'", "3, 'Green'"} ' the families the Preview lists (no privacy condition)
                 run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Condition]) VALUES (" & family & ", 0)")
             Next

@@ -30,7 +30,6 @@ Public Class Main_Window_Tests
         Families_Tests.Query("UPDATE [tbl_surname] SET [Condition] = 1 WHERE [Surname_ID] = 1")
         Families_Tests.Query("UPDATE [tbl_address] SET [res_street] = '5 Lake Rd', [family_Mobile] = '0400999888' WHERE [surname_id] = 2")
         Families_Tests.Query("UPDATE [tbl_personal_details] SET [Personal_Email] = 'ann@church.test', [Mobile_Phone] = '0400111222', [Surname_id] = 2 WHERE [Person_ID] = 3")
-        Directory.CreateDirectory(Custom_Letter_Path) ' the letters folder the installation lays out
         Start_Host.Start_Host.Job_Answer =
             Function(dialog As Form) As Boolean
                 If Map_Answer(dialog) OrElse Send_Answer(dialog) Then Return True

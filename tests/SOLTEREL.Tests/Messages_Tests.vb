@@ -21,8 +21,6 @@ Public Class Messages_Tests
     <Fact>
     Public Sub Sms_manager_shows_the_credit_and_queues_a_merged_message_for_each_mobile()
         Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Jones", "Bob"})
-            Directory.CreateDirectory(run.Data & "Local_settings/Sms_Queue/Sms_To_Send") ' the installation's SMS queue and history folders
-            Directory.CreateDirectory(run.Data & "Training/SMS_history")
             run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Condition]) VALUES (1, 'Smith', 0)")
             run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Condition]) VALUES (2, 'Jones', 0)")
             run.Execute("UPDATE [tbl_personal_details] SET [Mobile_Phone] = ? WHERE [Person_ID] = ?", "0411 111 111", 1)

@@ -23,7 +23,6 @@ Public Class Portrait_Tests
 
     ''' <summary>The job: Mary's portrait from a 40x30 picture (after a text file that is no picture), then a 20x60 one, then removed.</summary>
     Public Shared Sub Portrait_Job(menu As MainMenu)
-        Directory.CreateDirectory(Portrait_Path)
         Dim folder As String = Church_Path.Replace("\", "/") ' GDI+ and the Open dialog take no backslashes
         Dim pictures As New Queue(Of String)
         Dim clicks, edited As Integer

@@ -72,7 +72,6 @@ Public Class Registry_Tests
             For Each w In {New Object() {1, "Smith", "John", "Brown", "Mary", New Date(2026, 3, 12)}, New Object() {2, "Jones", "Peter", "White", "Sue", New Date(2026, 6, 20)}}
                 run.Execute("INSERT INTO [Tbl_Registry_Marriage_Table] ([Marriage_Record_id], [Groom_Surname], [Groom_Given], [Bride_Surname], [Bride_Given], [Marriage_Date]) VALUES (?, ?, ?, ?, ?, ?)", w)
             Next
-            Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the letters' folder as the registry spells it
             Dim output As String = run.Run(39, "report", "R1204")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
@@ -100,7 +99,6 @@ Public Class Registry_Tests
             For Each w In {New Object() {1, "Smith", "John", "Brown", "Mary", "C-101"}, New Object() {2, "Jones", "Peter", "White", "Sue", "C-102"}}
                 run.Execute("INSERT INTO [Tbl_Registry_Marriage_Table] ([Marriage_Record_id], [Groom_Surname], [Groom_Given], [Bride_Surname], [Bride_Given], [Certificate_Number]) VALUES (?, ?, ?, ?, ?, ?)", w)
             Next
-            Process.Start("ln", "-s Letter " & run.Data & "Training/letter").WaitForExit() ' the letters' folder as the registry spells it
             IO.File.WriteAllText(run.Data & "Training/Letter/Wedding Certificate.CsL", "Certificate of marriage for [Primary_Adult_Name] [Surname]")
             ' As the letter editor saves it: its don't-print flags (none), A4 in millimetres and its margins.
             IO.File.WriteAllLines(run.Data & "Training/Letter/Wedding Certificate.CsL.settings", {"0,0,0,0,0,0,0", "210", "294", "20", "20", "20", "20"})

@@ -8,9 +8,6 @@ Public Class Report_Tests
 
     Friend Shared Function Families(ParamArray given As String()()) As Areas_Run
         Dim run As New Areas_Run(given)
-        For Each folder In {"Training/custom/Export", "Training/letter", "Local_settings/Custom_Templates"}
-            Directory.CreateDirectory(run.Data & folder)
-        Next
         ' The export folder setting (Global Settings, Export) points at the saved reports' folder beside the program's.
         Directory.CreateDirectory(run.Root & "RDFs")
         Dim global_file As String = run.Data & "Training/Global/" & Global_DB

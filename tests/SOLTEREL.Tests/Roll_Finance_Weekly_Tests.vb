@@ -13,7 +13,6 @@ Public Class Roll_Finance_Weekly_Tests
         Dim run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
         run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith')")
         run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (2, 'Brown')")
-        Directory.CreateDirectory(run.Data & "Training/custom") ' the training installation's custom reports
         Return run
     End Function
 

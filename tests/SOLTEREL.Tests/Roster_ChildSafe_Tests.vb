@@ -58,10 +58,6 @@ Public Class Roster_ChildSafe_Tests
             run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 2)")
             run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (13, 2)")
             run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (12, 1)")
-            For Each folder In {"Email_To_Send", "Email_Current_Edit"} ' the email queue's folders, as the installation lays them out
-                Directory.CreateDirectory(run.Data & "Local_settings/Email_Queue/" & folder)
-            Next
-            Directory.CreateDirectory(run.Data & "Training/email_history")
             run.Execute("UPDATE [tbl_personal_details] SET [Personal_Email] = ? WHERE [Person_ID] = ?", "john@church.test", 1)
             run.Execute("UPDATE [tbl_personal_details] SET [Personal_Email] = ? WHERE [Person_ID] = ?", "mary@church.test", 2)
             Dim global_file As String = run.Data & "Training/Global/" & SOLTEREL.Global_DB
@@ -185,7 +181,6 @@ Public Class Roster_ChildSafe_Tests
     <Fact>
     Public Sub The_duty_of_care_report_prints_the_families_names()
         Using run = Families()
-            Directory.CreateDirectory(run.Data & "Training/custom") ' the custom reports' folder, which the report tree lists
             Dim output As String = run.Run(9, "create", "Duty of Care 1")
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("PAGES 1", output)

@@ -26,9 +26,6 @@ Public Class Tagging_Tests
     Public Shared Sub Tagging_Job(menu As MainMenu)
         Families_Tests.Query("INSERT INTO [tbl_group_setup] ([Group_Id], [group1]) VALUES (1, 'Choir')")
         Families_Tests.Query("INSERT INTO [tbl_list_name] ([list_id], [list_name], [list_type]) VALUES (5, 'Newsletter', 1)")
-        For Each folder In {Custom_Report_Path, Custom_Letter_Path, Custom_Report_Template} ' the report tree's folders, as an installation lays them out
-            Directory.CreateDirectory(folder)
-        Next
         Families_Tests.Choose(menu, menu.menu_List1, "Tagging")
         Dim window As Tagging = Application.OpenForms.OfType(Of Tagging)().First()
         Dim process = Sub()

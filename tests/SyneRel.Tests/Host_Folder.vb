@@ -3,9 +3,9 @@ Imports System.Net.Sockets
 Imports SyneRel
 
 ''' <summary>
-''' A Cloud Host installation in a temp folder: the settings files the host reads at start
-''' (local_data_drive.dat, Initial.Rec, Cloud_Version.dat, Cloud_Contact.dat, Update.dat) and
-''' databases with the tables a job needs, made through the Jet stand-in.
+''' A Cloud Host installation in a temp folder: the data folder as the start script lays it out (002_SOLTEREL/start.sh
+''' --layout, which 003's start runs), the settings files the host reads at start (local_data_drive.dat, Initial.Rec,
+''' Cloud_Version.dat, Cloud_Contact.dat, Update.dat) and databases with the tables a job needs, made through the Jet stand-in.
 ''' </summary>
 Friend Class Host_Folder
     Implements IDisposable
@@ -17,10 +17,11 @@ Friend Class Host_Folder
     Public Sub New(Optional edition As Func(Of Single) = Nothing)
         Set_Startup_Values()
         Data = Root & "Pastoral_Care_14_Data/"
-        For Each folder In {"Local_Settings", "Global", "Cloud_Host/History", "Cloud_Host/Package", "Cloud_Host/Cloud_Host_Compile/Compact",
-                            "Cloud_Host/Cloud_Host_Update/Queue", "Cloud_Host/Cloud_Host_Update/Queue_Temp", "Cloud_Host/Cloud_Host_Update/Unpack"}
-            Directory.CreateDirectory(Data & folder)
-        Next
+        Dim project As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(project & "/002_SOLTEREL/start.sh")
+            project = IO.Path.GetDirectoryName(project.TrimEnd("/"c))
+        Loop
+        Process.Start("bash", project & "/002_SOLTEREL/start.sh --layout " & Root).WaitForExit()
         File.WriteAllText(Root & "local_data_drive.dat", Root)
         Dim rec As Integer = FreeFile()
         FileOpen(rec, Data & "Local_Settings/Initial.Rec", OpenMode.Binary)

@@ -92,7 +92,6 @@ Public Class Host_Jobs_Tests
             host.Database(Global_Path & Global_DB, Church_Names_Table, "INSERT INTO Church_DB_Names (id, Church1) VALUES (1, 'St Test')")
             Open_Global_Database_first_Time()
             load_Church_Names()
-            Directory.CreateDirectory(host.Data & "Church1")
             Dim family As String = host.Data & "Church1/SOLTEREL_Family.Pas"
             host.Database(family, "CREATE TABLE tbl_format_default (id INTEGER PRIMARY KEY, vision TEXT)", "INSERT INTO tbl_format_default (id, vision) VALUES (1, 'old')")
             ' A vision statement sent by the user with id 902B345ED7BD for church 1, edition 14, packed as the senders pack it.
@@ -232,7 +231,6 @@ Public Class Host_Jobs_Tests
             Assert.Equal(1, Conflict_Decision_Global)
             Assert.Equal(2, Conflict_Decision_Global_How)
 
-            Directory.CreateDirectory(host.Data & "Church1")
             host.Database(host.Data & "Church1/SOLTEREL_Family.Pas",
                           "CREATE TABLE qry_Pastoral_address_book_include_decease (person_id INTEGER PRIMARY KEY, surname_id INTEGER, position1 INTEGER, Surname TEXT, Name TEXT, preferred_name TEXT, Preferred_Name_hidden INTEGER)",
                           "INSERT INTO qry_Pastoral_address_book_include_decease VALUES (1, 7, 1, 'Smith', 'John', '', 0)",

@@ -101,8 +101,11 @@ Module Setup_Steps
     ''' </summary>
     Private Sub Network(window As Networking_Setup)
         networks += 1
-        ' Xvfb has no window manager to activate the dialog: the host raises Activated, where the window reads its settings.
-        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {EventArgs.Empty})
+        ' The window reads its settings when the window manager activates it.
+        For wait As Integer = 1 To 30
+            If Form.ActiveForm Is window Then Exit For
+            Pump(1)
+        Next
         Say("NETWORK " & networks & " network " & window.opt_network.Checked & " wifi " & window.wifi.Checked & " path " & window.Current_Path.Text)
         If networks = 1 Then
             Reply = "Yes"

@@ -90,8 +90,7 @@ Module Jobs_Host
                 ' First Restore with no archive chosen (the code asks for one), then the newest.
                 Later(window, Sub()
                                   Dim archives = Find(Of ListBox)(window, "HD")
-                                  ' The list fills when the window is first activated: Xvfb has no window manager to activate it.
-                                  GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {EventArgs.Empty})
+                                  ' The list fills when the window manager first activates the window.
                                   For wait As Integer = 1 To 30
                                       If archives.Items.Count > 0 Then Exit For
                                       Pump(1)
