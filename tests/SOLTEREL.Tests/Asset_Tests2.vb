@@ -26,7 +26,7 @@ Public Class Asset_Tests2
             Assert.Contains("MESSAGE Please enter a percentage value greater than 0%", output) ' an empty percentage is refused
             Assert.Contains("MESSAGE Please confirm you wish to Depreciate 2 Asset items", output)
             Assert.Contains("MESSAGE All Depreciation changes are now completed", output)
-            Assert.Contains("RELOADED Lectern=¤0.00@|Projector=¤180.00@", output)
+            Assert.Contains("RELOADED Lectern=$0.00@|Projector=$180.00@", output)
             Assert.Equal({"1 180", "2 0"}, Values(run))
         End Using
     End Sub
@@ -50,9 +50,9 @@ Public Class Asset_Tests2
             Assert.Contains("HOLDING John Smith|Ann Brown", output) ' the people holding assets, each once
             Assert.DoesNotContain("Ann Brown|Ann Brown", output)
             Assert.Contains("USED BY John Smith", output)
-            Assert.Contains("HELD Projector=¤200.00@John Smith", output)
+            Assert.Contains("HELD Projector=$200.00@John Smith", output)
             Assert.Contains("ADD Hymnals USED BY Ann Brown", output) ' a new asset's holder found with Find People
-            Assert.Contains("HELD Hymnals=¤0.00@Ann Brown|Lectern=¤50.00@Ann Brown", output)
+            Assert.Contains("HELD Hymnals=$0.00@Ann Brown|Lectern=$50.00@Ann Brown", output)
             Assert.Contains("MESSAGE No Assets are available to be displayed.", output) ' Mary holds none
         End Using
     End Sub
@@ -86,12 +86,12 @@ Public Class Asset_Tests2
             Dim pages = output.Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("PAGE ")).ToArray()
             Assert.Equal(4, pages.Length)
             Assert.Contains("MESSAGE Please select at least one column to add a data field to before running the report.", output)
-            Assert.Contains("Asset|Used By|Value|Lectern|¤50.00|Ann Brown|Projector|¤200.00|John Smith|Speaker|¤80.00|", pages(0))
+            Assert.Contains("Asset|Used By|Value|Lectern|$50.00|Ann Brown|Projector|$200.00|John Smith|Speaker|$80.00|", pages(0))
             Assert.Contains("|Projector|", pages(1)) ' due within 30 days (overdue); the lectern's is decades away, the speaker has none
             Assert.DoesNotContain("Lectern", pages(1))
             Assert.DoesNotContain("Speaker", pages(1))
-            Assert.Contains("|Audio|2|¤280.00|2|1|Furniture|1|¤50.00|1|1|", pages(2))
-            Assert.Contains("|¤330.00|Total Value:|", pages(3))
+            Assert.Contains("|Audio|2|$280.00|2|1|Furniture|1|$50.00|1|1|", pages(2))
+            Assert.Contains("|$330.00|Total Value:|", pages(3))
             Assert.Contains("MESSAGE Labels are yet to be setup in the global setup area of Pastoral Care", output) ' tag labels: none set up, so only Cancel
             Assert.Contains("NO PROCESS", output)
         End Using

@@ -48,7 +48,7 @@ Public Class Dashboard_Tests
             run.Execute("INSERT INTO [tbl_weekly_date] ([Weekly_date_id], [Weekly_project_id], [Weekly_date]) VALUES (1, 1, #2026-12-06#), (2, 1, #2026-12-13#)")
             run.Execute("INSERT INTO [tbl_weekly_amount] ([date_id], [Group_id], [amount]) VALUES (1, 1, 100), (1, 2, 40), (2, 1, 50), (2, 2, 20)")
             IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "2", "0", "4"})
-            Dim output As String = run.Run(41, "weekly chart").Replace("¤", "$")
+            Dim output As String = run.Run(41, "weekly chart")
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("WEEKLY Offering=$150.00;$75.00 / Adults=60;30", output) ' each Sunday's figures counted once
             Assert.Contains("Weekly Financial Analysis 12/06/2026 to 12/13/2026 (Average Analysis) Column: Offering=75", output)

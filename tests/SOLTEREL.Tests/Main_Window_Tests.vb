@@ -50,13 +50,13 @@ Public Class Main_Window_Tests
             Families_Tests.Pump(300)
             Console.WriteLine("FILTER " & choice & ": " & String.Join("|", menu.Address_Book.Items.Cast(Of Object)))
         Next
-        menu.Address_Book.SelectedIndex = -1
         For Each button In {"btn_address_email_Click", "btn_address_sms_Click"}
+            menu.Address_Book.SelectedIndex = -1 ' the main menu, activated again after a message, reloads its list when its filter changed
             Families_Tests.Handler(menu, button).Invoke(menu, {menu, EventArgs.Empty})
             Families_Tests.Pump(500)
         Next
-        menu.Address_Book.SelectedIndex = menu.Address_Book.FindStringExact("Brown Ann")
         For Each button In {"btn_address_map_Click", "btn_address_email_Click", "btn_address_sms_Click", "btn_address_report_Click", "btn_address_edit_Click", "btn_address_open_Click"}
+            menu.Address_Book.SelectedIndex = menu.Address_Book.FindStringExact("Brown Ann")
             Families_Tests.Handler(menu, button).Invoke(menu, {menu, EventArgs.Empty})
             Families_Tests.Pump(1000)
             If button <> "btn_address_edit_Click" Then Continue For
@@ -64,7 +64,6 @@ Public Class Main_Window_Tests
             Console.WriteLine("EDIT new family file " & pass1 & " '" & added.Surname.Text & "'")
             added.Tool_Close.PerformClick()
             Families_Tests.Pump(500)
-            menu.Address_Book.SelectedIndex = menu.Address_Book.FindStringExact("Brown Ann") ' the list is loaded again on return
         Next
         Dim editor As Editor = Application.OpenForms.OfType(Of Editor)().Last()
         Console.WriteLine("OPENED " & editor.Surname.Text & "|" & String.Join(",", editor.Adult_list.Items.Cast(Of Object)))

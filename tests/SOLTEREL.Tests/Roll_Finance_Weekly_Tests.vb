@@ -42,7 +42,7 @@ Public Class Roll_Finance_Weekly_Tests
             Dim output = run.Run(4, "finance", "2026-12-13", "103|20", "999|5", "101|12.50")
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("MESSAGE Unable to find the P.I.N. number entered", output)
-            Assert.Equal("REOPENED Smith John;101;12.50|Smith Mary;102;|Brown Ann;103;20.00 / Total received for 12/13/2026 = 32.50", Line(output, "REOPENED").Replace("¤", "").Replace("$", ""))
+            Assert.Equal("REOPENED Smith John;101;12.50|Smith Mary;102;|Brown Ann;103;20.00 / Total received for 12/13/2026 = 32.50", Line(output, "REOPENED").Replace("$", ""))
             Assert.Equal("1:12.5|3:20", String.Join("|", run.Query("SELECT [person_id], [Data] FROM [tbl_finance_data] ORDER BY [person_id]").Select(Function(r) r(0) & ":" & r(1))))
         End Using
     End Sub
@@ -57,7 +57,7 @@ Public Class Roll_Finance_Weekly_Tests
             Dim output = run.Run(5, "weekly", Date.Today.ToString("yyyy-MM-dd"), "250|120000|80.50", "45|12") ' this year, which the analysis shows
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("MESSAGE Please enter an amount under $99,9999", output) ' 120000 refused, 80.50 entered in its place
-            Assert.StartsWith("REOPENED Offering;$250.00;1|Building;$80.50;2 / Adults;45;3|Children;12;4 / ", Line(output, "REOPENED").Replace("¤", "$"))
+            Assert.StartsWith("REOPENED Offering;$250.00;1|Building;$80.50;2 / Adults;45;3|Children;12;4 / ", Line(output, "REOPENED"))
             Assert.EndsWith("Attendance Total = 57", Line(output, "REOPENED"))
             Assert.Equal("1:250|2:80.5|3:45|4:12", String.Join("|", run.Query("SELECT [Group_id], [amount] FROM [tbl_weekly_amount] ORDER BY [Group_id]").Select(Function(r) r(0) & ":" & r(1))))
             Assert.Contains(Date.Today.Year & " Calendar Year (Sunday project)|Group|Jan|", output)
@@ -111,8 +111,8 @@ Public Class Roll_Finance_Weekly_Tests
             run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (7, 3, '20')")
             Dim output = run.Run(4, "finance again", "101|0", "103|35")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Equal("LOADED Brown Ann;103;$20.00|Smith John;101;$12.50|Smith Mary;102;", Line(output, "LOADED").Replace("¤", "$")) ' name order
-            Assert.Equal("REOPENED Brown Ann;103;$35.00|Smith John;101;|Smith Mary;102;", Line(output, "REOPENED").Replace("¤", "$"))
+            Assert.Equal("LOADED Brown Ann;103;$20.00|Smith John;101;$12.50|Smith Mary;102;", Line(output, "LOADED")) ' name order
+            Assert.Equal("REOPENED Brown Ann;103;$35.00|Smith John;101;|Smith Mary;102;", Line(output, "REOPENED"))
             Assert.Equal("3:35", String.Join("|", run.Query("SELECT [person_id], [Data] FROM [tbl_finance_data]").Select(Function(r) r(0) & ":" & r(1))))
         End Using
     End Sub
@@ -148,7 +148,7 @@ Public Class Roll_Finance_Weekly_Tests
             run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (8, 3, '7')")
             Dim output = run.Run(4, "finance analysis", "0") ' John, the first in P.I.N. order
             Assert.DoesNotContain("ERROR", output)
-            Assert.EndsWith("|Smith John|Total Amount Received|Average Amount|Lowest Non Zero Amount Received|Highest Amount Received|Start Date|End Date|Number of Records|12/06/2026|$16.25|$12.50|$20.00|$32.50|12/13/2026|2|12/06/2026|$12.50|12/13/2026|$20.00|Page: 1", Line(output, "PAGE 1").Replace("¤", "$"))
+            Assert.EndsWith("|Smith John|Total Amount Received|Average Amount|Lowest Non Zero Amount Received|Highest Amount Received|Start Date|End Date|Number of Records|12/06/2026|$16.25|$12.50|$20.00|$32.50|12/13/2026|2|12/06/2026|$12.50|12/13/2026|$20.00|Page: 1", Line(output, "PAGE 1"))
         End Using
     End Sub
 
@@ -168,9 +168,9 @@ Public Class Roll_Finance_Weekly_Tests
             IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "2", "0", "0"})
             Dim output = run.Run(41, "dashboard finance", "2", "1") ' Mary, who gave nothing, then John
             Assert.DoesNotContain("ERROR", output)
-            Assert.Equal("FINANCE 103;Brown;Ann;$7.00;$7.00;1|101;Smith;John;$32.50;$16.25;2|102;Smith;Mary;$0.00;$0.00;0 / $39.50", Line(output, "FINANCE").Replace("¤", "$"))
+            Assert.Equal("FINANCE 103;Brown;Ann;$7.00;$7.00;1|101;Smith;John;$32.50;$16.25;2|102;Smith;Mary;$0.00;$0.00;0 / $39.50", Line(output, "FINANCE"))
             Assert.Contains("MESSAGE There are no records to show.", output)
-            Assert.Equal("ANALYSIS Analysis for John Smith / 12/06/2026;$12.50|12/13/2026;$20.00 / 2|$32.50|$16.25|$12.50|$20.00", Line(output, "ANALYSIS").Replace("¤", "$"))
+            Assert.Equal("ANALYSIS Analysis for John Smith / 12/06/2026;$12.50|12/13/2026;$20.00 / 2|$32.50|$16.25|$12.50|$20.00", Line(output, "ANALYSIS"))
         End Using
     End Sub
 End Class

@@ -72,7 +72,7 @@ Public Class Venue_Tests
             Dim output As String = run.Run(44, "vreport", "Brief Report - Portrait")
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("MESSAGE Before Running a Report you need to first choose the Room(s) you wish to load.", output)
-            Assert.Matches("PAGE 1 All Booking Brief Report\|Venue: Main Hall\|.*\|Hall A\|10:00 AM\|12:00 PM\|Wednesday, 10 March 2027\|Wedding\|John Smith\|.*\|Hall B\|06:00 PM\|08:00 PM\|Wednesday, 17 March 2027\|Choir\|", output)
+            Assert.Matches("PAGE 1 All Booking Brief Report\|Venue: Main Hall\|.*\|Hall A\|10:00 AM\|12:00 PM\|Wednesday, March 10, 2027\|Wedding\|John Smith\|.*\|Hall B\|06:00 PM\|08:00 PM\|Wednesday, March 17, 2027\|Choir\|", output)
         End Using
     End Sub
 
