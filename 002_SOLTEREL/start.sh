@@ -19,6 +19,7 @@ mkdir -p "$pc"; cd "$pc"
 mkdir -p Local_settings/{Custom_Templates,Report_Preview,Report_Preview_User} \
   Local_settings/Email_Queue/{Email_To_Send,Email_Error_Send,Email_Retrieve_View,Email_Current_Edit,Email_Queue_Edit,Email_Log/Email_Connection,Email_Log/Email_Failed} \
   Local_settings/Sms_Queue/{Sms_To_Send,Sms_Error_Send,Sms_Log/Sms_Failed} \
+  Local_settings/Cloud_Guest/{Edit_File,Unpack,Sessions,Sessions_Archive,Log} Cloud/{Church1/Portrait,Church1/Nbook,Global} \
   Error_Log Update/RollBack{1..10} Audio Export Directory_Setup/Compile List_Setup/Compile Reports CarePlus Letter Global Images Custom/Export \
   SMS Email Email_Signature Logo Smartphone/Template Training/{Audio,Custom/Export,Global,Export,Reports,CarePlus,Letter,Email,Email_Signature,SMS,Logo} \
   Cloud_Host/{Backup,Cloud_Host_Compile/Compact,Cloud_Host_Update/{Conflict,Conflict_Unpack,Log,Manage_Records,Queue,Queue_Temp,Unpack},History,Package,Report_Preview_User}
@@ -52,4 +53,5 @@ for p in 001_SOLTERELConversion/src 006_SOLTERELEmailQueue/src SmsQueue; do cp "
 export MONO_PATH="$PWD"
 # A user's culture (money in $, dates as 12/15/2026), a window manager (build/desktop.sh) on the Xvfb display.
 export LANG=en_US.UTF-8 MONO_IOMAP=all
-"$root/build/desktop.sh" mono SOLTEREL.exe
+# The display stays while a program 002 started (the conversion, the queues) still runs, as a desktop does after 002 ends.
+"$root/build/desktop.sh" sh -c 'mono SOLTEREL.exe; while pgrep -s 0 -f "SOLTEREL_[A-Za-z_]*[.]exe" >/dev/null; do sleep 1; done'

@@ -76,11 +76,6 @@ Public Class Cloud_Tests
     Private Shared Function Guest(run As Areas_Run) As String
         Dim shared_folder As String = run.Root & "Dropbox/" ' as its Browse button gives it
         IO.File.WriteAllLines(run.Data & "Local_settings/Cloud_Active.dat", {shared_folder, "secret", "1", "Ann Office"})
-        For Each folder In {"Local_settings/Cloud_Guest/Edit_File", "Local_settings/Cloud_Guest/Unpack", "Local_settings/Cloud_Guest/Sessions",
-                            "Local_settings/Cloud_Guest/Sessions_Archive", "Local_settings/Cloud_Guest/Log", "Cloud/Church1/Portrait",
-                            "Cloud/Church1/Nbook", "Cloud/Global"}
-            Directory.CreateDirectory(run.Data & folder)
-        Next
         Return shared_folder & PC_Cloud_Folder & "/"
     End Function
 
@@ -94,10 +89,8 @@ Public Class Cloud_Tests
         Dim office As String = run.Root & "office_host/"
         Dim data As String = office & "Pastoral_Care_14_Data/"
         SyneRel.Startup_Config.Set_Startup_Values()
-        For Each folder In {data & "Local_Settings", data & "Global", data & "Church1", data & "Cloud_Host/History", data & "Cloud_Host/Package",
-                            data & "Cloud_Host/Cloud_Host_Compile/Compact", run.Root & "Dropbox"}
-            Directory.CreateDirectory(folder)
-        Next
+        Areas_Run.Layout("002_SOLTEREL/start.sh", office) ' the office's installation
+        Directory.CreateDirectory(run.Root & "Dropbox")
         IO.File.WriteAllText(office & "local_data_drive.dat", office)
         IO.File.Copy(church, data & "Church1/" & Family_DB)
         IO.File.Copy(run.App & "master/" & Global_DB, data & "Global/" & Global_DB)
