@@ -33,7 +33,7 @@ Public Class SMS_Main_Menu
 
             ' The per-text cost is shown before the first recalculation. Work_Out_Txt_Costs later
             ' reformats it with 2 or 3 decimals.
-            Label_cost_per_txt.Text = FormatCurrency(Sms_Cost, , , TriState.True, TriState.True)
+            Label_cost_per_txt.Text = FormatCurrency(Val(Sms_Cost), , , TriState.True, TriState.True)
             Return_Id.Text = Sms_Return_Mobile
             Tagged_amount = 0
             load_contacts()
@@ -408,7 +408,7 @@ Public Class SMS_Main_Menu
                 Is_4 = 2
             End If
 
-            Label_cost_per_txt.Text = FormatCurrency(Sms_Cost, Is_4, , TriState.True, TriState.True)
+            Label_cost_per_txt.Text = FormatCurrency(Val(Sms_Cost), Is_4, , TriState.True, TriState.True)
             If Len(Label_cost_per_txt.Text) > 0 Then
                 Cost_per_Sms = Val(Sms_Cost)
             Else

@@ -48,8 +48,8 @@ Module Ui
     End Sub
 
     ''' <summary>
-    ''' Message boxes (and the error window) are closed and their text kept; a dialog of an expected type is checked on
-    ''' the tick after it is first seen (when its Shown has run), then closed.
+    ''' Message boxes are closed and their text kept, the error window likewise by its Continue; a dialog of an expected
+    ''' type is checked on the tick after it is first seen (when its Shown has run), then left by its Close button.
     ''' </summary>
     Private Sub Answer_Dialogs(sender As Object, e As EventArgs)
         ' Once no dialog is open, every window on screen takes clicks again: one still disabled three ticks on was stranded.
@@ -62,16 +62,15 @@ Module Ui
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.Close()
             ElseIf TypeOf f Is General_Error Then
-                ' The program's error window: the error is kept as a message that no test expects.
+                ' The program's error window: the error is kept as a message that no test expects, and its Continue pressed.
                 Messages.Add("Error in " & CType(f, General_Error).area.Text & ": " & CType(f, General_Error).message.Text)
-                f.Close()
-
+                CType(f, General_Error).btn_continue.PerformClick()
             Else
                 Dim expected = Dialogs.FirstOrDefault(Function(d) d.Key Is f.GetType())
                 If expected.Key IsNot Nothing AndAlso Not seen.Add(f) Then
                     Dialogs.Remove(expected)
                     expected.Value.Invoke(f)
-                    f.Close()
+                    CType(f.Controls.Find("Btn_Close", True)(0), Button).PerformClick() ' its own Close button, as a user leaves it
                 End If
             End If
         Next
@@ -81,6 +80,7 @@ Module Ui
         EnsureThread()
         host.Invoke(a)
         Assert.DoesNotContain(Messages, Function(m) m.StartsWith("STRANDED")) ' a dialog that left the window under it disabled
+        Assert.DoesNotContain(Messages, Function(m) m.StartsWith("Error in ") OrElse m.StartsWith("Window thread: "))
     End Sub
 
     ''' <summary>On the window thread: the next dialog of type T shown gets the check, then is closed.</summary>
