@@ -40,7 +40,6 @@ Public Class ConversionTests
             CType(Control(menu, "btn_conversion"), Button).PerformClick()
             Assert.Contains(driver.Messages, Function(m) m.Contains("successfully converted"))
             Assert.DoesNotContain(driver.Messages, Function(m) m.StartsWith("error dialog"))
-            menu.Dispose()
         End Using
 
         Dim family As String = IO.Path.Combine(data, "Church1", "SOLTEREL_Family.Pas")
@@ -86,7 +85,6 @@ Public Class ConversionTests
             Control(menu, "btn_conversion").Enabled = True
             CType(Control(menu, "btn_conversion"), Button).PerformClick()
             Assert.Contains(driver.Messages, Function(m) m.Contains("successfully converted") AndAlso m.Contains("not able to be converted"))
-            menu.Dispose()
         End Using
 
         Dim family As String = IO.Path.Combine(data, "Church1", "SOLTEREL_Family.Pas")
@@ -109,7 +107,6 @@ Public Class ConversionTests
             Assert.Equal(root & "\PC_12", Shared_Value("From_path"))
             Assert.Equal(-1, Shared_Value("previous_on_network"))
             Assert.Equal(0, menu.Test_For_Edition(NewFolder() & "\"))
-            menu.Dispose()
         End Using
     End Sub
 
@@ -126,7 +123,6 @@ Public Class ConversionTests
             Assert.Equal("", Shared_Value("From_path"))
             Assert.StartsWith("Unable to find previous edition", Control(menu, "Path_Setting").Text)
             Assert.False(Control(menu, "btn_conversion").Enabled)
-            menu.Dispose()
         End Using
     End Sub
 
@@ -145,7 +141,6 @@ Public Class ConversionTests
             CType(Control(menu, "btn_conversion"), Button).PerformClick()
             Assert.Contains(driver.Messages, Function(m) m.StartsWith("No database exists"))
             Assert.False(IO.File.Exists(IO.Path.Combine(data, "Church2", "SOLTEREL_Family.Pas")))
-            menu.Dispose()
         End Using
     End Sub
 

@@ -47,7 +47,7 @@ Module Helpers
         SetGlobal("local_setting_path", dataFolder & "\Local_settings\")
         SetGlobal("Error_Log_Path", dataFolder & "\Error_Log\")
         SetGlobal("network_mode", 0)
-        driver.Start()
+        driver.Start(menu)
         menu.Show()
         Pump(1)
         Return menu
@@ -84,20 +84,28 @@ Module Helpers
 End Module
 
 ''' <summary>Answers the dialogs that open while a job runs: message boxes with Yes (else OK), the church choice
-''' (DB_Convert) with ChurchIndex, the error dialogs by closing them. Messages holds every text shown.</summary>
+''' (DB_Convert) with ChurchIndex, the error dialogs by their button back to the program. Messages holds every text shown,
+''' and STRANDED for a window left disabled once no dialog is open, which fails the test.</summary>
 Public Class DialogDriver
     Implements IDisposable
 
     Public ReadOnly Messages As New List(Of String)
     Public ChurchIndex As Integer = 0
     Private ReadOnly activated As New List(Of Form)
+    Private menu As Form
+    Private grey As Integer
     Private WithEvents ticker As New Timer With {.Interval = 100}
 
-    Public Sub Start()
+    Public Sub Start(window As Form)
+        menu = window
         ticker.Start()
     End Sub
 
     Private Sub Tick(sender As Object, e As EventArgs) Handles ticker.Tick
+        ' Once no dialog is open, every window on screen takes clicks again: one still disabled three ticks on was stranded.
+        Dim shown = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
+        grey = If(shown.Any(Function(x) x.Modal) OrElse shown.All(Function(x) x.Enabled), 0, grey + 1)
+        If grey = 3 Then Messages.Add("STRANDED " & String.Join(" ", shown.Where(Function(x) Not x.Enabled).Select(Function(x) x.GetType().Name)))
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             Dim box As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             If box IsNot Nothing Then
@@ -115,14 +123,19 @@ Public Class DialogDriver
                 f.GetType().GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
             ElseIf TypeOf f Is SOLTEREL_Conversion.General_Error OrElse TypeOf f Is SOLTEREL_Conversion.Exception_Error Then
                 Messages.Add("error dialog: " & String.Join(" | ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
-                f.Dispose()
+                ' Its way back to the program: General_Error's Continue, Exception_Error's Exit (its Continue ends the program).
+                CType(Control(f, If(TypeOf f Is SOLTEREL_Conversion.General_Error, "btn_continue", "btn_exit")), Button).PerformClick()
             End If
         Next
     End Sub
 
+    ''' <summary>Lets the windows settle, fails the test on a window a dialog left disabled, then closes the start form.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
+        Pump(0.5)
         ticker.Stop()
         ticker.Dispose()
+        menu.Dispose()
+        Xunit.Assert.DoesNotContain(Messages, Function(m) m.StartsWith("STRANDED")) ' a dialog that left the window under it disabled
     End Sub
 
 End Class
