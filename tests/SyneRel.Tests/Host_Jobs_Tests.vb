@@ -200,13 +200,14 @@ Public Class Host_Jobs_Tests
                 AddHandler close_detail.Tick, Sub()
                                                   For Each window In Windows.Forms.Application.OpenForms.OfType(Of Error_Detail).ToList()
                                                       detail = window.E_message.Text
-                                                      window.Close()
+                                                      window.Btn_Close.PerformClick() ' its own Close, as a user leaves it
                                                   Next
                                               End Sub
                 close_detail.Start()
                 errors.Btn_Delete.PerformClick()
                 close_detail.Stop()
                 Assert.Equal("Family file locked", detail)
+                Assert.True(errors.Enabled, "the error list takes clicks again after the detail window") ' not stranded by it
             End Using
             Using history As New History_Records
                 history.Show()
@@ -224,7 +225,7 @@ Public Class Host_Jobs_Tests
                 setup.Show()
                 setup.RadioButton2.Checked = True
                 setup.R_Delete.Checked = True
-                setup.Close()
+                setup.Btn_Close.PerformClick()
             End Using
             Conflict_Decision_Global = 0
             Conflict_Decision_Global_How = 0
