@@ -598,13 +598,13 @@ Partial Public Class Editor
             Work_out_birthday_age(BirthDate.Text)               'K Update the age within birthdays
 
             ' The selection handlers are re-run with a Nothing sender so the displayed person
-            ' details are refreshed from the data that was just saved.
-            If List_Box_Memory_Postion = True Then
-                Dim no_sender As Object
-                no_sender = Nothing
-                If Adult_list.SelectedIndex > -1 Then Adult_list_SelectedIndexChanged(no_sender, Dummy)
-                If Child_list.SelectedIndex > -1 Then Child_list_SelectedIndexChanged(no_sender, Dummy)
-            End If
+            ' details are refreshed from the data that was just saved. The save left Detail_Data
+            ' on the last person it wrote, so no row is remembered: the screen is not written back.
+            List_Box_Memory_Postion = -1
+            Dim no_sender As Object
+            no_sender = Nothing
+            If Adult_list.SelectedIndex > -1 Then Adult_list_SelectedIndexChanged(no_sender, Dummy)
+            If Child_list.SelectedIndex > -1 Then Child_list_SelectedIndexChanged(no_sender, Dummy)
 
         Catch ex As Exception
             err("Editor Save Family", ex, "", 0)

@@ -20,7 +20,7 @@ Public Class Editor_Pre_fill
     ''' This position is used by Update_Pre_Indiviudal_Details in preference to SelectedIndex; -1
     ''' means use the selection.
     ''' </summary>
-    Dim memr As Integer 'names list / Membership list re-focus after data entry 
+    Dim memr As Integer = -1 'names list / Membership list re-focus after data entry 
     Dim dont_alter As Integer
     ''' <summary>
     ''' These are nine slots (0 to 8) for the person on screen; Save_Detail_Tab gives the layout.

@@ -58,45 +58,67 @@ Public Class Families_Tests
         Dim output As String = Start_Tests.Start_Program(root, GetType(Families_Tests).FullName & " Pre_Fill_Family")
         Assert.Contains("EDITOR True Brown|3 Oak Rd|Tom,Sue", output) ' the Editor under the pre fill takes clicks again, filled from it
         Assert.Contains("SAVED Brown|3 Oak Rd|555 4321|brown@church.test|Tom,Sue|", output)
+        Assert.Contains("JANE 0400 222|jane@church.test|0400 222|jane@church.test", output) ' shown when chosen after the Save, and saved
         Assert.DoesNotContain("ERROR", output)
         Directory.Delete(root, True)
     End Sub
 
-    ''' <summary>The job "Add a Family" through its pre fill: the surname, address and two adults entered there, Add, then the Editor's Save.</summary>
+    ''' <summary>The job "Add a Family" through its pre fill: the surname, two adults (the name box not clicked into) and address typed there, Add, then the Editor's Save;
+    ''' then the next family through New Record via PreFill, the second adult's mobile and email typed in the pre fill, Add, Save, and she is chosen in the Editor.</summary>
     Public Shared Sub Pre_Fill_Family(menu As MainMenu)
-        Dim filled As Boolean = False
-        Start_Host.Start_Host.Job_Answer =
-            Function(window As Form) As Boolean
-                If Yes_To_Adult(window) Then Return True
-                Dim prefill = TryCast(window, Editor_Pre_fill)
-                If prefill Is Nothing Then Return False
-                If Not filled Then
-                    filled = True
-                    prefill.BeginInvoke(New MethodInvoker(
-                        Sub()
-                            prefill.Surname.Text = "Brown"
-                            prefill.Residential_street.Text = "3 Oak Rd"
-                            prefill.Family_Phone.Text = "555 4321"
-                            prefill.Family_email.Text = "brown@church.test"
-                            prefill.Enter_Name.Focus() ' the name box clicked into: no one's details are open
-                            For Each name In {"Tom", "Sue"}
-                                prefill.Enter_Name.Text = name
-                                Handler(prefill, "Enter_Name_KeyDown").Invoke(prefill, {prefill.Enter_Name, New KeyEventArgs(Keys.Enter)})
-                                Pump(300)
-                            Next
-                            prefill.btn_prefill.PerformClick()
-                        End Sub))
-                End If
-                Return True
-            End Function
+        Start_Host.Start_Host.Job_Answer = Pre_Fill("Brown", {"Tom", "Sue"},
+            Sub(prefill)
+                prefill.Residential_street.Text = "3 Oak Rd"
+                prefill.Family_Phone.Text = "555 4321"
+                prefill.Family_email.Text = "brown@church.test"
+            End Sub)
         Choose(menu, menu.menu_List0, "Add a Family")
-        Start_Host.Start_Host.Job_Answer = Nothing
         Dim editor As Editor = Application.OpenForms.OfType(Of Editor)().First()
         Console.WriteLine("EDITOR " & editor.Enabled & " " & editor.Surname.Text & "|" & editor.Residential_street.Text & "|" & String.Join(",", editor.Adult_list.Items.Cast(Of Object)))
         editor.Tool_Save.PerformClick()
         Pump(500)
         Console.WriteLine("SAVED " & Family_Line(CInt(Query("SELECT [Surname_ID] FROM [tbl_surname] WHERE [Surname] = 'Brown'")(0)(0))))
+        Start_Host.Start_Host.Job_Answer = Pre_Fill("Green", {"Peter", "Jane"},
+            Sub(prefill)
+                prefill.Adult_list.SelectedIndex = 1 ' Jane chosen
+                prefill.Mobile_Phone.Text = "0400 222"
+                prefill.Personal_Email.Text = "jane@church.test"
+            End Sub)
+        editor.New_Pre_fill.PerformClick()
+        Pump(1500)
+        Start_Host.Start_Host.Job_Answer = Nothing
+        editor.Tool_Save.PerformClick()
+        Pump(500)
+        editor.Adult_list.SelectedIndex = 1
+        Pump(300)
+        Console.WriteLine("JANE " & editor.Mobile_Phone.Text & "|" & editor.Personal_Email.Text & "|" &
+                          String.Join("|", Query("SELECT d.[Mobile_phone], d.[Personal_email] FROM [tbl_people] AS p INNER JOIN [tbl_personal_details] AS d ON p.[Person_ID] = d.[Person_ID] WHERE p.[Name] = 'Jane'")(0)))
     End Sub
+
+    ''' <summary>Answers the pre fill once: its surname and given names typed (each with Enter), then the rest, then Add.</summary>
+    Private Shared Function Pre_Fill(surname As String, names As String(), rest As Action(Of Editor_Pre_fill)) As Func(Of Form, Boolean)
+        Dim filled As Boolean = False
+        Return Function(window As Form) As Boolean
+                   If Yes_To_Adult(window) Then Return True
+                   Dim prefill = TryCast(window, Editor_Pre_fill)
+                   If prefill Is Nothing Then Return False
+                   If Not filled Then
+                       filled = True
+                       prefill.BeginInvoke(New MethodInvoker(
+                           Sub()
+                               prefill.Surname.Text = surname
+                               For Each name In names
+                                   prefill.Enter_Name.Text = name
+                                   Handler(prefill, "Enter_Name_KeyDown").Invoke(prefill, {prefill.Enter_Name, New KeyEventArgs(Keys.Enter)})
+                                   Pump(300)
+                               Next
+                               rest(prefill)
+                               prefill.btn_prefill.PerformClick()
+                           End Sub))
+                   End If
+                   Return True
+               End Function
+    End Function
 
     <Fact>
     Public Sub Search_For_a_Family_finds_by_given_name_opens_edits_saves_and_navigates()
