@@ -69,6 +69,8 @@ Friend Module JetSql
                     Else
                         sb.Append(ch)
                         i += 1
+                        ' Jet ends a number at a letter ("= 1AND ..."); SQLite refuses the two run together.
+                        If Char.IsDigit(ch) AndAlso i < sql.Length AndAlso Char.IsLetter(sql(i)) Then sb.Append(" "c)
                     End If
             End Select
         End While

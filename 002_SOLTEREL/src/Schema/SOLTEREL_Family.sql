@@ -3059,6 +3059,7 @@ CREATE TABLE [tbl_weekly_project] (
 -- database edition (Family_DB_Edition, Global_DB_Edition), as the start's upgrade check reads it.
 INSERT INTO [tbl_startup] ([Version]) VALUES ('14.36');
 INSERT INTO [tbl_format_default] DEFAULT VALUES;
+INSERT INTO [tbl_roster_view_setup] ([front_screen_surnames]) VALUES ('-1');
 
 CREATE VIEW [qry_alert_asset_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4636,9 +4637,9 @@ CREATE VIEW [qry_legend_status] AS
 CREATE VIEW [qry_library_asset_catagory_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[asset_id] AS [asset_id],
-        t0.[catagory] AS [catagory],
+        t1.[catagory] AS [catagory],
         t0.[catagory_id] AS [catagory_id]
-    FROM [tbl_library_asset_catagory] AS t0;
+    FROM ([tbl_library_asset_catagory] AS t0 LEFT JOIN [tbl_library_catagory] AS t1 ON t0.[catagory_id] = t1.[catagory_id]);
 
 CREATE VIEW [qry_library_asset_history] AS
     SELECT t0.[Asset_id] AS [Asset_id],
@@ -4687,19 +4688,21 @@ CREATE VIEW [qry_library_asset_load] AS
 
 CREATE VIEW [qry_library_asset_load_catagory] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[asset_id] AS [asset_id],
+        t0.[Asset_id] AS [asset_id],
         t0.[Author] AS [Author],
-        t0.[catagory] AS [catagory],
+        t2.[catagory] AS [catagory],
+        t1.[catagory_id] AS [catagory_id],
         t0.[Comment] AS [Comment],
         t0.[Date1] AS [Date1],
         t0.[edition] AS [edition],
         t0.[ISBN] AS [ISBN],
         t0.[Library_id] AS [Library_id],
-        t0.[Loan_days] AS [Loan_days],
+        t0.[loan_days] AS [Loan_days],
         t0.[resource_id] AS [resource_id],
-        t0.[status] AS [status],
-        t0.[title] AS [title]
-    FROM [tbl_library_asset_catagory] AS t0;
+        t0.[Status] AS [status],
+        t0.[Title] AS [title]
+    FROM (([tbl_library_asset] AS t0 LEFT JOIN [tbl_library_asset_catagory] AS t1 ON t0.[Asset_id] = t1.[asset_id]) LEFT JOIN [tbl_library_catagory] AS t2 ON t1.[catagory_id] = t2.[catagory_id])
+    ORDER BY t0.[Asset_id];
 
 CREATE VIEW [qry_library_asset_loan_find] AS
     SELECT t0.*
@@ -5345,9 +5348,10 @@ CREATE VIEW [qry_roster_association_get_people1] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[person_id] AS [person_id],
         t1.[duty] AS [tbl_roster_duty.duty],
-        t1.[duty] AS [tbl_roster_duty_1.duty],
+        d1.[duty] AS [tbl_roster_duty_1.duty],
         t2.[Roster_Project] AS [tbl_roster_project.roster_project],
-        t2.[Roster_Project] AS [tbl_roster_project_1.roster_project],
+        p1.[Roster_Project] AS [tbl_roster_project_1.roster_project],
+        p1.[roster_project_id] AS [tbl_roster_project_1.roster_project_id],
         pp.[Name] AS [name],
         pp.[preferred_name] AS [preferred_name],
         pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
@@ -5357,15 +5361,16 @@ CREATE VIEW [qry_roster_association_get_people1] AS
         pd.[other_surname] AS [other_surname],
         pd.[surname_hidden] AS [surname_hidden],
         CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
-    FROM ((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
+    FROM ((((((((([tbl_roster_to_connected] AS c INNER JOIN [tbl_roster_people] AS t0 ON c.[roster_people_id] = t0.[Roster_people_id]) LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]) INNER JOIN [tbl_roster_people] AS r1 ON c.[to_be_connected] = r1.[Roster_people_id]) LEFT JOIN [tbl_roster_duty] AS d1 ON r1.[duty_id] = d1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS p1 ON d1.[Roster_Project_id] = p1.[roster_project_id]) LEFT JOIN [tbl_people] AS pp ON r1.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON r1.[person_id] = pd.[Person_ID]);
 
 CREATE VIEW [qry_roster_association_get_people2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[person_id] AS [person_id],
         t1.[duty] AS [tbl_roster_duty.duty],
-        t1.[duty] AS [tbl_roster_duty_1.duty],
+        d1.[duty] AS [tbl_roster_duty_1.duty],
         t2.[Roster_Project] AS [tbl_roster_project.roster_project],
-        t2.[Roster_Project] AS [tbl_roster_project_1.roster_project],
+        p1.[Roster_Project] AS [tbl_roster_project_1.roster_project],
+        p1.[roster_project_id] AS [tbl_roster_project_1.roster_project_id],
         pp.[Name] AS [name],
         pp.[preferred_name] AS [preferred_name],
         pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
@@ -5375,7 +5380,7 @@ CREATE VIEW [qry_roster_association_get_people2] AS
         pd.[other_surname] AS [other_surname],
         pd.[surname_hidden] AS [surname_hidden],
         CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
-    FROM ((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
+    FROM ((((((((([tbl_roster_not_connected] AS c INNER JOIN [tbl_roster_people] AS t0 ON c.[roster_people_id] = t0.[Roster_people_id]) LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]) INNER JOIN [tbl_roster_people] AS r1 ON c.[not_to_be_connected] = r1.[Roster_people_id]) LEFT JOIN [tbl_roster_duty] AS d1 ON r1.[duty_id] = d1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS p1 ON d1.[Roster_Project_id] = p1.[roster_project_id]) LEFT JOIN [tbl_people] AS pp ON r1.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON r1.[person_id] = pd.[Person_ID]);
 
 CREATE VIEW [qry_roster_auto_build_associate] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5977,13 +5982,13 @@ CREATE VIEW [qry_roster_participation_reminder] AS
 
 CREATE VIEW [qry_roster_participation_sub] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t1.[date1] AS [date1],
-        t0.[duty] AS [duty],
-        t0.[Duty_Id] AS [Duty_Id],
-        t0.[person_id] AS [person_id],
-        t1.[roster_project] AS [roster_project],
-        t0.[Roster_Project_id] AS [Roster_Project_id]
-    FROM ([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]);
+        t2.[Date1] AS [date1],
+        t3.[duty] AS [duty],
+        t1.[duty_id] AS [Duty_Id],
+        t1.[person_id] AS [person_id],
+        t4.[Roster_Project] AS [roster_project],
+        t3.[Roster_Project_id] AS [Roster_Project_id]
+    FROM (((([tbl_roster_build] AS t0 INNER JOIN [tbl_roster_people] AS t1 ON t0.[Roster_people_id] = t1.[Roster_people_id]) INNER JOIN [tbl_roster_date] AS t2 ON t0.[Date_id] = t2.[Date_id]) INNER JOIN [tbl_roster_duty] AS t3 ON t1.[duty_id] = t3.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t4 ON t3.[Roster_Project_id] = t4.[roster_project_id]);
 
 CREATE VIEW [qry_roster_participation_sub_stats] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
