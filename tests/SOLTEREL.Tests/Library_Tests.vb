@@ -67,7 +67,27 @@ Public Class Library_Tests
             Assert.Equal("1 2", String.Join(" ", run.Query("SELECT [asset_id], [Person_id] FROM [tbl_library_on_hold]").Single()))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub The_category_filter_with_two_categories_loads_only_their_assets()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (1, 'Smith', 'John')")
+            run.Execute("INSERT INTO [tbl_library_name] ([library_ID], [library_name], [borrow_amount], [Position1]) VALUES (1, 'Church Library', 5, 1)")
+            run.Execute("INSERT INTO [tbl_library_resource] ([library_id], [resource_id], [resource], [borrowing_period]) VALUES (1, 1, 'Books', 14)")
+            For Each asset In {"1 Maps Bible Atlas", "2 Hymns Hymn Book", "3 Youth Youth Games"}
+                Dim part = asset.Split({" "c}, 3)
+                run.Execute("INSERT INTO [tbl_library_catagory] ([catagory_id], [library_id], [catagory], [Position1]) VALUES (?, 1, ?, ?)", CInt(part(0)), part(1), CInt(part(0)))
+                run.Execute("INSERT INTO [tbl_library_asset] ([Asset_id], [Library_id], [resource_id], [Title], [loan_days], [Status]) VALUES (?, 1, 1, ?, '14', 1)", CInt(part(0)), part(2))
+                run.Execute("INSERT INTO [tbl_library_asset_catagory] ([asset_id], [catagory_id]) VALUES (?, ?)", CInt(part(0)), CInt(part(0))) ' the two ids, as the asset's Add saves them
+            Next
+            Dim output As String = run.Run(8, "category filter", "Maps", "Hymns")
+            Assert.False(output.Contains("ERROR") OrElse output.Contains("EXCEPTION"), output)
+            Assert.Contains("ALL Bible Atlas|Hymn Book|Youth Games / Maps|Hymns|Youth", output)
+            Assert.Contains("FILTERED Bible Atlas|Hymn Book / Maps|Hymns", output)
+        End Using
+    End Sub
 End Class
+
 
 ''' <summary>Issue 19: the Library Manager's catalogue (Add), run in Areas_Host from 002's start.</summary>
 Public Class Library_Catalogue_Tests

@@ -248,4 +248,37 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub People_on_duty_lists_each_person_rostered_with_their_dates_and_duties()
+        Using run = Roster_Run()
+            run.Execute("INSERT INTO [tbl_roster_master_duty] ([master_duty_id], [master_duty]) VALUES (1, 'Welcomers')") ' the duty's name, as the settings keep it
+            run.Execute("UPDATE [tbl_roster_duty] SET [master_duty_id] = 1")
+            Dim output As String = run.Run(6, "involvement", "Smith John", "Brown Ann")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Matches("PAGE 1 \S+ to \S+\|On Duty Report\|Brown\|Ann\|Sunday Service \\ Welcomers\|\S+\|Smith\|John\|Sunday Service \\ Welcomers\|\S+\|Page: 1\r?\n", output) ' Mary, not rostered, left out
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Statistics_count_the_duties_a_person_is_rostered_on()
+        Using run = Roster_Run()
+            Dim output As String = run.Run(6, "statistics", "Smith John", "Brown Ann")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Matches("STATISTICS 1;Sunday Service;Welcomers / \S+;Sunday Service;Welcomers\r?\n", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub The_dashboard_s_roster_shows_a_person_s_statistics_and_roster_information()
+        Using run = Roster_Run()
+            Dim output As String = run.Run(6, "dashboard roster", "Smith John", "Brown Ann")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Matches("DASHBOARD 1;Sunday Service;Welcomers;1;1 / \S+;Sunday Service;Welcomers;1\r?\n", output)
+            Assert.Matches("PERSON \S+;Sunday Service \\ Welcomers / \r?\n", output)
+        End Using
+    End Sub
+
 End Class

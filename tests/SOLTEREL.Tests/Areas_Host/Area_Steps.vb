@@ -80,6 +80,10 @@ Module Area_Steps
             Case "loan reserve" : Library_Steps.Loan_And_Reserve(job.Skip(2).ToArray())
             Case "auto build" : Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem_Auto_Build)
             Case "email roster" : Roster_Steps.Email_Roster(job.Skip(2).ToArray())
+            Case "involvement" : Roster_Steps.Involvement(job.Skip(2).ToArray())
+            Case "statistics" : Roster_Steps.Statistics(job.Skip(2).ToArray())
+            Case "dashboard roster" : Roster_Steps.Dashboard_Person(job.Skip(2).ToArray())
+            Case "category filter" : Library_Steps.Category_Filter(job.Skip(2).ToArray())
             Case "directory open" : Custom_Open_Steps.Open()
         End Select
     End Sub

@@ -90,11 +90,44 @@ Module Library_Steps
         Say("COUNTERS " & form.on_loan_total.Text & " " & form.on_hold_total.Text)
     End Sub
 
+    Private categories As String()
+
+    ''' <summary>
+    ''' Load with no filter, the catalogue's categories printed; then Load again, its Asset Filters given the input's
+    ''' categories ticked (Continue), and the assets to lend and the catalogue's categories printed.
+    ''' </summary>
+    Public Sub Category_Filter(input As String())
+        Load_Library()
+        Dim form = Opened(Of Library)()
+        Dim shown = Sub(what As String) Say(what & " " & String.Join("|", form.Assets_for_loaning_n.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value)) & " / " & String.Join("|", form.record.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(4).Value)))
+        shown("ALL")
+        categories = input
+        CType(GetType(Areas_Host).GetField("answered", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), HashSet(Of Form)).RemoveWhere(Function(f) TypeOf f Is Load_Borrow_Return) ' the load dialog, shown again
+        Load_Library()
+        shown("FILTERED")
+    End Sub
+
+    Private Sub Filter(window As Library_Asset_Filters)
+        For i As Integer = 0 To window.Category.Items.Count - 1
+            window.Category.SetItemChecked(i, categories.Contains(window.Category.Items(i).ToString()))
+        Next
+        window.Btn_Close.PerformClick()
+    End Sub
+
     ''' <summary>The load dialog is answered Load; the master table's progress window works and closes itself.</summary>
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Library_On_Hold_Next_Person Then window.BeginInvoke(New MethodInvoker(Sub() Next_Person(CType(window, Library_On_Hold_Next_Person)))) : Return True
         If TypeOf window Is Library_Search Then window.BeginInvoke(New MethodInvoker(Sub() Find(CType(window, Library_Search)))) : Return True
         If TypeOf window Is Library_Asset_Add AndAlso titles IsNot Nothing Then window.BeginInvoke(New MethodInvoker(Sub() Add(CType(window, Library_Asset_Add)))) : Return True
+        If TypeOf window Is Library_Asset_Filters Then window.BeginInvoke(New MethodInvoker(Sub() Filter(CType(window, Library_Asset_Filters)))) : Return True
+        If TypeOf window Is Load_Borrow_Return AndAlso categories IsNot Nothing Then
+            Dim load = CType(window, Load_Borrow_Return)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Roster_Steps.Press(load.Btn_filters) ' the filters' dialog, answered by Filter
+                                                     load.Btn_Load.PerformClick()
+                                                 End Sub))
+            Return True
+        End If
         If TypeOf window Is Load_Borrow_Return Then window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Load_Borrow_Return).Btn_Load.PerformClick))
         Return TypeOf window Is Load_Borrow_Return OrElse TypeOf window Is Build_Master_Table_Progress
     End Function

@@ -112,6 +112,7 @@ Module Roster_Steps
     ''' sets its maximum people. Prints the lists, then closes the dialog, which saves them.
     ''' </summary>
     Public Function Answer(window As Form) As Boolean
+        If Statistics_Answer(window) Then Return True
         If TypeOf window Is Email_Reminder_Create Then Return True ' it makes the emails in its Shown event and closes itself
         If TypeOf window Is Email_Reminder Then window.BeginInvoke(New MethodInvoker(Sub() Reminder(CType(window, Email_Reminder)))) : Return True
         If TypeOf window Is Pre_Flight_Create_Roster Then Return True ' it builds the roster in its Shown event and closes itself
@@ -266,4 +267,61 @@ Module Roster_Steps
     Public Sub Press(item As Object)
         item.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item, {EventArgs.Empty})
     End Sub
+
+    ''' <summary>People on Duty: the roster built by hand (Build), the Church Roster run for its date range, then People Assigned to Duties.</summary>
+    Public Sub Involvement(people As String())
+        Build(people)
+        Report({"Church Roster"})
+        Report({"People Assigned to Duties"})
+    End Sub
+
+    ''' <summary>Statistics: the roster built by hand (Build), the first person rostered on chosen and Statisitics pressed.</summary>
+    Public Sub Statistics(people As String())
+        Build(people)
+        Dim form = Opened(Of Rosters)()
+        form.selected_people.SelectedIndex = 0
+        Press(form.btn_stats)
+    End Sub
+
+    ''' <summary>
+    ''' The Dashboard's Roster page after the roster is built by hand (Build): its first date chosen, the first input person
+    ''' chosen among those rostered on, his statistics printed, then double-clicked for his roster information.
+    ''' </summary>
+    Public Sub Dashboard_Person(people As String())
+        Build(people)
+        Main_Menu_Activate_Program(41)
+        Pump(10)
+        Dim board = Opened(Of Dashboard)()
+        GetType(Dashboard).GetMethod("Menu8_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board, {board, EventArgs.Empty})
+        Pump(5)
+        board.Select_date.SelectedIndex = 0 ' the date built, as Build takes the first
+        Pump(3)
+        board.selected_people.SelectedIndex = board.selected_people.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString().Trim() = people(0))
+        Pump(3)
+        Say("DASHBOARD " & Rows(board, "Stats") & " / " & Rows(board, "attend"))
+        GetType(Dashboard).GetMethod("selected_people_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board, {board, EventArgs.Empty})
+        Pump(3)
+    End Sub
+
+    ''' <summary>A grid's rows, each its cells joined by ";".</summary>
+    Private Function Rows(window As Form, grid As String) As String
+        Return String.Join("|", CType(window.Controls.Find(grid, True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(";", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value))))
+    End Function
+
+    ''' <summary>The statistics windows: their grids printed once they have run, then closed by their own button.</summary>
+    Private Function Statistics_Answer(window As Form) As Boolean
+        If TypeOf window Is Roster_Statisics Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Say("STATISTICS " & Rows(window, "Stats") & " / " & Rows(window, "attend"))
+                                                     Press(CType(window, Roster_Statisics).Btn_Close)
+                                                 End Sub))
+            Return True
+        End If
+        If Not TypeOf window Is Dashboard_Roster_Person Then Return False
+        window.BeginInvoke(New MethodInvoker(Sub()
+                                                 Say("PERSON " & Rows(window, "Roster_Details") & " / " & Rows(window, "Associations"))
+                                                 Press(CType(window, Dashboard_Roster_Person).btn_button)
+                                             End Sub))
+        Return True
+    End Function
 End Module
