@@ -498,15 +498,15 @@ Partial Class MainMenu
         'Email_List
         '
         Me.Email_List.ReadOnly = True
-        Me.Email_List.Location = New System.Drawing.Point(5, 335)
-        Me.Email_List.Size = New System.Drawing.Size(200, 200)
+        Me.Email_List.Location = New System.Drawing.Point(4, 280)
+        Me.Email_List.Size = New System.Drawing.Size(180, 230)
         Me.Email_List.Name = "Email_List"
         '
         'visitation_list
         '
-        Me.visitation_list.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.Column3, Me.Column7, Me.Column6, Me.Dummy_key})
-        Me.visitation_list.Location = New System.Drawing.Point(8, 8)
-        Me.visitation_list.Size = New System.Drawing.Size(650, 380)
+        Me.visitation_list.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.Column3, Me.Column7, Me.Column6, Me.Dummy_key, Me.Column1})
+        Me.visitation_list.Location = New System.Drawing.Point(4, 4)
+        Me.visitation_list.Size = New System.Drawing.Size(558, 330)
         Me.visitation_list.Name = "visitation_list"
         '
         'MenuStrip1
@@ -525,14 +525,14 @@ Partial Class MainMenu
         '
         'HelpToolStripMenuItem
         '
-        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem, Me.HelpContentsToolStripMenuItem, Me.HelpIndexToolStripMenuItem, Me.FenviVioManualToolStripMenuItem, Me.AboutFenviVioToolStripMenuItem, Me.Getting_Started_Menu})
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem, Me.HelpContentsToolStripMenuItem, Me.HelpIndexToolStripMenuItem, Me.FenviVioManualToolStripMenuItem, Me.ToolStripSeparator1, Me.AboutFenviVioToolStripMenuItem, Me.Getting_Started_Menu})
         Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.HelpToolStripMenuItem.Text = "Help"
         Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Exit, Me.ToolStripButton_Manual, Me.ToolStripSeparator4, Me.ToolStripButton_Registration, Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripDropDownButton1, Me.ToolStripSeparator1, Me.ToolStripLabel1, Me.Cloud_DB, Me.Dashboard_btn, Me.Dashboard_separator, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripSeparator5, Me.ToolStripSeparator6, Me.ToolStripSeparator2, Me.ToolStripDropDownButton_Help, Me.ToolStripSeparator14, Me.GettingStartedToolStripMenuItem, Me.Cloud_Syn_Now, Me.ToolStripButton_Update, Me.Venue_Btn, Me.ToolStripSeparator16, Me.ToolStripButton_Tutor})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Exit, Me.ToolStripSeparator3, Me.ToolStripButton_Manual, Me.ToolStripSeparator4, Me.ToolStripButton_Registration, Me.ToolStripLabel1, Me.Cloud_DB, Me.Dashboard_btn, Me.Dashboard_separator, Me.ToolStripDropDownButton_Toolbox, Me.ToolStripDropDownButton_Help, Me.ToolStripSeparator14, Me.GettingStartedToolStripMenuItem, Me.Cloud_Syn_Now, Me.ToolStripButton_Update, Me.Venue_Btn, Me.ToolStripSeparator16, Me.ToolStripButton_Tutor})
         Me.ToolStrip1.Text = "ToolStrip1"
         Me.ToolStrip1.Dock = System.Windows.Forms.DockStyle.Top
         Me.ToolStrip1.Name = "ToolStrip1"
@@ -544,7 +544,6 @@ Partial Class MainMenu
         '
         'ToolStripSeparator3
         '
-        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 54)
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
         '
         'ToolStripButton_Manual
@@ -570,13 +569,14 @@ Partial Class MainMenu
         Me.TabControl1.Controls.Add(Me.TabPage9)
         Me.TabControl1.Controls.Add(Me.TabPage10)
         Me.TabControl1.Multiline = True
-        Me.TabControl1.Location = New System.Drawing.Point(512, 70)
-        Me.TabControl1.Size = New System.Drawing.Size(676, 640)
+        Me.TabControl1.Location = New System.Drawing.Point(290, 55)
+        Me.TabControl1.Size = New System.Drawing.Size(576, 571)
         Me.TabControl1.Name = "TabControl1"
         '
         'TabPage5
         '
         Me.TabPage5.Controls.Add(Me.Address_Book)
+        Me.TabPage5.Controls.Add(Me.address1)
         Me.TabPage5.Controls.Add(Me.btn_address_report)
         Me.TabPage5.Controls.Add(Me.File_count)
         Me.TabPage5.Controls.Add(Me.btn_address_map)
@@ -602,6 +602,7 @@ Partial Class MainMenu
         Me.TabPage6.Controls.Add(Me.Group_Choice)
         Me.TabPage6.Controls.Add(Me.Group_Total)
         Me.TabPage6.Controls.Add(Me.group_panel)
+        Me.TabPage6.Controls.Add(Me.address2)
         Me.TabPage6.Text = "Groups"
         Me.TabPage6.Name = "TabPage6"
         Me.TabPage6.UseVisualStyleBackColor = True
@@ -616,8 +617,8 @@ Partial Class MainMenu
         Me.Program_Selection.Controls.Add(Me.TabPage3)
         Me.Program_Selection.Controls.Add(Me.TabPage4)
         Me.Program_Selection.Multiline = True
-        Me.Program_Selection.Location = New System.Drawing.Point(172, 70)
-        Me.Program_Selection.Size = New System.Drawing.Size(330, 640)
+        Me.Program_Selection.Location = New System.Drawing.Point(121, 55)
+        Me.Program_Selection.Size = New System.Drawing.Size(164, 591)
         Me.Program_Selection.Name = "Program_Selection"
         '
         'TabPage1
@@ -626,22 +627,20 @@ Partial Class MainMenu
         Me.TabPage1.Controls.Add(Me.menu_List0)
         Me.TabPage1.Controls.Add(Me.Label1)
         Me.TabPage1.Controls.Add(Me.menu0_background)
-        Me.TabPage1.Location = New System.Drawing.Point(4, 28)
-        Me.TabPage1.Size = New System.Drawing.Size(878, 635)
         Me.TabPage1.Text = "Church"
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.UseVisualStyleBackColor = True
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(10, 6)
-        Me.PictureBox1.Size = New System.Drawing.Size(40, 32)
+        Me.PictureBox1.Location = New System.Drawing.Point(4, 4)
+        Me.PictureBox1.Size = New System.Drawing.Size(32, 28)
         Me.PictureBox1.Name = "PictureBox1"
         '
         'menu_List0
         '
-        Me.menu_List0.Location = New System.Drawing.Point(10, 44)
-        Me.menu_List0.Size = New System.Drawing.Size(300, 540)
+        Me.menu_List0.Location = New System.Drawing.Point(4, 38)
+        Me.menu_List0.Size = New System.Drawing.Size(148, 520)
         Me.menu_List0.Name = "menu_List0"
         '
         'TabPage2
@@ -676,8 +675,8 @@ Partial Class MainMenu
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(60, 12)
-        Me.Label1.Size = New System.Drawing.Size(250, 20)
+        Me.Label1.Location = New System.Drawing.Point(40, 8)
+        Me.Label1.Size = New System.Drawing.Size(112, 20)
         Me.Label1.AutoSize = False
         Me.Label1.Text = "Church"
         Me.Label1.Name = "Label1"
@@ -685,64 +684,64 @@ Partial Class MainMenu
         'Label2
         '
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Label2.Location = New System.Drawing.Point(60, 12)
-        Me.Label2.Size = New System.Drawing.Size(250, 20)
+        Me.Label2.Location = New System.Drawing.Point(40, 8)
+        Me.Label2.Size = New System.Drawing.Size(112, 20)
         Me.Label2.AutoSize = False
         Me.Label2.Text = "Explore"
         Me.Label2.Name = "Label2"
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(10, 6)
-        Me.PictureBox2.Size = New System.Drawing.Size(40, 32)
+        Me.PictureBox2.Location = New System.Drawing.Point(4, 4)
+        Me.PictureBox2.Size = New System.Drawing.Size(32, 28)
         Me.PictureBox2.Name = "PictureBox2"
         '
         'menu_List1
         '
-        Me.menu_List1.Location = New System.Drawing.Point(10, 44)
-        Me.menu_List1.Size = New System.Drawing.Size(300, 540)
+        Me.menu_List1.Location = New System.Drawing.Point(4, 38)
+        Me.menu_List1.Size = New System.Drawing.Size(148, 520)
         Me.menu_List1.Name = "menu_List1"
         '
         'Label3
         '
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.TopRight
-        Me.Label3.Location = New System.Drawing.Point(60, 12)
-        Me.Label3.Size = New System.Drawing.Size(250, 20)
+        Me.Label3.Location = New System.Drawing.Point(40, 8)
+        Me.Label3.Size = New System.Drawing.Size(112, 20)
         Me.Label3.AutoSize = False
         Me.Label3.Text = "Utilities"
         Me.Label3.Name = "Label3"
         '
         'PictureBox3
         '
-        Me.PictureBox3.Location = New System.Drawing.Point(10, 6)
-        Me.PictureBox3.Size = New System.Drawing.Size(40, 32)
+        Me.PictureBox3.Location = New System.Drawing.Point(4, 4)
+        Me.PictureBox3.Size = New System.Drawing.Size(32, 28)
         Me.PictureBox3.Name = "PictureBox3"
         '
         'menu_List2
         '
-        Me.menu_List2.Location = New System.Drawing.Point(10, 44)
-        Me.menu_List2.Size = New System.Drawing.Size(300, 540)
+        Me.menu_List2.Location = New System.Drawing.Point(4, 38)
+        Me.menu_List2.Size = New System.Drawing.Size(148, 520)
         Me.menu_List2.Name = "menu_List2"
         '
         'Label4
         '
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.TopRight
-        Me.Label4.Location = New System.Drawing.Point(60, 12)
-        Me.Label4.Size = New System.Drawing.Size(250, 20)
+        Me.Label4.Location = New System.Drawing.Point(40, 8)
+        Me.Label4.Size = New System.Drawing.Size(112, 20)
         Me.Label4.AutoSize = False
         Me.Label4.Text = "Setup"
         Me.Label4.Name = "Label4"
         '
         'PictureBox4
         '
-        Me.PictureBox4.Location = New System.Drawing.Point(10, 6)
-        Me.PictureBox4.Size = New System.Drawing.Size(40, 32)
+        Me.PictureBox4.Location = New System.Drawing.Point(4, 4)
+        Me.PictureBox4.Size = New System.Drawing.Size(32, 28)
         Me.PictureBox4.Name = "PictureBox4"
         '
         'menu_List3
         '
-        Me.menu_List3.Location = New System.Drawing.Point(10, 44)
-        Me.menu_List3.Size = New System.Drawing.Size(300, 540)
+        Me.menu_List3.Location = New System.Drawing.Point(4, 38)
+        Me.menu_List3.Size = New System.Drawing.Size(148, 520)
         Me.menu_List3.Name = "menu_List3"
         '
         'StatusStrip
@@ -757,14 +756,16 @@ Partial Class MainMenu
         Me.TabPage7.Controls.Add(Me.Pre_Visit_Note)
         Me.TabPage7.Controls.Add(Me.Btn_visit_note_save)
         Me.TabPage7.Controls.Add(Me.Label11)
+        Me.TabPage7.Controls.Add(Me.Btn_complete)
+        Me.TabPage7.Controls.Add(Me.Btn_Delete)
         Me.TabPage7.Text = "Visitation"
         Me.TabPage7.Name = "TabPage7"
         Me.TabPage7.UseVisualStyleBackColor = True
         '
         'Address_Book
         '
-        Me.Address_Book.Location = New System.Drawing.Point(8, 36)
-        Me.Address_Book.Size = New System.Drawing.Size(452, 520)
+        Me.Address_Book.Location = New System.Drawing.Point(4, 34)
+        Me.Address_Book.Size = New System.Drawing.Size(380, 280)
         Me.Address_Book.Name = "Address_Book"
         '
         'TabPage8
@@ -796,35 +797,35 @@ Partial Class MainMenu
         '
         'Group_people
         '
-        Me.Group_people.Location = New System.Drawing.Point(236, 36)
-        Me.Group_people.Size = New System.Drawing.Size(224, 520)
+        Me.Group_people.Location = New System.Drawing.Point(195, 34)
+        Me.Group_people.Size = New System.Drawing.Size(185, 280)
         Me.Group_people.Name = "Group_people"
         '
         'Group_List
         '
-        Me.Group_List.Location = New System.Drawing.Point(8, 36)
-        Me.Group_List.Size = New System.Drawing.Size(220, 520)
+        Me.Group_List.Location = New System.Drawing.Point(4, 34)
+        Me.Group_List.Size = New System.Drawing.Size(185, 280)
         Me.Group_List.Name = "Group_List"
         '
         'Group_Choice
         '
-        Me.Group_Choice.Location = New System.Drawing.Point(8, 8)
-        Me.Group_Choice.Size = New System.Drawing.Size(300, 21)
+        Me.Group_Choice.Location = New System.Drawing.Point(4, 6)
+        Me.Group_Choice.Size = New System.Drawing.Size(230, 21)
         Me.Group_Choice.Name = "Group_Choice"
         '
         'Group_Total
         '
         Me.Group_Total.TextAlign = System.Drawing.ContentAlignment.TopRight
-        Me.Group_Total.Location = New System.Drawing.Point(320, 10)
-        Me.Group_Total.Size = New System.Drawing.Size(200, 20)
+        Me.Group_Total.Location = New System.Drawing.Point(240, 9)
+        Me.Group_Total.Size = New System.Drawing.Size(140, 16)
         Me.Group_Total.AutoSize = False
         Me.Group_Total.Text = ""
         Me.Group_Total.Name = "Group_Total"
         '
         'TextControl
         '
-        Me.TextControl.Location = New System.Drawing.Point(8, 40)
-        Me.TextControl.Size = New System.Drawing.Size(650, 520)
+        Me.TextControl.Location = New System.Drawing.Point(4, 32)
+        Me.TextControl.Size = New System.Drawing.Size(558, 478)
         Me.TextControl.ContextMenuStrip = Me.ContextMenu_Clipboard3
         Me.TextControl.Name = "TextControl"
         '
@@ -835,7 +836,7 @@ Partial Class MainMenu
         '
         'Message_on_startup
         '
-        Me.Message_on_startup.Location = New System.Drawing.Point(8, 570)
+        Me.Message_on_startup.Location = New System.Drawing.Point(4, 516)
         Me.Message_on_startup.Text = "Show the message board on start-up"
         Me.Message_on_startup.AutoSize = True
         Me.Message_on_startup.Name = "Message_on_startup"
@@ -851,21 +852,21 @@ Partial Class MainMenu
         Me.Panel1.Controls.Add(Me.Schedule_Pick_Time)
         Me.Panel1.Controls.Add(Me.Schedule_Pick_Date)
         Me.Panel1.Controls.Add(Me.Schedule)
-        Me.Panel1.Location = New System.Drawing.Point(215, 290)
-        Me.Panel1.Size = New System.Drawing.Size(430, 70)
+        Me.Panel1.Location = New System.Drawing.Point(370, 236)
+        Me.Panel1.Size = New System.Drawing.Size(192, 70)
         Me.Panel1.Name = "Panel1"
         '
         'btn_address_report
         '
-        Me.btn_address_report.Location = New System.Drawing.Point(470, 196)
-        Me.btn_address_report.Size = New System.Drawing.Size(180, 28)
+        Me.btn_address_report.Location = New System.Drawing.Point(392, 194)
+        Me.btn_address_report.Size = New System.Drawing.Size(170, 28)
         Me.btn_address_report.Text = "Report"
         Me.btn_address_report.Name = "btn_address_report"
         '
         'File_count
         '
-        Me.File_count.Location = New System.Drawing.Point(8, 562)
-        Me.File_count.Size = New System.Drawing.Size(300, 20)
+        Me.File_count.Location = New System.Drawing.Point(4, 516)
+        Me.File_count.Size = New System.Drawing.Size(300, 16)
         Me.File_count.AutoSize = False
         Me.File_count.Text = ""
         Me.File_count.Name = "File_count"
@@ -873,106 +874,106 @@ Partial Class MainMenu
         'btn_address_map
         '
         Me.btn_address_map.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_address_map.Location = New System.Drawing.Point(470, 164)
-        Me.btn_address_map.Size = New System.Drawing.Size(180, 28)
+        Me.btn_address_map.Location = New System.Drawing.Point(392, 162)
+        Me.btn_address_map.Size = New System.Drawing.Size(170, 28)
         Me.btn_address_map.Text = "Map"
         Me.btn_address_map.Name = "btn_address_map"
         '
         'btn_address_email
         '
         Me.btn_address_email.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_address_email.Location = New System.Drawing.Point(470, 100)
-        Me.btn_address_email.Size = New System.Drawing.Size(180, 28)
+        Me.btn_address_email.Location = New System.Drawing.Point(392, 98)
+        Me.btn_address_email.Size = New System.Drawing.Size(170, 28)
         Me.btn_address_email.Text = "Email"
         Me.btn_address_email.Name = "btn_address_email"
         '
         'btn_address_sms
         '
         Me.btn_address_sms.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_address_sms.Location = New System.Drawing.Point(470, 132)
-        Me.btn_address_sms.Size = New System.Drawing.Size(180, 28)
+        Me.btn_address_sms.Location = New System.Drawing.Point(392, 130)
+        Me.btn_address_sms.Size = New System.Drawing.Size(170, 28)
         Me.btn_address_sms.Text = "SMS"
         Me.btn_address_sms.Name = "btn_address_sms"
         '
         'btn_address_open
         '
         Me.btn_address_open.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_address_open.Location = New System.Drawing.Point(470, 36)
-        Me.btn_address_open.Size = New System.Drawing.Size(180, 28)
+        Me.btn_address_open.Location = New System.Drawing.Point(392, 34)
+        Me.btn_address_open.Size = New System.Drawing.Size(170, 28)
         Me.btn_address_open.Text = "Open"
         Me.btn_address_open.Name = "btn_address_open"
         '
         'Address_book_Filter1
         '
-        Me.Address_book_Filter1.Location = New System.Drawing.Point(260, 8)
-        Me.Address_book_Filter1.Size = New System.Drawing.Size(200, 21)
+        Me.Address_book_Filter1.Location = New System.Drawing.Point(232, 6)
+        Me.Address_book_Filter1.Size = New System.Drawing.Size(150, 21)
         Me.Address_book_Filter1.Name = "Address_book_Filter1"
         '
         'Fast_Find
         '
-        Me.Fast_Find.Location = New System.Drawing.Point(50, 8)
-        Me.Fast_Find.Size = New System.Drawing.Size(200, 20)
+        Me.Fast_Find.Location = New System.Drawing.Point(46, 6)
+        Me.Fast_Find.Size = New System.Drawing.Size(180, 20)
         Me.Fast_Find.Name = "Fast_Find"
         '
         'Label5
         '
-        Me.Label5.Size = New System.Drawing.Size(66, 16)
+        Me.Label5.Size = New System.Drawing.Size(40, 16)
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.TopRight
-        Me.Label5.Location = New System.Drawing.Point(8, 10)
+        Me.Label5.Location = New System.Drawing.Point(4, 9)
         Me.Label5.Text = "Find"
         Me.Label5.Name = "Label5"
         '
         'btn_address_edit
         '
-        Me.btn_address_edit.Location = New System.Drawing.Point(470, 68)
-        Me.btn_address_edit.Size = New System.Drawing.Size(180, 28)
+        Me.btn_address_edit.Location = New System.Drawing.Point(392, 66)
+        Me.btn_address_edit.Size = New System.Drawing.Size(170, 28)
         Me.btn_address_edit.Text = "Edit"
         Me.btn_address_edit.Name = "btn_address_edit"
         '
         'btn_group_map
         '
         Me.btn_group_map.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_group_map.Location = New System.Drawing.Point(5, 133)
-        Me.btn_group_map.Size = New System.Drawing.Size(180, 28)
+        Me.btn_group_map.Location = New System.Drawing.Point(2, 130)
+        Me.btn_group_map.Size = New System.Drawing.Size(168, 28)
         Me.btn_group_map.Text = "Map"
         Me.btn_group_map.Name = "btn_group_map"
         '
         'btn_group_edit
         '
         Me.btn_group_edit.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_group_edit.Location = New System.Drawing.Point(5, 37)
-        Me.btn_group_edit.Size = New System.Drawing.Size(180, 28)
+        Me.btn_group_edit.Location = New System.Drawing.Point(2, 34)
+        Me.btn_group_edit.Size = New System.Drawing.Size(168, 28)
         Me.btn_group_edit.Text = "Edit"
         Me.btn_group_edit.Name = "btn_group_edit"
         '
         'btn_group_open
         '
-        Me.btn_group_open.Location = New System.Drawing.Point(5, 5)
-        Me.btn_group_open.Size = New System.Drawing.Size(180, 28)
+        Me.btn_group_open.Location = New System.Drawing.Point(2, 2)
+        Me.btn_group_open.Size = New System.Drawing.Size(168, 28)
         Me.btn_group_open.Text = "Open"
         Me.btn_group_open.Name = "btn_group_open"
         '
         'btn_group_email
         '
         Me.btn_group_email.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_group_email.Location = New System.Drawing.Point(5, 69)
-        Me.btn_group_email.Size = New System.Drawing.Size(180, 28)
+        Me.btn_group_email.Location = New System.Drawing.Point(2, 66)
+        Me.btn_group_email.Size = New System.Drawing.Size(168, 28)
         Me.btn_group_email.Text = "Email"
         Me.btn_group_email.Name = "btn_group_email"
         '
         'btn_group_sms
         '
         Me.btn_group_sms.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_group_sms.Location = New System.Drawing.Point(5, 101)
-        Me.btn_group_sms.Size = New System.Drawing.Size(180, 28)
+        Me.btn_group_sms.Location = New System.Drawing.Point(2, 98)
+        Me.btn_group_sms.Size = New System.Drawing.Size(168, 28)
         Me.btn_group_sms.Text = "SMS"
         Me.btn_group_sms.Name = "btn_group_sms"
         '
         'btn_group_report
         '
         Me.btn_group_report.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_group_report.Location = New System.Drawing.Point(5, 165)
-        Me.btn_group_report.Size = New System.Drawing.Size(180, 28)
+        Me.btn_group_report.Location = New System.Drawing.Point(2, 162)
+        Me.btn_group_report.Size = New System.Drawing.Size(168, 28)
         Me.btn_group_report.Text = "Report"
         Me.btn_group_report.Name = "btn_group_report"
         '
@@ -991,74 +992,72 @@ Partial Class MainMenu
         Me.address2.Multiline = True
         Me.address2.ReadOnly = True
         Me.address2.ScrollBars = System.Windows.Forms.ScrollBars.Both
-        Me.address2.Location = New System.Drawing.Point(435, 30)
-        Me.address2.Size = New System.Drawing.Size(210, 20)
+        Me.address2.Location = New System.Drawing.Point(4, 320)
+        Me.address2.Size = New System.Drawing.Size(558, 190)
         Me.address2.Name = "address2"
         '
         'address1
         '
-        Me.address1.Location = New System.Drawing.Point(215, 30)
-        Me.address1.Size = New System.Drawing.Size(210, 20)
+        Me.address1.Location = New System.Drawing.Point(4, 320)
+        Me.address1.Size = New System.Drawing.Size(372, 190)
+        Me.address1.Multiline = True
+        Me.address1.ReadOnly = True
+        Me.address1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.address1.Name = "address1"
         '
         'Email_Text
         '
-        Me.Email_Text.Location = New System.Drawing.Point(215, 88)
-        Me.Email_Text.Size = New System.Drawing.Size(430, 420)
+        Me.Email_Text.Location = New System.Drawing.Point(192, 80)
+        Me.Email_Text.Size = New System.Drawing.Size(370, 400)
         Me.Email_Text.ContextMenuStrip = Me.ContextMenu_Clipboard2
+        Me.Email_Text.ButtonBar = Me.Email_Button_Bar
         Me.Email_Text.Name = "Email_Text"
         '
         'Subject
         '
-        Me.Subject.Location = New System.Drawing.Point(280, 5)
-        Me.Subject.Size = New System.Drawing.Size(365, 20)
+        Me.Subject.Location = New System.Drawing.Point(246, 55)
+        Me.Subject.Size = New System.Drawing.Size(316, 20)
         Me.Subject.Name = "Subject"
         '
         'Label6
         '
-        Me.Label6.Size = New System.Drawing.Size(86, 16)
+        Me.Label6.Size = New System.Drawing.Size(50, 16)
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.TopRight
-        Me.Label6.Location = New System.Drawing.Point(215, 8)
+        Me.Label6.Location = New System.Drawing.Point(192, 58)
         Me.Label6.Text = "Subject"
         Me.Label6.Name = "Label6"
         '
         'Email_Button_Bar
         '
-        Me.Email_Button_Bar.Location = New System.Drawing.Point(215, 56)
-        Me.Email_Button_Bar.Size = New System.Drawing.Size(430, 28)
+        Me.Email_Button_Bar.Dock = System.Windows.Forms.DockStyle.Top
         Me.Email_Button_Bar.Name = "Email_Button_Bar"
         '
         'ToolStrip3
         '
-        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator3, Me.ToolStripButton_Given, Me.ToolStripButton_Surname, Me.ToolStripSeparator11, Me.ToolStripButton1_Clear, Me.ToolStripDropDownButton2})
-        Me.ToolStrip3.Location = New System.Drawing.Point(0, 0)
-        Me.ToolStrip3.Size = New System.Drawing.Size(1000, 54)
+        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_Given, Me.ToolStripButton_Surname, Me.ToolStripDropDownButton1})
+        Me.ToolStrip3.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip3.Text = "ToolStrip3"
         Me.ToolStrip3.Name = "ToolStrip3"
         '
         'ToolStripButton_Given
         '
-        Me.ToolStripButton_Given.AutoSize = False
-        Me.ToolStripButton_Given.Size = New System.Drawing.Size(58, 51)
         Me.ToolStripButton_Given.Text = "&Given"
         Me.ToolStripButton_Given.Name = "ToolStripButton_Given"
         '
         'ToolStripButton_Surname
         '
-        Me.ToolStripButton_Surname.AutoSize = False
-        Me.ToolStripButton_Surname.Size = New System.Drawing.Size(58, 51)
         Me.ToolStripButton_Surname.Text = "Sur&name"
         Me.ToolStripButton_Surname.Name = "ToolStripButton_Surname"
         '
         'Email_List_Name
         '
-        Me.Email_List_Name.Location = New System.Drawing.Point(5, 25)
-        Me.Email_List_Name.Size = New System.Drawing.Size(200, 300)
+        Me.Email_List_Name.Location = New System.Drawing.Point(4, 74)
+        Me.Email_List_Name.Size = New System.Drawing.Size(180, 200)
         Me.Email_List_Name.Name = "Email_List_Name"
         '
         'btn_send
         '
-        Me.btn_send.Location = New System.Drawing.Point(215, 516)
+        Me.btn_send.Location = New System.Drawing.Point(192, 486)
         Me.btn_send.Size = New System.Drawing.Size(120, 28)
         Me.btn_send.Text = "Send Email"
         Me.btn_send.Name = "btn_send"
@@ -1084,32 +1083,33 @@ Partial Class MainMenu
         Me.Dummy_checkbox.Location = New System.Drawing.Point(345, 520)
         Me.Dummy_checkbox.Text = ""
         Me.Dummy_checkbox.AutoSize = True
+        Me.Dummy_checkbox.Visible = False
         Me.Dummy_checkbox.Name = "Dummy_checkbox"
         '
         'Label9
         '
-        Me.Label9.Size = New System.Drawing.Size(288, 82)
-        Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Label9.Location = New System.Drawing.Point(5, 5)
+        Me.Label9.Location = New System.Drawing.Point(4, 30)
         Me.Label9.Text = "Send to"
+        Me.Label9.AutoSize = True
         Me.Label9.Name = "Label9"
         '
         'Sms_List_Name
         '
-        Me.Sms_List_Name.Location = New System.Drawing.Point(5, 25)
-        Me.Sms_List_Name.Size = New System.Drawing.Size(200, 300)
+        Me.Sms_List_Name.Location = New System.Drawing.Point(4, 48)
+        Me.Sms_List_Name.Size = New System.Drawing.Size(180, 260)
         Me.Sms_List_Name.Name = "Sms_List_Name"
         '
         'Sms_Text
         '
-        Me.Sms_Text.Location = New System.Drawing.Point(215, 30)
-        Me.Sms_Text.Size = New System.Drawing.Size(430, 200)
+        Me.Sms_Text.Location = New System.Drawing.Point(192, 30)
+        Me.Sms_Text.Size = New System.Drawing.Size(370, 200)
         Me.Sms_Text.ContextMenuStrip = Me.ContextMenu_Clipboard1
         Me.Sms_Text.Name = "Sms_Text"
         '
         'ToolStrip2
         '
-        Me.ToolStrip2.Dock = System.Windows.Forms.DockStyle.Top
+        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripSeparator11, Me.ToolStripButton1_Clear, Me.ToolStripDropDownButton2})
+        Me.ToolStrip2.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip2.Name = "ToolStrip2"
         '
         'ToolStripButton1
@@ -1124,79 +1124,79 @@ Partial Class MainMenu
         '
         'ToolStripSeparator11
         '
-        Me.ToolStripSeparator11.Size = New System.Drawing.Size(6, 54)
         Me.ToolStripSeparator11.Name = "ToolStripSeparator11"
         '
         'ToolStripButton1_Clear
         '
-        Me.ToolStripButton1_Clear.AutoSize = False
-        Me.ToolStripButton1_Clear.Size = New System.Drawing.Size(58, 51)
         Me.ToolStripButton1_Clear.Text = "Cl&ear"
         Me.ToolStripButton1_Clear.Name = "ToolStripButton1_Clear"
         '
         'Schedule_Pick_Time
         '
-        Me.Schedule_Pick_Time.Location = New System.Drawing.Point(215, 32)
-        Me.Schedule_Pick_Time.Size = New System.Drawing.Size(120, 20)
+        Me.Schedule_Pick_Time.Location = New System.Drawing.Point(4, 46)
+        Me.Schedule_Pick_Time.Size = New System.Drawing.Size(90, 20)
+        Me.Schedule_Pick_Time.Enabled = False
+        Me.Schedule_Pick_Time.CustomFormat = "hh:mm tt"
+        Me.Schedule_Pick_Time.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.Schedule_Pick_Time.ShowUpDown = True
         Me.Schedule_Pick_Time.Name = "Schedule_Pick_Time"
         '
         'Schedule_Pick_Date
         '
-        Me.Schedule_Pick_Date.Location = New System.Drawing.Point(5, 32)
-        Me.Schedule_Pick_Date.Size = New System.Drawing.Size(200, 20)
+        Me.Schedule_Pick_Date.Location = New System.Drawing.Point(4, 24)
+        Me.Schedule_Pick_Date.Size = New System.Drawing.Size(186, 20)
+        Me.Schedule_Pick_Date.Enabled = False
         Me.Schedule_Pick_Date.Name = "Schedule_Pick_Date"
         '
         'Schedule
         '
         Me.Schedule.AutoSize = True
         Me.Schedule.Size = New System.Drawing.Size(172, 20)
-        Me.Schedule.Location = New System.Drawing.Point(5, 5)
-        Me.Schedule.Text = "Schedule"
+        Me.Schedule.Location = New System.Drawing.Point(4, 2)
+        Me.Schedule.Text = "Enable SMS Scheduling"
         Me.Schedule.Name = "Schedule"
         '
         'Label10
         '
         Me.Label10.AutoSize = True
         Me.Label10.Size = New System.Drawing.Size(99, 16)
-        Me.Label10.Location = New System.Drawing.Point(5, 5)
+        Me.Label10.Location = New System.Drawing.Point(4, 56)
         Me.Label10.Text = "Send to"
         Me.Label10.Name = "Label10"
         '
         'label_Txt
         '
         Me.label_Txt.Size = New System.Drawing.Size(50, 16)
-        Me.label_Txt.Location = New System.Drawing.Point(300, 240)
+        Me.label_Txt.Location = New System.Drawing.Point(118, 18)
         Me.label_Txt.Text = "0"
         Me.label_Txt.Name = "label_Txt"
         '
         'label_label_Txt
         '
-        Me.label_label_Txt.Size = New System.Drawing.Size(100, 16)
+        Me.label_label_Txt.Size = New System.Drawing.Size(112, 16)
         Me.label_label_Txt.TextAlign = System.Drawing.ContentAlignment.TopRight
-        Me.label_label_Txt.Location = New System.Drawing.Point(215, 240)
-        Me.label_label_Txt.Text = "Messages:"
+        Me.label_label_Txt.Location = New System.Drawing.Point(4, 18)
+        Me.label_label_Txt.Text = "Txt Messages :"
         Me.label_label_Txt.Name = "label_label_Txt"
         '
         'Label_Characters
         '
         Me.Label_Characters.Size = New System.Drawing.Size(50, 16)
-        Me.Label_Characters.Location = New System.Drawing.Point(300, 262)
+        Me.Label_Characters.Location = New System.Drawing.Point(118, 40)
         Me.Label_Characters.Text = "0"
         Me.Label_Characters.Name = "Label_Characters"
         '
         'Label_Label_Characters
         '
-        Me.Label_Label_Characters.Size = New System.Drawing.Size(103, 16)
+        Me.Label_Label_Characters.Size = New System.Drawing.Size(112, 16)
         Me.Label_Label_Characters.TextAlign = System.Drawing.ContentAlignment.TopRight
-        Me.Label_Label_Characters.Location = New System.Drawing.Point(215, 262)
-        Me.Label_Label_Characters.Text = "Characters:"
+        Me.Label_Label_Characters.Location = New System.Drawing.Point(4, 40)
+        Me.Label_Label_Characters.Text = "Characters :"
         Me.Label_Label_Characters.Name = "Label_Label_Characters"
         '
         'ToolStripDropDownButton2
         '
-        Me.ToolStripDropDownButton2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Speller_Switch, Me.ToolStripMenuItem2, Me.EditUserDictionaryToolStripMenuItem, Me.EditUserDictionaryToolStripMenuItem1})
-        Me.ToolStripDropDownButton2.AutoSize = False
-        Me.ToolStripDropDownButton2.Size = New System.Drawing.Size(58, 51)
+        Me.ToolStripDropDownButton2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Speller_Switch, Me.ToolStripMenuItem2, Me.EditUserDictionaryToolStripMenuItem})
         Me.ToolStripDropDownButton2.Text = "Spe&ll"
         Me.ToolStripDropDownButton2.Name = "ToolStripDropDownButton2"
         '
@@ -1214,7 +1214,7 @@ Partial Class MainMenu
         '
         'ToolStripDropDownButton1
         '
-        Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.speller_switch2, Me.spell_options})
+        Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.speller_switch2, Me.spell_options, Me.EditUserDictionaryToolStripMenuItem1})
         Me.ToolStripDropDownButton1.Text = "Spell"
         Me.ToolStripDropDownButton1.Name = "ToolStripDropDownButton1"
         '
@@ -1244,7 +1244,7 @@ Partial Class MainMenu
         '
         'Btn_Send_Sms
         '
-        Me.Btn_Send_Sms.Location = New System.Drawing.Point(215, 500)
+        Me.Btn_Send_Sms.Location = New System.Drawing.Point(192, 310)
         Me.Btn_Send_Sms.Size = New System.Drawing.Size(120, 28)
         Me.Btn_Send_Sms.Text = "Send SMS"
         Me.Btn_Send_Sms.Name = "Btn_Send_Sms"
@@ -1280,24 +1280,24 @@ Partial Class MainMenu
         'Pre_Visit_Note
         '
         Me.Pre_Visit_Note.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.Pre_Visit_Note.Location = New System.Drawing.Point(8, 416)
-        Me.Pre_Visit_Note.Size = New System.Drawing.Size(520, 140)
+        Me.Pre_Visit_Note.Location = New System.Drawing.Point(4, 358)
+        Me.Pre_Visit_Note.Size = New System.Drawing.Size(420, 150)
         Me.Pre_Visit_Note.Multiline = True
         Me.Pre_Visit_Note.Name = "Pre_Visit_Note"
         '
         'Btn_Delete
         '
         Me.Btn_Delete.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Btn_Delete.Location = New System.Drawing.Point(345, 500)
-        Me.Btn_Delete.Size = New System.Drawing.Size(120, 28)
+        Me.Btn_Delete.Location = New System.Drawing.Point(432, 422)
+        Me.Btn_Delete.Size = New System.Drawing.Size(130, 28)
         Me.Btn_Delete.Text = "Delete"
         Me.Btn_Delete.Name = "Btn_Delete"
         '
         'Btn_visit_note_save
         '
-        Me.Btn_visit_note_save.Location = New System.Drawing.Point(536, 416)
-        Me.Btn_visit_note_save.Size = New System.Drawing.Size(120, 28)
-        Me.Btn_visit_note_save.Text = "Save note"
+        Me.Btn_visit_note_save.Location = New System.Drawing.Point(432, 358)
+        Me.Btn_visit_note_save.Size = New System.Drawing.Size(130, 28)
+        Me.Btn_visit_note_save.Text = "Save Note"
         Me.Btn_visit_note_save.Name = "Btn_visit_note_save"
         '
         'DataGridViewTextBoxColumn7
@@ -1329,41 +1329,42 @@ Partial Class MainMenu
         'Column6
         '
         Me.Column6.HeaderText = "Pre_Notes_Hidden"
+        Me.Column6.Visible = False
         Me.Column6.Name = "Column6"
         '
         'Dummy_key
         '
         Me.Dummy_key.HeaderText = "dummy_key"
+        Me.Dummy_key.Visible = False
         Me.Dummy_key.Name = "Dummy_key"
         '
         'Column1
         '
         Me.Column1.HeaderText = "Column1"
+        Me.Column1.Visible = False
         Me.Column1.Name = "Column1"
         '
         'Label11
         '
         Me.Label11.AutoSize = True
         Me.Label11.Size = New System.Drawing.Size(47, 16)
-        Me.Label11.Location = New System.Drawing.Point(8, 396)
+        Me.Label11.Location = New System.Drawing.Point(4, 340)
         Me.Label11.Text = "Pre-visit note"
         Me.Label11.Name = "Label11"
         '
         'email_panel
         '
         Me.email_panel.Controls.Add(Me.Email_List)
-        Me.email_panel.Controls.Add(Me.address2)
-        Me.email_panel.Controls.Add(Me.address1)
         Me.email_panel.Controls.Add(Me.Email_Text)
         Me.email_panel.Controls.Add(Me.Subject)
         Me.email_panel.Controls.Add(Me.Label6)
-        Me.email_panel.Controls.Add(Me.Email_Button_Bar)
         Me.email_panel.Controls.Add(Me.Email_List_Name)
         Me.email_panel.Controls.Add(Me.btn_send)
         Me.email_panel.Controls.Add(Me.Dummy_checkbox)
         Me.email_panel.Controls.Add(Me.Label10)
-        Me.email_panel.Location = New System.Drawing.Point(8, 8)
-        Me.email_panel.Size = New System.Drawing.Size(652, 600)
+        Me.email_panel.Controls.Add(Me.Email_Button_Bar)
+        Me.email_panel.Controls.Add(Me.ToolStrip3)
+        Me.email_panel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.email_panel.Name = "email_panel"
         '
         'sms_panel
@@ -1372,16 +1373,10 @@ Partial Class MainMenu
         Me.sms_panel.Controls.Add(Me.Label9)
         Me.sms_panel.Controls.Add(Me.Sms_List_Name)
         Me.sms_panel.Controls.Add(Me.Sms_Text)
-        Me.sms_panel.Controls.Add(Me.label_Txt)
-        Me.sms_panel.Controls.Add(Me.label_label_Txt)
-        Me.sms_panel.Controls.Add(Me.Label_Characters)
-        Me.sms_panel.Controls.Add(Me.Label_Label_Characters)
         Me.sms_panel.Controls.Add(Me.Btn_Send_Sms)
-        Me.sms_panel.Controls.Add(Me.Btn_Delete)
         Me.sms_panel.Controls.Add(Me.GroupBox1)
-        Me.sms_panel.Controls.Add(Me.ToolStrip3)
-        Me.sms_panel.Location = New System.Drawing.Point(8, 8)
-        Me.sms_panel.Size = New System.Drawing.Size(652, 600)
+        Me.sms_panel.Controls.Add(Me.ToolStrip2)
+        Me.sms_panel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.sms_panel.Name = "sms_panel"
         '
         'group_panel
@@ -1392,42 +1387,42 @@ Partial Class MainMenu
         Me.group_panel.Controls.Add(Me.btn_group_email)
         Me.group_panel.Controls.Add(Me.btn_group_sms)
         Me.group_panel.Controls.Add(Me.btn_group_report)
-        Me.group_panel.Location = New System.Drawing.Point(470, 36)
-        Me.group_panel.Size = New System.Drawing.Size(190, 220)
+        Me.group_panel.Location = New System.Drawing.Point(390, 34)
+        Me.group_panel.Size = New System.Drawing.Size(172, 200)
         Me.group_panel.Name = "group_panel"
         '
         'Setup_tab
         '
-        Me.Setup_tab.Location = New System.Drawing.Point(12, 192)
-        Me.Setup_tab.Size = New System.Drawing.Size(150, 30)
+        Me.Setup_tab.Location = New System.Drawing.Point(6, 152)
+        Me.Setup_tab.Size = New System.Drawing.Size(110, 28)
         Me.Setup_tab.Text = "Setup"
         Me.Setup_tab.Name = "Setup_tab"
         '
         'Utilities_Tab
         '
-        Me.Utilities_Tab.Location = New System.Drawing.Point(12, 158)
-        Me.Utilities_Tab.Size = New System.Drawing.Size(150, 30)
+        Me.Utilities_Tab.Location = New System.Drawing.Point(6, 120)
+        Me.Utilities_Tab.Size = New System.Drawing.Size(110, 28)
         Me.Utilities_Tab.Text = "Utilities"
         Me.Utilities_Tab.Name = "Utilities_Tab"
         '
         'Explore_tab
         '
-        Me.Explore_tab.Location = New System.Drawing.Point(12, 124)
-        Me.Explore_tab.Size = New System.Drawing.Size(150, 30)
+        Me.Explore_tab.Location = New System.Drawing.Point(6, 88)
+        Me.Explore_tab.Size = New System.Drawing.Size(110, 28)
         Me.Explore_tab.Text = "Explore"
         Me.Explore_tab.Name = "Explore_tab"
         '
         'Church_Tab
         '
-        Me.Church_Tab.Location = New System.Drawing.Point(12, 90)
-        Me.Church_Tab.Size = New System.Drawing.Size(150, 30)
+        Me.Church_Tab.Location = New System.Drawing.Point(6, 56)
+        Me.Church_Tab.Size = New System.Drawing.Size(110, 28)
         Me.Church_Tab.Text = "Church"
         Me.Church_Tab.Name = "Church_Tab"
         '
         'menu0_background
         '
-        Me.menu0_background.Location = New System.Drawing.Point(15, 49)
-        Me.menu0_background.Size = New System.Drawing.Size(300, 540)
+        Me.menu0_background.Location = New System.Drawing.Point(9, 43)
+        Me.menu0_background.Size = New System.Drawing.Size(148, 520)
         Me.menu0_background.AutoSize = False
         Me.menu0_background.Text = ""
         Me.menu0_background.Name = "menu0_background"
@@ -1436,57 +1431,58 @@ Partial Class MainMenu
         '
         Me.Label13.AutoSize = True
         Me.Label13.Size = New System.Drawing.Size(62, 16)
-        Me.Label13.Location = New System.Drawing.Point(400, 572)
+        Me.Label13.Location = New System.Drawing.Point(300, 518)
         Me.Label13.Text = ""
         Me.Label13.Name = "Label13"
         '
         'menu1_background
         '
-        Me.menu1_background.Location = New System.Drawing.Point(15, 49)
-        Me.menu1_background.Size = New System.Drawing.Size(300, 540)
+        Me.menu1_background.Location = New System.Drawing.Point(9, 43)
+        Me.menu1_background.Size = New System.Drawing.Size(148, 520)
         Me.menu1_background.AutoSize = False
         Me.menu1_background.Text = ""
         Me.menu1_background.Name = "menu1_background"
         '
         'menu2_background
         '
-        Me.menu2_background.Location = New System.Drawing.Point(15, 49)
-        Me.menu2_background.Size = New System.Drawing.Size(300, 540)
+        Me.menu2_background.Location = New System.Drawing.Point(9, 43)
+        Me.menu2_background.Size = New System.Drawing.Size(148, 520)
         Me.menu2_background.AutoSize = False
         Me.menu2_background.Text = ""
         Me.menu2_background.Name = "menu2_background"
         '
         'menu3_background
         '
-        Me.menu3_background.Location = New System.Drawing.Point(15, 49)
-        Me.menu3_background.Size = New System.Drawing.Size(300, 540)
+        Me.menu3_background.Location = New System.Drawing.Point(9, 43)
+        Me.menu3_background.Size = New System.Drawing.Size(148, 520)
         Me.menu3_background.AutoSize = False
         Me.menu3_background.Text = ""
         Me.menu3_background.Name = "menu3_background"
         '
         'DB_Listbox
         '
-        Me.DB_Listbox.Location = New System.Drawing.Point(12, 240)
-        Me.DB_Listbox.Size = New System.Drawing.Size(150, 120)
+        Me.DB_Listbox.Location = New System.Drawing.Point(6, 190)
+        Me.DB_Listbox.Size = New System.Drawing.Size(110, 95)
+        Me.DB_Listbox.HorizontalScrollbar = True
         Me.DB_Listbox.Name = "DB_Listbox"
         '
         'DB_Listbox_background
         '
-        Me.DB_Listbox_background.Location = New System.Drawing.Point(17, 245)
-        Me.DB_Listbox_background.Size = New System.Drawing.Size(150, 120)
+        Me.DB_Listbox_background.Location = New System.Drawing.Point(11, 195)
+        Me.DB_Listbox_background.Size = New System.Drawing.Size(110, 95)
         Me.DB_Listbox_background.Text = ""
         Me.DB_Listbox_background.Name = "DB_Listbox_background"
         '
         'family_portrait
         '
-        Me.family_portrait.Location = New System.Drawing.Point(475, 245)
-        Me.family_portrait.Size = New System.Drawing.Size(170, 190)
+        Me.family_portrait.Location = New System.Drawing.Point(385, 325)
+        Me.family_portrait.Size = New System.Drawing.Size(170, 180)
         Me.family_portrait.Name = "family_portrait"
         '
         'Portrait_background
         '
-        Me.Portrait_background.Location = New System.Drawing.Point(470, 240)
-        Me.Portrait_background.Size = New System.Drawing.Size(180, 200)
+        Me.Portrait_background.Location = New System.Drawing.Point(380, 320)
+        Me.Portrait_background.Size = New System.Drawing.Size(180, 190)
         Me.Portrait_background.Name = "Portrait_background"
         '
         'ExitToolStripMenuItem
@@ -1500,11 +1496,13 @@ Partial Class MainMenu
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Label7)
-        Me.GroupBox1.Controls.Add(Me.Label8)
-        Me.GroupBox1.Location = New System.Drawing.Point(215, 370)
-        Me.GroupBox1.Size = New System.Drawing.Size(430, 120)
-        Me.GroupBox1.Text = "Cost"
+        Me.GroupBox1.Controls.Add(Me.label_Txt)
+        Me.GroupBox1.Controls.Add(Me.label_label_Txt)
+        Me.GroupBox1.Controls.Add(Me.Label_Characters)
+        Me.GroupBox1.Controls.Add(Me.Label_Label_Characters)
+        Me.GroupBox1.Location = New System.Drawing.Point(192, 236)
+        Me.GroupBox1.Size = New System.Drawing.Size(172, 66)
+        Me.GroupBox1.Text = "Current Message"
         Me.GroupBox1.Name = "GroupBox1"
         '
         'Alert_timer
@@ -1518,18 +1516,20 @@ Partial Class MainMenu
         '
         'Status_Label
         '
-        Me.Status_Label.Location = New System.Drawing.Point(12, 618)
-        Me.Status_Label.Size = New System.Drawing.Size(150, 20)
+        Me.Status_Label.Location = New System.Drawing.Point(6, 512)
+        Me.Status_Label.Size = New System.Drawing.Size(110, 18)
         Me.Status_Label.AutoSize = False
         Me.Status_Label.Text = ""
+        Me.Status_Label.Visible = False
         Me.Status_Label.Name = "Status_Label"
         '
         'Church_Status
         '
-        Me.Church_Status.Location = New System.Drawing.Point(12, 595)
-        Me.Church_Status.Size = New System.Drawing.Size(150, 20)
+        Me.Church_Status.Location = New System.Drawing.Point(6, 530)
+        Me.Church_Status.Size = New System.Drawing.Size(110, 18)
         Me.Church_Status.AutoSize = False
         Me.Church_Status.Text = ""
+        Me.Church_Status.Visible = False
         Me.Church_Status.Name = "Church_Status"
         '
         'ToolStripLabel1
@@ -1545,18 +1545,20 @@ Partial Class MainMenu
         '
         'syn_label
         '
-        Me.syn_label.Location = New System.Drawing.Point(12, 641)
-        Me.syn_label.Size = New System.Drawing.Size(150, 20)
+        Me.syn_label.Location = New System.Drawing.Point(6, 552)
+        Me.syn_label.Size = New System.Drawing.Size(110, 18)
         Me.syn_label.AutoSize = False
         Me.syn_label.Text = "Cloud sync"
+        Me.syn_label.Visible = False
         Me.syn_label.Name = "syn_label"
         '
         'Cloud_items_sync
         '
-        Me.Cloud_items_sync.Location = New System.Drawing.Point(12, 664)
-        Me.Cloud_items_sync.Size = New System.Drawing.Size(150, 20)
+        Me.Cloud_items_sync.Location = New System.Drawing.Point(6, 570)
+        Me.Cloud_items_sync.Size = New System.Drawing.Size(110, 18)
         Me.Cloud_items_sync.AutoSize = False
         Me.Cloud_items_sync.Text = ""
+        Me.Cloud_items_sync.Visible = False
         Me.Cloud_items_sync.Name = "Cloud_items_sync"
         '
         'Cloud_Timer
@@ -1716,16 +1718,16 @@ Partial Class MainMenu
         '
         'Display_Full_Name
         '
-        Me.Display_Full_Name.Location = New System.Drawing.Point(470, 8)
+        Me.Display_Full_Name.Location = New System.Drawing.Point(392, 7)
         Me.Display_Full_Name.Text = "Full name"
-        Me.Display_Full_Name.AutoSize = True
+        Me.Display_Full_Name.Size = New System.Drawing.Size(80, 20)
         Me.Display_Full_Name.Name = "Display_Full_Name"
         '
         'Display_Initial
         '
-        Me.Display_Initial.Location = New System.Drawing.Point(560, 8)
+        Me.Display_Initial.Location = New System.Drawing.Point(476, 7)
         Me.Display_Initial.Text = "Initial"
-        Me.Display_Initial.AutoSize = True
+        Me.Display_Initial.Size = New System.Drawing.Size(80, 20)
         Me.Display_Initial.Name = "Display_Initial"
         '
         'Dashboard_btn
@@ -1739,7 +1741,7 @@ Partial Class MainMenu
         '
         'ToolStripDropDownButton_Toolbox
         '
-        Me.ToolStripDropDownButton_Toolbox.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_Family, Me.ToolStripMenuItem_Groups, Me.ToolStripMenuItem_QuickDate, Me.ToolStripMenuItem_Scribble, Me.ToolStripMenuItem_Manual, Me.ToolStripMenuItem_Navigate, Me.ToolStripMenuItem_Exit, Me.ToolStripMenuItem4, Me.ToolStripSeparator17, Me.ToolStripMenuItem5, Me.Drop_Tool_About, Me.ToolStripMenuItem6})
+        Me.ToolStripDropDownButton_Toolbox.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_Family, Me.ToolStripMenuItem_Groups, Me.ToolStripMenuItem_QuickDate, Me.ToolStripSeparator5, Me.ToolStripMenuItem_Scribble, Me.ToolStripSeparator6, Me.ToolStripMenuItem_Manual, Me.ToolStripSeparator2, Me.ToolStripMenuItem_Navigate, Me.ToolStripMenuItem_Exit, Me.ToolStripMenuItem4, Me.ToolStripSeparator17, Me.ToolStripMenuItem5, Me.Drop_Tool_About, Me.ToolStripMenuItem6})
         Me.ToolStripDropDownButton_Toolbox.Text = "Tool&Box"
         Me.ToolStripDropDownButton_Toolbox.Name = "ToolStripDropDownButton_Toolbox"
         '
@@ -1799,15 +1801,16 @@ Partial Class MainMenu
         '
         'Btn_Alerts
         '
-        Me.Btn_Alerts.Location = New System.Drawing.Point(12, 375)
-        Me.Btn_Alerts.Size = New System.Drawing.Size(150, 26)
+        Me.Btn_Alerts.Location = New System.Drawing.Point(6, 295)
+        Me.Btn_Alerts.Size = New System.Drawing.Size(110, 26)
         Me.Btn_Alerts.Text = "Alerts"
         Me.Btn_Alerts.Name = "Btn_Alerts"
         '
         'Alerts_List
         '
-        Me.Alerts_List.Location = New System.Drawing.Point(12, 405)
-        Me.Alerts_List.Size = New System.Drawing.Size(150, 150)
+        Me.Alerts_List.Location = New System.Drawing.Point(6, 325)
+        Me.Alerts_List.Size = New System.Drawing.Size(110, 150)
+        Me.Alerts_List.HorizontalScrollbar = True
         Me.Alerts_List.Name = "Alerts_List"
         '
         'TxSpellChecker1
@@ -1913,16 +1916,17 @@ Partial Class MainMenu
         '
         'Btn_complete
         '
-        Me.Btn_complete.Location = New System.Drawing.Point(12, 560)
-        Me.Btn_complete.Size = New System.Drawing.Size(73, 26)
-        Me.Btn_complete.Text = "Complete"
+        Me.Btn_complete.Location = New System.Drawing.Point(432, 390)
+        Me.Btn_complete.Size = New System.Drawing.Size(130, 28)
+        Me.Btn_complete.Text = "Visit Complete"
         Me.Btn_complete.Name = "Btn_complete"
         '
         'Btn_Error_Report
         '
-        Me.Btn_Error_Report.Location = New System.Drawing.Point(89, 560)
-        Me.Btn_Error_Report.Size = New System.Drawing.Size(73, 26)
+        Me.Btn_Error_Report.Location = New System.Drawing.Point(6, 481)
+        Me.Btn_Error_Report.Size = New System.Drawing.Size(110, 26)
         Me.Btn_Error_Report.Text = "Report"
+        Me.Btn_Error_Report.Visible = False
         Me.Btn_Error_Report.Name = "Btn_Error_Report"
         '
         'Toolbar_Logedin
@@ -1934,7 +1938,7 @@ Partial Class MainMenu
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1200, 740)
+        Me.ClientSize = New System.Drawing.Size(868, 650)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.Program_Selection)
         Me.Controls.Add(Me.Setup_tab)
@@ -1949,11 +1953,9 @@ Partial Class MainMenu
         Me.Controls.Add(Me.Cloud_items_sync)
         Me.Controls.Add(Me.Btn_Alerts)
         Me.Controls.Add(Me.Alerts_List)
-        Me.Controls.Add(Me.Btn_complete)
         Me.Controls.Add(Me.Btn_Error_Report)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Controls.Add(Me.StatusStrip)
-        Me.Controls.Add(Me.ToolStrip2)
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "MainMenu"
