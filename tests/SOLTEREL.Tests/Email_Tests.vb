@@ -72,6 +72,27 @@ Public Class Email_Tests
     End Sub
 
     ''' <summary>
+    ''' Issue 36: the main window's Quick Email pane sends to the Choir email list (Mary, Bob): the pane's controls and its
+    ''' own toolbar reached as a user does, one email a person queued with [Given] merged.
+    ''' </summary>
+    <Fact>
+    Public Sub The_main_windows_quick_email_queues_a_merged_email_for_each_person_of_the_list()
+        Using run = Choir()
+            Email_Setup(run)
+            ' the list as Email Lists saves it: personal, family and business email in that order, personal only ticked
+            run.Execute("INSERT INTO [tbl_list_name] ([list_id], [list_name], [list_type], [list_order], [list_order_active], [list_Send]) VALUES (7, ?, 1, ?, ?, ?)", "Choir news", "123", "100", "0")
+            For Each member In {New Object() {2, 1, "Smith"}, New Object() {3, 2, "Jones"}}
+                run.Execute("INSERT INTO [tbl_list_groups] ([List_id], [Person_ID], [surname_id], [surname]) VALUES (7, ?, ?, ?)", member)
+            Next
+            Dim output As String = run.Run(0, "quick email", "Choir news", "Practice", "Dear , practice is at 7.")
+            Assert.Contains("QUEUED Mary Smith <mary@church.test>|Practice|Dear Mary, practice is at 7.|", output)
+            Assert.Contains("QUEUED Bob Jones <bob@church.test>|Practice|Dear Bob, practice is at 7.|", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Email Signature Designer (entry 48): a signature saved under a name (an empty name refused first), set as the
     ''' default in the Email Manager, then carried at the end of each person's queued email.
     ''' </summary>

@@ -1476,8 +1476,8 @@ CREATE TABLE [tbl_list_name] (
     [list_id] LONG DEFAULT 0,
     [list_hidden] LONG DEFAULT 0,
     [list_name] TEXT,
-    [list_order] LONG DEFAULT 0,
-    [list_order_active] YESNO DEFAULT 0,
+    [list_order] TEXT,
+    [list_order_active] TEXT,
     [list_other_surname] TEXT,
     [list_Send] TEXT,
     [list_type] LONG DEFAULT 0

@@ -33,11 +33,34 @@ Module Email_Steps
         Pump(3)
         Click_On(form.ToolStripDropDownButton1, form.Create_only)
         Pump(3)
+        Say_Queued()
+    End Sub
+
+    ''' <summary>Each queued email as 006 reads it.</summary>
+    Private Sub Say_Queued()
         For Each file In IO.Directory.GetFiles(Email_To_Send_Path, "*.Qml").OrderBy(Function(f) f)
             Dim mail As New MailBee.Mime.MailMessage
             mail.LoadMessage(file)
             Say("QUEUED " & mail.To.AsString & "|" & mail.Subject & "|" & mail.BodyPlainText.Trim() & "|" & String.Join(",", mail.Attachments.Select(Function(a) a.Filename & " " & Text.Encoding.UTF8.GetString(a.Data))))
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Issue 36: the main window's Quick Email pane: the email list (job line 3) chosen, the subject (line 4) and the text
+    ''' (line 5) typed, [Given] put in by the pane's own Given button where the user clicks (before the first comma), then
+    ''' Send Email; prints each queued email. Only controls a user can reach are worked (Use_Steps).
+    ''' </summary>
+    Public Sub Quick(job As String())
+        Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        Click_On(menu.TabControl1, menu.TabPage9)
+        Choose(menu.Email_List_Name, menu.Email_List_Name.FindStringExact(job(2)))
+        Type_In(menu.Subject, job(3))
+        Type_In(menu.Email_Text, job(4))
+        menu.Email_Text.SelectionStart = job(4).IndexOf(","c)
+        Click_On(menu.ToolStripButton_Given)
+        Click_On(menu.btn_send)
+        Pump(10)
+        Say_Queued()
     End Sub
 
     ''' <summary>
