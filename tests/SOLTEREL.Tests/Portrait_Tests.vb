@@ -11,7 +11,6 @@ Public Class Portrait_Tests
     <Fact>
     Public Sub A_portrait_is_added_changed_and_removed_through_Portrait_Manager()
         Dim root As String = Nothing
-        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", IO.Path.GetTempPath()) ' the Open dialog starts on the desktop, which must exist
         Dim output As String = Start_Tests.Start_Program(root, GetType(Portrait_Tests).FullName & " Portrait_Job", {"Smith", "John", "Mary"}, {"Brown", "Ann"})
         Assert.Contains("MESSAGE This file could not be opened as a picture.", output) ' a text file chosen first
         Assert.Contains("ADDED Mary 40x30 shown True", output)

@@ -46,6 +46,10 @@ Public Class Start_Tests
         Dim arguments As String = """" & app & "Start_Host.exe"" " & job
         Dim start As New ProcessStartInfo("mono", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = app}
         start.EnvironmentVariables("MONO_IOMAP") = "all"
+        ' A home and desktop of its own: Mono's file dialogs open in the last folder ~/.mono/mwf_config names, else on the
+        ' desktop, and make thumbnails of the pictures there in a thread that deadlocks with an Open pressed meanwhile.
+        start.EnvironmentVariables("HOME") = root
+        start.EnvironmentVariables("XDG_DESKTOP_DIR") = root
         Using host As Process = Process.Start(start)
             Dim reading = host.StandardOutput.ReadToEndAsync()
             If Not host.WaitForExit(120000) Then host.Kill() ' a window left unanswered holds the start
