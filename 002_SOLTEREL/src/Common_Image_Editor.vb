@@ -37,7 +37,10 @@ Public Class Common_Image_Editor
 
     Private Sub Common_Image_Editor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         pass16 = 0
-        Show_Image(If(File.Exists(Temp_File), CType(Gdip_GetImageFromFile(Temp_File), Bitmap), Nothing))
+        ' The portrait manager (image mode 1) names the person's picture file: for one with no picture yet, the temp
+        ' file is an older person's, which is not shown.
+        Dim current As Boolean = Solterel_Image_Mode <> 1 OrElse File.Exists(Solterel_Current_Image_File)
+        Show_Image(If(current AndAlso File.Exists(Temp_File), CType(Gdip_GetImageFromFile(Temp_File), Bitmap), Nothing))
     End Sub
 
     Private Sub Show_Image(image As Bitmap)

@@ -16,11 +16,12 @@ Public Class Portrait_Tests
         Assert.Contains("ADDED Mary 40x30 shown True", output)
         Assert.Contains("CHANGED Mary 20x60 shown True", output)
         Assert.Contains("REMOVED Mary False shown False", output)
+        Assert.Contains("EDITOR John shows a picture False", output) ' not Mary's last one
         Assert.DoesNotContain("ERROR", output)
         Directory.Delete(root, True)
     End Sub
 
-    ''' <summary>The job: Mary's portrait from a 40x30 picture (after a text file that is no picture), then a 20x60 one, then removed.</summary>
+    ''' <summary>The job: Mary's portrait from a 40x30 picture (after a text file that is no picture), then a 20x60 one, then removed; then John's editor, he having none.</summary>
     Public Shared Sub Portrait_Job(menu As MainMenu)
         Dim folder As String = Church_Path.Replace("\", "/") ' GDI+ and the Open dialog take no backslashes
         Dim pictures As New Queue(Of String)
@@ -42,6 +43,11 @@ Public Class Portrait_Tests
                 If editor IsNot Nothing Then
                     If edited = clicks Then Return True ' already at work on this click's picture
                     edited = clicks
+                    If pictures.Count = 0 Then ' John's editor: looked at and cancelled
+                        Console.WriteLine("EDITOR John shows a picture " & editor.btn_Save.Enabled)
+                        editor.BeginInvoke(New MethodInvoker(AddressOf editor.btn_Cancel.PerformClick))
+                        Return True
+                    End If
                     editor.BeginInvoke(New MethodInvoker(
                         Sub()
                             editor.btn_Open.PerformClick()
@@ -83,6 +89,10 @@ Public Class Portrait_Tests
         Families_Tests.Handler(window, "btn_delete_Click").Invoke(window, {window.btn_delete, EventArgs.Empty})
         Families_Tests.Pump(500)
         Console.WriteLine(state("REMOVED"))
+        window.Record.CurrentCell = window.Record.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(2).Value) = "John").Cells(2)
+        clicks += 1
+        Families_Tests.Handler(window, "Btn_Image_Click").Invoke(window, {window.Btn_Image, EventArgs.Empty})
+        Families_Tests.Pump(500)
     End Sub
 
     Private Shared Function Descendants(parent As Control) As IEnumerable(Of Control)
