@@ -11,6 +11,8 @@ Public Class Backup_Tests
             Dim recorded = Job_Host_Run.Query(run.Family_File, "SELECT [backup_where] FROM [tbl_backup_archive]")
             Assert.Single(recorded)
             Assert.EndsWith("Backup1\" & Backup_file, CStr(recorded(0)(0)))
+            Assert.Equal("1", CStr(Job_Host_Run.Query(run.Data & "Training/Global/SOLTEREL_Global.Pas", "SELECT [Auto_Backup] FROM [tbl_startup]").Single()(0)))
+            Assert.DoesNotContain("ERROR", run.Run("start")) ' the next start reads the Backup options back
         End Using
     End Sub
 

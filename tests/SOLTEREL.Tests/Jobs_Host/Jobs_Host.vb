@@ -76,10 +76,11 @@ Module Jobs_Host
                 Dim button As Button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = reply)
                 If button IsNot Nothing Then Later(window, AddressOf button.PerformClick) Else Later(window, AddressOf window.Close)
             ElseIf TypeOf window Is Backup Then
-                ' The local hard drive's rotation slots, with the global data; then Backup, and Close once it is done.
+                ' The local hard drive's rotation slots, with the global data and Auto Backup; then Backup, and Close once it is done.
                 Later(window, Sub()
                                   Find(Of RadioButton)(window, "Opt_HardDrive").Checked = True
                                   Find(Of CheckBox)(window, "Chk_GlobalDB").Checked = True
+                                  Find(Of CheckBox)(window, "Auto_Backup").Checked = True ' saved as the window closes
                                   Find(Of Button)(window, "btn_backup").PerformClick()
                                   Find(Of Button)(window, "btn_close").PerformClick()
                               End Sub)
