@@ -268,6 +268,21 @@ Public Class Job_Tests
     End Sub
 
     <Fact>
+    Public Sub Setup_takes_clicks_again_after_the_SMS_account_page_is_closed()
+        Dim enabled As Boolean = False
+        Boxes.Answers("sms_Register") = Sub(f) Ctl(Of Button)(f, "btn_close").PerformClick()
+        Boxes.Answers("Setup") = Sub(f)
+                                     Ctl(Of Button)(f, "btn_sms_account").PerformClick()
+                                     Pump()
+                                     enabled = f.Enabled
+                                     f.Enabled = True ' so that a stranded window still ends the test
+                                     Ctl(Of Button)(f, "Btn_Close").PerformClick()
+                                 End Sub
+        Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton_Setup").PerformClick()
+        Assert.True(enabled)
+    End Sub
+
+    <Fact>
     Public Sub Daylight_saving_setting_is_kept_and_a_scheduled_SMS_carries_its_send_time()
         Dim menu = Open(Of SMS_Main_Menu)("ToolStripButton_Sms")
         Pump_Until(Function() Ctl(Of Label)(menu, "connection_established").Visible)
