@@ -126,6 +126,9 @@ Partial Public Class Dashboard
             Me.Height = 730
             Me.Width = 1024
             Program_Selection.Top = 69
+            ' Where the form was laid out larger (Mono scales it to its fonts), the unanchored tab
+            ' control moved left by half the change, over the menu column: it goes back beside it.
+            Program_Selection.Left = Panel1.Right
             ' The tab headers are shrunk to 1 pixel high. The pages are meant to be chosen from
             ' the menu rather than from the tab strip.
             Program_Selection.ItemSize = New System.Drawing.Size(0, 1)
