@@ -124,9 +124,9 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     Public Class DataPointCollection
         Inherits ChartElementCollection(Of DataPoint)
 
-        ''' <summary>Adds a point: a text X becomes its label; Y values are taken as numbers (text converted).</summary>
+        ''' <summary>Adds a point: a text X becomes its label; Y values are taken as numbers (text converted, an empty text as 0).</summary>
         Public Function AddXY(xValue As Object, ParamArray yValue As Object()) As Integer
-            Dim p As New DataPoint With {.YValues = Array.ConvertAll(yValue, Function(y) If(y Is Nothing OrElse TypeOf y Is DBNull, 0.0, Convert.ToDouble(y)))}
+            Dim p As New DataPoint With {.YValues = Array.ConvertAll(yValue, Function(y) If(y Is Nothing OrElse TypeOf y Is DBNull OrElse "".Equals(y), 0.0, Convert.ToDouble(y)))}
             If TypeOf xValue Is String Then p.AxisLabel = CStr(xValue) Else p.XValue = Convert.ToDouble(xValue)
             Add(p)
             Return Count - 1
