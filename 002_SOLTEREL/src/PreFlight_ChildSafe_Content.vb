@@ -130,11 +130,64 @@ Public Class PreFlight_Export_Report
 End Class
 
 ''' <summary>The duties of the roster involvement reports (1103 to 1105): the event-duty dialog, whose Duty list
-''' Involvment_Not_Module reads through Access_Form_PreFlight_Involment.</summary>
+''' Involvment_Not_Module reads through Access_Form_PreFlight_Involment, with the From and To lists of the ticked events'
+''' dates beside it, as the Church Roster's options have them: the reports print Roster_Start_Date to Roster_Finish_Date.</summary>
 Public Class Pre_Flight_Roster_Involvment
     Inherits Pre_Flight_Event_Duty
 
+    Friend start As New ListBox
+    Friend Finish As New ListBox
+
+    Public Sub New()
+        MyBase.New()
+        Dim left As Integer = ClientSize.Width
+        Dim lists() As ListBox = {start, Finish}
+        Dim titles() As String = {"From", "To"}
+        For i As Integer = 0 To 1
+            Controls.Add(New Label With {.Text = titles(i), .Font = Label3.Font, .Location = New Point(left + i * 116, 10), .AutoSize = True})
+            lists(i).Font = Label3.Font
+            lists(i).SetBounds(left + i * 116, 29, 110, 293)
+            Controls.Add(lists(i))
+        Next
+        ClientSize = New Size(left + 2 * 116 + 4, ClientSize.Height)
+    End Sub
+
     Private Sub Involvment_Load(sender As Object, e As EventArgs) Handles Me.Load
         Access_Form_PreFlight_Involment = Me
+        ClientSize = New Size(ClientSize.Width, btn_Process.Bottom + 8) ' the event-duty Load's fixed height leaves Continue outside where Mono's fonts enlarge the form
+    End Sub
+
+    ''' <summary>The ticked events' dates, newest first, in both lists.</summary>
+    Private Sub Event_Dates(sender As Object, e As ItemCheckEventArgs) Handles Project.ItemCheck
+        Dim ticked As New List(Of Integer)
+        For i As Integer = 0 To Project.Items.Count - 1
+            If If(i = e.Index, e.NewValue = CheckState.Checked, Project.GetItemChecked(i)) Then ticked.Add(CInt(ListItemD(Project, i)))
+        Next
+        Dim dates As New SortedSet(Of Date)
+        OpenSV("tbl_roster_date")
+        For i As Integer = 0 To MaxRowSV
+            If ticked.Contains(CInt(ViewSV("Roster_Project_Id", i))) AndAlso Len(ViewSV("Date1", i)) > 0 Then dates.Add(CDate(ViewSV("Date1", i)))
+        Next
+        start.Items.Clear()
+        Finish.Items.Clear()
+        For Each d As Date In dates.Reverse()
+            start.Items.Add(Date_Short_Time(d))
+            Finish.Items.Add(Date_Short_Time(d))
+        Next
+    End Sub
+
+    ''' <summary>Continue takes the dates chosen as the reports' range, and without them the options stay open; Cancel (pass1 -1) leaves them.</summary>
+    Private Sub Involvment_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If pass1 = -1 Then Exit Sub
+        If start.SelectedIndex = -1 Then
+            MsgBox("Please Select a From date before continuing", MsgBoxStyle.Information, PC)
+            e.Cancel = True
+        ElseIf Finish.SelectedIndex = -1 Then
+            MsgBox("Please Select a To date before continuing", MsgBoxStyle.Information, PC)
+            e.Cancel = True
+        Else
+            Roster_Start_Date = ListDesc(start, -1)
+            Roster_Finish_Date = ListDesc(Finish, -1)
+        End If
     End Sub
 End Class

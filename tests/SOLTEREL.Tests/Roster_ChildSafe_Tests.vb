@@ -244,13 +244,16 @@ Public Class Roster_ChildSafe_Tests
     End Sub
 
     <Fact>
-    Public Sub People_on_duty_lists_each_person_rostered_with_their_dates_and_duties()
+    Public Sub People_on_duty_run_first_in_a_session_lists_each_person_rostered_in_the_dates_chosen_in_its_options()
         Using run = Roster_Run()
             run.Execute("INSERT INTO [tbl_roster_master_duty] ([master_duty_id], [master_duty]) VALUES (1, 'Welcomers')") ' the duty's name, as the settings keep it
             run.Execute("UPDATE [tbl_roster_duty] SET [master_duty_id] = 1")
             Dim output As String = run.Run(6, "involvement", "Smith John", "Brown Ann")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Contains("MESSAGE Please Select a From date before continuing", output)
+            Assert.Matches("DATES \S+\|\S+\r?\n", output) ' the event's two dates, the later first
             Assert.Matches("PAGE 1 \S+ to \S+\|On Duty Report\|Brown\|Ann\|Sunday Service \\ Welcomers\|\S+\|Smith\|John\|Sunday Service \\ Welcomers\|\S+\|Page: 1\r?\n", output) ' Mary, not rostered, left out
         End Using
     End Sub

@@ -226,6 +226,13 @@ Module Roster_Steps
             process()
             Press(event_duty.Btn_Tag)
             Say("PREFLIGHT " & String.Join("|", event_duty.Duty.Items.Cast(Of Object)))
+            If TypeOf window Is Pre_Flight_Roster_Involvment Then ' its date range: Continue refused without it, then the earliest date to the latest
+                Dim involvement = CType(window, Pre_Flight_Roster_Involvment)
+                Click_On(involvement.btn_Process)
+                Choose(involvement.start, involvement.start.Items.Count - 1)
+                Choose(involvement.Finish, 0)
+                Say("DATES " & String.Join("|", involvement.start.Items.Cast(Of Object)))
+            End If
         Else
             Dim expired = CType(window, Preflight_Expired_Events)
             expired.Project.SelectedIndex = 0
@@ -268,10 +275,9 @@ Module Roster_Steps
         item.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>People on Duty: the roster built by hand (Build), the Church Roster run for its date range, then People Assigned to Duties.</summary>
+    ''' <summary>People on Duty: the roster built by hand (Build), then People Assigned to Duties, the first report of the session.</summary>
     Public Sub Involvement(people As String())
         Build(people)
-        Report({"Church Roster"})
         Report({"People Assigned to Duties"})
     End Sub
 
