@@ -273,6 +273,7 @@ Public Class Roster_ChildSafe_Tests
         Using run = Roster_Run()
             Dim output As String = run.Run(6, "dashboard roster", "Smith John", "Brown Ann")
             Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output) ' the Roster page's button beside the pages, not under them
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.Matches("DASHBOARD 1;Sunday Service;Welcomers;1;1 / \S+;Sunday Service;Welcomers;1\r?\n", output)
             Assert.Matches("PERSON \S+;Sunday Service \\ Welcomers / \r?\n", output)

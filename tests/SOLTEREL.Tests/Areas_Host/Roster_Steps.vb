@@ -298,7 +298,7 @@ Module Roster_Steps
         Main_Menu_Activate_Program(41)
         Pump(10)
         Dim board = Opened(Of Dashboard)()
-        GetType(Dashboard).GetMethod("Menu8_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board, {board, EventArgs.Empty})
+        Click_On(board.Menu8) ' the Roster page's button, where a user reaches it
         Pump(5)
         board.Select_date.SelectedIndex = 0 ' the date built, as Build takes the first
         Pump(3)
