@@ -43,7 +43,16 @@ Public Module Dialog_Answers
             Tell("NO BUTTON " & window.GetType().Name)
             press = AddressOf window.Close
         End If
-        window.BeginInvoke(press)
+        ' Pressed once the window manager has activated it, as a user clicks a window shown: Mono closes no form while another
+        ' modal one is still the active one (a dialog shown from its owner's Shown); after 5 seconds pressed anyway.
+        Dim active As New Timer With {.Interval = 100}, waited As Integer
+        AddHandler active.Tick, Sub()
+                                    waited += 1
+                                    If Form.ActiveForm IsNot window AndAlso waited < 50 AndAlso Not window.IsDisposed Then Return
+                                    active.Dispose()
+                                    If Not window.IsDisposed Then press()
+                                End Sub
+        active.Start()
     End Sub
 
     ''' <summary>

@@ -214,7 +214,8 @@ Module Class_Steps
     Public Function Answer(window As Form) As Boolean
         seen.Add(window)
         If TypeOf window Is Class_Room_Manager_Setup Then
-            Later(window, Sub() Setup(CType(window, Class_Room_Manager_Setup)))
+            ' its information dialog (shown from Shown while no department exists) is answered first, as a user does
+            Later(window, Sub() Setup(CType(window, Class_Room_Manager_Setup)), Function() seen.Any(Function(f) TypeOf f Is Class_Room_Entry_Info))
         ElseIf TypeOf window Is Link_B_Student_Class_Pickup Then
             Dim link_window = CType(window, Link_B_Student_Class_Pickup)
             Later(window, Sub() Link(link_window), Function() link_window.Student_DB.Items.Count > 0)
