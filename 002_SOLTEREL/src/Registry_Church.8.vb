@@ -557,23 +557,49 @@ Partial Public Class Registry_Church
             pass2 = 0
             Editor_Occupation_Add.ShowDialog()
             If pass1 = 1 Then Exit Sub
-            For Each cb As ComboBox In New ComboBox() {Groom_Occupation, Bride_Occupation}
-                Dim keep As Integer = -1
-                If cb.SelectedIndex > -1 Then keep = ComboItemD(cb, cb.SelectedIndex)
-                If cb Is target Then keep = pass2
-                cb.Items.Clear()
-                DB_Family_View_Single.OpenSV("Qry_occupation_list")
-                Common_Combobox.ComboBuild(cb, "Unknown Occupation", 0)
-                For i = 0 To MaxRowSV
-                    Common_Combobox.ComboBuild(cb, DB_Family_View_Single.ViewSV("occupation", i), DB_Family_View_Single.ViewSV("occupation_id", i))
-                Next
-                For i = 0 To cb.Items.Count - 1
-                    If keep > 0 AndAlso ComboItemD(cb, i) = keep Then cb.SelectedIndex = i : Exit For
-                Next
-            Next
+            Registry_Reload_Occupations(target, pass2)
         Catch ex As Exception
             err("Registry Add new occupation", ex, "", 0)
         End Try
+    End Sub
+    Private Sub Registry_Reload_Occupations(target As ComboBox, new_id As Integer)
+        For Each cb As ComboBox In New ComboBox() {Groom_Occupation, Bride_Occupation}
+            Dim keep As Integer = -1
+            If cb.SelectedIndex > -1 Then keep = ComboItemD(cb, cb.SelectedIndex)
+            If cb Is target Then keep = new_id
+            cb.Items.Clear()
+            DB_Family_View_Single.OpenSV("Qry_occupation_list")
+            Common_Combobox.ComboBuild(cb, "Unknown Occupation", 0)
+            For i = 0 To MaxRowSV
+                Common_Combobox.ComboBuild(cb, DB_Family_View_Single.ViewSV("occupation", i), DB_Family_View_Single.ViewSV("occupation_id", i))
+            Next
+            For i = 0 To cb.Items.Count - 1
+                If keep > 0 AndAlso ComboItemD(cb, i) = keep Then cb.SelectedIndex = i : Exit For
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The lists a record chooses from by id, filled as the window opens from what Registry_New_Item, the suburb and the
+    ''' occupation dialogs saved (nothing filled them before an add, so a record found showed none of its choices).
+    ''' </summary>
+    Private Sub Registry_Church_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        load_Commitment()
+        Registry_Fill("Qry_Registry_Sponsor_list", "Sponsor", Sponsor1, Sponsor2)
+        Registry_Fill("Qry_Registry_Location_List", "Location", Commitment_Location, Marriage_Location, Funeral_Location)
+        Registry_Fill("Qry_Registry_Officiating_list", "Officiating", Comittment_Officiating, Marriage_Officiating, Funeral_Officiating)
+        Registry_Fill("Qry_Registry_Director_list", "Director", Directors)
+        Registry_Fill("Qry_Registry_Interment_List", "Interment", Funeral_Interment)
+        Registry_Reload_Suburbs(Nothing, 0)
+        Registry_Reload_Occupations(Nothing, 0)
+    End Sub
+    Private Sub Registry_Fill(query As String, name As String, ParamArray lists As ComboBox())
+        OpenSV(query)
+        For i As Integer = 0 To MaxRowSV
+            For Each cb In lists
+                ComboBuild(cb, ViewSV(name, i), ViewSV(name & "_id", i))
+            Next
+        Next
     End Sub
     Private Sub btn_Groom_Occupation_build_Click(sender As Object, e As EventArgs) Handles btn_Groom_Occupation_build.Click
         Registry_Add_Occupation(Groom_Occupation)

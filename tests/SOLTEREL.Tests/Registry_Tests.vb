@@ -67,6 +67,7 @@ Public Class Registry_Tests
             Assert.Contains("OPENED Baptism,Membership|St Test Church", output)
             Assert.Contains("LISTS Baptism,Membership,Confirmation|St Test Church", output)
             Assert.Equal(2, run.Query("SELECT * FROM [tbl_registry_commitment_setup]").Count)
+            Assert.Contains("CHOICES Baptism,Membership|St Test Church|Rest Well Funerals", run.Run(39, "choices")) ' the Registry opens with them to choose from
         End Using
     End Sub
 

@@ -11,6 +11,7 @@ Module Area_Steps
             Case "records" : Registry_Steps.Records()
             Case "report" : Registry_Steps.Report()
             Case "map" : Registry_Steps.Map()
+            Case "choices" : Registry_Steps.Choices()
             Case "roll" : Roll_Steps.Roll(job.Skip(2).ToArray())
             Case "finance" : Roll_Steps.Finance(job.Skip(2).ToArray())
             Case "roster" : Roster_Steps.Build(job.Skip(2).ToArray())

@@ -23,6 +23,12 @@ Module Registry_Steps
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
     End Sub
 
+    ''' <summary>Choices: the lists the window opens with (commitment types, the funeral tab's locations and directors).</summary>
+    Public Sub Choices()
+        Dim form = Opened(Of Registry_Church)()
+        Say("CHOICES " & String.Join(",", form.Commitment_Type.Items.Cast(Of Object)) & "|" & String.Join(",", form.Funeral_Location.Items.Cast(Of Object)) & "|" & String.Join(",", form.Directors.Items.Cast(Of Object)))
+    End Sub
+
     ''' <summary>
     ''' Records: each line C (commitment) or F (funeral)|surname|given|date|family person to link (or empty), entered on its
     ''' tab and saved with New. Then Previous three times (past the first) and Next on the funeral tab, Find of the commitment "Smith", and its family's links.
