@@ -52,16 +52,10 @@ Module Sms_Queue
     ''' </summary>
     Private Function Send_Queued(queued As String) As Boolean
         Dim lines() As String = File.ReadAllLines(queued)
-        Dim user As String = Sms_Name, password As String = Sms_Password, from As String = lines(0), message As String = lines(4)
-        SMS_Fix_Message(user)
-        SMS_Fix_Message(password)
-        SMS_Fix_Message(from)
-        SMS_Fix_Message(message)
-        Dim Parameters As String = "user=" & user & "&password=" & password & "&from=" & from & "&to=" & Fix_Mobile_Number(lines(5)) & "&maxsplit=5"
-        If Len(lines(6)) > 0 Then Parameters = Parameters & "&scheduledatetime=" & lines(6)
+        Dim number As String = Fix_Mobile_Number(lines(5))
         Dim reply As String
         Try
-            reply = Sms_Post("http-api.php?action=sendsms&", Parameters & "&text=" & message)
+            reply = Send_Sms_Text(Sms_Name, Sms_Password, lines(0), number, lines(6), lines(4))
         Catch ex As Exception
             reply = ex.Message
         End Try

@@ -625,10 +625,7 @@ Partial Public Class Registry_Church
     ''' </summary>
     Sub load_Commitment()
         Commitment_Type.Items.Clear()
-        OpenSV("Qry_Registry_Comittment_list")
-        For i As Integer = 0 To MaxRowSV
-            ComboBuild(Commitment_Type, ViewSV("Commitment", i), ViewSV("Commitment_id", i))
-        Next
+        Registry_Fill("Qry_Registry_Comittment_list", "Commitment", Commitment_Type)
     End Sub
 
 End Class

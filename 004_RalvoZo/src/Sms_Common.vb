@@ -34,6 +34,17 @@ Module Sms_Common
     ''' <summary>
     ''' Posts a form to the gateway and returns its reply as text.
     ''' </summary>
+    ''' <summary>Posts one message (schedule empty: now) and returns the gateway's reply, "OK: ..." when it was taken.</summary>
+    Public Function Send_Sms_Text(user As String, password As String, from As String, number As String, schedule As String, message As String) As String
+        SMS_Fix_Message(user)
+        SMS_Fix_Message(password)
+        SMS_Fix_Message(from)
+        SMS_Fix_Message(message)
+        Dim Parameters As String = "user=" & user & "&password=" & password & "&from=" & from & "&to=" & number & "&maxsplit=5"
+        If Len(schedule) > 0 Then Parameters = Parameters & "&scheduledatetime=" & schedule
+        Return Sms_Post("http-api.php?action=sendsms&", Parameters & "&text=" & message)
+    End Function
+
     Public Function Sms_Post(ByVal page As String, ByVal Parameters As String) As String
         Dim Data As Byte() = New UTF8Encoding().GetBytes(Parameters)
         Dim Request As HttpWebRequest = CType(WebRequest.Create(Sms_Gateway_Address() & page), HttpWebRequest)

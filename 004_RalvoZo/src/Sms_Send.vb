@@ -103,14 +103,7 @@ Public Class Sms_Send
     ''' Posts one message and returns the gateway's reply, "OK: ..." when it was taken.
     ''' </summary>
     Private Function Send_One(number As String, message As String) As String
-        Dim user As String = Sms_Name, password As String = Sms_Password, from As String = Return_id
-        SMS_Fix_Message(user)
-        SMS_Fix_Message(password)
-        SMS_Fix_Message(from)
-        SMS_Fix_Message(message)
-        Dim Parameters As String = "user=" & user & "&password=" & password & "&from=" & from & "&to=" & number & "&maxsplit=5"
-        If Len(Schedule_Send) > 0 Then Parameters = Parameters & "&scheduledatetime=" & Schedule_Send
-        Return Sms_Post("http-api.php?action=sendsms&", Parameters & "&text=" & message)
+        Return Send_Sms_Text(Sms_Name, Sms_Password, Return_id, number, Schedule_Send, message)
     End Function
 
     ''' <summary>
