@@ -95,10 +95,6 @@ Public Class Cloud_Tests
         IO.File.Copy(church, data & "Church1/" & Family_DB)
         IO.File.Copy(run.App & "master/" & Global_DB, data & "Global/" & Global_DB)
         Job_Host_Run.Execute(data & "Global/" & Global_DB, "UPDATE [Church_DB_Names] SET [Church1] = 'St Test'")
-        Dim rec As Integer = FreeFile()
-        FileOpen(rec, data & "Local_Settings/Initial.Rec", OpenMode.Binary)
-        FilePut(rec, SyneRel.Startup_Shutdown.Edition_New, 1)
-        FileClose(rec)
         IO.File.WriteAllLines(data & "Cloud_Host/Cloud_Host.dat", {run.Root & "Dropbox/", "30", "-1,0,0"}.Concat(Enumerable.Repeat("0,0,0", 6)).Concat({"0", "0", "0", "0", "0", "secret", "0"}))
         IO.File.WriteAllLines(data & "Cloud_Host/Cloud_Users.dat", {"Guest," & Address})
         SyneRel.Startup_Shutdown.DB_path = office

@@ -43,14 +43,20 @@ Public Module Dialog_Answers
             Tell("NO BUTTON " & window.GetType().Name)
             press = AddressOf window.Close
         End If
-        ' Pressed once the window manager has activated it, as a user clicks a window shown: Mono closes no form while another
-        ' modal one is still the active one (a dialog shown from its owner's Shown); after 5 seconds pressed anyway.
+        When_Active(window, press)
+    End Sub
+
+    ''' <summary>
+    ''' Works a dialog once the window manager has activated it, as a user clicks a window shown: Mono closes no form while
+    ''' another modal one is still the active one (a dialog shown from its owner's Shown); after 5 seconds worked anyway.
+    ''' </summary>
+    Public Sub When_Active(window As Form, work As MethodInvoker)
         Dim active As New Timer With {.Interval = 100}, waited As Integer
         AddHandler active.Tick, Sub()
                                     waited += 1
                                     If Form.ActiveForm IsNot window AndAlso waited < 50 AndAlso Not window.IsDisposed Then Return
                                     active.Dispose()
-                                    If Not window.IsDisposed Then press()
+                                    If Not window.IsDisposed Then work()
                                 End Sub
         active.Start()
     End Sub

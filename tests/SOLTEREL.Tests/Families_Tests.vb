@@ -107,9 +107,7 @@ Public Class Families_Tests
                            Sub()
                                prefill.Surname.Text = surname
                                For Each name In names
-                                   prefill.Enter_Name.Text = name
-                                   Handler(prefill, "Enter_Name_KeyDown").Invoke(prefill, {prefill.Enter_Name, New KeyEventArgs(Keys.Enter)})
-                                   Pump(300)
+                                   Type_Name(prefill, name)
                                Next
                                rest(prefill)
                                prefill.btn_prefill.PerformClick()
@@ -220,10 +218,11 @@ Public Class Families_Tests
         Return True
     End Function
 
-    ''' <summary>Types a given name into the Editor's name box and presses Enter.</summary>
-    Friend Shared Sub Type_Name(editor As Editor, name As String)
-        editor.Enter_Name.Text = name
-        Handler(editor, "Enter_Name_KeyDown").Invoke(editor, {editor.Enter_Name, New KeyEventArgs(Keys.Enter)})
+    ''' <summary>Types a given name into the name box of the Editor or its pre fill and presses Enter.</summary>
+    Friend Shared Sub Type_Name(window As Form, name As String)
+        Dim box = CType(window.Controls.Find("Enter_Name", True)(0), TextBox)
+        box.Text = name
+        Handler(window, "Enter_Name_KeyDown").Invoke(window, {box, New KeyEventArgs(Keys.Enter)})
         Pump(300)
     End Sub
 

@@ -82,17 +82,13 @@ Module Dashboard_Steps
         Dim groups = TryCast(window, Dashboard_Chart_Groups)
         If groups IsNot Nothing Then
             groups_chosen += 1
-            Dim active As New Timer With {.Interval = 100} ' until the window manager has activated it: Mono closes no form while another modal one is active
-            AddHandler active.Tick, Sub()
-                                        If Form.ActiveForm IsNot groups Then Return
-                                        active.Dispose()
-                                        Say("CHOOSE " & String.Join("|", groups.groups.Items.Cast(Of Object)))
-                                        For i = If(groups_chosen = 1, groups.groups.Items.Count - 1, 0) To groups.groups.Items.Count - 1
-                                            groups.groups.SetItemChecked(i, False)
-                                        Next
-                                        Class_Steps.Press(groups.btn_Process)
-                                    End Sub
-            active.Start()
+            When_Active(groups, Sub()
+                                    Say("CHOOSE " & String.Join("|", groups.groups.Items.Cast(Of Object)))
+                                    For i = If(groups_chosen = 1, groups.groups.Items.Count - 1, 0) To groups.groups.Items.Count - 1
+                                        groups.groups.SetItemChecked(i, False)
+                                    Next
+                                    Class_Steps.Press(groups.btn_Process)
+                                End Sub)
             Return True
         End If
         Dim weekly = TryCast(window, Dashboard_Chart_weekly)

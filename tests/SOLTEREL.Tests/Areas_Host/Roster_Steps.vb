@@ -83,21 +83,11 @@ Module Roster_Steps
     End Sub
 
     Private Sub Reminder(dialog As Email_Reminder)
-        If dialog.Project.Items.Count = 0 Then ' still loading (its help message is up): look again shortly
-            Dim later As New Timer With {.Interval = 300}
-            AddHandler later.Tick, Sub()
-                                       later.Stop()
-                                       Reminder(dialog)
-                                   End Sub
-            later.Start()
-            Return
-        End If
         dialog.Project.SetItemChecked(0, True)
         dialog.Duty.SetItemChecked(0, True)
         dialog.start.SelectedIndex = 0
         Pump(2)
-        Dim grid = Function(name As String) CType(dialog.Controls.Find(name, True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(";", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))
-        Say("SEND " & String.Join("|", grid("Send_Email")) & " / NONE " & String.Join("|", grid("No_Email")))
+        Say("SEND " & Rows(dialog, "Send_Email") & " / NONE " & Rows(dialog, "No_Email"))
         Press(dialog.Create_only)
         dialog.Subject.Text = mail(0)
         dialog.Email_Text.Text = mail(1)
@@ -114,7 +104,11 @@ Module Roster_Steps
     Public Function Answer(window As Form) As Boolean
         If Statistics_Answer(window) Then Return True
         If TypeOf window Is Email_Reminder_Create Then Return True ' it makes the emails in its Shown event and closes itself
-        If TypeOf window Is Email_Reminder Then window.BeginInvoke(New MethodInvoker(Sub() Reminder(CType(window, Email_Reminder)))) : Return True
+        If TypeOf window Is Email_Reminder Then ' once loaded (its help message may be up)
+            Dim reminder_window = CType(window, Email_Reminder)
+            window.BeginInvoke(New MethodInvoker(Sub() When_Loaded(Function() reminder_window.Project.Items.Count > 0, Sub() Reminder(reminder_window))))
+            Return True
+        End If
         If TypeOf window Is Pre_Flight_Create_Roster Then Return True ' it builds the roster in its Shown event and closes itself
         If TypeOf window Is Roster_Auto_Build_Progress OrElse TypeOf window Is Email_Roster_Create Then Return True ' they work in their Shown event and end themselves
         If TypeOf window Is Roster_Auto_Build Then window.BeginInvoke(New MethodInvoker(Sub() Auto_Build(CType(window, Roster_Auto_Build)))) : Return True
