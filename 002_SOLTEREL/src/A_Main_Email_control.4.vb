@@ -201,7 +201,7 @@ Partial Public Class A_Main_Email_control
 
             Email_Message_Memory = ""
             Email_Message_Plain_text_Memory = ""
-            Email_Text.Save(Email_Message_Memory, TXTextControl.StringStreamType.RichTextFormat)
+            Email_Text.Save(Email_Message_Memory, TXTextControl.StringStreamType.HTMLFormat)
             Email_Text.Save(Email_Message_Plain_text_Memory, TXTextControl.StringStreamType.PlainText)
 
             ' Next check to see if default signature has been completed - if so add to memory streams after Create system

@@ -59,6 +59,7 @@ Public Class Email_Tests
             Assert.Contains("MESSAGE Please enter a subject for this email before sending it.", output)
             Assert.Contains("QUEUED Mary Smith <mary@church.test>|Choir news|Dear Mary, see the roster.|roster.txt June roster", output)
             Assert.Contains("QUEUED Bob Jones <bob@church.test>|Choir news|Dear Bob, see the roster.|roster.txt June roster", output)
+            Assert.DoesNotContain("RTF BODY", output)
             Assert.DoesNotContain("ERROR", output)
             ' Issue 36: the people ticked in the grid, the pages and their boxes worked as a user reaches them.
             Assert.Contains("GRID usable", output)

@@ -19,6 +19,9 @@ Public Class Settings_Tests
             Assert.Equal({"St Peter", "St Paul", "Church 3"}, names(0).Select(Function(n) CStr(n)))
             Dim mail = Job_Host_Run.Query(global_file, "SELECT [SMTP], [Email_Address], [Your_Name], [Port] FROM [Tbl_Email_Setup]")
             Assert.Equal({"127.0.0.1", "office@church.test", "Church Office", "2525"}, mail(0).Select(Function(n) CStr(n)))
+            ' The ticks as the email windows read them (Email_Module.Load_In_Server_Details), into whole numbers.
+            Dim ticks = Job_Host_Run.Query(global_file, "SELECT [Server_Authentication], [Mail_Authentication], [Auto_Port_SSL], [Chunking], [Email_Delay], [Email_Restriction] FROM [Tbl_Email_Setup]")
+            Assert.All(ticks(0), Sub(tick) CInt(tick).ToString())
             ' Issue 36: typed through controls a user can reach on the pages the options list shows, and read back when opened again.
             Assert.DoesNotContain("UNUSABLE", output)
             Assert.Contains("NAMES St Peter|St Paul|Church 3", output)

@@ -3625,10 +3625,10 @@ CREATE VIEW [qry_email_main_menu_group] AS
         t3.[Position1] AS [Position1],
         t3.[preferred_name] AS [preferred_name],
         t3.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t1.[Surname] AS [Surname],
+        t4.[Surname] AS [Surname],
         t1.[surname_hidden] AS [surname_hidden],
-        t1.[Surname_id] AS [Surname_id]
-    FROM ((([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t1.[Surname_id] = t2.[surname_id]) LEFT JOIN [tbl_people] AS t3 ON t0.[Person_ID] = t3.[Person_ID]);
+        t0.[Surname_ID] AS [Surname_id]
+    FROM (((([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[Surname_ID] = t2.[surname_id]) LEFT JOIN [tbl_people] AS t3 ON t0.[Person_ID] = t3.[Person_ID]) LEFT JOIN [tbl_surname] AS t4 ON t0.[Surname_ID] = t4.[Surname_ID]);
 
 CREATE VIEW [qry_email_queue_load_names] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6684,10 +6684,10 @@ CREATE VIEW [qry_sms_main_menu_group] AS
         t2.[phone] AS [phone],
         t2.[phone_hidden] AS [phone_hidden],
         t0.[Position1] AS [Position1],
-        t1.[Surname] AS [Surname],
+        t3.[Surname] AS [Surname],
         t1.[surname_hidden] AS [surname_hidden],
         t0.[surname_ID] AS [surname_ID]
-    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[surname_ID] = t2.[surname_id]);
+    FROM ((([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[surname_ID] = t2.[surname_id]) LEFT JOIN [tbl_surname] AS t3 ON t0.[surname_ID] = t3.[Surname_ID]);
 
 CREATE VIEW [qry_sms_report] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -42,6 +42,7 @@ Module Email_Steps
             Dim mail As New MailBee.Mime.MailMessage
             mail.LoadMessage(file)
             Say("QUEUED " & mail.To.AsString & "|" & mail.Subject & "|" & mail.BodyPlainText.Trim() & "|" & String.Join(",", mail.Attachments.Select(Function(a) a.Filename & " " & Text.Encoding.UTF8.GetString(a.Data))))
+            If mail.BodyHtmlText.Contains("{\rtf") Then Say("RTF BODY " & mail.To.AsString) ' a mail reader shows the HTML part
         Next
     End Sub
 
