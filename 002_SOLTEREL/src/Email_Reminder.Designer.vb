@@ -320,8 +320,8 @@ Partial Class Email_Reminder
         '
         'Send_Email
         '
-        Me.Send_Email.Location = New System.Drawing.Point(12, 60)
-        Me.Send_Email.Size = New System.Drawing.Size(180, 150)
+        Me.Send_Email.Location = New System.Drawing.Point(7, 184)
+        Me.Send_Email.Size = New System.Drawing.Size(573, 208)
         Me.Send_Email.Name = "Send_Email"
         Me.Send_Email.AllowUserToAddRows = False
         Me.DataGridViewCheckBoxColumn2 = New System.Windows.Forms.DataGridViewCheckBoxColumn() With {.HeaderText = "Tag", .Width = 50}
@@ -356,7 +356,7 @@ Partial Class Email_Reminder
         Me.Panel1.Controls.Add(Me.btn_untag)
         Me.Panel1.Controls.Add(Me.btn_tag)
         Me.Panel1.Controls.Add(Me.Btn_Details)
-        Me.Panel1.Location = New System.Drawing.Point(4, 53)
+        Me.Panel1.Location = New System.Drawing.Point(4, 82)
         Me.Panel1.Size = New System.Drawing.Size(948, 610)
         Me.Panel1.Name = "Panel1"
         '
@@ -394,8 +394,8 @@ Partial Class Email_Reminder
         '
         'No_Email
         '
-        Me.No_Email.Location = New System.Drawing.Point(202, 60)
-        Me.No_Email.Size = New System.Drawing.Size(180, 150)
+        Me.No_Email.Location = New System.Drawing.Point(591, 184)
+        Me.No_Email.Size = New System.Drawing.Size(351, 208)
         Me.No_Email.Name = "No_Email"
         Me.No_Email.AllowUserToAddRows = False
         Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn() With {.HeaderText = "Surname"}
@@ -406,14 +406,15 @@ Partial Class Email_Reminder
         '
         'Hidden_Email
         '
-        Me.Hidden_Email.Location = New System.Drawing.Point(392, 60)
+        Me.Hidden_Email.Location = New System.Drawing.Point(786, 401)
         Me.Hidden_Email.AutoSize = True
         Me.Hidden_Email.Text = "Hidden Email"
         Me.Hidden_Email.Name = "Hidden_Email"
         '
         'Email_Text
         '
-        Me.Email_Text.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Email_Text.Location = New System.Drawing.Point(121, 424)
+        Me.Email_Text.Size = New System.Drawing.Size(583, 175)
         Me.Email_Text.Name = "Email_Text"
         '
         'ToolStripDropDownButton1
@@ -447,8 +448,8 @@ Partial Class Email_Reminder
         '
         'Subject
         '
-        Me.Subject.Location = New System.Drawing.Point(582, 60)
-        Me.Subject.Size = New System.Drawing.Size(180, 23)
+        Me.Subject.Location = New System.Drawing.Point(121, 398)
+        Me.Subject.Size = New System.Drawing.Size(583, 23)
         Me.Subject.Name = "Subject"
         '
         'Label1
@@ -645,14 +646,14 @@ Partial Class Email_Reminder
         '
         'ReadReceipt
         '
-        Me.ReadReceipt.Location = New System.Drawing.Point(12, 92)
+        Me.ReadReceipt.Location = New System.Drawing.Point(716, 441)
         Me.ReadReceipt.AutoSize = True
         Me.ReadReceipt.Text = "ReadReceipt"
         Me.ReadReceipt.Name = "ReadReceipt"
         '
         'Signature_Label
         '
-        Me.Signature_Label.Location = New System.Drawing.Point(202, 92)
+        Me.Signature_Label.Location = New System.Drawing.Point(716, 470)
         Me.Signature_Label.AutoSize = True
         Me.Signature_Label.Text = "Signature Label"
         Me.Signature_Label.Name = "Signature_Label"
@@ -718,15 +719,15 @@ Partial Class Email_Reminder
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 650)
-        Me.Controls.Add(Me.Send_Email)
+        Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.Panel1.Controls.Add(Me.Send_Email)
         Me.Controls.Add(Me.Panel1)
-        Me.Controls.Add(Me.No_Email)
-        Me.Controls.Add(Me.Hidden_Email)
-        Me.Controls.Add(Me.Subject)
-        Me.Controls.Add(Me.ReadReceipt)
-        Me.Controls.Add(Me.Signature_Label)
-        Me.Controls.Add(Me.Email_Text)
+        Me.Panel1.Controls.Add(Me.No_Email)
+        Me.Panel1.Controls.Add(Me.Hidden_Email)
+        Me.Panel1.Controls.Add(Me.Subject)
+        Me.Panel1.Controls.Add(Me.ReadReceipt)
+        Me.Panel1.Controls.Add(Me.Signature_Label)
+        Me.Panel1.Controls.Add(Me.Email_Text)
         Me.Controls.Add(Me.Email_Button_Bar)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Name = "Email_Reminder"

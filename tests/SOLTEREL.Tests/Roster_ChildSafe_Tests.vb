@@ -67,10 +67,8 @@ Public Class Roster_ChildSafe_Tests
     <Fact>
     Public Sub Emailing_the_participants_of_a_date_queues_one_email_each_for_the_email_program()
         Using run = Roster_Run()
-            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 2)")
-            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (13, 2)")
-            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (12, 1)")
             Email_Setup(run)
+            run.Run(6, "auto build") ' John and Mary on the first date, John and Ann on the second
             Dim output As String = run.Run(6, "email", "Roster reminder", "Dear [Given], you are on [Roster_Event_Duty]")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)

@@ -83,14 +83,14 @@ Module Roster_Steps
     End Sub
 
     Private Sub Reminder(dialog As Email_Reminder)
-        dialog.Project.SetItemChecked(0, True)
-        dialog.Duty.SetItemChecked(0, True)
-        dialog.start.SelectedIndex = 0
+        Tick(dialog.Project, Function(name) name.StartsWith("Sunday Service")) ' issue 47: where a user reaches them (Use_Steps)
+        Tick(dialog.Duty, Function(name) name.EndsWith("Welcomers"))
+        Choose(dialog.start, 0)
         Pump(2)
         Say("SEND " & Rows(dialog, "Send_Email") & " / NONE " & Rows(dialog, "No_Email"))
         Press(dialog.Create_only)
-        dialog.Subject.Text = mail(0)
-        dialog.Email_Text.Text = mail(1)
+        Type_In(dialog.Subject, mail(0))
+        Type_In(dialog.Email_Text, mail(1))
         Press(dialog.Create_only)
         Pump(5)
         Press(dialog.ToolStripButton_Close)
