@@ -168,8 +168,7 @@ Namespace SmsGateway
             Dim gw As New Gateway(port, folder, price)
             gw.Start()
             Console.WriteLine("SMS gateway stand-in on " & gw.Address & " (data in " & folder & "); Enter stops it.")
-            ' With no console to read (started in the background) it runs until the process ends.
-            If Console.ReadLine() Is Nothing Then Threading.Thread.Sleep(Threading.Timeout.Infinite)
+            Console.ReadLine() ' a line, or the end of its standard input (the starts end its feed with their program)
             gw.Stop()
         End Sub
     End Module
