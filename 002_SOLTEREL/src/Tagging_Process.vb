@@ -96,9 +96,7 @@ Public Class Tagging_Process
             Case 15 : Tag_Row("tbl_list_groups", t.add_email.Checked, {"Person_ID", pid, "List_id", ListItemD(t.Email_list)}, {"surname_id", sid})
             Case 17
                 Format_Column("tbl_surname", "Surname_ID", sid, t.Surname_Format.SelectedIndex, "Surname")
-                Format_Column("tbl_personal_details", "Surname_id", sid, t.Surname_Format.SelectedIndex, "Surname")
                 Format_Column("tbl_people", "Surname_ID", sid, t.Given_Format.SelectedIndex, "Name")
-                Format_Column("tbl_personal_details", "Surname_id", sid, t.Given_Format.SelectedIndex, "Given")
                 Format_Column("tbl_address", "surname_id", sid, t.Residential_format.SelectedIndex, "res_street", "res_street2")
                 Format_Column("tbl_address", "surname_id", sid, t.Postal_address.SelectedIndex, "post_street", "post_street2")
         End Select

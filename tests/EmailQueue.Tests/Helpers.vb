@@ -48,7 +48,8 @@ Public Class QueueFolder
         Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
             con.Open()
             For Each statement In {"INSERT INTO tbl_people (Person_ID, Surname_ID, Name) VALUES (7, 3, 'Ann')",
-                             "INSERT INTO tbl_personal_details (Person_ID, Surname_id, Surname, Personal_Email, Business_Email) VALUES (7, 3, 'Lee', 'ann@home.example', 'ann@work.example')"}
+                             "INSERT INTO tbl_surname (Surname_ID, Surname) VALUES (3, 'Lee')",
+                             "INSERT INTO tbl_personal_details (Person_ID, Personal_Email, Business_Email) VALUES (7, 'ann@home.example', 'ann@work.example')"}
                 Using c As New OleDb.OleDbCommand(statement, con)
                     c.ExecuteNonQuery()
                 End Using

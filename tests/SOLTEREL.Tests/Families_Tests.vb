@@ -118,6 +118,17 @@ Public Class Families_Tests
     End Function
 
     <Fact>
+    Public Sub A_child_of_a_family_added_in_the_Editor_is_linked_to_a_class_and_listed_with_its_surname()
+        Using run As New Areas_Run()
+            run.Run(1, "family", "Green|Peter|Tim|27 Wattle Street|Parramatta|2150")
+            run.Run(0, "classsetup", "Sunday School|Juniors|1234")
+            Dim output As String = run.Run(51, "link", "Tim|Juniors|Peter")
+            Assert.DoesNotContain("ERROR", output) ' issue 45: "Conversion from type 'DBNull' to type 'Integer'" on open and after the link
+            Assert.Contains("LINKED Green Tim", output)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Search_For_a_Family_finds_by_given_name_opens_edits_saves_and_navigates()
         Dim root As String = Nothing
         Dim output As String = Start_Tests.Start_Program(root, GetType(Families_Tests).FullName & " Search_Family", {"Smith", "John", "Mary"}, {"Brown", "Ann"})

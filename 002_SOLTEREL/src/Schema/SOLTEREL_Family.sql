@@ -3122,7 +3122,7 @@ CREATE VIEW [qry_alert_family_date] AS
         t0.[person_id] AS [person_id],
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_family_date] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
+    FROM (([tbl_family_date] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_alert_individual_date] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3132,8 +3132,8 @@ CREATE VIEW [qry_alert_individual_date] AS
         t2.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
         t1.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM ((([tbl_individual_date] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_family_date] AS t3 ON t0.[Person_ID] = t3.[person_id]);
+        t2.[Surname_ID] AS [Surname_id]
+    FROM ((([tbl_individual_date] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_family_date] AS t3 ON t0.[Person_ID] = t3.[person_id]);
 
 CREATE VIEW [qry_analysis_condition] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3247,10 +3247,10 @@ CREATE VIEW [qry_asset_used_by] AS
 CREATE VIEW [qry_birthdate_report] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Person_ID] AS [Person_ID],
-        t0.[Surname_id] AS [Surname_id],
+        t1.[Surname_ID] AS [Surname_id],
         t0.[Birthdate] AS [Birthdate],
         t0.[birthdate_hidden] AS [birthdate_hidden]
-    FROM [tbl_personal_details] AS t0;
+    FROM [tbl_personal_details] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID];
 
 CREATE VIEW [qry_careplus_application_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3347,8 +3347,8 @@ CREATE VIEW [qry_careplus_dashboard_comment] AS
         t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
         t1.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM (([tbl_careplus_store_comment] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
+        t2.[Surname_ID] AS [Surname_id]
+    FROM (([tbl_careplus_store_comment] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_careplus_dashboard_event] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3358,8 +3358,8 @@ CREATE VIEW [qry_careplus_dashboard_event] AS
         t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
         t1.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM (([tbl_careplus_store_event] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
+        t2.[Surname_ID] AS [Surname_id]
+    FROM (([tbl_careplus_store_event] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_careplus_dashboard_procedure] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3368,8 +3368,8 @@ CREATE VIEW [qry_careplus_dashboard_procedure] AS
         t0.[person_id] AS [person_id],
         t0.[procedure_id] AS [procedure_id],
         t1.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM (([tbl_careplus_store_procedure] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
+        t2.[Surname_ID] AS [Surname_id]
+    FROM (([tbl_careplus_store_procedure] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_careplus_dashboard_reviews] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3378,8 +3378,8 @@ CREATE VIEW [qry_careplus_dashboard_reviews] AS
         t0.[person_id] AS [person_id],
         t0.[reviews_id] AS [reviews_id],
         t1.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM (([tbl_careplus_store_reviews] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
+        t2.[Surname_ID] AS [Surname_id]
+    FROM (([tbl_careplus_store_reviews] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_careplus_dashboard_risk] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3388,8 +3388,8 @@ CREATE VIEW [qry_careplus_dashboard_risk] AS
         t0.[person_id] AS [person_id],
         t0.[risk_id] AS [risk_id],
         t1.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM (([tbl_careplus_audit_risk] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
+        t2.[Surname_ID] AS [Surname_id]
+    FROM (([tbl_careplus_audit_risk] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_careplus_dashboard_status] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3398,8 +3398,8 @@ CREATE VIEW [qry_careplus_dashboard_status] AS
         t0.[person_id] AS [person_id],
         t0.[status_id] AS [status_id],
         t1.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM (([tbl_careplus_store_status] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
+        t2.[Surname_ID] AS [Surname_id]
+    FROM (([tbl_careplus_store_status] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_careplus_document_all_view] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3607,7 +3607,7 @@ CREATE VIEW [qry_email_list_edit_individual_details] AS
         t1.[Position1] AS [Position1],
         t1.[preferred_name] AS [preferred_name],
         t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t0.[Surname_id] AS [Surname_id]
+        t1.[Surname_ID] AS [Surname_id]
     FROM ([tbl_personal_details] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
 CREATE VIEW [qry_email_main_menu_group] AS
@@ -3638,9 +3638,9 @@ CREATE VIEW [qry_email_queue_load_names] AS
         t0.[Personal_Email] AS [Personal_email],
         t1.[preferred_name] AS [preferred_name],
         t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t0.[Surname] AS [Surname]
-    FROM (([tbl_personal_details] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[Surname_id] = t2.[surname_id])
-    ORDER BY t0.[Surname], t1.[Name];
+        t3.[Surname] AS [Surname]
+    FROM ((([tbl_personal_details] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t1.[Surname_ID] = t2.[surname_id]) LEFT JOIN [tbl_surname] AS t3 ON t1.[Surname_ID] = t3.[Surname_ID])
+    ORDER BY t3.[Surname], t1.[Name];
 
 CREATE VIEW [qry_email_search] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4412,7 +4412,7 @@ CREATE VIEW [qry_group_edit_load_family_group] AS
         t1.[Position1] AS [Position1],
         t2.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_family_group] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[Person_ID] = t2.[Person_ID]);
+    FROM (([tbl_family_group] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_group_edit_load_family_group_with_decease] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4423,7 +4423,7 @@ CREATE VIEW [qry_group_edit_load_family_group_with_decease] AS
         t1.[Position1] AS [Position1],
         t2.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_family_group] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[Person_ID] = t2.[Person_ID]);
+    FROM (([tbl_family_group] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_group_history_group_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4435,7 +4435,7 @@ CREATE VIEW [qry_group_history_group_records] AS
         t2.[preferred_name] AS [preferred_name],
         t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Surname] AS [Surname]
-    FROM (([tbl_group_history] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]);
+    FROM (([tbl_group_history] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_group_history_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4549,7 +4549,7 @@ CREATE VIEW [qry_legend_flexi] AS
         t0.[Person_ID] AS [Person_ID],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_flexi] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+    FROM (([tbl_flexi] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_legend_group] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4573,7 +4573,7 @@ CREATE VIEW [qry_legend_individual_dates] AS
         t0.[Person_ID] AS [Person_ID],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_individual_date] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+    FROM (([tbl_individual_date] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_legend_medical] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4584,7 +4584,7 @@ CREATE VIEW [qry_legend_medical] AS
         t0.[Person_ID] AS [Person_ID],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_medical] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+    FROM (([tbl_medical] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_legend_ministry] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4595,7 +4595,7 @@ CREATE VIEW [qry_legend_ministry] AS
         t0.[Person_ID] AS [Person_ID],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_ministry] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+    FROM (([tbl_ministry] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_legend_occupation] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4610,7 +4610,7 @@ CREATE VIEW [qry_legend_relationship] AS
         t0.[Relationship_ID] AS [Relationship_ID],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_relationship] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+    FROM (([tbl_relationship] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_legend_sms_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4632,7 +4632,7 @@ CREATE VIEW [qry_legend_status] AS
         t0.[Status_ID] AS [Status_ID],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_status] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
+    FROM (([tbl_status] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_library_asset_catagory_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4651,9 +4651,9 @@ CREATE VIEW [qry_library_asset_history] AS
         t3.[Name] AS [Name],
         t1.[Person_id] AS [Person_id],
         t2.[Surname] AS [Surname],
-        t2.[Surname_id] AS [Surname_id],
+        t3.[Surname_ID] AS [Surname_id],
         t0.[Title] AS [Title]
-    FROM ((([tbl_library_asset] AS t0 LEFT JOIN [tbl_library_history] AS t1 ON t0.[Asset_id] = t1.[asset_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_people] AS t3 ON t1.[Person_id] = t3.[Person_ID]);
+    FROM ((([tbl_library_asset] AS t0 LEFT JOIN [tbl_library_history] AS t1 ON t0.[Asset_id] = t1.[asset_id]) LEFT JOIN [tbl_people] AS t3 ON t1.[Person_id] = t3.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t3.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_library_asset_history_report] AS
     SELECT t0.*,
@@ -4666,9 +4666,9 @@ CREATE VIEW [qry_library_asset_history_report] AS
         t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[Surname_ID] AS [Surname_id],
         t2.[Position1] AS [Position1],
-        t3.[Surname] AS [Surname],
+        t4.[Surname] AS [Surname],
         t4.[Primary_Name] AS [Primary_name]
-    FROM ((([tbl_library_history] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t3 ON t0.[Person_id] = t3.[Person_ID]) LEFT JOIN [tbl_surname] AS t4 ON t2.[Surname_ID] = t4.[Surname_ID];
+    FROM (([tbl_library_history] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t4 ON t2.[Surname_ID] = t4.[Surname_ID];
 
 CREATE VIEW [qry_library_asset_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4749,7 +4749,7 @@ CREATE VIEW [qry_library_loan_check] AS
         t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[person_id] AS [person_id],
         t1.[Surname] AS [Surname]
-    FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
+    FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_library_name_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4795,9 +4795,9 @@ CREATE VIEW [qry_library_on_loan] AS
         t3.[Name] AS [name],
         t0.[person_id] AS [Person_id],
         t2.[Surname] AS [surname],
-        t2.[Surname_id] AS [surname_id],
+        t3.[Surname_ID] AS [surname_id],
         t1.[Title] AS [title]
-    FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_people] AS t3 ON t0.[person_id] = t3.[Person_ID];
+    FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_people] AS t3 ON t0.[person_id] = t3.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t3.[Surname_ID] = t2.[Surname_ID];
 
 CREATE VIEW [qry_library_on_loan_report] AS
     SELECT t0.*,
@@ -4810,10 +4810,10 @@ CREATE VIEW [qry_library_on_loan_report] AS
         t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[Surname_ID] AS [Surname_id],
         t2.[Position1] AS [Position1],
-        t3.[Surname] AS [Surname],
+        t4.[Surname] AS [Surname],
         t4.[Primary_Name] AS [Primary_name],
         datetime(t0.[Loan_Date], '+' || t0.[loan_days] || ' days') AS [Due_Date]
-    FROM ((([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t3 ON t0.[person_id] = t3.[Person_ID]) LEFT JOIN [tbl_surname] AS t4 ON t2.[Surname_ID] = t4.[Surname_ID];
+    FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t4 ON t2.[Surname_ID] = t4.[Surname_ID];
 
 CREATE VIEW [qry_library_on_loan_total] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4919,7 +4919,7 @@ CREATE VIEW [qry_locked_family_files] AS
 CREATE VIEW [qry_locked_family_personal_id_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Person_ID] AS [Person_ID]
-    FROM ([tbl_locked_family_files] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[surname_id] = t1.[Surname_id]);
+    FROM ([tbl_locked_family_files] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[surname_id] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_locked_finance] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5068,7 +5068,7 @@ CREATE VIEW [qry_pin_look_up_pin] AS
         t2.[Name] AS [Name],
         t0.[personal_pin] AS [personal_pin],
         t1.[Surname] AS [Surname]
-    FROM (([tbl_pin] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]);
+    FROM (([tbl_pin] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_registry_comittment_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5094,7 +5094,7 @@ CREATE VIEW [qry_registry_connect_people] AS
         t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
-    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_registry_connect_people_details] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5103,6 +5103,7 @@ CREATE VIEW [qry_registry_connect_people_details] AS
         t1.[family_Mobile] AS [family_Mobile],
         t0.[middle_name] AS [middle_name],
         t0.[Mobile_Phone] AS [Mobile_Phone],
+        t2.[Name] AS [Name],
         t4.[Occupation_id] AS [Occupation_id],
         t0.[other_surname] AS [other_surname],
         t0.[Person_ID] AS [Person_ID],
@@ -5114,10 +5115,10 @@ CREATE VIEW [qry_registry_connect_people_details] AS
         t1.[res_street] AS [res_street],
         t1.[res_street2] AS [res_street2],
         t3.[Suburb_ID] AS [Suburb_ID],
-        t0.[Surname] AS [Surname],
+        t5.[Surname] AS [Surname],
         t0.[surname_hidden] AS [surname_hidden],
         t0.[Title] AS [Title]
-    FROM (((([tbl_personal_details] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[Surname_id] = t1.[surname_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_suburb] AS t3 ON t0.[Surname_id] = t3.[Surname_ID]) LEFT JOIN [tbl_occupation] AS t4 ON t0.[Person_ID] = t4.[Person_ID]);
+    FROM ((((([tbl_personal_details] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_address] AS t1 ON t2.[Surname_ID] = t1.[surname_id]) LEFT JOIN [tbl_suburb] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID] AND t3.[Type] = 1) LEFT JOIN [tbl_occupation] AS t4 ON t0.[Person_ID] = t4.[Person_ID]) LEFT JOIN [tbl_surname] AS t5 ON t2.[Surname_ID] = t5.[Surname_ID]);
 
 CREATE VIEW [qry_registry_director_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5420,14 +5421,14 @@ CREATE VIEW [qry_roster_availability_family] AS
         t1.[Roster_people_id] AS [Roster_people_id],
         t0.[Roster_Project_id] AS [Roster_Project_id],
         t2.[Surname_id] AS [Surname_id]
-    FROM (([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Duty_Id] = t1.[duty_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t1.[person_id] = t2.[Person_ID]);
+    FROM (([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[Duty_Id] = t1.[duty_id]) LEFT JOIN [tbl_people] AS t2 ON t1.[person_id] = t2.[Person_ID]);
 
 CREATE VIEW [qry_roster_availability_function] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[person_id] AS [person_id],
         t0.[Roster_people_id] AS [Roster_people_id],
         t1.[Surname_id] AS [Surname_id]
-    FROM ([tbl_roster_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]);
+    FROM ([tbl_roster_people] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]);
 
 CREATE VIEW [qry_roster_availability_report_person] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6196,7 +6197,7 @@ CREATE VIEW [qry_sign_1_online_parent_pickup_online_students] AS
         t0.[Person_id] AS [Person_id],
         t3.[student_id] AS [student_id],
         t1.[Surname] AS [Surname]
-    FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_sign_link_pickup1] AS t3 ON t0.[Adult_ID] = t3.[Adult_Id]);
+    FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_sign_link_pickup1] AS t3 ON t0.[Adult_ID] = t3.[Adult_Id]);
 
 CREATE VIEW [qry_sign_2_online_parent_pickup_offline_students] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6306,8 +6307,8 @@ CREATE VIEW [qry_sign_find_online_pickup_surname_id] AS
         t0.[Pickup_ID] AS [Pickup_ID],
         t0.[PIN] AS [PIN],
         t1.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM (([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]);
+        t2.[Surname_ID] AS [Surname_id]
+    FROM (([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_sign_find_online_pickup_surname_id_with_notes] AS
     SELECT t0.*
@@ -6395,8 +6396,8 @@ CREATE VIEW [qry_sign_load_online_students] AS
         t0.[Protection_Order] AS [Protection_Order],
         t0.[Student_Id] AS [Student_Id],
         t1.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM (([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
+        t2.[Surname_ID] AS [Surname_id]
+    FROM (([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_sign_load_online_students_with_class] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6415,7 +6416,7 @@ CREATE VIEW [qry_sign_load_online_students_with_class] AS
         t3.[person_id] AS [person_id],
         t1.[Position1] AS [Position1],
         t0.[Student_ID] AS [Student_ID]
-    FROM (((([tbl_sign_link_class1] AS t0 INNER JOIN [tbl_sign_student_online] AS t3 ON t0.[Student_ID] = t3.[Student_Id]) LEFT JOIN [tbl_sign_class] AS t1 ON t0.[Class_Id] = t1.[Class_id]) LEFT JOIN [tbl_sign_department] AS t2 ON t1.[Department_id] = t2.[Department_id]) LEFT JOIN [tbl_people] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t5 ON t3.[person_id] = t5.[Person_ID];
+    FROM (((([tbl_sign_link_class1] AS t0 INNER JOIN [tbl_sign_student_online] AS t3 ON t0.[Student_ID] = t3.[Student_Id]) LEFT JOIN [tbl_sign_class] AS t1 ON t0.[Class_Id] = t1.[Class_id]) LEFT JOIN [tbl_sign_department] AS t2 ON t1.[Department_id] = t2.[Department_id]) LEFT JOIN [tbl_people] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_surname] AS t5 ON t4.[Surname_ID] = t5.[Surname_ID];
 
 CREATE VIEW [qry_sign_load_teacher_link] AS
     SELECT t0.*
@@ -6461,7 +6462,7 @@ CREATE VIEW [qry_sign_main_menu_load_online_students_with_class] AS
         t1.[Surname_ID] AS [Surname_ID],
         t0.[Medical] AS [Medical],
         t5.[Surname] AS [Surname]
-    FROM ((((([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_sign_link_class1] AS t2 ON t0.[Student_Id] = t2.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t3 ON t2.[Class_Id] = t3.[Class_id]) LEFT JOIN [tbl_sign_student_offline] AS t4 ON t0.[Student_Id] = t4.[Student_Id]) LEFT JOIN [tbl_personal_details] AS t5 ON t0.[person_id] = t5.[Person_ID]);
+    FROM ((((([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_sign_link_class1] AS t2 ON t0.[Student_Id] = t2.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t3 ON t2.[Class_Id] = t3.[Class_id]) LEFT JOIN [tbl_sign_student_offline] AS t4 ON t0.[Student_Id] = t4.[Student_Id]) LEFT JOIN [tbl_surname] AS t5 ON t1.[Surname_ID] = t5.[Surname_ID]);
 
 CREATE VIEW [qry_sign_offline_date_filter] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6568,7 +6569,7 @@ CREATE VIEW [qry_sign_sms_email_load] AS
         t0.[Name] AS [Name],
         t0.[preferred_name] AS [preferred_name],
         t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t1.[Surname] AS [Surname],
+        t3.[Surname] AS [Surname],
         t1.[Business_Email] AS [Business_Email],
         t1.[Business_Phone] AS [Business_Phone],
         t1.[Mobile_Phone] AS [Mobile_Phone],
@@ -6576,7 +6577,7 @@ CREATE VIEW [qry_sign_sms_email_load] AS
         t2.[Family_email] AS [Family_email],
         t2.[family_Mobile] AS [Family_Mobile],
         t2.[phone] AS [Phone]
-    FROM (([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[Surname_ID] = t2.[surname_id]);
+    FROM ((([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_address] AS t2 ON t0.[Surname_ID] = t2.[surname_id]) LEFT JOIN [tbl_surname] AS t3 ON t0.[Surname_ID] = t3.[Surname_ID]);
 
 CREATE VIEW [qry_sign_teacher_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6587,7 +6588,7 @@ CREATE VIEW [qry_sign_teacher_load] AS
         t2.[Surname] AS [Surname],
         t0.[surname_id] AS [surname_id],
         t0.[Teacher_Id] AS [Teacher_Id]
-    FROM ([tbl_sign_teacher] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[person_id] = t2.[Person_ID];
+    FROM ([tbl_sign_teacher] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID];
 
 CREATE VIEW [qry_sign_teacher_load_with_class] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6651,7 +6652,7 @@ CREATE VIEW [qry_sms_list_edit_individual_details] AS
         t1.[Position1] AS [Position1],
         t1.[preferred_name] AS [preferred_name],
         t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t0.[Surname_id] AS [Surname_id]
+        t1.[Surname_ID] AS [Surname_id]
     FROM ([tbl_personal_details] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
 CREATE VIEW [qry_sms_list_forced_name] AS
@@ -6846,7 +6847,7 @@ CREATE VIEW [qry_visitation_request_load] AS
         t0.[team_id] AS [team_id]
     FROM ([tbl_visitation_request] AS t0
         LEFT JOIN [tbl_people] AS p ON p.[Person_ID] = t0.[Person_id])
-        LEFT JOIN [tbl_personal_details] AS d ON d.[Person_ID] = t0.[Person_id];
+        LEFT JOIN [tbl_surname] AS d ON d.[Surname_ID] = p.[Surname_ID];
 
 CREATE VIEW [qry_visitation_team_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6867,7 +6868,7 @@ CREATE VIEW [qry_visitation_team_members] AS
         t0.[team_id] AS [team_id]
     FROM ([tbl_visitation_team_members] AS t0
         LEFT JOIN [tbl_people] AS p ON p.[Person_ID] = t0.[Person_id])
-        LEFT JOIN [tbl_personal_details] AS d ON d.[Person_ID] = t0.[Person_id]
+        LEFT JOIN [tbl_surname] AS d ON d.[Surname_ID] = p.[Surname_ID]
     ORDER BY t0.[position1];
 
 CREATE VIEW [qry_weekly_load] AS

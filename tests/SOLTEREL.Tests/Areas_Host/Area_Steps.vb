@@ -87,6 +87,7 @@ Module Area_Steps
             Case "dashboard roster" : Roster_Steps.Dashboard_Person(job.Skip(2).ToArray())
             Case "category filter" : Library_Steps.Category_Filter(job.Skip(2).ToArray())
             Case "directory open" : Custom_Open_Steps.Open()
+            Case "family" : Family_Steps.Add(job(2))
         End Select
     End Sub
 
@@ -117,6 +118,7 @@ Module Area_Steps
         If Custom_Open_Steps.Answer(window) Then Return True
         If Ftp_Steps.Answer(window) Then Return True
         If Library_Report_Steps.Answer(window) Then Return True
+        If Family_Steps.Answer(window) Then Return True
         Return False
     End Function
 

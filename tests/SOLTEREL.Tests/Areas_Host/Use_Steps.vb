@@ -18,7 +18,7 @@ Module Use_Steps
     End Function
 
     ''' <summary>Why a user can't reach the part (in its client coordinates) of the control, or Nothing.</summary>
-    Private Function Unusable(c As Control, part As System.Drawing.Rectangle) As String
+    Public Function Unusable(c As Control, part As System.Drawing.Rectangle) As String
         If Not c.Visible Then Return "hidden"
         If Not c.Enabled Then Return "disabled"
         Dim shown = c.RectangleToScreen(part)
