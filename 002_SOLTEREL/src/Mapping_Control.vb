@@ -54,7 +54,7 @@ Public Class Mapping_Control
                 name = Text_Of(row, p & "Given") & " " & Text_Of(row, p & "Surname")
                 street = Text_Of(row, p & "Street1") : street2 = Text_Of(row, p & "Street2")
                 state = Text_Of(row, p & "State") : postcode = Text_Of(row, p & "Post_Code")
-                If row IsNot Nothing Then suburb_row = Read_Row("SELECT * FROM [tbl_suburb] WHERE [Suburb_ID]=?;", Val(Text_Of(row, p & "Suburb_id")))
+                If row IsNot Nothing Then suburb_row = Read_Row("SELECT [suburb], [postcode] AS [postcode_var] FROM [tbl_suburb_setup] WHERE [suburb_id]=?;", Val(Text_Of(row, p & "Suburb_id")))
                 country = ""
             Else
                 row = Read_Row("SELECT * FROM [tbl_address] WHERE [surname_id]=?;", pass2)

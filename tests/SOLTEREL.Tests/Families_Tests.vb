@@ -118,6 +118,17 @@ Public Class Families_Tests
     End Function
 
     <Fact>
+    Public Sub A_family_added_in_the_Editor_shows_its_suburb_in_the_address_book_and_its_map()
+        Using run As New Areas_Run()
+            Dim output As String = run.Run(1, "family", "Green|Peter|Tim|27 Wattle Street|Parramatta|2150")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("DETAILS Peter|Tim|27 Wattle Street|Parramatta 2150|", output) ' issue 48: " 2150", with no suburb
+            Assert.Contains("|27 Wattle Street|Parramatta 2150|NSW|Australia", Line(output, "MAP"))
+            Assert.DoesNotContain("MESSAGE A suburb needs to be entered", output)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub A_child_of_a_family_added_in_the_Editor_is_linked_to_a_class_and_listed_with_its_surname()
         Using run As New Areas_Run()
             run.Run(1, "family", "Green|Peter|Tim|27 Wattle Street|Parramatta|2150")

@@ -88,7 +88,7 @@ Public Class Registry_Tests
     <Fact>
     Public Sub A_found_wedding_is_mapped_at_the_grooms_address()
         Using run As New Areas_Run({"Smith", "John"})
-            run.Execute("INSERT INTO [tbl_suburb] ([Suburb_ID], [suburb], [postcode_var]) VALUES (7, 'Parramatta', '2150')")
+            run.Execute("INSERT INTO [tbl_suburb_setup] ([suburb_id], [suburb], [postcode]) VALUES (7, 'Parramatta', '2150')") ' the registry's suburbs list
             run.Execute("INSERT INTO [Tbl_Registry_Marriage_Table] ([Marriage_Record_id], [Groom_Surname], [Groom_Given], [Groom_Street1], [Groom_Suburb_id], [Bride_Surname], [Bride_Given]) VALUES (1, 'Smith', 'John', '1 Church St', 7, 'Brown', 'Mary')")
             Dim output As String = run.Run(39, "map")
             Assert.DoesNotContain("ERROR", output)

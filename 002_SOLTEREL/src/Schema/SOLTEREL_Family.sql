@@ -6730,11 +6730,11 @@ CREATE VIEW [qry_suburb_list] AS
 CREATE VIEW [qry_suburb_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[postcode_var] AS [postcode_var],
-        t0.[suburb] AS [suburb],
+        t1.[suburb] AS [suburb],
         t0.[Suburb_ID] AS [Suburb_ID],
         t0.[Surname_ID] AS [Surname_ID],
         t0.[Type] AS [Type]
-    FROM [tbl_suburb] AS t0;
+    FROM [tbl_suburb] AS t0 LEFT JOIN [tbl_suburb_setup] AS t1 ON t0.[Suburb_ID] = t1.[suburb_id];
 
 CREATE VIEW [qry_title_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
