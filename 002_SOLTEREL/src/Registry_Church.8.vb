@@ -585,6 +585,7 @@ Partial Public Class Registry_Church
     ''' </summary>
     Private Sub Registry_Church_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         load_Commitment()
+        ComboBuild(Sponsor1, "", 0) : ComboBuild(Sponsor2, "", 0) ' the blank first entry that Sponsor1/2_SelectedIndexChanged turn into no choice
         Registry_Fill("Qry_Registry_Sponsor_list", "Sponsor", Sponsor1, Sponsor2)
         Registry_Fill("Qry_Registry_Location_List", "Location", Commitment_Location, Marriage_Location, Funeral_Location)
         Registry_Fill("Qry_Registry_Officiating_list", "Officiating", Comittment_Officiating, Marriage_Officiating, Funeral_Officiating)

@@ -78,8 +78,8 @@ Public Class Asset_Tests2
     Public Sub Asset_reports_need_a_column_chosen_list_the_compliance_due_total_by_category_and_value_and_need_labels_set_up()
         Using run = With_Assets("1|Projector|200|John Smith|", "2|Lectern|50|Ann Brown|", "3|Speaker|80||")
             run.Execute("INSERT INTO [tbl_asset_category_setup] ([Category_id], [Category]) VALUES (1, 'Audio'), (2, 'Furniture')")
-            run.Execute("UPDATE [tbl_asset] SET [Category_id] = 1 WHERE [Asset_Id] <> 2")
-            run.Execute("UPDATE [tbl_asset] SET [Category_id] = 2, [compliance] = '2099-06-01' WHERE [Asset_Id] = 2")
+            run.Execute("INSERT INTO [tbl_asset_compliance] ([asset_id], [Category_id]) VALUES (1, 1), (2, 2), (3, 1)") ' as Asset_Add saves the category
+            run.Execute("UPDATE [tbl_asset] SET [compliance] = '2099-06-01' WHERE [Asset_Id] = 2")
             run.Execute("UPDATE [tbl_asset] SET [compliance] = '2026-01-05' WHERE [Asset_Id] = 1")
             Dim output = run.Run(49, "asset reports", "R1402|||Used By,Value", "R1414||||days_Alert=30", "R1411||", "R1415||", "R1416||")
             Ran(output)
@@ -107,6 +107,16 @@ Public Class Asset_Tests2
             Assert.Contains("LIST 2 In use", output)
             Assert.Contains("MESSAGE Please select which item that you wish to remove first", output)
             Assert.Equal({"1 Audio", "2 Furniture"}, run.Query("SELECT [Category_id], [Category] FROM [tbl_asset_category_setup] ORDER BY [Category_id]").Select(Function(r) String.Join(" ", r)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub An_asset_added_under_a_category_shows_it_and_loads_with_that_category_ticked()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Run(53, "setup", "0|Audio", "0|Furniture")
+            Dim output = run.Run(49, "category", "Projector|Audio")
+            Ran(output)
+            Assert.True(output.Contains("FILED Projector=Audio"), output)
         End Using
     End Sub
 

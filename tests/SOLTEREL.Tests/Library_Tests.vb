@@ -38,7 +38,7 @@ Public Class Library_Tests
             run.Execute("INSERT INTO [tbl_library_resource] ([library_id], [resource_id], [resource], [borrowing_period]) VALUES (1, 1, 'Books', 14)")
             run.Execute("INSERT INTO [tbl_library_asset] ([Asset_id], [Library_id], [resource_id], [Title], [loan_days], [Status]) VALUES (1, 1, 1, 'Bible Atlas', '14', 2)")
             run.Execute("INSERT INTO [tbl_library_loan] ([asset_id], [person_id], [Loan_Date], [loan_days]) VALUES (1, 1, ?, 14)", Today)
-            run.Execute("INSERT INTO [tbl_library_on_hold] ([asset_id], [Person_id], [surname_id], [name], [surname], [on_hold_date]) VALUES (1, 2, 1, 'Mary', 'Smith', ?)", Today)
+            run.Execute("INSERT INTO [tbl_library_on_hold] ([asset_id], [Person_id], [on_hold_date]) VALUES (1, 2, ?)", Today) ' as Reserve saves it
             Dim output As String = run.Run(8, "return", "1X")
             Assert.False(output.Contains("ERROR") OrElse output.Contains("EXCEPTION"), output)
             Assert.Contains("RESERVED Mary Smith", output) ' the reservation shown as the asset comes back
@@ -64,6 +64,8 @@ Public Class Library_Tests
             Assert.Contains("LISTS Smith John | Bible Atlas | ", output)
             Assert.Contains("LISTS Smith Mary |  | Bible Atlas", output)
             Assert.Contains("COUNTERS 1 1", output)
+            Assert.True(output.Contains("MANAGE Loans Bible Atlas John Smith"), output) ' Manage: the loan and the reservation, each with its person's name
+            Assert.Contains("MANAGE reserved Bible Atlas Mary Smith 1", output) ' and the reserver's family, whom SMS and Email reach
             Assert.Equal("1 2", String.Join(" ", run.Query("SELECT [asset_id], [Person_id] FROM [tbl_library_on_hold]").Single()))
         End Using
     End Sub

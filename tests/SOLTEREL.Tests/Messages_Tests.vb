@@ -50,6 +50,18 @@ Public Class Messages_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub An_sms_list_saved_from_the_sms_manager_loads_again()
+        Using run As New Areas_Run({"Smith", "John", "Mary"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Condition]) VALUES (1, 'Smith', 0)")
+            run.Execute("UPDATE [tbl_personal_details] SET [Mobile_Phone] = '0411 111 111'")
+            Dim output As String = run.Run(0, "sms list", "Choir")
+            Assert.False(output.Contains("ERROR") OrElse output.Contains("UNUSABLE"), output)
+            Assert.Contains("MESSAGE The New List 'Choir' has been saved", output)
+            Assert.True(output.Contains("LIST SMS List Loaded: Choir | 2 rows"), output)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The credit check the SMS windows rest on: the gateway's credit over the cost of a text gives the texts left; a
     ''' refused account (wrong password) gives -1, which the windows show as no connection.

@@ -72,6 +72,18 @@ Public Class Registry_Tests
     End Sub
 
     <Fact>
+    Public Sub A_commitment_keeps_its_lettered_certificate_and_the_first_sponsor_type()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Run(42, "settings", "3|Godparent")
+            Dim output As String = run.Run(39, "sponsor", "Smith|John|C-1001|Godparent|Ann Smith")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Contains("SPONSOR Godparent Ann Smith", output)
+            Assert.Equal("C-1001 1 Ann Smith", String.Join(" ", run.Query("SELECT [Certificate_Number], [Sponsor1_id], [Sponsor1] FROM [Tbl_Registry_Commitment_Table]").Single()))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub The_weddings_brief_report_prints_the_weddings_on_its_pages()
         Using run As New Areas_Run({"Smith", "John"})
             For Each w In {New Object() {1, "Smith", "John", "Brown", "Mary", New Date(2026, 3, 12)}, New Object() {2, "Jones", "Peter", "White", "Sue", New Date(2026, 6, 20)}}

@@ -26,6 +26,7 @@ Public Class Settings_Tests
             Assert.DoesNotContain("UNUSABLE", output)
             Assert.Contains("NAMES St Peter|St Paul|Church 3", output)
             Assert.Contains("EMAIL 127.0.0.1|2525|office@church.test|Church Office", output)
+            Assert.Contains("SMS RETURN 0421555999", output) ' the SMS return number, a phone number, with its 0
         End Using
     End Sub
 

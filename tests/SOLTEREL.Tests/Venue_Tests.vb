@@ -77,6 +77,17 @@ Public Class Venue_Tests
     End Sub
 
     <Fact>
+    Public Sub The_full_booking_report_prints_each_booking_once()
+        Using run As New Areas_Run({"Smith", "John"})
+            Two_Bookings(run)
+            Dim output As String = run.Run(44, "vreport", "Full Booking Report")
+            Assert.DoesNotContain("ERROR", output)
+            Dim pages = String.Join("|", output.Split(CChar(vbLf)).Where(Function(l) l.StartsWith("PAGE ")))
+            Assert.Equal({"Wedding", "Choir"}, Text.RegularExpressions.Regex.Matches(pages, "Wedding|Choir").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Value))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub The_month_display_shows_each_booking_on_its_day()
         Using run As New Areas_Run({"Smith", "John"})
             Two_Bookings(run)

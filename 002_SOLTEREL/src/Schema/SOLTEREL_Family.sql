@@ -1478,7 +1478,7 @@ CREATE TABLE [tbl_list_name] (
     [list_name] TEXT,
     [list_order] TEXT,
     [list_order_active] TEXT,
-    [list_other_surname] TEXT,
+    [list_other_surname] LONG DEFAULT 0,
     [list_Send] TEXT,
     [list_type] LONG DEFAULT 0
 );
@@ -1659,7 +1659,7 @@ CREATE TABLE [tbl_registry_commitment_table] (
     [Sponsor2_id] LONG DEFAULT 0,
     [Suburb_id] LONG DEFAULT 0,
     [BirthDate] TEXT,
-    [Certificate_Number] LONG DEFAULT 0,
+    [Certificate_Number] TEXT,
     [Commitment_Date] TEXT,
     [Commitment_Type] TEXT,
     [Email] TEXT,
@@ -1791,7 +1791,7 @@ CREATE TABLE [tbl_registry_marriage_table] (
     [Bride_Street2] TEXT,
     [Bride_Surname] TEXT,
     [Bride_Title] TEXT,
-    [Certificate_Number] LONG DEFAULT 0,
+    [Certificate_Number] TEXT,
     [Groom_BirthDate] TEXT,
     [Groom_Conjugal] LONG DEFAULT 0,
     [Groom_Email] TEXT,
@@ -3197,7 +3197,7 @@ CREATE VIEW [qry_asset_load] AS
         t0.[Asset_Id] AS [Asset_Id],
         t0.[Asset_Tag] AS [Asset_Tag],
         t0.[Asset_Value] AS [Asset_Value],
-        t0.[Category_id] AS [Category_id],
+        t1.[Category_id] AS [Category_id],
         t0.[compliance] AS [compliance],
         t0.[Location_id] AS [Location_id],
         t0.[Notes] AS [Notes],
@@ -3206,7 +3206,7 @@ CREATE VIEW [qry_asset_load] AS
         t0.[Status_id] AS [Status_id],
         t0.[Used_BY] AS [Used_BY],
         t0.[Warranty] AS [Warranty]
-    FROM [tbl_asset] AS t0;
+    FROM [tbl_asset] AS t0 LEFT JOIN [tbl_asset_compliance] AS t1 ON t0.[Asset_Id] = t1.[asset_id];
 
 CREATE VIEW [qry_asset_location_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4762,23 +4762,23 @@ CREATE VIEW [qry_library_on_hold_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[asset_id] AS [asset_id],
         t0.[email_sent] AS [email_sent],
-        t0.[name] AS [name],
+        t1.[Name] AS [name],
         t0.[on_hold_date] AS [on_hold_date],
         t0.[Person_id] AS [Person_id],
         t0.[phone_call] AS [phone_call],
         t1.[preferred_name] AS [preferred_name],
         t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[sms_sent] AS [sms_sent],
-        t0.[surname] AS [surname],
-        t0.[surname_id] AS [surname_id]
-    FROM ([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_id] = t1.[Person_id]);
+        t2.[Surname] AS [surname],
+        t1.[Surname_ID] AS [surname_id]
+    FROM (([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_id] = t1.[Person_id]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_library_on_hold_people_family_details] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[family_Mobile] AS [family_Mobile],
         t0.[Person_id] AS [Person_id],
         t1.[phone] AS [phone]
-    FROM ([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[surname_id] = t1.[surname_id]);
+    FROM (([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_address] AS t1 ON t2.[Surname_ID] = t1.[surname_id]);
 
 CREATE VIEW [qry_library_on_hold_total] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4794,6 +4794,8 @@ CREATE VIEW [qry_library_on_loan] AS
         t0.[loan_days] AS [Loan_days],
         t3.[Name] AS [name],
         t0.[person_id] AS [Person_id],
+        t3.[preferred_name] AS [preferred_name],
+        t3.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[Surname] AS [surname],
         t2.[Surname_id] AS [surname_id],
         t1.[Title] AS [title]
@@ -4823,14 +4825,23 @@ CREATE VIEW [qry_library_on_loan_total] AS
     FROM ([tbl_library_loan] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]);
 
 CREATE VIEW [qry_library_reserve_report] AS
-    SELECT t0.*,
+    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t0.[asset_id] AS [asset_id],
+        t0.[Person_id] AS [Person_id],
+        t0.[email_sent] AS [email_sent],
+        t0.[on_hold_date] AS [on_hold_date],
+        t0.[phone_call] AS [phone_call],
+        t0.[sms_sent] AS [sms_sent],
+        t2.[Surname_ID] AS [surname_id],
+        t2.[Name] AS [name],
+        t3.[Surname] AS [surname],
         t1.[Title] AS [Title],
         t1.[Library_id] AS [library_id],
         t1.[resource_id] AS [resource_id],
         t1.[Status] AS [status],
         t2.[preferred_name] AS [preferred_name],
         t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden]
-    FROM (([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]);
+    FROM ((([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]);
 
 CREATE VIEW [qry_library_reserved_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4838,16 +4849,18 @@ CREATE VIEW [qry_library_reserved_load] AS
         t0.[email_sent] AS [email_sent],
         t1.[ISBN] AS [ISBN],
         t1.[Library_id] AS [Library_id],
-        t0.[name] AS [name],
+        t2.[Name] AS [name],
         t0.[on_hold_date] AS [on_hold_date],
         t0.[Person_id] AS [Person_id],
         t0.[phone_call] AS [phone_call],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[sms_sent] AS [sms_sent],
         t1.[Status] AS [status],
-        t0.[surname] AS [surname],
-        t0.[surname_id] AS [surname_id],
+        t3.[Surname] AS [surname],
+        t2.[Surname_ID] AS [surname_id],
         t1.[Title] AS [title]
-    FROM ([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]);
+    FROM ((([tbl_library_on_hold] AS t0 LEFT JOIN [tbl_library_asset] AS t1 ON t0.[asset_id] = t1.[Asset_id]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]);
 
 CREATE VIEW [qry_library_resource_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6813,9 +6826,17 @@ CREATE VIEW [qry_venue_load_records] AS
     FROM ((([tbl_venue_booking] AS t0 LEFT JOIN [tbl_venue_booking_details] AS t1 ON t0.[Booking_ID] = t1.[Booking_ID]) LEFT JOIN [tbl_venue_administrator_setup] AS t2 ON t0.[Venue_Project_Id] = t2.[Venue_Project_Id]) LEFT JOIN [tbl_venue_booking_room] AS t3 ON t0.[Booking_ID] = t3.[Booking_ID]);
 
 CREATE VIEW [qry_venue_load_records2] AS
-    SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Venue_Project_Id] AS [Venue_Project_Id]
-    FROM [tbl_alert_venue] AS t0;
+    SELECT t0.*,
+        t1.[Contact_Email] AS [Contact_Email],
+        t1.[Contact_Given] AS [Contact_Given],
+        t1.[Contact_Mobile] AS [Contact_Mobile],
+        t1.[Contact_Phone] AS [Contact_Phone],
+        t1.[Contact_Surname] AS [Contact_Surname],
+        t1.[Created] AS [Created],
+        t1.[Event] AS [Event],
+        t1.[Notes] AS [Notes],
+        t2.[Administrator_ID] AS [Administrator_ID]
+    FROM ([tbl_venue_booking] AS t0 LEFT JOIN [tbl_venue_booking_details] AS t1 ON t0.[Booking_ID] = t1.[Booking_ID]) LEFT JOIN [tbl_venue_booking_administrator] AS t2 ON t0.[Booking_ID] = t2.[Booking_ID];
 
 CREATE VIEW [qry_venue_load_records_room] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

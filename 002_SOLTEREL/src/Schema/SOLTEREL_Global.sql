@@ -150,7 +150,7 @@ CREATE TABLE [tbl_sms_setup] (
     [SMS_Name] TEXT,
     [SMS_option] TEXT,
     [SMS_Password] TEXT,
-    [SMS_Return_Number] LONG DEFAULT 0
+    [SMS_Return_Number] TEXT
 );
 
 CREATE TABLE [tbl_sms_tracking] (

@@ -67,6 +67,9 @@ Module Area_Steps
             Case "holders" : Asset_Steps2.Holders(job.Skip(2).ToArray())
             Case "asset reports" : Asset_Steps2.Reports(job.Skip(2).ToArray())
             Case "stocktake" : Asset_Steps2.Stocktake(job.Skip(2).ToArray())
+            Case "category" : Asset_Steps2.Category(job(2).Split("|"c))
+            Case "sms list" : Messages_Steps.Sms_List(job(2))
+            Case "sponsor" : Registry_Steps.Sponsor(job(2).Split("|"c))
             Case "signature" : Signature_Steps.Design(job)
             Case "letter" : Letter_Steps.Write(job.Skip(2).ToArray())
             Case "custom report", "custom directory" : Custom_Steps.Design(job(2))
@@ -99,7 +102,7 @@ Module Area_Steps
         If Venue_Steps.Answer(window) OrElse Class_Steps.Answer(window) Then Return True
         If Working(window) Then Return True
         If Safe_Steps.Answer(window) Then Return True
-        If Email_Steps.Answer(window) Then Return True
+        If Email_Steps.Answer(window) OrElse Messages_Steps.Answer(window) Then Return True
         If Signature_Steps.Answer(window) Then Return True
         If TypeOf window Is Library_Manage_BarCode_Loan OrElse TypeOf window Is Library_Manage_BarCode_Return Then
             window.BeginInvoke(New MethodInvoker(Sub() Scan(window)))

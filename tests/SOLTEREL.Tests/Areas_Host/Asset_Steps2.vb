@@ -79,6 +79,27 @@ Module Asset_Steps2
         Next
     End Sub
 
+    Private filed As String()
+
+    ''' <summary>Category: Add the asset (title|category chosen) and Save, then Load with only that category ticked; prints each asset listed with its category.</summary>
+    Public Sub Category(asset As String())
+        filed = asset
+        Dim form = Opened(Of A_Assets)()
+        form.ToolStripButton_Add.PerformClick()
+        Pump(5)
+        form.ToolStripButton_Load.PerformClick()
+        Pump(5)
+        Say("FILED " & String.Join("|", form.Record.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value & "=" & r.Cells(4).Value)))
+    End Sub
+
+    Private Sub File_Under(window As Asset_Add)
+        Type_In(window.Asset_Product, filed(0))
+        Choose(window.Asset_Category, window.Asset_Category.FindStringExact(filed(1)))
+        Press(window.btn_Save)
+        window.Asset_Product.Text = ""
+        window.Btn_Close.PerformClick()
+    End Sub
+
     Private Sub Add(window As Asset_Add)
         Press(window.Btn_Find_People)
         Say("ADD " & adding & " USED BY " & window.Asset_Used_By.Text)
@@ -208,7 +229,15 @@ Module Asset_Steps2
     End Function
 
     Public Function Answer(window As Form) As Boolean
-        If TypeOf window Is Asset_Depreciate_Change AndAlso line IsNot Nothing Then
+        If filed IsNot Nothing AndAlso TypeOf window Is Asset_Add Then
+            window.BeginInvoke(New MethodInvoker(Sub() File_Under(CType(window, Asset_Add))))
+        ElseIf filed IsNot Nothing AndAlso TypeOf window Is Asset_Load Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim load = CType(window, Asset_Load)
+                                                     Tick(load.Category, Function(c) c = filed(1))
+                                                     Press(load.Btn_Load)
+                                                 End Sub))
+        ElseIf TypeOf window Is Asset_Depreciate_Change AndAlso line IsNot Nothing Then
             window.BeginInvoke(New MethodInvoker(Sub() Depreciation(CType(window, Asset_Depreciate_Change))))
         ElseIf TypeOf window Is Asset_Add AndAlso adding IsNot Nothing Then
             window.BeginInvoke(New MethodInvoker(Sub() Add(CType(window, Asset_Add))))

@@ -88,6 +88,15 @@ Module Library_Steps
             Say("LISTS " & person & " | " & String.Join(",", form.Assets_borrowed.Items.Cast(Of Object)) & " | " & String.Join(",", form.assets_on_hold.Items.Cast(Of Object)))
         Next
         Say("COUNTERS " & form.on_loan_total.Text & " " & form.on_hold_total.Text)
+        form.ToolStripMenuItem3_Loaned_and_OverDue.PerformClick() ' Manage > Assets on Loan, then Asset Reserves (Managed)
+        form.ToolStripMenuItem2_Asset_Reserves.PerformClick()
+    End Sub
+
+    ''' <summary>Manage's Assets on Loan or Asset Reserves: prints each row's cells named (title, person, family id), then Close.</summary>
+    Private Sub Managed(window As Form, grid As String, cells As Integer())
+        Dim rows = CType(window.Controls.Find(grid, True).First(), DataGridView).Rows.Cast(Of DataGridViewRow)
+        Say("MANAGE " & grid & " " & String.Join("|", rows.Select(Function(r) String.Join(" ", cells.Select(Function(c) r.Cells(c).Value)))))
+        CType(window.Controls.Find("Btn_Close", True).First(), Button).PerformClick()
     End Sub
 
     Private categories As String()
@@ -117,6 +126,8 @@ Module Library_Steps
     ''' <summary>The load dialog is answered Load; the master table's progress window works and closes itself.</summary>
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Library_On_Hold_Next_Person Then window.BeginInvoke(New MethodInvoker(Sub() Next_Person(CType(window, Library_On_Hold_Next_Person)))) : Return True
+        If TypeOf window Is Library_Manage_Loans Then window.BeginInvoke(New MethodInvoker(Sub() Managed(window, "Loans", {1, 2}))) : Return True
+        If TypeOf window Is Library_Manage_Reserves Then window.BeginInvoke(New MethodInvoker(Sub() Managed(window, "reserved", {3, 8, 10}))) : Return True
         If TypeOf window Is Library_Search Then window.BeginInvoke(New MethodInvoker(Sub() Find(CType(window, Library_Search)))) : Return True
         If TypeOf window Is Library_Asset_Add AndAlso titles IsNot Nothing Then window.BeginInvoke(New MethodInvoker(Sub() Add(CType(window, Library_Asset_Add)))) : Return True
         If TypeOf window Is Library_Asset_Filters Then window.BeginInvoke(New MethodInvoker(Sub() Filter(CType(window, Library_Asset_Filters)))) : Return True

@@ -74,6 +74,37 @@ Module Messages_Steps
         Next
     End Sub
 
+    Private list_name As String
+
+    ''' <summary>SMS Manager's Lists: everyone loaded one a line and tagged, then Lists (Save New under the name given, then Load List of it); prints the window's title and rows.</summary>
+    Public Sub Sms_List(name As String)
+        list_name = name
+        Menu_Entry(10)
+        Pump(10)
+        Dim form = Opened(Of A_Main_Sms_Control)()
+        form.mode_individual.Checked = True
+        Press(form, "ToolStripButton_Load_Click")
+        Press(form, "Button2_Click") ' Tag
+        Press(form, "btn_List_Click")
+        Pump(3)
+        Say("LIST " & form.Text & " | " & CType(form.Controls.Find("Sms_List", True)(0), DataGridView).Rows.Count & " rows")
+    End Sub
+
+    Public Function Answer(window As Form) As Boolean
+        If Not TypeOf window Is Sms_Lists Then Return False
+        Dim lists = CType(window, Sms_Lists)
+        window.BeginInvoke(New MethodInvoker(Sub()
+                                                 Type_In(lists.list_title, list_name)
+                                                 Click_On(lists.btn_save_new)
+                                                 Pump(5) ' the window active again after the message, its focus back on the name box
+                                                 lists.List_Name.Focus()
+                                                 Choose(lists.List_Name, lists.List_Name.FindString(list_name))
+                                                 Registry_Steps.Press(lists.List_Name) ' the line clicked
+                                                 Click_On(lists.Btn_load)
+                                             End Sub))
+        Return True
+    End Function
+
     ''' <summary>The progress windows of these jobs do their work and close themselves: they are left alone.</summary>
     Public Function Working(window As Form) As Boolean
         Return TypeOf window Is Sms_Get_Balance OrElse TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sms_Load_Progress OrElse TypeOf window Is Sms_Create

@@ -62,6 +62,18 @@ Module Registry_Steps
         Pump(2)
     End Sub
 
+    ''' <summary>A commitment (surname|given|certificate|sponsor type|sponsor) typed on its tab, the sponsor type chosen from its list, and saved.</summary>
+    Public Sub Sponsor(c As String())
+        Dim form = Opened(Of Registry_Church)()
+        Click_On(form.btn_Commitment)
+        Type_In(form.Comm_Surname, c(0)) : Type_In(form.Comm_Given, c(1)) : Type_In(form.Commitment_certificate, c(2))
+        Choose(form.Sponsor1, form.Sponsor1.FindStringExact(c(3)))
+        Type_In(form.Comm_sponsor1, c(4))
+        Click_On(form.ToolButton_Save)
+        Pump(2)
+        Say("SPONSOR " & form.Sponsor1.Text & " " & form.Comm_sponsor1.Text)
+    End Sub
+
     ''' <summary>Reports: the report tab's node that the job's first line names chosen and run (the options left as they open, all years).</summary>
     Public Sub Report()
         Dim form = Opened(Of Registry_Church)()

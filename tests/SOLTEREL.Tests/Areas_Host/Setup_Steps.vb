@@ -95,6 +95,8 @@ Module Setup_Steps
                 Type_In(names(i - 2), Job(i))
             Next
         End If
+        Choose(window.Item_list, Page(window, "SMS Configuration"))
+        If globals = 2 Then Say("SMS RETURN " & window.Sms_address.Text) Else Type_In(window.Sms_address, "0421 555 999")
         Choose(window.Item_list, Page(window, "Email Configuration"))
         If globals = 2 Then
             Say("EMAIL " & String.Join("|", {window.smtp.Text, window.Port.Text, window.Email_Address.Text, window.Email_Name.Text}))
