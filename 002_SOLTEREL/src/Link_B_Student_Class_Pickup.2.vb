@@ -348,8 +348,8 @@ Partial Public Class Link_B_Student_Class_Pickup
                 MsgBox("Please highlight a student first before accessing the properties area", MsgBoxStyle.Information, Pc)
                 Exit Sub
             End If
-            Dim SelectID2 As Integer = ListItemD4(Link_files, 3, -1)
-            Dim SelectID As Integer = ListItemD4(Link_files, 1, -1)
+            Dim SelectID2 As Integer = ListitemD15(Link_files, 3, -1)
+            Dim SelectID As Integer = ListitemD15(Link_files, 1, -1)
             If SelectID2 = 1 Then
                 pass1 = Find_Student_Person_Id(SelectID)
                 PassA = Find_Person_Name_Online(pass1)

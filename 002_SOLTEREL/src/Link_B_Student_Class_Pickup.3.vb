@@ -448,6 +448,9 @@ Partial Public Class Link_B_Student_Class_Pickup
             Panel_Student_Visitor.Enabled = False
         End If
     End Sub
+    Private Sub Link_files_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Link_files.SelectedIndexChanged
+        Link_Files_Change()
+    End Sub
     Sub Student_Visitor_Change()
         If Student_Visitor.SelectedIndex > -1 And Student_Tab.SelectedIndex = 2 Then
             Student_DB.SelectedIndex = -1

@@ -2660,12 +2660,12 @@ CREATE TABLE [tbl_sign_student_offline] (
     [Student_Id] LONG DEFAULT 0,
     [added] DATETIME,
     [BirthDate] TEXT,
-    [Custody_Alert] TEXT,
+    [Custody_Alert] LONG DEFAULT 0,
     [Dept_Position] LONG DEFAULT 0,
     [Email] TEXT,
-    [Family_Violence] TEXT,
+    [Family_Violence] LONG DEFAULT 0,
     [Given] TEXT,
-    [Medical] TEXT,
+    [Medical] LONG DEFAULT 0,
     [Mobile] TEXT,
     [Notes] MEMO,
     [Phone] TEXT,
@@ -2682,9 +2682,9 @@ CREATE TABLE [tbl_sign_student_online] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [person_id] LONG DEFAULT 0,
     [Student_Id] LONG DEFAULT 0,
-    [Custody_Alert] TEXT,
-    [Family_Violence] TEXT,
-    [Medical] TEXT,
+    [Custody_Alert] LONG DEFAULT 0,
+    [Family_Violence] LONG DEFAULT 0,
+    [Medical] LONG DEFAULT 0,
     [Notes] MEMO,
     [Protection_Order] LONG DEFAULT 0,
     [Time_Stamp] DATETIME
@@ -6196,7 +6196,7 @@ CREATE VIEW [qry_sign_1_online_parent_pickup_online_students] AS
         t0.[Person_id] AS [Person_id],
         t3.[student_id] AS [student_id],
         t1.[Surname] AS [Surname]
-    FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_sign_link_pickup1] AS t3 ON t0.[Adult_ID] = t3.[Adult_Id]);
+    FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_sign_link_pickup1] AS t3 ON t0.[Adult_ID] = t3.[Adult_Id]);
 
 CREATE VIEW [qry_sign_2_online_parent_pickup_offline_students] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6395,8 +6395,8 @@ CREATE VIEW [qry_sign_load_online_students] AS
         t0.[Protection_Order] AS [Protection_Order],
         t0.[Student_Id] AS [Student_Id],
         t1.[Surname] AS [Surname],
-        t1.[Surname_id] AS [Surname_id]
-    FROM (([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
+        t2.[Surname_ID] AS [Surname_id]
+    FROM (([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_sign_load_online_students_with_class] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6415,7 +6415,7 @@ CREATE VIEW [qry_sign_load_online_students_with_class] AS
         t3.[person_id] AS [person_id],
         t1.[Position1] AS [Position1],
         t0.[Student_ID] AS [Student_ID]
-    FROM (((([tbl_sign_link_class1] AS t0 INNER JOIN [tbl_sign_student_online] AS t3 ON t0.[Student_ID] = t3.[Student_Id]) LEFT JOIN [tbl_sign_class] AS t1 ON t0.[Class_Id] = t1.[Class_id]) LEFT JOIN [tbl_sign_department] AS t2 ON t1.[Department_id] = t2.[Department_id]) LEFT JOIN [tbl_people] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_personal_details] AS t5 ON t3.[person_id] = t5.[Person_ID];
+    FROM (((([tbl_sign_link_class1] AS t0 INNER JOIN [tbl_sign_student_online] AS t3 ON t0.[Student_ID] = t3.[Student_Id]) LEFT JOIN [tbl_sign_class] AS t1 ON t0.[Class_Id] = t1.[Class_id]) LEFT JOIN [tbl_sign_department] AS t2 ON t1.[Department_id] = t2.[Department_id]) LEFT JOIN [tbl_people] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_surname] AS t5 ON t4.[Surname_ID] = t5.[Surname_ID];
 
 CREATE VIEW [qry_sign_load_teacher_link] AS
     SELECT t0.*
@@ -6557,9 +6557,9 @@ CREATE VIEW [qry_sign_pickup_student_online_parent_online] AS
         t2.[preferred_name] AS [preferred_name],
         t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Person_id] AS [Person_id],
-        t3.[Student_Id] AS [Student_Id],
+        t3.[Student_ID] AS [Student_Id],
         t1.[Surname] AS [Surname]
-    FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_id] = t1.[Person_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_sign_student_online] AS t3 ON t0.[Person_id] = t3.[person_id]);
+    FROM ((([tbl_sign_parent_online] AS t0 INNER JOIN [tbl_sign_link_pickup1] AS t3 ON t0.[Adult_ID] = t3.[Adult_Id]) LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_sign_sms_email_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
