@@ -100,6 +100,55 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 49: Mary, with a medical alert, signed in and out from the Sign In / Out list loaded for a new date (the alerts are
+    ''' read as whole numbers), picked up by John with his PIN after a wrong one.
+    ''' </summary>
+    <Fact>
+    Public Sub A_student_with_a_medical_alert_is_signed_in_and_out_by_her_pickups_PIN()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "signin", "9999", "5678", "out 5678")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE The Entered P.I.N. is Incorrect.", output)
+            Assert.Contains("PICKUP Drop Off Mode Juniors \ Smith Mary Medical Alert", output)
+            Assert.Contains("PICKUP Pickup Mode Juniors \ Smith Mary Medical Alert", output)
+            Dim signed = run.Query("SELECT s.[Medical], o.[Sign_In], o.[Pickup_In], o.[Sign_Out], o.[Pickup_Out] FROM [tbl_sign_online] AS o INNER JOIN [tbl_sign_student_online] AS s ON o.[Student_ID] = s.[Student_Id]")
+            Assert.Equal(1, signed.Single()(0))
+            Assert.Equal(Today, CDate(signed(0)(1)).Date)
+            Assert.Equal(Today, CDate(signed(0)(3)).Date)
+            Assert.Contains("John", CStr(signed(0)(2)) & CStr(signed(0)(4)))
+        End Using
+    End Sub
+
+    ''' <summary>Issue 49: Bulk Pickup Email lists each class's pickup people, and queues the mail to them.</summary>
+    <Fact>
+    Public Sub Bulk_pickup_email_lists_the_linked_pickup_people_and_queues_their_mail()
+        Using run As New Areas_Run()
+            Email_Tests.Email_Setup(run)
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "bulk email", "Picnic", "Bring a hat.")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("RECIPIENTS True Juniors \\ Smith +Mary Smith +John smith@church\.test\|Seniors \\ Brown +Tom Brown +Ann brown@church\.test\| +MISSING \n", output)
+            Assert.Matches("RECIPIENTS False Smith +Mary Smith +John smith@church\.test\| +MISSING \n", output) ' Juniors
+            Assert.Matches("QUEUED Smith +John <smith@church\.test>\|Picnic\|Bring a hat\.\|", output)
+            Assert.DoesNotContain("QUEUED Brown", output)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' As a new user makes them: the Smiths (John, Mary) and Browns (Ann, Tom) by Add a Family, the Sunday School with Juniors
+    ''' and Seniors, Mary (medical alert) in Juniors picked up by John, Tom (custody alert) in Seniors by Ann, John's PIN 5678.
+    ''' </summary>
+    Private Shared Sub Made_By_Hand(run As Areas_Run)
+        Dim output As String = run.Run(0, "family", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
+        output &= run.Run(0, "classsetup", "Sunday School|Juniors,Seniors|1234")
+        output &= run.Run(51, "link", "Mary|Juniors|John|Medical", "Tom|Seniors|Ann|Custody_Alert")
+        output &= run.Run(51, "pins", "1234", "John|5678")
+        Assert.DoesNotContain("ERROR", output)
+        Assert.DoesNotContain("UNUSABLE", output)
+    End Sub
+
     ''' <summary>Mary (and Tom, where the Browns are there) linked to Juniors with John (Ann) to pick them up, as Create Link leaves them; John's PIN is 4321, Ann's 8765.</summary>
     Private Shared Sub Linked(run As Areas_Run)
         run.Execute("INSERT INTO [tbl_sign_department] ([Department_id], [Department], [Admin_password]) VALUES (1, 'Sunday School', '1234')")

@@ -16,7 +16,7 @@ Public Class Email_Tests
     End Function
 
     ''' <summary>The sender's settings and an attachment (roster.txt).</summary>
-    Private Shared Sub Email_Setup(run As Areas_Run)
+    Friend Shared Sub Email_Setup(run As Areas_Run)
         IO.File.WriteAllText(run.Root & "roster.txt", "June roster")
         Using setup As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & run.App & "master/SOLTEREL_Global.Pas")
             setup.Open()

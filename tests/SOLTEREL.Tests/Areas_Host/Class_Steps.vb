@@ -31,8 +31,9 @@ Module Class_Steps
     End Sub
 
     ''' <summary>
-    ''' Link: Create Link with no student chosen (the code refuses), then each input line (student|class|pickup person)
-    ''' chosen in the lists and linked with Create Link.
+    ''' Link: Create Link with no student chosen (the code refuses), then each input line (student|class|pickup person,
+    ''' and an alert: Medical or Custody_Alert) chosen in the lists and linked with Create Link; the alert ticked in the linked
+    ''' student's Properties.
     ''' </summary>
     Public Sub Link(form As Link_B_Student_Class_Pickup)
         Click_On(form.Btn_Create_Link)
@@ -50,10 +51,72 @@ Module Class_Steps
             Say("LINK " & line)
             Click_On(form.Btn_Create_Link)
             Pump(2)
+            If l.Length < 4 Then Continue For
+            alert = l(3)
+            Click_On(form.Student_Tab, form.TabPage8)
+            Choose(form.Link_files, Pick(form.Link_files, l(0)))
+            Click_On(form.Btn_All_Link_Filters)
+            Pump(2)
         Next
         Say("LINKED " & String.Join("|", form.Link_files.Items.Cast(Of Object)))
         Press(form.Btn_Close)
         If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
+    End Sub
+
+    Private alert As String
+
+    ''' <summary>A student's properties: the alert ticked, then Close, which saves.</summary>
+    Private Sub Alerts(form As Property_Student_OnLine)
+        Click_On(form.Controls.Find(alert, True)(0))
+        Say("ALERT " & form.Details_Label.Text & " " & alert)
+        Press(form.Btn_Close)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel
+    End Sub
+
+    Private family As String()
+
+    ''' <summary>Add a Family, once for each input line (surname|adult|child|family email), typed in its pre fill; then the Editor's Save and Close.</summary>
+    Public Sub Families(lines As String())
+        For Each line In lines
+            family = line.Split("|"c)
+            Main_Menu_Activate_Program(1)
+            Pump(20)
+            Dim editor = Opened(Of Editor)()
+            editor.Tool_Save.PerformClick() ' the line under the toolbar overlaps its buttons' lowest pixel here
+            Pump(5)
+            editor.Tool_Close.PerformClick()
+            Pump(10)
+        Next
+    End Sub
+
+    ''' <summary>The pre fill: the surname, the two names (the second answered No to "as an Adult") and the family email, then Add.</summary>
+    Private Sub Pre_Fill(form As Editor_Pre_fill)
+        Type_In(form.Surname, family(0))
+        For Each name In {family(1), family(2)}
+            Type_In(form.Enter_Name, name) : Venue_Steps.Key(form.Enter_Name, Keys.Enter)
+            Pump(3)
+        Next
+        Type_In(form.Family_email, family(3))
+        Press(form.btn_prefill) ' its lowest pixels are cut off by the window's edge here; a user clicks the rest
+    End Sub
+
+    ''' <summary>
+    ''' Bulk Pickup Email: prints the recipients and those without an address for all classes, then for the first class
+    ''' (All Classes unticked); Tag All, the subject (input line 1) and text (line 2) typed, Create only; prints the queued mail.
+    ''' </summary>
+    Private Sub Bulk(form As Bulk_Pickup_Email)
+        For Each all In {True, False}
+            If Not all Then Click_On(form.All_Class) : Pump(2)
+            Say("RECIPIENTS " & form.All_Class.Checked & " " & Rows(form.Send_Email_Grid, 1, 2, 3) & " MISSING " & String.Join("|", form.Pickups_Missing.Items.Cast(Of Object)))
+        Next
+        Click_On(form.btn_tag)
+        Type_In(form.Subject, Input(0))
+        Type_In(form.Email_Text, Input(1))
+        Click_On(form.ToolStripDropDownButton1, form.Create_only)
+        Pump(5)
+        Email_Steps.Say_Queued()
+        Click_On(form.ToolStripButton_Close)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel
     End Sub
 
     Private pins As Integer
@@ -93,7 +156,7 @@ Module Class_Steps
     ''' <summary>Ticks the students listed for the pickup person and commits them (in pickup mode first with none ticked, which the code refuses), until the PIN window is closed.</summary>
     Private Sub Pickup(form As B_Sign_Control)
         Do While form.Students.Rows.Count > 0 AndAlso Not form.IsDisposed
-            Say("PICKUP " & form.Label_Mode.Text & " " & Rows(form.Students, 1))
+            Say("PICKUP " & form.Label_Mode.Text & " " & Rows(form.Students, 1, 2))
             If form.Pickup_Mode = 2 Then
                 form.Students.Rows(0).Cells(0).Value = False
                 Press(form.btn_Accept)
@@ -219,6 +282,13 @@ Module Class_Steps
         ElseIf TypeOf window Is Link_B_Student_Class_Pickup Then
             Dim link_window = CType(window, Link_B_Student_Class_Pickup)
             Later(window, Sub() Link(link_window), Function() link_window.Student_DB.Items.Count > 0)
+        ElseIf TypeOf window Is Editor_Pre_fill Then
+            Later(window, Sub() Pre_Fill(CType(window, Editor_Pre_fill)))
+        ElseIf TypeOf window Is Property_Student_OnLine Then
+            Later(window, Sub() Alerts(CType(window, Property_Student_OnLine)))
+        ElseIf TypeOf window Is Bulk_Pickup_Email Then
+            Dim bulk_window = CType(window, Bulk_Pickup_Email)
+            Later(window, Sub() Bulk(bulk_window), Function() bulk_window.Send_Email_Grid.Rows.Count > 0)
         ElseIf TypeOf window Is Sign_In_Out_Load_Settings Then
             Later(window, Sub() Load_Settings(CType(window, Sign_In_Out_Load_Settings)))
         ElseIf TypeOf window Is A_Sign_In Then
@@ -246,7 +316,7 @@ Module Class_Steps
             Later(window, Sub() Pickup_Records(window, CType(window, Manage_Pin_Records).Pickups, CType(window, Manage_Pin_Records).Btn_Close))
         ElseIf TypeOf window Is Manage_PickupID_Records Then
             Later(window, Sub() Pickup_Records(window, CType(window, Manage_PickupID_Records).Pickups, CType(window, Manage_PickupID_Records).Btn_Close))
-        ElseIf TypeOf window Is Pre_Flight_Pickups_1_Run OrElse TypeOf window Is Pre_Flight_Students_1_Run OrElse TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sign_In_Out_Load_Now Then
+        ElseIf TypeOf window Is Pre_Flight_Pickups_1_Run OrElse TypeOf window Is Pre_Flight_Students_1_Run OrElse TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sign_In_Out_Load_Now OrElse TypeOf window Is Pickup_Plus_Bulk_Email_Create Then
             ' it closes itself once the list is built
         Else
             Return False

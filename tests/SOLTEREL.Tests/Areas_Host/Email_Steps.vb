@@ -37,7 +37,7 @@ Module Email_Steps
     End Sub
 
     ''' <summary>Each queued email as 006 reads it.</summary>
-    Private Sub Say_Queued()
+    Public Sub Say_Queued()
         For Each file In IO.Directory.GetFiles(Email_To_Send_Path, "*.Qml").OrderBy(Function(f) f)
             Dim mail As New MailBee.Mime.MailMessage
             mail.LoadMessage(file)
