@@ -349,9 +349,10 @@ Public Class PreFlight_Find_CarePlus_Data
             Next
 
 
-            ' Closes the dialog once filtering ends; the result is left in Master_Table for the
-            ' caller.
-            Close() : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown
+            ' Ends the dialog once filtering ends; the result is left in Master_Table for the
+            ' caller. Its DialogResult ends it also before the window manager has activated it (Mono's
+            ' Close does nothing while its owner, a dialog too, is still the active window).
+            DialogResult = DialogResult.Cancel : BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' Mono fails a dialog disposed in Shown
 
         Catch ex As Exception
             Dim routine As String = ""

@@ -94,7 +94,10 @@ Module Safe_Steps
         Roster_Steps.Press(dialog.btn_Process)
     End Sub
 
-    ''' <summary>Report 902: the standard report named by a "standard:" line chosen in the dialog's tree and run on the people with Child Safe records; then the dialog closed.</summary>
+    ''' <summary>
+    ''' Report 902: the standard report named by a "standard:" line chosen in the dialog's tree and run on the people with
+    ''' Child Safe records; then the dialog's own Close pressed, as a user leaves it after the report, and whether it closed.
+    ''' </summary>
     Private Sub Standard(dialog As PreFlight_Standard_Report)
         Dim all As New List(Of TreeNode)
         Dim walk As Action(Of TreeNodeCollection) = Sub(nodes)
@@ -105,9 +108,24 @@ Module Safe_Steps
         walk(dialog.Report_tree.Nodes)
         dialog.Report_tree.SelectedNode = all.First(Function(n) n.Text = standard_report)
         Say("STANDARD " & standard_report & " " & Selected_report_To_run)
+        ' As on a busy machine: once the master table's progress dialog has ended, the window manager gives the setup dialog
+        ' its activation back before the program shows the next dialog.
+        Dim busy As New Timer With {.Interval = 50}
+        AddHandler busy.Tick, Sub()
+                                  Dim progress = Opened(Of Build_Master_Table_Progress)()
+                                  If progress Is Nothing Then Return
+                                  busy.Dispose()
+                                  AddHandler progress.HandleDestroyed, Sub() Threading.Thread.Sleep(500)
+                              End Sub
+        busy.Start()
         Roster_Steps.Press(dialog.btn_Process)
-        Roster_Steps.Press(dialog.btn_Cancel)
-        If Not dialog.IsDisposed Then dialog.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
+        Press_Own_Button(dialog) ' its Close, once the window manager has activated it, as a user clicks it
+        For wait As Integer = 1 To 60
+            If Not dialog.Visible Then Exit For
+            Pump(1)
+        Next
+        Say("SETUP " & If(dialog.Visible, "STILL OPEN", "CLOSED"))
+        If dialog.Visible Then dialog.DialogResult = DialogResult.Cancel ' the run ends
     End Sub
 
     Public standard_report As String
