@@ -595,6 +595,10 @@ bypass_S_M_S_save:
             Dim value() As Integer = New Integer() {0, 1}
             Create_List(tabs, value, Item_list)
             Prepare_Tab(TabControl, 0)
+            ' Where Mono lays the form out to its larger fonts, the toolbar grows taller and its items keep their widths:
+            ' the Load/Compose list keeps to its place in the toolbar (ToolStripLabel1), off Send, and the pages start below.
+            Item_list.Width = ToolStrip1.Left + ToolStripLabel1.Bounds.Right - Item_list.Left
+            If TabControl.Top < ToolStrip1.Bottom Then TabControl.SetBounds(0, ToolStrip1.Bottom, 0, TabControl.Bottom - ToolStrip1.Bottom, BoundsSpecified.Y Or BoundsSpecified.Height)
             Change_To_Arial_10_Font(Sms_List)
             Sms_List.Columns.Clear()
             Sms_List.Columns.Add("send1", "Send")

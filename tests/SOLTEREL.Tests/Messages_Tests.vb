@@ -41,6 +41,7 @@ Public Class Messages_Tests
                     gateway.Kill()
                 End Try
                 Assert.Contains("12.50 texts 125", output) ' 12.50 credit at 10 cents a text
+                Assert.DoesNotContain("UNUSABLE", output) ' Send, beside the Load/Compose list
                 Assert.Contains("MESSAGE You need to enter a return mobile number", output)
                 Assert.Contains("QUEUED StTest|Smith|John||Hello John, choir at 7pm|0411111111", output)
                 Assert.Contains("QUEUED StTest|Jones|Bob||Hello Bob, choir at 7pm|0422222222", output)

@@ -60,9 +60,9 @@ Module Messages_Steps
         form.Item_list.SelectedIndex = 1 ' the Compose SMS page
         form.Sms_Text.Text = job(2)
         form.Return_Id.Text = ""
-        Press(form, "Create_only_Click")
+        Click_On(form.ToolStripDropDownButton1, form.Create_only) ' Send, Send & Hold in SMS Queue
         form.Return_Id.Text = job(3)
-        Press(form, "Create_only_Click")
+        Click_On(form.ToolStripDropDownButton1, form.Create_only)
         For Each file In IO.Directory.GetFiles(Sms_To_Send_Path, "*.Qsm").OrderBy(Function(f) f)
             Say("QUEUED " & String.Join("|", IO.File.ReadAllLines(file).Take(6)))
         Next
