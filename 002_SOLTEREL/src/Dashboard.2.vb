@@ -129,6 +129,8 @@ Partial Public Class Dashboard
             ' Where the form was laid out larger (Mono scales it to its fonts), the unanchored tab
             ' control moved left by half the change, over the menu column: it goes back beside it.
             Program_Selection.Left = Panel1.Right
+            ' It ends at the window's bottom: laid out so, it reached past it, the lower part of each page out of reach.
+            Program_Selection.Height = ClientSize.Height - Program_Selection.Top
             ' The tab headers are shrunk to 1 pixel high. The pages are meant to be chosen from
             ' the menu rather than from the tab strip.
             Program_Selection.ItemSize = New System.Drawing.Size(0, 1)

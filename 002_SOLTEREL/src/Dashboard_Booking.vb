@@ -556,6 +556,10 @@ jump_to:
         ' The end date is set six days ahead, which covers seven days when the start picker holds
         ' today.
         Booking_Date_to.Value = Now.AddDays(6)
+        ' Where Mono lays the page out wider to its fonts than the Dashboard's width leaves it, the room and booking type
+        ' lists (double-clicked for their bookings and their Email) move left as far as they stood past the page.
+        Dim past As Integer = Booking_Type_Grid.Right + Booking_Grid.Left - TabPage11.ClientSize.Width
+        If past > 0 Then Room_Grid.Left -= past : Booking_Type_Grid.Left -= past
 
     End Sub
     Private Sub PictureBox12_Click(sender As Object, e As EventArgs)

@@ -53,4 +53,17 @@ Public Class Dashboard_Tests
             Assert.Contains("Weekly Attendance Analysis 12/06/2026 to 12/13/2026 (Average Analysis) Column: Adults=30", output) ' switched to
         End Using
     End Sub
+
+    ''' <summary>The venue email (C_Flexible_Email_Control) reached from the Dashboard's Venue page through its bookings window, as a user reaches it.</summary>
+    <Fact>
+    Public Sub Dashboard_venue_bookings_open_their_email()
+        Using run As New Areas_Run({"Smith", "John"})
+            Venue_Tests.Two_Bookings(run)
+            run.Execute("UPDATE [tbl_venue_booking_details] SET [Contact_Email] = ?", "john@church.test")
+            Dim output As String = run.Run(41, "venue email")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output) ' the Venue page's button, the bookings, their Email and Close
+            Assert.Contains("VENUE EMAIL Smith John john@church.test", output) ' the bookings' contact in the venue email
+        End Using
+    End Sub
 End Class

@@ -87,7 +87,7 @@ Public Class Venue_Tests
     End Sub
 
     ''' <summary>Main Hall with rooms Hall A and Hall B, booked for a Wedding on 10 March 2027 and a Choir on 17 March.</summary>
-    Private Shared Sub Two_Bookings(run As Areas_Run)
+    Friend Shared Sub Two_Bookings(run As Areas_Run)
         run.Execute("INSERT INTO [tbl_venue_project_setup] ([Venue_project_id], [Venue_project_Name]) VALUES (1, 'Main Hall')")
         run.Execute("INSERT INTO [tbl_venue_room_setup] ([Room_Id], [Venue_Project_Id], [Room_Name]) VALUES (1, 1, 'Hall A')")
         run.Execute("INSERT INTO [tbl_venue_room_setup] ([Room_Id], [Venue_Project_Id], [Room_Name]) VALUES (2, 1, 'Hall B')")

@@ -58,6 +58,22 @@ Module Dashboard_Steps
         Pump(5)
     End Sub
 
+    ''' <summary>
+    ''' The venue email: the Dashboard's Venue page opened by its button, its All Fixed Bookings double-clicked; in the bookings
+    ''' window (Dashboard_Venue_Global) its Email button pressed, then its Close. Only controls a user can reach are worked (Use_Steps).
+    ''' </summary>
+    Public Sub Venue_Email()
+        Dim board = Opened(Of Dashboard)()
+        Click_On(board.Menu12)
+        Pump(5)
+        Dim types = CType(board.Controls.Find("Booking_Type_Grid", True)(0), DataGridView)
+        Say("VENUE " & String.Join("|", types.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value)))
+        If Unusable(types) IsNot Nothing Then Say("UNUSABLE Booking_Type_Grid " & Unusable(types)) : Return
+        types.CurrentCell = types.Rows(0).Cells(0)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(types, {EventArgs.Empty})
+        Pump(5)
+    End Sub
+
     Private Sub Say_Chart(name As String, chart As Chart)
         For Each s As Series In chart.Series
             Say("CHART " & name & " " & String.Join(",", chart.Titles.Cast(Of Title).Select(Function(t) t.Text)) & " " & s.ChartType.ToString() & ": " &
@@ -68,6 +84,26 @@ Module Dashboard_Steps
     ''' <summary>Answers the Dashboard's analysis windows (they close themselves), its gauges and its chart.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        If job.ElementAtOrDefault(1) = "venue email" Then
+            Dim mail = TryCast(window, C_Flexible_Email_Control)
+            If mail IsNot Nothing Then
+                When_Active(mail, Sub()
+                                      Dim list = CType(mail.Controls.Find("Email_List", True)(0), DataGridView)
+                                      Say("VENUE EMAIL " & String.Join("|", list.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value & " " & r.Cells(3).Value)))
+                                      Click_On(mail.ToolStripButton_Close)
+                                  End Sub)
+                Return True
+            End If
+            Dim bookings = TryCast(window, Dashboard_Venue_Global)
+            If bookings Is Nothing Then Return False
+            When_Active(bookings, Sub()
+                                      Say("BOOKINGS " & bookings.All_Booking_Grid.Rows.Count)
+                                      Click_On(bookings.btn_group_email)
+                                      Pump(5)
+                                      Click_On(bookings.btn_button)
+                                  End Sub)
+            Return True
+        End If
         If Not {"charts", "group charts", "weekly chart"}.Contains(job.ElementAtOrDefault(1)) Then Return False
         If TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Dashboard_Analysing_Records Then Return True
         Dim gauges = TryCast(window, Dashboard_Gauge_Church)
