@@ -53,5 +53,5 @@ for p in 001_SOLTERELConversion/src 006_SOLTERELEmailQueue/src SmsQueue; do cp "
 export MONO_PATH="$PWD"
 # A user's culture (money in $, dates as 12/15/2026), a window manager (build/desktop.sh) on the Xvfb display.
 export LANG=en_US.UTF-8 MONO_IOMAP=all
-# The display stays while a program 002 started (the conversion, the queues) still runs, as a desktop does after 002 ends.
-"$root/build/desktop.sh" sh -c 'mono SOLTEREL.exe; while pgrep -s 0 -f "SOLTEREL_[A-Za-z_]*[.]exe" >/dev/null; do sleep 1; done'
+# The display stays while a program 002 started (its own restart, the conversion, the queues) still runs, as a desktop does after 002 ends.
+"$root/build/desktop.sh" sh -c 'mono SOLTEREL.exe; while pgrep -s 0 -f "[/\\]SOLTEREL[A-Za-z_]*[.]exe" >/dev/null; do sleep 1; done'
