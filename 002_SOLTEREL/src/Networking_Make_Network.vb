@@ -310,16 +310,15 @@ Public Class Networking_Make_Network
         While wait_value >= timer()
             Application.DoEvents()
         End While
-        ' Closing the form disposes it (FormClosing). The DoEvents after it lets pending window messages finish
-        ' before the handler returns.
+        ' Closing the form disposes it once the dialog ends (FormClosing): no DoEvents may follow here, which would
+        ' dispose it before ShowDialog has seen it close (Mono's ShowDialog then waits on for ever).
         MyBase.Close()
-        Application.DoEvents()
     End Sub
     ''' <summary>
     ''' Closing the form by any other route also disposes it.
     ''' </summary>
     Private Sub Networking_Make_Network_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        MyBase.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 
     Public Sub New()
