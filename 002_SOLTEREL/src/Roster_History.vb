@@ -61,7 +61,7 @@ Public Class Roster_History
                 View_Help_ID = ViewSV("email_history_id", SV_ss)
                 ' A record is listed only if its archive file still exists, so a history row
                 ' without a file never appears.
-                If File.Exists(Roster_History_Path + View_Help_ID & ".ehs") Then
+                If File.Exists(Roster_History_Path & View_Help_ID & ".ehs") Then
                     View_Date_Time = Date_short_AND_Time(ViewSV("Record", SV_ss))
                     Call ListBuild(Me.Email_S, View_Date_Time, View_Help_ID)
                 End If
@@ -71,7 +71,7 @@ Public Class Roster_History
 
             For SV_ss = 0 To MaxRowSV
                 View_Help_ID = ViewSV("print_history_id", SV_ss)
-                If File.Exists(Roster_History_Path + View_Help_ID & ".phs") Then
+                If File.Exists(Roster_History_Path & View_Help_ID & ".phs") Then
                     View_Date_Time = Date_short_AND_Time(ViewSV("Record", SV_ss))
                     Call ListBuild(Me.Printer_S, View_Date_Time, View_Help_ID)
                 End If
@@ -100,7 +100,7 @@ Public Class Roster_History
 
                     ' Flag is an Integer, so False is stored as 0 and True as -1.
                     If Flag = 0 Then
-                        File.Delete(Roster_History_Path + Help_Help_ID & ".phs")
+                        File.Delete(Roster_History_Path & Help_Help_ID & ".phs")
                     End If
                 Catch ex As Exception
 
@@ -125,7 +125,7 @@ Public Class Roster_History
                     Next
 
                     If Flag = 0 Then
-                        File.Delete(Roster_History_Path + Help_Help_ID & ".ehs")
+                        File.Delete(Roster_History_Path & Help_Help_ID & ".ehs")
                     End If
                 Catch ex As Exception
 
@@ -177,7 +177,7 @@ Public Class Roster_History
 
             Help_Help_ID = ListItemD(Me.Printer_S, -1)
 
-            directory1 = Roster_History_Path + Help_Help_ID & ".phs"
+            directory1 = Roster_History_Path & Help_Help_ID & ".phs"
 
             ' File.Copy will not overwrite, so any earlier temp copy must be deleted first. The
             ' viewer then loads the copy rather than the archive.
@@ -220,7 +220,7 @@ Public Class Roster_History
 
             Help_Help_ID = ListItemD(Me.Email_S, -1)
 
-            Directory1 = Roster_History_Path + Help_Help_ID & ".ehs"
+            Directory1 = Roster_History_Path & Help_Help_ID & ".ehs"
 
             If File.Exists(Roster_History_Path + "Rs_temp.rdf") Then File.Delete(Roster_History_Path + "Rs_temp.rdf")
 
@@ -285,12 +285,12 @@ Public Class Roster_History
             End If
 
             If F = 1 Then
-                If File.Exists(Roster_History_Path + Remove_id & ".ehs") Then File.Delete(Roster_History_Path + Remove_id & ".ehs")
+                If File.Exists(Roster_History_Path & Remove_id & ".ehs") Then File.Delete(Roster_History_Path & Remove_id & ".ehs")
                 ' SelectedIndex still points at the removed record, because nothing has changed
                 ' the selection since Remove_id was read.
                 Me.Email_S.Items.RemoveAt(Me.Email_S.SelectedIndex)
             Else
-                If File.Exists(Roster_History_Path + Remove_id & ".phs") Then File.Delete(Roster_History_Path + Remove_id & ".phs")
+                If File.Exists(Roster_History_Path & Remove_id & ".phs") Then File.Delete(Roster_History_Path & Remove_id & ".phs")
                 Me.Printer_S.Items.RemoveAt(Me.Printer_S.SelectedIndex)
             End If
 
