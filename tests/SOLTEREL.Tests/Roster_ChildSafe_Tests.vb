@@ -98,7 +98,7 @@ Public Class Roster_ChildSafe_Tests
     End Sub
 
     <Fact>
-    Public Sub Roster_emails_are_queued_for_the_rostered_people_with_no_other_roster_report_run_first()
+    Public Sub Roster_emails_are_queued_for_the_rostered_people_with_no_other_roster_report_run_first_and_Roster_History_lists_them()
         Using run = Roster_Run()
             run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 1)")
             run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (13, 2)")
@@ -114,6 +114,8 @@ Public Class Roster_ChildSafe_Tests
             Assert.Single(queued)
             Assert.Contains("To: John Smith <john@church.test>", queued(0))
             Assert.Contains("Subject: Your roster", queued(0))
+            Assert.Matches("HISTORY \d+/\d+/\d{4} [^|/]+ / PRINTED \r?\n", output) ' the sent roster, by its date and time (before: ERROR, string to Double)
+            Assert.Contains("HISTORY SHOWS 1 page(s)", output)
         End Using
     End Sub
 

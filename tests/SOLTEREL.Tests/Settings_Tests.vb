@@ -66,6 +66,23 @@ Public Class Settings_Tests
     End Sub
 
     <Fact>
+    Public Sub Network_Configuration_creates_a_new_network_folder_and_restarts_in_network_mode()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim shared_folder As String = run.Root & "server"
+            Directory.CreateDirectory(shared_folder)
+            Dim output As String = run.Run(37, "network folder", shared_folder)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("FOLDER server", output)
+            Assert.Contains("MESSAGE Please confirm that you wish to create a new Pastoral Care network folder", output)
+            Assert.Contains("MESSAGE Success - This edition of Pastoral Care now has its data files setup on your network.", output) ' before: ShowDialog never ended
+            Assert.Equal(shared_folder & "\PC_14", IO.File.ReadAllText(run.Data & "Local_settings/Network.dat")) ' what the restart reads
+            Assert.True(IO.File.Exists(shared_folder & "/PC_14/Global/" & Global_DB))
+            Assert.True(IO.File.Exists(shared_folder & "/PC_14/Church1/" & Family_DB))
+            Assert.DoesNotContain("DONE", output) ' the program restarted
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Network_Locked_Files_outside_network_mode_says_so_and_closes()
         Using run As New Areas_Run({"Smith", "John"})
             Dim output As String = run.Run(38, "locks")

@@ -41,11 +41,21 @@ Module Roster_Steps
     ''' <summary>
     ''' Email - Create & Send Roster (no report run before it): the first event and its first duty ticked, every date taken, the
     ''' subject and text of the input's two lines given and Create Emails pressed; the roster options are taken as they stand.
-    ''' Prints who is listed to receive it.
+    ''' Prints who is listed to receive it. Then the toolbar's History opens Roster History (Roster_History_Answer).
     ''' </summary>
     Public Sub Email_Roster(text As String())
         mail = text
         Press(Opened(Of Rosters)().EmailPersonalRosterToolStripMenuItem)
+        Press(Opened(Of Rosters)().ToolStripButton_history)
+    End Sub
+
+    ''' <summary>Roster History: prints the emailed and printed rosters it lists, shows the first emailed one, then Close.</summary>
+    Private Sub History(window As Roster_History)
+        Say("HISTORY " & String.Join("|", window.Email_S.Items.Cast(Of Object)) & " / PRINTED " & String.Join("|", window.Printer_S.Items.Cast(Of Object)))
+        If window.Email_S.Items.Count > 0 Then window.Email_S.SelectedIndex = 0
+        Pump(3)
+        Say("HISTORY SHOWS " & If(window.Viewer1.Document Is Nothing, 0, window.Viewer1.Document.Pages.Count) & " page(s)")
+        window.Btn_Close.PerformClick()
     End Sub
 
     Private Sub Send_Roster(dialog As Email_Roster)
@@ -113,6 +123,7 @@ Module Roster_Steps
         If TypeOf window Is Roster_Auto_Build_Progress OrElse TypeOf window Is Email_Roster_Create Then Return True ' they work in their Shown event and end themselves
         If TypeOf window Is Roster_Auto_Build Then window.BeginInvoke(New MethodInvoker(Sub() Auto_Build(CType(window, Roster_Auto_Build)))) : Return True
         If TypeOf window Is Email_Roster Then window.BeginInvoke(New MethodInvoker(Sub() When_Loaded(Function() CType(window, Email_Roster).Project.Items.Count > 0, Sub() Send_Roster(CType(window, Email_Roster))))) : Return True
+        If TypeOf window Is Roster_History Then window.BeginInvoke(New MethodInvoker(Sub() History(CType(window, Roster_History)))) : Return True
         If TypeOf window Is Email_Roster_Options Then window.BeginInvoke(New MethodInvoker(Sub() Press(CType(window, Email_Roster_Options).btn_Process))) : Return True
         If TypeOf window Is Pre_Flight_Roster_Church OrElse TypeOf window Is Preflight_Expired_Events OrElse TypeOf window Is Pre_Flight_Event_Duty Then window.BeginInvoke(New MethodInvoker(Sub() Pre_Flight(window))) : Return True
         If TypeOf window Is Roster_Comment Then

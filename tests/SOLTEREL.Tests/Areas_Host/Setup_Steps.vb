@@ -20,6 +20,10 @@ Module Setup_Steps
             Case "vision" : If TypeOf window Is Vision_setup Then steps = Sub() Vision(CType(window, Vision_setup))
             Case "global" : If TypeOf window Is Global_setup Then steps = Sub() Global_Settings(CType(window, Global_setup))
             Case "network" : If TypeOf window Is Networking_Setup Then steps = Sub() Network(CType(window, Networking_Setup))
+            Case "network folder"
+                If TypeOf window Is Networking_Make_Network Then Return True ' it makes the folders in its Activated event and ends itself
+                If TypeOf window Is Networking_Setup Then steps = Sub() Network_Folder(CType(window, Networking_Setup))
+                If window.Text = "Browse For Folder" Then window.BeginInvoke(New MethodInvoker(Sub() Browse(window))) : Return True ' raises no Shown
             Case "toolbar"
                 If TypeOf window Is Q_Main_Menu_Registration Then steps = Sub() Registration(CType(window, Q_Main_Menu_Registration))
                 If TypeOf window Is About Then steps = Sub() About_Window(CType(window, About))
@@ -143,6 +147,35 @@ Module Setup_Steps
             window.wifi.Checked = True
         End If
         window.btn_close.PerformClick()
+    End Sub
+
+    ''' <summary>Network mode chosen, then Create a new Network Folder, each caution answered Yes (the folder browser: Browse).</summary>
+    Private Sub Network_Folder(window As Networking_Setup)
+        For wait As Integer = 1 To 30
+            If Form.ActiveForm Is window Then Exit For
+            Pump(1)
+        Next
+        Reply = "Yes"
+        window.opt_network.PerformClick()
+        window.opt_create.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' The folder browser: its tree opened as a user opens it, My Computer, the file system's root, then each folder of job
+    ''' line 3's path in turn, the last one selected, then OK.
+    ''' </summary>
+    Private Sub Browse(window As Form)
+        Dim tree = window.Controls.OfType(Of TreeView)().First()
+        Dim node = tree.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "My Computer")
+        node.Expand()
+        node = node.Nodes(0)
+        For Each folder In Job(2).Split("/"c).Where(Function(f) f <> "")
+            node.Expand()
+            node = node.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = folder)
+        Next
+        tree.SelectedNode = node
+        Say("FOLDER " & node.Text)
+        window.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
     End Sub
 
     ''' <summary>Reopens Network Configuration once, after printing the Wi-Fi setting and its file.</summary>
