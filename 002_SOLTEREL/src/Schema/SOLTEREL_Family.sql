@@ -4911,10 +4911,10 @@ CREATE VIEW [qry_locked_careplus] AS
 
 CREATE VIEW [qry_locked_family_files] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[primary_name] AS [primary_name],
-        t0.[surname] AS [surname],
+        t1.[Primary_Name] AS [primary_name],
+        t1.[Surname] AS [surname],
         t0.[surname_id] AS [surname_id]
-    FROM [tbl_locked_family_files] AS t0;
+    FROM ([tbl_locked_family_files] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[surname_id] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_locked_family_personal_id_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
