@@ -83,6 +83,26 @@ Public Class Settings_Tests
     End Sub
 
     <Fact>
+    Public Sub A_family_left_open_in_network_mode_is_listed_by_name_in_Network_Locked_Files_and_unlocked()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (1, 'Smith', 'John')")
+            Dim shared_folder As String = run.Root & "server"
+            Directory.CreateDirectory(shared_folder)
+            Assert.Contains("MESSAGE Success - This edition of Pastoral Care now has its data files setup on your network.", run.Run(37, "network folder", shared_folder))
+            Dim open As String = run.Run(0, "lock")
+            Assert.DoesNotContain("ERROR", open)
+            Assert.Contains("(Network Mode)", open) ' the family file open in network mode
+            Dim locks = Function() Job_Host_Run.Query(shared_folder & "/PC_14/Training/" & Family_DB, "SELECT [surname_id] FROM [tbl_locked_family_files]")
+            Assert.Single(locks())
+            Dim output As String = run.Run(38, "unlock")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("LOCKS Smith John  Family File", output) ' before: '   Family File', the lock's own empty name columns
+            Assert.Contains("MESSAGE Success - All chosen locks have been removed", output)
+            Assert.Empty(locks())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Network_Locked_Files_outside_network_mode_says_so_and_closes()
         Using run As New Areas_Run({"Smith", "John"})
             Dim output As String = run.Run(38, "locks")

@@ -30,6 +30,7 @@ Module Area_Steps
             Case "return" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()
             Case "vision" : Setup_Steps.Vision_Reopen()
             Case "network" : Setup_Steps.Network_Reopen()
+            Case "lock" : Setup_Steps.Lock_Family()
             Case "toolbar" : Setup_Steps.Toolbar()
             Case "global" : Say("CHURCHES " & String.Join("|", Church_Names) & " | " & Global.SOLTEREL.My.MyProject.Forms.MainMenu.Text) : Setup_Steps.Global_Reopen()
             Case "weekly" : Roll_Steps.Weekly(job.Skip(2).ToArray())

@@ -32,6 +32,7 @@ Module Setup_Steps
                 If TypeOf window Is Cloud_Setup Then steps = Sub() Cloud(CType(window, Cloud_Setup))
                 If TypeOf window Is Cloud_Message Then steps = AddressOf CType(window, Cloud_Message).Btn_Close.PerformClick ' Continue: Cloud mode wanted
             Case "locks" : If TypeOf window Is Network_locks Then steps = Sub() CType(window, Network_locks).btn_close.PerformClick()
+            Case "unlock" : If TypeOf window Is Network_locks Then steps = Sub() Unlock(CType(window, Network_locks))
         End Select
         If steps Is Nothing Then Return False
         window.BeginInvoke(New MethodInvoker(Sub() When_Shown(window, steps)))
@@ -176,6 +177,26 @@ Module Setup_Steps
         tree.SelectedNode = node
         Say("FOLDER " & node.Text)
         window.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' The address book's first family opened with its Open button, as a user opens it to edit; the run then ends with it
+    ''' open, as a program ended with a family open leaves it (in network mode, locked).
+    ''' </summary>
+    Public Sub Lock_Family()
+        Dim menu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        menu.Address_Book.SelectedIndex = 0
+        menu.btn_address_open.PerformClick()
+        Pump(10)
+        Say("OPEN " & String.Join("|", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.Text)))
+    End Sub
+
+    ''' <summary>Network Locked Files: prints the locks listed, ticks the first, Unlock, then Close.</summary>
+    Private Sub Unlock(window As Network_locks)
+        Say("LOCKS " & String.Join("|", window.Locks.Items.Cast(Of Object)))
+        window.Locks.SetItemChecked(0, True)
+        window.btn_unlock.PerformClick()
+        window.btn_close.PerformClick()
     End Sub
 
     ''' <summary>Reopens Network Configuration once, after printing the Wi-Fi setting and its file.</summary>
