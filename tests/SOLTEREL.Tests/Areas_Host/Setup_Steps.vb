@@ -20,6 +20,10 @@ Module Setup_Steps
             Case "vision" : If TypeOf window Is Vision_setup Then steps = Sub() Vision(CType(window, Vision_setup))
             Case "global" : If TypeOf window Is Global_setup Then steps = Sub() Global_Settings(CType(window, Global_setup))
             Case "network" : If TypeOf window Is Networking_Setup Then steps = Sub() Network(CType(window, Networking_Setup))
+            Case "network folder"
+                If TypeOf window Is Networking_Make_Network Then Return True ' it makes the folders in its Activated event and ends itself
+                If TypeOf window Is Networking_Setup Then steps = Sub() Network_Folder(CType(window, Networking_Setup))
+                If window.Text = "Browse For Folder" Then window.BeginInvoke(New MethodInvoker(Sub() Browse(window))) : Return True ' raises no Shown
             Case "toolbar"
                 If TypeOf window Is Q_Main_Menu_Registration Then steps = Sub() Registration(CType(window, Q_Main_Menu_Registration))
                 If TypeOf window Is About Then steps = Sub() About_Window(CType(window, About))
@@ -28,6 +32,7 @@ Module Setup_Steps
                 If TypeOf window Is Cloud_Setup Then steps = Sub() Cloud(CType(window, Cloud_Setup))
                 If TypeOf window Is Cloud_Message Then steps = AddressOf CType(window, Cloud_Message).Btn_Close.PerformClick ' Continue: Cloud mode wanted
             Case "locks" : If TypeOf window Is Network_locks Then steps = Sub() CType(window, Network_locks).btn_close.PerformClick()
+            Case "unlock" : If TypeOf window Is Network_locks Then steps = Sub() Unlock(CType(window, Network_locks))
         End Select
         If steps Is Nothing Then Return False
         window.BeginInvoke(New MethodInvoker(Sub() When_Shown(window, steps)))
@@ -144,6 +149,55 @@ Module Setup_Steps
             Reply = "No"
             window.wifi.Checked = True
         End If
+        window.btn_close.PerformClick()
+    End Sub
+
+    ''' <summary>Network mode chosen, then Create a new Network Folder, each caution answered Yes (the folder browser: Browse).</summary>
+    Private Sub Network_Folder(window As Networking_Setup)
+        For wait As Integer = 1 To 30
+            If Form.ActiveForm Is window Then Exit For
+            Pump(1)
+        Next
+        Reply = "Yes"
+        window.opt_network.PerformClick()
+        window.opt_create.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' The folder browser: its tree opened as a user opens it, My Computer, the file system's root, then each folder of job
+    ''' line 3's path in turn, the last one selected, then OK.
+    ''' </summary>
+    Private Sub Browse(window As Form)
+        Dim tree = window.Controls.OfType(Of TreeView)().First()
+        Dim node = tree.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "My Computer")
+        node.Expand()
+        node = node.Nodes(0)
+        For Each folder In Job(2).Split("/"c).Where(Function(f) f <> "")
+            node.Expand()
+            node = node.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = folder)
+        Next
+        tree.SelectedNode = node
+        Say("FOLDER " & node.Text)
+        window.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' The address book's first family opened with its Open button, as a user opens it to edit; the run then ends with it
+    ''' open, as a program ended with a family open leaves it (in network mode, locked).
+    ''' </summary>
+    Public Sub Lock_Family()
+        Dim menu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        menu.Address_Book.SelectedIndex = 0
+        menu.btn_address_open.PerformClick()
+        Pump(10)
+        Say("OPEN " & String.Join("|", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.Text)))
+    End Sub
+
+    ''' <summary>Network Locked Files: prints the locks listed, ticks the first, Unlock, then Close.</summary>
+    Private Sub Unlock(window As Network_locks)
+        Say("LOCKS " & String.Join("|", window.Locks.Items.Cast(Of Object)))
+        window.Locks.SetItemChecked(0, True)
+        window.btn_unlock.PerformClick()
         window.btn_close.PerformClick()
     End Sub
 
