@@ -141,7 +141,7 @@ Public Class Classroom_Tests
     ''' and Seniors, Mary (medical alert) in Juniors picked up by John, Tom (custody alert) in Seniors by Ann, John's PIN 5678.
     ''' </summary>
     Private Shared Sub Made_By_Hand(run As Areas_Run)
-        Dim output As String = run.Run(0, "family", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
+        Dim output As String = run.Run(0, "families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
         output &= run.Run(0, "classsetup", "Sunday School|Juniors,Seniors|1234")
         output &= run.Run(51, "link", "Mary|Juniors|John|Medical", "Tom|Seniors|Ann|Custody_Alert")
         output &= run.Run(51, "pins", "1234", "John|5678")

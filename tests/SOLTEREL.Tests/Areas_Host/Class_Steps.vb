@@ -282,7 +282,7 @@ Module Class_Steps
         ElseIf TypeOf window Is Link_B_Student_Class_Pickup Then
             Dim link_window = CType(window, Link_B_Student_Class_Pickup)
             Later(window, Sub() Link(link_window), Function() link_window.Student_DB.Items.Count > 0)
-        ElseIf TypeOf window Is Editor_Pre_fill Then
+        ElseIf TypeOf window Is Editor_Pre_fill AndAlso family IsNot Nothing Then ' its own families step's; Family_Steps types in the Editor
             Later(window, Sub() Pre_Fill(CType(window, Editor_Pre_fill)))
         ElseIf TypeOf window Is Property_Student_OnLine Then
             Later(window, Sub() Alerts(CType(window, Property_Student_OnLine)))
