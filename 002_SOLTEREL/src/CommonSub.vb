@@ -367,8 +367,7 @@ Module CommonSub
     If System.IO.File.Exists(remove_path) Then
       System.IO.File.Delete(remove_path)
     End If
-    pos = pass1
-    ' Restart.dat holds the value of pass1 and is written before Restart_PC is called.
+    ' Restart.dat holds pos, the database to come back on, and is written before Restart_PC is called.
     Dim objwrite As New System.IO.StreamWriter(remove_path)
     objwrite.Write(Trim(Str(pos)))
     objwrite.Close()
