@@ -8,11 +8,64 @@ Imports FilePath = System.IO.Path
 ''' </summary>
 Public Class Restart_Tests
 
+    ''' <summary>What a first start on a new data folder asks: the edition, the training-mode notice, no conversion, Getting Help, Getting Started.</summary>
+    Private Shared ReadOnly First_Start As String() = {"Evaluation Edition", "Enter Pastoral Care", "OK", "No", "Close", "No", "Close", "OK"}
+
     <Fact>
     Public Sub Load_a_New_Church_Database_restarts_002_on_the_start_s_display()
+        Dim root As String = Data_Folder()
+        Try
+            Run_002(root, Sub(screen)
+                              screen.Answer(First_Start)
+                              Dim first As Integer = screen.Program()
+                              screen.Click("Setup", 30, 20, 2) ' the list under the menu buttons: its first entry, Load a New Church Database
+                              screen.Click("Load") ' Church 1
+                              screen.Restarted(first)
+                              Assert.True(screen.Shows("Main Menu (Church 1)"), "the restarted 002 on the display") ' before: it died with 'Could not open display'
+                          End Sub)
+        Finally
+            Directory.Delete(root, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Restore_Data_restarts_002_on_the_restored_database()
+        Dim root As String = Data_Folder()
+        Try
+            Run_002(root, Sub(screen)
+                              screen.Answer(First_Start)
+                              screen.Click("Utilities")
+                              screen.Click("Utilities", 212, 19, 2) ' the list beside the menu buttons: Backup Data
+                              screen.Answer("Backup", "OK", "Close") ' to the Local Hard Drive, Success
+                              screen.Click("Utilities", 21, -117) ' Exit, on the toolbar above the menu buttons
+                          End Sub, 60000)
+            Run_002(root, Sub(screen)
+                              screen.Answer("Evaluation Edition", "Enter Pastoral Care", "OK", "Close", "OK") ' a later start: the edition, the training-mode notice, Getting Started
+                              Dim first As Integer = screen.Program()
+                              screen.Click("Utilities")
+                              screen.Click("Utilities", 212, 33, 2) ' Restore Data
+                              screen.Click("Restore") ' from the Local Hard Drive
+                              screen.Click("Available Backup's", 40, 13) ' the backup
+                              screen.Click("Available Backup's", 277, 140) ' Restore, over the Restore window's own
+                              screen.Answer("Yes", "OK") ' Success ... Pastoral Care is now going to restart
+                              screen.Restarted(first)
+                              Assert.True(screen.Shows("Main Menu (Training Mode)"), "the restarted 002 on the restored training database") ' before: Main Menu (Church 1)
+                          End Sub)
+        Finally
+            Directory.Delete(root, True)
+        End Try
+    End Sub
+
+    ''' <summary>A new data folder laid out by 002's start, whose registration details are saved (the start asks for none).</summary>
+    Private Shared Function Data_Folder() As String
         Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
         Areas_Run.Layout("002_SOLTEREL/start.sh", root)
         IO.File.WriteAllLines(root & "Pastoral_Care_14_Data/Local_settings/Update_contact.dat", {"Ann Office", "office@church.test", "St Test", "Uniting Church"})
+        Return root
+    End Function
+
+    ''' <summary>Runs 002's README start on the data folder, works its display, then ends it (once it has ended by itself, waiting up to wait ms).</summary>
+    Private Shared Sub Run_002(root As String, steps As Action(Of Desktop), Optional wait As Integer = 0)
         Dim project As String = AppDomain.CurrentDomain.BaseDirectory
         Do Until IO.File.Exists(FilePath.Combine(project, "002_SOLTEREL/start.sh"))
             project = FilePath.GetDirectoryName(project.TrimEnd("/"c))
@@ -21,23 +74,12 @@ Public Class Restart_Tests
         Dim screen As Desktop = Nothing
         Try
             screen = New Desktop(start.Id)
-            For Each button In {"Evaluation Edition", "Enter Pastoral Care", "OK", "No", "Close", "No", "Close", "OK"} ' the edition, the training-mode notice, no conversion, Getting Help, Getting Started
-                screen.Click(button)
-            Next
-            Dim first As Integer = screen.Program()
-            screen.Click("Setup", 30, 20, 2) ' the list under the menu buttons: its first entry, Load a New Church Database
-            screen.Click("Load") ' Church 1
-            For wait As Integer = 1 To 100
-                If screen.Program() <> first Then Exit For
-                Threading.Thread.Sleep(300)
-            Next
-            Assert.NotEqual(first, screen.Program()) ' the copy that Application.Restart started
-            Assert.True(screen.Shows("Main Menu (Church 1)"), "the restarted 002 on the display") ' before: it died with 'Could not open display'
+            steps(screen)
         Finally
             screen?.Close() ' before its display goes (Xlib ends a process whose display is lost)
+            start.WaitForExit(wait)
             Process.Start("bash", "-c 'kill -- -" & start.Id & "'").WaitForExit()
             start.WaitForExit(10000)
-            Directory.Delete(root, True)
         End Try
     End Sub
 
@@ -86,6 +128,22 @@ Public Class Restart_Tests
             Dim found = running.FirstOrDefault(Function(p) p.Length > 2 AndAlso p(1).EndsWith("mono") AndAlso p(2).EndsWith("SOLTEREL.exe")) ' not the start's sh -c line naming it
             Return If(found Is Nothing, 0, CInt(found(0)))
         End Function
+
+        ''' <summary>Waits for the copy of 002 that Application.Restart starts after the program first.</summary>
+        Public Sub Restarted(first As Integer)
+            For wait As Integer = 1 To 100
+                If Program() <> first Then Exit For
+                Threading.Thread.Sleep(300)
+            Next
+            Assert.NotEqual(first, Program())
+        End Sub
+
+        ''' <summary>Clicks each of the buttons in turn, once it is on the screen.</summary>
+        Public Sub Answer(ParamArray buttons As String())
+            For Each button In buttons
+                Click(button)
+            Next
+        End Sub
 
         ''' <summary>Whether a window of that text is on the screen.</summary>
         Public Function Shows(text As String) As Boolean
