@@ -64,6 +64,15 @@ Public Module Program
     ''' Once per run: a data folder with the program's setup files (email through the listener, SMS through the gateway
     ''' stand-in with a registered account holding 5.00 credit), then the main menu made as the program makes it.
     ''' </summary>
+    ''' <summary>004's start script, found above the test's folder.</summary>
+    Public Function Start_Script() As String
+        Dim project As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(project, "004_RalvoZo/start.sh"))
+            project = Path.GetDirectoryName(project.TrimEnd("/"c))
+        Loop
+        Return Path.Combine(project, "004_RalvoZo/start.sh")
+    End Function
+
     Public Sub Start()
         If Main_Menu IsNot Nothing Then Exit Sub
         AddHandler Application.ThreadException, Sub(s, e) Window_Errors.Add(e.Exception.Message)
@@ -71,11 +80,7 @@ Public Module Program
         Dim folder = Path.Combine(Data, "Pastoral_Care_14_Data", "Pastoral_Care_Communicator")
         Directory.CreateDirectory(folder)
         ' The data folder as the start script lays it out (its settings and update folders).
-        Dim project As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(project, "004_RalvoZo/start.sh"))
-            project = Path.GetDirectoryName(project.TrimEnd("/"c))
-        Loop
-        Process.Start("bash", Path.Combine(project, "004_RalvoZo/start.sh") & " --layout " & Data).WaitForExit()
+        Process.Start("bash", Start_Script() & " --layout " & Data).WaitForExit()
         File.WriteAllText("local_data_drive.dat", Data & "/")
         File.WriteAllLines(Path.Combine(Data, "Pastoral_Care_14_Data", "Local_settings", "Update_contact.dat"), {"Tester", "Test Church", "tester@example.org"})
         File.WriteAllLines(Path.Combine(folder, "Update.dat"), {"0", "14"})

@@ -12,12 +12,8 @@ Public Class Start_Tests
 
     <Fact>
     Public Sub The_start_s_gateway_ends_once_its_program_has_ended()
-        Dim project As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(project, "004_RalvoZo/start.sh"))
-            project = Path.GetDirectoryName(project.TrimEnd("/"c))
-        Loop
         Dim data = Path.Combine(Path.GetTempPath(), "ralvozo-start-" & Guid.NewGuid().ToString("N"))
-        Dim start = Process.Start(New ProcessStartInfo("setsid", "bash " & Path.Combine(project, "004_RalvoZo/start.sh") & " " & data) With {.UseShellExecute = False})
+        Dim start = Process.Start(New ProcessStartInfo("setsid", "bash " & Start_Script() & " " & data) With {.UseShellExecute = False})
         Try
             Assert.True(Pump_Until(Function() Running(start.Id, "^mono.RalvoZo[.]exe") > 0 AndAlso Running(start.Id, "^mono.*SmsGateway[.]exe") > 0, 60), "RalvoZo and its gateway run")
             Process.GetProcessById(Running(start.Id, "^mono.RalvoZo[.]exe")).Kill() ' the program ends

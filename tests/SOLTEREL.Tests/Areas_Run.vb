@@ -51,12 +51,17 @@ Public Class Areas_Run
 
     ''' <summary>Lays out a data folder as the start script (a path from the project's root) does with --layout.</summary>
     Public Shared Sub Layout(script As String, folder As String)
+        Process.Start("bash", Script_Path(script) & " --layout " & folder).WaitForExit()
+    End Sub
+
+    ''' <summary>The full path of a script given from the project's root, found above the test's folder.</summary>
+    Public Shared Function Script_Path(script As String) As String
         Dim project As String = AppDomain.CurrentDomain.BaseDirectory
         Do Until IO.File.Exists(FilePath.Combine(project, script))
             project = FilePath.GetDirectoryName(project.TrimEnd("/"c))
         Loop
-        Process.Start("bash", FilePath.Combine(project, script) & " --layout " & folder).WaitForExit()
-    End Sub
+        Return FilePath.Combine(project, script)
+    End Function
 
     ''' <summary>The training database, which the start opens.</summary>
     Public ReadOnly Property Family_File As String

@@ -66,11 +66,7 @@ Public Class Restart_Tests
 
     ''' <summary>Runs 002's README start on the data folder, works its display, then ends it (once it has ended by itself, waiting up to wait ms).</summary>
     Private Shared Sub Run_002(root As String, steps As Action(Of Desktop), Optional wait As Integer = 0)
-        Dim project As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until IO.File.Exists(FilePath.Combine(project, "002_SOLTEREL/start.sh"))
-            project = FilePath.GetDirectoryName(project.TrimEnd("/"c))
-        Loop
-        Dim start As Process = Process.Start(New ProcessStartInfo("setsid", "bash " & FilePath.Combine(project, "002_SOLTEREL/start.sh") & " " & root) With {.UseShellExecute = False})
+        Dim start As Process = Process.Start(New ProcessStartInfo("setsid", "bash " & Areas_Run.Script_Path("002_SOLTEREL/start.sh") & " " & root) With {.UseShellExecute = False})
         Dim screen As Desktop = Nothing
         Try
             screen = New Desktop(start.Id)
