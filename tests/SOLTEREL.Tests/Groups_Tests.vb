@@ -225,4 +225,19 @@ Public Class Groups_Tests
         window.Btn_History.PerformClick()
         Families_Tests.Pump(500)
     End Sub
+
+    <Fact>
+    Public Sub Each_legend_of_the_Groups_tab_lists_what_the_Editor_gave()
+        Using run As New Areas_Run()
+            run.Run(0, "legend setup", "Status|Member", "Ministry|Music", "Medical|Asthma", "Relationships|Sister", "Occupation|Teacher",
+                    "Individual Dates|Baptism", "Flexi Fields|Shirt Size", "Family Groups|Northside", "Family Dates|Anniversary")
+            Dim output As String = run.Run(1, "legend give", "Corbett|Clara|Colin|03/15/2020")
+            Assert.DoesNotContain("ERROR", output) ' issue 53: "Column 'Preferred_Name_hidden' does not belong to table QRY_1", "no such column: Decease"
+            For Each legend In {"Status Member: Corbett Clara (Total = 1)", "Active Ministry Music: Corbett Clara (Total = 1)", "Medical Asthma: Corbett Clara (Total = 1)",
+                                "Relationship Sister: Corbett Clara (Total = 1)", "Occupation Teacher: Corbett Clara (Total = 1)", "Individual Dates Baptism: Corbett Clara (Total = 1)",
+                                "Flexi Fields Shirt Size: Corbett Clara (Total = 1)", "Family Group Northside: Corbett Clara & Colin (Total = 1)", "Family Dates Anniversary: Corbett Clara & Colin (Total = 1)"}
+                Assert.Contains("LEGEND " & legend, output)
+            Next
+        End Using
+    End Sub
 End Class

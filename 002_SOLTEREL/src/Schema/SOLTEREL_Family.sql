@@ -4509,6 +4509,8 @@ CREATE VIEW [qry_legend_family] AS
         t0.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
         t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Primary_Name] AS [Primary_Name],
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
@@ -4525,6 +4527,8 @@ CREATE VIEW [qry_legend_family2] AS
         t0.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
         t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Primary_Name] AS [Primary_Name],
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
@@ -4533,11 +4537,19 @@ CREATE VIEW [qry_legend_family2] AS
 
 CREATE VIEW [qry_legend_family_date] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
+        t1.[Decease] AS [Decease],
         t0.[Family_date] AS [Family_date],
         t0.[family_date_ID] AS [family_date_ID],
         t0.[Family_Date_tagged] AS [Family_Date_tagged],
+        t1.[Name] AS [Name],
+        t1.[Person_ID] AS [Person_ID],
+        t1.[Position1] AS [Position1],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
-    FROM [tbl_family_date] AS t0;
+    FROM (([tbl_family_date] AS t0 INNER JOIN [tbl_people] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID])
+    ORDER BY t2.[Surname], t0.[Surname_ID], t1.[Position1];
 
 CREATE VIEW [qry_legend_flexi] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4547,6 +4559,8 @@ CREATE VIEW [qry_legend_flexi] AS
         t0.[Flexi_tagged] AS [Flexi_tagged],
         t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]
     FROM (([tbl_flexi] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
@@ -4571,6 +4585,8 @@ CREATE VIEW [qry_legend_individual_dates] AS
         t0.[In_Date_Tagged] AS [In_Date_Tagged],
         t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]
     FROM (([tbl_individual_date] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
@@ -4582,6 +4598,8 @@ CREATE VIEW [qry_legend_medical] AS
         t0.[Medical_Notes] AS [Medical_Notes],
         t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]
     FROM (([tbl_medical] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
@@ -4593,21 +4611,33 @@ CREATE VIEW [qry_legend_ministry] AS
         t0.[Ministry_Type] AS [Ministry_Type],
         t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]
     FROM (([tbl_ministry] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_legend_occupation] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Occupation_id] AS [Occupation_id]
-    FROM [tbl_occupation] AS t0;
+        t1.[Decease] AS [Decease],
+        t1.[Name] AS [Name],
+        t0.[Occupation_id] AS [Occupation_id],
+        t0.[Person_ID] AS [Person_ID],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Surname] AS [Surname],
+        t1.[Surname_ID] AS [Surname_ID]
+    FROM (([tbl_occupation] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_legend_relationship] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Decease] AS [Decease],
         t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Relationship_ID] AS [Relationship_ID],
+        t0.[Relationship_Key_id] AS [Relationship_Key_id],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]
     FROM (([tbl_relationship] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
@@ -4629,6 +4659,8 @@ CREATE VIEW [qry_legend_status] AS
         t1.[Decease] AS [Decease],
         t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Status_ID] AS [Status_ID],
         t2.[Surname] AS [Surname],
         t1.[Surname_ID] AS [Surname_ID]

@@ -95,6 +95,8 @@ Module Area_Steps
             Case "category filter" : Library_Steps.Category_Filter(job.Skip(2).ToArray())
             Case "directory open" : Custom_Open_Steps.Open()
             Case "family" : Family_Steps.Add(job(2))
+            Case "legend setup" : Legend_Steps.Setup(job.Skip(2).ToArray())
+            Case "legend give" : Legend_Steps.Give(job(2))
         End Select
     End Sub
 
@@ -126,6 +128,7 @@ Module Area_Steps
         If Ftp_Steps.Answer(window) Then Return True
         If Library_Report_Steps.Answer(window) Then Return True
         If Family_Steps.Answer(window) Then Return True
+        If Legend_Steps.Answer(window) Then Return True
         Return False
     End Function
 

@@ -1,0 +1,106 @@
+Imports SOLTEREL
+
+''' <summary>Issue 53 (3, 4): entries made in Setup > Family File, given to a family in the Editor, then each legend of the main menu's Groups tab.</summary>
+Module Legend_Steps
+    Private entries As String()
+
+    ''' <summary>Setup > Family File: each input line (section|entry) typed into its section's box, with Enter; then Close.</summary>
+    Public Sub Setup(lines As String())
+        entries = lines
+        Main_Menu_Activate_Program(27)
+    End Sub
+
+    Public Function Answer(window As Form) As Boolean
+        Dim setup = TryCast(window, Family_Setup)
+        If setup Is Nothing OrElse entries Is Nothing Then Return False
+        Dim lines = entries
+        entries = Nothing
+        setup.BeginInvoke(New MethodInvoker(
+            Sub()
+                Dim boxes As New Dictionary(Of String, TextBox) From {{"Status", setup.Status_in}, {"Ministry", setup.Ministry_in}, {"Medical", setup.Medical_in},
+                    {"Relationships", setup.Relationship_In}, {"Occupation", setup.Occupation_in}, {"Individual Dates", setup.Date_in},
+                    {"Flexi Fields", setup.flexi_in}, {"Family Groups", setup.fm_group_in}, {"Family Dates", setup.fm_date_in}}
+                For Each line In lines
+                    Dim f = line.Split("|"c)
+                    Choose(setup.Item_list, setup.Item_list.FindStringExact(f(0)))
+                    Type_In(boxes(f(0)), f(1)) : Venue_Steps.Key(boxes(f(0)), Keys.Enter)
+                Next
+                Click_On(setup.Btn_Close)
+            End Sub))
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Add a Family (surname|first adult|second name|date): the names typed, then the first one given the first entry of each
+    ''' list in its Data Areas (a status, an active ministry, a medical group, a relationship, an occupation, the individual date
+    ''' with its date typed, a flexi field) and the family its family group and family date; Save and Close. Prints the
+    ''' individual dates and flexi fields saved (person:id); then each legend of the Groups tab with its members.
+    ''' </summary>
+    Public Sub Give(line As String)
+        Dim f = line.Split("|"c)
+        Dim editor = Opened(Of Editor)()
+        Do While Application.OpenForms.OfType(Of Editor_Pre_fill).Any(Function(p) p.Visible)
+            Pump(2)
+        Loop
+        Type_In(editor.Surname, f(0))
+        For Each name In {f(1), f(2)}
+            Type_In(editor.Enter_Name, name) : Venue_Steps.Key(editor.Enter_Name, Keys.Enter) : Pump(3)
+        Next
+        Choose(editor.Adult_list, 0)
+        Area(editor, "Personal Details") : Choose(editor.Occupation, 1)
+        Area(editor, "Status") : Add(editor.Available_Status, editor.btn_Status_add)
+        Area(editor, "Ministry") : Add(editor.Available_Ministry, editor.btn_ministry_add)
+        Area(editor, "Medical") : Add(editor.Available_Medical, editor.Btn_medical_add)
+        Area(editor, "Relationship") : Add(editor.Available_Relationship, editor.Btn_Relationship_add)
+        Area(editor, "Individual Dates") : Add(editor.Available_in_date_list, editor.Btn_in_date_add) : Type_Cell(editor, "In_date_list", f(3))
+        Area(editor, "Flexi Fields") : Add(editor.Available_Flexi_list, editor.Btn_flexi_add)
+        Area(editor, "Family Group") : Add(editor.Available_Family_group, editor.btn_family_group_add)
+        Area(editor, "Family Date") : Add(editor.Available_family_date_list, editor.Btn_family_date_add) : Type_Cell(editor, "Family_date_list", f(3))
+        editor.Tool_Save.PerformClick() : Pump(5) ' the toolbar's buttons, which the line under the toolbar touches
+        editor.Tool_Close.PerformClick() : Pump(10)
+        Dim menu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        For Each saved In {({"individual_date", "in_date_id"}), ({"flexi", "flexi_id"})}
+            OpenSV("SELECT * FROM [tbl_" & saved(0) & "] ORDER BY [" & saved(1) & "];")
+            Say("SAVED " & saved(0) & " " & String.Join("|", Enumerable.Range(0, MaxRowSV + 1).Select(Function(i) ViewSV("Person_ID", i) & ":" & ViewSV(saved(1), i))))
+        Next
+        Click_On(menu.TabControl1, menu.TabPage6)
+        For choice As Integer = 0 To menu.Group_Choice.Items.Count - 1
+            Choose(menu.Group_Choice, choice)
+            For group As Integer = 0 To menu.Group_List.Items.Count - 1
+                Choose(menu.Group_List, group)
+                Say("LEGEND " & menu.Group_Choice.Text & " " & menu.Group_List.Text & ": " & String.Join("|", menu.Group_people.Items.Cast(Of Object)) & " (" & menu.Group_Total.Text & ")")
+            Next
+        Next
+    End Sub
+
+    ''' <summary>The area's line clicked in the Editor's Data Areas.</summary>
+    Private Sub Area(editor As Editor, name As String)
+        Dim areas = CType(editor.Controls.Find("Grid_Master_Menu", True)(0), DataGridView)
+        Dim row = areas.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = name)
+        Dim why = Unusable(areas, areas.GetRowDisplayRectangle(row.Index, False))
+        If why Is Nothing Then areas.CurrentCell = row.Cells(1) Else Say("UNUSABLE " & name & " " & why)
+        Pump(2)
+    End Sub
+
+    ''' <summary>The list's first entry clicked (the list takes the focus), then its Add button.</summary>
+    Private Sub Add(list As ListBox, add_button As Button)
+        If Unusable(list) Is Nothing Then list.Focus()
+        Choose(list, 0)
+        Click_On(add_button)
+        Pump(2)
+    End Sub
+
+    ''' <summary>The value typed into the last row's third cell, then the row's first cell clicked.</summary>
+    Private Sub Type_Cell(editor As Editor, name As String, text As String)
+        Dim grid = CType(editor.Controls.Find(name, True)(0), DataGridView)
+        Dim last = grid.Rows.Count - 1
+        Dim why = Unusable(grid, grid.GetCellDisplayRectangle(2, last, False))
+        If why IsNot Nothing Then Say("UNUSABLE " & grid.Name & " " & why) : Return
+        grid.Focus()
+        grid.CurrentCell = grid.Rows(last).Cells(2)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        grid.CurrentCell = grid.Rows(last).Cells(0)
+        Pump(2)
+    End Sub
+End Module
