@@ -11,8 +11,8 @@ Partial Public Class Editor
     Friend WithEvents B_Potential As New System.Windows.Forms.ListBox
     Friend WithEvents B_Medical As New System.Windows.Forms.ListBox
     Friend WithEvents B_Relationship As New System.Windows.Forms.ListBox
-    Friend WithEvents B_In_Date As New System.Windows.Forms.DataGridView
-    Friend WithEvents B_Flexi As New System.Windows.Forms.DataGridView
+    Friend WithEvents B_In_Date As New System.Windows.Forms.DataGridView With {.AllowUserToAddRows = False}
+    Friend WithEvents B_Flexi As New System.Windows.Forms.DataGridView With {.AllowUserToAddRows = False}
     Friend WithEvents B_Sms As New System.Windows.Forms.ListBox
     Friend WithEvents B_email As New System.Windows.Forms.ListBox
     Friend WithEvents Temp_Name As New System.Windows.Forms.TextBox

@@ -227,12 +227,14 @@ Public Class Groups_Tests
     End Sub
 
     <Fact>
-    Public Sub Each_legend_of_the_Groups_tab_lists_what_the_Editor_gave()
+    Public Sub Each_legend_of_the_Groups_tab_lists_what_the_Editor_gave_and_a_date_or_flexi_field_is_saved_once()
         Using run As New Areas_Run()
             run.Run(0, "legend setup", "Status|Member", "Ministry|Music", "Medical|Asthma", "Relationships|Sister", "Occupation|Teacher",
                     "Individual Dates|Baptism", "Flexi Fields|Shirt Size", "Family Groups|Northside", "Family Dates|Anniversary")
             Dim output As String = run.Run(1, "legend give", "Corbett|Clara|Colin|03/15/2020")
             Assert.DoesNotContain("ERROR", output) ' issue 53: "Column 'Preferred_Name_hidden' does not belong to table QRY_1", "no such column: Decease"
+            Assert.Contains("SAVED individual_date 1:1" & vbLf, output) ' issue 53: a second row with no date id beside it ("1:|1:1")
+            Assert.Contains("SAVED flexi 1:1" & vbLf, output)
             For Each legend In {"Status Member: Corbett Clara (Total = 1)", "Active Ministry Music: Corbett Clara (Total = 1)", "Medical Asthma: Corbett Clara (Total = 1)",
                                 "Relationship Sister: Corbett Clara (Total = 1)", "Occupation Teacher: Corbett Clara (Total = 1)", "Individual Dates Baptism: Corbett Clara (Total = 1)",
                                 "Flexi Fields Shirt Size: Corbett Clara (Total = 1)", "Family Group Northside: Corbett Clara & Colin (Total = 1)", "Family Dates Anniversary: Corbett Clara & Colin (Total = 1)"}
