@@ -79,8 +79,8 @@ Public Class Asset_Tests2
         Using run = With_Assets("1|Projector|200|John Smith|", "2|Lectern|50|Ann Brown|", "3|Speaker|80||")
             run.Execute("INSERT INTO [tbl_asset_category_setup] ([Category_id], [Category]) VALUES (1, 'Audio'), (2, 'Furniture')")
             run.Execute("INSERT INTO [tbl_asset_compliance] ([asset_id], [Category_id]) VALUES (1, 1), (2, 2), (3, 1)") ' as Asset_Add saves the category
-            run.Execute("UPDATE [tbl_asset] SET [compliance] = '2099-06-01' WHERE [Asset_Id] = 2")
-            run.Execute("UPDATE [tbl_asset] SET [compliance] = '2026-01-05' WHERE [Asset_Id] = 1")
+            run.Execute("UPDATE [tbl_asset_compliance] SET [Compliance] = '2099-06-01' WHERE [asset_id] = 2")
+            run.Execute("UPDATE [tbl_asset_compliance] SET [Compliance] = '2026-01-05' WHERE [asset_id] = 1")
             Dim output = run.Run(49, "asset reports", "R1402|||Used By,Value", "R1414||||days_Alert=30", "R1411||", "R1415||", "R1416||")
             Ran(output)
             Dim pages = output.Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("PAGE ")).ToArray()
@@ -94,6 +94,22 @@ Public Class Asset_Tests2
             Assert.Contains("|$330.00|Total Value:|", pages(3))
             Assert.Contains("MESSAGE Labels are yet to be setup in the global setup area of Pastoral Care", output) ' tag labels: none set up, so only Cancel
             Assert.Contains("NO PROCESS", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub An_asset_added_with_its_next_compliance_shows_it_the_compliance_report_lists_it_when_due_and_an_edit_keeps_it()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim soon = Today.AddDays(10).ToString("MM/dd/yyyy"), later = Today.AddDays(200).ToString("MM/dd/yyyy")
+            Dim output = run.Run(49, "asset compliance", "Projector|" & soon, "Lectern|" & later)
+            Ran(output)
+            Assert.Contains("DUE Lectern=" & later & "|Projector=" & soon, output) ' issue 52: the grid's Compliance was empty
+            Assert.Contains("EDIT Lectern next compliance " & later, output)
+            Assert.Contains("KEPT Lectern=" & later & "|Projector=" & soon, output) ' the Update wrote back the empty box
+            Dim page = output.Split({vbLf}, StringSplitOptions.None).Single(Function(l) l.StartsWith("PAGE "))
+            Assert.Contains("|Projector|", page) ' due within 30 days
+            Assert.Contains(soon, page)
+            Assert.DoesNotContain("Lectern", page)
         End Using
     End Sub
 

@@ -150,7 +150,7 @@ CREATE TABLE [tbl_asset_compliance] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [asset_id] LONG DEFAULT 0,
     [Category_id] LONG DEFAULT 0,
-    [Compliance] TEXT
+    [Compliance] DATETIME
 );
 
 CREATE TABLE [tbl_asset_location_setup] (
@@ -3198,7 +3198,7 @@ CREATE VIEW [qry_asset_load] AS
         t0.[Asset_Tag] AS [Asset_Tag],
         t0.[Asset_Value] AS [Asset_Value],
         t1.[Category_id] AS [Category_id],
-        t0.[compliance] AS [compliance],
+        t1.[Compliance] AS [compliance],
         t0.[Location_id] AS [Location_id],
         t0.[Notes] AS [Notes],
         t0.[Quanity] AS [Quanity],

@@ -71,6 +71,7 @@ Module Area_Steps
             Case "asset reports" : Asset_Steps2.Reports(job.Skip(2).ToArray())
             Case "stocktake" : Asset_Steps2.Stocktake(job.Skip(2).ToArray())
             Case "category" : Asset_Steps2.Category(job(2).Split("|"c))
+            Case "asset compliance" : Asset_Steps2.Compliance(job.Skip(2).ToArray())
             Case "sms list" : Messages_Steps.Sms_List(job(2))
             Case "sponsor" : Registry_Steps.Sponsor(job(2).Split("|"c))
             Case "signature" : Signature_Steps.Design(job)

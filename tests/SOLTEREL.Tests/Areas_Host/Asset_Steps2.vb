@@ -109,6 +109,36 @@ Module Asset_Steps2
         window.Btn_Close.PerformClick()
     End Sub
 
+    Private due As String()
+
+    ''' <summary>
+    ''' Compliance dates: each input line (title|next compliance) added with Add, typed into its window and saved; Load, then the
+    ''' first asset's View/Edit (its Next Compliance printed, a note typed, Update); Load again, and the Asset Compliance report
+    ''' (R1414) of the assets due within 30 days. Each Load prints the assets listed with their Next Compliance.
+    ''' </summary>
+    Public Sub Compliance(assets As String())
+        Dim form = Opened(Of A_Assets)()
+        For Each asset In assets
+            due = asset.Split("|"c)
+            Answer_Again("Asset_Add")
+            form.ToolStripButton_Add.PerformClick() : Pump(5) ' the toolbar, which the tabs under it touch by a few pixels on this desktop
+        Next
+        For Each title In {"DUE", "KEPT"}
+            Answer_Again("Asset_Load")
+            form.ToolStripButton_Load.PerformClick() : Pump(5)
+            Say(title & " " & String.Join("|", form.Record.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value & "=" & r.Cells(14).Value)))
+            If title = "DUE" Then form.ToolStripButton_Edit.PerformClick() : Pump(5)
+        Next
+        due = Nothing
+        Reports({"R1414||||days_Alert=30"})
+    End Sub
+
+    Private Sub Edit(window As Asset_Edit)
+        Say("EDIT " & window.Asset_Product.Text & " next compliance " & window.Asset_Compliance.Text)
+        Type_In(window.Asset_Notes, "Tested")
+        Press(window.btn_Update)
+    End Sub
+
     Private Sub Find(window As Asset_Load)
         Press(window.Btn_Find_People)
         Say("USED BY " & window.Used_By_Search.Text)
@@ -237,6 +267,23 @@ Module Asset_Steps2
                                                      Tick(load.Category, Function(c) c = filed(1))
                                                      Press(load.Btn_Load)
                                                  End Sub))
+        ElseIf due IsNot Nothing AndAlso TypeOf window Is Asset_Add Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim add = CType(window, Asset_Add)
+                                                     Type_In(add.Asset_Product, due(0)) : Type_In(add.Asset_Compliance, due(1))
+                                                     Press(add.btn_Save) ' its buttons, which this desktop's font scaling puts a few pixels past its bottom edge
+                                                     Press(add.Btn_Close)
+                                                 End Sub))
+        ElseIf due IsNot Nothing AndAlso TypeOf window Is Asset_Load Then
+            window.BeginInvoke(New MethodInvoker(Sub() Press(CType(window, Asset_Load).Btn_Load)))
+        ElseIf due IsNot Nothing AndAlso TypeOf window Is Asset_Edit Then ' worked once its Shown has filled it
+            Dim ready As New Timer With {.Interval = 300}
+            AddHandler ready.Tick, Sub()
+                                       If CType(window, Asset_Edit).Asset_Product.Text = "" Then Return
+                                       ready.Dispose()
+                                       Edit(CType(window, Asset_Edit))
+                                   End Sub
+            ready.Start()
         ElseIf TypeOf window Is Asset_Depreciate_Change AndAlso line IsNot Nothing Then
             window.BeginInvoke(New MethodInvoker(Sub() Depreciation(CType(window, Asset_Depreciate_Change))))
         ElseIf TypeOf window Is Asset_Add AndAlso adding IsNot Nothing Then
