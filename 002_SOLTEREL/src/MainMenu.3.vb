@@ -344,6 +344,7 @@ Partial Public Class MainMenu
                 Exit Sub
             End If
 
+            PassA = Address_Book.SelectedItem.ToString
             pass2 = CInt(ListItemD(Address_Book, -1))
 
             Mapping_Control.ShowDialog()

@@ -123,7 +123,7 @@ Public Class Families_Tests
             Dim output As String = run.Run(1, "family", "Green|Peter|Tim|27 Wattle Street|Parramatta|2150")
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("DETAILS Peter|Tim|27 Wattle Street|Parramatta 2150|", output) ' issue 48: " 2150", with no suburb
-            Assert.Contains("|27 Wattle Street|Parramatta 2150|NSW|Australia", Line(output, "MAP"))
+            Assert.Equal("MAP Green Peter && Tim|27 Wattle Street|Parramatta 2150|NSW|Australia", Line(output, "MAP")) ' the family as listed ("&&" shows "&"); issue 52: "Parramatta", left by Add Suburb
             Assert.DoesNotContain("MESSAGE A suburb needs to be entered", output)
         End Using
     End Sub

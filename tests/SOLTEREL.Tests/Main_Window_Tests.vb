@@ -15,7 +15,7 @@ Public Class Main_Window_Tests
         Assert.Contains("FILTER Privacy Request by Family: Smith John & Mary", output)
         Assert.Contains("MESSAGE Please select the family you wish to send an email to.", output) ' nothing chosen
         Assert.Contains("MESSAGE Please select the family you wish to send a SMS message to.", output)
-        Assert.Contains("MAP 2:  5 Lake Rd", output)
+        Assert.Contains("MAP 2: Brown Ann 5 Lake Rd", output)
         Assert.Contains("EMAIL Email for the 'Brown Ann' family: Personal Email Brown Ann ann@church.test", output)
         Assert.Contains("SMS SMS for the 'Brown Ann' family: Family Mobile Brown Family  0400999888|Personal Mobile Brown Ann 0400111222", output)
         Assert.Contains("REPORT Brown Ann 2", output)
