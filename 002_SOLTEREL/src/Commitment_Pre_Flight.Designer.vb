@@ -214,7 +214,6 @@ Partial Class Commitment_Pre_Flight
         Me.Sponsor_list.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Sponsor_list.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Sponsor_list.FormattingEnabled = True
-        Me.Sponsor_list.ItemHeight = 16
         Me.Sponsor_list.Location = New System.Drawing.Point(151, 126)
         Me.Sponsor_list.Name = "Sponsor_list"
         Me.Sponsor_list.Size = New System.Drawing.Size(260, 24)

@@ -84,6 +84,18 @@ Public Class Registry_Tests
     End Sub
 
     <Fact>
+    Public Sub Find_lists_the_sponsor_types_and_finds_a_commitment_by_one()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Run(42, "settings", "3|Godparent", "3|Sponsor")
+            Dim output As String = run.Run(39, "registry sponsor find", "Smith|John|C-1|Godparent|Ann Smith", "Brown|Mary|C-2|Sponsor|Bob Brown", "Sponsor")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Contains("SPONSOR TYPES |Godparent|Sponsor", output) ' after the blank entry that clears the filter
+            Assert.Contains("FIND Sponsor Brown Mary" & vbLf, output.Replace(vbCr, ""))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub The_weddings_brief_report_prints_the_weddings_on_its_pages()
         Using run As New Areas_Run({"Smith", "John"})
             For Each w In {New Object() {1, "Smith", "John", "Brown", "Mary", New Date(2026, 3, 12)}, New Object() {2, "Jones", "Peter", "White", "Sue", New Date(2026, 6, 20)}}

@@ -73,6 +73,7 @@ Module Area_Steps
             Case "category" : Asset_Steps2.Category(job(2).Split("|"c))
             Case "sms list" : Messages_Steps.Sms_List(job(2))
             Case "sponsor" : Registry_Steps.Sponsor(job(2).Split("|"c))
+            Case "registry sponsor find" : Registry_Steps.Registry_Sponsor_Find(job.Skip(2).ToArray())
             Case "signature" : Signature_Steps.Design(job)
             Case "letter" : Letter_Steps.Write(job.Skip(2).ToArray())
             Case "custom report", "custom directory" : Custom_Steps.Design(job(2))

@@ -74,6 +74,49 @@ Module Registry_Steps
         Say("SPONSOR " & form.Sponsor1.Text & " " & form.Comm_sponsor1.Text)
     End Sub
 
+    ''' <summary>
+    ''' Commitments by sponsor type: each line but the last a commitment (surname|given|certificate|sponsor type|sponsor)
+    ''' typed on its tab as Sponsor does and saved with New; then Find, the sponsor type of the last line chosen on its
+    ''' Commitment tab and Find Again pressed (Registry_Sponsor_Found).
+    ''' </summary>
+    Public Sub Registry_Sponsor_Find(lines As String())
+        Dim form = Opened(Of Registry_Church)()
+        For Each line In lines.Take(lines.Length - 1)
+            Dim c = line.Split("|"c)
+            Click_On(form.btn_Commitment)
+            Type_In(form.Comm_Surname, c(0)) : Type_In(form.Comm_Given, c(1)) : Type_In(form.Commitment_certificate, c(2))
+            Choose(form.Sponsor1, form.Sponsor1.FindStringExact(c(3)))
+            Type_In(form.Comm_sponsor1, c(4))
+            Click_On(form.Tool_New)
+            Pump(2)
+        Next
+        Sponsor_Search = lines.Last()
+        Click_On(form.Tool_Find)
+        Pump(2)
+    End Sub
+
+    Private Sponsor_Search As String
+
+    ''' <summary>The entries of a drop-down list as its opened list shows them: each painted as Mono paints a list's line (in its line's height), its text where any of it was drawn (else nothing).</summary>
+    Private Function Registry_List_Shown(list As ComboBox) As String
+        Dim paint = GetType(ComboBox).GetMethod("HandleDrawItem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return String.Join("|", Enumerable.Range(0, list.Items.Count).Select(Function(i)
+                                                                                 Using line As New Drawing.Bitmap(list.Width, list.GetItemHeight(i)), g = Drawing.Graphics.FromImage(line)
+                                                                                     paint.Invoke(list, {New DrawItemEventArgs(g, list.Font, New Drawing.Rectangle(0, 0, line.Width, line.Height), i, DrawItemState.None, Drawing.Color.Black, Drawing.Color.White)})
+                                                                                     Dim drawn = Enumerable.Range(0, line.Width).Any(Function(x) Enumerable.Range(0, line.Height).Any(Function(y) line.GetPixel(x, y).R < 128))
+                                                                                     Return If(drawn, list.Items(i).ToString(), "")
+                                                                                 End Using
+                                                                             End Function))
+    End Function
+
+    Private Sub Registry_Sponsor_Found(find As Registry_Find)
+        Say("SPONSOR TYPES " & Registry_List_Shown(find.Sponsor_list))
+        Choose(find.Sponsor_list, find.Sponsor_list.FindStringExact(Sponsor_Search))
+        Click_On(find.btn_Commitment_findagain)
+        Say("FIND " & Sponsor_Search & " " & String.Join("|", find.Commitment_find.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value & " " & r.Cells(4).Value)))
+        Click_On(find.Btn_Close)
+    End Sub
+
     ''' <summary>Reports: the report tab's node that the job's first line names chosen and run (the options left as they open, all years).</summary>
     Public Sub Report()
         Dim form = Opened(Of Registry_Church)()
@@ -156,6 +199,7 @@ Module Registry_Steps
             window.BeginInvoke(New MethodInvoker(Sub()
                                                      Dim find = CType(window, Registry_Find)
                                                      If mapping Then Map_From(find) : Return
+                                                     If Sponsor_Search IsNot Nothing Then Registry_Sponsor_Found(find) : Return
                                                      If Wedding_Search IsNot Nothing Then Find_Wedding(find) : Return
                                                      find.Find_Tab.SelectedIndex = 0
                                                      find.Comm_Search.Text = "smith"
