@@ -6842,6 +6842,7 @@ CREATE VIEW [qry_venue_load_records2] AS
 CREATE VIEW [qry_venue_load_records_room] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Booking_ID] AS [Booking_ID],
+        t1.[Room_ID] AS [Room_ID],
         t0.[Room_Name] AS [Room_Name],
         t0.[Venue_Project_Id] AS [Venue_Project_Id]
     FROM ([tbl_venue_room_setup] AS t0 LEFT JOIN [tbl_venue_booking_room] AS t1 ON t0.[Room_Id] = t1.[Room_ID]);

@@ -83,6 +83,7 @@ Module Area_Steps
             Case "group charts" : Dashboard_Steps.Group_Charts()
             Case "weekly chart" : Dashboard_Steps.Weekly_Chart(job.Skip(2).ToArray())
             Case "venue email" : Dashboard_Steps.Venue_Email()
+            Case "dashboard venue figures" : Dashboard_Steps.Dashboard_Venue_Figures()
             Case "custom open" : Custom_Open_Steps.Open()
             Case "upload" : Ftp_Steps.Upload()
             Case "update" : Ftp_Steps.Update()

@@ -74,6 +74,33 @@ Module Dashboard_Steps
         Pump(5)
     End Sub
 
+    ''' <summary>
+    ''' The venue figures: the Dashboard's Venue page opened by its button; its bookings, room and booking type totals printed;
+    ''' then its first room double-clicked, and All Fixed Bookings, each opening its bookings window (Dashboard_Venue_Room,
+    ''' Dashboard_Venue_Global: Dashboard_Venue_Shown).
+    ''' </summary>
+    Public Sub Dashboard_Venue_Figures()
+        Dim board = Opened(Of Dashboard)()
+        Click_On(board.Menu12)
+        Pump(5)
+        Dim grid = Function(name As String) CType(board.Controls.Find(name, True)(0), DataGridView)
+        Dim rows = Function(g As DataGridView, cells As Integer()) String.Join("|", g.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", cells.Select(Function(c) r.Cells(c).Value))))
+        Say("VENUE BOOKINGS " & rows(board.Booking_Grid, {4, 5}) & " ROOMS " & rows(grid("Room_Grid"), {0, 1}) & " TYPES " & rows(grid("Booking_Type_Grid"), {0, 1}))
+        For Each g In {grid("Room_Grid"), grid("Booking_Type_Grid")}
+            If Unusable(g) IsNot Nothing Then Say("UNUSABLE " & g.Name & " " & Unusable(g)) : Continue For
+            g.CurrentCell = g.Rows(0).Cells(0)
+            GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {EventArgs.Empty})
+            Pump(5)
+        Next
+    End Sub
+
+    Private Sub Dashboard_Venue_Shown(window As Form, bookings As DataGridView, close As Button)
+        When_Active(window, Sub()
+                                Say("SHOWN " & window.GetType().Name & " " & String.Join("|", bookings.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(4).Value & " " & r.Cells(5).Value)))
+                                Click_On(close)
+                            End Sub)
+    End Sub
+
     Private Sub Say_Chart(name As String, chart As Chart)
         For Each s As Series In chart.Series
             Say("CHART " & name & " " & String.Join(",", chart.Titles.Cast(Of Title).Select(Function(t) t.Text)) & " " & s.ChartType.ToString() & ": " &
@@ -84,6 +111,11 @@ Module Dashboard_Steps
     ''' <summary>Answers the Dashboard's analysis windows (they close themselves), its gauges and its chart.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        If job.ElementAtOrDefault(1) = "dashboard venue figures" Then
+            If TypeOf window Is Dashboard_Venue_Room Then Dashboard_Venue_Shown(window, CType(window, Dashboard_Venue_Room).Booking_Grid, CType(window, Dashboard_Venue_Room).btn_button) : Return True
+            If TypeOf window Is Dashboard_Venue_Global Then Dashboard_Venue_Shown(window, CType(window, Dashboard_Venue_Global).All_Booking_Grid, CType(window, Dashboard_Venue_Global).btn_button) : Return True
+            Return False
+        End If
         If job.ElementAtOrDefault(1) = "venue email" Then
             Dim mail = TryCast(window, C_Flexible_Email_Control)
             If mail IsNot Nothing Then
