@@ -3072,6 +3072,8 @@ CREATE VIEW [qry_alert_birthdate] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Birthdate] AS [Birthdate],
         t0.[Name] AS [Name],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Person_ID] AS [Person_id],
         t2.[Surname] AS [surname],
         t0.[Surname_ID] AS [Surname_id],
@@ -3115,14 +3117,23 @@ CREATE VIEW [qry_alert_careplus_load] AS
 
 CREATE VIEW [qry_alert_family_date] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Date_Description] AS [Date_Description],
+        t3.[Date_Description] AS [Date_Description],
         t0.[Family_date] AS [Family_date],
         t0.[family_date_ID] AS [family_date_ID],
         t2.[Name] AS [Name],
-        t0.[person_id] AS [person_id],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Person_ID] AS [person_id],
         t1.[Surname] AS [Surname],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM (([tbl_family_date] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]);
+        t0.[Surname_ID] AS [Surname_ID],
+        t2.[Active] AS [Active],
+        t2.[Privacy] AS [Privacy],
+        t2.[Prospect] AS [Prospect],
+        t2.[Archive] AS [Archive],
+        t2.[Contact] AS [Contact],
+        t2.[Decease] AS [Decease],
+        t1.[Condition] AS [Condition]
+    FROM ((([tbl_family_date] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_people] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID]) LEFT JOIN [tbl_family_date_setup] AS t3 ON t0.[family_date_ID] = t3.[fam_date_id]);
 
 CREATE VIEW [qry_alert_individual_date] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -3130,10 +3141,19 @@ CREATE VIEW [qry_alert_individual_date] AS
         t0.[In_Date] AS [In_Date],
         t0.[in_date_id] AS [in_date_id],
         t2.[Name] AS [Name],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Person_ID] AS [Person_ID],
         t1.[Surname] AS [Surname],
-        t2.[Surname_ID] AS [Surname_id]
-    FROM ((([tbl_individual_date] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_family_date] AS t3 ON t0.[Person_ID] = t3.[person_id]);
+        t2.[Surname_ID] AS [Surname_id],
+        t2.[Active] AS [Active],
+        t2.[Privacy] AS [Privacy],
+        t2.[Prospect] AS [Prospect],
+        t2.[Archive] AS [Archive],
+        t2.[Contact] AS [Contact],
+        t2.[Decease] AS [Decease],
+        t1.[Condition] AS [Condition]
+    FROM ((([tbl_individual_date] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_individual_date_setup] AS t3 ON t0.[in_date_id] = t3.[in_date_id]);
 
 CREATE VIEW [qry_analysis_condition] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

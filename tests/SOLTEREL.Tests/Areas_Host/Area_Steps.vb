@@ -95,6 +95,10 @@ Module Area_Steps
             Case "category filter" : Library_Steps.Category_Filter(job.Skip(2).ToArray())
             Case "directory open" : Custom_Open_Steps.Open()
             Case "family" : Family_Steps.Add(job(2))
+            Case "alert dates" : Alert_Steps.dates = job.Skip(2).ToArray() : Main_Menu_Activate_Program(27)
+            Case "alert family" : Alert_Steps.Add_Family(job(2))
+            Case "alert setup" : Alert_Steps.alerts = job.Skip(2).ToArray() : Main_Menu_Activate_Program(45)
+            Case "alert names" : Alert_Steps.Names()
         End Select
     End Sub
 
@@ -126,6 +130,7 @@ Module Area_Steps
         If Ftp_Steps.Answer(window) Then Return True
         If Library_Report_Steps.Answer(window) Then Return True
         If Family_Steps.Answer(window) Then Return True
+        If Alert_Steps.Answer(window) Then Return True
         Return False
     End Function
 

@@ -1,0 +1,118 @@
+Imports SOLTEREL
+
+''' <summary>
+''' Issue 53: date alerts made as a new user makes them: the dates named in Setup > Family File, families with a birth date,
+''' an individual date and a family date through Add a Family in the Editor, the alerts set up in Date Alerts with every
+''' condition the setup offers ticked; then the start's Current Alerts and the Dashboard's Alerts page.
+''' </summary>
+Module Alert_Steps
+    Public dates, alerts As String() ' the input of the Family File and Date Alerts steps, until they are answered
+
+    ''' <summary>Family File: input line 1 the individual date, line 2 the family date, each typed in its section and added with Enter; Close saves.</summary>
+    Private Sub Date_Names(setup As Family_Setup)
+        For Each section In {New With {.Name = "Individual Dates", .Box = setup.Date_in, .Entry = dates(0)}, New With {.Name = "Family Dates", .Box = setup.fm_date_in, .Entry = dates(1)}}
+            Choose(setup.Item_list, setup.Item_list.FindStringExact(section.Name))
+            Type_In(section.Box, section.Entry) : Venue_Steps.Key(section.Box, Keys.Enter)
+        Next
+        dates = Nothing
+        Click_On(setup.Btn_Close)
+    End Sub
+
+    ''' <summary>A line of the Editor's Data Areas clicked.</summary>
+    Private Sub Area(editor As Editor, name As String)
+        Dim areas = CType(editor.Controls.Find("Grid_Master_Menu", True)(0), DataGridView)
+        Dim row = areas.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = name)
+        Dim why = Unusable(areas, areas.GetRowDisplayRectangle(row.Index, False))
+        If why Is Nothing Then areas.CurrentCell = row.Cells(1) Else Say("UNUSABLE " & name & " " & why)
+        Pump(2)
+    End Sub
+
+    ''' <summary>A date chosen in the available list, added, and its date typed into the new line's date cell.</summary>
+    Private Sub Add_Date(list As ListBox, add As Button, grid As DataGridView, name As String, typed As String)
+        list.Focus() ' clicked into
+        Choose(list, list.FindStringExact(name))
+        Click_On(add)
+        Pump(2)
+        If grid.Rows.Count = 0 Then Say("NO DATE ADDED " & name) : Return
+        Dim cell = grid.Rows(grid.Rows.Count - 1).Cells(2)
+        If Unusable(grid, grid.GetCellDisplayRectangle(2, cell.RowIndex, False)) IsNot Nothing Then Say("UNUSABLE " & grid.Name) : Return
+        grid.CurrentCell = cell
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = typed
+        grid.EndEdit()
+        Pump(2)
+    End Sub
+
+    ''' <summary>
+    ''' Add a Family (input: surname|adult|second name|the adult's birth date|individual date name|its date|family date
+    ''' name|its date): the pre fill closed by its own button, the surname and names typed, the adult chosen, the birth date
+    ''' typed on Personal Details, the individual date added on Individual Dates and the family date on Family Date; Save, Close.
+    ''' </summary>
+    Public Sub Add_Family(line As String)
+        Dim f = line.Split("|"c)
+        Dim editor = Opened(Of Editor)()
+        Do While Application.OpenForms.OfType(Of Editor_Pre_fill).Any(Function(p) p.Visible)
+            Pump(2)
+        Loop
+        Type_In(editor.Surname, f(0))
+        For Each name In {f(1), f(2)}
+            Type_In(editor.Enter_Name, name) : Venue_Steps.Key(editor.Enter_Name, Keys.Enter) : Pump(3)
+        Next
+        Choose(editor.Adult_list, 0)
+        Area(editor, "Personal Details")
+        Type_In(editor.BirthDate, f(3))
+        Area(editor, "Individual Dates")
+        Add_Date(editor.Available_in_date_list, editor.Btn_in_date_add, CType(editor.Controls.Find("In_date_list", True)(0), DataGridView), f(4), f(5))
+        Area(editor, "Family Date")
+        Add_Date(editor.Available_family_date_list, editor.Btn_family_date_add, CType(editor.Controls.Find("Family_date_list", True)(0), DataGridView), f(6), f(7))
+        editor.Tool_Save.PerformClick() : Pump(5) ' the toolbar's buttons, which the line under the toolbar touches
+        editor.Tool_Close.PerformClick() : Pump(10)
+    End Sub
+
+    ''' <summary>Date Alerts: each input line (name|days) chosen in the available alerts, every condition box that can be ticked ticked, the days typed, Add; the alerts listed, Close.</summary>
+    Private Sub Setup(window As Date_Alerts_Configure)
+        For Each line In alerts
+            Dim a = line.Split("|"c)
+            Dim row = window.Available_Groups.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = a(0))
+            If Unusable(window.Available_Groups, window.Available_Groups.GetRowDisplayRectangle(row.Index, False)) IsNot Nothing Then Say("UNUSABLE " & a(0)) : Continue For
+            window.Available_Groups.CurrentCell = row.Cells(0)
+            GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window.Available_Groups, {New DataGridViewCellEventArgs(0, row.Index)})
+            For Each box In window.Individual_panel.Controls.OfType(Of CheckBox).Concat(window.Family_Panel.Controls.OfType(Of CheckBox))
+                If box.Parent.Enabled AndAlso Not box.Checked Then Click_On(box)
+            Next
+            Type_In(window.days_Alert, a(1))
+            Click_On(window.btn_add)
+        Next
+        alerts = Nothing
+        Say("DATE ALERT SETUP " & String.Join("|", window.Active_Alerts.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(2).Value & " " & String.Join(",", Enumerable.Range(5, 10).Select(Function(c) If(CBool(r.Cells(c).Value), 1, 0))))))
+        Click_On(window.btn_close)
+    End Sub
+
+    ''' <summary>The Dashboard's Alerts page: each date alert clicked, and the names it lists.</summary>
+    Public Sub Names()
+        Dim board = Opened(Of Dashboard)()
+        Click_On(board.Menu1)
+        Pump(3)
+        Dim grid = board.Date_Alert_Displays
+        For Each row As DataGridViewRow In grid.Rows
+            If Unusable(grid, grid.GetRowDisplayRectangle(row.Index, False)) IsNot Nothing Then Say("UNUSABLE " & grid.Name) : Return
+            grid.CurrentCell = row.Cells(0)
+            Click_On(grid)
+            Pump(3)
+            Say("ALERT NAMES " & row.Cells(0).Value & ": " & String.Join("|", board.Alert_Names.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value)))
+        Next
+    End Sub
+
+    Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Alert_Display Then Say("DATE ALERTS " & String.Join("|", CType(window, Alert_Display).Date_Alert_Displays.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value)))
+        If TypeOf window Is Family_Setup AndAlso dates IsNot Nothing Then
+            When_Active(window, Sub() Date_Names(CType(window, Family_Setup)))
+            Return True
+        End If
+        If TypeOf window Is Date_Alerts_Configure AndAlso alerts IsNot Nothing Then
+            When_Active(window, Sub() Setup(CType(window, Date_Alerts_Configure)))
+            Return True
+        End If
+        Return False
+    End Function
+End Module
