@@ -220,6 +220,7 @@ Public Class PreFlight_Standard_Report
         ' the user acts.
         loaded = -1
         Application.DoEvents()
+        Report_tree.SelectedNode = Nothing ' the node left selected by the last run fires no AfterSelect when selected again
         Report_tree.SelectedNode = Report_tree.Nodes(0)
     End Sub
 

@@ -63,7 +63,7 @@ Public Class ChildSafe_Tests
     <Fact>
     Public Sub The_child_safe_reports_print_the_records_of_the_two_people_a_report_not_chosen_refused()
         Using run = Records()
-            Dim output As String = run.Run(7, "safe reports", "Build Child Safe Report", "Child Safe Statistics", "Build Child Safe Column Report", "standard:Check List 1", "Run Standard Pastoral Care Report")
+            Dim output As String = run.Run(7, "safe reports", "Build Child Safe Report", "Child Safe Statistics", "Build Child Safe Column Report", "standard:Check List 1", "Run Standard Pastoral Care Report", "standard:Names Report", "Run Standard Pastoral Care Report", "Run Standard Pastoral Care Report")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.Contains("MESSAGE Please select a report to run before continuing", output)
@@ -71,6 +71,7 @@ Public Class ChildSafe_Tests
             Assert.Contains("PAGE 1 Child Safe Analysis Report|Total People Found|Amount|%|Amount|%|(Risk) Low|1|50|(Risk) High|1|50|(Event) Police Check Expires|2|100|Notes Attached |0|0|", output) ' 904
             Assert.Contains("PAGE 1 Brown|Ann|Low|06/30/2027|Smith|John|High|03/01/2027|Page: 1", output) ' 901, with the risk and event columns chosen
             Assert.Contains("PAGE 1 Check List 1|Brown|Ann|Smith|John|Page: 1", output) ' 902: a standard report of those with Child Safe records (Mary has none)
+            Assert.Equal(2, Text.RegularExpressions.Regex.Matches(output, "PAGE 1 Brown\|Ann\|Smith\|John\|Page: 1").Count) ' 902 run again with its Names Report: the records both times (before: a blank page)
             Assert.Contains("SETUP CLOSED", output) ' 902's setup dialog takes its Close after the report (its data dialog ended while it was still the active one)
         End Using
     End Sub

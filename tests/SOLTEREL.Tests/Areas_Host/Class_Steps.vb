@@ -265,7 +265,7 @@ Module Class_Steps
     Public Sub Later(window As Form, work As Action, Optional ready As Func(Of Boolean) = Nothing)
         Dim wait As New Timer With {.Interval = 300}, ticks As Integer
         AddHandler wait.Tick, Sub()
-                                  If seen.Skip(seen.IndexOf(window) + 1).Any(Function(f) f.Visible AndAlso Not f.IsDisposed) Then Return
+                                  If seen.Skip(seen.LastIndexOf(window) + 1).Any(Function(f) f.Visible AndAlso Not f.IsDisposed) Then Return
                                   ticks += 1
                                   If ready IsNot Nothing AndAlso Not ready() AndAlso ticks < 30 Then Return
                                   wait.Stop()

@@ -61,8 +61,10 @@ Module Safe_Steps
         form.Item_list.SelectedIndex = 1
         Selected_report_To_run = 0
         Roster_Steps.Press(form.ToolStripButton_process)
+        Dim seen = CType(GetType(Areas_Host).GetField("answered", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), HashSet(Of Form))
         For Each line In lines
             If line.StartsWith("standard:") Then standard_report = line.Substring(9) : Continue For
+            seen.RemoveWhere(Function(f) TypeOf f Is PreFlight_Standard_Report) ' 902's setup dialog, shown again when 902 is run again
             form.Report_tree.SelectedNode = form.Report_tree.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = line)
             Say("REPORT " & line & " " & Selected_report_To_run)
             Roster_Steps.Press(form.ToolStripButton_process)
