@@ -24,9 +24,11 @@ mkdir -p Local_settings/{Custom_Templates,Report_Preview,Report_Preview_User} \
   SMS Email Email_Signature Logo Smartphone/Template Training/{Audio,Custom/Export,Global,Export,Reports,CarePlus,Letter,Email,Email_Signature,SMS,Logo} \
   Cloud_Host/{Backup,Cloud_Host_Compile/Compact,Cloud_Host_Update/{Conflict,Conflict_Unpack,Log,Manage_Records,Queue,Queue_Temp,Unpack},History,Package,Report_Preview_User}
 for church in Church{1..7} Training; do mkdir -p $church/{Compact/Backup,Nbook,Backup{1..5},Portrait,Roster_History,Sms_History,Email_History}; done
-# The other spellings the code gives these folders (one folder each on Windows) link to them.
+# The other spellings the code gives these folders (one folder each on Windows) link to them (Mono 6 maps the
+# backslashes of MONO_IOMAP=all, not the letter case), also in the network folder that Local_settings/Network.dat names.
 link() { [ -e "$2" ] || ln -s "$1" "$2"; }
 for spelling in Local_Settings local_settings; do link Local_settings $spelling; done
+spellings() {
 for f in Export Images Letter Custom Logo; do link $f ${f,,}; done
 link List_Setup list_Setup; link Compile Directory_Setup/compile; link Compile List_Setup/compile
 for f in Global Export Letter Custom Reports Logo; do link $f Training/${f,,}; done
@@ -35,6 +37,10 @@ for church in Church{1..7} Training; do
   link Roster_History $church/Roster_history; link Sms_History $church/SMS_history
   link Email_History $church/Email_history; link Email_History $church/email_history
 done
+}
+spellings
+net=$(cat Local_settings/Network.dat 2>/dev/null || true); net="${net//\\//}"
+[ -z "$net" ] || [ ! -d "$net" ] || (cd "$net" && spellings) 2>/dev/null || true
 [ -e Local_settings/Initial.Rec ] || printf '\xb9\xd4\x73\x56' > Local_settings/Initial.Rec
 [ $layout_only = 0 ] || exit 0
 # Beside SOLTEREL.exe: the data drive, and the SMS gateway stand-in (stubs/SmsGateway) that Sms_Gateway.dat names.
@@ -54,4 +60,5 @@ export MONO_PATH="$PWD"
 # A user's culture (money in $, dates as 12/15/2026), a window manager (build/desktop.sh) on the Xvfb display.
 export LANG=en_US.UTF-8 MONO_IOMAP=all
 # The display stays while a program 002 started (its own restart, the conversion, the queues) still runs, as a desktop does after 002 ends.
-"$root/build/desktop.sh" sh -c 'mono SOLTEREL.exe; while pgrep -s 0 -f "[/\\]SOLTEREL[A-Za-z_]*[.]exe" >/dev/null; do sleep 1; done'
+# Its own restart (Application.Restart, as after Create a new Network Folder) gets the layout again, a network folder's with it.
+"$root/build/desktop.sh" sh -c 'mono SOLTEREL.exe; while pgrep -s 0 -f "[/\\]SOLTEREL[A-Za-z_]*[.]exe" >/dev/null; do "$0" --layout "$1"; sleep 1; done' "$root/002_SOLTEREL/start.sh" "$data"

@@ -80,6 +80,10 @@ Public Class Settings_Tests
             Assert.True(IO.File.Exists(shared_folder & "/PC_14/Global/" & Global_DB))
             Assert.True(IO.File.Exists(shared_folder & "/PC_14/Church1/" & Family_DB))
             Assert.DoesNotContain("DONE", output) ' the program restarted
+            Areas_Run.Layout("002_SOLTEREL/start.sh", run.Root & "data/") ' as the start script lays out the data folder at the restart
+            Dim tagging As String = run.Run(15)
+            Assert.Contains("OPEN Startup_Background|Tagging", tagging)
+            Assert.DoesNotContain("ERROR", tagging) ' before: Could not find a part of the path '.../PC_14/Training/custom'
         End Using
     End Sub
 
