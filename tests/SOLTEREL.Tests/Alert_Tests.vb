@@ -10,7 +10,7 @@ Public Class Alert_Tests
     Private Shared Function Date_Alerts() As Areas_Run
         Dim run As New Areas_Run()
         Dim day = Function(days As Integer, year As Integer) New Date(year, Today.AddDays(days).Month, Today.AddDays(days).Day).ToString("MM/dd/yyyy") ' days ahead in a leap year
-        run.Run(0, "alert dates", "Baptism", "Anniversary")
+        run.Run(0, "legend setup", "Individual Dates|Baptism", "Family Dates|Anniversary")
         run.Run(1, "alert family", "Corbett|Clara|Colin|" & day(10, 1980) & "|Baptism|" & day(3, 2004) & "|Anniversary|" & day(2, 2008))
         run.Run(1, "alert family", "Dunmore|Dora|Dylan|" & day(120, 1984) & "|Baptism|" & day(30, 2004) & "|Anniversary|" & day(40, 2008))
         Dim setup = run.Run(0, "alert setup", "Birth Date|70", "Baptism|7", "Anniversary|7")

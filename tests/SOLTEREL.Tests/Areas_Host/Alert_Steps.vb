@@ -1,31 +1,12 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 53: date alerts made as a new user makes them: the dates named in Setup > Family File, families with a birth date,
+''' Issue 53: date alerts made as a new user makes them: the dates named in Setup > Family File (Legend_Steps.Setup), families with a birth date,
 ''' an individual date and a family date through Add a Family in the Editor, the alerts set up in Date Alerts with every
 ''' condition the setup offers ticked; then the start's Current Alerts and the Dashboard's Alerts page.
 ''' </summary>
 Module Alert_Steps
-    Public dates, alerts As String() ' the input of the Family File and Date Alerts steps, until they are answered
-
-    ''' <summary>Family File: input line 1 the individual date, line 2 the family date, each typed in its section and added with Enter; Close saves.</summary>
-    Private Sub Date_Names(setup As Family_Setup)
-        For Each section In {New With {.Name = "Individual Dates", .Box = setup.Date_in, .Entry = dates(0)}, New With {.Name = "Family Dates", .Box = setup.fm_date_in, .Entry = dates(1)}}
-            Choose(setup.Item_list, setup.Item_list.FindStringExact(section.Name))
-            Type_In(section.Box, section.Entry) : Venue_Steps.Key(section.Box, Keys.Enter)
-        Next
-        dates = Nothing
-        Click_On(setup.Btn_Close)
-    End Sub
-
-    ''' <summary>A line of the Editor's Data Areas clicked.</summary>
-    Private Sub Area(editor As Editor, name As String)
-        Dim areas = CType(editor.Controls.Find("Grid_Master_Menu", True)(0), DataGridView)
-        Dim row = areas.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = name)
-        Dim why = Unusable(areas, areas.GetRowDisplayRectangle(row.Index, False))
-        If why Is Nothing Then areas.CurrentCell = row.Cells(1) Else Say("UNUSABLE " & name & " " & why)
-        Pump(2)
-    End Sub
+    Public alerts As String() ' the input of the Date Alerts step, until it is answered
 
     ''' <summary>A date chosen in the available list, added, and its date typed into the new line's date cell.</summary>
     Private Sub Add_Date(list As ListBox, add As Button, grid As DataGridView, name As String, typed As String)
@@ -59,11 +40,11 @@ Module Alert_Steps
             Type_In(editor.Enter_Name, name) : Venue_Steps.Key(editor.Enter_Name, Keys.Enter) : Pump(3)
         Next
         Choose(editor.Adult_list, 0)
-        Area(editor, "Personal Details")
+        Legend_Steps.Area(editor, "Personal Details")
         Type_In(editor.BirthDate, f(3))
-        Area(editor, "Individual Dates")
+        Legend_Steps.Area(editor, "Individual Dates")
         Add_Date(editor.Available_in_date_list, editor.Btn_in_date_add, CType(editor.Controls.Find("In_date_list", True)(0), DataGridView), f(4), f(5))
-        Area(editor, "Family Date")
+        Legend_Steps.Area(editor, "Family Date")
         Add_Date(editor.Available_family_date_list, editor.Btn_family_date_add, CType(editor.Controls.Find("Family_date_list", True)(0), DataGridView), f(6), f(7))
         editor.Tool_Save.PerformClick() : Pump(5) ' the toolbar's buttons, which the line under the toolbar touches
         editor.Tool_Close.PerformClick() : Pump(10)
@@ -105,10 +86,6 @@ Module Alert_Steps
 
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Alert_Display Then Say("DATE ALERTS " & String.Join("|", CType(window, Alert_Display).Date_Alert_Displays.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value)))
-        If TypeOf window Is Family_Setup AndAlso dates IsNot Nothing Then
-            When_Active(window, Sub() Date_Names(CType(window, Family_Setup)))
-            Return True
-        End If
         If TypeOf window Is Date_Alerts_Configure AndAlso alerts IsNot Nothing Then
             When_Active(window, Sub() Setup(CType(window, Date_Alerts_Configure)))
             Return True

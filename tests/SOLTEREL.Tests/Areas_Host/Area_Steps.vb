@@ -100,7 +100,6 @@ Module Area_Steps
             Case "family" : Family_Steps.Add(job(2))
             Case "legend setup" : Legend_Steps.Setup(job.Skip(2).ToArray())
             Case "legend give" : Legend_Steps.Give(job(2))
-            Case "alert dates" : Alert_Steps.dates = job.Skip(2).ToArray() : Main_Menu_Activate_Program(27)
             Case "alert family" : Alert_Steps.Add_Family(job(2))
             Case "alert setup" : Alert_Steps.alerts = job.Skip(2).ToArray() : Main_Menu_Activate_Program(45)
             Case "alert names" : Alert_Steps.Names()

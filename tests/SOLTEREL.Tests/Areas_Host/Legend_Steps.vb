@@ -74,7 +74,7 @@ Module Legend_Steps
     End Sub
 
     ''' <summary>The area's line clicked in the Editor's Data Areas.</summary>
-    Private Sub Area(editor As Editor, name As String)
+    Public Sub Area(editor As Editor, name As String)
         Dim areas = CType(editor.Controls.Find("Grid_Master_Menu", True)(0), DataGridView)
         Dim row = areas.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = name)
         Dim why = Unusable(areas, areas.GetRowDisplayRectangle(row.Index, False))
