@@ -391,4 +391,200 @@ Partial Public Class Link_B_Student_Class_Pickup
         Student_properties(Class_Students)
     End Sub
 
+    ' The properties, New Visitor and delete buttons of the student, pickup and class lists, as Link_D_Student (students),
+    ' Link_E_Pickup (pickups) and Property_Class_Student (classes) have them.
+    Private Sub btn_Student_Properties_Click(sender As Object, e As EventArgs) Handles btn_Student_Properties.Click
+        On Error Resume Next
+        If Student_DB.SelectedIndex > -1 Then
+            pass1 = ListItemD2(Student_DB, 2, -1)
+            PassA = Find_Person_Name_Online(pass1)
+            Change_Monitor.CRN_Activate_Change(0)
+            Property_Student_OnLine.ShowDialog()
+            Change_Monitor.CRN_Deactivate_Change(0)
+            If CRM_Student_Delete_Change = -1 Or CRM_Student_Class_Change = -1 Then
+                Load_Link_Create_Students_Link(Link_files, Student_load_Option, Student_load_Class_Filter, Student_load_No_pickups)
+            End If
+        Else
+            MsgBox("Please highlight a student first before accessing the properties area", MsgBoxStyle.Information, Pc)
+        End If
+    End Sub
+
+    Private Sub Student_Visitor_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Student_Visitor.SelectedIndexChanged
+        Student_Visitor_Change()
+    End Sub
+
+    ''' <summary>
+    ''' New_Offline_Student_Id &gt; -1 after the dialog means a visiting student was created; it is then chosen in the list.
+    ''' </summary>
+    Private Sub btn_Student_Add_Click(sender As Object, e As EventArgs) Handles btn_Student_Add.Click
+        On Error Resume Next
+        pass3 = 0
+        New_Visiting_Student = -1
+        New_Offline_Student_Id = -1
+        Change_Monitor.CRN_Activate_Change(0)
+        Property_Student_OffLine.ShowDialog()
+        Change_Monitor.CRN_Deactivate_Change(0)
+        If CRM_Student_Offline_Name_Change = -1 Or CRM_Student_Delete_Change = -1 Then
+            Load_Link_Create_Students_Link(Link_files, Student_load_Option, Student_load_Class_Filter, Student_load_No_pickups)
+            Load_Visiting_Students(Student_Visitor)
+        End If
+        If New_Offline_Student_Id > -1 Then
+            For x As Integer = 0 To Student_Visitor.Items.Count - 1
+                If ListItemD(Student_Visitor, x) = New_Offline_Student_Id Then
+                    Student_Visitor.SelectedIndex = x
+                    Student_Visitor.TopIndex = x
+                    Exit For
+                End If
+            Next
+            MsgBox("The new student has been added to the Step 2 list." & Carriage_R_D & "Please select this student at Step 2 if you wish to connect them to a Pickup person in Step 1.", MsgBoxStyle.Information, Pc)
+        End If
+    End Sub
+
+    Private Sub btn_Student_Visitor_Properties_Click(sender As Object, e As EventArgs) Handles btn_Student_Visitor_Properties.Click
+        Try
+            If Student_Visitor.SelectedIndex > -1 Then
+                pass1 = ListItemD(Student_Visitor, -1)
+                PassA = Find_Person_Name_Offline(pass1)
+                pass2 = 0
+                pass3 = 0
+                Change_Monitor.CRN_Activate_Change(0)
+                Property_Student_OffLine.ShowDialog()
+                Change_Monitor.CRN_Deactivate_Change(0)
+                If CRM_Student_Offline_Name_Change = -1 Or CRM_Student_Delete_Change = -1 Then
+                    Load_Link_Create_Students_Link(Link_files, Student_load_Option, Student_load_Class_Filter, Student_load_No_pickups)
+                    Load_Visiting_Students(Student_Visitor)
+                End If
+            Else
+                MsgBox("Please select a Student Visitor first before accessing the properties area.", MsgBoxStyle.Information, Pc)
+            End If
+        Catch ex As Exception
+            err("Sign In/Out Link 2 Create Link Student Visitors properties", ex, "", 0)
+        End Try
+    End Sub
+
+    ''' <summary>Removes the visiting student and its SnS_&lt;id&gt;.jpg portrait.</summary>
+    Private Sub btn_Student_Visitor_Delete_Click(sender As Object, e As EventArgs) Handles btn_Student_Visitor_Delete.Click
+        Try
+            If Student_Visitor.SelectedIndex > -1 Then
+                Dim sname As String = Student_Visitor.Items(Student_Visitor.SelectedIndex).ToString
+                If MsgBox("Please confirm you wish to remove the visitor " & sname, MsgBoxStyle.YesNo + MsgBoxStyle.Critical, Pc) = MsgBoxResult.No Then Exit Sub
+                Dim student_id As Integer = ListItemD(Student_Visitor, -1)
+                OpenSE("SELECT * FROM [Tbl_Sign_Student_Offline] WHERE [Student_id] =" & student_id & ";")
+                DeleteAllRowsSE()
+                Try
+                    SaveSE()
+                Catch ex As Exception
+                End Try
+                If IO.File.Exists(Portrait_Path & "SnS_" & student_id & ".jpg") = True Then
+                    IO.File.Delete(Portrait_Path & "SnS_" & student_id & ".jpg")
+                End If
+                Student_Visitor.Items.RemoveAt(Student_Visitor.SelectedIndex)
+                Panel_Student_Visitor.Enabled = False
+                Load_Link_Create_Students_Link(Link_files, Student_load_Option, Student_load_Class_Filter, Student_load_No_pickups)
+                MsgBox(sname & " has been removed", MsgBoxStyle.Information, Pc)
+            End If
+        Catch ex As Exception
+            err("Sign In/Out Link 2 Create Link Student Visitor delete", ex, "", 0)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A pickup person chosen in one of the three lists enables that list's buttons only (Student_DB_Change disables them).
+    ''' </summary>
+    Private Sub Pickup_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Pickup_Family_File.SelectedIndexChanged, Pickup_PC.SelectedIndexChanged, Pickup_Visitor.SelectedIndexChanged
+        If CType(sender, ListBox).SelectedIndex = -1 Then Exit Sub
+        Panel_Pickup_Family_File.Enabled = sender Is Pickup_Family_File
+        Panel_Pickup_PC.Enabled = sender Is Pickup_PC
+        Panel_Pickup_Visitors.Enabled = sender Is Pickup_Visitor
+    End Sub
+
+    Private Sub Btn_Family_File_Pickup_Properties_Click(sender As Object, e As EventArgs) Handles Btn_Family_File_Pickup_Properties.Click, Btn_Pickup_From_DB.Click
+        Dim Pickup As CheckedListBox = If(sender Is Btn_Pickup_From_DB, Pickup_PC, Pickup_Family_File)
+        If Pickup.SelectedIndex > -1 Then
+            pass1 = ListItemD2(Pickup, 2, -1)
+            pass2 = ListItemD2(Pickup, 1, -1)
+            PassA = Find_Person_Name_Online(pass1)
+            Property_Pickup_Online.ShowDialog()
+        Else
+            MsgBox("Please highlight a Pickup Person first before accessing the properties area.", vbInformation, Pc)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A new visiting pickup person (pass3 = -1 after the dialog, with its name in PassA and id in pass1) goes to the top of
+    ''' the list, ticked for the next Create.
+    ''' </summary>
+    Private Sub Btn_Visitor_Add_Click(sender As Object, e As EventArgs) Handles Btn_Visitor_Add.Click
+        On Error Resume Next
+        pass3 = 0
+        pass2 = 1
+        Property_Pickup_Offline.ShowDialog()
+        If pass3 = -1 Then
+            Pickup_Visitor.Items.Insert(0, New ItemData(PassA, pass1))
+            Pickup_Visitor.SetItemChecked(0, True)
+            Pickup_Visitor.SelectedIndex = 0
+        End If
+    End Sub
+
+    Private Sub Btn_Visitor_Properties_Click(sender As Object, e As EventArgs) Handles Btn_Visitor_Properties.Click
+        Try
+            If Pickup_Visitor.SelectedIndex > -1 Then
+                pass1 = ListItemD(Pickup_Visitor, -1)
+                OpenSV("SELECT * FROM [Tbl_Sign_Parent_Offline] Where [Adult_Id]=" & pass1 & ";")
+                If MaxRowSV = -1 Then
+                    MsgBox("This record no longer exists", vbInformation, Pc)
+                    Exit Sub
+                End If
+                PassA = ViewSV("Given", 0) & " " & ViewSV("Surname", 0)
+                pass2 = 0
+                pass3 = 0
+                Change_Monitor.CRN_Activate_Change(0)
+                Property_Pickup_Offline.ShowDialog()
+                Change_Monitor.CRN_Deactivate_Change(0)
+                ' After a delete or a name change the list is read again, and the chosen student's ticks with it.
+                If CRM_Pickup_Delete_Change = -1 Or CRM_Pickup_Offline_Name_Change = True Then
+                    Find_Visiting_Pickup_File_Position(Pickup_Visitor)
+                    Load_Visiting_Pickup(Pickup_Visitor)
+                    Student_DB_Change()
+                    Return_Pickup_Visitor_Position(Pickup_Visitor)
+                End If
+            Else
+                MsgBox("Please select a Pickup Person Visitor first before accessing the properties area.", vbInformation, Pc)
+            End If
+        Catch ex As Exception
+            err("Sign In/Out Link 2 Create Link visitor properties", ex, "", 0)
+        End Try
+    End Sub
+
+    ''' <summary>Removes the visiting pickup person and its SnP_&lt;id&gt;.jpg portrait.</summary>
+    Private Sub Btn_Visitor_Delete_Click(sender As Object, e As EventArgs) Handles Btn_Visitor_Delete.Click
+        Try
+            If Pickup_Visitor.SelectedIndex > -1 Then
+                Dim Person_name As String = Pickup_Visitor.Items.Item(Pickup_Visitor.SelectedIndex).ToString
+                If MsgBox("Please confirm you wish to remove the visitor " & Person_name, vbCritical + vbYesNo, Pc) = vbNo Then Exit Sub
+                Dim Adult_ID As Integer = ListItemD(Pickup_Visitor, -1)
+                OpenSE("SELECT * FROM [Tbl_Sign_Parent_Offline] WHERE [adult_id] =" & Adult_ID & ";")
+                DeleteAllRowsSE()
+                Try : SaveSE() : Catch : End Try
+                If IO.File.Exists(Portrait_Path & "SnP_" & Adult_ID & ".jpg") = True Then IO.File.Delete(Portrait_Path & "SnP_" & Adult_ID & ".jpg")
+                Pickup_Visitor.Items.RemoveAt(Pickup_Visitor.SelectedIndex)
+                Panel_Pickup_Visitors.Enabled = False
+                MsgBox(Person_name & " has been removed", vbInformation, Pc)
+            End If
+        Catch ex As Exception
+            err("Sign In/Out Link 2 Create Link Visitor delete", ex, "", 0)
+        End Try
+    End Sub
+
+    Private Sub Class_Attach_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Class_Attach.SelectedIndexChanged
+        If Class_Attach.SelectedIndex > -1 Then Panel1.Enabled = True
+    End Sub
+
+    ''' <summary>The class chosen in Classes or in Class List (pass1, -1 for none) opens in the class and teacher window.</summary>
+    Private Sub Btn_Class_Properties_Click(sender As Object, e As EventArgs) Handles Btn_Class_Properties.Click, Btn_Class_Properties2.Click
+        Dim Classes As ListBox = If(sender Is Btn_Class_Properties, Class_Attach, Class_List)
+        If Classes.SelectedIndex > -1 Then pass1 = ListItemD(Classes, -1) Else pass1 = -1
+        Manage_Teacher.ShowDialog()
+    End Sub
+
 End Class

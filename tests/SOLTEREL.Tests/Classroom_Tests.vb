@@ -137,6 +137,36 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
+    ''' Issue 52 (4): on the Link window, a visiting student made with New Visitor (its window filled and Created), opened by a
+    ''' double-click on it in the list and deleted; a visiting pickup person made with that tab's New Visitor, opened by
+    ''' Properties and deleted; the other properties buttons open their windows (the pickup's twice, the student's, the
+    ''' class's twice).
+    ''' </summary>
+    <Fact>
+    Public Sub Visitors_are_added_opened_and_deleted_on_the_Link_window_and_its_properties_buttons_open_their_windows()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "class visitors", "Green|Lucy", "White|Bob").Replace(vbCr, "")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Matches("MESSAGE Success! +The Student file has now been created", output)
+            Assert.Contains("VISITING Green Lucy" & vbLf, output)
+            Assert.Contains("VISITOR Lucy Green Properties...", output) ' opened by the double-click
+            Assert.Contains("MESSAGE Green Lucy has been removed", output)
+            Assert.Contains("VISITING " & vbLf, output)
+            Assert.Contains("PICKUP VISITING White Bob TICKED White Bob" & vbLf, output)
+            Assert.Contains("VISITOR Bob White Properties...", output)
+            Assert.Contains("MESSAGE White Bob has been removed", output)
+            Assert.Contains("PICKUP VISITING " & vbLf, output)
+            Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(output, "DIALOG Property_Pickup_Online ").Count)
+            Assert.Contains("DIALOG Property_Student_OnLine ", output)
+            Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(output, "DIALOG Manage_Teacher ").Count)
+            Assert.Empty(run.Query("SELECT * FROM [tbl_sign_student_offline]"))
+            Assert.Empty(run.Query("SELECT * FROM [tbl_sign_parent_offline]"))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' As a new user makes them: the Smiths (John, Mary) and Browns (Ann, Tom) by Add a Family, the Sunday School with Juniors
     ''' and Seniors, Mary (medical alert) in Juniors picked up by John, Tom (custody alert) in Seniors by Ann, John's PIN 5678.
     ''' </summary>

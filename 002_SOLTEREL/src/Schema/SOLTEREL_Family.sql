@@ -6212,13 +6212,15 @@ CREATE VIEW [qry_sign_1_online_parent_pickup_online_students] AS
         t1.[Surname] AS [Surname]
     FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_sign_link_pickup1] AS t3 ON t0.[Adult_ID] = t3.[Adult_Id]);
 
+-- qry_sign_2/3/4: the students a pickup person is linked to, through the link table Create Link writes for that pair
+-- (online adult and visiting student: pickup3; visiting adult and online student: pickup2; both visiting: pickup4).
 CREATE VIEW [qry_sign_2_online_parent_pickup_offline_students] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Adult_ID] AS [Adult_ID],
-        t0.[Given] AS [Given],
-        t0.[student_id] AS [student_id],
-        t0.[Surname] AS [Surname]
-    FROM [tbl_sign_parent_offline] AS t0;
+        t0.[Adult_Id] AS [Adult_ID],
+        t1.[Given] AS [Given],
+        t1.[Student_Id] AS [student_id],
+        t1.[Surname] AS [Surname]
+    FROM [tbl_sign_link_pickup3] AS t0 INNER JOIN [tbl_sign_student_offline] AS t1 ON t0.[Student_id] = t1.[Student_Id];
 
 CREATE VIEW [qry_sign_3_offline_parent_pickup_online_students] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6226,18 +6228,18 @@ CREATE VIEW [qry_sign_3_offline_parent_pickup_online_students] AS
         t2.[Name] AS [Name],
         t2.[preferred_name] AS [preferred_name],
         t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t1.[Person_id] AS [Person_id],
-        t0.[student_id] AS [student_id],
-        t0.[Surname] AS [Surname]
-    FROM (([tbl_sign_parent_offline] AS t0 LEFT JOIN [tbl_sign_parent_online] AS t1 ON t0.[Adult_ID] = t1.[Adult_ID]) LEFT JOIN [tbl_people] AS t2 ON t1.[Person_id] = t2.[Person_ID]);
+        t1.[person_id] AS [Person_id],
+        t0.[Student_ID] AS [student_id],
+        t3.[Surname] AS [Surname]
+    FROM ((([tbl_sign_link_pickup2] AS t0 INNER JOIN [tbl_sign_student_online] AS t1 ON t0.[Student_ID] = t1.[Student_Id]) LEFT JOIN [tbl_people] AS t2 ON t1.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]);
 
 CREATE VIEW [qry_sign_4_offline_parent_pickup_offline_students] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Adult_ID] AS [Adult_ID],
-        t0.[Given] AS [Given],
-        t0.[student_id] AS [student_id],
-        t0.[Surname] AS [Surname]
-    FROM [tbl_sign_parent_offline] AS t0;
+        t0.[Adult_Id] AS [Adult_ID],
+        t1.[Given] AS [Given],
+        t1.[Student_Id] AS [student_id],
+        t1.[Surname] AS [Surname]
+    FROM [tbl_sign_link_pickup4] AS t0 INNER JOIN [tbl_sign_student_offline] AS t1 ON t0.[Student_id] = t1.[Student_Id];
 
 CREATE VIEW [qry_sign_attendance_offline_records] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

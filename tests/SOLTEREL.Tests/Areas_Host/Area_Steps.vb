@@ -53,6 +53,7 @@ Module Area_Steps
             Case "teachers" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Teachers()
             Case "pickupids" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().PickupProjectorIDToolStripMenuItem.PerformClick()
             Case "link" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
+            Case "class visitors" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Visits = True : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
             Case "families" : Class_Steps.Families(job.Skip(2).ToArray())
             Case "bulk email" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().EmailPickupsToolStripMenuItem.PerformClick()
             Case "board" : Board(job)

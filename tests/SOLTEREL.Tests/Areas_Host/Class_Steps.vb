@@ -65,6 +65,71 @@ Module Class_Steps
 
     Private alert As String
 
+    Public Visits As Boolean ' the Link window's visitors step, not the link step
+    Private visiting As String() ' the visitor a New Visitor window makes: surname, given name
+
+    ''' <summary>
+    ''' Issue 52: the Link window's visitors. A visiting student made with New Visitor (input line 1: surname|given name),
+    ''' opened by a double-click on it in the list and deleted (Yes); a visiting pickup person (line 2) made with its New
+    ''' Visitor, opened by Properties and deleted. Then each other properties button, a line of its list chosen first: All
+    ''' Families' pickup John, the student Mary, her family's pickup John, the first class in Classes and in Class List.
+    ''' </summary>
+    Public Sub Visitors(form As Link_B_Student_Class_Pickup)
+        Choose(form.Department, 0)
+        Click_On(form.Student_Tab, form.TabPage5)
+        visiting = Input(0).Split("|"c)
+        Click_On(form.btn_Student_Add)
+        Say("VISITING " & String.Join("|", form.Student_Visitor.Items.Cast(Of Object)))
+        Choose(form.Student_Visitor, Pick(form.Student_Visitor, visiting(0)))
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Student_Visitor, {EventArgs.Empty})
+        Reply = "Yes"
+        Click_On(form.btn_Student_Visitor_Delete)
+        Reply = "No"
+        Say("VISITING " & String.Join("|", form.Student_Visitor.Items.Cast(Of Object)))
+        Click_On(form.Pickup_Tab, form.TabPage3)
+        visiting = Input(1).Split("|"c)
+        Click_On(form.Btn_Visitor_Add)
+        Say("PICKUP VISITING " & String.Join("|", form.Pickup_Visitor.Items.Cast(Of Object)) & " TICKED " & String.Join("|", form.Pickup_Visitor.CheckedItems.Cast(Of Object)))
+        Choose(form.Pickup_Visitor, Pick(form.Pickup_Visitor, visiting(0)))
+        Click_On(form.Btn_Visitor_Properties)
+        Reply = "Yes"
+        Click_On(form.Btn_Visitor_Delete)
+        Reply = "No"
+        Say("PICKUP VISITING " & String.Join("|", form.Pickup_Visitor.Items.Cast(Of Object)))
+        Click_On(form.Pickup_Tab, form.TabPage2)
+        Choose(form.Pickup_PC, Pick(form.Pickup_PC, "John"))
+        Click_On(form.Btn_Pickup_From_DB)
+        Click_On(form.Student_Tab, form.TabPage4)
+        Choose(form.Student_DB, Pick(form.Student_DB, "Mary"))
+        Pump(2)
+        Click_On(form.btn_Student_Properties)
+        Click_On(form.Pickup_Tab, form.TabPage1)
+        Choose(form.Pickup_Family_File, Pick(form.Pickup_Family_File, "John"))
+        Click_On(form.Btn_Family_File_Pickup_Properties)
+        Click_On(form.Class_Tab, form.TabPage6)
+        Choose(form.Class_Attach, 0)
+        Click_On(form.Btn_Class_Properties)
+        Click_On(form.Class_Tab, form.TabPage7)
+        Choose(form.Class_List, 0)
+        Click_On(form.Btn_Class_Properties2)
+        Press(form.Btn_Close)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
+    End Sub
+
+    ''' <summary>A visitor's window (student or pickup person): a new one's names typed and Create pressed; its heading printed; then Close.</summary>
+    Private Sub Visitor(form As Form)
+        Dim find = Function(name As String) form.Controls.Find(name, True)(0)
+        If find("btn_Create").Enabled Then
+            Type_In(find("Surname_In"), visiting(0))
+            Type_In(find("Given_In"), visiting(1))
+            Click_On(find("btn_Create"))
+            Pump(2)
+        End If
+        Say("VISITOR " & find("Details_Label").Text)
+        Press(CType(find("Btn_Close"), Button)) ' its lowest pixels are cut off by the window's edge here; a user clicks the rest
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel
+    End Sub
+
     ''' <summary>A student's properties: the alert ticked, then Close, which saves.</summary>
     Private Sub Alerts(form As Property_Student_OnLine)
         Click_On(form.Controls.Find(alert, True)(0))
@@ -281,11 +346,15 @@ Module Class_Steps
             Later(window, Sub() Setup(CType(window, Class_Room_Manager_Setup)), Function() seen.Any(Function(f) TypeOf f Is Class_Room_Entry_Info))
         ElseIf TypeOf window Is Link_B_Student_Class_Pickup Then
             Dim link_window = CType(window, Link_B_Student_Class_Pickup)
-            Later(window, Sub() Link(link_window), Function() link_window.Student_DB.Items.Count > 0)
+            Later(window, Sub() If Visits Then Visitors(link_window) Else Link(link_window), Function() link_window.Student_DB.Items.Count > 0)
         ElseIf TypeOf window Is Editor_Pre_fill AndAlso family IsNot Nothing Then ' its own families step's; Family_Steps types in the Editor
             Later(window, Sub() Pre_Fill(CType(window, Editor_Pre_fill)))
-        ElseIf TypeOf window Is Property_Student_OnLine Then
+        ElseIf TypeOf window Is Property_Student_OnLine AndAlso alert IsNot Nothing Then
             Later(window, Sub() Alerts(CType(window, Property_Student_OnLine)))
+        ElseIf TypeOf window Is Property_Student_OffLine OrElse TypeOf window Is Property_Pickup_Offline Then
+            Later(window, Sub() Visitor(window))
+        ElseIf Visits AndAlso TypeOf window Is Manage_Teacher Then ' a class's properties, from the Link window
+            Later(window, Sub() Press(CType(window, Manage_Teacher).Btn_Close))
         ElseIf TypeOf window Is Bulk_Pickup_Email Then
             Dim bulk_window = CType(window, Bulk_Pickup_Email)
             Later(window, Sub() Bulk(bulk_window), Function() bulk_window.Send_Email_Grid.Rows.Count > 0)
