@@ -140,7 +140,7 @@ Public Class Classroom_Tests
     ''' Issue 52 (4): on the Link window, a visiting student made with New Visitor (its window filled and Created), opened by a
     ''' double-click on it in the list and deleted; a visiting pickup person made with that tab's New Visitor, opened by
     ''' Properties and deleted; the other properties buttons open their windows (the pickup's twice, the student's, the
-    ''' class's twice).
+    ''' class's twice); a linked student chosen shows her class ticked, and her pickup's window the student he picks up.
     ''' </summary>
     <Fact>
     Public Sub Visitors_are_added_opened_and_deleted_on_the_Link_window_and_its_properties_buttons_open_their_windows()
@@ -158,8 +158,9 @@ Public Class Classroom_Tests
             Assert.Contains("VISITOR Bob White Properties...", output)
             Assert.Contains("MESSAGE White Bob has been removed", output)
             Assert.Contains("PICKUP VISITING " & vbLf, output)
-            Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(output, "DIALOG Property_Pickup_Online ").Count)
+            Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(output, "PICKS UP Smith +Mary\n").Count) ' John, from All Families and from Mary's family
             Assert.Contains("DIALOG Property_Student_OnLine ", output)
+            Assert.Contains("CLASSES Juniors" & vbLf, output) ' Mary's class, linked by Made_By_Hand
             Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(output, "DIALOG Manage_Teacher ").Count)
             Assert.Empty(run.Query("SELECT * FROM [tbl_sign_student_offline]"))
             Assert.Empty(run.Query("SELECT * FROM [tbl_sign_parent_offline]"))

@@ -6207,13 +6207,14 @@ CREATE VIEW [qry_sign_1_online_parent_pickup_online_students] AS
         t2.[Name] AS [Name],
         t2.[preferred_name] AS [preferred_name],
         t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t0.[Person_id] AS [Person_id],
+        t4.[person_id] AS [Person_id],
         t3.[student_id] AS [student_id],
         t1.[Surname] AS [Surname]
-    FROM ((([tbl_sign_parent_online] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_sign_link_pickup1] AS t3 ON t0.[Adult_ID] = t3.[Adult_Id]);
+    FROM ((([tbl_sign_parent_online] AS t0 INNER JOIN [tbl_sign_link_pickup1] AS t3 ON t0.[Adult_ID] = t3.[Adult_Id]) INNER JOIN [tbl_sign_student_online] AS t4 ON t3.[Student_ID] = t4.[Student_Id]) LEFT JOIN [tbl_people] AS t2 ON t4.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID];
 
--- qry_sign_2/3/4: the students a pickup person is linked to, through the link table Create Link writes for that pair
--- (online adult and visiting student: pickup3; visiting adult and online student: pickup2; both visiting: pickup4).
+-- qry_sign_2/3/4 (as 1): the students a pickup person is linked to, with their names, through the link table Create Link
+-- writes for that pair (online adult and visiting student: pickup3; visiting adult and online student: pickup2; both
+-- visiting: pickup4).
 CREATE VIEW [qry_sign_2_online_parent_pickup_offline_students] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Adult_Id] AS [Adult_ID],
@@ -6329,18 +6330,19 @@ CREATE VIEW [qry_sign_find_online_pickup_surname_id_with_notes] AS
     SELECT t0.*
     FROM [tbl_sign_online] AS t0;
 
+-- qry_sign_find_student_class_offline/online: the classes a student is linked to (the link tables Create Link writes).
 CREATE VIEW [qry_sign_find_student_class_offline] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t1.[Class_ID] AS [Class_ID],
+        t1.[Class_Id] AS [Class_ID],
         t0.[Student_Id] AS [Student_Id]
-    FROM ([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_offline] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
+    FROM ([tbl_sign_student_offline] AS t0 INNER JOIN [tbl_sign_link_class2] AS t1 ON t0.[Student_Id] = t1.[Student_id]);
 
 CREATE VIEW [qry_sign_find_student_class_online] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Class_Id] AS [Class_Id],
         t0.[person_id] AS [person_id],
         t0.[Student_Id] AS [Student_Id]
-    FROM ([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_sign_online] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
+    FROM ([tbl_sign_student_online] AS t0 INNER JOIN [tbl_sign_link_class1] AS t1 ON t0.[Student_Id] = t1.[Student_ID]);
 
 CREATE VIEW [qry_sign_find_teacher_class_online] AS
     SELECT t0.*

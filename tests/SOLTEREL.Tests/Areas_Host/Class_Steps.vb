@@ -72,7 +72,8 @@ Module Class_Steps
     ''' Issue 52: the Link window's visitors. A visiting student made with New Visitor (input line 1: surname|given name),
     ''' opened by a double-click on it in the list and deleted (Yes); a visiting pickup person (line 2) made with its New
     ''' Visitor, opened by Properties and deleted. Then each other properties button, a line of its list chosen first: All
-    ''' Families' pickup John, the student Mary, her family's pickup John, the first class in Classes and in Class List.
+    ''' Families' pickup John, the student Mary (her classes printed), her family's pickup John, the first class in Classes
+    ''' and in Class List.
     ''' </summary>
     Public Sub Visitors(form As Link_B_Student_Class_Pickup)
         Choose(form.Department, 0)
@@ -102,6 +103,7 @@ Module Class_Steps
         Click_On(form.Student_Tab, form.TabPage4)
         Choose(form.Student_DB, Pick(form.Student_DB, "Mary"))
         Pump(2)
+        Say("CLASSES " & String.Join("|", form.Class_Attach.CheckedItems.Cast(Of Object))) ' her classes, ticked again on her choice
         Click_On(form.btn_Student_Properties)
         Click_On(form.Pickup_Tab, form.TabPage1)
         Choose(form.Pickup_Family_File, Pick(form.Pickup_Family_File, "John"))
@@ -353,6 +355,12 @@ Module Class_Steps
             Later(window, Sub() Alerts(CType(window, Property_Student_OnLine)))
         ElseIf TypeOf window Is Property_Student_OffLine OrElse TypeOf window Is Property_Pickup_Offline Then
             Later(window, Sub() Visitor(window))
+        ElseIf Visits AndAlso TypeOf window Is Property_Pickup_Online Then ' a pickup person's properties: the students they pick up
+            Later(window, Sub()
+                              Say("PICKS UP " & String.Join("|", CType(window, Property_Pickup_Online).Student.Items.Cast(Of Object)))
+                              Press(CType(window, Property_Pickup_Online).Btn_Close)
+                              If Not window.IsDisposed Then window.DialogResult = DialogResult.Cancel
+                          End Sub)
         ElseIf Visits AndAlso TypeOf window Is Manage_Teacher Then ' a class's properties, from the Link window
             Later(window, Sub() Press(CType(window, Manage_Teacher).Btn_Close))
         ElseIf TypeOf window Is Bulk_Pickup_Email Then
