@@ -8,22 +8,6 @@ Imports SOLTEREL
 Module Alert_Steps
     Public alerts As String() ' the input of the Date Alerts step, until it is answered
 
-    ''' <summary>A date chosen in the available list, added, and its date typed into the new line's date cell.</summary>
-    Private Sub Add_Date(list As ListBox, add As Button, grid As DataGridView, name As String, typed As String)
-        list.Focus() ' clicked into
-        Choose(list, list.FindStringExact(name))
-        Click_On(add)
-        Pump(2)
-        If grid.Rows.Count = 0 Then Say("NO DATE ADDED " & name) : Return
-        Dim cell = grid.Rows(grid.Rows.Count - 1).Cells(2)
-        If Unusable(grid, grid.GetCellDisplayRectangle(2, cell.RowIndex, False)) IsNot Nothing Then Say("UNUSABLE " & grid.Name) : Return
-        grid.CurrentCell = cell
-        grid.BeginEdit(True)
-        grid.EditingControl.Text = typed
-        grid.EndEdit()
-        Pump(2)
-    End Sub
-
     ''' <summary>
     ''' Add a Family (input: surname|adult|second name|the adult's birth date|individual date name|its date|family date
     ''' name|its date): the pre fill closed by its own button, the surname and names typed, the adult chosen, the birth date
@@ -31,21 +15,14 @@ Module Alert_Steps
     ''' </summary>
     Public Sub Add_Family(line As String)
         Dim f = line.Split("|"c)
-        Dim editor = Opened(Of Editor)()
-        Do While Application.OpenForms.OfType(Of Editor_Pre_fill).Any(Function(p) p.Visible)
-            Pump(2)
-        Loop
-        Type_In(editor.Surname, f(0))
-        For Each name In {f(1), f(2)}
-            Type_In(editor.Enter_Name, name) : Venue_Steps.Key(editor.Enter_Name, Keys.Enter) : Pump(3)
-        Next
+        Dim editor = Family_Steps.Names_Typed(f(0), f(1), f(2))
         Choose(editor.Adult_list, 0)
         Legend_Steps.Area(editor, "Personal Details")
         Type_In(editor.BirthDate, f(3))
         Legend_Steps.Area(editor, "Individual Dates")
-        Add_Date(editor.Available_in_date_list, editor.Btn_in_date_add, CType(editor.Controls.Find("In_date_list", True)(0), DataGridView), f(4), f(5))
+        Legend_Steps.Add(editor.Available_in_date_list, editor.Btn_in_date_add, editor.Available_in_date_list.FindStringExact(f(4))) : Legend_Steps.Type_Cell(editor, "In_date_list", f(5))
         Legend_Steps.Area(editor, "Family Date")
-        Add_Date(editor.Available_family_date_list, editor.Btn_family_date_add, CType(editor.Controls.Find("Family_date_list", True)(0), DataGridView), f(6), f(7))
+        Legend_Steps.Add(editor.Available_family_date_list, editor.Btn_family_date_add, editor.Available_family_date_list.FindStringExact(f(6))) : Legend_Steps.Type_Cell(editor, "Family_date_list", f(7))
         editor.Tool_Save.PerformClick() : Pump(5) ' the toolbar's buttons, which the line under the toolbar touches
         editor.Tool_Close.PerformClick() : Pump(10)
     End Sub

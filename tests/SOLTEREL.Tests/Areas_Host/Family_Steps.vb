@@ -12,14 +12,7 @@ Module Family_Steps
     Public Sub Add(line As String)
         Dim f = line.Split("|"c)
         suburb = {f(4), f(5)}
-        Dim editor = Opened(Of Editor)()
-        Do While Application.OpenForms.OfType(Of Editor_Pre_fill).Any(Function(p) p.Visible)
-            Pump(2)
-        Loop
-        Type_In(editor.Surname, f(0))
-        For Each name In {f(1), f(2)} ' on the Family Members page it opens on
-            Type_In(editor.Enter_Name, name) : Venue_Steps.Key(editor.Enter_Name, Keys.Enter) : Pump(3)
-        Next
+        Dim editor = Names_Typed(f(0), f(1), f(2))
         Dim areas = CType(editor.Controls.Find("Grid_Master_Menu", True)(0), DataGridView) ' Data Areas: its Address line clicked
         Dim address = areas.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(c) CStr(c.Value) = "Address"))
         Dim why = Unusable(areas, areas.GetRowDisplayRectangle(address.Index, False))
@@ -33,6 +26,19 @@ Module Family_Steps
         Say("DETAILS " & menu.address1.Text.Replace(vbCr, "|").Replace(vbLf, ""))
         Click_On(menu.btn_address_map) ' its Mapping Setup and window answered as Registry_Steps answers them
     End Sub
+
+    ''' <summary>Add a Family's Editor once its pre fill has closed, with the surname and the names typed on the Family Members page it opens on.</summary>
+    Public Function Names_Typed(surname As String, ParamArray names As String()) As Editor
+        Dim editor = Opened(Of Editor)()
+        Do While Application.OpenForms.OfType(Of Editor_Pre_fill).Any(Function(p) p.Visible)
+            Pump(2)
+        Loop
+        Type_In(editor.Surname, surname)
+        For Each name In names
+            Type_In(editor.Enter_Name, name) : Venue_Steps.Key(editor.Enter_Name, Keys.Enter) : Pump(3)
+        Next
+        Return editor
+    End Function
 
     Public Function Answer(window As Form) As Boolean
         If Not TypeOf window Is Editor_Suburb_Add Then Return False

@@ -38,14 +38,7 @@ Module Legend_Steps
     ''' </summary>
     Public Sub Give(line As String)
         Dim f = line.Split("|"c)
-        Dim editor = Opened(Of Editor)()
-        Do While Application.OpenForms.OfType(Of Editor_Pre_fill).Any(Function(p) p.Visible)
-            Pump(2)
-        Loop
-        Type_In(editor.Surname, f(0))
-        For Each name In {f(1), f(2)}
-            Type_In(editor.Enter_Name, name) : Venue_Steps.Key(editor.Enter_Name, Keys.Enter) : Pump(3)
-        Next
+        Dim editor = Family_Steps.Names_Typed(f(0), f(1), f(2))
         Choose(editor.Adult_list, 0)
         Area(editor, "Personal Details") : Choose(editor.Occupation, 1)
         Area(editor, "Status") : Add(editor.Available_Status, editor.btn_Status_add)
@@ -82,16 +75,16 @@ Module Legend_Steps
         Pump(2)
     End Sub
 
-    ''' <summary>The list's first entry clicked (the list takes the focus), then its Add button.</summary>
-    Private Sub Add(list As ListBox, add_button As Button)
+    ''' <summary>The list's entry (the first unless told) clicked (the list takes the focus), then its Add button.</summary>
+    Public Sub Add(list As ListBox, add_button As Button, Optional entry As Integer = 0)
         If Unusable(list) Is Nothing Then list.Focus()
-        Choose(list, 0)
+        Choose(list, entry)
         Click_On(add_button)
         Pump(2)
     End Sub
 
     ''' <summary>The value typed into the last row's third cell, then the row's first cell clicked.</summary>
-    Private Sub Type_Cell(editor As Editor, name As String, text As String)
+    Public Sub Type_Cell(editor As Editor, name As String, text As String)
         Dim grid = CType(editor.Controls.Find(name, True)(0), DataGridView)
         Dim last = grid.Rows.Count - 1
         Dim why = Unusable(grid, grid.GetCellDisplayRectangle(2, last, False))
