@@ -65,28 +65,28 @@ Module Registry_Steps
     ''' <summary>A commitment (surname|given|certificate|sponsor type|sponsor) typed on its tab, the sponsor type chosen from its list, and saved.</summary>
     Public Sub Sponsor(c As String())
         Dim form = Opened(Of Registry_Church)()
-        Click_On(form.btn_Commitment)
-        Type_In(form.Comm_Surname, c(0)) : Type_In(form.Comm_Given, c(1)) : Type_In(form.Commitment_certificate, c(2))
-        Choose(form.Sponsor1, form.Sponsor1.FindStringExact(c(3)))
-        Type_In(form.Comm_sponsor1, c(4))
+        Type_Commitment(form, c)
         Click_On(form.ToolButton_Save)
         Pump(2)
         Say("SPONSOR " & form.Sponsor1.Text & " " & form.Comm_sponsor1.Text)
     End Sub
 
+    Private Sub Type_Commitment(form As Registry_Church, c As String())
+        Click_On(form.btn_Commitment)
+        Type_In(form.Comm_Surname, c(0)) : Type_In(form.Comm_Given, c(1)) : Type_In(form.Commitment_certificate, c(2))
+        Choose(form.Sponsor1, form.Sponsor1.FindStringExact(c(3)))
+        Type_In(form.Comm_sponsor1, c(4))
+    End Sub
+
     ''' <summary>
     ''' Commitments by sponsor type: each line but the last a commitment (surname|given|certificate|sponsor type|sponsor)
-    ''' typed on its tab as Sponsor does and saved with New; then Find, the sponsor type of the last line chosen on its
+    ''' typed on its tab (Type_Commitment) and saved with New; then Find, the sponsor type of the last line chosen on its
     ''' Commitment tab and Find Again pressed (Registry_Sponsor_Found).
     ''' </summary>
     Public Sub Registry_Sponsor_Find(lines As String())
         Dim form = Opened(Of Registry_Church)()
         For Each line In lines.Take(lines.Length - 1)
-            Dim c = line.Split("|"c)
-            Click_On(form.btn_Commitment)
-            Type_In(form.Comm_Surname, c(0)) : Type_In(form.Comm_Given, c(1)) : Type_In(form.Commitment_certificate, c(2))
-            Choose(form.Sponsor1, form.Sponsor1.FindStringExact(c(3)))
-            Type_In(form.Comm_sponsor1, c(4))
+            Type_Commitment(form, line.Split("|"c))
             Click_On(form.Tool_New)
             Pump(2)
         Next
