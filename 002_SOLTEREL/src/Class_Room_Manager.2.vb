@@ -124,12 +124,13 @@ Partial Public Class Class_Room_Manager
 
             OpenSV("Tbl_Sign_Department")
             ' No department row means setup was never done. Close runs FormClosing, which syncs
-            ' portraits and returns to the main menu.
+            ' portraits and returns to the main menu; it waits until Show has returned (Mono runs
+            ' Shown inside Show, before the main menu hides).
             If MaxRowSV = -1 Then
                 MsgBox("Classroom Manager is yet to be setup." & Carriage_R_D &
                        "Please return to the Main Menu then Choose 'Setup' and enter the Classroom Manager setup to configure this area." & Carriage_R_D &
                        "Pastoral Care will now return to the Main Menu.", vbOKOnly + vbInformation, Pc)
-                Me.Close()
+                BeginInvoke(New MethodInvoker(AddressOf Close))
             Else
                 ' The welcome dialog appears only while the marker file is absent from the local
                 ' settings folder.

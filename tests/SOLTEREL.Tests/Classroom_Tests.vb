@@ -193,4 +193,16 @@ Public Class Classroom_Tests
             run.Execute("INSERT INTO [tbl_sign_link_pickup1] ([Adult_Id], [Student_ID]) VALUES (?, ?)", id, id)
         Next
     End Sub
+
+    ''' <summary>Issue 56 (3): Classroom Manager opened before its setup says so and returns to the main menu, which opens it again.</summary>
+    <Fact>
+    Public Sub Classroom_Manager_before_its_setup_returns_to_a_usable_main_menu()
+        Using run As New Areas_Run()
+            Dim output As String = run.Run(51, "menu back")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(output, "MESSAGE Classroom Manager is yet to be setup").Count)
+            Assert.Contains("MENU shown True", output)
+        End Using
+    End Sub
 End Class

@@ -55,6 +55,7 @@ Module Area_Steps
             Case "link" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
             Case "class visitors" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Visits = True : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
             Case "families" : Class_Steps.Families(job.Skip(2).ToArray())
+            Case "menu back" : Class_Steps.Menu_Back()
             Case "bulk email" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().EmailPickupsToolStripMenuItem.PerformClick()
             Case "board" : Board(job)
             Case "sms" : Sms(job)
