@@ -54,20 +54,24 @@ Public Class Dashboard_Tests
         End Using
     End Sub
 
-    ''' <summary>The Venue page's figures for two bookings in two rooms made in Venue Setup and Make Booking, and the bookings windows its totals open.</summary>
+    ''' <summary>
+    ''' The Venue page's figures for two bookings made in Venue Setup and Make Booking, one of them in both rooms, at a venue
+    ''' with two administrators, and the bookings windows its totals open: each booking counted, listed and mailed once.
+    ''' </summary>
     <Fact>
     Public Sub Dashboard_venue_counts_two_bookings_in_their_rooms_and_opens_them()
         Using run As New Areas_Run({"Smith", "John"})
-            run.Run(0, "venues", "Main Hall|Hall A,Hall B|Wedding,Choir|Ann Office")
+            run.Run(0, "venues", "Main Hall|Hall A,Hall B|Wedding,Choir|Ann Office,Bob Clerk")
             Dim day = Date.Today.AddDays(1) ' within the page's first week
-            run.Run(44, "book", "Hall A|Wedding|Ann Office|" & day.ToString("yyyy-MM-dd") & " 10:00|2|book")
+            run.Run(44, "book", "Hall A,Hall B|Wedding|Ann Office|" & day.ToString("yyyy-MM-dd") & " 10:00|2|book|Smith,John,john@church.test")
             run.Run(44, "book", "Hall B|Choir|Ann Office|" & day.AddDays(1).ToString("yyyy-MM-dd") & " 18:00|2|book")
-            Dim output As String = run.Run(41, "dashboard venue figures")
+            Dim output As String = run.Run(41, "dashboard venue figures").Replace(vbCr, "")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("UNUSABLE", output)
-            Assert.Contains("VENUE BOOKINGS Hall A Wedding|Hall B Choir ROOMS Hall A 1|Hall B 1 TYPES All Fixed Bookings 2|", output)
-            Assert.Contains("SHOWN Dashboard_Venue_Room Hall A Wedding" & vbLf, output.Replace(vbCr, ""))
-            Assert.Contains("SHOWN Dashboard_Venue_Global Hall A Wedding|Hall B Choir" & vbLf, output.Replace(vbCr, ""))
+            Assert.Contains("VENUE BOOKINGS Hall A" & vbLf & "Hall B Wedding|Hall B Choir ROOMS Hall A 1|Hall B 2 TYPES All Fixed Bookings 2|", output)
+            Assert.Contains("SHOWN Dashboard_Venue_Room Hall A" & vbLf & "Hall B Wedding" & vbLf, output)
+            Assert.Contains("VENUE EMAIL Smith John john@church.test" & vbLf, output) ' its Email
+            Assert.Contains("SHOWN Dashboard_Venue_Global Hall A" & vbLf & "Hall B Wedding|Hall B Choir" & vbLf, output)
         End Using
     End Sub
 

@@ -6877,10 +6877,8 @@ CREATE VIEW [qry_venue_load_records] AS
         t0.[Pattern_4] AS [Pattern_4],
         t0.[Pattern_5] AS [Pattern_5],
         t0.[Pattern_Day] AS [Pattern_Day],
-        t3.[Room_ID] AS [Room_ID],
-        t2.[Room_Name] AS [Room_Name],
         t0.[Venue_Project_Id] AS [Venue_Project_Id]
-    FROM ((([tbl_venue_booking] AS t0 LEFT JOIN [tbl_venue_booking_details] AS t1 ON t0.[Booking_ID] = t1.[Booking_ID]) LEFT JOIN [tbl_venue_administrator_setup] AS t2 ON t0.[Venue_Project_Id] = t2.[Venue_Project_Id]) LEFT JOIN [tbl_venue_booking_room] AS t3 ON t0.[Booking_ID] = t3.[Booking_ID]);
+    FROM (([tbl_venue_booking] AS t0 LEFT JOIN [tbl_venue_booking_details] AS t1 ON t0.[Booking_ID] = t1.[Booking_ID]) LEFT JOIN [tbl_venue_booking_administrator] AS t2 ON t0.[Booking_ID] = t2.[Booking_ID]);
 
 CREATE VIEW [qry_venue_load_records2] AS
     SELECT t0.*,

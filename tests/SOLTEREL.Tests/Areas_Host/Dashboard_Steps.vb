@@ -77,7 +77,7 @@ Module Dashboard_Steps
     ''' <summary>
     ''' The venue figures: the Dashboard's Venue page opened by its button; its bookings, room and booking type totals printed;
     ''' then its first room double-clicked, and All Fixed Bookings, each opening its bookings window (Dashboard_Venue_Room,
-    ''' Dashboard_Venue_Global: Dashboard_Venue_Shown).
+    ''' Dashboard_Venue_Global: Dashboard_Venue_Shown); the room's window's Email pressed before its Close.
     ''' </summary>
     Public Sub Dashboard_Venue_Figures()
         Dim board = Opened(Of Dashboard)()
@@ -94,9 +94,10 @@ Module Dashboard_Steps
         Next
     End Sub
 
-    Private Sub Dashboard_Venue_Shown(window As Form, bookings As DataGridView, close As Button)
+    Private Sub Dashboard_Venue_Shown(window As Form, bookings As DataGridView, close As Button, Optional email As Button = Nothing)
         When_Active(window, Sub()
                                 Say("SHOWN " & window.GetType().Name & " " & String.Join("|", bookings.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(4).Value & " " & r.Cells(5).Value)))
+                                If email IsNot Nothing Then Click_On(email) : Pump(5)
                                 Click_On(close)
                             End Sub)
     End Sub
@@ -112,11 +113,10 @@ Module Dashboard_Steps
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
         If job.ElementAtOrDefault(1) = "dashboard venue figures" Then
-            If TypeOf window Is Dashboard_Venue_Room Then Dashboard_Venue_Shown(window, CType(window, Dashboard_Venue_Room).Booking_Grid, CType(window, Dashboard_Venue_Room).btn_button) : Return True
+            If TypeOf window Is Dashboard_Venue_Room Then Dashboard_Venue_Shown(window, CType(window, Dashboard_Venue_Room).Booking_Grid, CType(window, Dashboard_Venue_Room).btn_button, CType(window, Dashboard_Venue_Room).btn_group_email) : Return True
             If TypeOf window Is Dashboard_Venue_Global Then Dashboard_Venue_Shown(window, CType(window, Dashboard_Venue_Global).All_Booking_Grid, CType(window, Dashboard_Venue_Global).btn_button) : Return True
-            Return False
         End If
-        If job.ElementAtOrDefault(1) = "venue email" Then
+        If {"venue email", "dashboard venue figures"}.Contains(job.ElementAtOrDefault(1)) Then
             Dim mail = TryCast(window, C_Flexible_Email_Control)
             If mail IsNot Nothing Then
                 When_Active(mail, Sub()

@@ -50,15 +50,15 @@ Module Venue_Steps
     End Sub
 
     ''' <summary>
-    ''' Make Booking: each input line (room|event|administrator|yyyy-MM-dd HH:mm|hours|check or book, then for a pattern 1
-    ''' booking: its weeks of the month (digits)|last date|an exclusion period from~to or nothing) entered, then Check
-    ''' Conflict or Book pressed; then Close.
+    ''' Make Booking: each input line (rooms split by commas|event|administrator|yyyy-MM-dd HH:mm|hours|check or book, then
+    ''' the contact's surname,given,email, or for a pattern 1 booking: its weeks of the month (digits)|last date|an exclusion
+    ''' period from~to or nothing) entered, then Check Conflict or Book pressed; then Close.
     ''' </summary>
     Public Sub Booking(form As Make_Booking)
         For Each line In Input
             Dim b = line.Split("|"c)
             For i As Integer = 0 To form.Room_list.Items.Count - 1
-                form.Room_list.SetItemChecked(i, form.Room_list.Items(i).ToString() = b(0))
+                form.Room_list.SetItemChecked(i, b(0).Split(","c).Contains(form.Room_list.Items(i).ToString()))
             Next
             form.Event_List.Text = b(1)
             form.Administrator_List.SelectedIndex = form.Administrator_List.FindStringExact(b(2))
@@ -66,7 +66,11 @@ Module Venue_Steps
             form.Booking_Date.Value = start : form.Booking_Date_to.Value = start
             form.Booking_Time.Value = start
             form.Booking_Period.Value = form.Booking_Period.Value.Date.AddHours(CInt(b(4)))
-            If b.Length > 6 Then
+            If b.Length = 7 Then
+                Dim contact = b(6).Split(","c)
+                Type_In(form.Contact_Surname, contact(0)) : Type_In(form.Contact_Given, contact(1)) : Type_In(form.Contact_Email, contact(2))
+            End If
+            If b.Length > 7 Then
                 form.Pattern_Book1.Checked = True
                 form.Pattern_Available_Day.SelectedIndex = start.DayOfWeek
                 For Each box In {form.Bk1, form.Bk2, form.Bk3, form.Bk4, form.Bk5}
