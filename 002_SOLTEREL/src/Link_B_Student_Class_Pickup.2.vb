@@ -580,6 +580,26 @@ Partial Public Class Link_B_Student_Class_Pickup
         If Class_Attach.SelectedIndex > -1 Then Panel1.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' A class chosen in Class List lists its students (as Manage_Class_By_Class) and its teachers (Qry_Sign_Teacher_Load, as
+    ''' Manage_Remove_Teachers, those with the class in Tbl_Sign_Teacher_Class), and enables its buttons.
+    ''' </summary>
+    Private Sub Class_List_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Class_List.SelectedIndexChanged
+        If Class_List.SelectedIndex = -1 Then Exit Sub
+        Dim Filter As String = Sign_Class_Filter
+        Sign_Class_Filter = " Class_Id = " & ListItemD(Class_List, -1)
+        Sign_load_Class_Students(Class_Students)
+        Class_Teacher.Items.Clear()
+        OpenSV("Qry_Sign_Teacher_Load")
+        DB_Family_View_Single2.OpenSV2("Tbl_Sign_Teacher_Class")
+        For x = 0 To MaxRowSV
+            If LRow2("Teacher_Id=" & Str(ViewSV("Teacher_Id", x)) & " AND" & Sign_Class_Filter).Length > 0 Then ListBuild15(Class_Teacher, ViewSV("Surname", x) & " " & ViewSV("Name", x), CInt(ViewSV("person_id", x)), CInt(ViewSV("surname_id", x)), CInt(ViewSV("Teacher_Id", x)))
+        Next
+        Sign_Class_Filter = Filter
+        Btn_Class_Properties2.Enabled = True
+        Btn_Class_Student_Properties.Enabled = True
+    End Sub
+
     ''' <summary>The class chosen in Classes or in Class List (pass1, -1 for none) opens in the class and teacher window.</summary>
     Private Sub Btn_Class_Properties_Click(sender As Object, e As EventArgs) Handles Btn_Class_Properties.Click, Btn_Class_Properties2.Click
         Dim Classes As ListBox = If(sender Is Btn_Class_Properties, Class_Attach, Class_List)

@@ -193,4 +193,23 @@ Public Class Classroom_Tests
             run.Execute("INSERT INTO [tbl_sign_link_pickup1] ([Adult_Id], [Student_ID]) VALUES (?, ?)", id, id)
         Next
     End Sub
+
+    ''' <summary>
+    ''' Issue 57 (2): on the Link window's Class List, Juniors chosen lists its teacher John (made by Create a Teacher) and its
+    ''' student Mary, whose properties open from their buttons; after a Create, Juniors chosen again opens Class Properties.
+    ''' </summary>
+    <Fact>
+    Public Sub A_class_chosen_in_the_Link_windows_Class_List_lists_its_teacher_and_students_and_opens_after_a_Create()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Assert.DoesNotContain("ERROR", run.Run(51, "teachers", "Smith John"))
+            Dim output As String = run.Run(51, "class list", "Juniors", "Mary")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Matches("CLASS LIST Juniors TEACHERS Smith +John STUDENTS Smith +Mary\r?\n", output)
+            Assert.Contains("DIALOG Property_Teacher_Edit ", output)
+            Assert.Contains("DIALOG Property_Student_OnLine ", output)
+            Assert.Matches("MESSAGE Success!(.|\n)*DIALOG Manage_Teacher ", output) ' after the Create
+        End Using
+    End Sub
 End Class

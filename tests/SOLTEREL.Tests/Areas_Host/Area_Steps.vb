@@ -104,6 +104,7 @@ Module Area_Steps
             Case "alert family" : Alert_Steps.Add_Family(job(2))
             Case "alert setup" : Alert_Steps.alerts = job.Skip(2).ToArray() : Main_Menu_Activate_Program(45)
             Case "alert names" : Alert_Steps.Names()
+            Case "class list" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Visits = True : Class_Steps.Lists = True : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
         End Select
     End Sub
 

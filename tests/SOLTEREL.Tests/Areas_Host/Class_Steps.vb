@@ -348,7 +348,7 @@ Module Class_Steps
             Later(window, Sub() Setup(CType(window, Class_Room_Manager_Setup)), Function() seen.Any(Function(f) TypeOf f Is Class_Room_Entry_Info))
         ElseIf TypeOf window Is Link_B_Student_Class_Pickup Then
             Dim link_window = CType(window, Link_B_Student_Class_Pickup)
-            Later(window, Sub() If Visits Then Visitors(link_window) Else Link(link_window), Function() link_window.Student_DB.Items.Count > 0)
+            Later(window, Sub() If Lists Then Class_List(link_window) Else If Visits Then Visitors(link_window) Else Link(link_window), Function() link_window.Student_DB.Items.Count > 0)
         ElseIf TypeOf window Is Editor_Pre_fill AndAlso family IsNot Nothing Then ' its own families step's; Family_Steps types in the Editor
             Later(window, Sub() Pre_Fill(CType(window, Editor_Pre_fill)))
         ElseIf TypeOf window Is Property_Student_OnLine AndAlso alert IsNot Nothing Then
@@ -400,4 +400,32 @@ Module Class_Steps
         End If
         Return True
     End Function
+
+    Public Lists As Boolean ' the Link window's Class List step (with the visitors step's answers to the windows it opens)
+
+    ''' <summary>
+    ''' Issue 57 (2): the Link window's Class List: the class (input line 1) chosen, its teachers and students printed, the
+    ''' last of each opened by its properties button; then the student (line 2) chosen in All Families and Create pressed
+    ''' (her class and pickup come ticked), and the class chosen again, whose Class Properties opens its window.
+    ''' </summary>
+    Private Sub Class_List(form As Link_B_Student_Class_Pickup)
+        Click_On(form.Dont_Exit)
+        Choose(form.Department, 0)
+        Click_On(form.Class_Tab, form.TabPage7)
+        Choose(form.Class_List, Pick(form.Class_List, Input(0)))
+        Say("CLASS LIST " & form.Class_List.Text & " TEACHERS " & String.Join("|", form.Class_Teacher.Items.Cast(Of Object)) & " STUDENTS " & String.Join("|", form.Class_Students.Items.Cast(Of Object)))
+        Choose(form.Class_Teacher, form.Class_Teacher.Items.Count - 1)
+        Click_On(form.Btn_Teachers_properties)
+        Choose(form.Class_Students, form.Class_Students.Items.Count - 1)
+        Click_On(form.Btn_Class_Student_Properties)
+        Click_On(form.Student_Tab, form.TabPage4)
+        Choose(form.Student_DB, Pick(form.Student_DB, Input(1)))
+        Pump(2)
+        Click_On(form.Btn_Create_Link)
+        Pump(2)
+        Choose(form.Class_List, Pick(form.Class_List, Input(0)))
+        Click_On(form.Btn_Class_Properties2)
+        Press(form.Btn_Close)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
+    End Sub
 End Module
