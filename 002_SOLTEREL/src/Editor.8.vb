@@ -53,7 +53,7 @@ Partial Public Class Editor
     End Sub
     Private Sub Pre_Visit_Note_Validating(sender As Object, e As CancelEventArgs) Handles Pre_Visit_Note.Validating
         If visitation_list.Rows.Count > 0 Then
-            If visitation_list.CurrentCell.RowIndex > -1 Then
+            If visitation_list.CurrentCell?.RowIndex > -1 Then
                 ' The trimmed note is written back here, so the grid never holds leading or
                 ' trailing blanks.
                 visitation_list.Rows(visitation_list.CurrentCell.RowIndex).Cells(5).Value = Trim(Pre_Visit_Note.Text)
@@ -83,7 +83,7 @@ Partial Public Class Editor
     End Sub
     Private Sub Post_Visit_Note_Validating(sender As Object, e As CancelEventArgs) Handles Post_Visit_Note.Validating
         If visitation_list.Rows.Count > 0 Then
-            If visitation_list.CurrentCell.RowIndex > -1 Then
+            If visitation_list.CurrentCell?.RowIndex > -1 Then
                 visitation_list.Rows(visitation_list.CurrentCell.RowIndex).Cells(6).Value = Trim(Post_Visit_Note.Text)
             End If
         End If

@@ -128,6 +128,18 @@ Public Class Visitation_Tests
         Console.WriteLine("REQUESTS " & String.Join("|", Families_Tests.Query("SELECT [surname_id] FROM [tbl_visitation_request]").Select(Function(r) r(0))))
     End Sub
 
+    <Fact>
+    Public Sub A_visited_familys_file_closes_straight_after_opening()
+        Using run As New Areas_Run()
+            run.Run(1, "family", "Green|Peter|Tim|27 Wattle Street|Parramatta|2150")
+            Dim output As String = run.Run(0, "visited", "Elders|Green Peter|Green")
+            Assert.Equal("Peter Green Visited, all well", String.Join("|", run.Query("SELECT [visitor], [Comments] FROM [tbl_visitation]").Select(Function(r) r(0) & " " & r(1))))
+            Assert.Contains("FILE Green", output)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("CLOSED True menu True", output) ' issue 56 (2), before: the close's validation threw "Object reference not set to an instance of an object" in Post_Visit_Note_Validating and the file stayed open
+        End Using
+    End Sub
+
     ''' <summary>A fresh installation (Areas_Run.Install), its training database holding Smith (John, Mary) and Brown (Ann); returns the data folder.</summary>
     Friend Shared Function Lay_Out() As String
         Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"

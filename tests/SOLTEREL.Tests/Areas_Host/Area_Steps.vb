@@ -99,6 +99,7 @@ Module Area_Steps
             Case "category filter" : Library_Steps.Category_Filter(job.Skip(2).ToArray())
             Case "directory open" : Custom_Open_Steps.Open()
             Case "family" : Family_Steps.Add(job(2))
+            Case "visited" : Family_Steps.Visited(job(2))
             Case "legend setup" : Legend_Steps.Setup(job.Skip(2).ToArray())
             Case "legend give" : Legend_Steps.Give(job(2))
             Case "alert family" : Alert_Steps.Add_Family(job(2))

@@ -3,6 +3,7 @@ Imports SOLTEREL
 ''' <summary>Issues 45 and 48: Add a Family worked in the Editor as a new user does, then the family in the main menu's address book.</summary>
 Module Family_Steps
     Private suburb As String()
+    Private visit As String()
 
     ''' <summary>
     ''' The input line (surname|adult|child|street|suburb|postcode): the pre fill closed by its own button, the surname and the
@@ -40,13 +41,77 @@ Module Family_Steps
         Return editor
     End Function
 
+    ''' <summary>
+    ''' Issue 56 (2), the input line (team|visitor|family): the team typed in Setup > Visitation (answered below); in
+    ''' Visitation Management, maximised, the visitor added to the team on Team Management, the families loaded on Visitation
+    ''' Requests, a request for the family to the visitor, and the visit completed with a note (below); then the family's
+    ''' file opened from the address book and closed by its Close straight away.
+    ''' </summary>
+    Public Sub Visited(line As String)
+        visit = line.Split("|"c)
+        Main_Menu_Activate_Program(19)
+        Main_Menu_Activate_Program(18) : Pump(10)
+        Dim manager = Opened(Of Pastoral_Visitation)()
+        manager.WindowState = FormWindowState.Maximized : Pump(3) ' by its title bar: at the main menu's size its lists lie outside it
+        Choose(manager.Item_list, 1) : Choose(manager.Visit_Team, 0)
+        manager.ToolStripButton_Load.PerformClick() : Pump(5) ' clicked where the page list, which lies over its left part, leaves it
+        Choose(manager.people, manager.people.FindString(visit(1)))
+        Click_On(manager.btn_visit_add)
+        Choose(manager.Item_list, 0)
+        manager.ToolStripButton_Load.PerformClick() : Pump(5)
+        Dim families = CType(manager.Controls.Find("Visit_people", True)(0), DataGridView)
+        Click_Row(families, families.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value).StartsWith(visit(2))).Index)
+        Choose(manager.visit_team2, 0)
+        Click_Row(CType(manager.Controls.Find("Team_member", True)(0), DataGridView), 0)
+        Click_On(manager.btn_Request) : Pump(3)
+        Click_On(manager.btn_Complete) : Pump(3)
+        manager.ToolStripButton_Close.PerformClick() : Pump(10)
+        Dim menu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        Choose(menu.Address_Book, menu.Address_Book.FindString(visit(2)))
+        Click_On(menu.btn_address_open) : Pump(10)
+        Dim editor = Opened(Of Editor)()
+        Say("FILE " & editor.Surname.Text)
+        editor.Tool_Close.PerformClick() : Pump(10) ' as in Add: the line under the toolbar touches its buttons
+        Say("CLOSED " & editor.IsDisposed & " menu " & (menu.Visible AndAlso menu.Enabled))
+    End Sub
+
+    ''' <summary>A grid's row clicked (its first shown cell).</summary>
+    Private Sub Click_Row(grid As DataGridView, row As Integer)
+        Dim why = Unusable(grid, grid.GetRowDisplayRectangle(row, False))
+        If why Is Nothing Then grid.CurrentCell = grid.Rows(row).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible) Else Say("UNUSABLE " & grid.Name & " " & why)
+    End Sub
+
     Public Function Answer(window As Form) As Boolean
+        If visit IsNot Nothing Then Return Visit_Answer(window)
         If Not TypeOf window Is Editor_Suburb_Add Then Return False
         Dim add = CType(window, Editor_Suburb_Add)
         window.BeginInvoke(New MethodInvoker(Sub()
                                                  Type_In(add.suburb_in, suburb(0)) : Type_In(add.postcode_in, suburb(1))
                                                  Class_Steps.Press(add.btn_Ok)
                                              End Sub))
+        Return True
+    End Function
+
+    ''' <summary>The visit's dialogs: the team typed (Enter) and Setup closed; the families loaded (Continue); the visit completed with a note (the family file's update ticked as it comes) and the window closed.</summary>
+    Private Function Visit_Answer(window As Form) As Boolean
+        If TypeOf window Is Pastoral_Visitation_Setup Then
+            Dim setup = CType(window, Pastoral_Visitation_Setup)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Type_In(setup.Visit_Team_in, visit(0)) : Venue_Steps.Key(setup.Visit_Team_in, Keys.Enter)
+                                                     Click_On(setup.Btn_Close)
+                                                 End Sub))
+        ElseIf TypeOf window Is Visitation_Load_Setup Then
+            window.BeginInvoke(New MethodInvoker(Sub() Class_Steps.Press(CType(window, Visitation_Load_Setup).Btn_ok))) ' its Continue, on the part the dialog's edge leaves
+        ElseIf TypeOf window Is Pastoral_Visitation_complete2 Then
+            Dim complete = CType(window, Pastoral_Visitation_complete2)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Type_In(complete.Post_Visit_Note, "Visited, all well")
+                                                     Click_On(complete.btn_Complete) : Pump(3)
+                                                     Click_On(complete.btn_Cancel)
+                                                 End Sub))
+        Else
+            Return False
+        End If
         Return True
     End Function
 End Module
