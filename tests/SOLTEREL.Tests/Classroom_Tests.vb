@@ -193,4 +193,28 @@ Public Class Classroom_Tests
             run.Execute("INSERT INTO [tbl_sign_link_pickup1] ([Adult_Id], [Student_ID]) VALUES (?, ?)", id, id)
         Next
     End Sub
+
+    ''' <summary>
+    ''' Issue 57 (1): a visiting student made with the Link window's New Visitor and linked to Juniors, picked up by John, is
+    ''' listed by Sign In / Out with Mary and Tom (before, no one was listed while a visitor stood) and signed in and out with
+    ''' Mary by John's PIN, in her class.
+    ''' </summary>
+    <Fact>
+    Public Sub A_visiting_student_linked_to_a_class_is_signed_in_and_out_with_a_familys_student()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "link", "Green Lucy (v)|Juniors|John")
+            output &= run.Run(51, "signin", "5678", "out 5678")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Contains("SIGN LIST Juniors \ Green Lucy (v)|Juniors \ Smith Mary|Seniors \ Brown Tom", output)
+            Assert.Contains("PICKUP Pickup Mode Juniors \ Green Lucy (v) |Juniors \ Smith Mary Medical Alert", output)
+            For Each table In {"offline", "online"} ' Lucy's times, then Mary's
+                Dim signed = run.Query("SELECT c.[Class_G], o.[Sign_In], o.[Sign_Out], o.[Pickup_Out] FROM [tbl_sign_" & table & "] AS o INNER JOIN [tbl_sign_class] AS c ON o.[Class_ID] = c.[Class_id]").Single()
+                Assert.Equal("Juniors John Smith", signed(0) & " " & signed(3))
+                Assert.Equal(Today, CDate(signed(1)).Date)
+                Assert.Equal(Today, CDate(signed(2)).Date)
+            Next
+        End Using
+    End Sub
 End Class

@@ -6423,18 +6423,22 @@ CREATE VIEW [qry_sign_load_link_class2] AS
     FROM [tbl_sign_link_class1] AS t0;
 
 CREATE VIEW [qry_sign_load_offline_in_out] AS
-    SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Sign_Date_ID] AS [Sign_Date_ID]
-    FROM [tbl_sign_offline] AS t0;
+    SELECT t0.*,
+        t1.[Department_id] AS [Department_ID]
+    FROM ([tbl_sign_offline] AS t0 LEFT JOIN [tbl_sign_class] AS t1 ON t0.[Class_ID] = t1.[Class_id]);
 
 CREATE VIEW [qry_sign_load_offline_students_with_class] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t2.[Class_G] AS [Class_G],
         t1.[Class_ID] AS [Class_ID],
         t0.[Custody_Alert] AS [Custody_Alert],
+        t2.[Department_id] AS [Department_ID],
+        t6.[Position1] AS [Dept_Position],
+        t0.[Email] AS [Email],
         t0.[Family_Violence] AS [Family_Violence],
         t0.[Given] AS [Given],
         t0.[Medical] AS [Medical],
+        t0.[Mobile] AS [Mobile],
         t5.[Name] AS [Name],
         t5.[preferred_name] AS [preferred_name],
         t5.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
@@ -6445,7 +6449,7 @@ CREATE VIEW [qry_sign_load_offline_students_with_class] AS
         t0.[Student_Id] AS [Student_Id],
         t0.[Surname] AS [Surname],
         t4.[surname_hidden] AS [surname_hidden]
-    FROM ((((([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_offline] AS t1 ON t0.[Student_Id] = t1.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t2 ON t1.[Class_ID] = t2.[Class_id]) LEFT JOIN [tbl_sign_student_online] AS t3 ON t0.[Student_Id] = t3.[Student_Id]) LEFT JOIN [tbl_personal_details] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_people] AS t5 ON t3.[person_id] = t5.[Person_ID]);
+    FROM (((((([tbl_sign_student_offline] AS t0 INNER JOIN [tbl_sign_link_class2] AS t1 ON t0.[Student_Id] = t1.[Student_id]) LEFT JOIN [tbl_sign_class] AS t2 ON t1.[Class_Id] = t2.[Class_id]) LEFT JOIN [tbl_sign_department] AS t6 ON t2.[Department_id] = t6.[Department_id]) LEFT JOIN [tbl_sign_student_online] AS t3 ON t0.[Student_Id] = t3.[Student_Id]) LEFT JOIN [tbl_personal_details] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_people] AS t5 ON t3.[person_id] = t5.[Person_ID]);
 
 CREATE VIEW [qry_sign_load_online_in_out] AS
     SELECT t0.*,

@@ -41,8 +41,14 @@ Module Class_Steps
         Choose(form.Department, 0)
         For Each line In Input ' issue 36: each list reached on its step's tab, as a user reaches it (Use_Steps)
             Dim l = line.Split("|"c)
-            Click_On(form.Student_Tab, form.TabPage4)
-            Choose(form.Student_DB, Pick(form.Student_DB, l(0)))
+            If l(0).EndsWith(" (v)") Then ' issue 57: a visiting student (surname given (v)), made with New Visitor, which chooses it
+                visiting = l(0).Split(" "c)
+                Click_On(form.Student_Tab, form.TabPage5)
+                Click_On(form.btn_Student_Add)
+            Else
+                Click_On(form.Student_Tab, form.TabPage4)
+                Choose(form.Student_DB, Pick(form.Student_DB, l(0)))
+            End If
             Pump(2)
             Click_On(form.Class_Tab, form.TabPage6)
             Tick(form.Class_Attach, Function(item) item = l(1))
