@@ -2,7 +2,7 @@
 Public Class Email_Tests
 
     ''' <summary>The Choir group (Mary, Bob) of the training database, each with a personal email address.</summary>
-    Private Shared Function Choir() As Areas_Run
+    Friend Shared Function Choir() As Areas_Run
         Dim run As New Areas_Run({"Smith", "John", "Mary"}, {"Jones", "Bob"})
         For Each family In {"1, 'Smith'", "2, 'Jones'"} ' the families the master table lists (no privacy condition)
             run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Condition]) VALUES (" & family & ", 0)")

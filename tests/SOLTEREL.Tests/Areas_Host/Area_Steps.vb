@@ -104,6 +104,7 @@ Module Area_Steps
             Case "alert family" : Alert_Steps.Add_Family(job(2))
             Case "alert setup" : Alert_Steps.alerts = job.Skip(2).ToArray() : Main_Menu_Activate_Program(45)
             Case "alert names" : Alert_Steps.Names()
+            Case "note" : Backup_Steps.Note(job(2))
         End Select
     End Sub
 
@@ -137,6 +138,7 @@ Module Area_Steps
         If Family_Steps.Answer(window) Then Return True
         If Legend_Steps.Answer(window) Then Return True
         If Alert_Steps.Answer(window) Then Return True
+        If Backup_Steps.Answer(window) Then Return True
         Return False
     End Function
 
