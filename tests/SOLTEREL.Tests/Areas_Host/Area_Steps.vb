@@ -107,6 +107,7 @@ Module Area_Steps
             Case "alert setup" : Alert_Steps.alerts = job.Skip(2).ToArray() : Main_Menu_Activate_Program(45)
             Case "alert names" : Alert_Steps.Names()
             Case "class list" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Visits = True : Class_Steps.Lists = True : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
+            Case "note" : Backup_Steps.Note(job(2))
         End Select
     End Sub
 
@@ -140,6 +141,7 @@ Module Area_Steps
         If Family_Steps.Answer(window) Then Return True
         If Legend_Steps.Answer(window) Then Return True
         If Alert_Steps.Answer(window) Then Return True
+        If Backup_Steps.Answer(window) Then Return True
         Return False
     End Function
 
