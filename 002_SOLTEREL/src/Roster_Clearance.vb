@@ -35,10 +35,6 @@ Public Class Roster_Clearance
             For loop1 As Integer = 0 To MaxRowSV
                 ListBuild(Project_output, ViewSV("roster_project", loop1), ViewSV("roster_project_id", loop1))
             Next
-            ' Showing and then hiding at once makes that form's Load run now without leaving it on
-            ' screen.
-            Roster_Auto_Build_Options.Show()
-            Roster_Auto_Build_Options.Hide()
         Catch ex As Exception
             vbstest = ""
             err("Roster Auto Build Load", ex, vbstest, 0)

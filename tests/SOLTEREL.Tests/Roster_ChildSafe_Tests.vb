@@ -96,6 +96,19 @@ Public Class Roster_ChildSafe_Tests
     End Sub
 
     <Fact>
+    Public Sub Auto_build_s_options_set_and_closed_by_their_own_button_after_roster_clearance_are_what_the_build_runs_with()
+        Using run = Roster_Run()
+            run.Execute("INSERT INTO [tbl_roster_absence] ([Roster_people_id], [absent_from], [absent_to]) VALUES (12, ?, ?)", New Date(2027, 1, 1), New Date(2027, 1, 5))
+            Dim output As String = run.Run(6, "clearance, auto build", "Enable Absence") ' Mary away for the first date; absence unticked in the options
+            Assert.DoesNotContain("UNUSABLE", output) ' before: the options came up disabled and took no click, or after Clearance did not open, and the host hung
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("DONE", output)
+            Dim rows = run.Query("SELECT [Date_id], [Roster_people_id] FROM [tbl_roster_build] ORDER BY [Date_id], [Roster_people_id]")
+            Assert.Equal({"1 11", "1 12", "2 11", "2 13"}, rows.Select(Function(r) String.Join(" ", r))) ' Mary on the first date all the same
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Roster_emails_are_queued_for_the_rostered_people_with_no_other_roster_report_run_first_and_Roster_History_lists_them()
         Using run = Roster_Run()
             run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 1)")

@@ -91,7 +91,9 @@ Module Area_Steps
             Case "update" : Ftp_Steps.Update()
             Case "library reports" : Library_Report_Steps.Run(job.Skip(2).ToArray())
             Case "loan reserve" : Library_Steps.Loan_And_Reserve(job.Skip(2).ToArray())
-            Case "auto build" : Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem_Auto_Build)
+            Case "auto build", "clearance, auto build"
+                If job(1).StartsWith("clearance") Then Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem3_Clear_Roster_Duties) ' closed by its own button
+                Roster_Steps.Build_Options = job.Skip(2).ToArray() : Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem_Auto_Build)
             Case "email roster" : Roster_Steps.Email_Roster(job.Skip(2).ToArray())
             Case "involvement" : Roster_Steps.Involvement(job.Skip(2).ToArray())
             Case "statistics" : Roster_Steps.Statistics(job.Skip(2).ToArray())

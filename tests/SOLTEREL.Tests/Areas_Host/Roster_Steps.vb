@@ -38,6 +38,17 @@ Module Roster_Steps
 
     Private mail As String()
 
+    ''' <summary>The labels of the Auto Build options to click (the job's input lines); none leaves Options unopened.</summary>
+    Public Build_Options As String() = {}
+
+    ''' <summary>The options dialog, once active: each option of Build_Options clicked by its label, then its Close button.</summary>
+    Private Sub Set_Options(window As Roster_Auto_Build_Options)
+        For Each label In Build_Options
+            Click_On(window.Controls.OfType(Of CheckBox).First(Function(c) c.Text = label))
+        Next
+        Press(window.Btn_Close) ' as Auto Build's row of buttons, it ends below the scaled window's client area
+    End Sub
+
     ''' <summary>
     ''' Email - Create & Send Roster (no report run before it): the first event and its first duty ticked, every date taken, the
     ''' subject and text of the input's two lines given and Create Emails pressed; the roster options are taken as they stand.
@@ -81,11 +92,16 @@ Module Roster_Steps
         later.Start()
     End Sub
 
-    ''' <summary>Auto Build: the open event's first duty ticked, every date taken, Build pressed (Yes to building from scratch), then Close.</summary>
+    ''' <summary>
+    ''' Auto Build: the open event's first duty ticked, every date taken; with options given, Options clicked and each
+    ''' option (its label) clicked there, then the options closed by their Close button (Set_Options); then Build
+    ''' pressed (Yes to building from scratch), then Close.
+    ''' </summary>
     Private Sub Auto_Build(dialog As Roster_Auto_Build)
         dialog.Order.SetItemChecked(0, True)
         dialog.start.SelectedIndex = 0
         dialog.finish.SelectedIndex = dialog.finish.Items.Count - 1
+        If Build_Options.Length > 0 Then Press(dialog.btn_Options) ' as Build and Close: the row of buttons ends below the scaled window's client area
         Reply = "Yes"
         Press(dialog.btn_Build)
         Reply = "No"
@@ -121,6 +137,7 @@ Module Roster_Steps
         End If
         If TypeOf window Is Pre_Flight_Create_Roster Then Return True ' it builds the roster in its Shown event and closes itself
         If TypeOf window Is Roster_Auto_Build_Progress OrElse TypeOf window Is Email_Roster_Create Then Return True ' they work in their Shown event and end themselves
+        If TypeOf window Is Roster_Auto_Build_Options Then When_Active(window, Sub() Set_Options(CType(window, Roster_Auto_Build_Options))) : Return True
         If TypeOf window Is Roster_Auto_Build Then window.BeginInvoke(New MethodInvoker(Sub() Auto_Build(CType(window, Roster_Auto_Build)))) : Return True
         If TypeOf window Is Email_Roster Then window.BeginInvoke(New MethodInvoker(Sub() When_Loaded(Function() CType(window, Email_Roster).Project.Items.Count > 0, Sub() Send_Roster(CType(window, Email_Roster))))) : Return True
         If TypeOf window Is Roster_History Then window.BeginInvoke(New MethodInvoker(Sub() History(CType(window, Roster_History)))) : Return True
