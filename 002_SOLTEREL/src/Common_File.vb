@@ -84,7 +84,7 @@ Module Common_File
         'Copy Files to directory
 
         Dim di As New IO.DirectoryInfo(from & "\")
-        Dim aryFi As IO.FileInfo() = di.GetFiles(Filter)
+        Dim aryFi As IO.FileInfo() = Array.FindAll(di.GetFiles(), Function(f) LCase(f.Name) Like LCase(Filter)) ' the filter in any letter case, as Windows matches it (Mono's GetFiles(Filter) matches the case)
         Dim fi As IO.FileInfo
 
         For Each fi In aryFi

@@ -30,20 +30,25 @@ Public Class Backup_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 56 (1): a family's note written in the Editor's notebook and the history of an email the Email Manager made,
-    ''' backed up with Family Notes and History ticked, are there again, the same, after Restore Data (before: the backup
-    ''' took neither, as Mono's file filters "*.Fll" and "*.Eml" matched the letter case, and Restore emptied their folders).
+    ''' Issue 56 (1): a family's note written in the Editor's notebook, the history of an email the Email Manager made and
+    ''' that email saved there as a template, backed up with Family Notes, History and Global Data ticked, are there again,
+    ''' the same, after Restore Data, the template deleted in between (before: the backup took neither note nor history, as
+    ''' Mono's file filters "*.Fll" and "*.Eml" matched the letter case, and Restore emptied their folders; Restore put back
+    ''' no template, its "*.erc" finding none of the .Erc files the Email Manager writes).
     ''' </summary>
     <Fact>
     Public Sub A_family_note_and_an_email_history_backed_up_are_back_after_Restore()
         Using run = Email_Tests.Choir()
             Email_Tests.Email_Setup(run)
-            Dim made As String = run.Run(0, "note", "Smith|Visited on Sunday") & run.Run(0, "email manager", "Choir news", "Dear [Given], see the roster.", run.Root & "roster.txt")
-            Dim kept = Function() Directory.GetFiles(run.Data & "Training/NBook", "*.fll").Concat(Directory.GetFiles(run.Data & "Training/email_history")).ToDictionary(Function(f) IO.Path.GetFileName(f), Function(f) IO.File.ReadAllText(f))
+            Dim made As String = run.Run(0, "note", "Smith|Visited on Sunday") & run.Run(0, "email template", "Choir news", "Dear [Given], see the roster.", run.Root & "roster.txt", "Choir")
+            Dim kept = Function() Directory.GetFiles(run.Data & "Training/NBook", "*.fll").Concat(Directory.GetFiles(run.Data & "Training/email_history")).Concat(Directory.GetFiles(run.Data & "Training/Email", "*.Erc")).ToDictionary(Function(f) IO.Path.GetFileName(f), Function(f) IO.File.ReadAllText(f))
             Dim before = kept()
-            Assert.Matches("^G\d+\.fll \d+\.eml$", String.Join(" ", before.Keys))
-            Dim restore As String = run.Run(24, "backup") & run.Run(25, "restore")
+            Assert.Matches("^G\d+\.fll \d+\.eml Choir\.Erc$", String.Join(" ", before.Keys))
+            Dim restore As String = run.Run(24, "backup") & run.Run(0, "delete template", "Choir")
+            Assert.False(kept().ContainsKey("Choir.Erc"))
+            restore &= run.Run(25, "restore")
             Assert.DoesNotContain("ERROR", made & restore)
+            Assert.Contains("MESSAGE Please confirm that you wish to delete this email", restore)
             Assert.Contains("MESSAGE Success - The backup file has now been restored.", restore)
             Assert.Equal(before, kept())
         End Using

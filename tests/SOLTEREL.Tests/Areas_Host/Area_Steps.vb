@@ -108,6 +108,8 @@ Module Area_Steps
             Case "alert names" : Alert_Steps.Names()
             Case "class list" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Visits = True : Class_Steps.Lists = True : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
             Case "note" : Backup_Steps.Note(job(2))
+            Case "email template" : Backup_Steps.Template(job)
+            Case "delete template" : Backup_Steps.Delete_Template(job(2))
         End Select
     End Sub
 

@@ -1,11 +1,13 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 56 (1): a family's note written in the Editor's notebook, Backup Data (main-menu entry 24) to the hard drive with
-''' History ticked as well, and Restore Data (entry 25) of the newest backup, each worked as a user does (Use_Steps).
+''' Issue 56 (1): a family's note written in the Editor's notebook, an email template saved in the Email Manager and deleted
+''' again, Backup Data (main-menu entry 24) to the hard drive with History ticked as well, and Restore Data (entry 25) of the
+''' newest backup, each worked as a user does (Use_Steps).
 ''' </summary>
 Module Backup_Steps
     Private text As String
+    Private template_name As String
 
     ''' <summary>
     ''' The input line's family chosen in the main menu's address book and opened, then the Editor's Notes, where the note
@@ -22,9 +24,47 @@ Module Backup_Steps
         editor.Tool_Close.PerformClick() : Pump(10)
     End Sub
 
+    ''' <summary>
+    ''' The Email Manager job (Email_Steps.Manager), then that email saved as a template under the name (job line 6): the
+    ''' Compose page's Save > Save Record, the name typed in its dialog.
+    ''' </summary>
+    Public Sub Template(job As String())
+        Email_Steps.Manager(job)
+        template_name = job(5)
+        Dim form = Opened(Of A_Main_Email_control)()
+        Choose(form.Item_list, 1)
+        Click_On(form.ToolStripButton1_save, form.Tool_Save_Record)
+        Pump(3)
+    End Sub
+
+    ''' <summary>The Email Manager's (entry 11) Retrieve on its Compose page, where the template (the name) is deleted.</summary>
+    Public Sub Delete_Template(name As String)
+        template_name = name
+        Messages_Steps.Menu_Entry(11)
+        Pump(10)
+        Dim form = Opened(Of A_Main_Email_control)()
+        Choose(form.Item_list, 1)
+        Click_On(form.ToolStripButton2_retrieve)
+        Pump(3)
+    End Sub
+
     Public Function Answer(window As Form) As Boolean
         Dim work As MethodInvoker
-        If TypeOf window Is Editor_Family_Notes Then
+        If TypeOf window Is Email_Save AndAlso template_name IsNot Nothing Then
+            Dim save = CType(window, Email_Save)
+            work = Sub()
+                       Type_In(save.File_Name, template_name)
+                       Click_Top(save.btn_group_edit)
+                   End Sub
+        ElseIf TypeOf window Is Email_Retrieve AndAlso template_name IsNot Nothing Then
+            Dim retrieve = CType(window, Email_Retrieve)
+            work = Sub()
+                       Choose(retrieve.Available_Records, retrieve.Available_Records.FindStringExact(template_name))
+                       Reply = "Yes" ' the delete confirmed
+                       Click_Top(retrieve.btn_Clear)
+                       Click_Top(retrieve.btn_Cancel)
+                   End Sub
+        ElseIf TypeOf window Is Editor_Family_Notes Then
             Dim notes = CType(window, Editor_Family_Notes)
             work = Sub()
                        Dim page = notes.Text_Notes ' typed where a user clicks: on the page right of the list of people, which covers its left
@@ -35,7 +75,7 @@ Module Backup_Steps
             Dim backup = CType(window, Backup)
             work = Sub()
                        Click_On(backup.Opt_HardDrive)
-                       Click_On(backup.Chk_History) ' Family Notes is ticked as it opens
+                       Click_On(backup.Chk_History) ' Family Notes and Global Data (the templates) are ticked as it opens
                        Click_Top(backup.btn_backup)
                        Click_Top(backup.btn_close)
                    End Sub
@@ -60,8 +100,9 @@ Module Backup_Steps
     End Function
 
     ''' <summary>
-    ''' A button along the Backup window's bottom clicked on the part a user sees: under Mono the window (it has no control
-    ''' box) comes up some 20 pixels shorter than its layout, and those buttons show only their top half.
+    ''' A button along the bottom of the Backup window (or of the email's Save and Retrieve dialogs) clicked on the part a
+    ''' user sees: under Mono such a window (it has no control box) comes up some 20 pixels shorter than its layout, and
+    ''' those buttons show only their top half.
     ''' </summary>
     Private Sub Click_Top(button As Button)
         If Unusable(button, New Drawing.Rectangle(0, 0, button.Width, button.Height \ 3)) Is Nothing Then Class_Steps.Press(button) Else Say("UNUSABLE " & button.Name)
