@@ -248,4 +248,19 @@ Public Class Classroom_Tests
             Next
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Issue 57 (1): a visiting student (Lucy) linked to Seniors with a visiting pickup person (Bob), both made with the Link
+    ''' window's New Visitor: Pickup Details run for Seniors lists Bob with the pickup people (before, Lucy had no class there).
+    ''' </summary>
+    <Fact>
+    Public Sub A_visiting_pickup_person_is_listed_in_the_pickup_report_of_his_visiting_students_class()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "link", "Green Lucy (v)|Seniors|White Bob (v)")
+            output &= run.Run(51, "creport", "Pickups/Pickup Details", "Seniors")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("PAGE 1 Pickup Report - 'Seniors'|Brown  Ann|Smith  John|White  Bob (v)|Page: 1", output)
+        End Using
+    End Sub
 End Class

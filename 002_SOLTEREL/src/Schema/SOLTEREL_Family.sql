@@ -6500,22 +6500,21 @@ CREATE VIEW [qry_sign_main_menu_load_offline_students_with_class] AS
         t2.[Class_G] AS [Class_G],
         t1.[Class_Id] AS [Class_Id],
         t0.[Custody_Alert] AS [Custody_Alert],
-        t1.[Department_ID] AS [Department_ID],
+        t2.[Department_id] AS [Department_ID],
         t0.[Dept_Position] AS [Dept_Position],
         t0.[Family_Violence] AS [Family_Violence],
         t0.[Given] AS [Given],
         t0.[Medical] AS [Medical],
-        t5.[Name] AS [Name],
-        t5.[preferred_name] AS [preferred_name],
-        t5.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t4.[other_surname] AS [other_surname],
-        t3.[person_id] AS [person_id],
+        t0.[Given] AS [Name],
+        t0.[Notes] AS [Notes],
+        NULL AS [other_surname],
+        NULL AS [person_id],
         t2.[Position1] AS [Position1],
         t0.[Protection_Order] AS [Protection_Order],
         t0.[Student_Id] AS [Student_Id],
         t0.[Surname] AS [Surname],
-        t4.[surname_hidden] AS [surname_hidden]
-    FROM ((((([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_link_class1] AS t1 ON t0.[Student_Id] = t1.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t2 ON t1.[Class_Id] = t2.[Class_id]) LEFT JOIN [tbl_sign_student_online] AS t3 ON t0.[Student_Id] = t3.[Student_Id]) LEFT JOIN [tbl_personal_details] AS t4 ON t3.[person_id] = t4.[Person_ID]) LEFT JOIN [tbl_people] AS t5 ON t3.[person_id] = t5.[Person_ID]);
+        NULL AS [surname_hidden]
+    FROM (([tbl_sign_student_offline] AS t0 LEFT JOIN [tbl_sign_link_class2] AS t1 ON t0.[Student_Id] = t1.[Student_id]) LEFT JOIN [tbl_sign_class] AS t2 ON t1.[Class_Id] = t2.[Class_id]);
 
 CREATE VIEW [qry_sign_main_menu_load_online_students_with_class] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

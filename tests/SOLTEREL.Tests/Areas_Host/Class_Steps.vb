@@ -31,9 +31,9 @@ Module Class_Steps
     End Sub
 
     ''' <summary>
-    ''' Link: Create Link with no student chosen (the code refuses), then each input line (student|class|pickup person,
-    ''' and an alert: Medical or Custody_Alert) chosen in the lists and linked with Create Link; the alert ticked in the linked
-    ''' student's Properties.
+    ''' Link: Create Link with no student chosen (the code refuses), then each input line (student|class|pickup person, either
+    ''' a visitor "(v)" made with New Visitor, and an alert: Medical or Custody_Alert) chosen in the lists and linked with
+    ''' Create Link; the alert ticked in the linked student's Properties.
     ''' </summary>
     Public Sub Link(form As Link_B_Student_Class_Pickup)
         Click_On(form.Btn_Create_Link)
@@ -52,8 +52,14 @@ Module Class_Steps
             Pump(2)
             Click_On(form.Class_Tab, form.TabPage6)
             Tick(form.Class_Attach, Function(item) item = l(1))
-            Click_On(form.Pickup_Tab, form.TabPage2)
-            Tick(form.Pickup_PC, Function(item) item.Contains(l(2)))
+            If l(2).EndsWith(" (v)") Then ' a visiting pickup person, made with that tab's New Visitor, which ticks it
+                visiting = l(2).Split(" "c)
+                Click_On(form.Pickup_Tab, form.TabPage3)
+                Click_On(form.Btn_Visitor_Add)
+            Else
+                Click_On(form.Pickup_Tab, form.TabPage2)
+                Tick(form.Pickup_PC, Function(item) item.Contains(l(2)))
+            End If
             Say("LINK " & line)
             Click_On(form.Btn_Create_Link)
             Pump(2)
@@ -241,8 +247,11 @@ Module Class_Steps
         Loop
     End Sub
 
+    Private report_class As String ' the class a report is run for (the report step's input line 2), or Nothing: all classes
+
     ''' <summary>Classroom reports: the report at the input line's path (group/folder/report) chosen in the area's report tree and run with Process.</summary>
     Public Sub Report()
+        report_class = Input.ElementAtOrDefault(1)
         Dim form = Opened(Of Class_Room_Manager)()
         form.Report_tree.Handle.ToString() ' the tree's window, as its tab makes it when shown (Mono raises AfterSelect only for a tree with one)
         Dim nodes = form.Report_tree.Nodes
@@ -302,11 +311,11 @@ Module Class_Steps
         Next
     End Sub
 
-    ''' <summary>The classes a report covers: Load first with none chosen (the code refuses), then with all classes.</summary>
+    ''' <summary>The classes a report covers: Load first with none chosen (the code refuses), then with the report step's class ticked, or all classes.</summary>
     Private Sub Classes(form As Pre_Flight_Class2_Common)
         form.All_Class.Checked = False
         Press(form.Btn_Load)
-        form.All_Class.Checked = True
+        If report_class IsNot Nothing Then Tick(form.Class_Active, Function(item) item = report_class) Else form.All_Class.Checked = True
         Press(form.Btn_Load)
     End Sub
 
