@@ -358,10 +358,9 @@ Module Library_Pre_Flight_Check
         ' Surname sort is switched on only when no format sort is already set, so a sort chosen by
         ' the user is not replaced.
         If Format_sort_on = 0 Then  'set surname format sort
-            ' Show followed by Hide runs the form's Load handling without leaving it on screen, so
-            ' that load-time setup has already happened when the check boxes are set below.
-            Format_Sort.Show()
-            Format_Sort.Hide()
+            ' The form's Load handling runs here, without showing it, so that load-time setup has
+            ' already happened when the check boxes are set below.
+            Format_Sort.Format_Sort_Load(Nothing, Dummy)
             Format_Sort_Active = -1
             Format_Sort.Individual_Format.Checked = True
             Format_Sort.In_Use_In_surname.Checked = True

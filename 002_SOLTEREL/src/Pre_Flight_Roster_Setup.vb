@@ -31,7 +31,7 @@ Public Class Pre_Flight_Roster_Setup
         ' Add any initialization after the InitializeComponent() call.
     End Sub
 
-    Private Sub PreFlight_Roster_Setup_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Public Sub PreFlight_Roster_Setup_Load(sender As Object, e As System.EventArgs) Handles Me.Load
 
         ' Once Shown has set loaded to -1, this skips the fills below so the combo items are not
         ' added a second time.
@@ -133,7 +133,7 @@ Public Class Pre_Flight_Roster_Setup
         pass1 = False
     End Sub
 
-    Private Sub PreFlight_Roster_Setup_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
+    Public Sub PreFlight_Roster_Setup_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
 
         ' A Boolean stored as a number is -1 when True, which is how Btn_Close_Click writes this
         ' value.

@@ -43,7 +43,7 @@ Public Class Pre_Flight_Roster_Team_Setup
         Scale_Mode_Rescale_Set(Me)
     End Sub
 
-    Private Sub Pre_Flight_Roster_Team_Setup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Public Sub Pre_Flight_Roster_Team_Setup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If loaded = -1 Then
             Me.StartPosition = FormStartPosition.CenterScreen
             Exit Sub
@@ -74,7 +74,7 @@ Public Class Pre_Flight_Roster_Team_Setup
         End If
     End Sub
 
-    Private Sub Pre_Flight_Roster_Team_Setup_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Public Sub Pre_Flight_Roster_Team_Setup_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         loaded = -1
     End Sub
 

@@ -458,11 +458,10 @@ Public Class Quick_Date
 
         check_sort_position = -1
 
-        ' Show runs Format_Sort's Load so its Sort_list is filled before the search below. Hide
-        ' keeps it off screen.
+        ' Format_Sort's Load runs here, without showing it, so its Sort_list is filled before the
+        ' search below.
         If Format_sort_on = 0 Then
-            Format_Sort.Show()
-            Format_Sort.Hide()
+            Format_Sort.Format_Sort_Load(Me, Dummy)
         End If
 
         Format_Sort_Active = -1

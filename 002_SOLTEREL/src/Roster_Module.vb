@@ -97,12 +97,12 @@ Module Roster_Module
     Public Sub Roster_Load_Filters_Teams()
 
         If Rosters_Filters_Teams_Loaded = 0 Then
-            ' Show then Hide forces both forms to load their controls once; the flag stops this
-            ' from repeating.
-            Pre_Flight_Roster_Setup.Show()
-            Pre_Flight_Roster_Setup.Hide()
-            Pre_Flight_Roster_Team_Setup.Show()
-            Pre_Flight_Roster_Team_Setup.Hide()
+            ' Both forms' Load and Shown handlers run once here, without showing them, so their
+            ' controls are loaded; the flag stops this from repeating.
+            Pre_Flight_Roster_Setup.PreFlight_Roster_Setup_Load(Nothing, Dummy)
+            Pre_Flight_Roster_Setup.PreFlight_Roster_Setup_Shown(Nothing, Dummy)
+            Pre_Flight_Roster_Team_Setup.Pre_Flight_Roster_Team_Setup_Load(Nothing, Dummy)
+            Pre_Flight_Roster_Team_Setup.Pre_Flight_Roster_Team_Setup_Shown(Nothing, Dummy)
             Rosters_Filters_Teams_Loaded = -1
         End If
 

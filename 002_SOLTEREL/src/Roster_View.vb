@@ -91,10 +91,10 @@ Public Class Roster_View
             'Set Help Hooks
             LoadHelp(Me)
             current_opened_roster = pass2
-            ' Showing and hiding the options form runs its Load handler. Its controls then hold
-            ' their settings before Roster_Run_Startup reads them.
-            Roster_View_Options.Show()
-            Roster_View_Options.Hide()
+            ' The options form's Load and Shown handlers run here, without showing it, so its
+            ' controls hold their settings before Roster_Run_Startup reads them.
+            Roster_View_Options.Roster_View_Options_Load(Me, Dummy)
+            Roster_View_Options.Roster_View_Options_Shown(Me, Dummy)
             change_to_Arial_10_font(Project)
             Try
 

@@ -18,7 +18,7 @@ Public Class Roster_View_Options
         Scale_Mode_Rescale_Set(Me)
     End Sub
 
-    Private Sub Roster_View_Options_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Public Sub Roster_View_Options_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             ' Shown sets loaded to -1, so when this form is loaded again after being shown, the
@@ -157,7 +157,7 @@ Public Class Roster_View_Options
         writer.Dispose()
     End Sub
 
-    Private Sub Roster_View_Options_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+    Public Sub Roster_View_Options_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         loaded = -1
     End Sub
 

@@ -64,6 +64,7 @@ Public Class Library_Report_Tests
             Assert.Contains("PAGE 1 Barcode 1|Smith|John|1P|Smith|Mary|2P|", output) ' the codes the lending window scans
             Assert.Contains("PAGE 1 Barcode 3|Smith John|1P|Smith Mary|2P|", output)
             Assert.Contains("PAGE 1 Barcode 4|Smith|1P|John|Smith|2P|Mary|", output)
+            Assert.Contains("SORT LEFT OPEN False", output) ' before: True, shown and hidden for its Load, mapped by the window manager as an empty dead window
         End Using
     End Sub
 

@@ -99,12 +99,37 @@ Public Class Roster_ChildSafe_Tests
     Public Sub Auto_build_s_options_set_and_closed_by_their_own_button_after_roster_clearance_are_what_the_build_runs_with()
         Using run = Roster_Run()
             run.Execute("INSERT INTO [tbl_roster_absence] ([Roster_people_id], [absent_from], [absent_to]) VALUES (12, ?, ?)", New Date(2027, 1, 1), New Date(2027, 1, 5))
-            Dim output As String = run.Run(6, "clearance, auto build", "Enable Absence") ' Mary away for the first date; absence unticked in the options
+            Dim output As String = run.Run(6, "clearance, auto build", "Enable Absence", "Find Alphabetically Z-A") ' Mary away for the first date; absence unticked in the options
             Assert.DoesNotContain("UNUSABLE", output) ' before: the options came up disabled and took no click, or after Clearance did not open, and the host hung
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("DONE", output)
             Dim rows = run.Query("SELECT [Date_id], [Roster_people_id] FROM [tbl_roster_build] ORDER BY [Date_id], [Roster_people_id]")
-            Assert.Equal({"1 11", "1 12", "2 11", "2 13"}, rows.Select(Function(r) String.Join(" ", r))) ' Mary on the first date all the same
+            Assert.Equal({"1 11", "1 12", "2 12", "2 13"}, rows.Select(Function(r) String.Join(" ", r))) ' Mary on the first date all the same; on the second Ann, then of the two once on, Smith Mary before Smith John (before Z-A's mend: none, its query had no Roster_people_id)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub The_roster_view_loads_before_its_options_are_opened_and_the_options_set_and_closed_by_their_own_button_are_what_it_loads_with()
+        Using run = Roster_Run()
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 1)")
+            run.Execute("INSERT INTO [tbl_roster_master_duty] ([master_duty_id], [master_duty]) VALUES (1, 'Welcomers')") ' the duty's name, as the settings keep it
+            run.Execute("UPDATE [tbl_roster_duty] SET [master_duty_id] = 1")
+            Dim output As String = run.Run(6, "view")
+            Assert.DoesNotContain("UNUSABLE", output) ' before: the options came up disabled and took no click, and the host hung
+            Assert.Contains("VIEW John Smith", output) ' the view's fonts and sizes read from the options before they were opened
+            Assert.Contains("TITLE BOLD True", output)
+            Assert.Contains("DONE", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Quick_date_prints_its_report_and_leaves_no_hidden_sort_window_behind()
+        Using run = Families()
+            run.Execute("UPDATE [tbl_surname] SET [Created] = ?", New Date(2027, 1, 3)) ' as Add a Family dates the file
+            Dim output As String = run.Run(6, "quick date", "Family File Create Date")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("PAGE 1 .*Brown.*Smith", output)
+            Assert.Contains("SORT LEFT OPEN False", output) ' before: True, shown and hidden for its Load, mapped by the window manager as an empty dead window over Quick Date
         End Using
     End Sub
 
@@ -195,7 +220,7 @@ Public Class Roster_ChildSafe_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.Contains("MESSAGE Please select a Duty before continuing", output)
-            Assert.Matches("PREFLIGHT Welcomers / \S+\|\S+\r?\n", output) ' the duty and the event's two dates offered
+            Assert.Matches("PREFLIGHT Welcomers / \S+\|\S+\r?\n", output) ' the duty and the event's two dates offered, Team Setup closed by its own button (before: it came up disabled, as Roster Design, its Close did nothing, and the host hung)
             Assert.Matches("PAGE 1 \S+\r?\|Sunday Service\|\s*\|Welcomers: John Smith\r?\|Ann Brown\|\S+\r?\|Sunday Service\|\s*\|Welcomers: Mary Smith\|Page: 1\r?\n", output) ' a row a date, its people under the duty
         End Using
     End Sub

@@ -5567,6 +5567,7 @@ CREATE VIEW [qry_roster_build_team_availability] AS
 CREATE VIEW [qry_roster_bulk_people_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[date1] AS [date1],
+        t1.[Roster_Project_Id] AS [roster_project_id],
         t0.[person_id] AS [person_id],
         pp.[Name] AS [name],
         pp.[preferred_name] AS [preferred_name],
@@ -5577,7 +5578,7 @@ CREATE VIEW [qry_roster_bulk_people_find] AS
         pd.[other_surname] AS [other_surname],
         pd.[surname_hidden] AS [surname_hidden],
         CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
-    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[duty_id] = t1.[duty_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
+    FROM (((([tbl_roster_build] AS tb INNER JOIN [tbl_roster_people] AS t0 ON tb.[Roster_people_id] = t0.[Roster_people_id]) INNER JOIN [tbl_roster_date] AS t1 ON tb.[Date_id] = t1.[Date_id]) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_check_status] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5849,6 +5850,7 @@ CREATE VIEW [qry_roster_load_people_a_z] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[duty_id] AS [duty_id],
         t0.[person_id] AS [person_id],
+        t0.[Roster_people_id] AS [Roster_people_id],
         pp.[Name] AS [name],
         pp.[preferred_name] AS [preferred_name],
         pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
@@ -5858,7 +5860,8 @@ CREATE VIEW [qry_roster_load_people_a_z] AS
         pd.[other_surname] AS [other_surname],
         pd.[surname_hidden] AS [surname_hidden],
         CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
-    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
+    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID]
+    ORDER BY [sort_surname], pp.[Name];
 
 CREATE VIEW [qry_roster_load_people_association] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5916,6 +5919,7 @@ CREATE VIEW [qry_roster_load_people_z_a] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[duty_id] AS [duty_id],
         t0.[person_id] AS [person_id],
+        t0.[Roster_people_id] AS [Roster_people_id],
         pp.[Name] AS [name],
         pp.[preferred_name] AS [preferred_name],
         pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
@@ -5925,7 +5929,8 @@ CREATE VIEW [qry_roster_load_people_z_a] AS
         pd.[other_surname] AS [other_surname],
         pd.[surname_hidden] AS [surname_hidden],
         CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
-    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
+    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID]
+    ORDER BY [sort_surname] DESC, pp.[Name] DESC;
 
 CREATE VIEW [qry_roster_load_project] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -23,6 +23,7 @@ Module Library_Report_Steps
             form.ToolStripButton_Process.PerformClick()
             Pump(5)
         Next
+        Say("SORT LEFT OPEN " & Application.OpenForms.OfType(Of Format_Sort).Any()) ' hidden, the window manager shows it as an empty dead window
     End Sub
 
     ''' <summary>The pre-flight window: only the items named ticked, then Process.</summary>

@@ -44,9 +44,51 @@ Module Roster_Steps
     ''' <summary>The options dialog, once active: each option of Build_Options clicked by its label, then its Close button.</summary>
     Private Sub Set_Options(window As Roster_Auto_Build_Options)
         For Each label In Build_Options
-            Click_On(window.Controls.OfType(Of CheckBox).First(Function(c) c.Text = label))
+            Click_On(window.Controls.OfType(Of ButtonBase).First(Function(c) c.Text = label))
         Next
         Press(window.Btn_Close) ' as Auto Build's row of buttons, it ends below the scaled window's client area
+    End Sub
+
+    ''' <summary>
+    ''' Roster > View / Edit: every event ticked, the whole date range taken and the roster loaded (each row's first cell
+    ''' printed); then Options, where Bold Column & Row Titles is ticked and the options closed by their Close button;
+    ''' then loaded again and whether the duty's title is bold printed, and Close.
+    ''' </summary>
+    Private Sub View(view As Roster_View)
+        Tick(view.Project, Function(name) True)
+        Pump(2)
+        Choose(view.start_date, view.start_date.Items.Count - 1)
+        Choose(view.to_date, 0)
+        Click_On(view.ToolStripDropDownButton_Load, view.ToolStripMenuItem_Load_All)
+        Dim grid = CType(view.Controls.Find("roster_Grid", True)(0), DataGridView)
+        Say("VIEW " & String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value).Replace(ChrW(160), " "))))
+        Click_On(view.btn_Options)
+        Click_On(view.ToolStripDropDownButton_Load, view.ToolStripMenuItem_Load_All)
+        Say("TITLE BOLD " & grid.Columns(0).HeaderCell.Style.Font.Bold)
+        Click_On(view.ToolStripButton_Close)
+    End Sub
+
+    ''' <summary>The roster view's options, once active: Bold Column & Row Titles ticked, then Close.</summary>
+    Private Sub View_Options(window As Roster_View_Options)
+        Click_On(window.Bold_Titles)
+        Press(window.Btn_Close) ' as Auto Build's options, it ends below the scaled window's client area
+    End Sub
+
+    ''' <summary>Toolbox > Quick Date, its date type the input line.</summary>
+    Public Sub Quick_Date_Report(type As String)
+        mail = {type}
+        Press(Opened(Of Rosters)().ToolStripMenuItem_QuickDate)
+    End Sub
+
+    ''' <summary>
+    ''' Quick Date: the date type chosen and Process pressed (the viewer's pages printed by Registry_Steps); then whether the
+    ''' Sort window is left open though hidden (which the window manager shows as an empty dead window), and Close.
+    ''' </summary>
+    Private Sub Quick_Report(window As Quick_Date)
+        Choose(window.Sort_list, window.Sort_list.FindStringExact(mail(0)))
+        Click_On(window.btn_Process)
+        Say("SORT LEFT OPEN " & Application.OpenForms.OfType(Of Format_Sort).Any())
+        Click_On(window.Btn_Close)
     End Sub
 
     ''' <summary>
@@ -138,6 +180,10 @@ Module Roster_Steps
         If TypeOf window Is Pre_Flight_Create_Roster Then Return True ' it builds the roster in its Shown event and closes itself
         If TypeOf window Is Roster_Auto_Build_Progress OrElse TypeOf window Is Email_Roster_Create Then Return True ' they work in their Shown event and end themselves
         If TypeOf window Is Roster_Auto_Build_Options Then When_Active(window, Sub() Set_Options(CType(window, Roster_Auto_Build_Options))) : Return True
+        If TypeOf window Is Roster_View_Options Then When_Active(window, Sub() View_Options(CType(window, Roster_View_Options))) : Return True
+        If TypeOf window Is Roster_View Then window.BeginInvoke(New MethodInvoker(Sub() View(CType(window, Roster_View)))) : Return True
+        If TypeOf window Is Quick_Date Then window.BeginInvoke(New MethodInvoker(Sub() Quick_Report(CType(window, Quick_Date)))) : Return True
+        If TypeOf window Is Pre_Flight_Roster_Team_Setup Then When_Active(window, Sub() Press(CType(window, Pre_Flight_Roster_Team_Setup).Btn_Close)) : Return True
         If TypeOf window Is Roster_Auto_Build Then window.BeginInvoke(New MethodInvoker(Sub() Auto_Build(CType(window, Roster_Auto_Build)))) : Return True
         If TypeOf window Is Email_Roster Then window.BeginInvoke(New MethodInvoker(Sub() When_Loaded(Function() CType(window, Email_Roster).Project.Items.Count > 0, Sub() Send_Roster(CType(window, Email_Roster))))) : Return True
         If TypeOf window Is Roster_History Then window.BeginInvoke(New MethodInvoker(Sub() History(CType(window, Roster_History)))) : Return True
@@ -240,6 +286,7 @@ Module Roster_Steps
             Next
             church.start.SelectedIndex = 0
             church.Finish.SelectedIndex = church.Finish.Items.Count - 1
+            Press(church.Btn_Team_Setup) ' closed by its own button; as Process, the row of buttons ends below the scaled window's client area
             Say("PREFLIGHT " & String.Join("|", church.Duty.Items.Cast(Of Object)) & " / " & String.Join("|", church.start.Items.Cast(Of Object)))
         ElseIf TypeOf window Is Pre_Flight_Event_Duty Then
             Dim event_duty = CType(window, Pre_Flight_Event_Duty)
