@@ -27,6 +27,10 @@ Public Class Roster_Auto_Build
             For i2 = 0 To MaxRowSV 'Loops for each project to be added to the roster module
                 ListBuild(Project_output, DB_Family_View_Single.ViewSV("roster_project", i2), DB_Family_View_Single.ViewSV("roster_project_id", i2))
             Next
+            ' The options form's Load and Shown handlers run here, without showing it, so view_back
+            ' can be read at build time even if Options was never opened.
+            Roster_Auto_Build_Options.Roster_Auto_Build_Options_Load(Me, Dummy)
+            Roster_Auto_Build_Options.Roster_Auto_Build_Options_Shown(Me, Dummy)
         Catch ex As Exception
             err("Roster Auto Build Load", ex, "", 0)
         End Try

@@ -8,7 +8,7 @@ Public Class Roster_Auto_Build_Options
         InitializeComponent()
         Scale_Mode_Rescale_Set(Me) 'RESCALE RESPONSIVELY
     End Sub
-    Private Sub Roster_Auto_Build_Options_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Public Sub Roster_Auto_Build_Options_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Shown stores True in an Integer, giving -1, so a later Load exits here and view_back is
         ' not filled twice.
         If loaded = True Then
@@ -94,7 +94,7 @@ Public Class Roster_Auto_Build_Options
 
     End Sub
 
-    Private Sub Roster_Auto_Build_Options_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Public Sub Roster_Auto_Build_Options_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         loaded = True
     End Sub
 

@@ -35,6 +35,9 @@ Public Class Roster_Clearance
             For loop1 As Integer = 0 To MaxRowSV
                 ListBuild(Project_output, ViewSV("roster_project", loop1), ViewSV("roster_project_id", loop1))
             Next
+            ' That form's Load and Shown handlers run here, without showing it.
+            Roster_Auto_Build_Options.Roster_Auto_Build_Options_Load(Me, Dummy)
+            Roster_Auto_Build_Options.Roster_Auto_Build_Options_Shown(Me, Dummy)
         Catch ex As Exception
             vbstest = ""
             err("Roster Auto Build Load", ex, vbstest, 0)
