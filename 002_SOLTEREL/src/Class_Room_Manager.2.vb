@@ -365,9 +365,9 @@ Partial Public Class Class_Room_Manager
                     Dim Student_Id As Integer = Students.Rows(Students.CurrentRow.Index).Cells(2).Value
                     Dim Portrait_Id As Integer = Students.Rows(Students.CurrentRow.Index).Cells(3).Value
                     Dim Staff_type As Integer = Students.Rows(Students.CurrentRow.Index).Cells(4).Value
-                    ' A DBNull note becomes an empty string. Any error here goes to the error log
-                    ' instead of stopping the grid.
-                    Student_Notes.Text = Students.Rows(Students.CurrentRow.Index).Cells(12).Value.ToString
+                    ' A DBNull note, or one Mono's Rows.Add has yet to set (it raises this first),
+                    ' becomes an empty string. Any error here goes to the error log instead of stopping the grid.
+                    Student_Notes.Text = Students.Rows(Students.CurrentRow.Index).Cells(12).Value?.ToString
                     Handle_Alerts()
                     load_large_Preview(Staff_type, Portrait_Id, Student_Id)
 

@@ -26,7 +26,7 @@ Partial Public Class Class_Room_Manager
         If Val(Students.Rows(Students.CurrentRow.Index).Cells(8).Value) = 1 Then
             Alert_label.Text = Alert_label.Text & " (Family Violence Alert)"
         End If
-        Student_Notes.Text = Students.Rows(Students.CurrentRow.Index).Cells(12).Value.ToString
+        Student_Notes.Text = Students.Rows(Students.CurrentRow.Index).Cells(12).Value?.ToString
         ' With no alerts, the label takes the tab page colour so it blends in. Only the back
         ' colour changes on this path.
         If Len(Alert_label.Text) = 0 Then

@@ -36,7 +36,7 @@ Public Class Main_Menu_Load_Now
     Dim tm_delay As Single
 
     Private Sub Sign_Load_Now_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' after ShowDialog returns: Mono's ShowDialog fails on a form disposed while it closes
     End Sub
     Public Sub New()
         Common_Scaling.Scale_Mode_Auto_Set(Me)

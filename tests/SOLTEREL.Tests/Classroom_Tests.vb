@@ -263,4 +263,24 @@ Public Class Classroom_Tests
             Assert.Contains("PAGE 1 Pickup Report - 'Seniors'|Brown  Ann|Smith  John|White  Bob (v)|Page: 1", output)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Issue 57: the Classroom Manager's Load for the Sunday School, with a visiting student (Lucy, made with the Link
+    ''' window's New Visitor) in Seniors, lists her with the students the Link window linked (before, only Lucy, then errors
+    ''' and the manager left disabled); Juniors' check list run for the department lists Mary (before, no one).
+    ''' </summary>
+    <Fact>
+    Public Sub The_Classroom_Managers_Load_lists_a_departments_family_and_visiting_students()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "link", "Green Lucy (v)|Seniors|John")
+            output &= run.Run(51, "load", "Sunday School")
+            output &= run.Run(51, "creport", "Students/Check Lists/Check List 1", "Juniors", "Sunday School")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.DoesNotContain("STRANDED", output)
+            Assert.Contains("LOADED Brown Tom \ Seniors|Green Lucy (v) \ Seniors|Smith Mary \ Juniors" & vbLf, output.Replace(vbCr, ""))
+            Assert.Contains("PAGE 1 Check List 1|Smith|Mary|Page: 1", output)
+        End Using
+    End Sub
 End Class

@@ -6521,20 +6521,23 @@ CREATE VIEW [qry_sign_main_menu_load_online_students_with_class] AS
         t3.[Class_G] AS [Class_G],
         t2.[Class_Id] AS [Class_Id],
         t0.[Custody_Alert] AS [Custody_Alert],
-        t2.[Department_ID] AS [Department_ID],
-        t4.[Dept_Position] AS [Dept_Position],
+        t3.[Department_id] AS [Department_ID],
+        t4.[Position1] AS [Dept_Position],
         t0.[Family_Violence] AS [Family_Violence],
         t1.[Name] AS [Name],
         t1.[preferred_name] AS [preferred_name],
         t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t0.[Notes] AS [Notes],
+        t6.[other_surname] AS [other_surname],
         t0.[person_id] AS [person_id],
-        t1.[Position1] AS [Position1],
+        t3.[Position1] AS [Position1],
         t0.[Protection_Order] AS [Protection_Order],
         t0.[Student_Id] AS [Student_Id],
         t1.[Surname_ID] AS [Surname_ID],
+        t6.[surname_hidden] AS [surname_hidden],
         t0.[Medical] AS [Medical],
         t5.[Surname] AS [Surname]
-    FROM ((((([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_sign_link_class1] AS t2 ON t0.[Student_Id] = t2.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t3 ON t2.[Class_Id] = t3.[Class_id]) LEFT JOIN [tbl_sign_student_offline] AS t4 ON t0.[Student_Id] = t4.[Student_Id]) LEFT JOIN [tbl_surname] AS t5 ON t1.[Surname_ID] = t5.[Surname_ID]);
+    FROM (((((([tbl_sign_student_online] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_sign_link_class1] AS t2 ON t0.[Student_Id] = t2.[Student_ID]) LEFT JOIN [tbl_sign_class] AS t3 ON t2.[Class_Id] = t3.[Class_id]) LEFT JOIN [tbl_sign_department] AS t4 ON t3.[Department_id] = t4.[Department_id]) LEFT JOIN [tbl_surname] AS t5 ON t1.[Surname_ID] = t5.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t6 ON t0.[person_id] = t6.[Person_ID]);
 
 CREATE VIEW [qry_sign_offline_date_filter] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

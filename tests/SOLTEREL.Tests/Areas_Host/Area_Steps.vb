@@ -50,6 +50,7 @@ Module Area_Steps
             Case "signin" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripButton_Sign_In_Out.PerformClick()
             Case "pins" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().PickupPINToolStripMenuItem.PerformClick()
             Case "creport" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Report()
+            Case "load" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Load()
             Case "teachers" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Teachers()
             Case "pickupids" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().PickupProjectorIDToolStripMenuItem.PerformClick()
             Case "link" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()

@@ -248,10 +248,12 @@ Module Class_Steps
     End Sub
 
     Private report_class As String ' the class a report is run for (the report step's input line 2), or Nothing: all classes
+    Private department As String ' the department a report or load is run for (the report step's input line 3), or Nothing: as the window opens
 
     ''' <summary>Classroom reports: the report at the input line's path (group/folder/report) chosen in the area's report tree and run with Process.</summary>
     Public Sub Report()
         report_class = Input.ElementAtOrDefault(1)
+        department = Input.ElementAtOrDefault(2)
         Dim form = Opened(Of Class_Room_Manager)()
         form.Report_tree.Handle.ToString() ' the tree's window, as its tab makes it when shown (Mono raises AfterSelect only for a tree with one)
         Dim nodes = form.Report_tree.Nodes
@@ -264,6 +266,15 @@ Module Class_Steps
         Say("REPORT " & node.Name & " process " & form.ToolStripButton_Process.Enabled)
         form.ToolStripButton_Process.PerformClick()
         Pump(3)
+    End Sub
+
+    ''' <summary>Issue 57: the Classroom Manager's Load, its Load Students window answered with the department (input line 1) and all classes; prints the students listed.</summary>
+    Public Sub Load()
+        department = Input(0)
+        Dim form = Opened(Of Class_Room_Manager)()
+        form.ToolStripButton_Load.PerformClick() ' as the other toolbar steps: its lowest pixels lie under the TabControl here, a user clicks the rest
+        Pump(3)
+        Say("LOADED " & Rows(form.Students, 0))
     End Sub
 
     ''' <summary>Create a Teacher, once for each input line (a person's name as listed; the first time Create is pressed with no one chosen, which the code refuses); in the teacher's properties, Classes links the teacher to a class.</summary>
@@ -311,8 +322,9 @@ Module Class_Steps
         Next
     End Sub
 
-    ''' <summary>The classes a report covers: Load first with none chosen (the code refuses), then with the report step's class ticked, or all classes.</summary>
+    ''' <summary>The classes a report or load covers: the step's department chosen, Load first with no class chosen (the code refuses), then with the report step's class ticked, or all classes.</summary>
     Private Sub Classes(form As Pre_Flight_Class2_Common)
+        If department IsNot Nothing Then Choose(form.Department, form.Department.FindStringExact(department))
         form.All_Class.Checked = False
         Press(form.Btn_Load)
         If report_class IsNot Nothing Then Tick(form.Class_Active, Function(item) item = report_class) Else form.All_Class.Checked = True
@@ -408,7 +420,7 @@ Module Class_Steps
             Later(window, Sub() Pickup_Records(window, CType(window, Manage_Pin_Records).Pickups, CType(window, Manage_Pin_Records).Btn_Close))
         ElseIf TypeOf window Is Manage_PickupID_Records Then
             Later(window, Sub() Pickup_Records(window, CType(window, Manage_PickupID_Records).Pickups, CType(window, Manage_PickupID_Records).Btn_Close))
-        ElseIf TypeOf window Is Pre_Flight_Pickups_1_Run OrElse TypeOf window Is Pre_Flight_Students_1_Run OrElse TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sign_In_Out_Load_Now OrElse TypeOf window Is Pickup_Plus_Bulk_Email_Create Then
+        ElseIf TypeOf window Is Pre_Flight_Pickups_1_Run OrElse TypeOf window Is Pre_Flight_Students_1_Run OrElse TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sign_In_Out_Load_Now OrElse TypeOf window Is Main_Menu_Load_Now OrElse TypeOf window Is Pickup_Plus_Bulk_Email_Create Then
             ' it closes itself once the list is built
         Else
             Return False
