@@ -239,7 +239,7 @@ Partial Public Class A_Main_Email_control
                 pass14 = -1
                 PassH = ListDesc(Email_Letter, -1)
                 ' This exit clears Test_Email_Sms_Active. The exits before it leave test mode set.
-                If Not IO.File.Exists(Custom_Letter_Path & ListDesc(Email_Letter, -1) & ".csl") Then
+                If Not IO.File.Exists(Custom_Letter_Path & ListDesc(Email_Letter, -1) & ".CsL") Then
                     MsgBox("The custom letter chosen no longer exists on the system. Please choose another letter before attempting to create emails", MsgBoxStyle.Information, Pc)
                     Test_Email_Sms_Active = 0
                     Exit Sub

@@ -1350,9 +1350,9 @@ Public Class B_Flexible_Email_Control
             If custom_Letter.Checked = True Then
                 pass14 = -1
                 PassH = ListDesc(Email_Letter, -1)
-                ' The letter file is looked up as Custom_Letter_Path & name & ".csl". This is the
+                ' The letter file is looked up as Custom_Letter_Path & name & ".CsL". This is the
                 ' same name that is passed on in PassH.
-                If File.Exists(Custom_Letter_Path & ListDesc(Email_Letter, -1) & ".csl") = False Then
+                If File.Exists(Custom_Letter_Path & ListDesc(Email_Letter, -1) & ".CsL") = False Then
                     MsgBox("The custom letter chosen no longer exists on the system. Please choose another letter before attempting to create emails", vbInformation, Pc)
                     Test_Email_Sms_Active = 0
                     Exit Sub

@@ -50,8 +50,8 @@ Public Class Custom_Full_Display
         Dim fr As System.IO.FileInfo
         Dim di = New System.IO.DirectoryInfo(Custom_Report_Path)
 
-        ' Receipts use .CfR but are read from the report folder.
-        For Each fr In di.GetFiles("*.CfR")
+        ' Receipts use .CFR but are read from the report folder.
+        For Each fr In di.GetFiles("*.CFR")
             Try
                 ' Len - 4 drops the dot and three-letter extension, e.g. "Monthly.CsR" is 11 long
                 ' and passes 7. An entry that throws is skipped so the rest still list.

@@ -50,11 +50,11 @@ Module Finance_Report_Tree_Build
         ' Full Display always comes first in Custom Receipts, ahead of the files.
         Report_tree.Nodes.Item(ps).Nodes.Add("X6", "Full Display", 4, 5)
         Dim brochureDirectory As New DirectoryInfo(Custom_Report_Path)
-        Dim FileList As FileInfo() = brochureDirectory.GetFiles("*.Cfr")
+        Dim FileList As FileInfo() = brochureDirectory.GetFiles("*.CFR")
 
         For Each brochure In FileList
             Try
-                ' Drops the four-character extension: "Weekly.Cfr" gives "Weekly". Every file node
+                ' Drops the four-character extension: "Weekly.CFR" gives "Weekly". Every file node
                 ' shares the key "A", so only the text tells them apart.
                 filename22x = Left1(brochure.Name, Len(brochure.Name) - 4)
 

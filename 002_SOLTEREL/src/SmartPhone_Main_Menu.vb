@@ -652,7 +652,7 @@ Public Class SmartPhone_Main_Menu
         Dim cc_rec As String
         Dim srt As Integer
         Try
-            fname = Template_Folder & PassA & ".SmT"
+            fname = Template_Folder & PassA & ".Smt"
             Current_file = PassA
             Text = Caption_title & " (" & Current_file & ")"
 

@@ -3077,6 +3077,7 @@ bypass1:
         Try
             Cloud_Host_Path = Pth & "\Cloud_Host\"
             Error_Log_Path = Pth & "\Error_Log\"
+            Template_Folder = Pth & "\Smartphone\Template\"
 
             ' Positions 1–7 and the shadow copy (9) keep per-church data under Church_Loaded, and
             ' shared folders at the data root.

@@ -89,6 +89,24 @@ Public Class Email_Tests
     End Sub
 
     ''' <summary>
+    ''' Issue 56: a letter saved in the Custom Letter Writer, attached to an email in the Email Manager and in the groups
+    ''' panel's email window, is found: the create goes on to its next check, the printer the letter is made on (none here).
+    ''' </summary>
+    <Fact>
+    Public Sub A_saved_custom_letter_attached_to_an_email_is_found()
+        Using run = Choir()
+            Email_Setup(run)
+            Assert.Contains("LETTERS Welcome", run.Run(23, "letter", "Dear ", "Welcome"))
+            For Each job In {"letter email", "group email"}
+                Dim output As String = run.Run(0, job, "Welcome")
+                Assert.DoesNotContain("The custom letter chosen no longer exists", output) ' before: looked for as Welcome.csl
+                Assert.Contains("MESSAGE Unable to create this email as the email requires a report to be attached to it that cant be created until a printer driver has been installed", output)
+                Assert.DoesNotContain("ERROR", output)
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Email Signature Designer (entry 48): a signature saved under a name (an empty name refused first), set as the
     ''' default in the Email Manager, then carried at the end of each person's queued email.
     ''' </summary>

@@ -63,4 +63,18 @@ Public Class Smartphone_Tests
             Assert.Equal(2, contacts.Split({"* myContacts"}, StringSplitOptions.None).Length - 1)
         End Using
     End Sub
+
+    ''' <summary>Issue 56: a template saved by Save As is listed by Retrieve, loads its settings, and is deleted there.</summary>
+    <Fact>
+    Public Sub A_saved_template_is_listed_retrieved_and_deleted()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(43, "smartphone template", "Members")
+            Assert.Contains("MESSAGE Template Members has now been saved", output)
+            Assert.Contains("TEMPLATES Members" & vbLf, output) ' before: none listed
+            Assert.Contains("(Members) individual True", output) ' Individual Format, as saved
+            Assert.Contains("LEFT " & vbLf, output)
+            Assert.Empty(Directory.GetFiles(run.Data & "Smartphone/Template"))
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
 End Class

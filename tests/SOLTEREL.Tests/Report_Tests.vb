@@ -79,6 +79,18 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 56: a custom report with a finance field is listed in Financial Records' Custom Receipts and its Full Display.</summary>
+    <Fact>
+    Public Sub A_custom_report_with_a_finance_field_is_listed_in_the_financial_records_custom_receipts()
+        Using run = Families({"Smith", "John"})
+            Assert.Contains("SAVED Giving.CFR", run.Run(22, "custom report", "Giving", "Receipt Amount"))
+            Dim output As String = run.Run(0, "custom receipts", "1|Offering") ' the finance project made in Setup first
+            Assert.Contains("CUSTOM RECEIPTS Full Display|Giving" & vbLf, output) ' before: Full Display only
+            Assert.Contains("FULL DISPLAY Giving" & vbLf, output) ' before: none
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Custom_Directory_Designer_saves_the_designed_directory_and_runs_it_on_the_families()
         Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})

@@ -2,7 +2,8 @@ Imports SOLTEREL
 
 ''' <summary>
 ''' Issue 22: the Custom Report Designer (entry 22) and Custom Directory Designer (entry 17). The report's startup dialog
-''' is closed (a new report) and its objects dialog answered with two data fields and the page header; the directory's
+''' is closed (a new report) and its objects dialog answered with two data fields and the page header (and the finance
+''' field that job line 4 names); the directory's
 ''' startup creates one with the surname and adults' names. Each is saved under job line 3 and previewed on the first
 ''' families (once with no amount entered); Registry_Steps prints the viewer's pages.
 ''' </summary>
@@ -19,9 +20,26 @@ Module Custom_Steps
         Pump(5)
     End Sub
 
+    ''' <summary>
+    ''' Issue 56: Financial Records' reports (the finance project of input line 1 made first, Roll_Steps.Made): prints the
+    ''' reports listed under Custom Receipts, then opens its Full Display (double-clicked), whose list Answer prints.
+    ''' </summary>
+    Public Sub Receipts(input As String())
+        Roll_Steps.Made(4, input)
+        Dim form = Opened(Of Finance)()
+        Choose(form.Item_list, 1) ' Reports
+        Dim full = form.Report_tree.Nodes.Find("X6", True)(0)
+        Say("CUSTOM RECEIPTS " & String.Join("|", full.Parent.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text)))
+        Dim shown As IntPtr = form.Report_tree.Handle ' as on screen: a node selected before the tree has a handle is not reported
+        form.Report_tree.SelectedNode = full
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Report_tree, {EventArgs.Empty})
+        Pump(3)
+    End Sub
+
     ''' <summary>Answers the designer's dialogs; False for any other.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        If TypeOf window Is Custom_Full_Display Then Say("FULL DISPLAY " & String.Join("|", CType(window, Custom_Full_Display).Display.Items.Cast(Of Object))) : Return False ' closed by its own button
         If Not {"custom report", "custom directory"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the objects dialog shows as the area opens
         If TypeOf window Is Report_Objects Then
             Dim objects = CType(window, Report_Objects)
@@ -30,6 +48,7 @@ Module Custom_Steps
                                                          objects.Data_Objects.SetItemChecked(objects.Data_Objects.FindStringExact(item), True)
                                                      Next
                                                      objects.Page_objects.SetItemChecked(objects.Page_objects.FindStringExact("Page Header"), True)
+                                                     If job.Length > 3 Then objects.Finance_objects.SetItemChecked(objects.Finance_objects.FindStringExact(job(3)), True) ' a finance field
                                                      objects.Btn_Close.PerformClick()
                                                  End Sub))
             Return True

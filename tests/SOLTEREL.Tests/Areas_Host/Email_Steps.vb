@@ -36,6 +36,33 @@ Module Email_Steps
         Say_Queued()
     End Sub
 
+    ''' <summary>The saved custom letter (its name) that the flexible email window attaches before it closes (Flexible), if any.</summary>
+    Public Letter As String
+
+    ''' <summary>
+    ''' Issue 56: the Email Manager (entry 11): everyone with an address loaded, then an email with the saved custom letter
+    ''' <paramref name="name"/> attached (Attach_Letter) created (Create only).
+    ''' </summary>
+    Public Sub Manager_Letter(name As String)
+        Messages_Steps.Menu_Entry(11)
+        Pump(10)
+        Dim form = Opened(Of A_Main_Email_control)()
+        Click_On(form.ToolStripButton_Load)
+        Pump(3)
+        Attach_Letter(form.Item_list, form.Subject, form.custom_Letter, form.Email_Letter, name)
+        Click_On(form.ToolStripDropDownButton1, form.Create_only)
+        Pump(3)
+    End Sub
+
+    ''' <summary>An email window's subject typed on its Compose page, then on Add Attachments Attach a Letter ticked and the letter chosen.</summary>
+    Private Sub Attach_Letter(pages As ListBox, subject As TextBox, attach As CheckBox, letters As ListBox, name As String)
+        Choose(pages, 1)
+        Type_In(subject, "Welcome")
+        Choose(pages, 2)
+        Click_On(attach)
+        Choose(letters, letters.FindStringExact(name))
+    End Sub
+
     ''' <summary>Each queued email as 006 reads it.</summary>
     Public Sub Say_Queued()
         For Each file In IO.Directory.GetFiles(Email_To_Send_Path, "*.Qml").OrderBy(Function(f) f)
@@ -96,6 +123,12 @@ Module Email_Steps
         For Each row As DataGridViewRow In grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow)
             Say("ROW " & String.Join("|", row.Cells.Cast(Of DataGridViewCell).Take(5).Select(Function(c) c.Value)))
         Next
+        If Letter IsNot Nothing AndAlso TypeOf window Is B_Flexible_Email_Control Then ' issue 56: an email to the group with the letter
+            Dim mail = CType(window, B_Flexible_Email_Control)
+            Attach_Letter(mail.Item_list, mail.Subject, mail.custom_Letter, mail.Email_Letter, Letter)
+            Click_On(mail.ToolStripDropDownButton1, mail.Create_only)
+            Pump(3)
+        End If
         window.Close()
     End Sub
 

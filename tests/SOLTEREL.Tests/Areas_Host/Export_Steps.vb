@@ -2,7 +2,8 @@ Imports SOLTEREL
 
 ''' <summary>
 ''' Export's steps: a Directory Export refused without its password, then a Family File Export saved where the job says;
-''' Smartphone's: the people loaded, a publish refused with nobody tagged, then all tagged and published to the job's file.
+''' Smartphone's: the people loaded, a publish refused with nobody tagged, then all tagged and published to the job's file;
+''' and its templates saved, retrieved and deleted.
 ''' </summary>
 Module Export_Steps
     Private save_as As String
@@ -44,6 +45,27 @@ Module Export_Steps
         Pump(5)
     End Sub
 
+    Private template As String, deleting As Boolean
+
+    ''' <summary>
+    ''' Issue 56: a Smartphone template: Individual Format chosen and saved by Save > Save As under the name; Family Format
+    ''' chosen again, and Retrieve loads the template (Answer); Retrieve again deletes it. Worked as a user does (Use_Steps).
+    ''' </summary>
+    Public Sub Smartphone_Template(name As String)
+        template = name
+        Dim form = Opened(Of SmartPhone_Main_Menu)()
+        Click_On(form.load_individuals)
+        Click_On(form.ToolStripButton1_save, form.Tool_Save_As)
+        Pump(3)
+        Click_On(form.load_families)
+        Click_On(form.ToolStripButton2_retrieve)
+        Pump(3)
+        Say("RETRIEVED " & form.Text & " individual " & form.load_individuals.Checked)
+        deleting = True
+        Click_On(form.ToolStripButton2_retrieve)
+        Pump(3)
+    End Sub
+
     ''' <summary>Selects the export whose list value is <paramref name="id"/>.</summary>
     Private Sub Pick(form As Export, id As Integer)
         For i As Integer = 0 To form.Item_list.Items.Count - 1
@@ -55,6 +77,25 @@ Module Export_Steps
     Public Function Answer(window As Form) As Boolean
         ' The export and publish windows work in their Shown and close themselves.
         If TypeOf window Is Export_Family_Progress OrElse TypeOf window Is Export_Directory_Progress OrElse TypeOf window Is Load_Families_SmartPhone OrElse TypeOf window Is Publish_To_Google Then Return True
+        If TypeOf window Is Save_Template AndAlso template IsNot Nothing Then ' the template's name typed, then Save
+            Dim save = CType(window, Save_Template)
+            When_Active(window, Sub()
+                                    Type_In(save.File_name, template)
+                                    Click_On(save.btn_save)
+                                End Sub)
+            Return True
+        End If
+        If TypeOf window Is Load_Template AndAlso template IsNot Nothing Then ' the templates printed, the name chosen, then Load, or Delete (Yes) and Close
+            Dim load = CType(window, Load_Template)
+            When_Active(window, Sub()
+                                    Say("TEMPLATES " & String.Join("|", load.Available_Records.Items.Cast(Of Object)))
+                                    Choose(load.Available_Records, load.Available_Records.FindStringExact(template))
+                                    If deleting Then Reply = "Yes" : Click_On(load.btn_Clear) : Say("LEFT " & String.Join("|", load.Available_Records.Items.Cast(Of Object)))
+                                    Click_On(If(deleting, load.btn_Cancel, load.btn_Retrieve))
+                                    If Not load.IsDisposed Then Click_On(load.btn_Cancel) ' none to load
+                                End Sub)
+            Return True
+        End If
         If window.GetType().Name <> "DialogForm" OrElse save_as Is Nothing Then Return False
         window.BeginInvoke(New MethodInvoker(Sub()
                                                  Dim name = window.Controls.OfType(Of ComboBox).First(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)

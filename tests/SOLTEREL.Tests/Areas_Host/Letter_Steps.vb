@@ -51,7 +51,7 @@ Module Letter_Steps
         ElseIf TypeOf window Is Custom_Letter_Preview Then
             window.BeginInvoke(New MethodInvoker(Sub()
                                                      Dim preview = CType(window, Custom_Letter_Preview)
-                                                     For Each family In {"Smith", "Brown"} ' Green is left untagged
+                                                     For Each family In {"Smith", "Brown"}.Where(Function(f) preview.Available_Members.FindString(f) >= 0) ' Green is left untagged
                                                          preview.Available_Members.SetItemChecked(preview.Available_Members.FindString(family), True)
                                                      Next
                                                      Registry_Steps.Press(preview.btn_preview_tag)
