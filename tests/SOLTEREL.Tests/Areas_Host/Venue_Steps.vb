@@ -127,6 +127,7 @@ Module Venue_Steps
         form.Btn_Add.PerformClick()
         Say("EXCLUDED " & String.Join("|", form.Period_List.Items.Cast(Of Object)))
         form.Btn_Close.PerformClick()
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
     End Sub
 
     Public Function Answer(window As Form) As Boolean
