@@ -338,7 +338,7 @@ end5:
         If Custom_Report_type > 0 Then
             Select Case Custom_Report_type
                 Case 6 ' Custom Reports
-                    Preview_path = Preview_Path_User + Custom_Report_to_run + ".Cfp"
+                    Preview_path = Preview_Path_User + Custom_Report_to_run + ".CFp"
             End Select
         Else
             Preview_path = Preview_Path_User + CStr(Selected_report_To_run) + ".Rjg"

@@ -34,7 +34,7 @@ Public Class Full_Preview
                     Case 5
                         Report_To_Load = Preview_Path_User & Custom_Report_to_run & ".CLt"
                     Case 6
-                        Report_To_Load = Preview_Path_User & Custom_Report_to_run & ".Cfp"
+                        Report_To_Load = Preview_Path_User & Custom_Report_to_run & ".CFp"
                     Case Else
                         ' do nothig just show the normal report
                 End Select

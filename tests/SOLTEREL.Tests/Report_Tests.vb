@@ -79,14 +79,22 @@ Public Class Report_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 56: a custom report with a finance field is listed in Financial Records' Custom Receipts and its Full Display.</summary>
+    ''' <summary>
+    ''' Issue 56: a custom report with a finance field is listed in Financial Records' Custom Receipts and its Full Display;
+    ''' run there as a receipt, the preview saved in its viewer is shown in the report tree and opened in full from it.
+    ''' </summary>
     <Fact>
     Public Sub A_custom_report_with_a_finance_field_is_listed_in_the_financial_records_custom_receipts()
         Using run = Families({"Smith", "John"})
             Assert.Contains("SAVED Giving.CFR", run.Run(22, "custom report", "Giving", "Receipt Amount"))
-            Dim output As String = run.Run(0, "custom receipts", "1|Offering") ' the finance project made in Setup first
+            ' the finance project made in Setup first, John's P.I.N. and his giving of today
+            Dim output As String = run.Run(0, "custom receipts", "1|Offering", Date.Today.ToString("yyyy-MM-dd"), "101|20")
             Assert.Contains("CUSTOM RECEIPTS Full Display|Giving" & vbLf, output) ' before: Full Display only
             Assert.Contains("FULL DISPLAY Giving" & vbLf, output) ' before: none
+            Assert.Contains("PAGE 1: Smith|John|$20.00", output)
+            Assert.True(IO.File.Exists(run.Data & "Local_settings/Report_Preview_User/Giving.CFp")) ' before: beside the data folder, named with its backslashes
+            Assert.Contains("PREVIEW True ", output) ' before: False none
+            Assert.Matches("FULL PREVIEW [0-9]+x[0-9]+", output) ' before: no full preview (.Cfp)
             Assert.DoesNotContain("ERROR", output)
         End Using
     End Sub

@@ -100,11 +100,11 @@ Module Backup_Steps
     End Function
 
     ''' <summary>
-    ''' A button along the bottom of the Backup window (or of the email's Save and Retrieve dialogs) clicked on the part a
-    ''' user sees: under Mono such a window (it has no control box) comes up some 20 pixels shorter than its layout, and
-    ''' those buttons show only their top half.
+    ''' A button along the bottom of the Backup window (or of the email's Save and Retrieve dialogs, or Custom Receipt
+    ''' Setup) clicked on the part a user sees: under Mono such a window (it has no control box) comes up some 20 pixels
+    ''' shorter than its layout, and those buttons show only their top half.
     ''' </summary>
-    Private Sub Click_Top(button As Button)
+    Public Sub Click_Top(button As Button)
         If Unusable(button, New Drawing.Rectangle(0, 0, button.Width, button.Height \ 3)) Is Nothing Then Class_Steps.Press(button) Else Say("UNUSABLE " & button.Name)
     End Sub
 End Module

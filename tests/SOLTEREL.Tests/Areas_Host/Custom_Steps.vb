@@ -21,11 +21,24 @@ Module Custom_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 56: Financial Records' reports (the finance project of input line 1 made first, Roll_Steps.Made): prints the
-    ''' reports listed under Custom Receipts, then opens its Full Display (double-clicked), whose list Answer prints.
+    ''' Issue 56: Financial Records' reports. The first family's adult given the P.I.N. of input line 3 on Personal Details
+    ''' (his file opened from the address book), then his giving entered as Roll_Steps.Finance enters it (the finance
+    ''' project of input line 1 made first, the date of line 2): prints the reports listed under Custom Receipts, then
+    ''' opens its Full Display (double-clicked), whose list Answer prints. Then the custom receipt listed last is run for
+    ''' him and its preview saved in the viewer (Report_Steps); chosen again, it prints the preview the tree shows, and
+    ''' the preview is clicked (Answer prints the full preview).
     ''' </summary>
     Public Sub Receipts(input As String())
-        Roll_Steps.Made(4, input)
+        Dim menu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        Choose(menu.Address_Book, 0)
+        Click_On(menu.btn_address_open) : Pump(10)
+        Dim editor = Opened(Of Editor)()
+        Choose(editor.Adult_list, 0)
+        Legend_Steps.Area(editor, "Personal Details")
+        Type_In(editor.Pin, input(2).Split("|"c)(0))
+        editor.Tool_Save.PerformClick() : Pump(5) ' the toolbar's buttons, which the line under the toolbar touches
+        editor.Tool_Close.PerformClick() : Pump(10)
+        Roll_Steps.Finance(input)
         Dim form = Opened(Of Finance)()
         Choose(form.Item_list, 1) ' Reports
         Dim full = form.Report_tree.Nodes.Find("X6", True)(0)
@@ -34,12 +47,36 @@ Module Custom_Steps
         form.Report_tree.SelectedNode = full
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Report_tree, {EventArgs.Empty})
         Pump(3)
+        Dim receipt = full.Parent.LastNode
+        form.Report_tree.SelectedNode = receipt
+        form.ToolStripButton_Process.PerformClick() : Pump(5) ' the toolbar's button, which the hidden tabs' edge touches
+        form.Report_tree.SelectedNode = full : form.Report_tree.SelectedNode = receipt ' another node and back (Finance's Activated, which reloads it, doesn't come under Mono)
+        Dim picture = form.Preview_Report.Image
+        Say("PREVIEW " & form.Preview_Report.Visible & " " & If(picture Is Nothing, "none", picture.Width & "x" & picture.Height))
+        Dim seen As New Drawing.Rectangle(form.Preview_Report.Width \ 4, form.Preview_Report.Height \ 4, form.Preview_Report.Width \ 4, form.Preview_Report.Height \ 4)
+        If Unusable(form.Preview_Report, seen) IsNot Nothing Then Say("UNUSABLE Preview_Report") : Return ' clicked on its part that the page shows
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Preview_Report, {EventArgs.Empty})
+        Pump(3)
     End Sub
 
     ''' <summary>Answers the designer's dialogs; False for any other.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
         If TypeOf window Is Custom_Full_Display Then Say("FULL DISPLAY " & String.Join("|", CType(window, Custom_Full_Display).Display.Items.Cast(Of Object))) : Return False ' closed by its own button
+        If TypeOf window Is Full_Preview Then
+            Dim shown = CType(window, Full_Preview).Preview_Report.Image
+            Say("FULL PREVIEW " & If(shown Is Nothing, "none", shown.Width & "x" & shown.Height))
+            Return False ' closed by its own button
+        End If
+        If TypeOf window Is Pre_Flight_Custom_Receipt Then ' the givers of this year loaded, all ticked, Continue
+            Dim setup = CType(window, Pre_Flight_Custom_Receipt)
+            When_Active(window, Sub()
+                                    Click_On(setup.btn_load) : Click_On(setup.btn_tag)
+                                    Say("RECEIPT FOR " & String.Join("|", setup.people.CheckedItems.Cast(Of Object)))
+                                    Backup_Steps.Click_Top(setup.btn_Process) ' Continue, of which Mono shows the top
+                                End Sub)
+            Return True
+        End If
         If Not {"custom report", "custom directory"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the objects dialog shows as the area opens
         If TypeOf window Is Report_Objects Then
             Dim objects = CType(window, Report_Objects)

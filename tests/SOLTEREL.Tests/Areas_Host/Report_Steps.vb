@@ -27,10 +27,10 @@ Module Report_Steps
         Pump(5)
     End Sub
 
-    ''' <summary>Report_Viewer: once its report has run, prints the page count and each page's printed texts, then closes it.</summary>
+    ''' <summary>Report_Viewer: once its report has run, prints the page count and each page's printed texts (saves its preview for a custom receipt), then closes it.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
-        If job.ElementAtOrDefault(1) <> "create" AndAlso job.ElementAtOrDefault(1) <> "saved" AndAlso job.ElementAtOrDefault(1) <> "print" Then Return False ' the other areas' jobs read their own viewers
+        If Not {"create", "saved", "print", "custom receipts"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the other areas' jobs read their own viewers
         If TypeOf window Is Build_Master_Table_Progress Then Return True ' it closes itself when the list is built
         If job.ElementAtOrDefault(1) = "saved" Then File_Answer = job(2) ' the Open dialog shows as the area opens
         If window.GetType().Name = "DialogForm" AndAlso job(1) = "print" Then ' Mono's Print dialog: its Print button, as a user presses it
@@ -58,6 +58,7 @@ Module Report_Steps
                                   Next
                                   If File_Answer IsNot Nothing Then viewer.T_save.PerformClick()
                                   If job(1) = "print" Then viewer.Toolstrip_Print_Report.PerformClick() : Say("PRINTED " & viewer.Viewer1.Document.Printer.DocumentName)
+                                  If job(1) = "custom receipts" Then Click_On(viewer.ToolStripButton_preview) ' its preview saved
                                   viewer.T_Close.PerformClick()
                               End Sub
         read.Start()
