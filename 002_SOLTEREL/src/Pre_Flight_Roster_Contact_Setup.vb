@@ -23,7 +23,7 @@ Public Class Pre_Flight_Roster_Contact_Setup
         LoadHelpKey(e, Tag)
     End Sub
 
-    Private Sub Pre_Flight_Roster_Contact_Setup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Public Sub Pre_Flight_Roster_Contact_Setup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' When Roster_Contact_Dont_Setup is -1, neither the size nor the list is set up.
         If Roster_Contact_Dont_Setup = -1 Then
@@ -99,7 +99,7 @@ Public Class Pre_Flight_Roster_Contact_Setup
         End If
     End Sub
 
-    Private Sub Pre_Flight_Roster_Contact_Setup_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Public Sub Pre_Flight_Roster_Contact_Setup_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         loaded = -1
     End Sub
 

@@ -503,12 +503,12 @@ Module Save_Load_Rosters
             ' Contact settings are restored only when a contact order was saved; otherwise the
             ' contact form is left as it was.
             If Len(Tag1) > 0 Then
-                ' Show followed by Hide makes a not-yet-shown form run its Load handling before
-                ' its Order list is cleared and rebuilt below. Roster_Contact_Dont_Setup stays -1
+                ' The form's Load and Shown handlers run here, without showing it, before its
+                ' Order list is cleared and rebuilt below. Roster_Contact_Dont_Setup stays -1
                 ' for the whole rebuild.
                 Roster_Contact_Dont_Setup = -1
-                Pre_Flight_Roster_Contact_Setup.Show()
-                Pre_Flight_Roster_Contact_Setup.Hide()
+                Pre_Flight_Roster_Contact_Setup.Pre_Flight_Roster_Contact_Setup_Load(Nothing, Dummy)
+                Pre_Flight_Roster_Contact_Setup.Pre_Flight_Roster_Contact_Setup_Shown(Nothing, Dummy)
                 Pre_Flight_Roster_Contact_Setup.Order.Items.Clear()
                 Pre_Flight_Roster_Contact_Setup.Enabled_Contact.Checked = CBool(ViewSV("Contact_Active", 0))
                 If Pre_Flight_Roster_Contact_Setup.Enabled_Contact.Checked = True Then

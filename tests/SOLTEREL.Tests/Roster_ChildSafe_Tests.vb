@@ -109,6 +109,19 @@ Public Class Roster_ChildSafe_Tests
     End Sub
 
     <Fact>
+    Public Sub A_filter_saved_with_its_mapping_is_retrieved_with_it_after_a_reset()
+        Using run = Roster_Run()
+            Dim output As String = run.Run(6, "filters", "Prospects")
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE The filter has been saved as 'Prospects'", output)
+            Assert.Contains("RESET PROSPECT False MAPPING False", output)
+            Assert.Contains("MESSAGE Filter 'Prospects' has been loaded", output) ' before: ERROR Filters Retrieve: Conversion from string "True" to type 'Integer' is not valid
+            Assert.Contains("FILTER PROSPECT True MAPPING True 12 A1 B12", output)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub The_roster_view_loads_before_its_options_are_opened_and_the_options_set_and_closed_by_their_own_button_are_what_it_loads_with()
         Using run = Roster_Run()
             run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 1)")
@@ -209,7 +222,7 @@ Public Class Roster_ChildSafe_Tests
     End Sub
 
     <Fact>
-    Public Sub The_church_roster_report_asks_its_pre_flight_options_then_prints_each_date_s_people()
+    Public Sub The_church_roster_report_asks_its_pre_flight_options_a_design_saved_there_loads_its_phone_contacts_back_then_prints_each_date_s_people()
         Using run = Roster_Run()
             run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 1)")
             run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (13, 1)")
@@ -217,9 +230,12 @@ Public Class Roster_ChildSafe_Tests
             run.Execute("INSERT INTO [tbl_roster_master_duty] ([master_duty_id], [master_duty]) VALUES (1, 'Welcomers')") ' the duty's name, as the settings keep it
             run.Execute("UPDATE [tbl_roster_duty] SET [master_duty_id] = 1")
             Dim output As String = run.Run(6, "reports", "Church Roster")
+            Assert.DoesNotContain("UNUSABLE", output)
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.Contains("MESSAGE Please select a Duty before continuing", output)
+            Assert.Contains("CONTACT True Family Mobile+|Personal Mobile+|Family Phone-|Business Phone+ BESIDE True", output) ' the design's order, reset before its Load (before, with Contact_Order LONG: Personal Mobile+|Family Mobile+|Family Phone+|Business Phone+ BESIDE False; Contact_Order_Active YESNO: Family Mobile+|Personal Mobile-|Family Phone-|Business Phone-; Contact_Position LONG: BESIDE False; with the Show/Hide the host hung at this dialog's Close)
+            Assert.Contains("DATES 0 1", output) ' the design's start and finish dates, changed before its Load (before: DATES -1 -1, the dates kept as DATETIME matched no date of the lists)
             Assert.Matches("PREFLIGHT Welcomers / \S+\|\S+\r?\n", output) ' the duty and the event's two dates offered, Team Setup closed by its own button (before: it came up disabled, as Roster Design, its Close did nothing, and the host hung)
             Assert.Matches("PAGE 1 \S+\r?\|Sunday Service\|\s*\|Welcomers: John Smith\r?\|Ann Brown\|\S+\r?\|Sunday Service\|\s*\|Welcomers: Mary Smith\|Page: 1\r?\n", output) ' a row a date, its people under the duty
         End Using

@@ -118,6 +118,7 @@ Module Area_Steps
             Case "note" : Backup_Steps.Note(job(2))
             Case "email template" : Backup_Steps.Template(job)
             Case "delete template" : Backup_Steps.Delete_Template(job(2))
+            Case "filters" : Filter_Steps.Open(job(2))
         End Select
     End Sub
 
@@ -152,6 +153,7 @@ Module Area_Steps
         If Legend_Steps.Answer(window) Then Return True
         If Alert_Steps.Answer(window) Then Return True
         If Backup_Steps.Answer(window) Then Return True
+        If Filter_Steps.Answer(window) Then Return True
         Return False
     End Function
 

@@ -184,6 +184,23 @@ Module Roster_Steps
         If TypeOf window Is Roster_View Then window.BeginInvoke(New MethodInvoker(Sub() View(CType(window, Roster_View)))) : Return True
         If TypeOf window Is Quick_Date Then window.BeginInvoke(New MethodInvoker(Sub() Quick_Report(CType(window, Quick_Date)))) : Return True
         If TypeOf window Is Pre_Flight_Roster_Team_Setup Then When_Active(window, Sub() Press(CType(window, Pre_Flight_Roster_Team_Setup).Btn_Close)) : Return True
+        If TypeOf window Is Pre_Flight_Roster_Contact_Setup Then Return True ' worked by Pre_Flight each time it opens
+        Dim save = TryCast(window, Pre_Flight_Roster_Setup_Save)
+        If save IsNot Nothing Then
+            When_Active(window, Sub()
+                                    Type_In(save.save_name, "Phones")
+                                    Press(save.btn_Save) ' its buttons end below the scaled window's client area
+                                End Sub)
+            Return True
+        End If
+        Dim load = TryCast(window, Pre_Flight_Roster_Setup_Load)
+        If load IsNot Nothing Then
+            When_Active(window, Sub()
+                                    Choose(load.File_To_Load, 0)
+                                    Press(load.btn_load) ' its buttons end below the scaled window's client area
+                                End Sub)
+            Return True
+        End If
         If TypeOf window Is Roster_Auto_Build Then window.BeginInvoke(New MethodInvoker(Sub() Auto_Build(CType(window, Roster_Auto_Build)))) : Return True
         If TypeOf window Is Email_Roster Then window.BeginInvoke(New MethodInvoker(Sub() When_Loaded(Function() CType(window, Email_Roster).Project.Items.Count > 0, Sub() Send_Roster(CType(window, Email_Roster))))) : Return True
         If TypeOf window Is Roster_History Then window.BeginInvoke(New MethodInvoker(Sub() History(CType(window, Roster_History)))) : Return True
@@ -258,6 +275,27 @@ Module Roster_Steps
     End Sub
 
     Private options As String()
+    Private contact_step As Integer
+
+    ''' <summary>
+    ''' Phone Contact Setup, once active: first Enable ticked, Personal Mobile moved down, Family Phone unticked; then Reset, Enable and
+    ''' Position Under Name; then its state printed (each number + if ticked); each time closed by its Close.
+    ''' </summary>
+    Private Sub Contact(window As Pre_Flight_Roster_Contact_Setup)
+        If contact_step = 1 Then
+            Click_On(window.Enabled_Contact)
+            Choose(window.Order, 0)
+            Click_On(window.btn_down)
+            Tick(window.Order, Function(number) number <> "Family Phone")
+        ElseIf contact_step = 2 Then
+            Click_On(window.Btn_Reset)
+            Click_On(window.Enabled_Contact)
+            Press(window.Position_Under) ' the Contact Location box reaches past the scaled window's right edge
+        Else
+            Say("CONTACT " & window.Enabled_Contact.Checked & " " & String.Join("|", Enumerable.Range(0, window.Order.Items.Count).Select(Function(i) window.Order.Items(i).ToString() & If(window.Order.GetItemChecked(i), "+", "-"))) & " BESIDE " & window.Position_Beside.Checked)
+        End If
+        Press(window.Btn_Close)
+    End Sub
 
     ''' <summary>
     ''' The pre-flight options of a report: Process pressed first with nothing chosen (the dialog refuses), then the
@@ -287,6 +325,14 @@ Module Roster_Steps
             church.start.SelectedIndex = 0
             church.Finish.SelectedIndex = church.Finish.Items.Count - 1
             Press(church.Btn_Team_Setup) ' closed by its own button; as Process, the row of buttons ends below the scaled window's client area
+            For contact_step = 1 To 3 ' its phone contact order changed, the design saved; the order and dates changed, the design loaded; the order printed
+                Dim phones = Global.SOLTEREL.My.MyProject.Forms.Pre_Flight_Roster_Contact_Setup
+                When_Active(phones, Sub() Contact(phones)) ' the same dialog each time, which the host answers only once
+                Press(church.Btn_Contact)
+                If contact_step = 2 Then Choose(church.start, 1) : Choose(church.Finish, 0) ' the dates changed too before the Load
+                If contact_step < 3 Then Press(If(contact_step = 1, church.Btn_Save, church.Btn_Load))
+            Next
+            Say("DATES " & church.start.SelectedIndex & " " & church.Finish.SelectedIndex)
             Say("PREFLIGHT " & String.Join("|", church.Duty.Items.Cast(Of Object)) & " / " & String.Join("|", church.start.Items.Cast(Of Object)))
         ElseIf TypeOf window Is Pre_Flight_Event_Duty Then
             Dim event_duty = CType(window, Pre_Flight_Event_Duty)
