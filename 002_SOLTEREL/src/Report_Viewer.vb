@@ -910,7 +910,9 @@ check_progress:
                 ' before drawing the page.
                 g.FillRectangle(New SolidBrush(Color.White), 0, 0, image_to_save.Width, image_to_save.Height)
                 Viewer1.Document.Pages.Item(0).Draw(g, New RectangleF(0, 0, Viewer1.Document.Pages(0).Width, Viewer1.Document.Pages(0).Height))   'it only draws the first page
-                image_to_save.Save(Full_path_to_preview.Replace("\"c, IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg) ' Mono's GDI+ would take the backslashes into the file's name
+                Using target As IO.Stream = IO.File.Create(Full_path_to_preview) ' through a stream: GDI+ would take the path's backslashes literally here
+                    image_to_save.Save(target, System.Drawing.Imaging.ImageFormat.Jpeg)
+                End Using
                 ' Tells the report tree to reload previews; drawing or saving errors are swallowed
                 ' by the inner Try.
                 Report_Preview_Activated = -1                   ' resets the routine to load the new preview
