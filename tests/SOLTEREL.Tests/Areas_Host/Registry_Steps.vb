@@ -156,6 +156,7 @@ Module Registry_Steps
         find.Marriage_Find.CurrentCell = find.Marriage_Find.Rows(0).Cells(2)
         Press(find.btn_address_map)
         Press(find.Btn_Close)
+        If Not find.IsDisposed Then find.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
     End Sub
 
     ''' <summary>Prints each page of the report the viewer shows once it has run, then closes the viewer.</summary>
@@ -213,12 +214,16 @@ Module Registry_Steps
         ElseIf TypeOf window Is Report_Viewer Then
             window.BeginInvoke(New MethodInvoker(Sub() Read_Pages(CType(window, Report_Viewer))))
         ElseIf TypeOf window Is Registry_Marriage_Map Then
-            window.BeginInvoke(New MethodInvoker(Sub() Press(CType(window, Registry_Marriage_Map).Button1)))
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Press(CType(window, Registry_Marriage_Map).Button1)
+                                                     If Not window.IsDisposed Then window.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
+                                                 End Sub))
         ElseIf TypeOf window Is Mapping_Setup Then
             window.BeginInvoke(New MethodInvoker(Sub()
                                                      Dim setup = CType(window, Mapping_Setup)
                                                      setup.live_country.Text = "Australia" : setup.live_State.Text = "NSW"
                                                      Press(setup.Btn_OK)
+                                                     If Not setup.IsDisposed Then setup.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
                                                  End Sub))
         ElseIf TypeOf window Is Mapping_Control Then
             Dim map = CType(window, Mapping_Control)
@@ -229,6 +234,7 @@ Module Registry_Steps
                                       Say("MAP " & map.Current_address.Text.Replace(vbCr, "|").Replace(vbLf, ""))
                                       Press(map.Btn_Map)
                                       Press(map.Btn_Close)
+                                      If Not map.IsDisposed Then map.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
                                   End Sub
             wait.Start()
         ElseIf TypeOf window Is Registry_View_all_Links Then
