@@ -147,7 +147,10 @@ Public Class Main_Window_Tests
             If Groups_Tests.First_Time(setup) Then
                 setup.live_country.Text = "Australia"
                 setup.live_State.Text = "WA"
-                setup.BeginInvoke(New MethodInvoker(AddressOf setup.Btn_OK.PerformClick))
+                setup.BeginInvoke(New MethodInvoker(Sub()
+                                                        setup.Btn_OK.PerformClick()
+                                                        If Not setup.IsDisposed Then setup.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
+                                                    End Sub))
             End If
             Return True
         End If
@@ -156,7 +159,10 @@ Public Class Main_Window_Tests
         If Application.OpenForms.OfType(Of Mapping_Setup).Any() OrElse Not map.Current_address.Text.Contains(vbCr) Then Return True ' its Shown has not put the address lines in yet
         If Not Groups_Tests.First_Time(map) Then Return True
         Console.WriteLine("MAP " & pass2 & ": " & Replace(map.Current_address.Text, vbCr, " ").Replace(vbLf, ""))
-        map.BeginInvoke(New MethodInvoker(AddressOf map.Btn_Close.PerformClick))
+        map.BeginInvoke(New MethodInvoker(Sub()
+                                              map.Btn_Close.PerformClick()
+                                              If Not map.IsDisposed Then map.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
+                                          End Sub))
         Return True
     End Function
 End Class
