@@ -161,10 +161,10 @@ Module Dashboard_Steps
         End If
         Dim weekly = TryCast(window, Dashboard_Chart_weekly)
         If weekly IsNot Nothing Then
-            window.BeginInvoke(New MethodInvoker(Sub()
-                                                     weekly.Average_A.Checked = True
-                                                     Class_Steps.Press(weekly.btn_Process)
-                                                 End Sub))
+            When_Active(weekly, Sub()
+                                    weekly.Average_A.Checked = True
+                                    Class_Steps.Press(weekly.btn_Process)
+                                End Sub) ' shown from the chart's Shown, as the groups window is
             Return True
         End If
         Dim chart = TryCast(window, Dashboard_Chart)
