@@ -164,6 +164,7 @@ Module Dashboard_Steps
             When_Active(weekly, Sub()
                                     weekly.Average_A.Checked = True
                                     Class_Steps.Press(weekly.btn_Process)
+                                    If Not weekly.IsDisposed Then weekly.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
                                 End Sub) ' shown from the chart's Shown, as the groups window is
             Return True
         End If
