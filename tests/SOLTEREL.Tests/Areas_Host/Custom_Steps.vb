@@ -55,7 +55,7 @@ Module Custom_Steps
         Say("PREVIEW " & form.Preview_Report.Visible & " " & If(picture Is Nothing, "none", picture.Width & "x" & picture.Height))
         Dim seen As New Drawing.Rectangle(form.Preview_Report.Width \ 4, form.Preview_Report.Height \ 4, form.Preview_Report.Width \ 4, form.Preview_Report.Height \ 4)
         If Unusable(form.Preview_Report, seen) IsNot Nothing Then Say("UNUSABLE Preview_Report") : Return ' clicked on its part that the page shows
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Preview_Report, {EventArgs.Empty})
+        Roster_Steps.Press(form.Preview_Report)
         Pump(3)
     End Sub
 
