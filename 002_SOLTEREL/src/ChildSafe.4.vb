@@ -501,9 +501,9 @@ Next_stage:
             pass1 = 0
             ChildSafe_Password.ShowDialog()
             ' A pass1 still at 0 after the password dialog means no access was granted, and the
-            ' form closes.
+            ' form closes once Show has returned (Mono runs Shown inside Show, before the main menu hides).
             If pass1 = 0 Then
-                Me.Close()
+                BeginInvoke(New MethodInvoker(AddressOf Close))
                 Exit Sub
             Else
                 ' Entries 0 to 11 fill the whole array.

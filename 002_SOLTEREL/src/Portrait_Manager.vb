@@ -531,12 +531,12 @@ Public Class Portrait_Manager
         ' Set here rather than in Load so the radio handlers ignore the start-up state change.
         Loaded = CInt(True)
         ' Portraits cannot be edited over the cloud unless the host has images enabled, so the
-        ' form closes.
+        ' form closes once Show has returned (Mono runs Shown inside Show, before the main menu hides).
         If Cloud_Active = True Then
             If Cloud_Portrait_Active = 0 Then
                 MsgBox("Unable to Add / Edit Portraits." & Carriage_R_D & "This is because the Cloud Host program operating at the church office does not have Images enabled within its setup area." & Carriage_R_D &
 "To enable Images over the Cloud network request the church office to enable this option in the Cloud Host program.", MsgBoxStyle.Information, Pc)
-                Close()
+                BeginInvoke(New MethodInvoker(AddressOf Close))
             End If
         End If
 

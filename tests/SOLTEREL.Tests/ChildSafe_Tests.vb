@@ -49,6 +49,23 @@ Public Class ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 61 (4): on a church database (Main Menu > Load a New Church Database > Church 1, on which the program restarts),
+    ''' Child Safe before its setup says so, refuses without a password and returns to the main menu, which opens it again.
+    ''' </summary>
+    <Fact>
+    Public Sub Child_safe_before_its_setup_on_a_church_database_returns_to_a_usable_main_menu()
+        Using run As New Areas_Run()
+            run.Run(0, "church", "Church 1")
+            Dim output As String = run.Run(7, "menu back")
+            Assert.Contains("STARTED Church 1", output)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output) ' before: 'UNUSABLE menu_List0 hidden', the main menu hidden for good
+            Assert.Equal(2, Text.RegularExpressions.Regex.Matches(output, "MESSAGE Currently no Passwords have been configured").Count)
+            Assert.Contains("MENU shown True", output)
+        End Using
+    End Sub
+
     ''' <summary>John (High, his check due 1 March 2027) and Ann (Low, 30 June 2027) on the compliance.</summary>
     Private Shared Function Records() As Areas_Run
         Dim run = Compliance()

@@ -251,7 +251,8 @@ Public Class Classroom_Tests
 
     ''' <summary>
     ''' Issue 57 (1): a visiting student (Lucy) linked to Seniors with a visiting pickup person (Bob), both made with the Link
-    ''' window's New Visitor: Pickup Details run for Seniors lists Bob with the pickup people (before, Lucy had no class there).
+    ''' window's New Visitor: Pickup Details run for Seniors lists Bob with the pickup people (before, Lucy had no class there),
+    ''' and (issue 61 (5)) only Seniors' pickups: not John, who picks up Juniors' Mary.
     ''' </summary>
     <Fact>
     Public Sub A_visiting_pickup_person_is_listed_in_the_pickup_report_of_his_visiting_students_class()
@@ -260,7 +261,7 @@ Public Class Classroom_Tests
             Dim output As String = run.Run(51, "link", "Green Lucy (v)|Seniors|White Bob (v)")
             output &= run.Run(51, "creport", "Pickups/Pickup Details", "Seniors")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Contains("PAGE 1 Pickup Report - 'Seniors'|Brown  Ann|Smith  John|White  Bob (v)|Page: 1", output)
+            Assert.Contains("PAGE 1 Pickup Report - 'Seniors'|Brown  Ann|White  Bob (v)|Page: 1", output) ' before: Smith John too
         End Using
     End Sub
 

@@ -135,13 +135,16 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 61 (3): Smith (John born in March, Mary) and Brown (Ann born in November, Tom) by Add a Family, their births on Personal Details.</summary>
     <Fact>
     Public Sub Quick_date_prints_its_report_and_leaves_no_hidden_sort_window_behind()
-        Using run = Families()
-            run.Execute("UPDATE [tbl_surname] SET [Created] = ?", New Date(2027, 1, 3)) ' as Add a Family dates the file
-            Dim output As String = run.Run(6, "quick date", "Family File Create Date")
-            Assert.DoesNotContain("ERROR", output)
+        Using run As New Areas_Run()
+            run.Run(1, "alert family", "Smith|John|Mary|03/14/1980")
+            run.Run(1, "alert family", "Brown|Ann|Tom|11/02/1975")
+            Dim output As String = run.Run(6, "quick date", "Family File Create Date", "Birth Date|By Month")
+            Assert.DoesNotContain("ERROR", output) ' before: OpenSV: SQLite error no such column: birthdate_month
             Assert.Matches("PAGE 1 .*Brown.*Smith", output)
+            Assert.Matches("PAGE 1 Smith\|John\|03/14/1980\|John\|\d+\|Brown\|Ann\|11/02/1975\|Ann\|\d+\|Page: 1", output) ' by month, with their ages; before: 'No people found for placing on the report'
             Assert.Contains("SORT LEFT OPEN False", output) ' before: True, shown and hidden for its Load, mapped by the window manager as an empty dead window over Quick Date
         End Using
     End Sub

@@ -4242,7 +4242,9 @@ CREATE VIEW [qry_filter_everything_personal_sort] AS
         f0.[Suburb_ID] AS [suburb_id],
         f0.[suburb] AS [suburb],
         f0.[postcode_var] AS [postcode_var],
-        f0.[Type] AS [Type]
+        f0.[Type] AS [Type],
+        CAST(strftime('%m', t2.[Birthdate]) AS INTEGER) AS [birthdate_month],
+        CAST(strftime('%d', t2.[Birthdate]) AS INTEGER) AS [birthdate_day]
     FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]) LEFT JOIN [tbl_suburb] AS f0 ON t0.[Surname_ID] = f0.[Surname_ID];
 
 CREATE VIEW [qry_finance_data] AS

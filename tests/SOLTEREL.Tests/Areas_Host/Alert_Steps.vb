@@ -9,9 +9,10 @@ Module Alert_Steps
     Public alerts As String() ' the input of the Date Alerts step, until it is answered
 
     ''' <summary>
-    ''' Add a Family (input: surname|adult|second name|the adult's birth date|individual date name|its date|family date
-    ''' name|its date): the pre fill closed by its own button, the surname and names typed, the adult chosen, the birth date
-    ''' typed on Personal Details, the individual date added on Individual Dates and the family date on Family Date; Save, Close.
+    ''' Add a Family (input: surname|adult|second name|the adult's birth date, then, where given, |individual date name|its
+    ''' date|family date name|its date): the pre fill closed by its own button, the surname and names typed, the adult chosen,
+    ''' the birth date typed on Personal Details, the individual date added on Individual Dates and the family date on Family
+    ''' Date; Save, Close.
     ''' </summary>
     Public Sub Add_Family(line As String)
         Dim f = line.Split("|"c)
@@ -19,10 +20,12 @@ Module Alert_Steps
         Choose(editor.Adult_list, 0)
         Legend_Steps.Area(editor, "Personal Details")
         Type_In(editor.BirthDate, f(3))
-        Legend_Steps.Area(editor, "Individual Dates")
-        Legend_Steps.Add(editor.Available_in_date_list, editor.Btn_in_date_add, editor.Available_in_date_list.FindStringExact(f(4))) : Legend_Steps.Type_Cell(editor, "In_date_list", f(5))
-        Legend_Steps.Area(editor, "Family Date")
-        Legend_Steps.Add(editor.Available_family_date_list, editor.Btn_family_date_add, editor.Available_family_date_list.FindStringExact(f(6))) : Legend_Steps.Type_Cell(editor, "Family_date_list", f(7))
+        If f.Length > 4 Then
+            Legend_Steps.Area(editor, "Individual Dates")
+            Legend_Steps.Add(editor.Available_in_date_list, editor.Btn_in_date_add, editor.Available_in_date_list.FindStringExact(f(4))) : Legend_Steps.Type_Cell(editor, "In_date_list", f(5))
+            Legend_Steps.Area(editor, "Family Date")
+            Legend_Steps.Add(editor.Available_family_date_list, editor.Btn_family_date_add, editor.Available_family_date_list.FindStringExact(f(6))) : Legend_Steps.Type_Cell(editor, "Family_date_list", f(7))
+        End If
         editor.Tool_Save.PerformClick() : Pump(5) ' the toolbar's buttons, which the line under the toolbar touches
         editor.Tool_Close.PerformClick() : Pump(10)
     End Sub

@@ -428,12 +428,12 @@ Module Class_Steps
         Return True
     End Function
 
-    ''' <summary>Issue 56 (3): the main menu once the area has returned to it: Classroom Manager (entry 51) chosen in its menu list and opened again, as a user does.</summary>
-    Public Sub Menu_Back()
+    ''' <summary>Issue 56 (3): the main menu once the area has returned to it: the area's entry (Classroom Manager, 51; Child Safe, 7) chosen in its menu list and opened again, as a user does.</summary>
+    Public Sub Menu_Back(entry As Integer)
         Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
-        Dim list = {menu.menu_List0, menu.menu_List1, menu.menu_List2, menu.menu_List3}.First(Function(l) l.Items.Cast(Of Common_ListItem.ItemData).Any(Function(i) i.Value1 = 51))
-        Choose(list, list.Items.Cast(Of Common_ListItem.ItemData).ToList().FindIndex(Function(i) i.Value1 = 51))
-        If Unusable(list) Is Nothing Then Messages_Steps.Menu_Entry(51) : Pump(10)
+        Dim list = {menu.menu_List0, menu.menu_List1, menu.menu_List2, menu.menu_List3}.First(Function(l) l.Items.Cast(Of Common_ListItem.ItemData).Any(Function(i) i.Value1 = entry))
+        Choose(list, list.Items.Cast(Of Common_ListItem.ItemData).ToList().FindIndex(Function(i) i.Value1 = entry))
+        If Unusable(list) Is Nothing Then Messages_Steps.Menu_Entry(entry) : Pump(10)
         Say("MENU shown " & menu.Visible)
     End Sub
 

@@ -74,19 +74,24 @@ Module Roster_Steps
         Press(window.Btn_Close) ' as Auto Build's options, it ends below the scaled window's client area
     End Sub
 
-    ''' <summary>Toolbox > Quick Date, its date type the input line.</summary>
-    Public Sub Quick_Date_Report(type As String)
-        mail = {type}
+    ''' <summary>Toolbox > Quick Date, its date types the input lines.</summary>
+    Public Sub Quick_Date_Report(types As String())
+        mail = types
         Press(Opened(Of Rosters)().ToolStripMenuItem_QuickDate)
     End Sub
 
     ''' <summary>
-    ''' Quick Date: the date type chosen and Process pressed (the viewer's pages printed by Registry_Steps); then whether the
-    ''' Sort window is left open though hidden (which the window manager shows as an empty dead window), and Close.
+    ''' Quick Date: for each input line (a date type, and where given |its order, as the order's button says) the date type
+    ''' chosen, the order clicked and Process pressed (the viewer's pages printed by Registry_Steps); then whether the Sort
+    ''' window is left open though hidden (which the window manager shows as an empty dead window), and Close.
     ''' </summary>
     Private Sub Quick_Report(window As Quick_Date)
-        Choose(window.Sort_list, window.Sort_list.FindStringExact(mail(0)))
-        Click_On(window.btn_Process)
+        For Each line In mail
+            Dim q = line.Split("|"c)
+            Choose(window.Sort_list, window.Sort_list.FindStringExact(q(0)))
+            If q.Length > 1 Then Click_On(window.Order_list.Controls.OfType(Of RadioButton).First(Function(b) b.Text = q(1)))
+            Click_On(window.btn_Process)
+        Next
         Say("SORT LEFT OPEN " & Application.OpenForms.OfType(Of Format_Sort).Any())
         Click_On(window.Btn_Close)
     End Sub
@@ -183,6 +188,7 @@ Module Roster_Steps
         If TypeOf window Is Roster_View_Options Then When_Active(window, Sub() View_Options(CType(window, Roster_View_Options))) : Return True
         If TypeOf window Is Roster_View Then window.BeginInvoke(New MethodInvoker(Sub() View(CType(window, Roster_View)))) : Return True
         If TypeOf window Is Quick_Date Then window.BeginInvoke(New MethodInvoker(Sub() Quick_Report(CType(window, Quick_Date)))) : Return True
+        If TypeOf window Is Pre_Flight_Birthday_Report Then When_Active(window, Sub() Press(CType(window, Pre_Flight_Birthday_Report).Btn_ok)) : Return True ' Quick Date's birth dates: Continue, which ends below the scaled window's client area
         If TypeOf window Is Pre_Flight_Roster_Team_Setup Then When_Active(window, Sub() Press(CType(window, Pre_Flight_Roster_Team_Setup).Btn_Close)) : Return True
         If TypeOf window Is Pre_Flight_Roster_Contact_Setup Then Return True ' worked by Pre_Flight each time it opens
         Dim save = TryCast(window, Pre_Flight_Roster_Setup_Save)

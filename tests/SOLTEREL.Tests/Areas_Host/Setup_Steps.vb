@@ -33,6 +33,12 @@ Module Setup_Steps
                 If TypeOf window Is Cloud_Message Then steps = AddressOf CType(window, Cloud_Message).Btn_Close.PerformClick ' Continue: Cloud mode wanted
             Case "locks" : If TypeOf window Is Network_locks Then steps = Sub() CType(window, Network_locks).btn_close.PerformClick()
             Case "unlock" : If TypeOf window Is Network_locks Then steps = Sub() Unlock(CType(window, Network_locks))
+            Case "church" ' the church of job line 3 chosen, Load
+                Dim load = TryCast(window, X_DB_To_Load)
+                If load IsNot Nothing Then steps = Sub()
+                                                       Choose(load.Church_Load, load.Church_Load.FindStringExact(Job(2)))
+                                                       Click_On(load.btn_Load)
+                                                   End Sub
         End Select
         If steps Is Nothing Then Return False
         window.BeginInvoke(New MethodInvoker(Sub() When_Shown(window, steps)))
@@ -122,6 +128,13 @@ Module Setup_Steps
     Private Function Page(window As Global_setup, title As String) As Integer
         Return window.Item_list.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToList().IndexOf(title)
     End Function
+
+    ''' <summary>Issue 61 (4): Load a New Church Database double-clicked in the main menu's database list (the program then restarts on the church chosen).</summary>
+    Public Sub Load_Church()
+        Dim list = Global.SOLTEREL.My.MyProject.Forms.MainMenu.DB_Listbox
+        Choose(list, list.FindStringExact("Load a New Church Database"))
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
+    End Sub
 
     ''' <summary>Opens Global Settings again from the main menu.</summary>
     Public Sub Global_Reopen()
