@@ -210,7 +210,10 @@ Namespace GrapeCity.ActiveReports.Document
         Public Sub Print()
             Dim index = 0
             Dim handler As PrintPageEventHandler = Sub(s, e)
-                                                        Pages(index).Draw(e.Graphics, New RectangleF(0, 0, Pages(index).WidthInches * 100, Pages(index).HeightInches * 100))
+                                                        ' In points: Mono's printer graphics draw a Display unit (1/100 inch) as a point but clip it otherwise,
+                                                        ' which dropped the text of every box away from the page's corner and the page's lower part.
+                                                        e.Graphics.PageUnit = GraphicsUnit.Point
+                                                        Pages(index).Draw(e.Graphics, New RectangleF(0, 0, Pages(index).WidthInches * 72, Pages(index).HeightInches * 72))
                                                         index += 1
                                                         e.HasMorePages = index < Pages.Count
                                                     End Sub

@@ -10,6 +10,8 @@ Public Class Areas_Run
     Public ReadOnly Root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"
     Public ReadOnly App As String = Root & "app/"
     Public ReadOnly Data As String = Root & "data/Pastoral_Care_14_Data/"
+    ''' <summary>When set, the host finds no print server (CUPS_SERVER names a socket where none listens): no printer is installed.</summary>
+    Public No_Printer As Boolean
 
     ''' <summary>Each family: its surname, then its members' given names.</summary>
     Public Sub New(ParamArray families As String()())
@@ -75,6 +77,7 @@ Public Class Areas_Run
         IO.File.WriteAllLines(App & "job.txt", {CStr(entry)}.Concat(steps))
         Dim start As New ProcessStartInfo("mono", """" & App & "Areas_Host.exe""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = App}
         start.EnvironmentVariables("MONO_IOMAP") = "all"
+        If No_Printer Then start.EnvironmentVariables("CUPS_SERVER") = Root & "no-printer.sock"
         Using host As Process = Process.Start(start)
             Dim reading = host.StandardOutput.ReadToEndAsync()
             If Not host.WaitForExit(120000) Then host.Kill() ' a window left unanswered holds the host

@@ -90,11 +90,13 @@ Public Class Email_Tests
 
     ''' <summary>
     ''' Issue 56: a letter saved in the Custom Letter Writer, attached to an email in the Email Manager and in the groups
-    ''' panel's email window, is found: the create goes on to its next check, the printer the letter is made on (none here).
+    ''' panel's email window, is found: the create goes on to its next check, the printer the letter is made on (here none,
+    ''' with no print server).
     ''' </summary>
     <Fact>
     Public Sub A_saved_custom_letter_attached_to_an_email_is_found()
         Using run = Choir()
+            run.No_Printer = True
             Email_Setup(run)
             Assert.Contains("LETTERS Welcome", run.Run(23, "letter", "Dear ", "Welcome"))
             For Each job In {"letter email", "group email"}

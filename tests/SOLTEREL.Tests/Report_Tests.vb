@@ -35,14 +35,33 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 60: Print > Report, OK in the viewer prints the report on the default printer (build/desktop.sh's "PDF" queue,
+    ''' which writes each job as a PDF in the printing user's ~/PDF); with no print server the program says so.
+    ''' </summary>
     <Fact>
     Public Sub Create_Reports_prints_the_report_to_the_printer_and_says_when_none_is_installed()
         Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})
+            run.No_Printer = True
+            Assert.Contains("MESSAGE Currently No Printers are installed to print this report", run.Run(9, "print", "Names Report"))
+            run.No_Printer = False
+            Dim started As Date = Date.Now.AddSeconds(-1)
             Dim output As String = run.Run(9, "print", "Names Report")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Contains("PAGE 1: Brown|Ann|Smith|John & Mary|Page: 1", output)
-            Assert.Contains("MESSAGE Currently No Printers are installed to print this report", output) ' this machine has no printer
+            Assert.DoesNotContain("MESSAGE Currently No Printers", output)
             Assert.Contains("PRINTED Pastoral Care Document", output)
+            Dim printed As String = ""
+            For second As Integer = 1 To 30 ' the queue writes the PDF after the program has handed the job on
+                For Each pdf In New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/PDF").GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= started)
+                    Dim text As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim read As String = text.StandardOutput.ReadToEnd()
+                    text.WaitForExit()
+                    If read.Contains("Brown") AndAlso read.Contains("John & Mary") Then printed = read
+                Next
+                If printed <> "" Then Exit For
+                Threading.Thread.Sleep(1000)
+            Next
+            Assert.Equal("Brown|Ann|Smith|John & Mary|Page: 1", String.Join("|", printed.Split({vbLf, vbFormFeed}, StringSplitOptions.RemoveEmptyEntries))) ' before: no text, only the header's rule
         End Using
     End Sub
 
