@@ -253,6 +253,7 @@ Public Class C_Flexible_Email_Create
                             email.BodyHtmlText = message_Variable
                             email.BodyPlainText = Message_Variable_Plain_Text
                         End If
+                        Create_Email_attachments(email, xxx)
                         email.Message.SaveMessage(current_file)
                         ' This restores the untouched template, so one recipient's names are not
                         ' carried into the next file.
@@ -344,6 +345,12 @@ line1:
 
         End Try
 
+    End Sub
+    ''' <summary>
+    ''' Adds what is made for one recipient (row x of Datagridview_Global) before the recipient's email is saved: nothing
+    ''' here; Email_Create adds the letter and the personal details report that its callers ask for.
+    ''' </summary>
+    Protected Overridable Sub Create_Email_attachments(ByVal mailer As MailBee.SmtpMail.Smtp, ByVal x As Integer)
     End Sub
     ''' <summary>
     ''' Writes one file per CC contact. The To, Cc and Bcc choice comes from the CC control, and the

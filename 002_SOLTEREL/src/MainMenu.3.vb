@@ -278,6 +278,8 @@ Partial Public Class MainMenu
             ' Tracking records are loaded before Email_Create opens and disposed once it closes.
             email_Tracking_Control.load_Records()
 
+            ' A quick email attaches no letter or personal details report (Email_Create makes them for pass14 and pass13).
+            pass13 = 0 : pass14 = 0
             Email_Create.ShowDialog()
 
             Call Top_Window(Me)

@@ -75,6 +75,7 @@ Public Class Areas_Run
         IO.File.WriteAllLines(App & "job.txt", {CStr(entry)}.Concat(steps))
         Dim start As New ProcessStartInfo("mono", """" & App & "Areas_Host.exe""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = App}
         start.EnvironmentVariables("MONO_IOMAP") = "all"
+        start.EnvironmentVariables("MONO_PATH") = App ' where the programs 002 starts (006) find their assemblies, as 002's start names it
         Using host As Process = Process.Start(start)
             Dim reading = host.StandardOutput.ReadToEndAsync()
             If Not host.WaitForExit(120000) Then host.Kill() ' a window left unanswered holds the host

@@ -15,12 +15,13 @@ Public Class Email_Tests
         Return run
     End Function
 
-    ''' <summary>The sender's settings and an attachment (roster.txt).</summary>
-    Friend Shared Sub Email_Setup(run As Areas_Run)
+    ''' <summary>The sender's settings (the server 127.0.0.1 on the port given) and an attachment (roster.txt).</summary>
+    Friend Shared Sub Email_Setup(run As Areas_Run, Optional port As Integer = 25)
         IO.File.WriteAllText(run.Root & "roster.txt", "June roster")
         Using setup As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & run.App & "master/SOLTEREL_Global.Pas")
             setup.Open()
-            Using command As New OleDb.OleDbCommand("UPDATE [tbl_email_setup] SET [SMTP] = '127.0.0.1', [Port] = 25, [Email_Address] = 'office@church.test', [Your_Name] = 'Church Office', [Server_Authentication] = '0', [Auto_Port_SSL] = '0'", setup)
+            Using command As New OleDb.OleDbCommand("UPDATE [tbl_email_setup] SET [SMTP] = '127.0.0.1', [Port] = ?, [Email_Address] = 'office@church.test', [Your_Name] = 'Church Office', [Server_Authentication] = '0', [Auto_Port_SSL] = '0'", setup)
+                command.Parameters.AddWithValue("?", port)
                 command.ExecuteNonQuery()
             End Using
         End Using
@@ -105,6 +106,43 @@ Public Class Email_Tests
             Next
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Issue 60: the Email Manager's email to both families with the letter saved in the Custom Letter Writer and the
+    ''' personal details report attached, created and sent (Dispatch, 006 sending it), reaches each family once with the
+    ''' letter merged for it and its own report.
+    ''' </summary>
+    <Fact>
+    Public Sub An_email_with_a_letter_and_the_personal_details_attached_reaches_each_family_with_its_own()
+        Using run = Choir(), smtp As New SmtpListener
+            Email_Setup(run, smtp.Port)
+            IO.File.Copy(Areas_Run.Script_Path("006_SOLTERELEmailQueue/src/bin/Release/SOLTEREL_Email_Queue.exe"), run.App & "SOLTEREL_Email_Queue.exe")
+            Assert.Contains("LETTERS Welcome", run.Run(23, "letter", "Dear ", "Welcome"))
+            Dim output As String = run.Run(0, "letter email", "Welcome", "details dispatch")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Equal({"Jones Family <bob@church.test>|Welcome.pdf Dear Bob,Personal_Details.pdf Jones Bob Page: 1",
+                          "Smith Family <mary@church.test>|Welcome.pdf Dear John,Personal_Details.pdf Smith John & Mary Page: 1"}, Received(run, smtp))
+        End Using
+    End Sub
+
+    ''' <summary>The emails the listener received: each one's recipient, then its attachments' names and text (pdftotext).</summary>
+    Private Shared Function Received(run As Areas_Run, smtp As SmtpListener) As String()
+        Return smtp.Messages.Select(Function(message, i)
+                                        Dim mail As New MailBee.Mime.MailMessage
+                                        IO.File.WriteAllText(run.Root & i & ".eml", message)
+                                        mail.LoadMessage(run.Root & i & ".eml")
+                                        Return mail.To.AsString & "|" & String.Join(",", mail.Attachments.Select(Function(a) a.Filename & " " & Pdf_Text(run, a)))
+                                    End Function).ToArray()
+    End Function
+
+    ''' <summary>An attachment's text as pdftotext reads it, its words a space apart.</summary>
+    Private Shared Function Pdf_Text(run As Areas_Run, attachment As MailBee.Mime.Attachment) As String
+        IO.File.WriteAllBytes(run.Root & attachment.Filename, attachment.Data)
+        Dim start As New ProcessStartInfo("pdftotext", """" & run.Root & attachment.Filename & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using reader = Process.Start(start)
+            Return String.Join(" ", reader.StandardOutput.ReadToEnd().Split({" "c, ChrW(13), ChrW(10), ChrW(12)}, StringSplitOptions.RemoveEmptyEntries))
+        End Using
+    End Function
 
     ''' <summary>
     ''' Email Signature Designer (entry 48): a signature saved under a name (an empty name refused first), set as the

@@ -68,7 +68,7 @@ Module Area_Steps
             Case "help" : Toolbar_Steps.Help()
             Case "print" : Report_Steps.Create(job(2))
             Case "email manager" : Email_Steps.Manager(job)
-            Case "letter email" : Email_Steps.Manager_Letter(job(2))
+            Case "letter email" : Email_Steps.Manager_Letter(job(2), job.ElementAtOrDefault(3) & "")
             Case "quick email" : Email_Steps.Quick(job)
             Case "assets" : Asset_Steps.Manage(job.Skip(2).ToArray())
             Case "depreciate" : Asset_Steps2.Depreciate(job.Skip(2).ToArray())

@@ -41,17 +41,27 @@ Module Email_Steps
 
     ''' <summary>
     ''' Issue 56: the Email Manager (entry 11): everyone with an address loaded, then an email with the saved custom letter
-    ''' <paramref name="name"/> attached (Attach_Letter) created (Create only).
+    ''' <paramref name="name"/> attached (Attach_Letter) created (Create only). Issue 60: with <paramref name="options"/>
+    ''' "details", Attach a Personal Details Report ticked too; with "dispatch", created and sent (Dispatch): 006, which
+    ''' 002 starts, sends the queue, and is ended at its closing message once the queue is empty.
     ''' </summary>
-    Public Sub Manager_Letter(name As String)
+    Public Sub Manager_Letter(name As String, Optional options As String = "")
         Messages_Steps.Menu_Entry(11)
         Pump(10)
         Dim form = Opened(Of A_Main_Email_control)()
         Click_On(form.ToolStripButton_Load)
         Pump(3)
         Attach_Letter(form.Item_list, form.Subject, form.custom_Letter, form.Email_Letter, name)
-        Click_On(form.ToolStripDropDownButton1, form.Create_only)
+        If options.Contains("details") Then Click_On(form.Personal_details)
+        Click_On(form.ToolStripDropDownButton1, If(options.Contains("dispatch"), form.Create_and_Send, form.Create_only))
         Pump(3)
+        If Not options.Contains("dispatch") Then Return
+        Dim waited = Stopwatch.StartNew()
+        Do While IO.Directory.GetFiles(Email_To_Send_Path, "*.Qml").Any() AndAlso waited.Elapsed.TotalSeconds < 90
+            Pump(5)
+        Loop
+        Pump(20)
+        Email_Queue_Start.Kill()
     End Sub
 
     ''' <summary>An email window's subject typed on its Compose page, then on Add Attachments Attach a Letter ticked and the letter chosen.</summary>
