@@ -55,6 +55,7 @@ Partial Class Error_Oops
         Me.Name = "Error_Oops"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Oops"
+        Me.TopMost = True
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -14,7 +14,7 @@ Public Class Manage_Teacher_In_Class
         Teacher.Items.Clear()
         OpenSV("SELECT * FROM [Qry_Sign_Teacher_Load_With_Class] Where [Class_Id]=" & class_id & ";")
         For i = 0 To MaxRowSV
-            ListBuild(Teacher, Find_Person_Name_Online(ViewSV("person_id", i)), ViewSV("Teacher_Id", i))
+            ListBuild(Teacher, ViewSV("Name", i) & " " & ViewSV("Surname", i), ViewSV("Teacher_Id", i))
         Next
     End Sub
 

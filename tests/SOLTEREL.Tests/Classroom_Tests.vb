@@ -168,6 +168,22 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
+    ''' Issue 61 (1): John and Ann, made teachers of Juniors by Create a Teacher, are listed by Manage > Teachers filtered to
+    ''' Teachers in a Class, and by Class Teacher on Mary, a Juniors student.
+    ''' </summary>
+    <Fact>
+    Public Sub The_teachers_of_a_class_are_listed_in_Manage_Teachers_and_by_Class_Teacher()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "teachers", "Smith John", "Brown Ann")
+            output &= run.Run(51, "class teachers", "Sunday School", "Mary")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("TEACHERS Teachers in a Class: Smith John|Brown Ann" & vbLf, output.Replace(vbCr, ""))
+            Assert.Contains("CLASS TEACHERS Teachers of Mary Smith's class 'Juniors': John Smith|Ann Brown" & vbLf, output.Replace(vbCr, ""))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' As a new user makes them: the Smiths (John, Mary) and Browns (Ann, Tom) by Add a Family, the Sunday School with Juniors
     ''' and Seniors, Mary (medical alert) in Juniors picked up by John, Tom (custody alert) in Seniors by Ann, John's PIN 5678.
     ''' </summary>

@@ -108,6 +108,26 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 61 (2): as a new user makes them (the families by Add a Family, Sunday Service's Welcomers in the roster settings,
+    ''' John, Mary and Ann added to the duty, today's date built, the team Leaders of John and Ann in Add Teams to Duties),
+    ''' Auto Build filled using teams and found A-Z rosters the team's people on the date, and not Mary.
+    ''' </summary>
+    <Fact>
+    Public Sub Auto_build_by_teams_A_Z_rosters_the_team_s_people()
+        Using run As New Areas_Run()
+            Dim output As String = run.Run(0, "families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
+            output &= run.Run(30, "setup", "event:Sunday Service", "duty:Welcomers", "tick:Sunday Service|Welcomers|3")
+            output &= run.Run(6, "teams", "Smith John", "Smith Mary", "Brown Ann", "Leaders|Smith John|Brown Ann")
+            Assert.Contains("TEAM Leaders Members: Smith John|Brown Ann" & vbLf, output.Replace(vbCr, ""))
+            output &= run.Run(6, "auto build", "Fill using Teams", "Find Alphabetically A-Z")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Dim rows = run.Query("SELECT p.[Name] FROM (([tbl_roster_build] AS b INNER JOIN [tbl_roster_people] AS r ON b.[Roster_people_id] = r.[Roster_people_id]) INNER JOIN [tbl_roster_date] AS d ON b.[Date_id] = d.[date_id]) INNER JOIN [tbl_people] AS p ON r.[person_id] = p.[Person_ID] WHERE d.[Date1] = ? ORDER BY p.[Name]", Today)
+            Assert.Equal({"Ann", "John"}, rows.Select(Function(r) CStr(r(0))))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub A_filter_saved_with_its_mapping_is_retrieved_with_it_after_a_reset()
         Using run = Roster_Run()

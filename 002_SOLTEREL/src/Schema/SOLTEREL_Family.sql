@@ -5913,7 +5913,7 @@ CREATE VIEW [qry_roster_load_people_team] AS
         pd.[other_surname] AS [other_surname],
         pd.[surname_hidden] AS [surname_hidden],
         CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
-    FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_team] AS t1 ON t0.[duty_id] = t1.[duty_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
+    FROM (((([tbl_roster_people] AS t0 INNER JOIN [tbl_roster_team_setup] AS t1 ON t0.[Roster_people_id] = t1.[roster_people_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_people_z_a] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5948,8 +5948,11 @@ CREATE VIEW [qry_roster_load_team] AS
 
 CREATE VIEW [qry_roster_load_team_a_z] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[duty_id] AS [duty_id]
-    FROM [tbl_roster_team] AS t0;
+        t0.[duty_id] AS [duty_id],
+        t0.[team] AS [team],
+        t0.[team_id] AS [team_id]
+    FROM [tbl_roster_team] AS t0
+    ORDER BY t0.[team];
 
 CREATE VIEW [qry_roster_load_team_priority] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5957,7 +5960,8 @@ CREATE VIEW [qry_roster_load_team_priority] AS
         t0.[team] AS [team],
         t0.[team_id] AS [team_id],
         t0.[team_priority_frequency] AS [team_priority_frequency]
-    FROM [tbl_roster_team] AS t0;
+    FROM [tbl_roster_team] AS t0
+    WHERE t0.[team_priority_frequency] > 0;
 
 CREATE VIEW [qry_roster_load_team_random] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5968,8 +5972,11 @@ CREATE VIEW [qry_roster_load_team_random] AS
 
 CREATE VIEW [qry_roster_load_team_z_a] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[duty_id] AS [duty_id]
-    FROM [tbl_roster_team] AS t0;
+        t0.[duty_id] AS [duty_id],
+        t0.[team] AS [team],
+        t0.[team_id] AS [team_id]
+    FROM [tbl_roster_team] AS t0
+    ORDER BY t0.[team] DESC;
 
 CREATE VIEW [qry_roster_memo] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6676,12 +6683,15 @@ CREATE VIEW [qry_sign_teacher_load_with_class] AS
         t0.[Class_Id] AS [Class_Id],
         t2.[Department_id] AS [Department_id],
         t0.[Dept_Position] AS [Dept_Position],
-        t1.[Name] AS [Name],
+        t3.[Name] AS [Name],
         t1.[person_id] AS [person_id],
         t2.[Position1] AS [Position1],
-        t1.[surname_id] AS [surname_id],
+        t3.[preferred_name] AS [preferred_name],
+        t3.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t4.[Surname] AS [Surname],
+        t3.[Surname_ID] AS [surname_id],
         t0.[Teacher_Id] AS [Teacher_Id]
-    FROM (([tbl_sign_teacher_class] AS t0 LEFT JOIN [tbl_sign_teacher] AS t1 ON t0.[Teacher_Id] = t1.[Teacher_Id]) LEFT JOIN [tbl_sign_class] AS t2 ON t0.[Class_Id] = t2.[Class_id]);
+    FROM (((([tbl_sign_teacher_class] AS t0 LEFT JOIN [tbl_sign_teacher] AS t1 ON t0.[Teacher_Id] = t1.[Teacher_Id]) LEFT JOIN [tbl_sign_class] AS t2 ON t0.[Class_Id] = t2.[Class_id]) LEFT JOIN [tbl_people] AS t3 ON t1.[person_id] = t3.[Person_ID]) LEFT JOIN [tbl_surname] AS t4 ON t3.[Surname_ID] = t4.[Surname_ID]);
 
 CREATE VIEW [qry_sms_access_family] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

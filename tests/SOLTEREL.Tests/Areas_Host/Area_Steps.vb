@@ -53,6 +53,7 @@ Module Area_Steps
             Case "creport" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Report()
             Case "load" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Load()
             Case "teachers" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Teachers()
+            Case "class teachers" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Class_Teachers()
             Case "pickupids" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().PickupProjectorIDToolStripMenuItem.PerformClick()
             Case "link" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
             Case "class visitors" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Visits = True : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
@@ -96,6 +97,7 @@ Module Area_Steps
             Case "update" : Ftp_Steps.Update()
             Case "library reports" : Library_Report_Steps.Run(job.Skip(2).ToArray())
             Case "loan reserve" : Library_Steps.Loan_And_Reserve(job.Skip(2).ToArray())
+            Case "teams" : Roster_Steps.Teams(job.Skip(2).ToArray())
             Case "auto build", "clearance, auto build"
                 If job(1).StartsWith("clearance") Then Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem3_Clear_Roster_Duties) ' closed by its own button
                 Roster_Steps.Build_Options = job.Skip(2).ToArray() : Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem_Auto_Build)

@@ -277,6 +277,24 @@ Module Class_Steps
         Say("LOADED " & Rows(form.Students, 0))
     End Sub
 
+    ''' <summary>
+    ''' Issue 61 (1): the teachers of a class: Manage > Teachers, its filter answered Teachers in a Class and Load (the list
+    ''' printed, then Close); then the manager's Load for the department (input line 1), the student of line 2 chosen and Class
+    ''' Teacher pressed (its list printed, then Close).
+    ''' </summary>
+    Public Sub Class_Teachers()
+        listing = True
+        Dim form = Opened(Of Class_Room_Manager)()
+        form.ToolStripMenuItem3.PerformClick() ' as the other toolbar steps: the Manage button's lowest pixels lie under the TabControl here
+        Pump(3)
+        Load()
+        form.Students.CurrentCell = form.Students.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value).Contains(Input(1))).Cells(0)
+        Press(form.btn_Teachers) ' at the window's first size its lowest pixels lie outside the tab page; a user clicks the rest
+        Pump(3)
+    End Sub
+
+    Private listing As Boolean ' the teachers of a class step
+
     ''' <summary>Create a Teacher, once for each input line (a person's name as listed; the first time Create is pressed with no one chosen, which the code refuses); in the teacher's properties, Classes links the teacher to a class.</summary>
     Public Sub Teachers()
         For Each name In Input
@@ -387,6 +405,24 @@ Module Class_Steps
                               Say("PICKS UP " & String.Join("|", CType(window, Property_Pickup_Online).Student.Items.Cast(Of Object)))
                               Press(CType(window, Property_Pickup_Online).Btn_Close)
                               If Not window.IsDisposed Then window.DialogResult = DialogResult.Cancel
+                          End Sub)
+        ElseIf listing AndAlso TypeOf window Is Manage_Teacher_Filter Then
+            Later(window, Sub()
+                              Click_On(CType(window, Manage_Teacher_Filter).Filter_1)
+                              Press(CType(window, Manage_Teacher_Filter).Btn_Load)
+                          End Sub)
+        ElseIf listing AndAlso TypeOf window Is Manage_Teacher Then
+            Later(window, Sub()
+                              Dim teachers = CType(window, Manage_Teacher)
+                              Say("TEACHERS " & teachers.Label_Teacher.Text & ": " & String.Join("|", teachers.Teacher.Items.Cast(Of Object)))
+                              Press(teachers.Btn_Close)
+                          End Sub)
+        ElseIf TypeOf window Is Manage_Teacher_In_Class Then
+            Later(window, Sub()
+                              Dim teachers = CType(window, Manage_Teacher_In_Class)
+                              Say("CLASS TEACHERS " & teachers.Details_Label.Text & ": " & String.Join("|", teachers.Teacher.Items.Cast(Of Object)))
+                              Press(teachers.Btn_Close)
+                              If Not window.IsDisposed Then window.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
                           End Sub)
         ElseIf Visits AndAlso TypeOf window Is Manage_Teacher Then ' a class's properties, from the Link window
             Later(window, Sub() Press(CType(window, Manage_Teacher).Btn_Close))

@@ -43,8 +43,8 @@ Module Roster_Steps
 
     ''' <summary>The options dialog, once active: each option of Build_Options clicked by its label, then its Close button.</summary>
     Private Sub Set_Options(window As Roster_Auto_Build_Options)
-        For Each label In Build_Options
-            Click_On(window.Controls.OfType(Of ButtonBase).First(Function(c) c.Text = label))
+        For Each choice In window.Controls.OfType(Of ButtonBase).Where(Function(c) Build_Options.Contains(c.Text)).ToList()
+            Click_On(choice)
         Next
         Press(window.Btn_Close) ' as Auto Build's row of buttons, it ends below the scaled window's client area
     End Sub
@@ -137,10 +137,11 @@ Module Roster_Steps
     ''' <summary>
     ''' Auto Build: the open event's first duty ticked, every date taken; with options given, Options clicked and each
     ''' option (its label) clicked there, then the options closed by their Close button (Set_Options); then Build
-    ''' pressed (Yes to building from scratch), then Close.
+    ''' pressed (Yes to building from scratch), then Close. "Fill using Teams" among the options is chosen in Auto Build itself.
     ''' </summary>
     Private Sub Auto_Build(dialog As Roster_Auto_Build)
         dialog.Order.SetItemChecked(0, True)
+        If Build_Options.Contains(dialog.build_Teams.Text) Then Press(dialog.build_Teams) ' as Build and Close, it lies below the scaled window's client area
         dialog.start.SelectedIndex = 0
         dialog.finish.SelectedIndex = dialog.finish.Items.Count - 1
         If Build_Options.Length > 0 Then Press(dialog.btn_Options) ' as Build and Close: the row of buttons ends below the scaled window's client area
@@ -148,6 +149,57 @@ Module Roster_Steps
         Press(dialog.btn_Build)
         Reply = "No"
         Press(dialog.Btn_Close)
+    End Sub
+
+    Private team As String() ' the teams step's input
+
+    ''' <summary>
+    ''' Issue 61 (2): a duty's people and its team as a user makes them, in the loaded event's first duty: Participants > Add
+    ''' People to Duties Method 1, All People shown and each input line's person added; Roster > Build Dates, today built as a
+    ''' single date; Participants > Add Teams to Duties, the last line's team (name|people) typed with Enter, chosen and its
+    ''' people added (its members printed). Each window closed by its own button.
+    ''' </summary>
+    Public Sub Teams(lines As String())
+        team = lines
+        Dim form = Opened(Of Rosters)()
+        Press(form.ToolStripButton_Load)
+        Press(form.ToolStripMenuItem_Add_Participants)
+        Press(form.BuildRosterDatesToolStripMenuItem_Build_Dates)
+        Press(form.ToolStripMenuItem_Add_Teams)
+    End Sub
+
+    Private Function Find(list As ListBox, name As String) As Integer
+        Return list.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString().Trim() = name)
+    End Function
+
+    Private Sub Participants(window As Roster_Add_Participants1)
+        Click_On(window.All_people)
+        For Each person In team.Take(team.Length - 1)
+            Choose(window.People, Find(window.People, person))
+            Click_On(window.btn_add_people)
+        Next
+        Press(window.ToolStripButton_Close)
+    End Sub
+
+    Private Sub Dates(window As Roster_Build_Dates)
+        Click_On(window.TabControl1, window.TabPage6)
+        Reply = "Yes"
+        Click_On(window.btn_Build)
+        Reply = "No"
+        Click_On(window.Btn_Close)
+    End Sub
+
+    Private Sub Team_Setup(window As Roster_Add_Teams)
+        Dim members = team.Last().Split("|"c)
+        Type_In(window.Team_name, members(0))
+        Venue_Steps.Key(window.Team_name, Keys.Enter)
+        Choose(window.team_list, 0)
+        For Each person In members.Skip(1)
+            Choose(window.People_Teams, Find(window.People_Teams, person))
+            Click_On(window.btn_add_people)
+        Next
+        Say("TEAM " & window.members_label.Text & ": " & String.Join("|", window.teams_attached.Items.Cast(Of Object)))
+        Press(window.ToolStripButton_Close)
     End Sub
 
     Private Sub Reminder(dialog As Email_Reminder)
@@ -179,6 +231,9 @@ Module Roster_Steps
         End If
         If TypeOf window Is Pre_Flight_Create_Roster Then Return True ' it builds the roster in its Shown event and closes itself
         If TypeOf window Is Roster_Auto_Build_Progress OrElse TypeOf window Is Email_Roster_Create Then Return True ' they work in their Shown event and end themselves
+        If TypeOf window Is Roster_Add_Participants1 Then When_Active(window, Sub() Participants(CType(window, Roster_Add_Participants1))) : Return True
+        If TypeOf window Is Roster_Build_Dates Then When_Active(window, Sub() Dates(CType(window, Roster_Build_Dates))) : Return True
+        If TypeOf window Is Roster_Add_Teams Then When_Active(window, Sub() Team_Setup(CType(window, Roster_Add_Teams))) : Return True
         If TypeOf window Is Roster_Auto_Build_Options Then When_Active(window, Sub() Set_Options(CType(window, Roster_Auto_Build_Options))) : Return True
         If TypeOf window Is Roster_View_Options Then When_Active(window, Sub() View_Options(CType(window, Roster_View_Options))) : Return True
         If TypeOf window Is Roster_View Then window.BeginInvoke(New MethodInvoker(Sub() View(CType(window, Roster_View)))) : Return True
