@@ -130,6 +130,7 @@ Public Class DialogDriver
             ElseIf TypeOf f Is SOLTEREL_Conversion.DB_Convert AndAlso f.Visible Then
                 CType(Control(f, "Church_Load"), ListBox).SelectedIndex = ChurchIndex
                 CType(Control(f, "btn_convert"), Button).PerformClick()
+                If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
             ElseIf TypeOf f Is SOLTEREL_Conversion.General_Error OrElse TypeOf f Is SOLTEREL_Conversion.Exception_Error Then
                 Messages.Add("error dialog: " & String.Join(" | ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
                 ' Its way back to the program: General_Error's Continue, Exception_Error's Exit (its Continue ends the program).

@@ -71,6 +71,7 @@ Module Ui
                     Dialogs.Remove(expected)
                     expected.Value.Invoke(f)
                     CType(f.Controls.Find("Btn_Close", True)(0), Button).PerformClick() ' its own Close button, as a user leaves it
+                    If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                 End If
             End If
         Next

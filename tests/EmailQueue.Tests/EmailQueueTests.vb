@@ -104,11 +104,13 @@ Public Class EmailQueueTests
                                                                      add.Email_address.SelectedIndex = 1
                                                                      add.RadioButton3.Checked = True
                                                                      add.Button2.PerformClick()
+                                                                     If Not add.IsDisposed Then add.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                                                  End Sub)
                                d.OnShown("Email_Edit_Names", Sub(f)
                                                                  Dim names = CType(f, Email_Edit_Names)
                                                                  names.Button2.PerformClick()
                                                                  names.btn_close.PerformClick()
+                                                                 If Not names.IsDisposed Then names.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                                              End Sub)
                                d.OnShown("Email_Edit", Sub(f)
                                                            Dim edit = CType(f, Email_Edit)

@@ -192,10 +192,15 @@ Public Class Dialogs
     Private _grey As Integer
     Private ReadOnly _seen As New Dictionary(Of Form, Date)
 
-    ''' <summary>A form's steps wait until it is the last one open and has been shown for a moment, so that its own Shown handler has run.</summary>
+    ''' <summary>
+    ''' A form's steps wait until it is the last one open and has been shown for a moment, so that its own Shown handler
+    ''' has run, and no other dialog is the active window (Mono closes no form while another modal one is still the active
+    ''' one, and under load the window manager activates a dialog late); after 5 seconds they run anyway.
+    ''' </summary>
     Private Function Settled(f As Form) As Boolean
         If Not _seen.ContainsKey(f) Then _seen(f) = Date.Now
-        Return Date.Now > _seen(f).AddMilliseconds(400)
+        Dim active = Form.ActiveForm
+        Return Date.Now > _seen(f).AddMilliseconds(400) AndAlso (active Is Nothing OrElse active Is f OrElse Not active.Modal OrElse Date.Now > _seen(f).AddSeconds(5))
     End Function
 End Class
 

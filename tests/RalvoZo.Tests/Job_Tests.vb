@@ -116,7 +116,8 @@ Public Class Job_Tests
                                        row.Cells(6).Value = "0411222333" : row.Cells(7).Value = "cal@example.org"
                                        row.Cells(1).Value = True : row.Cells(2).Value = True
                                        grid.Rows(1).Cells(6).Value = "0499000222"
-                                       f.Close()
+                                       Ctl(Of ToolStripButton)(f, "ToolStripButton_Close").PerformClick()
+                                       If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                    End Sub
         Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton1_Contacts").PerformClick()
         Dim lines = File.ReadAllLines(Data_File("C_Contacts.dat"))
@@ -127,7 +128,8 @@ Public Class Job_Tests
         Dim ticks As List(Of String) = Nothing
         Boxes.Answers("Contact") = Sub(f)
                                        ticks = Ctl(Of DataGridView)(f, "Contact_list").Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).FormattedValue) & "," & CStr(r.Cells(2).FormattedValue)).ToList()
-                                       f.Close()
+                                       Ctl(Of ToolStripButton)(f, "ToolStripButton_Close").PerformClick()
+                                       If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                    End Sub
         Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton1_Contacts").PerformClick()
         Assert.Equal({"True,True", "False,False", "True,True"}, ticks)
@@ -138,7 +140,8 @@ Public Class Job_Tests
         Boxes.Answers("Password") = Sub(f)
                                         Ctl(Of RadioButton)(f, "p_on").Checked = True
                                         Ctl(Of TextBox)(f, "Text_in").Text = "Grace"
-                                        f.Close()
+                                        Ctl(Of Button)(f, "btn_Cancel").PerformClick() ' its Close
+                                        If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                     End Sub
         Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton_Security").PerformClick()
         Dim screen = CStr(G("local_setting_path")) & "C_Screen.dat"
@@ -148,6 +151,7 @@ Public Class Job_Tests
                                                    asked = True
                                                    Ctl(Of TextBox)(f, "pass").Text = "grace"
                                                    Ctl(Of Button)(f, "btn_ok").PerformClick()
+                                                   If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                                End Sub
         SetG("pass1", 0)
         App.GetType("RalvoZo.Startup_Shutdown").GetMethod("Load_In_General_Setups").Invoke(Nothing, Nothing)
@@ -155,7 +159,8 @@ Public Class Job_Tests
         Assert.Equal(-1, CInt(G("pass1")))
         Boxes.Answers("Password") = Sub(f)
                                         Ctl(Of RadioButton)(f, "p_off").Checked = True
-                                        f.Close()
+                                        Ctl(Of Button)(f, "btn_Cancel").PerformClick() ' its Close
+                                        If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                     End Sub
         Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton_Security").PerformClick()
         Assert.False(File.Exists(screen))
@@ -171,6 +176,7 @@ Public Class Job_Tests
                                                   Ctl(Of Button)(f, "Btn_Add").PerformClick()
                                                   listed = Ctl(Of ListBox)(f, "lbCustomWords").Items.Cast(Of Object).Select(Function(o) o.ToString()).ToArray()
                                                   Ctl(Of Button)(f, "Btn_Close").PerformClick()
+                                                  If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                               End Sub
         Ctl(Of ToolStripMenuItem)(menu, "EditUserDictionaryToolStripMenuItem").PerformClick()
         Assert.Contains("Mattins", listed)
@@ -202,7 +208,10 @@ Public Class Job_Tests
         ' The import button's own steps after its file chooser: check the package, unpack it, let Import_load install it.
         Assert.Equal(0, Program.Main_Menu.Test_Zip(zip))
         IO.Compression.ZipFile.ExtractToDirectory(zip, CStr(G("upload_path")).Replace("\", "/"))
-        Boxes.Answers("Import_load") = Sub(f) Ctl(Of Button)(f, "btn_load").PerformClick()
+        Boxes.Answers("Import_load") = Sub(f)
+                                           Ctl(Of Button)(f, "btn_load").PerformClick()
+                                           If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
+                                       End Sub
         DefaultForm("Import_load").ShowDialog()
         Assert.Equal(-1, CInt(G("pass1")))
         Run(Program.Main_Menu, "Load_lists")
@@ -225,6 +234,7 @@ Public Class Job_Tests
         Boxes.Answers("Update_Window") = Sub(f)
                                              offered = Ctl(Of Label)(f, "net_v").Text
                                              Ctl(Of Button)(f, "btn_ask").PerformClick()
+                                             If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                          End Sub
         Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton_Update").PerformClick()
         Assert.Equal("4.0.0.007", offered)
@@ -238,6 +248,7 @@ Public Class Job_Tests
         Boxes.Answers("Email_Providers") = Sub(f)
                                                Ctl(Of ListBox)(f, "Smtp").SelectedIndex = 1
                                                Ctl(Of Button)(f, "Btn_Close").PerformClick()
+                                               If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                            End Sub
         Boxes.Answers("Email_Test") = Sub(f)
                                           Ctl(Of TextBox)(f, "Entry").Text = "pastor@example.org"
@@ -254,6 +265,7 @@ Public Class Job_Tests
                                      Ctl(Of TextBox)(f, "Email_Name").Text = "Parish Office"
                                      Ctl(Of Button)(f, "btn_Email_Test").PerformClick()
                                      Ctl(Of Button)(f, "Btn_Close").PerformClick()
+                                     If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                  End Sub
         Dim emails = Smtp.Received.Count
         Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton_Setup").PerformClick()
@@ -270,13 +282,17 @@ Public Class Job_Tests
     <Fact>
     Public Sub Setup_takes_clicks_again_after_the_SMS_account_page_is_closed()
         Dim enabled As Boolean = False
-        Boxes.Answers("sms_Register") = Sub(f) Ctl(Of Button)(f, "btn_close").PerformClick()
+        Boxes.Answers("sms_Register") = Sub(f)
+                                            Ctl(Of Button)(f, "btn_close").PerformClick()
+                                            If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
+                                        End Sub
         Boxes.Answers("Setup") = Sub(f)
                                      Ctl(Of Button)(f, "btn_sms_account").PerformClick()
                                      Pump()
                                      enabled = f.Enabled
                                      f.Enabled = True ' so that a stranded window still ends the test
                                      Ctl(Of Button)(f, "Btn_Close").PerformClick()
+                                     If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                  End Sub
         Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton_Setup").PerformClick()
         Assert.True(enabled)
@@ -291,6 +307,7 @@ Public Class Job_Tests
         Boxes.Answers("Sms_Daylightsaving") = Sub(f)
                                                   Ctl(Of CheckBox)(f, "Compensate").Checked = True
                                                   Ctl(Of Button)(f, "btn_Close").PerformClick()
+                                                  If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                               End Sub
         Run(menu, "btn_Daylight_Click", menu, EventArgs.Empty)
         Assert.Equal("1", File.ReadAllLines(Data_File("Daylight_Saving.dat"))(0))

@@ -123,7 +123,7 @@ End Module
 
 ''' <summary>
 ''' Answers the program's message boxes (Yes, which also closes an OK box) and keeps their text, and its error
-''' windows likewise (by their own button); a window left disabled once no dialog is open is kept as STRANDED; a form named in Answers gets that action when it opens. Runs on the test's thread while the program waits in a dialog.
+''' windows likewise (by their own button); a window left disabled once no dialog is open is kept as STRANDED; a form named in Answers gets that action once no other dialog is the active window. Runs on the test's thread while the program waits in a dialog.
 ''' </summary>
 Public Class Dialogs
     Implements IDisposable
@@ -131,6 +131,7 @@ Public Class Dialogs
     Public ReadOnly Answers As New Dictionary(Of String, Action(Of Form))
     Private ReadOnly Tick As New Timer With {.Interval = 100}
     Private grey As Integer
+    Private ReadOnly waited As New Dictionary(Of Form, Integer)
 
     Public Sub New()
         AddHandler Tick.Tick, AddressOf On_Tick
@@ -154,6 +155,12 @@ Public Class Dialogs
                 Dim own = CType(f.Controls.Find(If(name = "General_Error", "btn_continue", "btn_exit"), True)(0), Button) ' its way back to the program
                 f.BeginInvoke(New Action(AddressOf own.PerformClick))
             ElseIf Answers.ContainsKey(name) Then
+                ' Answered once the window manager has activated it, as a user clicks a window shown: Mono closes no form while
+                ' another modal one is still the active one (under load Setup still was, and Create Account's Close did
+                ' nothing); after 5 seconds answered anyway.
+                Dim active = Form.ActiveForm
+                waited(f) = If(waited.ContainsKey(f), waited(f), 0) + 1
+                If active IsNot Nothing AndAlso active IsNot f AndAlso active.Modal AndAlso waited(f) < 50 Then Continue For
                 Dim answer = Answers(name)
                 Answers.Remove(name)
                 ' Answered after this tick ends, so that the dialogs the answer opens get answered too.

@@ -200,6 +200,7 @@ Public Class Host_Jobs_Tests
                                                   For Each window In Windows.Forms.Application.OpenForms.OfType(Of Error_Detail).ToList()
                                                       detail = window.E_message.Text
                                                       window.Btn_Close.PerformClick() ' its own Close, as a user leaves it
+                                                      If Not window.IsDisposed Then window.DialogResult = Windows.Forms.DialogResult.Cancel ' Mono's modal loop goes on after this Close
                                                   Next
                                               End Sub
                 close_detail.Start()
