@@ -47,14 +47,15 @@ Public Module Dialog_Answers
     End Sub
 
     ''' <summary>
-    ''' Works a dialog once the window manager has activated it, as a user clicks a window shown: Mono closes no form while
-    ''' another modal one is still the active one (a dialog shown from its owner's Shown); after 5 seconds worked anyway.
+    ''' Works a dialog once the window manager has activated it and it takes clicks (no message of its own on top of it), as a
+    ''' user clicks a window shown: Mono closes no form while another modal one is still the active one (a dialog shown from
+    ''' its owner's Shown); after 5 seconds worked anyway once it takes clicks, after 30 anyway.
     ''' </summary>
     Public Sub When_Active(window As Form, work As MethodInvoker)
         Dim active As New Timer With {.Interval = 100}, waited As Integer
         AddHandler active.Tick, Sub()
                                     waited += 1
-                                    If Form.ActiveForm IsNot window AndAlso waited < 50 AndAlso Not window.IsDisposed Then Return
+                                    If Not window.IsDisposed AndAlso waited < 300 AndAlso (Not window.Enabled OrElse Form.ActiveForm IsNot window AndAlso waited < 50) Then Return
                                     active.Dispose()
                                     If Not window.IsDisposed Then work()
                                 End Sub

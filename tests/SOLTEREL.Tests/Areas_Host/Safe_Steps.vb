@@ -138,7 +138,7 @@ Module Safe_Steps
         ElseIf TypeOf window Is PreFlight_Statistics_Filters Then
             window.BeginInvoke(New MethodInvoker(Sub() Content(CType(window, PreFlight_Statistics_Filters))))
         ElseIf TypeOf window Is Manage_Teacher_Filter Then
-            window.BeginInvoke(New MethodInvoker(Sub() Roster_Steps.Press(CType(window, Manage_Teacher_Filter).Btn_Load)))
+            When_Active(window, Sub() Roster_Steps.Press(CType(window, Manage_Teacher_Filter).Btn_Load))
         ElseIf TypeOf window Is Manage_Teacher Then
             Dim form = CType(window, Manage_Teacher)
             Class_Steps.Later(window, Sub() Manage(form), Function() form.Teacher.Items.Count > 0)

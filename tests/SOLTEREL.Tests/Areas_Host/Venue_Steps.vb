@@ -143,10 +143,10 @@ Module Venue_Steps
             Class_Steps.Later(window, Sub() Options(CType(window, All_Venue_Pre_Flight)))
         ElseIf TypeOf window Is Make_Booking_Conflict Then
             Dim c = CType(window, Make_Booking_Conflict)
-            window.BeginInvoke(New MethodInvoker(Sub()
-                                                     Say("CONFLICTS " & c.Conflict_List.Items.Count & ": " & c.lb_Event.Text & " in " & String.Join(",", c.Room_list.Items.Cast(Of Object)))
-                                                     window.Close()
-                                                 End Sub))
+            When_Active(window, Sub()
+                                    Say("CONFLICTS " & c.Conflict_List.Items.Count & ": " & c.lb_Event.Text & " in " & String.Join(",", c.Room_list.Items.Cast(Of Object)))
+                                    Class_Steps.Press(c.Btn_Close)
+                                End Sub)
         Else
             Return False
         End If

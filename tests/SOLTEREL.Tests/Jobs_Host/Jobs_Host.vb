@@ -74,6 +74,7 @@ Module Jobs_Host
                 Say("MESSAGE " & Replace(Replace(text, vbCr, " "), vbLf, " "))
                 Dim reply As String = If((job = "restore" OrElse job = "clear") AndAlso (text.Contains("Please confirm") OrElse text.Contains("wish to proceed")), "Yes", "No")
                 Dim button As Button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = reply)
+                If button Is Nothing AndAlso window.Controls.OfType(Of Button).Count() = 1 Then button = window.Controls.OfType(Of Button).First() ' a message's only button (OK): under the window manager a Close from here can come before the message takes one
                 If button IsNot Nothing Then Later(window, AddressOf button.PerformClick) Else Later(window, AddressOf window.Close)
             ElseIf TypeOf window Is Backup Then
                 ' The local hard drive's rotation slots, with the global data and Auto Backup; then Backup, and Close once it is done.

@@ -123,6 +123,7 @@ Module Visit_Roll_Roster_Host
                 Console.WriteLine("MESSAGE " & Replace(Replace(CStr(text), vbCr, " "), vbLf, " "))
                 Dim pick As String = If(Starting, "No", "Yes")
                 Dim button As Button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = pick)
+                If button Is Nothing AndAlso window.Controls.OfType(Of Button).Count() = 1 Then button = window.Controls.OfType(Of Button).First() ' a message's only button (OK): under the window manager a Close from here can come before the message takes one
                 If button IsNot Nothing Then Later(window, AddressOf button.PerformClick) Else Later(window, AddressOf window.Close)
             ElseIf Answers.ContainsKey(name) Then
                 Dim act = Answers(name)
