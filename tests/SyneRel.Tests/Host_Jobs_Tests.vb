@@ -280,6 +280,7 @@ Public Class Host_Jobs_Tests
                           "INSERT INTO tbl_roster_date (Date_id, Date1) VALUES (5, #05/01/2016#), (6, #06/05/2016#), (8, #07/03/2016#)",
                           "INSERT INTO tbl_roster_people (duty_id, Roster_people_id) VALUES (7, 1), (7, 2), (7, 3)",
                           "INSERT INTO tbl_roster_team (duty_id, team_id, team) VALUES (7, 4, 'Sound')",
+                          "INSERT INTO tbl_roster_team_setup (roster_people_id, team_id) VALUES (1, 4), (2, 4), (3, 4)",
                           "INSERT INTO tbl_roster_comment (date_id, Duty_Id, comment) VALUES (5, 7, 'Bring radios'), (6, 7, 'Lock up'), (8, 7, 'Set up')",
                           "INSERT INTO tbl_roster_build (Date_id, Roster_people_id, team_memory1) VALUES (5, 1, '4'), (5, 2, '4'), (6, 3, '0'), (8, 3, '0')")
             Open_Database()
