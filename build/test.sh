@@ -18,7 +18,7 @@ if [ "${1:-}" = --stream ]; then # one stream (on its display): runs the queue's
   exit 0
 fi
 streamed="SOLTEREL.Tests"
-streams=$(( $(nproc) * 2 )); [ "$streams" -lt 2 ] && streams=2; [ "$streams" -gt 4 ] && streams=4
+streams=$(( $(nproc) * 2 )); [ "$streams" -gt 4 ] && streams=4
 passed=0; failed=0; status=0
 dotnet build Suite.slnx -c Release -v q -clp:ErrorsOnly -nologo || { echo "0 passed, 1 failed"; exit 1; }
 for dll in tests/*/bin/Release/*.Tests.dll; do

@@ -85,6 +85,7 @@ Module Areas_Host
                 Dim button As Button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = Reply)
                 If button Is Nothing Then button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "No")
                 If button Is Nothing AndAlso window.Controls.OfType(Of Button).Count() = 1 Then button = window.Controls.OfType(Of Button).First() ' a message's only button (OK): under the window manager a Close from here can come before the message takes one
+                If button Is Nothing Then button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Cancel") ' OK or Cancel: Cancel, as a Close gives, pressed for the same reason
                 If button IsNot Nothing Then window.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick)) Else window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
             ElseIf Not Area_Steps.Answer(window) Then
                 Press_Own_Button(window)

@@ -235,6 +235,7 @@ Module Asset_Steps2
         Next
         Say("STOCK " & String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & "=" & r.Cells(3).Value)))
         Press(window.Btn_Save)
+        If Not window.IsDisposed Then window.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
     End Sub
 
     ''' <summary>Asset Setup: each input line list|entry (0 categories, 1 locations, 2 statuses) added, "delete" with none chosen; the lists printed, then Close.</summary>

@@ -104,11 +104,11 @@ Module Family_Steps
             window.BeginInvoke(New MethodInvoker(Sub() Class_Steps.Press(CType(window, Visitation_Load_Setup).Btn_ok))) ' its Continue, on the part the dialog's edge leaves
         ElseIf TypeOf window Is Pastoral_Visitation_complete2 Then
             Dim complete = CType(window, Pastoral_Visitation_complete2)
-            window.BeginInvoke(New MethodInvoker(Sub()
-                                                     Type_In(complete.Post_Visit_Note, "Visited, all well")
-                                                     Click_On(complete.btn_Complete) : Pump(3)
-                                                     Click_On(complete.btn_Cancel)
-                                                 End Sub))
+            When_Active(window, Sub() ' once shown and active, as a user types (before, under load its note could be typed before the window had filled it)
+                                    Type_In(complete.Post_Visit_Note, "Visited, all well")
+                                    Click_On(complete.btn_Complete) : Pump(3)
+                                    Click_On(complete.btn_Cancel)
+                                End Sub)
         Else
             Return False
         End If

@@ -42,7 +42,7 @@ Module Ftp_Steps
             step_done = Sub()
                             Say("CHECK " & check.Label_Version.Text)
                             Class_Steps.Press(check.Btn_Check)
-                            If Not check.IsDisposed Then Class_Steps.Press(check.Btn_Close)
+                            If Not check.IsDisposed Then When_Active(check, Sub() Class_Steps.Press(check.Btn_Close)) ' once its message has gone: Mono closes no form while the message is the active one
                         End Sub
         ElseIf TypeOf window Is Update_Window Then
             Dim offer = CType(window, Update_Window)
