@@ -28,7 +28,7 @@ for dll in tests/*/bin/Release/*.Tests.dll; do
     # The test classes (type names ending in Tests), by their count of methods (the next type's first method less theirs).
     queue=$(mktemp); monodis --typedef "$dll" | sed -n 's/^[0-9]*: \([^ ]*\) (flist=[0-9]*, mlist=\([0-9]*\),.*/\1 \2/p' |
       awk 'NR > 1 && p ~ /Tests[0-9]*$/ { print $2 - m, p } { p = $1; m = $2 }' | sort -rn | cut -d' ' -f2 >"$queue"
-    classes=$(wc -l <"$queue")
+    classes=$(wc -l <"$queue"); [ "$classes" -gt 0 ] || classes=1 # none found: counted as one failure
     out=$(for i in $(seq "$streams"); do
         timeout 3000 "$desktop" bash build/test.sh --stream "$dll" "$queue" >"$queue.out$i" 2>&1 &
         sleep 3 # xvfb-run -a takes the first free display: one start at a time
