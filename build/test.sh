@@ -18,6 +18,9 @@ if [ "${1:-}" = --stream ]; then # one stream (on its display): runs the queue's
   exit 0
 fi
 streamed="SOLTEREL.Tests"
+# Directory.Tests keeps the program's window thread running to the end: it runs in the runner's own domain, as Mono can
+# deadlock unloading a test domain while that thread still handles a window's message (seen: "Finished", then a hang).
+own_domain="Directory.Tests"
 streams=$(( $(nproc) * 2 )); [ "$streams" -gt 4 ] && streams=4
 passed=0; failed=0; status=0
 dotnet build Suite.slnx -c Release -v q -clp:ErrorsOnly -nologo || { echo "0 passed, 1 failed"; exit 1; }
@@ -35,7 +38,7 @@ for dll in tests/*/bin/Release/*.Tests.dll; do
       done; wait; cat "$queue".out*)
     rm -f "$queue" "$queue".*
   else
-    out=$(cd "$(dirname "$dll")" && timeout 3000 "$desktop" mono "$runner" "$(basename "$dll")" -nologo -noshadow -parallel none 2>&1)
+    out=$(cd "$(dirname "$dll")" && timeout 3000 "$desktop" mono "$runner" "$(basename "$dll")" -nologo -noshadow -parallel none $([[ " $own_domain " == *" $name "* ]] && echo -noappdomain) 2>&1)
     rc=$?; classes=1
   fi
   echo "$out"
