@@ -3,12 +3,13 @@ Imports SOLTEREL
 ''' <summary>
 ''' Starts 002 as Start_Host does, then opens the main-menu area that job.txt beside the .exe names (its first line: the
 ''' menu entry's number, as MainMenu runs it through Main_Menu_Activate_Program) and works it as the job's steps say.
-''' Message boxes are answered OK or No (Yes where a step asks), any other dialog by its own button (Dialog_Answers). Prints each dialog, message
+''' Each dialog is answered once it is active (Message boxes OK or No, Yes where a step asks; any other dialog by its own button, Dialog_Answers). Prints each dialog, message
 ''' and error seen, the windows the area opened, and what the steps read back.
 ''' </summary>
 Module Areas_Host
     Private job As String()
     Private ReadOnly answered As New HashSet(Of Form)
+    Private ReadOnly waited As New Dictionary(Of Form, Integer)
     Public Reply As String = "No"
 
     Sub Main()
@@ -70,6 +71,9 @@ Module Areas_Host
         Check_Stranded()
         For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not window.Visible OrElse Not window.Modal OrElse answered.Contains(window) Then Continue For
+            ' Worked as a user works a window shown, once the window manager has activated it and it takes clicks (as When_Active).
+            waited(window) = If(waited.ContainsKey(window), waited(window), 0) + 1
+            If waited(window) < 150 AndAlso (Not window.Enabled OrElse Form.ActiveForm IsNot window AndAlso waited(window) < 25) Then Continue For
             answered.Add(window)
             Say("DIALOG " & window.GetType().Name & " " & window.Text)
             If TypeOf window Is A_Startup_Mode Then

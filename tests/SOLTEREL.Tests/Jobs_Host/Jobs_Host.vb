@@ -137,8 +137,8 @@ Module Jobs_Host
         Return CType(window.Controls.Find(name, True).First(), T)
     End Function
 
-    ''' <summary>Answers once this tick is over, so that a dialog the answer opens gets its answer too.</summary>
+    ''' <summary>Answers once the dialog is active and takes clicks (When_Active), after this tick, so that a dialog the answer opens gets its answer too.</summary>
     Private Sub Later(window As Form, act As MethodInvoker)
-        window.BeginInvoke(act)
+        When_Active(window, act)
     End Sub
 End Module

@@ -70,8 +70,8 @@ Public Module Start_Host
         Next
     End Sub
 
-    ''' <summary>Answers once this tick is over, so that a dialog the answer opens gets its answer too.</summary>
+    ''' <summary>Answers once the dialog is active and takes clicks (When_Active), after this tick, so that a dialog the answer opens gets its answer too.</summary>
     Private Sub Later(window As Form, act As MethodInvoker)
-        window.BeginInvoke(act)
+        When_Active(window, act)
     End Sub
 End Module

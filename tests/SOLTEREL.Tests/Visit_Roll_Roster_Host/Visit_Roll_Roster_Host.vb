@@ -137,7 +137,8 @@ Module Visit_Roll_Roster_Host
         Next
     End Sub
 
+    ''' <summary>Answers once the dialog is active and takes clicks (When_Active).</summary>
     Private Sub Later(window As Form, act As MethodInvoker)
-        window.BeginInvoke(act)
+        When_Active(window, act)
     End Sub
 End Module
