@@ -47,20 +47,29 @@ Public Module Dialog_Answers
     End Sub
 
     ''' <summary>
-    ''' Works a dialog once the window manager has activated it and it takes clicks (no message of its own on top of it), as a
+    ''' Works a dialog once the window manager has activated it and it is Ready, as a
     ''' user clicks a window shown: Mono closes no form while another modal one is still the active one (a dialog shown from
-    ''' its owner's Shown); after 5 seconds worked anyway once it takes clicks, after 30 anyway.
+    ''' its owner's Shown); after 5 seconds worked anyway once it is Ready, after 30 anyway.
     ''' </summary>
     Public Sub When_Active(window As Form, work As MethodInvoker)
         Dim active As New Timer With {.Interval = 100}, waited As Integer
         AddHandler active.Tick, Sub()
                                     waited += 1
-                                    If Not window.IsDisposed AndAlso waited < 300 AndAlso (Not window.Enabled OrElse Form.ActiveForm IsNot window AndAlso waited < 50) Then Return
+                                    If Not window.IsDisposed AndAlso waited < 300 AndAlso (Not Ready(window) OrElse Form.ActiveForm IsNot window AndAlso waited < 50) Then Return
                                     active.Dispose()
                                     If Not window.IsDisposed Then work()
                                 End Sub
         active.Start()
     End Sub
+
+    ''' <summary>
+    ''' Whether the window takes clicks (no message of its own on top of it) and its Shown has run to its end: Mono raises Shown
+    ''' inside ShowDialog before the modal loop starts, and a dialog closed while its Shown still runs (a DoEvents there lets
+    ''' the answers in) leaves that loop a disposed window.
+    ''' </summary>
+    Public Function Ready(window As Form) As Boolean
+        Return window.Enabled AndAlso CBool(GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(window))
+    End Function
 
     ''' <summary>
     ''' Run on each answering tick (final at the end of a run): with no dialog open, a window on screen that stays disabled

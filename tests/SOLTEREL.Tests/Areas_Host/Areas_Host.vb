@@ -71,9 +71,9 @@ Module Areas_Host
         Check_Stranded()
         For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not window.Visible OrElse Not window.Modal OrElse answered.Contains(window) Then Continue For
-            ' Worked as a user works a window shown, once the window manager has activated it and it takes clicks (as When_Active).
+            ' Worked as a user works a window shown, once the window manager has activated it and it is Ready (as When_Active).
             waited(window) = If(waited.ContainsKey(window), waited(window), 0) + 1
-            If waited(window) < 150 AndAlso (Not window.Enabled OrElse Form.ActiveForm IsNot window AndAlso waited(window) < 25) Then Continue For
+            If waited(window) < 150 AndAlso (Not Ready(window) OrElse Form.ActiveForm IsNot window AndAlso waited(window) < 25) Then Continue For
             answered.Add(window)
             Say("DIALOG " & window.GetType().Name & " " & window.Text)
             If TypeOf window Is A_Startup_Mode Then
