@@ -9,7 +9,6 @@ Imports SOLTEREL
 Module Areas_Host
     Private job As String()
     Private ReadOnly answered As New HashSet(Of Form)
-    Private ReadOnly waited As New Dictionary(Of Form, Integer)
     Public Reply As String = "No"
 
     Sub Main()
@@ -71,29 +70,30 @@ Module Areas_Host
         Check_Stranded()
         For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not window.Visible OrElse Not window.Modal OrElse answered.Contains(window) Then Continue For
-            ' Worked as a user works a window shown, once the window manager has activated it and it is Ready (as When_Active).
-            waited(window) = If(waited.ContainsKey(window), waited(window), 0) + 1
-            If waited(window) < 150 AndAlso (Not Ready(window) OrElse Form.ActiveForm IsNot window AndAlso waited(window) < 25) Then Continue For
             answered.Add(window)
-            Say("DIALOG " & window.GetType().Name & " " & window.Text)
-            If TypeOf window Is A_Startup_Mode Then
-                window.BeginInvoke(New MethodInvoker(AddressOf CType(window, A_Startup_Mode).btn_Evaluation.PerformClick))
-            ElseIf TypeOf window Is R_Internet_Evaluation Then
-                window.BeginInvoke(New MethodInvoker(AddressOf CType(window, R_Internet_Evaluation).btn_Enter.PerformClick))
-            ElseIf TypeOf window Is General_Error Then
-                Say("ERROR " & PassA & ": " & PassB)
-                Press_Own_Button(window)
-            ElseIf window.GetType().Name = "MessageBoxForm" Then
-                Dim text = CStr(window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(window))
-                Say("MESSAGE " & Replace(Replace(text, vbCr, " "), vbLf, " "))
-                Dim button As Button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = Reply)
-                If button Is Nothing Then button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "No")
-                If button Is Nothing AndAlso window.Controls.OfType(Of Button).Count() = 1 Then button = window.Controls.OfType(Of Button).First() ' a message's only button (OK): under the window manager a Close from here can come before the message takes one
-                If button Is Nothing Then button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Cancel") ' OK or Cancel: Cancel, as a Close gives, pressed for the same reason
-                If button IsNot Nothing Then window.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick)) Else window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
-            ElseIf Not Area_Steps.Answer(window) Then
-                Press_Own_Button(window)
-            End If
+            When_Active(window, Sub() Answer(window)) ' as a user works a window shown
         Next
+    End Sub
+
+    Private Sub Answer(window As Form)
+        Say("DIALOG " & window.GetType().Name & " " & window.Text)
+        If TypeOf window Is A_Startup_Mode Then
+            window.BeginInvoke(New MethodInvoker(AddressOf CType(window, A_Startup_Mode).btn_Evaluation.PerformClick))
+        ElseIf TypeOf window Is R_Internet_Evaluation Then
+            window.BeginInvoke(New MethodInvoker(AddressOf CType(window, R_Internet_Evaluation).btn_Enter.PerformClick))
+        ElseIf TypeOf window Is General_Error Then
+            Say("ERROR " & PassA & ": " & PassB)
+            Press_Own_Button(window)
+        ElseIf window.GetType().Name = "MessageBoxForm" Then
+            Dim text = CStr(window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(window))
+            Say("MESSAGE " & Replace(Replace(text, vbCr, " "), vbLf, " "))
+            Dim button As Button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = Reply)
+            If button Is Nothing Then button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "No")
+            If button Is Nothing AndAlso window.Controls.OfType(Of Button).Count() = 1 Then button = window.Controls.OfType(Of Button).First() ' a message's only button (OK): under the window manager a Close from here can come before the message takes one
+            If button Is Nothing Then button = window.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Cancel") ' OK or Cancel: Cancel, as a Close gives, pressed for the same reason
+            If button IsNot Nothing Then window.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick)) Else window.BeginInvoke(New MethodInvoker(AddressOf window.Close))
+        ElseIf Not Area_Steps.Answer(window) Then
+            Press_Own_Button(window)
+        End If
     End Sub
 End Module

@@ -96,15 +96,15 @@ Module Family_Steps
     Private Function Visit_Answer(window As Form) As Boolean
         If TypeOf window Is Pastoral_Visitation_Setup Then
             Dim setup = CType(window, Pastoral_Visitation_Setup)
-            When_Active(window, Sub()
-                                    Type_In(setup.Visit_Team_in, visit(0)) : Venue_Steps.Key(setup.Visit_Team_in, Keys.Enter)
-                                    Click_On(setup.Btn_Close)
-                                End Sub)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Type_In(setup.Visit_Team_in, visit(0)) : Venue_Steps.Key(setup.Visit_Team_in, Keys.Enter)
+                                                     Click_On(setup.Btn_Close)
+                                                 End Sub))
         ElseIf TypeOf window Is Visitation_Load_Setup Then
-            When_Active(window, Sub() Class_Steps.Press(CType(window, Visitation_Load_Setup).Btn_ok)) ' its Continue, on the part the dialog's edge leaves
+            window.BeginInvoke(New MethodInvoker(Sub() Class_Steps.Press(CType(window, Visitation_Load_Setup).Btn_ok))) ' its Continue, on the part the dialog's edge leaves
         ElseIf TypeOf window Is Pastoral_Visitation_complete2 Then
             Dim complete = CType(window, Pastoral_Visitation_complete2)
-            When_Active(window, Sub() ' each once active, as a user works a window shown (before, under load: the note not typed, or a window closed before its modal loop ran)
+            When_Active(window, Sub() ' once shown and active, as a user types (before, under load its note could be typed before the window had filled it)
                                     Type_In(complete.Post_Visit_Note, "Visited, all well")
                                     Click_On(complete.btn_Complete) : Pump(3)
                                     Click_On(complete.btn_Cancel)

@@ -197,18 +197,18 @@ Module Registry_Steps
                                                      Press(pick.btn_Ok)
                                                  End Sub))
         ElseIf TypeOf window Is Registry_Find Then
-            When_Active(window, Sub() ' once active, as a user works a window shown (before, under load its tabs could still lie outside it)
-                                    Dim find = CType(window, Registry_Find)
-                                    If mapping Then Map_From(find) : Return
-                                    If Sponsor_Search IsNot Nothing Then Registry_Sponsor_Found(find) : Return
-                                    If Wedding_Search IsNot Nothing Then Find_Wedding(find) : Return
-                                    find.Find_Tab.SelectedIndex = 0
-                                    find.Comm_Search.Text = "smith"
-                                    Press(find.btn_Commitment_findagain)
-                                    Say("FIND " & String.Join("|", find.Commitment_find.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value & " " & r.Cells(4).Value)))
-                                    find.Commitment_find.CurrentCell = find.Commitment_find.Rows(0).Cells(3)
-                                    Press(find.btn_address_open)
-                                End Sub)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim find = CType(window, Registry_Find)
+                                                     If mapping Then Map_From(find) : Return
+                                                     If Sponsor_Search IsNot Nothing Then Registry_Sponsor_Found(find) : Return
+                                                     If Wedding_Search IsNot Nothing Then Find_Wedding(find) : Return
+                                                     find.Find_Tab.SelectedIndex = 0
+                                                     find.Comm_Search.Text = "smith"
+                                                     Press(find.btn_Commitment_findagain)
+                                                     Say("FIND " & String.Join("|", find.Commitment_find.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value & " " & r.Cells(4).Value)))
+                                                     find.Commitment_find.CurrentCell = find.Commitment_find.Rows(0).Cells(3)
+                                                     Press(find.btn_address_open)
+                                                 End Sub))
         ElseIf TypeOf window Is Weddings_Pre_Flight Then
             window.BeginInvoke(New MethodInvoker(Sub() Press(CType(window, Weddings_Pre_Flight).btn_Process)))
         ElseIf TypeOf window Is Report_Viewer Then

@@ -264,7 +264,7 @@ Module Roster_Steps
         End If
         If TypeOf window Is Roster_Auto_Build Then window.BeginInvoke(New MethodInvoker(Sub() Auto_Build(CType(window, Roster_Auto_Build)))) : Return True
         If TypeOf window Is Email_Roster Then window.BeginInvoke(New MethodInvoker(Sub() When_Loaded(Function() CType(window, Email_Roster).Project.Items.Count > 0, Sub() Send_Roster(CType(window, Email_Roster))))) : Return True
-        If TypeOf window Is Roster_History Then When_Active(window, Sub() History(CType(window, Roster_History))) : Return True ' once its modal loop runs: closed before it, Mono's loop met a disposed window
+        If TypeOf window Is Roster_History Then window.BeginInvoke(New MethodInvoker(Sub() History(CType(window, Roster_History)))) : Return True
         If TypeOf window Is Email_Roster_Options Then window.BeginInvoke(New MethodInvoker(Sub() Press(CType(window, Email_Roster_Options).btn_Process))) : Return True
         If TypeOf window Is Pre_Flight_Roster_Church OrElse TypeOf window Is Preflight_Expired_Events OrElse TypeOf window Is Pre_Flight_Event_Duty Then window.BeginInvoke(New MethodInvoker(Sub() Pre_Flight(window))) : Return True
         If TypeOf window Is Roster_Comment Then
