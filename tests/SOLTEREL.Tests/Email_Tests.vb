@@ -89,6 +89,31 @@ Public Class Email_Tests
         End Using
     End Sub
 
+    ''' <summary>The two families of issue 67, as Family_Steps.Contacts adds them: a family email and mobile each, and the adult's own email.</summary>
+    Friend Shared ReadOnly Families As String() = {"Quenby|Osric|Maren|quenby.family@example.net|0411 000 001|osric@example.net",
+                                                   "Thorsell|Leif|Ingrid|thorsell.home@example.net|0422 000 002|leif@example.net"}
+
+    ''' <summary>
+    ''' Issue 67: two families added by Add a Family and a Family Format list of them saved by the Email Manager's Save New
+    ''' List: its Load List loads both families, and the main window's Quick Email sends one email a family, to its family email.
+    ''' </summary>
+    <Fact>
+    Public Sub A_family_format_list_loads_both_families_and_quick_email_sends_one_email_a_family()
+        Using run As New Areas_Run()
+            Email_Setup(run)
+            Assert.DoesNotContain("ERROR", run.Run(0, {"family contacts"}.Concat(Families).ToArray()))
+            Dim output As String = run.Run(0, "email list", "Welcome Families")
+            Assert.Contains("MESSAGE The New List 'Welcome Families' has been saved", output)
+            Assert.Contains("LIST Email List Loaded: Welcome Families", output)
+            Assert.Contains("ROW True|Family Email|Quenby Family|quenby.family@example.net|", output) ' before: no rows
+            Assert.Contains("ROW True|Family Email|Thorsell Family|thorsell.home@example.net|", output)
+            output = run.Run(0, "quick email", "Welcome Families", "Welcome", "Welcome to St Test.")
+            Assert.Equal({"QUEUED Quenby Family <quenby.family@example.net>|Welcome|Welcome to St Test.|",
+                          "QUEUED Thorsell Family <thorsell.home@example.net>|Welcome|Welcome to St Test.|"}, output.Split(ChrW(10)).Where(Function(l) l.StartsWith("QUEUED")).Select(Function(l) l.TrimEnd(ChrW(13))))
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Issue 56: a letter saved in the Custom Letter Writer, attached to an email in the Email Manager and in the groups
     ''' panel's email window, is found: the create goes on to its next check, the printer the letter is made on (here none,

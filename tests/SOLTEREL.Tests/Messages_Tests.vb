@@ -25,12 +25,7 @@ Public Class Messages_Tests
             run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Condition]) VALUES (2, 'Jones', 0)")
             run.Execute("UPDATE [tbl_personal_details] SET [Mobile_Phone] = ? WHERE [Person_ID] = ?", "0411 111 111", 1)
             run.Execute("UPDATE [tbl_personal_details] SET [Mobile_Phone] = ? WHERE [Person_ID] = ?", "0422-222-222", 3)
-            Using setup As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & run.App & "master/SOLTEREL_Global.Pas")
-                setup.Open()
-                Using command As New OleDb.OleDbCommand("UPDATE [tbl_sms_setup] SET [SMS_Name] = 'church', [SMS_Password] = 'secret', [SMS_Area] = '61', [SMS_Cost] = '10', [SMS_option] = '2', [SMS_Daylight_Saving] = '0'", setup)
-                    command.ExecuteNonQuery()
-                End Using
-            End Using
+            Sms_Setup(run, "")
             Dim port As Integer
             Using gateway As Process = Start_Gateway(run.Root & "gateway", port)
                 IO.File.WriteAllText(run.App & "Sms_Gateway.dat", "http://127.0.0.1:" & port & "/")
@@ -48,6 +43,47 @@ Public Class Messages_Tests
                 Assert.DoesNotContain("Mary", output)
                 Assert.Matches("HISTORY .*Hello \[Given\], choir at 7pm.*Jones Bob \(0422222222\).*Smith John \(0411111111\)", output)
             End Using
+        End Using
+    End Sub
+
+    ''' <summary>The account church/secret on the gateway, its area, cost and option, and the return number given.</summary>
+    Private Shared Sub Sms_Setup(run As Areas_Run, return_number As String)
+        Using setup As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & run.App & "master/SOLTEREL_Global.Pas")
+            setup.Open()
+            Using command As New OleDb.OleDbCommand("UPDATE [tbl_sms_setup] SET [SMS_Name] = 'church', [SMS_Password] = 'secret', [SMS_Area] = '61', [SMS_Cost] = '10', [SMS_option] = '2', [SMS_Daylight_Saving] = '0', [SMS_Return_Number] = ?", setup)
+                command.Parameters.AddWithValue("?", return_number)
+                command.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Issue 67: two families added by Add a Family, a Family Format list of them saved by the SMS Manager's Save New, and
+    ''' the main window's Quick SMS to it: the SMS queue program, which Send starts, sends one SMS a family to the gateway.
+    ''' </summary>
+    <Fact>
+    Public Sub A_family_format_sms_list_sends_one_sms_a_family_from_quick_sms()
+        Using run As New Areas_Run()
+            Sms_Setup(run, "0400 000 000")
+            IO.File.Copy(Areas_Run.Script_Path("SmsQueue/bin/Release/SOLTEREL_Sms_Queue.exe"), run.App & "SOLTEREL_Sms_Queue.exe")
+            Assert.DoesNotContain("ERROR", run.Run(0, {"family contacts"}.Concat(Email_Tests.Families).ToArray()))
+            Dim port As Integer
+            Dim output As String
+            Using gateway As Process = Start_Gateway(run.Root & "gateway", port)
+                IO.File.WriteAllText(run.App & "Sms_Gateway.dat", "http://127.0.0.1:" & port & "/")
+                Try
+                    output = run.Run(0, "sms list", "Welcome Families", "family")
+                    Assert.Contains("MESSAGE The New List 'Welcome Families' has been saved", output)
+                    Assert.Contains("LIST SMS List Loaded: Welcome Families | 2 rows", output) ' before: 0 rows
+                    output = run.Run(0, "quick sms", "Welcome Families", "Welcome to St Test")
+                    Assert.Contains("QUICK Members Total = 2", output)
+                Finally
+                    gateway.Kill()
+                End Try
+            End Using
+            Assert.DoesNotContain("ERROR", output)
+            Dim sent = IO.File.ReadAllLines(run.Root & "gateway/sent.txt").Select(Function(l) l.Split(ControlChars.Tab)(3) & " " & l.Split(ControlChars.Tab)(5))
+            Assert.Equal({"0411000001 Welcome to St Test", "0422000002 Welcome to St Test"}, sent) ' each family's mobile
         End Using
     End Sub
 

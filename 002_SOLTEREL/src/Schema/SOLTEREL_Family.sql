@@ -4942,9 +4942,9 @@ CREATE VIEW [qry_list_load] AS
         t0.[forced_person] AS [forced_person],
         t0.[List_id] AS [List_id],
         t0.[Person_ID] AS [Person_ID],
-        t0.[surname] AS [surname],
-        t0.[surname_id] AS [surname_id]
-    FROM [tbl_list_groups] AS t0;
+        t2.[Surname] AS [surname],
+        t1.[Surname_ID] AS [surname_id]
+    FROM (([tbl_list_groups] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_list_quick_sms] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -36,6 +36,28 @@ Module Email_Steps
         Say_Queued()
     End Sub
 
+    Private list_name As String
+
+    ''' <summary>
+    ''' Issue 67: the Email Manager (entry 11) in Family Format, everyone loaded, then Lists: Save New List under the name
+    ''' given, then Load List of it (Email_Lists, answered below); prints the window's title and the rows loaded.
+    ''' </summary>
+    Public Sub Manager_List(name As String)
+        list_name = name
+        Messages_Steps.Menu_Entry(11)
+        Pump(10)
+        Dim form = Opened(Of A_Main_Email_control)()
+        Click_On(form.Mode_Family)
+        Click_On(form.ToolStripButton_Load)
+        Pump(3)
+        Click_On(form.btn_List)
+        Pump(3)
+        Say("LIST " & form.Text)
+        For Each row As DataGridViewRow In CType(form.Controls.Find("Email_List", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow)
+            Say("ROW " & String.Join("|", row.Cells.Cast(Of DataGridViewCell).Take(5).Select(Function(c) c.Value)))
+        Next
+    End Sub
+
     ''' <summary>The saved custom letter (its name) that the flexible email window attaches before it closes (Flexible), if any.</summary>
     Public Letter As String
 
@@ -94,8 +116,10 @@ Module Email_Steps
         Choose(menu.Email_List_Name, menu.Email_List_Name.FindStringExact(job(2)))
         Type_In(menu.Subject, job(3))
         Type_In(menu.Email_Text, job(4))
-        menu.Email_Text.SelectionStart = job(4).IndexOf(","c)
-        Click_On(menu.ToolStripButton_Given)
+        If job(4).Contains(",") Then ' [Given] put in before the comma (a Family Format list's text has none)
+            menu.Email_Text.SelectionStart = job(4).IndexOf(","c)
+            Click_On(menu.ToolStripButton_Given)
+        End If
         Click_On(menu.btn_send)
         Pump(10)
         Say_Queued()
@@ -153,6 +177,18 @@ Module Email_Steps
             window.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = attachment
             Dim open = window.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open")
             window.BeginInvoke(New MethodInvoker(Sub() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(open, {EventArgs.Empty})))
+            Return True
+        End If
+        If TypeOf window Is Email_Lists Then ' Save New List under the name, then the list chosen and Load List
+            Dim lists = CType(window, Email_Lists)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Type_In(lists.list_title, list_name)
+                                                     Click_On(lists.btn_save_new)
+                                                     Pump(5)
+                                                     Choose(lists.List_Name, lists.List_Name.FindString(list_name))
+                                                     Registry_Steps.Press(lists.List_Name) ' the line clicked
+                                                     Click_On(lists.Btn_load)
+                                                 End Sub))
             Return True
         End If
         If TypeOf window Is B_Flexible_Email_Control OrElse TypeOf window Is B_Flexible_Sms_Control Then

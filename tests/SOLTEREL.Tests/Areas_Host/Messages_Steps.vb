@@ -76,18 +76,39 @@ Module Messages_Steps
 
     Private list_name As String
 
-    ''' <summary>SMS Manager's Lists: everyone loaded one a line and tagged, then Lists (Save New under the name given, then Load List of it); prints the window's title and rows.</summary>
-    Public Sub Sms_List(name As String)
+    ''' <summary>SMS Manager's Lists: everyone loaded one a line (one a family with <paramref name="family"/>, issue 67) and tagged, then Lists (Save New under the name given, then Load List of it); prints the window's title and rows.</summary>
+    Public Sub Sms_List(name As String, family As Boolean)
         list_name = name
         Menu_Entry(10)
         Pump(10)
         Dim form = Opened(Of A_Main_Sms_Control)()
-        form.mode_individual.Checked = True
+        If family Then Click_On(form.Mode_Family) Else form.mode_individual.Checked = True
         Press(form, "ToolStripButton_Load_Click")
         Press(form, "Button2_Click") ' Tag
         Press(form, "btn_List_Click")
         Pump(3)
         Say("LIST " & form.Text & " | " & CType(form.Controls.Find("Sms_List", True)(0), DataGridView).Rows.Count & " rows")
+    End Sub
+
+    ''' <summary>
+    ''' Issue 67: the main window's Quick SMS: on its SMS tab the list chosen and the text typed, Send SMS; in the Quick SMS
+    ''' window it opens, once its people are loaded, Send, which starts the SMS queue program; waits for it to end.
+    ''' </summary>
+    Public Sub Quick(list As String, text As String)
+        Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        Click_On(menu.TabControl1, menu.TabPage8)
+        Choose(menu.Sms_List_Name, menu.Sms_List_Name.FindStringExact(list))
+        Type_In(menu.Sms_Text, text)
+        Click_On(menu.Btn_Send_Sms)
+        Pump(10)
+        Dim quick = Opened(Of Sms_Quick)()
+        Say("QUICK " & quick.record_no.Text)
+        Click_On(quick.Btn_Send)
+        Pump(10)
+        Dim waited = Stopwatch.StartNew()
+        Do While (IO.Directory.GetFiles(Sms_To_Send_Path, "*.Qsm").Any() OrElse IO.File.Exists(Sms_Data_Path & "Queue_Active.Dat")) AndAlso waited.Elapsed.TotalSeconds < 60
+            Pump(5)
+        Loop
     End Sub
 
     Public Function Answer(window As Form) As Boolean
