@@ -100,12 +100,15 @@ Module Messages_Steps
         Choose(menu.Sms_List_Name, menu.Sms_List_Name.FindStringExact(list))
         Type_In(menu.Sms_Text, text)
         Click_On(menu.Btn_Send_Sms)
-        Pump(10)
+        Dim waited = Stopwatch.StartNew()
+        Do While (Opened(Of Sms_Quick)() Is Nothing OrElse Opened(Of Sms_Quick)().record_no.Text = "") AndAlso waited.Elapsed.TotalSeconds < 30
+            Pump(5) ' its Shown loads the list (Sms_Load_Progress) before the total shows
+        Loop
         Dim quick = Opened(Of Sms_Quick)()
         Say("QUICK " & quick.record_no.Text)
         Click_On(quick.Btn_Send)
         Pump(10)
-        Dim waited = Stopwatch.StartNew()
+        waited.Restart()
         Do While (IO.Directory.GetFiles(Sms_To_Send_Path, "*.Qsm").Any() OrElse IO.File.Exists(Sms_Data_Path & "Queue_Active.Dat")) AndAlso waited.Elapsed.TotalSeconds < 60
             Pump(5)
         Loop
