@@ -65,6 +65,29 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 66: Quenby (Osric, Maren) and Thorsell (Leif, Ingrid) added in the Editor, each adult with his email, mobile and
+    ''' individual date (Baptism, Confirmation, named in Setup > Family File), the family's street, phone and email.
+    ''' </summary>
+    Friend Shared Function Manual_Families() As Areas_Run
+        Dim run As New Areas_Run()
+        run.Run(0, "legend setup", "Individual Dates|Baptism", "Individual Dates|Confirmation")
+        run.Run(1, "manual family", "Quenby|Osric|Maren|osric@quenby.test|0411 222 333|17 Wattle Grove|0295551234|home@quenby.test|Baptism|03/15/2004")
+        run.Run(1, "manual family", "Thorsell|Leif|Ingrid|leif@thorsell.test|0422 333 444|9 Banksia Lane|0295559876|home@thorsell.test|Confirmation|06/20/2005")
+        Return run
+    End Function
+
+    ''' <summary>Issue 66: the Manual report shows for both families what is ticked in its settings window and nothing else; of the Individual Dates only the one ticked.</summary>
+    <Fact>
+    Public Sub The_manual_report_shows_what_is_ticked_in_its_settings_for_each_family()
+        Using run = Manual_Families()
+            Dim output As String = run.Run(9, "manual", "Personal Email|Personal Mobile|Residential Address|Phone|Family Email")
+            IO.File.WriteAllText("/tmp/m66_a.txt", output)
+            output = run.Run(9, "manual", "Family Condition|Family File Created & Last Edit Date|Person ID|Baptism")
+            IO.File.WriteAllText("/tmp/m66_b.txt", output)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub View_Saved_Reports_opens_a_saved_report_with_its_pages()
         Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})

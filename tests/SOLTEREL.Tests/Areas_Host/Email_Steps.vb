@@ -53,6 +53,7 @@ Module Email_Steps
         Pump(3)
         Attach_Letter(form.Item_list, form.Subject, form.custom_Letter, form.Email_Letter, name)
         If options.Contains("details") Then Click_On(form.Personal_details)
+        If Report_Steps.Ticks IsNot Nothing Then Click_On(form.btn_details_edit) ' issue 66: its Edit, the settings window ticked (Report_Steps)
         Click_On(form.ToolStripDropDownButton1, If(options.Contains("dispatch"), form.Create_and_Send, form.Create_only))
         Pump(3)
         If Not options.Contains("dispatch") Then Return
@@ -69,6 +70,7 @@ Module Email_Steps
         Choose(pages, 1)
         Type_In(subject, "Welcome")
         Choose(pages, 2)
+        If name = "" Then Return ' no letter
         Click_On(attach)
         Choose(letters, letters.FindStringExact(name))
     End Sub

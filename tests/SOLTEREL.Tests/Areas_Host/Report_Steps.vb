@@ -28,9 +28,44 @@ Module Report_Steps
     End Sub
 
     ''' <summary>Report_Viewer: once its report has run, prints the page count and each page's printed texts (saves its preview for a custom receipt), then closes it.</summary>
+    ''' <summary>Issue 66: the boxes and list lines (their texts) that the Manual Report Settings window is ticked for, when it shows.</summary>
+    Public Ticks As String()
+
+    ''' <summary>
+    ''' Issue 66, the input line (surname|adult|child|adult's email|adult's mobile|street|phone|family email|individual date|its
+    ''' date): the names typed, the adult chosen, his email and mobile typed on Personal Details and his individual date added,
+    ''' the street typed on the Address page, the family's phone and email typed; Save and Close.
+    ''' </summary>
+    Public Sub Manual_Family(line As String)
+        Dim f = line.Split("|"c)
+        Dim editor = Family_Steps.Names_Typed(f(0), f(1), f(2))
+        Choose(editor.Adult_list, 0)
+        Legend_Steps.Area(editor, "Personal Details")
+        Type_In(editor.Personal_Email, f(3)) : Type_In(editor.Mobile_Phone, f(4))
+        Legend_Steps.Area(editor, "Individual Dates")
+        Legend_Steps.Add(editor.Available_in_date_list, editor.Btn_in_date_add, editor.Available_in_date_list.FindStringExact(f(8))) : Legend_Steps.Type_Cell(editor, "In_date_list", f(9))
+        Legend_Steps.Area(editor, "Address")
+        Type_In(editor.Residential_street, f(5)) : Type_In(editor.Family_Phone, f(6)) : Type_In(editor.Family_email, f(7))
+        editor.Tool_Save.PerformClick() : Pump(5) ' the toolbar's buttons, which the line under the toolbar touches
+        editor.Tool_Close.PerformClick() : Pump(10)
+    End Sub
+
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Pre_Flight_Manual_Report AndAlso Ticks IsNot Nothing Then ' issue 66: the ticks clicked, then its Continue (OK)
+            Dim settings = CType(window, Pre_Flight_Manual_Report)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     For Each box In settings.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).OfType(Of CheckBox)
+                                                         If Ticks.Contains(box.Text.Replace("&&", "&")) Then Click_On(box)
+                                                     Next
+                                                     For Each list In {settings.in_date, settings.flexi, settings.fm_date}
+                                                         Tick(list, Function(item) Ticks.Contains(item))
+                                                     Next
+                                                     Class_Steps.Press(settings.Btn_ok) ' on the part the window's edge leaves
+                                                 End Sub))
+            Return True
+        End If
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
-        If Not {"create", "saved", "print", "custom receipts"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the other areas' jobs read their own viewers
+        If Not {"create", "saved", "print", "custom receipts", "manual"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the other areas' jobs read their own viewers
         If TypeOf window Is Build_Master_Table_Progress Then Return True ' it closes itself when the list is built
         If job.ElementAtOrDefault(1) = "saved" Then File_Answer = job(2) ' the Open dialog shows as the area opens
         If window.GetType().Name = "DialogForm" AndAlso job(1) = "print" Then ' Mono's Print dialog: its Print button, as a user presses it
