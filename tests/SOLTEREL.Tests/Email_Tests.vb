@@ -127,6 +127,23 @@ Public Class Email_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 66: the Email Manager's email with the personal details attached, its Edit window ticked for Personal Email,
+    ''' Personal Mobile, Residential Address, Phone and Family Email, created and sent: the families' attachments carry those details.
+    ''' </summary>
+    <Fact>
+    Public Sub The_personal_details_attachment_carries_the_details_ticked_in_its_edit_window()
+        Using smtp As New SmtpListener, run = Report_Tests.Manual_Families(Sub(r) Email_Setup(r, smtp.Port))
+            IO.File.Copy(Areas_Run.Script_Path("006_SOLTERELEmailQueue/src/bin/Release/SOLTEREL_Email_Queue.exe"), run.App & "SOLTEREL_Email_Queue.exe")
+            Dim output As String = run.Run(0, "letter email", "", "details dispatch", "Personal Email|Personal Mobile|Residential Address|Phone|Family Email")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("DIALOG Pre_Flight_Manual_Report Email Personal Details Report", output)
+            Assert.Equal({"Quenby Family <home@quenby.test>|Personal_Details.pdf Quenby Osric Maren Osric: osric@quenby.test, 0411 222 333 0295551234, home@quenby.test 17 Wattle Grove Page: 1",
+                          "Thorsell Family <home@thorsell.test>|Personal_Details.pdf Thorsell Leif Ingrid Leif: leif@thorsell.test, 0422 333 444 0295559876, home@thorsell.test 9 Banksia Lane Page: 1"},
+                         Received(run, smtp)) ' before: the names only
+        End Using
+    End Sub
+
     ''' <summary>The emails the listener received: each one's recipient, then its attachments' names and text (pdftotext).</summary>
     Private Shared Function Received(run As Areas_Run, smtp As SmtpListener) As String()
         Return smtp.Messages.Select(Function(message, i)

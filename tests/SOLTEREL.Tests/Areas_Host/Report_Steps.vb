@@ -39,6 +39,7 @@ Module Report_Steps
     Public Sub Manual_Family(line As String)
         Dim f = line.Split("|"c)
         Dim editor = Family_Steps.Names_Typed(f(0), f(1), f(2))
+        editor.WindowState = FormWindowState.Maximized : Pump(3) ' by its title bar: at the main menu's size its phone lies outside it
         Choose(editor.Adult_list, 0)
         Legend_Steps.Area(editor, "Personal Details")
         Type_In(editor.Personal_Email, f(3)) : Type_In(editor.Mobile_Phone, f(4))
