@@ -67,14 +67,14 @@ Public Class Report_Tests
 
     ''' <summary>
     ''' Issue 66: Quenby (Osric, Maren) and Thorsell (Leif, Ingrid) added in the Editor, each adult with his email, mobile and
-    ''' individual date (Baptism, Confirmation, named in Setup > Family File), the family's street, phone and email.
+    ''' individual date (Baptism, Confirmation, named in Setup > Family File), the family's street, phone, email and other contact.
     ''' </summary>
     Friend Shared Function Manual_Families(Optional setup As Action(Of Areas_Run) = Nothing) As Areas_Run
         Dim run As New Areas_Run()
         setup?.Invoke(run)
         run.Run(0, "legend setup", "Individual Dates|Baptism", "Individual Dates|Confirmation")
-        For Each family In {"Quenby|Osric|Maren|osric@quenby.test|0411 222 333|17 Wattle Grove|0295551234|home@quenby.test|Baptism|03/15/2004",
-                            "Thorsell|Leif|Ingrid|leif@thorsell.test|0422 333 444|9 Banksia Lane|0295559876|home@thorsell.test|Confirmation|06/20/2005"}
+        For Each family In {"Quenby|Osric|Maren|osric@quenby.test|0411 222 333|17 Wattle Grove|0295551234|home@quenby.test|Baptism|03/15/2004|Neighbour Jo|0299990000",
+                            "Thorsell|Leif|Ingrid|leif@thorsell.test|0422 333 444|9 Banksia Lane|0295559876|home@thorsell.test|Confirmation|06/20/2005|Aunt Bea|0299991111"}
             Assert.DoesNotContain("UNUSABLE", run.Run(1, "manual family", family))
         Next
         Return run
@@ -84,10 +84,10 @@ Public Class Report_Tests
     <Fact>
     Public Sub The_manual_report_shows_what_is_ticked_in_its_settings_for_each_family()
         Using run = Manual_Families()
-            Dim output As String = run.Run(9, "manual", "Personal Email|Personal Mobile|Residential Address|Phone|Family Email")
+            Dim output As String = run.Run(9, "manual", "Personal Email|Personal Mobile|Residential Address|Phone|Family Email|Other Contacts")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Contains("PAGE 1: Quenby|Osric|Maren|Osric: osric@quenby.test, 0411 222 333  0295551234, home@quenby.test  17 Wattle Grove|" &
-                            "Thorsell|Leif|Ingrid|Leif: leif@thorsell.test, 0422 333 444  0295559876, home@thorsell.test  9 Banksia Lane|Page: 1" & vbLf, output) ' before: the names only
+            Assert.Contains("PAGE 1: Quenby|Osric|Maren|Osric: osric@quenby.test, 0411 222 333  0295551234, home@quenby.test  17 Wattle Grove|Neighbour Jo|0299990000|" &
+                            "Thorsell|Leif|Ingrid|Leif: leif@thorsell.test, 0422 333 444  0295559876, home@thorsell.test  9 Banksia Lane|Aunt Bea|0299991111|Page: 1" & vbLf, output) ' before: the names only
             output = run.Run(9, "manual", "Family Condition|Family File Created & Last Edit Date|Person ID|Baptism")
             Dim made As String = Today.ToString("MM/dd/yyyy")
             Assert.Contains("PAGE 1: Quenby|Osric|Maren|Osric: ID 1  Maren: ID 2  Active  Created " & made & ", Last Edit " & made & "|Osric|Baptism|03/15/2004|" &

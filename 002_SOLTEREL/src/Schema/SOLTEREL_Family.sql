@@ -1562,7 +1562,7 @@ CREATE TABLE [tbl_occupation_setup] (
 CREATE TABLE [tbl_other_contact] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Surname_ID] LONG DEFAULT 0,
-    [contact] YESNO DEFAULT 0,
+    [contact] TEXT,
     [phone] TEXT
 );
 

@@ -33,8 +33,9 @@ Module Report_Steps
 
     ''' <summary>
     ''' Issue 66, the input line (surname|adult|child|adult's email|adult's mobile|street|phone|family email|individual date|its
-    ''' date): the names typed, the adult chosen, his email and mobile typed on Personal Details and his individual date added,
-    ''' the street typed on the Address page, the family's phone and email typed; Save and Close.
+    ''' date|other contact|its phone): the names typed, the adult chosen, his email and mobile typed on Personal Details and his
+    ''' individual date added, the street typed on the Address page, the family's phone and email typed, the other contact added
+    ''' (New) and typed; Save and Close.
     ''' </summary>
     Public Sub Manual_Family(line As String)
         Dim f = line.Split("|"c)
@@ -47,6 +48,12 @@ Module Report_Steps
         Legend_Steps.Add(editor.Available_in_date_list, editor.Btn_in_date_add, editor.Available_in_date_list.FindStringExact(f(8))) : Legend_Steps.Type_Cell(editor, "In_date_list", f(9))
         Legend_Steps.Area(editor, "Address")
         Type_In(editor.Residential_street, f(5)) : Type_In(editor.Family_Phone, f(6)) : Type_In(editor.Family_email, f(7))
+        Legend_Steps.Area(editor, "Other Contact")
+        Click_On(editor.btn_other_contact_new) ' its row added and its first cell being edited
+        Dim contacts = CType(editor.Controls.Find("Other_Contacts", True)(0), DataGridView)
+        contacts.EditingControl.Text = f(10)
+        contacts.CurrentCell = contacts.Rows(0).Cells(1) : contacts.BeginEdit(True) : contacts.EditingControl.Text = f(11)
+        contacts.CurrentCell = contacts.Rows(0).Cells(0)
         editor.Tool_Save.PerformClick() : Pump(5) ' the toolbar's buttons, which the line under the toolbar touches
         editor.Tool_Close.PerformClick() : Pump(10)
     End Sub
