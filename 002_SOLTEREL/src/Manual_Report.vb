@@ -25,10 +25,11 @@ Public Class Manual_Report
         If Manual_flexi_check() Then subs.Add(Function() If(Manual_Find_flexi_exist(), New Flexi_sub, Nothing))
         If Manual_other_Contact_check() Then subs.Add(Function() If(Find_Other_Contact_exist(), New Family_Contacts_Sub, Nothing))
         If Manual_visitation_check() Then subs.Add(Function() If(Find_Family_Visit_exist(), New Family_Visitation_Sub, Nothing))
-        If Access_Form_Manual_Setup.notebook_general.Checked OrElse Access_Form_Manual_Setup.notebook_visitation.Checked OrElse Access_Form_Manual_Setup.Notebook_Personal.Checked Then
+        ' The NoteBook and portrait choices, as the window's OK (Btn_ok_Click) sets them.
+        If notebook_general_notes = -1 OrElse notebook_visitation_notes = -1 OrElse notebook_personal_notes = -1 Then
             subs.Add(Function() If(Find_Manual_Family_NoteBook_exist() OrElse Find_Manual_Personal_NoteBook_exist(), New Family_NoteBook_Sub, Nothing))
         End If
-        If Access_Form_Manual_Setup.Portraits.Checked Then subs.Add(Function() New Family_Photo_Sub)
+        If Family_Portraits_Included = -1 Then subs.Add(Function() New Family_Photo_Sub)
         Return subs.ToArray()
     End Function
 
