@@ -27,7 +27,6 @@ Module Report_Steps
         Pump(5)
     End Sub
 
-    ''' <summary>Report_Viewer: once its report has run, prints the page count and each page's printed texts (saves its preview for a custom receipt), then closes it.</summary>
     ''' <summary>Issue 66: the boxes and list lines (their texts) that the Manual Report Settings window is ticked for, when it shows.</summary>
     Public Ticks As String()
 
@@ -58,6 +57,7 @@ Module Report_Steps
         editor.Tool_Close.PerformClick() : Pump(10)
     End Sub
 
+    ''' <summary>Report_Viewer: once its report has run, prints the page count and each page's printed texts (saves its preview for a custom receipt), then closes it.</summary>
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Pre_Flight_Manual_Report AndAlso Ticks IsNot Nothing Then ' issue 66: the ticks clicked, then its Continue (OK)
             Dim settings = CType(window, Pre_Flight_Manual_Report)
