@@ -273,7 +273,8 @@ Namespace GrapeCity.ActiveReports
             For Each c In s.Controls.OfType(Of SubReport)()
                 If c.Visible AndAlso c.Report IsNot Nothing Then subPages(c) = c.Report.RunEmbedded(c.Width)
             Next
-            Dim h = SectionHeight(s, subPages)
+            Dim down = MovesDown(s, subPages)
+            Dim h = SectionHeight(s, subPages, down)
             s.OnBeforePrint()
             Dim isPageBand = TypeOf s Is PageHeader OrElse TypeOf s Is PageFooter
             If Not isPageBand AndAlso _y + h > Bottom AndAlso _y > _topOfDetails AndAlso (_column = 0 OrElse Not TypeOf s Is Detail) Then
@@ -283,7 +284,7 @@ Namespace GrapeCity.ActiveReports
             Dim top = _y
             For Each c In s.Controls
                 If c.Visible AndAlso Not TypeOf c Is PageBreak AndAlso Not (TypeOf c Is SubReport AndAlso subPages.ContainsKey(DirectCast(c, SubReport))) Then
-                    _page.Items.Add(ItemOf(c, left, top))
+                    _page.Items.Add(ItemOf(c, left, top + down(c)))
                 End If
             Next
             ' A sub report's items go below one another; one that does not fit starts a new page, and the rest of
@@ -292,7 +293,7 @@ Namespace GrapeCity.ActiveReports
             For Each pair In subPages.OrderBy(Function(kv) kv.Key.Top)
                 Dim c = pair.Key
                 For Each it In pair.Value.Items.OrderBy(Function(i) i.Top)
-                    Dim y = top + shift + c.Top + it.Top
+                    Dim y = top + shift + down(c) + c.Top + it.Top
                     If y + Math.Max(0, it.Height) > Bottom AndAlso y > _topOfDetails AndAlso Not isPageBand Then
                         NewPage()
                         shift += _y - y
@@ -302,7 +303,7 @@ Namespace GrapeCity.ActiveReports
                     _page.Items.Add(New PageItem With {.Kind = it.Kind, .Name = it.Name, .Text = it.Text, .Left = left + c.Left + it.Left,
                                     .Top = y, .Width = it.Width, .Height = it.Height, .FontSize = it.FontSize, .Alignment = it.Alignment})
                 Next
-                subBottom = Math.Max(subBottom, c.Top + pair.Value.HeightInches)
+                subBottom = Math.Max(subBottom, down(c) + c.Top + pair.Value.HeightInches)
             Next
             _y = If(moved, top + shift + Math.Max(h, subBottom), top + h)
             s.OnAfterPrint()
@@ -351,16 +352,32 @@ Namespace GrapeCity.ActiveReports
             Return c.Height
         End Function
 
-        Private Shared Function SectionHeight(s As Section, subPages As Dictionary(Of SubReport, Page)) As Single
+        ''' <summary>The height a control prints at: a sub report's by what it printed, else GrownHeight.</summary>
+        Private Shared Function PrintedHeight(c As ARControl, subPages As Dictionary(Of SubReport, Page)) As Single
+            Dim page As Page = Nothing
+            If TypeOf c Is SubReport AndAlso subPages.TryGetValue(DirectCast(c, SubReport), page) Then Return page.HeightInches
+            Return GrownHeight(c)
+        End Function
+
+        ''' <summary>How far each control moves down: one wholly below a control that prints taller than designed
+        ''' moves by that growth and by what moved that control, top to bottom.</summary>
+        Private Shared Function MovesDown(s As Section, subPages As Dictionary(Of SubReport, Page)) As Dictionary(Of ARControl, Single)
+            Dim down As New Dictionary(Of ARControl, Single), pushes As New Dictionary(Of ARControl, Single)
+            For Each c In s.Controls.OrderBy(Function(k) k.Top)
+                down(c) = pushes.Where(Function(a) a.Key.Top + a.Key.Height <= c.Top).Select(Function(a) a.Value).DefaultIfEmpty(0).Max()
+                If c.Visible Then pushes(c) = down(c) + Math.Max(0, PrintedHeight(c, subPages) - c.Height)
+            Next
+            Return down
+        End Function
+
+        Private Shared Function SectionHeight(s As Section, subPages As Dictionary(Of SubReport, Page), down As Dictionary(Of ARControl, Single)) As Single
             Dim bottom = 0.0!
             For Each c In s.Controls
                 If Not c.Visible Then Continue For
-                Dim h = GrownHeight(c)
-                Dim page As Page = Nothing
-                If TypeOf c Is SubReport AndAlso subPages.TryGetValue(DirectCast(c, SubReport), page) Then h = page.HeightInches
+                Dim h = PrintedHeight(c, subPages)
                 Dim line = TryCast(c, SectionReportModel.Line)
                 If line IsNot Nothing Then h = Math.Max(line.Y1, line.Y2) - c.Top
-                bottom = Math.Max(bottom, c.Top + h)
+                bottom = Math.Max(bottom, down(c) + c.Top + h)
             Next
             If bottom > s.Height AndAlso s.CanGrow Then Return bottom
             If bottom < s.Height AndAlso s.CanShrink Then Return bottom

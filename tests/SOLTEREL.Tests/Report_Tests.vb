@@ -88,6 +88,7 @@ Public Class Report_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("PAGE 1: Quenby|Osric|Maren|Osric: osric@quenby.test, 0411 222 333  0295551234, home@quenby.test  17 Wattle Grove|Neighbour Jo|0299990000|" &
                             "Thorsell|Leif|Ingrid|Leif: leif@thorsell.test, 0422 333 444  0295559876, home@thorsell.test  9 Banksia Lane|Aunt Bea|0299991111|Page: 1" & vbLf, output) ' before: the names only
+            Assert.DoesNotContain("OVERLAP", output) ' Other Contacts below the Details' lines
             output = run.Run(9, "manual", "Family Condition|Family File Created & Last Edit Date|Person ID|Baptism")
             Dim made As String = Today.ToString("MM/dd/yyyy")
             Assert.Contains("PAGE 1: Quenby|Osric|Maren|Osric: ID 1  Maren: ID 2  Active  Created " & made & ", Last Edit " & made & "|Osric|Baptism|03/15/2004|" &

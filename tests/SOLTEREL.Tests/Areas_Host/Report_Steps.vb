@@ -97,7 +97,13 @@ Module Report_Steps
                                   Dim pages = viewer.Viewer1.Document.Pages
                                   Say("PAGES " & pages.Count)
                                   For p As Integer = 0 To pages.Count - 1
-                                      Say("PAGE " & p + 1 & ": " & String.Join("|", pages(p).Items.Where(Function(i) Not String.IsNullOrWhiteSpace(i.Text)).Select(Function(i) i.Text.Replace(vbCr, " ").Replace(vbLf, " "))))
+                                      Dim texts = pages(p).Items.Where(Function(i) Not String.IsNullOrWhiteSpace(i.Text)).ToList()
+                                      Say("PAGE " & p + 1 & ": " & String.Join("|", texts.Select(Function(i) i.Text.Replace(vbCr, " ").Replace(vbLf, " "))))
+                                      For Each a In texts ' printed texts drawn over one another
+                                          For Each b In texts.Where(Function(i) i IsNot a AndAlso a.Top <= i.Top AndAlso i.Top < a.Top + a.Height - 0.01 AndAlso a.Left < i.Left + i.Width - 0.01 AndAlso i.Left < a.Left + a.Width - 0.01)
+                                              Say("OVERLAP " & a.Name & " " & b.Name)
+                                          Next
+                                      Next
                                   Next
                                   If File_Answer IsNot Nothing Then viewer.T_save.PerformClick()
                                   If job(1) = "print" Then viewer.Toolstrip_Print_Report.PerformClick() : Say("PRINTED " & viewer.Viewer1.Document.Printer.DocumentName)
