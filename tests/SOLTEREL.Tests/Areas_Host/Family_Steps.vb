@@ -14,7 +14,7 @@ Module Family_Steps
         Dim f = line.Split("|"c)
         suburb = {f(4), f(5)}
         Dim editor = Names_Typed(f(0), f(1), f(2))
-        Data_Area(editor, "Address")
+        Legend_Steps.Area(editor, "Address")
         Type_In(editor.Residential_street, f(3))
         Click_On(editor.Residential_suburb_add)
         editor.Tool_Save.PerformClick() : Pump(5) ' the toolbar's buttons, which the line under the toolbar touches
@@ -36,22 +36,13 @@ Module Family_Steps
             Messages_Steps.Menu_Entry(1) : Pump(10)
             Dim editor = Names_Typed(f(0), f(1), f(2))
             Choose(editor.Adult_list, 0)
-            Data_Area(editor, "Personal Details")
+            Legend_Steps.Area(editor, "Personal Details")
             Type_In(editor.Personal_Email, f(5))
-            Data_Area(editor, "Address")
+            Legend_Steps.Area(editor, "Address")
             Type_In(editor.Family_email, f(3)) : Type_In(editor.Family_Mobile, f(4))
             editor.Tool_Save.PerformClick() : Pump(5) ' as in Add: the line under the toolbar touches its buttons
             editor.Tool_Close.PerformClick() : Pump(10)
         Next
-    End Sub
-
-    ''' <summary>The Editor's Data Areas: the line of the area named clicked.</summary>
-    Private Sub Data_Area(editor As Editor, name As String)
-        Dim areas = CType(editor.Controls.Find("Grid_Master_Menu", True)(0), DataGridView)
-        Dim area = areas.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(c) CStr(c.Value) = name))
-        Dim why = Unusable(areas, areas.GetRowDisplayRectangle(area.Index, False))
-        If why Is Nothing Then areas.CurrentCell = area.Cells(1) Else Say("UNUSABLE " & name & " " & why)
-        Pump(2)
     End Sub
 
     ''' <summary>Add a Family's Editor once its pre fill has closed, with the surname and the names typed on the Family Members page it opens on.</summary>
