@@ -13,13 +13,13 @@ runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.c
 if [ "${1:-}" = --stream ]; then # one stream (on its display): runs the queue's classes one at a time
   cd "$(dirname "$2")"
   while class=$(flock "$3.lock" sh -c 'head -1 "$0"; sed -i 1d "$0"' "$3") && [ -n "$class" ]; do
-    mono "$runner" "$(basename "$2")" -nologo -noshadow -parallel none -class "$class" 2>&1
+    mono "$runner" "$(basename "$2")" -nologo -noshadow -parallel none -noappdomain -class "$class" 2>&1
   done
   exit 0
 fi
 streamed="SOLTEREL.Tests"
-# Directory.Tests keeps the program's window thread running to the end: it runs in the runner's own domain, as Mono can
-# deadlock unloading a test domain while that thread still handles a window's message (seen: "Finished", then a hang).
+# Directory.Tests and the streamed classes run in the runner's own domain: Mono can deadlock unloading a test domain while
+# a thread of it (the program's window thread, a timer's) is still running (seen: "Finished", then a hang).
 own_domain="Directory.Tests"
 streams=$(( $(nproc) * 2 )); [ "$streams" -gt 4 ] && streams=4
 passed=0; failed=0; status=0

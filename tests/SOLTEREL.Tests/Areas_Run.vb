@@ -12,6 +12,8 @@ Public Class Areas_Run
     Public ReadOnly Data As String = Root & "data/Pastoral_Care_14_Data/"
     ''' <summary>When set, the host finds no print server (CUPS_SERVER names a socket where none listens): no printer is installed.</summary>
     Public No_Printer As Boolean
+    ''' <summary>The test assembly's folder (the build's output, holding master\ and the hosts), which is not the domain's base folder when the runner runs the tests in its own domain.</summary>
+    Public Shared ReadOnly Tests_Folder As String = FilePath.GetDirectoryName(GetType(Areas_Run).Assembly.Location) & "/"
 
     ''' <summary>Each family: its surname, then its members' given names.</summary>
     Public Sub New(ParamArray families As String()())
@@ -38,10 +40,10 @@ Public Class Areas_Run
         Dim data As String = root & "data/Pastoral_Care_14_Data/"
         Set_Startup_Values()
         Directory.CreateDirectory(app & "master")
-        For Each file In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(n) n.EndsWith(".dll") OrElse n.EndsWith(".exe"))
+        For Each file In Directory.GetFiles(Tests_Folder).Where(Function(n) n.EndsWith(".dll") OrElse n.EndsWith(".exe"))
             IO.File.Copy(file, app & FilePath.GetFileName(file))
         Next
-        For Each file In Directory.GetFiles(FilePath.Combine(AppDomain.CurrentDomain.BaseDirectory, "master"), "*.Pas")
+        For Each file In Directory.GetFiles(FilePath.Combine(Tests_Folder, "master"), "*.Pas")
             IO.File.Copy(file, app & "master/" & FilePath.GetFileName(file))
         Next
         Process.Start("ln", "-s master " & app & "Master").WaitForExit()
@@ -58,7 +60,7 @@ Public Class Areas_Run
 
     ''' <summary>The full path of a script given from the project's root, found above the test's folder.</summary>
     Public Shared Function Script_Path(script As String) As String
-        Dim project As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim project As String = Tests_Folder
         Do Until IO.File.Exists(FilePath.Combine(project, script))
             project = FilePath.GetDirectoryName(project.TrimEnd("/"c))
         Loop

@@ -10,7 +10,7 @@ Public Class Group_Edit_Tests
 
     Private Function Database() As OleDb.OleDbConnection
         Dim file As String = FilePath.Combine(FilePath.GetTempPath(), "group-edit-" & Guid.NewGuid().ToString("N") & ".Pas")
-        IO.File.Copy(FilePath.Combine(AppDomain.CurrentDomain.BaseDirectory, "master", "SOLTEREL_Family.Pas"), file)
+        IO.File.Copy(FilePath.Combine(Areas_Run.Tests_Folder, "master", "SOLTEREL_Family.Pas"), file)
         adoconnection = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
         adoconnection.Open()
         For Each insert As String In {"INSERT INTO tbl_surname (Surname_ID, Surname) VALUES (10, 'Smith')",

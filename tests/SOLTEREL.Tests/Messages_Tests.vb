@@ -129,7 +129,7 @@ Public Class Messages_Tests
 
     ''' <summary>The SMS gateway stand-in (stubs/SmsGateway) on a free port of 127.0.0.1, with the account church/secret holding 12.50.</summary>
     Private Shared Function Start_Gateway(folder As String, ByRef port As Integer) As Process
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim root As String = Areas_Run.Tests_Folder
         Do Until Directory.Exists(FilePath.Combine(root, "stubs"))
             root = FilePath.GetDirectoryName(root.TrimEnd("/"c))
         Loop
