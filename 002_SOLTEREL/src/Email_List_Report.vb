@@ -5,6 +5,6 @@ Public Class Email_List_Report
     Inherits People_List_Report
 
     Public Sub New()
-        MyBase.New(1, 1, New Integer() {14}, Function() New Email_list_sub)
+        MyBase.New(1, 1, New Integer() {14}, Function() If(Find_email_exist(), New Email_list_sub, Nothing))
     End Sub
 End Class

@@ -5,6 +5,6 @@ Public Class Family_Contacts_Report
     Inherits People_List_Report
 
     Public Sub New()
-        MyBase.New(1, 1, New Integer() {16}, Function() New Family_Contacts_Sub)
+        MyBase.New(1, 1, New Integer() {16}, Function() If(Find_Other_Contact_exist(), New Family_Contacts_Sub, Nothing))
     End Sub
 End Class

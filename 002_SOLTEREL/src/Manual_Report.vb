@@ -92,10 +92,7 @@ Public Class Manual_Report
             If Manual_fm_condition_check() Then lines.Add(Choose(Val(Mrow(family(0), "Condition")) + 1, "Active", "Privacy Request", "Prospect", "Archive"))
             If Manual_created_edit_check() Then lines.Add("Created " & Date_Short_Time(Mrow(family(0), "Created")) & ", Last Edit " & Date_Short_Time(Mrow(family(0), "Last_Edit")))
         End If
-        Dim r1, r2, rs, rp, rst, rc, rm, rr, p1, p2, ps, pp, pst, pc As String
-        Retrieve_All_Address_Details(pos, r1, r2, rs, rp, rst, rc, rm, rr, p1, p2, ps, pp, pst, pc)
-        If Manual_Report_Residential_Address = -1 Then lines.Add(Join({r1, r2, Trim(rs & " " & rst & " " & rp), rc}.Where(Function(l) Len(Trim(l)) > 0).ToArray(), ", "))
-        If Manual_Report_Post_Address = -1 Then lines.Add(Join({p1, p2, Trim(ps & " " & pst & " " & pp), pc}.Where(Function(l) Len(Trim(l)) > 0).ToArray(), ", "))
+        lines.AddRange(Address_Lines(pos, Manual_Report_Residential_Address, Manual_Report_Post_Address))
         Dim dat As String = ""
         If Manual_family_group_check() Then Retrieve_Family_Group(dat) : lines.Add(dat)
         If Manual_FM_date_check() Then

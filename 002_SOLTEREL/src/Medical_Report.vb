@@ -5,6 +5,6 @@ Public Class Medical_Report
     Inherits People_List_Report
 
     Public Sub New()
-        MyBase.New(1, 1, New Integer() {8}, Function() New Medical_sub)
+        MyBase.New(1, 1, New Integer() {8}, Function() If(Find_medical_exist(), New Medical_sub, Nothing))
     End Sub
 End Class

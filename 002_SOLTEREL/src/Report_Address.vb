@@ -70,6 +70,16 @@ Module Report_Address
         End If
     End Sub
 
+    ''' <summary>The residential and the postal address of the family printed at pos, a line each where asked for (-1).</summary>
+    Public Function Address_Lines(ByVal pos As Integer, ByVal residential As Integer, ByVal postal As Integer) As List(Of String)
+        Dim r1, r2, rs, rp, rst, rc, rm, rr, p1, p2, ps, pp, pst, pc As String
+        Retrieve_All_Address_Details(pos, r1, r2, rs, rp, rst, rc, rm, rr, p1, p2, ps, pp, pst, pc)
+        Dim lines As New List(Of String)
+        If residential = -1 Then lines.Add(Join({r1, r2, Trim(rs & " " & rst & " " & rp), rc}.Where(Function(l) Len(Trim(l)) > 0).ToArray(), ", "))
+        If postal = -1 Then lines.Add(Join({p1, p2, Trim(ps & " " & pst & " " & pp), pc}.Where(Function(l) Len(Trim(l)) > 0).ToArray(), ", "))
+        Return lines
+    End Function
+
     ''' <summary>The family's address as lines in one text box: the residential one, or the postal one when
     ''' there is none to show.</summary>
     Public Sub Retrieve_Address_in_one_object(ByVal pos As Integer, ByRef Address As GrapeCity.ActiveReports.SectionReportModel.TextBox)

@@ -96,6 +96,41 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 70: Okonkwo, whose Chidi is given a birth date, an occupation and a medical entry (named in Setup > Family File), and Castellano
+    ''' with neither, added in the Editor with their residential and postal streets and a file memo.
+    ''' </summary>
+    Friend Shared Function Subject_Families() As Areas_Run
+        Dim run As New Areas_Run()
+        run.Run(0, "legend setup", "Occupation|Beekeeper", "Medical|Peanut Allergy")
+        For Each family In {"Okonkwo|Chidi|Amara|4 Acacia Road|PO Box 12|Keeps bees behind the hall|Beekeeper|Peanut Allergy|03/15/1980",
+                            "Castellano|Lucia|Dario|8 Olive Street|PO Box 34|Visits in the evening|||"}
+            Assert.DoesNotContain("UNUSABLE", run.Run(1, "subject family", family))
+        Next
+        Return run
+    End Function
+
+    ''' <summary>Issue 70: All Family Information, the first report run, with its addresses left ticked and the memo ticked: Chidi's age as at today.</summary>
+    <Fact>
+    Public Sub All_Family_Information_shows_the_ticked_addresses_and_memo_and_only_the_subjects_a_family_has()
+        Using run = Subject_Families()
+            Dim output As String = run.Run(9, "all information", "Family File Memo")
+            Assert.DoesNotContain("ERROR", output) ' before: Conversion from string "" to type 'Date', an empty viewer
+            Dim age As Integer = Today.Year - 1980 - If(Today < New Date(Today.Year, 3, 15), 1, 0)
+            Assert.Contains("PAGE 1: Castellano|Lucia|Dario|8 Olive Street  PO Box 34  Visits in the evening|Okonkwo|Chidi|Amara|4 Acacia Road  PO Box 12  " &
+                            "Keeps bees behind the hall|03/15/1980|Chidi|" & age & "|Beekeeper|Chidi|Occupation:|Peanut Allergy |Chidi|Medical:|Page: 1" & vbLf, output) ' before: no addresses or memo, the designer's texts under Castellano
+        End Using
+    End Sub
+
+    ''' <summary>Issue 70: a subject report shows the subject under the family that has it and nothing under the other.</summary>
+    <Fact>
+    Public Sub A_subject_report_shows_nothing_under_a_family_without_the_subject()
+        Using run = Subject_Families()
+            Dim output As String = run.Run(9, "create", "Occupation")
+            Assert.Contains("PAGE 1: Castellano|Lucia|Dario|Okonkwo|Chidi|Amara|Beekeeper|Chidi|Page: 1" & vbLf, output) ' before: Personal_name|Occupation under Castellano
+        End Using
+    End Sub
+
     <Fact>
     Public Sub View_Saved_Reports_opens_a_saved_report_with_its_pages()
         Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})

@@ -44,6 +44,8 @@ Module Area_Steps
             Case "create" : Report_Steps.File_Answer = job.ElementAtOrDefault(3) : Report_Steps.Create(job(2))
             Case "saved" : Report_Steps.View_Saved(job(2))
             Case "manual family" : Report_Steps.Manual_Family(job(2))
+            Case "subject family" : Report_Steps.Subject_Family(job(2))
+            Case "all information" : Report_Steps.Ticks = job(2).Split("|"c) : Report_Steps.Create("All Family Information")
             Case "manual" : Report_Steps.Ticks = job(2).Split("|"c) : Report_Steps.Create("Manual Report")
             Case "venues" : Venue_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(47)
             Case "book" : Venue_Steps.Input = job.Skip(2).ToArray() : Venue_Steps.Area()

@@ -57,8 +57,39 @@ Module Report_Steps
         editor.Tool_Close.PerformClick() : Pump(10)
     End Sub
 
+    ''' <summary>
+    ''' Issue 70, the input line (surname|adult|child|street|postal street|file memo|occupation|medical|birth date): the names
+    ''' typed, the memo typed on the File Memo tab beside them, the adult chosen and given the birth date, occupation and medical
+    ''' entry (named in Setup > Family File) when the line has them, the streets typed on the Address page; Save and Close.
+    ''' </summary>
+    Public Sub Subject_Family(line As String)
+        Dim f = line.Split("|"c)
+        Dim editor = Family_Steps.Names_Typed(f(0), f(1), f(2))
+        editor.WindowState = FormWindowState.Maximized : Pump(3)
+        Click_On(editor.Details_Tab, editor.Tab_FileMemo) : Type_In(editor.File_Memo, f(5)) ' beside the Family Members page
+        Choose(editor.Adult_list, 0)
+        If f(6) <> "" Then
+            Legend_Steps.Area(editor, "Personal Details") : Type_In(editor.BirthDate, f(8)) : Choose(editor.Occupation, editor.Occupation.FindStringExact(f(6)))
+            Legend_Steps.Area(editor, "Medical") : Legend_Steps.Add(editor.Available_Medical, editor.Btn_medical_add, editor.Available_Medical.FindStringExact(f(7)))
+        End If
+        Legend_Steps.Area(editor, "Address")
+        Type_In(editor.Residential_street, f(3)) : Type_In(editor.Postal_street, f(4))
+        editor.Tool_Save.PerformClick() : Pump(5) ' as in Manual_Family
+        editor.Tool_Close.PerformClick() : Pump(10)
+    End Sub
+
     ''' <summary>Report_Viewer: once its report has run, prints the page count and each page's printed texts (saves its preview for a custom receipt), then closes it.</summary>
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Pre_flight_All_Information AndAlso Ticks IsNot Nothing Then ' issue 70: the boxes named clicked, then its Continue
+            Dim options = CType(window, Pre_flight_All_Information)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     For Each box In options.Controls.OfType(Of CheckBox).Where(Function(b) Ticks.Contains(b.Text))
+                                                         Click_On(box)
+                                                     Next
+                                                     Class_Steps.Press(options.Btn_ok)
+                                                 End Sub))
+            Return True
+        End If
         If TypeOf window Is Pre_Flight_Manual_Report AndAlso Ticks IsNot Nothing Then ' issue 66: the ticks clicked, then its Continue (OK)
             Dim settings = CType(window, Pre_Flight_Manual_Report)
             window.BeginInvoke(New MethodInvoker(Sub()
@@ -73,7 +104,7 @@ Module Report_Steps
             Return True
         End If
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
-        If Not {"create", "saved", "print", "custom receipts", "manual"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the other areas' jobs read their own viewers
+        If Not {"create", "saved", "print", "custom receipts", "manual", "all information"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the other areas' jobs read their own viewers
         If TypeOf window Is Build_Master_Table_Progress Then Return True ' it closes itself when the list is built
         If job.ElementAtOrDefault(1) = "saved" Then File_Answer = job(2) ' the Open dialog shows as the area opens
         If window.GetType().Name = "DialogForm" AndAlso job(1) = "print" Then ' Mono's Print dialog: its Print button, as a user presses it
