@@ -115,7 +115,7 @@ Public Class Report_Tests
     Public Sub All_Family_Information_shows_the_ticked_addresses_and_memo_and_only_the_subjects_a_family_has()
         Using run = Subject_Families()
             Dim output As String = run.Run(9, "all information", "Family File Memo")
-            Assert.DoesNotContain("ERROR", output) ' before: Conversion from string "" to type 'Date', an empty viewer
+            Assert.DoesNotContain("EXCEPTION", output) ' before: Conversion from string "" to type 'Date' (Report_Viewer_Shown), no pages
             Dim age As Integer = Today.Year - 1980 - If(Today < New Date(Today.Year, 3, 15), 1, 0)
             Assert.Contains("PAGE 1: Castellano|Lucia|Dario|8 Olive Street  PO Box 34  Visits in the evening|Okonkwo|Chidi|Amara|4 Acacia Road  PO Box 12  " &
                             "Keeps bees behind the hall|03/15/1980|Chidi|" & age & "|Beekeeper|Chidi|Occupation:|Peanut Allergy |Chidi|Medical:|Page: 1" & vbLf, output) ' before: no addresses or memo, the designer's texts under Castellano
