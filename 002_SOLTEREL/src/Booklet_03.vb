@@ -6,5 +6,6 @@ Public Class Booklet_03
 
     Public Sub New()
         MyBase.New(1, 1, New Integer() {0, 1, 2, 16}, Function() New Booklet_Details, Function() New Booklet_personal_details2)
+        Names_In_Sub_Report = {Adult_name, children_Name}
     End Sub
 End Class

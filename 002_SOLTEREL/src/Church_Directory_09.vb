@@ -6,5 +6,6 @@ Public Class Church_Directory_09
 
     Public Sub New()
         MyBase.New(1, 1, New Integer() {0, 1, 2, 16}, Function() New Directory_Name_address, Function() New Directory_personal_details6)
+        Names_In_Sub_Report = {Adult_name, children_Name}
     End Sub
 End Class

@@ -42,6 +42,8 @@ Public Class People_List_Report
     ''' <summary>Whether each row's people join the email/SMS send list (Retrieve_Report_Names2's rows do).</summary>
     Protected Adds_To_Send_List As Boolean = True
     Protected Name_Mode As Integer
+    ''' <summary>The row's name boxes that its sub report prints from PassA to PassC (Next_Row sets them); left blank in the row.</summary>
+    Protected Names_In_Sub_Report As TextBox() = {}
     Protected Table_Switches As Integer()
     Private ReadOnly Sub_Report_Makers As Func(Of SectionReport)()
     Private ReadOnly Sub_Report_Controls As New List(Of SubReport)
@@ -98,7 +100,14 @@ Public Class People_List_Report
             If Stat_Rows(pos).Length > 3 Then Details.Text = Stat_Rows(pos)(3)
             Return True
         End If
-        Return Retrieve_Report_Names2(0, 0, pos, Name_Mode, surname, Detail1, Alpha_Label, Adult_name, children_Name) <> -1
+        If Retrieve_Report_Names2(0, 0, pos, Name_Mode, surname, Detail1, Alpha_Label, Adult_name, children_Name) = -1 Then Return False
+        ' The family-detail sub reports read the row's position from pass1, and its names from PassA to PassC (Portrait_details).
+        pass1 = pos
+        If Names_In_Sub_Report.Length > 0 Then PassA = surname.Text : PassB = Adult_name.Text : PassC = children_Name.Text
+        For Each box In Names_In_Sub_Report
+            box.Text = ""
+        Next
+        Return True
     End Function
 
     Protected Delegate Sub Person_Retrieve(p_id As Integer, ByRef dat As String)

@@ -6,5 +6,6 @@ Public Class Portrait_Booklet_06
 
     Public Sub New()
         MyBase.New(1, 1, New Integer() {0, 1, 2, 16}, Function() New Exchange_Portrait_details, Function() New Booklet_Details)
+        Names_In_Sub_Report = {Adult_name, children_Name}
     End Sub
 End Class

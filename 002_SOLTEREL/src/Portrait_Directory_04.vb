@@ -6,5 +6,6 @@ Public Class Portrait_Directory_04
 
     Public Sub New()
         MyBase.New(1, 1, New Integer() {0, 1, 2, 16}, Function() New Portrait_details4)
+        Names_In_Sub_Report = {surname, Adult_name, children_Name}
     End Sub
 End Class

@@ -393,6 +393,12 @@ Public Class Pre_Flight_Manual_Report
             Pre.Enabled = False
             post_notes.Enabled = False
         End If
+        test_Dates_active(0)
+    End Sub
+
+    ''' <summary>The Date Filter button follows an individual or family date ticked or unticked (ItemCheck comes before the tick changes).</summary>
+    Private Sub Dates_ItemCheck(sender As Object, e As ItemCheckEventArgs) Handles in_date.ItemCheck, fm_date.ItemCheck
+        BeginInvoke(New Action(Of Integer)(AddressOf test_Dates_active), 0)
     End Sub
 
     ''' <summary>
@@ -515,7 +521,7 @@ Public Class Pre_Flight_Manual_Report
     End Sub
 
     Private Sub family_events_CheckedChanged(sender As Object, e As EventArgs) Handles family_events.CheckedChanged
-
+        test_Dates_active(0)
     End Sub
 
     Private Sub btn_Hidden_Click(sender As Object, e As EventArgs) Handles btn_Hidden.Click

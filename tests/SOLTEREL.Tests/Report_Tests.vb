@@ -96,6 +96,24 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 71: Church Directory 1, after the Birth Date report has set PassB to its as-at date: each family's block shows its own adult and child once, with its address.</summary>
+    <Fact>
+    Public Sub Church_Directory_1_shows_each_familys_own_names_once_in_its_block()
+        Using run = Manual_Families()
+            Dim output As String = run.Run(9, "create", "Birth Date|Church Directory 1")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("PAGE 1: Quenby|Osric|Maren|17 Wattle Grove|Thorsell|Leif|Ingrid|9 Banksia Lane|Page: 1" & vbLf, output) ' before: the Birth Date report's as-at date in each block
+        End Using
+    End Sub
+
+    ''' <summary>Issue 71: in Manual Report Settings, after Clear, ticking an individual date enables Date Filter again.</summary>
+    <Fact>
+    Public Sub The_manual_reports_date_filter_follows_a_date_ticked_after_Clear()
+        Using run = Manual_Families()
+            Assert.Contains("DATE FILTER True", run.Run(9, "manual", "Clear|Baptism")) ' before: False
+        End Using
+    End Sub
+
     <Fact>
     Public Sub View_Saved_Reports_opens_a_saved_report_with_its_pages()
         Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})

@@ -62,14 +62,20 @@ Module Report_Steps
         If TypeOf window Is Pre_Flight_Manual_Report AndAlso Ticks IsNot Nothing Then ' issue 66: the ticks clicked, then its Continue (OK)
             Dim settings = CType(window, Pre_Flight_Manual_Report)
             window.BeginInvoke(New MethodInvoker(Sub()
+                                                     If Ticks.Contains("Clear") Then Class_Steps.Press(settings.btn_clear) ' issue 71: Clear first, on the part the window's edge leaves
                                                      For Each box In settings.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).OfType(Of CheckBox)
                                                          If Ticks.Contains(box.Text.Replace("&&", "&")) Then Click_On(box)
                                                      Next
                                                      For Each list In {settings.in_date, settings.flexi, settings.fm_date}
                                                          Tick(list, Function(item) Ticks.Contains(item))
                                                      Next
+                                                     Pump(3) : Say("DATE FILTER " & settings.Btn_filter.Enabled) ' issue 71
                                                      Class_Steps.Press(settings.Btn_ok) ' on the part the window's edge leaves
                                                  End Sub))
+            Return True
+        End If
+        If TypeOf window Is Pre_Flight_Birthday_Report OrElse TypeOf window Is Pre_Flight_Directory Then ' issue 71: their Continue
+            window.BeginInvoke(New MethodInvoker(AddressOf CType(window.Controls.Find("Btn_ok", True)(0), Button).PerformClick))
             Return True
         End If
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
