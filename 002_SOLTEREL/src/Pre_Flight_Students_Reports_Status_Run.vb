@@ -42,7 +42,7 @@ Public Class Pre_Flight_Students_Reports_Status_Run
     ' load data into sign in out screen
 
     Private Sub Sign_Load_Now_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
 
     End Sub
 

@@ -21,7 +21,7 @@ Public Class Pre_Flight_Students_Statistics_Run
 
     Private Sub Sign_Load_Now_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' The form is disposed as it closes, so every run needs a new instance.
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
     Private Sub Sign_Load_Now_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Current_Filter_Custody = pass5

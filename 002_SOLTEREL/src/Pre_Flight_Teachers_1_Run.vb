@@ -11,7 +11,7 @@ Public Class Pre_Flight_Teachers_1_Run
     Dim tm_delay As Single
 
     Private Sub Sign_Load_Now_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
     Private Sub Sign_Load_Now_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Current_Filter_Portrait = pass8

@@ -184,6 +184,38 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
+    ''' Issue 77 (1): Teacher Details for John and Ann, teachers of Juniors made by Create a Teacher, lists both, and the
+    ''' manager goes on (before, its run window, disposed while it closed, stopped the program).
+    ''' </summary>
+    <Fact>
+    Public Sub Teacher_details_lists_the_teachers_and_the_manager_goes_on()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "teachers", "Smith John", "Brown Ann")
+            output &= run.Run(51, "creport", "Teachers/Teacher Details")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("STRANDED", output)
+            Assert.Contains("PAGE 1 Teachers Report|Brown Ann|Smith John|Page: 1", output)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Issue 77 (2): Class Attendance Statistics after Mary is signed in and out counts that sign-in date (before, its
+    ''' query ended at Where).
+    ''' </summary>
+    <Fact>
+    Public Sub Class_attendance_statistics_count_the_sign_in_dates()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "signin", "5678", "out 5678")
+            output &= run.Run(51, "creport", "Class/Class Attendance Statistics")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("PAGE 1 Class Statistics  (1 Record)|", output)
+            Assert.Contains("|Class|Average|Max|Min|Juniors|1|1|1|Seniors|0|0|0|", output)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' As a new user makes them: the Smiths (John, Mary) and Browns (Ann, Tom) by Add a Family, the Sunday School with Juniors
     ''' and Seniors, Mary (medical alert) in Juniors picked up by John, Tom (custody alert) in Seniors by Ann, John's PIN 5678.
     ''' </summary>
