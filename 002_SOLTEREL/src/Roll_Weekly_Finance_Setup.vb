@@ -275,6 +275,9 @@ Public Class Roll_Weekly_Finance_Setup
         If Changed <> -1 OrElse Project_Id < 0 Then Exit Sub
         Changed = 0
         If Saving_Refused() Then Exit Sub
+        For Each box As TextBox In Boxes ' a name with no display position takes the next, where Roll_display_Order lists it
+            If Len(Trim(box.Text)) > 0 AndAlso Val(box.Tag & "") = 0 Then box.Tag = Boxes.Max(Function(b) CInt(Val(b.Tag & ""))) + 1
+        Next
         OpenSE("SELECT * FROM [Tbl_roll_setup] WHERE [roll_project_id]=" & Project_Id & ";")
         If MaxRowSE < 0 Then
             AddRowSE()

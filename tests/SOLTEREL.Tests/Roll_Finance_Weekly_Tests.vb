@@ -89,6 +89,21 @@ Public Class Roll_Finance_Weekly_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 73: a roll project made in the setup window, with no Display Order, then Ann marked at Morning and John at
+    ''' Evening in the Roll window: Last Attendance lists each one's last event and date (before, "No Record of any
+    ''' Attendance" for all, the events having no display position).
+    ''' </summary>
+    <Fact>
+    Public Sub Last_attendance_lists_each_persons_last_event_of_a_project_made_in_setup()
+        Using run = Families()
+            Dim output = run.Run(0, "roll", "0|Sunday Roll|Morning|Evening||||||Sick", "2026-12-17", "0|0", "0|1")
+            output &= run.Run(0, "roll report", "", "R804")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("|Brown|Ann|Children|12/17/2026|Morning|0|Smith|John|Children|12/17/2026|Evening|0|", Line(output, "PAGE 1"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Roll_unmarking_a_person_deletes_their_record_and_a_used_date_is_refused_as_new()
         Using run = Families()

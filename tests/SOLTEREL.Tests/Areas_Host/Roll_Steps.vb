@@ -30,6 +30,10 @@ Module Roll_Steps
                                                  End Sub))
             Return True
         End If
+        If TypeOf window Is Pre_Flight_Record_Last_Attendance Then ' Last Attendance: Process, with the project and date it opens with
+            window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Pre_Flight_Record_Last_Attendance).btn_Process.PerformClick))
+            Return True
+        End If
         If TypeOf window Is Finance_PIN_Analysis Then ' the whole period: first date to last
             Dim period = CType(window, Finance_PIN_Analysis)
             window.BeginInvoke(New MethodInvoker(Sub()
@@ -62,10 +66,12 @@ Module Roll_Steps
     ''' opens main-menu entry <paramref name="entry"/>; returns the input lines after it.
     ''' </summary>
     Public Function Made(entry As Integer, input As String()) As String()
-        make_input = input(0).Split("/"c)
-        Main_Menu_Activate_Program(29)
-        Pump(5)
-        make_input = Nothing
+        If input(0).Length > 0 Then ' none: the projects an earlier run made
+            make_input = input(0).Split("/"c)
+            Main_Menu_Activate_Program(29)
+            Pump(5)
+            make_input = Nothing
+        End If
         If entry > 0 Then Main_Menu_Activate_Program(entry)
         Pump(10)
         Return input.Skip(1).ToArray()
