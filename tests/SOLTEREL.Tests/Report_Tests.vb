@@ -96,6 +96,19 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 76: Analysis > Family File > Birth Date on two families whose adults' birth dates are typed in Add a Family.</summary>
+    <Fact>
+    Public Sub Birth_Date_statistics_counts_the_typed_birth_dates_by_age()
+        Using run As New Areas_Run()
+            run.Run(1, "alert family", "Corbett|Clara|Colin|" & Today.AddYears(-37).ToString("MM/dd/yyyy"))
+            run.Run(1, "alert family", "Dunmore|Dora|Dylan|" & Today.AddYears(-47).ToString("MM/dd/yyyy"))
+            Dim output As String = run.Run(9, "create", "S138") ' the Birth Date node under Analysis, Family File
+            Assert.DoesNotContain("EXCEPTION", output) ' before: no resources found for Analysis_Birth_Date_Stats, and no viewer
+            Assert.Contains(" 30-35: 0; 35-40: 1; 40-45: 0; 45-50: 1; 50-55: 0;", output) ' the chart's values
+            Assert.Contains("|Average Adult Age =|Unknown Dates =|Total People Found =|42.0|2|4|", output) ' the children have no birth date
+        End Using
+    End Sub
+
     <Fact>
     Public Sub View_Saved_Reports_opens_a_saved_report_with_its_pages()
         Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})

@@ -8,7 +8,7 @@ Module Report_Steps
     ''' <summary>The file that the next file dialog (Mono's DialogForm) is answered with.</summary>
     Public File_Answer As String
 
-    ''' <summary>Create Reports: selects the tree node named by job line 3 (a report's text) and presses Process.</summary>
+    ''' <summary>Create Reports: selects the tree node named by job line 3 (a report's text or node name) and presses Process.</summary>
     Public Sub Create(report As String)
         Dim window = Opened(Of Create_Report)()
         Pump(5)
@@ -21,7 +21,7 @@ Module Report_Steps
                                                         Next
                                                     End Sub
         walk(window.Report_tree.Nodes)
-        window.Report_tree.SelectedNode = all.First(Function(n) n.Text = report)
+        window.Report_tree.SelectedNode = all.First(Function(n) n.Text = report OrElse n.Name = report) ' issue 76: by its name where two share a text
         Say("SELECTED " & window.Report_tree.SelectedNode.Name & " process " & window.Btn_Process.Enabled)
         window.Btn_Process.PerformClick()
         Pump(5)
@@ -75,6 +75,7 @@ Module Report_Steps
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
         If Not {"create", "saved", "print", "custom receipts", "manual"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the other areas' jobs read their own viewers
         If TypeOf window Is Build_Master_Table_Progress Then Return True ' it closes itself when the list is built
+        If TypeOf window Is Pre_Flight_Analysis_BirthDate Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_BirthDate).Btn_ok) : Return True ' issue 76: Report Options, Continue
         If job.ElementAtOrDefault(1) = "saved" Then File_Answer = job(2) ' the Open dialog shows as the area opens
         If window.GetType().Name = "DialogForm" AndAlso job(1) = "print" Then ' Mono's Print dialog: its Print button, as a user presses it
             Dim press = window.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Print" OrElse b.Text = "OK")
