@@ -76,6 +76,21 @@ Public Class Venue_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 74: Hillside Centre set up, two bookings made with their contacts; Brief Report - Portrait keeps every column within the page.</summary>
+    <Fact>
+    Public Sub The_portrait_brief_report_shows_the_contacts_within_the_printable_width()
+        Using run As New Areas_Run()
+            run.Run(0, "venues", "Hillside Centre|Chapel,Meeting Room|Wedding Rehearsal,Prayer|Ann Office")
+            run.Run(44, "book", "Chapel|Wedding Rehearsal|Ann Office|2027-03-10 10:00|2|book|Smith,John,john@smith.test")
+            run.Run(44, "book", "Chapel,Meeting Room|Prayer|Ann Office|2027-03-17 18:00|2|book|Carter,Ruth,ruth@carter.test")
+            Dim output As String = run.Run(44, "vreport", "Brief Report - Portrait")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("PAGE 1 All Booking Brief Report\|Venue: Hillside Centre\|.*Contact Person.*\|John Smith\|.*\|Ruth Carter", output)
+            Dim edge = Text.RegularExpressions.Regex.Match(output, "EDGE 1 ([0-9.]+) of ([0-9.]+)")
+            Assert.InRange(CSng(edge.Groups(1).Value), 0!, CSng(edge.Groups(2).Value) - 0.6! / 2.54!) ' before: 11.46 of 8.5, the contacts off the page
+        End Using
+    End Sub
+
     <Fact>
     Public Sub The_full_booking_report_prints_each_booking_once()
         Using run As New Areas_Run({"Smith", "John"})
