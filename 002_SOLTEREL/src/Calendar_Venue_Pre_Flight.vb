@@ -70,7 +70,7 @@ Public Class Calendar_Venue_Pre_Flight
             Next
             rooms = " AND (" & rooms & ")"
         End If
-        Dim admin As String = IIf(Administrator_List.SelectedIndex > 0, " AND [Administrator_ID]= " & ComboItemD(Administrator_List, -1), "")
+        Dim admin As String = If(Administrator_List.SelectedIndex > 0, " AND [Administrator_ID]= " & ComboItemD(Administrator_List, -1), "") ' If: IIf would read the "All Administrators" text as an item
         ' The range is written as Get_Variables writes it for the month on screen.
         Dim s As String = first.Month & "/" & first.Day & "/" & first.Year & " 00:00:01 AM"
         Dim f As String = last.Month & "/" & last.Day & "/" & last.Year & " 11:59:59 PM"

@@ -76,18 +76,24 @@ Public Class Venue_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 74: Hillside Centre set up, two bookings made with their contacts; Brief Report - Portrait keeps every column within the page.</summary>
+    ''' <summary>
+    ''' Issue 74: Hillside Centre set up, two bookings of today made with their contacts; Brief Report - Portrait and the
+    ''' calendar's Brief Report Portrait Style 1 show every column within the page.
+    ''' </summary>
     <Fact>
-    Public Sub The_portrait_brief_report_shows_the_contacts_within_the_printable_width()
+    Public Sub The_portrait_brief_reports_show_every_column_within_the_printable_width()
         Using run As New Areas_Run()
+            Dim day As String = Today.ToString("yyyy-MM-dd")
             run.Run(0, "venues", "Hillside Centre|Chapel,Meeting Room|Wedding Rehearsal,Prayer|Ann Office")
-            run.Run(44, "book", "Chapel|Wedding Rehearsal|Ann Office|2027-03-10 10:00|2|book|Smith,John,john@smith.test")
-            run.Run(44, "book", "Chapel,Meeting Room|Prayer|Ann Office|2027-03-17 18:00|2|book|Carter,Ruth,ruth@carter.test")
-            Dim output As String = run.Run(44, "vreport", "Brief Report - Portrait")
-            Assert.DoesNotContain("ERROR", output)
-            Assert.Matches("PAGE 1 All Booking Brief Report\|Venue: Hillside Centre\|.*Contact Person.*\|John Smith\|.*\|Ruth Carter", output)
-            Dim edge = Text.RegularExpressions.Regex.Match(output, "EDGE 1 ([0-9.]+) of ([0-9.]+)")
-            Assert.InRange(CSng(edge.Groups(1).Value), 0!, CSng(edge.Groups(2).Value) - 0.6! / 2.54!) ' before: 11.46 of 8.5, the contacts off the page
+            run.Run(44, "book", "Chapel|Wedding Rehearsal|Ann Office|" & day & " 10:00|2|book|Smith,John,john@smith.test")
+            run.Run(44, "book", "Chapel,Meeting Room|Prayer|Ann Office|" & day & " 13:00|2|book|Carter,Ruth,ruth@carter.test")
+            For Each report In {"Brief Report - Portrait|Contact Person\|.*\|John Smith\|.*\|Ruth Carter\|", "Brief Report Portrait Style 1|Contact Person\|Type\|.*\|John Smith\|Fixed\|.*\|Ruth Carter\|Fixed\|"}
+                Dim output As String = run.Run(44, "vreport", report.Split("|"c)(0))
+                Assert.DoesNotContain("ERROR", output) ' before, Style 1: the "All Administrators" item read as an item
+                Assert.Matches("PAGE 1 .*" & report.Substring(report.IndexOf("|") + 1), output)
+                Dim edge = Text.RegularExpressions.Regex.Match(output, "EDGE 1 ([0-9.]+) of ([0-9.]+)")
+                Assert.InRange(CSng(edge.Groups(1).Value), 0!, CSng(edge.Groups(2).Value) - 0.6! / 2.54!) ' before: 11.46 of 8.5, the contacts off the page
+            Next
         End Using
     End Sub
 

@@ -139,6 +139,8 @@ Module Venue_Steps
             window.BeginInvoke(New MethodInvoker(Sub() Exclude(CType(window, Make_Booking_Exclusion))))
         ElseIf TypeOf window Is Venue_Month_Display Then ' once its Shown has built the current month
             Class_Steps.Later(window, Sub() Month(CType(window, Venue_Month_Display)))
+        ElseIf TypeOf window Is Calendar_Venue_Pre_Flight Then ' issue 74: today's bookings, as it opens
+            Class_Steps.Later(window, Sub() Class_Steps.Press(CType(window, Calendar_Venue_Pre_Flight).btn_Process))
         ElseIf TypeOf window Is All_Venue_Pre_Flight Then
             Class_Steps.Later(window, Sub() Options(CType(window, All_Venue_Pre_Flight)))
         ElseIf TypeOf window Is Make_Booking_Conflict Then
