@@ -172,7 +172,7 @@ Module Registry_Steps
                                  For Each page In viewer.Viewer1.Document.Pages
                                      n += 1
                                      Say("PAGE " & n & " " & page.GetText().Replace(vbLf, "|"))
-                                     Say("EDGE " & n & " " & page.Items.Max(Function(i) i.Left + i.Width) & " of " & page.Width) ' issue 74: the right edge of what it prints
+                                     Say("EDGE " & n & " " & page.Items.Select(Function(i) i.Left + i.Width).DefaultIfEmpty().Max() & " of " & page.Width) ' issue 74: the right edge of what it prints
                                  Next
                                  viewer.Close()
                              End Sub
