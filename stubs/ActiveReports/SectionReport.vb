@@ -4,7 +4,8 @@
 ' with what its controls hold), with Format, BeforePrint and AfterPrint for every section it prints: report header
 ' (above the first page header), group headers before the first record, Detail per record (in columns where
 ' ColumnCount says so), group footers after the last, report footer, and PageStart, page header, page footer,
-' PageEnd around every page, breaking pages where the next section does not fit. A SubReport runs its own report
+' PageEnd around every page (the page header formatted at the page's start, its BeforePrint and printing once the
+' page's Details are done), breaking pages where the next section does not fit. A SubReport runs its own report
 ' each time its section prints. Each printed control's text and place is recorded in Document's pages; no drawing.
 Imports System.ComponentModel
 Imports GrapeCity.ActiveReports.Document
@@ -119,6 +120,7 @@ Namespace GrapeCity.ActiveReports
             _State = ReportState.InProgress
             _PageNumber = 0
             _page = Nothing
+            _pageHeaders.Clear()
             Try
                 RaiseEvent ReportStart(Me, EventArgs.Empty)
                 RaiseEvent DataInitialize(Me, EventArgs.Empty)
@@ -199,6 +201,8 @@ Namespace GrapeCity.ActiveReports
         Private _lastDetailHeight As Single
         Private _inReportHeader As Boolean
         Private _pageHeaderDone As Boolean
+        Private ReadOnly _pageHeaders As New List(Of KeyValuePair(Of PageHeader, Single))
+        Private _pageHeaderAt As Integer
 
         Private Sub StartPage()
             _PageNumber += 1
@@ -212,13 +216,19 @@ Namespace GrapeCity.ActiveReports
             If Not _inReportHeader Then PrintPageHeader()
         End Sub
 
-        ''' <summary>Prints the page header once per page: at the top, or on the first page below the report header.</summary>
+        ''' <summary>Formats the page header once per page and keeps its room: at the top, or on the first page below the
+        ''' report header. Its BeforePrint and its controls' values come at the page's end (EndPage), after its Details.</summary>
         Private Sub PrintPageHeader()
             If _pageHeaderDone Then Return
             _pageHeaderDone = True
             If Not _embedded Then
+                _pageHeaderAt = _page.Items.Count
                 For Each s In Sections.OfType(Of PageHeader)()
-                    PrintSection(s)
+                    s.OnFormat()
+                    If Not s.Visible Then Continue For
+                    _pageHeaders.Add(New KeyValuePair(Of PageHeader, Single)(s, _y))
+                    Dim none As New Dictionary(Of SubReport, Page)
+                    _y += SectionHeight(s, none, MovesDown(s, none))
                 Next
             End If
             _topOfDetails = _y
@@ -227,6 +237,16 @@ Namespace GrapeCity.ActiveReports
         Private Sub EndPage()
             If _page Is Nothing Then Return
             If Not _embedded Then
+                Dim y = _y, items = _page.Items
+                _page.Items = New List(Of PageItem)
+                For Each h In _pageHeaders
+                    _y = h.Value
+                    PrintSection(h.Key, formatted:=True)
+                Next
+                _pageHeaders.Clear()
+                items.InsertRange(_pageHeaderAt, _page.Items)
+                _page.Items = items
+                _y = y
                 Dim footers = Sections.OfType(Of PageFooter)().ToList()
                 _printingPageFooter = True
                 _y = Bottom - footers.Where(Function(s) s.Visible).Sum(Function(s) s.Height)
@@ -265,8 +285,8 @@ Namespace GrapeCity.ActiveReports
         End Sub
 
         ''' <summary>Formats and prints one section at the current place, returning its height (-1 when hidden).</summary>
-        Private Function PrintSection(s As Section, Optional x As Single = 0) As Single
-            s.OnFormat()
+        Private Function PrintSection(s As Section, Optional x As Single = 0, Optional formatted As Boolean = False) As Single
+            If Not formatted Then s.OnFormat()
             If Not s.Visible Then Return -1
             If (s.NewPage = SectionReportModel.NewPage.Before OrElse s.NewPage = SectionReportModel.NewPage.BeforeAfter) AndAlso _y > _topOfDetails Then NewPage()
             Dim subPages As New Dictionary(Of SubReport, Page)

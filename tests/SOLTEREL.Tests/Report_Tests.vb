@@ -67,18 +67,36 @@ Public Class Report_Tests
 
     ''' <summary>
     ''' Issue 66: Quenby (Osric, Maren) and Thorsell (Leif, Ingrid) added in the Editor, each adult with his email, mobile and
-    ''' individual date (Baptism, Confirmation, named in Setup > Family File), the family's street, phone, email and other contact.
+    ''' individual date (Baptism, Confirmation, named in Setup > Family File), the family's street, phone, email and other contact;
+    ''' issue 75: and each adult the individual group of <paramref name="groups"/> (named in Setup > Family File too).
     ''' </summary>
-    Friend Shared Function Manual_Families(Optional setup As Action(Of Areas_Run) = Nothing) As Areas_Run
+    Friend Shared Function Manual_Families(Optional setup As Action(Of Areas_Run) = Nothing, Optional groups As String() = Nothing) As Areas_Run
         Dim run As New Areas_Run()
         setup?.Invoke(run)
-        run.Run(0, "legend setup", "Individual Dates|Baptism", "Individual Dates|Confirmation")
+        groups = If(groups, {})
+        run.Run(0, {"legend setup", "Individual Dates|Baptism", "Individual Dates|Confirmation"}.Concat(groups.Select(Function(g) "Individual Groups|" & g)).ToArray())
+        Dim i As Integer = 0
         For Each family In {"Quenby|Osric|Maren|osric@quenby.test|0411 222 333|17 Wattle Grove|0295551234|home@quenby.test|Baptism|03/15/2004|Neighbour Jo|0299990000",
                             "Thorsell|Leif|Ingrid|leif@thorsell.test|0422 333 444|9 Banksia Lane|0295559876|home@thorsell.test|Confirmation|06/20/2005|Aunt Bea|0299991111"}
-            Assert.DoesNotContain("UNUSABLE", run.Run(1, "manual family", family))
+            Assert.DoesNotContain("UNUSABLE", run.Run(1, "manual family", family & If(i < groups.Length, "|" & groups(i), "")))
+            i += 1
         Next
         Return run
     End Function
+
+    ''' <summary>
+    ''' Issue 75: Osric given Bell Choir and Leif Hiking Club in the Editor; Group Members with All Details heads each page with
+    ''' its own group and shows each member with the family's phone and street.
+    ''' </summary>
+    <Fact>
+    Public Sub Group_Members_with_All_Details_heads_each_page_with_its_group_and_shows_each_members_phone_and_street()
+        Using run = Manual_Families(groups:={"Bell Choir", "Hiking Club"})
+            Dim output As String = run.Run(9, "create", "Group Members with All Details")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("PAGE 1: Bell Choir|Osric Quenby|17 Wattle Grove|0295551234|Home Phone:", output) ' before: headed "Group Active", no street or phone
+            Assert.Contains("PAGE 2: Hiking Club|Leif Thorsell|9 Banksia Lane|0295559876|Home Phone:", output) ' before: headed "Bell Choir"
+        End Using
+    End Sub
 
     ''' <summary>Issue 66: the Manual report shows for both families what is ticked in its settings window and nothing else; of the Individual Dates only the one ticked.</summary>
     <Fact>

@@ -4324,9 +4324,9 @@ CREATE VIEW [qry_group_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Group_ID] AS [Group_ID],
         t0.[Person_ID] AS [Person_ID],
-        t0.[position1] AS [position1],
-        t0.[surname_id] AS [surname_id]
-    FROM [tbl_group] AS t0;
+        t1.[Position1] AS [position1],
+        t1.[Surname_ID] AS [surname_id]
+    FROM ([tbl_group] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
 CREATE VIEW [qry_group_edit_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -19,7 +19,7 @@ Module Legend_Steps
             Sub()
                 Dim boxes As New Dictionary(Of String, TextBox) From {{"Status", setup.Status_in}, {"Ministry", setup.Ministry_in}, {"Medical", setup.Medical_in},
                     {"Relationships", setup.Relationship_In}, {"Occupation", setup.Occupation_in}, {"Individual Dates", setup.Date_in},
-                    {"Flexi Fields", setup.flexi_in}, {"Family Groups", setup.fm_group_in}, {"Family Dates", setup.fm_date_in}}
+                    {"Flexi Fields", setup.flexi_in}, {"Family Groups", setup.fm_group_in}, {"Family Dates", setup.fm_date_in}, {"Individual Groups", setup.Group_in}}
                 For Each line In lines
                     Dim f = line.Split("|"c)
                     Choose(setup.Item_list, setup.Item_list.FindStringExact(f(0)))

@@ -32,9 +32,9 @@ Module Report_Steps
 
     ''' <summary>
     ''' Issue 66, the input line (surname|adult|child|adult's email|adult's mobile|street|phone|family email|individual date|its
-    ''' date|other contact|its phone): the names typed, the adult chosen, his email and mobile typed on Personal Details and his
-    ''' individual date added, the street typed on the Address page, the family's phone and email typed, the other contact added
-    ''' (New) and typed; Save and Close.
+    ''' date|other contact|its phone[|individual group]): the names typed, the adult chosen, his email and mobile typed on Personal
+    ''' Details and his individual date added (issue 75: and his individual group), the street typed on the Address page, the
+    ''' family's phone and email typed, the other contact added (New) and typed; Save and Close.
     ''' </summary>
     Public Sub Manual_Family(line As String)
         Dim f = line.Split("|"c)
@@ -45,6 +45,7 @@ Module Report_Steps
         Type_In(editor.Personal_Email, f(3)) : Type_In(editor.Mobile_Phone, f(4))
         Legend_Steps.Area(editor, "Individual Dates")
         Legend_Steps.Add(editor.Available_in_date_list, editor.Btn_in_date_add, editor.Available_in_date_list.FindStringExact(f(8))) : Legend_Steps.Type_Cell(editor, "In_date_list", f(9))
+        If f.Length > 12 Then Legend_Steps.Area(editor, "Individual Groups") : Legend_Steps.Add(editor.Available_In_Group, editor.btn_In_group_add, editor.Available_In_Group.FindStringExact(f(12)))
         Legend_Steps.Area(editor, "Address")
         Type_In(editor.Residential_street, f(5)) : Type_In(editor.Family_Phone, f(6)) : Type_In(editor.Family_email, f(7))
         Legend_Steps.Area(editor, "Other Contact")
