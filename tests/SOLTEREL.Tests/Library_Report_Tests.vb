@@ -75,7 +75,7 @@ Public Class Library_Report_Tests
             No_Error(output)
             Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status:|Title|Author|Bible Atlas|1|Adams|On Shelf|Hymn Book|2|Baker|On Loan|", output)
             Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status:|Title|Asset Type|Added Date|Bible Atlas|1|Books|On Shelf|Hymn Book|2|Books|On Loan|", output)
-            Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status:|Title|Category|Bible Atlas|1|On Shelf|Hymn Book|2|On Loan|", output)
+            Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status:|Title|Bible Atlas|1|On Shelf|Hymn Book|2|On Loan|", output) ' the page header prints after its Details, whose Format hides Category for an asset with none
             Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Title|Added|Copy|Loan (Days)|Bible Atlas|1|Primary|14|Hymn Book|2|Primary|7|", output)
             Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status|Title|Author|Asset Type|Copy|Loan (Days)|Bible Atlas|1|Adams|On Shelf|Books|Primary|14|Hymn Book|2|Baker|On Loan|Books|Primary|7|", output)
             Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status|Title|Comment|Bible Atlas|1|On Shelf|Hymn Book|2|On Loan|", output)

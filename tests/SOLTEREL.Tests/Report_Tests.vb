@@ -98,6 +98,17 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 75: Group Members with Leader 1 lists the groups that the Editor gave, each with its members.</summary>
+    <Fact>
+    Public Sub Group_Members_with_Leader_1_lists_each_group_with_its_members()
+        Using run = Manual_Families(groups:={"Bell Choir", "Hiking Club"})
+            Dim output As String = run.Run(9, "create", "Group Members with Leader 1")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("PAGE 1: Bell Choir|Osric Quenby|17 Wattle Grove|", output) ' before: "Teams with Personal Information" and no one
+            Assert.Contains("PAGE 2: Hiking Club|Leif Thorsell|9 Banksia Lane|", output)
+        End Using
+    End Sub
+
     ''' <summary>Issue 66: the Manual report shows for both families what is ticked in its settings window and nothing else; of the Individual Dates only the one ticked.</summary>
     <Fact>
     Public Sub The_manual_report_shows_what_is_ticked_in_its_settings_for_each_family()
