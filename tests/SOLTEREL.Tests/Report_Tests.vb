@@ -98,13 +98,14 @@ Public Class Report_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 75: Group Members with Leader 1 lists the groups that the Editor gave, each with its members.</summary>
+    ''' <summary>Issue 75: Group Members with Leader 1 lists the groups that the Editor gave, each with its leader (typed in Setup > Family File's Group Details window) and its members.</summary>
     <Fact>
-    Public Sub Group_Members_with_Leader_1_lists_each_group_with_its_members()
+    Public Sub Group_Members_with_Leader_1_lists_each_group_with_its_leader_and_members()
         Using run = Manual_Families(groups:={"Bell Choir", "Hiking Club"})
+            run.Run(0, "legend setup", "Group Details|Bell Choir|Ann Lee|0400 111 222")
             Dim output As String = run.Run(9, "create", "Group Members with Leader 1")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Contains("PAGE 1: Bell Choir|Osric Quenby|17 Wattle Grove|", output) ' before: "Teams with Personal Information" and no one
+            Assert.Contains("PAGE 1: Bell Choir|Leader: Ann Lee 0400 111 222   Assistant Leader:     Host:  |Osric Quenby|17 Wattle Grove|", output) ' before: "Teams with Personal Information" and no one; then no leader
             Assert.Contains("PAGE 2: Hiking Club|Leif Thorsell|9 Banksia Lane|", output)
         End Using
     End Sub

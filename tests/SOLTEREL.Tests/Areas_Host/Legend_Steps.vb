@@ -2,7 +2,7 @@ Imports SOLTEREL
 
 ''' <summary>Issue 53 (3, 4): entries made in Setup > Family File, given to a family in the Editor, then each legend of the main menu's Groups tab.</summary>
 Module Legend_Steps
-    Private entries As String()
+    Private entries As String(), leader As String()
 
     ''' <summary>Setup > Family File: each input line (section|entry) typed into its section's box, with Enter; then Close.</summary>
     Public Sub Setup(lines As String())
@@ -11,6 +11,15 @@ Module Legend_Steps
     End Sub
 
     Public Function Answer(window As Form) As Boolean
+        Dim details = TryCast(window, Group_Details)
+        If details IsNot Nothing AndAlso leader IsNot Nothing Then ' issue 75: the leader and his phone typed; Close saves them
+            Dim f = leader
+            leader = Nothing
+            details.BeginInvoke(New MethodInvoker(Sub()
+                                                      Type_In(details.Leader, f(2)) : Type_In(details.Phone1, f(3)) : Click_On(details.Btn_Close)
+                                                  End Sub))
+            Return True
+        End If
         Dim setup = TryCast(window, Family_Setup)
         If setup Is Nothing OrElse entries Is Nothing Then Return False
         Dim lines = entries
@@ -22,6 +31,10 @@ Module Legend_Steps
                     {"Flexi Fields", setup.flexi_in}, {"Family Groups", setup.fm_group_in}, {"Family Dates", setup.fm_date_in}, {"Individual Groups", setup.Group_in}}
                 For Each line In lines
                     Dim f = line.Split("|"c)
+                    If f(0) = "Group Details" Then ' issue 75 (Group Details|group|leader|phone): the group chosen, its Group Details button
+                        leader = f : Choose(setup.Item_list, setup.Item_list.FindStringExact("Individual Groups"))
+                        Choose(setup.Groups, setup.Groups.FindStringExact(f(1))) : Click_On(setup.Btn_Group_Details) : Continue For
+                    End If
                     Choose(setup.Item_list, setup.Item_list.FindStringExact(f(0)))
                     Type_In(boxes(f(0)), f(1)) : Venue_Steps.Key(boxes(f(0)), Keys.Enter)
                 Next
