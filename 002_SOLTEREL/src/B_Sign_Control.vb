@@ -62,7 +62,7 @@ Public Class B_Sign_Control
                 Exit For
             End If
         Next
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
 
     Private Sub Sign_In_By_PIN_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles Me.GiveFeedback
