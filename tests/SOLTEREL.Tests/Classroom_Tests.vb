@@ -42,6 +42,7 @@ Public Class Classroom_Tests
             Assert.Equal(Today, CDate(signed(0)(2)).Date)
             Assert.Equal(Today, CDate(signed(0)(4)).Date)
             Assert.Contains("John", CStr(signed(0)(5)))
+            Assert.DoesNotContain("EXCEPTION", run.Run(51, "signin")) ' Close P.I.N. Entry at once closes the PIN window
         End Using
     End Sub
     <Fact>
