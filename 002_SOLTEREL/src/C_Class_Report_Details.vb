@@ -93,7 +93,7 @@ Skip1:
         Dim x1, x2 As Integer
         Dim Person, Student, SUID As Integer
         Dim S, Given, S_Temp As String
-        Dim Class_id, Custody, Protection, Violence As Integer
+        Dim Class_id, Custody, Protection, Violence, Medical As Integer
         Dim Pos, Dept_Pos As Integer
         Dim dept_id, Mode As Integer
 
@@ -113,6 +113,7 @@ Skip1:
             Master_Table.Columns.Add("Protection", GetType(Integer))
             Master_Table.Columns.Add("Violence", GetType(Integer))
             Master_Table.Columns.Add("Surname_id", GetType(Integer))
+            Master_Table.Columns.Add("Medical", GetType(Integer))
 
             Dim STDtbl As New DataTable
             STDtbl.Columns.Add("Position1", GetType(Integer))
@@ -129,6 +130,7 @@ Skip1:
             STDtbl.Columns.Add("Surname_id", GetType(Integer))
             STDtbl.Columns.Add("Department_ID", GetType(Integer))
             STDtbl.Columns.Add("Dept_Position", GetType(Integer))
+            STDtbl.Columns.Add("Medical", GetType(Integer))
             OpenSV2("SELECT * FROM [Qry_Sign_Main_Menu_Load_OnLine_Students_With_Class] Where Class_id=" & pass20 & ";")
             For x2 = 0 To MaxRowSV2 Step 1
                 Person = CInt(ViewSV2("person_id", x2))
@@ -146,13 +148,14 @@ Skip1:
                 Custody = CInt(ViewSV2("Custody_alert", x2))
                 Protection = CInt(ViewSV2("Protection_Order", x2))
                 Violence = CInt(ViewSV2("Family_Violence", x2))
+                Medical = CInt(ViewSV2("Medical", x2))
                 Mode = 1 'on line
 
 100:
                 For x1 = 0 To STDtbl.Rows.Count - 1 Step 1
                     If Student = STDtbl.Rows(x1)("Student_id") Then GoTo Skip1
                 Next
-                STDtbl.Rows.Add(Pos, A, Given, S, Student, Person, Mode, Class_id, Custody, Protection, Violence, SUID, dept_id, Dept_Pos)
+                STDtbl.Rows.Add(Pos, A, Given, S, Student, Person, Mode, Class_id, Custody, Protection, Violence, SUID, dept_id, Dept_Pos, Medical)
 Skip1:
 110:
             Next
@@ -175,6 +178,7 @@ Skip1:
                 Custody = CInt(ViewSV2("Custody_alert", x2))
                 Protection = CInt(ViewSV2("Protection_Order", x2))
                 Violence = CInt(ViewSV2("Family_Violence", x2))
+                Medical = CInt(ViewSV2("Medical", x2))
                 Mode = 2 'off line
 
                 ' The check runs over every row already added, including on-line ones. That is
@@ -183,7 +187,7 @@ Skip1:
                     If Student = STDtbl.Rows(x1)("Student_id") Then GoTo Skip2
                 Next
                 STDtbl.Rows.Add(Pos, A, Given, S, Student, Person, Mode, Class_id, Custody, Protection,
-                                Violence, 0, dept_id, Dept_Pos)
+                                Violence, 0, dept_id, Dept_Pos, Medical)
 Skip2:
 210:
             Next
@@ -192,11 +196,11 @@ Skip2:
             STDtbl.DefaultView.Sort = "Surname ASC,Name ASC"
 
             For Each SortRow As DataRowView In STDtbl.DefaultView
-                ' Twelve items are copied. Department_ID and Dept_Position (items 12 and 13) are
+                ' Thirteen items are copied. Department_ID and Dept_Position (items 12 and 13) are
                 ' used only in the working table.
                 Master_Table.Rows.Add(SortRow.Item(0), SortRow.Item(1), SortRow.Item(2), SortRow.Item(3), SortRow.Item(4),
                                       SortRow.Item(5), SortRow.Item(6), SortRow.Item(7), SortRow.Item(8),
-                                      SortRow.Item(9), SortRow.Item(10), SortRow.Item(11))
+                                      SortRow.Item(9), SortRow.Item(10), SortRow.Item(11), SortRow.Item(14))
             Next
         Catch ex As Exception
             S_Temp = ""

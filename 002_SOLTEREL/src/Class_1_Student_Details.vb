@@ -35,7 +35,7 @@ Public Class Class_1_Student_Details
         Student_Name.Text = ""
         If Pos = -1 Then Exit Sub
         Student_Name.Text = Master_Table.Rows(Pos).Item("Surname") & " " & Master_Table.Rows(Pos).Item("Name")
-        Show_Item(lb1, "Alerts:", Alerts, Student_Details_Report_Alerts_Details(Pos, 1))
+        Show_Item(lb1, "Alerts:", Alerts, Student_Details_Report_Alerts_Details(Pos, 0))
         If pass12 = -1 Then Show_Item(lb2, "Address:", Address, Student_Details_Report_Address_Details(Pos, 0))
         If pass16 = -1 Then Show_Item(lb3, "Class:", Class_L, Student_Details_Report_Class_Details(Pos, 0))
         If pass10 = -1 Or pass11 = -1 Then Show_Item(lb4, "Notes:", Notes, Class_Notes_Test(Student_Details_Report_Notes_Details(Pos, 0)))

@@ -65,7 +65,7 @@ Module Report_Finding_Datavb
     End Sub
     Public Sub Report_Find_Students_For_pickup_Class(ByVal mode As Integer, ByVal pickup As ListBox)
 
-        ' This uses the same twelve-column Master_Table layout as Load_Students_For_Class_Report.
+        ' This uses Load_Students_For_Class_Report's Master_Table layout without its Medical column.
         ' There is no Try here, so any exception reaches the caller.
         Master_Table.Columns.Clear()
         Master_Table.Reset()

@@ -216,6 +216,18 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 77 (3): Class Details shows Mary's Medical Alert under Juniors and Tom's Custody Alert under Seniors.</summary>
+    <Fact>
+    Public Sub Class_details_show_each_students_alerts_the_medical_alert_included()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "creport", "Class/Class Details")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("|Smith Mary|Alerts:|(Medical Alert)|", output)
+            Assert.Contains("|Brown Tom|Alerts:|(Custody Alert)|", output)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' As a new user makes them: the Smiths (John, Mary) and Browns (Ann, Tom) by Add a Family, the Sunday School with Juniors
     ''' and Seniors, Mary (medical alert) in Juniors picked up by John, Tom (custody alert) in Seniors by Ann, John's PIN 5678.
