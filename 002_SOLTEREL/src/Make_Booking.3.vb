@@ -291,6 +291,7 @@ Partial Public Class Make_Booking
 
             Btn_Book.Text = "&Book"
             Me.Text = "Make New Booking"
+            New_booking_mode = -1 ' so Book reports the next save as a new booking
             ' The change counters are cleared so the reset itself is not treated as an edit.
             change = 0
 

@@ -118,6 +118,20 @@ Public Class Venue_Tests
         End Using
     End Sub
 
+    ''' <summary>Make New Booking: after a booking is made, New starts another one, whose Book makes a new booking too.</summary>
+    <Fact>
+    Public Sub New_after_a_booking_starts_a_new_booking_that_Book_reports_as_made()
+        Using run As New Areas_Run()
+            run.Run(0, "venues", "Main Hall|Hall A,Hall B|Choir|Ann Office")
+            Dim output As String = run.Run(44, "book", "Hall A|Choir|Ann Office|2027-03-10 10:00|2|book", "new", "Hall B|Choir|Ann Office|2027-03-10 10:00|2|book")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("NEW Make New Booking", output)
+            Assert.Equal(2, Text.RegularExpressions.Regex.Matches(output, "MESSAGE Success! New Booking Completed").Count)
+            Assert.DoesNotContain("Booking Updated", output) ' before: the second Book said "Success! Booking Updated."
+            Assert.Equal(2, run.Query("SELECT * FROM [tbl_venue_booking]").Count)
+        End Using
+    End Sub
+
     ''' <summary>Main Hall with rooms Hall A and Hall B, booked for a Wedding on 10 March 2027 and a Choir on 17 March.</summary>
     Friend Shared Sub Two_Bookings(run As Areas_Run)
         run.Execute("INSERT INTO [tbl_venue_project_setup] ([Venue_project_id], [Venue_project_Name]) VALUES (1, 'Main Hall')")

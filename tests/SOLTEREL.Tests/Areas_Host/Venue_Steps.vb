@@ -52,10 +52,15 @@ Module Venue_Steps
     ''' <summary>
     ''' Make Booking: each input line (rooms split by commas|event|administrator|yyyy-MM-dd HH:mm|hours|check or book, then
     ''' the contact's surname,given,email, or for a pattern 1 booking: its weeks of the month (digits)|last date|an exclusion
-    ''' period from~to or nothing) entered, then Check Conflict or Book pressed; then Close.
+    ''' period from~to or nothing) entered, then Check Conflict or Book pressed; a line "new" presses New; then Close.
     ''' </summary>
     Public Sub Booking(form As Make_Booking)
         For Each line In Input
+            If line = "new" Then
+                form.Btn_New.PerformClick()
+                Say("NEW " & form.Text)
+                Continue For
+            End If
             Dim b = line.Split("|"c)
             For i As Integer = 0 To form.Room_list.Items.Count - 1
                 form.Room_list.SetItemChecked(i, b(0).Split(","c).Contains(form.Room_list.Items(i).ToString()))
