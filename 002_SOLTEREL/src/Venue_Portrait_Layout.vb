@@ -7,7 +7,7 @@ Imports GrapeCity.ActiveReports.SectionReportModel
 ''' width and any other control past it moved in. That width is Setup_Report's A4 page less its 0.6 cm margins.
 ''' </summary>
 Module Venue_Portrait_Layout
-    Public Const Portrait_Print_Width As Single = 8.27! - 2 * 0.6! / 2.54!
+    Public Const Portrait_Print_Width As Single = (21.0! - 2 * 0.6!) / 2.54! ' A4 is 21 cm wide
 
     Public Sub Portrait_Columns(report As SectionReport, headings As String(), boxes As String(), lefts As Single(), widths As Single())
         report.PrintWidth = Portrait_Print_Width

@@ -18,7 +18,27 @@ Namespace GrapeCity.ActiveReports
     Public Class PageSettings
         Public Property PaperWidth As Single = 8.5
         Public Property PaperHeight As Single = 11
-        Public Property PaperKind As System.Drawing.Printing.PaperKind = System.Drawing.Printing.PaperKind.Letter
+        Private _paperKind As System.Drawing.Printing.PaperKind = System.Drawing.Printing.PaperKind.Letter
+        ''' <summary>The paper; a standard kind the reports choose sets PaperWidth and PaperHeight (upright, in inches, from its size in mm).</summary>
+        Public Property PaperKind As System.Drawing.Printing.PaperKind
+            Get
+                Return _paperKind
+            End Get
+            Set(value As System.Drawing.Printing.PaperKind)
+                _paperKind = value
+                Dim size As SizeF
+                Select Case value
+                    Case System.Drawing.Printing.PaperKind.A3 : size = New SizeF(297, 420)
+                    Case System.Drawing.Printing.PaperKind.A4 : size = New SizeF(210, 297)
+                    Case System.Drawing.Printing.PaperKind.A5 : size = New SizeF(148, 210)
+                    Case System.Drawing.Printing.PaperKind.Letter : size = New SizeF(215.9, 279.4)
+                    Case System.Drawing.Printing.PaperKind.Legal : size = New SizeF(215.9, 355.6)
+                    Case System.Drawing.Printing.PaperKind.DLEnvelope : size = New SizeF(110, 220)
+                    Case Else : Return
+                End Select
+                PaperWidth = size.Width / 25.4! : PaperHeight = size.Height / 25.4!
+            End Set
+        End Property
         Public Property PaperSize As System.Drawing.Printing.PaperSize
         Public Property Orientation As PageOrientation
         Public Property MirrorMargins As Boolean

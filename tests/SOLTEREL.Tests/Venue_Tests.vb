@@ -78,21 +78,21 @@ Public Class Venue_Tests
 
     ''' <summary>
     ''' Issue 74: Hillside Centre set up, two bookings of today made with their contacts; Brief Report - Portrait and the
-    ''' calendar's Brief Report Portrait Style 1 show every column within the page.
+    ''' calendar's Brief Report Portrait Style 1 show every column within the page; Brief Report - Landscape within its A4 page.
     ''' </summary>
     <Fact>
-    Public Sub The_portrait_brief_reports_show_every_column_within_the_printable_width()
+    Public Sub The_brief_reports_show_every_column_within_the_printable_width()
         Using run As New Areas_Run()
             Dim day As String = Today.ToString("yyyy-MM-dd")
             run.Run(0, "venues", "Hillside Centre|Chapel,Meeting Room|Wedding Rehearsal,Prayer|Ann Office")
             run.Run(44, "book", "Chapel|Wedding Rehearsal|Ann Office|" & day & " 10:00|2|book|Smith,John,john@smith.test")
             run.Run(44, "book", "Chapel,Meeting Room|Prayer|Ann Office|" & day & " 13:00|2|book|Carter,Ruth,ruth@carter.test")
-            For Each report In {"Brief Report - Portrait|Contact Person\|.*\|John Smith\|.*\|Ruth Carter\|", "Brief Report Portrait Style 1|Contact Person\|Type\|.*\|John Smith\|Fixed\|.*\|Ruth Carter\|Fixed\|"}
+            For Each report In {"Brief Report - Portrait|Contact Person\|.*\|John Smith\|.*\|Ruth Carter\|", "Brief Report Portrait Style 1|Contact Person\|Type\|.*\|John Smith\|Fixed\|.*\|Ruth Carter\|Fixed\|", "Brief Report - Landscape|John Smith\|.*\|Ruth Carter\|"}
                 Dim output As String = run.Run(44, "vreport", report.Split("|"c)(0))
                 Assert.DoesNotContain("ERROR", output) ' before, Style 1: the "All Administrators" item read as an item
                 Assert.Matches("PAGE 1 .*" & report.Substring(report.IndexOf("|") + 1), output)
                 Dim edge = Text.RegularExpressions.Regex.Match(output, "EDGE 1 ([0-9.]+) of ([0-9.]+)")
-                Assert.InRange(CSng(edge.Groups(1).Value), 0!, CSng(edge.Groups(2).Value) - 0.6! / 2.54!) ' before: 11.46 of 8.5, the contacts off the page
+                Assert.InRange(CSng(edge.Groups(1).Value), 0!, CSng(edge.Groups(2).Value) - 0.6! / 2.54! + 0.001!) ' before: 11.46 of 8.5, the contacts off the page; the landscape one 11.46 of 11 (Letter, not A4)
             Next
         End Using
     End Sub
