@@ -14,7 +14,7 @@ Public Class Families_Tests
         Assert.Contains("MESSAGE Before continuing you need to enter a 'Surname'", output) ' the empty surname the code checks for
         Assert.Contains("SAVED Green|12 Hill St|555 1234|green@church.test|Peter,Jane|Tim", output)
         Assert.Contains("REOPENED Green|12 Hill St|555 1234|green@church.test|Peter,Jane|Tim|Moved from Perth", output)
-        Assert.Contains("Green Peter & Jane", Line(output, "ADDRESS"))
+        Assert.Equal("ADDRESS Brown Ann|Green Peter & Jane|Smith John & Mary", Line(output, "ADDRESS")) ' the family once, by its adults: its child Tim was listed as a family of his own
         Assert.DoesNotContain("ERROR", output)
         Directory.Delete(root, True)
     End Sub
@@ -123,7 +123,7 @@ Public Class Families_Tests
             Dim output As String = run.Run(1, "family", "Green|Peter|Tim|27 Wattle Street|Parramatta|2150")
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("DETAILS Peter|Tim|27 Wattle Street|Parramatta 2150|", output) ' issue 48: " 2150", with no suburb
-            Assert.Equal("MAP Green Peter && Tim|27 Wattle Street|Parramatta 2150|NSW|Australia", Line(output, "MAP")) ' the family as listed ("&&" shows "&"); issue 52: "Parramatta", left by Add Suburb
+            Assert.Equal("MAP Green Peter|27 Wattle Street|Parramatta 2150|NSW|Australia", Line(output, "MAP")) ' the family as listed, by its adult (its child Tim was joined as "Green Peter & Tim"); issue 52: "Parramatta", left by Add Suburb
             Assert.DoesNotContain("MESSAGE A suburb needs to be entered", output)
         End Using
     End Sub

@@ -5103,6 +5103,7 @@ CREATE VIEW [qry_occupation_report] AS
         t2.[Bussiness_hidden] AS [Bussiness_hidden]
     FROM (([tbl_occupation] AS t0 LEFT JOIN [tbl_occupation_setup] AS t1 ON t0.[Occupation_id] = t1.[occupation_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);
 
+-- The address book's two views list a family's adults (Position1 1 and 2), whom its callers join as "Surname A & B".
 CREATE VIEW [qry_pastoral_address_book] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Archive] AS [Archive],
@@ -5115,7 +5116,8 @@ CREATE VIEW [qry_pastoral_address_book] AS
         t1.[Prospect] AS [Prospect],
         t2.[Surname] AS [Surname],
         t0.[surname_id] AS [surname_id]
-    FROM (([tbl_address] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[surname_id] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[surname_id] = t2.[Surname_ID]) ORDER BY t2.[Surname], t0.[surname_id], t1.[Position1];
+    FROM (([tbl_address] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[surname_id] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[surname_id] = t2.[Surname_ID])
+    WHERE t1.[Position1] = 1 OR t1.[Position1] = 2 ORDER BY t2.[Surname], t0.[surname_id], t1.[Position1];
 
 CREATE VIEW [qry_pastoral_address_book_include_decease] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5128,7 +5130,8 @@ CREATE VIEW [qry_pastoral_address_book_include_decease] AS
         t1.[Prospect] AS [Prospect],
         t2.[Surname] AS [Surname],
         t0.[surname_id] AS [surname_id]
-    FROM (([tbl_address] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[surname_id] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[surname_id] = t2.[Surname_ID]) ORDER BY t2.[Surname], t0.[surname_id], t1.[Position1];
+    FROM (([tbl_address] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[surname_id] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[surname_id] = t2.[Surname_ID])
+    WHERE t1.[Position1] = 1 OR t1.[Position1] = 2 ORDER BY t2.[Surname], t0.[surname_id], t1.[Position1];
 
 CREATE VIEW [qry_pin_look_up_pin] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
