@@ -1,6 +1,6 @@
 ' Stand-in for GrapeCity.ActiveReports.SectionReport, the section-report engine (which can't be had). Run() goes
 ' through the report's event cycle: ReportStart, DataInitialize, then FetchData per record until its EOF (EOF starts
-' True on each call; when the first call leaves it True, or there is no FetchData handler, the Detail prints once
+' True on each call; when the first call leaves it unset, or there is no FetchData handler, the Detail prints once
 ' with what its controls hold), with Format, BeforePrint and AfterPrint for every section it prints: report header
 ' (above the first page header), group headers before the first record, Detail per record (in columns where
 ' ColumnCount says so), group footers after the last, report footer, and PageStart, page header, page footer,
@@ -55,6 +55,17 @@ Namespace GrapeCity.ActiveReports
             Inherits EventArgs
             ''' <summary>True ends the run: no record is printed for this call.</summary>
             Public Property EOF As Boolean
+                Get
+                    Return _eof
+                End Get
+                Set(value As Boolean)
+                    _eof = value
+                    Given = True
+                End Set
+            End Property
+            Private _eof As Boolean = True
+            ''' <summary>Whether a handler set EOF (one that never does, as an empty one, leaves the Detail to print once).</summary>
+            Friend Given As Boolean
         End Class
 
         Public Delegate Sub FetchEventHandler(sender As Object, eArgs As FetchEventArgs)
@@ -134,9 +145,9 @@ Namespace GrapeCity.ActiveReports
                 Dim details = Sections.OfType(Of Detail)().FirstOrDefault()
                 Dim records = 0
                 Do Until _cancelled
-                    Dim e As New FetchEventArgs With {.EOF = True}
+                    Dim e As New FetchEventArgs()
                     RaiseEvent FetchData(Me, e)
-                    If e.EOF AndAlso records > 0 Then Exit Do
+                    If e.EOF AndAlso (records > 0 OrElse e.Given) Then Exit Do
                     If records = 0 Then
                         For Each s In Sections.OfType(Of GroupHeader)()
                             PrintSection(s)

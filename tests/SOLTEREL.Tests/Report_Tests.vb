@@ -171,6 +171,27 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>Church Directory 9 on families made by Add a Family, whose people have no details: its personal details sub report prints nothing, not its designer's "Name".</summary>
+    <Fact>
+    Public Sub Church_Directory_9_prints_nothing_for_people_without_details()
+        Using run As New Areas_Run()
+            Dim output As String = run.Run(0, "families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
+            output &= run.Run(9, "create", "Church Directory 9")
+            Assert.Contains("PAGE 1: Brown|Ann|Tom|Smith|John|Mary|Page: 1" & vbLf, output) ' before: Name after each family
+        End Using
+    End Sub
+
+    ''' <summary>Portrait Directory 12 (listed with the exchange reports, Exchange_Church.dat) shows each family's names in its portrait details, not the designer's placeholders.</summary>
+    <Fact>
+    Public Sub Portrait_Directory_12_shows_each_familys_names()
+        Using run As New Areas_Run()
+            IO.File.WriteAllText(run.Data & "Local_settings/Exchange_Church.dat", "")
+            Dim output As String = run.Run(0, "families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
+            output &= run.Run(9, "create", "Portrait Directory 12")
+            Assert.Contains("PAGE 1: Brown|Ann|Tom|Smith|John|Mary|Page: 1" & vbLf, output) ' before: Surname|Adult Name|Children Name after each family's names
+        End Using
+    End Sub
+
     ''' <summary>Issue 71: in Manual Report Settings, after Clear, ticking an individual date enables Date Filter again.</summary>
     <Fact>
     Public Sub The_manual_reports_date_filter_follows_a_date_ticked_after_Clear()
