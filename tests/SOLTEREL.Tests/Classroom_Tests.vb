@@ -228,6 +228,19 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
+    ''' <summary>Class Portraits 1 for all classes shows Mary under Juniors and John, her teacher made by Create a Teacher (before, neither).</summary>
+    <Fact>
+    Public Sub Class_portraits_show_the_classes_students_and_teachers()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "teachers", "Smith John")
+            output &= run.Run(51, "creport", "Class/Portraits/Class Portraits 1 (5 per row)")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Contains("PAGE 1 Class Portrait Report|Juniors|Teachers|Smith|John|Students|Smith|Mary|Seniors|", output)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' As a new user makes them: the Smiths (John, Mary) and Browns (Ann, Tom) by Add a Family, the Sunday School with Juniors
     ''' and Seniors, Mary (medical alert) in Juniors picked up by John, Tom (custody alert) in Seniors by Ann, John's PIN 5678.

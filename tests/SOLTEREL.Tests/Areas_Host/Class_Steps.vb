@@ -340,10 +340,11 @@ Module Class_Steps
         Next
     End Sub
 
-    ''' <summary>The classes a report or load covers: the step's department chosen, Load first with no class chosen (the code refuses), then with the report step's class ticked, or all classes.</summary>
+    ''' <summary>The classes a report or load covers: the step's department chosen, Load first with no class chosen (the code refuses), then with the report step's class ticked, or all classes; a class report's students and teachers included.</summary>
     Private Sub Classes(form As Pre_Flight_Class2_Common)
         If department IsNot Nothing Then Choose(form.Department, form.Department.FindStringExact(department))
         form.All_Class.Checked = False
+        If TypeOf form Is Pre_Flight_Class_Common Then Click_On(CType(form, Pre_Flight_Class_Common).Include_Students) : Click_On(CType(form, Pre_Flight_Class_Common).Include_Teachers)
         Press(form.Btn_Load)
         If report_class IsNot Nothing Then Tick(form.Class_Active, Function(item) item = report_class) Else form.All_Class.Checked = True
         Press(form.Btn_Load)
