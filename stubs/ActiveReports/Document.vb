@@ -219,7 +219,10 @@ Namespace GrapeCity.ActiveReports.Document
                                                     End Sub
             AddHandler Printer.PrintPage, handler
             Try
-                If Pages.Count > 0 Then Printer.Print()
+                If Pages.Count > 0 Then
+                    Printer.DefaultPageSettings.Landscape = Pages(0).WidthInches > Pages(0).HeightInches
+                    Printer.Print()
+                End If
             Finally
                 RemoveHandler Printer.PrintPage, handler
             End Try

@@ -214,7 +214,7 @@ Namespace GrapeCity.ActiveReports
                         If s.Visible Then footer += s.Height
                     Next
                 End If
-                Return PageSettings.PaperHeight - PageSettings.Margins.Bottom - footer
+                Return If(_embedded, Single.MaxValue / 4, PaperSize.Height) - PageSettings.Margins.Bottom - footer ' the page as it lies, landscape too
             End Get
         End Property
 

@@ -97,6 +97,21 @@ Public Class Venue_Tests
         End Using
     End Sub
 
+    ''' <summary>Forty bookings: Brief Report - Landscape lists every one across its pages, each page with its footer.</summary>
+    <Fact>
+    Public Sub A_landscape_report_lists_every_booking_on_its_pages_with_their_footers()
+        Using run As New Areas_Run()
+            run.Run(0, "venues", "Hillside Centre|Chapel|Prayer|Ann Office")
+            run.Run(44, {"book"}.Concat(Enumerable.Range(1, 40).SelectMany(Function(d) {"Chapel|Prayer|Ann Office|" & Today.AddDays(d).ToString("yyyy-MM-dd") & " 10:00|1|book", "new"})).ToArray())
+            Dim booked As Integer = run.Query("SELECT * FROM [tbl_venue_booking_details]").Count
+            Dim output As String = run.Run(44, "vreport", "Brief Report - Landscape")
+            Dim pages = output.Split(CChar(vbLf)).Where(Function(l) l.StartsWith("PAGE ")).ToList()
+            Assert.True(pages.Count > 1)
+            Assert.Equal(booked, pages.Sum(Function(p) Text.RegularExpressions.Regex.Matches(p, "\|Prayer\|").Count))
+            Assert.All(pages, Sub(p) Assert.Matches("Page: \d+$", p))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub The_full_booking_report_prints_each_booking_once()
         Using run As New Areas_Run({"Smith", "John"})
