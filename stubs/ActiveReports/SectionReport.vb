@@ -197,7 +197,6 @@ Namespace GrapeCity.ActiveReports
         ''' <summary>Runs the report inside a parent's SubReport control and returns what it printed and its height.</summary>
         Friend Function RunEmbedded(width As Single) As Page
             _embedded = True
-            PageSettings.PaperHeight = Single.MaxValue / 4
             PageSettings.Margins.Top = 0 : PageSettings.Margins.Bottom = 0 : PageSettings.Margins.Left = 0 : PageSettings.Margins.Right = 0
             RunCycle()
             Dim p = If(Document.Pages.Count > 0, Document.Pages(0), New Page())

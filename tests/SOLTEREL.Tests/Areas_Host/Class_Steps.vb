@@ -457,7 +457,7 @@ Module Class_Steps
             Later(window, Sub() Pickup_Records(window, CType(window, Manage_Pin_Records).Pickups, CType(window, Manage_Pin_Records).Btn_Close))
         ElseIf TypeOf window Is Manage_PickupID_Records Then
             Later(window, Sub() Pickup_Records(window, CType(window, Manage_PickupID_Records).Pickups, CType(window, Manage_PickupID_Records).Btn_Close))
-        ElseIf TypeOf window Is Pre_Flight_Pickups_1_Run OrElse TypeOf window Is Pre_Flight_Students_1_Run OrElse TypeOf window Is Pre_Flight_Teachers_1_Run OrElse TypeOf window Is Pre_Flight_Teachers_1_Run OrElse TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sign_In_Out_Load_Now OrElse TypeOf window Is Main_Menu_Load_Now OrElse TypeOf window Is Pickup_Plus_Bulk_Email_Create Then
+        ElseIf TypeOf window Is Pre_Flight_Pickups_1_Run OrElse TypeOf window Is Pre_Flight_Students_1_Run OrElse TypeOf window Is Pre_Flight_Teachers_1_Run OrElse TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sign_In_Out_Load_Now OrElse TypeOf window Is Main_Menu_Load_Now OrElse TypeOf window Is Pickup_Plus_Bulk_Email_Create Then
             ' it closes itself once the list is built
         Else
             Return False
