@@ -237,7 +237,7 @@ Public Class Groups_Tests
             Assert.Contains("SAVED flexi 1:1" & vbLf, output)
             For Each legend In {"Status Member: Corbett Clara (Total = 1)", "Active Ministry Music: Corbett Clara (Total = 1)", "Medical Asthma: Corbett Clara (Total = 1)",
                                 "Relationship Sister: Corbett Clara (Total = 1)", "Occupation Teacher: Corbett Clara (Total = 1)", "Individual Dates Baptism: Corbett Clara (Total = 1)",
-                                "Flexi Fields Shirt Size: Corbett Clara (Total = 1)", "Family Group Northside: Corbett Clara & Colin (Total = 1)", "Family Dates Anniversary: Corbett Clara & Colin (Total = 1)"}
+                                "Flexi Fields Shirt Size: Corbett Clara (Total = 1)", "Family Group Northside: Corbett Clara (Total = 1)", "Family Dates Anniversary: Corbett Clara (Total = 1)"} ' the family by its adult (issue 86: its child Colin was named as partner)
                 Assert.Contains("LEGEND " & legend, output)
             Next
         End Using

@@ -246,6 +246,17 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 86: a family of two adults and a child, made in Add a Family, is listed once by its adults in the custom report's preview, and run once.</summary>
+    <Fact>
+    Public Sub Custom_report_preview_lists_a_family_with_a_child_once()
+        Using run = Families()
+            run.Run(1, "family members", "Ashford|Peter|Mary|Sam")
+            Dim output As String = run.Run(22, "custom report", "Names", "Adult Names Combined")
+            Assert.Contains("PREVIEW LIST Ashford Peter & Mary" & vbLf, output) ' before: "|Ashford Sam", the child listed as a family of its own
+            Assert.Contains("PAGE 1 Ashford|Peter|Peter & Mary" & vbLf, output) ' before: "Peter & Mary & Peter & Mary", the family run twice
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Issue 56: a custom report with a finance field is listed in Financial Records' Custom Receipts and its Full Display;
     ''' run there as a receipt, the preview saved in its viewer is shown in the report tree and opened in full from it.

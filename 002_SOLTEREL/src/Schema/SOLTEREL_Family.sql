@@ -4343,6 +4343,8 @@ CREATE VIEW [qry_group_edit_load] AS
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
     ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
+-- The family lists' views (qry_group_edit_load2, _family, _family2, _all_family, qry_legend_family, _family2, _family_date)
+-- list a family's adults (Position1 1 and 2), whom Sort_Family_Names joins as "Surname A & B".
 CREATE VIEW [qry_group_edit_load2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Condition] AS [condition],
@@ -4358,7 +4360,7 @@ CREATE VIEW [qry_group_edit_load2] AS
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
-    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
+    WHERE t0.[Position1] = 1 OR t0.[Position1] = 2 ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_group_edit_load_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4390,7 +4392,7 @@ CREATE VIEW [qry_group_edit_load_family] AS
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
-    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
+    WHERE t0.[Position1] = 1 OR t0.[Position1] = 2 ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_group_edit_load_family2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4407,7 +4409,7 @@ CREATE VIEW [qry_group_edit_load_family2] AS
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
-    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
+    WHERE t0.[Position1] = 1 OR t0.[Position1] = 2 ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_group_edit_load_all_family] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4424,7 +4426,7 @@ CREATE VIEW [qry_group_edit_load_all_family] AS
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
     FROM ([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID])
-    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
+    WHERE t0.[Position1] = 1 OR t0.[Position1] = 2 ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_group_edit_load_family_group] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4537,7 +4539,7 @@ CREATE VIEW [qry_legend_family] AS
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
     FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) INNER JOIN [tbl_family_group] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID])
-    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
+    WHERE t0.[Position1] = 1 OR t0.[Position1] = 2 ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_legend_family2] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4555,7 +4557,7 @@ CREATE VIEW [qry_legend_family2] AS
         t1.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
     FROM (([tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) INNER JOIN [tbl_family_group] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID])
-    ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
+    WHERE t0.[Position1] = 1 OR t0.[Position1] = 2 ORDER BY t1.[Surname], t0.[Surname_ID], t0.[Position1];
 
 CREATE VIEW [qry_legend_family_date] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4571,7 +4573,7 @@ CREATE VIEW [qry_legend_family_date] AS
         t2.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
     FROM (([tbl_family_date] AS t0 INNER JOIN [tbl_people] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID])
-    ORDER BY t2.[Surname], t0.[Surname_ID], t1.[Position1];
+    WHERE t1.[Position1] = 1 OR t1.[Position1] = 2 ORDER BY t2.[Surname], t0.[Surname_ID], t1.[Position1];
 
 CREATE VIEW [qry_legend_flexi] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

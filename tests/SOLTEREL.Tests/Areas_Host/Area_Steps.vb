@@ -116,6 +116,7 @@ Module Area_Steps
             Case "directory open" : Custom_Open_Steps.Open()
             Case "family" : Family_Steps.Add(job(2))
             Case "family contacts" : Family_Steps.Contacts(job.Skip(2).ToArray())
+            Case "family members" : Family_Steps.Members(job(2))
             Case "email list" : Email_Steps.Manager_List(job(2))
             Case "quick sms" : Messages_Steps.Quick(job(2), job(3))
             Case "visited" : Family_Steps.Visited(job(2))

@@ -2,7 +2,7 @@ Imports SOLTEREL
 
 ''' <summary>
 ''' Issue 22: the Custom Report Designer (entry 22) and Custom Directory Designer (entry 17). The report's startup dialog
-''' is closed (a new report) and its objects dialog answered with two data fields and the page header (and the finance
+''' is closed (a new report) and its objects dialog answered with two data fields and the page header (and the grouped or finance
 ''' field that job line 4 names); the directory's
 ''' startup creates one with the surname and adults' names. Each is saved under job line 3 and previewed on the first
 ''' families (once with no amount entered); Registry_Steps prints the viewer's pages.
@@ -85,7 +85,10 @@ Module Custom_Steps
                                                          objects.Data_Objects.SetItemChecked(objects.Data_Objects.FindStringExact(item), True)
                                                      Next
                                                      objects.Page_objects.SetItemChecked(objects.Page_objects.FindStringExact("Page Header"), True)
-                                                     If job.Length > 3 Then objects.Finance_objects.SetItemChecked(objects.Finance_objects.FindStringExact(job(3)), True) ' a finance field
+                                                     If job.Length > 3 Then
+                                                         Dim list = If(objects.Grouped_objects.FindStringExact(job(3)) > -1, objects.Grouped_objects, objects.Finance_objects) ' a grouped or a finance field
+                                                         list.SetItemChecked(list.FindStringExact(job(3)), True)
+                                                     End If
                                                      objects.Btn_Close.PerformClick()
                                                  End Sub))
             Return True
@@ -103,6 +106,7 @@ Module Custom_Steps
         End If
         If TypeOf window Is custom_Preview Then
             Dim preview = CType(window, custom_Preview)
+            Say("PREVIEW LIST " & String.Join("|", preview.Available_Members.Items.Cast(Of Object)))
             window.BeginInvoke(New MethodInvoker(Sub()
                                                      preview.preview_amount_in.Text = ""
                                                      preview.btn_preview_run.PerformClick() ' no amount yet: the code asks for one

@@ -45,6 +45,16 @@ Module Family_Steps
         Next
     End Sub
 
+    ''' <summary>Issue 86: the input line (surname|adult|adult|child...) a family added by Add a Family, its second name as an adult (Yes), Save and Close.</summary>
+    Public Sub Members(line As String)
+        Reply = "Yes"
+        Dim f = line.Split("|"c)
+        Dim editor = Names_Typed(f(0), f.Skip(1).ToArray())
+        Reply = "No"
+        editor.Tool_Save.PerformClick() : Pump(5) ' as in Add: the line under the toolbar touches its buttons
+        editor.Tool_Close.PerformClick() : Pump(10)
+    End Sub
+
     ''' <summary>Add a Family's Editor once its pre fill has closed, with the surname and the names typed on the Family Members page it opens on.</summary>
     Public Function Names_Typed(surname As String, ParamArray names As String()) As Editor
         Dim editor = Opened(Of Editor)()
