@@ -211,6 +211,7 @@ Partial Public Class A_Main_Email_control
         ' forms are disposed and the main menu returns.
         save_Email_settings()
         Format_Enable_Family_Position = 0
+        Exchange_Prayer_Active = 0
         unload_attachment_files()
         email_Tracking_Control.Dispose()
         Email_CC_Control.Dispose()

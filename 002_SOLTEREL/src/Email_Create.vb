@@ -54,7 +54,8 @@ Public Class Email_Create
     ''' Email_Roster_create attaches a roster): with pass14 = -1 the letter PassH merged for the recipient's family, as the
     ''' Custom Letter Writer's Preview merges it in the Report Viewer; with pass13 = -1 the personal details report
     ''' (Manual_Report, with the options set in Pre_Flight_Manual_Report) for the recipient: the person a row with a given
-    ''' name is for, else the family.
+    ''' name is for, else the family; with the email window's Exchange Prayer ticked, that month's prayer calendar
+    ''' (Prayer_Report) addressed to the recipient as the email is.
     ''' </summary>
     Protected Overrides Sub Create_Email_attachments(mailer As MailBee.SmtpMail.Smtp, x As Integer)
         Format_Family_Mode = -1
@@ -68,6 +69,10 @@ Public Class Email_Create
         If pass13 = -1 Then
             Attach_Report(mailer, New Manual_Report, If(Len(Datagridview_Global.Item(2, x).Value) > 0, "person_id=" & Datagridview_Global.Item(5, x).Value, "surname_id=" & Datagridview_Global.Item(4, x).Value), "Personal_Details.pdf")
         End If
+        If Exchange_Prayer_Active = -1 Then
+            Exchange_Prayer_People = Trim(Datagridview_Global.Item(2, x).Value & " " & Datagridview_Global.Item(1, x).Value)
+            Attach_Report(mailer, New Prayer_Report, "surname_id=" & Datagridview_Global.Item(4, x).Value, "Prayer_Calendar.pdf")
+        End If
     End Sub
 
     ''' <summary>Runs the report for the living people that rows selects (Run_Custom_Preview's way) and attaches its PDF as file_name.</summary>
@@ -79,6 +84,7 @@ Public Class Email_Create
         Next
         alpha_position_memory = ""
         ReDim Table_Switch(50)
+        Table_Switch(20) = TypeOf report Is Prayer_Report ' the calendar names its families from the family table (A)
         Report_Pre_Setup()
         report.Run()
         Dim path1 As String = local_setting_path & file_name

@@ -13,7 +13,7 @@ Public Class Exchange_Prayer_Setup
         ' empty.
         ReDim Exchange_Extra_Prayer(32)
 
-        For Each Me_Line As String In Text_In.Text.Split(New String() {vbCrLf}, StringSplitOptions.None)
+        For Each Me_Line As String In Text_In.Lines
             If Len(Me_Line) > 0 Then
                 ' Only the first slash splits a line. A slash in the last position is never
                 ' examined, so that line is ignored.

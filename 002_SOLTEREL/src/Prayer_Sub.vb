@@ -12,8 +12,9 @@ Public Class Prayer_Sub
         Dim Names As String = ""
         Dim Family_Id As Integer
         Day_Number.Text = CStr(Exchange_Day_Count + 1)
-        ' The day's families follow on from the last one printed, up to this day's running total.
-        Do While Exchange_Prayer_Family_Count + 1 < Exchange_Compensate(Exchange_Day_Count)
+        ' The day's families follow on from the last one printed, up to this day's running total taken as an index:
+        ' Prayer_Report deals one family fewer than Exchange_Prayer_Id holds, so the first day also takes the first.
+        Do While Exchange_Prayer_Family_Count < Exchange_Compensate(Exchange_Day_Count)
             Exchange_Prayer_Family_Count += 1
             If Exchange_Prayer_Family_Count > UBound(Exchange_Prayer_Id) Then Exit Do
             Family_Id = Exchange_Prayer_Id(Exchange_Prayer_Family_Count)

@@ -169,6 +169,31 @@ Public Class Email_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 84: with the exchange reports on (Exchange_Church.dat) and two families added, the Email Manager's email with
+    ''' Exchange Prayer ticked and a scripture and a topic in its Prayer Setup reaches each family with January 2021's
+    ''' prayer calendar, addressed to it, both families dealt over the days.
+    ''' </summary>
+    <Fact>
+    Public Sub Exchange_prayer_emails_carry_each_family_a_prayer_calendar_with_both_families()
+        Using smtp As New SmtpListener, run As New Areas_Run()
+            IO.File.WriteAllText(run.Data & "Local_settings/Exchange_Church.dat", "")
+            Email_Setup(run, smtp.Port)
+            IO.File.Copy(Areas_Run.Script_Path("006_SOLTERELEmailQueue/src/bin/Release/SOLTEREL_Email_Queue.exe"), run.App & "SOLTEREL_Email_Queue.exe")
+            run.Run(0, "families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
+            Dim output As String = run.Run(0, "letter email", "", "prayer dispatch")
+            Assert.DoesNotContain("ERROR", output)
+            Dim mails = Received(run, smtp)
+            Assert.Equal(2, mails.Length) ' before: the Prayer Setup refused ("yet to add Scripture"), then mails with nothing attached
+            For Each mail In mails
+                Dim family = mail.Split(" "c)(0)
+                Assert.Matches("^" & family & " Family <[^|]*\|Prayer_Calendar\.pdf January 2021 Prayer Calendar Dear " & family & " Family .* Rejoice in the Lord always 1 ", mail)
+                Assert.Contains(" Brown, Ann ", mail) ' Brown on day 1, Smith on a day drawn at random
+                Assert.Contains(" Smith, John ", mail)
+            Next
+        End Using
+    End Sub
+
     ''' <summary>The emails the listener received: each one's recipient, then its attachments' names and text (pdftotext).</summary>
     Private Shared Function Received(run As Areas_Run, smtp As SmtpListener) As String()
         Return smtp.Messages.Select(Function(message, i)

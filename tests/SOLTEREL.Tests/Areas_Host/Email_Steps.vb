@@ -75,6 +75,11 @@ Module Email_Steps
         Pump(3)
         Attach_Letter(form.Item_list, form.Subject, form.custom_Letter, form.Email_Letter, name)
         If options.Contains("details") Then Click_On(form.Personal_details)
+        If options.Contains("prayer") Then ' issue 84: Exchange Prayer ticked on the Compose page, its Prayer Setup filled (Answer)
+            Choose(form.Item_list, 1)
+            Click_On(form.Exchange_Prayer)
+            Click_On(form.Button_Prayer_Setup)
+        End If
         If Report_Steps.Ticks IsNot Nothing Then Click_On(form.btn_details_edit) ' issue 66: its Edit, the settings window ticked (Report_Steps)
         Click_On(form.ToolStripDropDownButton1, If(options.Contains("dispatch"), form.Create_and_Send, form.Create_only))
         Pump(3)
@@ -179,6 +184,14 @@ Module Email_Steps
             window.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = attachment
             Dim open = window.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open")
             window.BeginInvoke(New MethodInvoker(Sub() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(open, {EventArgs.Empty})))
+            Return True
+        End If
+        If TypeOf window Is Exchange_Prayer_Setup Then ' a scripture and a topic, a line each (Enter ends a line with vbLf under Mono), then Close
+            Dim setup = CType(window, Exchange_Prayer_Setup)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Type_In(setup.Text_In, "S/Rejoice in the Lord always" & vbLf & "1/Pray for the youth camp")
+                                                     Click_On(setup.btn_close)
+                                                 End Sub))
             Return True
         End If
         If TypeOf window Is Email_Lists Then ' Save New List under the name, then the list chosen and Load List
