@@ -220,7 +220,9 @@ Namespace GrapeCity.ActiveReports.Document
             AddHandler Printer.PrintPage, handler
             Try
                 If Pages.Count > 0 Then
-                    Printer.DefaultPageSettings.Landscape = Pages(0).WidthInches > Pages(0).HeightInches
+                    ' A landscape document goes on an upright sheet as wide as its page: Mono turns only the first sheet of a Landscape one.
+                    Printer.DefaultPageSettings.Landscape = False
+                    If Pages(0).WidthInches > Pages(0).HeightInches Then Printer.DefaultPageSettings.PaperSize = New PaperSize("Custom", CInt(Pages(0).WidthInches * 100), CInt(Pages(0).HeightInches * 100))
                     Printer.Print()
                 End If
             Finally

@@ -50,20 +50,27 @@ Public Class Report_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("MESSAGE Currently No Printers", output)
             Assert.Contains("PRINTED Pastoral Care Document", output)
-            Dim printed As String = ""
-            For second As Integer = 1 To 30 ' the queue writes the PDF after the program has handed the job on
-                For Each pdf In New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/PDF").GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= started)
-                    Dim text As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                    Dim read As String = text.StandardOutput.ReadToEnd()
-                    text.WaitForExit()
-                    If read.Contains("Brown") AndAlso read.Contains("John & Mary") Then printed = read
-                Next
-                If printed <> "" Then Exit For
-                Threading.Thread.Sleep(1000)
-            Next
-            Assert.Equal("Brown|Ann|Smith|John & Mary|Page: 1", String.Join("|", printed.Split({vbLf, vbFormFeed}, StringSplitOptions.RemoveEmptyEntries))) ' before: no text, only the header's rule
+            Assert.Equal("Brown|Ann|Smith|John & Mary|Page: 1", String.Join("|", Read("pdftotext", Printed(started, "John & Mary")).Split({vbLf, vbFormFeed}, StringSplitOptions.RemoveEmptyEntries))) ' before: no text, only the header's rule
         End Using
     End Sub
+
+    ''' <summary>What a poppler tool (pdftotext, pdfinfo) reads from every page of the PDF.</summary>
+    Private Shared Function Read(tool As String, pdf As String) As String
+        Dim p As Process = Process.Start(New ProcessStartInfo(tool, "-f 1 -l 99 """ & pdf & """" & If(tool = "pdftotext", " -", "")) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Read = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+    End Function
+
+    ''' <summary>The PDF that the default printer wrote since started with <paramref name="word"/> in its text (the queue writes it after the program has handed the job on).</summary>
+    Private Shared Function Printed(started As Date, word As String) As String
+        For second As Integer = 1 To 30
+            For Each pdf In New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/PDF").GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= started)
+                If Read("pdftotext", pdf.FullName).Contains(word) Then Return pdf.FullName
+            Next
+            Threading.Thread.Sleep(1000)
+        Next
+        Return ""
+    End Function
 
     ''' <summary>
     ''' Issue 66: Quenby (Osric, Maren) and Thorsell (Leif, Ingrid) added in the Editor, each adult with his email, mobile and
@@ -95,6 +102,20 @@ Public Class Report_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("PAGE 1: Bell Choir|Osric Quenby|17 Wattle Grove|0295551234|Home Phone:", output) ' before: headed "Group Active", no street or phone
             Assert.Contains("PAGE 2: Hiking Club|Leif Thorsell|9 Banksia Lane|0295559876|Home Phone:", output) ' before: headed "Bell Choir"
+        End Using
+    End Sub
+
+    ''' <summary>Issue 81: Group Members with All Details (landscape, a page a group) printed: each sheet lies wide, unturned, whole to its last column and "Page: n".</summary>
+    <Fact>
+    Public Sub A_printed_landscape_report_comes_out_whole_and_wide_on_every_page()
+        Using run = Manual_Families(groups:={"Bell Choir", "Hiking Club"})
+            Dim started As Date = Date.Now.AddSeconds(-1)
+            Assert.Contains("PRINTED Pastoral Care Document", run.Run(9, "print", "Group Members with All Details"))
+            Dim pdf As String = Printed(started, "Hiking Club")
+            Dim pages = Read("pdftotext", pdf).Split(vbFormFeed)
+            Assert.Matches("Bell Choir[\s\S]*osric@quenby.test[\s\S]*Page: 1", pages(0))
+            Assert.Matches("Hiking Club[\s\S]*leif@thorsell.test[\s\S]*Page: 2", pages(1)) ' before: cut at the right, on a turned upright sheet
+            Assert.DoesNotMatch("\d size: *(?! |841 x 595 )|rot: *[1-9]", Read("pdfinfo", pdf)) ' A4 landscape, unturned
         End Using
     End Sub
 
