@@ -213,6 +213,18 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 83: Analysis > Mapping > Map Density on families given a map number in Add a Family (Lindqvist none), each with a child.</summary>
+    <Fact>
+    Public Sub Map_Density_counts_the_adults_and_children_of_each_map_number()
+        Using run As New Areas_Run()
+            run.Run(0, "families", "Varga|Imre|Zsofia|v@church.test|12", "Quispe|Rosa|Mateo|q@church.test|7", "Lindqvist|Nils|Ida|l@church.test")
+            Dim output As String = run.Run(9, "create", "Map Density")
+            Assert.DoesNotContain("EXCEPTION", output) ' before: Cannot find column [person_id] (Report_Viewer_Shown)
+            Assert.Contains("|People not attached to a map:|6|4 (66.7%)|2 (33.3%)|", output) ' Lindqvist's two not attached
+            Assert.Contains("|Map #|Adult Amount|%|7|1|16.7|1|16.7|12|1|16.7|1|16.7|Page: 1|", output) ' each map's adult and child
+        End Using
+    End Sub
+
     <Fact>
     Public Sub View_Saved_Reports_opens_a_saved_report_with_its_pages()
         Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})

@@ -3170,6 +3170,7 @@ CREATE VIEW [qry_analysis_condition] AS
 CREATE VIEW [qry_analysis_map] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t2.[Birthdate] AS [Birthdate],
+        t0.[Person_ID] AS [person_id],
         t0.[Position1] AS [Position1],
         t1.[res_map] AS [res_map]
     FROM (([tbl_people] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[Surname_ID] = t1.[surname_id]) LEFT JOIN [tbl_personal_details] AS t2 ON t0.[Person_ID] = t2.[Person_ID]);

@@ -154,7 +154,7 @@ Module Class_Steps
 
     Private family As String()
 
-    ''' <summary>Add a Family, once for each input line (surname|adult|child|family email), typed in its pre fill; then the Editor's Save and Close.</summary>
+    ''' <summary>Add a Family, once for each input line (surname|adult|child|family email[|map number]), typed in its pre fill; then the Editor's Save and Close.</summary>
     Public Sub Families(lines As String())
         For Each line In lines
             family = line.Split("|"c)
@@ -176,6 +176,7 @@ Module Class_Steps
             Pump(3)
         Next
         Type_In(form.Family_email, family(3))
+        If family.Length > 4 Then Type_In(form.Residential_map, family(4)) ' issue 83: the address's map number
         Press(form.btn_prefill) ' its lowest pixels are cut off by the window's edge here; a user clicks the rest
     End Sub
 
