@@ -167,6 +167,7 @@ MPD7:
         ProgressBar.Maximum = Math.Max(MaxRowSV + 1, 1)
         For i As Integer = 0 To MaxRowSV
             Dim person As Integer = ViewSV("person_id", i)
+            If Format_Filter_Tagging_Active = -1 AndAlso Check_Filter_Tagging_Filters(i) Then Continue For ' left out by the tagging filter
             If seen.Add(person) Then
                 If Format_Progress_Run = 2 Then
                     table.Rows.Add(ViewSV("Surname", i), ViewSV("Name", i), School_Year_Of(person), person, ViewSV("Surname_id", i))

@@ -18,6 +18,20 @@ Public Class Export_Tests
             Assert.Equal({"Brown,Ann,", "Smith,John,", "Smith,Mary,03/05/1990"}, lines.Skip(1).OrderBy(Function(l) l))
         End Using
     End Sub
+
+    ''' <summary>Issue 87: Mailing List Export's Filters > Advanced > Tagging lists a family group's people, and the export holds those tagged.</summary>
+    <Fact>
+    Public Sub A_tagged_mailing_export_holds_the_tagged_people_of_a_family_group()
+        Using run As New Areas_Run()
+            run.Run(0, "legend setup", "Family Groups|Hillside Circle")
+            Dim file As String = run.Root & "mailing.txt"
+            Dim output As String = run.Run(0, "tagged mailing", file, "Ashford|Peter|Sam", "Brennan|Lucy|Tom", "Carter|Ruth")
+            Assert.DoesNotContain("ERROR", output) ' "Column 'Preferred_Name_hidden' does not belong to table QRY_1"; the progress window disposed in its Shown
+            Assert.Contains("TAGGING Ashford Peter|Ashford Sam|Brennan Lucy|Brennan Tom" & vbLf, output)
+            Assert.Contains("MESSAGE The 'Mailing' export file has been created", output)
+            Assert.Equal({"Ashford,Sam,,,,,,,", "Brennan,Lucy,,,,,,,"}, IO.File.ReadAllLines(file).Skip(1)) ' before: everyone, tagged or not
+        End Using
+    End Sub
 End Class
 
 ''' <summary>Issue 25: Directory export for 005 (Export, "Directory"), run in Areas_Host from 002's start.</summary>

@@ -4336,6 +4336,8 @@ CREATE VIEW [qry_group_edit_load] AS
         t0.[Prospect] AS [Prospect],
         t0.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Position1] AS [Position1],
         t1.[Primary_Name] AS [Primary_Name],
         t1.[Surname] AS [Surname],
@@ -4368,6 +4370,8 @@ CREATE VIEW [qry_group_edit_load_all] AS
         t0.[Prospect] AS [Prospect],
         t0.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[Position1] AS [Position1],
         t1.[Primary_Name] AS [Primary_Name],
         t1.[Surname] AS [Surname],
@@ -4431,6 +4435,8 @@ CREATE VIEW [qry_group_edit_load_family_group] AS
         t0.[family_group_ID] AS [family_group_ID],
         t1.[Name] AS [Name],
         t1.[Person_ID] AS [Person_ID],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Position1] AS [Position1],
         t2.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
@@ -4443,6 +4449,8 @@ CREATE VIEW [qry_group_edit_load_family_group_with_decease] AS
         t0.[family_group_ID] AS [family_group_ID],
         t1.[Name] AS [Name],
         t1.[Position1] AS [Position1],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[Surname] AS [Surname],
         t0.[Surname_ID] AS [Surname_ID]
     FROM (([tbl_family_group] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID]) LEFT JOIN [tbl_surname] AS t2 ON t0.[Surname_ID] = t2.[Surname_ID]);

@@ -45,7 +45,29 @@ Module Export_Steps
         Pump(5)
     End Sub
 
-    Private template As String, deleting As Boolean
+    Private template As String, deleting As Boolean, tagging As Boolean
+
+    ''' <summary>
+    ''' Issue 87: each family (surname|names, the second a child) added by Add a Family, the first two given the first family
+    ''' group; then Export's Mailing List Export, its Filters (answered below), and Process, saved to the path.
+    ''' </summary>
+    Public Sub Tagged_Mailing(path As String, families As String())
+        For i As Integer = 0 To families.Length - 1
+            Dim f = families(i).Split("|"c)
+            Messages_Steps.Menu_Entry(1) : Pump(10)
+            Dim editor = Family_Steps.Names_Typed(f(0), f.Skip(1).ToArray())
+            If i < 2 Then Legend_Steps.Area(editor, "Family Group") : Legend_Steps.Add(editor.Available_Family_group, editor.btn_family_group_add)
+            editor.Tool_Save.PerformClick() : Pump(5)
+            editor.Tool_Close.PerformClick() : Pump(10)
+        Next
+        Main_Menu_Activate_Program(21) : Pump(10)
+        save_as = path : tagging = True
+        Dim form = Opened(Of Export)()
+        Pick(form, 4)
+        Click_On(form.ToolStripButton_Filters)
+        Click_On(form.ToolStripButton_process)
+        Pump(5)
+    End Sub
 
     ''' <summary>
     ''' Issue 56: a Smartphone template: Individual Format chosen and saved by Save > Save As under the name; Family Format
@@ -76,7 +98,24 @@ Module Export_Steps
     ''' <summary>The save dialog (Mono's file dialog window) gets the job's path, then Save.</summary>
     Public Function Answer(window As Form) As Boolean
         ' The export and publish windows work in their Shown and close themselves.
-        If TypeOf window Is Export_Family_Progress OrElse TypeOf window Is Export_Directory_Progress OrElse TypeOf window Is Load_Families_SmartPhone OrElse TypeOf window Is Publish_To_Google Then Return True
+        If TypeOf window Is Export_Family_Progress OrElse TypeOf window Is Export_Mailing_Progress OrElse TypeOf window Is Export_Directory_Progress OrElse TypeOf window Is Load_Families_SmartPhone OrElse TypeOf window Is Publish_To_Google Then Return True
+        If tagging AndAlso TypeOf window Is Format_Filters Then ' Advanced, Tagging, then Close
+            Dim filters = CType(window, Format_Filters)
+            When_Active(window, Sub()
+                                    Click_On(filters.Advance_Mode) : Click_On(filters.Button1) : Click_On(filters.ToolStripButton_Close)
+                                End Sub)
+            Return True
+        End If
+        Dim tags = TryCast(window, Format_Filters_Tagging)
+        If tagging AndAlso tags IsNot Nothing Then ' the family group chosen, its people printed, two of them tagged, then Close
+            When_Active(window, Sub()
+                                    Choose(tags.Group_Filter, tags.Group_Filter.FindStringExact("Hillside Circle"))
+                                    Say("TAGGING " & String.Join("|", tags.Available_Members.Items.Cast(Of Object)))
+                                    Tick(tags.Available_Members, Function(p) p = "Ashford Sam" OrElse p = "Brennan Lucy")
+                                    Roster_Steps.Press(tags.Btn_close) ' as Filter_Steps: its buttons end below the scaled window's client area
+                                End Sub)
+            Return True
+        End If
         If TypeOf window Is Save_Template AndAlso template IsNot Nothing Then ' the template's name typed, then Save
             Dim save = CType(window, Save_Template)
             When_Active(window, Sub()
