@@ -241,6 +241,30 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 82 (1): Teacher / Student lists Mary under John, her class Juniors' teacher made by Create a Teacher (before, no one).</summary>
+    <Fact>
+    Public Sub Teacher_student_lists_the_students_of_each_teachers_class()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "teachers", "Smith John")
+            output &= run.Run(51, "creport", "Teachers/Teacher / Student")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("PAGE 1 Teacher / Student Report|Smith John|Smith Mary|Page: 1", output)
+        End Using
+    End Sub
+
+    ''' <summary>Issue 82 (2): Student Attendance Status, after Mary is signed in and out, counts her sign-in over all dates (before, its query ended at Where).</summary>
+    <Fact>
+    Public Sub Student_attendance_status_counts_the_sign_ins()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "signin", "5678", "out 5678")
+            output &= run.Run(51, "creport", "Students/Attendance Records/Student Attendance Status")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("\|Students Signed Both In and Out\|Total = 1\|[0-9/]+ \\ Juniors \\ Smith Mary\|Students Only Signed In\|Total = 0\|", output)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' As a new user makes them: the Smiths (John, Mary) and Browns (Ann, Tom) by Add a Family, the Sunday School with Juniors
     ''' and Seniors, Mary (medical alert) in Juniors picked up by John, Tom (custody alert) in Seniors by Ann, John's PIN 5678.

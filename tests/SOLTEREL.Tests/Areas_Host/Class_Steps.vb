@@ -258,7 +258,7 @@ Module Class_Steps
         form.Report_tree.Handle.ToString() ' the tree's window, as its tab makes it when shown (Mono raises AfterSelect only for a tree with one)
         Dim nodes = form.Report_tree.Nodes
         Dim node As TreeNode = Nothing
-        For Each name In Input(0).Split("/"c)
+        For Each name In System.Text.RegularExpressions.Regex.Split(Input(0), "(?<! )/(?! )") ' a name such as "Teacher / Student" keeps its spaced slash
             node = nodes.Cast(Of TreeNode).First(Function(n) n.Text = name)
             nodes = node.Nodes
         Next
