@@ -62,11 +62,11 @@ Partial Public Class Global_setup
     ''' </summary>
     Dim label_item_id As Integer
     ''' <summary>
-    ''' Tag_integer and Tag_string follow the same rule as the label arrays: they are Nothing until
-    ''' sized, and each is resized on its own.
+    ''' Tag_integer and Tag_string are sized where declared, as the label arrays are: integer slots 0
+    ''' to 32 (32 is spare1) and string slots 0 to 7, as load_tag fills them.
     ''' </summary>
-    Dim Tag_integer() As Integer
-    Dim Tag_string() As String
+    Dim Tag_integer(32) As Integer
+    Dim Tag_string(7) As String
     Dim Tag_item_id As Integer
     Dim Current_Tag_pos As Integer
     Dim splash_change As Integer

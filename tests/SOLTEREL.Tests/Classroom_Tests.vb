@@ -358,4 +358,17 @@ Public Class Classroom_Tests
             Assert.Contains("PAGE 1 Check List 1|Smith|Mary|Page: 1", output)
         End Using
     End Sub
+
+    ''' <summary>Issue 85: a name tag made in Global Settings > Name Tag (before, it threw); BarCode 8 (Name Tag) for Juniors then shows Mary.</summary>
+    <Fact>
+    Public Sub A_name_tag_made_in_Global_Settings_prints_a_classes_students_in_BarCode_8()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(33, "name tag", "Kids Tag")
+            output &= run.Run(51, "creport", "Students/Student BarCode/BarCode 8 (Name Tag)", "Juniors")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("PAGE 1 Smith\|Mary\|1S\r?\n", output) ' her tag alone, at the width typed (80 mm)
+            Assert.Contains("EDGE 1 3.149606 ", output)
+        End Using
+    End Sub
 End Class

@@ -453,6 +453,11 @@ Module Class_Steps
             Later(window, Sub() Password(CType(window, Sign_Admin_Password)))
         ElseIf TypeOf window Is Pre_Flight_Class2_Common Then
             Later(window, Sub() Classes(CType(window, Pre_Flight_Class2_Common)))
+        ElseIf TypeOf window Is Pre_flight_Labels AndAlso Opened(Of Class_Room_Manager)() IsNot Nothing Then ' the first name tag, first position: Continue (Cancel where it refuses)
+            Later(window, Sub()
+                              Press(CType(window, Pre_flight_Labels).Btn_ok)
+                              If window.Visible Then Press(CType(window, Pre_flight_Labels).Btn_Cancel)
+                          End Sub)
         ElseIf TypeOf window Is Manage_Pin_Records Then
             Later(window, Sub() Pickup_Records(window, CType(window, Manage_Pin_Records).Pickups, CType(window, Manage_Pin_Records).Btn_Close))
         ElseIf TypeOf window Is Manage_PickupID_Records Then

@@ -19,6 +19,7 @@ Module Setup_Steps
             Case "licence" : If TypeOf window Is MultiUser_Licence Then steps = Sub() Licence(CType(window, MultiUser_Licence))
             Case "vision" : If TypeOf window Is Vision_setup Then steps = Sub() Vision(CType(window, Vision_setup))
             Case "global" : If TypeOf window Is Global_setup Then steps = Sub() Global_Settings(CType(window, Global_setup))
+            Case "name tag" : If TypeOf window Is Global_setup Then steps = Sub() Name_Tag(CType(window, Global_setup))
             Case "network" : If TypeOf window Is Networking_Setup Then steps = Sub() Network(CType(window, Networking_Setup))
             Case "network folder"
                 If TypeOf window Is Networking_Make_Network Then Return True ' it makes the folders in its Activated event and ends itself
@@ -121,6 +122,18 @@ Module Setup_Steps
         Type_In(window.Port, "2525")
         Type_In(window.Email_Address, "office@church.test")
         Type_In(window.Email_Name, "Church Office")
+        Click_On(window.Btn_Close)
+    End Sub
+
+    ''' <summary>Issue 85: on the Name Tag page, job line 3 typed as a new tag and Return pressed; the tag chosen again, its height and width typed, then Close, which saves.</summary>
+    Private Sub Name_Tag(window As Global_setup)
+        Pump(3)
+        Choose(window.Item_list, Page(window, "Name Tag"))
+        Type_In(window.t_text_in, Job(2))
+        Venue_Steps.Key(window.t_text_in, Keys.Enter)
+        Choose(window.NameTag, 0)
+        Type_In(window.t_height, "40")
+        Type_In(window.t_width, "80")
         Click_On(window.Btn_Close)
     End Sub
 
