@@ -215,14 +215,14 @@ Public Class Export_Mailing_Progress
             objWriter.Close()
             objWriter.Dispose()
             CursorFree()
-            Me.Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Close)) ' once Shown is over: Mono's ShowDialog throws on a form its FormClosing disposed during Shown
 
         Catch ex As Exception
 
             Dim ProcName As String
             ProcName = ""
             err("Export Mailing list Shown window", ex, ProcName, 0)
-            Me.Dispose()
+            BeginInvoke(New MethodInvoker(AddressOf Close))
         End Try
     End Sub
     ''' <summary>

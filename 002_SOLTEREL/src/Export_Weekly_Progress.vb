@@ -192,7 +192,7 @@ Len(Where_Clause) - 3) & ")"
         Do While next_time >= timer()
             System.Windows.Forms.Application.DoEvents()
         Loop
-        Call Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Close)) ' once Shown is over: Mono's ShowDialog throws on a form its FormClosing disposed during Shown
     End Sub
     ''' <summary>
     ''' The arguments arrive swapped by name: date_memory gets the serial number and date_memory2

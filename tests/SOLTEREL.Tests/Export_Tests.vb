@@ -18,6 +18,20 @@ Public Class Export_Tests
             Assert.Equal({"Brown,Ann,", "Smith,John,", "Smith,Mary,03/05/1990"}, lines.Skip(1).OrderBy(Function(l) l))
         End Using
     End Sub
+
+    ''' <summary>Issue 89: two families made in Add a Family; a Family Format Mailing List Export writes them, says so, and the program goes on (before: a disposed-object error, every window grey).</summary>
+    <Fact>
+    Public Sub Mailing_List_Export_writes_the_families_and_the_program_goes_on()
+        Using run As New Areas_Run()
+            Assert.DoesNotContain("ERROR", run.Run(0, {"family contacts"}.Concat(Email_Tests.Families).ToArray()))
+            Dim file As String = run.Root & "mailing.txt"
+            Dim output As String = run.Run(21, "mailing", file)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE The 'Mailing' export file has been created", output)
+            Assert.Contains("THEN True", output)
+            Assert.Equal({"Quenby,Osric", "Thorsell,Leif"}, IO.File.ReadAllLines(file).Skip(1).Select(Function(l) String.Join(",", l.Split(","c).Take(2))))
+        End Using
+    End Sub
 End Class
 
 ''' <summary>Issue 25: Directory export for 005 (Export, "Directory"), run in Areas_Host from 002's start.</summary>

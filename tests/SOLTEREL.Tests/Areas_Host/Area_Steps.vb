@@ -26,6 +26,7 @@ Module Area_Steps
             Case "smartphone" : Export_Steps.Smartphone(job(2))
             Case "smartphone template" : Export_Steps.Smartphone_Template(job(2))
             Case "directory" : Export_Steps.Directory(job(2))
+            Case "mailing" : Export_Steps.Mailing(job(2))
             Case "catalogue" : Library_Steps.Catalogue(job.Skip(2).ToArray())
             Case "search" : Library_Steps.Search(job.Skip(2).ToArray())
             Case "return" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1.PerformClick()

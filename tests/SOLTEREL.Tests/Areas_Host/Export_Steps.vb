@@ -21,6 +21,18 @@ Module Export_Steps
         Pump(5)
     End Sub
 
+    ''' <summary>Issue 89: a Family Format Mailing List Export saved where the job says; then a second window (Smartphone) opened from the main menu.</summary>
+    Public Sub Mailing(path As String)
+        save_as = path
+        Dim form = Opened(Of Export)()
+        Pick(form, 4)
+        Click_On(form.Mail_family)
+        Click_On(form.ToolStripButton_process)
+        Pump(5)
+        Messages_Steps.Menu_Entry(43) : Pump(10)
+        Say("THEN " & (Opened(Of SmartPhone_Main_Menu)()?.Visible = True))
+    End Sub
+
     Public Sub Directory(path As String)
         save_as = path
         Dim form = Opened(Of Export)()
@@ -76,7 +88,7 @@ Module Export_Steps
     ''' <summary>The save dialog (Mono's file dialog window) gets the job's path, then Save.</summary>
     Public Function Answer(window As Form) As Boolean
         ' The export and publish windows work in their Shown and close themselves.
-        If TypeOf window Is Export_Family_Progress OrElse TypeOf window Is Export_Directory_Progress OrElse TypeOf window Is Load_Families_SmartPhone OrElse TypeOf window Is Publish_To_Google Then Return True
+        If TypeOf window Is Export_Family_Progress OrElse TypeOf window Is Export_Mailing_Progress OrElse TypeOf window Is Export_Directory_Progress OrElse TypeOf window Is Load_Families_SmartPhone OrElse TypeOf window Is Publish_To_Google Then Return True
         If TypeOf window Is Save_Template AndAlso template IsNot Nothing Then ' the template's name typed, then Save
             Dim save = CType(window, Save_Template)
             When_Active(window, Sub()
