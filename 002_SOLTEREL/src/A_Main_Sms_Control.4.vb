@@ -582,6 +582,7 @@ bypass_S_M_S_save:
             LoadHelp(Me)
             ' The SMS account and its settings (Global Setup's SMS area) that the balance, costs and sending read.
             Load_In_SMS_Details(Sms_Option, Sms_Name, Sms_Password, Sms_Return_Mobile, Sms_International_Area, Sms_Cost, Sms_First_Digits, Sms_Local_Area, Sms_Low_Amount, Sms_Daylight_Saving)
+            Sms_Tracking_Control.load_Records() ' the tracking numbers that Tracking lists and the SMS's creation reads, as SMS Reminder loads them
             Check_for_Queue_files()
             Spelling_Setup(Sms_Text, Speller_Switch, -1)
             family_group = -1

@@ -46,11 +46,11 @@ Public Class Messages_Tests
         End Using
     End Sub
 
-    ''' <summary>The account church/secret on the gateway, its area, cost and option, and the return number given.</summary>
+    ''' <summary>The account church/secret on the gateway, its area, cost, option and low-credit notice, and the return number given.</summary>
     Private Shared Sub Sms_Setup(run As Areas_Run, return_number As String)
         Using setup As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & run.App & "master/SOLTEREL_Global.Pas")
             setup.Open()
-            Using command As New OleDb.OleDbCommand("UPDATE [tbl_sms_setup] SET [SMS_Name] = 'church', [SMS_Password] = 'secret', [SMS_Area] = '61', [SMS_Cost] = '10', [SMS_option] = '2', [SMS_Daylight_Saving] = '0', [SMS_Return_Number] = ?", setup)
+            Using command As New OleDb.OleDbCommand("UPDATE [tbl_sms_setup] SET [SMS_Name] = 'church', [SMS_Password] = 'secret', [SMS_Area] = '61', [SMS_Cost] = '10', [SMS_option] = '2', [SMS_Daylight_Saving] = '0', [SMS_Low_Amount] = '1', [SMS_Return_Number] = ?", setup)
                 command.Parameters.AddWithValue("?", return_number)
                 command.ExecuteNonQuery()
             End Using
@@ -84,6 +84,34 @@ Public Class Messages_Tests
             Assert.DoesNotContain("ERROR", output)
             Dim sent = IO.File.ReadAllLines(run.Root & "gateway/sent.txt").Select(Function(l) l.Split(ControlChars.Tab)(3) & " " & l.Split(ControlChars.Tab)(5))
             Assert.Equal({"0411000001 Welcome to St Test", "0422000002 Welcome to St Test"}, sent) ' each family's mobile
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Issue 88: two families added by Add a Family and a tracking number saved in Global Settings: SMS Manager's Tracking
+    ''' lists it, ticked it counts in the Tracking total, and the SMS sent to the families also reaches it as a tracking copy.
+    ''' </summary>
+    <Fact>
+    Public Sub Sms_manager_tracking_lists_the_saved_number_and_sends_it_a_tracking_copy()
+        Using run As New Areas_Run()
+            Sms_Setup(run, "0400 000 000")
+            IO.File.Copy(Areas_Run.Script_Path("SmsQueue/bin/Release/SOLTEREL_Sms_Queue.exe"), run.App & "SOLTEREL_Sms_Queue.exe")
+            Assert.DoesNotContain("ERROR", run.Run(0, {"family contacts"}.Concat(Email_Tests.Families).ToArray()))
+            Dim port As Integer
+            Dim output As String
+            Using gateway As Process = Start_Gateway(run.Root & "gateway", port)
+                IO.File.WriteAllText(run.App & "Sms_Gateway.dat", "http://127.0.0.1:" & port & "/")
+                Try
+                    output = run.Run(33, "sms tracking", "Ashcombe|Peter|0411991101", "Choir at 7pm")
+                Finally
+                    gateway.Kill()
+                End Try
+            End Using
+            Assert.DoesNotContain("ERROR", output)
+            Assert.True(output.Contains("TRACKING Peter 0411991101" & vbLf), output) ' before: none listed
+            Assert.Contains("COUNTED 1", output)
+            Dim sent = IO.File.ReadAllLines(run.Root & "gateway/sent.txt").Select(Function(l) l.Split(ControlChars.Tab)(3) & " " & l.Split(ControlChars.Tab)(5))
+            Assert.Equal({"0411000001 Choir at 7pm", "0411991101 (Tracking)Choir at 7pm", "0422000002 Choir at 7pm"}, sent.OrderBy(Function(l) l))
         End Using
     End Sub
 

@@ -108,13 +108,50 @@ Module Messages_Steps
         Say("QUICK " & quick.record_no.Text)
         Click_On(quick.Btn_Send)
         Pump(10)
-        waited.Restart()
+        Queue_Sent()
+    End Sub
+
+    ''' <summary>
+    ''' Issue 88: SMS Manager: the families loaded one a line, Tracking (answered below) and the Tracking total printed; the
+    ''' text typed with a return ID and sent by Send to SMS Queue then Dispatch them (its cost question answered Yes).
+    ''' </summary>
+    Public Sub Tracking_Sms(text As String)
+        Menu_Entry(10) : Pump(10)
+        Dim form = Opened(Of A_Main_Sms_Control)()
+        Click_On(form.Mode_Family)
+        Click_On(form.ToolStripButton_Load) : Pump(3)
+        Click_On(form.ToolStripButton1_tracking) : Pump(3)
+        Say("COUNTED " & form.label_Tracking_txt.Text)
+        Choose(form.Item_list, 1) ' the Compose SMS page
+        form.Sms_Text.Text = text
+        Type_In(form.Return_Id, "0400000000")
+        Reply = "Yes"
+        Click_On(form.ToolStripDropDownButton1, form.Create_and_Send)
+        Pump(10)
+        Queue_Sent()
+    End Sub
+
+    ''' <summary>Waits (a minute at most) for the SMS queue program to send what is queued.</summary>
+    Private Sub Queue_Sent()
+        Dim waited = Stopwatch.StartNew()
         Do While (IO.Directory.GetFiles(Sms_To_Send_Path, "*.Qsm").Any() OrElse IO.File.Exists(Sms_Data_Path & "Queue_Active.Dat")) AndAlso waited.Elapsed.TotalSeconds < 60
             Pump(5)
         Loop
     End Sub
 
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Sms_Tracking_Control Then ' its numbers printed, each ticked by a click on its box, then Close
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim grid = CType(window.Controls.Find("Sms_tracking", True)(0), DataGridView)
+                                                     Say("TRACKING " & String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value & " " & r.Cells(3).Value)))
+                                                     For Each row As DataGridViewRow In grid.Rows
+                                                         grid.CurrentCell = row.Cells(0)
+                                                         GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, row.Index)})
+                                                     Next
+                                                     Class_Steps.Press(CType(window, Sms_Tracking_Control).Btn_Close) ' on the part the window's lower edge leaves
+                                                 End Sub))
+            Return True
+        End If
         If Not TypeOf window Is Sms_Lists Then Return False
         Dim lists = CType(window, Sms_Lists)
         window.BeginInvoke(New MethodInvoker(Sub()

@@ -19,6 +19,7 @@ Module Setup_Steps
             Case "licence" : If TypeOf window Is MultiUser_Licence Then steps = Sub() Licence(CType(window, MultiUser_Licence))
             Case "vision" : If TypeOf window Is Vision_setup Then steps = Sub() Vision(CType(window, Vision_setup))
             Case "global" : If TypeOf window Is Global_setup Then steps = Sub() Global_Settings(CType(window, Global_setup))
+            Case "sms tracking" : If TypeOf window Is Global_setup Then steps = Sub() Sms_Tracking(CType(window, Global_setup))
             Case "network" : If TypeOf window Is Networking_Setup Then steps = Sub() Network(CType(window, Networking_Setup))
             Case "network folder"
                 If TypeOf window Is Networking_Make_Network Then Return True ' it makes the folders in its Activated event and ends itself
@@ -121,6 +122,18 @@ Module Setup_Steps
         Type_In(window.Port, "2525")
         Type_In(window.Email_Address, "office@church.test")
         Type_In(window.Email_Name, "Church Office")
+        Click_On(window.Btn_Close)
+    End Sub
+
+    ''' <summary>Issue 88: on the SMS Tracking page, New, then job line 3 (surname|given|mobile) typed into the new row's cells; Close saves it.</summary>
+    Private Sub Sms_Tracking(window As Global_setup)
+        Choose(window.Item_list, Page(window, "SMS Tracking"))
+        Click_On(window.Btn_New_Sms_tracking) ' its row added, its first cell being edited
+        Dim grid = CType(window.Controls.Find("SMS_Tracking", True)(0), DataGridView)
+        For i As Integer = 0 To 2
+            grid.CurrentCell = grid(i, 0) : grid.BeginEdit(True) : grid.EditingControl.Text = Job(2).Split("|"c)(i)
+        Next
+        grid.CurrentCell = grid(0, 0)
         Click_On(window.Btn_Close)
     End Sub
 
