@@ -215,7 +215,7 @@ Public Class Export_Mailing_Progress
             objWriter.Close()
             objWriter.Dispose()
             CursorFree()
-            BeginInvoke(New MethodInvoker(AddressOf Close)) ' once Shown is over: Mono's ShowDialog throws on a form disposed during Shown
+            BeginInvoke(New MethodInvoker(AddressOf Close)) ' once Shown is over: Mono's ShowDialog throws on a form its FormClosing disposed during Shown
 
         Catch ex As Exception
 

@@ -21,6 +21,18 @@ Module Export_Steps
         Pump(5)
     End Sub
 
+    ''' <summary>Issue 89: a Family Format Mailing List Export saved where the job says; then a second window (Smartphone) opened from the main menu.</summary>
+    Public Sub Mailing(path As String)
+        save_as = path
+        Dim form = Opened(Of Export)()
+        Pick(form, 4)
+        Click_On(form.Mail_family)
+        Click_On(form.ToolStripButton_process)
+        Pump(5)
+        Messages_Steps.Menu_Entry(43) : Pump(10)
+        Say("THEN " & (Opened(Of SmartPhone_Main_Menu)()?.Visible = True))
+    End Sub
+
     Public Sub Directory(path As String)
         save_as = path
         Dim form = Opened(Of Export)()
