@@ -65,7 +65,7 @@ Module Visitation_Steps
         Dim printed As Boolean = False
         AddHandler ran.Tick, Sub()
                                  If Not viewer.Visible Then ran.Stop() : Return
-                                 If Not viewer.T_Close.Enabled AndAlso (viewer.Viewer1.Document Is Nothing OrElse viewer.Viewer1.Document.Pages.Count = 0) Then Return
+                                 If Not Ready(viewer) Then Return ' until its Shown, which runs the report, has run to its end (Close is enabled a second into a run)
                                  If printed Then viewer.Close() : Return ' until the viewer lets itself close
                                  printed = True
                                  Dim n As Integer = 0
