@@ -65,7 +65,7 @@ Module Visitation_Steps
         Dim printed As Boolean = False
         AddHandler ran.Tick, Sub()
                                  If Not viewer.Visible Then ran.Stop() : Return
-                                 If Not Ready(viewer) Then Return ' until its Shown, which runs the report, has run to its end (Close is enabled a second into a run)
+                                 If Not Ready(viewer) Then Return ' until its Shown, which runs the report, has run to its end
                                  If printed Then viewer.Close() : Return ' until the viewer lets itself close
                                  printed = True
                                  Dim n As Integer = 0
