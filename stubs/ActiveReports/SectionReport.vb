@@ -187,6 +187,9 @@ Namespace GrapeCity.ActiveReports
                 For Each s In Sections.OfType(Of ReportFooter)()
                     PrintSection(s)
                 Next
+                If Document.Pages.Count > 1 AndAlso _page.Items.Count = 0 AndAlso _y <= _topOfDetails Then ' a break after the last section leaves a page with nothing on it: it is not printed
+                    Document.Pages.Remove(_page) : _PageNumber -= 1 : _page = Nothing
+                End If
                 EndPage()
                 RaiseEvent ReportEnd(Me, EventArgs.Empty)
             Finally

@@ -102,6 +102,7 @@ Public Class Report_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("PAGE 1: Bell Choir|Osric Quenby|17 Wattle Grove|0295551234|Home Phone:", output) ' before: headed "Group Active", no street or phone
             Assert.Contains("PAGE 2: Hiking Club|Leif Thorsell|9 Banksia Lane|0295559876|Home Phone:", output) ' before: headed "Bell Choir"
+            Assert.DoesNotContain("PAGE 3:", output) ' a page a group, and none more: before, a third page with only its footer "Page: 3"
         End Using
     End Sub
 
