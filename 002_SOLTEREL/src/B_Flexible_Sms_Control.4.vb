@@ -477,6 +477,7 @@ Partial Public Class B_Flexible_Sms_Control
             ' The SMS account and its settings (Global Setup's SMS area) that the balance, costs and sending read.
             Load_In_SMS_Details(Sms_Option, Sms_Name, Sms_Password, Sms_Return_Mobile, Sms_International_Area, Sms_Cost, Sms_First_Digits, Sms_Local_Area, Sms_Low_Amount, Sms_Daylight_Saving)
             Check_for_Queue_files()
+            Sms_Tracking_Control.load_Records() ' the tracking numbers that Tracking lists and the SMS's creation reads, as SMS Reminder loads them
             Spelling_Setup(Sms_Text, Speller_Switch, -1)
             family_group = If(pass1 = -1, -1, 0) ' the caller's layout, as the email window takes it: -1 a family a line, 0 a person a line
             mem_family_group = family_group

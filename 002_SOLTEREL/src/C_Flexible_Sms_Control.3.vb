@@ -287,6 +287,10 @@ Partial Public Class C_Flexible_Sms_Control
     End Sub
 
 
+    Private Sub C_Flexible_Sms_Control_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Sms_Tracking_Control.load_Records() ' the tracking numbers that Tracking lists and the SMS's creation reads, as SMS Reminder loads them
+    End Sub
+
     Private Sub ToolStripButton_Close_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Close.Click
         Me.Close()
     End Sub

@@ -98,11 +98,13 @@ Public Class Messages_Tests
             IO.File.Copy(Areas_Run.Script_Path("SmsQueue/bin/Release/SOLTEREL_Sms_Queue.exe"), run.App & "SOLTEREL_Sms_Queue.exe")
             Assert.DoesNotContain("ERROR", run.Run(0, {"family contacts"}.Concat(Email_Tests.Families).ToArray()))
             Dim port As Integer
-            Dim output As String
+            Dim output, flexible, registry As String
             Using gateway As Process = Start_Gateway(run.Root & "gateway", port)
                 IO.File.WriteAllText(run.App & "Sms_Gateway.dat", "http://127.0.0.1:" & port & "/")
                 Try
                     output = run.Run(33, "sms tracking", "Ashcombe|Peter|0411991101", "Choir at 7pm")
+                    flexible = run.Run(0, "address sms") ' the first family's Flexible SMS window
+                    registry = run.Run(39, "registry sms", "Brown|Anna|0422000003") ' the Registry's SMS window
                 Finally
                     gateway.Kill()
                 End Try
@@ -110,6 +112,8 @@ Public Class Messages_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.True(output.Contains("TRACKING Peter 0411991101" & vbLf), output) ' before: none listed
             Assert.Contains("COUNTED 1", output)
+            Assert.True(flexible.Contains("TRACKING Peter 0411991101" & vbLf) AndAlso flexible.Contains("COUNTED 1"), flexible) ' before: none listed, 0
+            Assert.True(registry.Contains("TRACKING Peter 0411991101" & vbLf) AndAlso registry.Contains("COUNTED 1"), registry) ' before: none listed, 0
             Dim sent = IO.File.ReadAllLines(run.Root & "gateway/sent.txt").Select(Function(l) l.Split(ControlChars.Tab)(3) & " " & l.Split(ControlChars.Tab)(5))
             Assert.Equal({"0411000001 Choir at 7pm", "0411991101 (Tracking)Choir at 7pm", "0422000002 Choir at 7pm"}, sent.OrderBy(Function(l) l))
         End Using

@@ -122,6 +122,8 @@ Module Area_Steps
             Case "email list" : Email_Steps.Manager_List(job(2))
             Case "quick sms" : Messages_Steps.Quick(job(2), job(3))
             Case "sms tracking" : Messages_Steps.Tracking_Sms(job(3))
+            Case "address sms" : Email_Steps.Address_Sms()
+            Case "registry sms" : Messages_Steps.Registry_Sms(job(2).Split("|"c))
             Case "visited" : Family_Steps.Visited(job(2))
             Case "legend setup" : Legend_Steps.Setup(job.Skip(2).ToArray())
             Case "legend give" : Legend_Steps.Give(job(2))

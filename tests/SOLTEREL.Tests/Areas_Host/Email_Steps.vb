@@ -147,6 +147,13 @@ Module Email_Steps
         Say("RETURNED " & String.Join("|", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.GetType().Name)))
     End Sub
 
+    ''' <summary>The main window's Address Book: its first family, SMS (the window it opens answered by Flexible).</summary>
+    Public Sub Address_Sms()
+        Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        Choose(menu.Address_Book, 0)
+        Click_On(menu.btn_address_sms)
+    End Sub
+
     ''' <summary>The flexible windows load their people as they open: prints the rows loaded, then closes the window.</summary>
     Private Sub Flexible(window As Form)
         ' Its loading dialogs and its Shown (which loads and asks) end first, as a user waits for them.
@@ -169,6 +176,10 @@ Module Email_Steps
             Attach_Letter(mail.Item_list, mail.Subject, mail.custom_Letter, mail.Email_Letter, Letter)
             Click_On(mail.ToolStripDropDownButton1, mail.Create_only)
             Pump(3)
+        End If
+        If TypeOf window Is B_Flexible_Sms_Control Then ' issue 88: Tracking (answered by Messages_Steps) and its total
+            Click_On(CType(window, B_Flexible_Sms_Control).ToolStripButton1_tracking) : Pump(3)
+            Say("COUNTED " & CType(window, B_Flexible_Sms_Control).label_Tracking_txt.Text)
         End If
         window.Close()
     End Sub

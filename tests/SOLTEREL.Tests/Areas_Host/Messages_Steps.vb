@@ -131,6 +131,14 @@ Module Messages_Steps
         Queue_Sent()
     End Sub
 
+    ''' <summary>Issue 88: the Registry's commitment person (surname|given|mobile) typed, then SMS (its window answered below).</summary>
+    Public Sub Registry_Sms(c As String())
+        Dim form = Opened(Of Registry_Church)()
+        Click_On(form.btn_Commitment)
+        Type_In(form.Comm_Surname, c(0)) : Type_In(form.Comm_Given, c(1)) : Type_In(form.Comm_mobile, c(2))
+        Click_On(form.Btn_Commitment_SMS)
+    End Sub
+
     ''' <summary>Waits (a minute at most) for the SMS queue program to send what is queued.</summary>
     Private Sub Queue_Sent()
         Dim waited = Stopwatch.StartNew()
@@ -149,6 +157,15 @@ Module Messages_Steps
                                                          GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, row.Index)})
                                                      Next
                                                      Class_Steps.Press(CType(window, Sms_Tracking_Control).Btn_Close) ' on the part the window's lower edge leaves
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is C_Flexible_Sms_Control Then ' Tracking (answered above), its total printed, then Close
+            Dim sms = CType(window, C_Flexible_Sms_Control)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Click_On(sms.ToolStripButton1_tracking) : Pump(3)
+                                                     Say("COUNTED " & sms.label_Tracking_txt.Text)
+                                                     Click_On(sms.ToolStripButton_Close)
                                                  End Sub))
             Return True
         End If
