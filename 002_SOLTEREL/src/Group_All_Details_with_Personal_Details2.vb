@@ -299,7 +299,7 @@ Public Class Group_All_Details_with_Personal_Details2
     End Sub
 
     Private Sub PC_Report_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
-        Retrieve_Report_End(pos, eArgs)
+        eArgs.EOF = pos >= MaxRowSV ' the last group is printed: the report runs over the groups, not Master_Table's people
     End Sub
 
     Private Sub ReportHeader1_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -97,12 +97,13 @@ Public Class Report_Tests
     ''' </summary>
     <Fact>
     Public Sub Group_Members_with_All_Details_heads_each_page_with_its_group_and_shows_each_members_phone_and_street()
-        Using run = Manual_Families(groups:={"Bell Choir", "Hiking Club"})
+        Using run = Manual_Families(groups:={"Bell Choir", "Hiking Club", "Chess", "Drama", "Garden", "Youth"})
             Dim output As String = run.Run(9, "create", "Group Members with All Details")
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("PAGE 1: Bell Choir|Osric Quenby|17 Wattle Grove|0295551234|Home Phone:", output) ' before: headed "Group Active", no street or phone
             Assert.Contains("PAGE 2: Hiking Club|Leif Thorsell|9 Banksia Lane|0295559876|Home Phone:", output) ' before: headed "Bell Choir"
-            Assert.DoesNotContain("PAGE 3:", output) ' a page a group, and none more: before, a third page with only its footer "Page: 3"
+            Assert.Contains("PAGE 6: Youth", output) ' six groups, four people: before, the report ended after five groups (Master_Table's people)
+            Assert.DoesNotContain("PAGE 7:", output) ' a page a group, and none more: before, one more page with only its footer
         End Using
     End Sub
 
