@@ -87,13 +87,13 @@ Public Class Export_Weekly_Progress
         'SET CALENDAR YEAR
         If CType(Me.Owner, Export).a_records1.Checked = True Then
             ' Dates are written month first because they go into #...# literals in the query.
-            date_memory = "01/01/" & CStr(Now.Year)
-            date_memory2 = "12/31/" & CStr(Now.Year)
+            date_memory = "01/01/" & CType(Me.Owner, Export).A_year.Text
+            date_memory2 = "12/31/" & CType(Me.Owner, Export).A_year.Text
         End If
         'SET BANKING PERIOD
         If CType(Me.Owner, Export).a_records2.Checked = True Then
-            date_memory = "07/01/" & CStr(Now.Year)
-            date_memory2 = "06/30/" & CStr(Now.Year)
+            date_memory = "07/01/" & CType(Me.Owner, Export).A_year.Text
+            date_memory2 = "06/30/" & CStr(CInt(CType(Me.Owner, Export).A_year.Text) + 1)
         End If
         'CREATE WHERE SELECTION WITH FINANCIAL
         Where_Clause = ""

@@ -46,6 +46,21 @@ Public Class Export_Tests
             Assert.Equal({"Quenby,Osric", "Thorsell,Leif"}, IO.File.ReadAllLines(file).Skip(1).Select(Function(l) String.Join(",", l.Split(","c).Take(2))))
         End Using
     End Sub
+
+    ''' <summary>Issue 95: weekly figures saved on three Sundays; a Calendar Year export of 2025 holds its one row (before: this year's), a Financial Year export of 2025 the rows from 07/01/2025 to 06/30/2026 (before: none).</summary>
+    <Fact>
+    Public Sub Weekly_Statistics_Export_holds_the_rows_of_the_chosen_calendar_or_financial_year()
+        Using run As New Areas_Run()
+            run.Run(0, "weekly", "2|Evening Service|Collection;1|Headcount;2", "2025-12-14", "101.25", "11")
+            run.Run(0, "weekly", "", "2026-03-08", "203.40", "23")
+            run.Run(0, "weekly", "", "2026-08-09", "304.55", "34")
+            Dim output As String = run.Run(21, "weekly export", "2025", run.Root & "calendar.txt", run.Root & "financial.txt")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Equal({"Date,Collection", "12/14/2025,$101.25"}, IO.File.ReadAllLines(run.Root & "calendar.txt"))
+            Assert.Equal({"Date,Collection", "12/14/2025,$101.25", "03/08/2026,$203.40"}, IO.File.ReadAllLines(run.Root & "financial.txt"))
+        End Using
+    End Sub
 End Class
 
 ''' <summary>Issue 25: Directory export for 005 (Export, "Directory"), run in Areas_Host from 002's start.</summary>

@@ -33,6 +33,16 @@ Module Export_Steps
         Say("THEN " & (Opened(Of SmartPhone_Main_Menu)()?.Visible = True))
     End Sub
 
+    ''' <summary>Issue 95: a Weekly Statistics Export, the giving items ticked and the year chosen: Calendar Year saved to one path, then Financial Year to the other.</summary>
+    Public Sub Weekly(year As String, calendar As String, financial As String)
+        Dim form = Opened(Of Export)()
+        Pick(form, 5)
+        Tick(form.A_fin, Function(i) True)
+        Choose(form.A_year, form.A_year.FindStringExact(year))
+        save_as = calendar : Click_On(form.a_records1) : Click_On(form.ToolStripButton_process) : Pump(5)
+        save_as = financial : Click_On(form.a_records2) : Click_On(form.ToolStripButton_process) : Pump(5)
+    End Sub
+
     Public Sub Directory(path As String)
         save_as = path
         Dim form = Opened(Of Export)()
@@ -110,7 +120,7 @@ Module Export_Steps
     ''' <summary>The save dialog (Mono's file dialog window) gets the job's path, then Save.</summary>
     Public Function Answer(window As Form) As Boolean
         ' The export and publish windows work in their Shown and close themselves.
-        If TypeOf window Is Export_Family_Progress OrElse TypeOf window Is Export_Mailing_Progress OrElse TypeOf window Is Export_Directory_Progress OrElse TypeOf window Is Load_Families_SmartPhone OrElse TypeOf window Is Publish_To_Google Then Return True
+        If TypeOf window Is Export_Family_Progress OrElse TypeOf window Is Export_Mailing_Progress OrElse TypeOf window Is Export_Directory_Progress OrElse TypeOf window Is Export_Weekly_Progress OrElse TypeOf window Is Load_Families_SmartPhone OrElse TypeOf window Is Publish_To_Google Then Return True
         If tagging AndAlso TypeOf window Is Format_Filters Then ' Advanced, Tagging, then Close
             Dim filters = CType(window, Format_Filters)
             When_Active(window, Sub()
