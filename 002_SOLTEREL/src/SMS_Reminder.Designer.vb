@@ -306,6 +306,7 @@ Partial Class SMS_Reminder
         'ImageList1
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.ImageList1.Images.AddRange({My.Resources.Tracking_None, My.Resources.Tracking_Active, My.Resources.Queue_None, My.Resources.Queue_Active}) ' its images (Tracking, Tracking_Active, Queue32, Queue32_Active), which Check_for_Queue_files picks by index, from the program's resources
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
         '
         'Timer1

@@ -119,6 +119,36 @@ Public Class Messages_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 93: two families added by Add a Family, Sunday Service's Welcomers in the roster settings, both adults added to
+    ''' the duty, today's date built and both rostered on: SMS - Roster Reminder opens with no error, with the account's
+    ''' Return ID and the event, and the reminder sent reaches both mobiles at the gateway.
+    ''' </summary>
+    <Fact>
+    Public Sub Sms_roster_reminder_opens_with_the_account_and_sends_the_reminder_to_the_people_on_duty()
+        Using run As New Areas_Run()
+            Sms_Setup(run, "0400 000 000")
+            IO.File.Copy(Areas_Run.Script_Path("SmsQueue/bin/Release/SOLTEREL_Sms_Queue.exe"), run.App & "SOLTEREL_Sms_Queue.exe")
+            Dim output As String = run.Run(0, {"family contacts"}.Concat(Email_Tests.Families).ToArray())
+            output &= run.Run(30, "setup", "event:Sunday Service", "duty:Welcomers", "tick:Sunday Service|Welcomers|3")
+            output &= run.Run(6, "teams", "Quenby Osric", "Thorsell Leif", "Leaders|Quenby Osric")
+            output &= run.Run(6, "roster", "Quenby Osric", "Thorsell Leif")
+            Dim port As Integer
+            Using gateway As Process = Start_Gateway(run.Root & "gateway", port)
+                IO.File.WriteAllText(run.App & "Sms_Gateway.dat", "http://127.0.0.1:" & port & "/")
+                Try
+                    output &= run.Run(6, "sms reminder", "Welcomers on Sunday")
+                Finally
+                    gateway.Kill()
+                End Try
+            End Using
+            Assert.DoesNotContain("ERROR", output) ' before: Roster SMS Reminder Load: Specified argument was out of the range of valid values
+            Assert.Contains("REMINDER return 0400 000 000 credit $12.50 events Sunday Service", output) ' before: no Return ID, "yet to be configured", no events
+            Dim sent = IO.File.ReadAllLines(run.Root & "gateway/sent.txt").Select(Function(l) l.Split(ControlChars.Tab)(3) & " " & l.Split(ControlChars.Tab)(5))
+            Assert.Equal({"0411000001 Welcomers on Sunday", "0422000002 Welcomers on Sunday"}, sent.OrderBy(Function(l) l))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub An_sms_list_saved_from_the_sms_manager_loads_again()
         Using run As New Areas_Run({"Smith", "John", "Mary"})

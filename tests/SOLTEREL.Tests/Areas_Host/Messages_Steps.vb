@@ -139,6 +139,36 @@ Module Messages_Steps
         Click_On(form.Btn_Commitment_SMS)
     End Sub
 
+    Private reminder_text As String
+
+    ''' <summary>Issue 93: Rosters' SMS/Email > SMS - Roster Reminder (answered below), the input line its text.</summary>
+    Public Sub Roster_Reminder(text As String)
+        reminder_text = text
+        Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem_Send_SMS)
+    End Sub
+
+    ''' <summary>
+    ''' Issue 93: SMS - Roster Reminder, once active: its Return ID, credit and events printed; the first event, its duties
+    ''' and first date ticked and chosen, the people listed printed, the text typed, Send to the Internet (its cost question
+    ''' answered Yes), the SMS queue program waited for, then Close.
+    ''' </summary>
+    Private Sub Reminder_Sms(window As SMS_Reminder)
+        Say("REMINDER return " & window.Return_Id.Text & " credit " & window.Label_Available_Credit.Text & " events " & String.Join("|", window.Project.Items.Cast(Of Object)))
+        If window.Project.Items.Count > 0 Then
+            Tick(window.Project, Function(name) name = window.Project.Items(0).ToString())
+            Tick(window.Duty, Function(name) True)
+            Choose(window.start, 0)
+            Say("ON DUTY " & String.Join("|", CType(window.Controls.Find("Send_SMS", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value & " " & r.Cells(5).Value)))
+            Type_In(window.Sms_Text, reminder_text)
+            Reply = "Yes"
+            Click_On(window.ToolStripDropDownButton1, window.Create_and_Send)
+            Reply = "No"
+            Pump(10)
+            Queue_Sent()
+        End If
+        Click_On(window.ToolStripButton_Close)
+    End Sub
+
     ''' <summary>Waits (a minute at most) for the SMS queue program to send what is queued.</summary>
     Private Sub Queue_Sent()
         Dim waited = Stopwatch.StartNew()
@@ -169,6 +199,7 @@ Module Messages_Steps
                                                  End Sub))
             Return True
         End If
+        If TypeOf window Is SMS_Reminder Then When_Active(window, Sub() Reminder_Sms(CType(window, SMS_Reminder))) : Return True
         If Not TypeOf window Is Sms_Lists Then Return False
         Dim lists = CType(window, Sms_Lists)
         window.BeginInvoke(New MethodInvoker(Sub()
@@ -185,6 +216,6 @@ Module Messages_Steps
 
     ''' <summary>The progress windows of these jobs do their work and close themselves: they are left alone.</summary>
     Public Function Working(window As Form) As Boolean
-        Return TypeOf window Is Sms_Get_Balance OrElse TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sms_Load_Progress OrElse TypeOf window Is Sms_Create
+        Return TypeOf window Is Sms_Get_Balance OrElse TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Sms_Load_Progress OrElse TypeOf window Is Sms_Create OrElse TypeOf window Is SMS_Reminder_Create
     End Function
 End Module
