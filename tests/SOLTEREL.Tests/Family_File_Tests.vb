@@ -17,6 +17,18 @@ Public Class Family_File_Tests
         Directory.Delete(root, True)
     End Sub
 
+    ''' <summary>Issue 97: a flexi field's predefined descriptions typed in Setup > Family File are saved in order, listed again when it is reopened, and offered in the Editor.</summary>
+    <Fact>
+    Public Sub Predefined_flexi_descriptions_are_saved_listed_again_and_offered_in_the_Editor()
+        Using run As New Areas_Run()
+            Dim output As String = run.Run(0, "legend setup", "Flexi Fields|Blood Group", "Predefined|Blood Group|O Positive", "Predefined|Blood Group|Negative")
+            Assert.DoesNotContain("ERROR", output) ' "Column 'Position1' does not belong to table 19."
+            Assert.Equal("O Positive:1|Negative:2", String.Join("|", run.Query("SELECT [Flexi_Description], [position1] FROM [tbl_flexi_description] ORDER BY [position1]").Select(Function(r) r(0) & ":" & r(1))))
+            Assert.Contains("PREDEFINED O Positive|Negative" & vbLf, run.Run(0, "legend setup", "Predefined|Blood Group"))
+            Assert.Contains("OFFERED O Positive|Negative" & vbLf, run.Run(1, "flexi offered", "Corbett|Clara|Blood Group"))
+        End Using
+    End Sub
+
     ''' <summary>The job: statuses Member and Visitor (and an empty one), groups Choir and Youth, titles Dr, Mr and Rev entered, Mr renamed Mrs, and saved; Smith's family opened in the Editor.</summary>
     Public Shared Sub Family_File_Job(menu As MainMenu)
         Start_Host.Start_Host.Job_Answer =

@@ -4302,8 +4302,9 @@ CREATE VIEW [qry_flexi_all] AS
 CREATE VIEW [qry_flexi_description_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Flexi_Description] AS [Flexi_Description],
-        t0.[Flexi_ID] AS [Flexi_ID]
-    FROM [tbl_flexi_description] AS t0;
+        t0.[Flexi_ID] AS [Flexi_ID],
+        t0.[position1] AS [Position1]
+    FROM [tbl_flexi_description] AS t0 ORDER BY t0.[position1];
 
 CREATE VIEW [qry_flexi_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -127,6 +127,7 @@ Module Area_Steps
             Case "visited" : Family_Steps.Visited(job(2))
             Case "legend setup" : Legend_Steps.Setup(job.Skip(2).ToArray())
             Case "legend give" : Legend_Steps.Give(job(2))
+            Case "flexi offered" : Legend_Steps.Offered(job(2))
             Case "alert family" : Alert_Steps.Add_Family(job(2))
             Case "alert setup" : Alert_Steps.alerts = job.Skip(2).ToArray() : Main_Menu_Activate_Program(45)
             Case "alert names" : Alert_Steps.Names()

@@ -35,6 +35,11 @@ Module Legend_Steps
                         leader = f : Choose(setup.Item_list, setup.Item_list.FindStringExact("Individual Groups"))
                         Choose(setup.Groups, setup.Groups.FindStringExact(f(1))) : Click_On(setup.Btn_Group_Details) : Continue For
                     End If
+                    If f(0) = "Predefined" Then ' issue 97 (Predefined|flexi field|description): the flexi field chosen, the description typed with Enter (Yes: a new field saved first); with none, the descriptions listed
+                        Choose(setup.Item_list, setup.Item_list.FindStringExact("Flexi Fields")) : Choose(setup.Flexi, setup.Flexi.FindStringExact(f(1)))
+                        If f.Length = 2 Then Say("PREDEFINED " & String.Join("|", setup.Flexi_Description.Items.Cast(Of Object))) : Continue For
+                        Reply = "Yes" : Type_In(setup.flexi_description_in, f(2)) : Venue_Steps.Key(setup.flexi_description_in, Keys.Enter) : Reply = "No" : Continue For
+                    End If
                     Choose(setup.Item_list, setup.Item_list.FindStringExact(f(0)))
                     Type_In(boxes(f(0)), f(1)) : Venue_Steps.Key(boxes(f(0)), Keys.Enter)
                 Next
@@ -77,6 +82,17 @@ Module Legend_Steps
                 Say("LEGEND " & menu.Group_Choice.Text & " " & menu.Group_List.Text & ": " & String.Join("|", menu.Group_people.Items.Cast(Of Object)) & " (" & menu.Group_Total.Text & ")")
             Next
         Next
+    End Sub
+
+    ''' <summary>Issue 97: Add a Family (surname|name|flexi field): the name typed, the flexi field given in its Data Areas and its value cell clicked; prints the Predefined Fields offered.</summary>
+    Public Sub Offered(line As String)
+        Dim f = line.Split("|"c)
+        Dim editor = Family_Steps.Names_Typed(f(0), f(1))
+        Choose(editor.Adult_list, 0)
+        Area(editor, "Flexi Fields") : Add(editor.Available_Flexi_list, editor.Btn_flexi_add, editor.Available_Flexi_list.FindStringExact(f(2)))
+        Dim grid = CType(editor.Controls.Find("Flexi_List", True)(0), DataGridView)
+        grid.Focus() : grid.CurrentCell = grid.Rows(0).Cells(2) : Pump(2)
+        Say("OFFERED " & String.Join("|", editor.Flexi_Predefined.Items.Cast(Of Object)))
     End Sub
 
     ''' <summary>The area's line clicked in the Editor's Data Areas.</summary>
