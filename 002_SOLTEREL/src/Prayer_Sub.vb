@@ -1,7 +1,8 @@
 Imports GrapeCity.ActiveReports
 
 ''' <summary>
-''' One day of Prayer_Report's calendar: the day of the month and the families to pray for on it.
+''' One day of Prayer_Report's calendar: the day of the month, the families to pray for on it, and below them in navy
+''' the day's prayer item from Prayer Setup (Exchange_Extra_Prayer, by day number), which the whole church prays for.
 ''' Prayer_Report deals the families over the days (Exchange_Month_Day_Quanity) and keeps the
 ''' running totals in Exchange_Compensate; Exchange_Prayer_Family_Count is the last family printed.
 ''' The families are those of Exchange_Prayer_Id, named from the family table (A) where it is loaded.
@@ -26,6 +27,7 @@ Public Class Prayer_Sub
             End If
         Loop
         Families.Text = Names
+        Prayer_Item.Text = Exchange_Extra_Prayer(Exchange_Day_Count + 1)
     End Sub
 
 End Class

@@ -194,20 +194,41 @@ Public Class Email_Tests
         End Using
     End Sub
 
-    ''' <summary>The emails the listener received: each one's recipient, then its attachments' names and text (pdftotext).</summary>
-    Private Shared Function Received(run As Areas_Run, smtp As SmtpListener) As String()
+    ''' <summary>
+    ''' Issue 94: the same email with Prayer Setup giving days 2 and 5 a prayer item: each family's calendar prints each
+    ''' item once, on its own day (after that day's number and families, before the next day's number).
+    ''' </summary>
+    <Fact>
+    Public Sub Exchange_prayer_calendars_show_each_days_prayer_item_on_that_day_only()
+        Using smtp As New SmtpListener, run As New Areas_Run()
+            IO.File.WriteAllText(run.Data & "Local_settings/Exchange_Church.dat", "")
+            Email_Setup(run, smtp.Port)
+            IO.File.Copy(Areas_Run.Script_Path("006_SOLTERELEmailQueue/src/bin/Release/SOLTEREL_Email_Queue.exe"), run.App & "SOLTEREL_Email_Queue.exe")
+            run.Run(0, "families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
+            Assert.DoesNotContain("ERROR", run.Run(0, "prayer email", "S/Pray without ceasing", "2/Pray for the elders", "5/Pray for the missionaries"))
+            Dim mails = Received(run, smtp, "-layout")
+            Assert.Equal(2, mails.Length)
+            For Each mail In mails
+                Assert.Matches(" 2 [^0-9]*Pray for the elders 3 [^0-9]*4 [^0-9]*5 [^0-9]*Pray for the missionaries 6 ", mail) ' before: neither item
+                Assert.Equal(2, mail.Split({"Pray for the "}, StringSplitOptions.None).Length - 1) ' on no other day
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>The emails the listener received: each one's recipient, then its attachments' names and text (pdftotext with the options).</summary>
+    Private Shared Function Received(run As Areas_Run, smtp As SmtpListener, Optional options As String = "") As String()
         Return smtp.Messages.Select(Function(message, i)
                                         Dim mail As New MailBee.Mime.MailMessage
                                         IO.File.WriteAllText(run.Root & i & ".eml", message)
                                         mail.LoadMessage(run.Root & i & ".eml")
-                                        Return mail.To.AsString & "|" & String.Join(",", mail.Attachments.Select(Function(a) a.Filename & " " & Pdf_Text(run, a)))
+                                        Return mail.To.AsString & "|" & String.Join(",", mail.Attachments.Select(Function(a) a.Filename & " " & Pdf_Text(run, a, options)))
                                     End Function).ToArray()
     End Function
 
     ''' <summary>An attachment's text as pdftotext reads it, its words a space apart.</summary>
-    Private Shared Function Pdf_Text(run As Areas_Run, attachment As MailBee.Mime.Attachment) As String
+    Private Shared Function Pdf_Text(run As Areas_Run, attachment As MailBee.Mime.Attachment, options As String) As String
         IO.File.WriteAllBytes(run.Root & attachment.Filename, attachment.Data)
-        Dim start As New ProcessStartInfo("pdftotext", """" & run.Root & attachment.Filename & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim start As New ProcessStartInfo("pdftotext", options & " """ & run.Root & attachment.Filename & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using reader = Process.Start(start)
             Return String.Join(" ", reader.StandardOutput.ReadToEnd().Split({" "c, ChrW(13), ChrW(10), ChrW(12)}, StringSplitOptions.RemoveEmptyEntries))
         End Using

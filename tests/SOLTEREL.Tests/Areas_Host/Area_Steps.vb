@@ -77,6 +77,7 @@ Module Area_Steps
             Case "print" : Report_Steps.Create(job(2))
             Case "email manager" : Email_Steps.Manager(job)
             Case "letter email" : Report_Steps.Ticks = job.ElementAtOrDefault(4)?.Split("|"c) : Email_Steps.Manager_Letter(job(2), job.ElementAtOrDefault(3) & "")
+            Case "prayer email" : Email_Steps.Prayer_Lines = job.Skip(2).ToArray() : Email_Steps.Manager_Letter("", "prayer dispatch")
             Case "quick email" : Email_Steps.Quick(job)
             Case "assets" : Asset_Steps.Manage(job.Skip(2).ToArray())
             Case "depreciate" : Asset_Steps2.Depreciate(job.Skip(2).ToArray())

@@ -189,6 +189,9 @@ Module Email_Steps
         Return New Diagnostics.StackTrace().GetFrames().Any(Function(f) f.GetMethod().DeclaringType Is window.GetType() AndAlso f.GetMethod().Name.EndsWith(ending))
     End Function
 
+    ''' <summary>What Prayer Setup is given (Answer): a scripture and a topic, or issue 94's lines ("prayer email").</summary>
+    Public Prayer_Lines As String() = {"S/Rejoice in the Lord always", "1/Pray for the youth camp"}
+
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Email_Load_Progress OrElse TypeOf window Is Email_Create Then Return True
         If window.GetType().Name = "DialogForm" AndAlso attachment IsNot Nothing Then ' the file dialog: the file name typed, then Open
@@ -197,10 +200,10 @@ Module Email_Steps
             window.BeginInvoke(New MethodInvoker(Sub() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(open, {EventArgs.Empty})))
             Return True
         End If
-        If TypeOf window Is Exchange_Prayer_Setup Then ' a scripture and a topic, a line each (Enter ends a line with vbLf under Mono), then Close
+        If TypeOf window Is Exchange_Prayer_Setup Then ' Prayer_Lines, a line each (Enter ends a line with vbLf under Mono), then Close
             Dim setup = CType(window, Exchange_Prayer_Setup)
             window.BeginInvoke(New MethodInvoker(Sub()
-                                                     Type_In(setup.Text_In, "S/Rejoice in the Lord always" & vbLf & "1/Pray for the youth camp")
+                                                     Type_In(setup.Text_In, String.Join(vbLf, Prayer_Lines))
                                                      Click_On(setup.btn_close)
                                                  End Sub))
             Return True
