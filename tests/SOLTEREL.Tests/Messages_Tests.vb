@@ -119,6 +119,25 @@ Public Class Messages_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 99: two families added by Add a Family (Osric with his own mobile), a list of their four people saved by the SMS
+    ''' Manager: the main window's Quick SMS list window counts and names them; in Lists' Edit List one removed, and another
+    ''' chosen with Fixed and the other family member's mobile, saved to the list and shown again.
+    ''' </summary>
+    <Fact>
+    Public Sub An_sms_lists_members_show_in_the_main_windows_list_and_its_edit_window_saves_a_removal_and_a_fixed_phone()
+        Using run As New Areas_Run()
+            Assert.DoesNotContain("ERROR", run.Run(0, "family contacts", Email_Tests.Families(0) & "|0411 000 011", Email_Tests.Families(1)))
+            Assert.Contains("MESSAGE The New List 'Vestry' has been saved", run.Run(0, "sms list", "Vestry"))
+            Dim output As String = run.Run(0, "sms list edit", "Vestry")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MEMBERS Members Total = 4 | Quenby Osric|Quenby Maren|Thorsell Leif|Thorsell Ingrid", output) ' before: 0, none
+            Assert.True(output.Contains("EDIT Quenby Osric Automatic|Quenby Maren Automatic|Thorsell Leif Automatic|Thorsell Ingrid Automatic"), output) ' before: no rows
+            Assert.Contains("PHONES Family Mobile (0411 000 001) / Osric (Personal Mobile 0411 000 011)", output)
+            Assert.Contains("EDIT Quenby Osric Automatic|Quenby Maren Personal Phone (Osric Personal Mobile)|Thorsell Ingrid Automatic", output)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub An_sms_list_saved_from_the_sms_manager_loads_again()
         Using run As New Areas_Run({"Smith", "John", "Mary"})

@@ -3609,9 +3609,9 @@ CREATE VIEW [qry_custom_preview] AS
 
 CREATE VIEW [qry_email_edit_family_details] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t1.[Family_email] AS [Family_email],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM ([tbl_family_date] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[Surname_ID] = t1.[surname_id]);
+        t0.[Family_email] AS [Family_email],
+        t0.[surname_id] AS [Surname_ID]
+    FROM [tbl_address] AS t0;
 
 CREATE VIEW [qry_email_history] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -4960,12 +4960,13 @@ CREATE VIEW [qry_list_load] AS
 CREATE VIEW [qry_list_quick_sms] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[list_id] AS [list_id],
-        t0.[Name] AS [Name],
+        t1.[Name] AS [Name],
         t1.[preferred_name] AS [preferred_name],
         t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t0.[Surname] AS [Surname],
-        t0.[surname_ID] AS [surname_ID]
-    FROM ([tbl_sms_history] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
+        t2.[Surname] AS [Surname],
+        t1.[Surname_ID] AS [surname_ID]
+    FROM (([tbl_list_groups] AS t0 INNER JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID])
+    ORDER BY t2.[Surname], t1.[Surname_ID], t1.[Position1];
 
 CREATE VIEW [qry_lists_editor_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6713,7 +6714,7 @@ CREATE VIEW [qry_sms_access_family] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[person_id] AS [person_id],
         t0.[Surname_ID] AS [Surname_ID]
-    FROM [tbl_family_date] AS t0;
+    FROM [tbl_people] AS t0;
 
 CREATE VIEW [qry_sms_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6729,24 +6730,25 @@ CREATE VIEW [qry_sms_history] AS
 
 CREATE VIEW [qry_sms_list_edit] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t2.[forced_list] AS [forced_list],
-        t2.[forced_person] AS [forced_person],
+        t0.[forced_list] AS [forced_list],
+        t0.[forced_person] AS [forced_person],
         t0.[list_id] AS [list_id],
-        t0.[Name] AS [Name],
+        t1.[Name] AS [Name],
         t0.[Person_ID] AS [Person_ID],
         t1.[preferred_name] AS [preferred_name],
         t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t0.[Surname] AS [Surname],
-        t0.[surname_ID] AS [surname_ID]
-    FROM (([tbl_sms_history] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_list_groups] AS t2 ON t0.[list_id] = t2.[List_id]);
+        t2.[Surname] AS [Surname],
+        t1.[Surname_ID] AS [surname_ID]
+    FROM (([tbl_list_groups] AS t0 INNER JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID])
+    ORDER BY t2.[Surname], t1.[Surname_ID], t1.[Position1];
 
 CREATE VIEW [qry_sms_list_edit_family_details] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t1.[family_fax] AS [family_fax],
-        t1.[family_Mobile] AS [family_Mobile],
-        t1.[phone] AS [phone],
-        t0.[Surname_ID] AS [Surname_ID]
-    FROM ([tbl_family_date] AS t0 LEFT JOIN [tbl_address] AS t1 ON t0.[Surname_ID] = t1.[surname_id]);
+        t0.[family_fax] AS [family_fax],
+        t0.[family_Mobile] AS [family_Mobile],
+        t0.[phone] AS [phone],
+        t0.[surname_id] AS [Surname_ID]
+    FROM [tbl_address] AS t0;
 
 CREATE VIEW [qry_sms_list_edit_individual_details] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6764,11 +6766,11 @@ CREATE VIEW [qry_sms_list_edit_individual_details] AS
 CREATE VIEW [qry_sms_list_forced_name] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Name] AS [Name],
-        t1.[Position1] AS [Position1],
-        t1.[preferred_name] AS [preferred_name],
-        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
-        t0.[surname_ID] AS [surname_ID]
-    FROM ([tbl_sms_history] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
+        t0.[Position1] AS [Position1],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t0.[Surname_ID] AS [surname_ID]
+    FROM [tbl_people] AS t0;
 
 -- Every person (the SMS loaders and Find_If_Data_Missing look anyone up by person_ID) with their details and family.
 CREATE VIEW [qry_sms_main_menu_group] AS

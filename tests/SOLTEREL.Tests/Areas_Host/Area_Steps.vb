@@ -86,6 +86,7 @@ Module Area_Steps
             Case "category" : Asset_Steps2.Category(job(2).Split("|"c))
             Case "asset compliance" : Asset_Steps2.Compliance(job.Skip(2).ToArray())
             Case "sms list" : Messages_Steps.Sms_List(job(2), job.ElementAtOrDefault(3) = "family")
+            Case "sms list edit" : Messages_Steps.Edit_List(job(2))
             Case "sponsor" : Registry_Steps.Sponsor(job(2).Split("|"c))
             Case "registry sponsor find" : Registry_Steps.Registry_Sponsor_Find(job.Skip(2).ToArray())
             Case "signature" : Signature_Steps.Design(job)

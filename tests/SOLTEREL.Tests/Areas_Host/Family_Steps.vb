@@ -38,6 +38,7 @@ Module Family_Steps
             Choose(editor.Adult_list, 0)
             Legend_Steps.Area(editor, "Personal Details")
             Type_In(editor.Personal_Email, f(5))
+            If f.Length > 6 Then Type_In(editor.Mobile_Phone, f(6)) ' issue 99: the adult's own mobile
             Legend_Steps.Area(editor, "Address")
             Type_In(editor.Family_email, f(3)) : Type_In(editor.Family_Mobile, f(4))
             editor.Tool_Save.PerformClick() : Pump(5) ' as in Add: the line under the toolbar touches its buttons

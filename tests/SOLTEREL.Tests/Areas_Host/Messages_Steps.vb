@@ -90,6 +90,40 @@ Module Messages_Steps
         Say("LIST " & form.Text & " | " & CType(form.Controls.Find("Sms_List", True)(0), DataGridView).Rows.Count & " rows")
     End Sub
 
+    Private editing, edited As Boolean
+
+    ''' <summary>Issue 99: the main window's Quick SMS list double-clicked (its members window answered below), then SMS Manager's Lists, the list chosen, Edit List twice (below).</summary>
+    Public Sub Edit_List(name As String)
+        list_name = name : editing = True
+        Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        Click_On(menu.TabControl1, menu.TabPage8)
+        Choose(menu.Sms_List_Name, menu.Sms_List_Name.FindStringExact(name))
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu.Sms_List_Name, {EventArgs.Empty})
+        Menu_Entry(10) : Pump(10)
+        Dim form = Opened(Of A_Main_Sms_Control)()
+        form.WindowState = FormWindowState.Maximized : Pump(3) ' by its title bar: at the main window's size Lists lies at its edge
+        Click_On(form.btn_List)
+    End Sub
+
+    ''' <summary>Issue 99: the list's rows printed; the first time the person ticked to remove, the one chosen: its phones printed, Fixed and the other family member's phone, then Close (Yes); the second time Close.</summary>
+    Private Sub Edit(edit As Sms_Lists_Edit, remove As String, fixed As String)
+        Dim grid = CType(edit.Controls.Find("People_list", True)(0), DataGridView)
+        Dim row = Function(n As String) grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = n).Index
+        Say("EDIT " & String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value)))
+        If Not edited Then
+            edited = True
+            grid.CurrentCell = grid.Rows(row(remove)).Cells(0)
+            GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, row(remove))})
+            grid.CurrentCell = grid.Rows(row(fixed)).Cells(1) : Pump(2)
+            Say("PHONES " & String.Join("|", edit.Family.Items.Cast(Of Object)) & " / " & String.Join("|", edit.others.Items.Cast(Of Object)))
+            Click_On(edit.RadioButton_Fixed) : Pump(2)
+            Choose(edit.others, 0)
+            Reply = "Yes"
+        End If
+        Click_On(edit.Btn_Close)
+        Reply = "No"
+    End Sub
+
     ''' <summary>
     ''' Issue 67: the main window's Quick SMS: on its SMS tab the list chosen and the text typed, Send SMS; in the Quick SMS
     ''' window it opens, once its people are loaded, Send, which starts the SMS queue program; waits for it to end.
@@ -169,8 +203,34 @@ Module Messages_Steps
                                                  End Sub))
             Return True
         End If
+        If TypeOf window Is Sms_Main_Menu_List_display Then
+            Dim shown = CType(window, Sms_Main_Menu_List_display)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Pump(3)
+                                                     Say("MEMBERS " & shown.record_no.Text & " | " & String.Join("|", shown.members.Items.Cast(Of Object)))
+                                                     Click_On(shown.Btn_Close)
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is Sms_Lists_Edit Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Pump(3)
+                                                     Edit(CType(window, Sms_Lists_Edit), "Thorsell Leif", "Quenby Maren")
+                                                 End Sub))
+            Return True
+        End If
         If Not TypeOf window Is Sms_Lists Then Return False
         Dim lists = CType(window, Sms_Lists)
+        If editing Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Choose(lists.List_Name, lists.List_Name.FindStringExact(list_name))
+                                                     Registry_Steps.Press(lists.List_Name) ' the line clicked
+                                                     Click_On(lists.Btn_edit) ' edited (above)
+                                                     Click_On(lists.Btn_edit) ' shown again
+                                                     Class_Steps.Press(lists.Btn_Close) ' on the part the window's lower edge leaves
+                                                 End Sub))
+            Return True
+        End If
         window.BeginInvoke(New MethodInvoker(Sub()
                                                  Type_In(lists.list_title, list_name)
                                                  Click_On(lists.btn_save_new)
