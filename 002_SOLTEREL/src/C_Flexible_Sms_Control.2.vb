@@ -339,7 +339,7 @@ Partial Public Class C_Flexible_Sms_Control
 
     End Sub
 
-    Private Sub Main_Menu_Group_Email_Shown(sender As Object, e As EventArgs)
+    Private Sub Main_Menu_Group_Email_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
 
         B_Flexible_Sms_Control_Resize(sender, Dummy)

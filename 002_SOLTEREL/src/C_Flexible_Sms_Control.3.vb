@@ -288,7 +288,15 @@ Partial Public Class C_Flexible_Sms_Control
 
 
     Private Sub C_Flexible_Sms_Control_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Load_In_SMS_Details(Sms_Option, Sms_Name, Sms_Password, Sms_Return_Mobile, Sms_International_Area, Sms_Cost, Sms_First_Digits, Sms_Local_Area, Sms_Low_Amount, Sms_Daylight_Saving) ' the SMS account that the balance, costs and sending read, as the family file's SMS window loads it
         Sms_Tracking_Control.load_Records() ' the tracking numbers that Tracking lists and the SMS's creation reads, as SMS Reminder loads them
+        Item_list.Width = ToolStrip1.Left + ToolStripLabel1.Bounds.Right - Item_list.Left ' where Mono's larger fonts widen the list, it keeps to its place in the toolbar, off Send, as in the SMS Manager
+    End Sub
+
+    ' Each opening gets a new window, as the family file's SMS window does: its Shown lists the owner's people once.
+    Private Sub C_Flexible_Sms_Control_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Sms_Tracking_Control.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed while it closes
     End Sub
 
     Private Sub ToolStripButton_Close_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Close.Click

@@ -119,6 +119,36 @@ Public Class Messages_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 92: the SMS account typed in Global Settings; the Registry's SMS window lists the commitment typed with its
+    ''' mobile, shows the gateway's credit, and the text sent from it reaches that mobile; Make Booking's SMS window lists
+    ''' the contact typed.
+    ''' </summary>
+    <Fact>
+    Public Sub Registry_and_booking_sms_windows_list_their_people_and_the_registry_sms_reaches_the_gateway()
+        Using run As New Areas_Run()
+            IO.File.Copy(Areas_Run.Script_Path("SmsQueue/bin/Release/SOLTEREL_Sms_Queue.exe"), run.App & "SOLTEREL_Sms_Queue.exe")
+            Dim setup As String = run.Run(33, "sms account", "church|secret|0400000000|8|02|1")
+            Assert.False(setup.Contains("ERROR") OrElse setup.Contains("UNUSABLE"), setup)
+            run.Run(0, "venues", "Main Hall|Hall A|Choir|Ann Office")
+            Dim port As Integer
+            Dim registry, booking As String
+            Using gateway As Process = Start_Gateway(run.Root & "gateway", port)
+                IO.File.WriteAllText(run.App & "Sms_Gateway.dat", "http://127.0.0.1:" & port & "/")
+                Try
+                    registry = run.Run(39, "registry sms", "Lowther|Ada|0412000501|Welcome Ada")
+                    booking = run.Run(44, "book", "sms|Pennant,Petra,0412000401")
+                Finally
+                    gateway.Kill()
+                End Try
+            End Using
+            Assert.False(registry.Contains("ERROR") OrElse registry.Contains("UNUSABLE"), registry)
+            Assert.True(registry.Contains("LISTED Lowther Ada 0412000501 tagged 1 credit $12.50"), registry) ' before: none, 0, $0.00
+            Assert.Equal({"0412000501 Welcome Ada"}, IO.File.ReadAllLines(run.Root & "gateway/sent.txt").Select(Function(l) l.Split(ControlChars.Tab)(3) & " " & l.Split(ControlChars.Tab)(5)))
+            Assert.True(booking.Contains("LISTED Pennant Petra 0412000401 tagged 1"), booking)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub An_sms_list_saved_from_the_sms_manager_loads_again()
         Using run As New Areas_Run({"Smith", "John", "Mary"})

@@ -75,6 +75,7 @@ Module Messages_Steps
     End Sub
 
     Private list_name As String
+    Private Sms_Message As String
 
     ''' <summary>SMS Manager's Lists: everyone loaded one a line (one a family with <paramref name="family"/>, issue 67) and tagged, then Lists (Save New under the name given, then Load List of it); prints the window's title and rows.</summary>
     Public Sub Sms_List(name As String, family As Boolean)
@@ -131,8 +132,9 @@ Module Messages_Steps
         Queue_Sent()
     End Sub
 
-    ''' <summary>Issue 88: the Registry's commitment person (surname|given|mobile) typed, then SMS (its window answered below).</summary>
+    ''' <summary>Issue 88: the Registry's commitment person (surname|given|mobile) typed, then SMS (its window answered below; issue 92: with a fourth part, that text sent from it).</summary>
     Public Sub Registry_Sms(c As String())
+        Sms_Message = c.Skip(3).FirstOrDefault()
         Dim form = Opened(Of Registry_Church)()
         Click_On(form.btn_Commitment)
         Type_In(form.Comm_Surname, c(0)) : Type_In(form.Comm_Given, c(1)) : Type_In(form.Comm_mobile, c(2))
@@ -160,9 +162,21 @@ Module Messages_Steps
                                                  End Sub))
             Return True
         End If
-        If TypeOf window Is C_Flexible_Sms_Control Then ' Tracking (answered above), its total printed, then Close
+        If TypeOf window Is C_Flexible_Sms_Control Then ' its people printed; Tracking (answered above), its total printed, or issue 92's text sent; then Close
             Dim sms = CType(window, C_Flexible_Sms_Control)
             window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Say("LISTED " & String.Join("|", CType(sms.Controls.Find("Sms_List", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value & " " & r.Cells(3).Value)) & " tagged " & sms.Tag_Amount.Text & " credit " & sms.Label_Available_Credit.Text)
+                                                     If Sms_Message IsNot Nothing Then
+                                                         Click_On(sms.TabControl, sms.TabPage2)
+                                                         sms.Sms_Text.Text = Sms_Message
+                                                         Type_In(sms.Return_Id, "0400000000")
+                                                         Reply = "Yes" ' the cost question
+                                                         Click_On(sms.ToolStripDropDownButton1, sms.Create_and_Send)
+                                                         Pump(10)
+                                                         Queue_Sent()
+                                                         Click_On(sms.ToolStripButton_Close)
+                                                         Return
+                                                     End If
                                                      Click_On(sms.ToolStripButton1_tracking) : Pump(3)
                                                      Say("COUNTED " & sms.label_Tracking_txt.Text)
                                                      Click_On(sms.ToolStripButton_Close)

@@ -21,6 +21,7 @@ Module Setup_Steps
             Case "global" : If TypeOf window Is Global_setup Then steps = Sub() Global_Settings(CType(window, Global_setup))
             Case "name tag" : If TypeOf window Is Global_setup Then steps = Sub() Name_Tag(CType(window, Global_setup))
             Case "sms tracking" : If TypeOf window Is Global_setup Then steps = Sub() Sms_Tracking(CType(window, Global_setup))
+            Case "sms account" : If TypeOf window Is Global_setup Then steps = Sub() Sms_Account(CType(window, Global_setup))
             Case "network" : If TypeOf window Is Networking_Setup Then steps = Sub() Network(CType(window, Networking_Setup))
             Case "network folder"
                 If TypeOf window Is Networking_Make_Network Then Return True ' it makes the folders in its Activated event and ends itself
@@ -147,6 +148,17 @@ Module Setup_Steps
             grid.CurrentCell = grid(i, 0) : grid.BeginEdit(True) : grid.EditingControl.Text = Job(2).Split("|"c)(i)
         Next
         grid.CurrentCell = grid(0, 0)
+        Click_On(window.Btn_Close)
+    End Sub
+
+    ''' <summary>Issue 92: SMS Configuration, Australia ticked and job line 3 typed (user|password|return number|cents a text|landline area|low credit), Close.</summary>
+    Private Sub Sms_Account(window As Global_setup)
+        Choose(window.Item_list, Page(window, "SMS Configuration"))
+        Click_On(window.Option1)
+        Dim boxes As TextBox() = {window.sms_name, window.sms_password, window.Sms_address, window.Cost, window.Local_Area, window.low_amount}
+        For i As Integer = 0 To boxes.Length - 1
+            Type_In(boxes(i), Job(2).Split("|"c)(i))
+        Next
         Click_On(window.Btn_Close)
     End Sub
 

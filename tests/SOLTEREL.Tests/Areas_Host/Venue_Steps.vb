@@ -56,6 +56,12 @@ Module Venue_Steps
     ''' </summary>
     Public Sub Booking(form As Make_Booking)
         For Each line In Input
+            If line.StartsWith("sms|") Then ' issue 92: the contact (surname,given,mobile) typed, then SMS
+                Dim contact = line.Split("|"c)(1).Split(","c)
+                Type_In(form.Contact_Surname, contact(0)) : Type_In(form.Contact_Given, contact(1)) : Type_In(form.Contact_Mobile, contact(2))
+                Click_On(form.btn_address_sms)
+                Continue For
+            End If
             If line = "new" Then
                 form.Btn_New.PerformClick()
                 Say("NEW " & form.Text)
