@@ -248,6 +248,22 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 98: Osric's Baptism (Manual_Families) tagged in his family file, and an Individual Format email list saved in the
+    ''' Email Manager: Group Analysis Individual Date, Individual Date Tagged and Email List count them.
+    ''' </summary>
+    <Fact>
+    Public Sub Group_Analysis_counts_the_people_with_each_individual_date_its_tag_and_email_list()
+        Using run = Manual_Families()
+            Assert.DoesNotContain("UNUSABLE", run.Run(0, "date tag", "Quenby"))
+            Assert.Contains("MESSAGE The New List 'Parish Emails' has been saved", run.Run(0, "email list", "Parish Emails", "individual"))
+            Dim output As String = run.Run(9, "create", "S121|S127|S124") ' the Individual Date, Individual Date Tagged and Email List nodes under Group Analysis
+            Assert.Contains("People with Individual Date:|People without Individual Date:|4|2 (50%)|2 (50%)|Amount|%|Amount|%|Individual Date|Baptism|1|25|Confirmation|1|25|", output) ' before: 0 (0%), each date 0
+            Assert.Contains("People with Tag:|People without Tag:|4|1 (25%)|3 (75%)|Amount|%|Amount|%|Individual Date|Baptism|1|25|Confirmation|0|0|", output) ' before: 0 (0%)
+            Assert.Contains("People with Email List:|People without Email List:|4|4 (100%)|0 (0%)|Amount|%|Amount|%|Email list|Parish Emails|4|100|", output) ' before: 0 (0%), the list 0
+        End Using
+    End Sub
+
     <Fact>
     Public Sub View_Saved_Reports_opens_a_saved_report_with_its_pages()
         Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})

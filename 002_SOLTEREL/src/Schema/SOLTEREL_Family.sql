@@ -4502,7 +4502,7 @@ CREATE VIEW [qry_in_date_all] AS
         t0.[in_date_id] AS [in_date_id],
         t0.[in_date_tagged] AS [in_date_tagged],
         t0.[person_id] AS [person_id]
-    FROM [tbl_alerts_in_date] AS t0;
+    FROM [tbl_individual_date] AS t0;
 
 CREATE VIEW [qry_individual_date_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6719,7 +6719,7 @@ CREATE VIEW [qry_sms_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[list_id] AS [list_id],
         t0.[Person_ID] AS [Person_ID]
-    FROM [tbl_sms_history] AS t0;
+    FROM [tbl_list_groups] AS t0;
 
 CREATE VIEW [qry_sms_history] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -46,6 +46,7 @@ Module Area_Steps
             Case "create" : Report_Steps.File_Answer = job.ElementAtOrDefault(3) : Array.ForEach(job(2).Split("|"c), AddressOf Report_Steps.Create) ' issue 71: one report after another
             Case "saved" : Report_Steps.View_Saved(job(2))
             Case "manual family" : Report_Steps.Manual_Family(job(2))
+            Case "date tag" : Report_Steps.Date_Tag(job(2))
             Case "subject family" : Report_Steps.Subject_Family(job(2))
             Case "all information" : Report_Steps.Ticks = job(2).Split("|"c) : Report_Steps.Create("All Family Information")
             Case "manual" : Report_Steps.Ticks = job(2).Split("|"c) : Report_Steps.Create("Manual Report")
@@ -119,7 +120,7 @@ Module Area_Steps
             Case "family" : Family_Steps.Add(job(2))
             Case "family contacts" : Family_Steps.Contacts(job.Skip(2).ToArray())
             Case "family members" : Family_Steps.Members(job(2))
-            Case "email list" : Email_Steps.Manager_List(job(2))
+            Case "email list" : Email_Steps.Manager_List(job(2), job.ElementAtOrDefault(3) = "individual")
             Case "quick sms" : Messages_Steps.Quick(job(2), job(3))
             Case "sms tracking" : Messages_Steps.Tracking_Sms(job(3))
             Case "address sms" : Email_Steps.Address_Sms()

@@ -39,15 +39,15 @@ Module Email_Steps
     Private list_name As String
 
     ''' <summary>
-    ''' Issue 67: the Email Manager (entry 11) in Family Format, everyone loaded, then Lists: Save New List under the name
-    ''' given, then Load List of it (Email_Lists, answered below); prints the window's title and the rows loaded.
+    ''' Issue 67: the Email Manager (entry 11) in Family Format (issue 98: or Individual Format), everyone loaded, then Lists:
+    ''' Save New List under the name given, then Load List of it (Email_Lists, answered below); prints the window's title and the rows loaded.
     ''' </summary>
-    Public Sub Manager_List(name As String)
+    Public Sub Manager_List(name As String, Optional individual As Boolean = False)
         list_name = name
         Messages_Steps.Menu_Entry(11)
         Pump(10)
         Dim form = Opened(Of A_Main_Email_control)()
-        Click_On(form.Mode_Family)
+        Click_On(If(individual, CType(form.mode_individual, Control), form.Mode_Family))
         Click_On(form.ToolStripButton_Load)
         Pump(3)
         Click_On(form.btn_List)

@@ -58,6 +58,25 @@ Module Report_Steps
         editor.Tool_Close.PerformClick() : Pump(10)
     End Sub
 
+    ''' <summary>Issue 98: the family (job line 3) opened from the address book, its first adult's first individual date tagged by a click on its Tag box; Save and Close.</summary>
+    Public Sub Date_Tag(surname As String)
+        Dim menu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        Choose(menu.Address_Book, menu.Address_Book.FindString(surname))
+        Click_On(menu.btn_address_open) : Pump(10)
+        Dim editor = Opened(Of Editor)()
+        editor.WindowState = FormWindowState.Maximized : Pump(3)
+        Choose(editor.Adult_list, 0)
+        Legend_Steps.Area(editor, "Individual Dates")
+        Dim dates = CType(editor.Controls.Find("In_date_list", True)(0), DataGridView)
+        Dim why = Unusable(dates, dates.GetCellDisplayRectangle(1, 0, False))
+        If why IsNot Nothing Then Say("UNUSABLE " & dates.Name & " " & why) : Return
+        dates.CurrentCell = dates.Rows(0).Cells(1)
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dates, {New DataGridViewCellEventArgs(1, 0)})
+        dates.CurrentCell = dates.Rows(0).Cells(0) : Pump(2)
+        editor.Tool_Save.PerformClick() : Pump(5) ' as in Manual_Family
+        editor.Tool_Close.PerformClick() : Pump(10)
+    End Sub
+
     ''' <summary>
     ''' Issue 70, the input line (surname|adult|child|street|postal street|file memo|occupation|medical|birth date): the names
     ''' typed, the memo typed on the File Memo tab beside them, the adult chosen and given the birth date, occupation and medical
@@ -115,6 +134,7 @@ Module Report_Steps
         If TypeOf window Is Build_Master_Table_Progress Then Return True ' it closes itself when the list is built
         If TypeOf window Is Pre_Flight_Analysis_BirthDate Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_BirthDate).Btn_ok) : Return True ' issue 76: Report Options, Continue
         If TypeOf window Is Pre_Flight_Analysis_Map_Density Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_Map_Density).Btn_ok) : Return True ' issue 83: Mapping Analysis Options, Continue
+        If TypeOf window Is Pre_Flight_Order Then Class_Steps.Press(CType(window, Pre_Flight_Order).Btn_ok) : Return True ' issue 98: a group analysis's Report Options, Continue
         If job.ElementAtOrDefault(1) = "saved" Then File_Answer = job(2) ' the Open dialog shows as the area opens
         If window.GetType().Name = "DialogForm" AndAlso job(1) = "print" Then ' Mono's Print dialog: its Print button, as a user presses it
             Dim press = window.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Print" OrElse b.Text = "OK")
