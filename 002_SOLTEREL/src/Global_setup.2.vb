@@ -443,6 +443,18 @@ Partial Public Class Global_setup
         End If
 
         DB_Global_Edit_Single.SaveGSE()
+
+        ' The Position Legend's layout: map_pos row x as the table's row x, column y as Row<y>, as the start reads it.
+        DB_Global_Edit_Single.OpenGSE("tbl_Map_layout")
+        DB_Global_Edit_Single.DeleteAllRowsGSE()
+        For X As Integer = 0 To 8
+            DB_Global_Edit_Single.AddRowGSE()
+            For Y As Integer = 0 To 10
+                DB_Global_Edit_Single.RowDataGSE("Row" & Y, map_pos(X, Y))
+            Next
+            DB_Global_Edit_Single.UpdateRowGSE()
+        Next
+        DB_Global_Edit_Single.SaveGSE()
         ' The in-memory map settings are updated only after SaveGSE, using the same trimmed text
         ' that was stored.
         Map_top_scale = Trim(map_top.Text)

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Mapping_Table
     Inherits System.Windows.Forms.Form
 

@@ -1,13 +1,16 @@
 Partial Public Class Mapping_Table
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>The change flag is Global_setup's, which saves map_pos on closing when it is -1.</summary>
+    ''' <summary>
+    ''' The change flag is Global_setup's, which saves map_pos with the other mapping settings on closing when it is -1.
+    ''' The legend only sets it: its opening (0) leaves a change already made on the Mapping page to be saved.
+    ''' </summary>
     Private Property mapping_change As Integer
         Get
             Return Global_setup.mapping_change
         End Get
         Set(value As Integer)
-            Global_setup.mapping_change = value
+            If value <> 0 Then Global_setup.mapping_change = value
         End Set
     End Property
 

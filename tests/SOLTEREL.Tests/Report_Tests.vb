@@ -248,6 +248,25 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 96: a layout typed in Global Settings' Position Legend (map 7, then map 3 beside it) is saved and shown again at
+    ''' the next start, where the grid typed before the legend is opened (2 km squares, K, 12) is saved with it; Map Distance
+    ''' Density from map 7, B3 places each family.
+    ''' </summary>
+    <Fact>
+    Public Sub Map_Distance_Density_places_the_families_by_the_Position_Legend_saved_in_Global_Settings()
+        Using run As New Areas_Run()
+            run.Run(0, "families", "Ashcombe|Alan|Amy|a@church.test|7|B3", "Carrington|Carl|Cleo|c@church.test|3|B3")
+            Assert.Contains("LEGEND ||" & vbLf, run.Run(33, "legend", "7|3")) ' before: an empty window, with no boxes
+            Assert.Contains("LEGEND 7|3|" & vbLf, run.Run(33, "legend")) ' before: nothing saved the layout
+            Dim output As String = run.Run(9, "create", "Map Distance Density")
+            Assert.DoesNotContain("EXCEPTION", output) ' before: Cannot find column [person_id]; the grid lost when the legend opened
+            Assert.Contains("|0 - 1 km|1|25|1|25|", output) ' Ashcombe's adult and child on map 7 at B3 itself
+            Assert.Contains("|22 - 23 km|1|25|1|25|", output) ' Carrington's at B3 of map 3: 11 squares of 2 km along
+            Assert.Contains("|22.0km|0.0km|11.0km|", output) ' the longest, shortest and average distances
+        End Using
+    End Sub
+
     <Fact>
     Public Sub View_Saved_Reports_opens_a_saved_report_with_its_pages()
         Using run = Families({"Smith", "John", "Mary"}, {"Brown", "Ann"})

@@ -5038,8 +5038,9 @@ CREATE VIEW [qry_locked_weekly] AS
 CREATE VIEW [qry_map_distance_denisity] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[Birthdate] AS [Birthdate],
-        t0.[position1] AS [position1]
-    FROM ([tbl_group] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
+        t0.[Person_ID] AS [person_id],
+        t0.[Position1] AS [position1]
+    FROM ([tbl_people] AS t0 LEFT JOIN [tbl_personal_details] AS t1 ON t0.[Person_ID] = t1.[Person_ID]);
 
 CREATE VIEW [qry_medical_all] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -177,6 +177,7 @@ Module Class_Steps
         Next
         Type_In(form.Family_email, family(3))
         If family.Length > 4 Then Type_In(form.Residential_map, family(4)) ' issue 83: the address's map number
+        If family.Length > 5 Then Type_In(form.Residential_ref, family(5)) ' issue 96: its map reference
         Press(form.btn_prefill) ' its lowest pixels are cut off by the window's edge here; a user clicks the rest
     End Sub
 

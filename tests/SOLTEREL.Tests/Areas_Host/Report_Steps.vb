@@ -115,6 +115,10 @@ Module Report_Steps
         If TypeOf window Is Build_Master_Table_Progress Then Return True ' it closes itself when the list is built
         If TypeOf window Is Pre_Flight_Analysis_BirthDate Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_BirthDate).Btn_ok) : Return True ' issue 76: Report Options, Continue
         If TypeOf window Is Pre_Flight_Analysis_Map_Density Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_Map_Density).Btn_ok) : Return True ' issue 83: Mapping Analysis Options, Continue
+        If TypeOf window Is Pre_flight_Analysis_Map_Denisity_Distance Then ' issue 96: Map 7, Ref B3, Continue
+            Dim options = CType(window, Pre_flight_Analysis_Map_Denisity_Distance)
+            Type_In(options.Find_distance_Map, "7") : Type_In(options.Find_distance_Ref, "B3") : Class_Steps.Press(options.Btn_ok) : Return True
+        End If
         If job.ElementAtOrDefault(1) = "saved" Then File_Answer = job(2) ' the Open dialog shows as the area opens
         If window.GetType().Name = "DialogForm" AndAlso job(1) = "print" Then ' Mono's Print dialog: its Print button, as a user presses it
             Dim press = window.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Print" OrElse b.Text = "OK")

@@ -21,6 +21,9 @@ Module Setup_Steps
             Case "global" : If TypeOf window Is Global_setup Then steps = Sub() Global_Settings(CType(window, Global_setup))
             Case "name tag" : If TypeOf window Is Global_setup Then steps = Sub() Name_Tag(CType(window, Global_setup))
             Case "sms tracking" : If TypeOf window Is Global_setup Then steps = Sub() Sms_Tracking(CType(window, Global_setup))
+            Case "legend"
+                If TypeOf window Is Global_setup Then steps = Sub() Legend(CType(window, Global_setup))
+                If TypeOf window Is Mapping_Table Then steps = Sub() Position_Legend(CType(window, Mapping_Table))
             Case "network" : If TypeOf window Is Networking_Setup Then steps = Sub() Network(CType(window, Networking_Setup))
             Case "network folder"
                 If TypeOf window Is Networking_Make_Network Then Return True ' it makes the folders in its Activated event and ends itself
@@ -147,6 +150,30 @@ Module Setup_Steps
             grid.CurrentCell = grid(i, 0) : grid.BeginEdit(True) : grid.EditingControl.Text = Job(2).Split("|"c)(i)
         Next
         grid.CurrentCell = grid(0, 0)
+        Click_On(window.Btn_Close)
+    End Sub
+
+    ''' <summary>Issue 96: on the Mapping page, when no job line 3 is given, the grid typed (2 km, K, 12); Position Legend; Close, which saves.</summary>
+    Private Sub Legend(window As Global_setup)
+        Choose(window.Item_list, Page(window, "Mapping"))
+        If Job.Length = 2 Then Type_In(window.map_km, "2") : Type_In(window.map_top, "K") : Type_In(window.map_side, "12")
+        Click_On(window.btn_map)
+        Click_On(window.Btn_Close)
+    End Sub
+
+    ''' <summary>Position Legend: prints its first three boxes (LEGEND), types job line 3's numbers (split by |) into its first boxes key by key, and Close.</summary>
+    Private Sub Position_Legend(window As Mapping_Table)
+        Dim boxes As TextBox() = {window.TextBox1, window.TextBox2, window.TextBox3}
+        Say("LEGEND " & String.Join("|", boxes.Select(Function(b) b.Text)))
+        Dim press = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each typed In boxes.Zip(If(Job.Length > 2, Job(2).Split("|"c), {}), Function(b, t) Tuple.Create(b, t))
+            typed.Item1.Focus()
+            For Each c In typed.Item2
+                Dim e As New KeyPressEventArgs(c)
+                press.Invoke(typed.Item1, {e})
+                If Not e.Handled Then typed.Item1.Text &= c
+            Next
+        Next
         Click_On(window.Btn_Close)
     End Sub
 
