@@ -22,10 +22,6 @@ Module Setup_Steps
             Case "name tag" : If TypeOf window Is Global_setup Then steps = Sub() Name_Tag(CType(window, Global_setup))
             Case "sms tracking" : If TypeOf window Is Global_setup Then steps = Sub() Sms_Tracking(CType(window, Global_setup))
             Case "sms account" : If TypeOf window Is Global_setup Then steps = Sub() Sms_Account(CType(window, Global_setup))
-        Next
-        Click_On(window.Btn_Close)
-    End Sub
-
             Case "legend"
                 If TypeOf window Is Global_setup Then steps = Sub() Legend(CType(window, Global_setup))
                 If TypeOf window Is Mapping_Table Then steps = Sub() Position_Legend(CType(window, Mapping_Table))
