@@ -232,7 +232,7 @@ Module Messages_Steps
                                                      Say("LISTED " & String.Join("|", CType(sms.Controls.Find("Sms_List", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value & " " & r.Cells(3).Value)) & " tagged " & sms.Tag_Amount.Text & " credit " & sms.Label_Available_Credit.Text)
                                                      If Sms_Message IsNot Nothing Then
                                                          Click_On(sms.TabControl, sms.TabPage2)
-                                                         sms.Sms_Text.Text = Sms_Message
+                                                         Type_In(sms.Sms_Text, Sms_Message)
                                                          Type_In(sms.Return_Id, "0400000000")
                                                          Reply = "Yes" ' the cost question
                                                          Click_On(sms.ToolStripDropDownButton1, sms.Create_and_Send)
