@@ -827,6 +827,7 @@ Skip_Loop:
         Dim num As Integer
         Dim person_id_test As Integer
         Dim surname_id_test As Integer
+        Dim record_id_test As Integer
         Dim firstname As String
         Dim surname As String
         Dim add_tag As Integer
@@ -853,11 +854,11 @@ Skip_Loop:
 
             If find_mode = 0 Then
 
-                person_id_test = DataRow_Retrieve_Data.Mrow(Record, "person_id")
+                record_id_test = DataRow_Retrieve_Data.Mrow(Record, "person_id")
                 pos = 3
             Else
 
-                person_id_test = DataRow_Retrieve_Data.Mrow(Record, "surname_id")
+                record_id_test = DataRow_Retrieve_Data.Mrow(Record, "surname_id")
                 pos = 2
             End If
             Select Case Tag_mode
@@ -871,7 +872,7 @@ Skip_Loop:
             End Select
 
             For num = 0 To Dash_Master_Table.Rows.Count - 1
-                If Dash_Master_Table.Rows(num)(pos) = person_id_test Then
+                If Dash_Master_Table.Rows(num)(pos) = record_id_test Then
 
                     person_id_test = Dash_Master_Table.Rows(num)(3)
                     surname_id_test = Dash_Master_Table.Rows(num)(2)

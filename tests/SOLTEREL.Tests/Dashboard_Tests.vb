@@ -87,4 +87,19 @@ Public Class Dashboard_Tests
             Assert.Contains("VENUE EMAIL Smith John john@church.test", output) ' the bookings' contact in the venue email
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Issue 101: two families given one family group in Add a Family (the group typed in Setup > Family File); the Dashboard's
+    ''' people list of that Family Group names every member of both families once.
+    ''' </summary>
+    <Fact>
+    Public Sub Dashboard_family_group_people_list_names_every_member_of_its_families_once()
+        Using run As New Areas_Run()
+            run.Run(0, "legend setup", "Family Groups|Riverside Cell")
+            Dim output As String = run.Run(0, "family group people", "Ashby|Tobias|Vera", "Brook|Wendell|Yusuf")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Contains("PEOPLE Ashby Tobias|Ashby Vera|Brook Wendell|Brook Yusuf (Total = 4)", output) ' before: Ashby Tobias|Ashby Vera|Brook Wendell|Brook Wendell
+        End Using
+    End Sub
 End Class

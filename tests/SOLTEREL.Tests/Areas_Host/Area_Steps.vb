@@ -103,6 +103,7 @@ Module Area_Steps
             Case "weekly chart" : Dashboard_Steps.Weekly_Chart(job.Skip(2).ToArray())
             Case "venue email" : Dashboard_Steps.Venue_Email()
             Case "dashboard venue figures" : Dashboard_Steps.Dashboard_Venue_Figures()
+            Case "family group people" : Dashboard_Steps.Family_Group_People(job.Skip(2).ToArray())
             Case "custom open" : Custom_Open_Steps.Open()
             Case "upload" : Ftp_Steps.Upload()
             Case "update" : Ftp_Steps.Update()

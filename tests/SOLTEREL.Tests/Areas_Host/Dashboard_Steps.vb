@@ -112,6 +112,7 @@ Module Dashboard_Steps
     ''' <summary>Answers the Dashboard's analysis windows (they close themselves), its gauges and its chart.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        If job.ElementAtOrDefault(1) = "family group people" AndAlso TypeOf window Is Dashboard_People Then Family_Group_Listed(CType(window, Dashboard_People)) : Return True
         If job.ElementAtOrDefault(1) = "dashboard venue figures" Then
             If TypeOf window Is Dashboard_Venue_Room Then Dashboard_Venue_Shown(window, CType(window, Dashboard_Venue_Room).Booking_Grid, CType(window, Dashboard_Venue_Room).btn_button, CType(window, Dashboard_Venue_Room).btn_group_email) : Return True
             If TypeOf window Is Dashboard_Venue_Global Then Dashboard_Venue_Shown(window, CType(window, Dashboard_Venue_Global).All_Booking_Grid, CType(window, Dashboard_Venue_Global).btn_button) : Return True
@@ -184,4 +185,37 @@ Module Dashboard_Steps
         wait.Start()
         Return True
     End Function
+
+    ''' <summary>
+    ''' Issue 101: each family (surname|names, the second a child) added by Add a Family and given the first family group;
+    ''' then Explore > Dashboard, its Groups page, the Family Group analysis, and its first group double-clicked.
+    ''' </summary>
+    Public Sub Family_Group_People(families As String())
+        For Each line In families
+            Dim f = line.Split("|"c)
+            Messages_Steps.Menu_Entry(1) : Pump(10)
+            Dim editor = Family_Steps.Names_Typed(f(0), f.Skip(1).ToArray())
+            Legend_Steps.Area(editor, "Family Group") : Legend_Steps.Add(editor.Available_Family_group, editor.btn_family_group_add)
+            editor.Tool_Save.PerformClick() : Pump(5) ' as in Family_Steps.Add: the line under the toolbar touches its buttons
+            editor.Tool_Close.PerformClick() : Pump(10)
+        Next
+        Messages_Steps.Menu_Entry(41) : Pump(10)
+        Dim board = Opened(Of Dashboard)()
+        board.WindowState = FormWindowState.Maximized : Pump(3) ' by its title bar, as a user makes room for its grids
+        Click_On(board.Menu4) : Pump(5)
+        Choose(board.Group_Choice, board.Group_Choice.FindStringExact("Family Group")) : Pump(3)
+        Dim why = Unusable(board.Group_Grid, board.Group_Grid.GetRowDisplayRectangle(0, False))
+        If why IsNot Nothing Then Say("UNUSABLE Group_Grid " & why) : Return
+        board.Group_Grid.CurrentCell = board.Group_Grid.Rows(0).Cells(0)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board.Group_Grid, {EventArgs.Empty})
+        Pump(5)
+    End Sub
+
+    ''' <summary>The group's people window: its people and total printed, then its Close.</summary>
+    Private Sub Family_Group_Listed(people As Dashboard_People)
+        When_Active(people, Sub()
+                                Say("PEOPLE " & String.Join("|", people.Group_people.Items.Cast(Of Object)) & " (" & people.total.Text & ")")
+                                Click_On(people.btn_button)
+                            End Sub)
+    End Sub
 End Module
