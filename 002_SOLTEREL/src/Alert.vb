@@ -724,7 +724,7 @@ Module Alert
             OpenSV2("SELECT * FROM Qry_Asset_Alert_Find WHERE [category_id]=" & localCategory_ID & " AND [compliance] <=#" & localAlertDate & "#;")
             If MaxRowSV2 > -1 Then
                 Asset_Alerts_Active_Total = Asset_Alerts_Active_Total + MaxRowSV2 + 1
-                Asset_Alert_Displays.Rows.Add(ViewSV2("Category", 0), MaxRowSV2 + 1, localCategory_ID, localAlert_days, 0, 0)
+                Asset_Alert_Displays.Rows.Add(ViewSV2("Category", 0), MaxRowSV2 + 1, localCategory_ID, localAlert_days)
                 Found_data = -1
             End If
         Next

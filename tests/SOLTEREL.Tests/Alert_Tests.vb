@@ -37,4 +37,17 @@ Public Class Alert_Tests
             Assert.Contains("ALERT NAMES Anniversary: Corbett Clara " & Today.AddDays(2).ToString("MM/dd/") & "2008|Corbett Colin", output)
         End Using
     End Sub
+
+    ''' <summary>Issue 102: Audio assets made in the Asset Manager (two due within the Audio alert's 30 days, one later), the categories in Asset Setup.</summary>
+    <Fact>
+    Public Sub The_Dashboard_s_alerts_show_an_asset_alert_with_its_category_and_the_assets_due()
+        Using run As New Areas_Run()
+            run.Run(53, "setup", "0|Furniture", "0|Audio")
+            Dim due = Function(days As Integer) "|Audio|" & Today.AddDays(days).ToString("MM/dd/yyyy")
+            Assert.DoesNotContain("UNUSABLE", run.Run(49, "asset alerts setup", "Mixing Console" & due(18), "Radio Mics" & due(10), "Spare Speakers" & due(97), "Audio|30"))
+            Dim output As String = run.Run(41, "asset alerts")
+            Assert.DoesNotContain("ERROR", output) ' before: "Load Dashboard Alerts: ... Column index is out of range."
+            Assert.Contains("ASSET ALERTS Audio 2", output) ' before: no category
+        End Using
+    End Sub
 End Class

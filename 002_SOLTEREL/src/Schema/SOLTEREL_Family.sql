@@ -3186,10 +3186,10 @@ CREATE VIEW [qry_analysis_people] AS
 
 CREATE VIEW [qry_asset_alert_find] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[category] AS [category],
+        t2.[Category] AS [category],
         t0.[Category_id] AS [Category_id],
         t1.[Compliance] AS [Compliance]
-    FROM ([tbl_alerts_asset] AS t0 LEFT JOIN [tbl_asset_compliance] AS t1 ON t0.[Category_id] = t1.[Category_id]);
+    FROM (([tbl_alerts_asset] AS t0 LEFT JOIN [tbl_asset_compliance] AS t1 ON t0.[Category_id] = t1.[Category_id]) LEFT JOIN [tbl_asset_category_setup] AS t2 ON t0.[Category_id] = t2.[Category_id]);
 
 CREATE VIEW [qry_asset_auto] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -70,6 +70,50 @@ Module Alert_Steps
             When_Active(window, Sub() Setup(CType(window, Date_Alerts_Configure)))
             Return True
         End If
+        If assets IsNot Nothing AndAlso (TypeOf window Is Asset_Add OrElse TypeOf window Is Asset_Alerts_Configure) Then
+            When_Active(window, Sub() If TypeOf window Is Asset_Add Then Add_Assets(CType(window, Asset_Add)) Else Asset_Setup(CType(window, Asset_Alerts_Configure)))
+            Return True
+        End If
         Return False
     End Function
+
+    Private assets As String() ' the input of the asset alerts step, until it is answered
+
+    ''' <summary>Issue 102: in the Asset Manager, Add (the input lines but the last: title|category|next compliance) and Alerts (the last: category|days).</summary>
+    Public Sub Asset_Alerts(input As String())
+        assets = input
+        Dim form = Opened(Of A_Assets)()
+        form.ToolStripButton_Add.PerformClick() : Pump(5) ' the toolbar's buttons, which the line under the toolbar touches
+        form.ToolStripButton_Alerts.PerformClick() : Pump(5)
+        assets = Nothing
+    End Sub
+
+    ''' <summary>Each asset's title typed, its category chosen, its next compliance typed, Save; then Close.</summary>
+    Private Sub Add_Assets(window As Asset_Add)
+        For Each line In assets.Take(assets.Length - 1)
+            Dim a = line.Split("|"c)
+            Type_In(window.Asset_Product, a(0))
+            Choose(window.Asset_Category, window.Asset_Category.FindStringExact(a(1)))
+            Type_In(window.Asset_Compliance, a(2))
+            Registry_Steps.Press(window.btn_Save) ' its buttons, which this desktop's font scaling puts a few pixels past its bottom edge
+        Next
+        Registry_Steps.Press(window.Btn_Close)
+    End Sub
+
+    ''' <summary>Asset Compliance Alerts: the category chosen, the days typed, Add, Close.</summary>
+    Private Sub Asset_Setup(window As Asset_Alerts_Configure)
+        Dim a = assets.Last().Split("|"c)
+        Choose(window.Asset_Category, window.Asset_Category.FindStringExact(a(0)))
+        Type_In(window.days_Alert, a(1))
+        Click_On(window.btn_add)
+        Click_On(window.btn_close)
+    End Sub
+
+    ''' <summary>The Dashboard's Alerts page: its asset alerts, each with its count.</summary>
+    Public Sub Asset_Alert_Rows()
+        Dim board = Opened(Of Dashboard)()
+        Click_On(board.Menu1)
+        Pump(3)
+        Say("ASSET ALERTS " & String.Join("|", board.Asset_Alert_Display.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value)))
+    End Sub
 End Module

@@ -136,6 +136,8 @@ Module Area_Steps
             Case "alert family" : Alert_Steps.Add_Family(job(2))
             Case "alert setup" : Alert_Steps.alerts = job.Skip(2).ToArray() : Main_Menu_Activate_Program(45)
             Case "alert names" : Alert_Steps.Names()
+            Case "asset alerts setup" : Alert_Steps.Asset_Alerts(job.Skip(2).ToArray())
+            Case "asset alerts" : Alert_Steps.Asset_Alert_Rows()
             Case "class list" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Visits = True : Class_Steps.Lists = True : Opened(Of Class_Room_Manager)().ToolStripMenuItem5.PerformClick()
             Case "note" : Backup_Steps.Note(job(2))
             Case "email template" : Backup_Steps.Template(job)
