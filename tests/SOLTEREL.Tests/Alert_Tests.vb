@@ -48,6 +48,7 @@ Public Class Alert_Tests
             Dim output As String = run.Run(41, "asset alerts")
             Assert.DoesNotContain("ERROR", output) ' before: "Load Dashboard Alerts: ... Column index is out of range."
             Assert.Contains("ASSET ALERTS Audio 2", output) ' before: no category
+            Assert.Contains("ASSET ALERT SETUP Audio 30", run.Run(49, "asset alerts setup", "Audio|30")) ' the saved alert listed again with its category
         End Using
     End Sub
 End Class

@@ -3064,9 +3064,9 @@ INSERT INTO [tbl_roster_view_setup] ([front_screen_surnames]) VALUES ('-1');
 CREATE VIEW [qry_alert_asset_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Alert_Days] AS [Alert_Days],
-        t0.[category] AS [category],
+        t1.[Category] AS [category],
         t0.[Category_id] AS [Category_id]
-    FROM [tbl_alerts_asset] AS t0;
+    FROM ([tbl_alerts_asset] AS t0 LEFT JOIN [tbl_asset_category_setup] AS t1 ON t0.[Category_id] = t1.[Category_id]);
 
 CREATE VIEW [qry_alert_birthdate] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

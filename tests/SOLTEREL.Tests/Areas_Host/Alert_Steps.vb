@@ -100,8 +100,9 @@ Module Alert_Steps
         Registry_Steps.Press(window.Btn_Close)
     End Sub
 
-    ''' <summary>Asset Compliance Alerts: the category chosen, the days typed, Add, Close.</summary>
+    ''' <summary>Asset Compliance Alerts: the alerts it lists as it opens; the category chosen, the days typed, Add, Close.</summary>
     Private Sub Asset_Setup(window As Asset_Alerts_Configure)
+        Say("ASSET ALERT SETUP " & String.Join("|", window.Active_Alerts.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value)))
         Dim a = assets.Last().Split("|"c)
         Choose(window.Asset_Category, window.Asset_Category.FindStringExact(a(0)))
         Type_In(window.days_Alert, a(1))
