@@ -3367,6 +3367,8 @@ CREATE VIEW [qry_careplus_dashboard_comment] AS
         t0.[description] AS [description],
         t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Surname] AS [Surname],
         t2.[Surname_ID] AS [Surname_id]
     FROM (([tbl_careplus_store_comment] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
@@ -3378,6 +3380,8 @@ CREATE VIEW [qry_careplus_dashboard_event] AS
         t0.[event_id] AS [event_id],
         t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Surname] AS [Surname],
         t2.[Surname_ID] AS [Surname_id]
     FROM (([tbl_careplus_store_event] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
@@ -3387,6 +3391,8 @@ CREATE VIEW [qry_careplus_dashboard_procedure] AS
         t0.[compliance_id] AS [compliance_id],
         t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[procedure_id] AS [procedure_id],
         t1.[Surname] AS [Surname],
         t2.[Surname_ID] AS [Surname_id]
@@ -3397,6 +3403,8 @@ CREATE VIEW [qry_careplus_dashboard_reviews] AS
         t0.[compliance_id] AS [compliance_id],
         t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[reviews_id] AS [reviews_id],
         t1.[Surname] AS [Surname],
         t2.[Surname_ID] AS [Surname_id]
@@ -3407,16 +3415,20 @@ CREATE VIEW [qry_careplus_dashboard_risk] AS
         t0.[compliance_id] AS [compliance_id],
         t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[risk_id] AS [risk_id],
         t1.[Surname] AS [Surname],
         t2.[Surname_ID] AS [Surname_id]
-    FROM (([tbl_careplus_audit_risk] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
+    FROM (([tbl_careplus_store_risk] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
 CREATE VIEW [qry_careplus_dashboard_status] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[compliance_id] AS [compliance_id],
         t2.[Name] AS [Name],
         t0.[person_id] AS [person_id],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t0.[status_id] AS [status_id],
         t1.[Surname] AS [Surname],
         t2.[Surname_ID] AS [Surname_id]

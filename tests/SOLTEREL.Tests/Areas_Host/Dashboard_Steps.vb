@@ -112,6 +112,7 @@ Module Dashboard_Steps
     ''' <summary>Answers the Dashboard's analysis windows (they close themselves), its gauges and its chart.</summary>
     Public Function Answer(window As Form) As Boolean
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
+        If job.ElementAtOrDefault(1) = "dashboard child safe" Then Return Child_Safe_People(window)
         If job.ElementAtOrDefault(1) = "dashboard venue figures" Then
             If TypeOf window Is Dashboard_Venue_Room Then Dashboard_Venue_Shown(window, CType(window, Dashboard_Venue_Room).Booking_Grid, CType(window, Dashboard_Venue_Room).btn_button, CType(window, Dashboard_Venue_Room).btn_group_email) : Return True
             If TypeOf window Is Dashboard_Venue_Global Then Dashboard_Venue_Shown(window, CType(window, Dashboard_Venue_Global).All_Booking_Grid, CType(window, Dashboard_Venue_Global).btn_button) : Return True
@@ -182,6 +183,47 @@ Module Dashboard_Steps
                                   Class_Steps.Press(chart.btn_button)
                               End Sub
         wait.Start()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Issue 100: in Child Safe (entry 7) the people loaded (the load dialog answered as ChildSafe_Steps answers it); for each
+    ''' input line "person|risk" the person's line clicked and the risk chosen; Close (which saves). Then the Dashboard, its
+    ''' Child Safe page, and each risk rating's line double-clicked for the people behind it.
+    ''' </summary>
+    Public Sub Child_Safe_Lists(lines As String())
+        Dim safe = Opened(Of ChildSafe)()
+        Roster_Steps.Press(safe.ToolStripButton_Load) ' clicked where the page list, which lies over its left part, leaves it
+        Pump(5)
+        For Each line In lines
+            Dim part = line.Split("|"c)
+            Choose(safe.People, safe.People.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString().Trim() = part(0)))
+            Choose(safe.Risk, safe.Risk.FindStringExact(part(1)))
+        Next
+        Dim close = safe.ToolStripButton_Close ' clicked on its upper half: under Mono the tab pages' top edge lies over its lowest pixels
+        If Unusable(safe.ToolStrip1, New Drawing.Rectangle(close.Bounds.Location, New Drawing.Size(close.Width, close.Height \ 2))) Is Nothing Then close.PerformClick() Else Say("UNUSABLE ToolStripButton_Close")
+        Pump(10)
+        Main_Menu_Activate_Program(41)
+        Pump(10)
+        Dim board = Opened(Of Dashboard)()
+        Click_On(board.Menu9)
+        Pump(5)
+        For Each row As DataGridViewRow In board.CarePlus_Risk.Rows
+            If Unusable(board.CarePlus_Risk, board.CarePlus_Risk.GetRowDisplayRectangle(row.Index, False)) IsNot Nothing Then Say("UNUSABLE CarePlus_Risk") : Continue For
+            board.CarePlus_Risk.CurrentCell = row.Cells(0)
+            GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board.CarePlus_Risk, {EventArgs.Empty})
+            Pump(5)
+        Next
+    End Sub
+
+    ''' <summary>The people behind a Child Safe figure printed once the window has filled its list, then its Close.</summary>
+    Private Function Child_Safe_People(window As Form) As Boolean
+        Dim people = TryCast(window, Dashboard_People)
+        If people Is Nothing Then Return False
+        When_Active(people, Sub()
+                                Say("PEOPLE " & people.Stat.Text & " " & people.total.Text & ": " & String.Join("|", people.Group_people.Items.Cast(Of Object)))
+                                Click_On(people.btn_button)
+                            End Sub)
         Return True
     End Function
 End Module
