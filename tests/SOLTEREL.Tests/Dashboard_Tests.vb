@@ -90,14 +90,15 @@ Public Class Dashboard_Tests
 
     ''' <summary>
     ''' Issue 100: the people behind each risk rating on the Child Safe page, for a family made in Add a Family, the risks set
-    ''' up in Setup > Child Safe and given in Child Safe, Oswin's then changed from High to Low: each lists who has it now.
+    ''' up in Setup > Child Safe and given in Child Safe (each saved as another person is chosen), Oswin's then changed from
+    ''' High to Low: each lists who has it now.
     ''' </summary>
     <Fact>
     Public Sub Dashboard_child_safe_lists_the_people_who_have_each_risk_rating_now()
         Using run As New Areas_Run()
             run.Run(1, "family members", "Fairweather|Oswin|Marguerite")
             run.Run(31, "setup", "compliance:Youth Leaders", "select:Youth Leaders", "risk:High", "risk:Low")
-            Dim output As String = run.Run(7, "dashboard child safe", "Fairweather Marguerite|High", "Fairweather Oswin|High", "Fairweather Oswin|Low").Replace(vbCr, "")
+            Dim output As String = run.Run(7, "dashboard child safe", "Fairweather Marguerite|High", "Fairweather Oswin|High", "Fairweather Marguerite|High", "Fairweather Oswin|Low").Replace(vbCr, "")
             Assert.DoesNotContain("ERROR", output) ' before: Column 'Preferred_Name_hidden' does not belong to table QRY_1.
             Assert.DoesNotContain("UNUSABLE", output)
             Assert.Contains("PEOPLE Child Safe Risk Rating - High Total = 1: Fairweather Marguerite" & vbLf, output) ' not Oswin, whose High was changed
