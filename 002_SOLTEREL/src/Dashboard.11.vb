@@ -339,7 +339,7 @@ Partial Public Class Dashboard
                 ' afterwards, with pass1, pass2, pass3 and PassA still holding the values set
                 ' here.
                 Dashboard_Registry_Records.ShowDialog()
-                open_registry_record()
+                BeginInvoke(New MethodInvoker(AddressOf open_registry_record))
             End If
         End If
     End Sub
@@ -377,7 +377,7 @@ Partial Public Class Dashboard
                 pass3 = CInt(Registry_Commitment_officiating.Rows(Registry_Commitment_officiating.CurrentRow.Index).Cells(2).Value)
                 PassA = "Commitment Officiating Person (" & Registry_Commitment_officiating.Rows(Registry_Commitment_officiating.CurrentRow.Index).Cells(0).Value & ")"
                 Dashboard_Registry_Records.ShowDialog()
-                open_registry_record()
+                BeginInvoke(New MethodInvoker(AddressOf open_registry_record))
             End If
         End If
     End Sub
@@ -407,7 +407,7 @@ Partial Public Class Dashboard
                 pass3 = CInt(Registry_Commitment_type.Rows(Registry_Commitment_type.CurrentRow.Index).Cells(2).Value)
                 PassA = "Commitment Type (" & Registry_Commitment_type.Rows(Registry_Commitment_type.CurrentRow.Index).Cells(0).Value & ")"
                 Dashboard_Registry_Records.ShowDialog()
-                open_registry_record()
+                BeginInvoke(New MethodInvoker(AddressOf open_registry_record))
             End If
         End If
     End Sub
@@ -445,7 +445,7 @@ Partial Public Class Dashboard
                 pass3 = CInt(Registry_Marriage_Location.Rows(Registry_Marriage_Location.CurrentRow.Index).Cells(2).Value)
                 PassA = "Weddings Locations (" & Registry_Marriage_Location.Rows(Registry_Marriage_Location.CurrentRow.Index).Cells(0).Value & ")"
                 Dashboard_Registry_Records.ShowDialog()
-                open_registry_record()
+                BeginInvoke(New MethodInvoker(AddressOf open_registry_record))
             End If
         End If
     End Sub
@@ -476,7 +476,7 @@ Partial Public Class Dashboard
                 pass3 = CInt(Registry_Marriage_Officiating.Rows(Registry_Marriage_Officiating.CurrentRow.Index).Cells(2).Value)
                 PassA = "Weddings Officiating (" & Registry_Marriage_Officiating.Rows(Registry_Marriage_Officiating.CurrentRow.Index).Cells(0).Value & ")"
                 Dashboard_Registry_Records.ShowDialog()
-                open_registry_record()
+                BeginInvoke(New MethodInvoker(AddressOf open_registry_record))
             End If
         End If
     End Sub
@@ -510,7 +510,7 @@ Partial Public Class Dashboard
                 pass3 = CInt(Registry_Funeral_Location.Rows(Registry_Funeral_Location.CurrentRow.Index).Cells(2).Value)
                 PassA = "Funeral Location (" & Registry_Funeral_Location.Rows(Registry_Funeral_Location.CurrentRow.Index).Cells(0).Value & ")"
                 Dashboard_Registry_Records.ShowDialog()
-                open_registry_record()
+                BeginInvoke(New MethodInvoker(AddressOf open_registry_record))
             End If
         End If
     End Sub

@@ -29,7 +29,7 @@ Partial Public Class Dashboard
             pass3 = Registry_Funeral_Officiating.Rows(Registry_Funeral_Officiating.CurrentRow.Index).Cells(2).Value
             PassA = "Funeral Officiating (" & Registry_Funeral_Officiating.Rows(Registry_Funeral_Officiating.CurrentRow.Index).Cells(0).Value & ")"
             Dashboard_Registry_Records.ShowDialog()
-            open_registry_record()
+            BeginInvoke(New MethodInvoker(AddressOf open_registry_record))
         End If
     End Sub
     ''' <summary>
@@ -60,7 +60,7 @@ Partial Public Class Dashboard
             pass3 = Registry_Funeral_Directors.Rows(Registry_Funeral_Directors.CurrentRow.Index).Cells(2).Value
             PassA = "Funeral Directors (" & Registry_Funeral_Directors.Rows(Registry_Funeral_Directors.CurrentRow.Index).Cells(0).Value & ")"
             Dashboard_Registry_Records.ShowDialog()
-            open_registry_record()
+            BeginInvoke(New MethodInvoker(AddressOf open_registry_record))
         End If
     End Sub
     Private Sub Registry_Funeral_Directors_GotFocus(sender As Object, e As EventArgs) Handles Registry_Funeral_Directors.GotFocus
@@ -74,7 +74,8 @@ Partial Public Class Dashboard
         Registry_focus(Registry_Funeral_Directors)
     End Sub
     ''' <summary>
-    ''' Runs after the records dialog has closed. It jumps to program area 24 with pass2 as the jump
+    ''' Runs after the records dialog has closed, once the grid's DoubleClick is over (it closes the Dashboard, and Mono's
+    ''' grid goes on after its handler). It jumps to program area 24 with pass2 as the jump
     ''' type and pass3 as the id. Cases 0, 1 and 2 all take the same path.
     ''' </summary>
     Public Sub open_registry_record()

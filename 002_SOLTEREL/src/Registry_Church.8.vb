@@ -462,20 +462,24 @@ Partial Public Class Registry_Church
             chooser()
             If Registry_return_existing_record = -1 Or pass2 = -1 Or pass3 = 0 Then Exit Sub
             If Save_Registry_Data(2) = 0 Then Exit Sub
-            Select Case pass2
-                Case 0
-                    Registry_Main_Tab.SelectedIndex = 0
-                    Load_Commitment_Record(pass3)
-                Case 1
-                    Registry_Main_Tab.SelectedIndex = 1
-                    Load_Marriage_Record(pass3)
-                Case 2
-                    Registry_Main_Tab.SelectedIndex = 2
-                    Load_funeral_Record(pass3)
-            End Select
+            Registry_Load_Record(pass2, pass3)
         Catch ex As Exception
             err("Registry Open Record", ex, "", 0)
         End Try
+    End Sub
+    ''' <summary>Opens record id of the kind given (0 commitment, 1 wedding, 2 funeral) on its tab.</summary>
+    Private Sub Registry_Load_Record(kind As Integer, id As Integer)
+        Select Case kind
+            Case 0
+                Registry_Main_Tab.SelectedIndex = 0
+                Load_Commitment_Record(id)
+            Case 1
+                Registry_Main_Tab.SelectedIndex = 1
+                Load_Marriage_Record(id)
+            Case 2
+                Registry_Main_Tab.SelectedIndex = 2
+                Load_funeral_Record(id)
+        End Select
     End Sub
 
     ' The funeral's family link works as the commitment, groom and bride links do.
@@ -593,6 +597,8 @@ Partial Public Class Registry_Church
         Registry_Fill("Qry_Registry_Interment_List", "Interment", Funeral_Interment)
         Registry_Reload_Suburbs(Nothing, 0)
         Registry_Reload_Occupations(Nothing, 0)
+        ' A jump from the Dashboard's Registry Records or the family file's links names the record to open.
+        If Registry_File_jump <> 0 Then Registry_File_jump = 0 : Registry_Load_Record(Registry_File_Jump_Type, Registry_File_Jump_id)
     End Sub
     Private Sub Registry_Fill(query As String, name As String, ParamArray lists As ComboBox())
         OpenSV(query)

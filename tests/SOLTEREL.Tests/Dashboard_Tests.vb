@@ -120,4 +120,22 @@ Public Class Dashboard_Tests
             Assert.Contains("PEOPLE Child Safe Risk Rating - Low Total = 1: Fairweather Oswin" & vbLf, output)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Issue 103: two Baptisms saved in the Registry (the type typed in Registry Settings); from the Dashboard's Registry
+    ''' page, Registry Records opens the second, and the Registry shows it.
+    ''' </summary>
+    <Fact>
+    Public Sub Dashboard_registry_records_open_the_chosen_record_in_the_registry()
+        Using run As New Areas_Run()
+            run.Run(42, "settings", "0|Baptism")
+            Dim output As String = run.Run(39, "dashboard registry open", "Lowther|Ada|11/08/2026|Baptism", "Pryce|Bram|11/15/2026|Baptism")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output) ' before: Cannot access a disposed object (the grid, after its DoubleClick closed the Dashboard)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Contains("RECORDS Lowther Ada|Pryce Bram", output)
+            Assert.Contains("REGISTRY tab 0 Pryce Bram", output) ' before: a blank record
+        End Using
+    End Sub
 End Class
+

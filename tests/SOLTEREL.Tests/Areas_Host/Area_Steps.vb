@@ -145,6 +145,7 @@ Module Area_Steps
             Case "delete template" : Backup_Steps.Delete_Template(job(2))
             Case "filters" : Filter_Steps.Open(job(2))
             Case "dashboard child safe" : Dashboard_Steps.Child_Safe_Lists(job.Skip(2).ToArray())
+            Case "dashboard registry open" : Dashboard_Steps.Registry_Open(job.Skip(2).ToArray())
         End Select
     End Sub
 

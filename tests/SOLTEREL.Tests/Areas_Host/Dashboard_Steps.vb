@@ -114,6 +114,7 @@ Module Dashboard_Steps
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
         If job.ElementAtOrDefault(1) = "family group people" AndAlso TypeOf window Is Dashboard_People Then Family_Group_Listed(CType(window, Dashboard_People)) : Return True
         If job.ElementAtOrDefault(1) = "dashboard child safe" Then Return Child_Safe_People(window)
+        If job.ElementAtOrDefault(1) = "dashboard registry open" AndAlso TypeOf window Is Dashboard_Registry_Records Then Registry_Record_Opened(CType(window, Dashboard_Registry_Records)) : Return True
         If job.ElementAtOrDefault(1) = "dashboard venue figures" Then
             If TypeOf window Is Dashboard_Venue_Room Then Dashboard_Venue_Shown(window, CType(window, Dashboard_Venue_Room).Booking_Grid, CType(window, Dashboard_Venue_Room).btn_button, CType(window, Dashboard_Venue_Room).btn_group_email) : Return True
             If TypeOf window Is Dashboard_Venue_Global Then Dashboard_Venue_Shown(window, CType(window, Dashboard_Venue_Global).All_Booking_Grid, CType(window, Dashboard_Venue_Global).btn_button) : Return True
@@ -248,6 +249,43 @@ Module Dashboard_Steps
             GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board.CarePlus_Risk, {EventArgs.Empty})
             Pump(5)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Issue 103: in the Registry (entry 39) each input line's commitment (surname|given|date|type) typed on its tab and saved
+    ''' with New, then Close. The Dashboard, its Registry page, and the commitment type's line double-clicked; in Registry
+    ''' Records (answered below) the last record opened. The Registry then open prints its tab and the name it shows.
+    ''' </summary>
+    Public Sub Registry_Open(lines As String())
+        Dim registry = Opened(Of Registry_Church)()
+        For Each line In lines
+            Dim c = line.Split("|"c)
+            Click_On(registry.btn_Commitment)
+            Type_In(registry.Comm_Surname, c(0)) : Type_In(registry.Comm_Given, c(1)) : Type_In(registry.Commitment_date, c(2))
+            Choose(registry.Commitment_Type, registry.Commitment_Type.FindStringExact(c(3)))
+            Click_On(registry.Tool_New) : Pump(2)
+        Next
+        Click_On(registry.ToolStripButton_Close) : Pump(5)
+        Messages_Steps.Menu_Entry(41) : Pump(10)
+        Dim board = Opened(Of Dashboard)()
+        board.WindowState = FormWindowState.Maximized : Pump(3)
+        Click_On(board.Menu11) : Pump(5)
+        If Unusable(board.Registry_Commitment_type, board.Registry_Commitment_type.GetRowDisplayRectangle(0, False)) IsNot Nothing Then Say("UNUSABLE Registry_Commitment_type") : Return
+        board.Registry_Commitment_type.CurrentCell = board.Registry_Commitment_type.Rows(0).Cells(0)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board.Registry_Commitment_type, {EventArgs.Empty})
+        Pump(10)
+        Dim shown = Opened(Of Registry_Church)()
+        If shown IsNot Nothing Then Say("REGISTRY tab " & shown.Registry_Main_Tab.SelectedIndex & " " & shown.Comm_Surname.Text & " " & shown.Comm_Given.Text)
+    End Sub
+
+    ''' <summary>Registry Records: its commitments printed (surname, given), the last one's line clicked, then Open Registry File.</summary>
+    Private Sub Registry_Record_Opened(records As Dashboard_Registry_Records)
+        When_Active(records, Sub()
+                                 Dim grid = records.Commitment_find
+                                 Say("RECORDS " & String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value & " " & r.Cells(3).Value)))
+                                 If grid.Rows.Count > 0 Then grid.CurrentCell = grid.Rows(grid.Rows.Count - 1).Cells(0)
+                                 Click_On(records.btn_Registry)
+                             End Sub)
     End Sub
 
     ''' <summary>The people behind a Child Safe figure printed once the window has filled its list, then its Close.</summary>
