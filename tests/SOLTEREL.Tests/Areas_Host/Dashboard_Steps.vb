@@ -206,12 +206,18 @@ Module Dashboard_Steps
         board.WindowState = FormWindowState.Maximized : Pump(3) ' by its title bar, as a user makes room for its grids
         Click_On(board.Menu4) : Pump(5)
         Choose(board.Group_Choice, board.Group_Choice.FindStringExact("Family Group")) : Pump(3)
-        Dim why = Unusable(board.Group_Grid, board.Group_Grid.GetRowDisplayRectangle(0, False))
-        If why IsNot Nothing Then Say("UNUSABLE Group_Grid " & why) : Return
-        board.Group_Grid.CurrentCell = board.Group_Grid.Rows(0).Cells(0)
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board.Group_Grid, {EventArgs.Empty})
+        Double_Click_Row(board.Group_Grid, 0)
         Pump(5)
     End Sub
+
+    ''' <summary>A grid's row double-clicked where a user reaches it; else UNUSABLE with the grid's name and why, and False.</summary>
+    Private Function Double_Click_Row(grid As DataGridView, row As Integer) As Boolean
+        Dim why = Unusable(grid, grid.GetRowDisplayRectangle(row, False))
+        If why IsNot Nothing Then Say("UNUSABLE " & grid.Name & " " & why) : Return False
+        grid.CurrentCell = grid.Rows(row).Cells(0)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {EventArgs.Empty})
+        Return True
+    End Function
 
     ''' <summary>The group's people window: its people and total printed, then its Close.</summary>
     Private Sub Family_Group_Listed(people As Dashboard_People)
@@ -244,10 +250,7 @@ Module Dashboard_Steps
         Click_On(board.Menu9)
         Pump(5)
         For Each row As DataGridViewRow In board.CarePlus_Risk.Rows
-            If Unusable(board.CarePlus_Risk, board.CarePlus_Risk.GetRowDisplayRectangle(row.Index, False)) IsNot Nothing Then Say("UNUSABLE CarePlus_Risk") : Continue For
-            board.CarePlus_Risk.CurrentCell = row.Cells(0)
-            GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board.CarePlus_Risk, {EventArgs.Empty})
-            Pump(5)
+            If Double_Click_Row(board.CarePlus_Risk, row.Index) Then Pump(5)
         Next
     End Sub
 
@@ -270,9 +273,7 @@ Module Dashboard_Steps
         Dim board = Opened(Of Dashboard)()
         board.WindowState = FormWindowState.Maximized : Pump(3)
         Click_On(board.Menu11) : Pump(5)
-        If Unusable(board.Registry_Commitment_type, board.Registry_Commitment_type.GetRowDisplayRectangle(0, False)) IsNot Nothing Then Say("UNUSABLE Registry_Commitment_type") : Return
-        board.Registry_Commitment_type.CurrentCell = board.Registry_Commitment_type.Rows(0).Cells(0)
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board.Registry_Commitment_type, {EventArgs.Empty})
+        If Not Double_Click_Row(board.Registry_Commitment_type, 0) Then Return
         Pump(10)
         Dim shown = Opened(Of Registry_Church)()
         If shown IsNot Nothing Then Say("REGISTRY tab " & shown.Registry_Main_Tab.SelectedIndex & " " & shown.Comm_Surname.Text & " " & shown.Comm_Given.Text)
