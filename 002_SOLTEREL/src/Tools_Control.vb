@@ -258,7 +258,8 @@ neck:
         ' navigation.
         If Navigate_dont_move = True Then Exit Sub
 
-        If tmparea = True Then
+        ' tmparea is -1 (True) only when Program_area_change refused; Main Menu leaves it 0.
+        If tmparea <> True Then
             Naviagate_Active = True
             ' MainMenu is hidden, not closed, because closing it is how Toolbox_Close leaves the
             ' program.

@@ -1,8 +1,8 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issues 22 and 26: sign-in under security, Help, the Dashboard, worked in Areas_Host (Toolbar_Steps) on 002 started as
-''' the installation leaves it.
+''' Issues 22 and 26: sign-in under security, Help, the Dashboard, and issue 109: Toolbox > Navigate, worked in Areas_Host
+''' (Toolbar_Steps) on 002 started as the installation leaves it.
 ''' </summary>
 Public Class Toolbar_Tests
 
@@ -48,6 +48,23 @@ Public Class Toolbar_Tests
             Assert.Contains("FIGURE Adult Male|1|33.3", output)
             Assert.Contains("FIGURE Adult Female|1|33.3", output)
             Assert.Contains("FIGURE Unknown|1|33.3", output) ' Ann's gender not given
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Toolbox_Navigate_closes_the_window_it_was_called_from_and_Main_Menu_shows_the_menu()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(39, "navigate", "Btn_Rosters", "btn_Main")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Dim windows = output.Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("WINDOWS ")).ToList()
+            Assert.Equal(2, windows.Count)
+            Assert.Contains("|Rosters", windows(0))
+            Assert.DoesNotContain("Registry_Church", windows(0)) ' closed once Rosters opened
+            Assert.Contains("MainMenu hidden", windows(0))
+            Assert.DoesNotContain("Rosters", windows(1)) ' closed once the menu shows
+            Assert.Contains("MainMenu|", windows(1) & "|")
         End Using
     End Sub
 End Class

@@ -76,6 +76,7 @@ Module Area_Steps
             Case "password" : Toolbar_Steps.Signed_In()
             Case "dashboard" : Toolbar_Steps.Dashboard_Figures()
             Case "help" : Toolbar_Steps.Help()
+            Case "navigate" : Toolbar_Steps.Navigate_From_Registry()
             Case "print" : Report_Steps.Create(job(2))
             Case "email manager" : Email_Steps.Manager(job)
             Case "letter email" : Report_Steps.Ticks = job.ElementAtOrDefault(4)?.Split("|"c) : Email_Steps.Manager_Letter(job(2), job.ElementAtOrDefault(3) & "")

@@ -1,8 +1,8 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issues 22 and 26: sign-in under security, the main menu's Help, Dashboard and printing a report. The job's name is
-''' job.txt's second line, its input the lines after it.
+''' Issues 22 and 26: sign-in under security, the main menu's Help, Dashboard and printing a report; issue 109: Toolbox >
+''' Navigate. The job's name is job.txt's second line, its input the lines after it.
 ''' </summary>
 Module Toolbar_Steps
     Private ReadOnly Property Job As String()
@@ -13,6 +13,12 @@ Module Toolbar_Steps
 
     ''' <summary>The start's password window: each input line typed as a password and entered, until one is taken.</summary>
     Public Function Answer(window As Form) As Boolean
+        If TypeOf window Is Navigate Then ' issue 109: the button that the next input line names
+            Dim choice = window.Controls.Find(Job(2 + navigated), True).First()
+            navigated += 1
+            window.BeginInvoke(New MethodInvoker(Sub() Click_On(choice)))
+            Return True
+        End If
         If Job.ElementAtOrDefault(1) = "dashboard" Then Return TypeOf window Is Build_Master_Table_Progress OrElse TypeOf window Is Dashboard_Analysing_Records ' they close themselves when done
         If Job.ElementAtOrDefault(1) <> "password" OrElse TypeOf window IsNot Password_Access Then Return False
         Dim access = CType(window, Password_Access)
@@ -26,6 +32,20 @@ Module Toolbar_Steps
                                              End Sub))
         Return True
     End Function
+
+    Private navigated As Integer
+
+    ''' <summary>Issue 109: the Registry's Toolbox > Navigate, then that of the Rosters it opens; after each, the windows open (hidden ones marked).</summary>
+    Public Sub Navigate_From_Registry()
+        Dim windows = Sub() Say("WINDOWS " & String.Join("|", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & If(f.Visible, "", " hidden"))))
+        Dim registry = Opened(Of Registry_Church)()
+        Click_On(registry.ToolStripDropDownButton_Toolbox, registry.ToolStripMenuItem_Navigate)
+        Pump(10)
+        windows()
+        Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem_Navigate) ' as the Roster steps press its toolbar, which its tabs touch by a few pixels
+        Pump(10)
+        windows()
+    End Sub
 
     ''' <summary>After signing in (the entry opened first was job line 1): opens main-menu entry 2, the family search.</summary>
     Public Sub Signed_In()
