@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Who is rostered on one date: PassB is the date as the date lists show it and pass3 the roster
-''' project. Each duty of the project gets a row with its comments, people (as the Dashboard's
-''' duty view names them) and teams for that date. pass1 says who opened it (0 Dashboard,
+''' project. Each duty of the project gets a row for each of its comments, people (as the Dashboard's
+''' duty view names them) and teams for that date, the duty named on the first. pass1 says who opened it (0 Dashboard,
 ''' 1 Rosters); both get the same view.
 ''' </summary>
 Public Class Dashboard_Roster_Day
@@ -51,7 +51,10 @@ Public Class Dashboard_Roster_Day
                         names.Add(ViewSV("team", x))
                     Next
                 End If
-                Day_Grid.Rows.Add(duty.Value, String.Join(Carriage_R, names))
+                If names.Count = 0 Then names.Add("") ' a duty with no one on it keeps its row
+                For i As Integer = 0 To names.Count - 1 ' a row each: under Mono a row stays one line high
+                    Day_Grid.Rows.Add(If(i = 0, duty.Value, ""), names(i))
+                Next
             Next
         Catch ex As Exception
             err("Dashboard Roster Day Load", ex, "", 0)

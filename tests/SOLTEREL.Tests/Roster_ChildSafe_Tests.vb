@@ -128,6 +128,23 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 107: as a new user makes them (Add a Family, the roster settings, John and Ann added to Welcomers, today's date built),
+    ''' John and Ann rostered on Welcomers by hand: the Dashboard's Roster for that date shows both, each on a line that its row holds.
+    ''' </summary>
+    <Fact>
+    Public Sub The_dashboard_s_roster_for_a_date_shows_every_person_on_a_duty()
+        Using run As New Areas_Run()
+            Dim output As String = run.Run(0, "families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
+            output &= run.Run(30, "setup", "event:Sunday Service", "duty:Welcomers", "tick:Sunday Service|Welcomers|3")
+            output &= run.Run(6, "teams", "Smith John", "Brown Ann", "Leaders")
+            output &= run.Run(6, "dashboard day", "Smith John", "Brown Ann")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Contains("DAY Welcomers;Smith John|;Brown Ann" & vbLf, output.Replace(vbCr, "")) ' before: DAY Welcomers;Smith John+Brown Ann cut (a row one line high)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub A_filter_saved_with_its_mapping_is_retrieved_with_it_after_a_reset()
         Using run = Roster_Run()

@@ -119,6 +119,7 @@ Module Area_Steps
             Case "involvement" : Roster_Steps.Involvement(job.Skip(2).ToArray())
             Case "statistics" : Roster_Steps.Statistics(job.Skip(2).ToArray())
             Case "dashboard roster" : Roster_Steps.Dashboard_Person(job.Skip(2).ToArray())
+            Case "dashboard day" : Roster_Steps.Dashboard_Day(job.Skip(2).ToArray())
             Case "category filter" : Library_Steps.Category_Filter(job.Skip(2).ToArray())
             Case "directory open" : Custom_Open_Steps.Open()
             Case "family" : Family_Steps.Add(job(2))

@@ -470,6 +470,16 @@ Module Roster_Steps
     ''' chosen among those rostered on, his statistics printed, then double-clicked for his roster information.
     ''' </summary>
     Public Sub Dashboard_Person(people As String())
+        Dim board = Dashboard_Date(people)
+        board.selected_people.SelectedIndex = board.selected_people.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString().Trim() = people(0))
+        Pump(3)
+        Say("DASHBOARD " & Rows(board, "Stats") & " / " & Rows(board, "attend"))
+        GetType(Dashboard).GetMethod("selected_people_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board, {board, EventArgs.Empty})
+        Pump(3)
+    End Sub
+
+    ''' <summary>The roster built by hand (Build); then the Dashboard's Roster page, opened by its button, and its first date chosen.</summary>
+    Private Function Dashboard_Date(people As String()) As Dashboard
         Build(people)
         Main_Menu_Activate_Program(41)
         Pump(10)
@@ -478,10 +488,13 @@ Module Roster_Steps
         Pump(5)
         board.Select_date.SelectedIndex = 0 ' the date built, as Build takes the first
         Pump(3)
-        board.selected_people.SelectedIndex = board.selected_people.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString().Trim() = people(0))
-        Pump(3)
-        Say("DASHBOARD " & Rows(board, "Stats") & " / " & Rows(board, "attend"))
-        GetType(Dashboard).GetMethod("selected_people_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board, {board, EventArgs.Empty})
+        Return board
+    End Function
+
+    ''' <summary>Issue 107: the Dashboard's Roster page after the roster is built by hand (Dashboard_Date), its date double-clicked for the Roster for that date.</summary>
+    Public Sub Dashboard_Day(people As String())
+        Dim board = Dashboard_Date(people)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board.Select_date, {EventArgs.Empty})
         Pump(3)
     End Sub
 
@@ -497,6 +510,15 @@ Module Roster_Steps
                                                      Say("STATISTICS " & Rows(window, "Stats") & " / " & Rows(window, "attend"))
                                                      Press(CType(window, Roster_Statisics).Btn_Close)
                                                  End Sub))
+            Return True
+        End If
+        Dim day = TryCast(window, Dashboard_Roster_Day)
+        If day IsNot Nothing Then ' each row's cells, and "cut" where its row is lower than its text's lines
+            When_Active(day, Sub()
+                                 Say("DAY " & String.Join("|", day.Day_Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & ";" & CStr(r.Cells(1).Value).Replace(vbCrLf, "+") &
+                                     If(day.Day_Grid.GetCellDisplayRectangle(1, r.Index, False).Height < TextRenderer.MeasureText(CStr(r.Cells(1).Value), r.Cells(1).InheritedStyle.Font).Height, " cut", ""))))
+                                 Press(day.btn_button)
+                             End Sub)
             Return True
         End If
         If Not TypeOf window Is Dashboard_Roster_Person Then Return False
