@@ -852,8 +852,10 @@ Partial Public Class C_Flexible_Sms_Control
                                 If Sms_Mode = 2 Then
                                     add(grid(2, x).Value, grid(3, x).Value, Vrow(data(0)("Groom_Mobile")))
                                     add(grid(4, x).Value, grid(5, x).Value, Vrow(data(0)("Bride_Mobile")))
+                                ElseIf Sms_Mode = 3 Then ' the funeral's contact, whose mobile it is
+                                    add(Vrow(data(0)("Rel_Surname")), Vrow(data(0)("Rel_Given")), Vrow(data(0)("Mobile")))
                                 Else
-                                    add(grid(Choose(Sms_Mode, 3, 0, 2), x).Value, grid(Choose(Sms_Mode, 4, 0, 3), x).Value, Vrow(data(0)("Mobile")))
+                                    add(grid(3, x).Value, grid(4, x).Value, Vrow(data(0)("Mobile")))
                                 End If
                             End If
                         End If
@@ -869,7 +871,7 @@ Partial Public Class C_Flexible_Sms_Control
                 Case 12 : add(Trim(CType(Owner, Registry_Church).Comm_Surname.Text), Trim(CType(Owner, Registry_Church).Comm_Given.Text), CType(Owner, Registry_Church).Comm_mobile.Text)
                 Case 13 : add(Trim(CType(Owner, Registry_Church).Groom_Surname.Text), Trim(CType(Owner, Registry_Church).Groom_Given.Text), CType(Owner, Registry_Church).Groom_Mobile.Text)
                 Case 14 : add(Trim(CType(Owner, Registry_Church).Bride_Surname.Text), Trim(CType(Owner, Registry_Church).Bride_Given.Text), CType(Owner, Registry_Church).Bride_mobile.Text)
-                Case 15 : add(Trim(CType(Owner, Registry_Church).Funeral_Surname.Text), Trim(CType(Owner, Registry_Church).funeral_Given.Text), CType(Owner, Registry_Church).Funeral_Relationship_Mobile.Text)
+                Case 15 : add(Trim(CType(Owner, Registry_Church).Funeral_Relationship_Surname.Text), Trim(CType(Owner, Registry_Church).Funeral_Relationship_Given.Text), CType(Owner, Registry_Church).Funeral_Relationship_Mobile.Text)
             End Select
             Tag_Amount.Text = cnt
             btn_tag.Enabled = Sms_List.Rows.Count > 0

@@ -291,6 +291,9 @@ Partial Public Class C_Flexible_Sms_Control
         Load_In_SMS_Details(Sms_Option, Sms_Name, Sms_Password, Sms_Return_Mobile, Sms_International_Area, Sms_Cost, Sms_First_Digits, Sms_Local_Area, Sms_Low_Amount, Sms_Daylight_Saving) ' the SMS account that the balance, costs and sending read, as the family file's SMS window loads it
         Sms_Tracking_Control.load_Records() ' the tracking numbers that Tracking lists and the SMS's creation reads, as SMS Reminder loads them
         Item_list.Width = ToolStrip1.Left + ToolStripLabel1.Bounds.Right - Item_list.Left ' where Mono's larger fonts widen the list, it keeps to its place in the toolbar, off Send, as in the SMS Manager
+        Dim tabs() As String = New String() {"Load in Phone Numbers", "Compose SMS"}
+        Dim value() As Integer = New Integer() {0, 1}
+        Create_List(tabs, value, Item_list) ' the two pages, the first selected, as the family file's SMS window lists them
     End Sub
 
     ' Each opening gets a new window, as the family file's SMS window does: its Shown lists the owner's people once.

@@ -198,6 +198,20 @@ Public Class Messages_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 108: a funeral with its contact typed in the Registry: its SMS window lists the contact with the contact's
+    ''' mobile, and a text saved there (Compose SMS chosen in its list) is brought back by Retrieve.
+    ''' </summary>
+    <Fact>
+    Public Sub Registry_funeral_sms_lists_the_contact_and_retrieves_a_saved_text()
+        Using run As New Areas_Run()
+            Dim output As String = run.Run(39, "registry funeral sms", "Marlow|Edith|Marlow|June|0412000601|Service on Friday")
+            Assert.False(output.Contains("ERROR") OrElse output.Contains("UNUSABLE"), output)
+            Assert.True(output.Contains("LISTED Marlow June 0412000601 tagged 1"), output) ' before: Marlow Edith
+            Assert.Contains("RETRIEVED Service on Friday", output) ' before: the list empty, Retrieve never enabled
+        End Using
+    End Sub
+
     <Fact>
     Public Sub An_sms_list_saved_from_the_sms_manager_loads_again()
         Using run As New Areas_Run({"Smith", "John", "Mary"})

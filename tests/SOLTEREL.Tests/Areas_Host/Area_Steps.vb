@@ -129,6 +129,7 @@ Module Area_Steps
             Case "sms tracking" : Messages_Steps.Tracking_Sms(job(3))
             Case "address sms" : Email_Steps.Address_Sms()
             Case "registry sms" : Messages_Steps.Registry_Sms(job(2).Split("|"c))
+            Case "registry funeral sms" : Messages_Steps.Registry_Funeral_Sms(job(2).Split("|"c))
             Case "sms reminder" : Messages_Steps.Roster_Reminder(job(2))
             Case "visited" : Family_Steps.Visited(job(2))
             Case "legend setup" : Legend_Steps.Setup(job.Skip(2).ToArray())

@@ -175,6 +175,18 @@ Module Messages_Steps
         Click_On(form.Btn_Commitment_SMS)
     End Sub
 
+    Private Sms_Saved As String
+
+    ''' <summary>Issue 108: a funeral (deceased surname|given, contact surname|given|mobile) typed on its tab, then SMS (its window answered below: the sixth part saved and retrieved).</summary>
+    Public Sub Registry_Funeral_Sms(c As String())
+        Sms_Saved = c(5)
+        Dim form = Opened(Of Registry_Church)()
+        Click_On(form.btn_Funeral)
+        Type_In(form.Funeral_Surname, c(0)) : Type_In(form.funeral_Given, c(1))
+        Type_In(form.Funeral_Relationship_Surname, c(2)) : Type_In(form.Funeral_Relationship_Given, c(3)) : Type_In(form.Funeral_Relationship_Mobile, c(4))
+        Click_On(form.Btn_Funeral_Sms)
+    End Sub
+
     Private reminder_text As String
 
     ''' <summary>Issue 93: Rosters' SMS/Email > SMS - Roster Reminder (answered below), the input line its text.</summary>
@@ -230,6 +242,16 @@ Module Messages_Steps
             Dim sms = CType(window, C_Flexible_Sms_Control)
             window.BeginInvoke(New MethodInvoker(Sub()
                                                      Say("LISTED " & String.Join("|", CType(sms.Controls.Find("Sms_List", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value & " " & r.Cells(3).Value)) & " tagged " & sms.Tag_Amount.Text & " credit " & sms.Label_Available_Credit.Text)
+                                                     If Sms_Saved IsNot Nothing Then ' issue 108: Compose SMS chosen in the list, the text typed, Save (named below), the text cleared, Retrieve (chosen below)
+                                                         Choose(sms.Item_list, sms.Item_list.FindStringExact("Compose SMS"))
+                                                         Type_In(sms.Sms_Text, Sms_Saved)
+                                                         Click_On(sms.ToolStripButton1_save, sms.Tool_Save_Record)
+                                                         Type_In(sms.Sms_Text, "")
+                                                         Click_On(sms.ToolStripButton2_retrieve)
+                                                         Say("RETRIEVED " & sms.Sms_Text.Text)
+                                                         Click_On(sms.ToolStripButton_Close)
+                                                         Return
+                                                     End If
                                                      If Sms_Message IsNot Nothing Then
                                                          Click_On(sms.TabControl, sms.TabPage2)
                                                          Type_In(sms.Sms_Text, Sms_Message)
@@ -244,6 +266,15 @@ Module Messages_Steps
                                                      Click_On(sms.ToolStripButton1_tracking) : Pump(3)
                                                      Say("COUNTED " & sms.label_Tracking_txt.Text)
                                                      Click_On(sms.ToolStripButton_Close)
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is Sms_Save Then window.BeginInvoke(New MethodInvoker(Sub() Registry_Steps.Type_Enter(CType(window, Sms_Save).File_Name, "Funeral"))) : Return True ' issue 108: named, then Enter
+        If TypeOf window Is Sms_Retrieve Then ' issue 108: the saved text chosen, then Retrieve
+            Dim saved = CType(window, Sms_Retrieve)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Choose(saved.Available_Records, saved.Available_Records.FindStringExact("Funeral"))
+                                                     Class_Steps.Press(saved.btn_Retrieve) ' on the part the window's lower edge leaves
                                                  End Sub))
             Return True
         End If
