@@ -86,6 +86,7 @@ TOP2:
 skip:
 NINA:
 100:        Next I
+            Record.CancelEdit() 'the first tick went into edit as its row was added, before its value was set: ended unwritten, or leaving the grid unticks it
             Try
                 If Record.Rows.Count > 0 Then
                     Record.Rows(0).Selected = True

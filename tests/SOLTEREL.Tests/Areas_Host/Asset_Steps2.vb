@@ -158,7 +158,7 @@ Module Asset_Steps2
         Press(window.btn_Connect)
     End Sub
 
-    ''' <summary>Reports: per input line (a report's tree key|used-by search (@name: chosen with Find People)|fields to leave out|its columns' fields|then any box=text; all but the key may be empty, and lists are comma separated) the report chosen on the Reports list and processed.</summary>
+    ''' <summary>Reports: per input line (a report's tree key|used-by search (@name: chosen with Find People)|fields to leave out|its columns' fields|then any box=text (a tick box named: clicked); all but the key may be empty, and lists are comma separated) the report chosen on the Reports list and processed.</summary>
     Public Sub Reports(words As String())
         Dim form = Opened(Of A_Assets)()
         form.Item_list.SelectedIndex = 1
@@ -188,8 +188,9 @@ Module Asset_Steps2
         For Each left_out In If(line.ElementAtOrDefault(2), "").Split({","c}, StringSplitOptions.RemoveEmptyEntries)
             fields.SetItemChecked(fields.FindStringExact(left_out), False)
         Next
-        For Each setting In line.Skip(4) ' box=text
-            window.Controls.Find(setting.Split("="c)(0), True)(0).Text = setting.Split("="c)(1)
+        For Each setting In line.Skip(4) ' box=text; a tick box named (box=True) is clicked
+            Dim box = window.Controls.Find(setting.Split("="c)(0), True)(0)
+            If TypeOf box Is CheckBox Then Press(box) Else box.Text = setting.Split("="c)(1)
         Next
         Dim process = CType(window.Controls.Find("btn_Process", True)(0), Button)
         If Not process.Enabled Then Say("NO PROCESS") : Press(CType(window.Controls.Find("btn_Cancel", True)(0), Button)) : Return
@@ -313,6 +314,15 @@ Module Asset_Steps2
             ready.Start()
         ElseIf TypeOf window Is Asset_PreFlight_StockTake AndAlso line IsNot Nothing Then
             window.BeginInvoke(New MethodInvoker(Sub() Press(CType(window, Asset_PreFlight_StockTake).Btn_Load)))
+        ElseIf TypeOf window Is Asset_PreFlight_Tag AndAlso line IsNot Nothing Then ' the tag list, every asset ticked as it opens: Continue once its Shown has filled it
+            Dim tag = CType(window, Asset_PreFlight_Tag), ready As New Timer With {.Interval = 300}
+            AddHandler ready.Tick, Sub()
+                                       If tag.Record.Rows.Count = 0 Then Return
+                                       ready.Dispose()
+                                       tag.btn_Process.Focus() ' as a user's click on it takes the focus from the grid
+                                       Click_Top(tag.btn_Process)
+                                   End Sub
+            ready.Start()
         ElseIf window.GetType().Name.StartsWith("Asset_PreFlight_") AndAlso line IsNot Nothing Then ' worked once no notice of its Load is open
             Dim ready As New Timer With {.Interval = 300}
             AddHandler ready.Tick, Sub()
