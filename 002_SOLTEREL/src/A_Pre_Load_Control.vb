@@ -152,6 +152,15 @@ Module A_Pre_Load_Control
         Build = Build & ",[Birthdate],IIf(DateDiff(""yyyy"", [birthdate], """ & Today & """) > 0, DateDiff(""yyyy"", [birthdate], """ & Today & """), -99) As age"
         Grouped = Grouped & ",[Birthdate]"
 
+        ' Adult: born on or before the day Adult_Age_Begins_at years before the chosen date; Child: born after it. A
+        ' person with no birth date goes by the family file: Position1 1 and 2 are its adults, the rest its children.
+        Dim Born_By As String = DB_Date_Format(DateAdd(DateInterval.Year, -Format_Filters_More.Adult_Age_Begins_at.Value, Format_Filters_More.Todays_Date.Value))
+        If Format_Filters_More.Adult_Find.Checked = True Then
+            Adult_Child_Age_Filter = " AND ([Birthdate] <= #" & Born_By & "# OR ([Birthdate] Is Null AND [Position1] < 3)) "
+        Else
+            Adult_Child_Age_Filter = " AND ([Birthdate] > #" & Born_By & "# OR ([Birthdate] Is Null AND [Position1] > 2)) "
+        End If
+
     End Sub
 
 
@@ -206,11 +215,11 @@ Module A_Pre_Load_Control
         End If
 
         If Len(Temp_OR_Control) > 0 Then
-            ' Gender, Alpha_Filter, School_Filter, Marital and Order_Query are appended directly,
+            ' Gender, Alpha_Filter, School_Filter, Adult_Child_Age_Filter, Marital and Order_Query are appended directly,
             ' so each must begin with its own " AND " when it is not empty.
-            Temp_OR_Control = "(" & Temp_OR_Control & ") AND " & In_conditions & " AND " & Fam_conditions & Gender & Alpha_Filter & School_Filter & Marital & Order_Query
+            Temp_OR_Control = "(" & Temp_OR_Control & ") AND " & In_conditions & " AND " & Fam_conditions & Gender & Alpha_Filter & School_Filter & Adult_Child_Age_Filter & Marital & Order_Query
         Else
-            Temp_OR_Control = In_conditions & " AND " & Fam_conditions & Gender & Alpha_Filter & School_Filter & Marital & Order_Query
+            Temp_OR_Control = In_conditions & " AND " & Fam_conditions & Gender & Alpha_Filter & School_Filter & Adult_Child_Age_Filter & Marital & Order_Query
         End If
 
         SqlCall = Build & " FROM " & Query & " WHERE " & Temp_OR_Control & Grouped & Order & ";"

@@ -47,6 +47,22 @@ Public Class Export_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 115: three families made in Add a Family (Tamsin, born 2014, and Piotr, born 1995, in a child's place; Ines alone):
+    ''' a Mailing List Export with Filters > More > Adult / Child on Child holds Tamsin alone, on Adult the others.
+    ''' </summary>
+    <Fact>
+    Public Sub Mailing_List_Export_with_the_adult_or_child_filter_holds_only_the_people_of_that_age()
+        Using run As New Areas_Run()
+            Dim output As String = run.Run(0, "age mailing", run.Root & "child.txt", "Child", "Fairweather|Oswin|Tamsin|03/14/2014", "Kowalczyk|Bronislaw|Piotr|07/02/1995", "Ottaway|Ines")
+            output &= run.Run(0, "age mailing", run.Root & "adult.txt", "Adult")
+            Assert.DoesNotContain("ERROR", output)
+            Dim names = Function(file As String) IO.File.ReadAllLines(run.Root & file).Skip(1).Select(Function(l) String.Join(",", l.Split(","c).Take(2)))
+            Assert.Equal({"Fairweather,Tamsin"}, names("child.txt")) ' before: all five
+            Assert.Equal({"Fairweather,Oswin", "Kowalczyk,Bronislaw", "Kowalczyk,Piotr", "Ottaway,Ines"}, names("adult.txt"))
+        End Using
+    End Sub
+
     ''' <summary>Issue 95: weekly figures saved on three Sundays; a Calendar Year export of 2025 holds its one row (before: this year's), a Financial Year export of 2025 the rows from 07/01/2025 to 06/30/2026 (before: none).</summary>
     <Fact>
     Public Sub Weekly_Statistics_Export_holds_the_rows_of_the_chosen_calendar_or_financial_year()

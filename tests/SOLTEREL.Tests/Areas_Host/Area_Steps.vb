@@ -28,6 +28,7 @@ Module Area_Steps
             Case "directory" : Export_Steps.Directory(job(2))
             Case "tagged mailing" : Export_Steps.Tagged_Mailing(job(2), job.Skip(3).ToArray())
             Case "mailing" : Export_Steps.Mailing(job(2))
+            Case "age mailing" : Export_Steps.Age_Mailing(job(2), job(3), job.Skip(4).ToArray())
             Case "weekly export" : Export_Steps.Weekly(job(2), job(3), job(4))
             Case "catalogue" : Library_Steps.Catalogue(job.Skip(2).ToArray())
             Case "search" : Library_Steps.Search(job.Skip(2).ToArray())

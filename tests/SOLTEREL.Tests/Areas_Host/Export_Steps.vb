@@ -67,7 +67,7 @@ Module Export_Steps
         Pump(5)
     End Sub
 
-    Private template As String, deleting As Boolean, tagging As Boolean
+    Private template As String, deleting As Boolean, tagging As Boolean, age As String
 
     ''' <summary>
     ''' Issue 87: each family (surname|names, the second a child) added by Add a Family, the first two given the first family
@@ -82,8 +82,35 @@ Module Export_Steps
             editor.Tool_Save.PerformClick() : Pump(5)
             editor.Tool_Close.PerformClick() : Pump(10)
         Next
+        tagging = True
+        Filtered_Mailing(path)
+    End Sub
+
+    ''' <summary>
+    ''' Issue 115: each family (surname|adult|child|the child's birth date) added by Add a Family, the child's birth date typed
+    ''' on Personal Details; then a Mailing List Export whose Filters' More has Adult / Child ticked with the kind chosen (below).
+    ''' </summary>
+    Public Sub Age_Mailing(path As String, kind As String, families As String())
+        For Each line In families
+            Dim f = line.Split("|"c)
+            Messages_Steps.Menu_Entry(1) : Pump(10)
+            Dim editor = Family_Steps.Names_Typed(f(0), f.Skip(1).Take(2).ToArray())
+            If f.Length > 3 Then
+                Choose(editor.Child_list, 0)
+                Legend_Steps.Area(editor, "Personal Details")
+                Type_In(editor.BirthDate, f(3))
+            End If
+            editor.Tool_Save.PerformClick() : Pump(5)
+            editor.Tool_Close.PerformClick() : Pump(10)
+        Next
+        age = kind
+        Filtered_Mailing(path)
+    End Sub
+
+    ''' <summary>Export's Mailing List Export, its Filters (answered below), and Process, saved to the path.</summary>
+    Private Sub Filtered_Mailing(path As String)
         Main_Menu_Activate_Program(21) : Pump(10)
-        save_as = path : tagging = True
+        save_as = path
         Dim form = Opened(Of Export)()
         Pick(form, 4)
         Click_On(form.ToolStripButton_Filters)
@@ -121,10 +148,19 @@ Module Export_Steps
     Public Function Answer(window As Form) As Boolean
         ' The export and publish windows work in their Shown and close themselves.
         If TypeOf window Is Export_Family_Progress OrElse TypeOf window Is Export_Mailing_Progress OrElse TypeOf window Is Export_Directory_Progress OrElse TypeOf window Is Export_Weekly_Progress OrElse TypeOf window Is Load_Families_SmartPhone OrElse TypeOf window Is Publish_To_Google Then Return True
-        If tagging AndAlso TypeOf window Is Format_Filters Then ' Advanced, Tagging, then Close
+        If (tagging OrElse age IsNot Nothing) AndAlso TypeOf window Is Format_Filters Then ' Advanced, Tagging (issue 115: More), then Close
             Dim filters = CType(window, Format_Filters)
             When_Active(window, Sub()
-                                    Click_On(filters.Advance_Mode) : Click_On(filters.Button1) : Click_On(filters.ToolStripButton_Close)
+                                    Click_On(filters.Advance_Mode) : Click_On(If(tagging, filters.Button1, filters.Button6)) : Click_On(filters.ToolStripButton_Close)
+                                End Sub)
+            Return True
+        End If
+        Dim more = TryCast(window, Format_Filters_More)
+        If age IsNot Nothing AndAlso more IsNot Nothing Then ' Adult / Child ticked, the kind chosen (at 18 on today's date), then Close
+            When_Active(window, Sub()
+                                    Click_On(more.Adult_child_option)
+                                    Click_On(If(age = "Adult", more.Adult_Find, more.child_Find))
+                                    Roster_Steps.Press(more.Btn_close) ' as Filter_Steps: its buttons end below the scaled window's client area
                                 End Sub)
             Return True
         End If
