@@ -262,7 +262,7 @@ Public Class Email_Load_Progress
             End If
             If forced_list = 2 Or forced_list = 3 Then
                 If forced_list = 2 Then
-                    Desc = LRow("person_ID=" & Pos_indvidual)
+                    Desc = LRow("surname_ID =" & Pos_family & " And Position1=" & forced_person + 1)
                     Member_Email = Srow(Desc, "Personal_email")
                     Member_type = "Personal Email"
                 End If

@@ -115,6 +115,25 @@ Public Class Email_Tests
     End Sub
 
     ''' <summary>
+    ''' Issue 113: the two families added by Add a Family and an Individual Format list of them saved by the Email Manager;
+    ''' in Lists' Edit List, Maren Fixed to Osric's personal email: the list loaded and sent from the Email Manager reaches
+    ''' the listener for Maren at Osric's address.
+    ''' </summary>
+    <Fact>
+    Public Sub A_list_member_fixed_to_a_family_members_personal_email_is_mailed_at_that_address()
+        Using smtp As New SmtpListener, run As New Areas_Run()
+            Email_Setup(run, smtp.Port)
+            IO.File.Copy(Areas_Run.Script_Path("006_SOLTERELEmailQueue/src/bin/Release/SOLTEREL_Email_Queue.exe"), run.App & "SOLTEREL_Email_Queue.exe")
+            Assert.DoesNotContain("ERROR", run.Run(0, {"family contacts"}.Concat(Families).ToArray()))
+            Assert.Contains("MESSAGE The New List 'Parish Emails' has been saved", run.Run(0, "email list", "Parish Emails", "individual"))
+            Dim output As String = run.Run(0, "email list fixed", "Parish Emails", "Quenby Maren")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("PHONES Family Email (quenby.family@example.net) / Osric (Personal Email osric@example.net)", output)
+            Assert.Contains("Maren Quenby <osric@example.net>|", Received(run, smtp)) ' before: at her own personal email, which she has none of
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Issue 56: a letter saved in the Custom Letter Writer, attached to an email in the Email Manager and in the groups
     ''' panel's email window, is found: the create goes on to its next check, the printer the letter is made on (here none,
     ''' with no print server).

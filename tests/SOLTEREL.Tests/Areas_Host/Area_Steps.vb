@@ -126,6 +126,7 @@ Module Area_Steps
             Case "family contacts" : Family_Steps.Contacts(job.Skip(2).ToArray())
             Case "family members" : Family_Steps.Members(job(2))
             Case "email list" : Email_Steps.Manager_List(job(2), job.ElementAtOrDefault(3) = "individual")
+            Case "email list fixed" : Email_Steps.Fixed_List(job(2), job(3))
             Case "quick sms" : Messages_Steps.Quick(job(2), job(3))
             Case "sms tracking" : Messages_Steps.Tracking_Sms(job(3))
             Case "address sms" : Email_Steps.Address_Sms()

@@ -37,6 +37,8 @@ Module Email_Steps
     End Sub
 
     Private list_name As String
+    ''' <summary>Issue 113: the list member whose address Email List Edit fixes (Fixed_List).</summary>
+    Private fixing As String
 
     ''' <summary>
     ''' Issue 67: the Email Manager (entry 11) in Family Format (issue 98: or Individual Format), everyone loaded, then Lists:
@@ -58,6 +60,15 @@ Module Email_Steps
         Next
     End Sub
 
+    ''' <summary>
+    ''' Issue 113: in the Email Manager's Lists the saved list chosen, Edit List (the member Fixed to the other family member's
+    ''' first address by Messages_Steps.Edit), then Load List; an email to the list created and sent as Manager_Letter does.
+    ''' </summary>
+    Public Sub Fixed_List(name As String, member As String)
+        list_name = name : fixing = member
+        Manager_Letter("", "list dispatch")
+    End Sub
+
     ''' <summary>The saved custom letter (its name) that the flexible email window attaches before it closes (Flexible), if any.</summary>
     Public Letter As String
 
@@ -65,13 +76,14 @@ Module Email_Steps
     ''' Issue 56: the Email Manager (entry 11): everyone with an address loaded, then an email with the saved custom letter
     ''' <paramref name="name"/> attached (Attach_Letter) created (Create only). Issue 60: with <paramref name="options"/>
     ''' "details", Attach a Personal Details Report ticked too; with "dispatch", created and sent (Dispatch): 006, which
-    ''' 002 starts, sends the queue, and is ended at its closing message once the queue is empty.
+    ''' 002 starts, sends the queue, and is ended at its closing message once the queue is empty. With "list", the list
+    ''' loaded by Lists (Fixed_List) in place of everyone.
     ''' </summary>
     Public Sub Manager_Letter(name As String, Optional options As String = "")
         Messages_Steps.Menu_Entry(11)
         Pump(10)
         Dim form = Opened(Of A_Main_Email_control)()
-        Click_On(form.ToolStripButton_Load)
+        If options.Contains("list") Then Click_On(form.btn_List) Else Click_On(form.ToolStripButton_Load)
         Pump(3)
         Attach_Letter(form.Item_list, form.Subject, form.custom_Letter, form.Email_Letter, name)
         If options.Contains("details") Then Click_On(form.Personal_details)
@@ -208,15 +220,25 @@ Module Email_Steps
                                                  End Sub))
             Return True
         End If
-        If TypeOf window Is Email_Lists Then ' Save New List under the name, then the list chosen and Load List
+        If TypeOf window Is Email_Lists Then ' Save New List under the name (issue 113: or Edit List of it), then the list chosen and Load List
             Dim lists = CType(window, Email_Lists)
             window.BeginInvoke(New MethodInvoker(Sub()
-                                                     Type_In(lists.list_title, list_name)
-                                                     Click_On(lists.btn_save_new)
-                                                     Pump(5)
+                                                     If fixing Is Nothing Then
+                                                         Type_In(lists.list_title, list_name)
+                                                         Click_On(lists.btn_save_new)
+                                                         Pump(5)
+                                                     End If
                                                      Choose(lists.List_Name, lists.List_Name.FindString(list_name))
                                                      Registry_Steps.Press(lists.List_Name) ' the line clicked
+                                                     If fixing IsNot Nothing Then Click_On(lists.Btn_edit)
                                                      Click_On(lists.Btn_load)
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is Email_Lists_Edit Then
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Pump(3)
+                                                     Messages_Steps.Edit(window, Nothing, fixing)
                                                  End Sub))
             Return True
         End If

@@ -106,22 +106,29 @@ Module Messages_Steps
         Click_On(form.btn_List)
     End Sub
 
-    ''' <summary>Issue 99: the list's rows printed; the first time the person ticked to remove, the one chosen: its phones printed, Fixed and the other family member's phone, then Close (Yes); the second time Close.</summary>
-    Private Sub Edit(edit As Sms_Lists_Edit, remove As String, fixed As String)
-        Dim grid = CType(edit.Controls.Find("People_list", True)(0), DataGridView)
+    ''' <summary>
+    ''' Issue 99 (issue 113: and the Email Lists' edit window): the list's rows printed; the first time the person ticked to
+    ''' remove (where one is named), the one chosen: its phones (or addresses) printed, Fixed and the other family member's
+    ''' first one, then Close (Yes); the second time Close.
+    ''' </summary>
+    Public Sub Edit(edit As Form, remove As String, fixed As String)
+        Dim find = Function(name As String) edit.Controls.Find(name, True)(0)
+        Dim grid = CType(find("People_list"), DataGridView), own = CType(find("Family"), ListBox), others = CType(find("others"), ListBox)
         Dim row = Function(n As String) grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = n).Index
         Say("EDIT " & String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value)))
         If Not edited Then
             edited = True
-            grid.CurrentCell = grid.Rows(row(remove)).Cells(0)
-            GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, row(remove))})
+            If remove IsNot Nothing Then
+                grid.CurrentCell = grid.Rows(row(remove)).Cells(0)
+                GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, row(remove))})
+            End If
             grid.CurrentCell = grid.Rows(row(fixed)).Cells(1) : Pump(2)
-            Say("PHONES " & String.Join("|", edit.Family.Items.Cast(Of Object)) & " / " & String.Join("|", edit.others.Items.Cast(Of Object)))
-            Click_On(edit.RadioButton_Fixed) : Pump(2)
-            Choose(edit.others, 0)
+            Say("PHONES " & String.Join("|", own.Items.Cast(Of Object)) & " / " & String.Join("|", others.Items.Cast(Of Object)))
+            Click_On(find("RadioButton_Fixed")) : Pump(2)
+            Choose(others, 0)
             Reply = "Yes"
         End If
-        Click_On(edit.Btn_Close)
+        Click_On(find("Btn_Close"))
         Reply = "No"
     End Sub
 
