@@ -73,7 +73,6 @@ Public Class ChildSafe_Documents
             Dim difFile As String
             Dim Path As String
             Dim f As Integer
-            Dim FilePath() As String
             Dim who As String
             Dim Name_Path As String
 
@@ -118,10 +117,8 @@ Public Class ChildSafe_Documents
                 objWriter.Close()
                 objWriter.Dispose()
             End If
-            ' The last backslash segment is the bare file name, for example "C:\Docs\plan.pdf"
-            ' gives "plan.pdf".
-            FilePath = Path.Split("\")
-            difFile = FilePath(FilePath.Length() - 1)
+            ' The bare file name, for example "C:\Docs\plan.pdf" gives "plan.pdf".
+            difFile = System.IO.Path.GetFileName(Path)
             ' The 45 limit counts the whole name including its extension.
             If Len(difFile) > 45 Then
                 f = MsgBox("The file name you have selected is too long, the maximum length of a file name is 45 characters", MsgBoxStyle.Information, Pc)

@@ -46,7 +46,7 @@ Public Class ChildSafe_Load_Records
             ' Saved choices are matched by item id, not position, so they still restore if the
             ' list order changes. Ids that are not found fall back to index 0 below.
             OpenSV("tbl_Careplus_startup")
-            If MaxRowSV > 0 Then
+            If MaxRowSV > -1 Then
                 ' The codes 1, 2 and 3 map to the three radio buttons. Checking one raises its
                 ' CheckedChanged handler, which sets whether the panel is enabled.
                 Dim StartUp As Integer = ViewSV("startup_option", 0)
@@ -86,7 +86,7 @@ Public Class ChildSafe_Load_Records
             If Load_Status.SelectedIndex > -1 Then statusid = ComboItemD(Load_Status, -1)
             If Load_Review.SelectedIndex > -1 Then reviewid = ComboItemD(Load_Review, -1)
             OpenSE("tbl_Careplus_startup")
-            If MaxRowSE > 0 Then
+            If MaxRowSE > -1 Then
                 EditSE("startup_option", 0, TopSafeChoice)
                 EditSE("risk_choice", 0, riskid)
                 EditSE("status_choice", 0, statusid)

@@ -92,4 +92,25 @@ Public Class ChildSafe_Tests
             Assert.Contains("SETUP CLOSED", output) ' 902's setup dialog takes its Close after the report (its data dialog ended while it was still the active one)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Issue 110: as a new user makes them (the Okafors by Add a Family, the compliance Kids Ministry Clearance in Setup > Child
+    ''' Safe), a document chosen in the file dialog for Adaeze in Child Safe Documents is copied into the Child Safe folder under
+    ''' its own file name and listed for her (before: the name was the whole path, and the copy refused).
+    ''' </summary>
+    <Fact>
+    Public Sub A_document_added_to_a_person_is_listed_and_its_file_is_in_the_child_safe_folder()
+        Using run As New Areas_Run()
+            Dim letter As String = run.Root & "Clearance.pdf"
+            IO.File.WriteAllText(letter, "%PDF-1.4")
+            Dim output As String = run.Run(0, "families", "Okafor|Adaeze|Emeka|okafor@church.test")
+            output &= run.Run(31, "setup", "compliance:Kids Ministry Clearance", "risk:Low")
+            output &= run.Run(7, "documents", "Okafor Adaeze", "Clearance letter", letter)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Contains("DOCUMENTS Clearance letter", output) ' before: "The file name you have selected is too long" (the whole path), or the copy refused
+            Assert.True(IO.File.Exists(run.Data & "Training/CarePlus/Clearance.pdf"))
+            Assert.Equal("Clearance.pdf Clearance letter", String.Join(" ", run.Query("SELECT [file_name], [file_title] FROM [tbl_careplus_store_document]").Single()))
+        End Using
+    End Sub
 End Class

@@ -19,6 +19,7 @@ Module Area_Steps
             Case "reports" : Roster_Steps.Report(job.Skip(2).ToArray())
             Case "notes" : Roster_Steps.Notes(job.Skip(2).ToArray())
             Case "childsafe" : ChildSafe_Steps.Records(job.Skip(2).ToArray())
+            Case "documents" : ChildSafe_Steps.Documents(job.Skip(2).ToArray())
             Case "teacher safe" : Safe_Steps.Teachers(job.Skip(2).ToArray())
             Case "safe reports" : Safe_Steps.Reports(job.Skip(2).ToArray())
             Case "lend" : scans = job.Skip(2).ToArray() : Load_Library() : Opened(Of Library)().ToolStripMenuItem1_Multiple_Borrow_Return.PerformClick()

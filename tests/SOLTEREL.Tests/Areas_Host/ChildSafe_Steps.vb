@@ -64,6 +64,23 @@ Module ChildSafe_Steps
         Next
     End Sub
 
+    Private document As String()
+
+    ''' <summary>
+    ''' Issue 110: Child Safe Documents. The compliance's people loaded (as Records), the person of input line 1 chosen and
+    ''' Documents pressed; in that window Add, the title (line 2) typed and Process pressed, the file (line 3) chosen in the
+    ''' file dialog; the documents listed printed, then Close.
+    ''' </summary>
+    Public Sub Documents(lines As String())
+        document = lines
+        Dim form = Opened(Of ChildSafe)()
+        Roster_Steps.Press(form.ToolStripButton_Load)
+        Pump(5)
+        Choose(form.People, form.People.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString().Trim() = lines(0)))
+        Roster_Steps.Press(form.ToolStripButton_Documents)
+        Pump(5)
+    End Sub
+
     ''' <summary>Answers the Child Safe dialogs the steps open; False leaves the dialog to Areas_Host.</summary>
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Alert_Display Then Say("CHILD SAFE ALERTS " & String.Join("|", CType(window, Alert_Display).CarePlus_Alert_Displays.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value))) ' the start's alerts, then closed
@@ -75,6 +92,27 @@ Module ChildSafe_Steps
                                                      load.All_files.Checked = True
                                                      Roster_Steps.Press(load.Btn_Load)
                                                  End Sub))
+            Return True
+        End If
+        If TypeOf window Is ChildSafe_Documents AndAlso document IsNot Nothing Then
+            Dim documents = CType(window, ChildSafe_Documents)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Click_On(documents.btn_Add)
+                                                     Say("DOCUMENTS " & String.Join("|", documents.Documents_Ready.Items.Cast(Of Object)))
+                                                     Click_On(documents.btn_close)
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is ChildSafe_Document_Add AndAlso document IsNot Nothing Then
+            Dim add = CType(window, ChildSafe_Document_Add)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Type_In(add.Document_Name, document(1))
+                                                     Click_On(add.btn_Process)
+                                                 End Sub))
+            Return True
+        End If
+        If window.GetType().Name = "DialogForm" AndAlso document IsNot Nothing Then
+            window.BeginInvoke(New MethodInvoker(Sub() Export_Steps.File_Chosen(window, document(2))))
             Return True
         End If
         If TypeOf window Is ChildSafe_Application AndAlso application IsNot Nothing Then

@@ -158,17 +158,20 @@ Module Export_Steps
             Return True
         End If
         If window.GetType().Name <> "DialogForm" OrElse save_as Is Nothing Then Return False
-        window.BeginInvoke(New MethodInvoker(Sub()
-                                                 Dim name = window.Controls.OfType(Of ComboBox).First(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                                                 Dim save = window.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Save")
-                                                 ' The dialog's start folder (a Desktop) may not exist here: its file view is moved to the job's folder first.
-                                                 Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                                                 Dim dialog = window.GetType().GetField("owner", flags).GetValue(window)
-                                                 Dim view = GetType(FileDialog).GetField("mwfFileView", flags).GetValue(dialog)
-                                                 view.GetType().GetMethod("ChangeDirectory", flags Or Reflection.BindingFlags.Public, Nothing, {GetType(Object), GetType(String), GetType(String)}, Nothing).Invoke(view, {Nothing, IO.Path.GetDirectoryName(save_as), Nothing})
-                                                 name.Text = save_as
-                                                 save.PerformClick()
-                                             End Sub))
+        window.BeginInvoke(New MethodInvoker(Sub() File_Chosen(window, save_as)))
         Return True
     End Function
+
+    ''' <summary>A file dialog (Mono's file dialog window, to save or to open) gets the path typed, then its Save or Open.</summary>
+    Public Sub File_Chosen(window As Form, path As String)
+        Dim name = window.Controls.OfType(Of ComboBox).First(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+        Dim save = window.Controls.OfType(Of Button).First(Function(b) {"Save", "Open"}.Contains(b.Text.Replace("&", "")))
+        ' The dialog's start folder (a Desktop) may not exist here: its file view is moved to the job's folder first.
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim dialog = window.GetType().GetField("owner", flags).GetValue(window)
+        Dim view = GetType(FileDialog).GetField("mwfFileView", flags).GetValue(dialog)
+        view.GetType().GetMethod("ChangeDirectory", flags Or Reflection.BindingFlags.Public, Nothing, {GetType(Object), GetType(String), GetType(String)}, Nothing).Invoke(view, {Nothing, IO.Path.GetDirectoryName(path), Nothing})
+        name.Text = path
+        save.PerformClick()
+    End Sub
 End Module
