@@ -83,7 +83,7 @@ Public Class Manage_Class_By_Class
     ''' during Load.
     ''' </summary>
     Private Sub Manage_Class_By_Class_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        If loaded <> -1 Then Exit Sub
+        If loaded = -1 Then Exit Sub
         loaded = -1
         Call Load_Students()
     End Sub

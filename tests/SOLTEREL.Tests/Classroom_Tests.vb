@@ -395,4 +395,20 @@ Public Class Classroom_Tests
             Assert.Contains("EDGE 1 3.149606 ", output)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Issue 116: Manage > Class Student Participation, with Mary in Juniors and Tom in Seniors made by hand, lists both with
+    ''' View All as it opens, and Tom with Seniors chosen (before: no one, its Shown left before loading them).
+    ''' </summary>
+    <Fact>
+    Public Sub Class_student_participation_lists_all_classes_students_and_those_of_a_class_chosen()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "participation", "Seniors").Replace(vbCr, "")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("UNUSABLE", output)
+            Assert.Matches("PARTICIPATION True Brown +Tom\|Smith +Mary\n", output)
+            Assert.Matches("PARTICIPATION Seniors Brown +Tom\n", output)
+        End Using
+    End Sub
 End Class

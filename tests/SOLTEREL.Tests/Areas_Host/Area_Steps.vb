@@ -59,6 +59,7 @@ Module Area_Steps
             Case "classsetup" : Class_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(52)
             Case "signin" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripButton_Sign_In_Out.PerformClick()
             Case "pins" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().PickupPINToolStripMenuItem.PerformClick()
+            Case "participation" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ManageClassByStudentClassToolStripMenuItem.PerformClick()
             Case "creport" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Report()
             Case "load" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Load()
             Case "teachers" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Teachers()

@@ -374,6 +374,19 @@ Module Class_Steps
         Return String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", cells.Select(Function(c) r.Cells(c).Value))))
     End Function
 
+    ''' <summary>
+    ''' Issue 116: Manage > Class Student Participation: the students it lists as it opens (View All ticked) printed; View All
+    ''' unticked and the class of input line 1 chosen, the students printed again; then Close.
+    ''' </summary>
+    Private Sub Participation(form As Manage_Class_By_Class)
+        Say("PARTICIPATION " & form.All_Class.Checked & " " & String.Join("|", form.Student.Items.Cast(Of Object)))
+        Click_On(form.All_Class)
+        Choose(form.Class_Active, form.Class_Active.FindStringExact(Input(0)))
+        Say("PARTICIPATION " & form.Class_Active.Text & " " & String.Join("|", form.Student.Items.Cast(Of Object)))
+        Press(form.Btn_Close)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
+    End Sub
+
     Private ReadOnly seen As New List(Of Form) ' the dialogs in the order they opened
 
     ''' <summary>Runs a step once <paramref name="window"/> is the top dialog (those opened after it, as by its Shown, are gone).</summary>
@@ -429,6 +442,8 @@ Module Class_Steps
                           End Sub)
         ElseIf Visits AndAlso TypeOf window Is Manage_Teacher Then ' a class's properties, from the Link window
             Later(window, Sub() Press(CType(window, Manage_Teacher).Btn_Close))
+        ElseIf TypeOf window Is Manage_Class_By_Class Then
+            Later(window, Sub() Participation(CType(window, Manage_Class_By_Class)))
         ElseIf TypeOf window Is Bulk_Pickup_Email Then
             Dim bulk_window = CType(window, Bulk_Pickup_Email)
             Later(window, Sub() Bulk(bulk_window), Function() bulk_window.Send_Email_Grid.Rows.Count > 0)
