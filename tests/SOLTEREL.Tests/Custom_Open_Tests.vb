@@ -18,6 +18,22 @@ Public Class Custom_Open_Tests
     End Sub
 
     <Fact>
+    Public Sub Custom_Report_exported_deleted_and_imported_from_the_zip_opens_again_and_runs()
+        Using run As New Areas_Run()
+            Assert.DoesNotContain("ERROR", run.Run(0, {"family contacts"}.Concat(Email_Tests.Families).ToArray()))
+            Assert.Contains("SAVED Names.CsR", run.Run(22, "custom report", "Names"))
+            Dim output As String = run.Run(22, "custom export", "Names", run.Root & "Names.zip")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE The export file has been created", output)
+            Assert.Contains("DELETED " & vbLf, output.Replace(vbCr, ""))
+            Assert.Contains("MESSAGE Import of 'Custom Report' files has been completed", output) ' issue 112: before, 'This is NOT a import file'
+            Assert.Contains("LISTED Names" & vbLf, output.Replace(vbCr, ""))
+            Assert.Contains("(Names) | 0|2|101 | enabled True", output)
+            Assert.Contains("PAGE 1 Quenby|Osric|Thorsell|Leif", output.Substring(output.IndexOf("LOADED")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Custom_Directory_Designer_opens_a_saved_directory_and_runs_it()
         Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
             run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")

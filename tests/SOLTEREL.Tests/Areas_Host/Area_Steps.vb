@@ -104,7 +104,7 @@ Module Area_Steps
             Case "venue email" : Dashboard_Steps.Venue_Email()
             Case "dashboard venue figures" : Dashboard_Steps.Dashboard_Venue_Figures()
             Case "family group people" : Dashboard_Steps.Family_Group_People(job.Skip(2).ToArray())
-            Case "custom open" : Custom_Open_Steps.Open()
+            Case "custom open", "custom export" : Custom_Open_Steps.Open()
             Case "upload" : Ftp_Steps.Upload()
             Case "update" : Ftp_Steps.Update()
             Case "library reports" : Library_Report_Steps.Run(job.Skip(2).ToArray())

@@ -6,7 +6,7 @@ Imports SOLTEREL
 ''' and its templates saved, retrieved and deleted.
 ''' </summary>
 Module Export_Steps
-    Private save_as As String
+    Public save_as As String
 
     Public Sub Family_File(path As String)
         save_as = path

@@ -178,7 +178,7 @@ Module Report_Steps
         Return True
     End Function
     ''' <summary>Types File_Answer (a name in the folder the dialog opens in) into a file dialog's name box and presses its Save or Open button.</summary>
-    Private Sub Answer_File(window As Form)
+    Public Sub Answer_File(window As Form)
         Dim all As New List(Of Control)
         Dim walk As Action(Of Control) = Sub(c)
                                              all.Add(c)
