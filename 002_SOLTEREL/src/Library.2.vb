@@ -454,6 +454,7 @@ Partial Public Class Library
 
                 catL = 0
                 catC = 0
+                Asset_catagory_text = ""
                 Dim Dtrow_catX() As System.Data.DataRow
                 Dtrow_catX = Dtset_S_E.Tables(0).Select("asset_id=" & i_New)
                 Dim Dtrow_cat As DataRow

@@ -70,6 +70,24 @@ Public Class Library_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 114: two loans made in the Library Manager, of assets added in its catalogue (the first with a category), then Manage > Asset History.</summary>
+    <Fact>
+    Public Sub Asset_History_lists_each_loan_with_its_borrower_and_date()
+        Using run As New Areas_Run({"Smith", "John", "Mary"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (1, 'Smith', 'John')")
+            run.Execute("INSERT INTO [tbl_library_name] ([library_ID], [library_name], [borrow_amount], [Position1]) VALUES (1, 'Church Library', 5, 1)")
+            run.Execute("INSERT INTO [tbl_library_resource] ([library_id], [resource_id], [resource], [borrowing_period]) VALUES (1, 1, 'Books', 14)")
+            run.Execute("INSERT INTO [tbl_library_catagory] ([catagory_id], [library_id], [catagory], [Position1]) VALUES (1, 1, 'Maps', 1)")
+            run.Run(8, "catalogue", "Bible Atlas|Maps", "Hymn Book", "Youth Games")
+            Dim output As String = run.Run(8, "loans history", "Smith John|Bible Atlas", "Smith Mary|Hymn Book")
+            Assert.False(output.Contains("ERROR") OrElse output.Contains("EXCEPTION"), output) ' "Column 'Preferred_Name_hidden' does not belong to table QRY_1."
+            Assert.Contains("CATEGORIES Bible Atlas:Maps|Hymn Book:|Youth Games:" & vbLf, output) ' not the row before's Maps
+            Dim day As String = Today.ToString("MM/dd/yyyy")
+            Dim history = output.Split(CChar(vbLf)).Single(Function(l) l.StartsWith("MANAGE History ")).Substring(15).Split("|"c)
+            Assert.Equal({"Bible Atlas John Smith " & day, "Hymn Book Mary Smith " & day}, history.OrderBy(Function(r) r)) ' the loans alone: Youth Games, never lent, is no row
+        End Using
+    End Sub
+
     <Fact>
     Public Sub The_category_filter_with_two_categories_loads_only_their_assets()
         Using run As New Areas_Run({"Smith", "John"})

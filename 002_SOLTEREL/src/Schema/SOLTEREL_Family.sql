@@ -4720,18 +4720,20 @@ CREATE VIEW [qry_library_asset_catagory_find] AS
     FROM ([tbl_library_asset_catagory] AS t0 LEFT JOIN [tbl_library_catagory] AS t1 ON t0.[catagory_id] = t1.[catagory_id]);
 
 CREATE VIEW [qry_library_asset_history] AS
-    SELECT t0.[Asset_id] AS [Asset_id],
-        t0.[Dummy_Key] AS [Dummy_Key],
+    SELECT t1.[asset_id] AS [Asset_id],
+        t1.[Dummy_Key] AS [Dummy_Key],
         t0.[ISBN] AS [ISBN],
         t0.[Library_id] AS [Library_id],
         t1.[Loan_Date] AS [Loan_Date],
         t1.[Loan_Return] AS [Loan_Return],
         t3.[Name] AS [Name],
         t1.[Person_id] AS [Person_id],
+        t3.[preferred_name] AS [preferred_name],
+        t3.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t2.[Surname] AS [Surname],
         t3.[Surname_ID] AS [Surname_id],
         t0.[Title] AS [Title]
-    FROM ((([tbl_library_asset] AS t0 LEFT JOIN [tbl_library_history] AS t1 ON t0.[Asset_id] = t1.[asset_id]) LEFT JOIN [tbl_people] AS t3 ON t1.[Person_id] = t3.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t3.[Surname_ID] = t2.[Surname_ID]);
+    FROM ((([tbl_library_history] AS t1 LEFT JOIN [tbl_library_asset] AS t0 ON t1.[asset_id] = t0.[Asset_id]) LEFT JOIN [tbl_people] AS t3 ON t1.[Person_id] = t3.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t3.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_library_asset_history_report] AS
     SELECT t0.*,

@@ -109,6 +109,7 @@ Module Area_Steps
             Case "update" : Ftp_Steps.Update()
             Case "library reports" : Library_Report_Steps.Run(job.Skip(2).ToArray())
             Case "loan reserve" : Library_Steps.Loan_And_Reserve(job.Skip(2).ToArray())
+            Case "loans history" : Library_Steps.Loans_History(job.Skip(2).ToArray())
             Case "teams" : Roster_Steps.Teams(job.Skip(2).ToArray())
             Case "auto build", "clearance, auto build"
                 If job(1).StartsWith("clearance") Then Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem3_Clear_Roster_Duties) ' closed by its own button

@@ -104,7 +104,7 @@ Module Family_Steps
     End Sub
 
     ''' <summary>A grid's row clicked (its first shown cell).</summary>
-    Private Sub Click_Row(grid As DataGridView, row As Integer)
+    Public Sub Click_Row(grid As DataGridView, row As Integer)
         Dim why = Unusable(grid, grid.GetRowDisplayRectangle(row, False))
         If why Is Nothing Then grid.CurrentCell = grid.Rows(row).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible) Else Say("UNUSABLE " & grid.Name & " " & why)
     End Sub

@@ -12,7 +12,7 @@ Module Library_Steps
 
     Private titles As String()
 
-    ''' <summary>Load, then Add (the catalogue's add window): each title added as the first asset type; first an empty title, which it refuses.</summary>
+    ''' <summary>Load, then Add (the catalogue's add window): each title (title|category: its category ticked) added as the first asset type; first an empty title, which it refuses.</summary>
     Public Sub Catalogue(input As String())
         titles = input
         Load_Library() ' Record_Panel with its Add button is enabled once loaded
@@ -25,8 +25,9 @@ Module Library_Steps
     Private Sub Add(window As Library_Asset_Add)
         window.btn_Add.PerformClick()
         For Each title In titles
-            window.Asset_Title.Text = title
+            window.Asset_Title.Text = title.Split("|"c)(0)
             window.Asset_type.SelectedIndex = 0
+            If title.Contains("|") Then Tick(window.Asset_Category, Function(c) c = title.Split("|"c)(1))
             window.btn_Add.PerformClick()
         Next
         window.Btn_Close.PerformClick()
@@ -77,14 +78,13 @@ Module Library_Steps
     Public Sub Loan_And_Reserve(people As String())
         Load_Library()
         Dim form = Opened(Of Library)()
-        Dim choose = Sub(name As String) form.People.SelectedIndex = form.People.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString().Trim() = name)
         Say("PERIOD " & form.loan_days.Text)
-        choose(people(0))
+        Choose_Person(form, people(0))
         Roster_Steps.Press(form.btn_Loan)
-        choose(people(1))
+        Choose_Person(form, people(1))
         Roster_Steps.Press(form.btn_on_hold)
         For Each person In people
-            choose(person)
+            Choose_Person(form, person)
             Say("LISTS " & person & " | " & String.Join(",", form.Assets_borrowed.Items.Cast(Of Object)) & " | " & String.Join(",", form.assets_on_hold.Items.Cast(Of Object)))
         Next
         Say("COUNTERS " & form.on_loan_total.Text & " " & form.on_hold_total.Text)
@@ -92,7 +92,28 @@ Module Library_Steps
         form.ToolStripMenuItem2_Asset_Reserves.PerformClick()
     End Sub
 
-    ''' <summary>Manage's Assets on Loan or Asset Reserves: prints each row's cells named (title, person, family id), then Close.</summary>
+    Private Sub Choose_Person(form As Library, name As String)
+        form.People.SelectedIndex = form.People.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString().Trim() = name)
+    End Sub
+
+    ''' <summary>
+    ''' Issue 114: Load, the catalogue's titles with their categories printed; then each input line (person|title): the person
+    ''' chosen, the asset's line clicked and Loan pressed; then Manage > Asset History.
+    ''' </summary>
+    Public Sub Loans_History(loans As String())
+        Load_Library()
+        Dim form = Opened(Of Library)()
+        Say("CATEGORIES " & String.Join("|", form.record.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(6).Value & ":" & r.Cells(4).Value)))
+        For Each loan In loans
+            Dim f = loan.Split("|"c)
+            Choose_Person(form, f(0))
+            Family_Steps.Click_Row(form.Assets_for_loaning_n, form.Assets_for_loaning_n.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(3).Value) = f(1)).Index)
+            Roster_Steps.Press(form.btn_Loan)
+        Next
+        form.ToolStripMenuItem4_Asset_History.PerformClick()
+    End Sub
+
+    ''' <summary>Manage's Assets on Loan, Asset Reserves or Asset History: prints each row's cells named (title, person, family id), then Close.</summary>
     Private Sub Managed(window As Form, grid As String, cells As Integer())
         Dim rows = CType(window.Controls.Find(grid, True).First(), DataGridView).Rows.Cast(Of DataGridViewRow)
         Say("MANAGE " & grid & " " & String.Join("|", rows.Select(Function(r) String.Join(" ", cells.Select(Function(c) r.Cells(c).Value)))))
@@ -127,6 +148,7 @@ Module Library_Steps
     Public Function Answer(window As Form) As Boolean
         If TypeOf window Is Library_On_Hold_Next_Person Then window.BeginInvoke(New MethodInvoker(Sub() Next_Person(CType(window, Library_On_Hold_Next_Person)))) : Return True
         If TypeOf window Is Library_Manage_Loans Then window.BeginInvoke(New MethodInvoker(Sub() Managed(window, "Loans", {1, 2}))) : Return True
+        If TypeOf window Is Library_Manage_History Then window.BeginInvoke(New MethodInvoker(Sub() Managed(window, "History", {1, 2, 3}))) : Return True
         If TypeOf window Is Library_Manage_Reserves Then window.BeginInvoke(New MethodInvoker(Sub() Managed(window, "reserved", {3, 8, 10}))) : Return True
         If TypeOf window Is Library_Search Then window.BeginInvoke(New MethodInvoker(Sub() Find(CType(window, Library_Search)))) : Return True
         If TypeOf window Is Library_Asset_Add AndAlso titles IsNot Nothing Then window.BeginInvoke(New MethodInvoker(Sub() Add(CType(window, Library_Asset_Add)))) : Return True
