@@ -29,6 +29,18 @@ Public Class Family_File_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 117: a relationship to two people of another family, saved in the family file, named again when the family is opened from the address book.</summary>
+    <Fact>
+    Public Sub A_relationship_s_people_are_named_when_the_family_is_opened_again()
+        Using run As New Areas_Run()
+            run.Run(0, "legend setup", "Relationships|Godparent")
+            run.Run(1, "family members", "Thornbury|Vivian|Wendell")
+            Dim output As String = run.Run(1, "family related", "Marlowe|Quentin|Godparent|Thornbury Vivian|Thornbury Wendell")
+            Assert.DoesNotContain("ERROR", output) ' "Editor Load Family: Column 'Preferred_Name_hidden' does not belong to table Table_10."
+            Assert.Contains("RELATED Godparent: Thornbury Vivian|Thornbury Wendell" & vbLf, output)
+        End Using
+    End Sub
+
     ''' <summary>The job: statuses Member and Visitor (and an empty one), groups Choir and Youth, titles Dr, Mr and Rev entered, Mr renamed Mrs, and saved; Smith's family opened in the Editor.</summary>
     Public Shared Sub Family_File_Job(menu As MainMenu)
         Start_Host.Start_Host.Job_Answer =

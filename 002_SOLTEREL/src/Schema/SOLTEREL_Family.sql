@@ -5165,6 +5165,8 @@ CREATE VIEW [qry_pin_look_up_pin] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t2.[Name] AS [Name],
         t0.[personal_pin] AS [personal_pin],
+        t2.[preferred_name] AS [preferred_name],
+        t2.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
         t1.[Surname] AS [Surname]
     FROM (([tbl_pin] AS t0 LEFT JOIN [tbl_people] AS t2 ON t0.[Person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t1 ON t2.[Surname_ID] = t1.[Surname_ID]);
 
@@ -5379,12 +5381,14 @@ CREATE VIEW [qry_relationship_load_connected_people] AS
 
 CREATE VIEW [qry_relationship_people_view] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[Name] AS [Name],
+        t1.[Name] AS [Name],
         t0.[Person_Connected_ID] AS [Person_Connected_ID],
         t0.[Person_Connected_ID] AS [Relationship_People_id],
         t0.[Relationship_Key_ID] AS [Relationship_Key_ID],
-        t0.[Surname] AS [Surname]
-    FROM [tbl_relationship_people] AS t0;
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Surname] AS [Surname]
+    FROM ([tbl_relationship_people] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_Connected_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID];
 
 CREATE VIEW [qry_roll_last_at_church] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -125,6 +125,7 @@ Module Area_Steps
             Case "family" : Family_Steps.Add(job(2))
             Case "family contacts" : Family_Steps.Contacts(job.Skip(2).ToArray())
             Case "family members" : Family_Steps.Members(job(2))
+            Case "family related" : Family_Steps.Related_People(job(2))
             Case "email list" : Email_Steps.Manager_List(job(2), job.ElementAtOrDefault(3) = "individual")
             Case "quick sms" : Messages_Steps.Quick(job(2), job(3))
             Case "sms tracking" : Messages_Steps.Tracking_Sms(job(3))

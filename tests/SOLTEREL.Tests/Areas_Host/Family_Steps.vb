@@ -4,6 +4,7 @@ Imports SOLTEREL
 Module Family_Steps
     Private suburb As String()
     Private visit As String()
+    Private related As String()
 
     ''' <summary>
     ''' The input line (surname|adult|child|street|suburb|postcode): the pre fill closed by its own button, the surname and the
@@ -54,6 +55,33 @@ Module Family_Steps
         Reply = "No"
         editor.Tool_Save.PerformClick() : Pump(5) ' as in Add: the line under the toolbar touches its buttons
         editor.Tool_Close.PerformClick() : Pump(10)
+    End Sub
+
+    ''' <summary>
+    ''' Issue 117: Add a Family (surname|name|relationship|person...): the name typed, the relationship given in its Data
+    ''' Areas, and with it chosen, Add / Delete Relationship's people added (below); Save and Close. Then the family opened
+    ''' again from the address book, its person's relationship chosen, and the people related printed.
+    ''' </summary>
+    Public Sub Related_People(line As String)
+        Dim f = line.Split("|"c)
+        related = f.Skip(3).ToArray()
+        Dim editor = Names_Typed(f(0), f(1))
+        For turn As Integer = 1 To 2
+            editor.WindowState = FormWindowState.Maximized : Pump(3) ' by its title bar: at the main menu's size the relationship's lists lie outside their page
+            Choose(editor.Adult_list, 0)
+            Legend_Steps.Area(editor, "Relationship")
+            If turn = 1 Then Legend_Steps.Add(editor.Available_Relationship, editor.Btn_Relationship_add, editor.Available_Relationship.FindStringExact(f(2)))
+            editor.Relationship_list.Focus() : Choose(editor.Relationship_list, 0)
+            If turn = 2 Then Exit For
+            Click_On(editor.Btn_Add_relationship) : Pump(3)
+            editor.Tool_Save.PerformClick() : Pump(5) ' as in Add: the line under the toolbar touches its buttons
+            editor.Tool_Close.PerformClick() : Pump(10)
+            Dim menu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+            Choose(menu.Address_Book, menu.Address_Book.FindString(f(0)))
+            Click_On(menu.btn_address_open) : Pump(10)
+            editor = Opened(Of Editor)()
+        Next
+        Say("RELATED " & editor.Relationship_list.Text & ": " & String.Join("|", editor.Relationship_To.Items.Cast(Of Object)))
     End Sub
 
     ''' <summary>Add a Family's Editor once its pre fill has closed, with the surname and the names typed on the Family Members page it opens on.</summary>
@@ -111,6 +139,16 @@ Module Family_Steps
 
     Public Function Answer(window As Form) As Boolean
         If visit IsNot Nothing Then Return Visit_Answer(window)
+        If TypeOf window Is Editor_Relationship_Add_Delete AndAlso related IsNot Nothing Then ' each person chosen in Available People and added; Close
+            Dim people = CType(window, Editor_Relationship_Add_Delete)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     For Each person In related
+                                                         Choose(people.Available_Members, people.Available_Members.FindStringExact(person)) : Click_On(people.btn_add)
+                                                     Next
+                                                     Click_On(people.Button2)
+                                                 End Sub))
+            Return True
+        End If
         If Not TypeOf window Is Editor_Suburb_Add Then Return False
         Dim add = CType(window, Editor_Suburb_Add)
         window.BeginInvoke(New MethodInvoker(Sub()
