@@ -113,6 +113,7 @@ Module Area_Steps
             Case "update" : Ftp_Steps.Update()
             Case "library reports" : Library_Report_Steps.Run(job.Skip(2).ToArray())
             Case "loan reserve" : Library_Steps.Loan_And_Reserve(job.Skip(2).ToArray())
+            Case "loans history" : Library_Steps.Loans_History(job.Skip(2).ToArray())
             Case "teams" : Roster_Steps.Teams(job.Skip(2).ToArray())
             Case "auto build", "clearance, auto build"
                 If job(1).StartsWith("clearance") Then Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem3_Clear_Roster_Duties) ' closed by its own button
@@ -129,6 +130,7 @@ Module Area_Steps
             Case "family" : Family_Steps.Add(job(2))
             Case "family contacts" : Family_Steps.Contacts(job.Skip(2).ToArray())
             Case "family members" : Family_Steps.Members(job(2))
+            Case "family related" : Family_Steps.Related_People(job(2))
             Case "email list" : Email_Steps.Manager_List(job(2), job.ElementAtOrDefault(3) = "individual")
             Case "email list fixed" : Email_Steps.Fixed_List(job(2), job(3))
             Case "quick sms" : Messages_Steps.Quick(job(2), job(3))
