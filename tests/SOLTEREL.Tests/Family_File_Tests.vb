@@ -41,6 +41,19 @@ Public Class Family_File_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 114: the Relationship report (Create Reports) names the people of a relationship given in the family file.</summary>
+    <Fact>
+    Public Sub The_Relationship_report_names_the_people_related()
+        Using run As New Areas_Run()
+            run.Run(0, "legend setup", "Relationships|Godparent")
+            run.Run(1, "family members", "Thornbury|Vivian|Wendell")
+            run.Run(1, "family related", "Marlowe|Quentin|Godparent|Thornbury Vivian|Thornbury Wendell")
+            Dim output As String = run.Run(9, "create", "R81")
+            Assert.DoesNotContain("EXCEPTION", output) ' "Column 'Preferred_Name_hidden' does not belong to table M.", no pages
+            Assert.Contains("Godparent - Thornbury Vivian, Thornbury Wendell", output)
+        End Using
+    End Sub
+
     ''' <summary>The job: statuses Member and Visitor (and an empty one), groups Choir and Youth, titles Dr, Mr and Rev entered, Mr renamed Mrs, and saved; Smith's family opened in the Editor.</summary>
     Public Shared Sub Family_File_Job(menu As MainMenu)
         Start_Host.Start_Host.Job_Answer =

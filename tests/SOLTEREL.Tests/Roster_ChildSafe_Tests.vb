@@ -261,6 +261,21 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 114: the team Leaders of John and Ann made in Add Teams to Duties, Mary (not in it) its leader; the Church Roster's
+    ''' Team Setup shows its Members and leader by name.
+    ''' </summary>
+    <Fact>
+    Public Sub Team_Setup_Members_names_the_team_s_people_and_leader()
+        Using run As New Areas_Run()
+            run.Run(0, "families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
+            run.Run(30, "setup", "event:Sunday Service", "duty:Welcomers", "tick:Sunday Service|Welcomers|3")
+            run.Run(6, "teams", "Smith John", "Brown Ann", "Leaders|Smith John|Brown Ann|outside Mary")
+            Dim output As String = run.Run(6, "reports", "Church Roster", "members")
+            Assert.Contains("MEMBERS Leaders (Sunday Service)/Leader : Mary Smith/: John Smith|Ann Brown" & vbLf, output.Replace(vbCr, "")) ' before: "Column 'Preferred_Name_hidden' does not belong to table QRY_1", "MEMBERS : "
+        End Using
+    End Sub
+
     <Fact>
     Public Sub The_church_roster_report_asks_its_pre_flight_options_a_design_saved_there_loads_its_phone_contacts_back_then_prints_each_date_s_people()
         Using run = Roster_Run()

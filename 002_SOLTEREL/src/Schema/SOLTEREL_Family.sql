@@ -5375,9 +5375,11 @@ CREATE VIEW [qry_relationship_load_connected_people] AS
         t0.[Person_Connected_ID] AS [Person_Connected_ID],
         t0.[Person_Connected_ID] AS [Relationship_People_id],
         t0.[Relationship_Key_ID] AS [Relationship_Key_ID],
-        t0.[Name] AS [Name],
-        t0.[Surname] AS [Surname]
-    FROM [tbl_relationship_people] AS t0;
+        t1.[Name] AS [Name],
+        t1.[preferred_name] AS [preferred_name],
+        t1.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t2.[Surname] AS [Surname]
+    FROM ([tbl_relationship_people] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[Person_Connected_ID] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID];
 
 CREATE VIEW [qry_relationship_people_view] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6235,20 +6237,24 @@ CREATE VIEW [qry_roster_sort_list] AS
 CREATE VIEW [qry_roster_team_leader_setup] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[Name] AS [Name],
-        t0.[person_id] AS [person_id],
-        t0.[surname] AS [surname]
-    FROM [tbl_roster_team] AS t0;
+        t0.[Person_ID] AS [person_id],
+        t0.[preferred_name] AS [preferred_name],
+        t0.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t1.[Surname] AS [surname]
+    FROM [tbl_people] AS t0 LEFT JOIN [tbl_surname] AS t1 ON t0.[Surname_ID] = t1.[Surname_ID];
 
 CREATE VIEW [qry_roster_team_report] AS
-    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+    SELECT t1.[Dummy_Key] AS [Dummy_Key],
         t0.[info] AS [info],
-        t0.[Name] AS [Name],
-        t0.[surname] AS [surname],
+        t3.[Name] AS [Name],
+        t3.[preferred_name] AS [preferred_name],
+        t3.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
+        t4.[Surname] AS [surname],
         t0.[team] AS [team],
         t0.[team_id] AS [team_id],
-        t0.[team_leader] AS [team_leader],
+        CASE WHEN t0.[team_leader] = t1.[roster_people_id] THEN -1 ELSE 0 END AS [team_leader],
         t0.[team_leader_phone] AS [team_leader_phone]
-    FROM [tbl_roster_team] AS t0;
+    FROM ((([tbl_roster_team] AS t0 INNER JOIN [tbl_roster_team_setup] AS t1 ON t0.[team_id] = t1.[team_id]) LEFT JOIN [tbl_roster_people] AS t2 ON t1.[roster_people_id] = t2.[Roster_people_id]) LEFT JOIN [tbl_people] AS t3 ON t2.[person_id] = t3.[Person_ID]) LEFT JOIN [tbl_surname] AS t4 ON t3.[Surname_ID] = t4.[Surname_ID];
 
 CREATE VIEW [qry_roster_team_report_person] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

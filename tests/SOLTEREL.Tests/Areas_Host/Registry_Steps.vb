@@ -182,7 +182,7 @@ Module Registry_Steps
     Private link As String
 
     ''' <summary>The person the next family link picks; the picker (one window, shown again) is answered anew.</summary>
-    Private Sub Link_To(person As String)
+    Public Sub Link_To(person As String)
         link = person
         Dim seen = CType(GetType(Areas_Host).GetField("answered", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), HashSet(Of Form))
         seen.RemoveWhere(Function(f) TypeOf f Is Registry_Family_Add)

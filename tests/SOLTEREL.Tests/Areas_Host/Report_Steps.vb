@@ -125,7 +125,7 @@ Module Report_Steps
                                                  End Sub))
             Return True
         End If
-        If TypeOf window Is Pre_Flight_Birthday_Report OrElse TypeOf window Is Pre_Flight_Directory Then ' issue 71: their Continue
+        If TypeOf window Is Pre_Flight_Birthday_Report OrElse TypeOf window Is Pre_Flight_Directory OrElse TypeOf window Is Pre_Flight_Relationship Then ' issue 71 (and 114, Relationship Options): their Continue
             window.BeginInvoke(New MethodInvoker(AddressOf CType(window.Controls.Find("Btn_ok", True)(0), Button).PerformClick))
             Return True
         End If

@@ -161,8 +161,8 @@ Module Roster_Steps
     ''' <summary>
     ''' Issue 61 (2): a duty's people and its team as a user makes them, in the loaded event's first duty: Participants > Add
     ''' People to Duties Method 1, All People shown and each input line's person added; Roster > Build Dates, today built as a
-    ''' single date; Participants > Add Teams to Duties, the last line's team (name|people) typed with Enter, chosen and its
-    ''' people added (its members printed). Each window closed by its own button.
+    ''' single date; Participants > Add Teams to Duties, the last line's team (name|people[|outside NAME]) typed with Enter, chosen and its
+    ''' people added (its members printed), and an outside person made its leader. Each window closed by its own button.
     ''' </summary>
     Public Sub Teams(lines As String())
         team = lines
@@ -199,11 +199,13 @@ Module Roster_Steps
         Type_In(window.Team_name, members(0))
         Venue_Steps.Key(window.Team_name, Keys.Enter)
         Choose(window.team_list, 0)
-        For Each person In members.Skip(1)
+        For Each person In members.Skip(1).Where(Function(p) Not p.StartsWith("outside "))
             Choose(window.People_Teams, Find(window.People_Teams, person))
             Click_On(window.btn_add_people)
         Next
         Say("TEAM " & window.members_label.Text & ": " & String.Join("|", window.teams_attached.Items.Cast(Of Object)))
+        Dim outside = members.FirstOrDefault(Function(p) p.StartsWith("outside ")) ' issue 114: Leader, Outside Person (the name searched and picked), Save
+        If outside IsNot Nothing Then Registry_Steps.Link_To(outside.Substring(8)) : Press(window.ToolStripButton_Leader)
         Press(window.ToolStripButton_Close)
     End Sub
 
@@ -244,7 +246,23 @@ Module Roster_Steps
         If TypeOf window Is Roster_View Then window.BeginInvoke(New MethodInvoker(Sub() View(CType(window, Roster_View)))) : Return True
         If TypeOf window Is Quick_Date Then window.BeginInvoke(New MethodInvoker(Sub() Quick_Report(CType(window, Quick_Date)))) : Return True
         If TypeOf window Is Pre_Flight_Birthday_Report Then When_Active(window, Sub() Press(CType(window, Pre_Flight_Birthday_Report).Btn_ok)) : Return True ' Quick Date's birth dates: Continue, which ends below the scaled window's client area
-        If TypeOf window Is Pre_Flight_Roster_Team_Setup Then When_Active(window, Sub() Press(CType(window, Pre_Flight_Roster_Team_Setup).Btn_Close)) : Return True
+        If TypeOf window Is Pre_Flight_Roster_Team_Setup Then When_Active(window, Sub() Team_Members(CType(window, Pre_Flight_Roster_Team_Setup))) : Return True
+        If TypeOf window Is Roster_Add_Teams_Leader Then
+            Dim leader = CType(window, Roster_Add_Teams_Leader)
+            When_Active(window, Sub()
+                                    Press(leader.btn_Outside)
+                                    Press(leader.btn_Save)
+                                End Sub)
+            Return True
+        End If
+        If TypeOf window Is Pre_Flight_Roster_Team_Setup_Members Then
+            Dim members = CType(window, Pre_Flight_Roster_Team_Setup_Members)
+            When_Active(window, Sub()
+                                    Say("MEMBERS " & members.Team_Leader.Text.Replace(vbCr, "").Replace(vbLf, "/").Replace(ChrW(160), " ") & ": " & String.Join("|", members.Team_list.Items.Cast(Of Object)))
+                                    Press(members.Btn_Close)
+                                End Sub)
+            Return True
+        End If
         If TypeOf window Is Pre_Flight_Roster_Contact_Setup Then Return True ' worked by Pre_Flight each time it opens
         Dim save = TryCast(window, Pre_Flight_Roster_Setup_Save)
         If save IsNot Nothing Then
@@ -336,6 +354,22 @@ Module Roster_Steps
     End Sub
 
     Private options As String()
+
+    ''' <summary>
+    ''' Team Setup, once active: with "members" among the report's input lines, Display Team Members ticked, each team ticked,
+    ''' chosen and its Members shown (Answer prints them); then Close.
+    ''' </summary>
+    Private Sub Team_Members(window As Pre_Flight_Roster_Team_Setup)
+        If options IsNot Nothing AndAlso options.Contains("members") Then
+            Press(window.Display_team_members) ' by its box: Panel2's top edge covers only the bottom of its text
+            Tick(window.team_output, Function(team) True)
+            For i = 0 To window.team_output.Items.Count - 1
+                Choose(window.team_output, i)
+                Press(window.btn_members)
+            Next
+        End If
+        Press(window.Btn_Close)
+    End Sub
     Private contact_step As Integer
 
     ''' <summary>
