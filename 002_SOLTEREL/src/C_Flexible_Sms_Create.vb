@@ -151,8 +151,8 @@ Public Class C_Flexible_Sms_Create
                     ' For example, "Ann Lee (mobile) (Ann)", where column 1 appears twice.
                     Tracking_Name_Memory(i) = Tracking_Name + " (" + Name_Mobile + ") (" + Datagridview_Global.Item(1, i).Value.ToString + ")"
 
-                    Given = Datagridview_Global.Item(1, i).Value.ToString
-                    Surname = Datagridview_Global.Item(2, i).Value.ToString
+                    Given = Datagridview_Global.Item(2, i).Value.ToString
+                    Surname = Datagridview_Global.Item(1, i).Value.ToString
 
                     If variable_set = True Then
                         ' An empty name leaves its placeholder in the text unchanged.

@@ -170,8 +170,8 @@ Public Class Messages_Tests
 
     ''' <summary>
     ''' Issue 92: the SMS account typed in Global Settings; the Registry's SMS window lists the commitment typed with its
-    ''' mobile, shows the gateway's credit, and the text sent from it reaches that mobile; Make Booking's SMS window lists
-    ''' the contact typed.
+    ''' mobile, shows the gateway's credit, and the text sent from it reaches that mobile (issue 120: with [Given] and
+    ''' [Surname] merged the right way round); Make Booking's SMS window lists the contact typed.
     ''' </summary>
     <Fact>
     Public Sub Registry_and_booking_sms_windows_list_their_people_and_the_registry_sms_reaches_the_gateway()
@@ -185,7 +185,7 @@ Public Class Messages_Tests
             Using gateway As Process = Start_Gateway(run.Root & "gateway", port)
                 IO.File.WriteAllText(run.App & "Sms_Gateway.dat", "http://127.0.0.1:" & port & "/")
                 Try
-                    registry = run.Run(39, "registry sms", "Lowther|Ada|0412000501|Welcome Ada")
+                    registry = run.Run(39, "registry sms", "Lowther|Ada|0412000501|Welcome [Given] [Surname]")
                     booking = run.Run(44, "book", "sms|Pennant,Petra,0412000401")
                 Finally
                     gateway.Kill()
@@ -193,7 +193,7 @@ Public Class Messages_Tests
             End Using
             Assert.False(registry.Contains("ERROR") OrElse registry.Contains("UNUSABLE"), registry)
             Assert.True(registry.Contains("LISTED Lowther Ada 0412000501 tagged 1 credit $12.50"), registry) ' before: none, 0, $0.00
-            Assert.Equal({"0412000501 Welcome Ada"}, IO.File.ReadAllLines(run.Root & "gateway/sent.txt").Select(Function(l) l.Split(ControlChars.Tab)(3) & " " & l.Split(ControlChars.Tab)(5)))
+            Assert.Equal({"0412000501 Welcome Ada Lowther"}, IO.File.ReadAllLines(run.Root & "gateway/sent.txt").Select(Function(l) l.Split(ControlChars.Tab)(3) & " " & l.Split(ControlChars.Tab)(5))) ' before: Welcome Lowther Ada
             Assert.True(booking.Contains("LISTED Pennant Petra 0412000401 tagged 1"), booking)
         End Using
     End Sub
