@@ -52,6 +52,7 @@ RemoveDatabinding3:
                     Record.Rows.Add({True, RecordA, RecordA2, RecordA9, Ra10})
                 End If
             Next
+            Record.CancelEdit() 'the first tick went into edit as its row was added, before its value was set: ended unwritten, or leaving the grid unticks it
             Try
                 If Record.Rows.Count > 0 Then
                     Record.Rows(0).Selected = True

@@ -87,6 +87,19 @@ Public Class Asset_Tests2
     End Sub
 
     <Fact>
+    Public Sub Asset_Tag_Labels_print_a_label_for_every_asset_ticked_in_the_label_choice_the_first_included()
+        Using run As New Areas_Run({"Smith", "John"})
+            Assert.DoesNotContain("ERROR", run.Run(33, "mailing label", "Asset Tags")) ' made in Global Settings > Mailing Labels
+            Ran(run.Run(49, "assets", "", "Projector", "Lectern")) ' made in the Asset Manager
+            Dim output = run.Run(49, "asset reports", "R1416")
+            Ran(output)
+            Dim page = output.Split({vbLf}, StringSplitOptions.None).Single(Function(l) l.StartsWith("PAGE ")) ' issue 123: the first row of the label choice, Lectern, was left out
+            Assert.Contains("Lectern", page)
+            Assert.Contains("Projector", page)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Asset_reports_need_a_column_chosen_list_the_compliance_due_total_by_category_and_value_and_need_labels_set_up()
         Using run = With_Assets("1|Projector|200|John Smith|", "2|Lectern|50|Ann Brown|", "3|Speaker|80||")
             run.Execute("INSERT INTO [tbl_asset_category_setup] ([Category_id], [Category]) VALUES (1, 'Audio'), (2, 'Furniture')")

@@ -314,13 +314,13 @@ Module Asset_Steps2
             ready.Start()
         ElseIf TypeOf window Is Asset_PreFlight_StockTake AndAlso line IsNot Nothing Then
             window.BeginInvoke(New MethodInvoker(Sub() Press(CType(window, Asset_PreFlight_StockTake).Btn_Load)))
-        ElseIf TypeOf window Is Asset_PreFlight_Tag AndAlso line IsNot Nothing Then ' the tag list, every asset ticked as it opens: Continue once its Shown has filled it
-            Dim tag = CType(window, Asset_PreFlight_Tag), ready As New Timer With {.Interval = 300}
+        ElseIf (TypeOf window Is Asset_PreFlight_Tag OrElse TypeOf window Is Asset_PreFlight_Label_Choice) AndAlso line IsNot Nothing Then ' the tag list (or the labels' choice), every asset ticked as it opens: Continue once its Shown has filled it
+            Dim grid = CType(window.Controls.Find("Record", True)(0), DataGridView), process = CType(window.Controls.Find("btn_Process", True)(0), Button), ready As New Timer With {.Interval = 300}
             AddHandler ready.Tick, Sub()
-                                       If tag.Record.Rows.Count = 0 Then Return
+                                       If grid.Rows.Count = 0 Then Return
                                        ready.Dispose()
-                                       tag.btn_Process.Focus() ' as a user's click on it takes the focus from the grid
-                                       Click_Top(tag.btn_Process)
+                                       process.Focus() ' as a user's click on it takes the focus from the grid
+                                       Click_Top(process)
                                    End Sub
             ready.Start()
         ElseIf window.GetType().Name.StartsWith("Asset_PreFlight_") AndAlso line IsNot Nothing Then ' worked once no notice of its Load is open

@@ -20,6 +20,7 @@ Module Setup_Steps
             Case "vision" : If TypeOf window Is Vision_setup Then steps = Sub() Vision(CType(window, Vision_setup))
             Case "global" : If TypeOf window Is Global_setup Then steps = Sub() Global_Settings(CType(window, Global_setup))
             Case "name tag" : If TypeOf window Is Global_setup Then steps = Sub() Name_Tag(CType(window, Global_setup))
+            Case "mailing label" : If TypeOf window Is Global_setup Then steps = Sub() Name_Tag(CType(window, Global_setup), "Mailing Labels")
             Case "sms tracking" : If TypeOf window Is Global_setup Then steps = Sub() Sms_Tracking(CType(window, Global_setup))
             Case "sms account" : If TypeOf window Is Global_setup Then steps = Sub() Sms_Account(CType(window, Global_setup))
             Case "legend"
@@ -130,15 +131,16 @@ Module Setup_Steps
         Click_On(window.Btn_Close)
     End Sub
 
-    ''' <summary>Issue 85: on the Name Tag page, job line 3 typed as a new tag and Return pressed; the tag chosen again, its height and width typed, then Close, which saves.</summary>
-    Private Sub Name_Tag(window As Global_setup)
+    ''' <summary>Issue 85: on the Name Tag page (issue 123: or Mailing Labels), job line 3 typed as a new tag and Return pressed; the tag chosen again, its height and width typed, then Close, which saves.</summary>
+    Private Sub Name_Tag(window As Global_setup, Optional page_title As String = "Name Tag")
         Pump(3)
-        Choose(window.Item_list, Page(window, "Name Tag"))
-        Type_In(window.t_text_in, Job(2))
-        Venue_Steps.Key(window.t_text_in, Keys.Enter)
-        Choose(window.NameTag, 0)
-        Type_In(window.t_height, "40")
-        Type_In(window.t_width, "80")
+        Choose(window.Item_list, Page(window, page_title))
+        Dim labels = page_title = "Mailing Labels"
+        Type_In(If(labels, window.l_text_in, window.t_text_in), Job(2))
+        Venue_Steps.Key(If(labels, window.l_text_in, window.t_text_in), Keys.Enter)
+        Choose(If(labels, window.Labels, window.NameTag), 0)
+        Type_In(If(labels, window.l_height, window.t_height), "40")
+        Type_In(If(labels, window.l_Width, window.t_width), "80")
         Click_On(window.Btn_Close)
     End Sub
 
