@@ -366,7 +366,7 @@ Get_Out:
         Class_Attach.SelectedIndex = -1
         ' Runs with loading_Class set, so the class ticks and the Violence and medical boxes do
         ' not count as edits.
-        Call Manage_Find_Students_In_Class(Class_Attach, Student, medical, Custody_Alert, Protection, Violence, Comments)
+        Call Manage_Find_Students_In_Class(Class_Attach, Student, Custody_Alert, medical, Protection, Violence, Comments)
         Panel1.Enabled = True
         loading_Class = 0
         ' The Custody, Protection and notes handlers do not check loading_Class, so filling the
@@ -560,7 +560,7 @@ Get_Out:
         ' The attachable classes are reloaded for this department, then the student's ticks and
         ' details are filled in again.
         Call load_Department_Class(Class_Attach, Nothing)
-        Call Manage_Find_Students_In_Class(Class_Attach, Student, medical, Custody_Alert, Protection, Violence, Comments)
+        Call Manage_Find_Students_In_Class(Class_Attach, Student, Custody_Alert, medical, Protection, Violence, Comments)
     End Sub
 
     Private Sub medical_CheckedChanged(sender As Object, e As EventArgs) Handles medical.CheckedChanged

@@ -957,7 +957,7 @@ Public Class Manage_Student
         If btn_Process.Enabled = TRUE Then btn_Process.PerformClick()
         Sign_Department_Id = Common_Combobox.ComboItemD10(Department, 1, -1)
         Class_Common.load_Department_Class(Class_Attach, Nothing)
-        Manage_Common.Manage_Find_Students_In_Class(Class_Attach, Student, medical, Custody_Alert, Protection, Violence, Comments)
+        Manage_Common.Manage_Find_Students_In_Class(Class_Attach, Student, Custody_Alert, medical, Protection, Violence, Comments)
 
         ' The department is remembered only after the first load, not for the selection made while
         ' the form opens.

@@ -411,4 +411,22 @@ Public Class Classroom_Tests
             Assert.Matches("PARTICIPATION Seniors Brown +Tom\n", output)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Issue 124: Class Student Participation shows Mary's Medical alert (made by hand) as Medical and Tom's Custody alert as
+    ''' Custody; Family Violence ticked on Mary and Tom chosen saves Mary's alerts each in its own column (before: the two
+    ''' boxes swapped, and the save stored her Medical alert as Custody).
+    ''' </summary>
+    <Fact>
+    Public Sub Class_student_participation_shows_and_saves_each_students_medical_and_custody_alerts_in_their_own_boxes()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "participation", "Seniors", "Mary|Violence", "Tom").Replace(vbCr, "")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("ALERTS Smith +Mary Medical True Custody False\n", output)
+            Assert.Matches("ALERTS Brown +Tom Medical False Custody True\n", output)
+            Dim mary = run.Query("SELECT s.[Medical], s.[Custody_Alert], s.[Family_Violence] FROM [tbl_sign_student_online] AS s INNER JOIN [tbl_people] AS p ON s.[person_id] = p.[Person_ID] WHERE p.[Name] = 'Mary'").Single()
+            Assert.Equal("1 0 1", String.Join(" ", mary.Select(Function(v) CInt(v))))
+        End Using
+    End Sub
 End Class

@@ -376,10 +376,17 @@ Module Class_Steps
 
     ''' <summary>
     ''' Issue 116: Manage > Class Student Participation: the students it lists as it opens (View All ticked) printed; View All
-    ''' unticked and the class of input line 1 chosen, the students printed again; then Close.
+    ''' unticked and the class of input line 1 chosen, the students printed again; then Close. Issue 124: before that, each
+    ''' later line's student (student[|alert box to click]) chosen, its alerts printed, then the box clicked.
     ''' </summary>
     Private Sub Participation(form As Manage_Class_By_Class)
         Say("PARTICIPATION " & form.All_Class.Checked & " " & String.Join("|", form.Student.Items.Cast(Of Object)))
+        For Each line In Input.Skip(1)
+            Dim l = line.Split("|"c)
+            Choose(form.Student, Pick(form.Student, l(0)))
+            Say("ALERTS " & form.Student.Text & " Medical " & form.medical.Checked & " Custody " & form.Custody_Alert.Checked)
+            If l.Length > 1 Then Click_On(form.Controls.Find(l(1), True)(0))
+        Next
         Click_On(form.All_Class)
         Choose(form.Class_Active, form.Class_Active.FindStringExact(Input(0)))
         Say("PARTICIPATION " & form.Class_Active.Text & " " & String.Join("|", form.Student.Items.Cast(Of Object)))
