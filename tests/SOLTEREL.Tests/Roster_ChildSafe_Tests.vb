@@ -145,6 +145,22 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 121: as a new user makes them, Ann added to Welcomers with Add '& Family' ticked and John without, both rostered on
+    ''' today's date by hand: the Dashboard's Roster for that date shows "+ Family" after Ann alone.
+    ''' </summary>
+    <Fact>
+    Public Sub The_roster_for_a_date_shows_plus_family_after_a_person_added_with_their_family()
+        Using run As New Areas_Run()
+            Dim output As String = run.Run(0, "families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
+            output &= run.Run(30, "setup", "event:Sunday Service", "duty:Welcomers", "tick:Sunday Service|Welcomers|3")
+            output &= run.Run(6, "teams", "Smith John", "Brown Ann + Family", "Leaders")
+            output &= run.Run(6, "dashboard day", "Smith John", "Brown Ann + Family")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("DAY Welcomers;Smith John|;Brown Ann + Family" & vbLf, output.Replace(vbCr, "")) ' before: ;Brown Ann
+        End Using
+    End Sub
+
     <Fact>
     Public Sub A_filter_saved_with_its_mapping_is_retrieved_with_it_after_a_reset()
         Using run = Roster_Run()

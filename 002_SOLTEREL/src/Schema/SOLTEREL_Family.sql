@@ -5816,7 +5816,7 @@ CREATE VIEW [qry_roster_load_associate_people] AS
 
 CREATE VIEW [qry_roster_load_build] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[add_family] AS [add_family],
+        rp.[add_family] AS [add_family],
         t0.[Date_id] AS [Date_id],
         rp.[duty_id] AS [duty_id],
         t0.[Roster_people_id] AS [Roster_people_id],

@@ -160,7 +160,7 @@ Module Roster_Steps
 
     ''' <summary>
     ''' Issue 61 (2): a duty's people and its team as a user makes them, in the loaded event's first duty: Participants > Add
-    ''' People to Duties Method 1, All People shown and each input line's person added; Roster > Build Dates, today built as a
+    ''' People to Duties Method 1, All People shown and each input line's person added ("+ Family" after a name ticks Add '& Family'); Roster > Build Dates, today built as a
     ''' single date; Participants > Add Teams to Duties, the last line's team (name|people[|outside NAME]) typed with Enter, chosen and its
     ''' people added (its members printed), and an outside person made its leader. Each window closed by its own button.
     ''' </summary>
@@ -180,8 +180,10 @@ Module Roster_Steps
     Private Sub Participants(window As Roster_Add_Participants1)
         Click_On(window.All_people)
         For Each person In team.Take(team.Length - 1)
-            Choose(window.People, Find(window.People, person))
+            Dim name = person.Replace(" + Family", "")
+            Choose(window.People, Find(window.People, name))
             Click_On(window.btn_add_people)
+            If name <> person Then Choose(window.Available_people, Find(window.Available_people, name)) : Click_On(window.add_family)
         Next
         Press(window.ToolStripButton_Close)
     End Sub
