@@ -276,6 +276,43 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 122: the families by Add a Family, Sunday Service's Welcomers in the roster settings, John and Ann added to it, and its team (name|members|outside NAME) made in Add Teams to Duties.</summary>
+    Private Shared Function Team_Run(team As String) As Areas_Run
+        Dim run As New Areas_Run()
+        run.Run(0, "families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
+        run.Run(30, "setup", "event:Sunday Service", "duty:Welcomers", "tick:Sunday Service|Welcomers|3")
+        run.Run(6, "teams", "Smith John", "Brown Ann", team)
+        Return run
+    End Function
+
+    <Fact>
+    Public Sub Teams_ordered_by_person_names_each_member_with_the_team()
+        Using run = Team_Run("Leaders|Smith John|Brown Ann")
+            Dim output As String = run.Run(6, "reports", "Teams Ordered by Person")
+            Assert.DoesNotContain("ERROR", output) ' before: OpenSV2 ... no such column: roster_project_id
+            Assert.Contains("PAGE 1 Roster Team Report|Brown|Ann|Sunday Service \ Welcomers \ Leaders|Smith|John|Sunday Service \ Welcomers \ Leaders|Page: 1", output)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Teams_ordered_by_team_names_the_team_s_members_and_outside_leader()
+        Using run = Team_Run("Leaders|Smith John|Brown Ann|outside Mary")
+            Dim output As String = run.Run(6, "reports", "Teams Ordered by Team")
+            Assert.DoesNotContain("ERROR", output) ' before: OpenSV ... no such column: roster_project_id
+            Assert.Matches("PAGE 1 Roster Team Report\|Sunday Service \\ Welcomers \\ Leaders  \(Leader : Mary.Smith\)\|John.Smith, Ann.Brown, \|Page: 1", output) ' a given name and surname joined by a non-breaking space
+        End Using
+    End Sub
+
+    ''' <summary>Issue 122 (5): a team with Mary its outside leader and no members: Team Setup's Members shows its name and leader.</summary>
+    <Fact>
+    Public Sub Team_Setup_Members_of_a_team_without_members_names_its_outside_leader()
+        Using run = Team_Run("Gamma|outside Mary")
+            Dim output As String = run.Run(6, "reports", "Church Roster", "members")
+            Assert.DoesNotContain("ERROR", output) ' before: "There is no row at position 0.", then "MEMBERS : "
+            Assert.Contains("MEMBERS Gamma (Sunday Service)/Leader : Mary Smith/: " & vbLf, output.Replace(vbCr, ""))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub The_church_roster_report_asks_its_pre_flight_options_a_design_saved_there_loads_its_phone_contacts_back_then_prints_each_date_s_people()
         Using run = Roster_Run()

@@ -6204,17 +6204,17 @@ CREATE VIEW [qry_roster_report_duty_people] AS
     FROM (((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_people] AS t2 ON t0.[person_id] = t2.[Person_ID]) LEFT JOIN [tbl_surname] AS t3 ON t2.[Surname_ID] = t3.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS t4 ON t0.[person_id] = t4.[Person_ID]);
 
 CREATE VIEW [qry_roster_report_output_team] AS
-    SELECT t0.*
-    FROM [tbl_roster_team] AS t0;
+    SELECT t0.*, t1.[duty] AS [duty], t1.[Roster_Project_id] AS [roster_project_id], t2.[Roster_Project] AS [roster_project]
+    FROM (([tbl_roster_team] AS t0 LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t2 ON t1.[Roster_Project_id] = t2.[roster_project_id]);
 
 CREATE VIEW [qry_roster_report_team_load] AS
-    SELECT t0.[Dummy_Key] AS [Dummy_Key],
+    SELECT t1.[Dummy_Key] AS [Dummy_Key],
         t0.[info] AS [info],
-        t0.[Name] AS [Name],
-        t0.[person_id] AS [person_id],
-        t0.[surname] AS [surname],
+        pp.[Name] AS [Name],
+        t2.[person_id] AS [person_id],
+        ps.[Surname] AS [surname],
         t0.[team_id] AS [team_id],
-        t0.[team_leader] AS [team_leader],
+        CASE WHEN t0.[team_leader] = t1.[roster_people_id] THEN -1 ELSE 0 END AS [team_leader],
         t0.[team_leader_phone] AS [team_leader_phone],
         pp.[preferred_name] AS [preferred_name],
         pp.[Preferred_Name_hidden] AS [Preferred_Name_hidden],
@@ -6223,7 +6223,7 @@ CREATE VIEW [qry_roster_report_team_load] AS
         pd.[other_surname] AS [other_surname],
         pd.[surname_hidden] AS [surname_hidden],
         CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
-    FROM ((([tbl_roster_team] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
+    FROM (((([tbl_roster_team] AS t0 INNER JOIN [tbl_roster_team_setup] AS t1 ON t0.[team_id] = t1.[team_id]) LEFT JOIN [tbl_roster_people] AS t2 ON t1.[roster_people_id] = t2.[Roster_people_id]) LEFT JOIN [tbl_people] AS pp ON t2.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t2.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_sort_list] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -6252,14 +6252,19 @@ CREATE VIEW [qry_roster_team_report] AS
         t4.[Surname] AS [surname],
         t0.[team] AS [team],
         t0.[team_id] AS [team_id],
-        CASE WHEN t0.[team_leader] = t1.[roster_people_id] THEN -1 ELSE 0 END AS [team_leader],
+        CASE WHEN t1.[roster_people_id] IS NULL OR t0.[team_leader] = t1.[roster_people_id] THEN -1 ELSE 0 END AS [team_leader],
         t0.[team_leader_phone] AS [team_leader_phone]
-    FROM ((([tbl_roster_team] AS t0 INNER JOIN [tbl_roster_team_setup] AS t1 ON t0.[team_id] = t1.[team_id]) LEFT JOIN [tbl_roster_people] AS t2 ON t1.[roster_people_id] = t2.[Roster_people_id]) LEFT JOIN [tbl_people] AS t3 ON t2.[person_id] = t3.[Person_ID]) LEFT JOIN [tbl_surname] AS t4 ON t3.[Surname_ID] = t4.[Surname_ID];
+    FROM ((([tbl_roster_team] AS t0 LEFT JOIN [tbl_roster_team_setup] AS t1 ON t0.[team_id] = t1.[team_id]) LEFT JOIN [tbl_roster_people] AS t2 ON t1.[roster_people_id] = t2.[Roster_people_id]) INNER JOIN [tbl_people] AS t3 ON IFNULL(t2.[person_id], t0.[team_leader_out_of_group]) = t3.[Person_ID]) LEFT JOIN [tbl_surname] AS t4 ON t3.[Surname_ID] = t4.[Surname_ID];
 
 CREATE VIEW [qry_roster_team_report_person] AS
-    SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[person_id] AS [person_id]
-    FROM [tbl_roster_team] AS t0;
+    SELECT t1.[Dummy_Key] AS [Dummy_Key],
+        t2.[person_id] AS [person_id],
+        t0.[team] AS [team],
+        t0.[duty_id] AS [Duty_id],
+        t3.[duty] AS [duty],
+        t3.[Roster_Project_id] AS [roster_project_id],
+        t4.[Roster_Project] AS [roster_project]
+    FROM ((([tbl_roster_team] AS t0 INNER JOIN [tbl_roster_team_setup] AS t1 ON t0.[team_id] = t1.[team_id]) INNER JOIN [tbl_roster_people] AS t2 ON t1.[roster_people_id] = t2.[Roster_people_id]) LEFT JOIN [tbl_roster_duty] AS t3 ON t0.[duty_id] = t3.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t4 ON t3.[Roster_Project_id] = t4.[roster_project_id];
 
 CREATE VIEW [qry_roster_view_date_load] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
