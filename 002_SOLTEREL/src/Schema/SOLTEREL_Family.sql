@@ -5718,14 +5718,18 @@ CREATE VIEW [qry_roster_duty_load] AS
     FROM [tbl_roster_duty] AS t0;
 
 CREATE VIEW [qry_roster_duty_report] AS
-    SELECT t0.*
-    FROM [tbl_roster_duty] AS t0;
+    SELECT t0.*, t1.[Roster_Project] AS [roster_project]
+    FROM ([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_project] AS t1 ON t0.[Roster_Project_id] = t1.[roster_project_id]);
 
 CREATE VIEW [qry_roster_duty_report_person] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[duty] AS [duty],
         t0.[Duty_Id] AS [Duty_Id],
         t2.[person_id] AS [person_id],
+        t0.[Roster_Project_id] AS [roster_project_id],
+        t2.[Display] AS [Display],
+        t2.[people_max] AS [people_max],
+        t2.[people_priority_frequency] AS [people_priority_frequency],
         t1.[Roster_Project] AS [Roster_Project]
     FROM (([tbl_roster_duty] AS t0 LEFT JOIN [tbl_roster_project] AS t1 ON t0.[Roster_Project_id] = t1.[roster_project_id]) LEFT JOIN [tbl_roster_people] AS t2 ON t0.[Duty_Id] = t2.[duty_id]);
 
@@ -6182,7 +6186,7 @@ CREATE VIEW [qry_roster_report_duty_load] AS
         pd.[other_surname] AS [other_surname],
         pd.[surname_hidden] AS [surname_hidden],
         CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
-    FROM ((([tbl_roster_duty] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
+    FROM ((([tbl_roster_people] AS t0) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_report_duty_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
