@@ -266,6 +266,27 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
+    ''' Issue 125: Mary signed in and out on 1/1/2020, then Mary and a visiting student (Lucy) today; Delete Data's Specific
+    ''' Date for today takes today's sign-in records with it (before, they stayed) and keeps 1/1/2020's.
+    ''' </summary>
+    <Fact>
+    Public Sub Deleting_a_sign_in_date_deletes_its_sign_in_records_and_keeps_the_other_dates()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "signin on", "2020-01-01", "5678", "out 5678")
+            output &= run.Run(51, "link", "Green Lucy (v)|Juniors|John")
+            output &= run.Run(51, "signin", "5678", "out 5678")
+            Assert.Equal(2, run.Query("SELECT * FROM [tbl_sign_online]").Count)
+            output &= run.Run(51, "delete date", Today.ToString("MM/dd/yyyy"))
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("MESSAGE Success! +Deletion now completed", output)
+            Assert.Equal({"2020-01-01"}, run.Query("SELECT d.[Sign_Date] FROM [tbl_sign_online] AS o INNER JOIN [tbl_sign_date] AS d ON o.[Sign_Date_ID] = d.[Sign_date_Id]").Select(Function(r) CDate(r(0)).ToString("yyyy-MM-dd")))
+            Assert.Equal(1, run.Query("SELECT * FROM [tbl_sign_online]").Count)
+            Assert.Empty(run.Query("SELECT * FROM [tbl_sign_offline]"))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' As a new user makes them: the Smiths (John, Mary) and Browns (Ann, Tom) by Add a Family, the Sunday School with Juniors
     ''' and Seniors, Mary (medical alert) in Juniors picked up by John, Tom (custody alert) in Seniors by Ann, John's PIN 5678.
     ''' </summary>

@@ -2619,6 +2619,12 @@ CREATE TABLE [tbl_sign_online] (
     [Watch_Person_Pickup_Time] DATETIME
 );
 
+-- A date's sign in / out records go with it, as Delete Data's by-date choices rely on (the stand-in keeps foreign keys off).
+CREATE TRIGGER [tbl_sign_date_delete] AFTER DELETE ON [tbl_sign_date] BEGIN
+    DELETE FROM [tbl_sign_online] WHERE [Sign_Date_ID] = OLD.[Sign_date_Id];
+    DELETE FROM [tbl_sign_offline] WHERE [Sign_Date_ID] = OLD.[Sign_date_Id];
+END;
+
 CREATE TABLE [tbl_sign_parent_offline] (
     [Dummy_Key] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Adult_ID] LONG DEFAULT 0,

@@ -59,6 +59,8 @@ Module Area_Steps
             Case "vreport" : Venue_Steps.Input = job.Skip(2).ToArray() : Venue_Steps.Report()
             Case "classsetup" : Class_Steps.Input = job.Skip(2).ToArray() : Main_Menu_Activate_Program(52)
             Case "signin" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ToolStripButton_Sign_In_Out.PerformClick()
+            Case "signin on" : Class_Steps.Sign_Date = job(2) : Class_Steps.Input = job.Skip(3).ToArray() : Opened(Of Class_Room_Manager)().ToolStripButton_Sign_In_Out.PerformClick()
+            Case "delete date" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().RemoveStudentsSignInOutRecordsToolStripMenuItem.PerformClick()
             Case "pins" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().PickupPINToolStripMenuItem.PerformClick()
             Case "participation" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ManageClassByStudentClassToolStripMenuItem.PerformClick()
             Case "creport" : Class_Steps.Input = job.Skip(2).ToArray() : Class_Steps.Report()

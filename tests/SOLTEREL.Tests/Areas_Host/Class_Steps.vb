@@ -209,8 +209,20 @@ Module Class_Steps
     ''' </summary>
     Private Sub Load_Settings(form As Sign_In_Out_Load_Settings)
         form.Add_Record.Checked = True
+        If Sign_Date IsNot Nothing Then form.add_date.Value = Date.Parse(Sign_Date)
         form.All_Class.Checked = True
         Press(form.Btn_Load)
+    End Sub
+
+    Public Sign_Date As String ' the new date of "signin on" (yyyy-MM-dd), or Nothing: the picker's own, today
+
+    ''' <summary>Issue 125: Manage > Delete Data > Students Sign In / Out Records: the date of input line 1 chosen, Delete and Yes; then Close.</summary>
+    Private Sub Delete_Date(form As Manage_Delete_Sign_In_Out_Records)
+        Choose(form.Old_Record, Pick(form.Old_Record, Input(0)))
+        Reply = "Yes"
+        Press(form.Btn_Load) ' its lowest pixels are cut off by the window's edge here; a user clicks the rest
+        Reply = "No"
+        Press(form.Btn_Close)
     End Sub
 
     Private Sub Signing(form As A_Sign_In)
@@ -447,6 +459,8 @@ Module Class_Steps
         ElseIf TypeOf window Is Bulk_Pickup_Email Then
             Dim bulk_window = CType(window, Bulk_Pickup_Email)
             Later(window, Sub() Bulk(bulk_window), Function() bulk_window.Send_Email_Grid.Rows.Count > 0)
+        ElseIf TypeOf window Is Manage_Delete_Sign_In_Out_Records Then
+            Later(window, Sub() Delete_Date(CType(window, Manage_Delete_Sign_In_Out_Records)))
         ElseIf TypeOf window Is Sign_In_Out_Load_Settings Then
             Later(window, Sub() Load_Settings(CType(window, Sign_In_Out_Load_Settings)))
         ElseIf TypeOf window Is A_Sign_In Then
