@@ -58,7 +58,7 @@ Public Class A_Sign_In
 
     Private Sub A_Sign_In_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If ToolStripButton_Save.Enabled AndAlso MsgBox("Save the sign in / out changes?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Pc) = MsgBoxResult.Yes Then Save_Records()
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose)) ' once the dialog ends: Mono fails a dialog disposed in Load or Shown
     End Sub
 
     ' The flag cells hold True only once B_Sign_Control has changed the row.

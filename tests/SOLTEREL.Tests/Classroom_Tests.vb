@@ -411,4 +411,19 @@ Public Class Classroom_Tests
             Assert.Matches("PARTICIPATION Seniors Brown +Tom\n", output)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Issue 126: Sign In/Out with its load options cancelled closes and leaves the Classroom Manager usable: Sign In/Out opens
+    ''' again (before, 'Cannot access a disposed object' from the window disposed in its own Shown).
+    ''' </summary>
+    <Fact>
+    Public Sub Cancelled_sign_in_load_options_leave_the_Classroom_Manager_usable()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "signin cancel")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(output, "LOAD OPTIONS cancelled").Count)
+        End Using
+    End Sub
 End Class

@@ -387,6 +387,26 @@ Module Class_Steps
         If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
     End Sub
 
+    Private cancel_load As Boolean ' the Sign In / Out load options cancelled
+
+    ''' <summary>Issue 126: Sign In/Out pressed twice, its load options cancelled each time.</summary>
+    Public Sub Sign_In_Cancelled()
+        cancel_load = True
+        For i As Integer = 1 To 2
+            Dim wait As New Timer With {.Interval = 300} ' the options window is shown again (the host answers a window once)
+            AddHandler wait.Tick, Sub()
+                                      Dim window = Opened(Of Sign_In_Out_Load_Settings)()
+                                      If window Is Nothing OrElse Not window.Visible OrElse Not Ready(window) Then Return
+                                      wait.Stop()
+                                      Say("LOAD OPTIONS cancelled")
+                                      Press(window.btn_Cancel)
+                                  End Sub
+            wait.Start()
+            Opened(Of Class_Room_Manager)().ToolStripButton_Sign_In_Out.PerformClick() ' as the signin step: its lowest pixels lie under the TabControl here
+            Pump(5)
+        Next
+    End Sub
+
     Private ReadOnly seen As New List(Of Form) ' the dialogs in the order they opened
 
     ''' <summary>Runs a step once <paramref name="window"/> is the top dialog (those opened after it, as by its Shown, are gone).</summary>
@@ -448,7 +468,7 @@ Module Class_Steps
             Dim bulk_window = CType(window, Bulk_Pickup_Email)
             Later(window, Sub() Bulk(bulk_window), Function() bulk_window.Send_Email_Grid.Rows.Count > 0)
         ElseIf TypeOf window Is Sign_In_Out_Load_Settings Then
-            Later(window, Sub() Load_Settings(CType(window, Sign_In_Out_Load_Settings)))
+            If Not cancel_load Then Later(window, Sub() Load_Settings(CType(window, Sign_In_Out_Load_Settings))) ' else the cancel step answers each showing
         ElseIf TypeOf window Is A_Sign_In Then
             Dim list = CType(window, A_Sign_In)
             Later(window, Sub() Signing(list), Function() list.Students.Rows.Count > 0)
