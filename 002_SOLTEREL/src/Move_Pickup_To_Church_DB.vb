@@ -198,6 +198,10 @@ Public Class Move_Pickup_To_Church_DB
                 skip = 0
 
             Next
+            ' Flushes a parent left waiting when the last row was a parent.
+            If rowcount = 1 Then
+                Available_members.Items.Add(New ItemData(combinedname, Previous))
+            End If
         Catch ex As Exception
             Dim act As String
             act = ""

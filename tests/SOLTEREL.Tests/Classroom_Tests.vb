@@ -426,4 +426,20 @@ Public Class Classroom_Tests
             Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(output, "LOAD OPTIONS cancelled").Count)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Issue 127: Move To Church DB for a visiting pickup person (Bob, made with the Link window's New Visitor) offers both
+    ''' families, the Smiths last with one adult (before, not them), and moves him into the Smiths.
+    ''' </summary>
+    <Fact>
+    Public Sub A_visiting_pickup_person_is_moved_into_the_last_family_offered()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "link", "Green Lucy (v)|Seniors|White Bob (v)")
+            output &= run.Run(51, "move pickup", "Bob", "Smith")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("FAMILIES Brown A\|Smith J\r?\n", output)
+            Assert.Equal("Smith", run.Query("SELECT s.[Surname] FROM [tbl_people] AS p INNER JOIN [tbl_surname] AS s ON p.[Surname_ID] = s.[Surname_ID] WHERE p.[Name] = 'Bob'").Single()(0))
+        End Using
+    End Sub
 End Class

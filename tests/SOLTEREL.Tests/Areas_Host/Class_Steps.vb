@@ -407,6 +407,26 @@ Module Class_Steps
         Next
     End Sub
 
+    ''' <summary>Issue 127: Manage > Pickups: the visiting pickup person of input line 1 chosen and Move To Church DB pressed; then Close.</summary>
+    Private Sub Move_Pickup(form As Manage_Pickup)
+        Choose(form.Pickup, Pick(form.Pickup, Input(0)))
+        Press(form.btn_Move_To_DB) ' its lowest pixels are cut off by the window's edge here; a user clicks the rest
+        Press(form.Btn_Close)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
+    End Sub
+
+    ''' <summary>The move's window: the families it offers printed, the one of input line 2 chosen and Move To Church DB pressed (its confirmation OK).</summary>
+    Private Sub Move_Into(form As Move_Pickup_To_Church_DB)
+        Say("FAMILIES " & String.Join("|", form.Available_members.Items.Cast(Of Object)))
+        Choose(form.Available_members, Pick(form.Available_members, Input(1)))
+        Reply = "OK"
+        Click_On(form.btn_Move_To_DB)
+        Reply = "No"
+        If form.IsDisposed Then Return
+        Press(form.Btn_Close)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel
+    End Sub
+
     Private ReadOnly seen As New List(Of Form) ' the dialogs in the order they opened
 
     ''' <summary>Runs a step once <paramref name="window"/> is the top dialog (those opened after it, as by its Shown, are gone).</summary>
@@ -469,6 +489,13 @@ Module Class_Steps
             Later(window, Sub() Bulk(bulk_window), Function() bulk_window.Send_Email_Grid.Rows.Count > 0)
         ElseIf TypeOf window Is Sign_In_Out_Load_Settings Then
             If Not cancel_load Then Later(window, Sub() Load_Settings(CType(window, Sign_In_Out_Load_Settings))) ' else the cancel step answers each showing
+        ElseIf TypeOf window Is Manage_Pickup_Filters Then
+            Later(window, Sub() Press(CType(window, Manage_Pickup_Filters).Btn_Load))
+        ElseIf TypeOf window Is Manage_Pickup Then
+            Dim pickups = CType(window, Manage_Pickup)
+            Later(window, Sub() Move_Pickup(pickups), Function() pickups.Pickup.Items.Count > 0)
+        ElseIf TypeOf window Is Move_Pickup_To_Church_DB Then
+            Later(window, Sub() Move_Into(CType(window, Move_Pickup_To_Church_DB)))
         ElseIf TypeOf window Is A_Sign_In Then
             Dim list = CType(window, A_Sign_In)
             Later(window, Sub() Signing(list), Function() list.Students.Rows.Count > 0)
