@@ -390,6 +390,17 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 122c: John and Ann on Welcomers (Duty_Run); Set Associations for John names Ann with her duty and event.</summary>
+    <Fact>
+    Public Sub Set_Associations_lists_the_other_people_with_their_duty_and_event()
+        Using run = Duty_Run()
+            Dim output As String = run.Run(6, "associations").Replace(vbCr, "")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("EVENT Welcomers \ Brown Ann" & vbLf, output) ' before: EVENT  \ Brown Ann
+            Assert.Contains("ALL Sunday Service \ Welcomers \ Brown Ann" & vbLf, output)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub A_comment_and_a_date_memo_are_saved_and_loaded_back_a_comment_without_a_date_refused()
         Using run = Roster_Run()

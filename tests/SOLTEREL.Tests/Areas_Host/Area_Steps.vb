@@ -115,6 +115,7 @@ Module Area_Steps
             Case "loan reserve" : Library_Steps.Loan_And_Reserve(job.Skip(2).ToArray())
             Case "loans history" : Library_Steps.Loans_History(job.Skip(2).ToArray())
             Case "teams" : Roster_Steps.Teams(job.Skip(2).ToArray())
+            Case "associations" : Roster_Steps.Associations()
             Case "auto build", "clearance, auto build"
                 If job(1).StartsWith("clearance") Then Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem3_Clear_Roster_Duties) ' closed by its own button
                 Roster_Steps.Build_Options = job.Skip(2).ToArray() : Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem_Auto_Build)

@@ -173,6 +173,21 @@ Module Roster_Steps
         Press(form.ToolStripMenuItem_Add_Teams)
     End Sub
 
+    ''' <summary>Issue 122c: the roster loaded, Participants > Set Associations (its first duty's first person chosen as it opens).</summary>
+    Public Sub Associations()
+        Press(Opened(Of Rosters)().ToolStripButton_Load)
+        Press(Opened(Of Rosters)().ToolStripMenuItem_Set_Associations)
+    End Sub
+
+    ''' <summary>Set Associations, once active: Current Event, then All Events clicked, the Associate Where Possible list printed each time; then Close.</summary>
+    Private Sub Association(window As Roster_Association)
+        Press(window.Current_event) ' by its circle and text: under Mono its AutoSize box reaches under All Events' box, as that one under Associations Only's
+        Say("EVENT " & String.Join("|", window.do_a.Items.Cast(Of Object)))
+        Press(window.All_event)
+        Say("ALL " & String.Join("|", window.do_a.Items.Cast(Of Object)))
+        Press(window.ToolStripButton_Close)
+    End Sub
+
     Private Function Find(list As ListBox, name As String) As Integer
         Return list.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString().Trim() = name)
     End Function
@@ -242,6 +257,7 @@ Module Roster_Steps
         If TypeOf window Is Roster_Auto_Build_Progress OrElse TypeOf window Is Email_Roster_Create Then Return True ' they work in their Shown event and end themselves
         If TypeOf window Is Roster_Add_Participants1 Then When_Active(window, Sub() Participants(CType(window, Roster_Add_Participants1))) : Return True
         If TypeOf window Is Roster_Build_Dates Then When_Active(window, Sub() Dates(CType(window, Roster_Build_Dates))) : Return True
+        If TypeOf window Is Roster_Association Then When_Active(window, Sub() Association(CType(window, Roster_Association))) : Return True
         If TypeOf window Is Roster_Add_Teams Then When_Active(window, Sub() Team_Setup(CType(window, Roster_Add_Teams))) : Return True
         If TypeOf window Is Roster_Auto_Build_Options Then When_Active(window, Sub() Set_Options(CType(window, Roster_Auto_Build_Options))) : Return True
         If TypeOf window Is Roster_View_Options Then When_Active(window, Sub() View_Options(CType(window, Roster_View_Options))) : Return True
