@@ -390,7 +390,7 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 122c: John and Ann on Welcomers (Duty_Run); Set Associations for John names Ann with her duty and event.</summary>
+    ''' <summary>Issue 122c: John and Ann on Welcomers (Duty_Run); Set Associations for John names Ann with her duty and event, and (122d) Associations Only names her, ticked, on the list she was ticked on.</summary>
     <Fact>
     Public Sub Set_Associations_lists_the_other_people_with_their_duty_and_event()
         Using run = Duty_Run()
@@ -398,6 +398,8 @@ Public Class Roster_ChildSafe_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("EVENT Welcomers \ Brown Ann" & vbLf, output) ' before: EVENT  \ Brown Ann
             Assert.Contains("ALL Sunday Service \ Welcomers \ Brown Ann" & vbLf, output)
+            Assert.Contains("ONLY Sunday Service \ Welcomers \ Brown Ann / NEVER " & vbLf, output) ' before: ONLY  \  \ Smith John / NEVER
+            Assert.Contains("ONLY  / NEVER Sunday Service \ Welcomers \ Brown Ann" & vbLf, output)
         End Using
     End Sub
 

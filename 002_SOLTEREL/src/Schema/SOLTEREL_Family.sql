@@ -5809,8 +5809,8 @@ CREATE VIEW [qry_roster_load_associate_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t0.[add_family] AS [add_family],
         t1.[duty] AS [duty],
-        t0.[Roster_people_id] AS [Roster_people_id],
-        t1.[roster_project] AS [roster_project],
+        t2.[roster_people_id] AS [Roster_people_id],
+        t3.[Roster_Project] AS [roster_project],
         t2.[to_be_connected] AS [to_be_connected],
         t0.[person_id] AS [person_id],
         pp.[Name] AS [name],
@@ -5822,7 +5822,7 @@ CREATE VIEW [qry_roster_load_associate_people] AS
         pd.[other_surname] AS [other_surname],
         pd.[surname_hidden] AS [surname_hidden],
         CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
-    FROM ((((([tbl_roster_people] AS t0 LEFT JOIN [tbl_roster_not_connected] AS t1 ON t0.[person_id] = t1.[person_id]) LEFT JOIN [tbl_roster_to_connected] AS t2 ON t0.[Roster_people_id] = t2.[roster_people_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
+    FROM (((((([tbl_roster_to_connected] AS t2 LEFT JOIN [tbl_roster_people] AS t0 ON t2.[to_be_connected] = t0.[Roster_people_id]) LEFT JOIN [tbl_roster_duty] AS t1 ON t0.[duty_id] = t1.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t3 ON t1.[Roster_Project_id] = t3.[roster_project_id])) LEFT JOIN [tbl_people] AS pp ON t0.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t0.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_build] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5850,10 +5850,10 @@ CREATE VIEW [qry_roster_load_build] AS
 CREATE VIEW [qry_roster_load_not_associate_people] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
         t1.[add_family] AS [add_family],
-        t0.[duty] AS [duty],
+        t2.[duty] AS [duty],
         t0.[not_to_be_connected] AS [not_to_be_connected],
         t0.[roster_people_id] AS [roster_people_id],
-        t0.[roster_project] AS [roster_project],
+        t3.[Roster_Project] AS [roster_project],
         t1.[person_id] AS [person_id],
         pp.[Name] AS [name],
         pp.[preferred_name] AS [preferred_name],
@@ -5864,7 +5864,7 @@ CREATE VIEW [qry_roster_load_not_associate_people] AS
         pd.[other_surname] AS [other_surname],
         pd.[surname_hidden] AS [surname_hidden],
         CASE WHEN pd.[other_surname] IS NULL OR pd.[other_surname] = '' THEN ps.[Surname] ELSE pd.[other_surname] END AS [sort_surname]
-    FROM (((([tbl_roster_not_connected] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[roster_people_id] = t1.[Roster_people_id])) LEFT JOIN [tbl_people] AS pp ON t1.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t1.[person_id] = pd.[Person_ID];
+    FROM (((((([tbl_roster_not_connected] AS t0 LEFT JOIN [tbl_roster_people] AS t1 ON t0.[not_to_be_connected] = t1.[Roster_people_id]) LEFT JOIN [tbl_roster_duty] AS t2 ON t1.[duty_id] = t2.[Duty_Id]) LEFT JOIN [tbl_roster_project] AS t3 ON t2.[Roster_Project_id] = t3.[roster_project_id])) LEFT JOIN [tbl_people] AS pp ON t1.[person_id] = pp.[Person_ID]) LEFT JOIN [tbl_surname] AS ps ON pp.[Surname_ID] = ps.[Surname_ID]) LEFT JOIN [tbl_personal_details] AS pd ON t1.[person_id] = pd.[Person_ID];
 
 CREATE VIEW [qry_roster_load_output_team] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -179,12 +179,27 @@ Module Roster_Steps
         Press(Opened(Of Rosters)().ToolStripMenuItem_Set_Associations)
     End Sub
 
-    ''' <summary>Set Associations, once active: Current Event, then All Events clicked, the Associate Where Possible list printed each time; then Close.</summary>
+    ''' <summary>
+    ''' Set Associations, once active: Current Event, then All Events clicked, the Associate Where Possible list printed each time;
+    ''' then (issue 122d) for Associate Where Possible, then Never Associate: All Events clicked, its tab chosen and its first person ticked, Associations
+    ''' Only clicked and the ticked people of both lists printed, and the tick taken off there; then Close.
+    ''' </summary>
     Private Sub Association(window As Roster_Association)
         Press(window.Current_event) ' by its circle and text: under Mono its AutoSize box reaches under All Events' box, as that one under Associations Only's
         Say("EVENT " & String.Join("|", window.do_a.Items.Cast(Of Object)))
         Press(window.All_event)
         Say("ALL " & String.Join("|", window.do_a.Items.Cast(Of Object)))
+        For Each page In {window.TabPage8, window.TabPage6}
+            Dim list = page.Controls.OfType(Of CheckedListBox)().First()
+            Press(window.All_event)
+            Click_On(window.TabControl1, page)
+            Choose(list, 0)
+            Tick(list, Function(name) True)
+            Click_On(window.Asssociation_only)
+            Say("ONLY " & String.Join("|", window.do_a.CheckedItems.Cast(Of Object)) & " / NEVER " & String.Join("|", window.dont_a.CheckedItems.Cast(Of Object)))
+            Choose(list, 0)
+            Tick(list, Function(name) False)
+        Next
         Press(window.ToolStripButton_Close)
     End Sub
 
