@@ -363,18 +363,9 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 122: John and Ann added to Sunday Service's Welcomers as a new user does (Add a Family, the roster settings, Participants > Add People to Duties).</summary>
-    Private Shared Function Duty_Run() As Areas_Run
-        Dim run As New Areas_Run()
-        run.Run(0, "families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
-        run.Run(30, "setup", "event:Sunday Service", "duty:Welcomers", "tick:Sunday Service|Welcomers|3")
-        run.Run(6, "teams", "Smith John", "Brown Ann", "Leaders")
-        Return run
-    End Function
-
     <Fact>
     Public Sub Duty_Ordered_by_Person_prints_each_person_on_a_duty_with_the_duty()
-        Using run = Duty_Run()
+        Using run = Team_Run("Leaders")
             Dim output As String = run.Run(6, "reports", "Duty Ordered by Person")
             Assert.DoesNotContain("ERROR", output) ' before: OpenSV2 ... no such column: roster_project_id
             Assert.Contains("PAGE 1 Roster Duty Participation Report|Brown|Ann|Sunday Service \ Welcomers|Smith|John|Sunday Service \ Welcomers|Page: 1", output) ' Mary, not on the duty, left out
@@ -383,17 +374,17 @@ Public Class Roster_ChildSafe_Tests
 
     <Fact>
     Public Sub Duty_Ordered_by_Duty_prints_each_duty_with_its_people()
-        Using run = Duty_Run()
+        Using run = Team_Run("Leaders")
             Dim output As String = run.Run(6, "reports", "Duty Ordered by Duty")
             Assert.DoesNotContain("ERROR", output) ' before: Column 'roster_project' does not belong to table QRY_1
             Assert.Matches("PAGE 1 Roster Duty Participation Report\|Sunday Service \\ Welcomers\|John.Smith, Ann.Brown, \|Page: 1", output) ' before: no names, read from the duty's own row
         End Using
     End Sub
 
-    ''' <summary>Issue 122c: John and Ann on Welcomers (Duty_Run); Set Associations for John names Ann with her duty and event, and (122d) Associations Only names her, ticked, on the list she was ticked on.</summary>
+    ''' <summary>Issue 122c: John and Ann on Welcomers (Team_Run); Set Associations for John names Ann with her duty and event, and (122d) Associations Only names her, ticked, on the list she was ticked on.</summary>
     <Fact>
     Public Sub Set_Associations_lists_the_other_people_with_their_duty_and_event()
-        Using run = Duty_Run()
+        Using run = Team_Run("Leaders")
             Dim output As String = run.Run(6, "associations").Replace(vbCr, "")
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("EVENT Welcomers \ Brown Ann" & vbLf, output) ' before: EVENT  \ Brown Ann
