@@ -29,7 +29,7 @@ Public Class Asset_PreFlight_Label_Choice
             loaded = True
 RemoveDatabinding:
 5:          For record_load = 0 To Datagridview_Global.Rows.Count - 1
-                Datagridview_Global.Rows.Remove(Record.Rows(record_load))
+                Datagridview_Global.Rows.Remove(Datagridview_Global.Rows(record_load))
                 GoTo RemoveDatabinding
             Next
 RemoveDatabinding3:

@@ -37,7 +37,7 @@ Public Class Asset_PreFlight_Tag
 
 TOP:
 5:          For I = 0 To Datagridview_Global.Rows.Count - 1
-                Datagridview_Global.Rows.Remove(Record.Rows(I))
+                Datagridview_Global.Rows.Remove(Datagridview_Global.Rows(I))
                 GoTo TOP
             Next I
 TOP2:

@@ -100,6 +100,19 @@ Public Class Asset_Tests2
     End Sub
 
     <Fact>
+    Public Sub Full_Asset_Report_with_Pre_Tag_after_Asset_Tag_Labels_lists_and_prints_every_asset_ticked()
+        Using run As New Areas_Run({"Smith", "John"})
+            Assert.DoesNotContain("ERROR", run.Run(33, "mailing label", "Asset Tags"))
+            Ran(run.Run(49, "assets", "", "Projector", "Lectern"))
+            Dim output = run.Run(49, "asset reports", "R1416", "R1401||||PreTag_assets=True") ' issue 130: in one Asset Manager session the second report's list stayed empty
+            Ran(output)
+            Dim page = output.Split({vbLf}, StringSplitOptions.None).Last(Function(l) l.StartsWith("PAGE "))
+            Assert.Contains("Lectern", page)
+            Assert.Contains("Projector", page)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Asset_reports_need_a_column_chosen_list_the_compliance_due_total_by_category_and_value_and_need_labels_set_up()
         Using run = With_Assets("1|Projector|200|John Smith|", "2|Lectern|50|Ann Brown|", "3|Speaker|80||")
             run.Execute("INSERT INTO [tbl_asset_category_setup] ([Category_id], [Category]) VALUES (1, 'Audio'), (2, 'Furniture')")
