@@ -349,6 +349,16 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 132: Roster Setup's message and Team Setup's teams, chosen there for after the grid, printed after the dates.</summary>
+    <Fact>
+    Public Sub The_church_roster_prints_the_chosen_teams_and_the_message_after_the_dates()
+        Using run = Team_Run("Leaders|Smith John|Brown Ann|outside Mary")
+            Dim output As String = run.Run(6, "reports", "Church Roster", "members", "message:Please swap with a friend if you can't come")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("PAGE 1 .*\|Sunday Service\|.*Ann.Brown.*\|Please swap with a friend if you can't come\|Page: 1", output) ' before: the dates alone
+        End Using
+    End Sub
+
     <Fact>
     Public Sub The_absence_report_prints_the_absences_of_each_absent_person_under_their_duty()
         Using run = Roster_Run()

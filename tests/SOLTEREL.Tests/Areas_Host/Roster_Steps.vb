@@ -280,6 +280,7 @@ Module Roster_Steps
         If TypeOf window Is Quick_Date Then window.BeginInvoke(New MethodInvoker(Sub() Quick_Report(CType(window, Quick_Date)))) : Return True
         If TypeOf window Is Pre_Flight_Birthday_Report Then When_Active(window, Sub() Press(CType(window, Pre_Flight_Birthday_Report).Btn_ok)) : Return True ' Quick Date's birth dates: Continue, which ends below the scaled window's client area
         If TypeOf window Is Pre_Flight_Roster_Team_Setup Then When_Active(window, Sub() Team_Members(CType(window, Pre_Flight_Roster_Team_Setup))) : Return True
+        If TypeOf window Is Pre_Flight_Roster_Setup Then When_Active(window, Sub() Roster_Message(CType(window, Pre_Flight_Roster_Setup))) : Return True
         If TypeOf window Is Roster_Add_Teams_Leader Then
             Dim leader = CType(window, Roster_Add_Teams_Leader)
             When_Active(window, Sub()
@@ -403,6 +404,14 @@ Module Roster_Steps
         End If
         Press(window.Btn_Close)
     End Sub
+
+    ''' <summary>Issue 132: Roster Setup, once active: the report's "message:TEXT" input line's text typed with Include Message ticked, and Right chosen; then Close.</summary>
+    Private Sub Roster_Message(window As Pre_Flight_Roster_Setup)
+        Click_On(window.Include_comment)
+        Type_In(window.message, options.First(Function(o) o.StartsWith("message:")).Substring(8))
+        Click_On(window.O_Right)
+        Press(window.Btn_Close)
+    End Sub
     Private contact_step As Integer
 
     ''' <summary>
@@ -452,12 +461,13 @@ Module Roster_Steps
             Next
             church.start.SelectedIndex = 0
             church.Finish.SelectedIndex = church.Finish.Items.Count - 1
+            If options.Any(Function(o) o.StartsWith("message:")) Then Press(church.btn_Roster_Setup) ' issue 132
             Press(church.Btn_Team_Setup) ' closed by its own button; as Process, the row of buttons ends below the scaled window's client area
             For contact_step = 1 To 3 ' its phone contact order changed, the design saved; the order and dates changed, the design loaded; the order printed
                 Dim phones = Global.SOLTEREL.My.MyProject.Forms.Pre_Flight_Roster_Contact_Setup
                 When_Active(phones, Sub() Contact(phones)) ' the same dialog each time, which the host answers only once
                 Press(church.Btn_Contact)
-                If contact_step = 2 Then Choose(church.start, 1) : Choose(church.Finish, 0) ' the dates changed too before the Load
+                If contact_step = 2 Then Choose(church.start, church.start.Items.Count - 1) : Choose(church.Finish, 0) ' the dates changed too before the Load
                 If contact_step < 3 Then Press(If(contact_step = 1, church.Btn_Save, church.Btn_Load))
             Next
             Say("DATES " & church.start.SelectedIndex & " " & church.Finish.SelectedIndex)
