@@ -372,6 +372,31 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 131: Team_Run's roster, the families made with their contacts (John with a mobile and an email, Ann with no mobile).</summary>
+    Private Shared Function Contacts_Run() As Areas_Run
+        Dim run As New Areas_Run()
+        run.Run(0, "family contacts", "Smith|John|Mary|smith@church.test|0400 000 100|john@church.test|0411 000 001", "Brown|Ann|Tom|brown@church.test||ann@church.test")
+        run.Run(30, "setup", "event:Sunday Service", "duty:Welcomers", "tick:Sunday Service|Welcomers|3")
+        run.Run(6, "teams", "Smith John", "Brown Ann", "Leaders|Smith John|Brown Ann")
+        Return run
+    End Function
+
+    <Fact>
+    Public Sub Duty_Ordered_by_Person_with_Contact_Details_prints_a_person_s_mobile_and_email()
+        Using run = Contacts_Run()
+            Dim output As String = run.Run(6, "reports", "Duty Ordered by Person with Contact Details")
+            Assert.Matches("\|Smith\|John\|Home Mobile: 0400 000 100\r?\|Personal Mobile: 0411 000 001\r?\|Family Email: smith@church.test\r?\|Personal Email: john@church.test\|Sunday Service \\ Welcomers\|", output) ' under his name, before his duty (before: the plain report's page, no contacts)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Teams_Ordered_by_Person_with_Contact_Details_prints_a_person_s_mobile_and_email()
+        Using run = Contacts_Run()
+            Dim output As String = run.Run(6, "reports", "Teams Ordered by Person with Contact Details")
+            Assert.Matches("\|Smith\|John\|Home Mobile: 0400 000 100\r?\|Personal Mobile: 0411 000 001\r?\|Family Email: smith@church.test\r?\|Personal Email: john@church.test\|Sunday Service \\ Welcomers \\ Leaders\|", output) ' under his name, before his duty (before: the plain report's page, no contacts)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Duty_Ordered_by_Duty_prints_each_duty_with_its_people()
         Using run = Team_Run("Leaders")
