@@ -5,10 +5,8 @@
 Public Class Duty_Order_By_Person_Report_With_Details
     Inherits Duty_Order_By_Person_Report
 
-    Private ReadOnly Contacts As New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "Contacts", .Left = 0, .Top = 0.1968504!, .Width = 2.87!, .Height = 0.039!, .Text = "", .Style = "font-size: 8.25pt"}
-
     Public Sub New()
-        Add_Contacts(Me, Contacts)
+        Add_Contacts(Me)
     End Sub
 
     ''' <summary>
@@ -16,7 +14,8 @@ Public Class Duty_Order_By_Person_Report_With_Details
     ''' filled at each person once the report has chosen them (so from its start, after the report's own Format);
     ''' the report's Setup_Report_Data_Tables loads the family (D) and personal (C) details it reads.
     ''' </summary>
-    Friend Shared Sub Add_Contacts(report As GrapeCity.ActiveReports.SectionReport, box As GrapeCity.ActiveReports.SectionReportModel.TextBox)
+    Friend Shared Sub Add_Contacts(report As GrapeCity.ActiveReports.SectionReport)
+        Dim box As New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "Contacts", .Left = 0, .Top = 0.1968504!, .Width = 2.87!, .Height = 0.039!, .Text = "", .Style = "font-size: 8.25pt"}
         Table_Switch(0) = -1
         Table_Switch(2) = -1
         report.Sections("Detail1").Controls.Add(box)

@@ -5,9 +5,7 @@
 Public Class Teams_Order_By_Person_Report_with_details
     Inherits Teams_Order_By_Person_Report
 
-    Private ReadOnly Contacts As New GrapeCity.ActiveReports.SectionReportModel.TextBox With {.Name = "Contacts", .Left = 0, .Top = 0.1968504!, .Width = 2.87!, .Height = 0.039!, .Text = "", .Style = "font-size: 8.25pt"}
-
     Public Sub New()
-        Duty_Order_By_Person_Report_With_Details.Add_Contacts(Me, Contacts)
+        Duty_Order_By_Person_Report_With_Details.Add_Contacts(Me)
     End Sub
 End Class
