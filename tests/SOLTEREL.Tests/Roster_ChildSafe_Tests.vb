@@ -292,10 +292,10 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 122: the families by Add a Family, Sunday Service's Welcomers in the roster settings, John and Ann added to it, and its team (name|members|outside NAME) made in Add Teams to Duties.</summary>
-    Private Shared Function Team_Run(team As String) As Areas_Run
+    ''' <summary>Issue 122: the families by Add a Family (or the family step and families given), Sunday Service's Welcomers in the roster settings, John and Ann added to it, and its team (name|members|outside NAME) made in Add Teams to Duties.</summary>
+    Private Shared Function Team_Run(team As String, ParamArray families As String()) As Areas_Run
         Dim run As New Areas_Run()
-        run.Run(0, "families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test")
+        run.Run(0, If(families.Length > 0, families, {"families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test"}))
         run.Run(30, "setup", "event:Sunday Service", "duty:Welcomers", "tick:Sunday Service|Welcomers|3")
         run.Run(6, "teams", "Smith John", "Brown Ann", team)
         Return run
@@ -384,11 +384,7 @@ Public Class Roster_ChildSafe_Tests
 
     ''' <summary>Issue 131: Team_Run's roster, the families made with their contacts (John with a mobile and an email, Ann with no mobile).</summary>
     Private Shared Function Contacts_Run() As Areas_Run
-        Dim run As New Areas_Run()
-        run.Run(0, "family contacts", "Smith|John|Mary|smith@church.test|0400 000 100|john@church.test|0411 000 001", "Brown|Ann|Tom|brown@church.test||ann@church.test")
-        run.Run(30, "setup", "event:Sunday Service", "duty:Welcomers", "tick:Sunday Service|Welcomers|3")
-        run.Run(6, "teams", "Smith John", "Brown Ann", "Leaders|Smith John|Brown Ann")
-        Return run
+        Return Team_Run("Leaders|Smith John|Brown Ann", "family contacts", "Smith|John|Mary|smith@church.test|0400 000 100|john@church.test|0411 000 001", "Brown|Ann|Tom|brown@church.test||ann@church.test")
     End Function
 
     <Fact>
