@@ -157,6 +157,7 @@ Module Roster_Module
         ' The list is rebuilt from the query, so earlier checks are only restored where a team_id
         ' still appears.
         Pre_Flight_Roster_Team_Setup.team_output.Items.Clear()
+        Pre_Flight_Roster_Team_Setup.event_team_list.Items.Clear()
 
         ' Roster_Output_Project is used as the whole WHERE condition, so it must already be valid
         ' SQL.

@@ -359,6 +359,18 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 136: Team_Run's event and a second, Vesper Hour, with its team Night Crew (Mary its outside leader): both events ticked in turn, Team Setup and the Church Roster name each team with its own event.</summary>
+    <Fact>
+    Public Sub The_church_roster_names_the_second_event_s_team_with_its_own_event()
+        Using run = Team_Run("Leaders|Smith John|Brown Ann")
+            run.Run(30, "setup", "event:Vesper Hour", "duty:Lector", "tick:Vesper Hour|Lector|3")
+            run.Run(6, "teams", "event:Vesper Hour", "Night Crew|outside Mary")
+            Dim output As String = run.Run(6, "reports", "Church Roster", "members", "event name")
+            Assert.Contains("MEMBERS Night Crew (Vesper Hour)/", output) ' before: (Sunday Service), the first tick's entry
+            Assert.Matches("\|Sunday Service \\ Leaders\s.*\|Vesper Hour \\ Night Crew\s", output) ' before: Sunday Service \ Night Crew
+        End Using
+    End Sub
+
     <Fact>
     Public Sub The_absence_report_prints_the_absences_of_each_absent_person_under_their_duty()
         Using run = Roster_Run()

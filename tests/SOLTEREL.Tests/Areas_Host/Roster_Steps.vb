@@ -159,14 +159,15 @@ Module Roster_Steps
     Private team As String() ' the teams step's input
 
     ''' <summary>
-    ''' Issue 61 (2): a duty's people and its team as a user makes them, in the loaded event's first duty: Participants > Add
+    ''' Issue 61 (2): a duty's people and its team as a user makes them, in the loaded event's first duty (with a first line "event:NAME", that event chosen before Load): Participants > Add
     ''' People to Duties Method 1, All People shown and each input line's person added ("+ Family" after a name ticks Add '& Family'); Roster > Build Dates, today built as a
     ''' single date; Participants > Add Teams to Duties, the last line's team (name|people[|outside NAME]) typed with Enter, chosen and its
     ''' people added (its members printed), and an outside person made its leader. Each window closed by its own button.
     ''' </summary>
     Public Sub Teams(lines As String())
-        team = lines
         Dim form = Opened(Of Rosters)()
+        If lines(0).StartsWith("event:") Then Choose(form.Project, form.Project.FindStringExact(lines(0).Substring(6))) : lines = lines.Skip(1).ToArray() ' issue 136: another event chosen before Load
+        team = lines
         Press(form.ToolStripButton_Load)
         Press(form.ToolStripMenuItem_Add_Participants)
         Press(form.BuildRosterDatesToolStripMenuItem_Build_Dates)
@@ -390,12 +391,13 @@ Module Roster_Steps
     Private options As String()
 
     ''' <summary>
-    ''' Team Setup, once active: with "members" among the report's input lines, Display Team Members ticked, each team ticked,
+    ''' Team Setup, once active: with "members" among the report's input lines, Display Team Members ticked (and with "event name" Include Roster Event name), each team ticked,
     ''' chosen and its Members shown (Answer prints them); then Close.
     ''' </summary>
     Private Sub Team_Members(window As Pre_Flight_Roster_Team_Setup)
         If options IsNot Nothing AndAlso options.Contains("members") Then
             Press(window.Display_team_members) ' by its box: Panel2's top edge covers only the bottom of its text
+            If options.Contains("event name") Then Press(window.team_event) ' issue 136: Include Roster Event name
             Tick(window.team_output, Function(team) True)
             For i = 0 To window.team_output.Items.Count - 1
                 Choose(window.team_output, i)
@@ -436,7 +438,7 @@ Module Roster_Steps
 
     ''' <summary>
     ''' The pre-flight options of a report: Process pressed first with nothing chosen (the dialog refuses), then the
-    ''' first event, every duty and the whole date range (Church Roster), or the first compliance and event with
+    ''' events ticked one after another, every duty and the whole date range (Church Roster), or the first compliance and event with
     ''' the days emptied, then those of the option line (Expiring Events), and Process pressed again. The event and
     ''' duty options (Absence ...): the first event ticked, its duties untagged and Process pressed (refused), then
     ''' the duties tagged again.
@@ -455,7 +457,7 @@ Module Roster_Steps
         If TypeOf window Is Pre_Flight_Roster_Church Then
             Dim church = CType(window, Pre_Flight_Roster_Church)
             process()
-            church.Project.SetItemChecked(0, True)
+            Tick(church.Project, Function(name) True) ' each event in turn
             For i As Integer = 0 To church.Duty.Items.Count - 1
                 church.Duty.SetItemChecked(i, True)
             Next
