@@ -86,9 +86,9 @@ Partial Public Class Team_Members_With_Personal_Sub2
 
         Report_Address.Retrieve_family_contact(-1, Phone_Official, Family_Email_Address, Phone_Official2, Family_Mobile)
 
-        ' A space is added only after parts that have a value, so blank parts add no gaps.
-        ' Street_no "12", Street_name "Main", Suburb "" and City "Town" join to "12 Main Town ",
-        ' keeping the trailing space.
+        ' A space is added only after parts that have a value, so blank parts add no gaps. The
+        ' module fills these places with street, street 2, suburb, postcode and state: "12 Main St",
+        ' "", "Town", "2000" and "" join to "12 Main St Town 2000".
         If Len(Street_no) > 0 Then
             Street_no = Street_no & " "
         End If
@@ -104,7 +104,7 @@ Partial Public Class Team_Members_With_Personal_Sub2
             City = City & " "
         End If
 
-        Dim Resid As String = Building_Descr & Street_no & Street_name & Suburb & City
+        Dim Resid As String = Trim(Building_Descr & " " & Street_no & Street_name & Suburb & City)
 
         If Len(Post_Street_no) > 0 Then
             Post_Street_no = Post_Street_no & " "
@@ -122,14 +122,14 @@ Partial Public Class Team_Members_With_Personal_Sub2
             Post_City = Post_City & " "
         End If
 
-        Post = Post_Building_Descr & Post_Street_no & Post_Street_name & Post_Suburb & Post_City
+        Post = Trim(Post_Building_Descr & " " & Post_Street_no & Post_Street_name & Post_Suburb & Post_City)
 
         '*** Retrieve additional data
 
 
         Call Report_Personal_Details.Retrieve_Personal_Details(Report_person_id(pos), Report_Given_Position(pos), First_name, Middle_Name,
                                                         d_name, Email, Mobile, Phone,
-                                                        Family, Business, SecondName)
+                                                        Family, SecondName, SecondName, Business)
 
 
         r_Name.Text = Report_Given_Name(pos)

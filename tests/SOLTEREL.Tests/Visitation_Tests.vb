@@ -140,6 +140,16 @@ Public Class Visitation_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 135: Thornbury added in the Editor with Isolde's business phone, Isolde on the Elders; "Teams with Personal Information" prints her business phone and the street apart from the suburb.</summary>
+    <Fact>
+    Public Sub The_team_report_prints_a_members_business_phone()
+        Using run As New Areas_Run()
+            run.Run(1, "family", "Thornbury|Isolde|Gareth|21 Quoll Street|Wattle Grove|2173|0287770101")
+            Dim output As String = run.Run(0, "visited", "Elders|Thornbury Isolde")
+            Assert.Contains("|Isolde Thornbury|21 Quoll Street Wattle Grove 2173|Business Phone:|0287770101|", output) ' before: "21 Quoll StreetWattle Grove 2173" and "Business Phone:|Wattle Grove"
+        End Using
+    End Sub
+
     ''' <summary>A fresh installation (Areas_Run.Install), its training database holding Smith (John, Mary) and Brown (Ann); returns the data folder.</summary>
     Friend Shared Function Lay_Out() As String
         Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"

@@ -7,14 +7,15 @@ Module Family_Steps
     Private related As String()
 
     ''' <summary>
-    ''' The input line (surname|adult|child|street|suburb|postcode): the pre fill closed by its own button, the surname and the
-    ''' names typed (the second one a child), the street typed on the Address page and its suburb added with "…" and chosen,
+    ''' The input line (surname|adult|child|street|suburb|postcode[|adult's business phone]): the pre fill closed by its own button, the surname and the
+    ''' names typed (the second one a child), the business phone typed on the adult's Personal Details (issue 135), the street typed on the Address page and its suburb added with "…" and chosen,
     ''' Save and Close; then the family chosen in the address book, its details printed and its Map opened.
     ''' </summary>
     Public Sub Add(line As String)
         Dim f = line.Split("|"c)
         suburb = {f(4), f(5)}
         Dim editor = Names_Typed(f(0), f(1), f(2))
+        If f.Length > 6 Then Choose(editor.Adult_list, 0) : Legend_Steps.Area(editor, "Personal Details") : Type_In(editor.Business_phone, f(6))
         Legend_Steps.Area(editor, "Address")
         Type_In(editor.Residential_street, f(3))
         Click_On(editor.Residential_suburb_add)
@@ -101,7 +102,8 @@ Module Family_Steps
     ''' Issue 56 (2), the input line (team|visitor|family): the team typed in Setup > Visitation (answered below); in
     ''' Visitation Management, maximised, the visitor added to the team on Team Management, the families loaded on Visitation
     ''' Requests, a request for the family to the visitor, and the visit completed with a note (below); then the family's
-    ''' file opened from the address book and closed by its Close straight away.
+    ''' file opened from the address book and closed by its Close straight away. Issue 135: with no family (team|visitor),
+    ''' Reports' "Teams with Personal Information" run instead, every team ticked (below), its pages printed (Report_Steps).
     ''' </summary>
     Public Sub Visited(line As String)
         visit = line.Split("|"c)
@@ -113,6 +115,7 @@ Module Family_Steps
         manager.ToolStripButton_Load.PerformClick() : Pump(5) ' clicked where the page list, which lies over its left part, leaves it
         Choose(manager.people, manager.people.FindString(visit(1)))
         Click_On(manager.btn_visit_add)
+        If visit.Length = 2 Then Choose(manager.Item_list, 2) : manager.Report_tree.SelectedNode = manager.Report_tree.Nodes.Find("R401", True)(0) : Click_On(manager.ToolStripButton_Process) : Return
         Choose(manager.Item_list, 0)
         manager.ToolStripButton_Load.PerformClick() : Pump(5)
         Dim families = CType(manager.Controls.Find("Visit_people", True)(0), DataGridView)
@@ -166,6 +169,8 @@ Module Family_Steps
                                                      Type_In(setup.Visit_Team_in, visit(0)) : Venue_Steps.Key(setup.Visit_Team_in, Keys.Enter)
                                                      Click_On(setup.Btn_Close)
                                                  End Sub))
+        ElseIf TypeOf window Is Pre_Flight_Team_Members Then
+            window.BeginInvoke(New MethodInvoker(Sub() Class_Steps.Press(CType(window, Pre_Flight_Team_Members).Btn_ok)))
         ElseIf TypeOf window Is Visitation_Load_Setup Then
             window.BeginInvoke(New MethodInvoker(Sub() Class_Steps.Press(CType(window, Visitation_Load_Setup).Btn_ok))) ' its Continue, on the part the dialog's edge leaves
         ElseIf TypeOf window Is Pastoral_Visitation_complete2 Then

@@ -130,7 +130,7 @@ Module Report_Steps
             Return True
         End If
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
-        If Not {"create", "saved", "print", "custom receipts", "manual", "all information"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the other areas' jobs read their own viewers
+        If Not {"create", "saved", "print", "custom receipts", "manual", "all information", "visited"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the other areas' jobs read their own viewers
         If TypeOf window Is Build_Master_Table_Progress Then Return True ' it closes itself when the list is built
         If TypeOf window Is Pre_Flight_Analysis_BirthDate Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_BirthDate).Btn_ok) : Return True ' issue 76: Report Options, Continue
         If TypeOf window Is Pre_Flight_Analysis_Map_Density Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_Map_Density).Btn_ok) : Return True ' issue 83: Mapping Analysis Options, Continue
