@@ -404,6 +404,9 @@ Public Class People_To_Group
 
             Format_Family_Mode = 0
 
+            Access_Form_Page = Format_Page
+            Access_Form_Sort = Format_Sort
+
             ' When the pre-flight test returns True, the method leaves before the cursor is set
             ' busy or the viewer opens.
             If Pre_Flight_Test() = True Then Exit Sub

@@ -20,6 +20,18 @@ Public Class Groups_Tests
         Directory.Delete(root, True)
     End Sub
 
+    ''' <summary>Issue 137: People To Group Relationship's Report, the first report of a program run, prints the people.</summary>
+    <Fact>
+    Public Sub People_To_Group_s_Report_prints_the_people_as_a_run_s_first_report()
+        Using run As New Areas_Run()
+            run.Run(0, "legend setup", "Relationships|Godparent")
+            run.Run(1, "family related", "Quillfeather|Ansel|Godparent")
+            Dim output As String = run.Run(14, "people report", "Quillfeather Ansel")
+            Assert.DoesNotContain("ERROR", output) ' "People to Group create report: Object reference not set to an instance of an object"
+            Assert.Matches("PAGE 1: .*Quillfeather.*Ansel", output)
+        End Using
+    End Sub
+
     ''' <summary>The job "People To Group Relationship": Mary is in Choir and Youth, Ann in Choir.</summary>
     Public Shared Sub People_In_Groups(menu As MainMenu)
         For Each setup In {"1, 'Choir'", "2, 'Youth'"}

@@ -85,6 +85,7 @@ Module Area_Steps
             Case "help" : Toolbar_Steps.Help()
             Case "navigate" : Toolbar_Steps.Navigate_From_Registry()
             Case "print" : Report_Steps.Create(job(2))
+            Case "people report" : Report_Steps.People_Report(job(2))
             Case "email manager" : Email_Steps.Manager(job)
             Case "letter email" : Report_Steps.Ticks = job.ElementAtOrDefault(4)?.Split("|"c) : Email_Steps.Manager_Letter(job(2), job.ElementAtOrDefault(3) & "")
             Case "prayer email" : Email_Steps.Prayer_Lines = job.Skip(2).ToArray() : Email_Steps.Manager_Letter("", "prayer dispatch")

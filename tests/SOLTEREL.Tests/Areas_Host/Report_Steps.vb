@@ -27,6 +27,14 @@ Module Report_Steps
         Pump(5)
     End Sub
 
+    ''' <summary>Issue 137: People To Group Relationship (entry 14): Load, the person (job line 3) chosen, then its Report.</summary>
+    Public Sub People_Report(person As String)
+        Dim window = Opened(Of People_To_Group)()
+        Click_On(window.ToolStripButton_Load) : Pump(5)
+        Choose(window.People, window.People.FindStringExact(person))
+        Click_On(window.Tool_Report) : Pump(5)
+    End Sub
+
     ''' <summary>Issue 66: the boxes and list lines (their texts) that the Manual Report Settings window is ticked for, when it shows.</summary>
     Public Ticks As String()
 
@@ -130,7 +138,7 @@ Module Report_Steps
             Return True
         End If
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
-        If Not {"create", "saved", "print", "custom receipts", "manual", "all information"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the other areas' jobs read their own viewers
+        If Not {"create", "saved", "print", "custom receipts", "manual", "all information", "people report"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the other areas' jobs read their own viewers
         If TypeOf window Is Build_Master_Table_Progress Then Return True ' it closes itself when the list is built
         If TypeOf window Is Pre_Flight_Analysis_BirthDate Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_BirthDate).Btn_ok) : Return True ' issue 76: Report Options, Continue
         If TypeOf window Is Pre_Flight_Analysis_Map_Density Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_Map_Density).Btn_ok) : Return True ' issue 83: Mapping Analysis Options, Continue
