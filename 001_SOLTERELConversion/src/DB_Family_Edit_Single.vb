@@ -100,7 +100,7 @@ Module DB_Family_Edit_Single
     End Sub
 
     Public Sub DeleteAllRowsSE()
-        For L_counter = 0 To Dtset_S_E.Tables("Qry_1").Rows.Count - 1
+        For L_counter = Dtset_S_E.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_S_E.Tables("Qry_1").Rows(L_counter).Delete()
         Next
     End Sub
