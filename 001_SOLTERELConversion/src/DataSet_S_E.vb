@@ -48,6 +48,7 @@ Module DataSet_S_E
 
         ' Kept in a shared variable so SaveSEa updates through the adapter that last filled.
         dataAdapterE = New OleDb.OleDbDataAdapter(Sql1, adoconnection)
+        Dim cmdBuilderE As New OleDb.OleDbCommandBuilder(dataAdapterE)
 
         dataAdapterE.Fill(wksingleviewdataset, Ds_name)
 
