@@ -5,11 +5,11 @@ Public Class Edition_Search
         'a progress bar was added to give the user some feedback in regards to the system performing a
         'necessary task that needed time to process, plus so they would not think the computer had crashed,
         'and would do something really stupid such as turn it off, or do a reset, etc.....
-        Dim ending_time As Single
-        ' Timer counts seconds since midnight, and DoEvents keeps the marquee animating during the
-        ' two-second wait.
-        ending_time = timer() + 2
-        Do Until ending_time < timer()
+        Dim ending_time As Date
+        ' UtcNow gives the full date and time, so the end time is never passed by a midnight wrap,
+        ' and DoEvents keeps the marquee animating during the two-second wait.
+        ending_time = DateTime.UtcNow.AddSeconds(2)
+        Do Until ending_time < DateTime.UtcNow
             Application.DoEvents()
         Loop
         ' Closing ends the dialog once the wait ends.
