@@ -292,8 +292,8 @@ Public Class MainMenu
 
         Dim base_path As String = System.Environment.GetFolderPath(Environment.SpecialFolder.System)
 
-        ' From here on any runtime error is skipped and the next statement runs, including the
-        ' marker write.
+        ' From here on any runtime error is skipped and the next statement runs. The marker is
+        ' not written if an error occurred.
         On Error Resume Next
         ' The helper is started only if Conversion_Support.exe is in root_path and MSVBVM60.DLL is
         ' in the Windows system folder. Otherwise the sub returns without writing the marker.
@@ -325,6 +325,10 @@ Public Class MainMenu
         ' Waits at most 5000 ms (5 seconds). The marker below is written after that whether or not
         ' the helper has finished.
         P2.WaitForExit(5000)
+
+        If Information.Err.Number <> 0 Then
+            Exit Sub
+        End If
 
         Dim SW = New IO.StreamWriter(Base_to_path + "\Global\Global_Upgrade.dat")
         SW.WriteLine("Global DB upgraded - " + Now)
@@ -652,7 +656,7 @@ Public Class MainMenu
             MsgBoxStyle.Information, Pc)
 
 
-        FolderBrowserDialog1.SelectedPath = 17
+        FolderBrowserDialog1.RootFolder = Environment.SpecialFolder.MyComputer
         FolderBrowserDialog1.Description = "Select the folder the previous edition of Pastoral Care stored its data files in"
         FolderBrowserDialog1.ShowNewFolderButton = False
 
@@ -689,6 +693,8 @@ Public Class MainMenu
     ''' edition_converted and From_path.
     ''' </summary>
     Public Function Test_For_Edition(ByRef fl As String) As Integer
+
+        previous_on_network = 0
 
         If IO.File.Exists(fl + "Church1\PC13_family.pas") Then
             edition_converted = 13
