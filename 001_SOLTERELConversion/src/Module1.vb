@@ -14,7 +14,7 @@ Module Module1
         Dtset_S_V = Get_Single_View("tbl_startup", "tbl_statup")
 
         For X = 0 To Maxrows_S_V
-            Dim telephone As String = CStr(Dtset_S_V.Tables("Table1").Rows(0)(10))
+            Dim telephone As String = CStr(Dtset_S_V.Tables("Table1").Rows(X)(10))
         Next
 
     End Sub
@@ -37,6 +37,8 @@ Module Module1
             Crypt_Database()
 
         Catch ex As Exception
+
+            Crypt_Database()
 
             ' After this message End stops the whole program, not just this call.
             MsgBox("Pastoral Care was unable to connect to your database, it is recommended that you reboot this computer and or the server if your datafiles are stored on the server, if this problems still occurs then please refer to the document 'Pastoral Care Not Starting Up' in the 'documentation folder on your installation CD", MsgBoxStyle.Information, pc)
