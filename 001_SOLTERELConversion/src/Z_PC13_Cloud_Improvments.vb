@@ -32,7 +32,7 @@ Module Z_PC13_Cloud_Improvments
             If MaxRowSE > -1 Then DB_Family_Edit_Single.SaveSE()
 
         Catch ex As Exception
-
+            MsgBox("Tbl_visitation_request: " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
         ' A separate Try, so a failure on the request table does not stop the history table.
@@ -58,7 +58,7 @@ Module Z_PC13_Cloud_Improvments
             If MaxRowSE > -1 Then DB_Family_Edit_Single.SaveSE()
 
         Catch ex As Exception
-
+            MsgBox("Tbl_Visitation_History: " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 End Module
