@@ -359,8 +359,9 @@ Public Class A_Assets
                 Exit Sub
             End If
             Record.Rows.Clear()
+            Tag_Amount.Text = "0"
 
-            Dim Total_value As Single
+            Dim Total_value As Decimal
             Total_value = 0
             Dim use_select_criteria As Integer = 0
             Dim use_Used_by_criteria As Integer = 0
@@ -462,7 +463,7 @@ Public Class A_Assets
                 Dim User As String = ViewSV("Used_By", Me_Loop)
                 Dim a_Tag As String = ViewSV("Asset_tag", Me_Loop)
                 Dim Serial As String = ViewSV("serial", Me_Loop)
-                Dim Value1 As Single = ViewSV("asset_value", Me_Loop)
+                Dim Value1 As Decimal = ViewSV("asset_value", Me_Loop)
                 ' The grid cell is formatted without digit grouping (last argument) so that
                 ' Edit_Asset and the depreciation handler can read it back with Val. The label
                 ' total below uses grouping, since it is never parsed.
@@ -627,6 +628,7 @@ End_Loop:
             ' Rows with an empty Asset cell are never tagged. Every bulk action uses the same
             ' test.
             If Len(Record(3, Me_loop).Value) > 0 Then
+                If Record(0, Me_loop).Value = False Then Tag_Amount.Text = Val(Tag_Amount.Text) + 1
                 Record(0, Me_loop).Value = True
                 Show_vis = True
 
@@ -647,6 +649,7 @@ End_Loop:
     Private Sub btn_untag_Click(sender As Object, e As EventArgs) Handles btn_untag.Click
         For Me_loop = 0 To Record.RowCount - 1
             If Len(Record(3, Me_loop).Value) > 0 Then
+                If Record(0, Me_loop).Value = True Then Tag_Amount.Text = Val(Tag_Amount.Text) - 1
                 Record(0, Me_loop).Value = False
 
             End If
@@ -685,7 +688,7 @@ End_Loop:
         End If
 
         ' Tag_Amount is a hidden label used as the tag counter, and Item_list enables Delete from
-        ' it. Only this handler changes it.
+        ' it. The tagging handlers and grid reloads keep it up to date.
         If Record(0, Record.CurrentRow.Index).Value = False Then
             Record(0, Record.CurrentRow.Index).Value = True
             Tag_Amount.Text = Val(Tag_Amount.Text) + 1
@@ -744,7 +747,7 @@ End_Loop:
                 Asset_Edit.ShowDialog(Me)
 
                 If pass10 = True Then                     '  New image returned load it 
-                    Dim total_value As Single = 0
+                    Dim total_value As Decimal = 0
                     Dim editrow As String
                     For Me_loop = 0 To Record.Rows.Count - 1
                         If Len(Record.Rows(Me_loop).Cells(10).Value) > 0 Then
@@ -910,14 +913,20 @@ End_Loop:
 
             fs = New System.IO.FileStream(cfile, IO.FileMode.Open, IO.FileAccess.Read)
 
-            'Load the PictureBox control with an image from the filestream.
-            Preview_Report.Image = System.Drawing.Bitmap.FromStream(fs)
+            Try
+                Dim Old_Image As Image = Preview_Report.Image
 
-            'Close the FileStream object.
-            fs.Close()
+                'Load the PictureBox control with an image from the filestream.
+                Preview_Report.Image = New Bitmap(System.Drawing.Bitmap.FromStream(fs))
 
-            'Dispose of the FileStream resources.
-            fs.Dispose()
+                If Old_Image IsNot Nothing Then Old_Image.Dispose()
+            Finally
+                'Close the FileStream object.
+                fs.Close()
+
+                'Dispose of the FileStream resources.
+                fs.Dispose()
+            End Try
 
             Preview_cover.Visible = False
 
@@ -1011,8 +1020,9 @@ End_Loop:
 
             Report_Pre_Setup()
             Report_Mode_Operation = 12
-            Dim Report_Viewer As New Report_Viewer
-            Report_Viewer.ShowDialog()
+            Using Report_Viewer As New Report_Viewer
+                Report_Viewer.ShowDialog()
+            End Using
         Catch ex As Exception
             Dim ErrorCatch As String
             ErrorCatch = ""
@@ -1087,8 +1097,10 @@ End_Loop:
 
             If Record.Rows(Record.CurrentRow.Index).Cells(0).Value = False Then
                 Record.Rows(Record.CurrentRow.Index).Cells(0).Value = True
+                Tag_Amount.Text = Val(Tag_Amount.Text) + 1
             Else
                 Record.Rows(Record.CurrentRow.Index).Cells(0).Value = False
+                Tag_Amount.Text = Val(Tag_Amount.Text) - 1
 
             End If
 
@@ -1320,6 +1332,9 @@ calc_value:
                                     Try
                                         SaveSE()
                                     Catch ex As Exception
+                                        Dim ErrorCatch As String = ""
+                                        err("Depreciation change Asset", ex, ErrorCatch, 0)
+                                        Continue For
                                     End Try
 
                                     If Cloud_Active = True Then
@@ -1348,7 +1363,7 @@ calc_value:
 
                 Dim editrow As String
 
-                Dim reformat As Single = 0
+                Dim reformat As Decimal = 0
 
                 For Me_loop = 0 To Record.Rows.Count - 1
 
@@ -1630,7 +1645,7 @@ calc_value:
                 If client_id = vbNo Then Exit Sub
 
                 ' The delete record is a single line: "3" followed by ☺ and each asset id, e.g.
-                ' "3☺12☺40". Because it never starts empty, the length test below always passes.
+                ' "3☺12☺40". Because it never starts empty, the length test below looks for at least one id.
                 Cloud_Data = "3"
 
                 For Me_loop = 0 To Record.Rows.Count - 1
@@ -1639,15 +1654,19 @@ calc_value:
                         If Len(Record(3, Me_loop).Value) > 0 Then
                             Asset_id = Record.Rows(Me_loop).Cells(1).Value
 
-                            Cloud_Data = Cloud_Data & "☺" & Asset_id
-
                             OpenSE("SELECT * FROM [Tbl_asset] WHERE [asset_id] =" & Asset_id & ";")
 
                             DeleteAllRowsSE()
                             Try
                                 SaveSE()
                             Catch ex As Exception
+                                Record(0, Me_loop).Value = False
+                                Dim ErrorCatch As String = ""
+                                err("Asset Delete", ex, ErrorCatch, 0)
+                                Continue For
                             End Try
+
+                            Cloud_Data = Cloud_Data & "☺" & Asset_id
 
                             ' The portrait file goes with the asset, so a later asset with the
                             ' same id does not pick it up.
@@ -1662,7 +1681,7 @@ calc_value:
                 Next Me_loop
 
                 If Cloud_Active = True Then
-                    If Len(Cloud_Data) > 0 Then
+                    If Len(Cloud_Data) > 1 Then
                         Create_Cloud_Asset(Cloud_Data)
                     End If
                 End If
@@ -1690,6 +1709,7 @@ End_Loop:
 
 
                 ToolStripDropTaging.Enabled = False
+                Tag_Amount.Text = "0"
                 MsgBox("Asset(s) have now been deleted", MsgBoxStyle.Information, Pc)
 
             End If
