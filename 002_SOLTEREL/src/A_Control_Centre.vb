@@ -197,7 +197,7 @@ Module A_Control_Centre
         Cloud_Delete_id(pos) = pos
         pos = pos + 1
         Cloud_Suffex(pos) = "*.CWU"
-        Cloud_Name(pos) = "Financial Date Notes"
+        Cloud_Name(pos) = "Weekly Record"
         Cloud_Delete_id(pos) = pos
         pos = pos + 1
         Cloud_Suffex(pos) = "*.WSU"
