@@ -189,7 +189,7 @@ Partial Public Class A_Main_Email_control
                 For i = 0 To Email_List.RowCount - 1
                     ' Every loaded row gets an entry, ticked or not, as with
                     ' Exchange_Prayer_Family_Total above.
-                    Exchange_Prayer_Id(i) = Val(Email_List.Item(4, i).Value.ToString)
+                    Exchange_Prayer_Id(i) = Val(Email_List.Item(If(family_group = 0, 5, 4), i).Value.ToString)
                 Next
 
             End If
@@ -390,7 +390,7 @@ Partial Public Class A_Main_Email_control
             CursorBusy()
             ' test_order returns -1 when at least one Order item is ticked and 0 (False)
             ' otherwise.
-            If test_order() = 0 Then Exit Sub
+            If test_order() = 0 Then CursorFree() : Exit Sub
             ' Clear any existing table - occurs when the load button is pressed again
             Dim columnsData As New DataTable
 
@@ -491,6 +491,7 @@ Partial Public Class A_Main_Email_control
             CursorFree()
         Catch ex As Exception
             Dim strResume As String = ""
+            CursorFree()
             err("Email Load", ex, strResume, 0)
         End Try
     End Sub
