@@ -277,13 +277,13 @@ Partial Public Class A_Main_Email_control
         If Email_Mode <> 3 Then
 
             ' Double-clicks in the first column never open the editor.
-            If Email_List.CurrentCell.ColumnIndex > 0 Then
+            If e.RowIndex > -1 AndAlso e.ColumnIndex > 0 Then
                 If Email_List.CurrentRow.Index > -1 Then
                     btn_edit_Click(sender, Dummy)
                 End If
             End If
         Else
-            If Email_List.CurrentCell.ColumnIndex > 0 Then
+            If e.RowIndex > -1 AndAlso e.ColumnIndex > 0 Then
                 MsgBox("An edit function is not available currently because you already have all the email addresses loaded from the family file", MsgBoxStyle.Information, Pc)
             End If
         End If
