@@ -73,7 +73,7 @@ Partial Public Class A_Main_Sms_Control
             If code = "3" Then CommonClass.ListBuild(Order, "Family Phone", 2)
             If code = "4" Then CommonClass.ListBuild(Order, "Family Fax", 3)
             If code = "5" Then CommonClass.ListBuild(Order, "Business Phone", 4)
-            If code = "6" Then CommonClass.ListBuild(Order, "Business Fax", 4)
+            If code = "6" Then CommonClass.ListBuild(Order, "Business Fax", 5)
         Next
 
         For counter = 0 To Order.Items.Count - 1
