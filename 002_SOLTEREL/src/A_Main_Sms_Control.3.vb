@@ -175,7 +175,7 @@ Partial Public Class A_Main_Sms_Control
             End If
             If typ = 1 Then
                 If MsgBox("Total Cost for sending tagged messages is " & label_Total_Cost.Text & Carriage_R_D & "Do you wish to send them now?", vbQuestion + vbYesNo, Pc) = vbNo Then Exit Sub
-                If Val(Right1(label_Total_Cost.Text, Len(label_Total_Cost.Text) - 1)) > Sms_Credit_Available Then
+                If CSng(Right1(label_Total_Cost.Text, Len(label_Total_Cost.Text) - 1)) > Sms_Credit_Available Then
                     If MsgBox("Unable to send these SMS messages as you do not have sufficient funds in your SMS account to send these messages." & Carriage_R_D & "Are you sure that you wish to continue with sending these messages?", vbQuestion + vbYesNo, Pc) = vbNo Then Exit Sub
                 End If
             End If
@@ -244,10 +244,11 @@ Partial Public Class A_Main_Sms_Control
         If e.KeyChar = Chr(92) Then e.KeyChar = Nothing
         If e.KeyChar = Chr(93) Then e.KeyChar = Nothing
 
-        ' 765 is the five-part limit used in Work_Out_Txt_Costs. This only warns and does not
-        ' block typing. KeyPress fires before the new character lands.
+        ' 765 is the five-part limit used in Work_Out_Txt_Costs. Past it the key is refused,
+        ' but for Backspace. KeyPress fires before the new character lands.
         If Len(Trim(Sms_Text.Text)) > 765 Then
             MsgBox("You have reached the maximum amount of characters that you can send at once in a SMS", MsgBoxStyle.Information, Pc)
+            If e.KeyChar <> Chr(8) Then e.KeyChar = Nothing
         End If
 
     End Sub
@@ -379,6 +380,9 @@ Partial Public Class A_Main_Sms_Control
             ElseIf SMS_String_Length > 612 And SMS_String_Length < 766 Then
                 label_Txt.Text = 5
                 Label_Characters.Text = SMS_String_Length
+            Else
+                label_Txt.Text = Math.Ceiling(SMS_String_Length / 153)
+                Label_Characters.Text = SMS_String_Length
             End If
 60:
             label_Tagged_txt.Text = Tag_Amount.Text
@@ -409,8 +413,8 @@ Partial Public Class A_Main_Sms_Control
             Total_group_cost = Dollar_cost * Val(Label_tracking_txt_To_send.Text)
             Label_tag_cost.Text = FormatCurrency(Total_group_cost, sms_cost_length, , TriState.True, TriState.True)
             ' The total adds the already rounded label amounts, with the first character (the
-            ' currency symbol) stripped before Val.
-            Total_cost = Val(Right1(Label_people_cost.Text, Len(Label_people_cost.Text) - 1)) + Val(Right1(Label_tag_cost.Text, Len(Label_tag_cost.Text) - 1))
+            ' currency symbol) stripped before CSng.
+            Total_cost = CSng(Right1(Label_people_cost.Text, Len(Label_people_cost.Text) - 1)) + CSng(Right1(Label_tag_cost.Text, Len(Label_tag_cost.Text) - 1))
             label_Total_Cost.Text = FormatCurrency(Total_cost, sms_cost_length, , TriState.True, TriState.True)
 
             Try
@@ -461,7 +465,7 @@ Partial Public Class A_Main_Sms_Control
     Private Sub ToolStripButton1_achive_Click(sender As Object, e As EventArgs) Handles ToolStripButton1_achive.Click
         ' The phone number is column 3 in family mode and column 4 in individual mode, matching
         ' the grid layouts built by the mode handlers.
-        If Sms_List.CurrentRow.Index > -1 Then
+        If Sms_List.CurrentRow IsNot Nothing AndAlso Sms_List.CurrentRow.Index > -1 Then
             If family_group = -1 Then
                 PassB = Sms_List.Item(3, Sms_List.CurrentRow.Index).Value
             Else
