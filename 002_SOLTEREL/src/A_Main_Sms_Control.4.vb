@@ -13,7 +13,7 @@ Partial Public Class A_Main_Sms_Control
 
             Dim File1 As String = Sms_Path & PassA & ".Src"
 
-            Dim txtFileReader1 As New IO.StreamReader(File1)
+            Using txtFileReader1 As New IO.StreamReader(File1)
 
             Dim line As String
 
@@ -26,6 +26,7 @@ Partial Public Class A_Main_Sms_Control
 
             txtFileReader1.Close()
             txtFileReader1.Dispose()
+            End Using
 
             ' The -1 converts to True, so Save becomes available once a draft is loaded.
             ToolStripButton1_save.Enabled = -1
@@ -240,7 +241,7 @@ Partial Public Class A_Main_Sms_Control
                 End If
 
                 ' Yes asks for another name. No leaves the loop and saves over the existing draft.
-                If IO.File.Exists(Sms_Path & PassA & ".Erc") Then
+                If IO.File.Exists(Sms_Path & PassA & ".Src") Then
                     If (MsgBox("The entered name '" & PassA & "' already exists." & Carriage_R_D & _
                                "Save under a different name?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Pc) = _
                         MsgBoxResult.Yes) Then
@@ -272,7 +273,7 @@ bypass_S_M_S_save:
 
             If pass1 = -1 Then Exit Sub
 
-            If IO.File.Exists(Sms_Path & PassA & ".Erc") Then
+            If IO.File.Exists(Sms_Path & PassA & ".Src") Then
                 ' Yes shows the name dialog again. No saves over the existing draft.
                 If (MsgBox("The entered name '" & PassA & "' already exists." & Carriage_R_D & _
                            "Save under a different name?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Pc) = _
@@ -523,7 +524,7 @@ bypass_S_M_S_save:
     Private Sub ToolStripButton_Load_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Load.Click
         Try
             CursorBusy()
-            If test_order() = 0 Then Exit Sub
+            If test_order() = 0 Then CursorFree() : Exit Sub
             ' A normal press rebuilds the master table first; a load started from a list does not.
             If by_pass_reset = 0 Then
                 Sms_Mode = 5 ' SMS mode - load new data (the master table), as the e-mail window does
