@@ -20,7 +20,7 @@ Public Class A_Pickup_Student_Report
         ' The portrait subreport exists only when pass20 was set at start, so errors from a
         ' missing subreport are skipped and the later disposals still run.
         On Error Resume Next
-        If pass19 = True Then
+        If pass20 = True Then
             Portrait_SubReport.Document.Dispose()
             Portrait_SubReport.Dispose()
             Portrait_SubReport = Nothing
