@@ -501,8 +501,8 @@ Module A_Pre_Load_Control
                 Return "[list_id]"
 
             Case 50
-                If Built_Group(11) = 0 Then
-                    Built_Group(11) = -1
+                If Built_Group(15) = 0 Then
+                    Built_Group(15) = -1
                     Build = Build & ",[Gender]"
                     Grouped = Grouped & ",[Gender]"
                 End If
