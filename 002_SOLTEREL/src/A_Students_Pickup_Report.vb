@@ -114,7 +114,7 @@ Public Class A_Students_Pickup_Report
     End Sub
 
     Private Sub Detail1_Format(sender As Object, e As EventArgs) Handles Detail1.Format
-        Dim Subject_string As String
+        Dim Subject_string As String = ""
         ' Cleared before the pos check, so a pass with no current row prints no name.
         Class_Student.Text = ""
 
@@ -130,7 +130,7 @@ Public Class A_Students_Pickup_Report
         ' Student_Details_Sub_Title is empty unless pass25 = -1, which gives "Surname Name".
         Final_String = Master_Table.Rows(pos).Item("Surname") & " " & Student_Details_Sub_Title & Master_Table.Rows(pos).Item("Name")
 
-        Class_Student.Text = Final_String & ""
+        Class_Student.Text = Subject_string & Final_String & ""
 
         Class_Room_Report_Position = pos
         SubReport_Detail.Visible = True
