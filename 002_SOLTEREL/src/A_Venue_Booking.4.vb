@@ -87,9 +87,11 @@ Partial Public Class A_Venue_Booking
             Fix_Venue_Find_Date(Booking_Date_From, Booking_Date_to, start_date, end_date)
 
             ' A one-off booking is picked when either its start or its Booking1_Date_To falls
-            ' inside the range. The # marks delimit Access date literals.
+            ' inside the range, or when it starts before the range and ends after it. The # marks
+            ' delimit Access date literals.
             Dim command_text1_Check As String = " AND (([Booking_Start]>= #" & start_date & "# AND [Booking_Start]<=  #" & end_date & "#)" &
-                " OR ([Booking1_Date_To]>= #" & start_date & "# AND [Booking1_Date_To]<=  #" & end_date & "#))"
+                " OR ([Booking1_Date_To]>= #" & start_date & "# AND [Booking1_Date_To]<=  #" & end_date & "#)" &
+                " OR ([Booking_Start]<= #" & start_date & "# AND [Booking1_Date_To]>= #" & end_date & "#))"
 
 
             Dim event_text As String = ""

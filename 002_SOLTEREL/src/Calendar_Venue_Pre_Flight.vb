@@ -75,7 +75,7 @@ Public Class Calendar_Venue_Pre_Flight
         Dim s As String = first.Month & "/" & first.Day & "/" & first.Year & " 00:00:01 AM"
         Dim f As String = last.Month & "/" & last.Day & "/" & last.Year & " 11:59:59 PM"
         PassA = "SELECT * FROM [Qry_Venue_Load_Records] WHERE [Booking_Type] = 1 AND [Venue_Project_ID] =" & project &
-                " AND (([Booking_Start]>= #" & s & "# AND [Booking_Start]<=  #" & f & "#) OR ([Booking1_Date_To]>= #" & s & "# AND [Booking1_Date_To]<=  #" & f & "#))" & admin & ";"
+                " AND (([Booking_Start]>= #" & s & "# AND [Booking_Start]<=  #" & f & "#) OR ([Booking1_Date_To]>= #" & s & "# AND [Booking1_Date_To]<=  #" & f & "#) OR ([Booking_Start]<= #" & s & "# AND [Booking1_Date_To]>= #" & f & "#))" & admin & ";"
         PassF = "SELECT * FROM [Qry_Venue_Load_Records] WHERE ([Booking_Type] = 2 OR [Booking_Type] = 3) AND [Venue_Project_ID] =" & project & admin & ";"
         PassB = rooms
         pass4 = project

@@ -93,8 +93,8 @@ Partial Public Class Dashboard
             Fix_Venue_Find_Date(Booking_Date_From, Booking_Date_to, sort_k, sort_l)
 
             ' A fixed booking is loaded only when its start or its Booking1_Date_To falls inside
-            ' the chosen window, with both ends inclusive.
-            sort_alert = " AND (([Booking_Start]>= #" & sort_k & "# AND [Booking_Start]<=  #" & sort_l & "#) OR ([Booking1_Date_To]>= #" & sort_k & "# AND [Booking1_Date_To]<=  #" & sort_l & "#))"
+            ' the chosen window, with both ends inclusive, or when it spans the window.
+            sort_alert = " AND (([Booking_Start]>= #" & sort_k & "# AND [Booking_Start]<=  #" & sort_l & "#) OR ([Booking1_Date_To]>= #" & sort_k & "# AND [Booking1_Date_To]<=  #" & sort_l & "#) OR ([Booking_Start]<= #" & sort_k & "# AND [Booking1_Date_To]>= #" & sort_l & "#))"
 
             ' Room links for the whole project are read once and filtered by Booking_ID in memory
             ' for each booking.
@@ -483,7 +483,7 @@ jump_to:
             Booking_Grid.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
             ' Update Summary grid
 
-            Dim Time_today_now As String = New DateTime(Now.Year, Now.Month, Now.Day, 0, 0, 1).ToString("MM/dd/yyyy HH:mm:ss")
+            Dim Time_today_now As String = New DateTime(Now.Year, Now.Month, Now.Day, 0, 0, 1).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
             ' These summary counts cover every booking in the project, whatever the date range.
             OpenSV("SELECT * FROM [Tbl_Venue_Booking] " & " WHERE [Venue_Project_id] = " & Venue_Booking_Project_Id & ";")

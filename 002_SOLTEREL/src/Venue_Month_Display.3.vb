@@ -286,8 +286,8 @@ begin:
         ' The month comes first in these #...# date literals.
         PC_Booking_Start = Date_m & "/01/" & Year_num & " 00:00:01 AM"
         PC_Booking_end = Date_m & "/" & Date_L & "/" & Year_num & " 11:59:59 PM"
-        ' A booking is included when its start or its Booking1_Date_To falls within the month.
-        Booking_R_Range = " AND (([Booking_Start]>= #" & PC_Booking_Start & "# AND [Booking_Start]<=  #" & PC_Booking_end & "#) OR ([Booking1_Date_To]>= #" & PC_Booking_Start & "# AND [Booking1_Date_To]<=  #" & PC_Booking_end & "#))"
+        ' A booking is included when its start or its Booking1_Date_To falls within the month, or it spans the month.
+        Booking_R_Range = " AND (([Booking_Start]>= #" & PC_Booking_Start & "# AND [Booking_Start]<=  #" & PC_Booking_end & "#) OR ([Booking1_Date_To]>= #" & PC_Booking_Start & "# AND [Booking1_Date_To]<=  #" & PC_Booking_end & "#) OR ([Booking_Start]<= #" & PC_Booking_Start & "# AND [Booking1_Date_To]>= #" & PC_Booking_end & "#))"
 
         Booking_Rec_Start = New DateTime(Year_num, Date_m, 1)
         Booking_Rec_end = New DateTime(Year_num, Date_m, Date_L)

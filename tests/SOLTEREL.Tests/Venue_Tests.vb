@@ -133,6 +133,19 @@ Public Class Venue_Tests
         End Using
     End Sub
 
+    ''' <summary>A booking from before March to after it is on each day of the March calendar and of the month display.</summary>
+    <Fact>
+    Public Sub A_booking_spanning_the_whole_range_is_shown_on_its_days()
+        Using run As New Areas_Run({"Smith", "John"})
+            Two_Bookings(run)
+            run.Execute("UPDATE [tbl_venue_booking] SET [Booking_Start] = ?, [Booking1_Date_To] = ? WHERE [Booking_ID] = 2", New Date(2027, 2, 20, 18, 0, 0), New Date(2027, 4, 5))
+            Dim output As String = run.Run(44, "book") & run.Run(44, "month", "2027-03")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("CALENDAR 03/01/2027 \(Mon\) 06:00 PM 08:00 PM \d+ Hall B Choir", output) ' before: only the Wedding
+            Assert.Matches("MONTH 2027-03 Data2: 1 Booking +Start 06:00pm", output) ' 1 March; before: the Wedding on the 10th first
+        End Using
+    End Sub
+
     ''' <summary>Make New Booking: after a booking is made, New starts another one, whose Book makes a new booking too.</summary>
     <Fact>
     Public Sub New_after_a_booking_starts_a_new_booking_that_Book_reports_as_made()
