@@ -574,7 +574,9 @@ Partial Public Class A_Venue_Booking
                 Dim fs As New FileStream(filename, FileMode.Open, FileAccess.Read)
                 If Not Preview_Report.Image Is Nothing Then
 
-                    Preview_Report.Image = System.Drawing.Image.FromStream(fs)
+                    Using img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                        Preview_Report.Image = New System.Drawing.Bitmap(img)
+                    End Using
 
                 End If
                 fs.Close()

@@ -262,7 +262,7 @@ avoid_4:
         End If
         If File.Exists(Preview_path) Then
             Dim fs As New FileStream(Preview_path, FileMode.Open, FileAccess.Read)
-            Preview_Report.Image = System.Drawing.Image.FromStream(fs)
+            Preview_Report.Image = New Bitmap(System.Drawing.Image.FromStream(fs))
             fs.Close()
             fs.Dispose()
             Preview_cover.Visible = False

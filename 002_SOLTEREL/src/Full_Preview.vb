@@ -47,7 +47,7 @@ Public Class Full_Preview
             End If
             If File.Exists(Report_To_Load) Then
                 Dim fs As FileStream = New FileStream(Report_To_Load, FileMode.Open, FileAccess.Read)
-                Preview_Report.Image = Image.FromStream(fs)
+                Preview_Report.Image = New Bitmap(Image.FromStream(fs))
                 fs.Close()
                 fs.Dispose()
                 Preview_Report.Visible = True

@@ -17,7 +17,7 @@ Partial Public Class Pastoral_Visitation
             End If
             If IO.File.Exists(Preview_file_name_user) = True Then
                 Dim fs As New IO.FileStream(Preview_file_name_user, IO.FileMode.Open, IO.FileAccess.Read)
-                Preview_Report.Image = System.Drawing.Image.FromStream(fs)
+                Preview_Report.Image = New Bitmap(System.Drawing.Image.FromStream(fs))
                 fs.Close()
                 fs.Dispose()
 

@@ -807,7 +807,7 @@ Partial Public Class Registry_Church
             End If
             If System.IO.File.Exists(Preview_image) = True Then
                 Dim fs As New System.IO.FileStream(Preview_image, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                Preview_Report.Image = Image.FromStream(fs)
+                Preview_Report.Image = New Bitmap(Image.FromStream(fs))
                 fs.Close()
                 fs.Dispose()
                 Preview_cover.Visible = False
