@@ -126,7 +126,7 @@ Module A_Useful_Info
                 End If
             End If
             If result2 = 0 Then
-                Open_Report_Dialog.InitialDirectory = Application.StartupPath & "..\RDFs"
+                Open_Report_Dialog.InitialDirectory = Application.StartupPath & "\..\RDFs"
             End If
             Open_Report_Dialog.Filter = "Report Document Files(*.rdf)|*.rdf"
 
