@@ -10,6 +10,11 @@ Module Alert
     ''' one "Booking Reminders" row.
     ''' </summary>
     Dim Dashboard_Alert_Active As Integer
+    ''' <summary>
+    ''' Row of SV that Create_Alert_Filters reads its flags from. It is put back to 0 after each
+    ''' read.
+    ''' </summary>
+    Dim Alert_Filter_Row As Integer
 #Region "Venue in Dash Board."
     Public Sub Collect_DashBoard_Venue_Reminder(ByRef Reminder_Grid As DataGridView)
         Reminder_Grid.Rows.Clear()
@@ -360,10 +365,11 @@ Module Alert
                                         If temp_date >= Pattern2_Date_Start And temp_date <= Pattern2_Date_Finish Then
                                             ' For type 3 any exclusion result other than -1 lets
                                             ' the occurrence count. The first such occurrence
-                                            ' lists or counts the booking once.
+                                            ' inside the reminder window lists or counts the
+                                            ' booking once.
                                             If Check_Pattern_DB_Exclusion(temp_date, localbookingid, Venue_Booking_Project_Id, activate_count) <> -1 Then
-                                                localbookingfinishdate = today_date_from.AddDays(Override_Date)
-                                                If today_date_from >= localbookingfinishdate Then
+                                                localbookingfinishdate = temp_date.Date.AddDays(Override_Date)
+                                                If today_date_from >= localbookingfinishdate And temp_date.Date >= today_date_from Then
                                                     If Dashboard_Alert_Active = -1 Then
                                                         Add_Reminder_Data(Venue_Alert_Display, localbookingid, localAlert_Reminder, X, localbookingVenueid)
                                                         Venue_Reminder_Count = Venue_Reminder_Count + 1
@@ -779,6 +785,7 @@ Module Alert
             For i = 0 To MaxRowSV
                 local_days = ViewSV("days", i)
                 localdateid = ViewSV("in_date_id", i)
+                Alert_Filter_Row = i
                 Create_Alert_Filters(Alert_Condition_Filter)
                 Get_Alert_Dates(local_days, localCurrent_date, Sort_Date_From, Sort_Date_To)
                 If Val(Sort_Date_From) < Sort_Date_To Then
@@ -799,6 +806,7 @@ Module Alert
             For i = 0 To MaxRowSV
                 local_days = ViewSV("days", i)
                 localdateid = ViewSV("family_date_id", i)
+                Alert_Filter_Row = i
                 Create_Alert_Filters(Alert_Condition_Filter)
                 Get_Alert_Dates(local_days, localCurrent_date, Sort_Date_From, Sort_Date_To)
                 If Val(Sort_Date_From) < Sort_Date_To Then
@@ -846,13 +854,14 @@ Module Alert
     End Sub
 
     ''' <summary>
-    ''' Flags are read with x, which is never assigned and so is 0. The filter therefore comes from
-    ''' row 0 of whatever SV holds at the call. Callers must call this while SV still has the alert
-    ''' settings table open, before any OpenSV replaces it.
+    ''' Flags are read from row Alert_Filter_Row of whatever SV holds at the call; it is 0 unless
+    ''' the caller set it just before, and is put back to 0 after the read. Callers must call this
+    ''' while SV still has the alert settings table open, before any OpenSV replaces it.
     ''' </summary>
     Public Sub Create_Alert_Filters(ByRef Conditional_Filter As String)
         Dim Field_Name_Contact As String
-        Dim x As Integer
+        Dim x As Integer = Alert_Filter_Row
+        Alert_Filter_Row = 0
         Dim In_Active, In_Privacy, In_Prospect, In_Archive, In_Contacts, In_Deceased, Fam_Active, Fam_Privacy, Fam_Prospect, Fam_Archive As Integer
         In_Active = ViewSV("In_Active", x)
         In_Privacy = ViewSV("In_Privacy", x)
