@@ -214,9 +214,9 @@ Public Class Alert_Display
                 accounted_grid = -1
             End If
 
-            ' This block is not gated by accounted_grid, so when CarePlus also has rows both grids
-            ' get a selected row and Current_Location ends at 3.
-            If Venue_Alert_Display.Rows.Count > 0 Then
+            ' This block is gated by accounted_grid, so when CarePlus also has rows only CarePlus
+            ' gets a selected row and Current_Location stays at 1.
+            If accounted_grid = 0 AndAlso Venue_Alert_Display.Rows.Count > 0 Then
                 Venue_Alert_Display.Rows(0).Selected = True
                 Current_Location = 3
                 Btn_Open_Dash.Enabled = True
@@ -307,6 +307,12 @@ Public Class Alert_Display
         If SMS_Email_Alert_Displays.Rows.Count > 0 Then
             If SMS_Email_Alert_Displays.CurrentRow.Index > -1 Then
                 SMS_Email_Alert_Displays.Rows(SMS_Email_Alert_Displays.CurrentRow.Index).Selected = False
+            End If
+        End If
+
+        If Asset_Alert_Display.Rows.Count > 0 Then
+            If Asset_Alert_Display.CurrentRow.Index > -1 Then
+                Asset_Alert_Display.Rows(Asset_Alert_Display.CurrentRow.Index).Selected = False
             End If
         End If
 
