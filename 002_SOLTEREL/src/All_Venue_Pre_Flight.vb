@@ -126,14 +126,14 @@ Public Class All_Venue_Pre_Flight
                 check_This = New DateTime(Now.Year, Now.Month, Now.Day, 0, 0, 1)
                 ' The # delimiters make this a date literal, and the month-first format keeps day
                 ' and month from being read the other way round.
-                Date_To_Text = check_This.ToString("MM/dd/yyyy HH:mm:ss")
+                Date_To_Text = check_This.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
                 BookingTypeCreate = " AND [Booking_Type] = 1 AND [Booking1_Date_To] < #" & Date_To_Text & "#"
             End If
 
             If Selected_report_To_run = 1311 Then
                 'Populate the first date
                 check_This = New DateTime(Now.Year, Now.Month, Now.Day, 0, 0, 1)
-                Date_To_Text = check_This.ToString("MM/dd/yyyy HH:mm:ss")
+                Date_To_Text = check_This.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
                 BookingTypeCreate = " AND [Booking_Type] = 3 AND [Pattern2_Date_Finish] < #" & Date_To_Text & "#"
             End If
 
@@ -335,10 +335,10 @@ Public Class All_Venue_Pre_Flight
 
         'Provide the contact's Given and Full name in the booking.
         Try
-            ' If the Name column cannot be read, the given name box keeps whatever it held.
+            ' If the Name column cannot be read, the given name box is cleared.
             Contact_Given.Text = Dtset_S_V.Tables("QRY_1").Rows(0).Item("Name")
         Catch ex As Exception
-            'do nothing
+            Contact_Given.Text = ""
         End Try
 
         'Retrieve the Surnames for checking the other_Surname field and the Surname Hidden level.
