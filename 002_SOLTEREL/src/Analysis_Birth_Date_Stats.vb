@@ -1577,6 +1577,7 @@ Private Sub InitializeComponent()
         ReDim Group_Name(-1)
         ReDim Group_ID(-1)
         ReDim Group_Count(-1)
+        ReDim Age(16)
 
 
         Setup_Report(Me, 0, 0, Me.Title, Me.Logo, Me.Header_line, Me.thin_line, Me.thick_line, Me.Footer_vision, Me.Detail1, Me.ReportHeader1, Me.PageFooter1, Me.Report_Name, Me.Alpha_Label, -1)
@@ -1634,7 +1635,7 @@ Private Sub InitializeComponent()
                 birth_date = CDate(temp)
                 null_results = -1
                 ' calculations start here
-                temp_age = CInt(DateDiff("d", birth_date, temp_date) / 365)
+                temp_age = CInt(DateDiff("d", birth_date, temp_date) \ 365)
                 person_age = Workout_Age(birth_date, temp_date)
 
                 ' Find average age for parent and child
