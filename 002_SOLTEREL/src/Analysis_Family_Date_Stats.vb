@@ -18,9 +18,8 @@ Public Class Analysis_Family_Date_Stats
     Private People_without_group As Int32
     Private People_with_group As Int32
     ''' <summary>
-    ''' Slot 0 is for 0 - 5 up to slot 16 for 80 +, in the order of a_label1 to a_label17. Neither
-    ''' array is cleared in ReportStart, so counts add to whatever the fields hold, which is zero
-    ''' only on a new instance.
+    ''' Slot 0 is for 0 - 5 up to slot 16 for 80 +, in the order of a_label1 to a_label17. Age is
+    ''' cleared at the start of ReportStart, and R_Percentage is recomputed in full on every run.
     ''' </summary>
     Private Age(16) As Int32
     Private R_Percentage(16) As Single
@@ -1351,10 +1350,12 @@ Public Class Analysis_Family_Date_Stats
         Dim Person_Age As Int32
         Dim Total_Days As Int32
         Dim Not_known_date As Int32
+        Dim Dated_Rows As Int32
 
         ReDim Group_Name(-1)
         ReDim Group_ID(-1)
         ReDim Group_Count(-1)
+        Array.Clear(Age, 0, Age.Length)
 
 
         'change the next call to have the report required
@@ -1373,8 +1374,7 @@ Public Class Analysis_Family_Date_Stats
         Arr(0) = "XX"
         DB_Access.Report_DB(SQL, Arr)
 
-        ' This is taken before the loop, so it counts every family row returned, dated or not;
-        ' unknown ones are subtracted later.
+        ' This is taken before the loop, so it counts every family row returned, dated or not.
         Total_Found = Master_Table.Rows.Count
 
         For Count = 0 To Master_Table.Rows.Count - 1
@@ -1389,17 +1389,17 @@ Public Class Analysis_Family_Date_Stats
 
             For Each Contact_Table_Row In Family_Data_Reports.Family_Table_Data("XX", "surname_id=" & Pass1)
                 Date_Text = Common_Dates.Date_Short_Time(DataRow_Retrieve_Data.Mrow(Contact_Table_Row, "family_date"))
-                ' An empty date jumps to cont1, which lies outside the For Each. The remaining
-                ' rows of this family are then not read at all, and Day_Check only reflects rows
-                ' already seen.
-                If Len(Date_Text) = 0 Then GoTo cont1
-                ' Any date text that holds 1800 anywhere is treated like an empty one and also
-                ' ends this family's inner loop.
-                If InStr(Date_Text, "1800") > 0 Then GoTo cont1 'date is not valid ignore it now
+                ' An empty date skips this row only; the remaining rows of this family are still
+                ' read.
+                If Len(Date_Text) = 0 Then Continue For
+                ' Any date text that holds 1800 anywhere is treated like an empty one and that row
+                ' is skipped.
+                If InStr(Date_Text, "1800") > 0 Then Continue For 'date is not valid ignore it now
                 ' Plain assignment converts the text as a Date under the current culture, and text
                 ' that does not convert throws here.
                 Date1 = Date_Text
                 Day_Check = -1
+                Dated_Rows = Dated_Rows + 1
 
 
                 ' The division is floating, and storing the result in an Int32 rounds to the
@@ -1469,8 +1469,7 @@ Public Class Analysis_Family_Date_Stats
                 End If
 
             Next
-' This is reached when the inner loop finishes and also from the GoTo jumps above. A family with
-' no usable row before that point counts as unknown.
+' This is reached when the inner loop finishes. A family with no usable row counts as unknown.
 cont1:
 
             If Day_Check = 0 Then
@@ -1480,19 +1479,18 @@ cont1:
         Next
         People_without_group = Total_Found - People_with_group
 
-        ' The divisor counts master rows with at least one usable date, not dated rows. It is 0
+        ' The divisor counts dated rows, the same rows summed into Total_Days. It is 0
         ' when every family is unknown.
-        average_adult.Text = average_calc(Total_Days, Total_Found - Not_known_date)
+        average_adult.Text = average_calc(Total_Days, Dated_Rows)
 
         Total_done.Text = Total_Found
         unknown_date.Text = Not_known_date
 
         For Count = 0 To 16
 
-            ' This uses the same divisor as the average. Age counts every dated row while the
-            ' divisor counts families, so with several dated rows per family the percentages need
-            ' not add up to 100.
-            R_Percentage(Count) = Percentage_Calc(Age(Count), (Total_Found - Not_known_date))
+            ' This uses the same divisor as the average. Age and the divisor both count dated
+            ' rows.
+            R_Percentage(Count) = Percentage_Calc(Age(Count), Dated_Rows)
 
         Next
 
