@@ -87,6 +87,7 @@ Public Class Analysis_Family_Date_Tagged
             End If
         Next
 
+        People_with_group = 0
         For y = 0 To Master_Table.Rows.Count - 1
             If Individual_Group_Active(y) = 1 Then
                 People_with_group = People_with_group + 1
