@@ -20,6 +20,7 @@ Public Class Analysis_Individual_Date_Stats
         Group_Name = {}
         Group_ID = {}
         Group_Count = {}
+        Array.Clear(Age, 0, Age.Length)
 
         Call Report_Setup.Setup_Report(Me, 0, 0, Title, Logo, Header_line, thin_line, thick_line, Footer_vision, Detail1, ReportHeader1, PageFooter1, Report_Name, Alpha_Label, 0)
 
