@@ -102,6 +102,7 @@ Public Class Analysis_Individual_Date_Tagged
                 End If
             End If
         Next
+        People_with_group = 0
         For i = 0 To Startup_Shutdown.Master_Table.Rows.Count - 1
             If Individual_Group_Active(i) = 1 Then
                 People_with_group += 1
