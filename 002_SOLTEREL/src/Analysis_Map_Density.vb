@@ -647,6 +647,8 @@ Public Class Analysis_Map_Density
         ReDim Group_Map_Number(-1)
         ReDim Group_Adult_Count(-1)
         ReDim Group_Child_Count(-1)
+        attached = 0
+        not_attached = 0
 
         Setup_Report(Me, 0, 0, Title, Logo, Header_line, thin_line, thick_line, Footer_vision, Detail1, ReportHeader1, PageFooter1, Report_Name, Alpha_Label, 0)
 
@@ -727,7 +729,7 @@ Public Class Analysis_Map_Density
                                 Group_Child_Count(Group_Child_Count.GetUpperBound(0)) = 1
                             End If
                             attached_found = -1
-                            GoTo done
+                            Continue For
                         End If
                         If Mrow(row, "position1") < 3 Then
                             Group_Adult_Count(Group_Adult_Count.GetUpperBound(0)) = 1
