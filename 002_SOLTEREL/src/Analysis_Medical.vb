@@ -100,6 +100,7 @@ Public Class Analysis_Medical
                 End If
             End If
         Next
+        People_with_group = 0
         For i = 0 To Master_Table.Rows.Count - 1
             If Individual_Group_Active(i) = 1 Then
                 People_with_group += 1
