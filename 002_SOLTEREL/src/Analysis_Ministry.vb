@@ -157,6 +157,8 @@ Public Class Analysis_Ministry
             End If
         Next
 
+        People_with_group = 0
+        P_People_with_group = 0
         For i = 0 To Master_Table.Rows.Count - 1
             If Individual_Group_Active(i) = 1 Then People_with_group += 1
             If P_Individual_Group_Active(i) = 1 Then P_People_with_group += 1
