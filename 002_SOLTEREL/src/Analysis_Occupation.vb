@@ -624,6 +624,8 @@ Public Class Analysis_Occupation
 
         Next
 
+        People_with_group = 0
+
         For a As Integer = 0 To Master_Table.Rows.Count - 1
 
             If Individual_Group_Active(a) = 1 Then
