@@ -115,6 +115,7 @@ Public Class Analysis_Relationship
             End If
         Next
 
+        People_with_group = 0
         For i = 0 To Master_Table.Rows.Count - 1
             If Individual_Group_Active(i) = 1 Then People_with_group = People_with_group + 1
         Next
