@@ -651,6 +651,7 @@ Public Class Analysis_Residential_Suburb
         Next
 
         'Get total without group
+        People_with_group = 0
         For Sub_Pos = 0 To Master_Table.Rows().Count - 1
             If Individual_Group_Active(Sub_Pos) = 1 Then
                 People_with_group = People_with_group + 1
