@@ -122,6 +122,7 @@ Public Class Analysis_SMS
         Next
 
         Dim count2 As Integer
+        People_with_group = 0
         For count2 = 0 To Master_Table.Rows.Count - 1
             If Individual_Group_Active(count2) = 1 Then
                 People_with_group = People_with_group + 1
