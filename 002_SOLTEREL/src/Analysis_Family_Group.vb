@@ -95,6 +95,7 @@ Public Class Analysis_Family_Group
                 End If
             End If
         Next
+        People_with_group = 0
         For x = 0 To Master_Table.Rows.Count - 1
             If Individual_Group_Active(x) = 1 Then
                 People_with_group += 1

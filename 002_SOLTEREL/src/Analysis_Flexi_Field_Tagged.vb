@@ -134,6 +134,7 @@ Public Class Analysis_Flexi_Field_Tagged
             End If
         Next
         ' give the final calculation based on whether they attached to a group or not
+        People_with_group = 0
         For x = 0 To (Master_Table.Rows.Count - 1)
             If Individual_Group_Active(x) = 1 Then
                 People_with_group = People_with_group + 1

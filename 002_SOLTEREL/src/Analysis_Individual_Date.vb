@@ -109,6 +109,7 @@ Public Class Analysis_Individual_Date
         Next
         '-----------------
         Dim Day_Loop As Integer
+        People_with_group = 0
         For Day_Loop = 0 To Master_Table.Rows.Count - 1
             If Individual_Group_Active(Day_Loop) = 1 Then
                 People_with_group = People_with_group + 1

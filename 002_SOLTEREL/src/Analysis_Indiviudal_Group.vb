@@ -86,6 +86,7 @@ Public Class Analysis_Indiviudal_Group
                 End If
             End If
         Next
+        People_with_group = 0
         For j = 0 To Master_Table.Rows.Count - 1
             If Individual_Group_Active(j) = 1 Then
                 People_with_group += 1

@@ -105,6 +105,7 @@ Public Class Analysis_Postal_Suburb
 
         Next
 
+        People_with_group = 0
         For ms As Integer = 0 To Master_Table.Rows.Count - 1
             If Individual_Group_Active(ms) = 1 Then People_with_group += 1
         Next

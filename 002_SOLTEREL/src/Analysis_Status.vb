@@ -105,6 +105,7 @@ Public Class Analysis_Status
         Next
 
 
+        People_with_group = 0
         For counter_member = 0 To Master_Table.Rows.Count - 1
             If Individual_Group_Active(counter_member) = 1 Then
                 People_with_group += 1
