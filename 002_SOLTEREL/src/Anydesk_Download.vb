@@ -23,10 +23,19 @@ Public Class Anydesk_Download
 
         speed.Text = ""
         done_s.Text = ""
+        Anydesk_Download_Installation = 0
+        Exit Sub
 
 5:
+        Disconnect_Quietly()
         Anydesk_Download_Installation = 0
 
+    End Sub
+    Private Sub Disconnect_Quietly()
+        Try
+            Disconnect()
+        Catch
+        End Try
     End Sub
     Private Sub Update_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
@@ -65,6 +74,7 @@ Public Class Anydesk_Download
 
                 download_update()
                 If about_ftp = -1 Then pass1 = -1
+                loaded = 0
                 Me.Close()
             End If
         Catch ex As Exception
