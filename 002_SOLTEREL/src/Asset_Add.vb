@@ -202,8 +202,8 @@ Public Class Asset_Add
             ' Rows are written only when get_unique_id returns -1. new_id is then the key for both
             ' Tbl_Asset and Tbl_Asset_Compliance.
             If get_unique_id(new_id, 84) = -1 Then
-                ' Kept so that Test leaves this asset out when checking whether its own tag is in
-                ' use.
+                ' Kept until the fields are cleared, so that Test leaves this asset out when
+                ' checking whether its own tag is in use.
                 current_id = new_id
 
                 AddRowSE()
@@ -243,6 +243,7 @@ Public Class Asset_Add
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
 
                 ' Category and the compliance date live in the second table, joined to the first
@@ -258,6 +259,7 @@ Public Class Asset_Add
                 Try
                     SaveSE2()
                 Catch ex As Exception
+                    Throw
                 End Try
 
                 If Cloud_Active = True Then
@@ -325,6 +327,8 @@ Public Class Asset_Add
                     End If
 
                 End If
+            Else
+                Exit Sub
             End If
 
             temp6 = Trim(Asset_Product.Text)
@@ -344,6 +348,7 @@ Public Class Asset_Add
 
             Asset_Serial.Text = ""
             Asset_Tag.Text = ""
+            current_id = 0
             Assett_Value.Text = ""
 
             If mask_Acquisition = 0 Then Asset_Aquisition.Text = ""
@@ -980,7 +985,7 @@ Top:
                 ' into the next. Category, status, location, used by and notes stay as set in the
                 ' window and go with every imported asset.
                 Asset_Product.Text = ""
-                Quanitity.Text = ""
+                Quanitity.Text = "1"
                 Assett_Value.Text = ""
                 Asset_Serial.Text = ""
                 Asset_Tag.Text = ""
@@ -1043,9 +1048,10 @@ Top:
                 End If
             Next count
             import_assets = False
+            current_id = 0
 
             Asset_Product.Text = ""
-            Quanitity.Text = ""
+            Quanitity.Text = "1"
             Assett_Value.Text = ""
             Asset_Serial.Text = ""
             Asset_Tag.Text = ""
@@ -1056,6 +1062,8 @@ Top:
             MsgBox("All Asset Items selected have now been imported", MsgBoxStyle.Information, Pc)
 
         Catch ex As Exception
+            import_assets = False
+            Call CursorFree()
             Call err("Asset Import", ex, "", 0)
         End Try
     End Sub
