@@ -53,11 +53,11 @@ Public Class Asset_Alerts_Configure
                         End If
                     End If
                 Next
-                ' A failed local save is ignored, so the cloud send below still runs.
+                ' A failed local save is reported and the cloud send below is skipped.
                 Try
                     SaveSE()
                 Catch ex As Exception
-
+                    Throw
                 End Try
                 If Cloud_Active = -1 Then
                     If Len(Cloud_Data) > 0 Then
