@@ -6,10 +6,10 @@ Public Class Asset_Analysis_Category
 
     Dim Group_Name() As String
     Dim Group_Count() As Integer
-    Dim Group_Value() As Single
+    Dim Group_Value() As Decimal
     Dim Group_Value_Count() As Integer
     Dim Group_Compliance_Count() As Integer
-    Dim Total_Value As Single
+    Dim Total_Value As Decimal
     Dim Total_Value_Count As Integer
     Dim Total_Assets_Found As Integer
     Dim Compliance_Value_Count_Total As Integer
@@ -45,8 +45,8 @@ Public Class Asset_Analysis_Category
 
         Dim ID_Lookup As Integer
         Dim Group_Total As Integer
-        Dim Asset_Value As Single
-        Dim Value_Total As Single
+        Dim Asset_Value As Decimal
+        Dim Value_Total As Decimal
         Dim Value_Total_Count As Integer
         Dim Compliance_Count As Integer
 
