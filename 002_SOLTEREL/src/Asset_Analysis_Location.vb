@@ -2,10 +2,10 @@ Public Class Asset_Analysis_Location
     Dim pos As Integer = -1
     Dim Group_Name() As String
     Dim Group_Count() As Integer
-    Dim Group_Value() As Single
+    Dim Group_Value() As Decimal
     Dim Group_Value_Count() As Integer
     Dim Group_Compliance_Count() As Integer
-    Dim Total_Value As Single
+    Dim Total_Value As Decimal
     Dim Total_Value_Count As Integer
     Dim Total_Assets_Found As Integer
     Dim Compliance_Value_Count_Total As Integer
@@ -48,7 +48,7 @@ Public Class Asset_Analysis_Location
         Compliance_Value_Count_Total = 0
         Dim group_name_item As String
         Dim Group_Name_ID As Integer
-        Dim Local_Group_Value As Single
+        Dim Local_Group_Value As Decimal
         Dim Group_Value_item_count As Integer
         Dim Compliance_Value_Count As Integer
         Dim Local_Group_Count As Integer
@@ -71,7 +71,7 @@ Public Class Asset_Analysis_Location
                                 End If
                                 Local_Group_Count = Local_Group_Count + 1
                                 Total_Assets_Found = Total_Assets_Found + 1
-                                Dim Asset_Value_temp As Single = Mrow(Asset_Row, "Asset_Value")
+                                Dim Asset_Value_temp As Decimal = Mrow(Asset_Row, "Asset_Value")
                                 If Asset_Value_temp > 0 Then
                                     Local_Group_Value = Local_Group_Value + Asset_Value_temp
                                     Group_Value_item_count = Group_Value_item_count + 1
