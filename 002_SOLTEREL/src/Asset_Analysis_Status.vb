@@ -6,10 +6,10 @@ Public Class Asset_Analysis_Status
     Dim pos As Integer = -1
     Dim Group_Name() As String
     Dim Group_Count() As Integer
-    Dim Group_Value() As Single
+    Dim Group_Value() As Decimal
     Dim Group_Value_Count() As Integer
     Dim Group_Compliance_Count() As Integer
-    Dim Total_Value As Single
+    Dim Total_Value As Decimal
     Dim Total_Value_Count As Integer
     Dim Total_Assets_Found As Integer
     Dim Compliance_Value_Count_Total As Integer
@@ -28,10 +28,10 @@ Public Class Asset_Analysis_Status
 
         Dim Status_name As String
         Dim n1 As Integer
-        Dim Value As Single
+        Dim Value As Decimal
         Dim Value_Count As Integer
         Dim Compliance_Value_Count As Integer
-        Dim test_v As Single
+        Dim test_v As Decimal
 
         If Len(PassB) > 0 Then AssPass = True
         If Len(PassC) > 0 Then UsedPass = True
