@@ -91,15 +91,16 @@ Module Asset_Cloud_Portrait
                 Dim Cloud_Up_Address As String = Drop_Box_Guest_Session_Folder & Cloud_Up_Name
 
                 ' Zipping is skipped when the zero-byte test returns nonzero. The edit folder is
-                ' emptied either way, so queued files are not kept for a later attempt.
+                ' emptied only after a successful zip, so queued files are kept for a later attempt.
                 If Test_folder_For_Zero_Byte_Files(Drop_Box_Guest_Edit_File_Folder) = 0 Then
                     If Zip_up_folder(Drop_Box_Guest_Edit_File_Folder, Cloud_Up_Address) = 0 Then
                         MsgBox("Pastoral Care was unable to upload the new file to the Dropbox folder. Please make sure Dropbox is installed and working correctly", MsgBoxStyle.Information, Pc)
+                    Else
+                        RemoveFiles(Drop_Box_Guest_Edit_File_Folder, "*.*")
                     End If
                 End If
-                RemoveFiles(Drop_Box_Guest_Edit_File_Folder, "*.*")
-                CursorFree()
             End If
+            CursorFree()
             Update_Cloud_File = False
         End If
 
