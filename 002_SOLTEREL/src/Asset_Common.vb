@@ -33,6 +33,7 @@ Module Asset_Common
                 Return Get_Cloud_Other_Date_Stamp(Now())
             End If
         Catch ex As Exception
+            Cloud_Error_Message()
         End Try
         Return ""
     End Function
@@ -57,8 +58,8 @@ Module Asset_Common
     ''' 200x100.
     ''' </summary>
     Public Sub load_Asset_Image(ByVal PictureBox1 As PictureBox, ByVal fl As String)
+        Dim fs As FileStream = Nothing
         Try
-            Dim fs As FileStream
             fs = New System.IO.FileStream(fl, FileMode.Open, FileAccess.Read)
             PictureBox1.SizeMode = PictureBoxSizeMode.Normal
             Dim Height As Integer = PictureBox1.Height
@@ -84,11 +85,15 @@ Module Asset_Common
             Dim Graphic As Graphics = Graphics.FromImage(Result)
             Graphic.DrawImage(Bmp, 0, 0, Result.Width + 1, Result.Height + 1)
             PictureBox1.Image = Result
+            Graphic.Dispose()
+            Bmp.Dispose()
+            img.Dispose()
 
             PictureBox1.SizeMode = PictureBoxSizeMode.CenterImage
-            fs.Close()
         Catch ex As Exception
             err("Asset load preview", ex, "", 0)
+        Finally
+            If fs IsNot Nothing Then fs.Close()
         End Try
     End Sub
 End Module
