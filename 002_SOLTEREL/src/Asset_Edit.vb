@@ -415,7 +415,7 @@ Public Class Asset_Edit
 
     ''' <summary>
     ''' Writes tbl_Asset first and then tbl_Asset_compliance, which holds Compliance and
-    ''' Category_id. Save errors are swallowed. When the asset row is not found, the grid row is
+    ''' Category_id. Save errors are reported and stop the update. When the asset row is not found, the grid row is
     ''' still rewritten and the success message still shows.
     ''' </summary>
     Private Sub btn_Update_Click(sender As Object, e As EventArgs) Handles btn_Update.Click
@@ -467,6 +467,7 @@ Public Class Asset_Edit
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
                 OpenSE("SELECT * FROM [tbl_Asset_compliance] Where [asset_id]=" & asset_id & ";")
                 EditSE("Compliance", 0, Date_Short_Time(Trim(Asset_Compliance.Text)))
@@ -475,6 +476,7 @@ Public Class Asset_Edit
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
 
                 ' The cloud record is one "☺"-separated string of 17 fields in a fixed order,
