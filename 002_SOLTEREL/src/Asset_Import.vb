@@ -136,7 +136,7 @@ Public Class Asset_Import
 
         ' Header fields are split by TextFieldParser rather than by a plain comma scan, so quoted
         ' fields are parsed by its delimited rules.
-        Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(fl)
+        Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(fl, System.Text.Encoding.GetEncoding(1252))
             MyReader.TextFieldType = FileIO.FieldType.Delimited
             MyReader.SetDelimiters(",") ' The delimiter can be any string. 
             Dim fields() As String 'a string array of data fields return by a single file read
@@ -342,14 +342,14 @@ Public Class Asset_Import
             y = ListDesc(Import, -1)       'get the import data field
             t = ListItemD(Import, -1)      'get the PC field type
 
-            ' Any comma counts as a link here, while linking tests for ",(".
-            If InStr(y, ",") = 0 Then
+            ' Only the ",(" marker counts as a link here, as in linking.
+            If InStr(y, ",(") = 0 Then
                 MsgBox("Nothing to unlink, you are yet to establish a link with your import data field.", MsgBoxStyle.Information, Pc)
                 Return
             End If
 
             'get the PC field only
-            x = InStr(y, ",")
+            x = InStrRev(y, ",(")
             ' Worked on "Name ,(Asset)": x is 6, so reading starts at position 8 and gives
             ' "Asset)". The next line drops the closing bracket, leaving "Asset".
             s = Mid(y, x + 2, Len(y) - x)
