@@ -95,6 +95,8 @@ Public Class Asset_New_Item
                     Try
                         SaveSE()
                     Catch ex1 As Exception
+                        pass1 = 1
+                        Throw
                     End Try
 
                     If Cloud_Active = -1 Then
