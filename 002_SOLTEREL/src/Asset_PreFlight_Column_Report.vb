@@ -543,6 +543,12 @@ Public Class Asset_PreFlight_Column_Report
         End If
     End Sub
 
+    Private Sub Column5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Column5.SelectedIndexChanged
+        If Column5.SelectedIndex = 0 Then
+            Column5.SelectedIndex = -1
+        End If
+    End Sub
+
     Private Sub Btn_Find_People_Click(sender As Object, e As EventArgs) Handles Btn_Find_People.Click
         Try
 
