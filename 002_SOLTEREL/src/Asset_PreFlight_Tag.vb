@@ -57,10 +57,10 @@ TOP2:
 
             For I = 0 To MaxRowSV
                 'Check filter.
-                If Len(PassB) = -1 Then If InStr(UCase(ViewSV("Asset", I)), PassB) = 0 Then GoTo NINA
-                If Len(PassC) = -1 Then If InStr(UCase(ViewSV("Used_by", I)), PassC) = 0 Then GoTo NINA
-                If Len(PassD) = -1 Then If InStr(UCase(ViewSV("Serial", I)), PassD) = 0 Then GoTo NINA
-                If Len(PassE) = -1 Then If InStr(UCase(ViewSV("Asset_Tag", I)), PassE) = 0 Then GoTo NINA
+                If Len(PassB) > 0 Then If InStr(UCase(ViewSV("Asset", I)), PassB) = 0 Then GoTo NINA
+                If Len(PassC) > 0 Then If InStr(UCase(ViewSV("Used_by", I)), PassC) = 0 Then GoTo NINA
+                If Len(PassD) > 0 Then If InStr(UCase(ViewSV("Serial", I)), PassD) = 0 Then GoTo NINA
+                If Len(PassE) > 0 Then If InStr(UCase(ViewSV("Asset_Tag", I)), PassE) = 0 Then GoTo NINA
                 If Selected_report_To_run = 1415 Then
                     If pass3 = True Then
                         If CSng(ViewSV("asset_value", I)) = 0 Then GoTo NINA
