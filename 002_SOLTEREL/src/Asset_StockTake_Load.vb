@@ -133,10 +133,13 @@ Public Class Asset_StockTake_Load
                     Try
                         SaveSE()
                     Catch ex As Exception
+                        Throw
                     End Try
                     ' On both paths pass2 ends up holding the stocktake date id.
                     pass2 = unique_id
 
+                Else
+                    Exit Sub
                 End If
 
             Else
@@ -392,6 +395,8 @@ Public Class Asset_StockTake_Load
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    err("StockTake Edit Date", ex, "", 0)
+                    Exit Sub
                 End Try
                 If Cloud_Active = -1 Then
                     ' Message 8 carries the old date and then the new one, separated by ☺, both
@@ -440,6 +445,7 @@ Public Class Asset_StockTake_Load
             Try
                 SaveSE()
             Catch ex As Exception
+                Throw
             End Try
             If Cloud_Active = -1 Then
                 ' Must run before RemoveAt below, while the selected entry still exists.
