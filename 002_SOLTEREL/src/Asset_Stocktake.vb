@@ -176,7 +176,7 @@ Public Class Asset_Stocktake
             Try
                 Call DB_Family_Edit_Single.SaveSE()
             Catch ex As Exception
-
+                Throw
             End Try
             If Cloud_Active = True Then
                 If Len(Cloud_Data) > 0 Then
