@@ -181,10 +181,13 @@ Public Class Asset_Tag_Group
         Try
             ' pass3 is shared with the confirmation in btn_Ok_Click, which shows it as the asset
             ' count.
+            Dim assetCount = pass3
             pass3 = 0
             Asset_Find_Person.ShowDialog()
+            Dim searchCancelled As Boolean = (pass3 = -1)
+            pass3 = assetCount
             ' -1 means the person search was cancelled, so Used By keeps its text.
-            If pass3 = -1 Then Exit Sub
+            If searchCancelled Then Exit Sub
             Asset_Used_By.Text = PassA & " " & PassB
 
         Catch ex As Exception
