@@ -120,7 +120,7 @@ Loop3:
             End If
 
             Dim temp_used_by As String = DB_Family_View_Single.ViewSV("Used_By", pos)
-            Dim temp_value As String = FormatCurrency(CSng(DB_Family_View_Single.ViewSV("asset_value", pos)), UseParensForNegativeNumbers:=TriState.True, GroupDigits:=TriState.True)
+            Dim temp_value As String = FormatCurrency(CDec(DB_Family_View_Single.ViewSV("asset_value", pos)), UseParensForNegativeNumbers:=TriState.True, GroupDigits:=TriState.True)
 
             Dim temp_added As String
             temp_added = Common_Dates.Date_Short_Time(DB_Family_View_Single.ViewSV("added", pos))

@@ -198,7 +198,7 @@ Start_Fetch:
         ' In FormatCurrency, -1 digits means the regional default number of decimals. The
         ' TriState.True arguments add a leading zero and show negatives in parentheses. Under
         ' en-US, -0.5 prints as ($0.50).
-        Dim Asset_value As String = FormatCurrency(CSng(ViewSV("asset_value", pos)), -1, TriState.UseDefault, TriState.True, TriState.True)
+        Dim Asset_value As String = FormatCurrency(CDec(ViewSV("asset_value", pos)), -1, TriState.UseDefault, TriState.True, TriState.True)
 
         Dim Added As String = Date_Short_Time(ViewSV("added", pos))
         Dim NC As String = Date_Short_Time(ViewSV("compliance", pos))
