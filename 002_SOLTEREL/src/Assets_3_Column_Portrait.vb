@@ -142,7 +142,7 @@ b:
 
         Dim Used_by As String = DB_Family_View_Single.ViewSV("Used_By", pos)
 
-        Dim xValue As String = FormatCurrency(CSng(DB_Family_View_Single.ViewSV("asset_value", pos)), , , TriState.True, TriState.True)
+        Dim xValue As String = FormatCurrency(CDec(DB_Family_View_Single.ViewSV("asset_value", pos)), , , TriState.True, TriState.True)
 
         Dim xadded As String = Date_Short_Time(DB_Family_View_Single.ViewSV("added", pos))
 

@@ -133,7 +133,7 @@ Start:
         End If
 
         Dim Tmp_used_by As String = DB_Family_View_Single.ViewSV("Used_By", pos)
-        Dim Column7_asset_value As String = FormatCurrency(CSng(DB_Family_View_Single.ViewSV("asset_value", pos)), , , True, True)
+        Dim Column7_asset_value As String = FormatCurrency(CDec(DB_Family_View_Single.ViewSV("asset_value", pos)), , , True, True)
         Dim Column8_added As String = Date_Short_Time((DB_Family_View_Single.ViewSV("added", pos)))
         Dim Column8_complianc As String = Date_Short_Time((DB_Family_View_Single.ViewSV("compliance", pos)))
         Dim Column8_acquisition As String = Date_Short_Time((DB_Family_View_Single.ViewSV("Acquisition", pos)))
