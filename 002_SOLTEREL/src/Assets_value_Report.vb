@@ -41,7 +41,7 @@ Inherits GrapeCity.ActiveReports.SectionReport
 	Dim Serial_filter As Integer
 	Dim Tag_filter As Integer
 	Dim Asset_notes As String
-	Dim Total_Value As Single
+	Dim Total_Value As Decimal
 
 	Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
 		MyBase.Dispose(disposing)
@@ -530,7 +530,7 @@ again:
 		temp_text = Asset_Common.Asset_Total_Sort(DB_Family_View_Single.ViewSV("Quanity", pos), DB_Family_View_Single.ViewSV("asset", pos))
 		Dim Temp2 As String
 		Dim Temp3 As String
-		Dim Temp4 As Single
+		Dim Temp4 As Decimal
 		Dim Temp5 As String
 
 

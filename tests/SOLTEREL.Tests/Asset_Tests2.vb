@@ -136,6 +136,17 @@ Public Class Asset_Tests2
     End Sub
 
     <Fact>
+    Public Sub Asset_reports_print_a_value_over_a_million_to_the_cent()
+        Using run = With_Assets("1|Church Hall|1234567.89||")
+            Dim output = run.Run(49, "asset reports", "R1402|||Value", "R1404|||Value", "R1415||")
+            Ran(output)
+            Dim pages = output.Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("PAGE ")).ToArray()
+            Assert.Equal(3, pages.Length)
+            Assert.All(pages, Sub(page) Assert.Contains("$1,234,567.89", page)) ' before: $1,234,567.88, the value held as a Single
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub An_asset_added_with_its_next_compliance_shows_it_the_compliance_report_lists_it_when_due_and_an_edit_keeps_it()
         Using run As New Areas_Run({"Smith", "John"})
             Dim soon = Today.AddDays(10).ToString("MM/dd/yyyy"), later = Today.AddDays(200).ToString("MM/dd/yyyy")
