@@ -1171,6 +1171,8 @@ Public Class B_Flexible_Email_Control
 
             strings = ""
             err("Email Load", ex, strings, 0)
+        Finally
+            Call CursorFree()
         End Try
     End Sub
 
