@@ -441,11 +441,12 @@ Partial Public Class B_Flexible_Sms_Control
         If e.KeyChar = Microsoft.VisualBasic.ChrW(92) Then e.KeyChar = ""
         If e.KeyChar = Microsoft.VisualBasic.ChrW(93) Then e.KeyChar = ""
 
-        ' 765 is 5 x 153, the top of the five-message tier in Work_Out_Txt_Costs. This only warns;
-        ' it does not block the key.
+        ' 765 is 5 x 153, the top of the five-message tier in Work_Out_Txt_Costs. Past it the key
+        ' is refused, but for Backspace.
         If Len(Trim(Sms_Text.Text)) > 765 Then
 
             MsgBox("You have reached the maximum amount of characters that you can send at once in a SMS", MsgBoxStyle.Information, Pc)
+            If e.KeyChar <> Microsoft.VisualBasic.ChrW(8) Then e.KeyChar = ""
         End If
 
     End Sub
@@ -589,6 +590,9 @@ Partial Public Class B_Flexible_Sms_Control
             ElseIf txt_length > 612 And txt_length < 766 Then
                 label_Txt.Text = 5
                 Label_Characters.Text = txt_length
+            Else
+                label_Txt.Text = Math.Ceiling(txt_length / 153)
+                Label_Characters.Text = txt_length
             End If
 
 60:
@@ -632,7 +636,7 @@ Partial Public Class B_Flexible_Sms_Control
 
             ' The total is rebuilt from the two already rounded, formatted labels after dropping
             ' the currency sign, so it always matches the displayed parts.
-            act_Total_Cost = Val(Right1(Label_people_cost.Text, Len(Label_people_cost.Text) - 1)) + Val(Right1(Label_tag_cost.Text, Len(Label_tag_cost.Text) - 1))
+            act_Total_Cost = CSng(Right1(Label_people_cost.Text, Len(Label_people_cost.Text) - 1)) + CSng(Right1(Label_tag_cost.Text, Len(Label_tag_cost.Text) - 1))
             label_Total_Cost.Text = FormatCurrency(act_Total_Cost, Decimal_Amount, , True, True)
 
             Try
