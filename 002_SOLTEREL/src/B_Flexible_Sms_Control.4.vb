@@ -82,7 +82,7 @@ Partial Public Class B_Flexible_Sms_Control
             Sms_Retrieve.ShowDialog()
             If pass1 = -1 Then Exit Sub
             Dim file_name As String = Sms_Path & PassA & ".Src"
-            Dim reader As New StreamReader(file_name)
+            Using reader As New StreamReader(file_name)
             Dim text As String
             'This is the source text
             text = reader.ReadLine()
@@ -90,6 +90,7 @@ Partial Public Class B_Flexible_Sms_Control
             Sms_Text.Text = text 'Display text from hard drive with carriage returns
             reader.Close()
             reader.Dispose()
+            End Using
 
             ToolStripButton1_save.Enabled = True
             ' Recording the name makes a later Save overwrite this template without asking for a
@@ -139,7 +140,7 @@ Partial Public Class B_Flexible_Sms_Control
             Do
                 Sms_Save.ShowDialog()
                 If pass1 = -1 Then Exit Sub
-            Loop While File.Exists(Sms_Path & PassA & ".Erc") AndAlso MsgBox("The entered name '" & PassA & "' already exists." & Carriage_R_D & "Save under a different name?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Pc) = MsgBoxResult.Yes
+            Loop While File.Exists(Sms_Path & PassA & ".Src") AndAlso MsgBox("The entered name '" & PassA & "' already exists." & Carriage_R_D & "Save under a different name?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Pc) = MsgBoxResult.Yes
         Else
             PassA = saved_name
         End If
@@ -156,7 +157,7 @@ Partial Public Class B_Flexible_Sms_Control
             If pass1 = -1 Then Exit Sub
             name_doesnt_exist = 0
             file_name = Sms_Path & PassA
-            If File.Exists(file_name & ".Erc") Then
+            If File.Exists(file_name & ".Src") Then
                 ' Answering No overwrites the existing template. Yes sets the flag that shows the
                 ' dialog again.
                 If MsgBox("The entered name '" & PassA & "' already exists." & Carriage_R_D & "Save under a different name?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Pc) = MsgBoxResult.No Then
@@ -419,7 +420,7 @@ Partial Public Class B_Flexible_Sms_Control
     Private Sub ToolStripButton_Load_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Load.Click
         Try
             CursorBusy()
-            If test_order() = 0 Then Exit Sub
+            If test_order() = 0 Then CursorFree() : Exit Sub
             If by_pass_reset = 0 Then
                 family_group = mem_family_group
                 Sms_Mode = mem_sms_mode
