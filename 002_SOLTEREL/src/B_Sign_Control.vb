@@ -490,7 +490,7 @@ Public Class B_Sign_Control
     End Sub
     Sub Load_Student_Image()
         Dim file1 As String
-        If Adult_Mode = 1 Then
+        If Student_Mode = 1 Then
             file1 = Portrait_Path & CStr(Student_person_id) & ".jpg"
         Else
             file1 = Portrait_Path & "SnS_" & CStr(Student_Id) & ".jpg"
@@ -1087,8 +1087,8 @@ Public Class B_Sign_Control
     End Sub
     Private Sub btn_Pickup_Properties_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Pickup_Properties.Click
         Try
-            Dim Given As String = ""
-            Dim Surname As String = ""
+            Dim Given As String = Adult_given
+            Dim Surname As String = Adult_surname
             If Adult_Mode = 1 Then
                 pass1 = Adult_person_id
                 pass2 = Adult_Surname_id
