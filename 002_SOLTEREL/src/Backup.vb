@@ -66,10 +66,16 @@ Public Class Backup
                 GoTo 20
             End If
 10:         If Backup_Path(Pth) = True Then Exit Sub
-20:         If test_drive_exists(Pth) = True Then Exit Sub
+20:         If test_drive_exists(Pth) = True Then
+                If Upload_Backup_File = True Then clean_upload()
+                Exit Sub
+            End If
             ' The chosen slot or file is removed first so the new zip replaces it.
             If File.Exists(Pth) = True Then File.Delete(Pth)
-            If create_zip(Pth) = True Then Exit Sub
+            If create_zip(Pth) = True Then
+                If Upload_Backup_File = True Then clean_upload()
+                Exit Sub
+            End If
             Backup_Database_Complete = True
             If Upload_Backup_File = True Then
                 PassA = upload_file
@@ -208,7 +214,7 @@ Public Class Backup
                 If Len(Memory_Browse_folder) = 0 Then
                     pth = local_Data_Saving_Folder
                 Else
-                    pth = Memory_Browse_folder
+                    pth = IO.Path.GetDirectoryName(Memory_Browse_folder)
                 End If
                 The_backup_file.InitialDirectory = pth
             End If
@@ -430,6 +436,7 @@ Public Class Backup
                 If Mid(Pth, loop1, 1) = "\" Then
                     PassA = CommonFunction.Right1(Pth, Len(Pth) - loop1)
                     PassB = CommonFunction.Left1(Pth, loop1)
+                    Exit For
                 End If
             Next
             manual_upload = True
@@ -801,7 +808,7 @@ Public Class Backup
         If Len(Backup_Default_Path) > 0 Then
             FolderBrowserDialog1.SelectedPath = Backup_Default_Path
         Else
-            FolderBrowserDialog1.SelectedPath = Environment.SpecialFolder.MyComputer
+            FolderBrowserDialog1.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.MyComputer)
         End If
         FolderBrowserDialog1.Description = "Select the folder to save Pastoral Care Backups in"
         FolderBrowserDialog1.ShowNewFolderButton = False

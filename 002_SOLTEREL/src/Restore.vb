@@ -405,7 +405,7 @@ Public Class Restore
                 If Len(Memory_Browse_folder) = 0 Then
                     pth = local_Data_Saving_Folder
                 Else
-                    pth = Memory_Browse_folder
+                    pth = IO.Path.GetDirectoryName(Memory_Browse_folder)
                 End If
                 fd.InitialDirectory = pth
             End If
