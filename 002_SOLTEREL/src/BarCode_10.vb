@@ -200,6 +200,7 @@ Public Class BarCode_10
         Else
             surname.Visible = True
             Adult_name.Visible = True
+            Barcode1.Visible = True
             If Tag_integer(11) = -1 Then
                 Border.Visible = True
             End If
