@@ -171,7 +171,8 @@ Public Class Booking_Conflict
                 Booking_Time.Value = Booking_Date.Value
                 Booking_Period.Value = DB_Family_Edit_Single.ViewSE("Booking_Finish", k)
 
-                ' If this read fails, Booking_Date_to keeps the value from the previous booking.
+                ' If this read fails, Booking_Date_to keeps this booking's start date.
+                Booking_Date_to.Value = Booking_Date.Value
                 Try
                     Booking_Date_to.Value = DB_Family_Edit_Single.ViewSE("Booking1_Date_To", k)
                 Catch ex As Exception
