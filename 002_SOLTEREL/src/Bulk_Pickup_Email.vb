@@ -483,6 +483,7 @@ Public Class Bulk_Pickup_Email
                 Exit Sub
             End If
 
+            attachment_amount = (Email_Attachments.Attachment_list.Items.Count > 0)
             If attachment_amount = True AndAlso Email_Attachments.Attachment_list.Items.Count > 0 Then
                 For posd = 0 To Email_Attachments.Attachment_list.Items.Count - 1
                     Attachment_Path = Email_Attachments.Attachment_list.Items(posd).ToString
