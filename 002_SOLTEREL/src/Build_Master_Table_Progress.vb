@@ -42,7 +42,7 @@ Public Class Build_Master_Table_Progress
 
             Load_Records_Into_Table()
 
-            Do Until TotalRecordCount < timer()
+            Do Until TotalRecordCount < timer() Or timer() < TotalRecordCount - 2
                 Application.DoEvents()
             Loop
 

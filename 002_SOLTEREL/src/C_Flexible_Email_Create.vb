@@ -324,15 +324,17 @@ line1:
 200:
             ' The last used queue number is saved so the next run carries on from it, even after a
             ' cancel.
-            Dim SW3 As New StreamWriter(Email_Data_Path & "Email_position.dat")
-            SW3.Write(Email_position)
-            SW3.Close()
-            SW3.Dispose()
+            If Me.first_time_created = -1 Then
+                Dim SW3 As New StreamWriter(Email_Data_Path & "Email_position.dat")
+                SW3.Write(Email_position)
+                SW3.Close()
+                SW3.Dispose()
+            End If
 
             ' Timer was rounded into cnt_new and then raised by one, so this loop keeps the window
             ' open until about a second after it was shown. Short runs then still flash the
             ' progress text.
-            Do Until cnt_new < timer()
+            Do Until cnt_new < timer() Or timer() < cnt_new - 2
                 Application.DoEvents()
             Loop
 
@@ -436,6 +438,8 @@ line1:
             mailer.BodyHtmlText = Me.message_Variable
             mailer.BodyPlainText = Email_Message_Plain_text_Memory
             mailer.Message.ImportRelatedFiles(MailBee.Mime.ImportRelatedFilesOptions.Delete)
+            Me.message_Variable = mailer.BodyHtmlText
+            put_this_back = Me.message_Variable
             For z = 0 To CC_Email_DataTable.Rows.Count - 1
                 Dim Filenam_ As String
                 Filenam_ = Find_file_Name()
@@ -475,6 +479,9 @@ line1:
                 ' Once the slots run out, the name is dropped but the file is still written and
                 ' counted.
                 Try
+                    Do While Len(Tracking_Name_Memory(position)) > 0
+                        position += 1
+                    Loop
                     Tracking_Name_Memory(position) = combined_name & " (" & email & ") (CC Email)"
                     position += 1
                 Catch ex As Exception
@@ -566,6 +573,7 @@ line1:
                     current_file = Find_file_Name()
                     mailer.To.Clear()
                     mailer.Bcc.Clear()
+                    mailer.Cc.Clear()
                     Dim toemail As String
                     Dim tgname As String
                     toemail = Tracking_Datagridview_Global.Rows(x).Cells(3).Value.ToString
@@ -679,6 +687,7 @@ line1:
             ' as text in the header.
             mailer.To.Clear()
             mailer.Bcc.Clear()
+            mailer.Cc.Clear()
             mailer.Message.Attachments.Clear()
             mailer.Message.ImportRelatedFiles(MailBee.Mime.ImportRelatedFilesOptions.Delete)
 

@@ -293,14 +293,16 @@ exit_point9:
 200:
             ' Saves the last queue number used so the next run continues after it. This also runs
             ' after a cancel, so files already written keep their numbers.
-            Dim objWriter As New System.IO.StreamWriter(Email_Data_Path & "Email_position.dat")
-            objWriter.Write(Email_position)
-            objWriter.Close()
-            objWriter.Dispose()
+            If first_time_created = True Then
+                Dim objWriter As New System.IO.StreamWriter(Email_Data_Path & "Email_position.dat")
+                objWriter.Write(Email_position)
+                objWriter.Close()
+                objWriter.Dispose()
+            End If
             ' Timer counts seconds since midnight, and Note_number was set to the start time plus
             ' one. This keeps the window up, still pumping messages, until roughly a second after
             ' it opened.
-            Do Until Note_number < timer()
+            Do Until Note_number < timer() Or timer() < Note_number - 2
 
                 Application.DoEvents()
 
@@ -393,6 +395,8 @@ exit_point9:
             mailer.BodyHtmlText = message_Variable
             mailer.BodyPlainText = Email_Message_Plain_text_Memory
             mailer.Message.ImportRelatedFiles(1)
+            message_Variable = mailer.BodyHtmlText
+            line1 = message_Variable
 
             For cnt2 = 0 To CC_Email_DataTable.Rows.Count - 1
                 Single_Email_to = Find_file_Name()
@@ -433,6 +437,9 @@ exit_point9:
                 message_Variable = line1
                 Message_Variable_Plain_Text = Message_Tracking_Plain_Text
                 Try
+                    Do While Len(Tracking_Name_Memory(cnt3)) > 0
+                        cnt3 += 1
+                    Loop
                     Tracking_Name_Memory(cnt3) = display_Name & " (" & event_email & ") (CC Email)"
                     cnt3 += 1
                 Catch
@@ -600,6 +607,7 @@ exit_point9:
             ' not the files themselves.
             mailer.To.Clear()
             mailer.Bcc.Clear()
+            mailer.Cc.Clear()
             mailer.Message.Attachments.Clear()
             mailer.Message.ImportRelatedFiles(1)
 

@@ -323,10 +323,12 @@ Public Class Email_Roster_Create
             End If
 200:
             ' Persists the last sequence number, so the next run continues numbering from it.
-            Dim chkcomplete_bu As New StreamWriter(Email_Data_Path & "Email_position.dat")
-            chkcomplete_bu.Write(Email_position)
-            chkcomplete_bu.Close()
-            chkcomplete_bu.Dispose()
+            If first_time_created = -1 Then
+                Dim chkcomplete_bu As New StreamWriter(Email_Data_Path & "Email_position.dat")
+                chkcomplete_bu.Write(Email_position)
+                chkcomplete_bu.Close()
+                chkcomplete_bu.Dispose()
+            End If
 
             Do While T_Date_Str_Tracking >= timer
                 Application.DoEvents()
@@ -414,6 +416,8 @@ Public Class Email_Roster_Create
             mailer.BodyHtmlText = message_Variable
             mailer.BodyPlainText = Email_Message_Plain_text_Memory
             mailer.Message.ImportRelatedFiles(ImportRelatedFilesOptions.EnableHtmlUrls)
+            message_Variable = mailer.BodyHtmlText
+            Saved_message_Variable_v2 = message_Variable
 
             For Loop3 = 0 To CC_Email_DataTable.Rows.Count - 1
 
@@ -463,6 +467,9 @@ Public Class Email_Roster_Create
 
                 ' If the slots run out, the CC recipient is simply left off the tracking list.
                 Try
+                    Do While Len(Tracking_Name_Memory(V_CC_Cnt)) > 0
+                        V_CC_Cnt = V_CC_Cnt + 1
+                    Loop
                     Tracking_Name_Memory(V_CC_Cnt) = Email_address2 & " (" & Cat_id & ") (CC Email)"
                     V_CC_Cnt = V_CC_Cnt + 1
                 Catch ex As Exception
@@ -644,6 +651,7 @@ Public Class Email_Roster_Create
             mailer.BodyPlainText = Email_Message_Plain_text_Memory
             mailer.To.Clear()
             mailer.Bcc.Clear()
+            mailer.Cc.Clear()
             mailer.Message.Attachments.Clear()
             mailer.Message.ImportRelatedFiles(ImportRelatedFilesOptions.EnableHtmlUrls)
 

@@ -229,12 +229,14 @@ Public Class Pickup_Plus_Bulk_Email_Create
 200:
             'Saving Email_position.dat in current /data directory.
 
-            Dim objWriter As New System.IO.StreamWriter(Email_Data_Path & "Email_position.dat")
-            ' Written on both the normal path and the cancel path, so the next run starts after
-            ' the highest number used here.
-            objWriter.Write(Email_position)
-            objWriter.Close()
-            objWriter.Dispose()
+            If first_time_created = -1 Then
+                Dim objWriter As New System.IO.StreamWriter(Email_Data_Path & "Email_position.dat")
+                ' Written on both the normal path and the cancel path, so the next run starts after
+                ' the highest number used here.
+                objWriter.Write(Email_position)
+                objWriter.Close()
+                objWriter.Dispose()
+            End If
 
 
             ' cnt is the timer reading at start plus one. This waits until the timer passes it, so
@@ -363,6 +365,9 @@ Public Class Pickup_Plus_Bulk_Email_Create
                 Try
                     ' A write past the end of the array is swallowed here, so the CC file already
                     ' saved is kept and the loop goes on.
+                    Do While Len(Tracking_Name_Memory(Position_of_Tracking)) > 0
+                        Position_of_Tracking = Position_of_Tracking + 1
+                    Loop
                     Tracking_Name_Memory(Position_of_Tracking) = Name_String & " (" & To_address & ") (CC Email)"
                     Position_of_Tracking = Position_of_Tracking + 1
                 Catch ex As Exception
