@@ -489,6 +489,9 @@ Partial Public Class C_Flexible_Sms_Control
         ' trimmed text is already past it.
         If Len(Trim(Sms_Text.Text)) > 765 Then
             MsgBox("You have reached the maximum amount of characters that you can send at once in a SMS", vbInformation, Pc)
+            If e.KeyChar <> ChrW(8) Then
+                e.KeyChar = ""
+            End If
             c = 0
             Exit Sub
         End If
@@ -620,7 +623,7 @@ Partial Public Class C_Flexible_Sms_Control
 
 
             ' Length is measured after trimming. Up to 160 characters counts as one message, and
-            ' each further 153 characters adds one, up to five. For example, 400 characters gives
+            ' each further 153 characters adds one. For example, 400 characters gives
             ' 3 messages and 700 gives 5.
             ccc_3 = Len(c)
 
@@ -646,6 +649,10 @@ Partial Public Class C_Flexible_Sms_Control
 
             ElseIf ccc_3 > 612 And ccc_3 < 766 Then
                 label_Txt.Text = CType(5, String)
+                Label_Characters.Text = CType(ccc_3, String)
+
+            Else
+                label_Txt.Text = CType(Math.Ceiling(ccc_3 / 153), String)
                 Label_Characters.Text = CType(ccc_3, String)
 
             End If
@@ -695,7 +702,7 @@ Partial Public Class C_Flexible_Sms_Control
 
             ' The grand total is rebuilt from the formatted labels, taking Len - 1 characters so
             ' the one-character currency sign is not passed to Val.
-            grand_Total = CType(Val(Right1(Label_people_cost.Text, Len(Label_people_cost.Text) - 1)) + Val(Right1(Label_tag_cost.Text, Len(Label_tag_cost.Text) - 1)), Single)
+            grand_Total = CType(CType(Right1(Label_people_cost.Text, Len(Label_people_cost.Text) - 1), Single) + CType(Right1(Label_tag_cost.Text, Len(Label_tag_cost.Text) - 1), Single), Single)
 
             label_Total_Cost.Text = FormatCurrency(grand_Total, total_decimals, TriState.UseDefault, TriState.True, TriState.True)
 

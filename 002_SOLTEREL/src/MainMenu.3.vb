@@ -457,6 +457,7 @@ Partial Public Class MainMenu
         If e.KeyChar = "]"c Then e.KeyChar = Chr(0)
         If Len(Trim(Me.Sms_Text.Text)) > 765 Then
             MsgBox("You have reached the maximum amount of characters that you can send at once in a SMS", vbOKOnly + vbInformation, Pc)
+            If e.KeyChar <> Chr(8) Then e.KeyChar = Chr(0)
         End If
     End Sub
 
@@ -512,6 +513,9 @@ Partial Public Class MainMenu
                 Me.Label_Characters.Text = (GSM_Num)
             ElseIf GSM_Num > 612 And GSM_Num < 766 Then
                 Me.label_Txt.Text = 5
+                Me.Label_Characters.Text = (GSM_Num)
+            Else
+                Me.label_Txt.Text = Math.Ceiling(GSM_Num / 153)
                 Me.Label_Characters.Text = (GSM_Num)
             End If
 60:

@@ -185,6 +185,9 @@ Partial Public Class SMS_Reminder
             ElseIf Length > 612 And Length < 766 Then
                 label_Txt.Text = 5
                 Label_Characters.Text = Length
+            Else
+                label_Txt.Text = Math.Ceiling(Length / 153)
+                Label_Characters.Text = Length
             End If
 
 
@@ -236,7 +239,7 @@ Partial Public Class SMS_Reminder
 
             'work out total cost for tags to send to and format from single point to 2 decimal places
 
-            Total_cost = Val(Right1(Label_people_cost.Text, Len(Label_people_cost.Text) - 1)) + Val(Right1(Label_tag_cost.Text, Len(Label_tag_cost.Text) - 1))
+            Total_cost = CSng(Right1(Label_people_cost.Text, Len(Label_people_cost.Text) - 1)) + CSng(Right1(Label_tag_cost.Text, Len(Label_tag_cost.Text) - 1))
             label_Total_Cost.Text = FormatCurrency(Total_cost, Decimal_Places, TriState.UseDefault, TriState.True, TriState.True)
             Try
 
@@ -351,11 +354,12 @@ Partial Public Class SMS_Reminder
         If e.KeyChar = Chr(93) Then
             e.KeyChar = Chr(0)
         End If
-        ' The limit of 765 matches the top of the 5 part table in Work_Out_Txt_Costs. This only
-        ' warns; the key is still accepted, and the length tested is the text before this key
-        ' press is added.
+        ' The limit of 765 matches the top of the 5 part table in Work_Out_Txt_Costs. Past it
+        ' the key is refused, but for Backspace, and the length tested is the text before this
+        ' key press is added.
         If Len(Trim(Sms_Text.Text)) > 765 Then
             MsgBox("You have reached the maximum amount of characters that you can send at once in a SMS", MsgBoxStyle.Information, Pc)
+            If e.KeyChar <> Chr(8) Then e.KeyChar = Chr(0)
             Dim Sms_Characters = 0
         End If
     End Sub
