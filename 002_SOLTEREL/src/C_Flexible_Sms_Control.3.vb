@@ -20,10 +20,10 @@ Partial Public Class C_Flexible_Sms_Control
             Dim objReader As New System.IO.StreamReader(procFile)
             Dim Ftext As String
             Ftext = objReader.ReadLine
-            Ftext = Ftext.Replace("!%#", vbCrLf)
-            Sms_Text.Text = Ftext
             objReader.Close()
             objReader.Dispose()
+            Ftext = Ftext.Replace("!%#", vbCrLf)
+            Sms_Text.Text = Ftext
             ToolStripButton1_save.Enabled = True
             saved_name = PassA
 
@@ -258,13 +258,13 @@ Partial Public Class C_Flexible_Sms_Control
     End Sub
 
     ''' <summary>
-    ''' Tags every row with text in column 1 and sets the label to that count, replacing the running
-    ''' total.
+    ''' Tags every row with text in column 1 and a mobile number in column 3 and sets the label to
+    ''' that count, replacing the running total.
     ''' </summary>
     Private Sub btn_Duty_tag_Click(sender As System.Object, e As System.EventArgs) Handles btn_tag.Click
         Dim val_tag As Integer = 0
         For i As Integer = 0 To Sms_List.RowCount - 1
-            If Len(Sms_List(1, i).Value) > 0 Then
+            If Len(Sms_List(1, i).Value) > 0 AndAlso Len(Sms_List(3, i).Value) > 0 Then
 
                 Sms_List(0, i).Value = True
                 val_tag += 1

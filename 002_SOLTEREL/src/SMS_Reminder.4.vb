@@ -150,13 +150,13 @@ Partial Public Class SMS_Reminder
 
             ' Only the first line is read, which holds the whole message as written by Save. An
             ' empty file gives Nothing here, the exception is caught, and the current text stays.
-            str1 = objReader1.ReadLine.Replace("!%#", vbCrLf)
-
-            Sms_Text.Text = str1
+            str1 = objReader1.ReadLine
 
             objReader1.Close()
 
             objReader1.Dispose()
+
+            Sms_Text.Text = str1.Replace("!%#", vbCrLf)
 
         Catch ex As Exception
 
