@@ -219,7 +219,7 @@ Public Class C_Flexible_Sms_Create
             s_Writer.Dispose()
 
             ' give time for files to write
-            Do Until tm < timer()
+            Do Until tm < timer() Or timer() < tm - 2
                 Application.DoEvents()
             Loop
 
@@ -364,7 +364,8 @@ Public Class C_Flexible_Sms_Create
 
             ' A row is added only when an id is obtained. SaveSE then stores both the deletions
             ' and the new row.
-            If get_unique_id(History_id, 55) = True Then
+            Dim Got_id As Boolean = get_unique_id(History_id, 55)
+            If Got_id = True Then
                 AddRowSE()
                 RowDataSE("history_id", History_id)
                 RowDataSE("record", Now)
@@ -372,8 +373,10 @@ Public Class C_Flexible_Sms_Create
             End If
             SaveSE()
 
-            File_and_dir = Sms_History_Path & Trim(Str(History_id)) & ".sms"
-            Sms_Tracking_Text.Save(File_and_dir, TXTextControl.StreamType.RichTextFormat)
+            If Got_id = True Then
+                File_and_dir = Sms_History_Path & Trim(Str(History_id)) & ".sms"
+                Sms_Tracking_Text.Save(File_and_dir, TXTextControl.StreamType.RichTextFormat)
+            End If
 
 
             ' end of save record

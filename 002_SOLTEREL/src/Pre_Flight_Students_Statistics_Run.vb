@@ -49,7 +49,7 @@ Public Class Pre_Flight_Students_Statistics_Run
 
         ' Pumps messages until the minimum display time has passed; if loading took longer, the
         ' loop exits at once.
-        Do Until tm_delay < timer()
+        Do Until tm_delay < timer() Or timer() < tm_delay - 1
             Application.DoEvents()
         Loop
         Me.Close()

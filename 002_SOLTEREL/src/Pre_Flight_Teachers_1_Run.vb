@@ -29,7 +29,7 @@ Public Class Pre_Flight_Teachers_1_Run
 
         Call Load_Teachers()
 
-        Do Until tm_delay < timer()
+        Do Until tm_delay < timer() Or timer() < tm_delay - 1
             Application.DoEvents()
         Loop
         Me.Close()

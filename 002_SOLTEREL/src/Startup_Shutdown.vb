@@ -3541,7 +3541,7 @@ bypass1:
             ' start value plus 0.1.
             timing = timer
             timing = timing + 0.1 'set the time for a second
-            Do Until timing < timer
+            Do Until timing < timer Or timer < timing - 2
                 Application.DoEvents()
             Loop
             ' program_sutting_down is -1 only while Application.Restart runs. If the restart

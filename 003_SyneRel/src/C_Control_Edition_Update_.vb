@@ -90,7 +90,7 @@ Module C_Control_Edition_Update_
             ' second to one and a half. For example, 100.4 + 1 rounds to 101, and the loop ends
             ' once Timer passes 101.
             timer1 = timer() + 1
-            Do Until timer1 < timer()
+            Do Until timer1 < timer() Or timer() < timer1 - 1
                 Application.DoEvents()
             Loop
 

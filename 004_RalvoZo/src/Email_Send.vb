@@ -187,7 +187,7 @@ Public Class Email_Send
                 Dim timer_length_1 As Integer = timer()
                 timer_length_1 = timer() + 0.05
                 ' Pumps messages briefly so the full bar is painted before the blocking send.
-                Do Until timer_length_1 < timer()
+                Do Until timer_length_1 < timer() Or timer() < timer_length_1 - 1
                     Application.DoEvents()
                 Loop
                 Send_Email_Now(mailer)
@@ -402,7 +402,7 @@ Public Class Email_Send
             ' History is written even after a cancel, listing every row reached.
             Create_HistoryRecord_of_Email(mailer, email_send_count, Email_Tracking_Memory)
             If email_error_occured = -1 Then Error_message.Save(Email_Error_message, CType(4, TXTextControl.StringStreamType))
-            Do Until timer_length < timer()
+            Do Until timer_length < timer() Or timer() < timer_length - 1
                 Application.DoEvents()
             Loop
             Me.Close()
@@ -509,7 +509,7 @@ Public Class Email_Send
             timer_length = timer_length + Val(Email_delay_Time_D)
             Delay_Time.Visible = True
             Dim Time_Unit As Integer
-            Do Until timer_length < timer()
+            Do Until timer_length < timer() Or timer() < timer_length - Val(Email_delay_Time_D)
                 Application.DoEvents()
                 Dim hold_time As Integer
                 hold_time = timer()

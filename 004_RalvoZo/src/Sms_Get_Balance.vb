@@ -59,7 +59,7 @@ Public Class Sms_Get_Balance
                     Sms_Low_Amt.ShowDialog()
                 End If
 
-                Do Until lngTimer < timer()
+                Do Until lngTimer < timer() Or timer() < lngTimer - 2
                     Application.DoEvents()
                 Loop
 
