@@ -40,7 +40,7 @@ Module C_Post_Or_Minus
                     ' are never seen.
                     For i1 = Row_Pos To Startup_Shutdown.MaxRowSV
                         If Field_Reference <> ViewSV("person_id", i1) Then Exit For
-                        Group_ID = ViewSV("status_id", i1)
+                        Group_ID = ViewSV("group_id", i1)
                         If Group_ID = Table_ID Then
                             ' Test_Group is Integer, so True is stored as -1 and the final check
                             ' against False (0) sees it as a match.
