@@ -148,8 +148,8 @@ Public Class C_Sign_Bar_Pickup
                 End If
 
                 ' The id is the text before the 'A'. For "123A45", check% is 4 and the id is 123.
-                ' Anything above 10000000000 is cleared with no message.
-                If Val(Mid$(Checking$, 1, check% - 1)) > 10000000000 Then
+                ' Anything above the Integer maximum is cleared with no message.
+                If Val(Mid$(Checking$, 1, check% - 1)) > Integer.MaxValue Then
                     Bar_Entry.Text = ""
                     Bar_Code.Text = ""
                     Bar_Entry.Focus()

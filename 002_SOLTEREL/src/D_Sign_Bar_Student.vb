@@ -150,10 +150,8 @@ Public Class D_Sign_Bar_Student
                     Bar_Entry.Focus()
                     Exit Sub
                 End If
-                ' Ids above 1e10 are dropped silently with no message. Ids between 2,147,483,647
-                ' and 1e10 pass this test, but the Integer assignment below throws
-                ' OverflowException, which is caught and reported through err.
-                If Val(Mid(Barcode_Entry, 1, First_Char - 1)) > 10000000000.0# Then
+                ' Ids above the Integer maximum are dropped silently with no message.
+                If Val(Mid(Barcode_Entry, 1, First_Char - 1)) > Integer.MaxValue Then
                     Bar_Entry.Text = ""
                     Bar_Code.Text = ""
                     Bar_Entry.Focus()

@@ -39,7 +39,7 @@ Public Class Library_Manage_BarCode_Loan
         Bar_Code.Text = ""
         bar_entry.Text = ""
         Dim mark As Integer = code.IndexOfAny({"X"c, "P"c, "$"c})
-        If mark < 1 OrElse Val(code.Substring(0, mark)) > 10000000000.0# Then
+        If mark < 1 OrElse Val(code.Substring(0, mark)) > Integer.MaxValue Then
             Show_Result(last_asset, "Not a Pastoral Care Bar code", True)
             Exit Sub
         End If

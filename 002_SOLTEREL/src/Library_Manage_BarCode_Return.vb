@@ -84,7 +84,7 @@ Public Class Library_Manage_BarCode_Return
 
                 ' Val returns a Double, so oversized prefixes are dropped here without any
                 ' message.
-                If Val(Mid(code_text, 1, find_x - 1)) > 10000000000.0# Then
+                If Val(Mid(code_text, 1, find_x - 1)) > Integer.MaxValue Then
                     bar_entry.Text = ""
                     Bar_Code.Text = ""
                     bar_entry.Focus()

@@ -229,7 +229,7 @@ Public Class Library_Search
                 Search_input.Text = ""
                 Exit Sub 'bar code has less than 2 numbers in it
             End If
-            If Val(Mid(Temp1, 1, ans - 1)) > 10000000000 Then
+            If Val(Mid(Temp1, 1, ans - 1)) > Integer.MaxValue Then
                 Search_input.Text = ""
                 Exit Sub 'item number is just too big to be the barcode
             End If

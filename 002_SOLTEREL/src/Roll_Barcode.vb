@@ -80,7 +80,7 @@ Public Class Roll_Barcode
         Bar_Code.Text = ""
         bar_entry.Text = ""
         Dim mark As Integer = code.IndexOfAny({"P"c, "$"c})
-        Dim person As Integer = If(mark > 0 AndAlso Val(code.Substring(0, mark)) < 10000000000.0#, CInt(Val(code.Substring(0, mark))), 0)
+        Dim person As Integer = If(mark > 0 AndAlso Val(code.Substring(0, mark)) <= Integer.MaxValue, CInt(Val(code.Substring(0, mark))), 0)
         roll.button_type = If(Family.Checked, -1, 0)
         For i As Integer = 0 To roll.with_none.Items.Count - 1
             If Master_Table.Rows(ListItemD(roll.with_none, i))(3) = person Then

@@ -125,8 +125,8 @@ Public Class Tagging_Barcode
                     bar_entry.Focus()
                     Exit Sub
                 End If
-                ' A number above 10000000000 is cleared without a message or a sound.
-                If Val(Mid(Upper_Bar_Code, 1, Card_length - 1)) > 10000000000 Then
+                ' A number above the Integer maximum is cleared without a message or a sound.
+                If Val(Mid(Upper_Bar_Code, 1, Card_length - 1)) > Integer.MaxValue Then
                     bar_entry.Text = ""
                     Bar_Code.Text = ""
                     bar_entry.Focus()
