@@ -568,6 +568,10 @@ Public Class CarePlus_Setup
             Else
                 SelectedValue = Compliance.SelectedIndex
             End If
+            If SelectedValue < 0 Then
+                updating_list = 0
+                Exit Sub
+            End If
             Temp_Selected_id = Val(compliance_id.Text)
             Dim Temp_Selected_Name As String = Trim(Compliance_in.Text)
 
@@ -845,7 +849,7 @@ Public Class CarePlus_Setup
                         message = "Please confirm that you wish to remove the Compliance item " & Compliance.SelectedItem.ToString
                         execute = -1
                     End If
-                End If
+                Else
                 Select Case Compliance_tab.SelectedIndex
                     Case 0
                         If Risk.SelectedIndex > -1 Then
@@ -888,6 +892,7 @@ Public Class CarePlus_Setup
                             execute = -1
                         End If
                 End Select
+                End If
             End If
             If Main_Menu_Item_List.SelectedIndex = 1 Then
                 If Users.SelectedIndex > -1 Then
@@ -1026,7 +1031,7 @@ Public Class CarePlus_Setup
                         temstring2 = ""
                         Security_Careplus_String_Array(Users, temstring2, t)
 
-                        If UCase(temstring2) = UCase(Trim(text_box2.Text)) Then
+                        If t <> list_box.SelectedIndex And UCase(temstring2) = UCase(Trim(text_box2.Text)) Then
                             MsgBox("This password has already been used with another Username, please enter a different password.", vbInformation, Pc)
                             Exit Sub
                         End If

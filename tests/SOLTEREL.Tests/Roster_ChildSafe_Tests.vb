@@ -276,6 +276,14 @@ Public Class Roster_ChildSafe_Tests
             Assert.Equal("Youth Leaders Police Check Expires", String.Join(" ", run.Query("SELECT c.[compliance], e.[event] FROM [tbl_careplus_event] AS e INNER JOIN [tbl_careplus_compliance] AS c ON e.[compliance_id] = c.[compliance_id]").Single()))
         End Using
     End Sub
+    <Fact>
+    Public Sub A_child_safe_user_renamed_keeps_the_password()
+        Using run = Families()
+            Dim output As String = run.Run(31, "setup", "user:Ann:pw1", "select user:Ann", "user:Anne:pw1")
+            Assert.DoesNotContain("MESSAGE This password has already been used", output) ' before: the user's own entry matched
+            Assert.Equal("Anne", String.Join(" ", run.Query("SELECT [user_name] FROM [tbl_careplus_security] WHERE [user_password] = ?", "pw1").Single()))
+        End Using
+    End Sub
 
     ''' <summary>
     ''' Issue 114: the team Leaders of John and Ann made in Add Teams to Duties, Mary (not in it) its leader; the Church Roster's

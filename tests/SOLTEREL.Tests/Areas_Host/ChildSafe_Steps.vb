@@ -168,7 +168,8 @@ Module ChildSafe_Steps
 
     ''' <summary>
     ''' Child Safe settings (menu_List3 "Child Safe", a dialog): each input line "compliance:NAME", "risk:NAME" or
-    ''' "event:NAME" typed into that entry and Enter pressed, "select:NAME" chooses a compliance, "delete" presses Remove.
+    ''' "event:NAME" typed into that entry and Enter pressed, "select:NAME" chooses a compliance, "delete" presses Remove,
+    ''' "user:NAME:PASSWORD" types a security user and presses Enter in the password, "select user:NAME" chooses a user.
     ''' Prints the compliances, then closes the dialog, which saves them.
     ''' </summary>
     Private Sub Setup_Lists(setup As CarePlus_Setup, lines As String())
@@ -179,6 +180,8 @@ Module ChildSafe_Steps
                 Case "compliance" : box = setup.Compliance_in
                 Case "risk" : box = setup.Risk_in
                 Case "event" : box = setup.event_in
+                Case "user" : setup.user_name.Text = part(1) : box = setup.user_password : part(1) = part(2)
+                Case "select user" : setup.Users.SelectedIndex = setup.Users.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString() = part(1))
                 Case "select" : setup.Compliance.SelectedIndex = setup.Compliance.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString() = part(1))
                 Case "delete" : Roster_Steps.Press(setup.Btn_Delete)
             End Select
