@@ -548,6 +548,8 @@ Next_stage:
         Else
             Audit_Panel.Visible = False
         End If
-        user_name = PassA
+        If current_loaded_church < 8 Or current_loaded_church = 10 Then
+            user_name = PassA
+        End If
     End Sub
 End Class
