@@ -258,9 +258,8 @@ Partial Public Class ChildSafe
                             End If
                         End If
                     End If
-                    ' This sits inside the loop, so one message goes per grid row, skipped rows
-                    ' included. Each carries the lists built so far, and only the last holds them
-                    ' all. An empty grid sends none.
+                    ' This works out the date text for each grid row. The message itself goes once
+                    ' after the loop with the full lists, and an empty grid sends empty lists.
                     If Cloud_Active = -1 Then
 
                         If Len(CarePlus_event.Rows(walk).Cells(1).Value) > 0 Then
@@ -271,9 +270,11 @@ Partial Public Class ChildSafe
                             string1 = ""
                         End If
 
-                        Create_Cloud_CarePlus_Record_Update("6" & "☺" & id & "☺" & current_compliance & "☺" & event_cloud_list_2 & "☺" & event_cloud_list_1)
                     End If
                 Next walk
+                If Cloud_Active = -1 Then
+                    Create_Cloud_CarePlus_Record_Update("6" & "☺" & id & "☺" & current_compliance & "☺" & event_cloud_list_2 & "☺" & event_cloud_list_1)
+                End If
 
                 SaveSE()
 
@@ -305,7 +306,7 @@ Partial Public Class ChildSafe
                         ' ▒ rather than a comma separates entries, because description text can
                         ' itself contain commas.
                         If Cloud_Active = -1 Then
-                            If Len(comment_cloud_list_2) = 0 Then
+                            If Len(comment_cloud_list_1) = 0 Then
                                 comment_cloud_list_1 = CarePlus_comment.Rows(walk).Cells(1).Value
                                 comment_cloud_list_2 = CarePlus_comment.Rows(walk).Cells(2).Value
                             Else
@@ -327,8 +328,8 @@ Partial Public Class ChildSafe
 
             End If
 
-            ' A blank Notes box leaves no notes row. The cloud update is sent only for non-blank
-            ' notes, so clearing notes sends no cloud message.
+            ' A blank Notes box leaves no notes row. The cloud update is sent either way, with
+            ' blank text when the notes are cleared.
             If Notes_Change = -1 Then
 
                 OpenSE("SELECT * FROM [tbl_careplus_store_notes] WHERE [compliance_id]=" & current_compliance & " AND [person_id] =" & id & ";")
@@ -341,9 +342,9 @@ Partial Public Class ChildSafe
                     RowDataSE("person_id", id)
                     UpdateRowSE()
 
-                    If Cloud_Active = -1 Then
-                        Create_Cloud_CarePlus_Notes_Update(id, current_compliance, Trim(Notes.Text))
-                    End If
+                End If
+                If Cloud_Active = -1 Then
+                    Create_Cloud_CarePlus_Notes_Update(id, current_compliance, Trim(Notes.Text))
                 End If
                 SaveSE()
 
@@ -582,8 +583,11 @@ Partial Public Class ChildSafe
             'set the colour of the text here
             br = New SolidBrush(TabPage1.BackColor)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
             g.DrawString(strTitle, Me.Compliance_tab.Font, br, recf, sf)
+            br.Dispose()
+            sf.Dispose()
             Exit Sub
         End If
         ' Tabs are matched by position: 0 compliance details, 1 notes, 2 applications, 3 referees,
@@ -665,15 +669,20 @@ Partial Public Class ChildSafe
             'set the colour of the text here
             br = New SolidBrush(Color.FromName(Current_Active_Tab_colour))
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
             g.DrawString(strTitle, Me.Compliance_tab.Font, br, recf, sf)
+            br.Dispose()
 
         Else
             br = New SolidBrush(TabPage1.BackColor)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
             g.DrawString(strTitle, Me.Compliance_tab.Font, br, recf, sf)
+            br.Dispose()
         End If
+        sf.Dispose()
     End Sub
 
     Private Sub ToolStripButton_Filters_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_Filters.Click

@@ -118,7 +118,9 @@ Partial Public Class Teacher_Child_Safe
         ' Loading fills the controls, so the change flags are cleared afterwards; otherwise a
         ' plain load would count as an edit and be saved on switching compliance.
         Reset_Change()
-        user_name = PassA
+        If current_loaded_church < 8 Or current_loaded_church = 10 Then
+            user_name = PassA
+        End If
         Enable_Disable_tabs(-1)
 
     End Sub
@@ -425,10 +427,12 @@ Partial Public Class Teacher_Child_Safe
         If Disable_Selection = -1 Then
             br = New SolidBrush(Me.BackColor)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
 
             g.DrawString(strTitle, Compliance_tab.Font, br, rect, sf)
-
+            br.Dispose()
+            sf.Dispose()
             Exit Sub
 
         End If
@@ -525,18 +529,22 @@ Partial Public Class Teacher_Child_Safe
         If current_tab_state = -1 Then
             br = New SolidBrush(System.Drawing.Color.FromName(Current_Active_Tab_colour))
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
 
             g.DrawString(strTitle, Compliance_tab.Font, br, rect, sf)
+            br.Dispose()
         Else
 
             br = New SolidBrush(Me.BackColor)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
 
             g.DrawString(strTitle, Compliance_tab.Font, br, rect, sf)
+            br.Dispose()
         End If
-
+        sf.Dispose()
     End Sub
 
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click

@@ -234,9 +234,11 @@ Partial Public Class Teacher_Child_Safe
                     Else
                         dtTime = ""
                     End If
-                    Cloud_CarePlus.Create_Cloud_CarePlus_Record_Update("6☺" & id & "☺" & current_compliance & "☺" & data1 & "☺" & data)
                 End If
             Next count
+            If Startup_Shutdown.Cloud_Active = -1 Then
+                Cloud_CarePlus.Create_Cloud_CarePlus_Record_Update("6☺" & id & "☺" & current_compliance & "☺" & data1 & "☺" & data)
+            End If
 
             Try
                 DB_Family_Edit_Single.SaveSE()
@@ -261,7 +263,7 @@ Partial Public Class Teacher_Child_Safe
                     DB_Family_Edit_Single.RowDataSE("description", CarePlus_comment.Rows.Item(count).Cells(1).Value)
                     DB_Family_Edit_Single.UpdateRowSE()
                     If Startup_Shutdown.Cloud_Active = -1 Then
-                        If Len(data1) = 0 Then
+                        If Len(data) = 0 Then
                             data = CarePlus_comment.Rows.Item(count).Cells(1).Value
                             data1 = CarePlus_comment.Rows.Item(count).Cells(2).Value
                         Else
@@ -288,18 +290,18 @@ Partial Public Class Teacher_Child_Safe
 
             DB_Family_Edit_Single.OpenSE("SELECT * FROM [tbl_careplus_store_notes] WHERE [compliance_id]=" & current_compliance & " AND [person_id] =" & id & ";")
             DB_Family_Edit_Single.DeleteAllRowsSE()
-            ' Notes are stored trimmed. Whitespace-only text leaves no row and sends no cloud
-            ' call.
+            ' Notes are stored trimmed. Whitespace-only text leaves no row and sends blank notes
+            ' to the cloud.
             If Len(Trim(Notes.Text)) > 0 Then
                 DB_Family_Edit_Single.AddRowSE()
                 DB_Family_Edit_Single.RowDataSE("Notes", Trim(Notes.Text))
                 DB_Family_Edit_Single.RowDataSE("compliance_id", current_compliance)
                 DB_Family_Edit_Single.RowDataSE("person_id", id)
                 DB_Family_Edit_Single.UpdateRowSE()
-                If Startup_Shutdown.Cloud_Active = -1 Then
-                    Cloud_CarePlus.Create_Cloud_CarePlus_Notes_Update(id, current_compliance, Trim(Notes.Text))
-                End If
 
+            End If
+            If Startup_Shutdown.Cloud_Active = -1 Then
+                Cloud_CarePlus.Create_Cloud_CarePlus_Notes_Update(id, current_compliance, Trim(Notes.Text))
             End If
             Try
                 DB_Family_Edit_Single.SaveSE()
