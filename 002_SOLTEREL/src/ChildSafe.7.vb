@@ -301,7 +301,6 @@ Partial Public Class ChildSafe
         Try
             ' Clearing the list can raise this handler with no selection.
             If Application_records.SelectedIndex = -1 Then
-                MsgBox("Please select which Application date to view first", MsgBoxStyle.Information, pc)
                 Exit Sub
             End If
             Dim id_test As Integer
@@ -354,7 +353,7 @@ Partial Public Class ChildSafe
         Try
             app_notes.Text = ""
             application_approved_by.Text = ""
-            app_notes.Text = ""
+            Approval.Text = ""
             ' Both the compliance and Current_person_id must be set before reloading.
             OpenSV("SELECT * FROM [qry_Careplus_application_records] WHERE [compliance_id]=" & current_compliance & " AND [person_id] =" & Current_person_id & ";")
             Application_records.Items.Clear()
@@ -371,7 +370,7 @@ Partial Public Class ChildSafe
                 End If
             Next
         Catch ex As Exception
-
+            err("Child Safe Reload Application Records", ex, "", 0)
         End Try
 
         ' Outside the Try, so the tab is redrawn even when loading fails.
@@ -444,7 +443,7 @@ Partial Public Class ChildSafe
                 End If
             Next
         Catch ex As Exception
-
+            err("Child Safe Reload Referee Records", ex, "", 0)
         End Try
 
         ' Outside the Try, so the tab is redrawn even when loading fails.
@@ -457,7 +456,6 @@ Partial Public Class ChildSafe
     Private Sub referee_records_SelectedIndexChanged(sender As Object, e As EventArgs) Handles referee_records.SelectedIndexChanged
         Try
             If referee_records.SelectedIndex = -1 Then
-                MsgBox("Please select which Referee date to view first", MsgBoxStyle.Information, pc)
                 Exit Sub
             End If
             Dim id_test As Integer
@@ -490,7 +488,6 @@ Partial Public Class ChildSafe
     Private Sub incident_records_SelectedIndexChanged(sender As Object, e As EventArgs) Handles incident_records.SelectedIndexChanged
         Try
             If incident_records.SelectedIndex = -1 Then
-                MsgBox("Please select which Incident date to view first", MsgBoxStyle.Information, pc)
                 Exit Sub
             End If
             Dim id_test As Integer

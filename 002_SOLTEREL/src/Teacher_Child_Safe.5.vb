@@ -10,7 +10,6 @@ Partial Public Class Teacher_Child_Safe
         Try
 
             If Application_records.SelectedIndex = -1 Then
-                MsgBox("Please select which Application date to view first", vbInformation, Pc)
                 Exit Sub
             End If
 
@@ -129,7 +128,7 @@ Partial Public Class Teacher_Child_Safe
             ' Fields are blanked first, so a failed query or an id not found leaves them empty.
             app_notes.Text = ""
             application_approved_by.Text = ""
-            app_notes.Text = ""
+            Approval.Text = ""
 
             OpenSV("SELECT * FROM [qry_Careplus_application_records] WHERE [compliance_id]=" & CStr(current_compliance) & " AND [person_id] =" & CStr(Current_person_id) & ";")
 
@@ -152,6 +151,7 @@ Partial Public Class Teacher_Child_Safe
             Next
 
         Catch ex As Exception
+            err("Child Safe Reload Application Records", ex, "", 0)
 
         End Try
 
@@ -208,7 +208,6 @@ Partial Public Class Teacher_Child_Safe
 
         Try
             If referee_records.SelectedIndex = -1 Then
-                MsgBox("Please select which Referee date to view first", vbInformation, Pc)
                 Exit Sub
             End If
 
@@ -306,6 +305,7 @@ Partial Public Class Teacher_Child_Safe
             Next
 
         Catch ex As Exception
+            err("Child Safe Reload Referee Records", ex, "", 0)
 
         End Try
 
@@ -340,7 +340,6 @@ Partial Public Class Teacher_Child_Safe
         Try
 
             If incident_records.SelectedIndex = -1 Then
-                MsgBox("Please select which Incident date to view first", vbInformation, Pc)
                 Exit Sub
             End If
 
@@ -481,6 +480,7 @@ Partial Public Class Teacher_Child_Safe
             Next
 
         Catch ex As Exception
+            err("Child Safe Incident Load", ex, "", 0)
 
         End Try
 
