@@ -35,6 +35,9 @@ Partial Public Class ChildSafe
                 End If
             Next
         Catch ex As Exception
+            Dim display As String
+            display = ""
+            err("Child Safe Incident Load", ex, display, 0)
         End Try
         ' This runs outside the Try, so it still happens when the load fails.
         If pass5 = -1 Then Audit_Active = -1
