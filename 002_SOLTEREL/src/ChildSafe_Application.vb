@@ -176,7 +176,8 @@ Public Class ChildSafe_Application
                     Call Create_Cloud_CarePlus_Application_Delete(Edit_Date_id)
                 End If
             Catch ex As Exception
-
+                Call err("Child Safe Application Delete", ex, "", 0)
+                Exit Sub
             End Try
             Me.Close()
         End If
