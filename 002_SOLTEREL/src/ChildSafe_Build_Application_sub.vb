@@ -27,7 +27,8 @@ Public Class ChildSafe_Build_Application_sub
             If Len(Application_approved.Text) > 0 Then approval_label.Text = "Approved By:" Else approval_label.Text = ""
             Application_Notes.Text = DB_Common.Vrow(CR8(0).Item("Notes"))
             If Len(Application_Notes.Text) > 0 Then Notes_label.Text = "Notes:" Else Notes_label.Text = ""
-            ' A value outside 0 to 3 matches no case and changes neither box.
+            ' Both boxes start blank, so a value outside 0 to 3 matches no case and leaves them blank.
+            approval.Text = "" : approval_text.Text = ""
             Select Case CInt(DB_Common.Vrow(CR8(0).Item("approval")))
                 Case 0
                     approval.Text = ""
