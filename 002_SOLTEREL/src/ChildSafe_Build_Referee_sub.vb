@@ -22,6 +22,7 @@ Public Class ChildSafe_Build_Referee_sub
         If pos > UBound(F_key) Then
             eArgs.EOF = True
             pos = -1
+            referee_Nm = 0
             ' The fields are cleared so no values from the last referee stay in the controls.
             revieved_label.Text = ""
             Referee_Number.Text = ""
