@@ -153,7 +153,7 @@ Public Class ChildSafe_Documents
             'Checks the Document has not already been added
             OpenSE("SELECT * FROM tbl_careplus_store_document WHERE [compliance_id]=" & current_compliance & " AND [person_id] =" & Current_person_id & ";")
             For f = 0 To MaxRowSE
-                If ViewSV("file_title", f) = who Then
+                If ViewSE("file_title", f) = who Then
                     f = MsgBox("You already have a title saved with this text, please change the title description before attempting to save this document into Child Safe", MsgBoxStyle.Information, Pc)
                     Exit Sub
                 End If
@@ -200,8 +200,9 @@ Public Class ChildSafe_Documents
             g_id = ViewSV("person_id", i)
             ' The name lookup uses the second set so the outer document rows in SV stay in place
             ' while the loop runs.
+            given_name = ""
             OpenSV2("SELECT * FROM qry_search_names WHERE [person_id]=" & g_id & ";")
-            If MaxRowSV > -1 Then
+            If MaxRowSV2 > -1 Then
                 given_name = ViewSV2("name", 0) & " " & ViewSV2("surname", 0)
             End If
             ListBuild14(Documents_Ready, ViewSV("file_title", i), ViewSV("file_name", i), ViewSV("added_by", i), ViewSV("added_time", i), given_name, ViewSV("document_id", i))
