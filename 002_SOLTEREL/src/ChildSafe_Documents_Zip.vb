@@ -118,7 +118,7 @@ Public Class ChildSafe_Documents_Zip
             Catch ex As Exception
                 CursorFree()
                 MsgBox("The program was unable to open the zip file" & Carriage_R_D & "The following is the error message received" & Carriage_R_D & ex.Message, MsgBoxStyle.Information, Pc)
-                pass1 = 1
+                Close()
                 Exit Sub
             End Try
 
