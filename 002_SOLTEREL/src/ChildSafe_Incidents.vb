@@ -202,7 +202,8 @@ Public Class ChildSafe_Incidents
             ' The audit row is written only if the status selection changed after loading.
             If incident_change = -1 Then
                 pass5 = -1
-                If get_unique_id(unique_id, 48) = -1 Then
+                Dim audit_id As Integer
+                If get_unique_id(audit_id, 48) = -1 Then
                     OpenSE("tbl_careplus_audit_incident")
                     AddRowSE()
                     RowDataSE("compliance_id", current_compliance)
@@ -210,7 +211,7 @@ Public Class ChildSafe_Incidents
                     ' This column holds the selected status id, not the incident record id.
                     RowDataSE("incident_id", ComboItemD(incident_status_combo, -1))
                     RowDataSE("user_name", user_name)
-                    RowDataSE("audit_id", unique_id)
+                    RowDataSE("audit_id", audit_id)
                     RowDataSE("date1", Now)
                     RowDataSE("Incident_date", Incident_received.Value)
                     UpdateRowSE()
@@ -257,7 +258,7 @@ Public Class ChildSafe_Incidents
             SaveSE()
             If Cloud_Active = -1 Then Create_Cloud_CarePlus_Incident_Delete(Edit_Date_id)
         Catch ex As Exception
-
+            Error_Control.err("Child Safe Incident Delete", ex, "", 0)
         End Try
 
         Close()
