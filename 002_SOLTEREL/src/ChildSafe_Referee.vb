@@ -194,6 +194,7 @@ Public Class ChildSafe_Referee
                 Call Cloud_CarePlus.Create_Cloud_CarePlus_Referee_Delete(Edit_Date_id)
             End If
         Catch ex As Exception
+            err("Child Safe Referee Delete", ex, "", 0)
 
         End Try
         Me.Close()
