@@ -412,7 +412,7 @@ dd:     pos = pos + 1               'Gets records from table
         Me.Adult_name.Text = ""
 
         ' There is no row to show past the end of the table.
-        If pos = -1 Then
+        If pos = -1 And ignore_people <> -1 Then
             Exit Sub
         End If
 
@@ -426,10 +426,10 @@ dd:     pos = pos + 1               'Gets records from table
             Me.Projector_Id.Visible = False
             Exit Sub
         End If
-        If pass35 = True Then
+        If pass34 = True Then
             Me.Medical.Visible = True
         End If
-        If pass36 = True Then
+        If pass35 = True Then
             Me.Projector_Id.Visible = True
         End If
         Me.surname.Visible = True           'Names are set to visible

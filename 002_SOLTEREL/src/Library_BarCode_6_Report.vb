@@ -128,7 +128,7 @@ Public Class Library_BarCode_6_Report
         End If
     End Sub
     Private Sub Detail1_Format(sender As Object, e As EventArgs) Handles Detail1.Format
-        If pos = -1 Then Exit Sub
+        If pos = -1 And ignore_people <> -1 Then Exit Sub
         If ignore_people = -1 Then
             Label1.Visible = False
             Id.Visible = False
