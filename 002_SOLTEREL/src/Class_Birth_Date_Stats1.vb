@@ -88,13 +88,12 @@ Public Class Class_Birth_Date_Stats1
 
                     ' do some statistics here
                     Found_Record = -1
-                    ' The day count divided by 365 gives a Double, and assigning it to an Integer
-                    ' rounds it to the nearest whole year instead of dropping the fraction. For
-                    ' example, 4,200 days / 365 = 11.51, which becomes 12. Leap days are not
-                    ' allowed for.
-                    Current_Age = DateDiff("d", birth_date, Current_Date) / 365
+                    ' Whole years completed: the calendar year difference, less one if this
+                    ' year's birthday has not yet been reached.
+                    Current_Age = DateDiff(DateInterval.Year, birth_date, Current_Date)
+                    If birth_date.AddYears(Current_Age) > Current_Date Then Current_Age = Current_Age - 1
                     ' The age bands use this value, while the adult/child split and the averages
-                    ' use the rounded day count above.
+                    ' use the completed years above.
                     Current_Millineum = Workout_Age(birth_date, Current_Date)
 
 
@@ -190,7 +189,8 @@ Public Class Class_Birth_Date_Stats1
                     ' OK We are sure of the record so
                     ' do some statistics here
                     Found_Record = -1
-                    Current_Age = DateDiff("d", birth_date, Current_Date) / 365
+                    Current_Age = DateDiff(DateInterval.Year, birth_date, Current_Date)
+                    If birth_date.AddYears(Current_Age) > Current_Date Then Current_Age = Current_Age - 1
                     Current_Millineum = Workout_Age(birth_date, Current_Date)
 
 

@@ -227,11 +227,8 @@ Public Class Dashboard_Analysing_Records
                 End If
                 Age_Value = CDate(row2)
                 family_id = -1
-                ' DateDiff in days divided by 365 gives a Double, and assigning it to an Integer
-                ' rounds rather than truncates. For example, 6,428 days gives 17.61, stored as 18.
-                ' With pass3 at 18, that person is averaged as an adult here, even if Workout_Age
-                ' gives 17.
-                Age_in_years = DateDiff("d", Age_Value, PassD, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) / 365
+                ' Whole years completed, so a 17-year-old is not averaged as an adult.
+                Age_in_years = Workout_Age(Age_Value, PassD)
                 Dispay_age = Workout_Age(Age_Value, PassD)
                 If Age_in_years >= Pass3 Then
                     A_found = A_found + Age_in_years
