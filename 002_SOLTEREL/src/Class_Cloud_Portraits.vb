@@ -78,6 +78,7 @@ Module Class_Cloud_Portraits
             If Class_Room_Update_Cloud_Portraits = -1 Then
                 'Package portraits task
                 CursorBusy()
+                Dim Packaged As Integer = -1
                 If CountFiles(Drop_Box_Guest_Edit_File_Folder, "*.*") > 0 Then
                     Dim id_position As String = ""
 
@@ -88,18 +89,25 @@ Module Class_Cloud_Portraits
                     Dim Archive_File As String = Drop_Box_Guest_Session_Folder & File
 
                     ' The folder is zipped only when this check returns 0.
+                    Packaged = 0
                     If Test_folder_For_Zero_Byte_Files(Drop_Box_Guest_Edit_File_Folder) = 0 Then
                         If Zip_up_folder(Drop_Box_Guest_Edit_File_Folder, Archive_File) = 0 Then
                             MsgBox("Pastoral Care was unable to upload the new file to the Dropbox folder. Please make sure Dropbox is installed and working correctly", vbInformation, Startup_Shutdown.Pc)
+                        Else
+                            Packaged = -1
                         End If
                     End If
 
-                    ' The edit folder is emptied whether or not the zip was made or uploaded.
-                    RemoveFiles(Drop_Box_Guest_Edit_File_Folder, "*.*")
+                    ' The edit folder is emptied only once the zip was made.
+                    If Packaged = -1 Then
+                        RemoveFiles(Drop_Box_Guest_Edit_File_Folder, "*.*")
+                    End If
 
-                    CursorFree()
                 End If
-                Class_Room_Update_Cloud_Portraits = 0
+                CursorFree()
+                If Packaged = -1 Then
+                    Class_Room_Update_Cloud_Portraits = 0
+                End If
             End If
         End If
 
