@@ -243,12 +243,13 @@ Module Class_Common
             cnt = ViewSV("Sign_date_id", j)
 
             For j = 0 To MaxRowSV
-                If DataRow_Retrieve_Data.LRow2("Department_id=" & Str(dept)).length > 0 Then
+                cnt = CInt(ViewSV("Sign_date_id", j))
+                If DataRow_Retrieve_Data.LRow2("Department_id=" & Str(dept) & " AND Sign_date_id=" & Str(cnt)).length > 0 Then
                     displayval = Date_Short_Time(ViewSV("Sign_date", j))
                     valueval = CInt(ViewSV("Sign_date_id", j))
                     ListBuild(old_Record, displayval, valueval)
                     ListBuild(new_Record, displayval, valueval)
-                ElseIf DataRow_Retrieve_Data.LRow3("Department_id=" & Str(dept)).length > 0 Then
+                ElseIf DataRow_Retrieve_Data.LRow3("Department_id=" & Str(dept) & " AND Sign_date_id=" & Str(cnt)).length > 0 Then
                     displayval = Date_Short_Time(ViewSV("Sign_date", j))
                     valueval = CInt(ViewSV("Sign_date_id", j))
                     ListBuild(old_Record, displayval, valueval)
@@ -292,10 +293,11 @@ Module Class_Common
             cnt = ViewSV("Sign_date_id", j)
 
             For j = 0 To MaxRowSV
-                If DataRow_Retrieve_Data.LRow2("Department_id=" & Str(dept)).length > 0 Then
+                cnt = CInt(ViewSV("Sign_date_id", j))
+                If DataRow_Retrieve_Data.LRow2("Department_id=" & Str(dept) & " AND Sign_date_id=" & Str(cnt)).length > 0 Then
                     displayval = Date_Short_Time(ViewSV("Sign_date", j))
                     ListBuild(old_Record, displayval, ViewSV("Sign_date_id", j))
-                ElseIf DataRow_Retrieve_Data.LRow3("Department_id=" & Str(dept)).length > 0 Then
+                ElseIf DataRow_Retrieve_Data.LRow3("Department_id=" & Str(dept) & " AND Sign_date_id=" & Str(cnt)).length > 0 Then
                     displayval = Date_Short_Time(ViewSV("Sign_date", j))
                     ListBuild(old_Record, displayval, ViewSV("Sign_date_id", j))
                 End If
@@ -473,8 +475,9 @@ Module Class_Common
     Public Sub load_Link_preview_Image(ByVal PictureBox1 As PictureBox, ByVal fl As String, Optional ByVal Greyscale As Integer = 0)
 
         'display the image
+        Dim fs As FileStream = Nothing
         Try
-            Dim fs As New FileStream(fl, FileMode.Open, FileAccess.Read)
+            fs = New FileStream(fl, FileMode.Open, FileAccess.Read)
 
 
             PictureBox1.SizeMode = PictureBoxSizeMode.Normal
@@ -516,9 +519,13 @@ Module Class_Common
             'Param3 = Cordinate of upper left corner of destination rectangle to draw to
             'Param4 = width of destination rectangle.
             'Param5 = height of destination rectangle.
-            Graphics.FromImage(TheImage).DrawImage(MyImage, 0, 0, TheImage.Width + 1, TheImage.Height + 1)
+            Using g As Graphics = Graphics.FromImage(TheImage)
+                g.DrawImage(MyImage, 0, 0, TheImage.Width + 1, TheImage.Height + 1)
+            End Using
 
             PictureBox1.Image = TheImage
+            MyImage.Dispose()
+            bmPhoto.Dispose()
 
 
             'Make black and white
@@ -532,6 +539,8 @@ Module Class_Common
             fs.Close()
         Catch ex As Exception
             err("Sign_in_Out Image preview load", ex, "", 0)
+        Finally
+            If fs IsNot Nothing Then fs.Close()
         End Try
     End Sub
 
