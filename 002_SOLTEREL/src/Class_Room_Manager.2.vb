@@ -348,6 +348,9 @@ Partial Public Class Class_Room_Manager
                 End If
             End If
         Catch ex As Exception
+            Dim message As String
+            message = ""
+            err("Class room portrait preview", ex, message, 0)
         End Try
 
 
