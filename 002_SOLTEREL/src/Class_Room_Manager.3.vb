@@ -82,7 +82,7 @@ Partial Public Class Class_Room_Manager
         Dim person_id As Integer
         Dim Student_mode As Integer
         Try
-            If Students.CurrentRow.Index = -1 Then
+            If Students.CurrentRow Is Nothing OrElse Students.CurrentRow.Index = -1 Then
                 MsgBox("Please Select a Student first before entering their properties", MsgBoxStyle.Information, Pc)
                 Exit Sub
             End If
@@ -159,7 +159,7 @@ Partial Public Class Class_Room_Manager
         Dim person_id As Integer
         Dim Student_mode As Integer
         Try
-            If Students.CurrentRow.Index = -1 Then
+            If Students.CurrentRow Is Nothing OrElse Students.CurrentRow.Index = -1 Then
                 MsgBox("Please Select a Student first before entering their pickup details", MsgBoxStyle.Information, Pc)
                 Exit Sub
             End If
@@ -272,10 +272,11 @@ Partial Public Class Class_Room_Manager
                             Students.Rows(Students.CurrentRow.Index).Height = Students.ColumnHeadersHeight
                         End If
                     End If
-                    load_large_Preview(Student_mode, person_id, Student_id)
                 End If
+                load_large_Preview(Student_mode, person_id, Student_id)
             End If
         Catch ex As Exception
+            err("Main Menu Image Preview", ex, "", 0)
         End Try
     End Sub
     ''' <summary>
@@ -288,7 +289,7 @@ Partial Public Class Class_Room_Manager
         Dim Student_mode As Integer
         Dim student_name As String
         Try
-            If Students.CurrentRow.Index = -1 Then
+            If Students.CurrentRow Is Nothing OrElse Students.CurrentRow.Index = -1 Then
                 MsgBox("Please Select a Student first before attempting the delete function", MsgBoxStyle.Information, Pc)
                 Exit Sub
             End If
@@ -305,9 +306,10 @@ Partial Public Class Class_Room_Manager
                 OpenSE("SELECT * FROM [Tbl_Sign_Student_Online] Where [student_id]=" & Student_id & ";")
                 DeleteAllRowsSE()
                 Try
-                    ' A failed local save is ignored, so the cloud delete still runs.
+                    ' A failed local save stops the delete before the cloud data is touched.
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
                 Delete_Cloud_Online_Student(Student_id)
             Else
@@ -316,6 +318,7 @@ Partial Public Class Class_Room_Manager
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
                 Delete_Cloud_Offline_Student(Student_id)
             End If
@@ -342,7 +345,7 @@ Partial Public Class Class_Room_Manager
         Dim person_id As Integer
         Dim student_mode As Integer
         Try
-            If Students.CurrentRow.Index = -1 Then
+            If Students.CurrentRow Is Nothing OrElse Students.CurrentRow.Index = -1 Then
                 MsgBox("Please Select a Student first before accessing the Linking function", MsgBoxStyle.Information, Pc)
                 Exit Sub
             End If
@@ -460,7 +463,7 @@ Partial Public Class Class_Room_Manager
         Dim person_id As Integer
         Dim student_mode As Integer
         Try
-            If Students.CurrentRow.Index = -1 Then
+            If Students.CurrentRow Is Nothing OrElse Students.CurrentRow.Index = -1 Then
                 MsgBox("Please Select a Student first before accessing the SMS area", MsgBoxStyle.Information, Pc)
                 Exit Sub
             End If
@@ -522,7 +525,7 @@ Partial Public Class Class_Room_Manager
         Dim person_id As Integer
         Dim student_mode As Integer
         Try
-            If Students.CurrentRow.Index = -1 Then
+            If Students.CurrentRow Is Nothing OrElse Students.CurrentRow.Index = -1 Then
                 MsgBox("Please Select a Student first before accessing the SMS area", MsgBoxStyle.Information, Pc)
                 Exit Sub
             End If
