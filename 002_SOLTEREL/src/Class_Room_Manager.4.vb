@@ -165,18 +165,21 @@ Partial Public Class Class_Room_Manager
                 Custom_Report_to_run = e.Node.Text
                 Custom_Report_type = 5
                 Class_Room_Custom_Letter = 1
+                fnd = -1
 
             Case "T"
 
                 Custom_Report_to_run = e.Node.Text
                 Custom_Report_type = 5
                 Class_Room_Custom_Letter = 2
+                fnd = -1
 
             Case "U"
 
                 Custom_Report_to_run = e.Node.Text
                 Custom_Report_type = 5
                 Class_Room_Custom_Letter = 3
+                fnd = -1
 
         End Select
 
@@ -203,8 +206,8 @@ Partial Public Class Class_Room_Manager
             fnd = -1
         End If
 
-        ' Only R nodes set fnd to -1. Every other node passes 0, which hides the preview and
-        ' disables Process.
+        ' Only R, S, T and U nodes set fnd to -1. Every other node passes 0, which hides the
+        ' preview and disables Process.
         Load_Class_Room_Preview(fnd)
 
     End Sub
@@ -239,7 +242,7 @@ Partial Public Class Class_Room_Manager
                 ' stream is closed.
                 Dim fs As New FileStream(Preview_image, FileMode.Open, FileAccess.Read)
 
-                Preview_Report.Image = System.Drawing.Image.FromStream(fs)
+                Preview_Report.Image = New Bitmap(System.Drawing.Image.FromStream(fs))
 
                 fs.Close()
                 fs.Dispose()
@@ -289,8 +292,7 @@ Partial Public Class Class_Room_Manager
         End If
 
 
-        ' S, T and U nodes still get through here because their report type is 5, even though
-        ' Process was disabled for them.
+        ' S, T and U nodes get through here because their report type is 5.
         If Selected_report_To_run = 0 And Custom_Report_type = 0 Then 'Not allowed to run if no report selected.
 
             Exit Sub
