@@ -400,8 +400,17 @@ Public Class Class_Room_Manager_Setup
 
             End If
 
+            If Current_Listbox_choice = 1 Then updating_list = True
             If Remove_Item(Find_Listbox_Active, Find_TextBox_Active, message) = True Then
                 Change = True
+                If Current_Listbox_choice = 1 Then
+                    Sign_In_Out_Memory_Position = -1
+                    Class_Change = False
+                End If
+            End If
+            If Current_Listbox_choice = 1 Then
+                updating_list = False
+                If Department.SelectedIndex > -1 Then Department_SelectedIndexChanged(Department, EventArgs.Empty)
             End If
             ' Once no department is selected, the class and password panels are reset so that
             ' nothing edits an unselected department.
