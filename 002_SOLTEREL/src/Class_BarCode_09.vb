@@ -242,7 +242,7 @@ Public Class Class_BarCode_09
         surname.Text = ""
         Adult_name.Text = ""
         ' While leading blanks are sent, pos is still -1, so there is no row to read.
-        If pos = -1 Then Exit Sub
+        If pos = -1 And ignore_people <> True Then Exit Sub
         If ignore_people = True Then
             surname.Visible = False
             Adult_name.Visible = False
@@ -252,10 +252,10 @@ Public Class Class_BarCode_09
             Projector_Id.Visible = False
             Exit Sub
         Else
-            If pass35 = True Then
+            If pass34 = True Then
                 Medical.Visible = True
             End If
-            If pass36 = True Then
+            If pass35 = True Then
                 Projector_Id.Visible = True
             End If
             surname.Visible = True

@@ -251,10 +251,10 @@ Public Class Class_Room_Name_Tag_Label
             Medical.Visible = False
             Projector_Id.Visible = False
         Else
-            If pass35 = True Then
+            If pass34 = True Then
                 Medical.Visible = True
             End If
-            If pass36 = True Then
+            If pass35 = True Then
                 Projector_Id.Visible = True
             End If
             surname.Visible = True
