@@ -88,7 +88,10 @@ Module Class_Room_Report_Tree_Build
         ' Labels is 8, so the Letters folder the next call appends lands at 9. The callee relies
         ' on this value matching that index.
         Sub_p += 1
-        Student_Load_Custom_Letters(Report_Tree, Ps, Sub_p)
+        Try
+            Student_Load_Custom_Letters(Report_Tree, Ps, Sub_p)
+        Catch ex As Exception
+        End Try
 
         ' Groups are indexed in the order they are added: Pickups 1, Teachers 2, Class 3.
         Ps += 1
@@ -145,7 +148,10 @@ Module Class_Room_Report_Tree_Build
         Report_Tree.Nodes(Ps).Nodes.Item(Sub_p).Nodes.Add("R1567", "Name Tag", 2, 3)
         ' Labels is 7, so Letters becomes 8.
         Sub_p += 1
-        Pickup_Load_Custom_Letters(Report_Tree, Ps, Sub_p)
+        Try
+            Pickup_Load_Custom_Letters(Report_Tree, Ps, Sub_p)
+        Catch ex As Exception
+        End Try
 
         Ps += 1
         Report_Tree.Nodes.Add("F", "Teachers")
@@ -185,7 +191,10 @@ Module Class_Room_Report_Tree_Build
         Report_Tree.Nodes(Ps).Nodes.Item(Sub_p).Nodes.Add("R1570", "Name Tag", 2, 3)
         ' Labels is 4, so Letters becomes 5.
         Sub_p += 1
-        Teacher_Load_Custom_Letters(Report_Tree, Ps, Sub_p)
+        Try
+            Teacher_Load_Custom_Letters(Report_Tree, Ps, Sub_p)
+        Catch ex As Exception
+        End Try
 
         Ps += 1
         ' Class gets no Letters folder.
