@@ -351,7 +351,7 @@ line1:
 
             For Each drw As System.Data.DataRowView In tbl.DefaultView
                 For i = 0 To Pickup.Items.Count - 1
-                    If ListitemD15(Pickup, 2, i) = drw(2) Then GoTo Line1
+                    If ListitemD15(Pickup, 1, i) = drw(2) Then GoTo Line1
                 Next
 
                 Call ListBuild15(Pickup, (drw(0) & drw(1)), drw(2), drw(3), drw(4))
@@ -451,7 +451,7 @@ Line1:
 
             For Each drw As System.Data.DataRowView In tbl.DefaultView
                 For i = 0 To Pickup.Items.Count - 1
-                    If ListItemD5(Pickup, 2, i) = drw(2) Then GoTo Line1
+                    If ListItemD5(Pickup, 1, i) = drw(2) Then GoTo Line1
                 Next
 
                 Call ListBuild5(Pickup, (drw(0) & drw(1)), drw(2), drw(3), drw(4), drw(1), drw(0))
@@ -1691,11 +1691,11 @@ line37:
                         ' row jumps straight past the student.
                         If Students_No_Pickups = -1 Then
 
-                            DB_Family_View_Single2.OpenSV2("SELECT * FROM [tbl_sign_link_pickup1] Where [student_id]=" & Student_id & ";")
-                            If MaxRowSV2 <> -1 Then GoTo Line36
+                            DB_Family_View_Single5.OpenSV5("SELECT * FROM [tbl_sign_link_pickup1] Where [student_id]=" & Student_id & ";")
+                            If MaxRowSV5 <> -1 Then GoTo Line36
 
-                            DB_Family_View_Single2.OpenSV2("SELECT * FROM [tbl_sign_link_pickup2] Where [student_id]=" & Student_id & ";")
-                            If MaxRowSV2 <> -1 Then GoTo Line36
+                            DB_Family_View_Single5.OpenSV5("SELECT * FROM [tbl_sign_link_pickup2] Where [student_id]=" & Student_id & ";")
+                            If MaxRowSV5 <> -1 Then GoTo Line36
 
                         Else
                             GoTo Line36
@@ -1807,11 +1807,11 @@ Line36:
                     End If
                     If Students_No_Pickups = -1 Then
 
-                        DB_Family_View_Single2.OpenSV2("SELECT * FROM [tbl_sign_link_pickup3] Where [student_id]=" & Student_id & ";")
-                        If MaxRowSV2 <> -1 Then GoTo Line41
+                        DB_Family_View_Single5.OpenSV5("SELECT * FROM [tbl_sign_link_pickup3] Where [student_id]=" & Student_id & ";")
+                        If MaxRowSV5 <> -1 Then GoTo Line41
 
-                        DB_Family_View_Single2.OpenSV2("SELECT * FROM [tbl_sign_link_pickup4] Where [student_id]=" & Student_id & ";")
-                        If MaxRowSV2 <> -1 Then GoTo Line41
+                        DB_Family_View_Single5.OpenSV5("SELECT * FROM [tbl_sign_link_pickup4] Where [student_id]=" & Student_id & ";")
+                        If MaxRowSV5 <> -1 Then GoTo Line41
                     Else
                         GoTo Line41
                     End If
