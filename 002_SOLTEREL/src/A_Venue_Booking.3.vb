@@ -206,12 +206,12 @@ Partial Public Class A_Venue_Booking
                 ' yesterday is listed; one finishing later today is not. The date goes into the
                 ' SQL text month first, between # delimiters.
                 Dim From_X As Date = New Date(Now.Year, Now.Month, Now.Day, 0, 0, 1)
-                Dim From_D As String = (From_X.ToString("MM/dd/yyyy HH:mm:ss"))
+                Dim From_D As String = (From_X.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture))
                 End_Day = " AND [Booking_Type] = 1 AND [Booking1_Date_To] < #" & From_D & "#"
             End If
             If Expired_Pattern_Dates = -1 Then
                 Dim From_X As Date = New Date(Now.Year, Now.Month, Now.Day, 0, 0, 1)
-                Dim From_D As String = (From_X.ToString("MM/dd/yyyy HH:mm:ss"))
+                Dim From_D As String = (From_X.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture))
                 ' Only one expiry condition applies; if both flags were -1 this one would replace
                 ' the fixed one. Load_Venue_Records never sets both.
                 End_Day = " AND [Booking_Type] = 3 AND [Pattern2_Date_Finish] < #" & From_D & "#"

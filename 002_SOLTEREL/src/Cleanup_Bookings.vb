@@ -75,7 +75,7 @@ Public Class Cleanup_Bookings
             ' The cutoff is 00:00:01 on the chosen day, written month first for the # literal. A
             ' row ending at midnight as that day starts is removed; one ending at 00:00:01 or
             ' later is kept.
-            Fix_Date = New Date(Sel_Date.Year, Sel_Date.Month, Sel_Date.Day, 0, 0, 1).ToString("MM/dd/yyyy HH:mm:ss")
+            Fix_Date = New Date(Sel_Date.Year, Sel_Date.Month, Sel_Date.Day, 0, 0, 1).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
             Search_id = ComboItemD(Venue_Project, -1)
 

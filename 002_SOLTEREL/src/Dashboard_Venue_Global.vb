@@ -82,7 +82,7 @@ Public Class Dashboard_Venue_Global
             If pass1 = 2 Then
                 ' "Past" means starting before 00:00:01 today, so a booking at exactly midnight
                 ' today counts as past. The date goes into a # literal in MM/dd/yyyy form.
-                filter_finish = " AND [Booking_Start] < # " & New Date(Now.Year, Now.Month, Now.Day, 0, 0, 1).ToString("MM/dd/yyyy HH:mm:ss") & "#"
+                filter_finish = " AND [Booking_Start] < # " & New Date(Now.Year, Now.Month, Now.Day, 0, 0, 1).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
             End If
             If pass1 = 1 Or pass1 = 2 Then
                 Call OpenSV("SELECT * FROM [Qry_Venue_Load_Records] WHERE [Booking_Type] = 1 AND [Venue_Project_ID] =" & Venue_Booking_Project_Id & filter_finish & ORsort & ";")
@@ -217,7 +217,7 @@ Public Class Dashboard_Venue_Global
                 If pass1 = 5 Then
                     ' Here the test is on Pattern2_Date_Finish, not Booking_Start, with the same
                     ' 00:00:01 cutoff.
-                    filter_finish = " AND [Pattern2_Date_Finish] < # " & New Date(Now.Year, Now.Month, Now.Day, 0, 0, 1).ToString("MM/dd/yyyy HH:mm:ss") & "#"
+                    filter_finish = " AND [Pattern2_Date_Finish] < # " & New Date(Now.Year, Now.Month, Now.Day, 0, 0, 1).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                 Else
                     filter_finish = ""
                 End If

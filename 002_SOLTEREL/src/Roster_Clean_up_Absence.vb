@@ -41,7 +41,7 @@ Public Class Roster_Clean_up_Absence
             ' The format drops the time, so the query compares against the start of the chosen day
             ' and absences ending on that day are kept; day 5 of month 3 gives "03/05/" followed
             ' by the year.
-            Dim selectedDate = New Date(BookingDate.Year, BookingDate.Month, BookingDate.Day, 0, 0, 1).ToString("MM/dd/yyyy")
+            Dim selectedDate = New Date(BookingDate.Year, BookingDate.Month, BookingDate.Day, 0, 0, 1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
             CursorBusy()
             sql = "SELECT * FROM [tbl_roster_absence] WHERE  [absent_to] < #" & selectedDate & "#;"

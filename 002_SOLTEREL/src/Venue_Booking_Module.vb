@@ -153,8 +153,8 @@ Module Venue_Booking_Module
         Dim HighDate As Date = Date_upper
         ' The lower bound starts at 00:00:01, not midnight. The "/" in the format becomes the
         ' current culture's date separator.
-        Date_lower = New Date(LowDate.Year, LowDate.Month, LowDate.Day, 0, 0, 1).ToString("MM/dd/yyyy HH:mm:ss")
-        Date_upper = New Date(HighDate.Year, HighDate.Month, HighDate.Day, 23, 59, 59).ToString("MM/dd/yyyy HH:mm:ss")
+        Date_lower = New Date(LowDate.Year, LowDate.Month, LowDate.Day, 0, 0, 1).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+        Date_upper = New Date(HighDate.Year, HighDate.Month, HighDate.Day, 23, 59, 59).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     Public Function Date_Time_Sort(ByVal dt As DateTime) As String

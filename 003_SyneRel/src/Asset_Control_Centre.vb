@@ -91,7 +91,7 @@ Module Asset_Control_Centre
     Public Function Get_Asset_Date_ID(Date_In As Date) As Integer
 
         ' Month-first format for the # date literal in the query.
-        Dim Date_String As String = Date_In.ToString("MM/dd/yyyy")
+        Dim Date_String As String = Date_In.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
         ' Create ID if it does not exist
         OpenSE("SELECT * FROM [tbl_asset_Stock_Date] WHERE [stock_date] = #" & Date_String & "#;")

@@ -4,7 +4,7 @@ Module Class_Common
 
         ' The # delimiters make the database read this as a date literal, and the MM/dd/yyyy
         ' format keeps month and day in the order that literal expects.
-        Dim Temp_Date = Date_In.ToString("MM/dd/yyyy")
+        Dim Temp_Date = Date_In.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
         OpenSE("SELECT * FROM [Tbl_Sign_date] " &
                "WHERE [Sign_date] = #" & Temp_Date & "#;")

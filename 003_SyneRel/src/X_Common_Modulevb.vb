@@ -203,7 +203,7 @@ Module X_Common_Modulevb
 
    Public Function DB_Date_Format(ByVal Dt As String) As String
       ' In a custom format "/" is replaced by the current culture's date separator.
-      Return CDate(Dt).ToString("MM/dd/yyyy")  ' formats to 05/01/2016
+      Return CDate(Dt).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)  ' formats to 05/01/2016
    End Function
 
    Public Function Get_Guest_Time_Stamp(ByVal Cloud_Stamp As String) As Date
