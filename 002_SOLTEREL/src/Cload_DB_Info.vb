@@ -117,7 +117,7 @@ Public Class Cload_DB_Info
         Else
             ' The sync icon stays hidden when the copies differ.
             sync1.Visible = True
-            sync1.Text = "A newer database exists on Cloud"
+            sync1.Text = "Local and Cloud databases are not in sync"
         End If
 
     End Sub
