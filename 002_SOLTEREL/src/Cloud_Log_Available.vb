@@ -113,17 +113,17 @@ Public Class Cloud_Log_Available
             End If
             If System.IO.File.Exists(Drop_Box_Guest_Info_Folder & "Conflict.dat") Then
                 Dim filename As String = Drop_Box_Guest_Info_Folder & "Conflict.dat"
-                Dim SR As New IO.StreamReader(filename)
-                Dim sLine As String
-                While SR.Peek <> -1
-                    sLine = SR.ReadLine()
-                    Dim PartsOfLine() As String = Split(sLine, ",")
-                    ' Each line is read as "family name,date". A line without a comma throws, and
-                    ' the remaining lines are not shown.
-                    Conflict_list.Rows.Add(PartsOfLine(1), PartsOfLine(0))
+                Using SR As New IO.StreamReader(filename)
+                    Dim sLine As String
+                    While SR.Peek <> -1
+                        sLine = SR.ReadLine()
+                        Dim PartsOfLine() As String = Split(sLine, ",")
+                        ' Each line is read as "family name,date". A line without a comma throws, and
+                        ' the remaining lines are not shown.
+                        Conflict_list.Rows.Add(PartsOfLine(1), PartsOfLine(0))
 
-                End While
-                SR.Close()
+                    End While
+                End Using
 
             End If
 
