@@ -95,11 +95,13 @@ Module Cloud_Module
     Public Function Online_status_Search() As Integer
         Try
             If File.Exists(Drop_Box_folder & "Church_Online.dat") Then
-                Dim aa As New StreamReader(Drop_Box_folder & "Church_Online.dat")
-                ' The file holds a date as an OLE Automation number in UTC, in days. While it is
-                ' not yet past, -1 is returned. A missing, unreadable or expired file gives 0. A
-                ' Single near 45000 days only resolves about 1/256 of a day, roughly 5.6 minutes.
-                Dim ns As Single = Val(aa.ReadLine())
+                Dim ns As Single
+                Using aa As New StreamReader(Drop_Box_folder & "Church_Online.dat")
+                    ' The file holds a date as an OLE Automation number in UTC, in days. While it is
+                    ' not yet past, -1 is returned. A missing, unreadable or expired file gives 0. A
+                    ' Single near 45000 days only resolves about 1/256 of a day, roughly 5.6 minutes.
+                    ns = Val(aa.ReadLine())
+                End Using
                 Dim d As Date = DateTime.Now
                 Dim curr As Single
                 d = d.ToUniversalTime
@@ -162,6 +164,7 @@ Module Cloud_Module
                 End If
             End If
         Catch ex As Exception
+            Cloud_Error_Message()
         End Try
         Return ""
     End Function
@@ -194,6 +197,7 @@ Module Cloud_Module
                 End If
             End If
         Catch ex As Exception
+            Cloud_Error_Message()
         End Try
         Return ""
     End Function
