@@ -108,9 +108,12 @@ Public Class Cloud_Option
                         reader = New StreamReader(local_setting_path & "Local_PC_Startup_Time_Stamp.dat")
                         ' If the line is not a date, the exception is swallowed and the stamp
                         ' stays at Date.MinValue, so only the boot-time test can trigger a sync.
-                        time_stamp_of_startup = CDate(reader.ReadLine)
-                        reader.Close()
-                        reader.Dispose()
+                        Try
+                            time_stamp_of_startup = CDate(reader.ReadLine)
+                        Finally
+                            reader.Close()
+                            reader.Dispose()
+                        End Try
                     Else
                         ' A stamp an hour old can never be later than now minus two minutes, so
                         ' without the file only the boot time decides.
