@@ -18,6 +18,7 @@ Module Cloud_Date_Alert
                 End If
             End If
         Catch ex As Exception
+            Cloud_Error_Message()
         End Try
         Return ""
     End Function
@@ -35,6 +36,7 @@ Module Cloud_Date_Alert
                 End If
             End If
         Catch ex As Exception
+            Cloud_Error_Message()
         End Try
         Return ""
     End Function
@@ -52,6 +54,7 @@ Module Cloud_Date_Alert
                 End If
             End If
         Catch ex As Exception
+            Cloud_Error_Message()
         End Try
         Return ""
     End Function

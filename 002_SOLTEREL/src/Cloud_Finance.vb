@@ -139,6 +139,7 @@ Module Cloud_Finance
                 End If
             End If
         Catch ex As Exception
+            Cloud_Error_Message()
         End Try
         Return ""
     End Function

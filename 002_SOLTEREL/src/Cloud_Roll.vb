@@ -168,6 +168,7 @@ Module Cloud_Roll
             Cloud_Roll_Date_TimeStamp = ""
             Exit Function
         Catch ex As Exception
+            Cloud_Error_Message()
         End Try
         Cloud_Roll_Date_TimeStamp = ""
     End Function
