@@ -9,9 +9,12 @@ Module Cloud_Roster
             ' True appends, so each update adds one line to the same .RPU file instead of
             ' replacing earlier records.
             Dim objWriter As New System.IO.StreamWriter(Cloud_File_Name, True)   ' append the record
-            objWriter.WriteLine(Data_To_Save)
-            objWriter.Close()
-            objWriter.Dispose()
+            Try
+                objWriter.WriteLine(Data_To_Save)
+            Finally
+                objWriter.Close()
+                objWriter.Dispose()
+            End Try
         Catch ex As Exception
             ' Any failure, including an unreachable folder, is reported through
             ' Cloud_Error_Message and not rethrown.
