@@ -103,11 +103,12 @@ Public Class Cloud_Setup_Assistant
             Call CursorBusy()
             ' Setting the flag first means any later press counts, even one that then fails.
             Dropbox_install = -1
-            Dim Finished As New System.Net.WebClient
+            Using Finished As New System.Net.WebClient
             ' An old installer is removed so the one that runs is the one just downloaded.
             If System.IO.File.Exists(local_setting_path & "DropboxInstaller.exe") Then System.IO.File.Delete(local_setting_path & "DropboxInstaller.exe")
 
             Finished.DownloadFile("https://www.dropbox.com/download?plat=win", local_setting_path & "DropboxInstaller.exe")
+            End Using
 
             Dim lProcess As New Process
             lProcess.StartInfo.FileName = local_setting_path & "DropboxInstaller.exe"
