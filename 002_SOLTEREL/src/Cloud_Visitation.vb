@@ -37,7 +37,7 @@ Module Cloud_Visitation
                 file.WriteLine(typ)
                 file.WriteLine(tm_id)
                 file.WriteLine(id)
-                file.WriteLine("0")
+                file.WriteLine(Cloud_Remove_all)
                 file.Close()
                 file.Dispose()
             Else
@@ -71,8 +71,9 @@ Module Cloud_Visitation
             Dim command As New OleDb.OleDbCommand("SELECT * FROM [Tbl_visitation_request] WHERE [Cloud_ID]=?;", adoconnection)
             command.Parameters.AddWithValue("@Cloud_ID", cloud_rand)
             dataAdapterV = New OleDb.OleDbDataAdapter(command)
+            ds1.Clear()
             dataAdapterV.Fill(ds1, "QRY_1")
-        Loop While ds1.Tables("QRY_1").Rows.Count - 1 > 0 ' check if random number already used
+        Loop While ds1.Tables("QRY_1").Rows.Count > 0 ' check if random number already used
         Return cloud_rand
     End Function
     ''' <summary>
@@ -87,8 +88,9 @@ Module Cloud_Visitation
             Dim command As New OleDb.OleDbCommand("SELECT * FROM [Tbl_visitation_History] WHERE [Cloud_ID]=?;", adoconnection)
             command.Parameters.AddWithValue("@Cloud_ID", cloud_rand)
             dataAdapterV = New OleDb.OleDbDataAdapter(command)
+            ds2.Clear()
             dataAdapterV.Fill(ds2, "QRY_1")
-        Loop While ds2.Tables("QRY_1").Rows.Count - 1 > 0 ' check if random number already used
+        Loop While ds2.Tables("QRY_1").Rows.Count > 0 ' check if random number already used
         Return cloud_rand
     End Function
     Sub Create_Cloud_Visitation_Delete_History(Cloud_History_Id As Integer, current_family As String)
