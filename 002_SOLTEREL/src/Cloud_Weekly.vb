@@ -140,7 +140,7 @@ Module Cloud_Weekly
             OpenSE("SELECT * FROM [tbl_Weekly_date] WHERE [Weekly_date_id] = " & Date_id & ";")
             If MaxRowSE > -1 Then
                 ' Cloud_Active = 0 stamps the record and returns "". Otherwise the record is left
-                ' untouched and the stamp text is returned. Swallowed errors also return "".
+                ' untouched and the stamp text is returned. Errors are reported and also return "".
                 If Cloud_Active = 0 Then
                     EditSE("Time_Stamp", 0, Now)
                     SaveSE()
@@ -149,6 +149,7 @@ Module Cloud_Weekly
                 End If
             End If
         Catch ex As Exception
+            Cloud_Error_Message() ' Will advise client of error.
         End Try
         Return ""
     End Function
