@@ -32,6 +32,7 @@ Module Cloud_Zip
                     Dim fileurl As String
                     Dim save_colour As String
                     Dim save_url As String
+                    Dim zipped As Boolean = False
                     ' The upload number survives restarts in this file and runs from 1 to 99998;
                     ' after 99998 comes 1 again. For example, a stored 41 becomes 42, formatted as
                     ' 00042.
@@ -63,18 +64,20 @@ Module Cloud_Zip
                     fileurl = Drop_Box_Guest_Session_Folder & save_url
 
                     ' Zips only when Test_folder_For_Zero_Byte_Files returns 0; otherwise nothing
-                    ' is uploaded but the edit files are still removed.
+                    ' is uploaded and the edit files are kept.
                     If Test_folder_For_Zero_Byte_Files(Drop_Box_Guest_Edit_File_Folder) = 0 Then
                         If Zip_up_folder(Drop_Box_Guest_Edit_File_Folder, fileurl) = False Then
                             MsgBox("Pastoral Care was unable to upload the new file to the Dropbox folder. Please make sure Dropbox is installed and working correctly", MsgBoxStyle.Information, Pc)
+                        Else
+                            zipped = True
                         End If
                     End If
-                    ' The edit folder is emptied whatever the outcome, so the next save starts
+                    ' The edit folder is emptied once the archive is written, so the next save starts
                     ' from an empty folder.
-                    RemoveFiles(Drop_Box_Guest_Edit_File_Folder, "*.*")
+                    If zipped Then RemoveFiles(Drop_Box_Guest_Edit_File_Folder, "*.*")
                     ' Mode 4 files belong to no family, so no surname row is updated; any database
-                    ' error here is swallowed and the archive stays without its name recorded.
-                    If Cloud_File_Save_Mode < 4 Then
+                    ' error here is reported and the archive stays without its name recorded.
+                    If zipped And Cloud_File_Save_Mode < 4 Then
                         Try
                             OpenSE4("SELECT * FROM [Tbl_Surname] WHERE [Surname_id] =" & Cloud_Family_ID & ";")
                             If MaxRowSE4 > -1 Then
@@ -82,6 +85,7 @@ Module Cloud_Zip
                                 SaveSE4()
                             End If
                         Catch ex As Exception
+                            MsgBox("Pastoral Care uploaded the new file but was unable to record it against the family. " & ex.Message, MsgBoxStyle.Information, Pc)
                         End Try
                     End If
                 End If
