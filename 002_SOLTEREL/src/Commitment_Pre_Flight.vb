@@ -166,11 +166,11 @@ Public Class Commitment_Pre_Flight
         If Sponsor_list.SelectedIndex > -1 Then
             If Len(Build_Extract) = 0 Then
                 Build_Extract = Build_Extract & " ( [Sponsor1_id] =" & Common_Combobox.ComboItemD(Sponsor_list, -1) _
-                & " OR [Sponsor1_id] =" & Common_Combobox.ComboItemD(Sponsor_list, -1) _
+                & " OR [Sponsor2_id] =" & Common_Combobox.ComboItemD(Sponsor_list, -1) _
                 & ")"
             Else
                 Build_Extract = Build_Extract & " AND ([Sponsor1_id] =" & Common_Combobox.ComboItemD(Sponsor_list, -1) _
-                    & " OR [Sponsor1_id] =" & Common_Combobox.ComboItemD(Sponsor_list, -1) _
+                    & " OR [Sponsor2_id] =" & Common_Combobox.ComboItemD(Sponsor_list, -1) _
                     & ")"
             End If
         End If

@@ -110,6 +110,21 @@ Public Class Registry_Tests
     End Sub
 
     <Fact>
+    Public Sub The_commitment_report_for_a_sponsor_type_lists_it_as_first_or_second_sponsor()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Execute("INSERT INTO [tbl_registry_sponsor_setup] ([Sponsor_id], [Sponsor], [Position1]) VALUES (9, 'Godparent', 1)")
+            For Each c In {New Object() {1, "Aldous", 9, 0}, New Object() {2, "Brewer", 0, 9}, New Object() {3, "Coulter", 0, 0}}
+                run.Execute("INSERT INTO [Tbl_Registry_Commitment_Table] ([Commitment_Record_id], [Surname], [Given], [Sponsor1_id], [Sponsor2_id]) VALUES (?, ?, 'Ann', ?, ?)", c)
+            Next
+            Dim output As String = run.Run(39, "report", "R1201", "Godparent")
+            Dim page = output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Single(Function(l) l.StartsWith("PAGE "))
+            Assert.Contains("Aldous", page)
+            Assert.Contains("Brewer", page) ' before: only the first sponsor was matched
+            Assert.DoesNotContain("Coulter", page)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub A_found_wedding_is_mapped_at_the_grooms_address()
         Using run As New Areas_Run({"Smith", "John"})
             run.Execute("INSERT INTO [tbl_suburb_setup] ([suburb_id], [suburb], [postcode]) VALUES (7, 'Parramatta', '2150')") ' the registry's suburbs list

@@ -124,12 +124,14 @@ Module Registry_Steps
         Pump(2)
         Dim shown As IntPtr = form.Report_tree.Handle ' its handle, as on screen: a node selected before it has one is not reported
         form.Report_tree.SelectedNode = form.Report_tree.Nodes.Find(Lines()(0), True)(0)
+        Report_Sponsor = Lines().Skip(1).FirstOrDefault() ' the commitment options' sponsor type, when given
         Pump(1)
         form.ToolStripButton_Process.PerformClick()
         Pump(2)
     End Sub
 
     Private mapping As Boolean
+    Private Report_Sponsor As String
 
     ''' <summary>Marriage map: Find, the Weddings tab, its first wedding mapped for the groom; the first map asks the country (answered Australia, NSW).</summary>
     Public Sub Map()
@@ -209,6 +211,13 @@ Module Registry_Steps
                                                      Say("FIND " & String.Join("|", find.Commitment_find.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value & " " & r.Cells(4).Value)))
                                                      find.Commitment_find.CurrentCell = find.Commitment_find.Rows(0).Cells(3)
                                                      Press(find.btn_address_open)
+                                                 End Sub))
+        ElseIf TypeOf window Is Commitment_Pre_Flight AndAlso Report_Sponsor IsNot Nothing Then ' all years, the sponsor type chosen
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim setup = CType(window, Commitment_Pre_Flight)
+                                                     setup.F_Year.Checked = True
+                                                     Choose(setup.Sponsor_list, setup.Sponsor_list.FindStringExact(Report_Sponsor))
+                                                     Press(setup.btn_Process)
                                                  End Sub))
         ElseIf TypeOf window Is Weddings_Pre_Flight Then
             window.BeginInvoke(New MethodInvoker(Sub() Press(CType(window, Weddings_Pre_Flight).btn_Process)))
