@@ -40,7 +40,7 @@ Module Common_DataGrid
         ' Of the grid 
         '****************************************************************
         If row = -1 Then
-            If Data_Grid.CurrentCell.RowIndex > -1 And Data_Grid.CurrentCell.ColumnIndex > -1 Then
+            If Data_Grid.CurrentCell IsNot Nothing AndAlso Data_Grid.CurrentCell.RowIndex > -1 AndAlso Data_Grid.CurrentCell.ColumnIndex > -1 Then
                 GridDesc = Data_Grid.Rows(Data_Grid.CurrentCell.RowIndex).Cells(Data_Grid.CurrentCell.ColumnIndex).Value
             Else
                 GridDesc = Nothing
@@ -103,7 +103,7 @@ Module Common_DataGrid
         If tbl.Rows.GetRowCount(DataGridViewElementStates.Selected) = 0 Then
             MsgBox("Please select a row first before attempting to move it", vbInformation, Startup_Shutdown.Pc)
             Return False
-        ElseIf tbl.CurrentRow.Index = tbl.Rows.Count - 1 Then
+        ElseIf tbl.CurrentRow.Index = tbl.Rows.Count - 1 OrElse tbl.Rows(tbl.CurrentRow.Index + 1).IsNewRow Then
             MsgBox("This is the lowest position the row can be moved to", vbInformation, Startup_Shutdown.Pc)
             Return False
         End If
