@@ -7,13 +7,13 @@ Module Common_Date_Picker_Sub
 
         Dim formLoc As Point = text_Box.PointToScreen(New Point(0, 0))
         formLoc = W_Form.PointToClient(formLoc)
-        ' The picker opens 11 pixels to the right of the box. The values 240 and 169 are its
-        ' assumed width and height, and it flips left or up when it would pass the calling form's
+        ' The picker opens 11 pixels to the right of the box. The value 240 is its assumed
+        ' width and its own height is used, and it flips left or up when it would pass the calling form's
         ' right or bottom edge.
         pass1 = formLoc.X + W_Form.Left + text_Box.Width + 11
         pass2 = formLoc.Y + W_Form.Top
         If pass1 + 240 > W_Form.Width + W_Form.Left Then pass1 = formLoc.X - 240 + W_Form.Left
-        If pass2 + 169 > W_Form.Height + W_Form.Top Then pass2 = formLoc.Y - 169 + W_Form.Top
+        If pass2 + Common_Date_Picker.Height > W_Form.Height + W_Form.Top Then pass2 = formLoc.Y - Common_Date_Picker.Height + W_Form.Top
         PassA = ""
         ' Any empty result returns the box's current text unchanged.
         Common_Date_Picker.ShowDialog()
