@@ -11,6 +11,10 @@ Module Common_Dates
             Workout_Age = 140
             Exit Function
         End If
+        If Not IsDate(Brth_Date) Then
+            Workout_Age = 0
+            Exit Function
+        End If
         ny = Brth_Date
         Age = DateDiff(DateInterval.Month, ny, Todays_Date)
         quotient = Math.DivRem(Age, 12, remainder)
@@ -84,23 +88,23 @@ Module Common_Dates
         If Len(s) = 0 Then Venu_DB_Date = "" : Exit Function
         ' Database strings are always month-first and do not follow the display format. Seconds
         ' are written as 00.
-        Venu_DB_Date = CDate(s).ToString("MM/dd/yyyy HH:mm:00")
+        Venu_DB_Date = CDate(s).ToString("MM/dd/yyyy HH:mm:00", System.Globalization.CultureInfo.InvariantCulture)
     End Function
     Public Function Venu_DB_Date_only_Start(s As String) As String
         If Len(s) = 0 Then Venu_DB_Date_only_Start = "" : Exit Function
         ' The Start and End forms give the first and last second of a day, so a range between them
         ' includes both end days.
-        Venu_DB_Date_only_Start = CDate(s).ToString("MM/dd/yyyy 0:0:00")
+        Venu_DB_Date_only_Start = CDate(s).ToString("MM/dd/yyyy 0:0:00", System.Globalization.CultureInfo.InvariantCulture)
     End Function
 
     Public Function Venu_DB_Date_No_Time(s As String) As String
         If Len(s) = 0 Then Venu_DB_Date_No_Time = "" : Exit Function
-        Venu_DB_Date_No_Time = CDate(s).ToString("MM/dd/yyyy")
+        Venu_DB_Date_No_Time = CDate(s).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
     End Function
 
     Public Function Venu_DB_Date_only_End(s As String) As String
         If Len(s) = 0 Then Venu_DB_Date_only_End = "" : Exit Function
-        Venu_DB_Date_only_End = CDate(s).ToString("MM/dd/yyyy 23:59:59")
+        Venu_DB_Date_only_End = CDate(s).ToString("MM/dd/yyyy 23:59:59", System.Globalization.CultureInfo.InvariantCulture)
     End Function
     Sub Swap(ByRef AA As String, ByRef b As String)
         Dim tmp As String
@@ -118,10 +122,10 @@ Module Common_Dates
         DB_Time_Format = CDate(Dt).ToString("HH:mm:ss")
     End Function
     Public Function DB_Date_Time_Format(Dt As String) As String
-        DB_Date_Time_Format = CDate(Dt).ToString("MM/dd/yyyy HH:mm:ss")
+        DB_Date_Time_Format = CDate(Dt).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
     End Function
     Public Function DB_Date_Format(Dt As String) As String
-        DB_Date_Format = CDate(Dt).ToString("MM/dd/yyyy")
+        DB_Date_Format = CDate(Dt).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
     End Function
     Public Function Date_Short_Time(s As String) As String
         If Len(s) = 0 Then Date_Short_Time = "" : Exit Function
