@@ -91,12 +91,13 @@ Module Common_File
 
             Try
                 'SOURCE, TARGET
+                IO.File.Copy(from & "\" & fi.Name, Destination & "\" & fi.Name & ".tmp", True)
                 If System.IO.File.Exists(Destination & "\" & fi.Name) Then
-                    ' The old copy is deleted before copying, so if the copy then fails the
-                    ' destination has no copy of that file at all.
+                    ' The new copy is made first, so if the copy fails the old copy stays in
+                    ' the destination.
                     System.IO.File.Delete(Destination & "\" & fi.Name)
                 End If
-                IO.File.Copy(from & "\" & fi.Name, Destination & "\" & fi.Name)
+                IO.File.Move(Destination & "\" & fi.Name & ".tmp", Destination & "\" & fi.Name)
             Catch ex As Exception
 
             End Try
