@@ -257,6 +257,8 @@ Module Common_Font_Colour
                 If UCase(myfont.Name) = UCase(Font_Start) Then founditem = item_count
                 Font_Display.Items.Add(myfont)
                 item_count += 1
+            ElseIf myfont IsNot Nothing Then
+                myfont.Dispose()
             End If
         Next
 
@@ -373,8 +375,10 @@ Module Common_Font_Colour
                     OtherBrush = Brushes.Black
                 End If
 
-                e.Graphics.DrawRectangle(New Pen(SampleColor), Sample)
-                e.Graphics.FillRectangle(New SolidBrush(SampleColor), Sample)
+                Using samplePen As New Pen(SampleColor), sampleBrush As New SolidBrush(SampleColor)
+                    e.Graphics.DrawRectangle(samplePen, Sample)
+                    e.Graphics.FillRectangle(sampleBrush, Sample)
+                End Using
                 Sample.Inflate(1, 1)
                 e.Graphics.DrawRectangle(Pens.Black, Sample)
 
