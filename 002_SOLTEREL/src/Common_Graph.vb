@@ -174,7 +174,7 @@ Module Common_Graph
             Case 3 '            Line 2D
                 Chartcontrol1.ChartAreas(0).Projection.ProjectionType = 0 : Chartcontrol1.Series(0).Type = 24  ''Line 2D
             Case 4 '            'Line 3D
-                Chartcontrol1.ChartAreas(0).Projection.VerticalRotation = -2 : Chartcontrol1.Series(0).Type = 24 ' Line 3D
+                Chartcontrol1.ChartAreas(0).Projection.VerticalRotation = -2 : Chartcontrol1.Series(0).Type = ChartType.Line3D ' Line 3D
             Case 5
                 Chartcontrol1.ChartAreas(0).Projection.ProjectionType = 0 : Chartcontrol1.Series(0).Type = 0
             Case 6 ' Area 3D

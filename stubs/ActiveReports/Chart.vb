@@ -142,6 +142,7 @@ Namespace GrapeCity.ActiveReports.Chart
         StackedArea
         Pie
         Line
+        Line3D
     End Enum
 
     Public Enum LightType
