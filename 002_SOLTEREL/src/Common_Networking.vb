@@ -146,7 +146,7 @@ L0:     Resume Next
 
         Return -1
 
-L0:     Resume Next
+L0:
 
         MsgBox("Unable to open the family file as another user is currently editing it, please try again latter." & _
                Carriage_R_D & "Family files are locked to protect the integrity of your data. If this file is permanently locked you can unlock it by accessing from the Main Menu the Setup area then choose 'Networking Locked Files'", MsgBoxStyle.Information, Pc)
