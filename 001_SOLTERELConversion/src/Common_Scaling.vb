@@ -28,6 +28,7 @@ Module Common_Scaling
 
         Dim NewFontSiz As Int32
         For Each c As Control In ctrl.Controls
+            SetResolution(c)
             If Windows_ReScale = 1 Then
                 If c.Font.Size < 8 Then
                     NewFontSiz = 8
@@ -43,7 +44,6 @@ Module Common_Scaling
                 End If
             End If
             c.Font = New System.Drawing.Font(c.Font.FontFamily, NewFontSiz, c.Font.Style)
-            SetResolution(c)
         Next
     End Sub
 

@@ -23,6 +23,8 @@ Module Common_Scaling
         Dim ctl As Control
 
         For Each ctl In ctrl.Controls
+            ' The recursion also reaches controls held inside panels and group boxes.
+            SetResolution(ctl)
             If Windows_ReScale = 1 Then 'Font is 1.3
                 If ctl.Font.Size < 8 Then
                     ctl.Font = New Font(ctl.Font.FontFamily, 8, ctl.Font.Style)
@@ -41,8 +43,6 @@ Module Common_Scaling
                 End If
             End If
 
-            ' The recursion also reaches controls held inside panels and group boxes.
-            SetResolution(ctl)
         Next
     End Sub
     Public Sub Change_To_Arial_10_Font(ctrl As Control)

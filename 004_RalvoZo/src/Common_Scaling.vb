@@ -42,6 +42,7 @@ Module Common_Scaling
         Dim nwf As Integer
 
         For Each ctl In ctrl.Controls
+            SetResolution(ctl)
 
             If Windows_ReScale = 1 Then
                 If ctl.Font.Size < 8 Then
@@ -61,7 +62,6 @@ Module Common_Scaling
 
             ctl.Font = New Font(ctl.Font.FontFamily, nwf, ctl.Font.Style)
 
-            SetResolution(ctl)
 
         Next ctl
 

@@ -43,6 +43,8 @@ Module Common_Scaling
         Dim Font_size As Integer
 
         For Each c In ctrl.Controls
+            ' hope that it has been copied without taking a pointer !!
+            SetResolution(c)
 
             If Windows_ReScale = 1 Then
 
@@ -66,8 +68,6 @@ Module Common_Scaling
 
             c.Font = New Font(c.Font.FontFamily, CSng(Font_size), c.Font.Style)
 
-            ' hope that it has been copied without taking a pointer !!
-            SetResolution(c)
 
         Next c
 
