@@ -87,7 +87,7 @@ Module Common_Setups
         If Secure_Test_Suppress(60) = 0 Then ComboBuild(Group_Choice, "Family Group", 11) Else security_group_restriction = security_group_restriction & " Family Group," : Active_Ministry_block = True
         If Secure_Test_Suppress(61) = 0 Then ComboBuild(Group_Choice, "Family Dates", 12) Else security_group_restriction = security_group_restriction & " Family Dates," : Active_Ministry_block = True
         suppress_security_message = False
-        If Active_Ministry_block = True Then ComboBuild(Group_Choice, "Security Restriction", 0) : suppress_security_message = Trim(Left1(suppress_security_message, Len(suppress_security_message) - 1))
+        If Active_Ministry_block = True Then ComboBuild(Group_Choice, "Security Restriction", 0) : security_group_restriction = Trim(Left1(security_group_restriction, Len(security_group_restriction) - 1))
     End Sub
     ''' <summary>
     ''' Puts the date and tag of the selected family-date group for the selected family above the
@@ -509,13 +509,17 @@ Module Common_Setups
         Dim SP As Single = 1
         If LH > Lb Then SP = Lb / LH
         If LW * SP > Lbw Then SP = Lbw / LW
+        Dim oldImg As Image = PictureBox1.Image
         PictureBox1.Image = background_image.Image
         Dim srcBmp As New Bitmap(PictureBox1.Image)
         Dim newSize As Size = New Size(CInt(srcBmp.Width * SP), CInt(srcBmp.Height * SP))
         Dim newBmp As New Bitmap(newSize.Width, newSize.Height)
         Dim newG As Graphics = Graphics.FromImage(newBmp)
         newG.DrawImage(srcBmp, 0, 0, newBmp.Width + 1, newBmp.Height + 1)
+        newG.Dispose()
+        srcBmp.Dispose()
         PictureBox1.Image = newBmp
+        If oldImg IsNot Nothing AndAlso oldImg IsNot background_image.Image Then oldImg.Dispose()
         PictureBox1.SizeMode = PictureBoxSizeMode.CenterImage
     End Sub
     ''' <summary>
