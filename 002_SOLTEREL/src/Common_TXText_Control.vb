@@ -99,6 +99,8 @@ Module Common_TXText_Control
                 If ini = -1 Then ChangeColour.CustomColors() = CustomColor
                 ChangeColour.Color = TX.BackColor
                 If ChangeColour.ShowDialog = DialogResult.OK Then TX.BackColor = ChangeColour.Color
+            Case Else
+                Exit Sub
         End Select
 
         Try
