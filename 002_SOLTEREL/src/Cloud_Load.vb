@@ -79,7 +79,7 @@ Public Class Cloud_Load
             ' passes 101, about 0.6 seconds later.
             i = timer()
             i = i + 1
-            Do While i >= timer()
+            Do While i >= timer() And timer() >= i - 2
                 Application.DoEvents()
             Loop
             Me.Close()

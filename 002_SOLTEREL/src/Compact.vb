@@ -17,9 +17,9 @@ Public Class Compact
 
             If Compact_Data_Base(x) <> 0 Then
 
-                ' Waits until timer() passes the value set at Load, so the window stays up at
-                ' least that long before reporting.
-                While tm1 >= timer()
+                ' Waits until timer() passes the value set at Load, or drops back below the Load
+                ' time when it resets at midnight, so the window stays up briefly before reporting.
+                While tm1 >= timer() AndAlso timer() >= tm1 - 4
                     Application.DoEvents()
                 End While
 

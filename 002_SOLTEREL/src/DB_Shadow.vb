@@ -75,7 +75,7 @@ Public Class DB_Shadow
                     CopyFiles(source_path, path, "*.JPG")
                 End If
                 ' DoEvents keeps the marquee animating while the minimum time runs out.
-                While t >= timer()
+                While t >= timer() AndAlso timer() >= t - 3
                     System.Windows.Forms.Application.DoEvents()
                 End While
                 Me.Close()

@@ -230,7 +230,7 @@ Public Class Email_Load_Progress
                 End If
             Next
             Global_Table = Table
-            While Seconds >= timer()
+            While Seconds >= timer() AndAlso timer() >= Seconds
                 Application.DoEvents()
             End While
             CursorFree()

@@ -97,7 +97,7 @@ Public Class Export_Communicator_progress
 
                 ' This waits with DoEvents until timer() passes Timer1, so the window stays on
                 ' screen for a short minimum time and stays responsive while it waits.
-                While Timer1 >= timer()
+                While Timer1 >= timer() AndAlso timer() >= Timer1 - 1
                     Application.DoEvents()
                 End While
             Else
@@ -178,7 +178,7 @@ Public Class Export_Communicator_progress
                 Call Zip_up_file()
                 ' This waits with DoEvents until timer() passes Timer1, so the progress window is
                 ' visible for at least that long even on a quick export.
-                While Timer1 >= timer()
+                While Timer1 >= timer() AndAlso timer() >= Timer1 - 1
                     Application.DoEvents()
                 End While
                 CommonSub.CursorFree()

@@ -377,7 +377,7 @@ Public Class Export_Directory_Progress
 
             '..............  END
 
-            While Web_timer >= timer()
+            While Web_timer >= timer() AndAlso timer() >= Web_timer - 1
                 Application.DoEvents()
             End While
             CursorFree()

@@ -209,7 +209,7 @@ Public Class Export_Mailing_Progress
             ProgressBar.Refresh()
             System.Windows.Forms.Application.DoEvents()
             ' Keeps the window responsive with the bar full until timer() passes timestart.
-            Do While timestart >= timer()
+            Do While timestart >= timer() And timer() >= timestart - 2
                 System.Windows.Forms.Application.DoEvents()
             Loop
             objWriter.Close()

@@ -189,7 +189,7 @@ Len(Where_Clause) - 3) & ")"
         Call print_output(date_linked, row_linked, found_info, front_chr, back_chr, group_position, objWriter)
         objWriter.Close()
         objWriter.Dispose()
-        Do While next_time >= timer()
+        Do While next_time >= timer() And timer() >= next_time - 2
             System.Windows.Forms.Application.DoEvents()
         Loop
         BeginInvoke(New MethodInvoker(AddressOf Close)) ' once Shown is over: Mono's ShowDialog throws on a form its FormClosing disposed during Shown

@@ -209,7 +209,7 @@ Public Class Group_Load
             End If
 
             ' This waits out whatever remains of the half second before closing.
-            Do While y_sec >= timer()
+            Do While y_sec >= timer() And timer() >= y_sec - 2
                 Application.DoEvents()
             Loop
             Me.Close()

@@ -70,7 +70,7 @@ Public Class Main_Menu_Load_Now
         Load_Students()
         Fix_Enableds()
         '
-        While tm_delay >= timer()
+        While tm_delay >= timer() And timer() >= tm_delay - 1
             ' Keeps the window open until tm_delay, which is at least 0.2 seconds after the Load
             ' event, even when the load finishes sooner.
             Application.DoEvents()

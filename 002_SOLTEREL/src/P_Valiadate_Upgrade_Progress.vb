@@ -22,7 +22,7 @@ Public Class P_Valiadate_Upgrade_Progress
 
             ' Pumping messages keeps the marquee animating until five seconds have passed since
             ' the check began.
-            Do While temp1 >= timer()
+            Do While temp1 >= timer() And timer() >= temp1 - 5
                 Application.DoEvents()
             Loop
 

@@ -226,7 +226,7 @@ Public Class Pickup_Plus_Bulk_SMS_Create
 
 
             ' Waits out the rest of the one second minimum display time.
-            Do While delay1 >= timer()
+            Do While delay1 >= timer() And timer() >= delay1 - 1
                 Application.DoEvents()
             Loop
 

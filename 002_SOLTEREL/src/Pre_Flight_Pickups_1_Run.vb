@@ -63,7 +63,7 @@ Public Class Pre_Flight_Pickups_1_Run
 
 
         ' Holds the dialog for the rest of the 0.2 s; a longer load exits the loop at once.
-        While tm_delay >= DateAndTime.Timer()
+        While tm_delay >= DateAndTime.Timer() And DateAndTime.Timer() >= tm_delay - 1
             Application.DoEvents()
         End While
 

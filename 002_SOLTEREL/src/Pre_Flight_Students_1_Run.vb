@@ -55,7 +55,7 @@ Public Class Pre_Flight_Students_1_Run
         'allow a delay
         Application.DoEvents()
         Load_Students()
-        While tm_delay >= timer()
+        While tm_delay >= timer() And timer() >= tm_delay - 1
             Application.DoEvents()
         End While
         Me.Close()

@@ -1036,7 +1036,7 @@ nextsub:
         Progress.Refresh()
         Dim timer1 As Single = timer()
         timer1 = timer1 + 1
-        Do While timer1 >= timer()
+        Do While timer1 >= timer() And timer() >= timer1 - 2
             Application.DoEvents()
         Loop
 

@@ -124,7 +124,7 @@ Public Class Sms_Get_Balance
             Sms_Low_Amt.ShowDialog()
         End If
 
-        Do While I >= timer()
+        Do While I >= timer() And timer() >= I - 2
             Application.DoEvents()
         Loop
         CursorFree()

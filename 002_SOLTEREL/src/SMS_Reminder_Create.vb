@@ -191,7 +191,7 @@ Public Class SMS_Reminder_Create
 
             ' pause to allow clock moving on
             ' this needed to allow message creation prevent duplicate file problem.
-            Do While timer_now >= timer()
+            Do While timer_now >= timer() And timer() >= timer_now - 2
                 Application.DoEvents()
             Loop
 

@@ -29,7 +29,7 @@ Public Class Sign_In_Out_Load_Now
         Load_Students()
         Fix_Enableds()
         ' Keeps the window responsive while it waits out the minimum display time.
-        While tm_delay >= timer()
+        While tm_delay >= timer() And timer() >= tm_delay - 1
             Application.DoEvents()
         End While
         Close()

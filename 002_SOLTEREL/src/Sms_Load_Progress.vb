@@ -264,7 +264,7 @@ Next_Indiv:
 
             ' Holds the form until timer() passes the value saved in time, so a quick load still
             ' shows the bar for a moment.
-            Do While time >= timer()
+            Do While time >= timer() And timer() >= time - 2
                 Application.DoEvents()
             Loop
 

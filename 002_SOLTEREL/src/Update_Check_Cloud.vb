@@ -186,7 +186,7 @@ Public Class Update_Check_Cloud
         End If
     End Sub
     Public Sub Timer_delay()
-        While t_delay >= timer()
+        While t_delay >= timer() And timer() >= t_delay - 7
             System.Windows.Forms.Application.DoEvents()
         End While
     End Sub

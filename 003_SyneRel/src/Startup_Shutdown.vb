@@ -406,7 +406,7 @@ Module Startup_Shutdown
             If Developer_Edition = 0 Then
                 ' Keeps pumping messages so the splash keeps painting during the wait. Developer
                 ' builds skip the wait.
-                Do While time_delay >= timer()
+                Do While time_delay >= timer() And timer() >= time_delay - 4
                     Application.DoEvents()
                 Loop
             End If

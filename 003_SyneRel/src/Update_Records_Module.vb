@@ -68,7 +68,7 @@ Module Update_Records_Module
         ' Waits about five seconds while still handling window messages, so the form does not
         ' freeze.
         d = timer() + 5
-        Do While d >= timer()
+        Do While d >= timer() And timer() >= d - 5
             System.Windows.Forms.Application.DoEvents()
         Loop
 
@@ -228,7 +228,7 @@ L1:
                 Close_Database()
                 ' Waits about a second after closing the old database before opening the next one.
                 Dim d As Integer = timer() + 1
-                Do While d >= timer()
+                Do While d >= timer() And timer() >= d - 1
                     System.Windows.Forms.Application.DoEvents()
                 Loop
             End If

@@ -493,7 +493,7 @@ Public Class Send_Email
             Me.Delay_Time.Visible = True
             ' Sending runs on the UI thread, so DoEvents keeps the countdown painting and lets the
             ' Cancel click set Cancel_Email, which is checked at the bottom of the loop.
-            Do While timer_val >= Common.timer()
+            Do While timer_val >= Common.timer() AndAlso Common.timer() >= timer_val - Val(Email_delay_Time)
                 Application.DoEvents()
                 timer_val1 = Common.timer()
                 time_string = Trim(Str(timer_val - timer_val1))
