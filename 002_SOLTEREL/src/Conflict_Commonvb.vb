@@ -138,7 +138,7 @@ Module Conflict_Commonvb
         hh = SpanDate.Hours
         mm = SpanDate.Minutes
 
-        If hh < 0 Then
+        If SpanDate < TimeSpan.Zero Then
 
             SpanDate2 = tm2.Subtract(tm1)
             hh = SpanDate2.Hours
