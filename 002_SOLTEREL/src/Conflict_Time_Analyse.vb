@@ -239,7 +239,7 @@ Module Conflict_Time_Analyse
             Booking_Start_time_Pat_Midnight = -1
             ' The after-midnight part of the form booking lands on the following weekday, so that
             ' day is tested as well. For example, Pattern_Day 2 gives 3.
-            DayFromStartToFinish = pattern_Day + 1
+            DayFromStartToFinish = (pattern_Day + 1) Mod 7
         End If
 
 
