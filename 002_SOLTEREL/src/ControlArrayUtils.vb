@@ -81,6 +81,7 @@ Public Class ControlArrayUtils
         End If
 
         ' Finally, return a properly typed array to the caller
+        If arrayType Is Nothing Then arrayType = GetType(Control)
         Return retArray.ToArray(arrayType)
 
     End Function
@@ -187,10 +188,19 @@ Public Class ControlArrayUtils
     ''' </summary>
     Private Shared Function getControlFromName(allControls As ArrayList, controlName As String, index As Short) As Control
         ' This procedure is called by the getControlArray and by the getMixedControlArray procedures.
+        Dim baseName As String = controlName
         controlName &= CStr(index)
         For Each ctrl As Control In allControls
             If [String].Compare(ctrl.Name, controlName, True) = 0 Then
                 Return ctrl
+            End If
+        Next
+        For Each ctrl As Control In allControls
+            If ctrl.Name.Length > baseName.Length AndAlso [String].Compare(ctrl.Name, 0, baseName, 0, baseName.Length, True) = 0 Then
+                Dim digits As String = ctrl.Name.Substring(baseName.Length)
+                If IsInteger(digits) AndAlso Val(digits) = index Then
+                    Return ctrl
+                End If
             End If
         Next
         Return Nothing
