@@ -46,7 +46,7 @@ Public Class Custom_Alignment2
         If Alignment.SelectedIndex > -1 Then
             pass1 = ListItemD(Alignment, Alignment.SelectedIndex)
         Else
-            pass1 = ListItemD(Alignment, Extra.SelectedIndex)
+            pass1 = ListItemD(Extra, Extra.SelectedIndex)
         End If
         Me.Close()
     End Sub
@@ -68,6 +68,7 @@ Public Class Custom_Alignment2
         Else
             pass1 = ListItemD(Extra, Extra.SelectedIndex)
         End If
+        Me.Close()
     End Sub
 
     Private Sub btn_ok_Click(sender As Object, e As EventArgs) Handles btn_ok.Click
