@@ -103,7 +103,9 @@ Module Custom_Common
             Current_Object.Font = New Font(font_name, font_Size, style)
             ' Auto height only grows the label to fit one line of text and never shrinks it.
             If Auto_Height = -1 Then
-                temp_size = CInt(Current_Object.CreateGraphics().MeasureString("XX", Current_Object.Font).Height)
+                Using g As Graphics = Current_Object.CreateGraphics()
+                    temp_size = CInt(g.MeasureString("XX", Current_Object.Font).Height)
+                End Using
                 If temp_size > Current_Object.Height Then Current_Object.Height = temp_size
             End If
             ' Values outside 0 to 5 leave the alignment unchanged.

@@ -964,7 +964,10 @@ Public Class Email_Edit
 
         ' Mouse positions are in pixels, but MisspelledWords.GetItem takes twips. 1440 twips per
         ' inch divided by the DPI gives 15 at 96 DPI and 12 at 120 DPI.
-        Dim unit As Integer = CInt(1440 / Email_Text.CreateGraphics().DpiX)
+        Dim unit As Integer
+        Using g As Graphics = Email_Text.CreateGraphics()
+            unit = CInt(1440 / g.DpiX)
+        End Using
         Dim pt As New Point((Email_Text.PointToClient(MousePosition).X) * unit, (Email_Text.PointToClient(MousePosition).Y) * unit)
 
         word = Email_Text.MisspelledWords.GetItem(pt)
