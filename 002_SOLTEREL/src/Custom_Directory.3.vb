@@ -316,7 +316,11 @@ Partial Public Class Custom_Directory
                     Case MsgBoxResult.Cancel
                         Exit Sub
                     Case MsgBoxResult.Yes
+                        save_canceled = 0
                         Call Custom_Save_Click(sender, Dummy)
+                        If save_canceled = -1 Then
+                            Exit Sub
+                        End If
                 End Select
             End If
             Call setup_new_Report(0)
@@ -504,6 +508,7 @@ Partial Public Class Custom_Directory
                     save_canceled = 0
                     Call Custom_Save_Click(sender, Dummy)
                     If save_canceled = -1 Then
+                        Custom_Change = -1
                         Exit Sub
                     End If
                 ' Choosing No discards the changes: the flag is cleared so the layout counts as
@@ -645,7 +650,7 @@ Partial Public Class Custom_Directory
                     page_moving = 0
                 Else
                     page_moving = -1
-                    V_Scroll.Value = 0 : Work_page.Refresh() : Application.DoEvents()
+                    V_Scroll.Value = 0 : V_Scroll_Scroll(sender, Dummy) : Work_page.Refresh() : Application.DoEvents()
                     page_moving = 0
                 End If
             End If
@@ -665,7 +670,7 @@ Partial Public Class Custom_Directory
                     page_moving = 0
                 Else
                     page_moving = -1
-                    H_Scroll.Value = 0 : Work_page.Refresh() : Application.DoEvents()
+                    H_Scroll.Value = 0 : H_Scroll_Scroll(sender, Dummy) : Work_page.Refresh() : Application.DoEvents()
                     page_moving = 0
                 End If
             End If

@@ -502,6 +502,7 @@ Partial Public Class Custom_Report
                 Custom_Save_Record_Click(sender, Dummy)
                 ' A cancelled save stops the navigation and keeps the form open.
                 If save_canceled = -1 Then
+                    Custom_Change = -1
                     Exit Sub
                 End If
             End If
@@ -649,6 +650,7 @@ Partial Public Class Custom_Report
                 Else
                     page_moving = -1
                     V_Scroll.Value = 0
+                    V_Scroll_Scroll(sender, Dummy)
                     Work_page.Refresh()
                     Application.DoEvents()
                     page_moving = 0
@@ -679,6 +681,7 @@ Partial Public Class Custom_Report
                 Else
                     page_moving = -1
                     H_Scroll.Value = 0
+                    H_Scroll_Scroll(sender, Dummy)
                     Work_page.Refresh()
                     Application.DoEvents()
                     page_moving = 0

@@ -471,6 +471,7 @@ Public Class Report_Header_Footer
                 Else
                     page_moving = True
                     V_Scroll.Value = 0
+                    V_Scroll_Scroll(sender, Dummy)
                     Work_page.Refresh()
                     System.Windows.Forms.Application.DoEvents()
                     page_moving = False
@@ -497,6 +498,7 @@ Public Class Report_Header_Footer
                 Else
                     page_moving = True
                     H_Scroll.Value = 0
+                    H_Scroll_Scroll(sender, Dummy)
                     Work_page.Refresh()
                     System.Windows.Forms.Application.DoEvents()
                     page_moving = False

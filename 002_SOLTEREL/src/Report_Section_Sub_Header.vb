@@ -381,6 +381,7 @@ Public Class Report_Section_Sub_Header
                 Else
                     page_moving = -1
                     V_Scroll.Value = 0
+                    V_Scroll_Scroll(sender, Dummy)
                     Work_page.Refresh()
                     Application.DoEvents()
                     page_moving = 0
@@ -409,6 +410,7 @@ Public Class Report_Section_Sub_Header
                 Else
                     page_moving = -1
                     H_Scroll.Value = 0
+                    H_Scroll_Scroll(sender, Dummy)
                     Work_page.Refresh()
                     Application.DoEvents()
                     page_moving = 0

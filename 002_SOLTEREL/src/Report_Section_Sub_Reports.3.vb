@@ -691,6 +691,7 @@ Partial Public Class Report_Section_Sub_Reports
                 Else
                     page_moving = -1
                     V_Scroll.Value = 0
+                    V_Scroll_Scroll(sender, Dummy)
                     Work_page.Refresh()
                     Application.DoEvents()
                     page_moving = 0
@@ -720,6 +721,7 @@ Partial Public Class Report_Section_Sub_Reports
                 Else
                     page_moving = -1
                     H_Scroll.Value = 0
+                    H_Scroll_Scroll(sender, Dummy)
                     Work_page.Refresh()
                     Application.DoEvents()
                     page_moving = 0

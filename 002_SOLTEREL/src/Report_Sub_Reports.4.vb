@@ -174,6 +174,7 @@ Partial Public Class Report_Sub_Reports
                 Else
                     page_moving = -1
                     V_Scroll.Value = 0
+                    V_Scroll_Scroll(sender, Dummy)
                     Work_page.Refresh()
                     Application.DoEvents()
                     page_moving = 0
@@ -201,6 +202,7 @@ Partial Public Class Report_Sub_Reports
                 Else
                     page_moving = -1
                     H_Scroll.Value = 0
+                    H_Scroll_Scroll(sender, Dummy)
                     Work_page.Refresh()
                     Application.DoEvents()
                     page_moving = 0

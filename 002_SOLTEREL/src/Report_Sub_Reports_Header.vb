@@ -368,6 +368,7 @@ Public Class Report_Sub_Reports_Header
                 Else
                     page_moving = True
                     V_Scroll.Value = 0
+                    V_Scroll_Scroll(sender, CType(Dummy, ScrollEventArgs))
                     Work_page.Refresh()
                     Application.DoEvents()
                     page_moving = False
@@ -395,6 +396,7 @@ Public Class Report_Sub_Reports_Header
                 Else
                     page_moving = True
                     H_Scroll.Value = 0
+                    H_Scroll_Scroll(sender, CType(Dummy, ScrollEventArgs))
                     Work_page.Refresh()
                     Application.DoEvents()
                     page_moving = False
