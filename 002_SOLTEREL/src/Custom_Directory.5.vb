@@ -398,7 +398,7 @@ Partial Public Class Custom_Directory
         End Select
         Select Case Grid_type
             Case 0
-                Dim myPen As System.Drawing.Pen = New System.Drawing.Pen(System.Drawing.Color.LightBlue)
+                Using myPen As System.Drawing.Pen = New System.Drawing.Pen(System.Drawing.Color.LightBlue)
                 For ff As Integer = 0 To 100
                     ' 38 px is close to 1 cm at the scale used in Get_coordiates, so fnt is the
                     ' grid spacing in centimetres. For example, 0.5 gives a line every 19 px, with
@@ -408,6 +408,7 @@ Partial Public Class Custom_Directory
                 For ff As Integer = 0 To 100
                     e.Graphics.DrawLine(myPen, 0, ff * (38 * fnt), 38 * fnt * 100, ff * (38 * fnt))
                 Next
+                End Using
             Case 1
                 ' Size takes whole pixels, so the 0.25 spacing (9.5 px) is rounded to 10.
                 ControlPaint.DrawGrid(e.Graphics, e.ClipRectangle, New Size(38 * fnt, 38 * fnt), Color.Blue)
@@ -454,7 +455,7 @@ Partial Public Class Custom_Directory
     End Sub
 
     Private Sub DeleteToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
-        Dim strFilePath As String, strFilePath1 As String
+        Dim strFilePath As String, strFilePath1 As String, delete_failed As Boolean
 
         If MsgBox("Please confirm deletion of this 'Custom Directory'", vbYesNo + vbQuestion, Pc) = vbNo Then Exit Sub
         ' The confirmation is asked first, and a layout that has never been saved has no file, so
@@ -462,17 +463,22 @@ Partial Public Class Custom_Directory
         If Len(Current_file) = 0 Then Exit Sub
         strFilePath = Preview_Path_User & Current_file & ".Crp"
 
-        strFilePath1 = Custom_Report_Template & Current_file & ".CsD"
+        strFilePath1 = Custom_Report_Path & Current_file & ".CsD"
         ' Each file is deleted in its own Try, so a failure on one still lets the other be
         ' removed. File.Delete does not raise an error for a missing file.
         Try
             File.Delete(strFilePath1)
         Catch ex As Exception
+            delete_failed = True
+            MsgBox("Unable to delete the file" & Carriage_R_D & strFilePath1 & Carriage_R_D & ex.Message, vbInformation, Pc)
         End Try
         Try
             File.Delete(strFilePath)
         Catch ex As Exception
+            delete_failed = True
+            MsgBox("Unable to delete the file" & Carriage_R_D & strFilePath & Carriage_R_D & ex.Message, vbInformation, Pc)
         End Try
+        If delete_failed Then Exit Sub
         Custom_Change = 0
         ' After deletion the designer is reset to a blank new layout.
         ToolStripButton_New_Click(sender, dummy)
