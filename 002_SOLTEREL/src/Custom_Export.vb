@@ -101,8 +101,8 @@ Public Class Custom_Export
             Call Common_File.RemoveFiles(Custom_Report_Export_Path, "*.*")
             Try
                 ' The file name is the list text plus the extension for the current mode. An
-                ' exception from any copy ends this loop, but the marker files and the archive are
-                ' still made from whatever was copied.
+                ' exception from any copy ends this loop and the export, so no archive is made
+                ' from a partial copy.
                 For Each item As Object In Export_list.CheckedItems
                     Dim y As Integer
                     y = Export_list.Items().IndexOf(item)
@@ -116,6 +116,7 @@ Public Class Custom_Export
                     IO.File.Copy(from_file, To_file)
                 Next
             Catch ex1 As Exception
+                Throw
             End Try
             ' A one-line marker that records whether the archive holds directories or reports.
             If load_mode = 1 Then
