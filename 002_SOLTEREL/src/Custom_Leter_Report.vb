@@ -393,6 +393,7 @@ skip:
 
                 If vv > 0 Then
                     Dim eb As String = ""
+                    out = ""
 
                     Select Case ee
                         Case 0
@@ -517,6 +518,7 @@ skip:
         For ee = 0 To UBound(ob)
             vv = InStr(UCase(Letter_object.Text), UCase(ob(ee)))
             If vv > 0 Then
+                out = ""
                 Select Case ee
                     Case 0
                         Letter_object.RTF = Letter_object.RTF.Replace("[Surname]", surname)
