@@ -188,7 +188,7 @@ Public Class Custom_Letter
             If response = vbYes Then
                 save_canceled = 0
                 Custom_Save_Record_Click(CType(sender, Object), Dummy)
-                If save_canceled = True Then Exit Sub
+                If save_canceled = True Then Custom_Change = -1 : Exit Sub
             End If
         End If
         Call ToolBox_Navigate(Me, 23)
@@ -410,6 +410,7 @@ Public Class Custom_Letter
 
             'this code is just in case the Custom Letters folder is located on the wi-fi system
             If network_available() = 0 Then
+                save_canceled = True
                 Exit Sub
             End If
 
@@ -477,6 +478,7 @@ Public Class Custom_Letter
 60:
         Catch ex As Exception
 
+            save_canceled = True
             err("Custom Letter Save 2", ex, "", 0)
 
         End Try
@@ -834,7 +836,9 @@ Public Class Custom_Letter
                 Dim response As Integer = MsgBox("The current 'Custom Letter' has not had its alterations saved." & Carriage_R_D & "Do you wish to save them before loading in a new 'Custom Letter'?", vbOKCancel + vbAbortRetryIgnore + vbQuestion, Pc)
                 If response = 2 Then Exit Sub
                 If response = 6 Then
+                    save_canceled = 0
                     Custom_Save_Record_Click(CType(sender, Object), Dummy)
+                    If save_canceled = True Then Exit Sub
                 End If
             End If
 
@@ -1439,7 +1443,7 @@ repeat:
                 removal_position = InStr(UCase(removal_text), "[R]")
                 ' With the leading placeholders gone, the first [R] is removed, and the next [R]
                 ' becomes the closing marker of this pair.
-                removal_text = Mid(removal_text, 1, removal_position - 1) & Mid(removal_text, removal_position + 4, Len(removal_text))
+                removal_text = Mid(removal_text, 1, removal_position - 1) & Mid(removal_text, removal_position + 3, Len(removal_text))
 
                 'find location of second [r]
                 removal_position = InStr(UCase(removal_text), "[R]")
@@ -1487,7 +1491,7 @@ repeat:
                 ' Removes the closing marker so the next pass of the outer loop starts at the
                 ' following pair. The outer loop ends only through one of the messages or when no
                 ' [R] is left.
-                removal_text = Mid(removal_text, 1, removal_position - 1) & Mid(removal_text, removal_position + 4, Len(removal_text))
+                removal_text = Mid(removal_text, 1, removal_position - 1) & Mid(removal_text, removal_position + 3, Len(removal_text))
 
             Else
 
@@ -1519,6 +1523,8 @@ repeat:
         Try
             System.IO.File.Delete(CLT_location)
         Catch ex As Exception
+            MsgBox("Unable to delete this 'Custom Letter'." & Carriage_R_D & ex.Message, vbInformation, Pc)
+            Exit Sub
 
         End Try
 

@@ -22,4 +22,13 @@ Public Class Letter_Tests
             Assert.Contains("PREVIEW CLOSED", output)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub A_letter_whose_removal_filter_holds_a_merge_field_is_saved()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(23, "letter", "Dear [R][Surname][R] ", "Filtered Letter") ' the filter's [R] right before its field
+            Assert.DoesNotContain("removal filter", output)
+            Assert.True(IO.File.Exists(run.Data & "Training/Letter/Filtered Letter.CsL"))
+        End Using
+    End Sub
 End Class
