@@ -192,9 +192,9 @@ L_1:
                 ' Detail1_Format writes values straight into Letter_object.RTF, so the template is
                 ' loaded again for each person to bring the placeholders back.
                 If op = 0 Then
-                    Dim fs As New System.IO.FileStream(Letter_file, System.IO.FileMode.Open)
-                    Letter_object.Load(fs, GrapeCity.ActiveReports.SectionReportModel.RichTextType.Rtf)
-                    fs.Dispose()
+                    Using fs As New System.IO.FileStream(Letter_file, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                        Letter_object.Load(fs, GrapeCity.ActiveReports.SectionReportModel.RichTextType.Rtf)
+                    End Using
                 End If
                 Detail1.NewPage = GrapeCity.ActiveReports.SectionReportModel.NewPage.After
             End If
@@ -299,6 +299,7 @@ L_1:
 				If ee > 0 Then
 
 					data = ""
+					out = ""
 					Select Case ff
 						Case 0 : data = surname
 						Case 1 : data = primary_name
@@ -318,7 +319,7 @@ L_1:
 								End If
 							data = out
 						Case 5 : If Len(primary_name) > 0 And Len(secondary_name) > 0 Then
-								out = Primary_title & primary_name & " & " & Secondary_title & " " & secondary_name & " " & surname
+								out = Primary_title & primary_name & " & " & Secondary_title & secondary_name & " " & surname
 							Else
 								If Len(primary_name) > 0 Then out = Primary_title & primary_name & " " & surname
 								If Len(secondary_name) > 0 Then out = Secondary_title & secondary_name & " " & surname
@@ -369,6 +370,7 @@ L_1:
 		For xx = 0 To UBound(ob)
 			ee = InStr(UCase(Letter_object.Text), UCase(ob(xx)))
 			If ee > 0 Then
+				out = ""
 				Select Case xx
 					Case 0 : Letter_object.RTF = Letter_object.RTF.Replace("[Surname]", surname)
 					Case 1 : Letter_object.RTF = Letter_object.RTF.Replace("[Primary_Adult_Name]", primary_name)
@@ -388,7 +390,7 @@ L_1:
 							End If
 						Letter_object.RTF = Letter_object.RTF.Replace("[Primary_&_Secondary_Adult_Name_&_Surname]", out)
 					Case 5 : If Len(primary_name) > 0 And Len(secondary_name) > 0 Then
-							out = Primary_title & primary_name & " & " & Secondary_title & " " & secondary_name & " " & surname
+							out = Primary_title & primary_name & " & " & Secondary_title & secondary_name & " " & surname
 						Else
 							If Len(primary_name) > 0 Then out = Primary_title & primary_name & " " & surname
 							If Len(secondary_name) > 0 Then out = Secondary_title & secondary_name & " " & surname

@@ -488,6 +488,7 @@ Public Class Custom_Letter_Registry_Report
 
 
                     Replace_Data = ""
+                    out = ""
 
                     Select Case pos
                         Case 0
@@ -531,7 +532,7 @@ Public Class Custom_Letter_Registry_Report
                         Case 5 'Titles_&_Primary_&_Secondary_Adult_Name_&_Surname
 
                             If Len(primary_name) > 0 And Len(secondary_name) > 0 Then
-                                out = Primary_title & primary_name & " & " & Secondary_title & " " & secondary_name & " " & surname
+                                out = Primary_title & primary_name & " & " & Secondary_title & secondary_name & " " & surname
                             Else
                                 If Len(primary_name) > 0 Then
                                     out = Primary_title & primary_name & " " & surname
@@ -640,6 +641,7 @@ Public Class Custom_Letter_Registry_Report
             break_pos = InStr(UCase(Letter_object.Text), UCase(ob(pos)))
 
             If break_pos = 0 Then Continue For
+            out = ""
 
             Select Case pos
                 Case 0
@@ -694,7 +696,7 @@ Public Class Custom_Letter_Registry_Report
                 Case 5
 
                     If Len(primary_name) > 0 And Len(secondary_name) > 0 Then
-                        out = Primary_title & primary_name & " & " & Secondary_title & " " & secondary_name & " " & surname
+                        out = Primary_title & primary_name & " & " & Secondary_title & secondary_name & " " & surname
                     Else
                         If Len(primary_name) > 0 Then
                             out = Primary_title & primary_name & " " & surname

@@ -455,7 +455,7 @@ nexty:
         ' This fallback applies only when neither branch above produced text.
         If Len(out) = 0 Then
             If Len(primary_name) > 0 And Len(secondary_name) > 0 Then
-                out = Primary_title & primary_name & " & " & Secondary_title & " " & secondary_name
+                out = Primary_title & primary_name & " & " & Secondary_title & secondary_name
             Else
                 If Len(primary_name) > 0 Then
                     out = Primary_title & primary_name
