@@ -20,10 +20,10 @@ Public Class Custom_Letter_Load_Document
 
     Private Sub Custom_Letter_Load_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
-            ' pass1 is read here as the caller's input before it is reset to 0 below.
+            ' pass1 is read here as the caller's input before it is reset to -1 (cancel) below.
             load_mode = pass1
             Load_File_Names(Available_Records, Custom_Letter_Path, "*.CsL")
-            pass1 = 0
+            pass1 = -1
         Catch ex As Exception
             Dim strFrom As String = ""
             err("Custom Letter Retrieve load event", ex, strFrom, 0)
@@ -41,14 +41,15 @@ Public Class Custom_Letter_Load_Document
                         ' List entries are bare names; the folder and the .CsL extension are added
                         ' back here.
                         Custom_Letter_File = Custom_Letter_Path & Available_Records.SelectedItem.ToString & ".CsL"
-                        Dim Preview_File_Delete As String = Preview_Path_User + Custom_Report_to_run + ".CLt"
+                        Dim Preview_File_Delete As String = Preview_Path_User + Available_Records.SelectedItem.ToString + ".CLt"
 
-                        ' Each delete has its own Try so one failing still lets the other delete
-                        ' and the list removal go ahead.
+                        ' Each delete has its own Try; a failed letter delete stops here, while a
+                        ' failed preview delete still lets the list removal go ahead.
                         Try
                             IO.File.Delete(Custom_Letter_File)
                         Catch ex As Exception
-
+                            MsgBox("Unable to delete this 'Custom Letter'." & Carriage_R_D & ex.Message, MsgBoxStyle.Information, Pc)
+                            Exit Sub
                         End Try
 
                         Try
