@@ -255,6 +255,7 @@ Public Class Custom_Properties_Label
         loaded = -1
         Call CursorFree()
         Call change_sample()
+        change = 0
     End Sub
 
     Private Sub Colour_Options_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles Colour_Font.DrawItem
