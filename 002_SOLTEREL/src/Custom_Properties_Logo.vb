@@ -164,10 +164,11 @@ Public Class Custom_Properties_Logo
 
                 Custom_Change = -1
 
-                Dim myFileStream = New IO.FileStream(Logo_Name, IO.FileMode.Open, IO.FileAccess.Read)
-                current_logo.Image = Image.FromStream(myFileStream)
-                myFileStream.Close()
-                myFileStream.Dispose()
+                Using myFileStream = New IO.FileStream(Logo_Name, IO.FileMode.Open, IO.FileAccess.Read)
+                    Using Loaded_Image As Image = Image.FromStream(myFileStream)
+                        current_logo.Image = New Bitmap(Loaded_Image)
+                    End Using
+                End Using
             End If
         Catch ex As Exception
             Dim sErrorString As String = ""
