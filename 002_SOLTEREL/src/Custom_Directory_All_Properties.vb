@@ -189,8 +189,8 @@ Public Class Custom_Directory_All_Properties
     Private Sub Properties_Line_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         loaded = -1
         CursorFree()
-        ' This runs change_sample, so change is already -1 once the form is shown.
         change_sample()
+        change = 0
     End Sub
 
     Private Sub Colour_Options_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles Colour_Font.DrawItem

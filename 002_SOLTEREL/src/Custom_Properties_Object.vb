@@ -232,6 +232,7 @@ Public Class Custom_Properties_Object
         loaded = -1
         Call CursorFree()
         change_sample()
+        change = 0
     End Sub
 
     Private Sub Colour_Options_DrawItem(sender As Object, e As System.Windows.Forms.DrawItemEventArgs) Handles Colour_Font.DrawItem

@@ -256,8 +256,6 @@ Public Class Custom_Report_All_Properties
             Exit Sub
         End If
         Try
-            ' Shown calls change_sample, which sets change to -1. So by the time OK is pressed,
-            ' Propertie_change is set to -1.
             If change = -1 Then Propertie_change = -1
             for_Colour = Get_Color_Name(Colour_Font)
             fill_colour = Get_Color_Name(Colour_Background)
@@ -306,6 +304,7 @@ Public Class Custom_Report_All_Properties
         Call CursorFree()
         ' Brings the sample font in line with the defaults chosen during Load.
         Call change_sample()
+        change = 0
     End Sub
     Private Sub Colour_Options_DrawItem(ByVal sender As Object, ByVal e As DrawItemEventArgs) Handles Colour_Font.DrawItem
         Call Draw_Colour_Combo(sender, e)
