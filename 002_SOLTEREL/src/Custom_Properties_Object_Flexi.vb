@@ -125,11 +125,11 @@ Public Class Custom_Properties_Object_Flexi
             If Variable_objects.GetItemChecked(0) And Variable_objects.GetItemChecked(1) Then
                 Dont_Label.Enabled = True
             End If
-            If Variable_objects.GetItemChecked(0) Then
-                Include_map.Enabled = True
-            Else
-                Include_map.Enabled = False
-            End If
+            For k As Integer = 0 To Variable_objects.Items.Count - 1
+                If ListItemD(Variable_objects, k) = 0 Then
+                    Include_map.Enabled = Variable_objects.GetItemChecked(k)
+                End If
+            Next
         End If
 
         If Current_object = 7 Then
@@ -320,6 +320,21 @@ Public Class Custom_Properties_Object_Flexi
         Dim Do_obj_on As Integer
         Dim Objectnumber As Integer
         Try
+            ' Both checks run before anything is written, so a failed check leaves Objects(pos)
+            ' as it was.
+            For x As Integer = 0 To Variable_objects.Items.Count - 1
+                If Variable_objects.GetItemChecked(x) Then Obj_on = True
+            Next
+            If Obj_on = False Then
+                MsgBox("Before exiting you need to make at least one object Active by placing a tick beside it.", MsgBoxStyle.Information, Pc)
+                Exit Sub
+            End If
+            If Current_object = 8 Then
+                If Adult_Personal_details.Checked = False And Child_Personal_details.Checked = False Then
+                    MsgBox("You need to choose either to include 'Adult' or 'Children' personal details first", MsgBoxStyle.Information, Pc)
+                    Exit Sub
+                End If
+            End If
             ' Propertie_change is only ever raised here, never cleared, so the flag from an
             ' earlier edit is not lost.
             If change = -1 Then
@@ -356,7 +371,7 @@ Public Class Custom_Properties_Object_Flexi
                 Objects(pos).Flexi_Object_Active(Objectnumber) = Do_obj_on
             Next
 
-            ' Address options are saved before the check below runs.
+            ' Address options are saved with the other values.
             If Current_object = 6 Then
                 Objects(pos).Dont_Print_Residential = Dont_Label.Checked
                 Objects(pos).Include_State = Include_State.Checked
@@ -365,23 +380,11 @@ Public Class Custom_Properties_Object_Flexi
             End If
 
 
-            ' Everything above is already written into Objects(pos). Failing this check or the one
-            ' below keeps the dialog open, but those writes stay in place.
-            If Obj_on = False Then
-                MsgBox("Before exiting you need to make at least one object Active by placing a tick beside it.", MsgBoxStyle.Information, Pc)
-                Exit Sub
-
-            End If
-            ' These three values are saved before the adult/child check, so they stay written even
-            ' when that check fails.
+            ' These three values are saved after the checks at the top have passed.
             If Current_object = 8 Then
                 Objects(pos).Adult_Personal_Details = Adult_Personal_details.Checked
                 Objects(pos).Child_Personal_Details = Child_Personal_details.Checked
                 Objects(pos).Display_Name_in_Family_mode_only = Display_Name.Checked
-                If Adult_Personal_details.Checked = False And Child_Personal_details.Checked = False Then
-                    MsgBox("You need to choose either to include 'Adult' or 'Children' personal details first", MsgBoxStyle.Information, Pc)
-                    Exit Sub
-                End If
             End If
             Me.Close()
             ' Takes users selected font, size and bold characteristics and Saves
@@ -417,6 +420,7 @@ Public Class Custom_Properties_Object_Flexi
         loaded = -1 ' form is loaded and shown
         CursorFree()
         change_sample()
+        change = 0 ' drawing the sample on show is not an edit
 
     End Sub
 
@@ -582,9 +586,9 @@ Public Class Custom_Properties_Object_Flexi
                 End If
             End If
 
-            ' The map option follows list entry 0, and is cleared when that entry is unticked.
+            ' The map option follows the residential entry, and is cleared when that entry is unticked.
             ' This block runs even before the form is shown.
-            If e.Index = 0 Then ' residential
+            If ListItemD(Variable_objects, e.Index) = 0 Then ' residential
                 If e.NewValue = CheckState.Checked Then
                     Include_map.Enabled = True
                 Else
