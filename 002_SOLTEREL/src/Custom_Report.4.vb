@@ -660,8 +660,8 @@ Partial Public Class Custom_Report
             ' Tag 104 clears Custom.Subs_Section_Active and Sub_Section_Objects 0-70.
             Custom.Subs_Section_Active = 0
 
-            For x = 0 To 70
-                Sub_Section_Objects(x).status = 0
+            For count As Integer = 0 To 70
+                Sub_Section_Objects(count).status = 0
             Next
         End If
 
