@@ -315,14 +315,14 @@ Partial Public Class Custom_Report
             If obj = 104 Then
 
                 For s = 0 To UBound(Sub_Objects)
-                    For x = 0 To 30
-                        Sub_Objects(x, s).status = 0
+                    For x = 0 To UBound(Sub_Objects, 2)
+                        Sub_Objects(s, x).status = 0
                     Next
                 Next
 
                 For s = 0 To UBound(Sub_Header_objects)
                     For x = 0 To 30
-                        Sub_Header_objects(x, s).status = 0
+                        Sub_Header_objects(s, x).status = 0
                     Next
                 Next
             End If
@@ -1113,6 +1113,7 @@ Partial Public Class Custom_Report
                 For y = 0 To paint_width
                     e.Graphics.DrawLine(p, 0, y * (38 * Grid_Factor), (38 * Grid_Factor) * paint_width, y * (38 * Grid_Factor))
                 Next
+                p.Dispose()
 
 
             Case 1 ' ----------  Lines
