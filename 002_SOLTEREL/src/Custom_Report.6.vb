@@ -106,7 +106,7 @@ Partial Public Class Custom_Report
         If Len(Current_file) > 0 Then
             ' .CsR is checked before .CFR, so if both exist only the .CsR file is deleted. If
             ' neither exists, address stays "" and File.Delete throws, which the Try below
-            ' absorbs.
+            ' reports.
             If File.Exists(Custom_Report_Path & Current_file & ".CsR") Then
                 address = Custom_Report_Path & Current_file & ".CsR"
             ElseIf File.Exists(Custom_Report_Path & Current_file & ".CFR") Then
@@ -115,11 +115,13 @@ Partial Public Class Custom_Report
 
             filename_2 = (Preview_Path_User & Current_file & ".crp")
 
-            ' Each delete has its own Try, so the preview file is still removed when the report
-            ' file is not.
+            ' Each delete has its own Try. When the report file cannot be removed, a message is
+            ' shown and the form is left as it is.
             Try
                 File.Delete(address)
             Catch ex As Exception
+                MsgBox("Unable to delete this 'Custom Report'." & Carriage_R_D & ex.Message, vbInformation, Pc)
+                Exit Sub
             End Try
 
             Try
