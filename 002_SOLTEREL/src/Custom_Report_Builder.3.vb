@@ -46,7 +46,7 @@ Partial Public Class Custom_Report_Builder
             If Objects(103 + 2).status = -1 Or Objects(103 + 3).status = -1 Or Objects(103 + 4).status = -1 Then
                 ' With no From date, the three boxes show their captions instead of values.
                 If Len(Receipt_From_Date) > 0 Then
-                    If D3 < Finance_Receipt_Listbox.Items.Count Then
+                    If Pos < Finance_Receipt_Listbox.Items.Count Then
                         Objects106.Text = ListDesc(Finance_Receipt_Listbox, Pos) '   Then get the Desc for that item
                     End If
                     Objects107.Text = Receipt_From_Date
