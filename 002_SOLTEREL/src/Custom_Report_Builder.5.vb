@@ -339,14 +339,14 @@ Partial Public Class Custom_Report_Builder
                                     Objects95.BringToFront()
 
                                 Case 95
-                                    Objects95.BringToFront()
+                                    Objects96.BringToFront()
 
 
                                 Case 96
-                                    Objects96.BringToFront()
+                                    Objects97.BringToFront()
 
                                 Case 97
-                                    Objects97.BringToFront()
+                                    Objects98.BringToFront()
 
                                 Case 98
                                     Objects99.BringToFront()
