@@ -3,6 +3,8 @@ Imports GrapeCity.ActiveReports
 Partial Public Class Custom_Report_Builder
     Inherits SectionReport
 
+    Private Designed_Detail_Height As Single?
+
     ''' <summary>
     ''' Places each active section subreport in the detail area in the order given by
     ''' Custom.Subs_Position. Sections are stacked downward from the detail's designed height, and
@@ -20,7 +22,8 @@ Partial Public Class Custom_Report_Builder
 
             'Initialise to control layout header and groups
             'Every option will increase the header layout by the required amount
-            SV = Detail1.Height
+            If Not Designed_Detail_Height.HasValue Then Designed_Detail_Height = Detail1.Height
+            SV = Designed_Detail_Height.Value
             Custom_Section_Print_Width = PrintWidth
 
             ' i is the next display position to fill. Positions run from 0 to 16, matching the 17
