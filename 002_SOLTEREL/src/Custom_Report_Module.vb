@@ -134,10 +134,10 @@ Public Class Custom_Family_NoteBook_sub
         Dim strpath As String = xx
         ' The whole file is loaded before the stream is released, so the note file is not held
         ' open while the report renders.
-        Dim stream As FileStream = New FileStream(strpath, FileMode.Open)
-        ' Load the RTF file data.
-        Personal_Notes.Load(stream, RichTextType.Rtf)
-        stream.Dispose()
+        Using stream As FileStream = New FileStream(strpath, FileMode.Open)
+            ' Load the RTF file data.
+            Personal_Notes.Load(stream, RichTextType.Rtf)
+        End Using
 
         ' Personal_Notes is never visible, so this plain-text copy of the loaded RTF is what
         ' prints.

@@ -29,10 +29,9 @@ Partial Public Class Section_Family_NoteBook_sub
 
         Loop Until System.IO.File.Exists(filename)
 
-        Dim stream = New IO.FileStream(filename, IO.FileMode.Open)  'create the FileStream object
-
-        Personal_Notes.Load(stream, RichTextType.Rtf)
-        stream.Dispose()
+        Using stream = New IO.FileStream(filename, IO.FileMode.Open)  'create the FileStream object
+            Personal_Notes.Load(stream, RichTextType.Rtf)
+        End Using
         ' Personal_Notes is hidden, so only this plain copy prints.
         Plain_Text.Text = Personal_Notes.Text
 
