@@ -107,7 +107,7 @@ Module Custom_Section_sub
             ' Colour is changed only when the checked name is not "Black". Otherwise LineColor is
             ' left unchanged. Color.FromName with an unrecognised name gives a colour with every
             ' ARGB part zero, so the line would not show.
-            If Objects(pos).ForColor <> "Black" Then
+            If Sub_Objects(Active_sub, pos).ForColor <> "Black" Then
                 Dim Temp_Color As System.Drawing.Color
                 Temp_Color = System.Drawing.Color.FromName(Sub_Objects(Active_sub, pos).ForColor)
                 Current_Object.LineColor = Temp_Color
@@ -133,7 +133,7 @@ Module Custom_Section_sub
 
             Current_Object.LineWeight = Sub_Objects(Active_sub, pos).Line_weight + 1
 
-            If Objects(pos).ForColor <> "Black" Then
+            If Sub_Objects(Active_sub, pos).ForColor <> "Black" Then
                 Dim Temp_Color As System.Drawing.Color
                 Temp_Color = System.Drawing.Color.FromName(Sub_Objects(Active_sub, pos).ForColor)
                 Current_Object.LineColor = Temp_Color
@@ -158,12 +158,12 @@ Module Custom_Section_sub
             Current_Object.Left = PixelToInches(Sub_Objects(Active_sub, pos).Left)
 
             Current_Object.LineWeight = Sub_Objects(Active_sub, pos).Line_weight + 1
-            If Objects(pos).ForColor <> "Black" Then
+            If Sub_Objects(Active_sub, pos).ForColor <> "Black" Then
                 Dim Temp_Color As System.Drawing.Color
                 Temp_Color = System.Drawing.Color.FromName(Sub_Objects(Active_sub, pos).ForColor)
                 Current_Object.LineColor = Temp_Color
             End If
-            If Objects(pos).FillColor <> "Transparent" Then
+            If Sub_Objects(Active_sub, pos).FillColor <> "Transparent" Then
                 Dim Temp_Color As System.Drawing.Color
                 Temp_Color = System.Drawing.Color.FromName(Sub_Objects(Active_sub, pos).FillColor)
                 Current_Object.BackColor = Temp_Color
@@ -239,7 +239,7 @@ Module Custom_Section_sub
             ' Header lines use the stored weight as is, so a stored 0 stays 0. This is one less
             ' than the same value gives in a section line.
             Current_Object.LineWeight = Sub_Header_objects(Active_sub, pos).Line_weight 'Switching from width in pixels to relative line width (Orginal Excel Setting)
-            If Header_Objects(pos).ForColor <> "Black" Then
+            If Sub_Header_objects(Active_sub, pos).ForColor <> "Black" Then
                 Dim Temp_Color As System.Drawing.Color
                 Temp_Color = System.Drawing.Color.FromName(Sub_Header_objects(Active_sub, pos).ForColor)
                 Current_Object.LineColor = Temp_Color
