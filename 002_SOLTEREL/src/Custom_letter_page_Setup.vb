@@ -129,6 +129,12 @@ Public Class Custom_letter_page_Setup
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
         ' Every box must hold a number when Close is pressed. Centimetres go back as millimetres,
         ' so 21 becomes 210.
+        If String.IsNullOrWhiteSpace(custom_width.Text) Or String.IsNullOrWhiteSpace(custom_height.Text) Or
+            String.IsNullOrWhiteSpace(m_top.Text) Or String.IsNullOrWhiteSpace(m_bottom.Text) Or
+            String.IsNullOrWhiteSpace(m_right.Text) Or String.IsNullOrWhiteSpace(m_left.Text) Then
+            MsgBox("Please enter a number in every box.", MsgBoxStyle.Information, Pc)
+            Exit Sub
+        End If
         pass1 = CDbl(custom_width.Text) * 10
         pass2 = CDbl(custom_height.Text) * 10
         pass3 = CDbl(m_top.Text) * 10

@@ -20,6 +20,7 @@ Public Class Letter_Tests
             Assert.Contains("PAGE 2 Dear John|", output)
             Assert.DoesNotContain("Dear Tom", output)
             Assert.Contains("PREVIEW CLOSED", output)
+            Assert.Contains("MESSAGE Please enter a number in every box.", output) ' page setup with a margin box emptied
         End Using
     End Sub
 

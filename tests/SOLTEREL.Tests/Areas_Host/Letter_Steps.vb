@@ -31,6 +31,8 @@ Module Letter_Steps
         Click(form.ToolStripButton_preview)
         Pump(2)
         Say("PREVIEW CLOSED")
+        Click(form.ToolStripButton_page_setup)
+        Pump(2)
     End Sub
 
     ''' <summary>The letter's dialogs: the name typed and saved, the letter chosen and retrieved, Smith and Brown tagged and previewed.</summary>
@@ -47,6 +49,13 @@ Module Letter_Steps
                                                      Say("LETTERS " & String.Join("|", load.Available_Records.Items.Cast(Of Object)))
                                                      load.Available_Records.SelectedItem = name
                                                      Registry_Steps.Press(load.btn_Retrieve)
+                                                 End Sub))
+        ElseIf TypeOf window Is Custom_letter_page_Setup Then ' a margin box emptied, Close pressed, then Cancel
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Dim setup = CType(window, Custom_letter_page_Setup)
+                                                     setup.m_top.Text = ""
+                                                     Registry_Steps.Press(setup.Btn_Close)
+                                                     Registry_Steps.Press(setup.Btn_Cancel)
                                                  End Sub))
         ElseIf TypeOf window Is Custom_Letter_Preview Then
             window.BeginInvoke(New MethodInvoker(Sub()
