@@ -9,7 +9,7 @@ set -u
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all LANG=en_US.UTF-8
 desktop="$PWD/build/desktop.sh"
-runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe 2>/dev/null | head -1)
+runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" # restored by the build below, so not looked up before it
 if [ "${1:-}" = --stream ]; then # one stream (on its display): runs the queue's classes one at a time
   cd "$(dirname "$2")"
   while class=$(flock "$3.lock" sh -c 'head -1 "$0"; sed -i 1d "$0"' "$3") && [ -n "$class" ]; do
