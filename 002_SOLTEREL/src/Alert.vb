@@ -10,11 +10,6 @@ Module Alert
     ''' one "Booking Reminders" row.
     ''' </summary>
     Dim Dashboard_Alert_Active As Integer
-    ''' <summary>
-    ''' Row of SV that Create_Alert_Filters reads its flags from. It is put back to 0 after each
-    ''' read.
-    ''' </summary>
-    Dim Alert_Filter_Row As Integer
 #Region "Venue in Dash Board."
     Public Sub Collect_DashBoard_Venue_Reminder(ByRef Reminder_Grid As DataGridView)
         Reminder_Grid.Rows.Clear()
@@ -785,8 +780,7 @@ Module Alert
             For i = 0 To MaxRowSV
                 local_days = ViewSV("days", i)
                 localdateid = ViewSV("in_date_id", i)
-                Alert_Filter_Row = i
-                Create_Alert_Filters(Alert_Condition_Filter)
+                Create_Alert_Filters(Alert_Condition_Filter, i)
                 Get_Alert_Dates(local_days, localCurrent_date, Sort_Date_From, Sort_Date_To)
                 If Val(Sort_Date_From) < Sort_Date_To Then
                     sql = "SELECT * From [Qry_Alert_Individual_Date] Where ([in_date_id]=" & localdateid & ") AND ([in_Date] is not null) AND (((month([in_Date])*100)+ day([in_Date]))>=" & Sort_Date_From & " AND ((month([in_Date])*100)+ day([in_Date]))<=" & Sort_Date_To & ")" & Alert_Condition_Filter & ";"
@@ -806,8 +800,7 @@ Module Alert
             For i = 0 To MaxRowSV
                 local_days = ViewSV("days", i)
                 localdateid = ViewSV("family_date_id", i)
-                Alert_Filter_Row = i
-                Create_Alert_Filters(Alert_Condition_Filter)
+                Create_Alert_Filters(Alert_Condition_Filter, i)
                 Get_Alert_Dates(local_days, localCurrent_date, Sort_Date_From, Sort_Date_To)
                 If Val(Sort_Date_From) < Sort_Date_To Then
                     sql = "SELECT * From [Qry_Alert_Family_Date] Where ([Family_date_id]=" & localdateid & ") AND ([Family_date] is not null) AND (((month([Family_date])*100)+ day([Family_date]))>=" & Sort_Date_From & " AND ((month([Family_date])*100)+ day([Family_date]))<=" & Sort_Date_To & ")" & Alert_Condition_Filter & ";"
@@ -854,14 +847,12 @@ Module Alert
     End Sub
 
     ''' <summary>
-    ''' Flags are read from row Alert_Filter_Row of whatever SV holds at the call; it is 0 unless
-    ''' the caller set it just before, and is put back to 0 after the read. Callers must call this
-    ''' while SV still has the alert settings table open, before any OpenSV replaces it.
+    ''' Flags are read from row x of whatever SV holds at the call, row 0 unless the caller names
+    ''' another. Callers must call this while SV still has the alert settings table open, before
+    ''' any OpenSV replaces it.
     ''' </summary>
-    Public Sub Create_Alert_Filters(ByRef Conditional_Filter As String)
+    Public Sub Create_Alert_Filters(ByRef Conditional_Filter As String, Optional x As Integer = 0)
         Dim Field_Name_Contact As String
-        Dim x As Integer = Alert_Filter_Row
-        Alert_Filter_Row = 0
         Dim In_Active, In_Privacy, In_Prospect, In_Archive, In_Contacts, In_Deceased, Fam_Active, Fam_Privacy, Fam_Prospect, Fam_Archive As Integer
         In_Active = ViewSV("In_Active", x)
         In_Privacy = ViewSV("In_Privacy", x)

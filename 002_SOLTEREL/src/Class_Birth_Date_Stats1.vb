@@ -88,13 +88,10 @@ Public Class Class_Birth_Date_Stats1
 
                     ' do some statistics here
                     Found_Record = -1
-                    ' Whole years completed: the calendar year difference, less one if this
-                    ' year's birthday has not yet been reached.
-                    Current_Age = DateDiff(DateInterval.Year, birth_date, Current_Date)
-                    If birth_date.AddYears(Current_Age) > Current_Date Then Current_Age = Current_Age - 1
-                    ' The age bands use this value, while the adult/child split and the averages
-                    ' use the completed years above.
+                    ' The age bands, the adult/child split and the averages all use the whole years
+                    ' completed.
                     Current_Millineum = Workout_Age(birth_date, Current_Date)
+                    Current_Age = Current_Millineum
 
 
                     ' lets work out the average age of the children based on todays date vs current age
@@ -189,9 +186,8 @@ Public Class Class_Birth_Date_Stats1
                     ' OK We are sure of the record so
                     ' do some statistics here
                     Found_Record = -1
-                    Current_Age = DateDiff(DateInterval.Year, birth_date, Current_Date)
-                    If birth_date.AddYears(Current_Age) > Current_Date Then Current_Age = Current_Age - 1
                     Current_Millineum = Workout_Age(birth_date, Current_Date)
+                    Current_Age = Current_Millineum
 
 
                     ' lets work out the average age of the children based on todays date vs current age
