@@ -279,9 +279,10 @@ Public Class Custom_load
         Custom_Import_Directory.ShowDialog()
 
         ' btn_import is made visible only in report mode, so the record list is reloaded with the
-        ' report pattern.
+        ' report patterns.
         Available_Records.Items.Clear()
         Call Load_File_Names(Available_Records, Custom_Report_Path, "*.CsR")
+        Call Load_File_Names(Available_Records, Custom_Report_Path, "*.CFR")
     End Sub
 
     Private Sub Available_Templates_DoubleClick(sender As System.Object, ByVal e As System.EventArgs) Handles Available_Templates.DoubleClick
@@ -400,6 +401,7 @@ Public Class Custom_load
                 MsgBox("Import of 'Custom Directory' files has been completed", vbInformation, Pc)
             Else
                 Call Load_File_Names(Available_Records, Custom_Report_Path, "*.CsR")
+                Call Load_File_Names(Available_Records, Custom_Report_Path, "*.CFR")
                 Call Load_File_Names(Available_Templates, Custom_Report_Template, "*.CsR")
                 MsgBox("Import of 'Custom Report' files has been completed", vbInformation, Pc)
             End If
@@ -435,6 +437,7 @@ Public Class Custom_load
             Call Load_File_Names(Available_Templates, Custom_Report_Template, "*.CsD")
         Else
             Call Load_File_Names(Available_Records, Custom_Report_Path, "*.CsR")
+            Call Load_File_Names(Available_Records, Custom_Report_Path, "*.CFR")
             Call Load_File_Names(Available_Templates, Custom_Report_Template, "*.CsR")
         End If
         ' When Network is non-zero, the message adds that templates were loaded only onto this
