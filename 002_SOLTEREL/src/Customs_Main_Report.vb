@@ -310,7 +310,7 @@ Module Customs_Main_Report
 
         Try
             Dim binary As BinaryFormatter = New BinaryFormatter
-            Project = New FileStream(File_To_Load, FileMode.OpenOrCreate)
+            Project = New FileStream(File_To_Load, FileMode.Open, FileAccess.Read)
             Dim Custom_Report1 As Custom_Report.Custom_Structure.Page_Setup
             Dim Main_Report_Objects() As Custom_Report.Custom_Structure.Main_Report_Objects
 
@@ -338,6 +338,9 @@ Module Customs_Main_Report
 
             Project.Dispose()
 
+        Catch ex As FileNotFoundException
+            MsgBox("The Custom Report file could not be found." + Carriage_R_D + File_To_Load, MsgBoxStyle.Information, Pc)
+            Return -1
         Catch ex As Exception
             If Project IsNot Nothing Then Project.Dispose()
             MsgBox("An error occurred trying to load the Custom Report because of some corruption in the report file." + Carriage_R_D + "It is recommended that you delete this Custom file and load in a new one.", MsgBoxStyle.Information, Pc)
