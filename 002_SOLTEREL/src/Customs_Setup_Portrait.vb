@@ -144,19 +144,23 @@ next_retrieve:
             End If
 
             If Len(person_id_str) > 0 Then
-                ' A load error is ignored, and Portrait.Image stays as it was.
+                ' A load error clears Portrait.Image.
                 Try
                     ' The file is copied into a new bitmap and the original disposed, so GDI+
                     ' releases its lock on the file. Drawing with explicit width and height keeps
                     ' the pixel size whatever the image's resolution.
                     g = New Bitmap(person_id_str)
-                    m_Bitmap = New Bitmap(g.Width, g.Height)
-                    Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-                    gr.DrawImage(g, 0, 0, g.Width, g.Height)
-                    g.Dispose()
+                    Try
+                        m_Bitmap = New Bitmap(g.Width, g.Height)
+                        Using gr As Graphics = Graphics.FromImage(m_Bitmap)
+                            gr.DrawImage(g, 0, 0, g.Width, g.Height)
+                        End Using
+                    Finally
+                        g.Dispose()
+                    End Try
                     Portrait.Image = m_Bitmap
                 Catch ex As Exception
-
+                    Portrait.Image = Nothing
                 End Try
             ElseIf Portrait_Silouette_to_use > 0 Then
                 ' Portrait_Silouette_to_use only enables the silhouette. The choice comes from
