@@ -423,6 +423,7 @@ Module DB_Family_Edit_Multiple
 
         Dim table_to_edit As String = Trim(Str(table_id))
 
+        Try
         Select Case table_id
             ' Update sends every Added, Modified and Deleted row, then marks the rows that
             ' succeeded as Unchanged. After this, deleted rows leave Rows and indexes shift.
@@ -449,7 +450,9 @@ Module DB_Family_Edit_Multiple
         End Select
         ' This runs after every save, before the database is closed on a wireless setup.
         Cloud_Main_Db_Update()
-        If Wifi_Active = True Then Close_Family_Database()
+        Finally
+            If Wifi_Active = True Then Close_Family_Database()
+        End Try
     End Sub
 
     ''' <summary>
@@ -589,13 +592,14 @@ Module DB_Family_Edit_Multiple
     ''' </summary>
     Public Sub DeleteAll(dts As DataSet, Table_To_Load As String) 'This is a trap for a crash when the Dtset version deletes the current database. Instead it will use a loop to empty the data
         Dim Count As Integer 'Loop Integer
-        For Count = 0 To dts.Tables(Table_To_Load).Rows.Count - 1
+        For Count = dts.Tables(Table_To_Load).Rows.Count - 1 To 0 Step -1
             dts.Tables(Table_To_Load).Rows(Count).Delete()
         Next
     End Sub
 
     Public Sub SaveAllME()
         Dim Last_Table As Integer
+        If MaxRowME IsNot Nothing Then Last_Table = UBound(MaxRowME)
         If Wifi_Active = True Then If network_available() = False Then Exit Sub
         If Wifi_Active = True Then Open_Family_Database()
 
