@@ -151,9 +151,18 @@ Module DB_Family_Edit_Single
                     MsgBox("An error occurred in the data save area SaveSe while in developer edition mode.", MsgBoxStyle.Information, Pc)
                 End If
             End Try
+        Else
+            ' Without Ignore_DB_Errors its failures reach the caller, after the connection is
+            ' closed.
+            Try
+                dataAdapterE.Update(Dtset_S_E, "QRY_1")
+            Catch
+                If Wifi_Active = -1 Then Close_Family_Database()
+                Throw
+            End Try
         End If
 
-        ' The cloud update runs even when the save above failed or was skipped.
+        ' The cloud update runs even when the save above failed and its error was ignored.
         Call Cloud_Main_Db_Update()
         '""""""""""""""""""""""""""""""""""""""""""""""""""""""""
         ' close the correct connection according to the value of "Wifi_active"
@@ -163,9 +172,6 @@ Module DB_Family_Edit_Single
             Close_Family_Database()
         End If
         Locking_Network_Files = 0
-        ' This Update runs whatever Ignore_DB_Errors is and sits outside any Try, so its failures
-        ' reach the caller.
-        dataAdapterE.Update(Dtset_S_E, "QRY_1")
 
     End Sub
     Sub AddRowSE()
@@ -194,7 +200,7 @@ Module DB_Family_Edit_Single
 
         ' Rows loaded from the database are only marked Deleted and stay in the collection. They
         ' are removed from the database on SaveSE.
-        For icounter As Integer = 0 To Dtset_S_E.Tables("Qry_1").Rows.Count - 1
+        For icounter As Integer = Dtset_S_E.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_S_E.Tables("Qry_1").Rows(icounter).Delete()
 
         Next

@@ -136,7 +136,7 @@ Module DB_Family_Edit_Single
     End Sub
     Public Sub DeleteAllRowsSE()
         Dim i As Integer
-        For i = 0 To Dtset_S_E.Tables("Qry_1").Rows.Count - 1
+        For i = Dtset_S_E.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_S_E.Tables("Qry_1").Rows(i).Delete()
         Next i
     End Sub
