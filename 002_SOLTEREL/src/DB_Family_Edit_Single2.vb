@@ -76,7 +76,12 @@ Module DB_Family_Edit_Single2
                 If Developer_Edition = -1 Then MsgBox("An error occurred in the data save area SaveSe2 while in developer edition mode.", vbInformation, Pc)
             End Try
         Else
-            dataAdapterE2.Update(Dtset_S_E2, "QRY_1")
+            Try
+                dataAdapterE2.Update(Dtset_S_E2, "QRY_1")
+            Catch
+                If Wifi_Active = -1 Then Call Close_Family_Database()
+                Throw
+            End Try
         End If
         Call Cloud_Main_Db_Update()
         If Wifi_Active = -1 Then Call Close_Family_Database()
@@ -103,7 +108,7 @@ Module DB_Family_Edit_Single2
     End Sub
 
     Sub DeleteAllRowsSE2()
-        For i = 0 To Dtset_S_E2.Tables("Qry_1").Rows.Count - 1
+        For i = Dtset_S_E2.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_S_E2.Tables("Qry_1").Rows(i).Delete()
         Next
     End Sub

@@ -155,7 +155,7 @@ Module DB_Family_Edit_Single2
 
 
     Public Sub DeleteAllRowsSE2()
-        For J = 0 To Dtset_S_E2.Tables("Qry_1").Rows.Count - 1
+        For J = Dtset_S_E2.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_S_E2.Tables("Qry_1").Rows(J).Delete()
         Next
     End Sub
