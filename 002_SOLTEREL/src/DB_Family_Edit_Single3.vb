@@ -104,7 +104,12 @@ Module DB_Family_Edit_Single3
                 If Developer_Edition = -1 Then MsgBox("An error occurred in the data save area SaveSe3 while in developer edition mode.", MsgBoxStyle.Information, Pc)
             End Try
         Else
-            dataAdapterE3.Update(Dtset_S_E3, "QRY_1")
+            Try
+                dataAdapterE3.Update(Dtset_S_E3, "QRY_1")
+            Catch
+                If Wifi_Active = -1 Then Close_Family_Database()
+                Throw
+            End Try
         End If
 
         ' This runs even when a swallowed error stopped the save.
@@ -140,7 +145,7 @@ Module DB_Family_Edit_Single3
 
 
     Public Sub DeleteAllRowsSE3()
-        For n = 0 To Dtset_S_E3.Tables("Qry_1").Rows.Count - 1
+        For n = Dtset_S_E3.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_S_E3.Tables("Qry_1").Rows(n).Delete()
         Next
     End Sub

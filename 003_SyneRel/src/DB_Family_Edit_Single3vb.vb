@@ -132,7 +132,7 @@ Module DB_Family_Edit_Single3vb
 
 
     Public Sub DeleteAllRowsSE3()
-        For J = 0 To Dtset_S_E3.Tables("Qry_1").Rows.Count - 1
+        For J = Dtset_S_E3.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_S_E3.Tables("Qry_1").Rows(J).Delete()
         Next
     End Sub
