@@ -115,9 +115,14 @@ SkipType1:
                 End If
             End Try
         Else
-            ' Here an update error propagates, so the cloud update and close below are not
-            ' reached.
-            dataAdapterE4.Update(Dtset_S_E4, "QRY_1")
+            ' Here an update error propagates, so the cloud update below is not reached. The
+            ' connection is closed before the error is passed on.
+            Try
+                dataAdapterE4.Update(Dtset_S_E4, "QRY_1")
+            Catch
+                If Wifi_Active = True Then Close_Family_Database()
+                Throw
+            End Try
         End If
         Cloud_Main_Db_Update()
         If Wifi_Active = True Then Close_Family_Database()
@@ -142,7 +147,7 @@ SkipType1:
     End Sub
     Public Sub DeleteAllRowsSE4()
 
-        For p As Integer = 0 To Dtset_S_E4.Tables("Qry_1").Rows.Count - 1
+        For p As Integer = Dtset_S_E4.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_S_E4.Tables("Qry_1").Rows(p).Delete()
         Next
     End Sub

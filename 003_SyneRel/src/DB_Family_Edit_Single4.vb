@@ -132,7 +132,7 @@ Module DB_Family_Edit_Single4
 
 
     Public Sub DeleteAllRowsSE4()
-        For J = 0 To Dtset_S_E4.Tables("Qry_1").Rows.Count - 1
+        For J = Dtset_S_E4.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_S_E4.Tables("Qry_1").Rows(J).Delete()
         Next
     End Sub
