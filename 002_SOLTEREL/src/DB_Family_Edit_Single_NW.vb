@@ -100,9 +100,13 @@ Module DB_Family_Edit_Single_NW
 
     Sub SaveSE_NW()
         If Developer_Edition = False Then On Error Resume Next
-        ' Outside developer editions, a failed update is skipped, and the row count and cloud
-        ' update still run.
+        ' Outside developer editions, an update error is reported and the count and cloud update
+        ' are not run.
         dataAdapterE_NW.Update(Dtset_S_E_NW, "QRY_1")
+        If Microsoft.VisualBasic.Information.Err.Number <> 0 Then
+            err("SaveSE_NW", Microsoft.VisualBasic.Information.Err.GetException(), "An error occurred while trying to save changes to your database.", 0)
+            Exit Sub
+        End If
         MaxRowSE_NW = Dtset_S_E_NW.Tables("QRY_1").Rows.Count - 1
         Cloud_Module.Cloud_Main_Db_Update()
     End Sub
@@ -131,7 +135,7 @@ Module DB_Family_Edit_Single_NW
 
     Sub DeleteAllRowsSE_NW()
         ' Marked rows keep their positions, and SaveSE_NW is what removes them from the database.
-        For i As Integer = 0 To Dtset_S_E_NW.Tables("Qry_1").Rows.Count - 1
+        For i As Integer = Dtset_S_E_NW.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_S_E_NW.Tables("Qry_1").Rows(i).Delete()
         Next
     End Sub
