@@ -96,9 +96,13 @@ Module DB_Family_Edit_Single_NW2
 
     Sub SaveSE_NW2()
         If Developer_Edition = False Then On Error Resume Next
-        ' Outside developer editions, an update error is skipped, yet the count and cloud update
-        ' still follow.
+        ' Outside developer editions, an update error is reported and the count and cloud update
+        ' are not run.
         dataAdapterE_NW2.Update(Dtset_S_E_NW2, "QRY_1")
+        If Microsoft.VisualBasic.Information.Err.Number <> 0 Then
+            err("SaveSE_NW2", Microsoft.VisualBasic.Information.Err.GetException(), "An error occurred while trying to save changes to your database.", 0)
+            Exit Sub
+        End If
         MaxRowSE_NW2 = Dtset_S_E_NW2.Tables("QRY_1").Rows.Count - 1
         Cloud_Module.Cloud_Main_Db_Update()
     End Sub
@@ -124,7 +128,7 @@ Module DB_Family_Edit_Single_NW2
     End Sub
 
     Sub DeleteAllRowsSE_NW2()
-        For i As Integer = 0 To Dtset_S_E_NW2.Tables("Qry_1").Rows.Count - 1
+        For i As Integer = Dtset_S_E_NW2.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_S_E_NW2.Tables("Qry_1").Rows(i).Delete()
         Next
     End Sub

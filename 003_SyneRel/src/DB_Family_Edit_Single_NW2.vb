@@ -77,10 +77,14 @@ Module DB_Family_Edit_Single_NW2
     End Sub
 
     Public Sub SaveSE_NW2()
-        ' Outside the developer edition, save errors are ignored. Every save also calls
-        ' Cloud_Main_Db_Update.
+        ' Outside the developer edition, a save error is reported and Cloud_Main_Db_Update is
+        ' not run.
         If Developer_Edition = 0 Then On Error Resume Next
         dataAdapterE_NW2.Update(Dtset_S_E_NW2, "QRY_1")
+        If Microsoft.VisualBasic.Information.Err.Number <> 0 Then
+            err("SaveSE_NW2", Microsoft.VisualBasic.Information.Err.GetException(), "An error occurred while trying to save changes to your database.", 0)
+            Exit Sub
+        End If
         Dim ctrow As Integer = Dtset_S_E_NW2.Tables("QRY_1").Rows.Count - 1
         Cloud_Main_Db_Update()
     End Sub
@@ -106,9 +110,9 @@ Module DB_Family_Edit_Single_NW2
 
     Public Sub DeleteAllRowsSE_NW2()
         Dim x As Integer
-        ' Loaded rows are only marked Deleted and stay in Rows until SaveSE_NW2, so the indexes do
-        ' not shift.
-        For x = 0 To Dtset_S_E_NW2.Tables("Qry_1").Rows.Count - 1
+        ' Loaded rows are only marked Deleted and stay in Rows until SaveSE_NW2. Added rows are
+        ' removed at once, so the loop runs from the last row.
+        For x = Dtset_S_E_NW2.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_S_E_NW2.Tables("Qry_1").Rows(x).Delete()
         Next x
     End Sub
