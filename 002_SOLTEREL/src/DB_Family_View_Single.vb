@@ -55,6 +55,7 @@ Module DB_Family_View_Single
             dataAdapterV.Dispose()
             Return (ds)
         Catch ex As Exception
+            MaxRowSV = -1
             Save_SQL_Error(Sql1, "OpenSV")
             ' The match is on the exact error text. In standard search mode the user is guided to
             ' complex search and Sql_Too_Complex is set to -1. Either way an empty DataSet is

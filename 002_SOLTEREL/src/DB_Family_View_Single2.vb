@@ -42,6 +42,7 @@ Module DB_Family_View_Single2
             dataAdapterV2.Dispose()
             Get_Family_DB_Single_View_Table2 = Dt_set
         Catch ex As Exception
+            MaxRowSV2 = -1
             Save_SQL_Error(Sql1, "OpenSV2")
             ' This matches the provider's exact message text. Outside complex filtering, the user
             ' is told to switch modes and Sql_Too_Complex is set; in complex mode it is reported

@@ -38,6 +38,7 @@ Module DB_Family_View_Single3
             Return dsEditbox_Table
         Catch myerror As Exception
             '/// Global Error Handler
+            MaxRowSV3 = -1
             Save_SQL_Error(Sql1, "OpenSV3")
             ' This is an exact text match on the provider's message. Any other wording falls
             ' through to the general error below.

@@ -39,6 +39,7 @@ Module DB_Family_View_Single4
             Return dsEditbox_Table
         Catch myerror As Exception
             '/// Global Error Handler
+            MaxRowSV4 = -1
             Save_SQL_Error(Sql1, "OpenSV4")
             ' This is an exact match on the provider's message text. Other messages take the
             ' general error path.

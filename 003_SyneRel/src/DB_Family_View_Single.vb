@@ -11,12 +11,12 @@ Module DB_Family_View_Single
             If Microsoft.VisualBasic.Left(Sql1, 6) <> "SELECT" Then Sql1 = "SELECT * FROM " & Sql1 & ";"
             adp = New OleDb.OleDbDataAdapter(Sql1, adoconnection)
             adp.Fill(ds, Ds_name)
-            ' This holds the last row index, so an empty result gives -1. On failure it keeps its
-            ' previous value.
+            ' This holds the last row index, so an empty result gives -1, as does a failure.
             MaxRowSV = ds.Tables(Ds_name).Rows.Count - 1
             adp.Dispose()
             Return ds
         Catch ex As Exception
+            MaxRowSV = -1
             Save_SQL_Error(Sql1, "OpenSV")
             ' The exact "Query is too complex." message gets advice to use Complex Search instead
             ' of the general database error.

@@ -33,7 +33,7 @@ Module DB_Family_View_Single2
             Da.Fill(Dtset, Ds_name)
 
             ' Holds the last row index, not the count: 3 rows give 2, and an empty table gives -1.
-            ' If Fill fails, this is skipped and the previous value stays.
+            ' If Fill fails, it is set to -1 below.
             MaxRowSV2 = Dtset.Tables(Ds_name).Rows.Count - 1
 
 
@@ -42,6 +42,7 @@ Module DB_Family_View_Single2
             Return Dtset
 
         Catch EX As Exception
+            MaxRowSV2 = -1
 
             ' Every failure is logged before any message is shown.
             Save_SQL_Error(Sql1, "OpenSV2")
