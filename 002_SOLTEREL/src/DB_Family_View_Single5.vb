@@ -31,12 +31,13 @@ Module DB_Family_View_Single5
             End If
             dataAdapterV5 = New OleDb.OleDbDataAdapter(Sql1, adoconnection)
             dataAdapterV5.Fill(dst, Ds_name)
-            ' Last valid row index, so an empty result gives -1. It is not updated when Fill
+            ' Last valid row index, so an empty result gives -1. It is also set to -1 when Fill
             ' fails.
             MaxRowSV5 = dst.Tables(Ds_name).Rows.Count - 1
             dataAdapterV5.Dispose()
             Return dst
         Catch ex As Exception
+            MaxRowSV5 = -1
             ' Logged before branching so every failed statement is recorded.
             Call Save_SQL_Error(Sql1, "OpenSV5")
             ' Matches the provider's exact message text.
