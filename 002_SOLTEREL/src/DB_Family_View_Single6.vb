@@ -35,6 +35,7 @@ Module DB_Family_View_Single6
             dataAdapterV6.Dispose()
             Return dst
         Catch ex As Exception
+            MaxRowSV6 = -1
             ' Every failure is logged, whichever message follows.
             Call Save_SQL_Error(Sql1, "OpenSV6")
             ' Relies on the exact provider message wording.
