@@ -20,7 +20,7 @@ Module DB_Global2_Edit_Single
     ''' Marks every row for deletion. Nothing leaves the database until SaveGSE2.
     ''' </summary>
     Public Sub DeleteAllRowsGSE2()
-        For p As Integer = 0 To Dtset_Global2.Tables("Qry_1").Rows.Count - 1
+        For p As Integer = Dtset_Global2.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_Global2.Tables("Qry_1").Rows(p).Delete()
         Next
     End Sub
@@ -102,8 +102,11 @@ SkipType1:
     Public Sub SaveGSE2()
         Open_Global_DataBase()
 
-        dataAdapter_Global2.Update(Dtset_Global2, "QRY_1")
-        Close_Global_Data_Base()
+        Try
+            dataAdapter_Global2.Update(Dtset_Global2, "QRY_1")
+        Finally
+            Close_Global_Data_Base()
+        End Try
         Cloud_Global_Db_Update()
     End Sub
 
