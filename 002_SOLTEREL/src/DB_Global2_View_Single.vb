@@ -32,10 +32,11 @@ Module DB_Global2_View_Single
             X = dsEditbox_Table.Tables(Ds_name).Rows.Count
             ' Last row index; -1 when empty.
             MaxrowsGSV2 = X - 1
-            dataAdapter_Global.Dispose()
+            dataAdapter_Global2.Dispose()
             Return dsEditbox_Table
         Catch myerror As Exception
             '/// Global Error Handler
+            MaxrowsGSV2 = -1
             Save_SQL_Error(Sql1, "ViewGSV")
             Msg = "An error occurred while trying to access your database. It is suggested that you reboot this computer and if your database is stored on a server it is suggested that you reboot your server. The access point where the error occurred was -'" & Sql1 & "'"
             Call err("Get Global DB Single View2 Table", myerror, Msg, 0)
