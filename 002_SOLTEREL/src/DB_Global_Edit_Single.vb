@@ -20,7 +20,7 @@ Module DB_Global_Edit_Single
     Sub DeleteAllRowsGSE()
         ' Rows loaded from the database are only marked Deleted and stay in the collection until
         ' SaveGSE writes them.
-        For icounter As Integer = 0 To Dtset_Global.Tables("Qry_1").Rows.Count - 1
+        For icounter As Integer = Dtset_Global.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_Global.Tables("Qry_1").Rows(icounter).Delete()
 
         Next
@@ -89,11 +89,13 @@ Module DB_Global_Edit_Single
     Sub SaveGSE()
 
         Open_Global_DataBase()
-        ' There is no Try here. If Update throws, neither the close nor the cloud update below
-        ' runs.
-        dataAdapter_Global.Update(Dtset_Global, "QRY_1")
-
-        Close_Global_Data_Base()
+        ' If Update throws, the database is still closed, but the cloud update below does not
+        ' run.
+        Try
+            dataAdapter_Global.Update(Dtset_Global, "QRY_1")
+        Finally
+            Close_Global_Data_Base()
+        End Try
 
         Call Cloud_Global_Db_Update()
 

@@ -17,9 +17,9 @@ Module DB_Global_Edit_Single
     End Sub
     Public Sub DeleteAllRowsGSE()
         Dim i As Integer
-        ' Delete only marks rows, so the indexes stay valid through the loop. The rows are removed
-        ' at the next Update.
-        For i = 0 To Dtset_Global.Tables("Qry_1").Rows.Count - 1
+        ' Delete only marks loaded rows, which are removed at the next Update. Added rows are
+        ' removed at once, so the loop runs from the last row.
+        For i = Dtset_Global.Tables("Qry_1").Rows.Count - 1 To 0 Step -1
             Dtset_Global.Tables("Qry_1").Rows(i).Delete()
         Next i
     End Sub
@@ -86,8 +86,11 @@ Module DB_Global_Edit_Single
     Public Sub SaveGSE()
         Open_Global_DataBase()
         'while open do the following
-        Dataadapter_global.Update(Dtset_Global, "QRY_1")
-        Close_Global_Data_Base()
+        Try
+            Dataadapter_global.Update(Dtset_Global, "QRY_1")
+        Finally
+            Close_Global_Data_Base()
+        End Try
     End Sub
     Public Sub AddRowGSE()
         ' The new row stays detached while RowDataGSE fills it, until UpdateRowGSE adds it.
