@@ -67,10 +67,10 @@ Public Class DB_Shadow
                     CopyFiles(source_path, path, "*.Fll")
                 End If
 
-                RemoveFiles(path, "*.Jpg")
                 'copy old files and delete old files
                 path = local_data_drive & local_PC_Data_Folder & "\Shadow\Portrait"
                 source_path = Church_Path & "Portrait"
+                RemoveFiles(path, "*.Jpg")
                 If Shadow_Portrait = True Then
                     CopyFiles(source_path, path, "*.JPG")
                 End If
@@ -83,6 +83,7 @@ Public Class DB_Shadow
         Catch ex As Exception
 
             Call err("Shadow DB Backup", ex)
+            Me.Close()
         End Try
     End Sub
 End Class
