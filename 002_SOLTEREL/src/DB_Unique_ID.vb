@@ -74,10 +74,14 @@ Module DB_Unique_ID
             If MaxRowUnique > 33 Then
                 ' Delete on rows that are already saved only marks them, so the row indexes do not
                 ' shift while this loop runs.
-                For i = 0 To MaxRowUnique - 5
-                    Call Unique_DeleteRowSE(i)
-                Next
-                Call Unique_global_SaveSE()
+                Try
+                    For i = 0 To MaxRowUnique - 5
+                        Call Unique_DeleteRowSE(i)
+                    Next
+                    Call Unique_global_SaveSE()
+                Catch ex As Exception
+                    ' The new id is already stored, so a failed trim of old rows still returns it.
+                End Try
             End If
 
 
@@ -351,10 +355,14 @@ Module DB_Unique_ID
             '**************DELETE preceding Unique number entries
 
             If MaxRowUnique > 33 Then
-                For i = 0 To MaxRowUnique - 5
-                    Call Unique_DeleteRowSE(i)
-                Next
-                Call Unique_SaveSE()
+                Try
+                    For i = 0 To MaxRowUnique - 5
+                        Call Unique_DeleteRowSE(i)
+                    Next
+                    Call Unique_SaveSE()
+                Catch ex As Exception
+                    ' The new id is already stored, so a failed trim of old rows still returns it.
+                End Try
             End If
 
 
@@ -443,9 +451,12 @@ Module DB_Unique_ID
 
     Public Sub Unique_global_SaveSE()
         Call Open_Global_DataBase()
-        ' Update sends every pending added and deleted row in QRY_1, not just the latest one.
-        UniqueAdapterE.Update(Dtset_Unique, "QRY_1")
-        Call Close_Global_Data_Base()
+        Try
+            ' Update sends every pending added and deleted row in QRY_1, not just the latest one.
+            UniqueAdapterE.Update(Dtset_Unique, "QRY_1")
+        Finally
+            Call Close_Global_Data_Base()
+        End Try
     End Sub
 
     Public Sub Unique_SaveSE()

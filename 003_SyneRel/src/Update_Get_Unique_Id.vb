@@ -264,12 +264,16 @@ Module Update_Get_Unique_Id
                 ' highest remain. Delete only marks loaded rows, so the positions of rows still to
                 ' be deleted do not shift during the loop.
                 If MaxRowUnique > 33 Then
+                    Try
                     For y = 0 To MaxRowUnique - 5
                         Unique_DeleteRowSE(y)
                     Next y
 
 
                     Unique_SaveSE()
+                    Catch ex As Exception
+                        ' The new id is already stored, so a failed trim of old rows still returns it.
+                    End Try
 
 
                 End If
@@ -415,8 +419,11 @@ Module Update_Get_Unique_Id
         Open_Global_DataBase()
 
 
-        UniqueAdapterE.Update(dtSet_Unique, "QRY_1")
-        Close_Global_Data_Base()
+        Try
+            UniqueAdapterE.Update(dtSet_Unique, "QRY_1")
+        Finally
+            Close_Global_Data_Base()
+        End Try
     End Sub
     ''' <summary>
     ''' Writes every added and deleted row of QRY_1 through the adapter from the last load.
