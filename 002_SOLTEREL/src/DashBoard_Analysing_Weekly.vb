@@ -428,10 +428,12 @@ Public Class DashBoard_Analysing_Weekly
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' After this, pass1 holds 6, which is the value Analyse_Data uses as group_id in its
-        ' queries.
+        ' While the chart is shown, pass1 holds 6. Its earlier value, which Analyse_Data uses as
+        ' group_id in its queries, is put back afterwards.
         PassA = "Weekly Analysis for" & ComboDesc(Year_S, -1) & "( " & ComboDesc(Analysis_Type, -1) & " Analysis)"
+        Dim saved_group_id = pass1
         pass1 = 6
         Dashboard_Chart.ShowDialog(Me)
+        pass1 = saved_group_id
     End Sub
 End Class
