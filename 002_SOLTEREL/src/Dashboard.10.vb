@@ -78,7 +78,7 @@ Partial Public Class Dashboard
         ' the loans or flagging a change.
         If library_dont_load = 0 Then
             load_library()
-            Save_dashboard_Librarys_Project = roster_Project.SelectedIndex
+            Save_dashboard_Librarys_Project = Library_Project.SelectedIndex
             ' -1 is True in this code's flags. It marks the dashboard settings as changed.
             save_change = -1
         End If
@@ -164,7 +164,10 @@ Partial Public Class Dashboard
                 Loan_OverDue.ColumnHeadersDefaultCellStyle.ForeColor = Color.Gray
                 Loan_OverDue.ClearSelection()
             Else
+                Loan_OverDue.Enabled = True
                 Loan_OverDue.EnableHeadersVisualStyles = False
+                Loan_OverDue.ColumnHeadersDefaultCellStyle.ForeColor = Color.Black
+                Loan_OverDue.BackgroundColor = dummy_grid.BackgroundColor
                 Loan_OverDue.ColumnHeadersDefaultCellStyle.BackColor = Color.Aquamarine
             End If
 
@@ -177,7 +180,10 @@ Partial Public Class Dashboard
                 Loan_Current.ColumnHeadersDefaultCellStyle.ForeColor = Color.Gray
                 Loan_Current.ClearSelection()
             Else
+                Loan_Current.Enabled = True
                 Loan_Current.EnableHeadersVisualStyles = False
+                Loan_Current.ColumnHeadersDefaultCellStyle.ForeColor = Color.Black
+                Loan_Current.BackgroundColor = dummy_grid.BackgroundColor
                 Loan_Current.ColumnHeadersDefaultCellStyle.BackColor = Color.Aquamarine
             End If
 
