@@ -340,6 +340,7 @@ Partial Public Class Dashboard
             CursorFree()
         Catch ex As Exception
             ss = ""
+            CursorFree()
             err("Dashboard Child Safe load", ex, ss, 0)
         End Try
     End Sub
