@@ -58,6 +58,7 @@ Partial Public Class Dashboard
         Dim Max_Setting_Exists As Integer
         Dim Max_Setting_file As String
         Dim Skipped_Value As Integer
+        Dim Max_Value As System.IO.StreamReader = Nothing
 
         Dim err_no As String
 
@@ -71,7 +72,6 @@ Partial Public Class Dashboard
                 ' must keep this order.
                 Max_Setting_file = local_setting_path & "Dashboard.dat"
                 If System.IO.File.Exists(Max_Setting_file) Then
-                    Dim Max_Value As System.IO.StreamReader
                     Max_Value = New System.IO.StreamReader(Max_Setting_file)
                     Save_Roll_project = CInt(Max_Value.ReadLine)
                     Save_Finance_project = CInt(Max_Value.ReadLine)
@@ -99,6 +99,7 @@ Partial Public Class Dashboard
             Catch ex As Exception
                 ' If any line is not a number, or the read fails, the whole file is ignored and
                 ' the defaults below replace any values already read.
+                If Max_Value IsNot Nothing Then Max_Value.Dispose()
                 Max_Setting_Exists = False
             End Try
 
