@@ -533,9 +533,6 @@ Partial Public Class Dashboard
                 Else
                     Finance_project.SelectedIndex = Save_Finance_project
                 End If
-                ' This line runs after the saved-index branch above, so Finance_project always
-                ' ends on index 0 here.
-                Finance_project.SelectedIndex = 0
                 finance_startup = False
             Else
                 Label28.Enabled = False
