@@ -446,7 +446,7 @@ Partial Public Class Dashboard
         Dash_Master_Table.Columns.Clear()
         Dash_Master_Table.Reset()
 
-        ' Any write error is swallowed and the settings are not saved, but Clear_Format_Sort and
+        ' Any write error is reported and the settings are not saved, but Clear_Format_Sort and
         ' Return_To_Main_Menu below still run because they are outside the Try.
         Try
 
@@ -459,8 +459,7 @@ Partial Public Class Dashboard
                     File.Delete(file_name)
                 End If
 
-                Dim Dashboard_File_Opened As StreamWriter
-                Dashboard_File_Opened = New StreamWriter(file_name)
+                Using Dashboard_File_Opened As StreamWriter = New StreamWriter(file_name)
                 ' The line order here is the file layout. Adding, removing or reordering a
                 ' WriteLine shifts every later setting by one line.
                 Dashboard_File_Opened.WriteLine(Save_Roll_project)
@@ -484,9 +483,13 @@ Partial Public Class Dashboard
                 Dashboard_File_Opened.WriteLine(Save_Chart_Type)
                 Dashboard_File_Opened.Close()
                 Dashboard_File_Opened.Dispose()
+                End Using
             End If
 
         Catch ex As Exception
+            Dim strMsg As String
+            strMsg = ""
+            Call err("Dashboard Save Settings", ex, strMsg, False)
         End Try
         Call Clear_Format_Sort()
         Call Return_To_Main_Menu(Me)
