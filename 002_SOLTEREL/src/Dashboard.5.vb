@@ -185,7 +185,7 @@ Dim fields() As String
   Dim bind() As String
 Try
       If In_group.SelectedIndex > -1 Then
-      ' The busy cursor is set and freed only when suppress_cursor is 0; both calls use the same
+      ' The busy cursor is set and freed only when suppress_cursor is 0; every call uses the same
       ' test.
       If suppress_cursor = 0 Then CursorBusy()
       Individual_purpose = ListItemD(In_group, -1)
@@ -293,6 +293,7 @@ Try
       End If
     End If
   Catch ex As Exception
+    If suppress_cursor = 0 Then CursorFree()
     message = ""
     err("Dashboard Process Individual people", ex, message, 0)
   End Try
@@ -402,6 +403,7 @@ Try
       End If
     End If
   Catch ex As Exception
+    If suppress_cursor = 0 Then CursorFree()
     message = ""
     err("Dashboard process Family Group", ex, message, 0)
   End Try
