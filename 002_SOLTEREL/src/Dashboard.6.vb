@@ -298,13 +298,13 @@ Partial Public Class Dashboard
                         field_id = "ministry_id"
                         type_id = 0
                         category_id = "ministry"
-                        ' index3 is 1 here and 2 in the inactive case below. It is the only
+                        ' index3 is 1 here and 2 in the potential case below. It is the only
                         ' argument besides the label that separates the two ministry choices,
                         ' which otherwise pass the same queries.
                         index3 = 1
                         Dashboard_Group_Analysis(order_member, select_base, select_member, list_base, list_member, field_id, type_id, category_id, 0, 0, 0, "Active Ministry", index3, index2, Group_Grid, group_total_grid)
                         '
-                    Case 3                                                                 'Inactive Ministry
+                    Case 3                                                                 'Potential Ministry
                         index2 = 0
                         select_member = "qry_ministry_list"
                         list_base = "SELECT * FROM qry_ministry_list ORDER BY ministry;"
@@ -314,7 +314,7 @@ Partial Public Class Dashboard
                         type_id = 0
                         category_id = "ministry"
                         index3 = 2
-                        Dashboard_Group_Analysis(order_member, select_base, select_member, list_base, list_member, field_id, type_id, category_id, 0, 0, 0, "Active Ministry", index3, index2, Group_Grid, group_total_grid)
+                        Dashboard_Group_Analysis(order_member, select_base, select_member, list_base, list_member, field_id, type_id, category_id, 0, 0, 0, "Potential Ministry", index3, index2, Group_Grid, group_total_grid)
                         '
                     Case 4                                                                 'Medical
                         index2 = 0
