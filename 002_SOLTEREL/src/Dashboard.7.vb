@@ -583,7 +583,7 @@ Partial Public Class Dashboard
         ' if form active
         If form_active = -1 Then
             Ignore_loading_in_records = -1
-            Adult_age = pass3
+            Adult_age = CInt(Adult_Age_Begins_at.Value)
             pass2 = -1
             Process_data(-1)
             pass2 = 0
