@@ -290,7 +290,8 @@ Partial Public Class Dashboard
     Private Sub Finance_Cat_DoubleClick(sender As Object, e As EventArgs) Handles Finance_Cat.DoubleClick
         If Finance_Cat.Rows.Count > 0 Then
             If Finance_Cat.CurrentRow.Index > -1 Then
-                If Val(Finance_Cat.Rows(Finance_Cat.CurrentRow.Index).Cells(1).Value) = 0 Then
+                Dim Cat_Total As Decimal
+                If Not Decimal.TryParse(Convert.ToString(Finance_Cat.Rows(Finance_Cat.CurrentRow.Index).Cells(1).Value), System.Globalization.NumberStyles.Currency, Nothing, Cat_Total) OrElse Cat_Total = 0 Then
                     MsgBox("There are no records to show.", MsgBoxStyle.Information, Pc)
                     Exit Sub
                 End If

@@ -54,6 +54,19 @@ Public Class Dashboard_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Dashboard_weekly_finance_category_double_clicked_lists_its_records()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Execute("INSERT INTO [tbl_weekly_date] ([Weekly_date_id], [Weekly_project_id], [Weekly_date]) VALUES (1, 1, #2026-12-06#), (2, 1, #2026-12-13#)")
+            run.Execute("INSERT INTO [tbl_weekly_amount] ([date_id], [Group_id], [amount]) VALUES (1, 1, 100), (2, 1, 50)")
+            IO.File.WriteAllLines(run.Data & "Local_settings/Dashboard.dat", {"0", "0", "0", "0", "0", "0", "0", "0", "0", "1", "1", "0", "2", "0", "4"})
+            Dim output As String = run.Run(0, "weekly records", "2|Sunday|Offering;1")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("There are no records to show", output) ' its total shown as $150.00
+            Assert.Contains("RECORDS 12/06/2026=$100.00|12/13/2026=$50.00", output)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The Venue page's figures for two bookings made in Venue Setup and Make Booking, one of them in both rooms, at a venue
     ''' with two administrators, and the bookings windows its totals open: each booking counted, listed and mailed once.

@@ -110,6 +110,7 @@ Module Area_Steps
             Case "charts" : Dashboard_Steps.Charts()
             Case "group charts" : Dashboard_Steps.Group_Charts()
             Case "weekly chart" : Dashboard_Steps.Weekly_Chart(job.Skip(2).ToArray())
+            Case "weekly records" : Dashboard_Steps.Weekly_Records(job.Skip(2).ToArray())
             Case "venue email" : Dashboard_Steps.Venue_Email()
             Case "dashboard venue figures" : Dashboard_Steps.Dashboard_Venue_Figures()
             Case "family group people" : Dashboard_Steps.Family_Group_People(job.Skip(2).ToArray())

@@ -44,6 +44,23 @@ Module Dashboard_Steps
     ''' to attendance.
     ''' </summary>
     Public Sub Weekly_Chart(input As String())
+        Dim board = Weekly_Page(input)
+        Dim rows = Function(grid As DataGridView) String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value & ";" & r.Cells(2).Value))
+        Say("WEEKLY " & rows(CType(board.Controls.Find("Finance_Cat", True)(0), DataGridView)) & " / " & rows(CType(board.Controls.Find("Att_Cat", True)(0), DataGridView)))
+        Class_Steps.Press(board.Button4)
+        Pump(5)
+    End Sub
+
+    ''' <summary>Issue 142: the weekly page as Weekly_Chart opens it, its first finance category double-clicked for its records.</summary>
+    Public Sub Weekly_Records(input As String())
+        Dim cats = CType(Weekly_Page(input).Controls.Find("Finance_Cat", True)(0), DataGridView)
+        cats.CurrentCell = cats.Rows(0).Cells(0)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cats, {EventArgs.Empty})
+        Pump(5)
+    End Sub
+
+    ''' <summary>The weekly project of input line 1 made in Setup (Roll_Steps.Made); the Dashboard's weekly page over all its dates.</summary>
+    Private Function Weekly_Page(input As String()) As Dashboard
         Roll_Steps.Made(41, input)
         Dim board = Opened(Of Dashboard)()
         Pump(5)
@@ -52,11 +69,8 @@ Module Dashboard_Steps
         board.Weekly_to.SelectedIndex = board.Weekly_to.Items.Count - 1
         board.Weekly_from.SelectedIndex = 0
         Pump(3)
-        Dim rows = Function(grid As DataGridView) String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value & ";" & r.Cells(2).Value))
-        Say("WEEKLY " & rows(CType(board.Controls.Find("Finance_Cat", True)(0), DataGridView)) & " / " & rows(CType(board.Controls.Find("Att_Cat", True)(0), DataGridView)))
-        Class_Steps.Press(board.Button4)
-        Pump(5)
-    End Sub
+        Return board
+    End Function
 
     ''' <summary>
     ''' The venue email: the Dashboard's Venue page opened by its button, its All Fixed Bookings double-clicked; in the bookings
@@ -137,6 +151,14 @@ Module Dashboard_Steps
                                       Pump(5)
                                       Click_On(bookings.btn_button)
                                   End Sub)
+            Return True
+        End If
+        If job.ElementAtOrDefault(1) = "weekly records" AndAlso TypeOf window Is DashBoard_Analysing_Weekly Then
+            Dim records = CType(window, DashBoard_Analysing_Weekly)
+            When_Active(records, Sub()
+                                     Say("RECORDS " & String.Join("|", CType(records.Controls.Find("Weekly_records", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value)))
+                                     Class_Steps.Press(records.btn_button)
+                                 End Sub)
             Return True
         End If
         If Not {"charts", "group charts", "weekly chart"}.Contains(job.ElementAtOrDefault(1)) Then Return False
