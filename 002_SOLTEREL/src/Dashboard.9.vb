@@ -28,6 +28,8 @@ Partial Public Class Dashboard
             selected_people.Items.Clear()
             selected_Teams.Items.Clear()
             Select_duty.Items.Clear()
+            Rostered_Duty_Memory = -1
+            Rostered_Date_Memory = -1
 
             '           Get roster project
             Roster_id = ComboItemD(roster_Project, roster_Project.SelectedIndex)
@@ -44,10 +46,10 @@ Partial Public Class Dashboard
             '   get specific date in memory (when called from above)
             If Select_date.Items.Count > 0 Then
 
-                ' Picks the selected date by scanning from the last item back to the first and
+                ' Picks the selected date by scanning from the first item to the last and
                 ' taking the first one on or after the test date. For example, with items 3 Mar,
-                ' 10 Mar, 17 Mar and a test date of 9 Mar, the scan checks 17 Mar first, which
-                ' matches, so 17 Mar is selected. If memory_date finds no match, it is cleared and
+                ' 10 Mar, 17 Mar and a test date of 9 Mar, the scan checks 3 Mar first, which
+                ' does not match, then 10 Mar, so 10 Mar is selected. If memory_date finds no match, it is cleared and
                 ' the loop runs again against today. If neither finds a match, index 0 is
                 ' selected.
                 While 1 = 1
@@ -60,7 +62,7 @@ Partial Public Class Dashboard
                         test_date = CDate(Todays_Date())
                     End If
 
-                    For xx = Select_date.Items.Count - 1 To 0 Step -1
+                    For xx = 0 To Select_date.Items.Count - 1
                         ' The items hold formatted date strings, so CDate parses them again using
                         ' the current culture.
                         Dim test_list As Date = CDate(Select_date.Items(xx).ToString)
@@ -109,6 +111,7 @@ exit_loop:
 
                 ' With no dates for the project, the rest of the panel stays disabled and no
                 ' duties are loaded.
+                If suppress_cursor = 0 Then CursorFree()
                 Exit Sub
 
             End If
@@ -132,6 +135,7 @@ exit_loop:
 
 
         Catch ex As Exception
+            If suppress_cursor = 0 Then CursorFree()
             Err("Dashboard Load Roster", ex, "", 0)
         End Try
 
@@ -175,8 +179,8 @@ exit_loop:
                 Rostered_Duty_Memory = Select_duty.SelectedIndex
 
                 Dim xxx(4) As Int32
-                ' Holds at most 11 distinct team ids. More distinct teams across the rows would
-                ' index past the array, and the Catch would report it.
+                ' Starts with room for 11 distinct team ids and grows as more distinct teams
+                ' are found across the rows.
                 Dim disp_team_id(10) As Int32
                 Dim clause As String = ""
 
@@ -235,6 +239,7 @@ exit_loop:
                             If Xt = 0 Then
                                 disp_team_id(p) = xxx(y)
                                 p = p + 1
+                                If p > UBound(disp_team_id) Then ReDim Preserve disp_team_id(p)
                             End If
 
                         End If
@@ -317,8 +322,8 @@ exit_loop:
 
         If Select_date.SelectedIndex > -1 Then
 
-            ' The same index is ignored. This means a reload that lands on the previously stored
-            ' index does not refresh notes or people.
+            ' The same index is ignored. A reload clears the stored index first, so notes and
+            ' people are still refreshed.
             If Rostered_Date_Memory <> Select_date.SelectedIndex Then
 
                 Rostered_Date_Memory = Select_date.SelectedIndex
@@ -442,6 +447,7 @@ exit_loop:
             If MaxRowSV > -1 Then
                 person_id = ViewSV("person_id", 0)
             Else
+                CursorFree()
                 Exit Sub
             End If
 
@@ -523,6 +529,7 @@ exit_loop:
             Exit Sub
 
         Catch ex As Exception
+            CursorFree()
             Err("Dashboard Roster Statistics", ex, "", 0)
         End Try
 
