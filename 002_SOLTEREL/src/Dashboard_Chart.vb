@@ -8,6 +8,7 @@ Public Class Dashboard_Chart
     ''' redraw before the dialogs and the first Run_Graph have run.
     ''' </summary>
     Dim form_loading As Integer
+    Private title_font As New System.Drawing.Font("Verdana", 12)
     Public Sub New()
         ' One scaling call runs before the controls are built and the other runs after, around
         ' InitializeComponent.
@@ -144,8 +145,8 @@ Public Class Dashboard_Chart
 
             End Select
 
-            ' A new Font is made on every redraw, and the title is replaced at the next clear.
-            Dim title As New System.Windows.Forms.DataVisualization.Charting.Title(heading, DataVisualization.Charting.Docking.Top, New System.Drawing.Font("Verdana", 12), Color.Black)
+            ' One Font is shared by every redraw, and the title is replaced at the next clear.
+            Dim title As New System.Windows.Forms.DataVisualization.Charting.Title(heading, DataVisualization.Charting.Docking.Top, title_font, Color.Black)
             Chart1.Titles.Add(title)
             Chart1.Series.Add("Data")
 
