@@ -1391,7 +1391,7 @@ a1:             Dim gender As Integer
         Next
         Try
             If date_grid.Rows.Count <= 0 Then
-                Call Turn_Grid_On_Off(-1, date_grid, dummy_grid)
+                Call Turn_Grid_On_Off(0, date_grid, dummy_grid)
             End If
         Catch ex2 As Exception
         End Try
