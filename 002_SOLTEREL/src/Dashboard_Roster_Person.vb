@@ -247,7 +247,10 @@ Public Class Dashboard_Roster_Person
 
             DB_Family_View_Single.OpenSV("SELECT * FROM [qry_roster_report_availability_people] WHERE [Roster_People_id] =" & pass2 & ";")
 
-            If MaxRowSV = -1 Then Exit Sub
+            If MaxRowSV = -1 Then
+                CursorFree()
+                Exit Sub
+            End If
 
             analysis_person_id = DB_Family_View_Single.ViewSV("person_id", 0)
 
@@ -525,6 +528,7 @@ Public Class Dashboard_Roster_Person
                 Unavailable_Build2 = ""
                 AD_label = ""
                 Days_Build1 = ""
+                Days_Build2 = 0
                 Unavailable_Build1 = ""
 
             Next Weekly_Detail
