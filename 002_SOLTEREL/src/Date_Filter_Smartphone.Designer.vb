@@ -157,7 +157,7 @@ Partial Class Date_Filter_Smartphone
         '
         Me.visit_op3.AutoSize = True
         Me.visit_op3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.visit_op3.Location = New System.Drawing.Point(582, 287)
+        Me.visit_op3.Location = New System.Drawing.Point(202, 127)
         Me.visit_op3.Name = "visit_op3"
         Me.visit_op3.Size = New System.Drawing.Size(99, 20)
         Me.visit_op3.TabIndex = 59
@@ -402,7 +402,7 @@ Partial Class Date_Filter_Smartphone
         Me.Controls.Add(Me.events_panel)
         Me.Controls.Add(Me.fm_panel)
         Me.Controls.Add(Me.in_panel)
-        Me.Controls.Add(Me.visit_op3)
+        Me.visit_panel.Controls.Add(Me.visit_op3)
         Me.Controls.Add(Me.Btn_ok)
         Me.Controls.Add(Me.ShapeContainer1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
