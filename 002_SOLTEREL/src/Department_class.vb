@@ -39,6 +39,7 @@ Public Class Security_Report
         Dim REPORT_DLG As New Report_Viewer
         ' ShowDialog is modal, so this dialog closes only after the report viewer is closed.
         REPORT_DLG.ShowDialog()
+        REPORT_DLG.Dispose()
 
         Me.Close()
 
@@ -195,7 +196,6 @@ Module Class_Room_Manager_Module
         Dim Update_Required As Integer
         Dim Item_Index As Integer
         Dim Department_Description As String
-        Dim Department_Password As String
 
         If Cloud_Active = True Then
             file_name = Cloud_Registry.Cloud_File_Class_Setup()
@@ -237,10 +237,9 @@ Module Class_Room_Manager_Module
                 If CType(list_box.Items(column), Sign_Setup_ItemData).Department_Id = 0 Then
                     If get_unique_id(Item_Index, Unique_id) = True Then
                         AddRowSE()
-                        Department_Password = CType(list_box.Items(column), Sign_Setup_ItemData).Data_String
                         Department_Description = list_box.Items(column).ToString
                         RowDataSE(Item_Description, Department_Description)
-                        RowDataSE(Ps_word, Department_Password)
+                        RowDataSE(Ps_word, Actual_password)
                         RowDataSE(Item_Position, column + 1)
                         RowDataSE(Item_ID, Item_Index)
                         UpdateRowSE()
