@@ -118,7 +118,9 @@ Public Class Directory_Export
             Else
                 CType(Owner, View_Saved_Reports).Viewer1.Document.Save(filename)
             End If
-            Saved_reports.Items.Add(Trim(new_report.Text))
+            If Saved_reports.FindStringExact(Trim(new_report.Text)) = -1 Then
+                Saved_reports.Items.Add(Trim(new_report.Text))
+            End If
             new_report.Text = ""
             ' Input is disabled after a successful save, so only one report can be saved each time
             ' the dialog opens.
