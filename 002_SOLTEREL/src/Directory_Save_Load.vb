@@ -10,9 +10,11 @@ Module Directory_Save_Load
 
         Try
 
+            If Not File.Exists(fl) Then Exit Sub
+            Dim bf As IO.FileStream = Nothing
             Try
                 Dim binary_file As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
-                Dim bf As New IO.FileStream(fl, IO.FileMode.OpenOrCreate)
+                bf = New IO.FileStream(fl, IO.FileMode.Open)
 
                 bf.Position = 0
                 custom = binary_file.Deserialize(bf)
@@ -26,6 +28,7 @@ Module Directory_Save_Load
                 bf.Dispose()
 
             Catch ex As Exception
+                If bf IsNot Nothing Then bf.Close()
                 MsgBox("Pastoral Care was unable to load the 'Custom Directory' file because it is corrupt.", MsgBoxStyle.Information, Pc)
                 Exit Sub
             End Try
