@@ -38,6 +38,9 @@ Public Class Directory_Startup
             Exit Sub
         End If
 
+        ' A cancel close leaves the create settings as they are.
+        If pass3 = -1 Then Exit Sub
+
         ' The booklet is laid out as A4 portrait and shrunk later, so pass1 is set to the portrait
         ' value after the booklet dialog returns.
         If Booklet_print.Checked Then
