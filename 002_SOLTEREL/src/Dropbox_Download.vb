@@ -29,7 +29,10 @@ Public Class Dropbox_Download
         DropBox_Download_Installation = 0
 
         Exit Sub
-5:      DropBox_Download_Installation = 0
+5:      On Error GoTo -1
+        On Error Resume Next
+        Disconnect()
+        DropBox_Download_Installation = 0
 
     End Sub
 
