@@ -88,6 +88,7 @@ Public Class Absence_Report
         If pos > MaxRowSV Then
             ' Reset so a rerun starts from the first row.
             pos = -1
+            current_id = 0
             eArgs.EOF = True
         Else
             eArgs.EOF = False

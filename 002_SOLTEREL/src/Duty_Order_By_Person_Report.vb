@@ -89,6 +89,7 @@ label:
         If pos > MaxRowSV Then
             ' Reset so that a re-run starts again from row 0.
             pos = -1
+            current_id = 0
             eArgs.EOF = True
             Exit Sub
         End If

@@ -131,6 +131,7 @@ Public Class Involvment_NOT_On_Duty_Report
         If pos > Startup_Shutdown.MaxRowSV Then
             eArgs.EOF = True
             pos = -1
+            current_id = 0
             Exit Sub
         End If
         eArgs.EOF = False

@@ -90,6 +90,7 @@ SkipIt:
         ' Resetting pos lets a rerun start again at row 0.
         If pos > MaxRowSV Then
             pos = -1
+            current_id = 0
             eArgs.EOF = True
             Exit Sub
         End If

@@ -398,6 +398,7 @@ End Sub
             ' Resetting to -1 lets a later run start again at row 0, since Detail1_Format
             ' increments pos before reading it.
             pos = -1
+            current_id = 0
             eArgs.EOF = True
 
         Else
