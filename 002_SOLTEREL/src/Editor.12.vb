@@ -124,7 +124,6 @@ Partial Public Class Editor
             ' Runs before the family file is unlocked or any record is changed, so a -1 here
             ' leaves everything untouched.
             If Test_If_CarePlus_Files_Exist(1, Adult_list, Child_list, 0) = -1 Then Exit Sub
-            Unlock_Family_File(Me.lock_memory)
             Get_People_Personal_Id()
             ' Sized for the portrait pass, which needs the most slots: three family portraits plus
             ' one per person. With two people UBound is 1, so ReDim(4) gives five slots. The notes
@@ -164,6 +163,7 @@ Partial Public Class Editor
                 DeleteAllRowsSE()
                 SaveSE()
             End If
+            Unlock_Family_File(Me.lock_memory)
             address_book_refresh = -1
             For I = 0 To UBound(Id_Used)
                 Current = Id_Used(I)
