@@ -412,7 +412,7 @@ Partial Public Class Editor
         If Blank_photo_active = -1 Then
             blank_positioning_for_main_menu_change = -1
 
-            Current_Blank_Photo += 1 : If Current_Blank_Photo > 8 Then Current_Blank_Photo = 1
+            Current_Blank_Photo += 1 : If Current_Blank_Photo > 9 Then Current_Blank_Photo = 1
             Blank_Photos()
 
             path = local_setting_path & "Blank_Position.dat"
