@@ -56,7 +56,7 @@ Partial Public Class Editor
             Dim Temp_str1 As String = CommonClass.ListDesc(Adult_list, 0)
             ' Names pass through Fix_Cloud_Comma because the cloud record is comma separated.
             Cloud_Data = Fix_Cloud_Comma(Surname.Text) & "," & Fix_Cloud_Comma(Temp_str1) & "," & Family_Condition.SelectedIndex & "," &
-                 File_created.Text & "," & File_Last_edit.Text & "," & Surname_Id
+                 If(Len(X) > 0, X, CStr(Now.Date)) & "," & If(Len(Z) > 0, Z, CStr(Now.Date)) & "," & Surname_Id
             Cloud_Area = "01"
             Create_Cloud_Data_Family_File(Cloud_Stamp, Cloud_Data)
         End If
@@ -190,9 +190,11 @@ Partial Public Class Editor
                 If Person_ID_Active_Status(5, Person_Index) = 1 Then
                     DB_Family_Edit_Single.RowDataSe("Marital_Fixed", 0)
                     DB_Family_Edit_Single.RowDataSe("Marital", 16)
+                    Person_Condition = 16
                 Else
                     DB_Family_Edit_Single.RowDataSe("Marital_Fixed", 0)
                     DB_Family_Edit_Single.RowDataSe("Marital", 1)
+                    Person_Condition = 1
                 End If
                 If Len(Preferred_Name_db(Person_Index)) > 0 Then DB_Family_Edit_Single.RowDataSe("preferred_name", Preferred_Name_db(Person_Index))
                 DB_Family_Edit_Single.RowDataSe("Preferred_Name_hidden", Preferred_Name_Hidden(Person_Index))
@@ -243,7 +245,7 @@ Partial Public Class Editor
                         Detail_O_SW.WriteLine(Detail_Outgoing)
                     End If
                     If Len(Spouse_outgoing) > 0 Then Detail_O_SW.WriteLine(Spouse_outgoing)
-                    For N = 0 To UBound(Child_Detail_Outgoing)
+                    For N = 0 To Cloud_Count - 1
                         Detail_O_SW.WriteLine(Child_Detail_Outgoing(N))
                     Next
 
