@@ -48,7 +48,7 @@ Partial Public Class Editor
                     '***  child added to family
                     B_position = Child_list.SelectedIndex
                     Update_Individual(YES)
-                    B_position = Adult_list.SelectedIndex
+                    Child_list.SelectedIndex = B_position
                     Dim dummy_object As Object = Nothing
                     User_Family_Members_SelectionChanged(dummy_object, Dummy)
                     Exit Sub
@@ -591,6 +591,15 @@ add_child:
             ' The CarePlus check runs after the confirmation and before anything is removed. A YES
             ' result ends the delete with the lists untouched.
             If Test_If_CarePlus_Files_Exist(2, Adult_list, Child_list, Person_id) = YES Then Exit Sub
+            If Adult_list.SelectedIndex > -1 Then Editor_Class.Family_Editor_Load_person_id(Adult_list, Person_id, Adult_list.SelectedIndex)
+            If Child_list.SelectedIndex > -1 Then Editor_Class.Family_Editor_Load_person_id(Child_list, Person_id, Child_list.SelectedIndex)
+            DB_Family_Edit_Single.OpenSE("SELECT * FROM [tbl_library_loan] WHERE [person_id] =" + CStr(Person_id) + ";")
+            If MaxRowSE > -1 Then
+                R = MsgBox("This person has at least one asset on loan from the Library, if you continue to delete the person the loaned assets will be assumed to have been returned, " + _
+                                          "for further information on loaned assets 'Cancel' the operation of deleting this person and enter the library program or view information of loaned assets by pressing the 'Library' button in the toolbar of the family editor." + Carriage_R_D + _
+                                          "Do you wish to continue with deleting this family?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Pc)
+                If R = MsgBoxResult.No Then Exit Sub
+            End If
             moving_list = YES
             Dim Remove_person_id As Integer
             If Adult_list.SelectedIndex > -1 Then
@@ -613,10 +622,6 @@ add_child:
             ' MaxRowSE is -1 when the person has no loans. Otherwise each loaned asset has its
             ' status set to 0, and then all of the person's loan rows are deleted.
             If MaxRowSE > -1 Then
-                R = MsgBox("This person has at least one asset on loan from the Library, if you continue to delete the person the loaned assets will be assumed to have been returned, " + _
-                                          "for further information on loaned assets 'Cancel' the operation of deleting this person and enter the library program or view information of loaned assets by pressing the 'Library' button in the toolbar of the family editor." + Carriage_R_D + _
-                                          "Do you wish to continue with deleting this family?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Pc)
-                If R = MsgBoxResult.No Then Exit Sub
                 For R = 0 To MaxRowSE
                     Remove_person_id = DB_Family_Edit_Single.ViewSE("asset_id", R)
                     DB_Family_Edit_Single2.OpenSE2("SELECT * FROM [Tbl_Library_asset] WHERE [asset_id] =" + CStr(Remove_person_id) + ";")
