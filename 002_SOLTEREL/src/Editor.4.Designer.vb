@@ -551,7 +551,7 @@ Partial Class Editor
         Me.Residential_street2.MaxLength = 50
         Me.Residential_street2.Name = "Residential_street2"
         Me.Residential_street2.Size = New System.Drawing.Size(293, 22)
-        Me.Residential_street2.TabIndex = 123
+        Me.Residential_street2.TabIndex = 124
         '
         'Residential_street
         '
