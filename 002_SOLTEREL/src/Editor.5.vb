@@ -538,9 +538,9 @@ Partial Public Class Editor
     ''' write it again.
     ''' </summary>
     Private Sub In_date_list_CellValidated(sender As Object, e As DataGridViewCellEventArgs) Handles In_date_list.CellValidated
-        If Update_record = -1 Then
+        If Grid_date_pending Then
             In_date_list.Rows(e.RowIndex).Cells(2).Value = Final_date
-            Update_record = 0
+            Grid_date_pending = False
         End If
 
     End Sub
@@ -558,6 +558,7 @@ Partial Public Class Editor
                 Else
                     Update_record = -1
                     Final_date = newValue
+                    Grid_date_pending = True
                 End If
             End If
         End If

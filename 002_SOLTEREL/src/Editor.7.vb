@@ -66,8 +66,8 @@ LOOP1:
                 End If
             Next
 
-' The same restart scan runs over the children, starting from whatever candidate the adult scan
-' left.
+' The children are scanned next, starting from whatever candidate the adult scan left; a match
+' restarts the scan from the first adult.
 LOOP2:
 
 25:
@@ -77,13 +77,13 @@ LOOP2:
                 Call Family_Editor_Load_String_Array(Child_list, Detail_Temp, T1)
                 If Val(Detail_Temp(13)) = pin_auto_number Then
                     pin_auto_number += 1
-                    GoTo LOOP2
+                    GoTo LOOP1
                 End If
             Next
 
             Call OpenSV("tbl_pin")
-' A final restart scan runs over every stored PIN row, from 0 to MaxRowSV, so numbers held by
-' people outside this group are skipped too.
+' A final scan runs over every stored PIN row, from 0 to MaxRowSV, so numbers held by people
+' outside this group are skipped too; a match restarts the scan from the first adult.
 LOOP3:
 
 56:
@@ -91,7 +91,7 @@ LOOP3:
             For T1 As Integer = 0 To MaxRowSV
                 If ViewSV("personal_pin", T1) = pin_auto_number Then 'Searching PIN File
                     pin_auto_number += 1
-                    GoTo LOOP3
+                    GoTo LOOP1
                 End If
             Next
 
@@ -399,18 +399,20 @@ LOOP3:
 
     End Sub
 
+    Private Grid_date_pending As Boolean = False
+
     Private Sub Family_date_list_CellValidated(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Family_date_list.CellValidated
         ' The write happens only after a successful CellValidating. Clearing the flag stops a
         ' later cell validation from copying the same date into another row.
-        If (Update_record = -1) Then
+        If (Grid_date_pending) Then
             Family_date_list.Rows(e.RowIndex).Cells(2).Value = Final_date
-            Update_record = 0
+            Grid_date_pending = False
         End If
     End Sub
 
     ''' <summary>
     ''' This runs before CellValidated. A good date is held in Final_date and flagged with
-    ''' Update_record, and CellValidated then writes it into column 2 and clears the flag. Only
+    ''' Grid_date_pending, and CellValidated then writes it into column 2 and clears the flag. Only
     ''' column 2 is checked, and only while in edit mode.
     ''' </summary>
     Private Sub Family_date_list_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles Family_date_list.CellValidating
@@ -424,6 +426,7 @@ LOOP3:
                 Else
                     Update_record = -1
                     Final_date = tmpDate
+                    Grid_date_pending = True
                 End If
             End If
         End If
@@ -722,9 +725,9 @@ LOOP3:
     End Sub
 
     Private Sub family_event_CellValidated1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles family_event.CellValidated
-        If (Update_record = -1) Then
+        If (Grid_date_pending) Then
             family_event.Rows(e.RowIndex).Cells(0).Value = Final_date
-            Update_record = 0
+            Grid_date_pending = False
         End If
     End Sub
 
@@ -742,6 +745,7 @@ LOOP3:
                 Else
                     Update_record = -1
                     Final_date = tmpDate
+                    Grid_date_pending = True
                 End If
             End If
         End If

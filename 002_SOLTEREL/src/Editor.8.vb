@@ -263,11 +263,11 @@ Partial Public Class Editor
 
     Private Sub visitation_list_CellValidated(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) _
         Handles visitation_list.CellValidated
-        ' Update_record is cleared right after use, so only the cell that just passed validation
+        ' Grid_date_pending is cleared right after use, so only the cell that just passed validation
         ' is overwritten.
-        If Update_record = True Then
+        If Grid_date_pending Then
             visitation_list.Rows(e.RowIndex).Cells(0).Value = Final_date
-            Update_record = False
+            Grid_date_pending = False
         End If
     End Sub
 
@@ -288,6 +288,7 @@ Partial Public Class Editor
             Else
                 Update_record = True
                 Final_date = s
+                Grid_date_pending = True
             End If
         End If
     End Sub
