@@ -170,8 +170,14 @@ Partial Public Class Editor
         If MsgBox(("Do you wish to remove the current selected record?"), MsgBoxStyle.Question + MsgBoxStyle.YesNo, Pc) = MsgBoxResult.Yes Then
             Alter_Change(16)
             visitation_list.Rows.RemoveAt(visitation_list.CurrentRow.Index)
+            dont_update_visitation_change = True
             Post_Visit_Note.Text = ""
             Pre_Visit_Note.Text = ""
+            If visitation_list.CurrentCell IsNot Nothing Then
+                Post_Visit_Note.Text = visitation_list.Rows(visitation_list.CurrentCell.RowIndex).Cells(6).Value
+                Pre_Visit_Note.Text = visitation_list.Rows(visitation_list.CurrentCell.RowIndex).Cells(5).Value
+            End If
+            dont_update_visitation_change = False
         End If
         ' This runs whether or not the delete was confirmed. It only ever disables controls, and
         ' only once the list is empty.
@@ -248,7 +254,7 @@ Partial Public Class Editor
         ' This handler serves both the date filter box and the grid's date editor. Keys typed into
         ' any other grid column are ignored. Each accepted date keystroke also reports a visit
         ' change.
-        If visitation_list.CurrentCell.ColumnIndex > 0 Then
+        If sender IsNot Visitation_date_Filter AndAlso visitation_list.CurrentCell.ColumnIndex > 0 Then
             Exit Sub
         End If
         Date_Only(0, e)
