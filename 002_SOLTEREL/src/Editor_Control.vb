@@ -184,8 +184,9 @@ E201:
 
                 If child_list.SelectedIndex = -1 And adult_list.SelectedIndex = -1 Then
                     MsgBox("A person needs to be selected before attempting to move them", MsgBoxStyle.Information, Pc)
+                Else
+                    MsgBox("Unable to move this person any higher within the family file", MsgBoxStyle.Information, Pc)
                 End If
-                MsgBox("Unable to move this person any higher within the family file", MsgBoxStyle.Information, Pc)
 
             End If
 
@@ -389,9 +390,7 @@ E201:
 
                 '  ANOTHER ADULT MEMBER HASN'T BEEN SELECTED SO JUST MOVE ADULT ITEM DOWN ONE PLACE
 
-                adult_list.SelectedIndex = 1
-                ' Index 1 is forced here, so the second adult is moved to the top of the child
-                ' list, whichever adult below the top was selected.
+                ' The selected adult below the top is moved to the top of the child list.
                 child_list.Items.Insert(0, adult_list.SelectedItem) ' INSERT THE SELECTED ADULT ITEM INTO THE TOP OF THE MEMBER_LIST
                 adult_list.Items.RemoveAt(adult_list.SelectedIndex) '  REMOVE THE ADULT
                 child_list.SelectedIndex = 0
@@ -501,6 +500,9 @@ E201:
         g.DrawImage(original, 0, 0, scaledImage.Width + 1, scaledImage.Height + 1)
         PictureBox1.Image = scaledImage
         PictureBox1.SizeMode = PictureBoxSizeMode.CenterImage
+        g.Dispose()
+        original.Dispose()
+        image1.Dispose()
 
         ' The stream is closed only after the scaled copy is drawn, since an image read with
         ' FromStream needs its stream open while it is in use.
@@ -723,12 +725,12 @@ E201:
                     primary_member = -1
                 Else
                     adult_only = -1
-                    If ii = 0 AndAlso In_Condition(5, 0) = 1 Then
+                    If ii = 0 AndAlso In_Condition(5, 1) = 1 Then
                         primary_member = -1
                         also_all_primary_deceased = -1
                     End If
 
-                    If ii = 1 AndAlso In_Condition(5, 1) = 1 Then
+                    If ii = 1 AndAlso In_Condition(5, 0) = 1 Then
                         primary_member = -1
                         also_all_primary_deceased = -1
                     End If
