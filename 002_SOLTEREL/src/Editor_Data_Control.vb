@@ -225,7 +225,7 @@ Module Editor_Data_Control
             Return False
         End If
 
-        Dim oldindex As Integer = DataGrid.CurrentCell.RowIndex
+        Dim oldindex As Integer = If(DataGrid.CurrentCell Is Nothing, -1, DataGrid.CurrentCell.RowIndex)
         Dim Rows As Integer = DataGrid.Rows.Count
         ' Nothing was select for moving
         If oldindex = -1 Then
@@ -266,7 +266,7 @@ Module Editor_Data_Control
             Return False
         End If
 
-        Dim oldindex As Integer = DataGrid.CurrentCell.RowIndex
+        Dim oldindex As Integer = If(DataGrid.CurrentCell Is Nothing, -1, DataGrid.CurrentCell.RowIndex)
         Dim Rows As Integer = DataGrid.Rows.Count
         If oldindex = -1 Then
             MsgBox("Please select an item for moving up", MsgBoxStyle.Information, Pc)
@@ -371,8 +371,9 @@ Module Editor_Data_Control
         Else
             If child_list.SelectedIndex = -1 And adult_list.SelectedIndex = -1 Then
                 MsgBox("A person needs to be selected before attempting to move them", MsgBoxStyle.Information, Pc)
+            Else
+                MsgBox("Unable to move this person any higher within the family file", MsgBoxStyle.Information, Pc)
             End If
-            MsgBox("Unable to move this person any higher within the family file", MsgBoxStyle.Information, Pc)
         End If
 
         If cont_Chk = -1 Then
