@@ -31,8 +31,9 @@ Public Class Editor_Family_Notes
             If Security_module.Read_only_test() = -1 Then 'this option is not read only
                 Save_Allowed = True
                 If security_mode = -1 Then
+                    If InStr(last_file, "G") > 0 And security_level(24) = 0 Then Save_Allowed = False
                     If InStr(last_file, "V") > 0 And security_level(26) = 0 Then Save_Allowed = False
-                    If (InStr(last_file, "G") = 0 Or InStr(last_file, "V") = 0) And security_level(29) = 0 Then Save_Allowed = False
+                    If (InStr(last_file, "G") = 0 And InStr(last_file, "V") = 0) And security_level(29) = 0 Then Save_Allowed = False
                 End If
                 If Save_Allowed = True Then
                     If System.IO.File.Exists(last_file) = True Then
@@ -173,7 +174,7 @@ Public Class Editor_Family_Notes
                     If security_mode = -1 Then
                         If InStr(last_file, "G") > 0 And security_level(24) = 0 Then Save_Allowed = False
                         If InStr(last_file, "V") > 0 And security_level(26) = 0 Then Save_Allowed = False
-                        If (InStr(last_file, "G") = 0 Or InStr(last_file, "V") = 0) And security_level(29) = 0 Then Save_Allowed = False
+                        If (InStr(last_file, "G") = 0 And InStr(last_file, "V") = 0) And security_level(29) = 0 Then Save_Allowed = False
                     End If
                     If Save_Allowed = True Then
                         If Read_only_test() = -1 Then
@@ -306,7 +307,7 @@ exit_open:  'drops here if security set off
                         Count_Spaces = -1
                     End If
                 End If
-                If Len(Text_Notes.Text) > 0 Or Count_Spaces = -1 Then
+                If Len(Text_Notes.Text) > 0 And Count_Spaces = 0 Then
                     ' ListBox entries can't be renamed in place, so the item is rebuilt under its
                     ' new display text with Value1 to Value3 kept, and the selection is put back
                     ' at its old index. Resetting_people must stay -1 until the selection is
