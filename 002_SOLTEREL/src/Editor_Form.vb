@@ -483,11 +483,11 @@ Partial Public Class Editor
         If List_Box_Memory_Postion > -1 Then
             memr = List_Box_Memory_Postion
         End If
-        ' The pending flag is cleared before the checks. An empty Adult_list therefore drops the
-        ' pending edit and exits before the rset reset.
+        ' The pending flag is cleared before the checks. A family with no adults and no children
+        ' therefore drops the pending edit and exits before the rset reset.
         If personal_information_change = -1 Then
             personal_information_change = 0
-            If Adult_list.Items.Count = 0 Then Exit Sub
+            If Adult_list.Items.Count = 0 AndAlso Child_list.Items.Count = 0 Then Exit Sub
             ' The name is captured before the update. The family list is rebuilt only when a name
             ' was entered.
             Dim check_name As String = Trim(Enter_Name.Text)
