@@ -104,7 +104,7 @@ Partial Public Class Editor
 
                     Dim PEOPLE() As String = Split(ListDesc(Editor_Import.People, j), ",")
                     For response = 0 To UBound(Array_response)
-                        If Array_response(response) > 0 Then
+                        If Array_response(response) > 0 AndAlso response <= UBound(PEOPLE) Then
 
                             Dim as_text As String = Trim(PEOPLE(response))
 
@@ -119,7 +119,7 @@ Partial Public Class Editor
                                     If Len(as_text) > 30 Then as_text = as_text.Substring(0, 30)
                                     people_names(Array_response(response) - 2) = as_text
                                     Continue For
-                                Case 14 To 22, 24, 25
+                                Case 14 To 25
                                     If Len(as_text) > 10 Then as_text = as_text.Substring(0, 10)
                                     ' Only a value that date_Test accepts (returns -1) is stored.
                                     ' Any other value leaves that person's birthdate empty, and
@@ -425,6 +425,13 @@ Partial Public Class Editor
         Catch ex As Exception
             ' Any exception stops the remaining rows. Families already saved are kept.
             Call err("Editor import", ex, "", 0)
+        Finally
+            If import_active = True Then
+                Editor_Import.Dispose()
+                CursorFree()
+                Import_progress.Visible = False
+                import_active = False
+            End If
         End Try
 
     End Sub
