@@ -40,7 +40,7 @@ Public Class Editor_Occupation_Add
                 End If
             Next
             If y1 = 0 Then
-                ' If no id is issued nothing is saved, yet pass1 is still set to 0 below.
+                ' If no id is issued nothing is saved, and the add is reported as cancelled.
                 If get_unique_id(uid, 11) = -1 Then
                     AddRowSE()
                     RowDataSE("occupation", tmp)
@@ -53,6 +53,10 @@ Public Class Editor_Occupation_Add
                     ' & "57".
                     If Cloud_Active = -1 Then Create_Cloud_Occupation_New_Item(tmp & ChrW(9786) & uid)
                     PassA = tmp
+                Else
+                    pass1 = 1
+                    Me.Close()
+                    Exit Sub
                 End If
 
 
