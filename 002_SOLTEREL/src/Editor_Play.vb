@@ -130,7 +130,7 @@ Public Class Editor_Play
 
             ch = Child_list.SelectedIndex
 
-            If mm2 > -1 Then
+            If mm1 > -1 Then
                 memr = mm1
                 updating_list = -1
 
