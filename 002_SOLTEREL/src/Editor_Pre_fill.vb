@@ -28,9 +28,13 @@ Public Class Editor_Pre_fill
     Dim Detail_Data() As String 'create an array
     Dim Person_id As Integer 'used to create person id to be used in tables
     ''' <summary>
-    ''' This is the position number handed to each new person, -1 before the first add.
+    ''' This is the position number of the person added or selected last, -1 before the first add.
     ''' </summary>
     Dim change_position As Integer
+    ''' <summary>
+    ''' This is the last position number handed out by Add_Person, -1 before the first add.
+    ''' </summary>
+    Dim last_position As Integer = -1
     Dim surname_id As Integer
     ''' <summary>
     ''' This becomes -1 once any detail control is edited after a person is loaded, and decides
@@ -94,7 +98,7 @@ Public Class Editor_Pre_fill
             LoadHelp(Me)
             ' Nine slots, matching the indexes used in Save_Detail_Tab.
             ReDim Detail_Data(8)
-            ' Set to -1 so the first person added gets position 0.
+            ' -1 until a person is added or selected.
             change_position = -1
             List_Box_Memory_Postion = -1
             Family_Entry_list_Memory = -1
@@ -410,9 +414,9 @@ Public Class Editor_Pre_fill
                 End If
 
                 Person_id = ans
-                ' Each new person gets the next position number, starting at 0 because Load sets
-                ' -1.
-                change_position = change_position + 1
+                ' Each new person gets the next position number, starting at 0.
+                last_position = last_position + 1
+                change_position = last_position
 
                 Dim Adult As Integer
 
@@ -883,8 +887,8 @@ go_to_children:
             ' changes still set change = -1, hence the reset below.
             Loading_Setups = -1
 
-            ' This overwrites Person_id and change_position with the row's values, so the next
-            ' added person is numbered from this row's position.
+            ' This overwrites Person_id and change_position with the row's values, so a later
+            ' save writes them back to this row.
             Family_Editor_Pre_Load_person_id(List_box, Person_id, pos)
             Family_Editor_Pre_Load_change_pos(List_box, change_position, pos)
 
@@ -927,7 +931,13 @@ go_to_children:
             If Detail_Data(2) = Nothing Then
                 Occupation.SelectedIndex = -1
             Else
-                Occupation.SelectedIndex = Detail_Data(2)
+                Occupation.SelectedIndex = -1
+                For x As Integer = 1 To Occupation.Items.Count - 1
+                    If ComboItemD(Occupation, x) = Detail_Data(2) Then
+                        Occupation.SelectedIndex = x
+                        Exit For
+                    End If
+                Next
             End If
 
             Title.Text = Detail_Data(3)
@@ -937,15 +947,15 @@ go_to_children:
             Other_Surname.Text = Detail_Data(6)
             Mobile_Phone.Text = Detail_Data(7)
             Personal_Email.Text = Detail_Data(8)
+            Birth_Age.Text = ""
             Work_out_pre_birthday_age(BirthDate.Text)
 
 
-            Birth_Age.Text = ""
 
             ' Read back from the controls so Detail_Data holds what the controls actually show.
             Detail_Data(0) = Individual_Condition.SelectedIndex
             Detail_Data(1) = Gender.SelectedIndex
-            Detail_Data(2) = Occupation.SelectedIndex
+            If Occupation.SelectedIndex > -1 Then Detail_Data(2) = ComboItemD(Occupation, -1) Else Detail_Data(2) = -1
             Detail_Data(3) = Title.Text
             Detail_Data(4) = Preffered_Name.Text
             Detail_Data(5) = BirthDate.Text
