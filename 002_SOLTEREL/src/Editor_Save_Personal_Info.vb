@@ -105,7 +105,7 @@ Module Editor_Save_Personal_Info
                     ' A date whose year reads "XXXX" has its last four characters replaced with
                     ' 1800, so "14/03/XXXX" becomes "14/03/1800". This relies on the placeholder
                     ' being the last four characters.
-                    If InStr(1, Detail_Data(6), "XXXX") > 0 Then
+                    If InStr(1, UCase(Detail_Data(6)), "XXXX") > 0 Then
                         Detail_Data(6) = Left1(Detail_Data(6), Len(Detail_Data(6)) - 4) & "1800"
                     End If
                     Call RowDataSE("Birthdate", Detail_Data(6))
@@ -563,7 +563,7 @@ Module Editor_Save_Personal_Info
     ''' <summary>
     ''' Rewrites each changed person's relationships. A relationship row holds the type and a
     ''' generated key, and the people it links to go in tbl_Relationship_People under that key. The
-    ''' outer Try swallows any failure, so a partly saved person gives no message.
+    ''' outer Try reports any failure, though rows saved before it remain.
     ''' </summary>
     Public Sub Save_personal_information_Relationship(ByRef B_Relationship As ListBox, ByRef Relationship_change() As Integer, ByRef Adult_list As ListBox, ByRef Child_list As ListBox, ByRef Id_Used() As Integer, ByRef Id_position(,) As Integer, ByRef Change_position_order() As Integer)
         Try
@@ -621,6 +621,7 @@ Module Editor_Save_Personal_Info
                                     Call UpdateRowSE2()
                                 Next
                             Catch ex As Exception
+                                Throw
                             End Try
                         End If
                         ' SaveSE2 runs once per relationship entry, including entries skipped for
@@ -663,6 +664,7 @@ Module Editor_Save_Personal_Info
                 End If
             Next
         Catch ex As Exception
+            err("Editor save relationships", ex, "", 0)
         End Try
     End Sub
     ''' <summary>
@@ -749,6 +751,7 @@ Module Editor_Save_Personal_Info
                 If Updated_Sms = -1 Then
                     Call SaveSE()
                 End If
+                Cloud_Stamp = Individual_Groups_TimeStamp(P_ID, 20)
                 If Cloud_Active = -1 Then
                     Try
                         Cloud_Area = "20"
@@ -768,7 +771,6 @@ Module Editor_Save_Personal_Info
                         Call Cloud_Error_Message()
                     End Try
                 End If
-                Cloud_Stamp = Individual_Groups_TimeStamp(P_ID, 20)
             End If
         Next
     End Sub
