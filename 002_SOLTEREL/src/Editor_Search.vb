@@ -110,9 +110,10 @@ Public Class Editor_Search
 
             Available_Members.Items.Clear()
 
-            ' Entries 0 to 5 are the fixed status filters. Any later entry is treated as a family
-            ' group, and its item data is used as family_group_id.
-            If Group_Filter.SelectedIndex < 6 Then ' load members into listbox (not family groups)
+            ' Entries 0 to 5 are the fixed status filters, plus "Everyone" at 6 when it is offered.
+            ' Any later entry is treated as a family group, and its item data is used as
+            ' family_group_id.
+            If Group_Filter.SelectedIndex < 6 Or (Main_menu_decease_archive = -1 And Group_Filter.SelectedIndex = 6) Then ' load members into listbox (not family groups)
                 ' get status from group
                 Select Case ComboItemD(Group_Filter, -1)
                     Case 0 ' all families
@@ -446,6 +447,7 @@ Public Class Editor_Search
             Call OpenSV2("[tbl_Address]")
 
             If MaxRowSV = -1 Then
+                Call CursorFree()
                 Call MsgBox("No family's available to search")
                 Exit Sub
             End If
