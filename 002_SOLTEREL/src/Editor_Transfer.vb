@@ -138,9 +138,9 @@ Public Class Editor_Transfer
             If Group_Filter.SelectedIndex < 6 Then
                 Select Case ComboItemD(Group_Filter, -1)
                     Case 0
-                        sqlstr = "SELECT * FROM [qry_Pastoral_address_book_include_decease];"
-                    Case 1
                         sqlstr = "SELECT * FROM [qry_Pastoral_address_book] WHERE [condition] = 0;"
+                    Case 1
+                        sqlstr = "SELECT * FROM [qry_Pastoral_address_book_include_decease];"
                     Case 2
                         sqlstr = "SELECT * FROM [qry_Pastoral_address_book] WHERE [condition] = 1;"
                     Case 3
@@ -254,10 +254,10 @@ Public Class Editor_Transfer
     Private Sub Transfer_list_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles Transfer_list.EditingControlShowing
         Dim tb As TextBox = CType(e.Control, TextBox)
         ' The grid reuses one editing TextBox for every cell, so the handler is removed first and
-        ' re-added only for the date column. Without the removal it would be attached again on
+        ' then re-added. Without the removal it would be attached again on
         ' each edit.
         RemoveHandler tb.KeyPress, AddressOf Me.Transfer_text_KeyPress
-        If Me.Transfer_list.CurrentCell.ColumnIndex = 0 And Not e.Control Is Nothing Then
+        If Not e.Control Is Nothing Then
             AddHandler tb.KeyPress, AddressOf Me.Transfer_text_KeyPress
         End If
     End Sub
@@ -427,10 +427,14 @@ Public Class Editor_Transfer
                     Exit Sub
                 End If
                 ' Save_new_family replaces this ByRef value with the new surname id only after the
-                ' row is saved. If no id is issued or saving fails, the person id is left in
-                ' place.
-                New_family_id = Id_of_person_being_transferred
+                ' row is saved. If no id is issued or saving fails, 0 is left in
+                ' place and the transfer stops.
+                New_family_id = 0
                 Call Save_new_family(New_family_id)
+                If New_family_id = 0 Then
+                    MsgBox("Unable to transfer this person as a new family file could not be created", MsgBoxStyle.Information, Pc)
+                    Exit Sub
+                End If
                 Address_to_move_to_id = New_family_id
                 passE = Transfer_name
                 ' The moved person becomes the primary person, position 1, of the new file.

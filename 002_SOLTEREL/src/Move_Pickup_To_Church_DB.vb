@@ -144,8 +144,8 @@ Public Class Move_Pickup_To_Church_DB
             ' entries are family groups whose item data is family_group_id.
             If Group_Filter.SelectedIndex < 6 Then
                 Select Case ComboItemD(Group_Filter, -1)
-                    Case 0 : strSQL = "SELECT * FROM [qry_Pastoral_address_book_include_decease];" ' active families
-                    Case 1 : strSQL = "SELECT * FROM [qry_Pastoral_address_book] WHERE [condition] = 0;" ' all families including gone
+                    Case 0 : strSQL = "SELECT * FROM [qry_Pastoral_address_book] WHERE [condition] = 0;" ' active families
+                    Case 1 : strSQL = "SELECT * FROM [qry_Pastoral_address_book_include_decease];" ' all families including gone
                     Case 2 : strSQL = "SELECT * FROM [qry_Pastoral_address_book] WHERE [condition] = 1;" 'privacy
                     Case 3 : strSQL = "SELECT * FROM [qry_Pastoral_address_book] WHERE ([condition] = 1 or [condition] = 0);" 'privacy and active 
 

@@ -150,10 +150,10 @@ Public Class Move_Student_To_Church_DB
 
 
                     Case 0
-                        sql = "SELECT * FROM [qry_Pastoral_address_book_include_decease];"
+                        sql = "SELECT * FROM [qry_Pastoral_address_book] WHERE [condition] = 0;"
 
                     Case 1
-                        sql = "SELECT * FROM [qry_Pastoral_address_book] WHERE [condition] = 0;"
+                        sql = "SELECT * FROM [qry_Pastoral_address_book_include_decease];"
 
                     Case 2
                         sql = "SELECT * FROM [qry_Pastoral_address_book] WHERE [condition] = 1;"
