@@ -257,6 +257,7 @@ Public Class Email_CC_Control
             Call CursorFree()
 
         Catch ex As Exception
+            Call CursorFree()
             Dim pass As String = ""
             err("CC load Files", ex, pass, 0)
         End Try
