@@ -1211,7 +1211,7 @@ Public Class Email_Duty_Participants
     End Sub
 
     Private Sub Hidden_Email_CheckedChanged(sender As Object, e As EventArgs) Handles Hidden_Email.CheckedChanged
-        Dim loaded As Integer
+        Dim loaded As Integer = CInt(Send_Email.EnableHeadersVisualStyles)
         If loaded <> 0 Then
 
 
@@ -1283,7 +1283,9 @@ Public Class Email_Duty_Participants
         End If
 
 
-        load_People()
+        If Len(project_id) > 0 Then
+            load_People()
+        End If
     End Sub
 
 
@@ -1327,6 +1329,9 @@ Public Class Email_Duty_Participants
 
         Catch ex As Exception
 
+            Dim msg As String = ""
+            err("Roster Email Reminder - Save", ex, msg, 0)
+
         End Try
 
     End Sub
@@ -1364,6 +1369,9 @@ Public Class Email_Duty_Participants
 
 
         Catch ex As Exception
+
+            Dim msg As String = ""
+            err("Roster Email Reminder - Load", ex, msg, 0)
 
         End Try
     End Sub

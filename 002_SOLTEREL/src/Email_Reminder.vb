@@ -1048,11 +1048,10 @@ Public Class Email_Reminder
     End Sub
 #End Region
     Private Sub Hidden_Email_CheckedChanged(sender As Object, e As EventArgs) Handles Hidden_Email.CheckedChanged
-        ' No longer used as a check box it is used instead to view the roster option - so guess the contacts ALSO HAS 
-        ' An option to view the roster option too
+        ' Once people are loaded (the grid is on), they are reloaded with or without hidden addresses.
         ' Reloading resets any tagging that has been set previously as well as deletes previously selected people from the
         ' select area if they are not available under the new email address selection
-        Dim reload_people As Integer
+        Dim reload_people As Integer = CInt(Send_Email.EnableHeadersVisualStyles)
         If reload_people Then
             Remember_People()
             load_People()
