@@ -186,11 +186,12 @@ Public Class Email_History
         Try
             CursorBusy()
             Email_Text.Print("Pastoral Care Document")
-            CursorFree()
 
         Catch ex As Exception
             Dim errlocation As String = ""
             Error_Control.err("Email History Delete", ex, errlocation, 0)
+        Finally
+            CursorFree()
         End Try
     End Sub
 
