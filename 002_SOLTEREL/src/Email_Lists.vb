@@ -107,7 +107,7 @@ Public Class Email_Lists
             'Update Email list
             OpenSE("SELECT * FROM [tbl_list_name] WHERE [list_id] =" & Str(ID) & ";")
             ' MaxRowSE = -1 means the query returned no row for this id.
-            If MaxRowSE = -1 Then MsgBox("Unable to re save under this list name as all data attached to this list has been remove. It is suggested you delete this list then create a new one", vbInformation, Pc) : Exit Sub
+            If MaxRowSE = -1 Then CursorFree() : MsgBox("Unable to re save under this list name as all data attached to this list has been remove. It is suggested you delete this list then create a new one", vbInformation, Pc) : Exit Sub
             EditSE("list_Send", 0, list_Family_Mode)
             EditSE("list_hidden", 0, email_list_hidden)
             EditSE("list_other_surname", 0, email_list_other_surname)
