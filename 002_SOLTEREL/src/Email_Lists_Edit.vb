@@ -7,6 +7,7 @@ Public Class Email_Lists_Edit
     Dim surname_id_position_id As Integer
     Dim family_mode As Integer
     Dim loading As Integer
+    Dim row_pos As Integer
 
 
     Private Sub Email_Lists_Edit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -188,6 +189,7 @@ Public Class Email_Lists_Edit
             Call OpenSV("SELECT * FROM [tbl_list_name] WHERE [list_id] =" & Str(list_id) & ";")
             ' With no list row the grid stays empty and no row is loaded.
             If MaxRowSV = -1 Then
+                Call CursorFree()
                 Exit Sub
             End If
             ' list_Send = 1 switches to family mode, where each family gets one row. Any other
@@ -327,9 +329,10 @@ Public Class Email_Lists_Edit
             Next
             MsgBox("The previous email address attached no longer exists within the family file, the program is now going to choose the 'Automatic' mode for this person", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Pc)
             dont_update = 0
-            ' Setting Checked does not raise Click, so this changes the radio only and nothing is
-            ' written here.
+            ' Setting Checked does not raise Click, so the handler is called directly to save
+            ' Automatic and disable the lists.
             RadioButton_Auto.Checked = True
+            Call RadioButton_Auto_Click(RadioButton_Auto, Dummy)
         Catch ex As Exception
             err("Email list edit find position", ex, "", 0)
         End Try
@@ -540,7 +543,7 @@ Public Class Email_Lists_Edit
                 End If
                 People_list.Item(2, pos).Value = temp & temps
                 People_list.Item(5, pos).Value = forced_id
-                People_list.Item(6, pos).Value = forced_position
+                People_list.Item(6, pos).Value = forced_position - 1
             End If
         Catch ex As Exception
             err("Email list edit family selected", ex, "", 0)
@@ -651,7 +654,7 @@ Public Class Email_Lists_Edit
 
                 People_list.Item(2, pos).Value = temp & temps
                 People_list.Item(5, pos).Value = forced_id
-                People_list.Item(6, pos).Value = forced_position
+                People_list.Item(6, pos).Value = forced_position - 1
             End If
         Catch ex As Exception
             err("Email list edit other selected event", ex, "", 0)
@@ -660,7 +663,8 @@ Public Class Email_Lists_Edit
 
     ''' <summary>
     ''' Disables the address lists. Unless dont_update is -1, it also resets the row to Automatic,
-    ''' setting forced_list and forced_person to 0 in tbl_list_groups for person_id_position_id.
+    ''' setting forced_list and forced_person to 0 in tbl_list_groups for person_id_position_id, or
+    ''' for every family member in family mode.
     ''' </summary>
     Private Sub RadioButton_Auto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton_Auto.Click
         Try
@@ -679,6 +683,21 @@ Public Class Email_Lists_Edit
             End If
             Family.SelectedIndex = -1
             others.SelectedIndex = -1
+            If family_mode = -1 Then
+                Call OpenSV("SELECT * FROM [qry_sms_access_family] WHERE [surname_id] =" & Str(surname_id_position_id) & ";")
+                Dim n As Integer
+                For n = 0 To MaxRowSV
+                    Call OpenSE("SELECT * FROM [tbl_list_groups] WHERE [list_id] =" & Str(list_id) & " AND [Person_id] =" & Str(CInt(ViewSV("person_id", n))) & ";")
+                    If MaxRowSE > -1 Then
+                        Call EditSE("forced_list", 0, 0)
+                        Call EditSE("forced_person", 0, 0)
+                        Call SaveSE()
+                        If Cloud_Active = -1 Then
+                            Call Create_Updated_list("5☺" & list_id & "☺" & CInt(ViewSV("person_id", n)))
+                        End If
+                    End If
+                Next
+            Else
             Call OpenSE("SELECT * FROM [tbl_list_groups] WHERE [list_id] =" & Str(list_id) & " AND [Person_id] =" & Str(person_id_position_id) & ";")
 
             If MaxRowSE > -1 Then
@@ -689,9 +708,12 @@ Public Class Email_Lists_Edit
                     Call Create_Updated_list("5☺" & list_id & "☺" & person_id_position_id)
                 End If
             End If
-            Dim pos As Integer
-            pos = People_list.CurrentRow.Index
+            End If
+            ' The row update_lists loaded; in RowEnter, CurrentRow is still the row being left.
+            Dim pos As Integer = row_pos
             People_list.Item(2, pos).Value = "Automatic"
+            People_list.Item(5, pos).Value = 0
+            People_list.Item(6, pos).Value = 0
         Catch ex As Exception
             err("Email list edit auto click", ex, "", 0)
         End Try
@@ -740,6 +762,7 @@ Public Class Email_Lists_Edit
             GroupBox1.Enabled = True
             RadioButton_Auto.Enabled = True
             RadioButton_Fixed.Enabled = True
+            row_pos = pos
 
             person_id_position_id = People_list.Item(3, pos).Value
             surname_id_position_id = People_list.Item(4, pos).Value

@@ -25,6 +25,7 @@ Public Class Sms_Lists_Edit
     ''' raised while rows are added.
     ''' </summary>
     Dim loading As Integer
+    Dim row_pos As Integer
 
     Private Sub Email_Lists_Edit_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' FormClosed calls Dispose, so the form cannot be shown again after closing.
@@ -244,7 +245,7 @@ Public Class Sms_Lists_Edit
             Call OpenSV("SELECT * FROM [tbl_list_name] WHERE [list_id] =" & Str(list_id) & ";")
 
             ' An unknown list leaves the grid empty.
-            If MaxRowSV = -1 Then Exit Sub
+            If MaxRowSV = -1 Then Call CursorFree() : Exit Sub
             If CInt(ViewSV("list_Send", 0)) = 1 Then
                 ' list to send too family
                 family_mode = -1
@@ -399,10 +400,11 @@ Public Class Sms_Lists_Edit
                 End If
             Next x
 
-            ' Nothing matched, so the row is shown as Automatic.
+            ' Nothing matched, so the row is saved and shown as Automatic.
             MsgBox("The previous sms address attached no longer exists within the family file, the program is now going to choose the 'Automatic' mode for this person", MsgBoxStyle.Information, Pc)
             dont_update = 0
             RadioButton_Auto.Checked = True
+            Call RadioButton_Auto_Click(RadioButton_Auto, Dummy)
         Catch ex As Exception
             Call err("SMS list edit find position", ex, "", 0)
         End Try
@@ -676,7 +678,7 @@ Public Class Sms_Lists_Edit
 
                 People_list.Item(2, pos).Value = method & txt_out_family_member
                 People_list.Item(5, pos).Value = forced_list
-                People_list.Item(6, pos).Value = forced_person
+                People_list.Item(6, pos).Value = forced_person - 1
             End If
 
         Catch ex As Exception
@@ -794,7 +796,7 @@ Public Class Sms_Lists_Edit
 
                 People_list.Item(2, pos).Value = method & txt_out_family_member
                 People_list.Item(5, pos).Value = forced_list
-                People_list.Item(6, pos).Value = forced_person
+                People_list.Item(6, pos).Value = forced_person - 1
             End If
         Catch ex As Exception
             Call err("SMS list edit other selected event", ex, "", 0)
@@ -821,21 +823,29 @@ Public Class Sms_Lists_Edit
             others.SelectedIndex = -1
 
 
-            ' Only the row for person_id_position_id is reset to code 0, with stored position 0.
-            Call OpenSE("SELECT * FROM [tbl_list_groups] WHERE [list_id] =" & Str(list_id) & " AND [Person_id] =" & Str(person_id_position_id) & ";")
-            If MaxRowSE > -1 Then
-                Call EditSE("forced_list", 0, 0)
-                Call EditSE("forced_person", 0, 0)
-                Call SaveSE()
-                If Cloud_Active = -1 Then
-                    ' Cloud entry 5 resets one person to automatic: 5☺list id☺person id.
-                    Call Create_Updated_list("5☺" & list_id & "☺" & person_id_position_id)
+            ' The row for person_id_position_id, or in family mode each family member's, is reset
+            ' to code 0, with stored position 0.
+            Call OpenSV("SELECT * FROM [qry_sms_access_family] WHERE [surname_id] =" & Str(surname_id_position_id) & ";")
+            For x As Integer = 0 To If(family_mode = -1, MaxRowSV, 0)
+                Dim person_id As Integer = If(family_mode = -1, CInt(ViewSV("person_id", x)), person_id_position_id)
+                Call OpenSE("SELECT * FROM [tbl_list_groups] WHERE [list_id] =" & Str(list_id) & " AND [Person_id] =" & Str(person_id) & ";")
+                If MaxRowSE > -1 Then
+                    Call EditSE("forced_list", 0, 0)
+                    Call EditSE("forced_person", 0, 0)
+                    Call SaveSE()
+                    If Cloud_Active = -1 Then
+                        ' Cloud entry 5 resets one person to automatic: 5☺list id☺person id.
+                        Call Create_Updated_list("5☺" & list_id & "☺" & person_id)
+                    End If
                 End If
-            End If
+            Next
 
-            pos = People_list.CurrentRow.Index
+            ' The row update_lists loaded; in RowEnter, CurrentRow is still the row being left.
+            pos = row_pos
 
             People_list.Item(2, pos).Value = "Automatic"
+            People_list.Item(5, pos).Value = 0
+            People_list.Item(6, pos).Value = 0
 
         Catch ex As Exception
             Call err("SMS list edit auto click", ex, "", 0)
@@ -895,6 +905,7 @@ Public Class Sms_Lists_Edit
             GroupBox1.Enabled = True
             RadioButton_Auto.Enabled = True
             RadioButton_Fixed.Enabled = True
+            row_pos = pos
 
             person_id_position_id = People_list.Item(3, pos).Value
             surname_id_position_id = People_list.Item(4, pos).Value
