@@ -49,7 +49,7 @@ Public Class Email_Load_Progress
                 Table.Columns.Add("Name Description", GetType(String))
             End If
 
-            Dim Seconds As Integer = timer()
+            Dim Seconds As Double = timer()
             Seconds = Seconds + 0.2
 
             Dim maximum As Integer
@@ -230,7 +230,7 @@ Public Class Email_Load_Progress
                 End If
             Next
             Global_Table = Table
-            While Seconds >= timer() AndAlso timer() >= Seconds
+            While Seconds >= timer() AndAlso timer() >= Seconds - 0.2
                 Application.DoEvents()
             End While
             CursorFree()
