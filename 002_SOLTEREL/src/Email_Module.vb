@@ -250,7 +250,7 @@ Module Email_Module
 			i = i + 1
 		Loop Until i > 3
 		'Works out the boxes to check
-		For i = 0 To 2
+		For i = 0 To Math.Min(2, Global_Checklist.Items.Count - 1)
 			If Mid(list_order_active, i + 1, 1) = "1" Then
 				Global_Checklist.SetItemChecked(i, True)
 			Else
@@ -314,7 +314,7 @@ Module Email_Module
 	Public Sub Load_In_Email(TX As TextControl, load_pth As String, ByRef subjct As String, pth As String, Optional opt As Integer = 0)
 		'Loads in the email and any enclosures you require
 		'###################################Beginning of Error Trap Section
-		On Error Resume Next
+		On Error GoTo err
 		' With opt at 0 the working folder is emptied first so files from an earlier message are
 		' not mixed in. pth must end with a path separator.
 		If opt = 0 Then Common_File.RemoveFiles(pth, "*.*")
@@ -334,6 +334,8 @@ Module Email_Module
 		TX.Save(st, StringStreamType.HTMLFormat)
 		Exit Sub
 	err:
+		On Error GoTo -1
+		On Error Resume Next
 		'need to remove all the existing files in the directory and then reload the files as zero bytes files are stopping the reload of images for
 		'older emails previous to this version.  Working fine for emails previous now !!!!!!!!!!
 		Common_File.RemoveFiles(pth, "*.*")
