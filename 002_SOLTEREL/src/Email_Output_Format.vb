@@ -124,7 +124,7 @@ Public Class Email_Output_Format
         RadioButton2.Enabled = False
         RadioButton2.Checked = True
         pass2 = 0
-        If Group_people.SelectedIndex > 0 Then Btn_Email.Enabled = True Else Btn_Email.Enabled = False
+        If Group_people.SelectedIndex > -1 Then Btn_Email.Enabled = True Else Btn_Email.Enabled = False
     End Sub
 
     Private Sub Group_Choice_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Group_Choice.SelectedIndexChanged
