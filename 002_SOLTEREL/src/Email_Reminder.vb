@@ -965,7 +965,7 @@ Public Class Email_Reminder
                 Exit Sub
             End If
             Dim file_name As String
-            If empty_field = -1 Then
+            If empty_field = 0 Then
                 If Email_Attachments.Attachment_list.Items.Count > 0 Then
                     For tt = 0 To Email_Attachments.Attachment_list.Items.Count - 1
                         file_name = Email_Attachments.Attachment_list.Items(tt).ToString
@@ -1151,6 +1151,8 @@ Public Class Email_Reminder
             ' This form filed was opened above with the text file word performed first in a preset function, its easy since only one html  text file is in it
             objmsg.Message.SaveMessage(Email_Path + PassA + ".Erc")
         Catch ex As Exception
+            Dim tag As String = ""
+            err("Roster Email Reminder - Save Template", ex, tag, 0)
         End Try
     End Sub
     Private Sub ToolStripButton2_Load_Click(sender As Object, e As EventArgs) Handles ToolStripButton2_Load.Click
@@ -1192,6 +1194,8 @@ Public Class Email_Reminder
                 Email_Text.Text = ""
             End If
         Catch ex As Exception
+            Dim tag As String = ""
+            err("Roster Email Reminder - Load Template", ex, tag, 0)
         End Try
     End Sub
     Private Sub btn_date_Click(sender As Object, e As EventArgs) Handles btn_date.Click
