@@ -78,6 +78,8 @@ Public Class Email_Retrieve
                     Try
                         System.IO.File.Delete(Email_Copy)
                     Catch ex As Exception
+                        MsgBox("Unable to delete this email template. The file may be in use or access may be denied.", vbOKOnly + vbInformation, Pc)
+                        Exit Sub
                     End Try
 
                     If Cloud_Active = True Then
