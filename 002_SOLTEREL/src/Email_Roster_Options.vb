@@ -76,11 +76,13 @@ Public Class Email_Roster_Options
             Only_Duties.Checked = True
         End If
 
-        ' Normalises the flag so any value other than -1 becomes 0.
+        ' Normalises the flag so any value other than -1 becomes 0, and sets the tagged checkbox to match.
         If Roster_Filter_active = -1 Then
             Roster_Filter_active = -1
+            Display_Tagged.Checked = True
         Else
             Roster_Filter_active = 0
+            Display_Tagged.Checked = False
         End If
 
         If Roster_Personal_Show_All_Events = -1 Then
