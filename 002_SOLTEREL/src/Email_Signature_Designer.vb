@@ -32,6 +32,10 @@ Public Class Email_Signature_Designer
             End If
             If MsgResult = vbYes Then
                 Tool_Save_Record.PerformClick()
+                If change = -1 Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
             Else
                 ' DO NOTHING
             End If
@@ -544,9 +548,8 @@ Public Class Email_Signature_Designer
                     Exit Sub
                 Else
                     If answer = 6 Then
-                        Dim answer2 As Integer = 0
                         Tool_Save_Record.PerformClick()
-                        If answer2 = -1 Then Exit Sub
+                        If change = -1 Then Exit Sub
                     End If
                 End If
             End If
@@ -664,6 +667,7 @@ Public Class Email_Signature_Designer
             Else
                 If answer = 6 Then
                     Tool_Save_Record.PerformClick()
+                    If change = -1 Then Exit Sub
                 Else
                 End If
             End If
@@ -696,9 +700,8 @@ Public Class Email_Signature_Designer
                 Exit Sub
             Else
                 If answer = 6 Then
-                    Dim answer2 As Integer = 0
                     Tool_Save_Record.PerformClick()
-                    If answer2 = -1 Then Exit Sub
+                    If change = -1 Then Exit Sub
                 Else
                 End If
             End If
