@@ -56,9 +56,11 @@ Public Class email_Tracking_Control
 			' too.
 			Tracking_Datagridview_Global = email_tracking  'Declare for printing
 
-			Call CursorFree()
-
 		Catch ex As Exception
+			email_tracking.Rows.Clear()
+			err("Email tracking load records", ex, "", 0)
+		Finally
+			Call CursorFree()
 		End Try
 	End Sub
 

@@ -56,6 +56,7 @@ Public Class Sms_Tracking_Control
             CursorFree()
 
         Catch ex As Exception
+            CursorFree()
             Ex_Str = ""
             err("SMS tracking load records", ex, Ex_Str, 0)
         End Try
