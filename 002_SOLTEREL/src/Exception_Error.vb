@@ -188,7 +188,7 @@ Public Class Exception_Error
         On Error Resume Next
         Dim name1 As String
         Dim last_numb As Integer
-        Dim del(10) As String
+        Dim del(10) As Date
 
         ' First error file is created so let's save error into an Text file
         ' Look for the last written error file (which is just before an error

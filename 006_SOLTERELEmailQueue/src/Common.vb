@@ -215,7 +215,7 @@ Module Common
 #End If
 
         ' Only indexes 1 to 10 are used.
-        Dim Email_Failed_LastUpdate(10) As String
+        Dim Email_Failed_LastUpdate(10) As Date
         Dim Current_Email_Failed_Log_File As String
         Dim number As Integer
 
