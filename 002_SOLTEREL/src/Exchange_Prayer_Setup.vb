@@ -29,7 +29,7 @@ Public Class Exchange_Prayer_Setup
                         ' Val reads leading digits only, so a non-numeric title yields 0 and fills
                         ' slot 0.
                         a = Val(Title)
-                        Exchange_Extra_Prayer(a) = Msg
+                        If a >= 0 AndAlso a <= UBound(Exchange_Extra_Prayer) Then Exchange_Extra_Prayer(a) = Msg
                         Exit For
                     End If
                 Next S_Pos
