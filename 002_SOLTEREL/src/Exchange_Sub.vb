@@ -15,7 +15,7 @@ Module Exchange_Sub
         Dim r As New Random
 
         For i = 0 To shuffleArray.Length - 1
-            j = r.Next(0, shuffleArray.Length - 1)
+            j = r.Next(i, shuffleArray.Length)
             temp = shuffleArray(i)
             shuffleArray(i) = shuffleArray(j)
             shuffleArray(j) = temp
