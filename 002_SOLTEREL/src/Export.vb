@@ -356,7 +356,7 @@ Public Class Export
                 btn_tag.Enabled = True
                 btn_untag.Enabled = True
 
-            ' Position 3 in the list is the Family File Export, whose select and clear buttons are
+            ' Position 3 in the list is the Mailing List Export, whose select and clear buttons are
             ' disabled.
             Case 3
                 btn_tag.Enabled = False
