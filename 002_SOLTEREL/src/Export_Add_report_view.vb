@@ -30,7 +30,7 @@ Public Class Export_Add_report_view
             End Try
             Viewer1.LoadDocument(PassA)
         Catch ex As Exception
-
+            err("Report Viewer Loading", ex, "", 0)
         End Try
     End Sub
 
