@@ -230,7 +230,7 @@ Module FTP_Tools
             Do Until raw_contents(i) = Nothing
 
                 For X = Len(raw_contents(i)) To 0 Step -1
-                    Dim K As String = Mid(raw_contents(i), X, 1)
+                    Dim K As String = If(X > 0, Mid(raw_contents(i), X, 1), " ")
                     Dim m As Integer = Asc(K)
                     If K = " " Then
                         list_box.Items.Add(Trim(Right(raw_contents(i), Len(raw_contents(i)) - X + 1)))
