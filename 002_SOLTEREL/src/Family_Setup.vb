@@ -73,8 +73,21 @@ Public Class Family_Setup
         Dim iFlag6 As Integer
 
         Try
-            ' Cancel skips every save, the sync-file close and the area unlock.
-            If cancel = -1 Then Exit Sub
+            ' Cancel skips every save, but still closes the sync file and releases the area lock.
+            If cancel = -1 Then
+                If Cloud_Active = -1 Then
+                    Try
+                        Cloud_Writer.Close()
+                        Cloud_Writer.Dispose()
+                    Catch ex As Exception
+                        ' do nothing
+                    End Try
+                End If
+                If Network = -1 Then
+                    unlock_area(2)
+                End If
+                Exit Sub
+            End If
             CursorBusy()
 
             If Connection_test = -1 Then
@@ -340,7 +353,8 @@ Public Class Family_Setup
         ' to its query.
         Db_Family_Edit_Multiple.OpenME(New String() {"Qry_status_list", "Qry_group_setup", "Qry_ministry_list", "Qry_individual_date_list", "Qry_flexi_list", "Qry_family_group_list", "Qry_family_date_list", "Qry_title_list", "Qry_occupation_list", "Qry_suburb_list", "Qry_Medical_List", "Qry_Relationship_List"})
         ' Slot 19 holds the flexi descriptions. Every description read, delete and save in this
-        ' form uses that slot.
+        ' form uses that slot. Pending description edits are saved before it is reopened.
+        If flexi_description_change = -1 Then Db_Family_Edit_Multiple.SaveME(19)
         Db_Family_Edit_Multiple.OpenME_Specific("Qry_flexi_Description_list", 19, -1)
 
     End Sub
@@ -603,7 +617,7 @@ Public Class Family_Setup
             Case 11
                 Return Relationship_In
             Case 12
-                If state_focus = 0 Then
+                If state_focus = 1 Then
                     Return State_in
                 Else
                     Return country_in
