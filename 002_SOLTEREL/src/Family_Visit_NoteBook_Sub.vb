@@ -43,10 +43,6 @@ Public Class Family_Visit_NoteBook_Sub
                 Visitation.Load(hFileStream, RichTextType.Rtf)
                 hFileStream.Dispose()
                 Plain_Text.Text = Visitation.Text
-                ' Notes with only whitespace hide the section like a missing file.
-                If Len(Trim(Plain_Text.Text)) = 0 Then
-                    GoTo no_expense
-                End If
                 ' Only the decoded copy is deleted, never the stored file. Delete errors are
                 ' ignored.
                 If access_rights = -1 Then
@@ -54,6 +50,10 @@ Public Class Family_Visit_NoteBook_Sub
                         File.Delete(filename)
                     Catch ex As Exception
                     End Try
+                End If
+                ' Notes with only whitespace hide the section like a missing file.
+                If Len(Trim(Plain_Text.Text)) = 0 Then
+                    GoTo no_expense
                 End If
             Else
 no_expense:
