@@ -103,6 +103,7 @@ Public Class FenviVio_WebCam
                 btn_Capture.Enabled = True
                 Webcam_Options_Panel.Enabled = True
                 Timer1.Enabled = True
+                CursorFree()
                 Exit Sub
             End If
 
@@ -160,6 +161,9 @@ Public Class FenviVio_WebCam
             Catch ex As Exception
                 MsgBox("Pastoral Care was unable to save the image, please re capture the image", MsgBoxStyle.Information, Pc)
                 ' Returns without setting pass1 or closing the window.
+                btn_Restart.Enabled = True
+                Btn_Accept.Enabled = True
+                CursorFree()
                 Exit Sub
             End Try
             If Image_Save_mode = -1 Then
@@ -173,7 +177,9 @@ Public Class FenviVio_WebCam
                 ' using the filestream we're opening the file
                 urlString = New FileStream(ImagePath, FileMode.Open, FileAccess.Read)
                 ' We create a picture from the image we just loaded
-                Master_image.Image = Bitmap.FromStream(urlString)
+                Using streamed_image As System.Drawing.Image = Bitmap.FromStream(urlString)
+                    Master_image.Image = New Bitmap(streamed_image)
+                End Using
                 ' don't forget to close the stream
                 urlString.Close()
 
@@ -193,6 +199,10 @@ Public Class FenviVio_WebCam
         Catch ex As Exception
             Dim strCalledFrom As String = ""
             Call err("Capture Webcam", ex, strCalledFrom, 0)
+            btn_Restart.Enabled = True
+            Btn_Accept.Enabled = True
+            CursorFree()
+            Exit Sub
         End Try
         ' -1 reports an accepted capture; Btn_Close sets 0.
         pass1 = -1
@@ -226,8 +236,10 @@ Public Class FenviVio_WebCam
 
     Private Sub btn_Capture_Click(sender As Object, e As EventArgs) Handles btn_Capture.Click
         Try
+            Dim previous_frame As System.Drawing.Image = Image_Capture.Image
             ' GetCurrentVideoFrame returns Nothing until the first frame has arrived.
             Image_Capture.Image = VideoSourcePlayer1.GetCurrentVideoFrame
+            If previous_frame IsNot Nothing Then previous_frame.Dispose()
 
             If Image_Capture.Image Is Nothing Then
                 MsgBox("Unable to Capture the Image until the Web Cam is fully operational", MsgBoxStyle.Information, Pc)
@@ -435,7 +447,12 @@ Public Class FenviVio_WebCam
             If ((videoCapabilities IsNot Nothing) AndAlso (videoCapabilities.Length <> 0)) Then
                 ' The resolution is assigned before the device is handed to the player and
                 ' started.
-                videoDevice.VideoResolution = videoCapabilities(WebCam_Resolution.SelectedIndex)
+                For Each capability As VideoCapabilities In videoCapabilities
+                    If capability.FrameSize.Equals(WebCam_Resolution.SelectedItem) Then
+                        videoDevice.VideoResolution = capability
+                        Exit For
+                    End If
+                Next
             End If
 
             VideoSourcePlayer1.VideoSource = videoDevice
