@@ -48,8 +48,6 @@ Partial Public Class Finance
                 If security_level(4) = True And security_level(5) = False Then
                     temp_v1 = True
                 End If
-
-                temp_v1 = 0
             End If
 
             ' When the portrait is hidden, the setup panel is set to 572 high.
