@@ -235,7 +235,9 @@ Partial Public Class Finance
                     ' An empty PIN table means no one can be matched, so loading stops and the
                     ' lock is released.
                     If MaxRowSV = -1 Then
-                        setup_panel.Enabled = False
+                        Common_Progress_Load.Dispose()
+                        ToolStripButton_Load.Enabled = True
+                        setup_panel.Enabled = True
                         Entry_Panel.Enabled = False
                         max = MsgBox("Unable to Load any people. Personal P.I.N. numbers for individuals need to be set up in each family file for the people you wish to attach financial information to.", MsgBoxStyle.Information, Pc)
 
