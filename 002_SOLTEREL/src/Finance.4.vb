@@ -8,6 +8,7 @@ Partial Public Class Finance
 
     Private Sub btn_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Delete.Click
 
+        Dim Lock_Taken As Boolean = False
         Try
             Dim ans As Integer
             If Old_Record.SelectedIndex = -1 Then
@@ -29,6 +30,7 @@ Partial Public Class Finance
                     RowDataSE("finance_locked", ComboItemD(Project, -1))
                     UpdateRowSE()
                     SaveSE()
+                    Lock_Taken = True
                 Catch ex As Exception
 
                     MsgBox("Unable to delete this date as another user is editing this Finance Project.", vbInformation, Pc)
@@ -54,14 +56,15 @@ Partial Public Class Finance
                 Cloud_Finance.Create_Cloud_Finance_Delete(Cloud_Date, ComboItemD(Project, Project.SelectedIndex))
             End If
 
-            ' The lock is released only on this path. If an exception reaches the outer handler
-            ' after the lock was taken, this block is skipped.
+            ' The lock is released here on the normal path. If an exception reaches the outer
+            ' handler after the lock was taken, this block is skipped and the handler releases it.
             If Network = True Then
                 OpenSE("SELECT * FROM [tbl_finance_locked] WHERE [finance_locked]=" & ComboItemD(Project, Project.SelectedIndex) & ";")
                 If MaxRowSE > -1 Then
                     DeleteAllRowsSE()
                     SaveSE()
                 End If
+                Lock_Taken = False
             End If
 
             Close_Preflight_Windows()
@@ -69,6 +72,7 @@ Partial Public Class Finance
             Old_Record.Items.RemoveAt(Old_Record.SelectedIndex)
         Catch ex As Exception
 
+            If Lock_Taken Then Unlock_network()
             err("Delete Finance Date", ex, "", 0)
 
         End Try
