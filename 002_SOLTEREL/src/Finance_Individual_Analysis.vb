@@ -60,7 +60,7 @@ Public Class Finance_Individual_Analysis
 
         Dim average As Single = 0
 
-        If count > 0 AndAlso total > 0 Then average = total / count
+        If count > 0 Then average = total / count
 
         t_Records.Text = CStr(count)
 
