@@ -16,6 +16,7 @@ Public Class Finance_PIN_Analysis
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If A_From.SelectedItem Is Nothing OrElse A_to.SelectedItem Is Nothing Then Exit Sub
         PassA = A_From.SelectedItem.ToString
         PassB = A_to.SelectedItem.ToString
         ' Compare as dates, not text, so that after any swap PassA always holds the earlier date.
