@@ -29,7 +29,7 @@ Public Class Finance_Individual_Analysis
 
         Dim count As Integer = 0
 
-        Dim total As Single = 0
+        Dim total As Decimal = 0
 
         Fix_actual_Dates(PassA, PassB)
 

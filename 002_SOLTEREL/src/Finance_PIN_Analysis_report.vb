@@ -30,10 +30,10 @@ Public Class Finance_PIN_Analysis_report
 
     Private Sub Detail1_Format(sender As Object, e As EventArgs) Handles Detail1.Format
 check_again:
-        Dim ftotal As Single = 0
-        Dim average As Single = 0
+        Dim ftotal As Decimal = 0
+        Dim average As Decimal = 0
         Dim cnt As Integer = 0
-        Dim pay As Single
+        Dim pay As Decimal
         pos += 1 'advance loop by 1
         If pos > MaxRowSV2 Then 'are we at end?
             Call Make_All_Objects_Invisible(Me)
@@ -58,7 +58,7 @@ check_again:
             ftotal += pay
             cnt += 1 'increase count by 1 if row was selected
         Next
-        If cnt > 0 And ftotal > 0 Then
+        If cnt > 0 Then
             average = ftotal / cnt
         End If
         If pass3 = -1 Then

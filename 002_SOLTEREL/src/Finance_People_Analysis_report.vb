@@ -34,7 +34,7 @@ Public Class Finance_People_Analysis_report
 
     Private Sub Detail1_Format(sender As Object, e As EventArgs) Handles Detail1.Format
         Dim lastName = ""
-        Dim total As Single
+        Dim total As Decimal
         Dim avg As Single
         Dim recs As Integer
         Dim pid As Integer = 0
@@ -60,9 +60,7 @@ Public Class Finance_People_Analysis_report
                 Next
 
                 If recs > 0 Then
-                    If total > 0 Then
-                        avg = total / recs
-                    End If
+                    avg = total / recs
 
                 End If
                 If pass3 = -1 And total = 0 Then ' not a zero data set so print lastname

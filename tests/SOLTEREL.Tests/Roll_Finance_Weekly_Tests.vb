@@ -170,6 +170,22 @@ Public Class Roll_Finance_Weekly_Tests
     End Sub
 
     <Fact>
+    Public Sub Finance_PIN_analysis_report_totals_each_persons_large_gifts_to_the_cent()
+        Using run = Families()
+            For Each pin In {({1, 101}), ({2, 102}), ({3, 103})}
+                run.Execute("INSERT INTO [tbl_pin] ([Person_id], [personal_pin]) VALUES (?, ?)", pin(0), pin(1))
+            Next
+            run.Execute("INSERT INTO [tbl_finance_date] ([Finance_date_id], [Finance_project_id], [finance_date]) VALUES (7, 1, #2026-12-06#)")
+            run.Execute("INSERT INTO [tbl_finance_date] ([Finance_date_id], [Finance_project_id], [finance_date]) VALUES (8, 1, #2026-12-13#)")
+            run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (7, 1, '77777.77')")
+            run.Execute("INSERT INTO [tbl_finance_data] ([finance_date_id], [person_id], [Data]) VALUES (8, 1, '77777.77')")
+            Dim output = run.Run(0, "finance report", "1|Offering", "R602") ' P.I.N. Analysis
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("|$155,555.54|$77,777.77|", Line(output, "PAGE 1")) ' John's two gifts, to the cent
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Dashboard_finance_lists_each_giver_and_analyses_the_one_double_clicked()
         Using run = Families()
             For Each pin In {({1, 101}), ({2, 102}), ({3, 103})}

@@ -45,6 +45,7 @@ Module Area_Steps
             Case "finance again" : Roll_Steps.Finance_Again(job.Skip(2).ToArray())
             Case "roll report" : Roll_Steps.Roll_Report(job.Skip(2).ToArray())
             Case "finance analysis" : Roll_Steps.Finance_Analysis(job.Skip(2).ToArray())
+            Case "finance report" : Roll_Steps.Finance_Report(job.Skip(2).ToArray())
             Case "dashboard finance" : Roll_Steps.Dashboard_Finance(job.Skip(2).ToArray())
             Case "create" : Report_Steps.File_Answer = job.ElementAtOrDefault(3) : Array.ForEach(job(2).Split("|"c), AddressOf Report_Steps.Create) ' issue 71: one report after another
             Case "saved" : Report_Steps.View_Saved(job(2))

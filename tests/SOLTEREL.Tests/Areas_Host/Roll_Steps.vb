@@ -42,6 +42,16 @@ Module Roll_Steps
                                                  End Sub))
             Return True
         End If
+        If TypeOf window Is Pre_Flight_Setup Then ' a finance report's range: the first project, its first date to last
+            Dim period = CType(window, Pre_Flight_Setup)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     If period.Project.SelectedIndex = -1 Then period.Project.SelectedIndex = 0
+                                                     period.R_Range.Checked = True
+                                                     period.A_To.SelectedIndex = period.A_To.Items.Count - 1
+                                                     period.btn_Process.PerformClick()
+                                                 End Sub))
+            Return True
+        End If
         If TypeOf window Is Dashboard_Finance_Analysis Then
             window.BeginInvoke(New MethodInvoker(Sub() Finance_Analysis_Shown(CType(window, Dashboard_Finance_Analysis))))
             Return True
@@ -351,6 +361,19 @@ Module Roll_Steps
     Public Sub Roll_Report(input As String())
         input = Made(3, input)
         Dim form = Opened(Of SOLTEREL.Roll)()
+        form.Item_list.SelectedIndex = 1
+        form.Report_tree.SelectedNode = form.Report_tree.Nodes.Find(input(0), True).First()
+        form.ToolStripButton_Process.PerformClick()
+        Pump(5)
+    End Sub
+
+    ''' <summary>
+    ''' Finance reports: the reports tab chosen, the report named by input line 1 (its tree key, e.g. R602) selected and
+    ''' Process pressed; its period dialog is answered with all dates; the viewer's pages are printed.
+    ''' </summary>
+    Public Sub Finance_Report(input As String())
+        input = Made(4, input)
+        Dim form = Opened(Of SOLTEREL.Finance)()
         form.Item_list.SelectedIndex = 1
         form.Report_tree.SelectedNode = form.Report_tree.Nodes.Find(input(0), True).First()
         form.ToolStripButton_Process.PerformClick()
