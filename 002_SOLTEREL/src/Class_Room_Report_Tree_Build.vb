@@ -17,6 +17,7 @@ Module Class_Room_Report_Tree_Build
         ' BeginUpdate holds painting until EndUpdate while over a hundred nodes go in. Clear runs
         ' first so a rebuild does not append a second copy of every group.
         Report_Tree.BeginUpdate()
+        Try
         Report_Tree.Nodes.Clear()
         Dim Ps As Integer = 0
 
@@ -210,7 +211,9 @@ Module Class_Room_Report_Tree_Build
         Report_Tree.Nodes(Ps).Nodes.Item(Sub_p).Nodes.Add("R1571", "Class Portraits 2 (4 per row)", 2, 3)
         Report_Tree.Nodes(Ps).Nodes.Item(Sub_p).Nodes.Add("R1575", "Class Portraits 3 (3 per row)", 2, 3)
 
-        Report_Tree.EndUpdate()
+        Finally
+            Report_Tree.EndUpdate()
+        End Try
         ' Nodes store only icon indexes (2 to 5, 10, 11). The pictures come from imagelist1, which
         ' must hold at least 12 images for all of them to show.
         Report_Tree.ImageList = imagelist1

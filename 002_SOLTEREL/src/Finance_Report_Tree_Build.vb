@@ -5,6 +5,7 @@ Module Finance_Report_Tree_Build
 
         Access_Form_Page = Format_Page
         Report_tree.BeginUpdate()
+        Try
         Report_tree.Nodes.Clear()
 
         ' Top-level folders are found by index in the order added: 0 Analysis, 1 Check Lists, 2
@@ -36,7 +37,9 @@ Module Finance_Report_Tree_Build
 
 
 
-        Report_tree.EndUpdate()
+        Finally
+            Report_tree.EndUpdate()
+        End Try
         ' The image numbers given to the nodes above refer to this list.
         Report_tree.ImageList = imagelist1
     End Sub

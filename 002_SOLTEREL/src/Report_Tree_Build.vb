@@ -11,6 +11,7 @@ Module Report_Tree_build
         ' Suppresses redraw while a few hundred nodes are added; EndUpdate below must run for the
         ' tree to repaint.
         Report_tree.BeginUpdate()
+        Try
 
         ' Everything is rebuilt from scratch, so custom file lists reflect the folders at the time
         ' of this call.
@@ -260,7 +261,9 @@ Module Report_Tree_build
         Report_tree.Nodes(Parnt).Nodes(sub_parnt).Nodes.Add("S130", "Map Density", 12, 13)
         Report_tree.Nodes(Parnt).Nodes(sub_parnt).Nodes.Add("S131", "Map Distance Density", 12, 13)
 
-        Report_tree.EndUpdate()
+        Finally
+            Report_tree.EndUpdate()
+        End Try
         ' The image and selected-image pairs given to nodes (2/3, 4/5, 6/7, 10/11, 12/13) are
         ' positions in imagelist1, so that list needs at least 14 images.
         Report_tree.ImageList = imagelist1
