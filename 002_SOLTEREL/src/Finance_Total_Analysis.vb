@@ -510,7 +510,7 @@ Public Class Finance_Total_Analysis
 
         Dim highest, lowest As Single
         Dim amt_count As Integer
-        Dim subtotal, avg As Single
+        Dim subtotal, avg As Decimal
         highest = -9999
         lowest = 100000000
         amt_count = 0
@@ -527,7 +527,7 @@ Public Class Finance_Total_Analysis
         Call OpenSV2("Qry_finance_pin_order")
 
         Dim j, id As Integer
-        Dim amt As Single
+        Dim amt As Decimal
 
         If MaxRowSV = -1 Then
             highest = 0
