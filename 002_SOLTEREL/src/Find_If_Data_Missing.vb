@@ -100,7 +100,7 @@ ToStage:
             Find_If_Missing_Teacher_Online_Email = 0
 
             DB_Family_View_Single2.OpenSV2("SELECT * FROM [tbl_Sign_Teacher] Where [person_id]=" & person_id & ";")
-            If Len(CStr(DB_Family_View_Single2.ViewSV2("Alternative_Mobile", 0))) > 0 Then
+            If Len(CStr(DB_Family_View_Single2.ViewSV2("Alternative_Email", 0))) > 0 Then
                 Find_If_Missing_Teacher_Online_Email = 0
                 Exit Function
             End If
