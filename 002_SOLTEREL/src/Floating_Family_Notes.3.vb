@@ -53,11 +53,11 @@ Partial Public Class Floating_Family_Notes
                 If System.IO.File.Exists(path) Then
                     ' If the file vanishes after the Exists check, FileMode.Open throws, and the
                     ' Catch below reports the error.
-                    Dim pFileStream As New System.IO.FileStream(path, System.IO.FileMode.Open)
-                    Objects2.Load(pFileStream, GrapeCity.ActiveReports.SectionReportModel.RichTextType.Rtf)
-                    ' The stream is released right after loading, so the file is not held open
-                    ' while the report renders.
-                    pFileStream.Dispose()
+                    Using pFileStream As New System.IO.FileStream(path, System.IO.FileMode.Open)
+                        Objects2.Load(pFileStream, GrapeCity.ActiveReports.SectionReportModel.RichTextType.Rtf)
+                        ' The stream is released right after loading, so the file is not held open
+                        ' while the report renders.
+                    End Using
                     ' The plain text box shows the rich text's plain content, and its visibility
                     ' is what the hide-all check below tests.
                     General_Plain.Text = Objects2.Text
@@ -74,10 +74,11 @@ Partial Public Class Floating_Family_Notes
                 ' The visit notes file is named V plus the surname id.
                 path = Nbpath + "V" & Report_surname_id & ".fll"
                 If System.IO.File.Exists(path) Then
-                    Dim pFileStream As New System.IO.FileStream(path, System.IO.FileMode.Open)
-                    Objects3.Load(pFileStream, GrapeCity.ActiveReports.SectionReportModel.RichTextType.Rtf)
-                    pFileStream.Dispose()
+                    Using pFileStream As New System.IO.FileStream(path, System.IO.FileMode.Open)
+                        Objects3.Load(pFileStream, GrapeCity.ActiveReports.SectionReportModel.RichTextType.Rtf)
+                    End Using
                     visit_plain.Text = Objects3.Text
+                    visit_plain.Visible = True
                 Else
                     visit_plain.Visible = False
                 End If
