@@ -53,6 +53,7 @@ Public Class Floating_Tree_Control
         Report_Mode_Operation = 1
         Dim child_form As Report_Viewer = New Report_Viewer
         child_form.ShowDialog()
+        child_form.Dispose()
     End Sub
 
     ''' <summary>The people a report runs on: here Master_Table as the caller built it before showing the tree; -1 stops the run.</summary>
@@ -105,7 +106,7 @@ Public Class Floating_Tree_Control
             Custom_Report_to_run = PassA : Custom_Report_type = pass1
         End If
         If Selected_report_To_run = 0 And Custom_Report_type = 0 Then Exit Sub '-skip report if not selected for run afterwards
-        Btn_Process.PerformClick()
+        Btn_Process_Click(Btn_Process, EventArgs.Empty)
     End Sub
 
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click

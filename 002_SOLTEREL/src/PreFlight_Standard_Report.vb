@@ -313,7 +313,7 @@ Public Class PreFlight_Standard_Report
             Exit Sub
         End If
 
-        btn_Process.PerformClick()
+        btn_Process_Click(btn_Process, EventArgs.Empty)
     End Sub
 
     Private Sub Report_tree_KeyDown(sender As Object, e As KeyEventArgs) Handles Report_tree.KeyDown

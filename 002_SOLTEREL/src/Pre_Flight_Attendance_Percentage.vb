@@ -362,7 +362,7 @@ Public Class Pre_Flight_Attendance_Percentage
             Custom_Report_type = pass1
         End If
         If Selected_report_To_run <> 0 Or Custom_Report_type <> 0 Then
-            btn_Process.PerformClick()
+            btn_Process_Click(btn_Process, EventArgs.Empty)
         End If
     End Sub
 
