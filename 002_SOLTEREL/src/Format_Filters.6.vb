@@ -114,7 +114,6 @@ Partial Public Class Format_Filters
             Format_Filters_More.Alpha_lower.Text = ViewSV("More_alpha_lower", 0)
             Format_Filters_More.Alpha_upper.Text = ViewSV("More_alpha_upper", 0)
             ' opton on 
-            Format_position_load = 0
             If Format_Filters_More.alpha_lower.Text > "A" Then Format_position_load = -1 : Format_Filter_More_Active = -1
             If Format_Filters_More.alpha_upper.Text < "Z" Then Format_position_load = -1 : Format_Filter_More_Active = -1
             ' Mapping
