@@ -27,6 +27,7 @@ Partial Public Class Format_Filters
     ''' focus.
     ''' </summary>
     Private Sub Basic_Potential_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Basic_Potential.SelectedIndexChanged
+        If Basic_Potential.SelectedIndex = -1 Then Exit Sub
         Basic_Status.SelectedIndex = -1
         Basic_Group.SelectedIndex = -1
         Basic_Active.SelectedIndex = -1
@@ -37,6 +38,7 @@ Partial Public Class Format_Filters
     End Sub
 
     Private Sub Basic_Family_Group_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Basic_Family_Group.SelectedIndexChanged
+        If Basic_Family_Group.SelectedIndex = -1 Then Exit Sub
         Basic_Status.SelectedIndex = -1
         Basic_Group.SelectedIndex = -1
         Basic_Active.SelectedIndex = -1
@@ -47,6 +49,7 @@ Partial Public Class Format_Filters
     End Sub
 
     Private Sub Basic_Occupation_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Basic_Occupation.SelectedIndexChanged
+        If Basic_Occupation.SelectedIndex = -1 Then Exit Sub
         Basic_Status.SelectedIndex = -1
         Basic_Group.SelectedIndex = -1
         Basic_Active.SelectedIndex = -1
@@ -57,6 +60,7 @@ Partial Public Class Format_Filters
     End Sub
 
     Private Sub Basic_SMS_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Basic_SMS.SelectedIndexChanged
+        If Basic_SMS.SelectedIndex = -1 Then Exit Sub
         Basic_Status.SelectedIndex = -1
         Basic_Group.SelectedIndex = -1
         Basic_Active.SelectedIndex = -1
