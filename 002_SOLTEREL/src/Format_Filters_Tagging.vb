@@ -67,6 +67,8 @@ Public Class Format_Filters_Tagging
             Group_Filter.SelectedIndex = 0
         Catch ex As Exception
             strSQL = ""
+            suppress_security_message = 0
+            loading = 0
             err("Filters Tagging Load", ex, strSQL, 0)
         End Try
 
