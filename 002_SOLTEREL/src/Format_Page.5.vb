@@ -121,9 +121,14 @@ Partial Public Class Format_Page
             file_name = Logo_Path & Water_mark_image.Items(Water_mark_image.SelectedIndex).ToString & ".pwt"
             ' The file is opened read-only.
             PathToImageFile = New System.IO.FileStream(file_name, IO.FileMode.Open, IO.FileAccess.Read)
-            Current_watermark.Image = Image.FromStream(PathToImageFile)
-            PathToImageFile.Close()
-            PathToImageFile.Dispose()
+            Try
+                Using loaded_image As Image = Image.FromStream(PathToImageFile)
+                    Current_watermark.Image = New Bitmap(loaded_image)
+                End Using
+            Finally
+                PathToImageFile.Close()
+                PathToImageFile.Dispose()
+            End Try
         End If
     End Sub
 
