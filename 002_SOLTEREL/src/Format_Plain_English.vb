@@ -430,7 +430,7 @@ Public Class Format_Plain_English
                         If ss = 2 Then ss1 = " (Must also NOT be tagged)"
                         If ss = 3 Then ss1 = " (Must also BE tagged)"
                         If Len(flex1) > 0 Then
-                            flexi_String = "(Must also have a flexi description = " & flex1
+                            flexi_String = " (Must also have a flexi description = " & flex1 & ")"
                         End If
                         TX("Flexi Field = " & filt1 & ss1 & flexi_String)
                     Case 7
