@@ -423,6 +423,7 @@ Module G_Pre_Sort
             ' so the grouped query can evaluate it.
             Build = Build & ",[surname_hidden],[other_surname]," & Function_call & " AS sort_surname "
             Grouped = Grouped & ",[surname_hidden],[other_surname]"
+            If Not Order.EndsWith(",") And Not Order.EndsWith("ORDER BY ") Then Order = Order & ","
             If Startup_Shutdown.Evralia_Sort_Change = 0 Then
                 ' ORDER BY repeats the whole expression instead of the sort_surname alias.
                 Order = Order & Function_call & ",[name]"
@@ -441,8 +442,11 @@ Module G_Pre_Sort
 
             Function_call = "IIf([surname_hidden],[surname],IIf(IsNull([other_surname]),[surname],[other_surname]))"
 
-            Build = Build & ",[surname_hidden],[other_surname]," & Function_call & " AS sort_surname "
-            Grouped = Grouped & ",[surname_hidden],[other_surname]"
+            If Not Build.Contains(" AS sort_surname ") Then
+                Build = Build & ",[surname_hidden],[other_surname]," & Function_call & " AS sort_surname "
+                Grouped = Grouped & ",[surname_hidden],[other_surname]"
+            End If
+            If Not Order.EndsWith(",") And Not Order.EndsWith("ORDER BY ") Then Order = Order & ","
             If Startup_Shutdown.Evralia_Sort_Change = 0 Then
                 Order = Order & Function_call & ",[name]"
             Else
