@@ -252,7 +252,7 @@ Public Class General_Error
         ' compares the last write dates of the last 10 error files, picks one and creates the error file there
         Dim Latest_Error_File As String
         Dim Latest_Number As Integer
-        Dim Latest_Date(10) As String
+        Dim Latest_Date(10) As DateTime
 
         For next_error_no = 1 To 10
 
