@@ -81,9 +81,9 @@ Public Class Global_Label_Preview
         End If
 
 
-        ' This runs after the pass7 branch, so it sets the mode even when the format buttons are
-        ' hidden for name tags.
-        If Default_Report_Format = 0 Then
+        ' This runs after the pass7 branch, so for name tags, where the format buttons are
+        ' hidden, it keeps the individual mode.
+        If Default_Report_Format = 0 AndAlso pass7 <> 2 Then
             family_format.Checked = True
         Else
             Individual_format.Checked = True
