@@ -18,7 +18,7 @@ Module Global_Module
             pos = InStr(txt, ".")
             ' With the caret after the point and one character already following it, the key is
             ' refused. This keeps the single decimal digit that Place_Decimal_Value depends on.
-            If carrott_position > pos Then
+            If carrott_position >= pos Then
                 If pos + 1 = Len(txt) Then
                     e.Handled = True : Exit Sub
                 End If
@@ -46,10 +46,10 @@ Module Global_Module
         ' Str puts a leading space before positive numbers, so Trim is needed before Left and
         ' Right.
         Dim row As String = Trim(Str(vl))
-        ' Values above 10000 carry one implied decimal digit. For example, 10125 gives "125",
-        ' which becomes "12.5"; 10005 gives "5", which becomes ".5" (0.5). A stored 10000 or less
-        ' is returned as a whole number.
-        If vl > 10000 Then
+        ' Values of 10000 and above carry one implied decimal digit. For example, 10125 gives "125",
+        ' which becomes "12.5"; 10005 gives "5", which becomes ".5" (0.5). A stored value below
+        ' 10000 is returned as a whole number.
+        If vl >= 10000 Then
             vl -= 10000
             row = Trim(Str(vl))
             Dim ro As String = Left(row, Len(row) - 1) & "." & Right(row, 1)
