@@ -572,6 +572,7 @@ Partial Public Class Global_setup
         Label_integer(19) = 0  ' bold
         Label_integer(20) = 0   ' italic
         Label_integer(21) = 0   ' underline
+        Label_integer(22) = 0   ' in surname
 
         Label_string(0) = "Arial"
         Label_string(1) = "Black"
@@ -782,6 +783,7 @@ Partial Public Class Global_setup
         Tag_integer(29) = 0   ' logo top margin
         Tag_integer(30) = 0
         Tag_integer(31) = 12
+        Tag_integer(32) = 0
         Tag_string(0) = "Arial"
         Tag_string(1) = "Black"
         Tag_string(2) = "Arial"
