@@ -160,7 +160,7 @@ Partial Public Class Global_setup
         If Len(Export_Default_Path) > 0 Then
             FolderBrowserDialog1.SelectedPath = Export_Default_Path 'default from global variable
         Else
-            FolderBrowserDialog1.SelectedPath = Environment.SpecialFolder.MyComputer                          'what dir it automatically opens to
+            FolderBrowserDialog1.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.MyComputer)                          'what dir it automatically opens to
         End If
         FolderBrowserDialog1.Description = "Select the folder to save Pastoral Care Exports to"
         FolderBrowserDialog1.ShowNewFolderButton = False

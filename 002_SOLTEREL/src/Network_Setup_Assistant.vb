@@ -110,7 +110,7 @@ Public Class Network_Setup_Assistant
 
 pass1x:
 
-67:         FolderBrowserDialog1.SelectedPath = Environment.SpecialFolder.MyComputer
+67:         FolderBrowserDialog1.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.MyComputer)
             FolderBrowserDialog1.Description = "Select the network folder that was created by Pastoral Care to store its data files"
             FolderBrowserDialog1.ShowNewFolderButton = False
             If FolderBrowserDialog1.ShowDialog() = DialogResult.Cancel Then
@@ -188,7 +188,7 @@ pass1:
 
 pass1x:
 
-67:         FolderBrowserDialog1.SelectedPath = Environment.SpecialFolder.MyComputer
+67:         FolderBrowserDialog1.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.MyComputer)
             FolderBrowserDialog1.Description = "Select the network drive that you wish Pastoral Care to create its network files on"
             FolderBrowserDialog1.ShowNewFolderButton = False
 
