@@ -121,10 +121,10 @@ Module Group_Edit_Module
                 last_one_was_a_gotcha = -1
                 If DB_Family_View_Single.ViewSV("position1", dbc) = 1 Or Last_Person_Id <> DB_Family_View_Single.ViewSV("surname_id", dbc) Then
 
-                    If DB_Family_View_Single.ViewSV("Family_Date_Tagged", dbc) = -1 Then
-                        List_Box.Items.Add(New Common_ListItem.ItemData2(Previous_Surname, Last_Person_Id, 0, DB_Family_View_Single.ViewSV("Family_date", dbc)), True)
+                    If DB_Family_View_Single.ViewSV("Family_Date_Tagged", dbc - 1) = -1 Then
+                        List_Box.Items.Add(New Common_ListItem.ItemData2(Previous_Surname, Last_Person_Id, 0, DB_Family_View_Single.ViewSV("Family_date", dbc - 1)), True)
                     Else
-                        List_Box.Items.Add(New Common_ListItem.ItemData2(Previous_Surname, Last_Person_Id, 0, DB_Family_View_Single.ViewSV("Family_date", dbc)), False)
+                        List_Box.Items.Add(New Common_ListItem.ItemData2(Previous_Surname, Last_Person_Id, 0, DB_Family_View_Single.ViewSV("Family_date", dbc - 1)), False)
                     End If
 
                     last_one_was_a_gotcha = 0
@@ -161,6 +161,13 @@ Module Group_Edit_Module
             End If
             last_one_was_a_gotcha = 0
         Next
+        If cls = 1 Then
+            If DB_Family_View_Single.ViewSV("Family_Date_Tagged", MaxRowSV) = -1 Then
+                List_Box.Items.Add(New Common_ListItem.ItemData2(Previous_Surname, Last_Person_Id, 0, DB_Family_View_Single.ViewSV("Family_date", MaxRowSV)), True)
+            Else
+                List_Box.Items.Add(New Common_ListItem.ItemData2(Previous_Surname, Last_Person_Id, 0, DB_Family_View_Single.ViewSV("Family_date", MaxRowSV)), False)
+            End If
+        End If
 
     End Sub
 
