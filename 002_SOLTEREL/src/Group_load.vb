@@ -214,9 +214,10 @@ Public Class Group_Load
             Loop
             Me.Close()
         Catch ex As Exception
-            ' An exception anywhere stops all later criteria and skips Close. Blocks already added
-            ' stay in the owner's list.
+            ' An exception anywhere stops all later criteria, and the window still closes. Blocks
+            ' already added stay in the owner's list.
             Call err("Group relationship loading groups", ex, "", 0)
+            Me.Close()
         End Try
     End Sub
 
