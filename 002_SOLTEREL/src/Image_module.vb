@@ -52,7 +52,11 @@ Module Image_module
         g.DrawImage(bm, 0, 0, bm2.Width + 1,
            bm2.Height + 1)
 
+        g.Dispose()
+        bm.Dispose()
+
         PictureBox1.Image = bm2
+        img.Dispose()
         ' CenterImage centres the smaller copy inside the box.
         PictureBox1.SizeMode = PictureBoxSizeMode.CenterImage
 
@@ -100,6 +104,9 @@ Module Image_module
         Dim g As Graphics = Graphics.FromImage(bm2)
         g.DrawImage(bm, 0, 0, bm2.Width + 1,
            bm2.Height + 1)
+
+        g.Dispose()
+        bm.Dispose()
 
         PictureBox1.Image = bm2
         PictureBox1.SizeMode = PictureBoxSizeMode.CenterImage
