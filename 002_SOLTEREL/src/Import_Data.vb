@@ -43,6 +43,7 @@ Public Class Import_Data
             Return
         End If
         open_import_DB() ' This is the way you opened the import database.
+        Try
 
         Open_Import_Table("Qry_status_list")
 
@@ -133,7 +134,9 @@ Public Class Import_Data
 
         ' All lists are filled while the database is open. Closing here also runs
         ' Crypt_Import_Database.
-        shut_down_import() 'This closes the import database.
+        Finally
+            shut_down_import() 'This closes the import database.
+        End Try
 
     End Sub
 
@@ -234,6 +237,7 @@ Public Class Import_Data
         Catch ex As Exception
             errstring = "An error occurred while trying to access your database. It is suggested that you reboot this computer and if your database is stored on a server it is suggested that you reboot your server. The access point where the error occurred was -'" & Sql1 & "'"
             err("Main conversion Launch", ex, errstring, 0)
+            MaxRowSV = -1
             Return Dt_Set
         End Try
 
@@ -361,7 +365,7 @@ Public Class Import_Data
             ' Flexi_description is hidden and filled at load. When it has any rows, ticked flexi
             ' questions go through this path instead of export_list.
             If Flexi_description.Items.Count > 0 Then ' We need to export this differently at this time.
-                Global_pass1(4) = -1
+                If flexi.CheckedItems.Count > 0 Then Global_pass1(4) = -1
                 For qw As Integer = 0 To flexi.CheckedItems.Count - 1
                     pass3 = 1
                     ' The id from the other database is not kept. Every copied flexi question
