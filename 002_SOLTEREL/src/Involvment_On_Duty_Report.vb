@@ -392,6 +392,7 @@ Public Class Involvment_On_Duty_Report
             eArgs.EOF = True
             ' pos goes back to -1 so a later run starts again at row 0.
             pos = -1
+            current_id = 0
 
             Exit Sub
         End If
