@@ -257,8 +257,12 @@ Public Class Letter_Image
                 Family_Portrait.Refresh()
                 cropWidth = e.X - cropX
                 cropHeight = e.Y - cropY
-                Family_Portrait.CreateGraphics.DrawRectangle(cropPen, cropX, cropY, cropWidth, cropHeight)
-                HiddenImage.CreateGraphics.DrawRectangle(cropPen, cropX * Size_Factor, cropY * Size_Factor, cropWidth * Size_Factor, cropHeight * Size_Factor)
+                Using gPortrait As Graphics = Family_Portrait.CreateGraphics
+                    gPortrait.DrawRectangle(cropPen, cropX, cropY, cropWidth, cropHeight)
+                End Using
+                Using gHidden As Graphics = HiddenImage.CreateGraphics
+                    gHidden.DrawRectangle(cropPen, cropX * Size_Factor, cropY * Size_Factor, cropWidth * Size_Factor, cropHeight * Size_Factor)
+                End Using
             End If
         Catch ex As Exception
 
@@ -296,6 +300,8 @@ Public Class Letter_Image
                 grphx.PixelOffsetMode = Drawing2D.PixelOffsetMode.HighQuality
                 grphx.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
                 grphx.DrawImage(originalImage, 0, 0, cb, GraphicsUnit.Pixel)
+                grphx.Dispose()
+                originalImage.Dispose()
 
                 'place the clone image inside the display picture box this acts as a preview for the user
                 PreviewPictureBox.Image = cropBitmap
@@ -314,7 +320,7 @@ Public Class Letter_Image
         'carries out the cropping
         Try
             If Not HiddenImage.Image Is Nothing Then
-                If cropWidth = 0 Or cropHeight = 0 Then
+                If cropWidth < 1 Or cropHeight < 1 Then
                     MsgBox("Please select an area to crop first", vbInformation, pc)
                     Exit Sub
                 End If
@@ -624,6 +630,7 @@ As Long
             End If
             image_change = 0
             Rotation_used = 0
+            brightness_image_loaded = 0
             Cursor.Current = Cursors.WaitCursor
             'make sure the image is correct
             Fix_display()
@@ -759,11 +766,14 @@ As Long
 
                 'Illustrates the copy
                 grfBrightness.DrawImage(imgGs, rect, 0, 0, new_bitmap.Width + 1, new_bitmap.Height + 1, GraphicsUnit.Pixel, imgAttributes)
+                grfBrightness.Dispose()
+                imgAttributes.Dispose()
 
                 HiddenImage.Image = new_bitmap
 
                 load_portrait_from_picture_box(Family_Portrait, HiddenImage)
 
+                Undo_picture.Image = Brightness_image.Image
                 btn_original.Enabled = True
                 Btn_undo.Enabled = True
 
