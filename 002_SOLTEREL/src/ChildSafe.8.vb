@@ -309,7 +309,7 @@ Partial Public Class ChildSafe
         Dim FILE_NAME As String = report_file
         If File.Exists(FILE_NAME) = True Then
             Dim FS As New FileStream(FILE_NAME, FileMode.Open, FileAccess.Read)
-            Preview_Report.Image = Image.FromStream(FS)
+            Preview_Report.Image = New Bitmap(Image.FromStream(FS))
             FS.Close()
             FS.Dispose()
             Preview_cover.Visible = False

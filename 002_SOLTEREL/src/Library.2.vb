@@ -287,7 +287,7 @@ Partial Public Class Library
             Chk_Loan_Type = 0
             DB_Family_Edit_Single.OpenSE("qry_library_asset_catagory_find")
         Else
-            DB_Family_View_Single.OpenSV("SELECT * FROM [qry_library_asset_load_catagory] Where Library_id = " & library_id & "AND " & library_filter2 & library_filter & ";")
+            DB_Family_View_Single.OpenSV("SELECT * FROM [qry_library_asset_load_catagory] Where Library_id = " & library_id & " AND " & library_filter2 & library_filter & ";")
 
             Chk_Loan_Type = -1
         End If
@@ -346,8 +346,12 @@ Partial Public Class Library
 
 
             If (Find_Due_Date_Text = -1 AndAlso Loan_chk > -1) Then
-                Loan_date = DB_Family_View_Single2.ViewSV2("Loan_date", 0)
-                Num_loan_days = DB_Family_View_Single2.ViewSV2("loan_days", 0)
+                Loan_rows = LRow2("asset_id=" & DB_Family_View_Single.ViewSV("asset_id", i))
+                If Loan_rows.length = 0 Then
+                    Continue For
+                End If
+                Loan_date = Mrow(Loan_rows(0), "Loan_date")
+                Num_loan_days = Mrow(Loan_rows(0), "loan_days")
 
                 Dim Due_back As Date = DateAdd("d", Num_loan_days, Loan_date)
 
@@ -744,10 +748,18 @@ Partial Public Class Library
 
         If File.Exists(image_file) Then
 
-            Dim FS As New FileStream(image_file, FileMode.Open, FileAccess.Read)
-            Preview_Report.Image = Image.FromStream(FS)
-            FS.Close()
-            FS.Dispose()
+            Try
+                Using FS As New FileStream(image_file, FileMode.Open, FileAccess.Read)
+                    Using Img As Image = Image.FromStream(FS)
+                        Preview_Report.Image = New Bitmap(Img)
+                    End Using
+                End Using
+            Catch ex As Exception
+                Preview_cover.Visible = True
+                Preview_Report.Visible = False
+                Preview_Background.Visible = False
+                Exit Sub
+            End Try
 
 
             Preview_cover.Visible = False

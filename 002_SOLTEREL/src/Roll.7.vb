@@ -269,7 +269,7 @@ Partial Public Class Roll
 
         If File.Exists(report_path) Then
             Dim fsPic As FileStream = New FileStream(report_path, FileMode.Open, FileAccess.Read)
-            Preview_Report.Image = Drawing.Image.FromStream(fsPic)
+            Preview_Report.Image = New Bitmap(Drawing.Image.FromStream(fsPic))
             fsPic.Close()
             fsPic.Dispose()
             Preview_cover.Visible = False

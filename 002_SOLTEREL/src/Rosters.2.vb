@@ -425,7 +425,7 @@ Partial Public Class Rosters
             End If
             If File.Exists(fix) = True Then
                 my_image = New FileStream(fix, FileMode.Open, FileAccess.Read)
-                Preview_Report.Image = Image.FromStream(my_image)
+                Preview_Report.Image = New Bitmap(Image.FromStream(my_image))
                 my_image.Close()
                 my_image.Dispose()
 

@@ -1357,7 +1357,7 @@ Public Class Weekly
 
         If File.Exists(rpt_path) Then
             Dim bm As New FileStream(rpt_path, FileMode.Open, FileAccess.Read)
-            Preview_Report.Image = Image.FromStream(bm)
+            Preview_Report.Image = New Bitmap(Image.FromStream(bm))
             bm.Close()
             bm.Dispose()
 
