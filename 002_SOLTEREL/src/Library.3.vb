@@ -88,7 +88,7 @@ Partial Public Class Library
         D_Due.Text = ""
         D_Reserved.Text = ""
         D_id.Text = ""
-        OpenSV("SELECT * FROM [tbl_library_name] WHERE [library_ID]=" & library_id & ";")
+        OpenSV("SELECT * FROM [tbl_library_name] WHERE [library_ID]=" & ComboItemD(Project, Project.SelectedIndex) & ";")
         library_maximum_loan_assets = ViewSV("borrow_amount", 0)
         new_Library = True
         ' This must stay after the release above. It records the new library so the next change or
@@ -387,7 +387,8 @@ Partial Public Class Library
             ' The selected IDs of both grids are saved because Load_Assets rebuilds them. After
             ' the reload the same rows are found by ID and made current again.
             Dim current_selected As Integer = record.Rows(record.CurrentRow.Index).Cells(0).Value
-            Dim current_selected2 As Integer = Assets_for_loaning_n.Rows(Assets_for_loaning_n.CurrentRow.Index).Cells(0).Value
+            Dim current_selected2 As Integer = -1
+            If Assets_for_loaning_n.CurrentRow IsNot Nothing Then current_selected2 = Assets_for_loaning_n.Rows(Assets_for_loaning_n.CurrentRow.Index).Cells(0).Value
             Library_Asset_Edit.ShowDialog()
             If pass1 = -1 Then
                 Load_Assets()
@@ -412,7 +413,7 @@ Partial Public Class Library
     End Sub
 
     Private Sub btn_Asset_History_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Asset_History.Click
-        If record.CurrentRow.Index > -1 Then
+        If record.CurrentRow IsNot Nothing AndAlso record.CurrentRow.Index > -1 Then
             pass1 = Val(record.Rows(record.CurrentRow.Index).Cells(0).Value)
             ' Val returns 0 for an empty or non-numeric cell, so those rows are treated as deleted
             ' as well.
