@@ -4,7 +4,7 @@ Partial Public Class Library
     Private Sub record_SelectionChanged(sender As Object, e As EventArgs) Handles record.SelectionChanged
         ' Cell 0 holds the asset id; deleted rows have blank cells, so Val gives 0 and every
         ' action on the asset is disabled.
-        If Val(record.Rows(record.CurrentRow.Index).Cells(0).Value) > 0 Then
+        If record.CurrentRow IsNot Nothing AndAlso Val(record.Rows(record.CurrentRow.Index).Cells(0).Value) > 0 Then
             btn_Asset_Edit.Enabled = True
             btn_Asset_Delete.Enabled = True
             btn_Asset_History.Enabled = True
@@ -112,6 +112,12 @@ Partial Public Class Library
             DB_Family_Edit_Single.openSE("SELECT * FROM [tbl_library_loan] WHERE [asset_id] =" & pointer & ";")
             DB_Family_Edit_Single.deleteAllRowsSE()
             DB_Family_Edit_Single.SaveSE()
+            'Remove the Reserved records of this asset
+            Dim cmd As New OleDb.OleDbCommand("DELETE FROM [Tbl_Library_on_hold] WHERE [asset_id]=?;", adoconnection)
+            cmd.Parameters.AddWithValue("?", pointer)
+            If Wifi_Active = True Then Open_Family_Database()
+            cmd.ExecuteNonQuery()
+            If Wifi_Active = True Then Close_Family_Database()
 
             'Delete the asset itself
 
@@ -256,7 +262,7 @@ Partial Public Class Library
             End If
 
             DB_Family_View_Single.openSV("SELECT * FROM [qry_library_loan_check] WHERE " & spare1 & " AND [person_id]=" & person_id & ";")
-            If MaxRowSV > 0 Then     'Using the qry should give us a max of 1, it could be 0 in the odd case where the asset is listed in a on load but this asset not currently borrowed and the status is set to On Loan
+            If MaxRowSV > -1 Then     'Using the qry should give us at most one row, it could be none in the odd case where the asset is listed in a on load but this asset not currently borrowed and the status is set to On Loan
                 dataA = Date_Short_Time(DB_Family_View_Single.ViewSV("Loan_date", 0))
                 loan_days = DB_Family_View_Single.ViewSV("loan_days", 0)
                 loanuntil = DateAdd("d", loan_days, dataA).ToString(Forced_Date_Format)  'This tool not worry about hours, minutes etc
@@ -397,7 +403,7 @@ Partial Public Class Library
             'Update the Live List Show People are on_hold
             For i = 0 To record.Rows.Count - 1
                 ' Only the first grid row with this id is updated; the loop stops there.
-                If record.Rows(i).Cells(0).Value = assetid Then
+                If Val(record.Rows(i).Cells(0).Value) = assetid Then
                     record.Rows(i).Cells(12).Value = zCounta1
                     record.Rows(i).Cells(13).Value = zCount3      'Number of Available duplicates 
                     Exit For 'Stop loop
@@ -451,7 +457,7 @@ Partial Public Class Library
 
     Private Sub Assets_for_loaning_n_SelectionChanged(sender As Object, e As EventArgs) Handles Assets_for_loaning_n.SelectionChanged
         ' Cell 4 is the asset's loan period; Val turns a blank cell from a deleted row into 0.
-        loan_days.Text = Val(Assets_for_loaning_n.Rows(Assets_for_loaning_n.CurrentRow.Index).Cells(4).Value)
+        If Assets_for_loaning_n.CurrentRow IsNot Nothing Then loan_days.Text = Val(Assets_for_loaning_n.Rows(Assets_for_loaning_n.CurrentRow.Index).Cells(4).Value)
 
         Try
             If Assets_for_loaning_n.CurrentRow.Index > -1 Then
