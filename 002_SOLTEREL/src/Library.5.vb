@@ -469,9 +469,9 @@ Partial Public Class Library
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
-        Library_Manage_BarCode_Return.ShowDialog()
-
         pass4 = 0
+
+        Library_Manage_BarCode_Return.ShowDialog()
 
         If pass4 = -1 Then
             CursorBusy()

@@ -290,6 +290,7 @@ Public Class Library_Manage_BarCode_Return
                 MsgBox("Success - Asset " & detail & " has been returned and the person who has it reserved has been notified", vbInformation + vbOKOnly, Pc)
 
             End If
+            pass4 = -1
         Catch ex As Exception
             Dim sMessage As String
 
