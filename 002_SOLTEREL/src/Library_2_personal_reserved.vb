@@ -357,7 +357,8 @@ Public Class Library_2_personal_reserved
                     phone.Text = "No"
                 End If
 
-                ' Status codes 1 to 6 map to shelf states; any other code sets no text.
+                ' Status codes 1 to 6 map to shelf states; any other code leaves the box empty.
+                status_t.Text = ""
                 Select Case Vrow(L_row(0).Item("status"))
 
                     Case 1
