@@ -150,7 +150,7 @@ Public Class Library_Asset_Add
                     Exit Sub
                 End If
 
-                If (Val(Me.Assett_Loan.Text) < 0) Then
+                If Len(Trim(Me.Assett_Loan.Text)) = 0 Then
                     counting = MsgBox("Please enter a loan period for this asset before attempting to add this asset", MsgBoxStyle.Information, Pc)
                     Exit Sub
                 End If
@@ -219,6 +219,9 @@ Public Class Library_Asset_Add
                     Call Save_Library_Duplicate(primary_id, savingID)
                 End If
 
+            Else
+                MsgBox("The Asset could not be added to the Library", MsgBoxStyle.Information, Pc)
+                Exit Sub
             End If
 
             If import_assets = 0 Then
@@ -567,6 +570,8 @@ Public Class Library_Asset_Add
             MsgBox("All Library Items selected have now been imported", MsgBoxStyle.Information, Pc)
 
         Catch ex As Exception
+            import_assets = 0
+            Library_Import.Dispose()
             importingData2 = ""
             Call err("Library Import", ex, importingData2, 0)
         End Try
