@@ -28,9 +28,10 @@ Public Class Library_Asset_Add_Copy
 
         Else
             If Copy_Details.Checked = True Then
-                ' pass2 is only ever set to -1 here; if unticked it keeps whatever value it
-                ' already held.
+                ' pass2 is set to -1 here; if unticked it is cleared to 0.
                 pass2 = -1
+            Else
+                pass2 = 0
             End If
             Me.Close()
         End If
