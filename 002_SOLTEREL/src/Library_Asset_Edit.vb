@@ -189,7 +189,7 @@ Public Class Library_Asset_Edit
                 Exit Sub
             End If
 
-            If Val(Assett_Loan.Text) < 0 Then
+            If Len(Trim(Assett_Loan.Text)) = 0 Then
                 answer = MsgBox("Please enter a loan period for this asset before attempting to add this asset", vbInformation, PC)
                 Exit Sub
             End If
@@ -378,7 +378,7 @@ Public Class Library_Asset_Edit
                 author = ""
                 copy_comment = ""
                 ISBN = ""
-                ' primary_id stays NO unless a new primary is picked below, and it is sent to the
+                ' primary_id stays NO unless a primary is picked below, and it is sent to the
                 ' cloud as is.
                 primary_id = NO
 
@@ -422,6 +422,9 @@ Public Class Library_Asset_Edit
                     ' The chosen primary is the one already linked, so nothing changes and Update
                     ' stays as it was.
                     If pass3 = copy_primary_id Then
+                        If update_copy = YES Then
+                            primary_id = copy_primary_id
+                        End If
                         Exit Sub
                     End If
 
