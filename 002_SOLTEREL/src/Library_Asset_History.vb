@@ -120,10 +120,9 @@ Public Class Library_Asset_History
             user = ViewSV("name", a1) & " " & ViewSV("surname", a1)
             person_id = ViewSV("person_id", a1)
             surname_id = ViewSV("surname_id", a1)
-            ' This overwrites the form-level asset_Id on every row, so after the loop it holds the
-            ' last row's asset_id, not pass1. Load_Reserve and the on-hold queries in the contact
-            ' handlers read it after this runs; with no rows it keeps the value set in Shown.
-            asset_Id = ViewSV("asset_id", a1)
+            ' Each row's asset_id is kept in a local, so the form-level asset_Id keeps the value
+            ' set in Shown for Load_Reserve and the on-hold queries in the contact handlers.
+            Dim row_asset_id As Integer = ViewSV("asset_id", a1)
             Dim isbn As String = ViewSV("ISBN", a1)
             borrowed = Date_Short_Time(ViewSV("Loan_date", a1))
             returned = Date_Short_Time(ViewSV("Loan_return", a1))
@@ -140,7 +139,7 @@ Public Class Library_Asset_History
             backup_date = ViewSV("dummy_key", a1)
             ' Values must stay in the grid's column order. Other handlers read by index: 0 the
             ' Remove tick, 6 the name, 7 the dummy_key, 8 person_id and 9 surname_id.
-            Assets_History.Rows.Add(False, asset_Id, isbn, borrowed, returned, difference, user, backup_date, person_id, surname_id)
+            Assets_History.Rows.Add(False, row_asset_id, isbn, borrowed, returned, difference, user, backup_date, person_id, surname_id)
         Next
         History_total.Text = Assets_History.Rows.Count
     End Sub
@@ -216,6 +215,7 @@ Public Class Library_Asset_History
             Call Create_Cloud_Library("10☺" & cloud_string)
         End If
         btn_remove.Enabled = False
+        tag_total = 0
         ' Reloading rebuilds every row with the tick cleared.
         Call load_History()
 
@@ -258,7 +258,7 @@ Public Class Library_Asset_History
                         Call SaveSE()
                         If Cloud_Active = True Then
                             cloud_string = Convert_Date_For_Cloud(Now())
-                            Call Create_Cloud_Library("8☺" & dummy_id & "☺" & asset_Id & "☺" & cloud_string)
+                            Call Create_Cloud_Library("8☺" & person_id & "☺" & asset_Id & "☺" & cloud_string)
                         End If
                     End If
                     Call Load_Reserve()
