@@ -34,7 +34,7 @@ Public Class Library_Asset_Stats_Run
             OpenSV4("SELECT * FROM [tbl_library_duplicate] ;") 'get duplicates for checking on asset count
 
             If Len(library_catagory_filter) > 0 Then
-                OpenSV3("SELECT * FROM [tbl_library_asset_catagory] WHERE " & library_catagory_filter & ";")
+                OpenSV5("SELECT * FROM [tbl_library_asset_catagory] WHERE " & library_catagory_filter & ";")
             End If
 
             'count 
@@ -52,7 +52,7 @@ Public Class Library_Asset_Stats_Run
                 Dim Count As Integer = 0
                 Dim ID As Integer = ViewSV("Asset_id", index)
                 If Len(library_catagory_filter) > 0 Then
-                    Dim row1x = LRow3("asset_id=" & ID)
+                    Dim row1x = LRow5("asset_id=" & ID)
                     If row1x.length = 0 Then
                         GoTo 10
                     End If

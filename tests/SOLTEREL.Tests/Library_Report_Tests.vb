@@ -128,6 +128,18 @@ Public Class Library_Report_Tests
     End Sub
 
     <Fact>
+    Public Sub Statistics_by_category_add_a_copys_borrowings_to_its_primary()
+        Using run = Library()
+            run.Execute("INSERT INTO [tbl_library_catagory] ([catagory_id], [library_id], [catagory], [Position1]) VALUES (1, 1, 'Maps', 1)")
+            run.Execute("INSERT INTO [tbl_library_asset_catagory] ([asset_id], [catagory_id], [Library_id], [catagory]) VALUES (1, 1, 1, 'Maps')")
+            run.Execute("INSERT INTO [tbl_library_duplicate] ([asset_id], [duplicate_asset_id]) VALUES (1, 2)") ' the hymn book is a copy of the atlas
+            Dim output As String = run.Run(8, "library reports", "R1012|O_ID|Maps|asset_stats_combine")
+            No_Error(output)
+            Assert.Contains("PAGE 1 Library Asset Statistics (Borrowed Amount) - Church Library|Borrowed|ID|Title|Bible Atlas|1|4|", output) ' 3 + the copy's 1
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Filters_leave_out_the_other_assets_and_labels_wait_for_a_name_tag()
         Using run = Library()
             run.Execute("INSERT INTO [tbl_library_catagory] ([catagory_id], [library_id], [catagory], [Position1]) VALUES (1, 1, 'Maps', 1)")
