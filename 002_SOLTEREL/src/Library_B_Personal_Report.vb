@@ -54,7 +54,7 @@ Public Class Library_B_Personal_Report
         ' worked out from these same rows.
         If pass4 = -1 Or pass5 = -1 Then
             OpenSV("SELECT * FROM [qry_library_on_loan] where [library_id] = " & library_id & " AND [Person_id]=" & pass1 & ";")
-            If MaxRowSV > -1 Then SubReport1.Visible = True
+            If pass4 = -1 AndAlso MaxRowSV > -1 Then SubReport1.Visible = True
 
             If pass5 = -1 Then
                 Dim xview3 As Object = Now.Day
