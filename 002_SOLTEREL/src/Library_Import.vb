@@ -138,7 +138,7 @@ Public Class Library_Import
             Header = 0
 
 
-            Using reader As New TextFieldParser(pth)
+            Using reader As New TextFieldParser(pth, System.Text.Encoding.GetEncoding(1252))
 
                 reader.TextFieldType = FieldType.Delimited
                 reader.SetDelimiters(",")
@@ -189,7 +189,7 @@ Public Class Library_Import
     ''' </summary>
     Public Sub Add_header(ByVal fl As String)
 
-        Using tbl As New TextFieldParser(fl)
+        Using tbl As New TextFieldParser(fl, System.Text.Encoding.GetEncoding(1252))
 
             tbl.TextFieldType = FieldType.Delimited
             tbl.SetDelimiters(",")
@@ -390,13 +390,13 @@ Public Class Library_Import
             desc = CommonClass.ListDesc(Import)
             id = CommonClass.ListItemD(Import)
 
-            If InStr(desc, ",") = 0 Then
+            If id = 0 Then
                 MsgBox("Nothing to unlink, you are yet to establish a link with your import data field.", MsgBoxStyle.Information, Pc)
                 Exit Sub
             End If
 
             ' We need to find the triplet (,(
-            pos = InStr(desc, ",")
+            pos = InStrRev(desc, ",(")
 
 
             Dim brack As String
