@@ -1,5 +1,6 @@
 Public Class Library_Individual_Audit
     Dim current_id As Integer
+    Dim history_count As Integer
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
         Me.Close()
     End Sub
@@ -168,6 +169,7 @@ Public Class Library_Individual_Audit
     End Sub
     Sub load_History()
         Individual_History.Rows.Clear()
+        history_count = 0
         OpenSV("SELECT * FROM [qry_library_asset_history] where [library_id] = " & library_id & " AND [person_id]=" & current_id & ";")
         For loop_form As Integer = 0 To MaxRowSV
             Dim asset_id As Integer = CInt(ViewSV("asset_id", loop_form))
@@ -200,7 +202,6 @@ Public Class Library_Individual_Audit
         End If
     End Sub
     Private Sub Individual_History_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Individual_History.CellContentClick
-        Dim history_count As Integer
         If Individual_History.Rows.Count > 0 Then
             If Individual_History.CurrentCell.ColumnIndex = 0 Then
                 If Individual_History.CurrentRow.Index > -1 Then
