@@ -1,5 +1,6 @@
 Public Class Library_Indvidual_Reserve_Details
     Dim current_id As Integer
+    Dim selected As Integer
 
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
         Me.Close()
@@ -39,6 +40,7 @@ Public Class Library_Indvidual_Reserve_Details
         Dim col9 As String
         Dim current_status As String
         Reserved.Rows.Clear()
+        selected = 0
         OpenSV("SELECT * FROM [qry_library_reserved_load] where [library_id] = " & library_id & " AND [Person_id]=" & current_id & ";")
         For i = 0 To MaxRowSV
             col1 = ViewSV("asset_id", i)
@@ -88,8 +90,6 @@ Public Class Library_Indvidual_Reserve_Details
     End Sub
 
     Private Sub Reserved_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Reserved.CellContentClick
-        Dim selected As Integer
-
         If Reserved.Rows.Count > 0 Then 'stops error if called when reservations does not exist
             If Reserved.CurrentCell.ColumnIndex = 0 Then
                 If Reserved.CurrentRow.Index > -1 Then
