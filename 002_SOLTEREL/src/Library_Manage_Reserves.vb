@@ -1,4 +1,5 @@
 Public Class Library_Manage_Reserves
+    Dim remove_count As Integer
 
     Private Sub Library_Manage_Reserves_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.Dispose()
@@ -40,6 +41,7 @@ Public Class Library_Manage_Reserves
     Public Sub Load_Reserve()
 
         reserved.Rows.Clear()
+        remove_count = 0
 
         OpenSV("SELECT * FROM [qry_library_reserved_load] where [library_id] = " & library_id & ";")
 
@@ -140,14 +142,9 @@ Public Class Library_Manage_Reserves
 
     Private Sub reserved_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles reserved.CellContentClick
 
-        Dim remove_count As Integer
-
         If reserved.Rows.Count > 0 Then
             If reserved.CurrentCell.ColumnIndex = 0 Then
                 If reserved.CurrentRow.Index > -1 Then
-                    ' remove_count starts at zero on every click, so it ends at 1 or -1 and the
-                    ' Remove button follows only the box just clicked, not how many rows are
-                    ' ticked.
                     If reserved.Item(0, reserved.CurrentRow.Index).Value() = False Then
                         reserved.Item(0, reserved.CurrentRow.Index).Value = True
                         remove_count = remove_count + 1
@@ -174,6 +171,7 @@ Public Class Library_Manage_Reserves
         Dim asset_id As Integer
         Dim Cloud_Asset_id As String
         Dim person_id As Integer
+        Dim cloud_person_id As Integer
 
         Try
 
@@ -211,11 +209,17 @@ Public Class Library_Manage_Reserves
                     SaveSE()
 
                     If Cloud_Active = True Then
+                        If Len(Cloud_Asset_id) > 0 And person_id <> cloud_person_id Then
+                            Call Convert_Date_For_Cloud(Now())
+                            Call Create_Cloud_Library("11☺" & Cloud_Asset_id & "☺" & cloud_person_id)
+                            Cloud_Asset_id = ""
+                        End If
+                        cloud_person_id = person_id
                         If Len(Cloud_Asset_id) = 0 Then
                             Cloud_Asset_id = asset_id
                         Else
-                            ' Ticked asset ids are sent in one cloud message joined by "#". For
-                            ' example, assets 12 and 15 give "12#15".
+                            ' Ticked asset ids of the same member are sent in one cloud message
+                            ' joined by "#". For example, assets 12 and 15 give "12#15".
                             Cloud_Asset_id = Cloud_Asset_id & "#" & asset_id
                         End If
                     End If
@@ -228,7 +232,7 @@ Public Class Library_Manage_Reserves
                     Call Convert_Date_For_Cloud(Now())
                     ' Fields are separated by "☺". The leading number marks the change: 11 here, 7
                     ' for SMS, 8 for email and 9 for phone.
-                    Call Create_Cloud_Library("11☺" & Cloud_Asset_id & "☺" & person_id)
+                    Call Create_Cloud_Library("11☺" & Cloud_Asset_id & "☺" & cloud_person_id)
                 End If
             End If
 
