@@ -240,6 +240,7 @@ Public Class Library_Search
                 If kill2 = -1 Then
                     'if kill2 = -1 then anser is exact bar-code, else it is a partial bar code. due to not all characters in tens of thousands
                     bar_serarch = -1
+                    memr = 0
                     ' Scanned digits become the Id text with leading zeros dropped. For example,
                     ' "00042X" gives ans = 6 and Ping = 42, so the Id column is searched for
                     ' exactly "42". Str puts a leading space before a positive number, which Trim
