@@ -76,7 +76,7 @@ Partial Public Class Link_B_Student_Class_Pickup
                         Try
                             SaveSE()
                         Catch ex As Exception
-
+                            Throw
                         End Try
                         student_id = u1
                     End If
@@ -107,7 +107,7 @@ Partial Public Class Link_B_Student_Class_Pickup
                 Try
                     SaveSE()
                 Catch ex As Exception
-
+                    Throw
                 End Try
             End If
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup2] Where [Student_id]=" & student_id & ";")
@@ -116,7 +116,7 @@ Partial Public Class Link_B_Student_Class_Pickup
                 Try
                     SaveSE()
                 Catch ex As Exception
-
+                    Throw
                 End Try
             End If
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup3] Where [Student_id]=" & student_id & ";")
@@ -125,7 +125,7 @@ Partial Public Class Link_B_Student_Class_Pickup
                 Try
                     SaveSE()
                 Catch ex As Exception
-
+                    Throw
                 End Try
             End If
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup4] Where [Student_id]=" & student_id & ";")
@@ -134,7 +134,7 @@ Partial Public Class Link_B_Student_Class_Pickup
                 Try
                     SaveSE()
                 Catch ex As Exception
-
+                    Throw
                 End Try
             End If
             ' Family and PC pickups are real people. Each needs an Adult_id from
@@ -159,7 +159,7 @@ Partial Public Class Link_B_Student_Class_Pickup
                         Try
                             SaveSE()
                         Catch ex As Exception
-
+                            Throw
                         End Try
                         Adult_id = u1
                     End If
@@ -216,7 +216,7 @@ Partial Public Class Link_B_Student_Class_Pickup
                         Try
                             SaveSE()
                         Catch ex As Exception
-
+                            Throw
                         End Try
                         Adult_id = u1
                     End If
@@ -498,20 +498,15 @@ Partial Public Class Link_B_Student_Class_Pickup
             For j = 0 To Class_Attach.Items.Count - 1
                 Class_Attach.SetItemChecked(j, False)
             Next j
-            ' A student without an online row has no stored links, so only the PC and visitor
-            ' ticks are cleared.
+            ' A student without an online row has no stored links: online id 0 matches none, so the
+            ' family list is filled and no pickup is ticked.
             OpenSV("SELECT * FROM [Tbl_Sign_Student_Online] WHERE [person_id]=" & Student_Person_ID & ";")
             If MaxRowSV > -1 Then
                 Dim Link_id As Integer
                 Link_id = ViewSV("Student_Id", 0)
                 Student_On_Line_Setup(student_id, Link_id)
             Else
-                For j = 0 To Pickup_PC.Items.Count - 1
-                    Pickup_PC.SetItemChecked(j, False)
-                Next j
-                For j = 0 To Pickup_Visitor.Items.Count - 1
-                    Pickup_Visitor.SetItemChecked(j, False)
-                Next j
+                Student_On_Line_Setup(student_id, 0)
             End If
             Reset_Step3()
             ' Clearing the other student lists matters because Btn_Create_Link_Click lets a later
@@ -556,6 +551,7 @@ Partial Public Class Link_B_Student_Class_Pickup
             For X = 0 To MaxRowSV
                 Z = ViewSV("Person_id", X)
                 If Z <> Last_Adult Then
+                    Last_Adult = Z
                     ' People marked as deceased are never offered as pickups.
                     If ViewSV("Decease", X) = 0 Then
                         ListBuild2(Pickup_Family_File, ViewSV("Surname", X) & " " & ViewSV("Name", X), family_id, Z, -7)
