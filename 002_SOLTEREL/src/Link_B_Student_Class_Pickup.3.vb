@@ -188,7 +188,7 @@ Partial Public Class Link_B_Student_Class_Pickup
                     Try
                         SaveSE()
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 End If
             Next
@@ -239,7 +239,7 @@ Partial Public Class Link_B_Student_Class_Pickup
                     Try
                         SaveSE()
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 End If
             Next
@@ -268,7 +268,7 @@ Partial Public Class Link_B_Student_Class_Pickup
                     Try
                         SaveSE()
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 End If
             Next
@@ -297,7 +297,7 @@ Partial Public Class Link_B_Student_Class_Pickup
                     Try
                         SaveSE()
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 End If
                 If Cloud_Active = -1 Then

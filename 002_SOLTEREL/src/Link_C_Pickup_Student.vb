@@ -147,8 +147,8 @@ Public Class Link_C_Pickup_Student
         End If
     End Sub
     ''' <summary>
-    ''' Removes the visitor record and its SnP_&lt;id&gt;.jpg portrait. SaveSE errors are ignored,
-    ''' so the file and list entry are removed either way.
+    ''' Removes the visitor record and its SnP_&lt;id&gt;.jpg portrait. A SaveSE error is reported,
+    ''' and the file and list entry are then left in place.
     ''' </summary>
     Private Sub Btn_Visitor_Delete_Click(sender As Object, e As EventArgs) Handles Btn_Visitor_Delete.Click
         Try
@@ -163,6 +163,7 @@ Public Class Link_C_Pickup_Student
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
                 If System.IO.File.Exists(Portrait_Path & "SnP_" & Vistor & ".jpg") = True Then
                     System.IO.File.Delete(Portrait_Path & "SnP_" & Vistor & ".jpg")
@@ -702,8 +703,8 @@ Public Class Link_C_Pickup_Student
         End Select
     End Sub
     ''' <summary>
-    ''' Removes the visiting student record and its SnS_&lt;id&gt;.jpg portrait. SaveSE errors are
-    ''' ignored here too.
+    ''' Removes the visiting student record and its SnS_&lt;id&gt;.jpg portrait. A SaveSE error is
+    ''' reported here too, and nothing more is removed.
     ''' </summary>
     Private Sub btn_Student_Visitor_Delete_Click(sender As Object, e As EventArgs) Handles btn_Student_Visitor_Delete.Click
         Try
@@ -718,6 +719,7 @@ Public Class Link_C_Pickup_Student
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
                 If System.IO.File.Exists(Portrait_Path & "SnS_" & Vistor & ".jpg") = True Then
                     System.IO.File.Delete(Portrait_Path & "SnS_" & Vistor & ".jpg")
@@ -971,6 +973,7 @@ Public Class Link_C_Pickup_Student
                         Try
                             SaveSE()
                         Catch ex As Exception
+                            Throw
                         End Try
                         SelectID = SelectID4
                     End If
@@ -1003,6 +1006,7 @@ Public Class Link_C_Pickup_Student
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
             End If
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup2] Where [adult_id]=" & SelectID & ";")
@@ -1011,6 +1015,7 @@ Public Class Link_C_Pickup_Student
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
             End If
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup3] Where [adult_id]=" & SelectID & ";")
@@ -1019,6 +1024,7 @@ Public Class Link_C_Pickup_Student
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
             End If
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup4] Where [adult_id]=" & SelectID & ";")
@@ -1027,6 +1033,7 @@ Public Class Link_C_Pickup_Student
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
             End If
             For Each itm As Object In Link_Files.CheckedItems
@@ -1050,6 +1057,7 @@ Public Class Link_C_Pickup_Student
                             Try
                                 SaveSE()
                             Catch ex As Exception
+                                Throw
                             End Try
                         Case 2
                             OpenSE("tbl_Sign_Link_pickup3")
@@ -1060,6 +1068,7 @@ Public Class Link_C_Pickup_Student
                             Try
                                 SaveSE()
                             Catch ex As Exception
+                                Throw
                             End Try
                     End Select
                 Else
@@ -1073,6 +1082,7 @@ Public Class Link_C_Pickup_Student
                             Try
                                 SaveSE()
                             Catch ex As Exception
+                                Throw
                             End Try
                         Case 2
                             OpenSE("tbl_Sign_Link_pickup4")
@@ -1083,6 +1093,7 @@ Public Class Link_C_Pickup_Student
                             Try
                                 SaveSE()
                             Catch ex As Exception
+                                Throw
                             End Try
                     End Select
                 End If
@@ -1107,6 +1118,7 @@ Public Class Link_C_Pickup_Student
                         Try
                             SaveSE()
                         Catch ex As Exception
+                            Throw
                         End Try
                         ID_S = SelectID4
                     End If
@@ -1125,6 +1137,7 @@ Public Class Link_C_Pickup_Student
                     Try
                         SaveSE()
                     Catch ex As Exception
+                        Throw
                     End Try
                 Else
                     OpenSE("tbl_Sign_Link_pickup2")
@@ -1135,6 +1148,7 @@ Public Class Link_C_Pickup_Student
                     Try
                         SaveSE()
                     Catch ex As Exception
+                        Throw
                     End Try
                 End If
             Next
@@ -1172,6 +1186,7 @@ Public Class Link_C_Pickup_Student
                 Me.Close()
             End If
         Catch ex As Exception
+            CursorFree()
             Dim strPassO As String = ""
             err("Sign In/Out pickup to student Link Btn Create", ex, strPassO, 0)
         End Try
@@ -1271,6 +1286,9 @@ Public Class Link_C_Pickup_Student
         Current_loaded_Student1_index = -1
         Current_loaded_Student2_index = -1
         Current_loaded_Student3_index = -1
+        Current_loaded_Pickup1_index = -1
+        Current_loaded_Pickup2_index = -1
+        Current_loaded_Pickup3_index = -1
         For Action = 0 To Link_Files.Items.Count - 1
             Link_Files.SetItemChecked(Action, False)
         Next Action
