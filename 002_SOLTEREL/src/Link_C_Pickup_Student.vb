@@ -1121,6 +1121,8 @@ Public Class Link_C_Pickup_Student
                             Throw
                         End Try
                         ID_S = SelectID4
+                    Else
+                        Continue For
                     End If
                 Else
                     ID_S = ViewSE("Student_id", 0)

@@ -328,7 +328,7 @@ Public Class Link_D_Student
                 Try
                     SaveSE()
                 Catch ex As Exception
-
+                    Throw
                 End Try
             End If
 
@@ -338,7 +338,7 @@ Public Class Link_D_Student
                 Try
                     SaveSE()
                 Catch ex As Exception
-
+                    Throw
                 End Try
             End If
 
@@ -348,7 +348,7 @@ Public Class Link_D_Student
                 Try
                     SaveSE()
                 Catch ex As Exception
-
+                    Throw
                 End Try
             End If
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup4] Where [adult_id]=" & adult_id & ";")
@@ -357,7 +357,7 @@ Public Class Link_D_Student
                 Try
                     SaveSE()
                 Catch ex As Exception
-
+                    Throw
                 End Try
             End If
 
@@ -386,7 +386,7 @@ Public Class Link_D_Student
                             Try
                                 SaveSE()
                             Catch ex As Exception
-
+                                Throw
                             End Try
                         Case 2
                             OpenSE("tbl_Sign_Link_pickup3")
@@ -397,7 +397,7 @@ Public Class Link_D_Student
                             Try
                                 SaveSE()
                             Catch ex As Exception
-
+                                Throw
                             End Try
                     End Select
 
@@ -412,7 +412,7 @@ Public Class Link_D_Student
                             Try
                                 SaveSE()
                             Catch ex As Exception
-
+                                Throw
                             End Try
                         Case 2
                             OpenSE("tbl_Sign_Link_pickup4")
@@ -423,7 +423,7 @@ Public Class Link_D_Student
                             Try
                                 SaveSE()
                             Catch ex As Exception
-
+                                Throw
                             End Try
                     End Select
                 End If
@@ -453,9 +453,11 @@ Public Class Link_D_Student
                         Try
                             SaveSE()
                         Catch ex As Exception
-
+                            Throw
                         End Try
                         student_idz = unique_id
+                    Else
+                        Continue For
                     End If
                 Else
                     student_idz = ViewSE("Student_id", 0)
@@ -472,7 +474,7 @@ Public Class Link_D_Student
                     Try
                         SaveSE()
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 Else
                     OpenSE("tbl_Sign_Link_pickup2")
@@ -483,7 +485,7 @@ Public Class Link_D_Student
                     Try
                         SaveSE()
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 End If
 
@@ -497,7 +499,7 @@ Public Class Link_D_Student
             ' selection indexes are reset so the next click is handled as a fresh selection.
             Student_Tab.SelectedIndex = 0
             Load_Link_Create_Students_Link3(Link_files, Student_load_Option, Student_load_Class_Filter, Student_load_No_pickups)
-            Pickup_Link_find_Students3(adult_id, person_id, mode, Link_files, Student_DB, Student_Visitor)
+            Pickup_Link_find_Students3(adult_id, person_id_in, mode, Link_files, Student_DB, Student_Visitor)
             Student_Tab.SelectedIndex = 0
             Current_loaded_Student2_index = -1
             Current_loaded_Student1_index = -1
@@ -519,6 +521,7 @@ Public Class Link_D_Student
                 Me.Close()
             End If
         Catch ex As Exception
+            CursorFree()
             Dim AuditMsg As String = ""
             err("Sign In/Out pickup students", ex, AuditMsg, 0)
 
@@ -697,7 +700,7 @@ Public Class Link_D_Student
                 Try
                     SaveSE()
                 Catch ex As Exception
-
+                    Throw
                 End Try
 
                 ' The portrait file is named from the id, so student 42 is "SnS_42.jpg" under
@@ -854,6 +857,7 @@ Public Class Link_D_Student
     ''' Any tick in Link_files, including ticks set by code, marks the dialog as changed.
     ''' </summary>
     Private Sub Link_files_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles Link_files.ItemCheck
+        If e.NewValue = CheckState.Checked Then Btn_Create_Link.Enabled = True
         Change = -1
     End Sub
 
