@@ -162,6 +162,8 @@ Partial Public Class Link_B_Student_Class_Pickup
                             Throw
                         End Try
                         Adult_id = u1
+                    Else
+                        Continue For
                     End If
                 Else
                     Adult_id = ViewSE("Adult_id", 0)
@@ -219,6 +221,8 @@ Partial Public Class Link_B_Student_Class_Pickup
                             Throw
                         End Try
                         Adult_id = u1
+                    Else
+                        Continue For
                     End If
                 Else
                     Adult_id = ViewSE("Adult_id", 0)

@@ -146,7 +146,7 @@ Public Class Link_E_Pickup
                 OpenSV("SELECT * FROM [tbl_People] Where [person_id]=" & person_id_in & ";")
                 If MaxRowSV > -1 Then
                     Family = ViewSV("Surname_id", 0)
-                    Student_On_Line_Setup(Family, Student_id_in)
+                    Student_On_Line_Setup(Family, person_id_in)
                 End If
             Else
                 Vistor_On_Line_Setup(Student_id_in)
@@ -266,30 +266,30 @@ Public Class Link_E_Pickup
 
             ' Every existing link for this student is deleted from all four tables before the
             ' checked items are written back. An unchecked item therefore loses its link, and an
-            ' empty selection never reaches this point. Save errors are swallowed, so a failed
-            ' delete is not reported.
+            ' empty selection never reaches this point. A failed delete is reported and nothing
+            ' more is written.
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup1] Where [Student_id]=" & Student_id & ";")
             If MaxRowSE > -1 Then
                 DeleteAllRowsSE()
-                Try : SaveSE() : Catch : End Try
+                Try : SaveSE() : Catch : Throw : End Try
             End If
 
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup2] Where [Student_id]=" & Student_id & ";")
             If MaxRowSE > -1 Then
                 DeleteAllRowsSE()
-                Try : SaveSE() : Catch : End Try
+                Try : SaveSE() : Catch : Throw : End Try
             End If
 
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup3] Where [Student_id]=" & Student_id & ";")
             If MaxRowSE > -1 Then
                 DeleteAllRowsSE()
-                Try : SaveSE() : Catch : End Try
+                Try : SaveSE() : Catch : Throw : End Try
             End If
 
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup4] Where [Student_id]=" & Student_id & ";")
             If MaxRowSE > -1 Then
                 DeleteAllRowsSE()
-                Try : SaveSE() : Catch : End Try
+                Try : SaveSE() : Catch : Throw : End Try
             End If
 
 
@@ -319,9 +319,11 @@ Public Class Link_E_Pickup
                         RowDataSE("Contact_Email_Person_ID", Contact_Email_Person_ID)
 
                         UpdateRowSE()
-                        Try : SaveSE() : Catch : End Try
+                        Try : SaveSE() : Catch : Throw : End Try
 
                         Adult_ID = New_Code
+                    Else
+                        Continue For
                     End If
                 Else
                     Adult_ID = ViewSE("Adult_id", 0)
@@ -346,7 +348,7 @@ Public Class Link_E_Pickup
                     RowDataSE("Student_id", Student_id)
                     RowDataSE("Adult_id", Adult_ID)
                     UpdateRowSE()
-                    Try : SaveSE() : Catch : End Try
+                    Try : SaveSE() : Catch : Throw : End Try
                 End If
 
             Next
@@ -379,8 +381,10 @@ Public Class Link_E_Pickup
                         RowDataSE("Contact_Email_Person_ID", Contact_Email_Person_ID)
 
                         UpdateRowSE()
-                        Try : SaveSE() : Catch : End Try
+                        Try : SaveSE() : Catch : Throw : End Try
                         Adult_ID = New_Code
+                    Else
+                        Continue For
                     End If
                 Else
                     Adult_ID = ViewSE("Adult_id", 0)
@@ -401,7 +405,7 @@ Public Class Link_E_Pickup
                     RowDataSE("Student_id", Student_id)
                     RowDataSE("Adult_id", Adult_ID)
                     UpdateRowSE()
-                    Try : SaveSE() : Catch : End Try
+                    Try : SaveSE() : Catch : Throw : End Try
                 End If
 
             Next
@@ -433,7 +437,7 @@ Public Class Link_E_Pickup
                     RowDataSE("Student_id", Student_id)
                     RowDataSE("Adult_id", Adult_ID)
                     UpdateRowSE()
-                    Try : SaveSE() : Catch : End Try
+                    Try : SaveSE() : Catch : Throw : End Try
                 End If
 
             Next
@@ -476,6 +480,7 @@ Public Class Link_E_Pickup
             Dim Activate As Integer
             Dim Saved_Tab_Index As Integer
 
+            Pickup_Family_File.Items.Clear()
             OpenSV("SELECT * FROM [Qry_Registry_Connect_People] WHERE [surname_ID]=" & Trim(Str(family_id)) & ";")
             For cc = 0 To MaxRowSV
                 Member_Person_id = ViewSV("Person_id", cc)
@@ -488,7 +493,7 @@ Public Class Link_E_Pickup
             Next
 
 
-            Sign_Load_Student_Online_Pickup_Into_Listboxes(person_id, PC_Top_Index, Pickup_Family_File, Pickup_PC, Pickup_Visitor)
+            Sign_Load_Student_Online_Pickup_Into_Listboxes(Student_id_in, PC_Top_Index, Pickup_Family_File, Pickup_PC, Pickup_Visitor)
 
             ' The All Families tab is shown briefly so the list has been laid out when TopIndex is
             ' set, and then the previous tab is restored. This happens only until First_time_Tab
@@ -766,7 +771,16 @@ Public Class Link_E_Pickup
                 If CRM_Pickup_Delete_Change = -1 Or CRM_Pickup_Offline_Name_Change = True Then
                     Find_Visiting_Pickup_File_Position(Pickup_Visitor)
                     Load_Visiting_Pickup(Pickup_Visitor)
-                    Vistor_On_Line_Setup(Student_id_in)
+                    If Student_mode_in = 1 Then
+                        Dim Family As Integer
+                        OpenSV("SELECT * FROM [tbl_People] Where [person_id]=" & person_id_in & ";")
+                        If MaxRowSV > -1 Then
+                            Family = ViewSV("Surname_id", 0)
+                            Student_On_Line_Setup(Family, person_id_in)
+                        End If
+                    Else
+                        Vistor_On_Line_Setup(Student_id_in)
+                    End If
                     Return_Pickup_Visitor_Position(Pickup_Visitor)
                 End If
             Else
@@ -799,7 +813,7 @@ Public Class Link_E_Pickup
                 OpenSE("SELECT * FROM [Tbl_Sign_Parent_Offline] WHERE [adult_id] =" & Adult_ID & ";")
 
                 DeleteAllRowsSE()
-                Try : SaveSE() : Catch : End Try
+                Try : SaveSE() : Catch : Throw : End Try
 
                 If System.IO.File.Exists(Portrait_Path & "SnP_" & Adult_ID & ".jpg") = True Then System.IO.File.Delete(Portrait_Path & "SnP_" & Adult_ID & ".jpg")
 
