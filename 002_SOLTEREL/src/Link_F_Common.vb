@@ -21,11 +21,12 @@ Module Link_F_Common
             ' 12. A link row is deleted only when this lookup matches at least one row.
             If DataRow_Retrieve_Data.LRow("Class_id=" & Str(x)).length > 0 Then DB_Family_Edit_Single.DeleteRowSE(i)
         Next i
-        ' A failed save is swallowed, so the caller gets no error and cannot tell whether the
-        ' deletions were stored.
+        ' A failed save is passed on to the caller, so it can tell that the deletions were not
+        ' stored.
         Try
             DB_Family_Edit_Single.SaveSE()
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Public Sub Clear_Link_Classes(Student_id As Integer, mode As Integer)
@@ -46,6 +47,7 @@ Module Link_F_Common
             Try
                 DB_Family_Edit_Single.SaveSE()
             Catch ex As Exception
+                Throw
             End Try
         Else
             DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Sign_Link_Class2] Where [Student_id]=" & Student_id & ";")
@@ -62,6 +64,7 @@ Module Link_F_Common
             Try
                 DB_Family_Edit_Single.SaveSE()
             Catch ex As Exception
+                Throw
             End Try
         End If
     End Sub
