@@ -230,7 +230,7 @@ Public Class Export_Directory_Progress
             personal_details_position = 0
 
             ' Maximum is the last row index so that Value = X stays within range.
-            ProgressBar.Maximum = Master_Table.Rows.Count - 1
+            ProgressBar.Maximum = Math.Max(0, Master_Table.Rows.Count - 1)
 
             For X As Integer = 0 To Master_Table.Rows.Count - 1
                 ' Rows must come grouped by surname id (column 2). A family closes when the id

@@ -110,7 +110,7 @@ Public Class Export_Mailing_Progress
             returned_person_pos = 0
             personal_details_position = 0
 
-            ProgressBar.Maximum = Master_Table.Rows.Count - 1
+            ProgressBar.Maximum = Math.Max(0, Master_Table.Rows.Count - 1)
             ' Master_Table columns are 0 surname, 1 given name, 2 family id, 3 person id and 4
             ' family position. In household mode, rows of one family must be adjacent, or that
             ' family is written on more than one line.

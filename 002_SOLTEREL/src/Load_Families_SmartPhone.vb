@@ -52,7 +52,7 @@ Public Class Load_Families_SmartPhone
             ReDim people_name(50)
             ReDim people_positions(50)
             upper = 0
-            ProgressBar.Maximum = Master_Table.Rows.Count - 1
+            ProgressBar.Maximum = Math.Max(0, Master_Table.Rows.Count - 1)
             For loader_1 As Integer = 0 To Master_Table.Rows.Count - 1
 
                 ProgressBar.Value = loader_1

@@ -175,7 +175,7 @@ Partial Public Class Roll
                     Call ListItemD(Old_Record, Old_Record.SelectedIndex)
 
                     Common_Progress_Load.Show()
-                    Common_Progress_Load.ProgressBar.Maximum = Master_Table.Rows.Count - 1
+                    Common_Progress_Load.ProgressBar.Maximum = Math.Max(0, Master_Table.Rows.Count - 1)
                     Application.DoEvents()
 
 

@@ -42,7 +42,7 @@ Public Class Tagging_Load_families
             'load details where 1 or 2 names available in family
             Dim x1 As Integer
 
-            ProgressBar.Maximum = Startup_Shutdown.Master_Table.Rows.Count - 1
+            ProgressBar.Maximum = Math.Max(0, Startup_Shutdown.Master_Table.Rows.Count - 1)
 
             For x = 0 To (Startup_Shutdown.Master_Table.Rows.Count - 1)
 

@@ -43,7 +43,7 @@ Public Class Visitation_Load_data
             c_nm1 = ""
             c_nm2 = ""
 
-            ProgressBar.Maximum = Master_Table.Rows.Count - 1
+            ProgressBar.Maximum = Math.Max(0, Master_Table.Rows.Count - 1)
             OpenSV("tbl_Visitation_target")
             OpenSV2("tbl_Visitation_request")
             OpenSV3("SELECT * FROM tbl_visitation WHERE " & PassA & ";")
