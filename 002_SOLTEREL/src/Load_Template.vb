@@ -19,15 +19,15 @@ Public Class Load_Template
     Private Sub Custom_Letter_Load_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
-            ' Keep the mode the caller passed in pass1, because pass1 is reset to 0 once the list
-            ' is filled.
+            ' Keep the mode the caller passed in pass1, because pass1 is reset to -1 (Cancel) once
+            ' the list is filled.
             load_mode = pass1
 
             ' List entries are used as bare template names, since the handlers below append the
             ' extensions themselves.
             Load_File_Names(Available_Records, Template_Folder, "*.Smt")
 
-            pass1 = 0
+            pass1 = -1
 
         Catch ex As Exception
             Dim in3 As String = ""
@@ -72,11 +72,12 @@ Public Class Load_Template
 
                         ' Each delete has its own Try so that a failure on one file still lets the
                         ' others be attempted.
+                        Dim del_failed As Boolean = False
                         Try
                             File.Delete(fname)
 
                         Catch ex5 As Exception
-
+                            del_failed = True
                         End Try
 
 
@@ -84,7 +85,7 @@ Public Class Load_Template
                             File.Delete(fname1)
 
                         Catch ex5 As Exception
-
+                            del_failed = True
                         End Try
 
 
@@ -92,7 +93,7 @@ Public Class Load_Template
                             File.Delete(fname2)
 
                         Catch ex5 As Exception
-
+                            del_failed = True
                         End Try
 
 
@@ -100,12 +101,16 @@ Public Class Load_Template
                             File.Delete(fname3)
 
                         Catch ex4 As Exception
-
+                            del_failed = True
                         End Try
 
 
-                        ' The entry leaves the list even if a delete above failed.
-                        Available_Records.Items.Remove(Available_Records.SelectedItem)
+                        ' The entry leaves the list only if every delete above succeeded.
+                        If del_failed Then
+                            MsgBox("The Template could not be fully deleted.", MsgBoxStyle.Exclamation, Pc)
+                        Else
+                            Available_Records.Items.Remove(Available_Records.SelectedItem)
+                        End If
 
 
                     Catch ex As Exception
