@@ -153,6 +153,7 @@ Public Class Logo_Image
                 Original_Size.Text = CInt(GetImageFileSize(File_path) / 1000) & "K Bytes"
                 rotate_amount = 0
                 image_change = 0
+                brightness_image_loaded = 0
                 ' Setting Value in code does not raise Scroll, which fires only when the user
                 ' moves the slider.
                 Brightness_track.Value = 0
@@ -233,6 +234,7 @@ Public Class Logo_Image
                 cropHeight = 0
                 cropX = e.X
                 cropY = e.Y
+                If cropPen IsNot Nothing Then cropPen.Dispose()
                 cropPen = New Pen(cropPenColor, cropPenSize)
                 cropPen.DashStyle = Drawing2D.DashStyle.DashDotDot
                 Me.Cursor = Cursors.Cross
@@ -251,8 +253,12 @@ Public Class Logo_Image
                 Family_Portrait.Refresh()
                 cropWidth = e.X - cropX
                 cropHeight = e.Y - cropY
-                Family_Portrait.CreateGraphics.DrawRectangle(cropPen, cropX, cropY, cropWidth, cropHeight)
-                HiddenImage.CreateGraphics.DrawRectangle(cropPen, cropX * Size_Factor, cropY * Size_Factor, cropWidth * Size_Factor, cropHeight * Size_Factor)
+                Using g As Graphics = Family_Portrait.CreateGraphics
+                    g.DrawRectangle(cropPen, cropX, cropY, cropWidth, cropHeight)
+                End Using
+                Using g2 As Graphics = HiddenImage.CreateGraphics
+                    g2.DrawRectangle(cropPen, cropX * Size_Factor, cropY * Size_Factor, cropWidth * Size_Factor, cropHeight * Size_Factor)
+                End Using
             End If
         Catch ex As Exception
         End Try
@@ -288,7 +294,7 @@ Public Class Logo_Image
         Try
             If Me.HiddenImage.Image IsNot Nothing Then
                 ' Reset_Crop zeroes these after every edit, so a crop always needs a fresh drag.
-                If cropWidth = 0 Or cropHeight = 0 Then
+                If cropWidth < 1 Or cropHeight < 1 Then
                     MsgBox("Please select an area to crop first", MsgBoxStyle.Information, Pc)
                     Exit Sub
                 End If
@@ -431,6 +437,7 @@ Public Class Logo_Image
                 Reset_Crop()
                 load_portrait_from_picture_box(HiddenImage, Rotate_image)
                 load_portrait_from_picture_box(Family_Portrait, HiddenImage)
+                Rotation_used = -1
                 ' The undo snapshot predates the reload from the master, so undo is switched off.
                 Btn_undo.Enabled = False
             End If
@@ -627,6 +634,7 @@ Public Class Logo_Image
                 Me.HiddenImage.Image = newImage
                 load_portrait_from_picture_box(Family_Portrait, HiddenImage)
                 btn_original.Enabled = True
+                Undo_picture.Image = oldImage
                 Btn_undo.Enabled = True
             End If
         Catch ex As Exception
