@@ -274,9 +274,9 @@ end_of_search:
         CType(Owner, Dashboard).dates_unknown.Rows(1).Cells(1).Value = dob_total
         For X = 0 To 16
             CType(Owner, Dashboard).Age_info.Rows(X).Cells(1).Value = Age(X)
-            ' The divisor removes only the people counted in dob_total. People with a "1800" date
-            ' stay in it even though they fall in no bucket.
-            CType(Owner, Dashboard).Age_info.Rows(X).Cells(2).Value = Percentage_Calc(Age(X), Total_Found - dob_total)
+            ' The divisor removes the people counted in dob_total and the people with a "1800"
+            ' date, since they fall in no bucket.
+            CType(Owner, Dashboard).Age_info.Rows(X).Cells(2).Value = Percentage_Calc(Age(X), Total_Found - dob_total - no_dob_total)
 
         Next
 
