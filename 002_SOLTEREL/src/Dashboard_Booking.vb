@@ -504,6 +504,8 @@ jump_to:
             CursorFree()
 
         Catch ex As Exception
+            Booking_Grid.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
+            CursorFree()
             err("Dashboard Venue Load Bookings Calendar", ex, "", 0)
 
         End Try
