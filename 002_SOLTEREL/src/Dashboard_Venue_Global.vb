@@ -364,7 +364,7 @@ Public Class Dashboard_Venue_Global
         If All_Booking_Grid.Rows.Count > 0 Then
             If All_Booking_Grid.CurrentRow.Index > -1 Then
                 ' pass1 and pass2 hold this dashboard's filter, and Make_Booking overwrites them.
-                ' They are put back before the reload because load_Records reads pass1 to choose
+                ' They are put back once the dialog closes because load_Records reads pass1 to choose
                 ' which bookings to list.
                 Dim sourcepass1 = pass1
                 Dim sourcepass2 = pass2
@@ -374,12 +374,12 @@ Public Class Dashboard_Venue_Global
                 pass10 = 0
                 pass2 = Venue_Booking_Project_Id
                 Make_Booking.ShowDialog(Me)
+                pass1 = sourcepass1
+                pass2 = sourcepass2
                 ' The grid is rebuilt only when Make_Booking leaves pass10 at -1. pass10 is
                 ' cleared to 0 before the dialog opens.
                 If pass10 = -1 Then
                     pass9 = -1
-                    pass1 = sourcepass1
-                    pass2 = sourcepass2
                     Call load_Records()
                 End If
             Else
