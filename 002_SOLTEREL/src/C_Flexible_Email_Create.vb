@@ -436,7 +436,7 @@ line1:
 
 
             mailer.BodyHtmlText = Me.message_Variable
-            mailer.BodyPlainText = Email_Message_Plain_text_Memory
+            mailer.BodyPlainText = Me.Message_Variable_Plain_Text
             mailer.Message.ImportRelatedFiles(MailBee.Mime.ImportRelatedFilesOptions.Delete)
             Me.message_Variable = mailer.BodyHtmlText
             put_this_back = Me.message_Variable

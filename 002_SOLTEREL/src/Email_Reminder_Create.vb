@@ -393,7 +393,7 @@ exit_point9:
             line1 = stData_number
             message_Variable = stData_number
             mailer.BodyHtmlText = message_Variable
-            mailer.BodyPlainText = Email_Message_Plain_text_Memory
+            mailer.BodyPlainText = Message_Variable_Plain_Text
             mailer.Message.ImportRelatedFiles(1)
             message_Variable = mailer.BodyHtmlText
             line1 = message_Variable

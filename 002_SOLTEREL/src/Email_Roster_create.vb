@@ -414,7 +414,7 @@ Public Class Email_Roster_Create
 
             message_Variable = Saved_message_Variable
             mailer.BodyHtmlText = message_Variable
-            mailer.BodyPlainText = Email_Message_Plain_text_Memory
+            mailer.BodyPlainText = Message_Variable_Plain_Text
             mailer.Message.ImportRelatedFiles(ImportRelatedFilesOptions.EnableHtmlUrls)
             message_Variable = mailer.BodyHtmlText
             Saved_message_Variable_v2 = message_Variable

@@ -325,7 +325,7 @@ Public Class Pickup_Plus_Bulk_Email_Create
             Message_Variable_Plain_Text = Plain_Text_Message
             message_Variable = CC_Message_RTF
             mailer.BodyHtmlText = message_Variable
-            mailer.BodyPlainText = Email_Message_Plain_text_Memory
+            mailer.BodyPlainText = Message_Variable_Plain_Text
             mailer.Message.ImportRelatedFiles(ImportRelatedFilesOptions.SkipExistingFiles)
 
             For x_created = 0 To CC_Email_DataTable.Rows.Count - 1
