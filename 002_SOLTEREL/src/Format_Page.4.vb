@@ -778,11 +778,15 @@ Partial Public Class Format_Page
             ' List entries are used as bare names, and the ".plg" extension is added back here.
             ' Logo_Path is joined by plain concatenation, so it has to end with a path separator.
             Dim fileName As String = Logo_Path & Logo_listbox.Items.Item(Logo_listbox.SelectedIndex).ToString & ".plg"
-            Using stream As New System.IO.FileStream(fileName, FileMode.Open, FileAccess.Read)
-                Using Loaded_Image As Image = System.Drawing.Image.FromStream(stream)
-                    current_logo.Image = New Bitmap(Loaded_Image)
+            Try
+                Using stream As New System.IO.FileStream(fileName, FileMode.Open, FileAccess.Read)
+                    Using Loaded_Image As Image = System.Drawing.Image.FromStream(stream)
+                        current_logo.Image = New Bitmap(Loaded_Image)
+                    End Using
                 End Using
-            End Using
+            Catch ex As Exception
+                err("Logo Load", ex, "", 0)
+            End Try
         End If
     End Sub
 #End Region
