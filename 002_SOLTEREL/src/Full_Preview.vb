@@ -4,6 +4,7 @@ Public Class Full_Preview
     ''' Closing disposes the form, so each showing needs a new instance.
     ''' </summary>
     Private Sub Full_Preview_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Preview_Report.Image IsNot Nothing Then Preview_Report.Image.Dispose()
         Me.Dispose()
     End Sub
     Public Sub New()
@@ -46,10 +47,9 @@ Public Class Full_Preview
                 End If
             End If
             If File.Exists(Report_To_Load) Then
-                Dim fs As FileStream = New FileStream(Report_To_Load, FileMode.Open, FileAccess.Read)
-                Preview_Report.Image = New Bitmap(Image.FromStream(fs))
-                fs.Close()
-                fs.Dispose()
+                Using fs As FileStream = New FileStream(Report_To_Load, FileMode.Open, FileAccess.Read)
+                    Preview_Report.Image = New Bitmap(Image.FromStream(fs))
+                End Using
                 Preview_Report.Visible = True
             End If
         Catch ex As Exception
