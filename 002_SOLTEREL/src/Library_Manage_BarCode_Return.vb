@@ -94,7 +94,13 @@ Public Class Library_Manage_BarCode_Return
 
                 D_key = Val(Mid(code_text, 1, find_x - 1))
                 ' A zero id such as "000X" is ignored.
-                If D_key < 1 Then Exit Sub
+                If D_key < 1 Then
+                    bar_entry.Text = ""
+                    Bar_Code.Text = ""
+                    bar_entry.Focus()
+                    CursorFree()
+                    Exit Sub
+                End If
 
                 If code_type = -1 Then
 
@@ -220,7 +226,10 @@ Public Class Library_Manage_BarCode_Return
                 PassA = detail
                 Call Library_On_Hold_Next_Person.ShowDialog()
 
-                If pass3 = 0 Then flag64 = 0
+                If pass3 = 0 Then
+                    flag64 = 0
+                    hit_no_button = -1
+                End If
 
                 'Reserved = Not On Shelf
                 If pass3 = -1 Then
