@@ -566,7 +566,7 @@ Partial Public Class Link_B_Student_Class_Pickup
                 Dim Adult_ID As Integer = ListItemD(Pickup_Visitor, -1)
                 OpenSE("SELECT * FROM [Tbl_Sign_Parent_Offline] WHERE [adult_id] =" & Adult_ID & ";")
                 DeleteAllRowsSE()
-                Try : SaveSE() : Catch : Throw : End Try
+                SaveSE()
                 If IO.File.Exists(Portrait_Path & "SnP_" & Adult_ID & ".jpg") = True Then IO.File.Delete(Portrait_Path & "SnP_" & Adult_ID & ".jpg")
                 Pickup_Visitor.Items.RemoveAt(Pickup_Visitor.SelectedIndex)
                 Panel_Pickup_Visitors.Enabled = False

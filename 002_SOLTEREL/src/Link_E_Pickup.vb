@@ -142,12 +142,7 @@ Public Class Link_E_Pickup
             ' Mode 1 loads the student's own family into the Family File tab. Other modes clear
             ' that tab and leave tab 0. If the person row is missing, no family list is built.
             If Student_mode_in = 1 Then
-                Dim Family As Integer
-                OpenSV("SELECT * FROM [tbl_People] Where [person_id]=" & person_id_in & ";")
-                If MaxRowSV > -1 Then
-                    Family = ViewSV("Surname_id", 0)
-                    Student_On_Line_Setup(Family, person_id_in)
-                End If
+                Student_Family_Setup()
             Else
                 Vistor_On_Line_Setup(Student_id_in)
                 If Pickup_Tab.SelectedIndex = 0 Then Pickup_Tab.SelectedIndex = 1
@@ -214,12 +209,7 @@ Public Class Link_E_Pickup
             ' click be handled.
             Current_loaded_Pickup2_index = -1
             If Student_mode_in = 1 Then
-                Dim Family As Integer
-                OpenSV("SELECT * FROM [tbl_People] Where [person_id]=" & person_id_in & ";")
-                If MaxRowSV > -1 Then
-                    Family = ViewSV("Surname_id", 0)
-                    Student_On_Line_Setup(Family, person_id_in)
-                End If
+                Student_Family_Setup()
             Else
                 Vistor_On_Line_Setup(Student_id_in)
                 If Pickup_Tab.SelectedIndex = 0 Then Pickup_Tab.SelectedIndex = 1
@@ -271,25 +261,25 @@ Public Class Link_E_Pickup
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup1] Where [Student_id]=" & Student_id & ";")
             If MaxRowSE > -1 Then
                 DeleteAllRowsSE()
-                Try : SaveSE() : Catch : Throw : End Try
+                SaveSE()
             End If
 
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup2] Where [Student_id]=" & Student_id & ";")
             If MaxRowSE > -1 Then
                 DeleteAllRowsSE()
-                Try : SaveSE() : Catch : Throw : End Try
+                SaveSE()
             End If
 
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup3] Where [Student_id]=" & Student_id & ";")
             If MaxRowSE > -1 Then
                 DeleteAllRowsSE()
-                Try : SaveSE() : Catch : Throw : End Try
+                SaveSE()
             End If
 
             OpenSE("SELECT * FROM [tbl_Sign_Link_pickup4] Where [Student_id]=" & Student_id & ";")
             If MaxRowSE > -1 Then
                 DeleteAllRowsSE()
-                Try : SaveSE() : Catch : Throw : End Try
+                SaveSE()
             End If
 
 
@@ -319,7 +309,7 @@ Public Class Link_E_Pickup
                         RowDataSE("Contact_Email_Person_ID", Contact_Email_Person_ID)
 
                         UpdateRowSE()
-                        Try : SaveSE() : Catch : Throw : End Try
+                        SaveSE()
 
                         Adult_ID = New_Code
                     Else
@@ -348,7 +338,7 @@ Public Class Link_E_Pickup
                     RowDataSE("Student_id", Student_id)
                     RowDataSE("Adult_id", Adult_ID)
                     UpdateRowSE()
-                    Try : SaveSE() : Catch : Throw : End Try
+                    SaveSE()
                 End If
 
             Next
@@ -381,7 +371,7 @@ Public Class Link_E_Pickup
                         RowDataSE("Contact_Email_Person_ID", Contact_Email_Person_ID)
 
                         UpdateRowSE()
-                        Try : SaveSE() : Catch : Throw : End Try
+                        SaveSE()
                         Adult_ID = New_Code
                     Else
                         Continue For
@@ -405,7 +395,7 @@ Public Class Link_E_Pickup
                     RowDataSE("Student_id", Student_id)
                     RowDataSE("Adult_id", Adult_ID)
                     UpdateRowSE()
-                    Try : SaveSE() : Catch : Throw : End Try
+                    SaveSE()
                 End If
 
             Next
@@ -437,7 +427,7 @@ Public Class Link_E_Pickup
                     RowDataSE("Student_id", Student_id)
                     RowDataSE("Adult_id", Adult_ID)
                     UpdateRowSE()
-                    Try : SaveSE() : Catch : Throw : End Try
+                    SaveSE()
                 End If
 
             Next
@@ -568,6 +558,17 @@ Public Class Link_E_Pickup
     ''' For a visiting student there is no family file, so only the All Families and Visiting lists
     ''' receive the existing links.
     ''' </summary>
+    ''' <summary>Mode 1: loads the student's own family into the Family File tab. If the person row is missing, no
+    ''' family list is built.</summary>
+    Sub Student_Family_Setup()
+        Dim Family As Integer
+        OpenSV("SELECT * FROM [tbl_People] Where [person_id]=" & person_id_in & ";")
+        If MaxRowSV > -1 Then
+            Family = ViewSV("Surname_id", 0)
+            Student_On_Line_Setup(Family, person_id_in)
+        End If
+    End Sub
+
     Sub Vistor_On_Line_Setup(ByVal Student_id As Integer)
         Try
             Dim PC_Top_Index As Integer
@@ -772,12 +773,7 @@ Public Class Link_E_Pickup
                     Find_Visiting_Pickup_File_Position(Pickup_Visitor)
                     Load_Visiting_Pickup(Pickup_Visitor)
                     If Student_mode_in = 1 Then
-                        Dim Family As Integer
-                        OpenSV("SELECT * FROM [tbl_People] Where [person_id]=" & person_id_in & ";")
-                        If MaxRowSV > -1 Then
-                            Family = ViewSV("Surname_id", 0)
-                            Student_On_Line_Setup(Family, person_id_in)
-                        End If
+                        Student_Family_Setup()
                     Else
                         Vistor_On_Line_Setup(Student_id_in)
                     End If
@@ -813,7 +809,7 @@ Public Class Link_E_Pickup
                 OpenSE("SELECT * FROM [Tbl_Sign_Parent_Offline] WHERE [adult_id] =" & Adult_ID & ";")
 
                 DeleteAllRowsSE()
-                Try : SaveSE() : Catch : Throw : End Try
+                SaveSE()
 
                 If System.IO.File.Exists(Portrait_Path & "SnP_" & Adult_ID & ".jpg") = True Then System.IO.File.Delete(Portrait_Path & "SnP_" & Adult_ID & ".jpg")
 
