@@ -683,32 +683,21 @@ Public Class Email_Lists_Edit
             End If
             Family.SelectedIndex = -1
             others.SelectedIndex = -1
-            If family_mode = -1 Then
-                Call OpenSV("SELECT * FROM [qry_sms_access_family] WHERE [surname_id] =" & Str(surname_id_position_id) & ";")
-                Dim n As Integer
-                For n = 0 To MaxRowSV
-                    Call OpenSE("SELECT * FROM [tbl_list_groups] WHERE [list_id] =" & Str(list_id) & " AND [Person_id] =" & Str(CInt(ViewSV("person_id", n))) & ";")
-                    If MaxRowSE > -1 Then
-                        Call EditSE("forced_list", 0, 0)
-                        Call EditSE("forced_person", 0, 0)
-                        Call SaveSE()
-                        If Cloud_Active = -1 Then
-                            Call Create_Updated_list("5☺" & list_id & "☺" & CInt(ViewSV("person_id", n)))
-                        End If
-                    End If
-                Next
-            Else
-            Call OpenSE("SELECT * FROM [tbl_list_groups] WHERE [list_id] =" & Str(list_id) & " AND [Person_id] =" & Str(person_id_position_id) & ";")
+            ' The row for person_id_position_id, or in family mode each family member's, is reset.
+            If family_mode = -1 Then Call OpenSV("SELECT * FROM [qry_sms_access_family] WHERE [surname_id] =" & Str(surname_id_position_id) & ";")
+            For n As Integer = 0 To If(family_mode = -1, MaxRowSV, 0)
+                Dim person_id As Integer = If(family_mode = -1, CInt(ViewSV("person_id", n)), person_id_position_id)
+                Call OpenSE("SELECT * FROM [tbl_list_groups] WHERE [list_id] =" & Str(list_id) & " AND [Person_id] =" & Str(person_id) & ";")
 
-            If MaxRowSE > -1 Then
-                Call EditSE("forced_list", 0, 0)
-                Call EditSE("forced_person", 0, 0)
-                Call SaveSE()
-                If Cloud_Active = -1 Then
-                    Call Create_Updated_list("5☺" & list_id & "☺" & person_id_position_id)
+                If MaxRowSE > -1 Then
+                    Call EditSE("forced_list", 0, 0)
+                    Call EditSE("forced_person", 0, 0)
+                    Call SaveSE()
+                    If Cloud_Active = -1 Then
+                        Call Create_Updated_list("5☺" & list_id & "☺" & person_id)
+                    End If
                 End If
-            End If
-            End If
+            Next
             ' The row update_lists loaded; in RowEnter, CurrentRow is still the row being left.
             Dim pos As Integer = row_pos
             People_list.Item(2, pos).Value = "Automatic"

@@ -825,7 +825,7 @@ Public Class Sms_Lists_Edit
 
             ' The row for person_id_position_id, or in family mode each family member's, is reset
             ' to code 0, with stored position 0.
-            Call OpenSV("SELECT * FROM [qry_sms_access_family] WHERE [surname_id] =" & Str(surname_id_position_id) & ";")
+            If family_mode = -1 Then Call OpenSV("SELECT * FROM [qry_sms_access_family] WHERE [surname_id] =" & Str(surname_id_position_id) & ";")
             For x As Integer = 0 To If(family_mode = -1, MaxRowSV, 0)
                 Dim person_id As Integer = If(family_mode = -1, CInt(ViewSV("person_id", x)), person_id_position_id)
                 Call OpenSE("SELECT * FROM [tbl_list_groups] WHERE [list_id] =" & Str(list_id) & " AND [Person_id] =" & Str(person_id) & ";")
