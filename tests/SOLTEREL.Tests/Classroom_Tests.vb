@@ -42,7 +42,10 @@ Public Class Classroom_Tests
             Assert.Equal(Today, CDate(signed(0)(2)).Date)
             Assert.Equal(Today, CDate(signed(0)(4)).Date)
             Assert.Contains("John", CStr(signed(0)(5)))
-            Assert.DoesNotContain("EXCEPTION", run.Run(51, "signin")) ' Close P.I.N. Entry at once closes the PIN window
+            output = run.Run(51, "signin on", "2020-01-01") ' a new date, then Close P.I.N. Entry at once closes the PIN window
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("DIALOG E_Sign_PIN_Pickup", output)
+            Assert.Contains("DONE", output)
         End Using
     End Sub
     <Fact>
