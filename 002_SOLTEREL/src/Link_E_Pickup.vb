@@ -554,10 +554,6 @@ Public Class Link_E_Pickup
         End If
         Change = True
     End Sub
-    ''' <summary>
-    ''' For a visiting student there is no family file, so only the All Families and Visiting lists
-    ''' receive the existing links.
-    ''' </summary>
     ''' <summary>Mode 1: loads the student's own family into the Family File tab. If the person row is missing, no
     ''' family list is built.</summary>
     Sub Student_Family_Setup()
@@ -569,6 +565,10 @@ Public Class Link_E_Pickup
         End If
     End Sub
 
+    ''' <summary>
+    ''' For a visiting student there is no family file, so only the All Families and Visiting lists
+    ''' receive the existing links.
+    ''' </summary>
     Sub Vistor_On_Line_Setup(ByVal Student_id As Integer)
         Try
             Dim PC_Top_Index As Integer
