@@ -18,9 +18,10 @@ if [ "${1:-}" = --stream ]; then # one stream (on its display): runs the queue's
   exit 0
 fi
 streamed="SOLTEREL.Tests"
-# Directory.Tests and the streamed classes run in the runner's own domain: Mono can deadlock unloading a test domain while
-# a thread of it (the program's window thread, a timer's) is still running (seen: "Finished", then a hang).
-own_domain="Directory.Tests"
+# Directory.Tests, Conversion.Tests and the streamed classes run in the runner's own domain: Mono can deadlock unloading a
+# test domain while a thread of it (the program's window thread, a timer's) is still running (seen: "Finished", then a hang;
+# Conversion.Tests, whose forms run in the runner, once hung there until the timeout below).
+own_domain="Directory.Tests Conversion.Tests"
 streams=$(( $(nproc) * 2 )); [ "$streams" -gt 4 ] && streams=4
 passed=0; failed=0; status=0
 dotnet build Suite.slnx -c Release -v q -clp:ErrorsOnly -nologo || { echo "0 passed, 1 failed"; exit 1; }

@@ -27,7 +27,7 @@ Public Class ConversionTests
             "INSERT INTO Tbl_Label_Master_List (ID, Label_Name) VALUES (1, 'Avery 16')")
         Install(root)
         ' The current databases stand there already, as the main program's first start copies them from master\.
-        Dim master As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master")
+        Dim master As String = IO.Path.Combine(Tests_Folder, "master")
         IO.File.Copy(IO.Path.Combine(master, "SOLTEREL_Family.Pas"), IO.Path.Combine(data, "Church1", "SOLTEREL_Family.Pas"))
         IO.File.Copy(IO.Path.Combine(master, "SOLTEREL_Global.Pas"), IO.Path.Combine(data, "Global", "SOLTEREL_Global.Pas"))
 

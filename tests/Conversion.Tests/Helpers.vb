@@ -5,6 +5,9 @@ Imports SOLTEREL_Conversion
 
 Module Helpers
 
+    ''' <summary>The tests' output folder (the program, master\); the runner runs them in its own domain, whose base folder is the runner's.</summary>
+    Friend ReadOnly Tests_Folder As String = IO.Path.GetDirectoryName(GetType(DialogDriver).Assembly.Location)
+
     Function NewFolder() As String
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "conv_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
@@ -13,7 +16,7 @@ Module Helpers
 
     ''' <summary>The main program's installation in folder: its data folder as 002's start script lays it out (--layout).</summary>
     Sub Install(folder As String)
-        Dim project As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim project As String = Tests_Folder
         Do Until IO.File.Exists(IO.Path.Combine(project, "002_SOLTEREL/start.sh"))
             project = IO.Path.GetDirectoryName(project.TrimEnd("/"c))
         Loop
@@ -50,7 +53,7 @@ Module Helpers
         Dim menu As New MainMenu
         ' main() found the data folder from local_data_drive.dat beside the runner; point it at this test's folder
         ' and the program folder (Master\) at the tests' output.
-        SetGlobal("root_path", AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c) & "\")
+        SetGlobal("root_path", Tests_Folder & "\")
         SetGlobal("path", dataFolder)
         SetGlobal("Local_Path", dataFolder & "\")
         SetGlobal("local_setting_path", dataFolder & "\Local_settings\")
