@@ -39,8 +39,13 @@ for dll in tests/*/bin/Release/*.Tests.dll; do
       done; wait; cat "$queue".out*)
     rm -f "$queue" "$queue".*
   else
-    out=$(cd "$(dirname "$dll")" && timeout 3000 "$desktop" mono "$runner" "$(basename "$dll")" -nologo -noshadow -parallel none $([[ " $own_domain " == *" $name "* ]] && echo -noappdomain) 2>&1)
+    # The runner's own exit code, when not 0, is printed after its output (a non-zero exit of the project's run without it
+    # is the display's: desktop.sh, xvfb-run).
+    out=$(cd "$(dirname "$dll")" && timeout 3000 "$desktop" sh -c 'mono "$@"; rc=$?; [ $rc -eq 0 ] || echo "(the runner exited $rc)"; exit $rc' sh \
+      "$runner" "$(basename "$dll")" -nologo -noshadow -parallel none $([[ " $own_domain " == *" $name "* ]] && echo -noappdomain) 2>&1)
     rc=$?; classes=1
+    # Repeated before the last line, which CI shows the end of.
+    [ $rc -eq 0 ] || ended="${ended:-}== $name: exited $rc; its last lines:"$'\n'"$(echo "$out" | tail -40)"$'\n'
   fi
   echo "$out"
   echo "== $name: $(( $(date +%s) - started )) s"
@@ -54,5 +59,6 @@ for dll in tests/*/bin/Release/*.Tests.dll; do
   [ "${rc:-0}" -eq 0 ] && [ $(( $2 + $3 )) -eq 0 ] || status=1
   rc=0
 done
+printf %s "${ended:-}"
 echo "$passed passed, $failed failed"
 exit $status
