@@ -153,8 +153,8 @@ Partial Public Class MainMenu
             If Address_book_Filter1.SelectedIndex = 0 Then
                 If Address_Book.Items.Count = 0 Then
                     If File.Exists(Church_Path & "Loaded.dat") Then
-                    Else
                         File.Delete(Church_Path & "Loaded.dat")
+                    Else
                     End If
                 End If
             End If
@@ -196,7 +196,7 @@ Partial Public Class MainMenu
 
                     Dim Input1 As New StreamReader(Drop_Box_folder & "Church_Online.dat")
 
-                    Dim local_time_code, host_time_code As Single
+                    Dim local_time_code, host_time_code As Double
 
                     host_time_code = Val(Input1.ReadLine)
                     local_time_code = Date.Now.ToUniversalTime.ToOADate
