@@ -73,6 +73,7 @@ Partial Public Class MainMenu
         win_left = Me.Left
         win_State = Me.WindowState
         If Secure_Test(68) > 0 Then
+            Dashboard_loading = False
             Exit Sub
         End If
         Dim frm1 = New Dashboard
