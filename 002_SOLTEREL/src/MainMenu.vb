@@ -177,7 +177,7 @@ Partial Public Class MainMenu
     If done_save_on_exit = False Then
       ' Backups are suppressed only when MainMenu itself is the active form and no save on exit
       ' has been done.
-      If currentForm.Name = "MainMenu" Then
+      If currentForm IsNot Nothing AndAlso currentForm.Name = "MainMenu" Then
         Change_DB_Dont_Backup_Data = True
       End If
     End If
@@ -405,6 +405,8 @@ Partial Public Class MainMenu
           Member_Full_Name = ""
         End If
         rowCount = 0
+        Family_name = ""
+        Member_Name = ""
         ' Builds the household label from the surname of the first matching row plus the first
         ' initial of each non-deceased member, joined with " & ". For example, members John and
         ' Mary give "Surname J & M".
@@ -439,8 +441,8 @@ Partial Public Class MainMenu
   End Sub
 
   Public Sub visitational_enabled()
-    ' An empty grid disables every visitation control. The other controls are re-enabled only when
-    ' the grid itself is currently disabled.
+    ' An empty grid disables every visitation control. The grid and the other controls are
+    ' re-enabled only when the grid itself is currently disabled.
     If visitation_list.Rows.Count = 0 Then
       visitation_list.Enabled = False
       Pre_Visit_Note.Enabled = False
@@ -450,6 +452,7 @@ Partial Public Class MainMenu
       Btn_complete.Enabled = False
     Else
       If visitation_list.Enabled = False Then
+        visitation_list.Enabled = True
         Pre_Visit_Note.Enabled = True
         Label11.Enabled = True
         Btn_visit_note_save.Enabled = True
