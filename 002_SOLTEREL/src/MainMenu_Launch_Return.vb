@@ -70,7 +70,7 @@ Module MainMenu_Launch_Return
 
     ''' <summary>
     ''' prg selects the work area, and fl returns the result. A value of -1 means a permission or
-    ''' lock check refused the area, and the caller must keep MainMenu visible. A Secure_Test result
+    ''' lock check refused the area or the launch failed, and the caller must keep MainMenu visible. A Secure_Test result
     ''' above 0 refuses. fl is cleared first so that a value left in the caller's variable cannot
     ''' block a launch.
     ''' </summary>
@@ -442,8 +442,9 @@ Module MainMenu_Launch_Return
             MainMenu.Alert_timer.Enabled = False
 
         Catch ex As Exception
-            ' An exception is logged here and leaves fl at 0, because fl becomes -1 only on the
-            ' explicit refusals.
+            ' An exception is logged here and sets fl to -1, so that the caller keeps MainMenu
+            ' visible.
+            fl = -1
             err("Main Menu Launch a New Program", ex, "", 0)
         End Try
 
