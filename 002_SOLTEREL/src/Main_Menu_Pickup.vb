@@ -80,6 +80,7 @@ Public Class Main_Menu_Pickup
             ' is rebuilt. A value below zero skips the reselection.
             Dim State_return As Integer = ListitemD15(Pickup, 1, -1)
             Sign_load_Pickup_People(In_Student_id, In_Student_Mode, Pickup, Label1, 0, 0)
+            Current_loaded_index = -1
             If State_return > -1 Then
                 For i = 0 To Pickup.Items.Count - 1
                     If ListitemD15(Pickup, 1, i) = State_return Then
@@ -536,6 +537,7 @@ Public Class Main_Menu_Pickup
                 Current_loaded_Student_index = Student.SelectedIndex
                 Btn_Break_Link.Enabled = True
                 Btn_Student_Properties.Enabled = True
+                load_Student()
             End If
         Catch ex As Exception
             err("Manage Pickup Student Select", ex, "", 0)
