@@ -178,13 +178,13 @@ Partial Public Class Make_Booking
                 If MsgBox("Currently " & Global_listbox.Items.Count & " conflicts exists with your new booking." & Carriage_R_D &
                     "To View all the conflicts please press the 'Check Conflict' button." & Carriage_R_D &
                           "Do you wish to continue to save this booking even though it conflicts with another booking?",
-                          MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, Pc) = MsgBoxResult.No Then
+                          MsgBoxStyle.YesNo + MsgBoxStyle.Critical, Pc) = MsgBoxResult.No Then
                     Copy_fail = -1
                     failed_saved = -1
                     Exit Sub
                 End If
                 If MsgBox("Are you sure you want to confirm a booking when a venue booking conflict exists?",
-                          MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, Pc) = MsgBoxResult.No Then
+                          MsgBoxStyle.YesNo + MsgBoxStyle.Critical, Pc) = MsgBoxResult.No Then
                     failed_saved = -1
                     Copy_fail = -1
                     Exit Sub
