@@ -287,6 +287,7 @@ Partial Public Class Make_Booking
         Try
             If MaxRowSE > -1 Then
                 If Cloud_Active = 0 Then
+                    DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Venue_Booking] WHERE [Venue_Project_id] = " & Venue_id & " AND [Booking_ID] =" & Venue_Booking_Existing_Id & ";")
                     For j = 0 To MaxRowSE
                         ' Every row the recordset holds gets the same timestamp.
                         DB_Family_Edit_Single.EditSE("Time_Stamp", j, Now)
