@@ -11,7 +11,7 @@ Partial Public Class Make_Booking
         Enable_Booking()
         ' Setting the end date raises Booking_Date_to_ValueChanged, which keeps the end no earlier
         ' than the start.
-        Booking_Date_to.Value = Booking_Date.Value
+        If Booking_Date_to.Value < Booking_Date.Value Then Booking_Date_to.Value = Booking_Date.Value
     End Sub
 
     Private Sub Btn_Close_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Close.Click
