@@ -256,9 +256,9 @@ Public Class Make_Booking_Conflict
                     End If
 
                     Exclusion_Dates.Items.Clear()
-                    ' Exclusion rows are loaded only when Booking_Type is 0. Any other type leaves
+                    ' Exclusion rows are loaded only for pattern bookings (types 2 and 3). Any other type leaves
                     ' the list empty and greys it out together with its caption.
-                    If bookingtype = 0 Then
+                    If bookingtype = 2 Or bookingtype = 3 Then
                         Exclusion_Dates.Enabled = True
                         Label5.Enabled = True
 
