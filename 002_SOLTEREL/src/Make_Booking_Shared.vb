@@ -322,7 +322,7 @@ Public Class Make_Booking_Shared
                     If Mins = 0 Then
                         Dates = Dates & Carriage_R & "Period - " & CStr(Hours) & " HR"
                     Else
-                        Dates = Dates & Carriage_R & "Period - " & CStr(Hours) & ":" & CStr(Mins) & " HR"
+                        Dates = Dates & Carriage_R & "Period - " & CStr(Hours) & ":" & CStr(Mins).PadLeft(2, "0"c) & " HR"
                     End If
                     Dates = Dates & Carriage_R & "Finish Time - " & Booking_Finish.ToString("hh:mm tt")
 
@@ -353,15 +353,16 @@ Public Class Make_Booking_Shared
                         lb_Event.Text = ""
                         lb_created.Text = ""
                         Contact_Surname.Text = ""
+                        Contact_Given.Text = ""
                         lb_Contact_phone.Text = ""
                         Contact_Mobile.Text = ""
                         contact_email.Text = ""
                         lb_Contact_Notes.Text = ""
                     End If
                     Exclusion_Dates.Items.Clear()
-                    ' Exclusion dates are listed only when Booking_Type is 0. For any other value
-                    ' the list stays empty and disabled.
-                    If Booking_Type_temp = 0 Then
+                    ' Exclusion dates are listed only for pattern bookings (types 2 and 3). Any
+                    ' other type leaves the list empty and disabled.
+                    If Booking_Type_temp = 2 Or Booking_Type_temp = 3 Then
                         Exclusion_Dates.Enabled = True
                         Label5.Enabled = True
                         OpenSV("SELECT * FROM [Tbl_Venue_Booking_Exclusion] WHERE [Booking_id] = " & Idx & ";")
