@@ -464,6 +464,7 @@ Public Class Manage_Class_By_Pickup
             Dim PTP As Integer
             Dim ID As Integer
             Dim ID1 As Integer
+            Dim Old_PIN As String = PIN
             ' With no pickup selected, PTP stays 0 and neither branch runs.
             If Pickup.SelectedIndex > -1 Then
                 PTP = ListitemD15(Pickup, 3, -1)
@@ -488,6 +489,9 @@ Public Class Manage_Class_By_Pickup
                         Try
                             SaveSE()
                         Catch ex As Exception
+                            PIN = Old_PIN
+                            Call Setup_PIN_Mode(PIN, Pin_Status, btn_Pin, Btn_Cancel_Pin)
+                            Throw
                         End Try
                     End If
 
@@ -509,6 +513,9 @@ Public Class Manage_Class_By_Pickup
                         Try
                             SaveSE()
                         Catch ex As Exception
+                            PIN = Old_PIN
+                            Call Setup_PIN_Mode(PIN, Pin_Status, btn_Pin, Btn_Cancel_Pin)
+                            Throw
                         End Try
                     End If
                     If Cloud_Active = -1 Then Call Create_Cloud_People_Record("8" & "☺" & ID1 & "☺" & PIN)
@@ -631,6 +638,7 @@ Public Class Manage_Class_By_Pickup
                     Try
                         SaveSE()
                     Catch ex As Exception
+                        Throw
                     End Try
                     Student.Items.RemoveAt(Student.SelectedIndex)
                 Else
@@ -646,6 +654,7 @@ Public Class Manage_Class_By_Pickup
                         Try
                             SaveSE()
                         Catch ex As Exception
+                            Throw
                         End Try
                     Else
                         If Class_A = 1 Then
@@ -659,6 +668,7 @@ Public Class Manage_Class_By_Pickup
                         Try
                             SaveSE()
                         Catch ex As Exception
+                            Throw
                         End Try
                     End If
                     ' Only class-link removal writes this "22" cloud record. It carries the class,
