@@ -33,6 +33,7 @@ Module Manage_Common
                     Try
                         SaveSE()
                     Catch ex As Exception
+                        Throw
 
                     End Try
                 End If
@@ -46,6 +47,7 @@ Module Manage_Common
                     Try
                         SaveSE()
                     Catch ex As Exception
+                        Throw
 
                     End Try
                 End If
@@ -59,6 +61,7 @@ Module Manage_Common
                     Try
                         SaveSE()
                     Catch ex As Exception
+                        Throw
 
                     End Try
                 End If
@@ -72,6 +75,7 @@ Module Manage_Common
                     Try
                         SaveSE()
                     Catch ex As Exception
+                        Throw
 
                     End Try
                 End If
