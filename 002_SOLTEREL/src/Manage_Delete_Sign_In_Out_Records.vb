@@ -103,15 +103,16 @@ Public Class Manage_Delete_Sign_In_Out_Records
                         Exit Sub
                     End If
 
-                    ' Rows are deleted and saved only when MaxRowSE is above -1 after OpenSE. Each
-                    ' SaveSE exception is caught, so the later steps, the cloud record and the
-                    ' success message still run.
+                    ' Rows are deleted and saved only when MaxRowSE is above -1 after OpenSE. A
+                    ' SaveSE exception here is passed on to the outer handler, so the later steps,
+                    ' the cloud record and the success message do not run.
                     DB_Family_Edit_Single.OpenSE("Tbl_Sign_Date")
                     If MaxRowSE > -1 Then
                         DB_Family_Edit_Single.DeleteAllRowsSE()
                         Try
                             DB_Family_Edit_Single.SaveSE()
                         Catch ex As Exception
+                            Throw
                         End Try
                     End If
                 End If
@@ -122,15 +123,16 @@ Public Class Manage_Delete_Sign_In_Out_Records
                     ' that index no longer points to this date.
                     Value_Subject_id = CInt(ListItemD(Old_Record, Old_Record.SelectedIndex))
                     access_code_req = Convert_Date_For_Cloud(CDate(ListDesc(Old_Record, -1)))
-                    Old_Record.Items.RemoveAt(Old_Record.SelectedIndex)
                     DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Sign_Date] Where [Sign_date_Id]=" & Value_Subject_id & ";")
                     If MaxRowSE > -1 Then
                         DB_Family_Edit_Single.DeleteAllRowsSE()
                         Try
                             DB_Family_Edit_Single.SaveSE()
                         Catch ex As Exception
+                            Throw
                         End Try
                     End If
+                    Old_Record.Items.RemoveAt(Old_Record.SelectedIndex)
                 End If
 
                 If Date_Range.Checked Then
@@ -166,6 +168,7 @@ Public Class Manage_Delete_Sign_In_Out_Records
                     Try
                         DB_Family_Edit_Single.SaveSE()
                     Catch ex As Exception
+                        Throw
                     End Try
                 End If
 
@@ -181,6 +184,7 @@ Public Class Manage_Delete_Sign_In_Out_Records
                     Try
                         DB_Family_Edit_Single.SaveSE()
                     Catch ex As Exception
+                        Throw
                     End Try
                 End If
             End If
