@@ -486,7 +486,7 @@ Public Class Manage_Pickup
                     Call Save_Data_Online_Student_person_image(sel_list_person_id, sel_person_id, Preview_image)
 
                 End If
-                If class_id = 2 Then
+                If Mode = 2 Then
                     'offline student load image
                     Call sign_update_change_Offline_Image_Student(sel_student_id, sel_person_id, Radio_Editor, Preview_image, btn_delete)
                     Call Save_Data_Offline_Student_person_image(sel_student_id, sel_person_id, Preview_image)
