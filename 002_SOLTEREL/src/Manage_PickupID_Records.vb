@@ -60,11 +60,12 @@ Public Class Manage_PickupID_Records
                     End If
                 End If
             Next
-            ' A failed table save is ignored and the cloud record is still sent.
+            ' A failed table save is reported and the cloud record is not sent.
             Try
                 DB_Family_Edit_Single.SaveSE()
                 DB_Family_Edit_Single2.SaveSE2()
             Catch ex As Exception
+                Throw
             End Try
             If Cloud_Active = True Then Create_Cloud_People_Record(Cloud_People)
         Catch ex As Exception
@@ -204,6 +205,9 @@ Public Class Manage_PickupID_Records
                             DB_Family_Edit_Single.SaveSE()
                             Exit Try
                         Catch ex As Exception
+                            Dim Extra_Error_Info As String = ""
+                            err("Deleting Pickup_ID", ex, Extra_Error_Info, 0)
+                            Exit Sub
                         End Try
                     End If
                 End If
@@ -217,6 +221,7 @@ Public Class Manage_PickupID_Records
             End If
         Next
         Btn_Delete.Enabled = False
+        Tag_Amount.Text = "0"
         MsgBox("Record(s) have now been deleted", MsgBoxStyle.Information, Pc)
     End Sub
     Private Sub Sign_In_Out_Pin_Records_Shown(sender As Object, e As EventArgs) Handles Me.Shown
