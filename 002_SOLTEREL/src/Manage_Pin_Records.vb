@@ -62,11 +62,13 @@ Public Class Manage_Pin_Records
                     SaveSE()
                     SaveSE2()
                 Catch ex As Exception
-                    'Continue if record cannot be saved
+                    Call err("Saving P.I.N.", ex, "", 0)
+                    Exit Sub
                 End Try
                 If Cloud_Active = True Then
                     Call Create_Cloud_People_Record(Pass99)
                 End If
+                change = False
             End If
         Catch ex As Exception
             Call err("Saving P.I.N.", ex, "", 0)
@@ -209,7 +211,9 @@ Public Class Manage_Pin_Records
                         Try
                             SaveSE()
                         Catch ex1 As Exception
-                            'Continue if record cannot be saved
+                            'Keep the record in the list if it cannot be saved
+                            Call err("Deleting P.I.N.", ex1, "", 0)
+                            Pickups.Item(0, I).Value = False
                         End Try
                     End If
                 End If
@@ -227,6 +231,7 @@ DoneIt:
             End If
         Next
         Btn_Delete.Enabled = False
+        Tag_Amount.Text = 0
         MsgBox("Record(s) have now been deleted", vbInformation, Pc)
 
     End Sub
