@@ -186,6 +186,7 @@ Public Class Manage_Remove_Class
             Load_Students()
             MsgBox("Success!" & Carriage_R_D & "Data has been removed", MsgBoxStyle.Information, Pc)
         Catch ex As Exception
+            If Cloud_Active = -1 AndAlso Update_Cloud_Writer IsNot Nothing Then Update_Cloud_Writer.Dispose()
             err("Manage delete class data", ex, "", 0)
         End Try
     End Sub
