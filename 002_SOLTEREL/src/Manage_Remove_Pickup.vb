@@ -234,9 +234,12 @@ Public Class Manage_Remove_Pickup
                 End If
 
                 ' Each tagged adult adds one line with record code 28 and these fields joined by
-                ' ☺: Adult_index, Class_index, Record, then pass1, so the sync side can tell which
-                ' removal mode was used.
+                ' ☺: the removal mode (pass1), the adult id and the pickup type, as the sync side
+                ' reads them, then pass1.
                 If Cloud_Active = -1 Then
+                    Adult_index = pass1
+                    Class_index = Adult_id
+                    Record = Pickup_Type_id
                     s = "28"
                     s = s & "☺" & Adult_index
                     s = s & "☺" & Class_index
@@ -258,6 +261,7 @@ Public Class Manage_Remove_Pickup
             MsgBox("Success!" & Carriage_R_D & "Data has been removed", MsgBoxStyle.Information, Pc)
 
         Catch ex As Exception
+            If Update_Cloud_Writer IsNot Nothing Then Update_Cloud_Writer.Dispose()
             Dim MyerrorN As String = ""
             Call Err("Manage delete pickup data", ex, MyerrorN, 0)
         End Try
@@ -294,5 +298,6 @@ Public Class Manage_Remove_Pickup
     Private Sub Pickup_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Pickup.SelectedIndexChanged
         ' The designer starts this button disabled, and any selection enables it.
         Btn_Pickup_Properties.Enabled = True
+        btn_Delete.Enabled = True
     End Sub
 End Class
