@@ -16,6 +16,7 @@ Public Class Manage_Remove_Students
     Dim Current_Filter_Custody As Integer
     Dim Current_Filter_Protection As Integer
     Dim Current_Filter_Violence As Integer
+    Dim Loaded_Filter_Group As Integer
     Dim student_memory_id As Integer
     Dim student_memory_mode As Integer
     Dim student_person_id As Integer
@@ -49,6 +50,7 @@ Public Class Manage_Remove_Students
         Current_Filter_Violence = pass5
         Dim Current_Filter_Group As Integer
         Current_Filter_Group = pass6
+        Loaded_Filter_Group = Current_Filter_Group
         Students_No_Pickups = pass7
         Students_No_Notes = pass8
         Students_With_notes = pass9
@@ -124,6 +126,7 @@ Public Class Manage_Remove_Students
         Current_Filter_Violence = pass5
         Dim Current_Filter_Group As Integer
         Current_Filter_Group = pass6
+        Loaded_Filter_Group = Current_Filter_Group
         Students_No_Pickups = pass7
         Students_No_Notes = pass8
         Students_With_notes = pass9
@@ -131,7 +134,7 @@ Public Class Manage_Remove_Students
         missing_Email = pass11
 
         fix_Filter_Label()
-        Sign_load_Class_Students_With_Options(Student, Current_Filter_option, Current_Filter_Class, Current_Filter_Class, Current_Filter_Custody, Current_Filter_Protection, Current_Filter_Violence, Current_Filter_Group, Students_No_Pickups, Students_No_Notes, Students_With_notes, missing_mobile, missing_Email)
+        Sign_load_Class_Students_With_Options(Student, Current_Filter_option, Current_Filter_Class, Current_Filter_medical, Current_Filter_Custody, Current_Filter_Protection, Current_Filter_Violence, Current_Filter_Group, Students_No_Pickups, Students_No_Notes, Students_With_notes, missing_mobile, missing_Email)
 
 
     End Sub
@@ -225,11 +228,12 @@ Public Class Manage_Remove_Students
                 If Student_type = 1 Then
                     DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Sign_Student_Online] Where [student_id]=" & Student_student_id & ";")
                     DB_Family_Edit_Single.DeleteAllRowsSE()
-                    ' A failed save is ignored. The loop moves on and still queues the cloud line
-                    ' for this student.
+                    ' A failed save stops the run before the cloud line for this student is
+                    ' queued.
                     Try
                         DB_Family_Edit_Single.SaveSE()
                     Catch ex As Exception
+                        Throw
                     End Try
                 Else
                     DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Sign_Student_Offline] Where [student_id]=" & Student_student_id & ";")
@@ -237,6 +241,7 @@ Public Class Manage_Remove_Students
                     Try
                         DB_Family_Edit_Single.SaveSE()
                     Catch ex As Exception
+                        Throw
                     End Try
                 End If
 
@@ -263,12 +268,13 @@ Public Class Manage_Remove_Students
             End If
 
             ' Reloads the list so the removed students disappear from it.
-            Sign_load_Class_Students_With_Options(Student, Current_Filter_option, Current_Filter_Class, Current_Filter_Class, Current_Filter_Custody, Current_Filter_Protection, Current_Filter_Violence, deleted, Students_No_Pickups, Students_No_Notes, Students_With_notes, missing_mobile, missing_Email)
+            Sign_load_Class_Students_With_Options(Student, Current_Filter_option, Current_Filter_Class, Current_Filter_medical, Current_Filter_Custody, Current_Filter_Protection, Current_Filter_Violence, Loaded_Filter_Group, Students_No_Pickups, Students_No_Notes, Students_With_notes, missing_mobile, missing_Email)
 
             pass15 = -1
             MsgBox("Success!" & Carriage_R_D & "Data has been removed", MsgBoxStyle.Information, Pc)
 
         Catch ex As Exception
+            If Update_Cloud_Writer IsNot Nothing Then Update_Cloud_Writer.Dispose()
             Dim ErrorTime As String = ""
             err("Manage delete student data", ex, ErrorTime, 0)
         End Try
@@ -305,5 +311,6 @@ Public Class Manage_Remove_Students
 
     Private Sub Student_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Student.SelectedIndexChanged
         Btn_Student_Properties.Enabled = True
+        btn_Delete.Enabled = True
     End Sub
 End Class
