@@ -133,11 +133,12 @@ Public Class Manage_Remove_Teachers
 
                 OpenSE("SELECT * FROM [Tbl_Sign_Teacher] Where [Teacher_id]=" & Item_ID & ";")
                 DeleteAllRowsSE()
-                ' A failed save is ignored, so the loop goes on and the sync line for this id is
-                ' still written.
+                ' A failed save is passed on to the outer handler, so no sync line is written for
+                ' this id.
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
 
                 If Cloud_Active = -1 Then
@@ -165,6 +166,10 @@ Public Class Manage_Remove_Teachers
             pass15 = -1
             MsgBox("Success!" & Carriage_R_D & "Data has been removed", MsgBoxStyle.Information, Pc)
         Catch ex As Exception
+            If Update_Cloud_Writer IsNot Nothing Then
+                Update_Cloud_Writer.Dispose()
+                Update_Cloud_Writer = Nothing
+            End If
             Dim me_data As String = ""
             err("Manage delete teacher data", ex, me_data, 0)
 
@@ -225,6 +230,7 @@ Public Class Manage_Remove_Teachers
 
     Private Sub Student_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Teacher.SelectedIndexChanged
         Btn_Student_Properties.Enabled = True
+        btn_Delete.Enabled = True
     End Sub
 
 
