@@ -281,13 +281,13 @@ Public Class Manage_Student_Filters
 
     Private Sub Students_No_Notes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Students_No_Notes.CheckedChanged
 
-        Students_With_notes.Checked = False
+        If Students_No_Notes.Checked Then Students_With_notes.Checked = False
 
     End Sub
 
     Private Sub Students_With_notes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Students_With_notes.CheckedChanged
 
-        Students_No_Notes.Checked = False
+        If Students_With_notes.Checked Then Students_No_Notes.Checked = False
 
     End Sub
 
