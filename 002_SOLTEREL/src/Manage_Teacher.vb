@@ -281,8 +281,10 @@ L0:
 
             End Try
             Properties_Teacher.Delete_Cloud_Teacher(teacher_Id)
+            btn_Process.Enabled = False
             Teacher.Items.RemoveAt(Teacher.SelectedIndex)
             Call Reset_Teachers()
+            btn_Process.Enabled = False
             pass15 = -1
             Current_Teacher_loaded_index = -1
             Panel_Teacher.Enabled = False
