@@ -44,7 +44,6 @@ Module Mangering_Cloud_DB
         Dim Server_Current_Time As Single
         Dim server_On_Line As Int32
         Dim server_new_local_family_db As String
-        Dim newest_family_db_file_date As Integer
 
         ' This should be called on every exist after all DBs have been saved
         ' It should check if server is on line if it is not on line then exit
@@ -91,7 +90,7 @@ Module Mangering_Cloud_DB
                 Exit Sub
             End If
 
-            server_new_local_family_db = Drop_Box_folder & newest_family_db_file_date & "_Family_DB.Ntw"
+            server_new_local_family_db = Drop_Box_folder & Cloud_church_pos & "_Family_DB.Ntw"
             ' These globals are set just before Update_Check_Cloud is shown, and pass1 is read
             ' afterwards as its result.
             pass2 = Cloud_church_pos
