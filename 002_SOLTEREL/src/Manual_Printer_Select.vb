@@ -41,7 +41,7 @@ Public Class Manual_Printer_Select
                 End If
             Next i
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Pc)
         End Try
 
     End Sub
@@ -59,6 +59,7 @@ Public Class Manual_Printer_Select
         ' Writes the Device entry of the windows profile section, which Windows reads as the
         ' default printer.
         WriteProfileString("windows", "Device", strPrinterSetting)
+        SendMessage(HWND_BROADCAST, WM_WININICHANGE, 0, "windows")
     End Sub
 
     Private Sub Btn_Ok_Click(sender As Object, e As EventArgs) Handles Btn_Ok.Click
