@@ -1,15 +1,18 @@
 Public Class Networking_Make_Network
+    Private setup_started As Boolean
+
     ''' <summary>
     ''' The work runs from Activated rather than Load so that the window is already on screen while
     ''' the folders are built.
     ''' </summary>
     Private Sub Networking_Make_Network_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        If setup_started Then Exit Sub
+        setup_started = True
         ' Lets the label and the marquee bar paint before the blocking file work starts.
         Application.DoEvents()
-        ' The deadline is fixed before any work so that the wait below covers the whole run, not
+        ' The clock is started before any work so that the wait below covers the whole run, not
         ' four seconds added after it.
-        Dim wait_value As Single = timer()
-        wait_value += 4
+        Dim wait_watch As Diagnostics.Stopwatch = Diagnostics.Stopwatch.StartNew()
 
         ' Any failing directory creation or file copy is skipped silently and the next statement
         ' runs, so a missing local source folder or a locked target file does not stop the rest of
@@ -304,10 +307,9 @@ Public Class Networking_Make_Network
             FileCopy(Startup_Shutdown.root_path & "master\" & Global_DB, local_path & "Global\" & Global_DB)
         End If
 
-        ' Timer counts seconds since midnight, so the form stays up until four seconds after the
-        ' start. For example, with a start at 3600.5 the loop runs until Timer passes 3604.5. If
-        ' the work took longer, the loop exits at once.
-        While wait_value >= timer()
+        ' The stopwatch counts time since the start, so the form stays up until four seconds after
+        ' the start. If the work took longer, the loop exits at once.
+        While wait_watch.ElapsedMilliseconds < 4000
             Application.DoEvents()
         End While
         ' Closing the form disposes it once the dialog ends (FormClosing): no DoEvents may follow here, which would
