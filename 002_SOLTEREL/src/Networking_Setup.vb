@@ -20,10 +20,10 @@ Public Class Networking_Setup
             Dim file_name As String
             Dim reader_scrn As StreamReader
 
-            ' The reads and control setup run on every activation, because loaded_form goes back
-            ' to 0 at the end. While the flag is -1, opt_network_Click skips its confirmation
+            ' The reads and control setup run on the first activation only, while loading is still
+            ' -1 from Load. While loaded_form is -1, opt_network_Click skips its confirmation
             ' prompts, so setting the radios here from saved state asks the user nothing.
-            If loaded_form = 0 Then
+            If loaded_form = 0 And loading = -1 Then
                 loaded_form = -1
                 ' Load set loading to -1 so that radio clicks raised during form creation are
                 ' ignored. Clearing it here makes opt_network_Click live from now on.
@@ -159,7 +159,7 @@ Public Class Networking_Setup
         Dim viewp_4 As String
         Try
             Do
-67:             FolderBrowserDialog1.SelectedPath = 17
+67:             FolderBrowserDialog1.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.MyComputer)
                 FolderBrowserDialog1.Description = "Select the network drive that you wish Pastoral Care to create its network files on"
                 FolderBrowserDialog1.ShowNewFolderButton = False
                 If FolderBrowserDialog1.ShowDialog = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
@@ -359,6 +359,16 @@ Public Class Networking_Setup
                             current_sub_active = -1
                             opt_network.Checked = True
                             current_sub_active = 0
+                            network_frame.Enabled = True
+                            opt_point.Enabled = True
+                            opt_create.Enabled = True
+                            Create_Network.Enabled = True
+                            label1.Enabled = True
+                            Current_Path.Enabled = True
+                            Lan.Enabled = True
+                            wifi.Enabled = True
+                            If wifi.Checked = True Then btn_shadow.Enabled = True
+                            connection_group.Enabled = True
                             Application.DoEvents()
                             loaded = 0
                             Exit Sub
@@ -400,6 +410,16 @@ Public Class Networking_Setup
                         current_sub_active = -1
                         opt_stanalone.Checked = True
                         current_sub_active = 0
+                        network_frame.Enabled = False
+                        opt_point.Enabled = False
+                        opt_create.Enabled = False
+                        Create_Network.Enabled = False
+                        label1.Enabled = False
+                        Current_Path.Enabled = False
+                        Lan.Enabled = False
+                        wifi.Enabled = False
+                        btn_shadow.Enabled = False
+                        connection_group.Enabled = False
                     End If
                 End If
             End If
@@ -449,7 +469,7 @@ Public Class Networking_Setup
 
         Try
             Do
-67:             FolderBrowserDialog1.SelectedPath = 17
+67:             FolderBrowserDialog1.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.MyComputer)
                 FolderBrowserDialog1.Description = "Select the network folder that was created by Pastoral Care to store its data files"
                 FolderBrowserDialog1.ShowNewFolderButton = False
                 If FolderBrowserDialog1.ShowDialog = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
