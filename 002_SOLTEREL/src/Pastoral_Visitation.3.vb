@@ -185,22 +185,23 @@ Partial Public Class Pastoral_Visitation
                         ' the email.
                         If pass1 = -1 Then
                             MsgBox("The visitation request has been made. Sending an email to " & Visitation_Team_Member_Text & " about the visit has been canceled", MsgBoxStyle.Information, Pc)
-                            Exit Sub
                         End If
                     End If
-                    ' Cleared before showing the email form so a -1 left from an earlier send is
-                    ' not read as this one.
-                    Visitation_Email_Sent = 0
-                    My.Forms.B_Flexible_Email_Control.ShowDialog()
-                    If Visitation_Email_Sent = -1 Then
-                        ' sending is forwarded to the cloud copy, so it is 1 only when the email
-                        ' actually went out.
-                        sending = 1
-                        OpenSE("SELECT * FROM tbl_Visitation_request WHERE dummy_key=" & New_Request_Key & ";")
-                        ' Flags the new request row as emailed. The query returns only that row,
-                        ' so index 0 is it.
-                        EditSE("email", 0, 1)
-                        SaveSE()
+                    If pass1 <> -1 Then
+                        ' Cleared before showing the email form so a -1 left from an earlier send is
+                        ' not read as this one.
+                        Visitation_Email_Sent = 0
+                        My.Forms.B_Flexible_Email_Control.ShowDialog()
+                        If Visitation_Email_Sent = -1 Then
+                            ' sending is forwarded to the cloud copy, so it is 1 only when the email
+                            ' actually went out.
+                            sending = 1
+                            OpenSE("SELECT * FROM tbl_Visitation_request WHERE dummy_key=" & New_Request_Key & ";")
+                            ' Flags the new request row as emailed. The query returns only that row,
+                            ' so index 0 is it.
+                            EditSE("email", 0, 1)
+                            SaveSE()
+                        End If
                     End If
                     My.Forms.Visitation_Email_setup.Dispose()
                 End If
@@ -329,6 +330,7 @@ Partial Public Class Pastoral_Visitation
             Else
 
                 Int2 = CInt(Val(Visit_people.Rows(Visit_people.CurrentCell.RowIndex).Cells(4).Value))
+                Temp = 0
                 For X = 0 To Visit_people.Rows.Count - 1
                     If Int2 = Val(Visit_people.Rows(X).Cells(4).Value) Then
                         If pass1 > 0 Then
