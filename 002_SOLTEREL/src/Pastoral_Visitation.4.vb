@@ -81,7 +81,9 @@ Partial Public Class Pastoral_Visitation
 
             If File.Exists(report_directory) = True Then
                 objStream = New IO.FileStream(report_directory, IO.FileMode.Open, IO.FileAccess.Read)
-                Preview_Report.Image = Image.FromStream(objStream)
+                Dim srcImage As Image = Image.FromStream(objStream)
+                Preview_Report.Image = New Bitmap(srcImage)
+                srcImage.Dispose()
                 objStream.Close()
                 objStream.Dispose()
                 Preview_cover.Visible = False
