@@ -30,6 +30,7 @@ Public Class Pastoral_Visitation_Current
             'change font to arial 10
             Call Change_To_Arial_10_Font(visitation_list)
 
+            Me.Text = Me.Text & " " & PassA
             Call load_Records()
         Catch ex As Exception
             Call err("visit current load", ex, "", 0)
@@ -42,8 +43,6 @@ Public Class Pastoral_Visitation_Current
         loading = -1
         '
         visitation_list.Rows.Clear()
-
-        Me.Text = Me.Text & " " & PassA
 
 
         'open the database lookup the family record the barcode id
@@ -171,7 +170,7 @@ Public Class Pastoral_Visitation_Current
                 End If
             End If
 
-            Button1.Enabled = 0
+            Button1.Enabled = visitation_list.Rows.Count > 0
 
             MsgBox("The Visitation Request has been removed", MsgBoxStyle.Information, Pc)
 
