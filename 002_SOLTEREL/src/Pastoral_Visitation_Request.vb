@@ -292,28 +292,30 @@ Public Class Pastoral_Visitation_Request
 
                     ' The setup dialog is shown only when the family already has rows in
                     ' tbl_visitation; pass1 = -1 afterwards means the email was cancelled.
+                    Dim email_cancelled As Boolean = False
                     OpenSV("SELECT * FROM [tbl_visitation] WHERE [Surname_ID]=" & surname_id & ";")
                     If MaxRowSV > -1 Then
                         Visitation_Email_setup.ShowDialog()
                         If pass1 = -1 Then
                             MsgBox("The visitation request has been made. Sending an email to " & person_name & " about the visit has been canceled", MsgBoxStyle.Information, Pc)
-                            ' Returning here also skips the cloud record, leaves the note text in
-                            ' place and skips the closing message, although the request is already
-                            ' saved.
-                            Exit Sub
+                            ' Only the email is skipped; the cloud record, note clearing and
+                            ' closing message still follow for the saved request.
+                            email_cancelled = True
                         End If
                     End If
-                    ' Reset first so only a -1 set by the email dialog marks the request as
-                    ' emailed.
-                    Visitation_Email_Sent = 0   'error marking 
-                    B_Flexible_Email_Control.ShowDialog()
+                    If Not email_cancelled Then
+                        ' Reset first so only a -1 set by the email dialog marks the request as
+                        ' emailed.
+                        Visitation_Email_Sent = 0   'error marking 
+                        B_Flexible_Email_Control.ShowDialog()
 
-                    If Visitation_Email_Sent = -1 Then
-                        ' Passed to the cloud record: 1 when the email went out, otherwise 0.
-                        Email_Success_value = 1
-                        OpenSE("SELECT * FROM tbl_Visitation_request WHERE dummy_key=" & last_entry & ";")
-                        EditSE("email", 0, 1)
-                        SaveSE()
+                        If Visitation_Email_Sent = -1 Then
+                            ' Passed to the cloud record: 1 when the email went out, otherwise 0.
+                            Email_Success_value = 1
+                            OpenSE("SELECT * FROM tbl_Visitation_request WHERE dummy_key=" & last_entry & ";")
+                            EditSE("email", 0, 1)
+                            SaveSE()
+                        End If
                     End If
 
                     Visitation_Email_setup.Dispose()
