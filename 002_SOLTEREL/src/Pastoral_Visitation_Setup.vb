@@ -30,9 +30,9 @@ Public Class Pastoral_Visitation_Setup
         Dim temp_name As String
 
         'set up save environment
+        Dim File_Stream As System.IO.StreamWriter = Nothing
         Try
             Call OpenSE("Tbl_Visitation_Setup")
-            Dim File_Stream As System.IO.StreamWriter = Nothing
             Dim fn As String = ""
             ' The writer exists only when Cloud_Active is -1. Every WriteLine below is guarded by
             ' the same test.
@@ -123,6 +123,7 @@ Public Class Pastoral_Visitation_Setup
         Catch ex As Exception
             temp_name = ""
             Call err("visitation setup save event", ex, temp_name, 0)
+            If File_Stream IsNot Nothing Then File_Stream.Dispose()
         End Try
     End Sub
     Private Sub Visitation_Manager_Setup_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
