@@ -175,7 +175,7 @@ Module Pattern1_To_Fixed
                     If OverlappingPeriods(Suff, Find_Date_start, DB_Booking_Start, DB_Date_start) = True Then
 
                         '21/12/2022 start
-                        If Venue_Conflict_Common_Exclusion.Check_Pattern_Window_Exclusion(DB_Booking_Start, Exclusion_Dates) = 0 Then '21/12/2022
+                        If Venue_Conflict_Common_Exclusion.Check_Pattern_Window_Exclusion(Suff, Exclusion_Dates) = 0 Then '21/12/2022
                             Return -1
                         End If
                         '21/12/2022 end
