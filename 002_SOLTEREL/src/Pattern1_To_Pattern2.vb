@@ -203,7 +203,7 @@ Module Pattern1_To_Pattern2
 
                     Dim New_Xclude_Date As Date = New DateTime(Pt2_Date_Start.Year, Pt2_Date_Start.Month, Pt2_Date_Start.Day, Form_Start.Hour, Form_Start.Minute, 0)
 
-                    If Pattern_Back_Night = -1 Or Pattern_Back_Night = -1 Then
+                    If Pattern_Forward_Night = -1 Or Pattern_Back_Night = -1 Then
                         If (Pt2_Day > Day_of_week Or Week_Ahead = -1) And Week_Behind = 0 Then New_Xclude_Date = New_Xclude_Date.AddDays(-1) Else New_Xclude_Date = New_Xclude_Date.AddDays(1)
                     End If
 
