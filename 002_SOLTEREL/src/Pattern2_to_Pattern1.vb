@@ -168,7 +168,7 @@ Module Pattern2_to_Pattern1
                 date_time_old_finish = date_time_old_finish.AddHours(Booking_Period.Value.Hour)
                 date_time_old_finish = date_time_old_finish.AddMinutes(Booking_Period.Value.Minute)
 
-                If Pattern_Week(Find_Week_in_Month(Date_Time_New)) = 1 Then
+                If Pattern_Week(Find_Week_in_Month(If(Pattern_Forward_Night = -1, Date_Time_New.AddDays(1), Date_Time_New))) = 1 Then
 
                     Date_Time_DB = New DateTime(Date_Time_New.Year, Date_Time_New.Month, Date_Time_New.Day, DtTimeStart_Bk.Hour, DtTimeStart_Bk.Minute, 0) '  Corresponds to Repeats start time
 
@@ -191,7 +191,7 @@ Module Pattern2_to_Pattern1
                         ' Dates listed on the form are checked before those stored for the
                         ' booking.
                         If Check_Pattern_Window_Exclusion(Date_Time_New, Exclusion_Dates) = False Then
-                            If Check_Pattern_DB_Exclusion(Date_Time_New, id, Bk_Venue_id, first_time_exclusion) = False Then
+                            If Check_Pattern_DB_Exclusion(Date_Time_DB, id, Bk_Venue_id, first_time_exclusion) = False Then
                                 Pattern2_To_Pattern1_DB_Time_Sub = True
                                 GoTo Error_Handler_Exit
                             End If
