@@ -390,12 +390,12 @@ Public Class Pickup_Plus_Bulk_SMS_Create
                 UpdateRowSE()
             End If
 
-            ' A failed save is ignored, so the formatted text file below is still written.
+            ' A failed save goes to the outer handler, so the formatted text file below is not written.
             Try
                 SaveSE()
 
             Catch ex As Exception
-
+                Throw
             End Try
 
 
