@@ -107,6 +107,7 @@ Phase2:
                 End If
                 Current_Port_Position += 1
                 Master_Table2.Rows.Add(Name, Surname, file)
+                GoTo Phase2
             Else
                 ' People not allowed by the classroom filter are skipped, and the next record is
                 ' read.
