@@ -52,6 +52,7 @@ Public Class Portrait_Common_2
                         m_Bitmap = New Bitmap(Temp_Bitmap.Width, Temp_Bitmap.Height)
                         Dim m_Graphic As Graphics = Graphics.FromImage(m_Bitmap)
                         m_Graphic.DrawImage(Temp_Bitmap, 0, 0, Temp_Bitmap.Width, Temp_Bitmap.Height)
+                        m_Graphic.Dispose()
                         Temp_Bitmap.Dispose()
                         Portrait1.Image = m_Bitmap
                     End If
@@ -69,6 +70,7 @@ Public Class Portrait_Common_2
                         m_Bitmap = New Bitmap(Temp_Bitmap.Width, Temp_Bitmap.Height)
                         Dim m_Graphic As Graphics = Graphics.FromImage(m_Bitmap)
                         m_Graphic.DrawImage(Temp_Bitmap, 0, 0, Temp_Bitmap.Width, Temp_Bitmap.Height)
+                        m_Graphic.Dispose()
                         Temp_Bitmap.Dispose()
                         Portrait2.Image = m_Bitmap
                     End If
@@ -86,6 +88,7 @@ Public Class Portrait_Common_2
                         m_Bitmap = New Bitmap(Temp_Bitmap.Width, Temp_Bitmap.Height)
                         Dim m_Graphic As Graphics = Graphics.FromImage(m_Bitmap)
                         m_Graphic.DrawImage(Temp_Bitmap, 0, 0, Temp_Bitmap.Width, Temp_Bitmap.Height)
+                        m_Graphic.Dispose()
                         Temp_Bitmap.Dispose()
                         Portrait3.Image = m_Bitmap
                     End If
@@ -103,6 +106,7 @@ Public Class Portrait_Common_2
                         m_Bitmap = New Bitmap(Temp_Bitmap.Width, Temp_Bitmap.Height)
                         Dim m_Graphic As Graphics = Graphics.FromImage(m_Bitmap)
                         m_Graphic.DrawImage(Temp_Bitmap, 0, 0, Temp_Bitmap.Width, Temp_Bitmap.Height)
+                        m_Graphic.Dispose()
                         Temp_Bitmap.Dispose()
                         Portrait4.Image = m_Bitmap
                     End If
