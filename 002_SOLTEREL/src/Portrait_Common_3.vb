@@ -43,6 +43,7 @@ Public Class Portrait_Common_3
                         G = Graphics.FromImage(m_Bitmap)
                         G.DrawImage(bmp3, 0, 0, bmp3.Width, bmp3.Height)
                         bmp3.Dispose()
+                        G.Dispose()
                         Portrait1.Image = m_Bitmap
                     End If
                 Case 2
@@ -60,6 +61,7 @@ Public Class Portrait_Common_3
                         G = Graphics.FromImage(m_Bitmap)
                         G.DrawImage(bmp3, 0, 0, bmp3.Width, bmp3.Height)
                         bmp3.Dispose()
+                        G.Dispose()
                         Portrait2.Image = m_Bitmap
                     End If
                 Case 3
@@ -77,6 +79,7 @@ Public Class Portrait_Common_3
                         G = Graphics.FromImage(m_Bitmap)
                         G.DrawImage(bmp3, 0, 0, bmp3.Width, bmp3.Height)
                         bmp3.Dispose()
+                        G.Dispose()
                         Portrait3.Image = m_Bitmap
                     End If
             End Select
