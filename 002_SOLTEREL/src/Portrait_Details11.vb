@@ -140,7 +140,9 @@ Public Class Portrait_Details11
                 ' is not kept locked by GDI+.
                 Dim m_disposableBitMap As System.Drawing.Bitmap = New System.Drawing.Bitmap(fl)
                 m_Bitmap = New System.Drawing.Bitmap(m_disposableBitMap.Width, m_disposableBitMap.Height)
-                System.Drawing.Graphics.FromImage(m_Bitmap).DrawImage(m_disposableBitMap, 0, 0, m_disposableBitMap.Width, m_disposableBitMap.Height)
+                Using m_Graphics As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(m_Bitmap)
+                    m_Graphics.DrawImage(m_disposableBitMap, 0, 0, m_disposableBitMap.Width, m_disposableBitMap.Height)
+                End Using
                 m_disposableBitMap.Dispose()
 
                 ' If the file cannot be read, the exception is swallowed and the picture stays
