@@ -437,8 +437,9 @@ Public Class Portrait_Manager
     End Sub
 
     Sub load_preview_file(ByVal PictureBox1 As PictureBox, ByVal fl As String)
+        Dim fs As System.IO.FileStream = Nothing
         Try
-            Dim fs As New System.IO.FileStream(fl, IO.FileMode.Open, IO.FileAccess.Read)
+            fs = New System.IO.FileStream(fl, IO.FileMode.Open, IO.FileAccess.Read)
             PictureBox1.SizeMode = PictureBoxSizeMode.Normal
             Dim PicHeight As Integer = PictureBox1.Height
             Dim PicWidth As Integer = PictureBox1.Width
@@ -453,6 +454,7 @@ Public Class Portrait_Manager
             ' is used instead, giving about 358 x 268.
             If iHeight > PicHeight Then iScale = PicHeight / iHeight
             If iWidth * iScale > PicWidth Then iScale = PicWidth / iWidth
+            Dim OldImage As System.Drawing.Image = PictureBox1.Image
             PictureBox1.Image = MyImage
             Dim loImage As New System.Drawing.Bitmap(PictureBox1.Image)
             Dim lnWidth As Integer = loImage.Width * iScale
@@ -461,12 +463,18 @@ Public Class Portrait_Manager
             Dim loGraphic As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(loThumb)
             loGraphic.DrawImage(loImage, 0, 0, loThumb.Width + 1, loThumb.Height + 1)
             PictureBox1.Image = loThumb
+            loGraphic.Dispose()
+            loImage.Dispose()
+            MyImage.Dispose()
+            If OldImage IsNot Nothing Then OldImage.Dispose()
             PictureBox1.SizeMode = PictureBoxSizeMode.CenterImage
             fs.Close()
         Catch ex As Exception
             err("Portrait Image window load preview", ex, "", 0)
-            ' Failure handling for the preview: log the error and dispose the form.
-            MyBase.Dispose()
+            ' Failure handling for the preview: log the error and close the form.
+            Close()
+        Finally
+            If fs IsNot Nothing Then fs.Close()
         End Try
     End Sub
 
