@@ -309,8 +309,9 @@ Public Class PreFlight_Library_BarCode_Catalogue
 
     Private Sub btn_Reset_tag_Click(sender As Object, e As EventArgs) Handles btn_Reset_tag.Click
         Dim ans As Integer
+        Dim fv As String
 
-        On Error Resume Next
+        Try
 
         ans = MsgBox("Please confirm that you wish to remove all assets tagged for 'Barcode Print'", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Pc)
         ' The value 7 is the No answer of MsgBox, so declining stops before any rows are opened.
@@ -323,5 +324,9 @@ Public Class PreFlight_Library_BarCode_Catalogue
         DeleteAllRowsSE()
         SaveSE()
         ans = MsgBox("All tags have now been removed", MsgBoxStyle.Information, Pc)
+        Catch ex As Exception
+            fv = ""
+            Call err("Library Preflight BarCode Catalogue Reset Tags", ex, fv, 0)
+        End Try
     End Sub
 End Class
