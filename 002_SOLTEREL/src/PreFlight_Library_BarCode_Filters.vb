@@ -262,8 +262,12 @@ Public Class PreFlight_Library_BarCode_Filters
         ' Only this library's rows with [Bar_Code_print]=1 are selected.
         Call DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Library_asset] WHERE [library_id]=" & library_id & " AND [Bar_Code_print]=1;")
 
-        Call DB_Family_Edit_Single.DeleteAllRowsSE()
-        Call DB_Family_Edit_Single.SaveSE()
+        If Microsoft.VisualBasic.Information.Err().Number = 0 Then Call DB_Family_Edit_Single.DeleteAllRowsSE()
+        If Microsoft.VisualBasic.Information.Err().Number = 0 Then Call DB_Family_Edit_Single.SaveSE()
+        If Microsoft.VisualBasic.Information.Err().Number <> 0 Then
+            MsgBox("The tags could not be removed: " & Microsoft.VisualBasic.Information.Err().Description, MsgBoxStyle.Exclamation, Pc)
+            Exit Sub
+        End If
 
         ans = MsgBox("All tags have now been removed", MsgBoxStyle.Information, Pc)
     End Sub
