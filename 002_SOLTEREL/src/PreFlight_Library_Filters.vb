@@ -175,7 +175,7 @@ Public Class PreFlight_Library_Filters
             If O_Status.Checked = True Then sortorder &= " ORDER BY [status]"
             If O_Title.Checked = True Then sortorder &= " ORDER BY [title]"
             If O_Author.Checked = True Then sortorder &= " ORDER BY [author]"
-            If O_added.Checked = True Then sortorder &= " ORDER BY [date]"
+            If O_added.Checked = True Then sortorder &= " ORDER BY [date1]"
 
 
             library_filter &= sortorder
