@@ -360,6 +360,7 @@ Public Class Pre_Flight_Attendance_Percentage
             If pass1 = -1 Then Exit Sub
             Custom_Report_to_run = PassA
             Custom_Report_type = pass1
+            btn_Process.Enabled = True
         End If
         If Selected_report_To_run <> 0 Or Custom_Report_type <> 0 Then
             btn_Process_Click(btn_Process, EventArgs.Empty)
