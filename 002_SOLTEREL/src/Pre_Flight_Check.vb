@@ -279,7 +279,7 @@ Module Pre_Flight_Check
 
             Case 138
 
-                pass1 = 2 ' Family
+                pass1 = 1 ' Individual
 
                 pass2 = 0
 
