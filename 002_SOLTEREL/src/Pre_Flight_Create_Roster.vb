@@ -608,7 +608,7 @@ skip_duty:
 
             loop_date = 0
             loop_max__date_array = MaxRowSV
-            bar.Maximum = loop_max__date_array
+            bar.Maximum = Math.Max(loop_max__date_array, 0)
             If MaxRowSV > -1 Then
                 Date_Description = ViewSV("date1", 0)
             End If
@@ -962,8 +962,8 @@ skip_person:
                 End If
             End If
 
-            ' Original_Tx already carries the contact detail. Case 3 therefore puts the phone
-            ' before the given name, and case 5 keeps only the surname initial, so the detail is
+            ' Original_Tx already carries the contact detail. Case 3 builds surname and given name
+            ' and then adds the detail, and case 5 keeps only the surname initial, so the detail is
             ' dropped. For example, with given name "Given", case 2 gives "G. " followed by the
             ' surname. Any other Text_Format leaves tx empty.
             Select Case Text_Format
@@ -972,7 +972,7 @@ skip_person:
                 Case 2
                     tx = Left1(first_name, 1) + ". " + Original_Tx
                 Case 3
-                    tx = Original_Tx + " " + first_name
+                    tx = cap_first(Roster_Surname3(yy)) + " " + first_name + Roster_Detail
                 Case 4
                     tx = Original_Tx
                 Case 5
