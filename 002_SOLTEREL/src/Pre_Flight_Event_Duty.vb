@@ -132,7 +132,7 @@ Public Class Pre_Flight_Event_Duty
                     ' Each SetItemChecked raises Duty_ItemCheck, which rebuilds Duty_build from
                     ' the new ticks.
                     For X = 0 To Duty.Items.Count - 1
-                        Duty.SetItemChecked(a, True)
+                        Duty.SetItemChecked(X, True)
                     Next
                 Next
             End If
