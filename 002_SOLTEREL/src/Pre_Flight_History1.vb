@@ -20,6 +20,7 @@ Public Class Pre_Flight_History1
                 Visit_Team.Items.Add(New Common_ListItem.ItemData(ViewSV("Team", J), ViewSV("Team_id", J)), True)
             Next J
         Catch ex As Exception
+            MsgBox("The team list could not be loaded: " & ex.Message, vbExclamation, Pc)
         End Try
     End Sub
 
