@@ -40,10 +40,10 @@ Public Class Pre_Flight_LookBack_Analysis
 
         Report_lower_Date = Desc
         Pass3 = CInt(ComboItemD(a_From, a_From.SelectedIndex))
-        ' Finds the upper date's id by matching its text. If two dates share the same text, the
-        ' first match wins.
+        ' Finds the upper date's id by its index, which is the chosen index plus the clamped
+        ' Count less one.
         For X = 0 To a_From.Items.Count - 1
-            If ComboDesc(a_From, X) = Report_Upper_Date Then
+            If X = a_From.SelectedIndex + Count - 1 Then
                 Pass7 = CInt(ComboItemD(a_From, X))
                 Exit For
             End If
