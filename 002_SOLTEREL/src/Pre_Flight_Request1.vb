@@ -23,6 +23,7 @@ Public Class Pre_Flight_Request1
                     Visit_Team.Items.Add(new  ItemData(CStr(ViewSV("Team", A)), ViewSV("Team_id", A)), True)
                 Next
             Catch Ex As Exception
+                MsgBox("The team list could not be loaded: " & Ex.Message, MsgBoxStyle.Critical, Pc)
             End Try
         End If
     End Sub
