@@ -51,7 +51,7 @@ Public Class Pre_Flight_Request3
 
 
             Catch ex As Exception
-
+                MsgBox("The team list could not be loaded: " & ex.Message, vbOKOnly + vbExclamation, Pc)
             End Try
         End If
 
