@@ -274,6 +274,9 @@ Public Class Pre_Flight_Roster_Church
             Roster_Output_Project = project_id
             If Len(project_id) > 0 Then
                 OpenSV("SELECT * FROM [qry_roster_display_duty] WHERE " & project_id & ";")
+                ' Each returned row adds at most one duty name, so the row count bounds the rows
+                ' needed in duty_store.
+                ReDim duty_store(Math.Max(200, MaxRowSV), 200)
                 For i = 0 To MaxRowSV
                     H_Duty = Duty_Fix(ViewSV("master_duty", i))
                     Counter = 0
