@@ -53,7 +53,7 @@ Module Pre_Flight_Roster_Module
         Return Access_Form_Roster_Grid.roster_Grid.Rows(x).Cells(y).Value
     End Function
 
-    Public Sub Roster_Work_Out_Column_width(Header_Height As Integer)
+    Public Sub Roster_Work_Out_Column_width(ByRef Header_Height As Integer)
         Dim grid_font_type As Integer
         Dim adjustment As Integer
         Dim want_w, want_h As Integer
