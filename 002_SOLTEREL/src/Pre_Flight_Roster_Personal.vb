@@ -458,6 +458,9 @@ Public Class Pre_Flight_Roster_Personal
 
             If Len(project_id) > 0 Then
                 Call OpenSV("SELECT * FROM [qry_roster_display_duty] WHERE " & project_id & ";")
+                ' Each returned row adds at most one duty name, so the row count bounds the rows
+                ' needed in duty_store.
+                ReDim duty_store(Math.Max(200, MaxRowSV), 200)
                 For Node = 0 To MaxRowSV
                     Duty_Hide = Duty_Fix(ViewSV("master_duty", Node))
 
@@ -1145,7 +1148,7 @@ skip1:
         If Roster_Personal_Individual_Format = -1 Then
             In_Format.Checked = True
         Else
-            In_Format.Checked = False
+            Fm_Format.Checked = True
         End If
 
         If Roster_Personal_Show_All_Duties = -1 Then
