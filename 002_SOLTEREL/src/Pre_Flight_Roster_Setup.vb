@@ -335,7 +335,7 @@ Public Class Pre_Flight_Roster_Setup
             End If
 
         End If
-        If Alternate_Date.Checked = True Then
+        If Grid_fill.Checked = True Then
             A1 = Get_Color_Name(Grid_Shading_Colour)
             A2 = Get_Color_Name(Personal_Highlight)
             If A1 = A2 Then
