@@ -316,8 +316,8 @@ Public Class Pre_Flight_Students_Reports_Status_Run
                     Student_Id_Field = 2
                     If Current_Filter_Medical = -1 Or Current_Filter_Custody = -1 Or Current_Filter_Protection = -1 Or Current_Filter_Violence = -1 Or Current_Filter_Portrait = -1 Or Current_Filter_Missing_Mobile = -1 Or Current_Filter_Missing_Email = -1 Or current_Filter_Missing_pickups = -1 Or Students_No_Notes = -1 Or Students_With_notes = -1 Then
 
-                        If (Current_Filter_Medical = -1 And Medical_Note = 1) Or (Current_Filter_Custody = -1 And Custody_Field = 1) Or (Current_Filter_Protection = -1 And Protection_Field = 1) Or (Current_Filter_Violence = -1 And Violence_Field = 1) Then
-
+                        If Not ((Current_Filter_Medical = -1 And Medical_Note = 1) Or (Current_Filter_Custody = -1 And Custody_Field = 1) Or (Current_Filter_Protection = -1 And Protection_Field = 1) Or (Current_Filter_Violence = -1 And Violence_Field = 1)) Then
+                            GoTo 210
                         End If
 
 
@@ -380,7 +380,7 @@ Public Class Pre_Flight_Students_Reports_Status_Run
                 If Startup_Shutdown.pass28 = -1 Then
                     Selected_Students_Data.DefaultView.Sort = "Date_in ASC, Dept_Position ASC,Position1 ASC,Surname ASC,Name ASC"
                 Else
-                    Selected_Students_Data.DefaultView.Sort = "Surname ASC,Name ASC"
+                    Selected_Students_Data.DefaultView.Sort = "Date_in ASC, Surname ASC,Name ASC"
 
                 End If
             End If
