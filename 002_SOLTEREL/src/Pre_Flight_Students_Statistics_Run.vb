@@ -190,12 +190,14 @@ Public Class Pre_Flight_Students_Statistics_Run
                     Family_Violence = ViewSV("Family_Violence", c)
                     mode_ = 2
 
+                    If Not (Current_Filter_Medical = -1 Or Current_Filter_Custody = -1 Or Current_Filter_Protection = -1 Or Current_Filter_Violence = -1 Or Current_Filter_Portrait = -1 Or Current_Filter_Missing_Mobile = -1 Or Current_Filter_Missing_Email = -1 Or current_Filter_Missing_pickups = -1 Or Current_Filter_No_Pref_Officer = -1 Or Current_Filter_No_Pref_Depart = -1) Or (Current_Filter_Medical = -1 And medical = 1) Or (Current_Filter_Custody = -1 And Custody_alert = 1) Or (Current_Filter_Protection = -1 And Protection_Order = 1) Or (Current_Filter_Violence = -1 And Family_Violence = 1) Then
 200:
                     mode_description = ""
                     If Inform_Class = 0 Then
                         asTable.Rows.Add(Position1, Surname, Name, student_id, person_id, mode_, class_g, Dept_Position, class_id)
                     Else
                         asTable.Rows.Add(Position1, Surname, Name, student_id, person_id, mode_, class_g, Dept_Position, class_id)
+                    End If
                     End If
 210:
                 Next
