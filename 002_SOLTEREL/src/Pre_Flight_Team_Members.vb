@@ -31,6 +31,7 @@ Public Class Pre_Flight_Team_Members
                     Visit_Team.Items.Add(New ItemData(ViewSV("Team", rowD), ViewSV("Team_id", rowD)), True)
                 Next
             Catch ex As Exception
+                MsgBox("The team list could not be loaded: " & ex.Message, vbExclamation, Pc)
             End Try
         End If
     End Sub
