@@ -130,6 +130,10 @@ Public Class Pre_Flight_Weekly_Monthly_Analysis
 
                 Dim d As Date
                 Dim d2 As Date
+                If a_From.SelectedItem Is Nothing OrElse A_To.SelectedItem Is Nothing Then
+                    MsgBox("Please select a date range before continuing", vbInformation, Pc)
+                    Exit Sub
+                End If
                 d = a_From.SelectedItem.ToString
                 d2 = A_To.SelectedItem.ToString
 
@@ -173,7 +177,7 @@ Public Class Pre_Flight_Weekly_Monthly_Analysis
                 c = c + 1
             End If
         Next
-        If max_check = 0 Then
+        If Attendance_in.Rows.Count > 0 Then
             For i = 0 To Attendance_in.Rows.Count - 1
                 If Attendance_in.Rows(i).Cells(1).Value = True Then
                     max_check = -1
@@ -227,6 +231,8 @@ Public Class Pre_Flight_Weekly_Monthly_Analysis
             For i = 0 To MaxRowSV2
                 Attendance_in.Rows.Add(ViewSV2("group1", i), False, False, ViewSV2("group_id", i))
             Next
+
+            test_graph()
 
             ' This uses the same 8 as Retrieve_Project_Position in Load, so the chosen project is
             ' restored next time.
