@@ -153,14 +153,12 @@ Public Class Pre_Flight_Weekly_Yearly_Analysis
                 year_counter = year_counter + 1
             End If
         Next
-        If date_order = 0 Then
-            For j = 0 To Attendance_in.Rows.Count - 1
-                If Attendance_in.Rows(j).Cells(1).Value = True Then
-                    date_order = -1
-                    year_counter = year_counter + 1
-                End If
-            Next
-        End If
+        For j = 0 To Attendance_in.Rows.Count - 1
+            If Attendance_in.Rows(j).Cells(1).Value = True Then
+                date_order = -1
+                year_counter = year_counter + 1
+            End If
+        Next
         If year_counter > 200 Then
             MsgBox("A maximum of 200 categories can only be display displayed at once, please un select some categories", vbOKOnly + vbInformation, PC)
             Exit Sub
@@ -188,6 +186,7 @@ Public Class Pre_Flight_Weekly_Yearly_Analysis
         ' with both boxes unticked, and the hidden last column holds group_id.
         Money_in.Rows.Clear()
         Attendance_in.Rows.Clear()
+        test_graph()
         project_id = ComboItemD(Project, -1)
         'open the financial categories
         OpenSV2("SELECT * FROM [qry_weekly_load] WHERE [Group_type]=1 AND [weekly_project_id]=" & project_id & ";")
