@@ -86,6 +86,7 @@ Public Class Property_Class_Student
 
     Private Sub Btn_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Close.Click
         If change = -1 Then Call save_records()
+        If change = -1 Then Exit Sub
         Me.Close()
     End Sub
 
@@ -123,6 +124,8 @@ Public Class Property_Class_Student
                     Try
                         SaveSE()
                     Catch ex As Exception
+                        MsgBox("The class links could not be saved." & vbCrLf & ex.Message)
+                        Exit Sub
                     End Try
                 End If
                 If Cloud_Active = -1 Then
