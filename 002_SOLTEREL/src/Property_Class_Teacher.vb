@@ -105,6 +105,7 @@ Public Class Property_Class_Teacher
 
         Dim current As Integer
         Dim current_class As Integer
+        Dim save_failed As Boolean = False
 
         For Each itm1 As Object In Class_Attach.CheckedItems
             current = Class_Attach.Items.IndexOf(itm1)
@@ -117,22 +118,25 @@ Public Class Property_Class_Teacher
                 Call RowDataSE("Teacher_id", In_Teacher_id)
                 Call RowDataSE("Class_id", current_class)
                 Call UpdateRowSE()
-                ' A failed save is ignored, and the class is still listed in the sync record.
+                ' A class is only listed in the sync record once its row has been saved.
                 Try
                     Call SaveSE()
+                    If Cloud_Active = -1 Then
+                        passback = passback & "☺" & current_class
+                    End If
                 Catch ex As Exception
+                    save_failed = True
+                    MsgBox(ex.Message)
                 End Try
-
-                If Cloud_Active = -1 Then
-                    passback = passback & "☺" & current_class
-                End If
             End If
         Next
 
         If Cloud_Active = -1 Then
             Call Create_Cloud_People_Record(passback)
         End If
-        change = 0
+        If Not save_failed Then
+            change = 0
+        End If
         CRM_Teacher_Class_Change = -1
     End Sub
     '--------------------------------------------------------
