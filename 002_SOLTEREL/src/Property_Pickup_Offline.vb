@@ -495,8 +495,8 @@ Public Class Property_Pickup_Offline
                 If pass3 = -1 Then                                              'Forename Change
                     Dim spot As Integer = Student.SelectedIndex
                     Dim F_Name As Integer = ListitemD15(Student, 1, -1)
-                    Dim T_Name As Integer = ListitemD15(Student, 1, -1)
-                    Dim A_Name As Integer = ListitemD15(Student, 1, -1)
+                    Dim T_Name As Integer = ListitemD15(Student, 2, -1)
+                    Dim A_Name As Integer = ListitemD15(Student, 3, -1)
 
                     Student.Items.RemoveAt(Student.SelectedIndex)
                     ListBuild15(Student, PassA, F_Name, T_Name, A_Name)
@@ -663,7 +663,7 @@ Public Class Property_Pickup_Offline
 
         ' pass17 = -1 after the link dialog means links were added, so the list is reloaded.
         If pass17 = -1 Then
-            Sign_load_Students_For_pickup(person_id, 2, Student, Label1)
+            Sign_load_Students_For_pickup(person_id, 2, Student, Label6)
             If Student.Items.Count > 0 Then
                 Student.Enabled = True
                 Label6.Enabled = True
@@ -801,6 +801,7 @@ Public Class Property_Pickup_Offline
 
         ' Save_Data switches the form to edit mode itself through Visual_mode(-1).
         Save_Data()
+        If btn_Create.Enabled = True Then Exit Sub
 
         mode = 2
 
