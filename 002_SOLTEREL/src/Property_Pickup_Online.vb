@@ -331,7 +331,7 @@ Public Class Property_Pickup_Online
             ' anything else is an offline student read from Tbl_Sign_Student_Offline.
             Dim state As Integer = ListitemD15(Student, 3)
             If state = 1 Then
-                person_id = ListitemD15(Student, 2)
+                student_stored_id = ListitemD15(Student, 2)
             Else
                 student_stored_id = ListitemD15(Student, 2)
             End If
@@ -341,9 +341,9 @@ Public Class Property_Pickup_Online
                 'call student properties and pass across data 
                 If Student.SelectedIndex > -1 Then
                     'load studend details to Property_Student form 
-                    pass1 = person_id
+                    pass1 = student_stored_id
 
-                    If Obtain_Student_Online_Name(person_id) = 0 Then Exit Sub
+                    If Obtain_Student_Online_Name(student_stored_id) = 0 Then Exit Sub
 
                     Property_Student_OnLine.ShowDialog()
 
@@ -375,8 +375,8 @@ Public Class Property_Pickup_Online
                     'find current item
                     Dim index As Integer = Student.SelectedIndex
                     Dim student_id_off As Integer = ListitemD15(Student, 1)
-                    Dim offline As Integer = ListitemD15(Student, 1)
-                    Dim no_sms As Integer = ListitemD15(Student, 1)
+                    Dim offline As Integer = ListitemD15(Student, 2)
+                    Dim no_sms As Integer = ListitemD15(Student, 3)
                     'delete from list
                     Student.Items.RemoveAt(Student.SelectedIndex)
                     'add item to end of list
@@ -434,13 +434,13 @@ Public Class Property_Pickup_Online
                 Call DB_Family_Edit_Single.OpenSE("SELECT * FROM [tbl_Sign_Link_pickup1] Where [Student_id]=" & Student_id & " AND [Adult_id]=" & Adult_id & ";")
                 'has been previously saved so delete the data
                 If MaxRowSE > -1 Then
-                    ' Errors from SaveSE are ignored here and in the relationship 2 branch. The
-                    ' list item is removed either way.
+                    ' Errors from SaveSE here and in the relationship 2 branch go to the outer
+                    ' handler, and the list item is then kept.
                     Call DB_Family_Edit_Single.DeleteRowSE(0)
                     Try
                         Call DB_Family_Edit_Single.SaveSE()
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 End If
             End If
@@ -453,7 +453,7 @@ Public Class Property_Pickup_Online
                     Try
                         Call DB_Family_Edit_Single.SaveSE()
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 End If
             End If
@@ -626,7 +626,8 @@ Public Class Property_Pickup_Online
         Try
             Call DB_Family_Edit_Single.SaveSE()
         Catch ex As Exception
-
+            err("Adult Pickup Properties Delete", ex)
+            Exit Sub
         End Try
 
         Delete_Cloud_Online_Pickup(Adult_id)
