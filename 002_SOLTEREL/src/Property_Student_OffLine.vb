@@ -463,11 +463,12 @@ Public Class Property_Student_OffLine
                 If MaxRowSE > -1 Then
                     ' Only the first matching row is removed; any duplicate link rows remain.
                     DeleteRowSE(0)
-                    ' A failed SaveSE is dropped silently. The item is still removed from the list
-                    ' and success is reported.
+                    ' A failed SaveSE goes to the outer handler, so the item stays in the list and
+                    ' no success is reported.
                     Try
                         SaveSE()
                     Catch
+                        Throw
                     End Try
                 End If
             End If
@@ -478,6 +479,7 @@ Public Class Property_Student_OffLine
                     Try
                         SaveSE()
                     Catch
+                        Throw
                     End Try
                 End If
             End If
@@ -673,8 +675,9 @@ Public Class Property_Student_OffLine
             Exit Sub
         End If
         Call Save_Data()
-        ' Save_Data already switches to mode 2 through Visual_mode. This covers the path where it
-        ' returns early.
+        ' Save_Data disables btn_Create through Visual_mode only when the record is saved.
+        If btn_Create.Enabled = True Then Exit Sub
+        ' Save_Data already switches to mode 2 through Visual_mode.
         mode = 2
         MsgBox("Success!" & Carriage_R_D & "The Student file has now been created", MsgBoxStyle.Information + vbOKOnly, Pc)
     End Sub
@@ -686,13 +689,14 @@ Public Class Property_Student_OffLine
             If MsgBox("Please confirm that you wish to remove ALL STUDENT DATA attached to the Visiting Student" & Carriage_R_D & "This will mean this person will no longer be seen as a student and all their Class Sign In/Out records will be removed." &
                 Carriage_R_D & "Are you sure that you wish to remove this student?", MsgBoxStyle.Critical + vbYesNo, Pc) = vbNo Then Exit Sub
 
-            ' Removes every row for this student_id; a failed save is ignored and the cloud and
-            ' portrait deletes still run.
+            ' Removes every row for this student_id; a failed save goes to the outer handler
+            ' before the cloud and portrait deletes run.
             OpenSE("SELECT * FROM [Tbl_Sign_Student_Offline] Where [student_id]=" & student_id & ";")
             DeleteAllRowsSE()
             Try
                 SaveSE()
             Catch
+                Throw
             End Try
 
             Properties_Student.Delete_Cloud_Offline_Student(student_id)
