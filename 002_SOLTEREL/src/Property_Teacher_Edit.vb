@@ -304,7 +304,7 @@ Public Class Property_Teacher_Edit
     End Sub
     Private Sub Btn_Delete_Pickup_Click(sender As Object, e As EventArgs) Handles Btn_Delete_Pickup.Click
         If Class_Secure_Test(82) > 0 Then Exit Sub
-        If MsgBox("Please confirm you wish to remove this Teacher " & PassB, MsgBoxStyle.YesNo + MsgBoxStyle.Critical, Pc) = MsgBoxResult.No Then Exit Sub
+        If MsgBox("Please confirm you wish to remove this Teacher " & Teacher_Name, MsgBoxStyle.YesNo + MsgBoxStyle.Critical, Pc) = MsgBoxResult.No Then Exit Sub
         ' Removes every Tbl_Sign_Teacher row with this Teacher_id, then the cloud copy below.
         ' panel1 and Panel2 are disabled so nothing more can be edited.
         OpenSE("SELECT * FROM [Tbl_Sign_Teacher] WHERE [Teacher_id]=" & Teacher_Id & ";")
@@ -312,6 +312,8 @@ Public Class Property_Teacher_Edit
         Try
             SaveSE()
         Catch ex As Exception
+            err("Teacher Properties Delete", ex, "", 0)
+            Exit Sub
         End Try
         Delete_Cloud_Teacher(Teacher_Id)
         ' Set before the controls are cleared below. Clearing them fires the change handlers, and
