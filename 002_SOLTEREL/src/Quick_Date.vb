@@ -296,7 +296,7 @@ Public Class Quick_Date
                     Label2.Enabled = True
                     Ignore_Date_Filter.Enabled = True
                 Else
-                    Ignore_Date_Filter.Enabled = False
+                    Ignore_Date_Filter.Enabled = True
                     Date_Date_From.Enabled = False
                     Date_Date_To.Enabled = False
                     Label2.Enabled = False
