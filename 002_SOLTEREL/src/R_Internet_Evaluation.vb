@@ -67,6 +67,7 @@ Public Class R_Internet_Evaluation
         Try
             TextControl1.Print("Pastoral Care Document")
         Catch ex As Exception
+            err("Internet Document", ex, "", 0)
         End Try
         CursorFree()
     End Sub
