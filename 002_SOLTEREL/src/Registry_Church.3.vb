@@ -24,7 +24,7 @@ Partial Public Class Registry_Church
     ''' <summary>
     ''' Shows the age at death only when both dates are filled in. A birthdate containing an
     ''' upper-case "X" blanks the label instead. Text that will not convert to a date raises an
-    ''' exception, which is swallowed, so the label keeps whatever it showed before.
+    ''' exception, which clears the label.
     ''' </summary>
     Public Sub Work_out_Death_age()
 
@@ -38,8 +38,8 @@ Partial Public Class Registry_Church
                     Exit Sub
                 End If
                 y = Trim(x)
-                ' Converting the text to Date throws on unreadable input. That jumps to the empty
-                ' Catch without touching Death_Calc.
+                ' Converting the text to Date throws on unreadable input. That jumps to the
+                ' Catch, which clears Death_Calc.
                 Dim z As Date = Trim(Funeral_PasseAway_date.Text)
                 ' Only a positive result is displayed; zero or below clears the label. Workout_Age
                 ' runs a second time to build the text, so both calls must agree.
@@ -53,6 +53,7 @@ Partial Public Class Registry_Church
             End If
 
         Catch ex As Exception
+            Death_Calc.Text = ""
 
         End Try
 
@@ -209,6 +210,8 @@ Partial Public Class Registry_Church
 
             Registry_New_Item.ShowDialog()
             If pass1 = 1 Then Exit Sub
+
+            Registry_Reload_Report_Setup = -1
 
             Registry_Add_Sponsor()
 
