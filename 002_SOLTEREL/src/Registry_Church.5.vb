@@ -261,9 +261,8 @@ Partial Public Class Registry_Church
                     Cloud_Data = Cloud_Data & "☺" & Trim(Funeral_Title.Text)
 
                     If Len(Trim(Funeral_Birthdate.Text)) > 0 Then
-                        ' The cloud value comes from the raw birthdate text, not the 1800
-                        ' substitution stored above.
-                        Cloud_Data = Cloud_Data & "☺" & Convert_Date_For_Cloud(CDate(Trim(Funeral_Birthdate.Text)))
+                        ' The cloud value uses the same 1800 substitution stored above.
+                        Cloud_Data = Cloud_Data & "☺" & Convert_Date_For_Cloud(CDate(Registry_Birthdate(Funeral_Birthdate.Text)))
                     Else
                         Cloud_Data = Cloud_Data & "☺" & ""
                     End If
@@ -308,11 +307,14 @@ Partial Public Class Registry_Church
                 End If
 
                 ' The change flag is cleared only after the link and cloud steps finish. If either
-                ' throws, the error is swallowed, the funeral row stays saved, the flag stays set,
+                ' throws, the error is reported, the funeral row stays saved, the flag stays set,
                 ' and the lock step still runs.
                 Funeral_Change = 0
 
             Catch ex As Exception
+
+                Dim Mode As String = ""
+                Call err("Registry Save Funeral", ex, Mode, 0)
 
             End Try
 
