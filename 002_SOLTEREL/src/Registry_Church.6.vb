@@ -142,6 +142,11 @@ Partial Public Class Registry_Church
                 MsgBox("This Commitment record no longer exists and has been removed by another user", MsgBoxStyle.Information, Pc)
                 Commitment_Change = 0
                 Current_Commitment_Record = 0
+                loading_Comm_record = False
+                If Startup_Shutdown.Network = TRUE Then
+                    Call OpenSE("SELECT * FROM [Tbl_Registry_Commitment_Lock] WHERE [Commitment_id] = " & id & ";")
+                    If (MaxRowSE > -1) Then Call DeleteAllRowsSE() : Call SaveSE()
+                End If
                 Exit Sub
 
             End If
@@ -167,8 +172,9 @@ Partial Public Class Registry_Church
             Commitment_Change = 0
         Catch ex As Exception
             Dim Str As String = ""
-            ' A failure at any step ends the load here and skips the remaining fields and the flag
-            ' resets.
+            ' A failure at any step ends the load here and skips the remaining fields and the
+            ' change count reset.
+            loading_Comm_record = False
             Call Error_Control.err("Registry Load Commitment", ex, Str, 0)
         End Try
     End Sub
@@ -323,6 +329,10 @@ Partial Public Class Registry_Church
                 MsgBox("This Wedding record no longer exists and has been removed by another user", MsgBoxStyle.Information, Pc)
                 Marriage_Change = 0
                 Current_Marriage_Record = 0
+                If Startup_Shutdown.Network = TRUE Then
+                    Call OpenSE("SELECT * FROM [Tbl_Registry_Marriage_Lock] WHERE [Marriage_id] = " & id & ";")
+                    If (MaxRowSE > -1) Then Call DeleteAllRowsSE() : Call SaveSE()
+                End If
                 Exit Sub
 
             End If
