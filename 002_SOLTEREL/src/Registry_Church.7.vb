@@ -140,6 +140,13 @@ Partial Public Class Registry_Church
 
             Else
                 MsgBox("This Funeral record no longer exists and has been removed by another user", MsgBoxStyle.Information, Startup_Shutdown.Pc)
+                If Startup_Shutdown.Network = -1 Then
+                    DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Registry_Funeral_Lock] WHERE [Funeral_id] = " & id & ";")
+                    If Startup_Shutdown.MaxRowSE > -1 Then
+                        DB_Family_Edit_Single.DeleteAllRowsSE()
+                        DB_Family_Edit_Single.SaveSE()
+                    End If
+                End If
                 ' The record was not found, so the current id is cleared to 0 and the form keeps
                 ' the reset fields.
                 Funeral_Change = 0
