@@ -113,6 +113,9 @@ Partial Public Class Registry_Church
         End If
         ' Enter raises KeyDown before KeyPress, so the report opened by KeyDown comes first and
         ' this toggle runs after it on the same key press.
+        If Report_tree.SelectedNode Is Nothing Then
+            Return
+        End If
         If Report_tree.SelectedNode.IsExpanded Then
             Report_tree.SelectedNode.Collapse()
         Else
