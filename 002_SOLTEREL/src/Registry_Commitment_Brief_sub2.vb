@@ -173,6 +173,8 @@ Public Class Registry_Commitment_Brief_sub2
         rows = DtsetMV0.Tables(Tablename).Select("Sponsor_id=" & t2)
         If rows.length > 0 Then
             sponsor2_t = DB_Common.Vrow(rows(0)("Sponsor"))
+        Else
+            sponsor2_t = ""
         End If
 
         certificate = DB_Family_View_Single.ViewSV("Certificate_Number", pass1)
