@@ -121,6 +121,10 @@ TryAgain:
             Surname = ""
             Given = ""
             c_notes = ""
+            Surname_Label.Text = ""
+            Given_Label.Text = ""
+            Notes_label.Text = ""
+            Label15.Visible = False
         End If
     End Sub
 
