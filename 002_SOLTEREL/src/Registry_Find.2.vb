@@ -50,7 +50,7 @@ Partial Public Class Registry_Find
     Private Sub btn_address_map_Click(sender As Object, e As EventArgs) Handles btn_address_map.Click
         Select Case Find_Tab.SelectedIndex
             Case 0  'Commitment
-                If Commitment_find.CurrentRow.Index > -1 Then
+                If Commitment_find.CurrentRow IsNot Nothing AndAlso Commitment_find.CurrentRow.Index > -1 Then
                     pass1 = Commitment_find.Item(5, Commitment_find.CurrentRow.Index).Value
                     pass2 = 1
                     pass10 = 213
@@ -60,7 +60,7 @@ Partial Public Class Registry_Find
                 End If
 
             Case 1  'Marriage
-                If Marriage_Find.CurrentRow.Index > -1 Then
+                If Marriage_Find.CurrentRow IsNot Nothing AndAlso Marriage_Find.CurrentRow.Index > -1 Then
                     pass1 = Marriage_Find.Item(6, Marriage_Find.CurrentRow.Index).Value
                     pass2 = 2
                     pass10 = 213
@@ -76,7 +76,7 @@ Partial Public Class Registry_Find
                 End If
 
             Case 2  'funeral
-                If Funeral_Find.CurrentRow.Index > -1 Then
+                If Funeral_Find.CurrentRow IsNot Nothing AndAlso Funeral_Find.CurrentRow.Index > -1 Then
                     pass1 = Funeral_Find.Item(5, Funeral_Find.CurrentRow.Index).Value
                     pass2 = 3
                     pass10 = 213
