@@ -109,8 +109,8 @@ Public Class Registry_New_Item
                 End If
             Next
             If match = 0 Then
-                ' If get_unique_id does not return -1, nothing is saved. PassA and pass1 are still
-                ' set below, and pass2 keeps its previous value.
+                ' If get_unique_id does not return -1, nothing is saved and the form closes as
+                ' cancelled, with pass1 = 1.
                 If get_unique_id(id, unique_id) = -1 Then
                     AddRowSE()
                     RowDataSE(Option2, value)
@@ -127,6 +127,10 @@ Public Class Registry_New_Item
                         Create_Cloud_Registry_New_Item(pass4 & ChrW(9786) & Query & ChrW(9786) & Option1 & ChrW(9786) & Option2 &
                                                        ChrW(9786) & unique_id & ChrW(9786) & value & ChrW(9786) & id)
                     End If
+                Else
+                    pass1 = 1
+                    Close()
+                    Exit Sub
                 End If
             End If
             PassA = value
