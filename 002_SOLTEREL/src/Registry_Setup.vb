@@ -36,7 +36,10 @@ Public Class Registry_setup
     Private Sub Family_Setup_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' Cancel leaves without saving any list, so every edit made in this dialog is dropped.
-            If cancel = True Then Exit Sub
+            If cancel = True Then
+                If Cloud_Active = True Then Cloud_Writer.Close()
+                Exit Sub
+            End If
             CursorBusy()
             If Connection_test = True Then
                 For i = 0 To UBound(Change)
@@ -313,7 +316,7 @@ Public Class Registry_setup
         If CommonClass.Move_Down(Find_Listbox_Active) = True Then
 
             If current_tab = 4 Then
-                If pass = 1 Then Change(current_tab) = True
+                Change(current_tab) = True
             Else
                 Change(current_tab) = True
             End If
