@@ -74,6 +74,9 @@ Public Class Relationship_Add_Delete
             End If
 
         Catch ex As Exception
+            If Cloud_Writer IsNot Nothing Then
+                Cloud_Writer.Dispose()
+            End If
             errortext = ""
             err("Group Relationship Save", ex, errortext, 0)
         End Try
