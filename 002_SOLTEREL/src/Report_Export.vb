@@ -35,6 +35,7 @@ Public Class Report_Export
     End Sub
 
     Private Sub Btn_Export_Click(sender As Object, e As EventArgs) Handles Btn_Export.Click
+        Dim backup_name As String = "", target_name As String = "", export_done As Boolean = False
         Try
 
 
@@ -119,10 +120,12 @@ Public Class Report_Export
             End If
             file_name = SaveFileDialog1.FileName
 
-            ' The old file is deleted before any export is attempted. If the export then throws,
-            ' the user has lost both the old file and the new one.
+            ' The old file is moved aside before any export is attempted. If the export then throws,
+            ' the old file is put back.
             If System.IO.File.Exists(file_name) = True Then
-                System.IO.File.Delete(file_name)
+                target_name = file_name
+                backup_name = System.IO.Path.Combine(System.IO.Path.GetTempPath(), System.IO.Path.GetRandomFileName())
+                System.IO.File.Move(file_name, backup_name)
             End If
 
             CursorBusy()
@@ -159,7 +162,7 @@ Public Class Report_Export
 
                     Catch ex As Exception
                         ' file_name is reused here to hold the folder shown to the user. The
-                        ' export target was already deleted above.
+                        ' old file moved aside above is put back on leaving.
                         file_name = root_path & "Microosft_Dot_Net_Deployment"
                         MsgBox("Pastoral Care was unable To create a HTML export file, the most obvious reason for this Is " &
                                "because the full edition of .Net Is Not installed on this computer but rather what's called " & "a 'Client' edition of .Net" & Carriage_R_D &
@@ -262,6 +265,7 @@ Public Class Report_Export
 
                     End If
             End Select
+            export_done = True
 
             CursorFree()
 
@@ -293,6 +297,16 @@ Public Class Report_Export
             Dim rtn As String = ""
             ' Any error not recognised as out-of-memory is passed to err with this label.
             err("Report Viewer Export File", ex, rtn, 0)
+        Finally
+            CursorFree()
+            If backup_name <> "" Then
+                If export_done = False Then
+                    If System.IO.File.Exists(target_name) Then System.IO.File.Delete(target_name)
+                    System.IO.File.Move(backup_name, target_name)
+                Else
+                    System.IO.File.Delete(backup_name)
+                End If
+            End If
         End Try  'Report Export Error
 
     End Sub 'Export Report
