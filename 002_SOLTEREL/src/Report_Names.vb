@@ -398,14 +398,14 @@ Module Report_Names
                 ' record then never breaks before it and always gets a letter heading when
                 ' headings are on.
                 If alpha_position_memory <> "" Then
-                    If alpha_position_memory <> Left(sur, 1) Then detail1.NewPage = NewPage.Before
+                    If alpha_position_memory <> Left(sur, 1).ToUpper() Then detail1.NewPage = NewPage.Before
                 End If
             End If
             If format_add_alphabetical = True Then
                 If alpha_position_memory = "" Then
                     Alpha_label.Text = Left(sur, 1).ToUpper()
                 Else
-                    If alpha_position_memory <> Left(sur, 1) Then Alpha_label.Text = Left(sur, 1).ToUpper()
+                    If alpha_position_memory <> Left(sur, 1).ToUpper() Then Alpha_label.Text = Left(sur, 1).ToUpper()
                 End If
             End If
             ' alpha_position_memory is kept outside this routine and carries the upper-case first
@@ -538,14 +538,14 @@ Module Report_Names
             If Format_forced_page_break_alpha = True Then
                 detail1.NewPage = NewPage.None
                 If alpha_position_memory <> "" Then
-                    If alpha_position_memory <> Left(sur, 1) Then detail1.NewPage = NewPage.Before
+                    If alpha_position_memory <> Left(sur, 1).ToUpper() Then detail1.NewPage = NewPage.Before
                 End If
             End If
             If format_add_alphabetical = True Then
                 If alpha_position_memory = "" Then
                     Alpha_label.Text = Left(sur, 1).ToUpper()
                 Else
-                    If alpha_position_memory <> Left(sur, 1) Then Alpha_label.Text = Left(sur, 1).ToUpper()
+                    If alpha_position_memory <> Left(sur, 1).ToUpper() Then Alpha_label.Text = Left(sur, 1).ToUpper()
                 End If
             End If
             ' alpha_position_memory carries the upper-case first letter to the next record. The
@@ -677,12 +677,12 @@ Module Report_Names
                 End If
                 If Len(k) > 0 Then k = " (" & k & ")"
             End If
-            ' The other surname comes before the status note, giving for example "Ann (Smith)
-            ' (Active)".
-            gv = gv & k & h
-            If Text_Format_Given > 0 Then
-                gv = Format_String(gv, Text_Format_Given)
-            End If
+        End If
+        ' The other surname comes before the status note, giving for example "Ann (Smith)
+        ' (Active)".
+        gv = gv & k & h
+        If Text_Format_Given > 0 Then
+            gv = Format_String(gv, Text_Format_Given)
         End If
     End Sub
     Sub Check_Title(ByRef gv As String, ByVal person_id As Integer)
