@@ -144,6 +144,7 @@ L1:
         Next
         ' This is recorded after the ticks are set, and it must use the same list order as the
         ' close button's check.
+        Array.Clear(objects_mem, 0, objects_mem.Length)
         value = -1
         For L2 = 0 To Data_Objects.Items.Count - 1
             value = value + 1
