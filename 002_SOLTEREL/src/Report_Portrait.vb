@@ -7,13 +7,13 @@ Module Report_Portrait
     End Sub
 
     Public Sub Reset_Portrait_Image_Holder()
-        ' Errors from closing are ignored, and a custom portrait is left alone.
+        ' Errors from closing are ignored unless exceptions are thrown, and a custom portrait is left alone.
         If Throw_Exceptions = 0 Then
             On Error Resume Next
-            If Custom_Portrait_Active = 0 Then
-                Report_Portrait_Image.Close()
-                Report_Portrait_Image.Dispose()
-            End If
+        End If
+        If Custom_Portrait_Active = 0 Then
+            Report_Portrait_Image.Close()
+            Report_Portrait_Image.Dispose()
         End If
     End Sub
 
@@ -96,6 +96,7 @@ Module Report_Portrait
                     m_Bitmap = New Bitmap(ImageHolder.Width, ImageHolder.Height)
                     Dim g As Graphics = Graphics.FromImage(m_Bitmap)
                     g.DrawImage(ImageHolder, 0, 0, ImageHolder.Width, ImageHolder.Height)
+                    g.Dispose()
                     ImageHolder.Dispose()
                     Portrait.Image = m_Bitmap
                 Catch ex As Exception
@@ -144,7 +145,7 @@ Module Report_Portrait
         Dim pos As Integer
         Dim i As Integer
 
-        If pos > Master_Table.Rows.Count - 1 Then Return -1
+        If pos > Master_Table.Rows.Count - 1 Then Return 0
         If Format_Family_Mode = -1 Then
             If System.IO.File.Exists(Portrait_Path & "A" & Report_surname_id & ".jpg") Then Return -1
             If System.IO.File.Exists(Portrait_Path & "B" & Report_surname_id & ".jpg") Then Return -1
