@@ -5,7 +5,7 @@ Module Report_Save_Load
         Try
             Try
                 Dim Formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
-                Dim streamRead As New System.IO.FileStream(fl, System.IO.FileMode.OpenOrCreate)
+                Using streamRead As New System.IO.FileStream(fl, System.IO.FileMode.Open)
                 streamRead.Position = 0
                 custom = Formatter.Deserialize(streamRead)
                 Objects = Formatter.Deserialize(streamRead)
@@ -17,6 +17,7 @@ Module Report_Save_Load
 
                 streamRead.Close()
                 streamRead.Dispose()
+                End Using
             Catch ex As Exception
                 MsgBox("Pastoral Care was unable to load the 'Custom Directory' file because it is corrupt.", MsgBoxStyle.Information, Pc)
                 Exit Sub
@@ -83,9 +84,9 @@ Module Report_Save_Load
         Dim ErrString As String
         Try
             custom.Version = Current_custom_verion
-            If System.IO.File.Exists(fl) Then System.IO.File.Delete(fl)
+            Dim tmp As String = fl & ".tmp"
             Dim Formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
-            Dim Stream As New System.IO.FileStream(fl, System.IO.FileMode.OpenOrCreate)
+            Using Stream As New System.IO.FileStream(tmp, System.IO.FileMode.Create)
             Formatter.Serialize(Stream, custom)
             Formatter.Serialize(Stream, Objects)
             Formatter.Serialize(Stream, Header_Objects)
@@ -95,6 +96,9 @@ Module Report_Save_Load
             Formatter.Serialize(Stream, Sub_Section_Header_Objects)
             Stream.Close()
             Stream.Dispose()
+            End Using
+            If System.IO.File.Exists(fl) Then System.IO.File.Delete(fl)
+            System.IO.File.Move(tmp, fl)
         Catch ex As Exception
             ErrString = ""
             err("Custom Directory Save Directory", ex, ErrString, 0)
