@@ -827,7 +827,9 @@ Module Report_Setup
             If System.IO.File.Exists(img_path) Then
                 Dim Temp As New System.IO.FileStream(img_path, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                 Dim x As System.Drawing.Image
-                x = System.Drawing.Image.FromStream(Temp)
+                Using src As System.Drawing.Image = System.Drawing.Image.FromStream(Temp)
+                    x = New System.Drawing.Bitmap(src)
+                End Using
                 frm.Watermark = x
                 Temp.Close()
                 Temp.Dispose()
@@ -880,6 +882,9 @@ Module Report_Setup
         Dim picFinish As New System.Drawing.Bitmap(picStart.Width, picStart.Height)
         Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(picFinish)
         g.DrawImage(picStart, New System.Drawing.Rectangle(0, 0, picFinish.Width, picFinish.Height), 0, 0, picStart.Width, picStart.Height, System.Drawing.GraphicsUnit.Pixel, iaImage)
+        g.Dispose()
+        picStart.Dispose()
+        iaImage.Dispose()
         Return picFinish
     End Function
 End Module
