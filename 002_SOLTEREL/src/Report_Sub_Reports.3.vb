@@ -231,6 +231,9 @@ Partial Public Class Report_Sub_Reports
                         ' The offset gives every Zorder from 0 to 899999 a six-digit key. For
                         ' example, Zorder 7 becomes 100007.
                         Total% = Sub_Objects(Current_Sub_Active, n%).Zorder + 100000
+                    Else
+                        ' Key -1 marks a box brought to the front, as in Organise_SetZorder.
+                        Total% = -1
                     End If
                     ListBuild(Z_Order, Total%, n%)
                 End If
