@@ -113,7 +113,7 @@ Partial Public Class Report_Sub_Reports
             ' Removing object 0 also deactivates the header objects of the current sub-report.
             Sub_Objects(Current_Sub_Active, object_numb).status = 0
             If object_numb = 0 Then
-                For x As Integer = 0 To UBound(Sub_Header_objects)
+                For x As Integer = 0 To UBound(Sub_Header_objects, 2)
                     Sub_Header_objects(Current_Sub_Active, x).status = 0
                 Next
             End If
