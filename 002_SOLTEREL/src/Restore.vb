@@ -110,21 +110,20 @@ Public Class Restore
                     Try
                         Close_Database()
                         Close_Global_Database()
-                        fail_time = timer()
-                        fail_time = fail_time + 1
-                        While fail_time >= timer()
+                        Dim wait_timer As Diagnostics.Stopwatch = Diagnostics.Stopwatch.StartNew()
+                        While wait_timer.ElapsedMilliseconds < 1000
                             Application.DoEvents()
+                            Threading.Thread.Sleep(20)
                         End While
 
                         If File.Exists(Church_Path & Family_DB) Then
                             Try
-                                If File.Exists(Church_Path & "Compact\backup\Main_DB_Backup.tmp") Then
-                                    File.Delete(Church_Path & "Compact\backup\Main_DB_Backup.tmp")
-                                End If
-                                ' The current database is kept as Main_DB_Backup.tmp before
-                                ' deletion. A failed copy is ignored so it cannot block the
+                                ' The database found on the first pass is kept as Main_DB_Backup.tmp
+                                ' before deletion. A failed copy is ignored so it cannot block the
                                 ' restore.
-                                File.Copy(Church_Path & Family_DB, Church_Path & "Compact\backup\Main_DB_Backup.tmp")
+                                If Not File.Exists(Church_Path & "Compact\backup\Main_DB_Backup.tmp") Then
+                                    File.Copy(Church_Path & Family_DB, Church_Path & "Compact\backup\Main_DB_Backup.tmp")
+                                End If
                             Catch ex As Exception
                             End Try
                             File.Delete(Church_Path & Family_DB)
@@ -133,7 +132,9 @@ Public Class Restore
 
                         If File.Exists(Church_Path & "Compact\" & Global_DB) Then
                             If File.Exists(Global_Path & Global_DB) Then
-                                File.Copy(Global_Path & Global_DB, Church_Path & "Compact\backup\Global_DB_Backup.tmp")
+                                If Not File.Exists(Church_Path & "Compact\backup\Global_DB_Backup.tmp") Then
+                                    File.Copy(Global_Path & Global_DB, Church_Path & "Compact\backup\Global_DB_Backup.tmp")
+                                End If
                                 File.Delete(Global_Path & Global_DB)
                             End If
                             File.Copy(Church_Path & "Compact\" & Global_DB, Global_Path & Global_DB)
@@ -293,6 +294,8 @@ Public Class Restore
             err("Placing Back Files", ex, Message_Text, 0)
             ' pass1 = 1 reports this failure to whoever reads pass1 next.
             pass1 = 1
+        Finally
+            CursorFree()
         End Try
     End Sub
 
