@@ -46,6 +46,7 @@ Public Class Restore_HardDrive
                         For kp3 = 0 To kp2 - 1
                             If b(kp) = b1(kp3) Then
                                 HD.Items.Add(New ItemData3(c(kp3), d(kp3)))
+                                b1(kp3) = Nothing
                                 Exit For
                             End If
                         Next kp3
