@@ -360,8 +360,9 @@ Module Retrieveing_specific_data
         Report_Pre_Setup()
         Report_Mode_Operation = 1
 
-        Dim viewer As New Report_Viewer
-        viewer.ShowDialog()
+        Using viewer As New Report_Viewer
+            viewer.ShowDialog()
+        End Using
         Dispose_Format_Windows()
 
     End Sub
