@@ -218,8 +218,8 @@ Partial Public Class Roll
                             Personal_Info(i, 2) = 0
                         End If
 
-                        If Common_Progress_Load.ProgressBar.Value > 0 Then
-                            Common_Progress_Load.ProgressBar.Value = 1
+                        If i > Common_Progress_Load.ProgressBar.Value Then
+                            Common_Progress_Load.ProgressBar.Value = i
                             Common_Progress_Load.Refresh()
                         End If
                     Next
