@@ -472,6 +472,7 @@ Partial Public Class Roll
 
     End Sub
     Private Sub btn_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Delete.Click
+        Dim Roll_Locked As Boolean = False
         Try
             If Old_Record.SelectedIndex = -1 Then
                 MsgBox("Please choose a record to delete", vbInformation, SOLTEREL.Pc)
@@ -491,6 +492,7 @@ Partial Public Class Roll
                     Call SOLTEREL.DB_Family_Edit_Single.RowDataSE("roll_locked", ComboItemD(Project, -1))
                     Call SOLTEREL.DB_Family_Edit_Single.UpdateRowSE()
                     Call SOLTEREL.DB_Family_Edit_Single.SaveSE()
+                    Roll_Locked = True
                 Catch ex As Exception
                     Call MsgBox("Unable to delete this date as another user is editing this Finance Project.", vbInformation, Pc)
                     Exit Sub
@@ -525,6 +527,7 @@ Partial Public Class Roll
                     Call DB_Family_Edit_Single.DeleteAllRowsSE()
                     Call DB_Family_Edit_Single.SaveSE()
                 End If
+                Roll_Locked = False
             End If
             Call Close_Preflight_Windows()
 
@@ -534,6 +537,17 @@ Partial Public Class Roll
 
         Catch ex As Exception
             Call err("Delete Roll Date", ex, "", 0)
+            If Roll_Locked Then
+                Try
+                    Call DB_Family_Edit_Single.OpenSE("SELECT * FROM [tbl_roll_locked] WHERE [roll_locked]=" & CInt(ComboItemD(Project, Project.SelectedIndex)) & ";")
+                    If MaxRowSE > -1 Then
+                        Call DB_Family_Edit_Single.DeleteAllRowsSE()
+                        Call DB_Family_Edit_Single.SaveSE()
+                    End If
+                Catch ex2 As Exception
+                    Call err("Delete Roll Date", ex2, "", 0)
+                End Try
+            End If
 
         End Try
 
