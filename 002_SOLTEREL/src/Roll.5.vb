@@ -289,6 +289,7 @@ Partial Public Class Roll
 
             If church_transfer = -1 Then
                 with_none.Items.Clear()
+                without_total.Text = with_none.Items.Count
                 setting_up_person = 0
             End If
 
