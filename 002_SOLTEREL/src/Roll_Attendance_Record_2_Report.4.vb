@@ -110,6 +110,7 @@ Partial Public Class Roll_Attendance_Record_2_Report
                 End If
             Next loopb
             live_counter = 0
+            c_end = ""
             ' There are 11 slots. Only those marked -1 in attend_active are considered. Slots 1 to
             ' 7 add to the count, and slots 8 to 11 give a letter.
             For loop1 As Integer = 1 To 11 Step 1 ' loop around the possible attendance records
