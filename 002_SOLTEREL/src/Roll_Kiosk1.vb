@@ -173,7 +173,7 @@ Public Class Roll_Kiosk1
         ' by which one has it.
         with_att.SelectedIndex = -1
 
-        If with_none.Items.Count > -1 Then
+        If with_none.Items.Count > 0 Then
             Data_panel.Enabled = True
             Btn_Attach_all.Enabled = True
         Else
@@ -415,9 +415,11 @@ Public Class Roll_Kiosk1
                 End If
                 findex = 0
                 '------------------------------------------------------------------------------------------------------------------------
+                resetting_attendance = -1
                 For findex = 0 To attendance.Items.Count - 1
                     attendance.SetItemChecked(findex, False)
                 Next
+                resetting_attendance = 0
                 Exit Sub
             End If
 
@@ -458,7 +460,7 @@ Public Class Roll_Kiosk1
             ' the call, so all of them are read as they stand.
             If manual_key_mode = 0 Then
                 For findex = 0 To attendance.Items.Count - 1
-                    If findex = attendance.SelectedIndex Then
+                    If findex = attendance.SelectedIndex AndAlso New_mauanal_postion = -1 Then
                         If New_mauanal_postion = -1 Then
                             If e.NewValue = CheckState.Checked Then
                                 temp_roll_array(CommonClass.ListItemD(attendance, findex)) = -1
@@ -1150,7 +1152,7 @@ Public Class Roll_Kiosk1
                 If visitation_active = 0 And with_none.Enabled = True Then
                     If with_none.SelectedIndex > -1 Or with_att.SelectedIndex > -1 Then
 
-                        without_total.Text = "G " & CStr(e.KeyCode)
+                        without_total.Text = with_none.Items.Count
                         control_bt = 0
                         If e.Control = True Then
                             control_bt = -1
