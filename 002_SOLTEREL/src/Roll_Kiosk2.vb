@@ -401,7 +401,7 @@ Public Class Roll_Kiosk2
                     ' When New_mauanal_postion is set, only the ticks already placed by the caller
                     ' count.
                     For i = 0 To attendance.Items.Count - 1
-                        If i = attendance.SelectedIndex Then
+                        If i = attendance.SelectedIndex And New_mauanal_postion = -1 Then
                             If New_mauanal_postion = -1 Then  'so, If what people have selected by keying in the selection manually.....
                                 If e.NewValue = CheckState.Checked Then
                                     roll_temp(CommonClass.ListItemD(attendance, i)) = -1
@@ -1020,7 +1020,7 @@ Public Class Roll_Kiosk2
             If ((e.KeyCode > 112 And e.KeyCode < 124) Or (e.KeyCode > 47 And e.KeyCode < 58)) AndAlso visitation_active = 0 And with_none.Enabled = True And (with_none.SelectedIndex > -1 Or with_att.SelectedIndex > -1) Then
                 'First, lets make sure that the keyboard was sucessfully set up with these function keys before we go any further...
 
-                without_total.Text = "G " & e.KeyCode
+                without_total.Text = with_none.Items.Count
 
                 If e.Control Then
                     Control = -1
