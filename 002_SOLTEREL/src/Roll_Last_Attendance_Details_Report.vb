@@ -150,28 +150,31 @@ Public Class Roll_Last_Attendance_Details_Report
                 Add_Contact_Details(attendance_val)
 
                 If Identity_Row.length > 0 Then
-                    attended = 0
+                    attended = -1
                     dt = Vrow(Identity_Row(0)("roll_date"))
                     'Work out which column item was found on.
                     For I = 0 To MaxRowSV2
 
                         ' attended becomes the row index of the matching date in the loaded date
                         ' list, and it is shown as weeks absent. A match on row 3 shows 3. A match
-                        ' on row 0 and no match both leave 0.
+                        ' on row 0 leaves 0, and no match leaves -1.
                         If dt = ViewSV2("roll_date", I) Then
                             attended = I
                             Exit For
                         End If
                     Next
                 Else
+                    If pass4 = -1 Then 'Check the attendance
+                        Continue Do
+                    End If
                     Manage_line()
 
                     weeks_Absence.Text = ""
                     attend.Text = "No Record of any Attendance"
                     roll_date.Text = ""
 
-                    ' This branch exits before the pass4 check, so a person with no attendance
-                    ' record is listed and queued even when pass4 is -1.
+                    ' With pass4 off, a person with no attendance record is still listed
+                    ' and queued.
                     Add_To_Email_SMS_Transfer_List(500, -1)
 
                     Exit Sub
@@ -180,7 +183,7 @@ Public Class Roll_Last_Attendance_Details_Report
                 If pass4 = -1 Then 'Check the attendance
                     ' The skipped person's contact details were already written and are
                     ' overwritten by the next row.
-                    If attended = 0 Then ' This person has not attended ever so can be ignored
+                    If attended = -1 Then ' This person has not attended ever so can be ignored
                         Continue Do
                     End If
                 End If
