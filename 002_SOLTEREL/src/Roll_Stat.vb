@@ -16,6 +16,10 @@ Public Class Roll_Stat
 
     Private Sub Roll_Stat_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         On Error Resume Next
+        ReDim totals(11)
+        D_Attendance.Rows.Clear()
+        D_Absent.Rows.Clear()
+        Visitors.Rows.Clear()
         Load_in_Roll_attendance_Details(attend_Name, attend_active, Roll_location)
         Dim found As Integer
         Dim i As Integer
