@@ -186,7 +186,7 @@ Public Class Roll_Transfer
                 ' project_SelectedIndexChanged, which fills the wk combos. That has to happen
                 ' before the restores below, because they index into those items.
                 count = CInt(ViewSV2("weekly_project", 0))
-                If project.Items.Count > count - 1 Then
+                If project.Items.Count > count Then
                     project.SelectedIndex = count
                 End If
 
@@ -709,6 +709,15 @@ Public Class Roll_Transfer
                 pass1 = 0
                 Roll_Transfer_Option.ShowDialog()
                 If pass1 = 2 Then
+                    If Network = -1 Then
+                        Try
+                            OpenSE("SELECT * FROM [tbl_weekly_locked] WHERE [weekly_locked]=" & ListItemD(project, project.SelectedIndex) & ";")
+                            DeleteAllRowsSE()
+                            SaveSE()
+                        Catch ex As Exception
+                        End Try
+                    End If
+                    CursorFree()
                     Exit Sub
 
                 End If
@@ -780,6 +789,7 @@ Public Class Roll_Transfer
             If find_match(4) > 0 Then RowDataSE("attendance" & Trim(Str(find_match(4))), wk_5.SelectedIndex + 2)
             If find_match(5) > 0 Then RowDataSE("attendance" & Trim(Str(find_match(5))), wk_6.SelectedIndex + 2)
             If find_match(6) > 0 Then RowDataSE("attendance" & Trim(Str(find_match(6))), wk_7.SelectedIndex + 2)
+            RowDataSE("weekly_project", project.SelectedIndex)
             UpdateRowSE()
             SaveSE()
 
