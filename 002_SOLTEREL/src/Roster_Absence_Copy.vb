@@ -586,7 +586,7 @@ Public Class Roster_Absence_Copy
         ' copy_o and Clear_o are exclusive, so exactly one of the two branches runs.
         If Clear_o.Checked = True Then
             If C_Family.SelectedIndex = 0 Then
-                Call OpenSV("SELECT * FROM [qry_roster_availability_family] WHERE [surname_id] = " & family_id & " AND [Duty_id] = " & duty_id & ";")
+                Call OpenSV("SELECT * FROM [qry_roster_availability_family] WHERE [surname_id] = " & family_id & " AND [roster_project_id] = " & Roster_id & ";")
             Else
                 Call OpenSV("SELECT * FROM [qry_roster_availability_family] WHERE [surname_id] = " & family_id & ";")
             End If
