@@ -3,6 +3,7 @@ Public Class Roster_Add_Participants2
     Dim loading As Int32
     Dim loaded As Int32
     Dim Activate_loading As Int32
+    Dim activate_change As Int32
     Dim Person_Update_Cloud_Writer As StreamWriter
     Dim Stream_File As String
     Private Sub Roster_Edit_Duty_Members_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
@@ -245,10 +246,12 @@ Public Class Roster_Add_Participants2
             End If
             ToolStripButton1_roll.Enabled = True
             Panel1.Enabled = False
+            activate_change = -1
             add_family.Checked = False
             Frequency.SelectedIndex = 0
             Max_amount.SelectedIndex = 0
             display.Text = ""
+            activate_change = 0
             available_duties.Enabled = True
             Dim dt_id As Int32
             ' loading is -1 while ticks are cleared and set from tbl_roster_people, so ItemCheck
@@ -367,7 +370,7 @@ Public Class Roster_Add_Participants2
                 If test_if_person_exists(person_id) = 0 Then
                     Dim position1 As Int32
                     OpenSV("SELECT * FROM [tbl_roster_people] WHERE [duty_id] = " & dt_id & ";")
-                    position1 = 1 + MaxRowSV
+                    position1 = 2 + MaxRowSV
                     OpenSE("SELECT * FROM [tbl_roster_people] WHERE [duty_id] = " & dt_id & " AND [person_id]= " & person_id & ";")
                     If MaxRowSE = -1 Then
                         Dim roster_people_id As Int32
@@ -408,16 +411,19 @@ Public Class Roster_Add_Participants2
             get_parameters()
         Else
             Panel1.Enabled = False
+            activate_change = -1
             add_family.Checked = False
             Frequency.SelectedIndex = 0
             Max_amount.SelectedIndex = 0
             display.Text = ""
+            activate_change = 0
         End If
     End Sub
     Sub get_parameters()
         Try
             Dim priority As Int32
             Dim maximum As Int32
+            activate_change = -1
             Panel1.Enabled = True
             OpenSV("SELECT * FROM [qry_roster_load_people] WHERE [duty_id] = " & ListItemD(available_duties, -1) & " AND [person_id]= " & ListItemD(People, -1) & ";")
             If MaxRowSV > -1 Then
@@ -459,6 +465,8 @@ Public Class Roster_Add_Participants2
             End If
         Catch ex As Exception
             err("Roster Participants2 Get Parameters Sub", ex, "", 0)
+        Finally
+            activate_change = 0
         End Try
     End Sub
     Private Sub Roster_Edit_Duty_Members_Shown(sender As Object, e As EventArgs) Handles Me.Shown
@@ -483,7 +491,6 @@ Public Class Roster_Add_Participants2
     End Sub
     Private Sub display_Validated(sender As Object, e As EventArgs) Handles display.Validated
         Try
-            Dim activate_change As Int32
             If activate_change = -1 Then
                 Exit Sub
             End If
@@ -503,7 +510,6 @@ Public Class Roster_Add_Participants2
         End Try
     End Sub
     Private Sub add_family_CheckedChanged(sender As Object, e As EventArgs) Handles add_family.CheckedChanged
-        Dim activate_change As Int32
         Try
             If activate_change = -1 Then
                 Exit Sub
@@ -531,7 +537,6 @@ Public Class Roster_Add_Participants2
     End Sub
 
     Private Sub Frequency_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Frequency.SelectedIndexChanged
-        Dim activate_change As Int32
         Try
             If activate_change = -1 Then
                 Exit Sub
@@ -551,7 +556,6 @@ Public Class Roster_Add_Participants2
         End Try
     End Sub
     Private Sub Max_amount_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Max_amount.SelectedIndexChanged
-        Dim activate_change As Int32
         Try
             If activate_change = -1 Then
                 Exit Sub
@@ -703,7 +707,6 @@ Public Class Roster_Add_Participants2
                 Frequency.Enabled = False
                 Max_amount.Enabled = False
             End If
-            Dim activate_change As Int32
             If activate_change = -1 Then
                 Exit Sub
             End If
