@@ -728,30 +728,31 @@ Public Class Roster_Add_Teams
                 End If
                 Dim Updated As Integer
                 Dim Save As Integer
-                OpenSE("SELECT * FROM [tbl_roster_build] WHERE [team_memory1] = " & value & " OR [team_memory2] = " & value & " OR [team_memory3] = " & value & " OR [team_memory4] = " & value & " Or [team_memory5] =" & value & ";")
+                Dim teamvalue As Integer = ListItemD(team_list)
+                OpenSE("SELECT * FROM [tbl_roster_build] WHERE [roster_people_id] = " & value & " AND ([team_memory1] = " & teamvalue & " OR [team_memory2] = " & teamvalue & " OR [team_memory3] = " & teamvalue & " OR [team_memory4] = " & teamvalue & " Or [team_memory5] =" & teamvalue & ");")
                 For Ckrecords = 0 To MaxRowSE
                     Dim Counter As Integer = 0
-                    If ViewSE("team_memory1", Ckrecords) = value Then
+                    If ViewSE("team_memory1", Ckrecords) = teamvalue Then
                         EditSE("team_memory1", Ckrecords, 0)
                         Updated = -1
                         Counter = Counter + 1
                     End If
-                    If ViewSE("team_memory2", Ckrecords) = value Then
+                    If ViewSE("team_memory2", Ckrecords) = teamvalue Then
                         EditSE("team_memory2", Ckrecords, 0)
                         Updated = -1
                         Counter = Counter + 1
                     End If
-                    If ViewSE("team_memory3", Ckrecords) = value Then
+                    If ViewSE("team_memory3", Ckrecords) = teamvalue Then
                         EditSE("team_memory3", Ckrecords, 0)
                         Updated = -1
                         Counter = Counter + 1
                     End If
-                    If ViewSE("team_memory4", Ckrecords) = value Then
+                    If ViewSE("team_memory4", Ckrecords) = teamvalue Then
                         EditSE("team_memory4", Ckrecords, 0)
                         Updated = -1
                         Counter = Counter + 1
                     End If
-                    If ViewSE("team_memory5", Ckrecords) = value Then
+                    If ViewSE("team_memory5", Ckrecords) = teamvalue Then
                         EditSE("team_memory5", Ckrecords, 0)
                         Updated = -1
                         Counter = Counter + 1
