@@ -333,13 +333,13 @@ Public Class Roster_Auto_Build_Progress
             For c = 0 To roster_do_find.Items.Count - 1
                 roster_Team = CommonClass.ListItemD(roster_do_find, c)
                 roster_team_number = roster_Team
-                OpenSV("SELECT * FROM [qry_roster_load_people_team] WHERE [team_id] = " & roster_Team & ";")
+                OpenSV4("SELECT * FROM [qry_roster_load_people_team] WHERE [team_id] = " & roster_Team & ";")
                 Dim show_team As Integer = 0
-                For h = 0 To MaxRowSV
+                For h = 0 To MaxRowSV4
                     show_team = -1
-                    roster_person = ViewSV("roster_people_id", h)
+                    roster_person = ViewSV4("roster_people_id", h)
                     roster_person_number = roster_person
-                    Dim p_id As Integer = ViewSV("roster_people_id", h)
+                    Dim p_id As Integer = ViewSV4("roster_people_id", h)
                     If check_person() = -1 Then
                         show_team = 0
                         Exit For
@@ -370,14 +370,14 @@ Public Class Roster_Auto_Build_Progress
             For c = 0 To priority.Items.Count - 1
                 roster_Team = CommonClass.ListItemD(priority, c)
                 roster_team_number = roster_Team
-                OpenSV3("SELECT * FROM [qry_roster_load_people_team] WHERE [team_id] = " & roster_Team & ";")
+                OpenSV4("SELECT * FROM [qry_roster_load_people_team] WHERE [team_id] = " & roster_Team & ";")
                 Dim show_team As Integer = 0
 
-                For h = 0 To MaxRowSV3
+                For h = 0 To MaxRowSV4
 
                     show_team = -1
 
-                    roster_person = ViewSV3("roster_people_id", h)
+                    roster_person = ViewSV4("roster_people_id", h)
 
                     roster_person_number = roster_person
 
@@ -387,7 +387,7 @@ Public Class Roster_Auto_Build_Progress
                         Exit For
                     End If
 
-                    Dim p_id As Integer = ViewSV3("roster_people_id", h)
+                    Dim p_id As Integer = ViewSV4("roster_people_id", h)
                     If check_person() = -1 Then
                         show_team = 0
                         Exit For
@@ -684,6 +684,7 @@ no_people_left:
             ReDim team_store(100)
             Dim team_count As Integer = 0
             For n = 0 To roster_do_do.Items.Count - 1
+                team_count = 0
                 Dim person_id As Integer = CommonClass.ListItemD(roster_do_do, n)
                 OpenSV("SELECT * FROM [tbl_roster_team] WHERE [team_id] =" & person_id & ";")
 
@@ -879,6 +880,7 @@ nextsub:
                 For x1 = 0 To available_people.Items.Count - 1
                     If CommonClass.ListItemD(available_people, x1) = ViewSV("team_id", x) Then
                         available_people.Items.RemoveAt(x1)
+                        total_times_added.Items.RemoveAt(x1)
                         Exit For
                     End If
 
@@ -1034,10 +1036,10 @@ nextsub:
         Progress.Value = Progress.Maximum
         Progress_Label.Text = "Now Creating Build Report"
         Progress.Refresh()
-        Dim timer1 As Single = timer()
-        timer1 = timer1 + 1
-        Do While timer1 >= timer() And timer() >= timer1 - 2
+        Dim timer1 As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
+        Do While timer1.ElapsedMilliseconds < 1000
             Application.DoEvents()
+            System.Threading.Thread.Sleep(10)
         Loop
 
 
@@ -1421,6 +1423,7 @@ exitsub:
         Exit Sub
 
 my_exit:
+        blank_tries = -1
     End Sub
     Public Sub load_people_in()
 
@@ -1494,6 +1497,7 @@ my_exit:
                 For x1 = 0 To available_people.Items.Count - 1
                     If CommonClass.ListItemD(available_people, x1) = ViewSV("roster_people_id", x) Then
                         available_people.Items.RemoveAt(x1)
+                        total_times_added.Items.RemoveAt(x1)
                         Exit For
                     End If
 
