@@ -154,6 +154,12 @@ Public Class Roster_Build_Dates
                 Exit Sub
             End If
 
+            ' Pattern mode needs at least one of the 1st to 5th boxes ticked, or no date can match.
+            If TabControl1.SelectedIndex = 2 And range2.Checked And Not (rn1.Checked Or rn2.Checked Or rn3.Checked Or rn4.Checked Or rn5.Checked) Then
+                res = MsgBox("Please choose at least one weekday occurrence before replacing dates by pattern", MsgBoxStyle.Information, Pc)
+                Exit Sub
+            End If
+
             res = MsgBox("Please confirm that you wish to build new dates", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Pc)
 
             If res = vbNo Then
