@@ -253,6 +253,7 @@ Public Class Roster_Delete_Dates
                 ' The file is opened even when cloud sync is off, and the file is appended to. If
                 ' nothing was written, the empty file is deleted once the loop ends.
                 Dim fs As New StreamWriter(Stream_File, True)
+                Try
                 For c = 0 To Project.Items.Count - 1
                     If Project.GetItemChecked(c) = True Then
                         If lock_roster(c, 1) = True Then
@@ -266,7 +267,7 @@ Public Class Roster_Delete_Dates
                                 ' cleared. The date row itself is kept.
                                 Call OpenSE2("SELECT * FROM [tbl_roster_build] WHERE [date_id]=" & date_id & ";")
                                 If Cloud_Active = True Then
-                                    For j = 0 To MaxRowSE
+                                    For j = 0 To MaxRowSE2
                                         fs.WriteLine("25☺" & date_id)
                                     Next
                                 End If
@@ -276,6 +277,9 @@ Public Class Roster_Delete_Dates
                         End If
                     End If
                 Next
+                Finally
+                    fs.Close()
+                End Try
                 Try
                     fs.Close()
                     fs.Dispose()
