@@ -323,13 +323,13 @@ Public Class Roster_History
 
             Try
                 If F = 1 Then
-                    If Me.Email_S.Items.Count = 0 Then
+                    If Me.Email_S.Items.Count = 0 And Me.Printer_S.Items.Count = 0 Then
                         Me.Viewer1.Document.Dispose()
                         Me.Viewer1.Document = Nothing
                         Me.Viewer1.Refresh()
                     End If
                 Else
-                    If Me.Printer_S.Items.Count = 0 Then
+                    If Me.Printer_S.Items.Count = 0 And Me.Email_S.Items.Count = 0 Then
                         Me.Viewer1.Document.Dispose()
                         Me.Viewer1.Document = Nothing
                         Me.Viewer1.Refresh()
