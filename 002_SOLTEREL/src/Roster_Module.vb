@@ -195,7 +195,7 @@ Module Roster_Module
 
     End Sub
 
-    Public Sub check_network_locked(ByVal locked_out As Integer, ByVal id As Integer)
+    Public Sub check_network_locked(ByRef locked_out As Integer, ByVal id As Integer)
 
         Dim I As Integer
 
@@ -220,7 +220,7 @@ Line4510:
             pass1 = 234
             PassA = "Unable to enter the roster event in which " & Pc & " is attempting to load because another user is on the system using it."
             PassB = "To protect the integrity of your data, " & Pc & " only allows one user at a time to edit the roster event. If no user is on the system then you will need to enter the 'Network Setup' area to unlock this roster event, please choose another roster event to work on."
-            MsgBox(PassA & I & PassB, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Pc)
+            MsgBox(PassA & Carriage_R_D & PassB, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Pc)
             pass1 = 0
             locked_out = -1
 
