@@ -150,9 +150,8 @@ Module Roster_Module_Add_Records
         Dim found As Integer
         Try
             Dim team_memory(4) As Integer
-            ' team_list has indexes 0 to 10 and the scans run to team_number inclusive, so up to
-            ' 10 distinct team ids list. An 11th makes those scans read index 11; the Catch
-            ' reports it and the lists stay partly filled.
+            ' team_list starts with indexes 0 to 10 and the scans run to team_number inclusive, so
+            ' it grows whenever team_number passes its last index.
             Dim team_list(10) As Integer
             selected_people.Items.Clear()
             selected_teams.Items.Clear()
@@ -187,6 +186,7 @@ Module Roster_Module_Add_Records
                         If team_exists = 0 Then
                             team_list(team_number) = team_memory(list_team_member)
                             team_number = team_number + 1
+                            If team_number > UBound(team_list) Then ReDim Preserve team_list(team_number)
                         End If
                     End If
                 Next
@@ -408,7 +408,7 @@ Module Roster_Module_Add_Records
                             ' Forced_Date_Format must round-trip under it.
                             calc_end = DateAdd("d", calc_day_number, calc_date).ToString(Forced_Date_Format)
                             calc_next_date = DateAdd("ww", every_week, calc_date).ToString(Forced_Date_Format)
-                            While DateValue(calc_next_date) < DateValue(calc_check_date)
+                            While DateValue(calc_next_date) <= DateValue(calc_check_date)
                                 calc_date = DateAdd("ww", every_week, calc_date).ToString(Forced_Date_Format)
                                 calc_end = DateAdd("ww", every_week, calc_end).ToString(Forced_Date_Format)
                                 calc_next_date = DateAdd("ww", every_week, calc_next_date).ToString(Forced_Date_Format)
