@@ -481,6 +481,24 @@ Public Class Roster_Setup
             Next ID_Move
         Next ID_Old
 
+        ' A database row whose event/duty pair no longer has a grid row was unticked or removed,
+        ' so it is deleted.
+        For Find_View = 0 To MaxRowSE
+            Roster_Project_id = ViewSE("roster_project_id", Find_View)
+            Master_Duty_ID = ViewSE("master_duty_id", Find_View)
+            Record_Found = 0
+            For Move_Listbox_Item_Store_Stop_Row = 0 To Roster_Store.Rows.Count - 1
+                If Val(Roster_Store.Rows(Move_Listbox_Item_Store_Stop_Row).Cells(0).Value) = Roster_Project_id And Val(Roster_Store.Rows(Move_Listbox_Item_Store_Stop_Row).Cells(1).Value) = Master_Duty_ID Then
+                    Record_Found = -1
+                    Exit For
+                End If
+            Next Move_Listbox_Item_Store_Stop_Row
+            If Record_Found = 0 Then
+                DeleteRowSE(Find_View)
+            End If
+        Next Find_View
+        SaveSE()
+
         Save_Roster = 0
     End Function
 
@@ -768,6 +786,13 @@ Public Class Roster_Setup
 
             e.SuppressKeyPress = True
 
+            ' In rename mode with no duty selected, the entry is treated as an add.
+            If edit_mode = -1 And Duties.Items.Count > 0 Then
+                If Duties.SelectedIndex = -1 Then
+                    edit_mode = 0
+                End If
+            End If
+
             If edit_mode = 0 Then
                 If Len(Trim(Duties_in.Text)) > 0 Then
                     For Record_Check = 0 To Duties.Items.Count - 1
@@ -780,13 +805,6 @@ Public Class Roster_Setup
                 ' This is decremented even when the text is empty and nothing is added. Ids only
                 ' need to be negative and distinct.
                 new_duty = new_duty - 1
-            End If
-
-            ' In rename mode with no duty selected, the entry is treated as an add.
-            If edit_mode = -1 And Duties.Items.Count > 0 Then
-                If Duties.SelectedIndex = -1 Then
-                    edit_mode = 0
-                End If
             End If
 
             If Len(Trim(Duties_in.Text)) > 0 Then
