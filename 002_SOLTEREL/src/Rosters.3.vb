@@ -165,6 +165,7 @@ Partial Public Class Rosters
 
                             DB_Family_Edit_Single.DeleteAllRowsSE()
                             DB_Family_Edit_Single.SaveSE()
+                            Roster_loaded = -1
 
 
                         Catch ex As Exception
@@ -434,9 +435,8 @@ Partial Public Class Rosters
 
                         found_count = 0
                         ' The scan runs to team_count inclusive. That extra slot is still 0 and
-                        ' cannot equal a positive id. team_filled has slots 0 to 10, so once
-                        ' eleven distinct teams fill it, the next positive id is checked past its
-                        ' end.
+                        ' cannot equal a positive id. team_filled grows as teams are added, so
+                        ' that slot always exists.
                         For ctr3 = 0 To team_count
                             If team_filled(ctr3) = team_memory(ctr2) Then
                                 found_count = -1
@@ -446,6 +446,7 @@ Partial Public Class Rosters
                         If found_count = 0 Then
                             team_filled(team_count) = team_memory(ctr2)
                             team_count = team_count + 1
+                            If team_count > UBound(team_filled) Then ReDim Preserve team_filled(team_count)
                         End If
                     End If
                 Next
