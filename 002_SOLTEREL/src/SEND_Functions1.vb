@@ -110,9 +110,12 @@ Module DB_Central_Control_Family
             Try
                 'Unlock the database file before opening it
                 Decrypt_Database()
-                adoconnection.Open()
-                'Lock the database file again once the connection is open
-                Crypt_Database()
+                Try
+                    adoconnection.Open()
+                Finally
+                    'Lock the database file again once the open has been attempted
+                    Crypt_Database()
+                End Try
                 ' On Wifi the connection is only checked here and is then closed right away.
                 If Wifi_Active = True Then adoconnection.Close()
             Catch ex As Exception
