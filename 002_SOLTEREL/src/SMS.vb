@@ -52,6 +52,7 @@ Public Class Sms_Archive_Details
 
             FileClose(1)
         Catch ex As Exception
+            FileClose(1)
             Dim exstr As String
             exstr = ""
             Error_Control.err("SMS Archive Log file load", ex, exstr, 0)
