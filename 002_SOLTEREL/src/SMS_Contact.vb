@@ -68,7 +68,11 @@ Public Class SMS_Contact
         Sms_Schedule_Time = ""
         Me.SMS_Message = "This is a test SMS message from Pastoral Care"
         Dim Result As String
-        Result = SendSms()
+        Try
+            Result = SendSms()
+        Catch ex As WebException
+            Result = ex.Message
+        End Try
         ' Success is any reply containing "OK:". Any other reply is shown to the user as received.
         If InStr(Result, "OK:") > 0 Then
             Dim Sms_credits As Integer
@@ -123,12 +127,12 @@ Public Class SMS_Contact
         ' Get the response.
         Dim response As WebResponse
         response = request.GetResponse()
-        ' The buffer is resized to the length the reply declares. For example, 20 bytes gives
-        ' indices 0 to 19.
-        ReDim data(CInt(response.ContentLength - 1))
-        response.GetResponseStream().Read(data, 0, CInt(response.ContentLength))
+        ' The whole reply is read until the stream ends, whatever length the reply declares.
+        Dim reader As New StreamReader(response.GetResponseStream(), encoding)
+        Dim reply As String = reader.ReadToEnd()
+        reader.Close()
         response.Close()
-        Return encoding.GetString(data)
+        Return reply
     End Function
 
 
@@ -139,7 +143,7 @@ Public Class SMS_Contact
     ''' characters only.
     ''' </summary>
     Sub fix_code(ByRef destination As String)
-        Dim Area_code As String = Trim(Str(SMS_international_area))
+        Dim Area_code As String = Trim(SMS_international_area)
         If Val(SMS_option) = 1 Then
             If Left1(destination, 2) = "04" Then
                 destination = SMS_international_area & Right1(destination, Len(destination) - 1)
