@@ -146,7 +146,7 @@ Module SMS_Email_Common
                 'This person does not have a alternative email
                 If Len(ViewSV("Personal_email", index)) > 0 Then
                     default_Email = 3
-                    default_Email_recipt = default_Email_recipt_pt
+                    default_Email_recipt = Adult_person_id
                 Else
                     ' The family email is used only when no personal email is stored.
                     If Len(ViewSV("Family_email", index)) > 0 Then
