@@ -92,6 +92,8 @@ Partial Public Class SMS_Reminder
 
                 Dim objWriter As New System.IO.StreamWriter(path)
 
+                Using objWriter
+
                 Dim str As String
 
                 str = Trim(Sms_Text.Text)
@@ -107,7 +109,11 @@ Partial Public Class SMS_Reminder
 
                 objWriter.Dispose()
 
+                End Using
+
             Catch ex As Exception
+
+                MsgBox("The message could not be saved: " & ex.Message, MsgBoxStyle.Exclamation, Pc)
 
             End Try
 
@@ -148,6 +154,8 @@ Partial Public Class SMS_Reminder
 
             objReader1 = New StreamReader(path_1)
 
+            Using objReader1
+
             ' Only the first line is read, which holds the whole message as written by Save. An
             ' empty file gives Nothing here, the exception is caught, and the current text stays.
             str1 = objReader1.ReadLine
@@ -155,6 +163,8 @@ Partial Public Class SMS_Reminder
             objReader1.Close()
 
             objReader1.Dispose()
+
+            End Using
 
             Sms_Text.Text = str1.Replace("!%#", vbCrLf)
 
