@@ -144,7 +144,7 @@ Public Class SMS_Reminder_Create
 
                         End If
                         If Roster_change_present = -1 Then
-                            If Len(Replace_Text_Number_1) > 0 Then message_Variable = Replace(message_Variable, "[Roster_Event_Duty]", Replace_Roster_Event_Duty)
+                            If Len(Replace_Roster_Event_Duty) > 0 Then message_Variable = Replace(message_Variable, "[Roster_Event_Duty]", Replace_Roster_Event_Duty)
                             If Len(Replace_Text_Number_1) > 0 Then message_Variable = Replace(message_Variable, "[Roster_Date]", Replace_Text_Number_1)
 
                         End If
@@ -152,7 +152,7 @@ Public Class SMS_Reminder_Create
                     End If
                     ' These nine lines are written in a fixed order that the queue reader depends
                     ' on. The tracking copies below use the same layout.
-                    Dim Create_SMS_file As New StreamWriter(file_name)
+                    Using Create_SMS_file As New StreamWriter(file_name)
                     Create_SMS_file.WriteLine(Return_id)
                     Create_SMS_file.WriteLine(Replace_Given)
                     Create_SMS_file.WriteLine(Replace_Surname)
@@ -165,6 +165,7 @@ Public Class SMS_Reminder_Create
                     Create_SMS_file.WriteLine(Schedule_Date_picker)
                     Create_SMS_file.Close()
                     Create_SMS_file.Dispose()
+                    End Using
                     ' Restores the template so the next recipient starts from the placeholders
                     ' again.
                     message_Variable = Sms_Message_Memory
@@ -184,15 +185,18 @@ Public Class SMS_Reminder_Create
 
             ' Saves the last number used so the next window starts after it. This step is reached
             ' only when nothing above threw, so a failed run leaves the old position.
-            Dim Sms_position_file As New StreamWriter(Sms_Data_Path + "Sms_position" + ".dat")
-            Sms_position_file.Write(Sms_position)
-            Sms_position_file.Close()
-            Sms_position_file.Dispose()
+            If First_time <> 0 Then
+                Dim Sms_position_file As New StreamWriter(Sms_Data_Path + "Sms_position" + ".dat")
+                Sms_position_file.Write(Sms_position)
+                Sms_position_file.Close()
+                Sms_position_file.Dispose()
+            End If
 
             ' pause to allow clock moving on
             ' this needed to allow message creation prevent duplicate file problem.
             Do While timer_now >= timer() And timer() >= timer_now - 2
                 Application.DoEvents()
+                Threading.Thread.Sleep(10)
             Loop
 
             MyBase.Close()
@@ -302,7 +306,8 @@ Public Class SMS_Reminder_Create
                 Next
             End If
             ' A row is added only when a new id is obtained.
-            If get_unique_id(New_History_id, 55) = True Then
+            Dim History_id_Found As Boolean = get_unique_id(New_History_id, 55)
+            If History_id_Found = True Then
                 AddRowSE()
                 RowDataSE("history_id", New_History_id)
                 RowDataSE("record", Now)
@@ -311,8 +316,10 @@ Public Class SMS_Reminder_Create
             SaveSE()
             ' Str puts a leading space before positive numbers, which Trim removes, so 1234 gives
             ' "1234.sms".
-            file_name = Sms_History_Path + Trim(Str(New_History_id)) + ".sms"
-            Me.Sms_Tracking_Text.Save(file_name, TXTextControl.StreamType.InternalFormat)
+            If History_id_Found = True Then
+                file_name = Sms_History_Path + Trim(Str(New_History_id)) + ".sms"
+                Me.Sms_Tracking_Text.Save(file_name, TXTextControl.StreamType.InternalFormat)
+            End If
         Catch ex As Exception
             ErrorText = ""
             err("Roster Reminder SMS send create history", ex, ErrorText, 0)
