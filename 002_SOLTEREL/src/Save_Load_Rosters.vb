@@ -81,13 +81,17 @@ Module Save_Load_Rosters
                 ' exists.
                 If UCase(current_roster_title) = UCase(PassA) Then
                     MsgBox("Unable to save Rosters under the name just entered as you already have a Roster saved with this name", MsgBoxStyle.Information, Pc)
+                    Call CursorFree()
                     Exit Sub
                 End If
             Next i
 
 
             ' A 0 from Get_unique_id stops the save before any row is written.
-            If Get_unique_id(ActionA, 65) = 0 Then Exit Sub
+            If Get_unique_id(ActionA, 65) = 0 Then
+                Call CursorFree()
+                Exit Sub
+            End If
             Call AddRowSE()
             Call RowDataSE("Roster_id", ActionA)
             Call RowDataSE("Roster_Group", PassA)
@@ -891,7 +895,7 @@ Module Save_Load_Rosters
                 pref = -1
             End If
         Else
-            pass1 = 1
+            pass1 = 2
             Pre_Flight_Roster_Setup_Save.ShowDialog()
             If pass1 = -1 Then Exit Function
         End If
@@ -903,11 +907,15 @@ Module Save_Load_Rosters
                 rosta = CStr(ViewSE("Roster_Group", i))
                 If UCase(rosta) = UCase(PassA) Then
                     MsgBox("Unable to save this Setup under the name just entered as you already have a Setup saved with this name", MsgBoxStyle.Information, Pc)
+                    Call CursorFree()
                     Exit Function
                 End If
             Next i
             ' A 0 from Get_unique_id stops the save before any row is written.
-            If Get_unique_id(ActionA, 66) = 0 Then Exit Function
+            If Get_unique_id(ActionA, 66) = 0 Then
+                Call CursorFree()
+                Exit Function
+            End If
             Call AddRowSE()
             Call RowDataSE("Roster_id", ActionA)
             Call RowDataSE("Roster_Group", PassA)
@@ -1067,7 +1075,7 @@ Module Save_Load_Rosters
 
         For i = 0 To MaxRowSV4
             rostz = CInt(ViewSV4("Active", i))
-            If rostz = 1 Then
+            If rostz <> 0 Then
                 rosta = CInt(ViewSV4("Duty_id", i))
                 For q = 0 To Duty.Items.Count - 1
                     If ListItemD(Duty, q) = rosta Then
