@@ -68,13 +68,13 @@ Public Class Scribble_Pad
             ToolStripComboBox1.Items.Add("Don't show on Pastoral Care Startup")
             ToolStripComboBox1.Items.Add("Show on Pastoral Care Startup")
 
+            loading = -1
+
             If scribble_pad_mode = 0 Then
                 ToolStripComboBox1.SelectedIndex = 0
             Else
                 ToolStripComboBox1.SelectedIndex = 1
             End If
-
-            loading = -1
 
             Spelling_Setup(Text_Notes, Speller_Switch, True)
 
