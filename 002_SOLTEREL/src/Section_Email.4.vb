@@ -282,7 +282,7 @@ Partial Public Class Section_Email
             j = -1
             ' This first pass only finds the top Zorder value, so the second pass knows where to
             ' start counting down.
-            For i = 0 To UBound(Sub_Objects, 1) - 1 Step 1 'Set the index to the last item
+            For i = 0 To UBound(Sub_Objects, 2) Step 1 'Set the index to the last item
                 ' A status of -1 marks an active object, matching the value of True in VB.
                 ' Inactive objects are left out of both the maximum and the restacking.
                 If Sub_Objects(Active_Sub, i).status = -1 Then 'Only process if the status is active
@@ -295,7 +295,7 @@ Partial Public Class Section_Email
             'Set the z-order for all child objects to the highest z-order 
             For i = j To 0 Step -1
                 'Loop through section sub objects
-                For c = 0 To UBound(Sub_Objects, 1) - 1 Step 1 'Set the index to the last item
+                For c = 0 To UBound(Sub_Objects, 2) Step 1 'Set the index to the last item
                     ' The same active test as in the first pass. This keeps inactive objects from
                     ' being brought forward even when their Zorder matches the current value.
                     If Sub_Objects(Active_Sub, c).status = -1 Then 'Only process if the status is active
