@@ -15,7 +15,7 @@ Partial Public Class Section_Email
 
             ' Stays -1 when no item is active, so the second loop never runs and nothing is moved.
             Dim top As Integer = -1
-            For i As Integer = 0 To UBound(Sub_Header_objects) - 1
+            For i As Integer = 0 To UBound(Sub_Header_objects, 2)
                 If Sub_Header_objects(Active_Sub, i).status = True Then
                     If top < Sub_Header_objects(Active_Sub, i).Zorder Then
                         top = Sub_Header_objects(Active_Sub, i).Zorder
@@ -28,7 +28,7 @@ Partial Public Class Section_Email
             ' Zorder are never raised. When two items share a Zorder, the higher index ends up in
             ' front.
             For o As Integer = top To 0 Step -1
-                For i As Integer = 0 To UBound(Sub_Header_objects) - 1
+                For i As Integer = 0 To UBound(Sub_Header_objects, 2)
                     If Sub_Header_objects(Active_Sub, i).status = True Then
                         If Sub_Header_objects(Active_Sub, i).Zorder = o Then
 
