@@ -135,7 +135,7 @@ Partial Public Class Section_Family_Contacts
 
             ' Finds the highest order value among active entries. This bounds the descending pass
             ' below, so an order value above it is never looked at.
-            For int = 0 To UBound(Sub_Objects) - 1
+            For int = 0 To UBound(Sub_Objects, 2)
                 If Sub_Objects(Active_Sub, int).status = True Then
 
                     ' Only active entries count toward the highest value, so an inactive entry
@@ -155,7 +155,7 @@ Partial Public Class Section_Family_Contacts
             For hr = highest To 0 Step -1
                 ' The inner scan repeats for every order level, so the work grows with both the
                 ' highest order value and the number of entries.
-                For int = 0 To UBound(Sub_Objects) - 1
+                For int = 0 To UBound(Sub_Objects, 2)
 
                     If Sub_Objects(Active_Sub, int).status = True Then
 
