@@ -132,7 +132,7 @@ Partial Public Class Section_Family_Dates
 
             ' The first pass only finds the highest Zorder among active objects, so the second
             ' pass knows where to start counting down.
-            For y = 0 To UBound(Sub_Objects, 1) - 1
+            For y = 0 To UBound(Sub_Objects, 2)
                 If Sub_Objects(Active_Sub, y).status = True Then
                     If z < Sub_Objects(Active_Sub, y).Zorder Then
                         z = Sub_Objects(Active_Sub, y).Zorder
@@ -144,7 +144,7 @@ Partial Public Class Section_Family_Dates
             ' forward in the order 2, 1, 0, so the Zorder 0 control is frontmost. A negative
             ' Zorder is never reached, so that control keeps whatever position it already had.
             For z2 = z To 0 Step -1
-                For y = 0 To UBound(Sub_Objects, 1) - 1
+                For y = 0 To UBound(Sub_Objects, 2)
                     ' Inactive objects are skipped even if they hold a Zorder. When two active
                     ' objects share a Zorder, they are brought forward in rising index order, so
                     ' the higher index ends in front of the lower one.
