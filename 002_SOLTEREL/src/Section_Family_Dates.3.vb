@@ -14,7 +14,7 @@ Partial Public Class Section_Family_Dates
             '''' Global's Used can be found Under "Startup_Shutdown.vb" - Public Section
             Dim Last_Z_Order = -1 'used to reset the Z order to its original value - Obtained during the first FOR/NEXT loop
 
-            For cnt = 0 To UBound(Sub_Header_objects) - 1
+            For cnt = 0 To UBound(Sub_Header_objects, 2)
                 If Sub_Header_objects(Active_Sub, cnt).status = -1 Then 'ensure control is active
                     If Last_Z_Order < Sub_Header_objects(Active_Sub, cnt).Zorder Then Last_Z_Order = Sub_Header_objects(Active_Sub, cnt).Zorder
                 End If
@@ -23,7 +23,7 @@ Partial Public Class Section_Family_Dates
             ' Goes from the highest level down to 0, so level 0 is brought forward last and ends
             ' frontmost. Within one level, the higher index ends in front.
             For cnt_level = Last_Z_Order To 0 Step -1
-                For cnt = 0 To UBound(Sub_Header_objects) - 1
+                For cnt = 0 To UBound(Sub_Header_objects, 2)
                     If Sub_Header_objects(Active_Sub, cnt).status = -1 Then 'ensure control is active
                         If Sub_Header_objects(Active_Sub, cnt).Zorder = cnt_level Then 'test Z level required
                             ' Indexes 0 to 24 map to Header1 to Header25 by number. Any other
