@@ -89,13 +89,12 @@ Partial Public Class Section_Family_Events
                         person = ""
                     End If
                 Else
-                    ' When no row matches, this fetch ends without setting EOF and without
-                    ' changing either text box.
-                    Exit Try
+                    ' When no row matches, this key is skipped and the next key is tried.
+                    Continue Do
                 End If
 
                 If Post_Sort_Filtering_type = 1 Then
-                    If EID.Month <> Sort_month Then Continue Do
+                    If EID.Year <= 1 OrElse EID.Month <> Sort_month Then Continue Do
                 End If
 
                 ' The age filter needs a date string. Blank dates are always skipped, and the age
