@@ -134,7 +134,7 @@ Partial Public Class Section_Family_Events
 
             ' Finds the highest Zorder among active entries, so the next loop can count down from
             ' it without visiting empty levels above it.
-            For CntrlCntr = 0 To UBound(Sub_Objects, 1) - 1
+            For CntrlCntr = 0 To UBound(Sub_Objects, 2)
                 If Sub_Objects(Active_Sub, CntrlCntr).status = -1 Then
                     If zorder_start < Sub_Objects(Active_Sub, CntrlCntr).Zorder Then
                         zorder_start = Sub_Objects(Active_Sub, CntrlCntr).Zorder
@@ -148,7 +148,7 @@ Partial Public Class Section_Family_Events
             ' index ends on top, because the inner loop runs in ascending index order. Negative
             ' Zorder values are never reached, so those objects are never moved.
             For zorder = zorder_start To 0 Step -1
-                For CntrlCntr = 0 To UBound(Sub_Objects, 1) - 1
+                For CntrlCntr = 0 To UBound(Sub_Objects, 2)
                     ' The status check is repeated here because the loop visits every index at
                     ' every level, and an inactive entry with a matching Zorder would otherwise be
                     ' moved.
