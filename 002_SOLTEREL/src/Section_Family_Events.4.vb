@@ -56,13 +56,13 @@ Partial Public Class Section_Family_Events
             ' If no entry is active, mymax stays -1 and the second loop never runs. Negative
             ' Zorder values are never brought forward.
             mymax = -1
-            For i As Integer = 0 To UBound(Sub_Header_objects) - 1 Step 1
+            For i As Integer = 0 To UBound(Sub_Header_objects, 2) - 1 Step 1
                 If Sub_Header_objects(Active_Sub, i).status = True Then
                     If mymax < Sub_Header_objects(Active_Sub, i).Zorder Then mymax = Sub_Header_objects(Active_Sub, i).Zorder
                 End If
             Next i
             For Z_order = mymax To 0 Step -1
-                For i As Integer = 0 To UBound(Sub_Header_objects) - 1 Step 1
+                For i As Integer = 0 To UBound(Sub_Header_objects, 2) - 1 Step 1
                     ' Entries with the same Zorder are raised in index order, so the higher index
                     ' ends up above.
                     If Sub_Header_objects(Active_Sub, i).status = True AndAlso Sub_Header_objects(Active_Sub, i).Zorder = Z_order Then
