@@ -7,7 +7,7 @@ Partial Public Class Section_Family_Groups
             Dim max_z_value = -1
             ' Pass one finds the highest Zorder among the active objects of the current
             ' sub-header. If none is active, it stays -1 and the stacking loop below never runs.
-            For j = 0 To UBound(Startup_Shutdown.Sub_Header_objects) - 1
+            For j = 0 To UBound(Startup_Shutdown.Sub_Header_objects, 2) - 1
 
                 If Startup_Shutdown.Sub_Header_objects(Active_Sub, j).status = True Then
                     If max_z_value < Startup_Shutdown.Sub_Header_objects(Active_Sub, j).Zorder Then
@@ -27,7 +27,7 @@ Partial Public Class Section_Family_Groups
 
                 ' Among objects sharing a Zorder, the higher index is raised later and ends above
                 ' the lower one.
-                For i = 0 To UBound(Startup_Shutdown.Sub_Header_objects) - 1
+                For i = 0 To UBound(Startup_Shutdown.Sub_Header_objects, 2) - 1
 
                     If Startup_Shutdown.Sub_Header_objects(Active_Sub, i).status = True Then
                         If Startup_Shutdown.Sub_Header_objects(Active_Sub, i).Zorder = z_order Then
