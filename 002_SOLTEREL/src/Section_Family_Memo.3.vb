@@ -140,7 +140,7 @@ Partial Public Class Section_Family_Memo
 
             ' This first pass only finds the highest Zorder among active slots, so the second
             ' pass knows where to start counting down.
-            For x As Integer = 0 To UBound(Sub_Objects, 1) - 1
+            For x As Integer = 0 To UBound(Sub_Objects, 2)
 
                 ' Only slots whose status is -1 take part. Any other status leaves that
                 ' control's stacking untouched, in both passes.
@@ -168,7 +168,7 @@ Partial Public Class Section_Family_Memo
                 ' the higher slot ends up in front. Every Zorder value from the maximum down
                 ' to 0 costs a full scan of the slots. A large saved Zorder therefore means
                 ' many passes that raise nothing.
-                For y As Integer = 0 To UBound(Sub_Objects, 1) - 1
+                For y As Integer = 0 To UBound(Sub_Objects, 2)
 
                     If Sub_Objects(Active_Sub, y).status = -1 Then
 
