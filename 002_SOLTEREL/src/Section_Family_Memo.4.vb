@@ -21,7 +21,7 @@ Partial Public Class Section_Family_Memo
             ' Zorder.
             Dim minzorder As Integer = -1
 
-            For i As Integer = 0 To UBound(Startup_Shutdown.Sub_Header_objects, 1) - 1
+            For i As Integer = 0 To UBound(Startup_Shutdown.Sub_Header_objects, 2) - 1
 
 
                 If Startup_Shutdown.Sub_Header_objects(Active_Sub, i).status = -1 Then
@@ -40,7 +40,7 @@ Partial Public Class Section_Family_Memo
                 ' front-most. Walking Zorder from high to low leaves Zorder 0 on top. For example,
                 ' Zorders 2, 0 and 1 are brought in the order 2, 1, 0. Among equal Zorders, the
                 ' higher index ends in front.
-                For i As Integer = 0 To UBound(Startup_Shutdown.Sub_Header_objects, 1) - 1
+                For i As Integer = 0 To UBound(Startup_Shutdown.Sub_Header_objects, 2) - 1
 
 
                     If Startup_Shutdown.Sub_Header_objects(Active_Sub, i).status = -1 Then
