@@ -45,7 +45,7 @@ Partial Public Class Section_Family_NoteBook_sub
 
 
         Personal_Notes.Width = Me.PrintWidth - Personal_Notes.Left
-        Plain_Text.Width = Me.PrintWidth - Personal_Notes.Left
+        Plain_Text.Width = Me.PrintWidth - Plain_Text.Left
 
     End Sub
 
