@@ -209,8 +209,7 @@ Public Class Make_Booking_Conflict
                     If mins = 0 Then
                         strtext = strtext & Carriage_R & "Period - " & hrs & " HR"
                     Else
-                        ' Minutes are not zero-padded, so 1 hour 5 minutes prints "1:5 HR".
-                        strtext = strtext & Carriage_R & "Period - " & hrs & ":" & mins & " HR"
+                        strtext = strtext & Carriage_R & "Period - " & hrs & ":" & CStr(mins).PadLeft(2, "0"c) & " HR"
                     End If
 
                     strtext = strtext & Carriage_R & "Finish Time - " & date2.ToString("hh:mm tt")
