@@ -95,15 +95,14 @@ Module Cloud_Module
     Public Function Online_status_Search() As Integer
         Try
             If File.Exists(Drop_Box_folder & "Church_Online.dat") Then
-                Dim ns As Single
+                Dim ns As Double
                 Using aa As New StreamReader(Drop_Box_folder & "Church_Online.dat")
                     ' The file holds a date as an OLE Automation number in UTC, in days. While it is
-                    ' not yet past, -1 is returned. A missing, unreadable or expired file gives 0. A
-                    ' Single near 45000 days only resolves about 1/256 of a day, roughly 5.6 minutes.
+                    ' not yet past, -1 is returned. A missing, unreadable or expired file gives 0.
                     ns = Val(aa.ReadLine())
                 End Using
                 Dim d As Date = DateTime.Now
-                Dim curr As Single
+                Dim curr As Double
                 d = d.ToUniversalTime
                 curr = d.ToOADate
                 If ns < curr Then Return 0

@@ -3,9 +3,9 @@ Imports System.IO
 Module Mangering_Cloud_DB
     Public Function Cloud_On_Line_Status()
         Dim reader As StreamReader
-        Dim Server_On_Line_Till As Single
+        Dim Server_On_Line_Till As Double
         Dim Server_Current_Time_date As Date
-        Dim Server_Current_Time As Single
+        Dim Server_Current_Time As Double
 
 
         Try
@@ -13,8 +13,7 @@ Module Mangering_Cloud_DB
                 reader = New StreamReader(Drop_Box_folder & "Church_Online.dat")
 
                 ' The first line is a UTC OLE Automation date; a non-numeric line reads as 0 and
-                ' counts as offline. Held as a Single, values between 32,768 and 65,536 days
-                ' resolve only to 1/256 day, about 5.6 minutes.
+                ' counts as offline.
                 Server_On_Line_Till = Val(reader.ReadLine())
                 Server_Current_Time_date = DateTime.Now
                 Server_Current_Time_date = Server_Current_Time_date.ToUniversalTime
@@ -39,9 +38,9 @@ Module Mangering_Cloud_DB
     End Function
     Public Sub Receive_Latest_data_on_Exit()
         Dim reader As StreamReader
-        Dim Server_On_Line_Till As Single
+        Dim Server_On_Line_Till As Double
         Dim Server_Current_Time_date As Date
-        Dim Server_Current_Time As Single
+        Dim Server_Current_Time As Double
         Dim server_On_Line As Int32
         Dim server_new_local_family_db As String
 
@@ -144,9 +143,9 @@ Module Mangering_Cloud_DB
         Dim reader As StreamReader
         Dim Update_needed As Int32
         Dim Server_Current_Update_Version As Int32
-        Dim Server_On_Line_Till As Single
+        Dim Server_On_Line_Till As Double
         Dim Server_Current_Time_date As Date
-        Dim Server_Current_Time As Single
+        Dim Server_Current_Time As Double
 
         Try
             ' And binds tighter than Or, so this runs when the New ID file exists and either no

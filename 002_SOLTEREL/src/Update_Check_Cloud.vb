@@ -263,10 +263,10 @@ Public Class Update_Check_Cloud
             Dim SR1 As New StreamReader(Startup_Shutdown.Drop_Box_folder & "Church_Online.dat")
             ' The first line holds a UTC OLE Automation date. The host counts as working only
             ' while that date is later than now.
-            Dim Cloud_Update_tick_count As Single = Val(SR1.ReadLine)
+            Dim Cloud_Update_tick_count As Double = Val(SR1.ReadLine)
             SR1.Close()
             SR1.Dispose()
-            Dim Current_tick_count As Single = Date.Now.ToUniversalTime.ToOADate
+            Dim Current_tick_count As Double = Date.Now.ToUniversalTime.ToOADate
             If Cloud_Update_tick_count > Current_tick_count Then dropbox_working = -1
         End If
         If dropbox_working = 0 Then
