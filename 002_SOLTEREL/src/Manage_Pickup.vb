@@ -693,6 +693,7 @@ Public Class Manage_Pickup
                 Current_loaded_Student_index = Student.SelectedIndex
                 Btn_Break.Enabled = True
                 Btn_Student_Properties.Enabled = True
+                Call load_Student()
             End If
 
         Catch ex As Exception
