@@ -30,6 +30,7 @@ Public Class Venue_Tests
             Assert.Contains("MESSAGE Success! New Booking Completed", output)
             Dim saved = run.Query("SELECT b.[Booking_ID], b.[Booking_Start], b.[Booking_Finish], d.[Event], r.[Room_Name] FROM ([tbl_venue_booking] AS b INNER JOIN [tbl_venue_booking_details] AS d ON b.[Booking_ID] = d.[Booking_ID]) INNER JOIN [qry_venue_booking_find_room_name] AS r ON b.[Booking_ID] = r.[Booking_ID] ORDER BY b.[Booking_ID]")
             Assert.Equal({"1 Wedding Hall A", "2 Choir Hall B", "3 Choir Hall B"}, saved.Select(Function(r) r(0) & " " & r(3) & " " & r(4)))
+            Assert.All(run.Query("SELECT [Time_Stamp] FROM [tbl_venue_booking] WHERE [Booking_ID] < 3"), Sub(r) Assert.True(IsDBNull(r(0)))) ' before: the new booking's save stamped every booking
             Assert.Equal({New Date(2027, 3, 10, 11, 0, 0), New Date(2027, 3, 10, 12, 0, 0)}, {CDate(saved(2)(1)), CDate(saved(2)(2))})
             Assert.Matches("CALENDAR 03/10/2027 \(Wed\) 10:00 AM 12:00 PM \d+ Hall A Wedding.*\|03/10/2027 \(Wed\) 11:00 AM 12:00 PM \d+ Hall B Choir.*\|03/17/2027 .* Hall B Choir", output)
             Dim listed = output.Split(CChar(vbLf)).First(Function(l) l.StartsWith("ALL ")).Split("|"c)
