@@ -90,6 +90,7 @@ Public Class Visitation_Tests
         Dim output As String = Start_Tests.Start_Program(root, GetType(Visitation_Tests).FullName & " Search_Request", {"Abbott", "Adam", "Alice"}, {"Baker", "Bob", "Beth"})
         Assert.Contains("FOR Abbott A && A", output)
         Assert.Contains("REQUESTS 1", output) ' Baker's id (2) before issue 34: the search took the list's second family
+        Assert.Contains("VISIT LIST True 1", output) ' before: the menu's request list, empty at the start, stayed greyed out
         Assert.DoesNotContain("ERROR", output)
         Directory.Delete(root, True)
     End Sub
@@ -126,6 +127,9 @@ Public Class Visitation_Tests
         Families_Tests.Choose(menu, menu.menu_List0, "Search For a Family")
         Start_Host.Start_Host.Job_Answer = Nothing
         Console.WriteLine("REQUESTS " & String.Join("|", Families_Tests.Query("SELECT [surname_id] FROM [tbl_visitation_request]").Select(Function(r) r(0))))
+        Families_Tests.Pump(1500)
+        Dim requests = CType(menu.Controls.Find("visitation_list", True)(0), DataGridView)
+        Console.WriteLine("VISIT LIST " & requests.Enabled & " " & requests.Rows.Count)
     End Sub
 
     <Fact>
