@@ -223,6 +223,7 @@ Public Class Manage_Remove_Class
 
     Private Sub Student_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Student.SelectedIndexChanged
         Btn_Student_Properties.Enabled = True ' only enable Student peoperty button when data is valid
+        btn_Delete.Enabled = True
     End Sub
 
     Private Sub btn_tag_Click(sender As Object, e As EventArgs) Handles btn_tag.Click
