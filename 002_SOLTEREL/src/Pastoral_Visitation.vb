@@ -17,7 +17,11 @@ Partial Public Class Pastoral_Visitation
             End If
             If IO.File.Exists(Preview_file_name_user) = True Then
                 Dim fs As New IO.FileStream(Preview_file_name_user, IO.FileMode.Open, IO.FileAccess.Read)
-                Preview_Report.Image = New Bitmap(System.Drawing.Image.FromStream(fs))
+                Dim Old_image As System.Drawing.Image = Preview_Report.Image
+                Using Loaded_image As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                    Preview_Report.Image = New Bitmap(Loaded_image)
+                End Using
+                If Old_image IsNot Nothing Then Old_image.Dispose()
                 fs.Close()
                 fs.Dispose()
 
