@@ -81,9 +81,11 @@ Partial Public Class Pastoral_Visitation
 
             If File.Exists(report_directory) = True Then
                 objStream = New IO.FileStream(report_directory, IO.FileMode.Open, IO.FileAccess.Read)
+                Dim Old_image As Image = Preview_Report.Image
                 Dim srcImage As Image = Image.FromStream(objStream)
                 Preview_Report.Image = New Bitmap(srcImage)
                 srcImage.Dispose()
+                If Old_image IsNot Nothing Then Old_image.Dispose()
                 objStream.Close()
                 objStream.Dispose()
                 Preview_cover.Visible = False
