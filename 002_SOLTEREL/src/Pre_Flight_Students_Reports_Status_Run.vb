@@ -79,7 +79,7 @@ Public Class Pre_Flight_Students_Reports_Status_Run
         Load_Students()
         ' Keeps pumping messages while waiting, so the window stays responsive until the delay
         ' ends.
-        Do Until tm_delay < CommonFunction.timer()
+        Do Until tm_delay < CommonFunction.timer() Or CommonFunction.timer() < tm_delay - 1
             Application.DoEvents()
         Loop
         Me.Close()
