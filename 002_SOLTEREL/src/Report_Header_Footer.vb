@@ -549,6 +549,7 @@ Public Class Report_Header_Footer
                 For idx = 0 To idx_max
                     e.Graphics.DrawLine(tmppen, 0, idx * (38 * axa), idx_max * (38 * axa), idx * (38 * axa))
                 Next
+                tmppen.Dispose()
             Case 1
                 ' Size takes whole pixels, so the 9.5 pitch from amount 0 becomes 10.
                 System.Windows.Forms.ControlPaint.DrawGrid(e.Graphics, e.ClipRectangle, New System.Drawing.Size(38 * axa, 38 * axa), Color.Blue)
