@@ -469,6 +469,7 @@ Public Class Report_Section_Sub_Header
                 For count = 0 To grid_allowance
                     e.Graphics.DrawLine(myPen, 0, count * (38 * GF_Scale), (38 * GF_Scale) * grid_allowance, count * (38 * GF_Scale))
                 Next count
+                myPen.Dispose()
             Case 1 'dots
                 Dim myGridSize As Size
                 myGridSize = New Size((38 * GF_Scale), (38 * GF_Scale))
