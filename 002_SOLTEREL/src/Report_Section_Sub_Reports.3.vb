@@ -806,6 +806,7 @@ Partial Public Class Report_Section_Sub_Reports
                 For Counter = 0 To Overall_page
                     e.Graphics.DrawLine(Pen1, 0, ((Counter) * ((38 * Size_inc))), ((38 * Size_inc) * Overall_page), (Counter) * ((38 * Size_inc)))
                 Next
+                Pen1.Dispose()
 
 
             Case 1
