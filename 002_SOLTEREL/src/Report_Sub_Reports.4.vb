@@ -264,6 +264,7 @@ Partial Public Class Report_Sub_Reports
                 For x = 0 To max
                     e.Graphics.DrawLine(MyPen, 0, x * (38 * Multiplicanton_area), 38 * Multiplicanton_area * max, x * (38 * Multiplicanton_area))
                 Next
+                MyPen.Dispose()
             Case 1
                 ' DrawGrid draws only within the clip rectangle, with the cell size rounded to
                 ' whole pixels. Case 2 draws no grid.
