@@ -445,6 +445,7 @@ Public Class Report_Sub_Reports_Header
                 For count2 = 0 To count
                     e.Graphics.DrawLine(mypen, 0, count2 * (38 * factor), 38 * factor * count, count2 * (38 * factor))
                 Next count2
+                mypen.Dispose()
 
             Case 1
                 ' Size takes integers, so fractional cells are rounded: 9.5 becomes 10. Type 0
