@@ -72,6 +72,18 @@ Public Class Registry_Tests
     End Sub
 
     <Fact>
+    Public Sub A_funeral_director_moved_down_keeps_its_new_place_after_Close()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim output As String = run.Run(42, "settings", "4|Rest Well Funerals", "4|Abbey Funerals")
+            Assert.DoesNotContain("EXCEPTION", output)
+            ' Reopened, the first director is moved below the second, and Close saves the new order.
+            output = run.Run(42, "settings", "down|4|0")
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Equal({"Abbey Funerals", "Rest Well Funerals"}, run.Query("SELECT [Director] FROM [tbl_registry_director_setup] ORDER BY [Position1]").Select(Function(r) r(0)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub A_commitment_keeps_its_lettered_certificate_and_the_first_sponsor_type()
         Using run As New Areas_Run({"Smith", "John"})
             run.Run(42, "settings", "3|Godparent")

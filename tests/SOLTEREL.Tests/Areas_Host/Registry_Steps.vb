@@ -261,12 +261,20 @@ Module Registry_Steps
         Return True
     End Function
 
-    ''' <summary>Registry settings: each line list number|entry (0 commitment, 1 location, ...; an empty entry is typed too), then Close (Cancel where a line says cancel).</summary>
+    ''' <summary>Registry settings: each line list number|entry (0 commitment, 1 location, ...; an empty entry is typed too), or
+    ''' down|list number|row (that row selected and Down pressed), then Close (Cancel where a line says cancel).</summary>
     Private Sub Settings(setup As Registry_Setup)
         Dim boxes As TextBox() = {setup.Comittment_in, setup.Location_in, setup.Officiating_in, setup.Sponsor_in, setup.Director_in, setup.Interment_In}
+        Dim lists As ListBox() = {setup.Commitment, setup.Location_list, setup.Officiating, setup.Sponsor, setup.Director, setup.Interment}
         Say("OPENED " & String.Join("|", {setup.Commitment, setup.Location_list}.Select(Function(b) String.Join(",", b.Items.Cast(Of Object)))))
         For Each line In Lines().Where(Function(l) l <> "cancel")
             Dim l = line.Split("|"c)
+            If l(0) = "down" Then
+                setup.Item_list.SelectedIndex = CInt(l(1))
+                lists(CInt(l(1))).SelectedIndex = CInt(l(2))
+                Press(setup.btn_down)
+                Continue For
+            End If
             setup.Item_list.SelectedIndex = CInt(l(0))
             Type_Enter(boxes(CInt(l(0))), l(1))
         Next
