@@ -149,13 +149,13 @@ Partial Public Class SMS_Reminder
             ' present, because the length counted is the text as typed, placeholders included.
             ' They switch back only when none remain.
             If Label_Label_Characters.Text = "Characters :" Then
-                If InStr(Txt_length, "[Given]") > 0 Or InStr(Txt_length, "[Surname]") > 0 Or InStr(Txt_length, "<Family Name>") > 0 Or InStr(Txt_length, "<Roster>") > 0 Then
+                If InStr(Txt_length, "[Given]") > 0 Or InStr(Txt_length, "[Surname]") > 0 Or InStr(Txt_length, "<Family Name>") > 0 Or InStr(Txt_length, "<Roster>") > 0 Or InStr(Txt_length, "[Roster_Event_Duty]") > 0 Then
                     Label_Label_Characters.Text = "Est. Characters:"
                     label_label_Txt.Text = "Est. Txt Messages :"
                     Label8.Text = "Estimate Cost:"
                 End If
             Else
-                If InStr(Txt_length, "[Given]") = 0 And InStr(Txt_length, "[Surname]") = 0 And InStr(Txt_length, "<Family Name>") = 0 And InStr(Txt_length, "<Roster>") = 0 Then
+                If InStr(Txt_length, "[Given]") = 0 And InStr(Txt_length, "[Surname]") = 0 And InStr(Txt_length, "<Family Name>") = 0 And InStr(Txt_length, "<Roster>") = 0 And InStr(Txt_length, "[Roster_Event_Duty]") = 0 Then
                     Label_Label_Characters.Text = "Characters :"
                     label_label_Txt.Text = "Txt Messages :"
                     Label8.Text = "Cost :"
@@ -589,7 +589,7 @@ Partial Public Class SMS_Reminder
     End Sub
 
     Private Sub Hidden_Mobile_CheckedChanged(sender As Object, e As EventArgs) Handles Hidden_Mobile.CheckedChanged
-        Dim reply As Integer
+        Dim reply As Integer = -1
         If reply <> 0 Then
             Remember_People()
             load_People()
