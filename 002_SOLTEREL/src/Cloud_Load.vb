@@ -145,6 +145,7 @@ Public Sub Get_Extra_allowed()
                 Call Crypt_Database_cloud()
                 adoconnection.Close()
             Catch ex As Exception
+                Call Crypt_Database_cloud()
                 MsgBox("Pastoral Care is unable to open the Cloud Family Database, this could have been caused by corrupted data on the Cloud." & Carriage_R_D & "Please contact the church office and ask that the Refresh option is activated within the Guest Host program to refresh all the files on Cloud" & Carriage_R_D & "The program is now going to enter Non Cloud mode", MsgBoxStyle.Information, Pc)
                 Test_Family_DB = 0
                 Exit Function
