@@ -89,7 +89,6 @@ Module Sms_Module
         Dim x As Integer
         Dim utf8enc As UTF8Encoding
         Dim dataToPost() As Byte
-        Dim responseData() As Byte
         Dim Th_request As HttpWebRequest
         Dim newStream As Stream
         Dim Th_response As WebResponse
@@ -129,11 +128,8 @@ Module Sms_Module
             ' Characters from position 9 up to the first ";" are read as the credit balance. With
             ' no ";", x is 0, the length goes negative, Mid throws and the inner Catch sets -1
             ' with a zero balance.
-            ReDim responseData(CInt(Th_response.ContentLength - 1))
-            Th_response.GetResponseStream().Read(responseData, 0, CInt(Th_response.ContentLength - 1))
+            responseText = New StreamReader(Th_response.GetResponseStream(), utf8enc).ReadToEnd()
             Th_response.Close()
-
-            responseText = utf8enc.GetString(responseData)
 
             ' Any "ERROR" in the reply, in any case, gives -1 and leaves Sms_Balance and
             ' Sms_Pre_Cost as the caller passed them.
