@@ -68,7 +68,11 @@ Public Class SMS_Contact
 
         Sms_Schedule_Time = ""
         SMS_Message = "This is a test SMS message from Pastoral Care"
-        V = SendSms()
+        Try
+            V = SendSms()
+        Catch ex As Net.WebException
+            V = ex.Message
+        End Try
         ' Any reply holding "OK:" counts as sent. Any other reply is shown to the user as is.
         If InStr(V, "OK:") > 0 Then
 
@@ -93,7 +97,6 @@ Public Class SMS_Contact
         Dim Response As Net.WebResponse
         Dim ReqStream As IO.Stream
         Dim Data As Byte()
-        Dim RData() As Byte
         Dim Parameters As String
         Dim Encoding As New System.Text.UTF8Encoding()
         ' The prefix rewrite must see the raw number, so it runs before SMS_Fix_Message.
@@ -123,10 +126,8 @@ Public Class SMS_Contact
             ReqStream.Close()
         End With
         Response = Request.GetResponse
-        ReDim RData(CInt(Response.ContentLength - 1))
-        Response.GetResponseStream.Read(RData, 0, CInt(Response.ContentLength - 1))
+        SendSms = New IO.StreamReader(Response.GetResponseStream, Encoding).ReadToEnd()
         Response.Close()
-        SendSms = Encoding.GetString(RData)
     End Function
 
     ''' <summary>
@@ -136,7 +137,7 @@ Public Class SMS_Contact
     Public Sub fix_code(ByRef destination As String)
 
         Dim area_code_international As String
-        area_code_international = Trim(Str(SMS_international_area)) 'find the area code where the entry is being entered
+        area_code_international = Trim(SMS_international_area) 'find the area code where the entry is being entered
         If Val(SMS_option) = 1 Then
             ' With area "99", "0412345678" becomes "99412345678". A leading "6" or other "0" is
             ' kept, and anything else gets the local code.
