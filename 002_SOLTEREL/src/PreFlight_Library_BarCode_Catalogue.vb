@@ -235,7 +235,7 @@ Public Class PreFlight_Library_BarCode_Catalogue
                 filter4 = filter4 & " ORDER BY [author]"
             End If
             If O_added.Checked = True Then
-                filter4 = filter4 & " ORDER BY [date]"
+                filter4 = filter4 & " ORDER BY [date1]"
             End If
 
 
