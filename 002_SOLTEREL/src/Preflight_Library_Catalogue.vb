@@ -242,7 +242,7 @@ Public Class PreFlight_Library_Catalogue
                 filter_sort &= " ORDER BY [author]"
             End If
             If O_added.Checked = True Then
-                filter_sort &= " ORDER BY [date]"
+                filter_sort &= " ORDER BY [date1]"
             End If
 
             ' ORDER BY must come after the WHERE terms, so it is appended last.
