@@ -56,6 +56,7 @@ Public Class Portrait_Common_1
                             Dim Grfx As Graphics = Graphics.FromImage(m_Bitmap)
                             Grfx.DrawImage(bmImage, 0, 0, bmImage.Width, bmImage.Height)
                             bmImage.Dispose()
+                            Grfx.Dispose()
                             Portrait1.Image = m_Bitmap
                         End If
                     Case 2
@@ -73,6 +74,7 @@ Public Class Portrait_Common_1
                             Dim Grfx As Graphics = Graphics.FromImage(m_Bitmap)
                             Grfx.DrawImage(bmImage, 0, 0, bmImage.Width, bmImage.Height)
                             bmImage.Dispose()
+                            Grfx.Dispose()
                             Portrait2.Image = m_Bitmap
                         End If
                     Case 3
@@ -90,6 +92,7 @@ Public Class Portrait_Common_1
                             Dim Grfx As Graphics = Graphics.FromImage(m_Bitmap)
                             Grfx.DrawImage(bmImage, 0, 0, bmImage.Width, bmImage.Height)
                             bmImage.Dispose()
+                            Grfx.Dispose()
                             Portrait3.Image = m_Bitmap
                         End If
                     Case 4
@@ -107,6 +110,7 @@ Public Class Portrait_Common_1
                             Dim Grfx As Graphics = Graphics.FromImage(m_Bitmap)
                             Grfx.DrawImage(bmImage, 0, 0, bmImage.Width, bmImage.Height)
                             bmImage.Dispose()
+                            Grfx.Dispose()
                             Portrait4.Image = m_Bitmap
                         End If
                     Case 5
@@ -124,6 +128,7 @@ Public Class Portrait_Common_1
                             Dim Grfx As Graphics = Graphics.FromImage(m_Bitmap)
                             Grfx.DrawImage(bmImage, 0, 0, bmImage.Width, bmImage.Height)
                             bmImage.Dispose()
+                            Grfx.Dispose()
                             Portrait5.Image = m_Bitmap
                         End If
 
