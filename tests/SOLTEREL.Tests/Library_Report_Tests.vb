@@ -83,6 +83,19 @@ Public Class Library_Report_Tests
     End Sub
 
     <Fact>
+    Public Sub Sorted_by_the_added_date_each_report_lists_the_earliest_added_asset_first()
+        Using run = Library()
+            run.Execute("UPDATE [tbl_library_asset] SET [Date1]=? WHERE [Asset_id]=1", Today.AddDays(-1))
+            run.Execute("UPDATE [tbl_library_asset] SET [Date1]=? WHERE [Asset_id]=2", Today.AddDays(-30))
+            Dim output As String = run.Run(8, "library reports", "R1001|O_added", "R1002|O_added", "R1013|O_added")
+            No_Error(output)
+            Assert.Contains("PAGE 1 Library Catalogue - Church Library|Hymn Book|2|ID:|Bible Atlas|1|ID:|Page: 1", output) ' before: the sort named [date], which the assets have not, and no page came
+            Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status:|Title|Author|Hymn Book|2|Baker|On Loan|Bible Atlas|1|Adams|On Shelf|Page: 1", output)
+            Assert.Contains("PAGE 1 Barcode Report 1 - Church Library|Hymn Book|2|ID:|2X|Bible Atlas|1|ID:|1X|Page: 1", output)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Loan_report_lists_each_loan_by_due_date_with_its_borrower()
         Using run = Library()
             run.Execute("INSERT INTO [tbl_library_loan] ([asset_id], [person_id], [Loan_Date], [loan_days]) VALUES (2, 1, ?, 7)", Today.AddDays(-3))
