@@ -357,6 +357,20 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 145: Roster Setup's name format Surname, Given Name with the phone contacts on: John's name reads surname, given name, then his mobile beside it.</summary>
+    <Fact>
+    Public Sub The_church_roster_with_surname_first_names_puts_the_phone_after_the_given_name()
+        Using run = Roster_Run()
+            run.Execute("UPDATE [tbl_personal_details] SET [Mobile_Phone] = ? WHERE [Person_ID] = ?", "0400111222", 1)
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 1)")
+            run.Execute("INSERT INTO [tbl_roster_master_duty] ([master_duty_id], [master_duty]) VALUES (1, 'Welcomers')")
+            run.Execute("UPDATE [tbl_roster_duty] SET [master_duty_id] = 1")
+            Dim output As String = run.Run(6, "reports", "Church Roster", "surname first")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("\|Welcomers: Smith.John.0400111222\|", output) ' before: Smith 0400111222 John
+        End Using
+    End Sub
+
     ''' <summary>Issue 132: Roster Setup's message and Team Setup's teams, chosen there for after the grid, printed after the dates.</summary>
     <Fact>
     Public Sub The_church_roster_prints_the_chosen_teams_and_the_message_after_the_dates()

@@ -407,11 +407,14 @@ Module Roster_Steps
         Press(window.Btn_Close)
     End Sub
 
-    ''' <summary>Issue 132: Roster Setup, once active: the report's "message:TEXT" input line's text typed with Include Message ticked, and Right chosen; then Close.</summary>
+    ''' <summary>Issue 132: Roster Setup, once active: the report's "message:TEXT" input line's text typed with Include Message ticked, and Right chosen; issue 145: "surname first" chooses the name format Surname, Given Name; then Close.</summary>
     Private Sub Roster_Message(window As Pre_Flight_Roster_Setup)
-        Click_On(window.Include_comment)
-        Type_In(window.message, options.First(Function(o) o.StartsWith("message:")).Substring(8))
-        Click_On(window.O_Right)
+        If options.Contains("surname first") Then Choose(window.Name_Format, 2)
+        If options.Any(Function(o) o.StartsWith("message:")) Then
+            Click_On(window.Include_comment)
+            Type_In(window.message, options.First(Function(o) o.StartsWith("message:")).Substring(8))
+            Click_On(window.O_Right)
+        End If
         Press(window.Btn_Close)
     End Sub
     Private contact_step As Integer
@@ -463,7 +466,7 @@ Module Roster_Steps
             Next
             church.start.SelectedIndex = 0
             church.Finish.SelectedIndex = church.Finish.Items.Count - 1
-            If options.Any(Function(o) o.StartsWith("message:")) Then Press(church.btn_Roster_Setup) ' issue 132
+            If options.Any(Function(o) o.StartsWith("message:") OrElse o = "surname first") Then Press(church.btn_Roster_Setup) ' issues 132 and 145
             Press(church.Btn_Team_Setup) ' closed by its own button; as Process, the row of buttons ends below the scaled window's client area
             For contact_step = 1 To 3 ' its phone contact order changed, the design saved; the order and dates changed, the design loaded; the order printed
                 Dim phones = Global.SOLTEREL.My.MyProject.Forms.Pre_Flight_Roster_Contact_Setup
