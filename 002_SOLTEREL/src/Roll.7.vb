@@ -7,7 +7,8 @@ Partial Public Class Roll
 
     ''' <summary>
     ''' With update = -1 the data is saved and the form stays in entry mode. Any other value also
-    ''' resets the form to the setup state. A non-zero exit_save skips the confirmation prompt.
+    ''' resets the form to the setup state, unless the attendance save failed. A non-zero exit_save
+    ''' skips the confirmation prompt.
     ''' </summary>
     Public Sub Save_Roll(ByVal update As Integer, Optional ByVal exit_save As Integer = 0)
 
@@ -163,7 +164,7 @@ Partial Public Class Roll
                 End Try
                 '&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&& End of Visitors saving &&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&&
 
-                If update = -1 Then Exit Sub
+                If update = -1 Or change = -1 Then Exit Sub
 
             End If
 
@@ -339,6 +340,10 @@ Partial Public Class Roll
     Private Sub Report_tree_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Report_tree.DoubleClick
 
         Dim report_number As Integer
+
+        If Report_tree.SelectedNode IsNot Nothing AndAlso Left1(Report_tree.SelectedNode.Name, 1) = "X" Then
+            report_number = Val(Right1(Report_tree.SelectedNode.Name, Len(Report_tree.SelectedNode.Name) - 1))
+        End If
 
         If report_number > 0 Then
             pass1 = report_number
