@@ -393,6 +393,7 @@ Partial Public Class Rosters
 
             ' Enter toggles the node. Expanding first collapses every other branch, and the
             ' selected node is saved and restored in case collapsing moves the selection.
+            If Report_tree.SelectedNode Is Nothing Then Exit Sub
             If Report_tree.SelectedNode.IsExpanded = True Then
                 Report_tree.SelectedNode.Collapse()
             Else
