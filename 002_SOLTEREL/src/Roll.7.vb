@@ -423,6 +423,7 @@ Partial Public Class Roll
         If Char.ToUpper(e.KeyChar) <> ChrW(Keys.Enter) Then Return
         ' Enter on an expanded node collapses it. Otherwise the whole tree is collapsed and only
         ' the selected node is reopened.
+        If Report_tree.SelectedNode Is Nothing Then Exit Sub
         If Report_tree.SelectedNode.IsExpanded Then
             Report_tree.SelectedNode.Collapse()
             Exit Sub
