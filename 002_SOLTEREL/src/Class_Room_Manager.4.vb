@@ -342,6 +342,7 @@ Partial Public Class Class_Room_Manager
 
     Private Sub Report_tree_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Report_tree.KeyPress
         If Char.ToUpper(e.KeyChar) = ChrW(Keys.Enter) Then
+            If Report_tree.SelectedNode Is Nothing Then Exit Sub
             If Report_tree.SelectedNode.IsExpanded Then
                 Report_tree.SelectedNode.Collapse()
             Else
