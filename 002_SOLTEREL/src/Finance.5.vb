@@ -318,6 +318,7 @@ end5:
 
     Private Sub Report_tree_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Report_tree.KeyPress
         If (Char.ToUpper(e.KeyChar)) = Chr(13) Then
+            If Report_tree.SelectedNode Is Nothing Then Exit Sub
             If Report_tree.SelectedNode.IsExpanded = True Then
                 Report_tree.SelectedNode.Collapse()
             Else
