@@ -134,6 +134,7 @@ Public Class Floating_Tree_Control
     Private Sub Report_tree_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Report_tree.KeyPress
         'Code activates the + - indicator on the root level directory items
         If Char.ToUpper(e.KeyChar) = Chr(Keys.Enter) Then
+            If Report_tree.SelectedNode Is Nothing Then Exit Sub
             If Report_tree.SelectedNode.IsExpanded = True Then
                 Report_tree.SelectedNode.Collapse()
             Else
