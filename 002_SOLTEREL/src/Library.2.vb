@@ -842,6 +842,7 @@ Partial Public Class Library
 
         If Char.ToUpper(e.KeyChar) = ChrW(Keys.Enter) Then
 
+            If Report_tree.SelectedNode Is Nothing Then Exit Sub
             If Report_tree.SelectedNode.IsExpanded Then
                 Report_tree.SelectedNode.Collapse()
             Else
