@@ -131,6 +131,7 @@ Partial Public Class Pastoral_Visitation
         ' Enter also reaches KeyDown, which runs a selected report; here it toggles the branch
         ' instead.
         If Char.ToUpper(e.KeyChar) = Chr(13) Then
+            If Report_tree.SelectedNode Is Nothing Then Exit Sub
             If Report_tree.SelectedNode.IsExpanded = True Then
                 Report_tree.SelectedNode.Collapse()
             Else
