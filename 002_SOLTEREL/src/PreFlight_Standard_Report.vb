@@ -323,6 +323,7 @@ Public Class PreFlight_Standard_Report
 
     Private Sub Report_tree_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Report_tree.KeyPress
         If Char.ToUpper(e.KeyChar) <> Chr(13) Then Exit Sub
+        If Report_tree.SelectedNode Is Nothing Then Exit Sub
         If Report_tree.SelectedNode.IsExpanded = True Then
             Report_tree.SelectedNode.Collapse()
         Else
