@@ -374,6 +374,7 @@ Public Class Pre_Flight_Attendance_Percentage
     End Sub
     Private Sub Report_tree_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Report_tree.KeyPress
         If Char.ToUpper(e.KeyChar) = Chr(Keys.Return) Then
+            If Report_tree.SelectedNode Is Nothing Then Exit Sub
             If Report_tree.SelectedNode.IsExpanded Then
                 Report_tree.SelectedNode.Collapse()
             Else
