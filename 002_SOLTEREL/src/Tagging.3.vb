@@ -346,6 +346,7 @@ Partial Public Class Tagging
         ' Enter toggles the node. Expanding first collapses the whole tree so only one branch
         ' stays open.
         If Char.ToUpper(e.KeyChar) = Chr(Keys.Return) Then
+            If Report_tree.SelectedNode Is Nothing Then Exit Sub
             If Report_tree.SelectedNode.IsExpanded = True Then
                 Report_tree.SelectedNode.Collapse()
             Else
