@@ -1405,6 +1405,7 @@ Public Class Weekly
         ' Enter collapses an open node, or opens the selected one after collapsing all others, so
         ' one branch stays open. KeyDown separately runs the selected report on Enter.
         If Char.ToUpper(e.KeyChar) = ChrW(13) Then
+            If Report_tree.SelectedNode Is Nothing Then Exit Sub
             If Report_tree.SelectedNode.IsExpanded Then
                 Report_tree.SelectedNode.Collapse()
             Else
