@@ -125,9 +125,11 @@ Partial Public Class Roll
                     with_none.Focus()
                 End If
                 e_index = 0
+                resetting_attendance = -1
                 For Cnt = 0 To attendance.Items.Count - 1
                     attendance.SetItemChecked(Cnt, False)
                 Next
+                resetting_attendance = 0
                 Exit Sub
             End If
             'need to pick the details off the attendance checklist
@@ -169,7 +171,7 @@ Partial Public Class Roll
                     ' ItemCheck fires before the box changes, so GetItemChecked still holds the
                     ' old state for the clicked item; e.NewValue gives its new state. Every other
                     ' item is read from GetItemChecked.
-                    If Cnt = attendance.SelectedIndex Then
+                    If Cnt = attendance.SelectedIndex And New_mauanal_postion = -1 Then
                         ' On a direct call from mouse_attendance, New_mauanal_postion is set, so e
                         ' is not a real click. The checks set there are read through
                         ' GetItemChecked instead.
@@ -339,7 +341,7 @@ Partial Public Class Roll
         Label5.Enabled = True
         Speed_find.Enabled = True
         Btn_Attach_all.Enabled = True
-        If with_none.Items.Count > -1 Then
+        If with_none.Items.Count > 0 Then
             Data_panel.Enabled = True
             Data_Panel2.Enabled = True
         Else
