@@ -146,7 +146,7 @@ Public Class Roll_Kiosk2
     Private Sub with_none_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles with_none.GotFocus
         Dim i As Integer
         with_att.SelectedIndex = -1
-        If with_none.Items.Count > -1 Then
+        If with_none.Items.Count > 0 Then
             Data_panel.Enabled = True
             Data_panel.Enabled = True
         Else
@@ -354,9 +354,11 @@ Public Class Roll_Kiosk2
                     End If
 
                     Item_No = 0
+                    resetting_attendance = -1
                     For i = 0 To attendance.Items.Count - 1
                         attendance.SetItemChecked(i, False)
                     Next i
+                    resetting_attendance = 0
 
 
                     Exit Sub
