@@ -186,7 +186,7 @@ Partial Public Class Roll
                 If visitation_active = 0 And with_none.Enabled Then
                     If with_none.SelectedIndex > -1 Or with_att.SelectedIndex > -1 Then
                         '--------------------------------------------------------------  Is this an F Key Press
-                        without_total.Text = "G " & e.KeyCode
+                        without_total.Text = with_none.Items.Count
                         ' Despite the name, shift is raised by the Control key. Ctrl plus a key
                         ' takes the mass append path further down.
                         If e.Control = True Then shift = -1
