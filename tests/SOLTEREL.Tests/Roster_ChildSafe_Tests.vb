@@ -238,6 +238,18 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>Issue 145: a duty unticked from an event in Roster Settings is gone once saved (before, its row stayed and loaded back ticked).</summary>
+    <Fact>
+    Public Sub Roster_settings_unticking_a_duty_from_an_event_removes_it()
+        Using run = Families()
+            run.Run(30, "setup", "event:Sunday Service", "duty:Welcomers", "duty:Readers", "tick:Sunday Service|Welcomers|3", "tick:Sunday Service|Readers|1")
+            Dim output As String = run.Run(30, "setup", "untick:Sunday Service|Readers")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("MESSAGE Caution...", output)
+            Assert.Equal({"Welcomers"}, run.Query("SELECT [duty] FROM [tbl_roster_duty]").Select(Function(r) CStr(r(0))))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Child_safe_records_applications_referees_incidents_and_an_expiry_alert_are_saved_and_loaded_back_a_wrong_date_refused()
         Using run = Families()

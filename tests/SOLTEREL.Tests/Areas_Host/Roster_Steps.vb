@@ -259,7 +259,8 @@ Module Roster_Steps
     ''' <summary>
     ''' Roster settings (menu_List3 "Rosters", a dialog): each input line "event:NAME" or "duty:NAME" typed into the event
     ''' or duty entry and Enter pressed (an empty name too); "tick:EVENT|DUTY|MAX" ticks the duty for the event and
-    ''' sets its maximum people. Prints the lists, then closes the dialog, which saves them.
+    ''' sets its maximum people; "untick:EVENT|DUTY" unticks it, its caution answered Yes. Prints the lists, then closes
+    ''' the dialog, which saves them.
     ''' </summary>
     Public Function Answer(window As Form) As Boolean
         If Statistics_Answer(window) Then Return True
@@ -358,6 +359,12 @@ Module Roster_Steps
                             setup.Duties.SelectedIndex = find(setup.Duties, part(2))
                             setup.Duties.SetItemChecked(setup.Duties.SelectedIndex, True)
                             setup.duty_m.SelectedIndex = CInt(part(3)) - 1
+                        Case "untick"
+                            setup.Roster_Project.SelectedIndex = find(setup.Roster_Project, part(1))
+                            setup.Duties.SelectedIndex = find(setup.Duties, part(2))
+                            Reply = "Yes"
+                            setup.Duties.SetItemChecked(setup.Duties.SelectedIndex, False)
+                            Reply = "No"
                     End Select
                 Next
                 Say("SETUP " & String.Join("|", setup.Roster_Project.Items.Cast(Of Object)) & " / " & String.Join("|", setup.Duties.Items.Cast(Of Object)))
