@@ -685,6 +685,7 @@ Partial Public Class A_Venue_Booking
                 Report_Mode_Operation = 10
                 Dim Report_Viewer As New Report_Viewer()
                 Report_Viewer.ShowDialog()
+                Report_Viewer.Dispose()
 
             End If
 

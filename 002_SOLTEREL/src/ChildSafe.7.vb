@@ -240,6 +240,7 @@ Partial Public Class ChildSafe
             Report_Mode_Operation = 6
             Dim ReportViewer As New Report_Viewer
             ReportViewer.ShowDialog()
+            ReportViewer.Dispose()
 
         Catch ex As Exception
             err("Roll Main Report Area Process", ex, "", 0)

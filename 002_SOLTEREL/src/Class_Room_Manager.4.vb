@@ -325,6 +325,7 @@ Partial Public Class Class_Room_Manager
             Report_Mode_Operation = 13
             Dim viewer As New Report_Viewer
             viewer.ShowDialog()
+            viewer.Dispose()
 
         Catch ex As Exception
             Dim emsg As String = ""

@@ -181,6 +181,7 @@ skip3:
             Report_Mode_Operation = 3
             Dim viewer As New Report_Viewer
             viewer.ShowDialog()
+            viewer.Dispose()
         Catch ex As Exception
             err("Finance Analysis", ex, "", 0)
         End Try
@@ -408,6 +409,7 @@ end5:
             Report_Mode_Operation = 3
             Dim viewer As New Report_Viewer
             viewer.ShowDialog()
+            viewer.Dispose()
         Catch ex As Exception
             err("Finance Receipt Main Report Area Process", ex, "", 0)
         End Try

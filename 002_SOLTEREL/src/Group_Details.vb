@@ -160,6 +160,7 @@ Public Class Group_Details
             Report_Mode_Operation = 1
             Dim x As New Report_Viewer
             x.ShowDialog()
+            x.Dispose()
         End If
     End Sub
 End Class

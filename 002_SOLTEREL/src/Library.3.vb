@@ -30,6 +30,7 @@ Partial Public Class Library
             Report_Mode_Operation = 7
             Dim viewer As New Report_Viewer
             viewer.ShowDialog()
+            viewer.Dispose()
         Catch ex As Exception
             err("Library Main Report Area Process", ex, "", 0)
         End Try

@@ -244,6 +244,7 @@ Public Class Library_Individual_Audit
             Report_Mode_Operation = 7
             Dim Display_Report As New Report_Viewer
             Display_Report.ShowDialog()
+            Display_Report.Dispose()
         Catch ex As Exception
             err("Library Individual History Report", ex, "", 0)
         End Try

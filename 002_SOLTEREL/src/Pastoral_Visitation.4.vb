@@ -34,6 +34,7 @@ Partial Public Class Pastoral_Visitation
         Report_Mode_Operation = 2
         Dim viewer As New Report_Viewer
         viewer.ShowDialog()
+        viewer.Dispose()
         Exit Sub
     End Sub
 

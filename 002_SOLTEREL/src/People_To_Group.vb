@@ -422,6 +422,7 @@ Public Class People_To_Group
             Dim Report_Viewer As New Report_Viewer
 
             Report_Viewer.ShowDialog()
+            Report_Viewer.Dispose()
 
         Catch ex As Exception
 

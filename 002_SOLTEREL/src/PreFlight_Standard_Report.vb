@@ -48,6 +48,7 @@ Public Class PreFlight_Standard_Report
             Report_Mode_Operation = 1
             Dim A2 As New Report_Viewer()
             A2.ShowDialog()
+            A2.Dispose()
             ' Cleared only after the viewer closes; the early exits above return with the option
             ' still as set on entry.
             No_Care_Plus_Data_Option = 0

@@ -623,6 +623,7 @@ Public Class Quick_Date
             Report_Mode_Operation = 1
             Dim Report_view As New Report_Viewer()
             Report_view.ShowDialog()
+            Report_view.Dispose()
         End If
 
     End Sub

@@ -866,6 +866,7 @@ Partial Public Class Registry_Church
             Report_Mode_Operation = 9
             Dim viewer As New Report_Viewer
             viewer.ShowDialog()
+            viewer.Dispose()
         Catch ex As Exception
             err("Registry Report Area Process", ex, "", 0)
         End Try

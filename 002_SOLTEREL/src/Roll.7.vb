@@ -400,6 +400,7 @@ Partial Public Class Roll
             Report_Mode_Operation = 5    ' Run Report Function
             Dim Custom_Report_Viewer_Form As New Report_Viewer
             Custom_Report_Viewer_Form.ShowDialog()
+            Custom_Report_Viewer_Form.Dispose()
 
         Catch ex As Exception
             var_write = ""

@@ -685,6 +685,7 @@ Public Class Roster_Add_Participants2
             Report_Mode_Operation = 8
             Dim Report As New Report_Viewer()
             Report.ShowDialog()
+            Report.Dispose()
         End If
     End Sub
 

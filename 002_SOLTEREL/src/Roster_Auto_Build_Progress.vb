@@ -1113,6 +1113,7 @@ nextsub:
 
         Dim Report_Show_Viewer_Window As New Report_Viewer
         Report_Show_Viewer_Window.ShowDialog()
+        Report_Show_Viewer_Window.Dispose()
     End Sub
     Public Sub clean_out()
 

@@ -343,6 +343,7 @@ Partial Public Class Rosters
             Dim RV2 As New Report_Viewer
 
             RV2.ShowDialog()
+            RV2.Dispose()
 
         Catch ex As Exception
             X14Ax = ""
