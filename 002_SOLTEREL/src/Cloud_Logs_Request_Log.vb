@@ -73,7 +73,7 @@ Public Class Cloud_Logs_Request_Log
                 If IO.File.Exists(Drop_Box_Upload_folder & Cloud_User_ID & "_Request.Xrt") = True Then
                     delay = timer()
                     delay = delay + 1
-                    While delay >= timer()
+                    While delay >= timer() And timer() >= delay - 1
                         System.Windows.Forms.Application.DoEvents()
                     End While
                     If Unzip_folder_files(Drop_Box_Upload_folder & Cloud_User_ID & "_Request.Xrt", Drop_Box_Guest_Info_Folder) = 0 Then

@@ -241,7 +241,7 @@ Public Class Pickup_Plus_Bulk_Email_Create
 
             ' cnt is the timer reading at start plus one. This waits until the timer passes it, so
             ' the window stays up at least that long even for a short run.
-            Do Until cnt < CommonFunction.timer()
+            Do Until cnt < CommonFunction.timer() Or CommonFunction.timer() < cnt - 1
                 Application.DoEvents()
             Loop
             Me.Close()

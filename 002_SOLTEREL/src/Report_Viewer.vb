@@ -533,7 +533,7 @@ check_progress:
             Try                                                         'after report is finished the final routine waits for any last screen changes
                 ss = timer()
                 ss += 1
-                While ss >= timer()
+                While ss >= timer() And timer() >= ss - 1
                     Application.DoEvents()
                 End While
                 ProgressBar2.Visible = False
