@@ -917,7 +917,9 @@ End_Loop:
                 Dim Old_Image As Image = Preview_Report.Image
 
                 'Load the PictureBox control with an image from the filestream.
-                Preview_Report.Image = New Bitmap(System.Drawing.Bitmap.FromStream(fs))
+                Using Loaded_image As System.Drawing.Image = System.Drawing.Bitmap.FromStream(fs)
+                    Preview_Report.Image = New Bitmap(Loaded_image)
+                End Using
 
                 If Old_Image IsNot Nothing Then Old_Image.Dispose()
             Finally

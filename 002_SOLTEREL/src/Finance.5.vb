@@ -263,7 +263,11 @@ avoid_4:
         End If
         If File.Exists(Preview_path) Then
             Dim fs As New FileStream(Preview_path, FileMode.Open, FileAccess.Read)
-            Preview_Report.Image = New Bitmap(System.Drawing.Image.FromStream(fs))
+            Dim Old_image As System.Drawing.Image = Preview_Report.Image
+            Using Loaded_image As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                Preview_Report.Image = New Bitmap(Loaded_image)
+            End Using
+            If Old_image IsNot Nothing Then Old_image.Dispose()
             fs.Close()
             fs.Dispose()
             Preview_cover.Visible = False

@@ -270,7 +270,11 @@ Partial Public Class Roll
 
         If File.Exists(report_path) Then
             Dim fsPic As FileStream = New FileStream(report_path, FileMode.Open, FileAccess.Read)
-            Preview_Report.Image = New Bitmap(Drawing.Image.FromStream(fsPic))
+            Dim Old_image As Drawing.Image = Preview_Report.Image
+            Using Loaded_image As Drawing.Image = Drawing.Image.FromStream(fsPic)
+                Preview_Report.Image = New Bitmap(Loaded_image)
+            End Using
+            If Old_image IsNot Nothing Then Old_image.Dispose()
             fsPic.Close()
             fsPic.Dispose()
             Preview_cover.Visible = False

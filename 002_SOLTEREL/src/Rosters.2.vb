@@ -427,7 +427,11 @@ Partial Public Class Rosters
             End If
             If File.Exists(fix) = True Then
                 my_image = New FileStream(fix, FileMode.Open, FileAccess.Read)
-                Preview_Report.Image = New Bitmap(Image.FromStream(my_image))
+                Dim Old_image As Image = Preview_Report.Image
+                Using Loaded_image As Image = Image.FromStream(my_image)
+                    Preview_Report.Image = New Bitmap(Loaded_image)
+                End Using
+                If Old_image IsNot Nothing Then Old_image.Dispose()
                 my_image.Close()
                 my_image.Dispose()
 

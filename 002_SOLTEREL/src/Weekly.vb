@@ -1357,7 +1357,11 @@ Public Class Weekly
 
         If File.Exists(rpt_path) Then
             Dim bm As New FileStream(rpt_path, FileMode.Open, FileAccess.Read)
-            Preview_Report.Image = New Bitmap(Image.FromStream(bm))
+            Dim Old_image As Image = Preview_Report.Image
+            Using Loaded_image As Image = Image.FromStream(bm)
+                Preview_Report.Image = New Bitmap(Loaded_image)
+            End Using
+            If Old_image IsNot Nothing Then Old_image.Dispose()
             bm.Close()
             bm.Dispose()
 
