@@ -308,14 +308,9 @@ Partial Public Class ChildSafe
         End If
         Dim FILE_NAME As String = report_file
         If File.Exists(FILE_NAME) = True Then
-            Dim FS As New FileStream(FILE_NAME, FileMode.Open, FileAccess.Read)
             Dim Old_image As Image = Preview_Report.Image
-            Using Loaded_image As Image = Image.FromStream(FS)
-                Preview_Report.Image = New Bitmap(Loaded_image)
-            End Using
+            Preview_Report.Image = Gdip_GetImageFromFile(FILE_NAME)
             If Old_image IsNot Nothing Then Old_image.Dispose()
-            FS.Close()
-            FS.Dispose()
             Preview_cover.Visible = False
             Preview_Report.Visible = True
             Preview_Background.Visible = True

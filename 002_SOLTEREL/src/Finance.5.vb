@@ -262,14 +262,9 @@ avoid_4:
             End If
         End If
         If File.Exists(Preview_path) Then
-            Dim fs As New FileStream(Preview_path, FileMode.Open, FileAccess.Read)
             Dim Old_image As System.Drawing.Image = Preview_Report.Image
-            Using Loaded_image As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
-                Preview_Report.Image = New Bitmap(Loaded_image)
-            End Using
+            Preview_Report.Image = Gdip_GetImageFromFile(Preview_path)
             If Old_image IsNot Nothing Then Old_image.Dispose()
-            fs.Close()
-            fs.Dispose()
             Preview_cover.Visible = False
             Preview_Report.Visible = True
             Preview_Background.Visible = True

@@ -16,14 +16,9 @@ Partial Public Class Pastoral_Visitation
                 Preview_file_name_user = Preview_Path & Selected_report_To_run & ".Rjg"
             End If
             If IO.File.Exists(Preview_file_name_user) = True Then
-                Dim fs As New IO.FileStream(Preview_file_name_user, IO.FileMode.Open, IO.FileAccess.Read)
                 Dim Old_image As System.Drawing.Image = Preview_Report.Image
-                Using Loaded_image As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
-                    Preview_Report.Image = New Bitmap(Loaded_image)
-                End Using
+                Preview_Report.Image = Gdip_GetImageFromFile(Preview_file_name_user)
                 If Old_image IsNot Nothing Then Old_image.Dispose()
-                fs.Close()
-                fs.Dispose()
 
                 '--- add a preview of the report---
                 Preview_cover.Visible = False

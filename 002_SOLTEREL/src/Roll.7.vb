@@ -269,14 +269,9 @@ Partial Public Class Roll
         End If
 
         If File.Exists(report_path) Then
-            Dim fsPic As FileStream = New FileStream(report_path, FileMode.Open, FileAccess.Read)
             Dim Old_image As Drawing.Image = Preview_Report.Image
-            Using Loaded_image As Drawing.Image = Drawing.Image.FromStream(fsPic)
-                Preview_Report.Image = New Bitmap(Loaded_image)
-            End Using
+            Preview_Report.Image = Gdip_GetImageFromFile(report_path)
             If Old_image IsNot Nothing Then Old_image.Dispose()
-            fsPic.Close()
-            fsPic.Dispose()
             Preview_cover.Visible = False
             Preview_Report.Visible = True
             Preview_Background.Visible = True

@@ -407,7 +407,6 @@ Partial Public Class Rosters
     End Sub
     Public Sub Load_Roster_Preview(ByVal fnd As Integer)
         Dim fix As String
-        Dim my_image As FileStream
         fix = ""
         ' A value of 0 clears the selection and disables Process. Any other value shows the
         ' preview for Selected_report_To_run.
@@ -426,14 +425,9 @@ Partial Public Class Rosters
                 fix = Preview_Path & Selected_report_To_run & ".Rjg"
             End If
             If File.Exists(fix) = True Then
-                my_image = New FileStream(fix, FileMode.Open, FileAccess.Read)
                 Dim Old_image As Image = Preview_Report.Image
-                Using Loaded_image As Image = Image.FromStream(my_image)
-                    Preview_Report.Image = New Bitmap(Loaded_image)
-                End Using
+                Preview_Report.Image = Gdip_GetImageFromFile(fix)
                 If Old_image IsNot Nothing Then Old_image.Dispose()
-                my_image.Close()
-                my_image.Dispose()
 
 
                 Preview_cover.Visible = False

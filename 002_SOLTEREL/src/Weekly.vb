@@ -1356,14 +1356,9 @@ Public Class Weekly
         End If
 
         If File.Exists(rpt_path) Then
-            Dim bm As New FileStream(rpt_path, FileMode.Open, FileAccess.Read)
             Dim Old_image As Image = Preview_Report.Image
-            Using Loaded_image As Image = Image.FromStream(bm)
-                Preview_Report.Image = New Bitmap(Loaded_image)
-            End Using
+            Preview_Report.Image = Gdip_GetImageFromFile(rpt_path)
             If Old_image IsNot Nothing Then Old_image.Dispose()
-            bm.Close()
-            bm.Dispose()
 
             Preview_cover.Visible = False
             Preview_Report.Visible = True
