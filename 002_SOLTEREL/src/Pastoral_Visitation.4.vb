@@ -78,17 +78,11 @@ Partial Public Class Pastoral_Visitation
             ' The user's own preview picture wins; the shared Preview_Path copy is used only when
             ' the user has none.
             If File.Exists(report_directory) = False Then report_directory = Preview_Path & Selected_report_To_run & ".Rjg"
-            Dim objStream As System.IO.FileStream
 
             If File.Exists(report_directory) = True Then
-                objStream = New IO.FileStream(report_directory, IO.FileMode.Open, IO.FileAccess.Read)
                 Dim Old_image As Image = Preview_Report.Image
-                Dim srcImage As Image = Image.FromStream(objStream)
-                Preview_Report.Image = New Bitmap(srcImage)
-                srcImage.Dispose()
+                Preview_Report.Image = Gdip_GetImageFromFile(report_directory)
                 If Old_image IsNot Nothing Then Old_image.Dispose()
-                objStream.Close()
-                objStream.Dispose()
                 Preview_cover.Visible = False
                 Preview_Report.Visible = True
                 Preview_Background.Visible = True
