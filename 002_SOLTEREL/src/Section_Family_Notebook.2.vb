@@ -79,6 +79,7 @@ Partial Public Class Section_Family_Notebook
                     Objects3.Load(fs, GrapeCity.ActiveReports.SectionReportModel.RichTextType.RTF)
                     fs.Dispose()
                     visit_plain.Text = Objects3.Text
+                    visit_plain.Visible = True
                 Else
                     visit_plain.Visible = False
                 End If
