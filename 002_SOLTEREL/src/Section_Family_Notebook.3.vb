@@ -170,7 +170,7 @@ Partial Public Class Section_Family_Notebook
             ' nothing is reordered.
             Last_Zorder = -1
             'find last Zorder
-            For i = 0 To (UBound(Sub_Objects) - 1)
+            For i = 0 To UBound(Sub_Objects, 2)
 
 
                 With Sub_Objects(Active_Sub, i)
@@ -194,7 +194,7 @@ Partial Public Class Section_Family_Notebook
             ' Zorder values are never reached, so objects holding them are never raised.
             While Last_Zorder >= 0  'execute all Z Order values as needed from highest to lowest
 
-                For i = 0 To (UBound(Sub_Objects) - 1) 'find all fields withe the current Zorder
+                For i = 0 To UBound(Sub_Objects, 2) 'find all fields withe the current Zorder
 
                     With Sub_Objects(Active_Sub, i)
 
