@@ -15,7 +15,7 @@ Partial Public Class Section_Family_Notebook
             ' Stays -1 when no entry is active, so the stacking loop does not run.
             Dim highest_Z As Integer = -1
 
-            For y As Integer = 0 To UBound(Sub_Header_objects) - 1
+            For y As Integer = 0 To UBound(Sub_Header_objects, 2)
 
                 If Sub_Header_objects(Active_Sub, y).status = -1 Then
                     If highest_Z < Sub_Header_objects(Active_Sub, y).Zorder Then
@@ -30,7 +30,7 @@ Partial Public Class Section_Family_Notebook
             For z As Integer = highest_Z To 0 Step -1
 
                 ' With equal Zorder, the higher index is raised later and ends up above.
-                For y As Integer = 0 To UBound(Sub_Header_objects) - 1
+                For y As Integer = 0 To UBound(Sub_Header_objects, 2)
 
                     If Sub_Header_objects(Active_Sub, y).status = -1 Then
                         If Sub_Header_objects(Active_Sub, y).Zorder = z Then
