@@ -137,7 +137,8 @@ Partial Public Class Section_Family_Visitation
     End Sub
     Public Sub Work_Sub_Report_Compensation()
         Custom_Report_Compansation = 0
-        ' Offset is the header's top plus its height: Top 10 and Height 40 give 50. Left unchanged
+        Sub_Report_Compensation = 0
+        ' Offset is the header's top plus its height: Top 10 and Height 40 give 50. Zero
         ' when the header setting is off.
         If Sub_Objects(Active_Sub, 0).status = True Then Sub_Report_Compensation = Sub_Objects(Active_Sub, 0).Top + Sub_Objects(Active_Sub, 0).Height
     End Sub
