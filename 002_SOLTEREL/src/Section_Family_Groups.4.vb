@@ -159,7 +159,7 @@ Partial Public Class Section_Family_Groups
             ' This first pass finds the largest Zorder among the active slots. If no slot is
             ' active, Highest_Zorder stays -1, the loop below never runs, and the stacking is left
             ' as it was.
-            For i = 0 To UBound(Sub_Objects, 1) - 1
+            For i = 0 To UBound(Sub_Objects, 2)
                 If Sub_Objects(Active_Sub, i).status = True Then
                     If Highest_Zorder < Sub_Objects(Active_Sub, i).Zorder Then Highest_Zorder = Sub_Objects(Active_Sub, i).Zorder
                 End If
@@ -175,7 +175,7 @@ Partial Public Class Section_Family_Groups
             ' The outer loop runs once for every integer from Highest_Zorder down to 0, even where
             ' no slot uses that value. A very large Zorder means many full scans of the array.
             Do Until ZO < 0
-                For i = 0 To UBound(Sub_Objects, 1) - 1
+                For i = 0 To UBound(Sub_Objects, 2)
                     If Sub_Objects(Active_Sub, i).status = True Then
                         If Sub_Objects(Active_Sub, i).Zorder = ZO Then
                             Select Case i

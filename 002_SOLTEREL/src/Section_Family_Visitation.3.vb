@@ -137,7 +137,7 @@ Partial Public Class Section_Family_Visitation
             ' Finds the largest Zorder among slots with status -1. If no slot has that status, the
             ' value stays -1 and the stacking loop below does not run. The controls then keep
             ' whatever order they already had.
-            For i = 0 To UBound(Sub_Objects, 1) - 1
+            For i = 0 To UBound(Sub_Objects, 2)
                 If Sub_Objects(Active_Sub, i).status = -1 Then
                     If highest_z_order < Sub_Objects(Active_Sub, i).Zorder Then
                         highest_z_order = Sub_Objects(Active_Sub, i).Zorder
@@ -156,7 +156,7 @@ Partial Public Class Section_Family_Visitation
                 ' When two slots share a Zorder, the higher slot index is brought forward later
                 ' and ends above the other. For example, slots 5 and 40 at the same Zorder leave
                 ' slot 40 on top.
-                For i = 0 To UBound(Sub_Objects, 1) - 1
+                For i = 0 To UBound(Sub_Objects, 2)
                     If Sub_Objects(Active_Sub, i).status = -1 Then
                         If Sub_Objects(Active_Sub, i).Zorder = do_loop Then
 
