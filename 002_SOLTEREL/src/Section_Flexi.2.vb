@@ -127,8 +127,9 @@ Do_Again:
 
     Sub Work_Sub_Report_Compensation()
         Custom_Report_Compansation = 0
-        ' When the header status is off, the last value is kept. For example, Top 10 and Height 25
-        ' give 35.
+        Sub_Report_Compensation = 0
+        ' When the header status is off, the compensation stays 0. When it is on, for example,
+        ' Top 10 and Height 25 give 35.
         If Sub_Objects(Active_Sub, 0).status = True Then
             Sub_Report_Compensation = Sub_Objects(Active_Sub, 0).Top + Sub_Objects(Active_Sub, 0).Height
         End If
