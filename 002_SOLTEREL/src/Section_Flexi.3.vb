@@ -132,7 +132,7 @@ Partial Public Class Section_Flexi
             Dim Highest_Z_Order As Integer = -1
             ' The start value of -1 means that when no slot is active, the downward loop below
             ' runs zero times and nothing is moved.
-            For Object_Index As Integer = 0 To UBound(Sub_Objects, 1) - 1
+            For Object_Index As Integer = 0 To UBound(Sub_Objects, 2)
                 If Sub_Objects(Active_Sub, Object_Index).status = True Then
                     If Highest_Z_Order < Sub_Objects(Active_Sub, Object_Index).Zorder Then
                         Highest_Z_Order = Sub_Objects(Active_Sub, Object_Index).Zorder
@@ -144,7 +144,7 @@ Partial Public Class Section_Flexi
             ' the higher slot index ends in front. Negative Zorder values are never reached, so
             ' those controls are never moved.
             For Z_Level As Integer = Highest_Z_Order To 0 Step -1
-                For Object_Index As Integer = 0 To UBound(Sub_Objects, 1) - 1
+                For Object_Index As Integer = 0 To UBound(Sub_Objects, 2)
                     ' Only slots whose status is True are moved. Inactive slots keep whatever
                     ' position they already had in the section.
                     If Sub_Objects(Active_Sub, Object_Index).status = True Then
