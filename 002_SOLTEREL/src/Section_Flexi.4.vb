@@ -13,7 +13,7 @@ Partial Public Class Section_Flexi
       ' The value stays at -1 when no item has status -1, and then no reordering takes place.
       Dim zmax As Int32 = -1
 
-      For a = 0 To UBound(Sub_Header_objects) - 1
+      For a = 0 To UBound(Sub_Header_objects, 2)
         If Sub_Header_objects(Active_Sub, a).status = -1 Then
           If zmax < Sub_Header_objects(Active_Sub, a).Zorder Then zmax = Sub_Header_objects(Active_Sub, a).Zorder
         End If
@@ -24,7 +24,7 @@ Partial Public Class Section_Flexi
       ' forward last and ends frontmost. For example, Zorders 2, 0 and 1 are raised in the order
       ' 2, 1, 0. Items that share a Zorder are stacked by index, with the higher index in front.
       For z = zmax To 0 Step -1
-        For a = 0 To UBound(Sub_Header_objects) - 1
+        For a = 0 To UBound(Sub_Header_objects, 2)
           If Sub_Header_objects(Active_Sub, a).status = -1 AndAlso Sub_Header_objects(Active_Sub, a).Zorder = z Then
             ' Index a maps to control Header(a+1): Header1-5 are text boxes, Header6-10 are shapes
             ' and Header11-25 are lines.
