@@ -134,7 +134,7 @@ Partial Public Class Section_In_Date
             Dim o As Integer
             ' This first pass only finds the highest Zorder among the active objects, which sets
             ' where the stacking pass starts.
-            For i = 0 To UBound(Startup_Shutdown.Sub_Objects) - 1
+            For i = 0 To UBound(Startup_Shutdown.Sub_Objects, 2)
                 If Startup_Shutdown.Sub_Objects(Active_Sub, i).status = True Then
                     If max_zorder < Startup_Shutdown.Sub_Objects(Active_Sub, i).Zorder Then
                         max_zorder = Startup_Shutdown.Sub_Objects(Active_Sub, i).Zorder
@@ -145,7 +145,7 @@ Partial Public Class Section_In_Date
             ' highest stored value times the object count. Values below 0 are never reached, so
             ' objects stored with a negative Zorder are not moved.
             For o = max_zorder To 0 Step -1
-                For i = 0 To UBound(Startup_Shutdown.Sub_Objects) - 1
+                For i = 0 To UBound(Startup_Shutdown.Sub_Objects, 2)
                     ' Inactive objects are skipped and keep whatever position they already had.
                     ' Among active objects with the same Zorder, the higher index is brought
                     ' forward later and so ends up in front.
