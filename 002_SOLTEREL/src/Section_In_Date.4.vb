@@ -14,7 +14,7 @@ Partial Public Class Section_In_Date
             ' Starting at -1 means the ordering loop below runs zero times if no item is enabled.
             zorder = -1
 
-            For q = 0 To UBound(Sub_Header_objects) - 1
+            For q = 0 To UBound(Sub_Header_objects, 2)
 
                 If Sub_Header_objects(Active_Sub, q).status = True Then
                     If zorder < Sub_Header_objects(Active_Sub, q).Zorder Then
@@ -30,7 +30,7 @@ Partial Public Class Section_In_Date
             ' Items with a negative Zorder are never moved.
             For x = zorder To 0 Step -1
 
-                For q = 0 To UBound(Sub_Header_objects) - 1
+                For q = 0 To UBound(Sub_Header_objects, 2)
 
                     If Sub_Header_objects(Active_Sub, q).status = True Then
 
