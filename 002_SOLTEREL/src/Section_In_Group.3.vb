@@ -143,7 +143,7 @@ Partial Public Class Section_In_Group
             ' First pass finds the highest Zorder among entries whose status is -1. If no entry
             ' has that status, the value stays -1 and the second pass runs zero times, so nothing
             ' is reordered.
-            For n = 0 To UBound(Startup_Shutdown.Sub_Objects) - 1
+            For n = 0 To UBound(Startup_Shutdown.Sub_Objects, 2)
                 With Startup_Shutdown.Sub_Objects(Active_Sub, n)
                     If .status = -1 Then
                         If top_zorder_value < .Zorder Then
@@ -163,7 +163,7 @@ Partial Public Class Section_In_Group
                 ' For each value the whole list is scanned again, so the pass costs (top value +
                 ' 1) times the list length. Where two entries share a value, the one with the
                 ' higher index is moved later and ends in front of the other.
-                For y = 0 To UBound(Startup_Shutdown.Sub_Objects) - 1
+                For y = 0 To UBound(Startup_Shutdown.Sub_Objects, 2)
                     With Startup_Shutdown.Sub_Objects(Active_Sub, y)
                         ' Entries with another status, or with a negative Zorder, are never moved.
                         ' After the pass they sit behind every object that was moved.

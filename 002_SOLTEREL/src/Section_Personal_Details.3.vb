@@ -20,7 +20,7 @@ Partial Public Class Section_Personal_Details
             ' Only entries whose status is -1 count toward the highest Zorder. If none qualify,
             ' z_high stays -1 and the stacking loop below makes no passes, leaving the designed
             ' order untouched.
-            For i = 0 To UBound(Startup_Shutdown.Sub_Objects) - 1
+            For i = 0 To UBound(Startup_Shutdown.Sub_Objects, 2)
                 ' Entries with any other status are never brought forward, so they end up behind
                 ' every placed control.
                 If Startup_Shutdown.Sub_Objects(Active_Sub, i).status = -1 Then
@@ -38,7 +38,7 @@ Partial Public Class Section_Personal_Details
             For z1 = z_high To 0 Step -1
                 ' Entries that share one Zorder are brought forward in slot order, so among equals
                 ' the higher slot index ends in front.
-                For z = 0 To UBound(Startup_Shutdown.Sub_Objects) - 1
+                For z = 0 To UBound(Startup_Shutdown.Sub_Objects, 2)
                     If Startup_Shutdown.Sub_Objects(Active_Sub, z).status = -1 Then
                         ' A negative Zorder never equals z1, which stops at 0, so such an entry is
                         ' never brought forward.
