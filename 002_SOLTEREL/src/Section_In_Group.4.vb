@@ -9,7 +9,7 @@ Partial Public Class Section_In_Group
         Try
             ' If no object has status -1, this stays -1 and the loop below runs zero times.
             Dim Top_Zorder As Integer = -1
-            For A = 0 To UBound(Sub_Header_objects) - 1
+            For A = 0 To UBound(Sub_Header_objects, 2)
                 If Sub_Header_objects(Active_Sub, A).status = -1 Then
                     If Top_Zorder < Sub_Header_objects(Active_Sub, A).Zorder Then Top_Zorder = Sub_Header_objects(Active_Sub, A).Zorder
                 End If
@@ -20,7 +20,7 @@ Partial Public Class Section_In_Group
             ' 1, 0 are raised in that order. Among equal Zorders, the higher index A is raised
             ' later and ends above.
             For Y = Top_Zorder To 0 Step -1
-                For A = 0 To UBound(Sub_Header_objects) - 1
+                For A = 0 To UBound(Sub_Header_objects, 2)
                     If Sub_Header_objects(Active_Sub, A).status = -1 Then
                         If Sub_Header_objects(Active_Sub, A).Zorder = Y Then
                             ' Index A maps to control Header(A+1), whatever its declaration order.
