@@ -131,7 +131,7 @@ Partial Public Class Section_Medical
 
             ' First pass finds the highest Zorder among active entries, so the second pass knows
             ' where to start counting down.
-            For Index = 0 To UBound(Sub_Objects) - 1
+            For Index = 0 To UBound(Sub_Objects, 2)
                 If Sub_Objects(Active_Sub, Index).status = True Then
                     If z < Sub_Objects(Active_Sub, Index).Zorder Then
                         z = Sub_Objects(Active_Sub, Index).Zorder
@@ -148,7 +148,7 @@ Partial Public Class Section_Medical
                 ' Within one Zorder value, entries are visited in rising index order. When two
                 ' items tie, the one with the higher index is brought forward last and ends on
                 ' top.
-                For Index = 0 To UBound(Sub_Objects) - 1
+                For Index = 0 To UBound(Sub_Objects, 2)
                     If Sub_Objects(Active_Sub, Index).status = True Then
                         If Sub_Objects(Active_Sub, Index).Zorder = z_loop Then
                             ' Maps the layout index to its control using the same rule as
