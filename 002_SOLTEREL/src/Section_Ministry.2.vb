@@ -113,6 +113,7 @@ Partial Public Class Section_Ministry
     Public Sub Work_Sub_Report_Compensation()
 
         Custom_Report_Compansation = 0
+        Sub_Report_Compensation = 0
 
         'Find the bottom object. - Faster
         If Sub_Objects(Active_Sub, 0).status = -1 Then Sub_Report_Compensation = Sub_Objects(Active_Sub, 0).Top + Sub_Objects(Active_Sub, 0).Height
