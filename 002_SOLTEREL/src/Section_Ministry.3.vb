@@ -148,7 +148,7 @@ Partial Public Class Section_Ministry
 
             ' Only entries with status True count toward the highest Zorder. A large value on an
             ' inactive item cannot stretch the outer loop.
-            For m = 0 To UBound(Sub_Objects, 1) - 1
+            For m = 0 To UBound(Sub_Objects, 2)
                 If Sub_Objects(Active_Sub, m).status = True Then
                     If highest_z_order < Sub_Objects(Active_Sub, m).Zorder Then
                         highest_z_order = Sub_Objects(Active_Sub, m).Zorder
@@ -163,7 +163,7 @@ Partial Public Class Section_Ministry
             For m1 = highest_z_order To 0 Step -1
                 ' Items that share a Zorder are brought forward in ascending index order. For
                 ' equal values, the higher index ends up in front.
-                For m = 0 To UBound(Sub_Objects, 1) - 1
+                For m = 0 To UBound(Sub_Objects, 2)
                     If Sub_Objects(Active_Sub, m).status = True Then
                         If Sub_Objects(Active_Sub, m).Zorder = m1 Then
                             ' Each Case m must name the control that Setup_Objects passed with
