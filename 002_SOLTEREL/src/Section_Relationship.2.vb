@@ -124,7 +124,7 @@ Partial Public Class Section_Relationship
             ' This first pass only finds the largest Zorder among elements whose status is -1. If
             ' no element has that status, forward_most stays -1, the loop below runs from -1 down
             ' to 0, which is zero passes, and nothing is reordered.
-            For yy = 0 To UBound(Sub_Objects) - 1
+            For yy = 0 To UBound(Sub_Objects, 2)
                 ' An element with any other status is left out of the search for the highest
                 ' Zorder.
                 If Sub_Objects(Active_Sub, yy).status = -1 Then
@@ -141,7 +141,7 @@ Partial Public Class Section_Relationship
                 ' Every Zorder value from forward_most down to 0 rescans all slots, so the work
                 ' grows with the highest Zorder times the number of slots. Zorder values with no
                 ' matching element cost a scan but move nothing.
-                For yy = 0 To UBound(Sub_Objects) - 1
+                For yy = 0 To UBound(Sub_Objects, 2)
                     ' Only elements whose status is -1 are brought forward here, in the same way
                     ' as in the first pass.
                     If Sub_Objects(Active_Sub, yy).status = -1 Then
