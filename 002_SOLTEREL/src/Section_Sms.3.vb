@@ -127,7 +127,7 @@ Partial Public Class Section_Sms
             ' runs from -1 to 0 with Step -1 and does nothing. Only active entries count toward
             ' the maximum, and entries with a negative Zorder are never raised.
             Dim ZOrder As Int32 = -1
-            For l = 0 To UBound(Sub_Objects, 1) - 1
+            For l = 0 To UBound(Sub_Objects, 2)
                 If Sub_Objects(Active_Sub, l).status = True Then
                     If ZOrder < Sub_Objects(Active_Sub, l).Zorder Then ZOrder = Sub_Objects(Active_Sub, l).Zorder
                 End If
@@ -143,7 +143,7 @@ Partial Public Class Section_Sms
                 ' higher index ends in front. For example, two entries at Zorder 3 with indexes 10
                 ' and 40 leave Objects41 above Objects11. This scan repeats for every level, so
                 ' the work is (highest Zorder + 1) times the row length.
-                For m = 0 To UBound(Sub_Objects, 1) - 1
+                For m = 0 To UBound(Sub_Objects, 2)
                     If Sub_Objects(Active_Sub, m).status = True Then
                         If Sub_Objects(Active_Sub, m).Zorder = l Then
                             ' Index m maps to control Objects(m+1), the same offset that
