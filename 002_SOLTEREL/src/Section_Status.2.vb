@@ -145,7 +145,7 @@ Partial Public Class Section_Status
             ' below runs from -1 down to 0 and does nothing.
             Dim z_order As Integer = -1
 
-            For i = 0 To UBound(Sub_Objects) - 1
+            For i = 0 To UBound(Sub_Objects, 2)
 
                 If Sub_Objects(Active_Sub, i).status = -1 Then
 
@@ -171,7 +171,7 @@ Partial Public Class Section_Status
                 ' Every layer rescans all slots, so the work is (highest Zorder + 1) full passes.
                 ' When two visible slots share a Zorder, the one with the higher slot index is
                 ' moved later and ends in front.
-                For i = 0 To UBound(Sub_Objects) - 1
+                For i = 0 To UBound(Sub_Objects, 2)
 
                     If Sub_Objects(Active_Sub, i).status = -1 AndAlso Sub_Objects(Active_Sub, i).Zorder = z Then
 

@@ -35,7 +35,7 @@ Partial Public Class Section_Status
             'FIND MAX ZORDER VALUE
             Dim MAX_Zorder As Integer = -1
 
-            For i_objnum As Integer = 0 To UBound(Sub_Header_objects, 1) - 1
+            For i_objnum As Integer = 0 To UBound(Sub_Header_objects, 2)
                 If Sub_Header_objects(Active_Sub, i_objnum).status = -1 Then
                     If MAX_Zorder < Sub_Header_objects(Active_Sub, i_objnum).Zorder Then
                         MAX_Zorder = Sub_Header_objects(Active_Sub, i_objnum).Zorder
@@ -45,7 +45,7 @@ Partial Public Class Section_Status
 
             'PUSH ALL OBJECTS IN DESIGN VIEW TO BACK ACCORDING TO ZORDER
             For Zorder_level As Integer = MAX_Zorder To 0 Step -1
-                For i_objnum As Integer = 0 To UBound(Sub_Header_objects, 1) - 1
+                For i_objnum As Integer = 0 To UBound(Sub_Header_objects, 2)
                     If Sub_Header_objects(Active_Sub, i_objnum).status = -1 Then
                         If Sub_Header_objects(Active_Sub, i_objnum).Zorder = Zorder_level Then
                             ' Object index n drives HeaderN+1, so index 0 is Header1 and index 24
