@@ -219,7 +219,7 @@ Public Class Security_setup
         End If
     End Sub
     ''' <summary>
-    ''' For each of the three memory tables, deletes every row whose user_id has a matching row in
+    ''' For each of the three memory tables, deletes every row whose user_id has no matching row in
     ''' tbl_security. Outside the developer edition, errors are skipped rather than raised.
     ''' </summary>
     Sub clear_up_memory()
@@ -235,7 +235,7 @@ Public Class Security_setup
             temp3 = "SELECT * FROM [tbl_security] WHERE [user_id] =" & Trim(Str(table_row)) & ";"
             OpenSV(temp3)
             ' MaxRowSV is -1 when the query returns no rows.
-            If MaxRowSV > -1 Then
+            If MaxRowSV = -1 Then
                 DeleteRowSE(row)
                 SaveSE()
             End If
@@ -246,7 +246,7 @@ Public Class Security_setup
             table_row = ViewSE("user_id", row)
             temp3 = "SELECT * FROM [tbl_security] WHERE [user_id] =" & Trim(Str(table_row)) & ";"
             OpenSV(temp3)
-            If MaxRowSV > -1 Then
+            If MaxRowSV = -1 Then
                 DeleteRowSE(row)
                 SaveSE()
             End If
@@ -257,7 +257,7 @@ Public Class Security_setup
             table_row = ViewSE("user_id", row)
             temp3 = "SELECT * FROM [tbl_security] WHERE [user_id] =" & Trim(Str(table_row)) & ";"
             OpenSV(temp3)
-            If MaxRowSV > -1 Then
+            If MaxRowSV = -1 Then
                 DeleteRowSE(row)
                 SaveSE()
             End If
@@ -355,6 +355,9 @@ Public Class Security_setup
     ''' saved on close.
     ''' </summary>
     Private Sub Mode_off_CheckedChanged(sender As Object, e As EventArgs) Handles Mode_off.CheckedChanged
+        If Mode_off.Checked = False Then
+            Exit Sub
+        End If
         change = -1
         security_active = 0
         GroupBox1.Enabled = False
@@ -504,6 +507,9 @@ Public Class Security_setup
     ''' Enables editing but does not enable GroupBox1. That happens only when a user is selected.
     ''' </summary>
     Private Sub On_Mode_CheckedChanged(sender As Object, e As EventArgs) Handles On_Mode.CheckedChanged
+        If On_Mode.Checked = False Then
+            Exit Sub
+        End If
         change = -1
         security_active = -1
         Encrypt.Enabled = True
@@ -786,6 +792,10 @@ Public Class Security_setup
         For j = 0 To 140
             access_level(j, i) = 0
         Next
+        For j = 0 To 8
+            Text_input(j, i) = ""
+        Next
+        user_id(i) = 0
         clear_properities()
         GroupBox1.Enabled = False
         setting_Access = 0
@@ -916,7 +926,7 @@ Public Class Security_setup
         If fixing_up_list = -1 Then
             Exit Sub
         End If
-        sel_area = Val(CType(Level1.Items.Item(Level1.SelectedIndex), Common_ListItem.ItemData).Value1)
+        sel_area = Val(CType(Level1.Items.Item(e.Index), Common_ListItem.ItemData).Value1)
         fixing_up_list = -1
         If sel_area = 2 Or sel_area = 1 Then
             i = CType(User.Items.Item(User.SelectedIndex), Common_ListItem.ItemData).Value1
