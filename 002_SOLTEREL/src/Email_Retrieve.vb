@@ -58,12 +58,14 @@ Public Class Email_Retrieve
                 Dim Load_File = Email_Path & Available_Records.SelectedItem.ToString & ".Erc"
                 Dim View = Email_Retrieve_View_Path
 
-                ' Subj is filled by this call. A failure while previewing is ignored and the
-                ' subject label is then not updated.
+                ' Subj is filled by this call.
                 Load_In_Email(Preview, Load_File, Subj, View, 0)
                 Subject.Text = Subj
             End If
         Catch ex As Exception
+            Preview.Text = ""
+            Subject.Text = ""
+            err("Email Retrieve selection change", ex, "", 0)
         End Try
     End Sub
 

@@ -138,6 +138,10 @@ Public Class Set_Dafault
                 Subject.Text = subje
             End If
         Catch ex As Exception
+            Preview.Text = ""
+            Subject.Text = ""
+            Dim error_text As String = ""
+            Call Error_Control.err("Email Signature Retrieve selection change", ex, error_text, 0)
         End Try
 
     End Sub
