@@ -676,10 +676,11 @@ SkipAdd1:
 
                 Try
 
-                    ' Errors from SaveSE are swallowed here, so the cloud step below still runs.
+                    ' Errors from SaveSE go to the outer handler, so the cloud step below is skipped.
                     SaveSE()
 
                 Catch ex As Exception
+                    Throw
                 End Try
             End If
 
@@ -745,7 +746,7 @@ SkipAdd1:
                 OpenSE("Tbl_Sign_Parent_Offline")
                 If get_unique_id(row2, 89) <> -1 Then GoTo SkipAdd1
                 Adult_id = row2
-                New_Offline_Pickup_Id = row3
+                New_Offline_Pickup_Id = row2
                 AddRowSE()
                 RowDataSE("Pickup_ID", Trim(projector.Text))
                 RowDataSE("Adult_id", row2)
@@ -794,6 +795,7 @@ SkipAdd1:
                 SaveSE()
 
             Catch ex As Exception
+                Throw
 
             End Try
 
@@ -886,7 +888,7 @@ SkipAdd1:
                         SaveSE()
 
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 End If
             Else
@@ -931,7 +933,7 @@ SkipAdd1:
                     SaveSE()
 
                 Catch ex As Exception
-
+                    Throw
                 End Try
 
             End If
@@ -1204,7 +1206,7 @@ SkipAdd1:
                         SaveSE()
 
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 End If
 
@@ -1250,7 +1252,7 @@ SkipAdd1:
                     SaveSE()
 
                 Catch ex As Exception
-
+                    Throw
                 End Try
 
             End If
