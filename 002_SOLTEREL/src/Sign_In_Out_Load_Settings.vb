@@ -136,6 +136,7 @@ Public Class Sign_In_Out_Load_Settings
                     Try
                         DB_Family_Edit_Single.SaveSE()
                     Catch ex As Exception
+                        Throw
                     End Try
                 Else
                     MsgBox("Unable to create unique Sign In/Out ID for a new record," & " please close Pastoral Care and restart it then try again", vbInformation, Pc)
@@ -484,6 +485,9 @@ Public Class Sign_In_Out_Load_Settings
                 Try
                     DB_Family_Edit_Single.SaveSE()
                 Catch ex As Exception
+                    Dim Str As String = ""
+                    err("Edit Sign In / Out Date", ex, Str, 0)
+                    Exit Sub
                 End Try
                 ' Cloud record 36 carries the old date then the new date, both in cloud format.
                 If Cloud_Active = -1 Then
@@ -580,6 +584,7 @@ Public Class Sign_In_Out_Load_Settings
             Try
                 DB_Family_Edit_Single.SaveSE()
             Catch ex As Exception
+                Throw
             End Try
             ' Cloud record 35 carries the deleted date with an empty second field. It reads the
             ' selected list item, so it must come before RemoveAt.
