@@ -34,6 +34,8 @@ Public Class Sign_In_Out_Lock
         Try
             SaveSE()
         Catch ex As Exception
+            MsgBox("The Locks could not be removed" + Carriage_R_D + ex.Message, MsgBoxStyle.Critical, Pc)
+            Exit Sub
         End Try
 
         MsgBox("All previous Locks have been removed" + Carriage_R_D + "Pastoral Care will now continue loading the Classes while putting on the network locks for this current session you are in", MsgBoxStyle.Information, Pc)
