@@ -265,10 +265,11 @@ Public Class Sign_In_Out_Stats
             In_Total.Text = "Total = " & Signed_In.Items.Count
             Not_Total.Text = "Total = " & Signed_Not.Items.Count
             Out_Total.Text = "Total = " & Signed_Out.Items.Count
-            Call CursorFree()
         Catch ex As Exception
             proc_name = ""  'Load_Students
             Call err("Stats Load Records", ex, proc_name, 0)
+        Finally
+            Call CursorFree()
         End Try
     End Sub
     Private Sub Sign_In_Out_Stats_Shown(sender As System.Object, e As System.EventArgs) Handles MyBase.Shown
