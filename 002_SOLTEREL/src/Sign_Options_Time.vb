@@ -38,14 +38,15 @@ Public Class Sign_Options_Time
             Next
             Try
                 SaveSE()
+
+                ' The cloud record is sent a second time with the list appended, as in
+                ' "39☺09:00☺17:30". Both branches above add the ☺ before each time, so the list always
+                ' starts with one. This only runs once SaveSE has succeeded.
+                If Cloud_Active = True Then Create_Cloud_People_Record(x1 & x2)
             Catch ex As Exception
-
+                Dim errInfo As String = ""
+                err("Sign In/Out Time Default save", ex, errInfo, 0)
             End Try
-
-            ' The cloud record is sent a second time with the list appended, as in
-            ' "39☺09:00☺17:30". Both branches above add the ☺ before each time, so the list always
-            ' starts with one. This still runs if SaveSE failed, because that error is dropped.
-            If Cloud_Active = True Then Create_Cloud_People_Record(x1 & x2)
 
         End If
 
