@@ -65,7 +65,7 @@ Public Class Email_Retrieve
         Catch ex As Exception
             Preview.Text = ""
             Subject.Text = ""
-            err("Email Retrieve selection change", ex, "", 0)
+            err("Email Retrieve selection event", ex, "", 0)
         End Try
     End Sub
 

@@ -110,6 +110,11 @@ Public Class Signature_Load
 
         Catch ex As Exception
 
+            Preview.Text = ""
+            Subject.Text = ""
+
+            err("Email signature Retrieve selection event", ex, "", 0)
+
         End Try
 
     End Sub
@@ -132,6 +137,10 @@ Public Class Signature_Load
                     System.IO.File.Delete(Path)
 
                 Catch ex As Exception
+
+                    MsgBox("Unable to delete this Signature Document." & Carriage_R_D & ex.Message, vbInformation, Pc)
+
+                    Exit Sub
 
                 End Try
 
@@ -181,7 +190,7 @@ Public Class Signature_Load
             Preview.Text = ""
 
             ' Items.Remove runs only after the cloud marker is written, because the marker's file
-            ' name is taken from SelectedItem, which this removal clears. It runs whether or not
+            ' name is taken from SelectedItem, which this removal clears. It runs only when
             ' File.Delete succeeded.
             Available_Records.Items.Remove(Available_Records.SelectedItem)
 
