@@ -73,6 +73,7 @@ Public Class SmartPhone_Main_Menu
             Reset_Format_Setup = -1
             Setup_Window_Size(Me)
             Setup_Caption(Me)
+            Caption_title = Text
             LoadHelp(Me)
 
             Change_To_Arial_10_Font(people)
@@ -831,7 +832,7 @@ Public Class SmartPhone_Main_Menu
     ''' reports cancel as pass1 = -1, the opposite of Save_Template's 0.
     ''' </summary>
     Private Sub ToolStripButton2_retrieve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2_retrieve.Click
-        Dim sr As IO.StreamReader
+        Dim sr As IO.StreamReader = Nothing
         Dim fname As String
         Dim strA As String
         Dim lngA As Integer
@@ -953,10 +954,12 @@ Public Class SmartPhone_Main_Menu
                 End If
 
                 strA = sr.ReadLine
-                ' An empty line leaves the existing comments untouched rather than clearing them.
+                ' An empty line clears the existing comments.
                 If Len(strA) > 0 Then
                     strA = strA.Replace("!@#$", Carriage_R)
                     Notes_Data.Additional_Comments.Text = strA
+                Else
+                    Notes_Data.Additional_Comments.Text = ""
                 End If
 
                 Date_Filter_Smartphone.Date_filtering_in.Checked = fix_Val(sr.ReadLine)
@@ -1098,6 +1101,9 @@ Public Class SmartPhone_Main_Menu
 
 
         Catch ex As Exception
+            If sr IsNot Nothing Then
+                sr.Dispose()
+            End If
             err("Retrieve Template", ex)
         End Try
     End Sub
