@@ -330,7 +330,7 @@ Public Class Email_Roster_Create
                 chkcomplete_bu.Dispose()
             End If
 
-            Do While T_Date_Str_Tracking >= timer
+            Do While T_Date_Str_Tracking >= timer And T_Date_Str_Tracking - timer < 2
                 Application.DoEvents()
             Loop
             Me.Close()

@@ -165,7 +165,7 @@ Public Class Sms_Create
                         ' Line order is the queue file format: return id, given, surname, display
                         ' time, message, mobile, send schedule, time picker, date picker. Readers
                         ' depend on this order.
-                        Dim SW As New System.IO.StreamWriter(Data_path_file_name)
+                        Using SW As New System.IO.StreamWriter(Data_path_file_name)
                         'write return email address
                         SW.WriteLine(Return_id)
                         'write given & sur names
@@ -201,6 +201,7 @@ Public Class Sms_Create
                         End If
                         SW.Close()
                         SW.Dispose()
+                        End Using
 
                         ' Restores the template so the next contact's placeholders are still
                         ' present.
@@ -225,7 +226,7 @@ Public Class Sms_Create
             SW2.Close()
             SW2.Dispose()
 
-            While Earlier_date >= Timer
+            While Earlier_date >= Timer And Earlier_date - Timer < 2
                 DoEvents()
             End While
 
