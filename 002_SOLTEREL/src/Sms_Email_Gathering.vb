@@ -18,6 +18,7 @@ Module Sms_Email_Gathering
         ' silently and no row is added.
         On Error Resume Next
         If manual_id > -1 Then
+            If manual_id >= Master_Table.Rows.Count Then Exit Sub
             'if a manual id then 
             Dim Pid, stcat As Integer
             Dim Surname, Given_Name As String
