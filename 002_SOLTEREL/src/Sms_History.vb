@@ -158,10 +158,11 @@ Public Class Sms_History
         Try
             CursorBusy()
             Sms_Text.Print("Pastoral Care Document")
-            CursorFree()
         Catch ex As Exception
             Dim error_program_path$ = ""
             err("SMS History Delete", ex, error_program_path, 0)
+        Finally
+            CursorFree()
         End Try
     End Sub
 

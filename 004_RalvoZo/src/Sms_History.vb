@@ -179,10 +179,11 @@ Public Class Sms_History
         Try
             CursorBusy()
             Sms_Text.Print("Communicator Document")
-            CursorFree()
         Catch ex As Exception
             Dim str As String = ""
             Call Error_Control.err("SMS History Delete", ex, str, 0)
+        Finally
+            CursorFree()
         End Try
     End Sub
 
