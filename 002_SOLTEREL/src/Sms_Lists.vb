@@ -150,6 +150,7 @@ Public Class Sms_Lists
             For i = 0 To Datagridview_Global.Rows.Count - 1
                 If Datagridview_Global.Item(0, i).Value = True Then
                     ' Else selected for adding to the list.
+                    next_idx = next_idx + 1
                     AddRowSE()
                     ' With list_Family_Mode 1, the person, forced_list and forced_person values
                     ' sit in grid columns 5, 6 and 7. In any other mode they sit one column to the
