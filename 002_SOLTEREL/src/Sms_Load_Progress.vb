@@ -266,6 +266,7 @@ Next_Indiv:
             ' shows the bar for a moment.
             Do While time >= timer() And timer() >= time - 2
                 Application.DoEvents()
+                System.Threading.Thread.Sleep(10)
             Loop
 
 
@@ -342,9 +343,8 @@ Next_Indiv:
         ' Drops the last four characters of the birthdate and appends this year's four digits and
         ' the picked time, so the birthdate must end in a four-digit year. Assigning the text to a
         ' Date parses it in the current culture. Text that does not parse, such as a leap day in a
-        ' non-leap year, throws here. This function has no handler, so the Shown handler catches
-        ' it and the whole load stops.
-        Schedule_date_time = Left1(SMS_Birthdate_find, Len(SMS_Birthdate_find) - 4) & year_now & " " & Sms_Birthdate.Schedule_Pick_Time.Value.ToShortTimeString
+        ' non-leap year, skips this person only.
+        If Not Date.TryParse(Left1(SMS_Birthdate_find, Len(SMS_Birthdate_find) - 4) & year_now & " " & Sms_Birthdate.Schedule_Pick_Time.Value.ToShortTimeString, Schedule_date_time) Then Return -1
 
         Dim Utc_Date As Date
         Utc_Date = Schedule_date_time.ToUniversalTime
@@ -381,9 +381,9 @@ Next_Indiv:
         ' current culture. Only Schedule_Send and Schedule_Display carry the shifted time.
         ScheduleDate = Schedule_date_time
         ScheduleTime = Sms_Birthdate.Schedule_Pick_Time.Value
-        ' When the first four characters are 1800, the last four characters of the birthdate are
+        ' When the last four characters are 1800, the last four characters of the birthdate are
         ' shown as XXXX.
-        If Left1(SMS_Birthdate_find, 4) = "1800" Then SMS_Birthdate_find = Left1(SMS_Birthdate_find, Len(SMS_Birthdate_find) - 4) & "XXXX"
+        If Right1(SMS_Birthdate_find, 4) = "1800" Then SMS_Birthdate_find = Left1(SMS_Birthdate_find, Len(SMS_Birthdate_find) - 4) & "XXXX"
         Check_SMS_Birthdate = 0
 
 
@@ -826,7 +826,7 @@ Next_Indiv:
                         End If
 
                     ElseIf found = 4 Then
-                        temp_1 = Mrow(Data_Row, "Business_Phone")
+                        temp_1 = Srow(Data_Row, "Business_Phone")
                         If Len(temp_1) > 0 Then
                             If Global_Sms_Hidden_Checkbox.Checked = True Then
                                 temp_type = "Business Phone"
