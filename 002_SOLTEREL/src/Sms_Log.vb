@@ -135,7 +135,7 @@ Public Class Sms_Log
         Label1.Text = "Records =" & Sms_Log_List.RowCount.ToString()
         '
         'Need to set the first record information to screen
-        If Sms_Log_List.CurrentRow.Index > -1 Then
+        If Sms_Log_List.CurrentRow IsNot Nothing AndAlso Sms_Log_List.CurrentRow.Index > -1 Then
             t = Sms_Log_List.Item(0, 0).Value
             error_fnd = Sms_Log_List.Item(2, 0).Value
             status(t, error_fnd)
