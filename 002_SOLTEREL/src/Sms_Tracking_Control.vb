@@ -114,8 +114,8 @@ Public Class Sms_Tracking_Control
         For X = 0 To Sms_tracking.Rows.Count - 1
 
             For Y = 0 To MaxrowsGSE
-                If ViewGSE("surname", X) = Sms_tracking.Rows(X).Cells(1).Value Then
-                    EditGSE("tag", X, Val(Sms_tracking.Item(0, X).Value))
+                If ViewGSE("surname", Y) = Sms_tracking.Rows(X).Cells(1).Value Then
+                    EditGSE("tag", Y, Val(Sms_tracking.Item(0, X).Value))
                     Exit For
                 End If
 
