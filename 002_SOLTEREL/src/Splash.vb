@@ -132,6 +132,7 @@ Public Class Splash
                             currentRecentRegion = resultRegion
                         Else
                             currentRecentRegion.Union(resultRegion)
+                            resultRegion.Dispose()
                         End If
                     End If
                 Else
@@ -141,6 +142,16 @@ Public Class Splash
                     End If
                 End If
             Next
+            If rowTransparent Then
+                rowTransparent = False
+                resultRegion = New Region(New System.Drawing.Rectangle() With {
+                .X = beginX,
+                .Y = y,
+                .Width = skinBmp.Width - beginX,
+                .Height = 1})
+                currentRecentRegion.Union(resultRegion)
+                resultRegion.Dispose()
+            End If
         Next
         Return currentRecentRegion
     End Function
