@@ -49,13 +49,13 @@ Public Class Startup_Background
 
 
         If System.IO.File.Exists(root_path & "Dictionaries\en_US.dic") Then
-            Dim US_Dic = New Proofing.OpenOfficeDictionary("en_US.dic")
+            Dim US_Dic = New Proofing.OpenOfficeDictionary(root_path & "Dictionaries\en_US.dic")
             TxSpellChecker1.Dictionaries.Add(US_Dic)
         End If
 
 
         If System.IO.File.Exists(root_path & "Dictionaries\en_AU.dic") Then
-            Dim AU_Dic = New Proofing.OpenOfficeDictionary("en_AU.dic")
+            Dim AU_Dic = New Proofing.OpenOfficeDictionary(root_path & "Dictionaries\en_AU.dic")
             TxSpellChecker1.Dictionaries.Add(AU_Dic)
         End If
 

@@ -11,13 +11,13 @@ Public Class Startup_Background
         Me.Top = Screen.PrimaryScreen.Bounds.Height + 200 : Me.Left = 0
 
         If System.IO.File.Exists(root_path & "Dictionaries\en_US.dic") Then
-            Dim OODictionary = New TXTextControl.Proofing.OpenOfficeDictionary("en_US.dic")
+            Dim OODictionary = New TXTextControl.Proofing.OpenOfficeDictionary(root_path & "Dictionaries\en_US.dic")
             '' Add the dictionary to the spell checker
             TxSpellChecker1.Dictionaries.Add(OODictionary)
         End If
 
         If System.IO.File.Exists(root_path & "Dictionaries\en_AU.dic") Then
-            Dim OODictionary = New TXTextControl.Proofing.OpenOfficeDictionary("en_AU.dic")
+            Dim OODictionary = New TXTextControl.Proofing.OpenOfficeDictionary(root_path & "Dictionaries\en_AU.dic")
             '' Add the dictionary to the spell checker
             TxSpellChecker1.Dictionaries.Add(OODictionary)
         End If
