@@ -27,6 +27,7 @@ Public Class Student_Records_Edit_Time
         If pass1 = -1 Then
             btn_Accept.Enabled = True
             Setup_Time(Time_In, PassA)
+            pass1 = 0
         End If
     End Sub
     'Fast set of a default time
@@ -35,6 +36,7 @@ Public Class Student_Records_Edit_Time
         If pass1 = -1 Then
             btn_Accept.Enabled = True
             Setup_Time(Time_Out, PassA)
+            pass1 = 0
         End If
     End Sub
     'This is for situations where user presses the x button
