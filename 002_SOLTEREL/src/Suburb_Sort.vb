@@ -9,8 +9,6 @@ Public Class Suburb_Sort
         Scale_Mode_Rescale_Set(Me)
     End Sub
     Private Sub Suburb_Sort_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Dispose()
-
         ' Runs on every close, Cancel included, so pass2 always ends as 1 for suburb or 2 for
         ' postcode.
         If suburb.Checked = True Then
@@ -18,6 +16,9 @@ Public Class Suburb_Sort
         Else
             pass2 = 2
         End If
+    End Sub
+    Private Sub Suburb_Sort_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dispose()
     End Sub
     Private Sub Suburb_Sort_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
