@@ -539,7 +539,6 @@ Partial Public Class Tagging
             Else
                 ToolStripButton1_Format.Enabled = False
             End If
-            ToolStripButton1_Format.Enabled = True
         Else
             ToolStripButton1_Format.Enabled = False
         End If
