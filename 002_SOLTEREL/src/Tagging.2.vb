@@ -174,7 +174,7 @@ Partial Public Class Tagging
                 var = CInt(ListItemD(Individual_Condition, Individual_Condition.SelectedIndex))
                 ' Values 3 and 5 are Archive and Deceased as built in Tagging_Shown. Answering No
                 ' stops the whole run before any record is touched.
-                If var = 3 Or var = 5 Then
+                If enable_In_condition.Checked And (var = 3 Or var = 5) Then
                     If MsgBox("When tagging people with either an 'Archive' or 'Deceased' condition Pastoral Care will automatically remove any 'Roster' information as it tags people" & Carriage_R_D & "Do you wish to continue with the tagging?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Pc) = MsgBoxResult.No Then Return -1
                 End If
 
@@ -252,7 +252,7 @@ Partial Public Class Tagging
                 If opt_Visit_request.Checked = True Then
                     If Network_Check_Lock_area(1) = -1 Then Return -1
                     If Network_Lock_Area(2) = -1 Then Return -1
-                    If visitation_setup_lock_check() = -1 Then Return -1
+                    If visitation_setup_lock_check() = -1 Then Network_Lock_Remove(2) : Return -1
                 End If
 
             Case 9
@@ -446,7 +446,7 @@ Partial Public Class Tagging
             If tag_fam.Checked = True Then
                 ' With tag_fam ticked, every row whose ListItemD2 column-1 value equals people_ID
                 ' takes the same tagged state, so tagging one member tags the rest of that group.
-                Dim people_ID As Integer = ListItemD2(people, 1, -1)
+                Dim people_ID As Integer = ListItemD2(people, 1, e.Index)
                 tagging_family = -1 : For X = 0 To people.Items.Count - 1
                     Dim item_ID As Integer = CInt(ListItemD2(people, 1, X))
                     If ListItemD2(people, 1, X) = people_ID Then
