@@ -117,11 +117,24 @@ Public Class Team_Members_With_Personal2
         Group_Active.Text = DB_Family_View_Single.ViewSV("Team", pos)
 
         If pass4 = 0 Then PageBreak1.Enabled = False
-        ' No page break after the last team, so no blank page is added at the end.
-        If pos + 1 > MaxRowSV Then PageBreak1.Enabled = False
+        ' No page break after the last selected team, so no blank page is added at the end.
+        If Not More_Selected_Teams(pos + 1) Then PageBreak1.Enabled = False
 
 
     End Sub
+
+    ''' <summary>
+    ''' True when a team at or after fromPos has its id in locked_Listbox.
+    ''' </summary>
+    Private Function More_Selected_Teams(ByVal fromPos As Integer) As Boolean
+        For r As Integer = fromPos To MaxRowSV
+            Dim teamId As Integer = DB_Family_View_Single.ViewSV("Team_id", r)
+            For i As Integer = 0 To locked_Listbox.Items.Count - 1
+                If teamId = ListItemD(locked_Listbox, i) Then Return True
+            Next
+        Next
+        Return False
+    End Function
 
 
     Private Sub ReportHeader1_Format(ByVal sender As Object, ByVal e As EventArgs)
