@@ -52,6 +52,7 @@ Public Class Teams_Order_By_Teams_Report
             If pos > MaxRowSV Then
                 eArgs.EOF = True
                 pos = -1
+                id_memory = 0
                 Exit Sub
             End If
             eArgs.EOF = False
