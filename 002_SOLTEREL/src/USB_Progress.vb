@@ -302,6 +302,7 @@ Public Class USB_Progress
 
                 ' The marker file is written on every run, including data-only runs, into the
                 ' program folder.
+                Directory.CreateDirectory(Passa & Usb_Program_folder)
                 output21 = New StreamWriter(Passa & Usb_Program_folder & "\USB_Deployment.Dat")
                 output21.Write("USB Deployed")
 
