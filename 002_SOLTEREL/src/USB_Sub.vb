@@ -97,7 +97,7 @@ Module USB_Sub
                                 Dont_copy = -1
                             End If
                         End If
-                        If Dont_copy = 0 And file_type <> "ZIP" And file_type <> "PAS" And file_type <> "LDB" And file_type <> "TMP" And file_type <> "PASX" And file_type <> "EXE" And file_type <> "DLL" And file_type <> ".DB" Then 'extender section
+                        If Dont_copy = 0 And file_type <> "ZIP" And file_type <> "PAS" And file_type <> "LDB" And file_type <> "TMP" And Microsoft.VisualBasic.Right(File_processing, 5) <> ".PASX" And file_type <> "EXE" And file_type <> "DLL" And file_type <> ".DB" Then 'extender section
                             USB_Progress.File_processing.Text = File_processing
                             USB_Progress.File_processing.Refresh()
                             File.Copy(subDir.FullName, destPath, True)
