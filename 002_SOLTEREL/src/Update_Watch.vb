@@ -65,7 +65,7 @@ Module Update_Watch
             End Try
         End Try
         Call CursorFree()
-        Internet_Active = -1
+        Internet_Active = 0
         ' 0 means neither host answered.
         Return 0  ' Not connected
     End Function
