@@ -11,12 +11,16 @@ Public Class Upgrade_Dialogue
         ' Val reads leading digits only, so "2019x" gives 2019 and text with no digits gives 0;
         ' New Date accepts only years from 1 to 9999.
         YEAR1 = Val(New_Year.Text)
+        If YEAR1 < 1 Or YEAR1 > 9999 Then
+            MsgBox("Enter a year from 1 to 9999.")
+            Exit Sub
+        End If
         DB_Family_Edit_Single.OpenSE("tbl_roll_date")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("roll_date", A1)
             ' Only year, month and day are kept, so any time of day becomes midnight. A day
-            ' missing from the new year, such as 29 February moved to 2019, makes New Date throw.
-            NEWDATE = New Date(YEAR1, DATE1.Month, DATE1.Day)
+            ' missing from the new year, such as 29 February moved to 2019, becomes the month's last day.
+            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
             EditSE("roll_date", A1, NEWDATE)
         Next
         SaveSE()
@@ -24,7 +28,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_finance_date")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("finance_date", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, DATE1.Day)
+            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
             EditSE("finance_date", A1, NEWDATE)
         Next
         SaveSE()
@@ -32,7 +36,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_weekly_date")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("weekly_date", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, DATE1.Day)
+            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
             EditSE("weekly_date", A1, NEWDATE)
         Next
         SaveSE()
@@ -40,7 +44,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_roster_date")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("date1", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, DATE1.Day)
+            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
             EditSE("date1", A1, NEWDATE)
         Next
         SaveSE()
@@ -48,7 +52,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_library_history")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("Loan_Date", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, DATE1.Day)
+            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
             EditSE("loan_date", A1, NEWDATE)
         Next
         SaveSE()
@@ -57,7 +61,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_library_history")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("Loan_Return", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, DATE1.Day)
+            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
             EditSE("Loan_Return", A1, NEWDATE)
         Next
         SaveSE()
@@ -65,7 +69,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_library_loan")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("Loan_Date", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, DATE1.Day)
+            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
             EditSE("Loan_Date", A1, NEWDATE)
         Next
         SaveSE()
@@ -73,7 +77,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_Visitation")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("date1", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, DATE1.Day)
+            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
             EditSE("Date1", A1, NEWDATE)
         Next
         SaveSE()
@@ -82,7 +86,7 @@ Public Class Upgrade_Dialogue
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("Request_Date", A1)
             ' Request times are kept: 14/03/2018 09:30:15 moved to 2019 gives 14/03/2019 09:30:15.
-            NEWDATE = New Date(YEAR1, DATE1.Month, DATE1.Day, DATE1.Hour, DATE1.Minute, DATE1.Second)
+            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)), DATE1.Hour, DATE1.Minute, DATE1.Second)
             EditSE("Request_Date", A1, NEWDATE)
         Next
         SaveSE()
