@@ -15,6 +15,7 @@ Partial Public Class Venue_Alert_Brief_Landscape
         Data_G = Datagridview_Global
         Venue_Report_Data.Report_All_Booking_Retrieve(Data_G, 0)
         Report_Finished = 0
+        pos = -1
     End Sub
 
     Private Sub PC_Report_FetchData(sender As Object, eArgs As FetchEventArgs) Handles Me.FetchData

@@ -13,6 +13,7 @@ Public Class Venue_All_Venue_Brief_Landscape
         Report_All_Booking_Retrieve(Data_G, 0)
         ' Cleared after loading so Detail1_Format reads rows until FetchData reaches the end.
         Report_Finished = 0
+        pos = -1
 
     End Sub
 

@@ -17,6 +17,7 @@ Public Class Venue_All_Venue_Expired_Bookings
         Data_G = Datagridview_Global
         Call Venue_Report_Data.Report_All_Booking_Retrieve(Data_G, -1)                                                      'Get All bookings at all venues, fixed event type and expired date
         Report_Finished = 0
+        pos = -1
         'Make sure Labels are visible
         l_Booking.Visible = True
         l_Start.Visible = True

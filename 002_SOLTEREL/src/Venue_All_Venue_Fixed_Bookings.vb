@@ -25,6 +25,7 @@ Public Class Venue_All_Venue_Fixed_Bookings
         ' The captions are shown again here because the end-of-data pass in Detail1_Format hides
         ' them.
         Report_Finished = 0
+        pos = -1
         l_Booking.Visible = True
         l_Start.Visible = True
         l_Finish.Visible = True

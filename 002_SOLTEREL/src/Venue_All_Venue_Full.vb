@@ -13,6 +13,7 @@ Public Class Venue_All_Venue_Full
         Data_G = Startup_Shutdown.Datagridview_Global
         Call Venue_Report_Data.Report_All_Booking_Retrieve(Data_G, -1)
         Report_Finished = 0
+        pos = -1
         ' Detail1_Format hides these labels row by row, so the report starts with them all
         ' visible.
         l_Booking.Visible = True
