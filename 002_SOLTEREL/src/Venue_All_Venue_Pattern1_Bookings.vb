@@ -17,6 +17,7 @@ Public Class Venue_All_Venue_Pattern1_Bookings
         Data_G = Datagridview_Global
         Report_All_Booking_Retrieve(Data_G, -1)
         Report_Finished = 0
+        pos = -1
 
         ' The end-of-data branch in Detail1_Format hides these captions, so they are made visible
         ' again at the start of each run.
