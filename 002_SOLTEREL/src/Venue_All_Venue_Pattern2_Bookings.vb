@@ -19,6 +19,7 @@ Public Class Venue_All_Venue_Pattern2_Bookings
         Call Report_All_Booking_Retrieve(Data_G, -1)
         ' Reset so the detail section formats rows again on a new run.
         Report_Finished = 0
+        pos = -1
 
         ' Captions start visible. Detail1_Format then shows or hides the contact and alert
         ' captions row by row.
