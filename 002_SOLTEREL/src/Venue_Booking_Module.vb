@@ -158,9 +158,9 @@ Module Venue_Booking_Module
     End Sub
 
     Public Function Date_Time_Sort(ByVal dt As DateTime) As String
-        ' The parts are joined without zero padding, so month 1, day 5, hour 10, minute 7 adds
-        ' "15107" after the year.
-        Return (dt.Year & dt.Month & dt.Day & dt.Hour & dt.Minute)
+        ' The parts are joined with zero padding, so month 1, day 5, hour 10, minute 7 adds
+        ' "01051007" after the year.
+        Return dt.ToString("yyyyMMddHHmm", CultureInfo.InvariantCulture)
     End Function
 
 
