@@ -53,7 +53,7 @@ Public Class Venue_Calendar_Brief3_Landscape
             room_Label.Text = ""
             Event_Label.Text = ""
 
-            Event_Label.Text = ""
+            Contact_label.Text = ""
 
 
             Exit Sub
