@@ -481,6 +481,7 @@ Public Class Venue_Calendar_Brief1_Landscape
         Report_Calendar_Retrieve(Data_G, 0)
         ' Reset before the first FetchData so the detail section prints rows.
         Report_Finished = False
+        pos = -1
     End Sub
     ''' <summary>
     ''' pos starts at -1, so the first call moves it to 0 and each later call moves it one row on.

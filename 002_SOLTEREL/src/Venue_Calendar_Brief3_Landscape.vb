@@ -16,6 +16,7 @@ Public Class Venue_Calendar_Brief3_Landscape
         Call Report_Calendar_Retrieve(Data_G, 0)
 
         Report_Finished = 0
+        pos = -1
     End Sub
 
     Private Sub PC_Report_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData

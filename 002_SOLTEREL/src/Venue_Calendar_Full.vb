@@ -31,6 +31,7 @@ Public Class Venue_Calendar_Full
         Venue_Report_Data.Report_Calendar_Retrieve(Data_G, -1)
 
         Report_Finished = 0
+        pos = -1
 
         ' The end-of-data branch hides these captions, so every run starts with them shown again.
         l_Date.Visible = True
