@@ -120,6 +120,7 @@ Module Venue_Module
 
                 If Cloud_Active = True Then
                     Cloud_Data = "2☺0☺" & (ViewSE(Item_ID, i))
+                    Cloud_Writer.WriteLine(Cloud_Data)
                 End If
 
                 DeleteRowSE(i)
