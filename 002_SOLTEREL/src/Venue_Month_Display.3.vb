@@ -17,6 +17,9 @@ Partial Public Class Venue_Month_Display
         ' -1 blocks day clicks while the calendar is inactive.
         If Calendar_Not_Active = -1 Then Exit Sub
 
+        ' A blank day label belongs to a cell outside the month.
+        If Val(dt_label.Text) < 1 Then Exit Sub
+
         Pass_Current_Date_1 = New DateTime(Chosen_Date_From.Value.Year, Chosen_Date_From.Value.Month, (Val(dt_label.Text)))
 
 begin:
