@@ -742,6 +742,7 @@ Punch_0ut_Friday_Next_Day:
                     ' dates stay on the booking's own cycle. With a 14 day span and a period
                     ' starting 30 days after the pattern start, the dates at 0, 14 and 28 days are
                     ' stepped over by the period test below, and the first row is at 42 days.
+                    Pattern2_Date_Start = CDate(Pattern2_Date_Start).Date
                     Dim myDate As Date = Pattern2_Date_Start
                     ' Expansion is skipped when the pattern's own range and the period do not
                     ' overlap.
