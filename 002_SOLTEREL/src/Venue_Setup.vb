@@ -537,6 +537,7 @@ Public Class Venue_Setup
             If Remove_Item(Find_Listbox_Active(), Find_TextBox_Active(), msg_title) = True Then
                 change = -1
             End If
+            Deletion_Venue = 0
             ' If the venue list has no selection after removal, the panel lists are emptied and
             ' the panel disabled.
             If Venue_Listbox_choice = 1 Then
@@ -545,7 +546,7 @@ Public Class Venue_Setup
                     Table_Event.Items.Clear()
                     Table_Administrator.Items.Clear()
                     Venue_Panel.Enabled = False
-                    Btn_Imports.Enabled = True
+                    Btn_Imports.Enabled = False
                 End If
             End If
         Catch ex As Exception
