@@ -302,7 +302,7 @@ ByRef first_time_exclusion As Integer, ByVal Booking_Date_to As DateTimePicker, 
                 'A new date is created using the Booking_Date date and the time part of Date_Book_Start
                 Dim Date_Book_Start_New As New Date(Form_Start.Year, Form_Start.Month, Form_Start.Day, Date_Book_Start.Hour, Date_Book_Start.Minute, 0)
 
-                Dim Ans_pattern As Integer
+                Dim Ans_pattern As Integer = 0
                 If Form_Start.DayOfWeek = Booking_Method Then
                     Ans_pattern = -1
                 End If
