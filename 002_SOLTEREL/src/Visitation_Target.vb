@@ -25,7 +25,7 @@ Public Class Visitation_Target
 
         Dim result As String = Replace(PassA, "&", "&&")
         family_label.Text = (result)
-        family_label.Text = "Target set for '" & PassA & "'"
+        family_label.Text = "Target set for '" & result & "'"
 
         ' Reads the current target from pass1 and the surname_id from pass2; a zero target leaves
         ' the box blank.
