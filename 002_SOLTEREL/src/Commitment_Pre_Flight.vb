@@ -52,6 +52,7 @@ Public Class Commitment_Pre_Flight
         Report_Location.Items.Clear()
         Officiating.Items.Clear()
         Sponsor_list.Items.Clear()
+        M_Year_record.Items.Clear()
         Registry_Reload_Report_Setup = 0
 
         Dim iBaseYear As Integer = Now.Year

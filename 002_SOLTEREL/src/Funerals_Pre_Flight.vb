@@ -36,6 +36,7 @@ Public Class Funerals_Pre_Flight
         Officiating.Items.Clear()
         Directors.Items.Clear()
         Interment.Items.Clear()
+        M_Year_record.Items.Clear()
         Dim lngthisyear As Integer = Now.Year
         Dim intloopfrom As Integer
         ' Lists at least 11 years, or back to 2015 if that is further. In 2024, 2014 is not past

@@ -48,6 +48,7 @@ Public Class Weddings_Pre_Flight
 
         Report_Location.Items.Clear()
         Officiating.Items.Clear()
+        M_Year_record.Items.Clear()
 
         ThisYear = Now.Year
         ' After "All Years" the list holds Years + 1 entries, counting down from the current year.
