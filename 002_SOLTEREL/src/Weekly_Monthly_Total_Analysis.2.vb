@@ -599,11 +599,11 @@ Partial Public Class Weekly_Monthly_Total_Analysis
     End Sub
 
     ''' <summary>
-    ''' Only the calendar-year check gives a January-first legend; every other mode, a date range
-    ''' included, lists July first. Index 12 is the full-year bar.
+    ''' The calendar-year and date-range checks give a January-first legend; every other mode
+    ''' lists July first. Index 12 is the full-year bar.
     ''' </summary>
     Public Sub Setup_graph_legend()
-        If Weekly_Monthly_Sub.Weekly_Monthly_Calender_Check() = -1 Then
+        If Weekly_Monthly_Sub.Weekly_Monthly_Calender_Check() = -1 Or Weekly_Monthly_Sub.Weekly_Monthly_date_Check() = -1 Then
             X_Legend(0) = "Jan"
             X_Legend(1) = "Feb"
             X_Legend(2) = "Mar"
