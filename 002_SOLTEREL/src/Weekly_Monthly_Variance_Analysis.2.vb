@@ -71,6 +71,9 @@ Partial Public Class Weekly_Monthly_Variance_Analysis
                 Dim month2_v As Single
                 group_t.Text = Analysis_description(position)
                 For loopc = 1 To 12
+                    Dim prev As Integer = loopc - 1
+                    If finance_v = -1 And loopc = 1 Then prev = 12
+                    If finance_v = -1 And loopc = 7 Then prev = 0
                     If Analysis_total_records(position, loopc) > 0 Then
                         ' Monthly average = amount / records. Example: December 300 over 3 records
                         ' is 100, January 240 over 2 records is 120, so January shows "+$20".
@@ -80,12 +83,13 @@ Partial Public Class Weekly_Monthly_Variance_Analysis
                                 count = count + 1
                                 month1_v = Analysis_amount(position, loopc) / Analysis_total_records(position, loopc)
                             End If
-                            ' Each month is compared with the bucket one below it. Month 1 uses
-                            ' bucket 0, which is only filled in calendar-year or financial-year
-                            ' mode, so in date-range mode January never reaches a count of 2.
-                            If Analysis_total_records(position, loopc - 1) > 0 Then
+                            ' Each month is compared with the previous month's bucket. Month 1 uses
+                            ' bucket 0 in calendar-year mode and bucket 12 in financial-year mode,
+                            ' where July uses bucket 0; in date-range mode January never reaches a
+                            ' count of 2.
+                            If Analysis_total_records(position, prev) > 0 Then
                                 count = count + 1
-                                month2_v = Analysis_amount(position, loopc - 1) / Analysis_total_records(position, loopc - 1)
+                                month2_v = Analysis_amount(position, prev) / Analysis_total_records(position, prev)
                             End If
                             If count = 2 Then
                                 ' line_total adds the monthly changes. When every month has
@@ -120,8 +124,8 @@ Partial Public Class Weekly_Monthly_Variance_Analysis
                                 month1_v = Analysis_amount(position, loopc) / Analysis_total_records(position, loopc)
                                 count = count + 1
                             End If
-                            If Analysis_total_records(position, loopc - 1) > 0 Then
-                                month2_v = Analysis_amount(position, loopc - 1) / Analysis_total_records(position, loopc - 1)
+                            If Analysis_total_records(position, prev) > 0 Then
+                                month2_v = Analysis_amount(position, prev) / Analysis_total_records(position, prev)
                                 count = count + 1
                             End If
                             If count = 2 Then
@@ -642,11 +646,11 @@ Partial Public Class Weekly_Monthly_Variance_Analysis
     End Sub
 
     ''' <summary>
-    ''' X_Legend has 13 labels, and index 12 "Year" matches figures(12). Only the calendar option
-    ''' gets January-first labels; every other option gets the July-first order.
+    ''' X_Legend has 13 labels, and index 12 "Year" matches figures(12). The calendar and date-range
+    ''' options get January-first labels; every other option gets the July-first order.
     ''' </summary>
     Public Sub Setup_graph_legend()
-        If Weekly_Monthly_Sub.Weekly_Monthly_Calender_Check() = -1 Then
+        If Weekly_Monthly_Sub.Weekly_Monthly_Calender_Check() = -1 Or Weekly_Monthly_Sub.Weekly_Monthly_date_Check() = -1 Then
             X_Legend(0) = "Jan"
             X_Legend(1) = "Feb"
             X_Legend(2) = "Mar"
