@@ -65,6 +65,8 @@ Partial Public Class Weekly_Yearly_Average_Analysis
                         Exit For
                     End If
                 Next item
+                ' Years with no column are left out of the report.
+                If item > 12 Then Continue For
                 item = DB_Family_View_Single.ViewSV("group_id", i)
                 For row = 0 To 200
                     If item = Analysis_item(row) Then
