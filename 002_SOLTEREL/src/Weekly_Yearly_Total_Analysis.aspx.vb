@@ -71,6 +71,7 @@ Partial Public Class Weekly_Yearly_Total_Analysis
                         Exit For
                     End If
                 Next Xref_row
+                If Xref_row > 12 Then Continue For
                 group_id = CInt(ViewSV("group_id", sv_row))
                 ' A row is added to the first index whose Analysis_item equals its group_id. Rows
                 ' whose group is not listed are dropped.
