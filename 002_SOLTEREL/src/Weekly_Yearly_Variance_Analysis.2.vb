@@ -130,6 +130,9 @@ Partial Public Class Weekly_Yearly_Variance_Analysis
                 If work_date.Year = year_v Then
                     find_year_value = 0
                 End If
+                If find_year_value > 12 Then
+                    Continue For
+                End If
                 Item_category = ViewSV("group_id", pointer)
                 ' Only the first slot whose Analysis_item matches the row's group receives the
                 ' row.
@@ -158,6 +161,7 @@ Partial Public Class Weekly_Yearly_Variance_Analysis
                 group_t.Text = Analysis_description(position)
                 total_value = 0
                 For pointer = 1 To 12
+                    print_value = ""
                     ' A year with no records leaves its cell blank, as cleared by Reset_objects.
                     If Analysis_total_records(position, pointer) > 0 Then
                         ' Type 1 rows are money, printed with "$". Any other type is handled as
@@ -543,7 +547,11 @@ Partial Public Class Weekly_Yearly_Variance_Analysis
         year_v = Trim(Str(loop_year_start)) - 1
         ' The range start is moved into the year before the first column so that baseline rows are
         ' fetched.
-        date_start = "01/12/" & Trim(Str(loop_year_start - 1))
+        If Roster_Date_Ausy_USA = 1 Then
+            date_start = "01/12/" & Trim(Str(loop_year_start - 1))
+        Else
+            date_start = "12/01/" & Trim(Str(loop_year_start - 1))
+        End If
         Fix_actual_Dates(date_start, date_finish)
 
     End Sub
