@@ -328,6 +328,7 @@ Module Work_Area_Class
                 p1.StartPosition = FormStartPosition.Manual
                 p1.Location = Cursor.Position
                 p1.ShowDialog()
+                p1.Dispose()
                 ' A pass1 of 0 means nothing was chosen. The refresh below is then skipped as
                 ' well.
                 If pass1 = 0 Then Exit Sub
@@ -343,7 +344,7 @@ Module Work_Area_Class
             On Error Resume Next
 
             Dim ctrlSender As Control = sender
-            Dim g As Graphics = ctrlSender.CreateGraphics
+            Dim g As Graphics
 
             ' The first MouseMove after each press is dropped for every object except tags 101 to
             ' 103. It also sets first_move so later moves are processed.
@@ -376,7 +377,9 @@ Module Work_Area_Class
                     End If
                     ' Painted straight onto the label, so any repaint erases it. mOutlineDrawn
                     ' tells the None case to Refresh once.
+                    g = ctrlSender.CreateGraphics
                     g.FillRectangle(Brushes.Navy, 0, 0, mWidth, ctrlSender.Height)
+                    g.Dispose()
                     mOutlineDrawn = True
                 Case EdgeEnum.Right
                     If check_if_Allowed_sub_report_at_end_object(ctrlSender) = True Then
@@ -390,7 +393,9 @@ Module Work_Area_Class
                     End If
                     ' Example: at Width 100 the bar starts at x 93. The oversized width is clipped
                     ' to the label.
+                    g = ctrlSender.CreateGraphics
                     g.FillRectangle(Brushes.Navy, (ctrlSender.Width - (mWidth * 2) + 1), 0, ctrlSender.Width, ctrlSender.Height)
+                    g.Dispose()
                     mOutlineDrawn = True
                 Case EdgeEnum.Top
                     If check_if_Allowed_sub_report_at_end_object(ctrlSender) = True Then
@@ -402,7 +407,9 @@ Module Work_Area_Class
                     If check_if_Allowed_sub_report(ctrlSender) = True Then
                         Exit Sub
                     End If
+                    g = ctrlSender.CreateGraphics
                     g.FillRectangle(Brushes.Navy, 0, 0, ctrlSender.Width, mWidth)
+                    g.Dispose()
                     mOutlineDrawn = True
                 Case EdgeEnum.Bottom
                     If check_if_Allowed_sub_report_at_end_object(ctrlSender) = True Then
@@ -414,7 +421,9 @@ Module Work_Area_Class
                     If check_if_Allowed_sub_report(ctrlSender) = True Then
                         Exit Sub
                     End If
+                    g = ctrlSender.CreateGraphics
                     g.FillRectangle(Brushes.Navy, 0, (ctrlSender.Height - (mWidth * 2)) + 2, ctrlSender.Width, mWidth)
+                    g.Dispose()
                     mOutlineDrawn = True
                 Case EdgeEnum.None
                     If mOutlineDrawn Then

@@ -329,6 +329,7 @@ Public Class ResizeableControl_Header_footer_Reports
             form_obj.StartPosition = FormStartPosition.Manual
             form_obj.Location = System.Windows.Forms.Cursor.Position
             form_obj.ShowDialog()
+            form_obj.Dispose()
             If pass1 = 0 Then Exit Sub
             memory_active = pass1
         End If
