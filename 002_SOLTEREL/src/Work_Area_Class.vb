@@ -855,7 +855,7 @@ Module Work_Area_Class
                 If count = -1 Then
                     If check_D = 1 Then
                         c.Left = c.Left - check_V
-                    Else
+                    ElseIf c.Left + check_V + c.Width <= Wk.Width Then
                         c.Left = c.Left + check_V
                     End If
                 End If
@@ -892,7 +892,7 @@ Module Work_Area_Class
                 If count = -1 Then
                     If check_D = 1 Then
                         c.top = c.top - check_V
-                    Else
+                    ElseIf c.top + check_V + c.Height <= Wk.Height Then
                         c.top = c.top + check_V
                     End If
                 End If

@@ -379,6 +379,7 @@ Public Class ResizeableControl_Header_footer_Reports
             Case EdgeEnum.TopLeft
             Case Else
         End Select
+        canvas.Dispose()
 
 
         ' Resize happens only when the press began in an edge band. mEdge is fixed by hover
@@ -647,12 +648,13 @@ Public Class ResizeableControl_Header_footer_Reports
                     End If
                 End If
             Next
-            ' Moves c onto the nearest edge found. Example: c.Left 103 with neighbours at 100 and
+            ' Moves c onto the nearest edge found unless that would carry it past the work area.
+            ' Example: c.Left 103 with neighbours at 100 and
             ' 110 gives distances 3 and 7, direction 1, so c.Left becomes 100.
             If flag1 = -1 Then
                 If closest_dif = 1 Then
                     c.Left = c.Left - pressent_dif
-                Else
+                ElseIf c.Left + pressent_dif + c.Width <= Wk.Width Then
                     c.Left = c.Left + pressent_dif
                 End If
             End If
@@ -683,7 +685,7 @@ Public Class ResizeableControl_Header_footer_Reports
             If flag1 = -1 Then
                 If closest_dif = 1 Then
                     c.top = c.top - pressent_dif
-                Else
+                ElseIf c.top + pressent_dif + c.Height <= Wk.Height Then
                     c.top = c.top + pressent_dif
                 End If
             End If

@@ -593,7 +593,7 @@ Module Wory_Area_Class2
                     ' Example: c.Left 103 and target 95 give a gap of 8 and a new Left of 95.
                     If direction_pos = 1 Then
                         c.Left = c.Left - adjustment_pos
-                    Else
+                    ElseIf c.Left + adjustment_pos + c.Width <= Wk.Width Then
                         c.Left = c.Left + adjustment_pos
                     End If
                 End If
@@ -623,7 +623,7 @@ Module Wory_Area_Class2
                 If found_something = -1 Then
                     If direction_pos = 1 Then
                         c.top = c.top - adjustment_pos
-                    Else
+                    ElseIf c.top + adjustment_pos + c.Height <= Wk.Height Then
                         c.top = c.top + adjustment_pos
                     End If
                 End If
