@@ -239,10 +239,9 @@ Module Work_Area_Class
                 cc.Left = 0
             End If
 
-            ' Runs before snapping, so the change test and the shown X/Y use the released
-            ' position, not the snapped one.
-            Get_coordiates(cc, 2)
+            ' Runs after snapping, so the change test and the shown X/Y use the snapped position.
             Snap_lock_objects(cc)
+            Get_coordiates(cc, 2)
 
             ' A one-shot alignment chosen from the right-click dialog. The next left release
             ' copies this object's value to the right-clicked object (1 to 4), to every VLINE (5,

@@ -227,9 +227,9 @@ Public Class ResizeableControl_Header_footer_Reports
             Control_active.Left = 0
         End If
 
-        Get_coordiates(Control_active, 2)
         ' Snapping runs after clamping and can shift the element by up to 14 px.
         Snap_lock_objects(Control_active)
+        Get_coordiates(Control_active, 2)
 
         'If no box drawn and two memories on
         If e.Button = Windows.Forms.MouseButtons.Left And memory_active > 0 Then

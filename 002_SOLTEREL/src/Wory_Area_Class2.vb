@@ -214,8 +214,8 @@ Module Wory_Area_Class2
                 ctrl.Left = 0
             End If
             ' Runs after clamping, so the unsaved test sees the clamped position.
-            Get_coordiates(ctrl, 2)
             Snap_lock_objects(ctrl)
+            Get_coordiates(ctrl, 2)
             ' A choice from the right-click dialog is applied on the next left-button release.
             ' Cases 1-4 copy this control's Top, Left, Height or Width to memory_object. Cases 5-6
             ' copy Top or Height to every vertical line, and 7-8 copy Left or Width to every
@@ -290,6 +290,7 @@ Module Wory_Area_Class2
                 f2.StartPosition = FormStartPosition.Manual
                 f2.Location = Cursor.Position
                 f2.ShowDialog()
+                f2.Dispose()
                 ' A zero from the dialog returns early and skips the refresh click below.
                 If pass1 = 0 Then Exit Sub
                 memory_active = pass1
@@ -304,7 +305,7 @@ Module Wory_Area_Class2
                 Exit Sub
             End If
             Dim ctrl As Control = CType(sender, Control)
-            Dim g As Graphics = ctrl.CreateGraphics()
+            Using g As Graphics = ctrl.CreateGraphics()
             ctrl.Focus()
             snap_lines(ctrl)
             Select Case mEdge
@@ -342,6 +343,7 @@ Module Wory_Area_Class2
                 Case EdgeEnum.TopLeft
 
             End Select
+            End Using
 
             ' mMouseDown stays True only when the press landed in an edge band, so this branch
             ' resizes. An interior press clears it and the Else branch moves the control instead.
