@@ -131,6 +131,7 @@ Public Class Cloud_Sync_Info
                             ' Val gives 0 for text that is not a number, and Get_Family_Names then
                             ' returns at once.
                             pos = Val(x1)
+                            surname = ""
                             Get_Family_Names(surname, pos)
 
                             ' An empty lookup result is shown as a delete request.
@@ -175,7 +176,7 @@ Public Class Cloud_Sync_Info
                         Sync_data.Rows.Add(x, date1, dra.Name)
 
                     Case "SLD"
-                        Dim x = "Custom Letter Delete - " & Left1(dra.Name, Len(dra.Name) - 5)
+                        Dim x = "Custom Letter Delete - " & Left1(dra.Name, Len(dra.Name) - 4)
                         Sync_data.Rows.Add(x, date1, dra.Name)
 
                     Case "ERC"
