@@ -235,6 +235,13 @@ Public Class custom_Preview
         End If
     End Sub
 
+    Private Sub custom_Preview_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        ' Shown fires only on the first display, so a later display after Hide reruns its setup here.
+        If Visible And loaded = 0 And dont_load_startup_again = -1 Then
+            custom_Preview_Shown(sender, e)
+        End If
+    End Sub
+
 
     ''' <summary>
     ''' typ 1 previews the highlighted family, 2 the ticked families, and 3 the first run_amount
