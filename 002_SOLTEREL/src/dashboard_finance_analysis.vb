@@ -53,12 +53,12 @@ Public Class Dashboard_Finance_Analysis
 
             CursorBusy()
 
-            Dim highestA As Single = -9999
-            Dim lowestA As Single = 100000000
+            Dim highestA As Decimal = -9999
+            Dim lowestA As Decimal = 100000000
             Dim candidatesA As Integer = 0
-            Dim candidate_valueC As Single = 0
-            Dim AVERAGE As Single = 0
-            Dim ind_value As Single
+            Dim candidate_valueC As Decimal = 0
+            Dim AVERAGE As Decimal = 0
+            Dim ind_value As Decimal
             Dim i As Integer
 
             Fix_actual_Dates(PassA, PassB)
