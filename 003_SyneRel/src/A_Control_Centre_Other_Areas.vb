@@ -299,15 +299,13 @@ Module A_Control_Centre_Other_Areas
     End Sub
 
     ''' <summary>
-    ''' Runs the handler for area code id_Area on File_Name. It then always updates the main cloud
-    ''' database and deletes the current unpacked file.
+    ''' Runs the handler for area code id_Area on File_Name. If no error is raised, it then updates
+    ''' the main cloud database and deletes the current unpacked file.
     ''' </summary>
     Public Sub Update_Other_Pastoral_Care_Areas(id_Area As Integer, User_Name As String, File_Name As String)
-        ' With On Error Resume Next, an exception inside a handler is dropped and execution goes
-        ' on to the next statement. The database update and the file deletion therefore still run
-        ' after a failed handler. Errors raised by those two steps are also dropped without
-        ' notice.
-        On Error Resume Next
+        ' An exception inside a handler, or in the database update or file deletion, is recorded
+        ' and the rest of the sub is skipped, so the unpacked file is kept after a failed handler.
+        On Error GoTo Update_Failed
         ' An id_Area with no Case, including 0 and 1 to 3, runs no handler but still reaches the
         ' database update and deletion below.
         Select Case id_Area
@@ -477,7 +475,7 @@ Module A_Control_Centre_Other_Areas
                 Asset_Manager.Update_Asset_New_Setup_Item(User_Name, File_Name)
         End Select
 
-        ' Runs once after every dispatch, whichever handler ran or whether any did.
+        ' Runs once after every dispatch that raised no error, whichever handler ran or whether any did.
         Update_Common.Cloud_Main_Db_Update()
         ' This deletes the module-level Current_Unpacked_file, not File_Name. The caller must
         ' point that variable at this file's unpacked copy before calling, or another file is
@@ -485,6 +483,10 @@ Module A_Control_Centre_Other_Areas
         If File.Exists(Current_Unpacked_file) Then
             File.Delete(Current_Unpacked_file)
         End If
+        Exit Sub
+
+Update_Failed:
+        Error_Record(1, Information.Err.GetException())
 
     End Sub
 
