@@ -18,7 +18,7 @@ Module Asset_Manager
             Dim New_Check As Integer
             Dim Unique_Code As Integer
             Dim developer As Integer
-            Dim SR As New IO.StreamReader(Update_Unpack_Folder & File_Name)
+            Using SR As New IO.StreamReader(Update_Unpack_Folder & File_Name)
             ' Each line is "id☺developer☺item".
             Do While SR.Peek <> -1
                 New_Data = SR.ReadLine.Split("☺"c)
@@ -50,8 +50,8 @@ Module Asset_Manager
                     ' pairing and the log entry for that line.
                     If UCase(New_Item) = UCase(DB_Family_Edit_Single.ViewSE(Record_Type, Row_Index)) Then GoTo 100
                 Next
-                ' A row is added only when get_unique_id returns -1. The pairing and the log entry
-                ' below run either way.
+                ' A row is added only when get_unique_id returns -1. Otherwise the line is skipped
+                ' without the pairing or the log entry below.
                 If get_unique_id(New_Check, Unique_Code) = -1 Then
                     DB_Family_Edit_Single.AddRowSE()
                     DB_Family_Edit_Single.RowDataSE(Record_Type, New_Item)
@@ -64,6 +64,8 @@ Module Asset_Manager
                     Catch ex As Exception
                         Error_Record(1059, ex)
                     End Try
+                Else
+                    GoTo 100
                 End If
                 Select Case Unique_ID
                     Case 1
@@ -84,6 +86,7 @@ Module Asset_Manager
             Loop
             SR.Close()
             SR.Dispose()
+            End Using
         Catch ex As Exception
             Error_Record(1058, ex)
         End Try
@@ -109,14 +112,18 @@ Module Asset_Manager
                 Catch ex As Exception
                 End Try
             Else
-                ' Any nonzero value is appended as a new row, so a repeated line for the same date
-                ' and asset gives a second row.
-                DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Asset_Stock] WHERE [stock_Date_id]=" & New_Stock_Date_id & ";")
-                DB_Family_Edit_Single.AddRowSE()
-                DB_Family_Edit_Single.RowDataSE("stock_Date_id", New_Stock_Date_id)
-                DB_Family_Edit_Single.RowDataSE("Asset_id", CInt(Asset_id))
-                DB_Family_Edit_Single.RowDataSE("stock_record", CInt(Stock_Record))
-                DB_Family_Edit_Single.UpdateRowSE()
+                ' Any nonzero value replaces the existing row for this date and asset, or is added
+                ' as a new row when there is none.
+                DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Asset_Stock] WHERE [stock_Date_id]=" & New_Stock_Date_id & " AND [Asset_ID]=" & Asset_id & ";")
+                If MaxRowSE > -1 Then
+                    DB_Family_Edit_Single.EditSE("stock_record", 0, CInt(Stock_Record))
+                Else
+                    DB_Family_Edit_Single.AddRowSE()
+                    DB_Family_Edit_Single.RowDataSE("stock_Date_id", New_Stock_Date_id)
+                    DB_Family_Edit_Single.RowDataSE("Asset_id", CInt(Asset_id))
+                    DB_Family_Edit_Single.RowDataSE("stock_record", CInt(Stock_Record))
+                    DB_Family_Edit_Single.UpdateRowSE()
+                End If
                 Try
                     DB_Family_Edit_Single.SaveSE()
                 Catch ex As Exception
@@ -138,7 +145,7 @@ Module Asset_Manager
                 Add_date = Go_Fix_Date(New_Data(2))
             End If
             DB_Family_Edit_Single.OpenSE("SELECT * FROM [tbl_Asset_Stock_Date] WHERE [stock_date_id] = " & Old_Stock_Date_id & " ;")
-            If MaxRowSE > -1 Then
+            If MaxRowSE > -1 AndAlso Len(New_Data(2)) > 0 Then
                 DB_Family_Edit_Single.EditSE("Stock_Date", 0, Add_date)
                 Try
                     DB_Family_Edit_Single.SaveSE()
@@ -177,7 +184,7 @@ Module Asset_Manager
             DB_Family_Edit_Single.DeleteAllRowsSE()
             Dim Category_id As Integer
             Dim Days As Integer
-            Dim SR As New IO.StreamReader(Update_Unpack_Folder & File_Name)
+            Using SR As New IO.StreamReader(Update_Unpack_Folder & File_Name)
             Do While SR.Peek <> -1
                 New_Data = SR.ReadLine.Split("☺"c)
                 ' Each line is "category☺days". Val turns non-numeric text into 0 instead of
@@ -194,17 +201,18 @@ Module Asset_Manager
                         DB_Family_Edit_Single.RowDataSE("Alert_Days", CInt(Days))
                         DB_Family_Edit_Single.UpdateRowSE()
                     End If
-                    ' Save runs once for each line whose category id is above zero. If no line
-                    ' gets one, SaveSE is never called here and the clearing above is not saved.
-                    Try
-                        DB_Family_Edit_Single.SaveSE()
-                    Catch ex As Exception
-                        Error_Record(1048, ex)
-                    End Try
                 End If
             Loop
+            ' Save runs once after all lines, so the clearing above is saved even when no line
+            ' adds a row.
+            Try
+                DB_Family_Edit_Single.SaveSE()
+            Catch ex As Exception
+                Error_Record(1048, ex)
+            End Try
             SR.Close()
             SR.Dispose()
+            End Using
             Process_Records(Process_postion) = "Asset Alerts - Updated by " & User_Name
             Process_postion = Process_postion + 1
         Catch ex As Exception
@@ -311,7 +319,7 @@ Module Asset_Manager
                 Old_File_Name = File_Info.Name
                 Exit For
             Next
-            Dim SR As New IO.StreamReader(Update_Unpack_Folder & Old_File_Name)
+            Using SR As New IO.StreamReader(Update_Unpack_Folder & Old_File_Name)
             Dim Action As String
             Dim New_File_Name As String
             Dim category_id As Integer
@@ -325,7 +333,7 @@ Module Asset_Manager
                 ' category_id holds the asset id here, so id 57 gives "Asset_57.jpg", the same
                 ' name Delete_Asset removes.
                 New_File_Name = "Asset_" & category_id & ".jpg"
-                DB_Family_View_Single.OpenSV("SELECT * FROM [Tbl_Asset] Where [Asset_Id]=" & category_id & ";")
+                DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Asset] Where [Asset_Id]=" & category_id & ";")
 
                 If MaxRowSE > -1 Then
                     If UCase(Action) = "ADD" Then
@@ -356,6 +364,7 @@ Module Asset_Manager
             Loop
             SR.Close()
             SR.Dispose()
+            End Using
             Try
                 ' The .APF file is removed once all lines are handled.
                 IO.File.Delete(Update_Unpack_Folder & Old_File_Name)
@@ -457,7 +466,6 @@ Module Asset_Manager
                     DB_Family_Edit_Single.SaveSE()
                 Catch
                 End Try
-            End If
             DB_Family_Edit_Single2.OpenSE2("Tbl_Asset_Compliance")
             DB_Family_Edit_Single2.AddRowSE2()
             DB_Family_Edit_Single2.RowDataSE2("asset_id", CInt(Runner))
@@ -473,6 +481,7 @@ Module Asset_Manager
                 DB_Family_Edit_Single2.SaveSE2()
             Catch
             End Try
+            End If
         Catch ex As Exception
             Error_Record(1025, ex)
 
