@@ -5,8 +5,8 @@ Module Booking
     Sub Check_Venue_Booking(ByVal User_Name As String, ByVal File_Name As String)
         Try
             Dim A As New System.IO.StreamReader(Update_Unpack_Folder & File_Name)
-            Try
-                Do While A.Peek <> -1
+            Do While A.Peek <> -1
+                Try
                     New_Data = A.ReadLine.Split("☺"c)
                     Select Case Val(New_Data(0))
                         Case 1
@@ -32,10 +32,10 @@ Module Booking
                         Case 7
                             Booking_Alerts()
                     End Select
-                Loop
-            Catch ex As Exception
-                Error_Record(349, ex)
-            End Try
+                Catch ex As Exception
+                    Error_Record(349, ex)
+                End Try
+            Loop
             A.Close()
             A.Dispose()
             Process_Records(Process_postion) = "Venue Booking Changed - Updated by " & User_Name
@@ -215,7 +215,7 @@ Module Booking
                     Error_Record(356, ex)
                 End Try
             End If
-            For X = 0 To UBound(New_Data2)
+            For X = 0 To If(Len(New_Data2(0)) > 0, UBound(New_Data2), -1)
                 DB_Family_Edit_Single.AddRowSE()
                 DB_Family_Edit_Single.RowDataSE("Booking_ID", Venue_Booking_Existing_Id)
                 DB_Family_Edit_Single.RowDataSE("Venue_Project_Id", Venue_id)
