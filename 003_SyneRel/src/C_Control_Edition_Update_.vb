@@ -24,7 +24,7 @@ Module C_Control_Edition_Update_
         Next
 
         Dim A As New System.Random
-        Dim Random_Code As Integer
+        Dim Random_Code As Integer = A.Next(1, 100000)
         Dim FH1 As System.IO.StreamWriter
         ' block new tables for on going updates in posision 0 any update to a block will have   1 changing # with each change
         For I = 0 To UBound(Registered_Users_ID)
