@@ -422,7 +422,7 @@ Module ChildSafe
         Dim SQL As String
         Dim Document As String
 
-        Dim All_Delete As Integer
+        Dim All_Delete As Integer = current_compliance
 
         Try
             ' A compliance of 0 selects the person's documents across all compliances.
