@@ -6,25 +6,30 @@ Module ChildSafe_Application
     Public Sub Check_CarePlus_Application_Deleted(User_Name As String, File_Name As String)
 
         Dim Local_ID As Integer
+        Dim ID_Read As Boolean
 
         Try
-            Dim SR As New IO.StreamReader(Update_Unpack_Folder & File_Name)
+            Using SR As New IO.StreamReader(Update_Unpack_Folder & File_Name)
 
             ' Val reads the leading number of the line. For example, "12abc" gives 12, and a line
             ' with no leading number gives 0.
             Local_ID = Get_Correct_Careplus_Application_Setup_id(Val(SR.ReadLine))
+            ID_Read = True
 
             SR.Close()
             SR.Dispose()
+            End Using
         Catch Ex As Exception
             Error_Record(113, Ex)
         End Try
 
         Try
+            If ID_Read Then
             OpenSE("SELECT * FROM [tbl_Careplus_application_records] WHERE [Application_id]=" & Local_ID & ";")
             ' Every row matching the ID is removed, but only from the records table.
             DeleteAllRowsSE()
             SaveSE()
+            End If
         Catch Ex As Exception
             Error_Record(114, Ex)
         End Try
@@ -84,6 +89,7 @@ Module ChildSafe_Application
                 End If
             Catch Ex As Exception
                 Error_Record(115, Ex)
+                Action_Required = 0
             End Try
 
             SR.Close()

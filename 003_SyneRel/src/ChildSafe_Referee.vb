@@ -6,23 +6,28 @@ Module ChildSafe_Referee
     Public Sub Check_CarePlus_Referee_Deleted(User_Name As String, File_Name As String)
 
         Dim Local_ID As Integer
+        Dim ID_Read As Boolean
 
         Try
-            Dim SR As New IO.StreamReader(Update_Unpack_Folder & File_Name)
+            Using SR As New IO.StreamReader(Update_Unpack_Folder & File_Name)
 
             Local_ID = Get_Correct_Careplus_Referee_Setup_id(Val(SR.ReadLine))
+            ID_Read = True
 
             SR.Close()
             SR.Dispose()
+            End Using
         Catch Ex As Exception
             Error_Record(123, Ex)
         End Try
 
         Try
+            If ID_Read Then
             OpenSE("SELECT * FROM [tbl_Careplus_referee_records] WHERE [referee_id]=" & Local_ID & ";")
             ' Every row matching the ID is removed, but only from the records table.
             DeleteAllRowsSE()
             SaveSE()
+            End If
         Catch Ex As Exception
             Error_Record(124, Ex)
         End Try
@@ -87,6 +92,7 @@ Module ChildSafe_Referee
                 End If
             Catch Ex As Exception
                 Error_Record(125, Ex)
+                Action_Required = 0
             End Try
 
 
