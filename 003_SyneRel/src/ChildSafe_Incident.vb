@@ -30,6 +30,7 @@ Module ChildSafe_Incident
 
         Dim Transfer_mode = 0
         Dim sInput As String
+        Dim Read_Failed As Boolean
 
         'Read the header file to see what we are doing
         Try
@@ -66,13 +67,13 @@ Module ChildSafe_Incident
                         Else
                             Select Case Transfer_mode
                                 Case 0
-                                    ' Lines are joined with no separator, so line breaks inside a
-                                    ' section are not kept.
-                                    My_Reported = My_Reported & sInput
+                                    ' Each line is followed by a line break, so line breaks inside a
+                                    ' section are kept.
+                                    My_Reported = My_Reported & sInput & vbCrLf
                                 Case 1
-                                    My_People = My_People & sInput
+                                    My_People = My_People & sInput & vbCrLf
                                 Case 2
-                                    My_Conclusion = My_Conclusion & sInput
+                                    My_Conclusion = My_Conclusion & sInput & vbCrLf
                             End Select
                         End If
 
@@ -102,14 +103,17 @@ Module ChildSafe_Incident
                 End If
             Catch Ex As Exception
                 Error_Record(118, Ex)
+                Read_Failed = True
             End Try
 
             SR.Close()
             SR.Dispose()
         Catch Ex As Exception
             Error_Record(119, Ex)
+            Read_Failed = True
         End Try
 
+        If Not Read_Failed Then
         Try
             If Action_Required = 1 Then
 
@@ -146,7 +150,7 @@ Module ChildSafe_Incident
                 AddRowSE()
                 RowDataSE("incident_id_in", Local_Unique_ID)
 
-                If Len(My_Detail) > 0 Then
+                If Len(Local_Security_Top) > 0 Then
                     RowDataSE("incident_time", Local_Security_Top)
                 End If
 
@@ -232,6 +236,7 @@ Module ChildSafe_Incident
         Catch Ex As Exception
             Error_Record(120, Ex)
         End Try
+        End If
 
 
         ' This log entry is written even if reading or saving failed above.
@@ -249,12 +254,15 @@ Module ChildSafe_Incident
         Try
             Dim SR As New IO.StreamReader(Update_Unpack_Folder & File_Name)
 
-            Local_ID = Get_Correct_Careplus_Incident_Setup_id(Val(SR.ReadLine))
-
-            SR.Close()
-            SR.Dispose()
+            Try
+                Local_ID = Get_Correct_Careplus_Incident_Setup_id(Val(SR.ReadLine))
+            Finally
+                SR.Close()
+                SR.Dispose()
+            End Try
         Catch Ex As Exception
             Error_Record(121, Ex)
+            Exit Sub
         End Try
 
         Try
