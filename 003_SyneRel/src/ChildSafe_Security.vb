@@ -17,18 +17,22 @@ Module ChildSafe_Security
                 change_desc = New_Data(1)
                 change_index = Val(New_Data(2))
                 Try
-                    ' A bad date is logged but the line still applies, with change_time left from
-                    ' the previous line.
+                    ' A bad date is logged and the line is skipped.
                     change_time = CDate(New_Data(3))
                 Catch ex As Exception
                     Error_Record(128, ex)
+                    Continue While
                 End Try
                 Select Case change_id
                     'Item Added
                     Case 1
                         ' No unique id stops the whole run, so later lines are not applied and no
                         ' progress note is recorded.
-                        If get_unique_id(unique_id, 49) = 0 Then Exit Sub
+                        If get_unique_id(unique_id, 49) = 0 Then
+                            s.Close()
+                            s.Dispose()
+                            Exit Sub
+                        End If
                         OpenSE("tbl_careplus_security_archive")
                         AddRowSE()
                         RowDataSE("user_name", change_desc)
