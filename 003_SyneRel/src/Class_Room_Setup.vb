@@ -16,7 +16,7 @@ Module Class_Room_Setup
 
             OpenSE("Tbl_Sign_Department")
 
-            Dim local_MyFile As New System.IO.StreamReader(Update_Unpack_Folder & File_Name)
+            Using local_MyFile As New System.IO.StreamReader(Update_Unpack_Folder & File_Name)
 
             'loop around the file until line is nothing 
             While local_MyFile.Peek <> -1
@@ -215,6 +215,8 @@ Module Class_Room_Setup
 
             local_MyFile.Close()
             local_MyFile.Dispose()
+
+            End Using
 
             ' The duplicate check means the same "Updated by" message is recorded only once.
             Check_For_Duplicate_Message("Class Management Setup - Updated by " & User_Name)
