@@ -81,6 +81,7 @@ Public Class Cloud_Setup
                     File.Delete(local_setting_path & "Cloud_Host.dat")
                 End If
                 Dim objWriter As New System.IO.StreamWriter(local_setting_path & "Cloud_Host.dat")
+                Try
                 objWriter.WriteLine(FS)
 
                 objWriter.WriteLine(Trim(update_delay.Text))
@@ -137,7 +138,7 @@ Public Class Cloud_Setup
                 End If
 
                 objWriter.WriteLine(Trim(password_entry.Text))
-                cloud_password = password_entry.Text
+                cloud_password = Trim(password_entry.Text)
 
 
                 If Auto1.Checked = True Then
@@ -150,7 +151,9 @@ Public Class Cloud_Setup
 
 
                 objWriter.Close()
+                Finally
                 objWriter.Dispose()
+                End Try
                 delay_time = Val(update_delay.Text)
 
                 ' Auto start needs both the Startup shortcut and Cloud_Host_Auto_Start.dat, whose
