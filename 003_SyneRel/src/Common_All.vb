@@ -376,7 +376,7 @@ Module Common_All
     Public Sub Add_Cloud_Change_Notes()
         On Error Resume Next
         If Not File.Exists(DB_Folder & "NBook\Cloud_Change.dat") Then
-            Dim wr1 As New StreamWriter(DB_Folder & "Cloud_Change.dat")
+            Dim wr1 As New StreamWriter(DB_Folder & "NBook\Cloud_Change.dat")
             wr1.WriteLine(Now)
             wr1.Close()
             wr1.Dispose()
