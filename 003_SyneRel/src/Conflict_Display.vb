@@ -71,6 +71,7 @@ Public Class Conflict_Display
 
         Catch ex As Exception
             Call X_Common_Modulevb.Error_Record(19, ex)
+            If Current_DB > 0 Then DB_Central_Control_Family.Close_Database()
         End Try
 
     End Sub
