@@ -8,10 +8,13 @@ Module DB_Global_View_Single
         ' Header restored before Open and rewritten after Close, in the same order as
         ' Open_Database.
         Decrypt_Global_Database()
-        Global_adoconnection.Open()
-        Dtset_Global = Get_Global_DB_Single_View_Table(Table_Name, "QRY_1")
-        Global_adoconnection.Close()
-        Crypt_Global_Database()
+        Try
+            Global_adoconnection.Open()
+            Dtset_Global = Get_Global_DB_Single_View_Table(Table_Name, "QRY_1")
+        Finally
+            Global_adoconnection.Close()
+            Crypt_Global_Database()
+        End Try
     End Sub
     Public Function Get_Global_DB_Single_View_Table(ByVal Sql1 As String, ByVal Ds_name As String) As DataSet
         Dim dsx As New DataSet
