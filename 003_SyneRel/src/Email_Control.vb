@@ -42,7 +42,7 @@ Module Email_Control
                 End If
             End If
             'Zip up the folder for easy transmission
-            Zip_up_Package()
+            If Zip_up_Package() = 0 AndAlso File.Exists(local_setting_path & "Error_Package.zip") Then File.Delete(local_setting_path & "Error_Package.zip")
         Catch ex As Exception
             Error_Record(164, ex)
         End Try
@@ -80,6 +80,7 @@ Module Email_Control
                        filter)
                 Return True
             Catch ex As Exception
+                Error_Record(164, ex)
                 Return False
             End Try
 
@@ -233,8 +234,11 @@ Module Email_Control
             m_smtp.Message.To.AddFromString(Email_Recipient)
             m_smtp.Message.Subject = "Error Report from the Pastoral Care Host Program"
             m_smtp.Message.BodyPlainText = "This is a Pastoral Care Host error report sent " & Now() & Carriage_R_D & "Error Message:" & Carriage_R_D & ms1 & Carriage_R_D & "Error Stack Message:" & Carriage_R_D & ms2
-            m_smtp.Send()
-            m_smtp.Dispose()
+            Try
+                m_smtp.Send()
+            Finally
+                m_smtp.Dispose()
+            End Try
         Catch
             'Do nothing
         End Try
@@ -350,8 +354,11 @@ Module Email_Control
             ' Package_up_Data deletes the old zip first. A failed packaging therefore sends the
             ' email with no attachment rather than a stale one.
             If File.Exists(local_setting_path & "Error_Package.zip") Then m_smtp.AddAttachment(local_setting_path & "Error_Package.zip")
-            m_smtp.Send()
-            m_smtp.Dispose()
+            Try
+                m_smtp.Send()
+            Finally
+                m_smtp.Dispose()
+            End Try
         Catch
             'Do nothing
         End Try
