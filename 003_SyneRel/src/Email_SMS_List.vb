@@ -346,9 +346,9 @@ Module Email_SMS_List
                 For Data_Count = 0 To Get_Group_Max
                     AddRowSE()
                     RowDataSE("list_id", Modified_id)
-                    RowDataSE("person_id", Record_Info(Data_Count, 0))
+                    RowDataSE("person_id", Get_Correct_Person_id(Record_Info(Data_Count, 0)))
                     RowDataSE("forced_list", Record_Info(Data_Count, 1))
-                    RowDataSE("forced_person", Record_Info(Data_Count, 2))
+                    RowDataSE("forced_person", Get_Correct_Person_id(Record_Info(Data_Count, 2)))
                     UpdateRowSE()
                 Next
                 SaveSE()
