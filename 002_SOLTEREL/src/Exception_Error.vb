@@ -142,9 +142,9 @@ Public Class Exception_Error
             For r As Integer = 0 To 17
                 clipbrd = clipbrd & ent(r) & vbCr
             Next
-            MsgBox("All error information has been sent to the Windows clipboard", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, Pc)
             ' True keeps the text on the clipboard after the application exits.
             Clipboard.SetDataObject(clipbrd, True)
+            MsgBox("All error information has been sent to the Windows clipboard", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, Pc)
         Catch ex As Exception
             MsgBox("An error occurred while creating the error information on the clipboard", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, Pc)
         End Try

@@ -149,9 +149,9 @@ Public Class Exception_Error
             For I = 0 To 2
                 Information += General_info(I) & vbCr
             Next
-            MsgBox("All error information has been sent to the Windows clipboard", vbInformation, Pc)
             ' True keeps the text on the clipboard after the program exits.
             Clipboard.SetDataObject(Information, True)
+            MsgBox("All error information has been sent to the Windows clipboard", vbInformation, Pc)
 
         Catch ex As Exception
             MsgBox("An error occurred while creating the error information on the clipboard", vbInformation, Pc)
