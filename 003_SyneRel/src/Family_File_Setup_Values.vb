@@ -69,7 +69,7 @@ Module Family_File_Setup_Values
                             Table_Id = "title_id"
                             Table_Description = "title"
                             ' Titles are matched on the file's id directly, with no mapping. For
-                            ' this reason the add branch stores no link for them.
+                            ' this reason the add branch stores the file's id and no link for them.
                             item_id = Val(New_Data(2))
                         Case 8
                             Table_name = "Tbl_occupation_setup"
@@ -155,7 +155,7 @@ Module Family_File_Setup_Values
                                     AddRowSE()
                                     RowDataSE(Table_Description, New_Data(3))
                                     RowDataSE("Position1", Val(New_Data(4)))
-                                    RowDataSE(Table_Id, Tbl_id)
+                                    RowDataSE(Table_Id, If(table_ID_value = 7, Val(New_Data(2)), Tbl_id))
                                     If table_ID_value = 1 Then RowDataSE("not_active", Val(New_Data(6)))
                                     If table_ID_value = 9 Then RowDataSE("postcode", New_Data(6))
                                     UpdateRowSE()
