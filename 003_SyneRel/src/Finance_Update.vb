@@ -83,7 +83,8 @@ Module Finance_Update
             Dim TDate_Id As Integer
             Dim data_person(0) As Integer
             Dim data_value(0) As Single
-            Dim fp As New System.IO.StreamReader(Update_Unpack_Folder & File_Name)
+            Dim Save_Failed As Boolean = False
+            Using fp As New System.IO.StreamReader(Update_Unpack_Folder & File_Name)
             newfile = 0
             record_count = 0
             Do While fp.Peek() <> -1
@@ -113,6 +114,7 @@ Module Finance_Update
             Loop
             fp.Close()
             fp.Dispose()
+            End Using
             TDate_Id = Get_Finance_Date_ID(Project_Id, DB_SQL_Date, DB_Save_Date)
             ' tbl_Finance_data
             Guest_Time_Stamp = Get_Guest_Time_Stamp(ST_Temp)
@@ -135,6 +137,7 @@ Module Finance_Update
                                             Application.DoEvents()
                                             Call DB_Family_Edit_Single.SaveSE()
                                         Catch ex As Exception
+                                            Save_Failed = True
                                             Call Error_Record(530, ex)
                                         End Try
                                         Exit For
@@ -152,15 +155,17 @@ Module Finance_Update
                                     Application.DoEvents()
                                     Call DB_Family_Edit_Single.SaveSE()
                                 Catch ex As Exception
+                                    Save_Failed = True
                                     Call Error_Record(530, ex)
                                 End Try
                             End If
                         End If
                     Catch ex As Exception
+                        Save_Failed = True
                         Call Error_Record(529, ex)
                     End Try
                 Next n1
-                Call Cloud_Finance_Save_New_TimeStamp(TDate_Id)
+                If Not Save_Failed Then Call Cloud_Finance_Save_New_TimeStamp(TDate_Id)
                 Process_Records(Process_postion) = "Financial Records for " & DB_Save_Date & " - Updated by " & User_Name
                 Process_postion = Process_postion + 1
             End If
