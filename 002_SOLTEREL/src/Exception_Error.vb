@@ -238,7 +238,7 @@ Public Class Exception_Error
         Dim dated As String = today.ToLongDateString & " " & today.ToString("hh:mm tt")
 
         Dim FILE_NAME As String = pth
-        Dim objWriter As New System.IO.StreamWriter(FILE_NAME)
+        Using objWriter As New System.IO.StreamWriter(FILE_NAME)
         objWriter.WriteLine("Pastoral Care Error Report (Exception Error)")
         objWriter.WriteLine("")
 
@@ -267,5 +267,6 @@ Public Class Exception_Error
         Next
         objWriter.Close()
         objWriter.Dispose()
+        End Using
     End Sub
 End Class

@@ -123,7 +123,7 @@ Public Class General_Error
         Date_Message = Today.ToLongDateString & " " & Today.ToString("hh:mm tt")
 
         ' The StreamWriter creates the file at pth, or overwrites it if it already exists.
-        Dim Error_File As New System.IO.StreamWriter(pth)
+        Using Error_File As New System.IO.StreamWriter(pth)
 
         Error_File.WriteLine("Pastoral Care Error Report (General Error)")
         Error_File.WriteLine("")
@@ -152,8 +152,8 @@ Public Class General_Error
         Next
         Error_File.Close()
         Error_File.Dispose()
+        End Using
 
-        Error_File = Nothing
     End Sub
     Private Sub btn_Clipboard_Click(sender As Object, e As System.EventArgs) Handles btn_Clipboard.Click
 
@@ -195,9 +195,9 @@ Public Class General_Error
                 Put_on_Clipboard = Put_on_Clipboard & General_Info(Count_Here) & Chr(13)
             Next
 
-            MsgBox("All error information has been sent to the Windows clipboard", MsgBoxStyle.Information, Pc)
             ' Passing True keeps the text on the clipboard after Pastoral Care exits.
             Clipboard.SetDataObject(Put_on_Clipboard, True)
+            MsgBox("All error information has been sent to the Windows clipboard", MsgBoxStyle.Information, Pc)
 
         Catch ex As Exception
             MsgBox("An error occurred while creating the error information on the clipboard", MsgBoxStyle.Information, Pc)

@@ -85,7 +85,7 @@ Public Class Exception_Error
             cr = n.ToLongDateString & " " & n.ToString("hh:mm tt")
 
             ' StreamWriter replaces any existing file at pth.
-            Dim w As StreamWriter = New System.IO.StreamWriter(pth)
+            Using w As StreamWriter = New System.IO.StreamWriter(pth)
             w.WriteLine("Cloud Host Error Report (Exception Error)")
             w.WriteLine("")
             w.WriteLine("")
@@ -108,6 +108,7 @@ Public Class Exception_Error
             Next
             w.Close()
             w.Dispose()
+            End Using
             MsgBox("You will find the Cloud Host error file at:" & vbCr & vbCr & pth, vbInformation, Pc)
         Catch ex As Exception
             ' The exception itself is not shown. Any failure gives this one message.

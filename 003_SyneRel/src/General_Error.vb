@@ -57,7 +57,7 @@ Public Class General_Error
             Dim Time_Now As Date = Now
             ' The time uses a 12-hour clock, so 14:05 is written as "02:05 PM".
             Time_Created = Time_Now.ToLongDateString & " " & Time_Now.ToString("hh:mm tt")
-            Dim sw As New StreamWriter(Out_File_Name)
+            Using sw As New StreamWriter(Out_File_Name)
             sw.WriteLine("Cloud Host Error Report (General Error)")
             sw.WriteLine("")
             sw.WriteLine("")
@@ -84,6 +84,7 @@ Public Class General_Error
                 sw.WriteLine(General_Info(z))
             Next
             sw.Close() : sw.Dispose()
+            End Using
             MsgBox("You will find the Cloud Host error file at:" & vbCr & vbCr & Out_File_Name, MsgBoxStyle.Information, Pc)
         Catch ex As Exception
             MsgBox("An error occurred while creating the error file", MsgBoxStyle.Information, Pc)
@@ -124,8 +125,8 @@ Public Class General_Error
             For z = 0 To 2
                 We_Write += General_Info(z) & vbCr
             Next
-            MsgBox("All error information has been sent to the Windows clipboard", MsgBoxStyle.Information, Pc)
             Clipboard.SetDataObject(We_Write, True)
+            MsgBox("All error information has been sent to the Windows clipboard", MsgBoxStyle.Information, Pc)
         Catch ex As Exception
             MsgBox("An error occurred while creating the error information on the clipboard", MsgBoxStyle.Information, Pc)
         End Try

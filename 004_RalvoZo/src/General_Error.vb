@@ -89,7 +89,7 @@ Public Class General_Error
             createdOn = timeNow.ToLongDateString & " " & timeNow.ToString("hh:mm tt")
 
             ' Overwrites any existing file at pth.
-            Dim objWriter As New System.IO.StreamWriter(pth)
+            Using objWriter As New System.IO.StreamWriter(pth)
 
             objWriter.WriteLine("Communicator Error Report (General Error)")
             objWriter.WriteLine("")
@@ -119,6 +119,7 @@ Public Class General_Error
 
             objWriter.Close()
             objWriter.Dispose()
+            End Using
 
             MsgBox("You will find the Communicator error file at:" & vbCr & vbCr & pth, vbOKOnly + vbInformation, Pc)
 
@@ -170,10 +171,10 @@ Public Class General_Error
                 info = info & CdtInfo(loopA) & Chr(13)
             Next
 
-            MsgBox("All error information has been sent to the Windows clipboard", vbOKOnly + vbInformation, Pc)
             ' Passing True keeps the text on the clipboard after the application exits, for
             ' example after a Forced Shutdown.
             Clipboard.SetDataObject(info, True)
+            MsgBox("All error information has been sent to the Windows clipboard", vbOKOnly + vbInformation, Pc)
 
         Catch ex As Exception
             MsgBox("An error occurred while creating the error information on the clipboard", vbOKOnly + vbInformation, Pc)
