@@ -314,7 +314,7 @@ Module Group_Individual_Details
                 DeleteAllRowsSE()
                 Rel_id = New_Data(3).Split("#")
                 For I As Integer = 0 To UBound(Rel_id)
-                    Person_id1 = Get_Relationship_Match_id(CInt(Val(Rel_id(I))))
+                    Person_id1 = Get_Correct_Person_id(CInt(Val(Rel_id(I))))
                     AddRowSE()
                     RowDataSE("Relationship_Key_ID", Scrip_id)
                     RowDataSE("Person_Connected_ID", Person_id1)
@@ -571,7 +571,7 @@ Module Group_Individual_Details
                     ' unchanged as an empty string.
                     If Len(in_date) > 0 Then in_date = Go_Fix_Date(in_date)
                     If Len(out_date) > 0 Then out_date = Go_Fix_Date(out_date)
-                    OpenSE("SELECT * FROM [tbl_group_history] WHERE [history_id] = " & person_id & ";")
+                    OpenSE("SELECT * FROM [tbl_group_history] WHERE [person_id] = " & person_id & ";")
                     If MaxRowSE > -1 Then
                         ' Edit type 1 changes only date_in, and edit type 2 changes only date_out.
                         ' Any other value saves the row unchanged.
