@@ -26,14 +26,15 @@ Public Class History_Records
         Dim cnt As Integer
         Dim idx As String
         Dim Pc As String
-        ' Rows 0 to 1000, so at most 1001 files can be listed.
-        Dim tot(1000, 2) As String
+        Dim files As FileInfo() = (From foundFile1 As FileInfo In New DirectoryInfo(History_Folder).GetFiles Order By foundFile1.CreationTime).ToArray()
+        ' One row for each file found in the history folder.
+        Dim tot(files.Length, 2) As String
         Log.Rows.Clear()
 
         cnt = 0
         ' Sorted oldest to newest by creation time. The grid shows the last-write time, so the
         ' displayed times need not follow the row order.
-        For Each foundFile As FileInfo In From foundFile1 As FileInfo In New DirectoryInfo(History_Folder).GetFiles Order By foundFile1.CreationTime
+        For Each foundFile As FileInfo In files
             idx = UCase(foundFile.Name)
 
             Pc = ""
