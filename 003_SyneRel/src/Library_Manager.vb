@@ -17,6 +17,7 @@ Module Library_Manager
         Dim Library_Asset_id As Integer
         Try
             Dim Sr As New IO.StreamReader(Update_Unpack_Folder & File_Name)
+            Try
             Do While Sr.Peek <> -1
                 New_Data = Sr.ReadLine.Split("☺")
                 For X = 0 To UBound(New_Data)
@@ -38,8 +39,10 @@ Module Library_Manager
                     End Try
                 Next
             Loop
+            Finally
             Sr.Close()
             Sr.Dispose()
+            End Try
             ' One process record is written per file, and only after the whole file is read. If
             ' the file cannot be opened, only 1038 is logged.
             Process_Records(Process_postion) = "Library Asset Deleted - Updated by " & User_Name
