@@ -10,6 +10,7 @@ Module Log_Report
         ' Takes logs and stores in the upload to Drop Box for logging to the office
 
         Pause_Events_while_Zipping = True
+        Try
 
         Dim di As New IO.DirectoryInfo(Drop_Box_Upload_folder) ' outgoing folder
         ' The Inf list is read before the update folder is cleared. Each Inf file in the upload
@@ -41,12 +42,12 @@ Module Log_Report
                     ' Left1 receives the name length minus 3, and Xrt is appended. For a
                     ' 10-character name, 7 is passed.
                     Dim zipped_Log_Report As String = Left1(dra.Name, Len(dra.Name) - 3) & "Xrt"
-                    Zip_up_folder(Update_Info_Folder, Drop_Box_Upload_folder & zipped_Log_Report)
+                    Dim zipped_ok As Integer = Zip_up_folder(Update_Info_Folder, Drop_Box_Upload_folder & zipped_Log_Report)
 
                     Try
                         ' A failed delete is ignored so the remaining Inf files are still
                         ' processed.
-                        File.Delete(Drop_Box_Upload_folder & dra.Name)
+                        If zipped_ok <> 0 Then File.Delete(Drop_Box_Upload_folder & dra.Name)
                     Catch ex As Exception
                     End Try
 
@@ -54,10 +55,14 @@ Module Log_Report
                 End Try
             Next
 
-            ' This is reset only on this branch. With no log file, the flag set at the top stays
-            ' True.
+            ' This is also reset in the Finally block below, which covers every exit from this
+            ' sub.
             Pause_Events_while_Zipping = False
         End If
+
+        Finally
+            Pause_Events_while_Zipping = False
+        End Try
 
     End Sub
 
@@ -127,6 +132,7 @@ Module Log_Report
             Next fi1
 
             DB_Central_Control_Family.Close_Database()
+            PreviousKey = 0
             sw.Close()
             sw.Dispose()
 
@@ -137,6 +143,8 @@ Module Log_Report
             End If
 
         Catch ex As Exception
+            sw.Dispose()
+            If PreviousKey > 0 Then DB_Central_Control_Family.Close_Database()
         End Try
 
     End Sub
