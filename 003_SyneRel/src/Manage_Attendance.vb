@@ -14,7 +14,7 @@ Module Manage_Attendance
             Try
                 DB_Family_Edit_Single.SaveSE()
             Catch ex As Exception
-
+                Error_Record(1138, ex)
             End Try
         Catch ex As Exception
             Error_Record(1138, ex)
@@ -65,6 +65,7 @@ Module Manage_Attendance
                         Try
                             DB_Family_Edit_Single.SaveSE()
                         Catch ex As Exception
+                            Error_Record(1137, ex)
                         End Try
                     End If
                 End If
@@ -76,6 +77,7 @@ Module Manage_Attendance
                         Try
                             DB_Family_Edit_Single.SaveSE()
                         Catch ex As Exception
+                            Error_Record(1137, ex)
                         End Try
                     End If
                 End If
@@ -86,6 +88,7 @@ Module Manage_Attendance
                         Try
                             DB_Family_Edit_Single.SaveSE()
                         Catch ex As Exception
+                            Error_Record(1137, ex)
                         End Try
                     End If
                 End If
@@ -103,6 +106,7 @@ Module Manage_Attendance
                     Try
                         DB_Family_Edit_Single.SaveSE()
                     Catch ex As Exception
+                        Error_Record(1137, ex)
                     End Try
                 End If
                 If Len(cls_list) = 0 Then
@@ -115,6 +119,7 @@ Module Manage_Attendance
                     Try
                         DB_Family_Edit_Single.SaveSE()
                     Catch ex As Exception
+                        Error_Record(1137, ex)
                     End Try
                 End If
             End If
@@ -191,8 +196,10 @@ Module Manage_Attendance
                         Try
                             DB_Family_Edit_Single.SaveSE()
                         Catch ex As Exception
+                            Error_Record(1136, ex)
                         End Try
                     Catch ex As Exception
+                        Error_Record(1136, ex)
                     End Try
 
                 Else
@@ -222,6 +229,7 @@ Module Manage_Attendance
                     Try
                         DB_Family_Edit_Single.SaveSE()
                     Catch ex As Exception
+                        Error_Record(1136, ex)
                     End Try
                 End If
                 Exit Sub
@@ -258,8 +266,10 @@ Module Manage_Attendance
                     Try
                         DB_Family_Edit_Single2.SaveSE2()
                     Catch ex As Exception
+                        Error_Record(1136, ex)
                     End Try
                 Catch ex As Exception
+                    Error_Record(1136, ex)
                 End Try
 
             Else
@@ -289,6 +299,7 @@ Module Manage_Attendance
                 Try
                     DB_Family_Edit_Single2.SaveSE2()
                 Catch ex As Exception
+                    Error_Record(1136, ex)
                 End Try
             End If
 
@@ -382,7 +393,7 @@ Module Manage_Attendance
                 add_Date = Go_Fix_Date(New_Data(2))
             End If
             DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Sign_Date] WHERE [Sign_date_id] = " & date_id & ";")
-            If MaxRowSE > -1 Then
+            If MaxRowSE > -1 AndAlso Len(New_Data(2)) > 0 Then
                 DB_Family_Edit_Single.EditSE("Sign_date", 0, add_Date)
 
                 Try
