@@ -594,7 +594,7 @@ Module Manage_Links
                         Section_row = i
                         Exit For
                     Else
-                        If i = 304 Then
+                        If Record_No = 304 Then
                             'Link table full
                             Exit For
                         Else
