@@ -43,6 +43,7 @@ Module Manage_Other
 
             Try
                 Call SaveSE()
+                Call SaveSE2()
             Catch ex As Exception
 
             End Try
@@ -127,6 +128,7 @@ Module Manage_Other
 
             Try
                 Call SaveSE()
+                Call SaveSE2()
             Catch ex As Exception
 
             End Try
