@@ -416,9 +416,8 @@ Public Class Monitor
 
          error_message = ""
 
-         ' Only MailBee exceptions are caught here. error_message is never shown as a whole. It is
-         ' only searched for the phrases below, so an error matching none of them shows no message
-         ' for this address.
+         ' Only MailBee exceptions are caught here. error_message is searched for the phrases
+         ' below, and an error matching none of them is shown as a whole for this address.
          Try
             smtp.Send()
 
@@ -510,9 +509,15 @@ Public Class Monitor
                MsgBox("This error could have been caused because you have a firewall program not allowing Pastoral Care through", vbInformation + vbOKOnly, Pc)
             End If
 
+            If InStr(error_message, "The requested name is valid, but no data of the requested type was found") = 0 And InStr(error_message, "No such host is known") = 0 And
+               InStr(error_message, "The requested name is valid and was found in the database, but it does not have") = 0 And InStr(error_message, "501") = 0 Then
+               MsgBox("Unable to send the test email to " & email_Address_To_Send & "." & Carriage_R_D & error_message, vbInformation + vbOKOnly, Pc)
+            End If
+
          End If
 
       Catch generic_exception As Exception
+         CursorFree()
          MsgBox("An error occurred while attempting to send a test email", vbInformation + vbOKOnly, Pc)
       End Try
 
