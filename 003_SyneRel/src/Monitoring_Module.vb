@@ -50,6 +50,7 @@ Module Monitoring_Module
     Public Sub Send_Monitor_Email(Cloud_Log As DataGridView, ByVal email_address_to_Send As String, ByVal Current_Date_Time As Date)
         ' Any exception ends this send with nothing reported, and the caller still tries the next
         ' address.
+        Dim smtp1 As MailBee.SmtpMail.Smtp = Nothing
         Try
             Dim i, Port_No, UseAuth, AuthMethod, SSL_Type, EnableSSL, UseSSLTLS, SSL_PROTOCOL, Handshake, security_Protocol, UseDigest, EnablePipelining As Integer
             Dim SMTP_Server_Address As String = ""
@@ -63,7 +64,6 @@ Module Monitoring_Module
             Load_In_Server_Details(SMTP_Server_Address, Port_No, User_Id, Password, UseAuth, AuthMethod, SSL_Type, EnableSSL, UseSSLTLS, SSL_PROTOCOL, Handshake, email_address, email_from_name, security_Protocol, headers_format, EmailBodyBodyOnly, UseDigest, EnablePipelining)
             ' With no server configured nothing is sent.
             If Len(SMTP_Server_Address) = 0 Then Exit Sub
-            Dim smtp1 As MailBee.SmtpMail.Smtp
             ' We will use the MailBee SMTP Classes.
             MailBee.Global.LicenseKey = Mailbee_license
             smtp1 = New MailBee.SmtpMail.Smtp
@@ -167,9 +167,10 @@ Module Monitoring_Module
             End If
             smtp1.Message.BodyPlainText = sendtext
             smtp1.Send()
-            smtp1.Dispose()
         Catch EX As Exception
 
+        Finally
+            If smtp1 IsNot Nothing Then smtp1.Dispose()
         End Try
     End Sub
 
