@@ -35,6 +35,8 @@ Module New_Item
                             UpdateRowSE()
                             SaveSE()
                             id = New_ID
+                        Else
+                            Continue Do
                         End If
                     End If
                     ' Other type values still add the row but record no id mapping.
