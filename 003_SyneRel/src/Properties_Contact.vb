@@ -33,11 +33,12 @@ Module Properties_Contact
                 DB_Family_Edit_Single2.RowDataSE2("Business_Email", Business_Email)
                 DB_Family_Edit_Single2.UpdateRowSE2()
             End If
-            ' A failed save is dropped here without a log entry, so error 1066 is never raised for
+            ' A failed save is passed to the outer handler, so error 1066 is recorded for
             ' it.
             Try
                 DB_Family_Edit_Single2.SaveSE2()
             Catch
+                Throw
 
             End Try
 
@@ -88,6 +89,7 @@ Module Properties_Contact
             Try
                 DB_Family_Edit_Single.SaveSE()
             Catch
+                Throw
 
             End Try
 
@@ -125,6 +127,7 @@ Module Properties_Contact
             Try
                 DB_Family_Edit_Single.SaveSE()
             Catch
+                Throw
 
             End Try
 
