@@ -32,13 +32,14 @@ Module Properties_Delete
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Throw
                 End Try
 
             End If
 
             ' The photo is removed only when New_Data(2) is exactly 2, so any other non-1 flag
-            ' clears the offline rows but keeps SnS_<id>.jpg. A failed save is swallowed, so the
-            ' photo can go even when the rows stay.
+            ' clears the offline rows but keeps SnS_<id>.jpg. A failed save is logged as 1163 and
+            ' the photo is kept.
             If tmp_online = 2 Then
                 If System.IO.File.Exists(Portrait_Path & "SnS_" & tmp_Student & ".jpg") = True Then
                     System.IO.File.Delete(Portrait_Path & "SnS_" & tmp_Student & ".jpg")
@@ -80,7 +81,7 @@ Module Properties_Delete
             Try
                 SaveSE()
             Catch ex As Exception
-
+                Throw
             End Try
 
             ' The photo delete has its own Try so a locked or missing file neither logs 1159 nor
@@ -273,7 +274,7 @@ Module Properties_Delete
             Try
                 SaveSE()
             Catch ex As Exception
-
+                Throw
             End Try
 
         Catch ex As Exception
