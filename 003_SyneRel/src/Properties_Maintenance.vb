@@ -68,13 +68,13 @@ Module Properties_Maintenance
                     Else
                         DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Sign_Link_Class1] Where [student_id]=" & Student_id & " AND [Class_id]=" & Class_id & ";")
                     End If
-                End If
-                DB_Family_Edit_Single.DeleteAllRowsSE()
-                Try
-                    DB_Family_Edit_Single.SaveSE()
-                Catch ex As Exception
+                    DB_Family_Edit_Single.DeleteAllRowsSE()
+                    Try
+                        DB_Family_Edit_Single.SaveSE()
+                    Catch ex As Exception
 
-                End Try
+                    End Try
+                End If
                 ' Without this exit, mode 1 would go on into the Tbl_Sign_Link_Class2 block below.
                 Exit Sub
             End If
@@ -84,13 +84,13 @@ Module Properties_Maintenance
                 Else
                     DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Sign_Link_Class2] Where [student_id]=" & Student_id & " AND [Class_id]=" & Class_id & ";")
                 End If
-            End If
-            DB_Family_Edit_Single.DeleteAllRowsSE()
-            Try
-                DB_Family_Edit_Single.SaveSE()
-            Catch ex As Exception
+                DB_Family_Edit_Single.DeleteAllRowsSE()
+                Try
+                    DB_Family_Edit_Single.SaveSE()
+                Catch ex As Exception
 
-            End Try
+                End Try
+            End If
         Catch ex As Exception
             Error_Record(1166, ex)
         End Try
