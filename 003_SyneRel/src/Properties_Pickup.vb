@@ -74,13 +74,13 @@ Module Properties_Pickup
                     DB_Family_Edit_Single.UpdateRowSE()
                     Try
                         DB_Family_Edit_Single.SaveSE()
+
+                        ' Links New_Adult_id to the station's Adult_id, only once the save above
+                        ' has succeeded.
+                        B_Control_Centre_New_Id.Update_Class_Adult_two_id(New_Adult_id, Adult_id)
                     Catch
-
+                        Throw
                     End Try
-
-                    ' Links New_Adult_id to the station's Adult_id. This runs even when the save
-                    ' above failed, because that failure is dropped.
-                    B_Control_Centre_New_Id.Update_Class_Adult_two_id(New_Adult_id, Adult_id)
                 End If
 
             Else
@@ -100,6 +100,7 @@ Module Properties_Pickup
                         DB_Family_Edit_Single.EditSE("Contact_Email_Option", 0, Contact_Email_Option)
                         DB_Family_Edit_Single.EditSE("Contact_Email_Person_ID", 0, Contact_Email_Person_ID)
                     End If
+                    DB_Family_Edit_Single.EditSE("Time_Stamp", 0, Guest_Time_Stamp)
                     Try
                         DB_Family_Edit_Single.SaveSE()
                     Catch
@@ -165,6 +166,7 @@ Module Properties_Pickup
                 If MaxRowSE > -1 Then
                     DB_Family_Edit_Single.EditSE("Notes", 0, Notes)
                     DB_Family_Edit_Single.EditSE("Pickup_ID", 0, Pickup_ID)
+                    DB_Family_Edit_Single.EditSE("Time_Stamp", 0, Guest_Time_Stamp)
                     Try
                         DB_Family_Edit_Single.SaveSE()
                     Catch
@@ -193,6 +195,7 @@ Module Properties_Pickup
             ' below.
             Dim Person_id As Integer = B_Control_Centre_New_Id.Get_Class_Adult_id(Val(New_data(1)))
             Dim New_Person_id As Integer
+            Dim Row_Added As Boolean = False
             Dim Adult_id As Integer = Val(New_data(2))
             Dim Surname, Given, Title, Notes As String
             Dim Phone, Mobile, Email, PIN, Street, Suburb, Post, Pickup_ID As String
@@ -237,20 +240,22 @@ Module Properties_Pickup
                     DB_Family_Edit_Single.RowDataSE("Post", Post)
                     DB_Family_Edit_Single.RowDataSE("added", Go_Fix_Date(Date_added))
                     DB_Family_Edit_Single.RowDataSE("Pickup_ID", Pickup_ID)
-                    ' Time_Stamp is written only on insert; the edit branch below leaves it as
-                    ' stored.
+                    ' Time_Stamp is written on insert and advanced by the edit branch below.
                     DB_Family_Edit_Single.RowDataSE("Time_Stamp", Guest_Time_Stamp)
 
                     DB_Family_Edit_Single.UpdateRowSE()
 
-                    B_Control_Centre_New_Id.Update_Class_Adult_two_id(New_Person_id, Person_id)
+                    Row_Added = True
 
 
                 End If
                 Try
                     DB_Family_Edit_Single.SaveSE()
+                    If Row_Added Then
+                        B_Control_Centre_New_Id.Update_Class_Adult_two_id(New_Person_id, Person_id)
+                    End If
                 Catch
-
+                    If Row_Added Then Throw
                 End Try
             Else
                 ' An older or equal stamp leaves everything untouched, even when no row exists
@@ -276,6 +281,7 @@ Module Properties_Pickup
                     DB_Family_Edit_Single.EditSE("Post", 0, Post)
                     DB_Family_Edit_Single.EditSE("added", 0, Go_fix_date(Date_added))
                     DB_Family_Edit_Single.EditSE("Pickup_ID", 0, Pickup_ID)
+                    DB_Family_Edit_Single.EditSE("Time_Stamp", 0, Guest_Time_Stamp)
 
                     Try
                         DB_Family_Edit_Single.SaveSE()
@@ -343,6 +349,7 @@ Module Properties_Pickup
                 If MaxRowSE > -1 Then
                     DB_Family_Edit_Single.EditSE("Notes", 0, Notes)
                     DB_Family_Edit_Single.EditSE("Pickup_ID", 0, Pickup_ID)
+                    DB_Family_Edit_Single.EditSE("Time_Stamp", 0, Guest_Time_Stamp)
                     Try
                         DB_Family_Edit_Single.SaveSE()
                     Catch

@@ -131,6 +131,7 @@ Module Properties_Student
             Dim student_id As Integer = Get_Class_Student_id(Val(New_Data(1)))          '   1
 
             Dim New_Student As Integer = Val(New_Data(2))                               '   2
+            Dim Row_Added As Boolean = False
 
             Dim Surname As String = New_Data(3)                                         '   3
             Dim Given As String = New_Data(4)                                           '   4
@@ -196,17 +197,17 @@ Add_New_Record:
 
                     RowDataSE("Time_Stamp", Guest_Time_Stamp)                               ' Write Guest Time Stamp
                     UpdateRowSE()                                                       ' Save New Row
-
-                    ' Runs before SaveSE here, unlike the online handler.
-                    Update_Class_Student_two_id(Student_New_Id, student_id)
+                    Row_Added = True
                 End If
 
                 '   save the data if it works
                 Try
                     ' Runs even when no id was issued and nothing was added.
                     SaveSE()
+                    ' Links the new id only once the row is saved, as the online handler does.
+                    If Row_Added Then Update_Class_Student_two_id(Student_New_Id, student_id)
                 Catch ex As Exception
-
+                    If Row_Added Then Throw
                 End Try
 
             ElseIf Guest_Time_Stamp > DB_Time_Stamp Then
