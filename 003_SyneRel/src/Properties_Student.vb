@@ -66,6 +66,7 @@ Module Properties_Student
                 EditSE("Family_Violence", 0, Family_Violence)                           '  5
                 EditSE("medical", 0, medical)                                           '  6
                 EditSE("Notes", 0, Notes)                                               '  7
+                EditSE("Time_Stamp", 0, Guest_Time_Stamp)
                 Try
                     SaveSE()                                                            '  load new data into database
                 Catch ex As Exception
@@ -98,6 +99,7 @@ Module Properties_Student
                 ' Opened after the stamp lookup, which also calls OpenSE.
                 OpenSE("SELECT * FROM [Tbl_Sign_Student_Online] Where [student_id]=" & student_id & ";")
                 If MaxRowSE > -1 Then
+                    EditSE("Time_Stamp", 0, Guest_Time_Stamp)
                     EditSE("Custody_Alert", 0, Custody_Alert)                           '  2
                     EditSE("Protection_Order", 0, Protection_Order)                     '  3
                     EditSE("Family_Violence", 0, Family_Violence)                       '  4
@@ -238,6 +240,7 @@ Add_New_Record:
                     EditSE("Protection_order", 0, Protection_Order)                         '   14
                     EditSE("Family_Violence", 0, Family_Violence)                           '   15
                     EditSE("medical", 0, medical)                                           '   16
+                    EditSE("Time_Stamp", 0, Guest_Time_Stamp)
                     Try
                         SaveSE()                                                            '  load new data into database
                     Catch ex As Exception
@@ -272,6 +275,7 @@ Add_New_Record:
             If Guest_Time_Stamp > DB_Time_Stamp Then
                 OpenSE("SELECT * FROM [Tbl_Sign_Student_Offline] Where [student_id]=" & student_id & ";")
                 If MaxRowSE > -1 Then
+                    EditSE("Time_Stamp", 0, Guest_Time_Stamp)
                     EditSE("Custody_Alert", 0, Custody_Alert)                           '  2
                     EditSE("Protection_Order", 0, Protection_Order)                     '  3
                     EditSE("Family_Violence", 0, Family_Violence)                       '  4

@@ -4,7 +4,7 @@ Module Properties_Teacher
     Public Sub Class_Room_Teacher_Properties(New_Data() As String)
 
         ' Adds a teacher row keyed by person id, or overwrites contact details and notes when the
-        ' incoming stamp is newer. Unlike the student updates, the update here also stores the new
+        ' incoming stamp is newer. As in the student updates, the update here also stores the new
         ' stamp.
         Try
 
