@@ -53,9 +53,10 @@ Module Properties_Student
                         Try
                             SaveSE()
                         Catch ex As Exception
+                            Throw
                         End Try
 
-                        ' Runs after the save attempt. It links the new online id to the class
+                        ' Runs only once the save succeeds. It links the new online id to the class
                         ' student id from field 1.
                         Update_Class_Student_two_id(Student_New_Id, student_id)
                     End If

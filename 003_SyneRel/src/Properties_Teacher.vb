@@ -55,9 +55,10 @@ Module Properties_Teacher
                     Try
                         SaveSE()
                     Catch ex As Exception
+                        Throw
                     End Try
 
-                    ' Runs after the save attempt. It links the new teacher id to the class
+                    ' Runs only once the save succeeds. It links the new teacher id to the class
                     ' teacher id from field 1.
                     Update_Class_Teacher_two_id(Teacher_New_Id, teacher_id)
                 End If
@@ -78,6 +79,7 @@ Module Properties_Teacher
                 Try
                     SaveSE()                                                            '  load new data into database
                 Catch ex As Exception
+                    Throw
                 End Try
             End If
         Catch ex As Exception
@@ -104,6 +106,7 @@ Module Properties_Teacher
                     Try
                         SaveSE()
                     Catch ex As Exception
+                        Throw
                     End Try
                 End If
             End If
