@@ -155,6 +155,8 @@ Module Registry_Commitment
                     RowDataSE("Sponsor2", New_Data(25))
                     RowDataSE("Notes", Notes)
                     UpdateRowSE()
+                Else
+                    Throw New InvalidOperationException("No unique id issued for new commitment record.")
                 End If
             Else
                 ' Only the first returned row (index 0) is edited. Any further rows with the same
