@@ -15,8 +15,8 @@ Module Registry_Commitment
             Try
                 Do While sr.Peek <> -1
                     ' Val returns 0 for a blank or non-numeric line, so such a line targets record
-                    ' id 0.
-                    record_id = CInt(Val(sr.ReadLine))
+                    ' id 0. The id is mapped to the local id with Get_Commitment_Record_Setup_id.
+                    record_id = Get_Commitment_Record_Setup_id(CInt(Val(sr.ReadLine)))
                     Try
                         OpenSE("SELECT * FROM [Tbl_Registry_Commitment_Table] WHERE [commitment_Record_id] = " & record_id & ";")
                         If MaxRowSE > -1 Then

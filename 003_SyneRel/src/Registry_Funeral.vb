@@ -265,7 +265,7 @@ Module Registry_Funeral
     ' A / 2
     Sub Check_Registry_Funeral_Delete(ByVal User_Name As String, ByVal File_Name As String)
         ' Each line of the file is one Funeral_Record_id. The funeral row, its family links and
-        ' its locks are deleted for that id. Ids are used as read, with no call to
+        ' its locks are deleted for that id. Each id is mapped to the local id with
         ' Get_Funeral_Record_Setup_id.
         Try
             Dim Funeral_Record_Id As Integer
@@ -273,8 +273,8 @@ Module Registry_Funeral
             Dim STR As StreamReader = New StreamReader(Update_Unpack_Folder & File_Name)
             Try
                 Do While STR.Peek <> -1
-                    ' A blank or non-numeric line gives Val 0, and that id is queried.
-                    Funeral_Record_Id = Val(STR.ReadLine)
+                    ' A blank or non-numeric line gives Val 0, and that id is mapped and queried.
+                    Funeral_Record_Id = Get_Funeral_Record_Setup_id(Val(STR.ReadLine))
 
                     ' Delete the actual record
                     '           [Tbl_Registry_Funeral_Table]

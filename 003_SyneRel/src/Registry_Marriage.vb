@@ -352,8 +352,8 @@ Module Registry_Marriage
 
                 Do While test.Peek() <> -1
                     ' Each line of the delete file holds one id. Val turns a non-numeric line into
-                    ' 0. The id is used as it is, with no setup-id mapping.
-                    RecordNo = Val(test.ReadLine())
+                    ' 0. The id is mapped to the local id with Get_Marriage_Record_Setup_id.
+                    RecordNo = B_Control_Centre_New_Id.Get_Marriage_Record_Setup_id(Val(test.ReadLine()))
 
                     ' Each table has its own Try, so a failure on one table does not stop the
                     ' other deletions or the remaining ids.
