@@ -107,7 +107,7 @@ Module Registry_Marriage
                     End If
                     RowDataSE("Groom_Place_Of_Birth", New_Data(18))
                     RowDataSE("Groom_Residancy_Period", New_Data(19))
-                    RowDataSE("Groom_Occupation", Val(New_Data(20)))
+                    RowDataSE("Groom_Occupation", B_Control_Centre_New_Id.Get_Occupation_Record_Setup_id(Val(New_Data(20))))
                     RowDataSE("Groom_Conjugal", Val(New_Data(21)))
                     RowDataSE("Groom_Marriage_Total", Val(New_Data(22)))
                     RowDataSE("Groom_Street1", New_Data(23))
@@ -133,7 +133,7 @@ Module Registry_Marriage
                     End If
                     RowDataSE("Bride_Place_Of_Birth", New_Data(39))
                     RowDataSE("Bride_Residancy_Period", New_Data(40))
-                    RowDataSE("Bride_Occupation", Val(New_Data(41)))
+                    RowDataSE("Bride_Occupation", B_Control_Centre_New_Id.Get_Occupation_Record_Setup_id(Val(New_Data(41))))
                     RowDataSE("Bride_Conjugal", Val(New_Data(42)))
                     RowDataSE("Bride_Marriage_Total", Val(New_Data(43)))
                     RowDataSE("Bride_Street1", New_Data(44))
