@@ -137,7 +137,7 @@ Module Registry_Setup
     End Sub
     Public Sub Check_Registry_Options_Setup(User_Name As String, File_Name As String)
         Try
-            Dim MyStream As New System.IO.StreamReader(Update_Unpack_Folder & File_Name)
+            Using MyStream As New System.IO.StreamReader(Update_Unpack_Folder & File_Name)
             ' Only the first line is read. It holds seven values in the order of the edits below,
             ' all written to row 0. An empty file fails here and is logged as 270.
             New_Data = MyStream.ReadLine.Split("☺")
@@ -160,6 +160,7 @@ Module Registry_Setup
             MyStream.Dispose()
             Process_Records(Process_postion) = "Registry Options Setup - Updated by " & User_Name
             Process_postion += 1
+            End Using
         Catch ex As Exception
             X_Common_Modulevb.Error_Record(270, ex)
         End Try
