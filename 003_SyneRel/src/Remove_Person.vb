@@ -6,7 +6,7 @@ Module Remove_Person
             Dim Run_out As Integer
             Dim asset_id As Integer
             Dim filename As String
-            Dim MyStream As New StreamReader(Update_Unpack_Folder & File_Name)
+            Using MyStream As New StreamReader(Update_Unpack_Folder & File_Name)
             Do While (MyStream.Peek() <> -1)
                 ' Each line holds one person id, mapped through Get_Correct_Person_id. A blank or
                 ' non-numeric line passes 0.
@@ -59,6 +59,7 @@ Module Remove_Person
             DB_Family_Edit_Single.SaveSE()
             MyStream.Close()
             MyStream.Dispose()
+            End Using
             Process_Records(Process_postion) = "People Deleted from Family files - Updated by " & User_Name
             Process_postion += 1
         Catch ex As Exception
