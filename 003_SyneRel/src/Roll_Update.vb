@@ -10,7 +10,7 @@ Module Roll_Update
             OpenSE("tbl_Roll_project")
 
             Dim Print_File_name As String = Update_Unpack_Folder & File_Name
-            Dim objReader As New System.IO.StreamReader(Print_File_name)
+            Using objReader As New System.IO.StreamReader(Print_File_name)
             Do While objReader.Peek() <> -1
                 Dim line As String = objReader.ReadLine()
                 If [Type] = -1 Then
@@ -128,6 +128,7 @@ Module Roll_Update
             SaveSE()
             objReader.Close()
             objReader.Dispose()
+            End Using
             Process_Records(Process_postion) = "Roll Setup - Updated by " & User_Name
             Process_postion = Process_postion + 1
 
@@ -149,7 +150,7 @@ Module Roll_Update
             Find_Date(File_Name)
 
             Dim print_file_name As String = Update_Unpack_Folder & File_Name
-            Dim objreader As New System.IO.StreamReader(print_file_name)
+            Using objreader As New System.IO.StreamReader(print_file_name)
 
             Item_Count = 0
             Record_Count = 0
@@ -171,6 +172,7 @@ Module Roll_Update
             Loop
             objreader.Close()
             objreader.Dispose()
+            End Using
 
             Roll_Date_Id = Get_Roll_Date_ID(Project_id, DB_SQL_Date, DB_Save_Date)
 
@@ -268,7 +270,7 @@ Module Roll_Update
             Find_Date(File_Name)
 
             Dim print_file_name As String = Update_Unpack_Folder & File_Name
-            Dim objreader As New System.IO.StreamReader(print_file_name)
+            Using objreader As New System.IO.StreamReader(print_file_name)
 
             Item_Count = 0
             Record_Count = 0
@@ -289,6 +291,7 @@ Module Roll_Update
             Loop
             objreader.Close()
             objreader.Dispose()
+            End Using
 
             Roll_Date_Id = Get_Roll_Date_ID(Project_id, DB_SQL_Date, DB_Save_Date)
 

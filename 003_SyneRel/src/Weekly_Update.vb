@@ -16,7 +16,7 @@ Module Weekly_Update
             Dim Control_Amt(0) As String
             Dim Group_Ctr(0) As Integer
             Dim Group_Amt(0) As String
-            Dim myreader As System.IO.StreamReader = New System.IO.StreamReader((Update_Unpack_Folder & File_Name))
+            Using myreader As New System.IO.StreamReader((Update_Unpack_Folder & File_Name))
             C_Count = 0
             P_Count = 0
             M_Count = 0
@@ -51,6 +51,7 @@ Module Weekly_Update
             Loop
             myreader.Close()
             myreader.Dispose()
+            End Using
             Generate_Weekly_Date_id = Get_Weekly_Date_ID(Setup_Date_id, DB_SQL_Date, DB_Save_Date)
             Guest_Time_Stamp = Get_Guest_Time_Stamp(t_DB_Backup_Time_Stamp)
             DB_Time_Stamp = Get_Weekly_DB_Time_Stamp(Generate_Weekly_Date_id)
