@@ -63,7 +63,7 @@ Module Roster_Absences
                 Case 37
                     person_id = Get_Correct_Person_id(Val(New_Data(1)))
 
-                    Roster_2 = New_Data(2).Split("@")
+                    Roster_2 = New_Data(2).Split(New Char() {"@"c}, StringSplitOptions.RemoveEmptyEntries)
                     For i = 0 To UBound(Roster_2)
                         roster_3 = Roster_2(i).Split("%")
                         ReDim Preserve From_date(UBound(From_date) + 1)
@@ -443,6 +443,26 @@ Module Roster_Absences
                     every_start = Now
                 End If
 
+            Else
+                ab1 = 0
+                ab2 = 0
+                ab3 = 0
+                ab4 = 0
+                ab5 = 0
+
+                avail_day = 0
+                every_week = 0
+                every_day = 0
+
+                every_monday = 0
+                every_Tuesday = 0
+                every_Wednesday = 0
+                every_Thursday = 0
+                every_Friday = 0
+                every_Saturday = 0
+                every_Sunday = 0
+
+                every_start = Now
             End If
 
         Catch ex As Exception
@@ -621,7 +641,7 @@ Module Roster_Absences
 
     Public Sub Clean_up_dates()
         Try
-            OpenSE("SELECT * FROM [tbl_roster_absence] WHERE  [absent_to] < #" & Delete_Date & "#;")
+            OpenSE("SELECT * FROM [tbl_roster_absence] WHERE  [absent_to] < #" & Delete_Date.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#;")
             If MaxRowSE > -1 Then
                 DeleteAllRowsSE()
                 SaveSE()
