@@ -19,7 +19,7 @@ Module Roster_Comments
                 AddRowSE()
                 RowDataSE("date_id", Date_in_duty)
                 RowDataSE("duty_id", Duty_Line)
-                RowDataSE("comment", PassA)
+                RowDataSE("comment", New_Comment)
                 UpdateRowSE()
             Else
                 ' Only the first row whose comment equals comment_ben is edited. If none matches,
