@@ -205,7 +205,7 @@ Module Roster_Copy_Duties
                 ' its links.
                 Update_Roster_People_two_id(id_found_new, id_found_old)
             Else
-                Roster_people_id = ViewSE("roster_people_id", 0)
+                Exit Sub
             End If
         Else
             Roster_people_id = ViewSE("roster_people_id", 0)
@@ -427,7 +427,7 @@ Module Roster_Copy_Duties
                     roster_people_id = id_found_new
                     UpdateRowSE()
                 Else
-                    roster_people_id = ViewSE("roster_people_id", 0)
+                    Exit Sub
                 End If
             Else
                 roster_people_id = ViewSE("roster_people_id", 0)
