@@ -105,7 +105,7 @@ Module Roster_Manage_People
                     Duty_id = Get_Correct_Roster_Duty_id(Val(New_Data(1)))
                     Two_id = Get_Correct_Roster_Person_id(Val(New_Data(2)))
                     Dim position As Integer = Val(New_Data(3))
-                    DB_Family_Edit_Single.OpenSE("SELECT * FROM [tbl_roster_people] WHERE [duty_id] = " & Duty_id & " AND [person_id]= " & Two_id & ";")
+                    DB_Family_Edit_Single.OpenSE("SELECT * FROM [tbl_roster_people] WHERE [duty_id] = " & Duty_id & " AND [roster_people_id]= " & Two_id & ";")
                     If MaxRowSE > -1 Then
                         DB_Family_Edit_Single.EditSE("position1", 0, position)
                         DB_Family_Edit_Single.SaveSE()
