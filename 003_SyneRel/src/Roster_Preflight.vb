@@ -42,9 +42,9 @@ Module Roster_PreFlight
 
 
                 Case 57
-                    ' Only case 57 sets id_found from the request. Cases 54, 55, 56 and 58 write
-                    ' under whatever id the last 53 or 57 call left.
-                    id_found = Val(New_Data(1))
+                    ' Cases 54 to 58 all write under whatever id the last 53 call left, and the
+                    ' roster id sent in the request is not used for the save.
+                    Dim Roster_id As Integer = Val(New_Data(1))
                     Team_id = Get_Correct_Roster_Team_id(Val(New_Data(2)))
                     Team_Check = Val(New_Data(3))
 
