@@ -114,6 +114,7 @@ Public Class Splash
                             resultRgn = tempRgn
                         Else
                             resultRgn.Union(tempRgn)
+                            tempRgn.Dispose()
                         End If
                     End If
                 Else
@@ -123,6 +124,18 @@ Public Class Splash
                     End If
                 End If
             Next
+            If firstPixelFound Then
+                firstPixelFound = False
+
+                tempRgn = New Region(New Rectangle(first, i, skinBmp.Width - first, 1))
+
+                If (resultRgn Is Nothing) Then
+                    resultRgn = tempRgn
+                Else
+                    resultRgn.Union(tempRgn)
+                    tempRgn.Dispose()
+                End If
+            End If
         Next
         Return resultRgn
     End Function 'MakeRegion

@@ -85,6 +85,7 @@ Public Class Splash
                             region = tmpRgn
                         Else
                             region.Union(tmpRgn)
+                            tmpRgn.Dispose()
                         End If
                     End If
                 Else
@@ -95,6 +96,16 @@ Public Class Splash
                     End If
                 End If
             Next
+            If isRegionStarted Then
+                isRegionStarted = False
+                tmpRgn = New Region(New Rectangle(xStartPoint, yx, skinBmp.Width - xStartPoint, 1))
+                If region Is Nothing Then
+                    region = tmpRgn
+                Else
+                    region.Union(tmpRgn)
+                    tmpRgn.Dispose()
+                End If
+            End If
         Next
 
         Return region

@@ -101,6 +101,11 @@ Public Class Splash
                     End If
                 End If
             Next
+            If PrevTransparencyFlag Then
+                PrevTransparencyFlag = False
+                Tmp = New Region(New Rectangle(LastX, Y, (skinBmp.Width - LastX), 1))
+                If Final Is Nothing Then Final = Tmp Else Final.Union(Tmp)
+            End If
         Next
 
         Return Final
