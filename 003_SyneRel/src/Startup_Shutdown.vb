@@ -408,6 +408,7 @@ Module Startup_Shutdown
                 ' builds skip the wait.
                 Do While time_delay >= timer() And timer() >= time_delay - 4
                     Application.DoEvents()
+                    System.Threading.Thread.Sleep(20)
                 Loop
             End If
             ' The background window holds the host's controls and keeps the program running.
@@ -441,9 +442,10 @@ Module Startup_Shutdown
                     If File.Exists(PC_local_Settings_path & "Local_PC_Startup_Time_Stamp.dat") Then
                         Try
                             Dim objReader As New StreamReader(PC_local_Settings_path & "Local_PC_Startup_Time_Stamp.dat")
-                            New_Time = objReader.ReadLine
+                            Dim stamp_line As String = objReader.ReadLine
                             objReader.Close()
                             objReader.Dispose()
+                            New_Time = stamp_line
                         Catch ex As Exception
                             ' An unreadable stamp falls back to an hour ago, which is too old to
                             ' trigger the wait.
@@ -957,6 +959,7 @@ Module Startup_Shutdown
         Check_Cloud_Conversion()
         If File.Exists(local_setting_path & "Cloud_Host.dat") = True Then
             Dim objReader As New StreamReader(local_setting_path & "Cloud_Host.dat")
+            Try
             temp_string = objReader.ReadLine
             delay_time = objReader.ReadLine
             For i = 0 To 6
@@ -978,8 +981,10 @@ Module Startup_Shutdown
             Auto_Run1 = objReader.ReadLine
             Auto_Run2 = objReader.ReadLine
             Auto_Run3 = objReader.ReadLine
-            objReader.Close()
-            objReader.Dispose()
+            Finally
+                objReader.Close()
+                objReader.Dispose()
+            End Try
             'to allow the user to change the name after its been chosen
             If temp_string = "Drop Box Active" Then
                 Drop_Box_folder = Find_Auto_Mode_Drop_Box_Folder()
@@ -1359,6 +1364,7 @@ err_local_drive:
         Dim objWriter As StreamWriter
         Dim Input_Path As String
         Dim Current_Version As Integer
+        Current_Version = find_Version()
         Input_Path = Update_Path & "Update_Proceed.txt"
         ' Replaces any earlier request file.
         If File.Exists(Input_Path) Then File.Delete(Input_Path)
