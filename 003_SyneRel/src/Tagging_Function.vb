@@ -586,7 +586,6 @@ Module Tagging_Function
                         Catch ex As Exception
                             Error_Record(587, ex)
                         End Try
-                    End If
                     ' Writes one tbl_Relationship_People row per id listed in field 5.
                     For e = 0 To UBound(conn)
                         AddRowSE2()
@@ -599,6 +598,7 @@ Module Tagging_Function
                             Error_Record(588, ex)
                         End Try
                     Next
+                    End If
                 Else
                     id = tbl_family(0)("Relationship_key_id")
                     For e = 0 To UBound(conn)
@@ -987,11 +987,11 @@ Module Tagging_Function
                     KEY = -1
                 Else
                     XKEY = -1
-                    If X = 0 AndAlso arrayMarr(5, 0) = 1 Then
+                    If X = 0 AndAlso arrayMarr(5, 1) = 1 Then
                         KEY = -1
                         VIP = -1
                     End If
-                    If X = 1 AndAlso arrayMarr(5, 1) = 1 Then
+                    If X = 1 AndAlso arrayMarr(5, 0) = 1 Then
                         KEY = -1
                         VIP = -1
                     End If
