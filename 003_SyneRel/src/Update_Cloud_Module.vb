@@ -58,6 +58,7 @@ Module Update_Cloud_Module
             Return True
 
         Catch ex As Exception
+            Close_Database()
             Return False
         End Try
 
@@ -82,6 +83,7 @@ Module Update_Cloud_Module
             Return True
 
         Catch ex As Exception
+            Close_Database()
             Return False
         End Try
 
