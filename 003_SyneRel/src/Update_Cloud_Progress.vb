@@ -107,7 +107,7 @@ Public Class Update_Cloud_Progress
                         ' seconds. DoEvents keeps the form responsive during the wait.
                         m = timer
                         m = m + 2
-                        While m >= timer
+                        While m >= timer AndAlso timer >= m - 3
                             Application.DoEvents()
                         End While
                     Next
@@ -150,7 +150,7 @@ Next_Church:
 
                     m = timer
                     m = m + 2
-                    While m >= timer
+                    While m >= timer AndAlso timer >= m - 3
                         Application.DoEvents()
                     End While
                 Next
@@ -390,7 +390,7 @@ Note_File:
 
             m = timer
             m = m + 1
-            While m >= timer
+            While m >= timer AndAlso timer >= m - 3
                 Application.DoEvents()
             End While
 
@@ -607,7 +607,7 @@ Note_File:
 
             If File.Exists(local_setting_path + "Cloud_Users.dat") Then
 
-                Dim reader As New System.IO.StreamReader(local_setting_path + "Cloud_Users.dat")
+                Using reader As New System.IO.StreamReader(local_setting_path + "Cloud_Users.dat")
 
                 Do While reader.Peek <> -1
                     ' Each user line needs at least two comma-separated fields. Only the second
@@ -619,6 +619,7 @@ Note_File:
                 Loop
                 reader.Close()
                 reader.Dispose()
+                End Using
 
             End If
 

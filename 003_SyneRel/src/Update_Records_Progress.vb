@@ -181,7 +181,7 @@ Public Class Update_Records_Progress
             ' the form disposes itself.
             Times_Check = timer()
             Times_Check = Times_Check + 1
-            While Times_Check >= timer()
+            While Times_Check >= timer() AndAlso timer() >= Times_Check - 3
                 Application.DoEvents()
             End While
 
