@@ -321,6 +321,7 @@ Module Update_Common
 
         Dim Unpack_Folder_Dir As New DirectoryInfo(Update_Unpack_Folder)
         Dim Update_files As FileInfo() = Unpack_Folder_Dir.GetFiles("*.CLF")
+        ReDim fl(Update_files.Length)
         Dim Updates As FileInfo
 #Disable Warning BC42016 ' Conversion implicite de « Long » en « String ».
         ct = -1
@@ -358,6 +359,7 @@ Module Update_Common
         'Update_In_File
         Unpack_Folder_Dir = New DirectoryInfo(Update_Unpack_Folder)
         Dim Update_files_in As FileInfo() = Unpack_Folder_Dir.GetFiles("*.CLI")
+        ReDim cl(Update_files_in.Length)
         Dim Updates_in As FileInfo
 #Disable Warning BC42016 ' Conversion implicite de « Long » en « String ».
         ct = -1
