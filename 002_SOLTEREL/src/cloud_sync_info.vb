@@ -254,7 +254,7 @@ Public Class Cloud_Sync_Info
 
                 loop1 = 1
 
-            ElseIf loop2 = 0 Then
+            ElseIf loop2 = 0 AndAlso Len(f_surname) = 0 Then
                 out = ViewSE("Surname", k) + " & " & ViewSE("Name", k)
 
             End If

@@ -218,7 +218,7 @@ Module Update_Common_Control
                 id_ct = ViewSE("Surname_id", CS)
                 Combine_Names2 = 1
             Else
-                If finished2 = 0 Then out = ViewSE("Surname", CS) + " & " & ViewSE("Name", CS)
+                If finished2 = 0 AndAlso Len(tname) = 0 Then out = ViewSE("Surname", CS) + " & " & ViewSE("Name", CS)
             End If
             finished2 = 0
         Next CS
@@ -348,6 +348,8 @@ Module Update_Common_Control
                             ' from this file is saved and the file stays.
                             If get_unique_id(rId, 2) = 0 Then
                                 MsgBox("Unable to create unique person_id. Please reboot this computer and try again", MsgBoxStyle.Information, Startup_Shutdown.Pc)
+                                reader.Close()
+                                reader.Dispose()
                                 Exit Sub
                             End If
                             Update_People_two_id(rId, Val(Startup_Shutdown.New_Data(2)))
