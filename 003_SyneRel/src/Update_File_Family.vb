@@ -587,7 +587,7 @@ Module Update_File_Family
                 End If
                 ' now adding the new rows of data
                 Dim Found_Match As Integer
-                Dim FileReader As New System.IO.StreamReader(Update_Unpack_Folder & fl)
+                Using FileReader As New System.IO.StreamReader(Update_Unpack_Folder & fl)
 
                 Do While FileReader.Peek <> -1
                     Temp = FileReader.ReadLine()
@@ -656,6 +656,7 @@ Module Update_File_Family
                 SaveSE()
                 FileReader.Close()
                 FileReader.Dispose()
+                End Using
                 Call Family_Groups_TimeStamp(Surname_Id, Area)
 
             End If
@@ -697,7 +698,7 @@ Module Update_File_Family
                 End If
                 ' now adding the new rows of data
                 Dim Found_Match As Integer
-                Dim FileReader As New System.IO.StreamReader(Update_Unpack_Folder & fl)
+                Using FileReader As New System.IO.StreamReader(Update_Unpack_Folder & fl)
 
                 Do While FileReader.Peek <> -1
                     Temp = FileReader.ReadLine()
@@ -740,6 +741,7 @@ Module Update_File_Family
                 SaveSE()
                 FileReader.Close()
                 FileReader.Dispose()
+                End Using
                 Call Family_Groups_TimeStamp(Surname_Id, Area)
             End If
             Call Delete_update_File(fl)
@@ -778,7 +780,7 @@ Module Update_File_Family
                 End If
                 ' now adding the new rows of data
                 e_pos = 1
-                Dim FileReader As New System.IO.StreamReader(Update_Unpack_Folder & fl)
+                Using FileReader As New System.IO.StreamReader(Update_Unpack_Folder & fl)
 
                 Do While FileReader.Peek <> -1
                     Temp = FileReader.ReadLine()
@@ -828,6 +830,7 @@ Module Update_File_Family
                 SaveSE()
                 FileReader.Close()
                 FileReader.Dispose()
+                End Using
                 Call Family_Groups_TimeStamp(Surname_Id, Area)
             End If
             Call Delete_update_File(fl)
@@ -865,7 +868,7 @@ Module Update_File_Family
 
                 DeleteAllRowsSE()
                 ' now adding the new rows of data
-                Dim FileReader As New System.IO.StreamReader(Update_Unpack_Folder & fl)
+                Using FileReader As New System.IO.StreamReader(Update_Unpack_Folder & fl)
                 Do While FileReader.Peek <> -1
                     Temp = FileReader.ReadLine
 
@@ -906,6 +909,7 @@ Module Update_File_Family
                 SaveSE()
                 FileReader.Close()
                 FileReader.Dispose()
+                End Using
                 Call Family_Groups_TimeStamp(Surname_Id, Area)
             End If
             Call Delete_update_File(fl)
