@@ -478,9 +478,8 @@ Module CommonSub
   End Sub
 
   Public Sub Remove_History_To_Group(ByVal group_id As Integer, ByVal person_id As Integer)
-    ' Every row for this group and person is stamped out and marked completed, with no filter on
-    ' rows already completed.
-    OpenSE_NW2("SELECT * FROM [tbl_group_history] WHERE [group_id]=" & Trim(Str(group_id)) & " AND [Person_id]=" & Trim(Str(person_id)) & ";")
+    ' Every open row for this group and person is stamped out and marked completed.
+    OpenSE_NW2("SELECT * FROM [tbl_group_history] WHERE [group_id]=" & Trim(Str(group_id)) & " AND [Person_id]=" & Trim(Str(person_id)) & " AND [date_out] IS NULL;")
     For X = 0 To MaxRowSE_NW2
       Dim Add_Time As String = Date_Short_Time(Date.Now)
       EditSE_NW2("date_out", X, Add_Time)

@@ -422,7 +422,7 @@ Module Group_Individual_Details
                 End If
 
             ElseIf Change_Type = 3 Then
-                OpenSE("SELECT * FROM [tbl_group_history] WHERE [group_id]=" & Group_Id & " AND [Person_id]=" & person_id & ";")
+                OpenSE("SELECT * FROM [tbl_group_history] WHERE [group_id]=" & Group_Id & " AND [Person_id]=" & person_id & " AND [date_out] IS NULL;")
                 For I As Integer = 0 To MaxRowSE
                     a3 = Date_Short_Time(Now)
                     EditSE("date_out", I, a3)

@@ -171,7 +171,7 @@ Module Update_File_Individual
                 OpenSE("SELECT * FROM [tbl_flexi] WHERE [person_id]=" & p_id & ";")
                 OpenSE2("SELECT * FROM [tbl_flexi_setup];")
                 DeleteAllRowsSE()
-                Dim sr As New StreamReader(Update_Unpack_Folder & fl)
+                Using sr As New StreamReader(Update_Unpack_Folder & fl)
                 Do While sr.Peek <> -1
                     a = sr.ReadLine
                     ' The first line of the file is skipped; data starts on the second line.
@@ -204,6 +204,7 @@ Module Update_File_Individual
                 SaveSE()
                 sr.Close()
                 sr.Dispose()
+                End Using
                 Update_Time_Stamp.Individual_Groups_TimeStamp(p_id, Area)
             End If
             Update_Common.Delete_update_File(fl)
@@ -240,7 +241,7 @@ Module Update_File_Individual
                 OpenSE("SELECT * FROM [tbl_individual_date] WHERE [person_id]=" & p_id & ";")
                 OpenSE2("SELECT * FROM [tbl_individual_date_setup];")
                 DeleteAllRowsSE()
-                Dim sr As New StreamReader(Update_Unpack_Folder & fl)
+                Using sr As New StreamReader(Update_Unpack_Folder & fl)
                 Do While sr.Peek <> -1
                     a = sr.ReadLine
                     If Cnt = 0 Then
@@ -274,6 +275,7 @@ Module Update_File_Individual
                 SaveSE()
                 sr.Close()
                 sr.Dispose()
+                End Using
                 Update_Time_Stamp.Individual_Groups_TimeStamp(p_id, Area)
             End If
             Update_Common.Delete_update_File(fl)
@@ -948,8 +950,8 @@ Module Update_File_Individual
     Public Sub Remove_History_To_Group(group_id As Integer, person_id As Integer)
         Try
 
-            ' This closes every history row for this group and person, saving after each one.
-            OpenSE4("SELECT * FROM [tbl_group_history] WHERE [group_id]=" & Trim(Str(group_id)) & " AND [Person_id]=" & Trim(Str(person_id)) & ";")
+            ' This closes every open history row for this group and person, saving after each one.
+            OpenSE4("SELECT * FROM [tbl_group_history] WHERE [group_id]=" & Trim(Str(group_id)) & " AND [Person_id]=" & Trim(Str(person_id)) & " AND [date_out] IS NULL;")
             Dim T As String
             For i = 0 To MaxRowSE4
                 T = Date_Short_Time(Date.Now)
