@@ -6,7 +6,7 @@ Module Update_Module
             RemoveFiles(Update_Unpack_Folder, "*.*")
 
             If Test_If_Other_Areas(Update_File) = 0 Then
-                Unzip_Update_files(Update_File, Update_Unpack_Folder)
+                If Unzip_Update_files(Update_File, Update_Unpack_Folder) = 0 Then Return 0
             Else
                 ' fl is appended directly, so Update_Unpack_Folder must end with a path separator.
                 System.IO.File.Copy(Update_File, Update_Unpack_Folder & fl)
