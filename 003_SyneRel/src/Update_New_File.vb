@@ -3,8 +3,8 @@ Imports System.IO
 Module Update_New_File
 
     ''' <summary>
-    ''' New_File_Active stays -1 for the whole run and goes back to 0 only when every file has been
-    ''' applied; an exception leaves it at -1. Errors are always recorded but shown only when
+    ''' New_File_Active stays -1 for the whole run and goes back to 0 when it ends, also after an
+    ''' exception, which keeps the package. Errors are always recorded but shown only when
     ''' allow_Errors is -1.
     ''' </summary>
     Public Sub Add_New_Family()
@@ -58,6 +58,7 @@ Module Update_New_File
             End If
             New_File_Active = 0
         Catch ex As Exception
+            New_File_Active = 0
             Error_Record(68, ex)
             If allow_Errors = -1 Then
                 err("Add New File", ex, "", 0)
@@ -78,7 +79,7 @@ Module Update_New_File
             ' for every person.
             If get_unique_id(Surname_Id, 1) = 0 Then
                 MsgBox("Unable to create unique Surname_id. Please reboot this computer and try again", vbInformation, Pc)
-                Exit Sub
+                Throw New Exception("Unable to create unique Surname_id")
             End If
 
             OpenSE("Tbl_Surname")
@@ -121,6 +122,7 @@ Module Update_New_File
                 err("Create New Family", ex, "", 0)
 
             End If
+            Throw
 
         End Try
     End Sub
@@ -130,6 +132,7 @@ Module Update_New_File
     ''' tables are saved only after the whole file is read.
     ''' </summary>
     Public Sub Add_New_People(ByVal fl As String)
+        Dim myFile As System.IO.StreamReader = Nothing
         Try
             Dim lin As String
             ' open tbl_people
@@ -138,7 +141,6 @@ Module Update_New_File
             OpenSE("tbl_people")
             OpenSE3("tbl_people_Mirror")
 
-            Dim myFile As System.IO.StreamReader
             Dim people_count As Integer = -1
             ' The folder and file name are joined as they are, so Update_Unpack_Folder has to end
             ' with a path separator.
@@ -280,7 +282,9 @@ Module Update_New_File
                 err("Add New People", ex, "", 0)
 
             End If
-
+            Throw
+        Finally
+            If myFile IsNot Nothing Then myFile.Dispose()
         End Try
     End Sub
 End Module
