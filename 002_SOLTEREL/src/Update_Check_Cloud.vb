@@ -107,6 +107,8 @@ Public Class Update_Check_Cloud
     End Sub
 
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
+        Timer3.Enabled = False
+        Timer2.Enabled = False
         ProgressBar1.Enabled = False
         MsgBox("For an unknown reason Pastoral Care is unable to receive the new database from the church office." & Startup_Shutdown.Carriage_R_D & "It is recommended firstly that after exiting this message an option will be given to `Update Now' the local database, please use this option." & Startup_Shutdown.Carriage_R_D & "Secondly if that fails arrange to have the 'Refresh' option activated in the Pastoral Care Cloud Host program which runs at the church office and then re-enter Pastoral Care on this workstation to resolve any issues of syncing the church office database with the one on this workstation.", MsgBoxStyle.Information, Startup_Shutdown.Pc)
         Startup_Shutdown.pass1 = 2
@@ -131,6 +133,7 @@ Public Class Update_Check_Cloud
         If Startup_Shutdown.Dropbox_memory_date_Time <> Time_check Then
             Timer1.Enabled = False
             Timer2.Enabled = False
+            Timer3.Enabled = False
             ' This computer's pending UDQ files are removed only after the host has published the
             ' new database.
             Delete_UDQ_Files()
