@@ -134,6 +134,18 @@ Public Class Venue_Tests
         End Using
     End Sub
 
+    ''' <summary>The month display of March 2027 (its 1st a Monday): a double-click on Sunday's cell, which shows no day, opens nothing.</summary>
+    <Fact>
+    Public Sub A_double_click_on_a_cell_outside_the_month_opens_nothing()
+        Using run As New Areas_Run({"Smith", "John"})
+            Two_Bookings(run)
+            Dim output As String = run.Run(44, "month", "2027-03", "blank")
+            Assert.Contains("MONTH 2027-03 Data11: 1 Booking", output)
+            Assert.DoesNotContain("EXCEPTION", output) ' before: day 0 of March thrown from the double-click
+            Assert.DoesNotContain("DIALOG Venue_Month_Bookings", output)
+        End Using
+    End Sub
+
     ''' <summary>A booking from before March to after it is on each day of the March calendar and of the month display.</summary>
     <Fact>
     Public Sub A_booking_spanning_the_whole_range_is_shown_on_its_days()

@@ -110,12 +110,24 @@ Module Venue_Steps
         Pump(3)
     End Sub
 
-    ''' <summary>Month display: the month of the input line (yyyy-MM) chosen; prints each day's cell that shows bookings, then closes.</summary>
+    ''' <summary>
+    ''' Month display: the month of the input line (yyyy-MM) chosen; prints each day's cell that shows bookings; with a
+    ''' second line "blank", the first cell that shows no day double-clicked; then closes.
+    ''' </summary>
     Private Sub Month(form As Venue_Month_Display)
         form.Chosen_Date_From.Value = Date.ParseExact(Input(0), "yyyy-MM", Nothing)
         Pump(3)
         Dim cells = Enumerable.Range(1, 42).SelectMany(Function(i) form.Controls.Find("Data" & i, True))
         Say("MONTH " & form.Chosen_Date_From.Value.ToString("yyyy-MM") & " " & String.Join("|", cells.Where(Function(c) c.Text.Trim() <> "").Select(Function(c) c.Name & ": " & c.Text.Replace(vbCr, " ").Replace(vbLf, " ").Trim())))
+        If Input.Length > 1 Then
+            Dim blank = Enumerable.Range(1, 42).First(Function(i) form.Controls.Find("D" & i, True)(0).Text = "")
+            Try
+                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Controls.Find("Data" & blank, True)(0), {EventArgs.Empty})
+            Catch ex As Exception
+                Say("EXCEPTION " & ex.InnerException.Message)
+            End Try
+            Pump(3)
+        End If
         form.Close()
     End Sub
 
