@@ -33,7 +33,7 @@ Module Class_Common
                     SaveSE()
 
                 Catch ex As Exception
-
+                    Throw
                 End Try
 
             End If
