@@ -24,7 +24,7 @@ Module DB_Family_Edit_Single
             Return dsx
 
         Catch ex As Exception
-            Return dsx
+            Throw
 
         End Try
     End Function
