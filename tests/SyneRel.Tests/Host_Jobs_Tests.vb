@@ -303,6 +303,40 @@ Public Class Host_Jobs_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Child_Safe_removal_of_one_compliance_keeps_the_persons_other_compliance()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master/SOLTEREL_Family.Pas"), DB_name_path)
+            host.Database(DB_name_path, "INSERT INTO tbl_careplus_store_status (compliance_id, person_id, status_id) VALUES (1, 5, 3), (2, 5, 4)")
+            Open_Database()
+            ' As 002 writes it when compliance 2 is removed from person 5.
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "careplus.CPU", {String.Join(ChrW(9786), "8", "5", "2")})
+            ChildSafe.Check_CarePlus_Records("Ann", "careplus.CPU")
+            Close_Database()
+
+            Assert.Equal({"1 5 3"}, host.Query(DB_name_path, "SELECT compliance_id, person_id, status_id FROM tbl_careplus_store_status").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1) & " " & r(2)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Asset_stock_count_sent_again_for_the_same_day_replaces_the_first()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master/SOLTEREL_Family.Pas"), DB_name_path)
+            Open_Database()
+            ' Asset 7 counted on 1 May 2026 as 4, then corrected to 6.
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "stock.ASU",
+                               {String.Join(ChrW(9786), "10", "7", "2026#5#1", "4"), String.Join(ChrW(9786), "10", "7", "2026#5#1", "6")})
+            Asset_Control_Centre.Asset_Control_Centre_Routine("Ann", "stock.ASU")
+            Close_Database()
+
+            Assert.Equal({"7 6"}, host.Query(DB_name_path, "SELECT Asset_ID, stock_record FROM tbl_asset_stock").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)))
+        End Using
+    End Sub
+
     Private Shared Function Grid(window As Windows.Forms.Form, name As String) As Windows.Forms.DataGridView
         Return CType(window.Controls.Find(name, True)(0), Windows.Forms.DataGridView)
     End Function
