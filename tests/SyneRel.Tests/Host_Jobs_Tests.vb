@@ -337,6 +337,24 @@ Public Class Host_Jobs_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Title_added_then_renamed_in_a_family_setup_file_is_renamed_here()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master/SOLTEREL_Family.Pas"), DB_name_path)
+            Open_Database()
+            Mac_address = "902B345ED7BD"
+            ' As 002's Family Setup writes them: title 5 "Dr" added, then renamed "Doctor".
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "setup.FMS",
+                               {String.Join(ChrW(9786), "3", "7", "5", "Dr", "1", "10"), String.Join(ChrW(9786), "1", "7", "5", "Doctor", "1")})
+            Family_File_Setup_Values.Check_Family_File_Setup("Ann", "setup.FMS")
+            Close_Database()
+
+            Assert.Equal({"Doctor"}, host.Query(DB_name_path, "SELECT title FROM tbl_title").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        End Using
+    End Sub
+
     Private Shared Function Grid(window As Windows.Forms.Form, name As String) As Windows.Forms.DataGridView
         Return CType(window.Controls.Find(name, True)(0), Windows.Forms.DataGridView)
     End Function
