@@ -355,6 +355,25 @@ Public Class Host_Jobs_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Class_file_sets_the_pin_of_the_offline_parent_it_added()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master/SOLTEREL_Family.Pas"), DB_name_path)
+            Open_Database()
+            Mac_address = "902B345ED7BD"
+            ' As a class station writes them: visiting parent 7 added offline with PIN 1111, then her PIN set to 4321.
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "class.CRP",
+                               {String.Join(ChrW(9786), "6", "7", "1", "Smith", "Ann", "Mrs", "", "", "", "1111", "", "", "", "2016#5#1", "", "P7", "2016,5,1,9,0,0"),
+                                String.Join(ChrW(9786), "44", "7", "4321", "2")})
+            A_Properties_Central_Control.Class_Room_People_Properties("Ann", "class.CRP")
+            Close_Database()
+
+            Assert.Equal({"Smith 4321"}, host.Query(DB_name_path, "SELECT Surname, PIN FROM tbl_Sign_Parent_Offline").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)))
+        End Using
+    End Sub
+
     Private Shared Function Grid(window As Windows.Forms.Form, name As String) As Windows.Forms.DataGridView
         Return CType(window.Controls.Find(name, True)(0), Windows.Forms.DataGridView)
     End Function
