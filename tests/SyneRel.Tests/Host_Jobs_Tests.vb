@@ -374,6 +374,24 @@ Public Class Host_Jobs_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Class_file_edits_of_a_visiting_student_sent_out_of_order_keep_the_newest()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master/SOLTEREL_Family.Pas"), DB_name_path)
+            Open_Database()
+            Mac_address = "902B345ED7BD"
+            ' Visiting student 3 added at 9:00, his notes edited at 11:00, then an edit made at 10:00 arrives late.
+            Dim student = Function(added As String, notes As String, stamp As String) String.Join(ChrW(9786), {"2", "3", added, "Brown", "Tom"}.Concat(Enumerable.Repeat("", 8)).Concat({"2016#5#1", "0", "0", "0", "0", notes, "2016,5,1," & stamp & ",0,0"}))
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "class.CRP", {student("1", "first", "9"), student("0", "newest", "11"), student("0", "late", "10")})
+            A_Properties_Central_Control.Class_Room_People_Properties("Ann", "class.CRP")
+            Close_Database()
+
+            Assert.Equal({"newest"}, host.Query(DB_name_path, "SELECT Notes FROM tbl_Sign_Student_Offline").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        End Using
+    End Sub
+
     Private Shared Function Grid(window As Windows.Forms.Form, name As String) As Windows.Forms.DataGridView
         Return CType(window.Controls.Find(name, True)(0), Windows.Forms.DataGridView)
     End Function
