@@ -392,6 +392,22 @@ Public Class Host_Jobs_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Roster_comment_sent_for_a_date_with_none_is_stored_with_its_text()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master/SOLTEREL_Family.Pas"), DB_name_path)
+            Open_Database()
+            Mac_address = "902B345ED7BD"
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "comment.RSU", {String.Join(ChrW(9786), "65", "7", "Bring radios", "5", "")})
+            A_Roster_Control.Manage_Roster_Records("Ann", "comment.RSU")
+            Close_Database()
+
+            Assert.Equal({"5 7 Bring radios"}, host.Query(DB_name_path, "SELECT date_id, Duty_Id, comment FROM tbl_roster_comment").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1) & " " & r(2)))
+        End Using
+    End Sub
+
     Private Shared Function Grid(window As Windows.Forms.Form, name As String) As Windows.Forms.DataGridView
         Return CType(window.Controls.Find(name, True)(0), Windows.Forms.DataGridView)
     End Function
