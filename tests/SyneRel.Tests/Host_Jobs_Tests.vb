@@ -408,6 +408,28 @@ Public Class Host_Jobs_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Funeral_sent_under_an_id_taken_here_is_deleted_by_its_own_id_and_the_funeral_here_stays()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master/SOLTEREL_Family.Pas"), DB_name_path)
+            host.Database(DB_name_path, "INSERT INTO tbl_id_registry_funeral_record (Id_found) VALUES (5)",
+                          "INSERT INTO tbl_registry_funeral_table (Funeral_Record_id, Surname) VALUES (5, 'Here')")
+            Open_Database()
+            Mac_address = "902B345ED7BD"
+            ' As 002 sends them: a new funeral (flag -1) under its own id 5, then the deletion of that id.
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "funeral.RFN", {String.Join(ChrW(9786), {"-1", "5", "Sent"}.Concat(Enumerable.Repeat("", 27)))})
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "funeral.RFD", {"5"})
+            Process_postion = 0
+            Registry_Funeral.Check_Registry_Funeral_Commitment("Ann", "funeral.RFN")
+            Registry_Funeral.Check_Registry_Funeral_Delete("Ann", "funeral.RFD")
+            Close_Database()
+
+            Assert.Equal({"5 Here"}, host.Query(DB_name_path, "SELECT Funeral_Record_id, Surname FROM tbl_registry_funeral_table").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)))
+        End Using
+    End Sub
+
     Private Shared Function Grid(window As Windows.Forms.Form, name As String) As Windows.Forms.DataGridView
         Return CType(window.Controls.Find(name, True)(0), Windows.Forms.DataGridView)
     End Function
