@@ -21,6 +21,7 @@ Public Class Visitation_Load_data
     ''' </summary>
     Private Sub Visitation_Load_data_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
+        Dim progress As Integer
         Try
 
             Master_Table2.Columns.Add("Requests", GetType(System.String))
@@ -35,7 +36,6 @@ Public Class Visitation_Load_data
             Dim c_nm1 As String
             Dim c_nm2 As String
             Dim c_tg As Integer
-            Dim progress As Integer
             count = 0
             total = 0
             combine = 0
@@ -103,8 +103,7 @@ Public Class Visitation_Load_data
 
             Me.Close()
         Catch ex As Exception
-            Dim progress As String = ""
-            err("visitation load data window", ex, progress)
+            err("visitation load data window", ex, CStr(progress))
         End Try
     End Sub
 
