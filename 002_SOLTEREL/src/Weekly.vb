@@ -204,8 +204,12 @@ Public Class Weekly
         ToolBox_Scribble_Pad()
     End Sub
     Private Sub Btn_Date_Notes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Date_Notes.Click
-        ' pass1 to pass3 are read by Common_Edit_Notes: here 2, the loaded date id and the project
-        ' id. The notes icon is refreshed once the dialog closes.
+        ' pass1 to pass3 are read by Common_Edit_Notes: here 2, the loaded date id (or the selected
+        ' date id when no record is loaded) and the project id. The notes icon is refreshed once
+        ' the dialog closes.
+        If Entry_Panel.Enabled = False AndAlso Old_Record.SelectedIndex > -1 Then
+            Current_Date_id = ListItemD(Old_Record, Old_Record.SelectedIndex)
+        End If
         pass1 = 2
         pass2 = Current_Date_id
         pass3 = ComboItemD(Project, Project.SelectedIndex)
@@ -1019,9 +1023,11 @@ Public Class Weekly
 
         If Old_Record.Items.Count = 0 Then
             MsgBox("Unable to load any dates as none exist", MsgBoxStyle.Information, Pc)
+            Exit Sub
         End If
         If Old_Record.SelectedIndex = -1 Then
             MsgBox("Please select which date that you wish to edit", MsgBoxStyle.Information, Pc)
+            Exit Sub
         End If
 
         cloud_old_date = ""
@@ -1193,6 +1199,8 @@ Public Class Weekly
 
 
             Try
+                ' Commits any open giving cell edit so CellEndEdit formats it before it is read.
+                Records_M.EndEdit()
                 If change = True Then
                     If exit_save = False Then
 
@@ -1271,6 +1279,7 @@ Public Class Weekly
             Catch ex As Exception
                 CursorFree()
                 err("Weekly Saving Records", ex, "", 0)
+                Exit Sub
             End Try
 
             ' Update stops here, leaving the lock held and the entered values on screen.
