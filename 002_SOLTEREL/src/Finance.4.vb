@@ -86,15 +86,15 @@ Partial Public Class Finance
 
         If Old_Record.Items.Count = 0 Then
             MsgBox("Unable to load any dates as none exist", MsgBoxStyle.Information, Pc)
+            Exit Sub
         End If
 
         If Old_Record.SelectedIndex = -1 Then
             MsgBox("Please select which date that you wish to edit", vbInformation, Pc)
+            Exit Sub
         End If
 
 
-        ' The two checks above only warn. This check is the one that stops a rename with nothing
-        ' selected.
         If Old_Record.SelectedIndex = -1 Then
             MsgBox("Please Select a date to edit first", vbInformation, Pc)
             Exit Sub
