@@ -404,10 +404,12 @@ Partial Public Class Roll
 
         If Old_Record.Items.Count = 0 Then
             MsgBox("Unable to load any dates as none exist", vbInformation, Pc)
+            Exit Sub
         End If
 
         If Old_Record.SelectedIndex = -1 Then
             MsgBox("Please select which date that you wish to edit", vbInformation, Pc)
+            Exit Sub
         End If
 
         old_cloud_date = ""
