@@ -9,7 +9,7 @@ Module Asset_Control_Centre
         Try
 
             ' Open File
-            Dim objReader As New System.IO.StreamReader(Update_Unpack_Folder & File_Name)
+            Using objReader As New System.IO.StreamReader(Update_Unpack_Folder & File_Name)
 
             ' Each line is one record split on ☺, and field 0 picks the action.
             Do While objReader.Peek() <> -1
@@ -71,7 +71,7 @@ Module Asset_Control_Centre
             Loop
 
             objReader.Close()
-            objReader.Dispose()
+            End Using
 
             ' Logged once per file, even if some records failed.
             Process_Records(Process_postion) = "Asset Records Updated - Updated by " & User_Name
@@ -106,10 +106,11 @@ Module Asset_Control_Centre
                 RowDataSE("stock_date_Id", Date_Index)
                 RowDataSE("Stock_date", Date_In)
                 UpdateRowSE()
-                ' A failed save is ignored and the new ID is still returned.
+                ' A failed save returns 0, as no ID was stored.
                 Try
                     SaveSE()
                 Catch ex As Exception
+                    Date_Index = 0
                 End Try
             End If
         End If
