@@ -76,6 +76,18 @@ Public Class Roll_Finance_Weekly_Tests
     End Sub
 
     <Fact>
+    Public Sub Weekly_notes_open_for_the_date_selected_in_a_new_session()
+        Using run = Families()
+            Dim output = run.Run(0, "weekly", "2|Sunday|Offering;1|Adults;2", "2026-12-13", "250", "45")
+            Assert.DoesNotContain("ERROR", output)
+            output = run.Run(0, "weekly notes", "")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Equal("SELECTED 12/13/2026", Line(output, "SELECTED"))
+            Assert.StartsWith("NOTES 12/13/2026", Line(output, "NOTES")) ' before: the notes of date id 0, listing no date
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Roll_setup_names_the_events_and_absence_in_the_order_chosen_and_the_roll_lists_them_so()
         Using run = Families()
             Dim output = run.Run(0, "roll setup", "0|Sunday|Morning", "Morning Service", "Evening", "Away")

@@ -40,6 +40,7 @@ Module Area_Steps
             Case "toolbar" : Setup_Steps.Toolbar()
             Case "global" : Say("CHURCHES " & String.Join("|", Church_Names) & " | " & Global.SOLTEREL.My.MyProject.Forms.MainMenu.Text) : Setup_Steps.Global_Reopen()
             Case "weekly" : Roll_Steps.Weekly(job.Skip(2).ToArray())
+            Case "weekly notes" : Roll_Steps.Weekly_Notes(job.Skip(2).ToArray())
             Case "roll setup" : Roll_Steps.Setup_Job(job.Skip(2).ToArray())
             Case "roll again" : Roll_Steps.Roll_Again(job.Skip(2).ToArray())
             Case "finance again" : Roll_Steps.Finance_Again(job.Skip(2).ToArray())

@@ -354,6 +354,17 @@ Module Roll_Steps
         Pump(5)
     End Sub
 
+    ''' <summary>Weekly notes: View chosen (its first date selected, not loaded), then Notes pressed (see Roster_Steps' answer).</summary>
+    Public Sub Weekly_Notes(input As String())
+        Made(5, input)
+        Dim form = Opened(Of SOLTEREL.Weekly)()
+        form.View_Record.Checked = True
+        Pump(3)
+        Say("SELECTED " & form.Old_Record.Text)
+        Registry_Steps.Press(form.Btn_Date_Notes)
+        Pump(3)
+    End Sub
+
     ''' <summary>
     ''' Roll reports: the reports tab chosen, the report named by input line 1 (its tree key, e.g. R801) selected and
     ''' Process pressed; its options dialog is answered with every attendance ticked; the viewer's pages are printed.
