@@ -94,11 +94,10 @@ Public Class Sms_Lists_Edit
                         Call Individual_Tagging_TimeStamp(Val(ViewSV("person_id", z)), 20)
                     Next z
 
-                    ' A family with no members ends the whole routine, so any later checked rows
-                    ' are not removed.
+                    ' A family with no members is skipped, and any later checked rows are still
+                    ' removed.
                     If Len(person_clause) = 0 Then
-                        Call CursorFree()
-                        Exit Sub
+                        Continue For
                     Else
                         person_clause = "(" & person_clause & ")"
                     End If
