@@ -75,12 +75,9 @@ Public Class Email_Lists_Edit
                         ' person mode.
                         Individual_Tagging_TimeStamp(Val(ViewSV("person_id", n)), 21)
                     Next
-                    ' A family with no people ends the whole removal here, including any ticked
-                    ' rows after it.
-                    If Len(ss) = 0 Then
-                        Call CursorFree()
-                        Exit Sub
-                    End If
+                    ' A family with no people is skipped, and any ticked rows after it are still
+                    ' removed.
+                    If Len(ss) = 0 Then Continue For
                     ss = "(" & ss & ")"
                     Call OpenSE("SELECT * FROM [tbl_list_groups] WHERE [list_id] =" & Str(list_id) & " AND " & ss & ";")
                     Call DeleteAllRowsSE()
