@@ -101,6 +101,8 @@ Public Class SMS_Contact
         fix_code(Sms_Destination)
         SMS_Fix_Message(SMS_Message)
         SMS_Fix_Message(SMS_SenderID)
+        SMS_Username = Replace(SMS_Username, "%", "%25")
+        SMS_password_w = Replace(SMS_password_w, "%", "%25")
         SMS_Fix_Message(SMS_Username)
         SMS_Fix_Message(SMS_password_w)
         SMS_Fix_Message(Sms_Schedule_Time)

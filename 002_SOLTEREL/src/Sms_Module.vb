@@ -103,6 +103,8 @@ Module Sms_Module
 
             ' Both are ByVal here, so only the local copies are encoded before they are joined
             ' into the POST body.
+            SMS_Username = Replace(SMS_Username, "%", "%25")
+            SMS_password_w = Replace(SMS_password_w, "%", "%25")
             Call SMS_Fix_Message(SMS_Username)     'slow
             Call SMS_Fix_Message(SMS_password_w)
 
@@ -156,10 +158,11 @@ Module Sms_Module
 
             Sms_Balance = FormatCurrency(Str(Live_Array), , , TriState.True, TriState.True)
 
-            Sms_Pre_Cost = Val(Right1(Sms_Balance, Len(Sms_Balance) - 1))
+            Sms_Pre_Cost = CSng(Math.Round(Live_Array, 2, MidpointRounding.AwayFromZero))
 
         Catch ex As Exception
             Sms_Available = -1
+            If Th_response IsNot Nothing Then Th_response.Close()
         End Try
 
     End Sub
@@ -411,7 +414,7 @@ Module Sms_Module
             If t = "3" Then ListBuild(Global_Checklist, "Family Phone", 2)
             If t = "4" Then ListBuild(Global_Checklist, "Family Fax", 3)
             If t = "5" Then ListBuild(Global_Checklist, "Business Phone", 4)
-            If t = "6" Then ListBuild(Global_Checklist, "Business Fax", 4)
+            If t = "6" Then ListBuild(Global_Checklist, "Business Fax", 5)
         Next
 
         For x = 0 To Global_Checklist.Items.Count - 1
