@@ -103,6 +103,8 @@ Public Class SMS_Contact
         Call fix_code(Sms_Destination)
         Call SMS_Fix_Message(SMS_Message)
         Call SMS_Fix_Message(SMS_SenderID)
+        SMS_Username = Replace(SMS_Username, "%", "%25")
+        SMS_password_w = Replace(SMS_password_w, "%", "%25")
         Call SMS_Fix_Message(SMS_Username)
         Call SMS_Fix_Message(SMS_password_w)
         Call SMS_Fix_Message(Sms_Schedule_Time)

@@ -36,6 +36,8 @@ Module Sms_Common
     ''' </summary>
     ''' <summary>Posts one message (schedule empty: now) and returns the gateway's reply, "OK: ..." when it was taken.</summary>
     Public Function Send_Sms_Text(user As String, password As String, from As String, number As String, schedule As String, message As String) As String
+        user = Replace(user, "%", "%25")
+        password = Replace(password, "%", "%25")
         SMS_Fix_Message(user)
         SMS_Fix_Message(password)
         SMS_Fix_Message(from)
@@ -67,6 +69,8 @@ Module Sms_Common
     Public Sub SMS_Find_Balance(ByRef Sms_Available As Integer, ByRef Sms_Balance As String, ByRef Sms_Pre_Cost As Single, ByVal SMS_Username As String, ByVal SMS_password_w As String, ByVal SMS_international_area As String, ByVal Sms_Cost As String)
         Dim Live_Array As Single
         Try
+            SMS_Username = Replace(SMS_Username, "%", "%25")
+            SMS_password_w = Replace(SMS_password_w, "%", "%25")
             Call SMS_Fix_Message(SMS_Username)
             Call SMS_Fix_Message(SMS_password_w)
             Dim responseText As String = Sms_Post("credit-api.php?", "user=" & SMS_Username & "&password=" & SMS_password_w & "&country=" & Sms_Country_Solution(SMS_international_area))
@@ -85,7 +89,7 @@ Module Sms_Common
                 Live_Array = 0
             End Try
             Sms_Balance = FormatCurrency(Str(Live_Array), , , TriState.True, TriState.True)
-            Sms_Pre_Cost = Val(Right1(Sms_Balance, Len(Sms_Balance) - 1))
+            Sms_Pre_Cost = CSng(Math.Round(Live_Array, 2, MidpointRounding.AwayFromZero))
         Catch ex As Exception
             Sms_Available = -1
         End Try
