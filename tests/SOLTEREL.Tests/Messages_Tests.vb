@@ -46,11 +46,31 @@ Public Class Messages_Tests
         End Using
     End Sub
 
+    ''' <summary>An account with 1,234.50 credit and a low-credit notice at 5: SMS Manager shows the credit and gives no notice (the credit was read back from its grouped text as 1).</summary>
+    <Fact>
+    Public Sub Sms_manager_gives_no_low_credit_notice_for_a_credit_of_a_thousand()
+        Using run As New Areas_Run({"Smith", "John"})
+            Sms_Setup(run, "", "5")
+            Dim port As Integer
+            Using gateway As Process = Start_Gateway(run.Root & "gateway", port, "1234.5")
+                IO.File.WriteAllText(run.App & "Sms_Gateway.dat", "http://127.0.0.1:" & port & "/")
+                Dim output As String
+                Try
+                    output = run.Run(0, "sms", "Hello [Given]", "St Test")
+                Finally
+                    gateway.Kill()
+                End Try
+                Assert.Contains("1,234.50 texts 12345", output)
+                Assert.DoesNotContain("DIALOG Sms_Low_Amt", output)
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>The account church/secret on the gateway, its area, cost, option and low-credit notice, and the return number given.</summary>
-    Private Shared Sub Sms_Setup(run As Areas_Run, return_number As String)
+    Private Shared Sub Sms_Setup(run As Areas_Run, return_number As String, Optional low As String = "1")
         Using setup As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & run.App & "master/SOLTEREL_Global.Pas")
             setup.Open()
-            Using command As New OleDb.OleDbCommand("UPDATE [tbl_sms_setup] SET [SMS_Name] = 'church', [SMS_Password] = 'secret', [SMS_Area] = '61', [SMS_Cost] = '10', [SMS_option] = '2', [SMS_Daylight_Saving] = '0', [SMS_Low_Amount] = '1', [SMS_Return_Number] = ?", setup)
+            Using command As New OleDb.OleDbCommand("UPDATE [tbl_sms_setup] SET [SMS_Name] = 'church', [SMS_Password] = 'secret', [SMS_Area] = '61', [SMS_Cost] = '10', [SMS_option] = '2', [SMS_Daylight_Saving] = '0', [SMS_Low_Amount] = '" & low & "', [SMS_Return_Number] = ?", setup)
                 command.Parameters.AddWithValue("?", return_number)
                 command.ExecuteNonQuery()
             End Using
@@ -253,7 +273,7 @@ Public Class Messages_Tests
     End Sub
 
     ''' <summary>The SMS gateway stand-in (stubs/SmsGateway) on a free port of 127.0.0.1, with the account church/secret holding 12.50.</summary>
-    Private Shared Function Start_Gateway(folder As String, ByRef port As Integer) As Process
+    Private Shared Function Start_Gateway(folder As String, ByRef port As Integer, Optional credit As String = "12.5") As Process
         Dim root As String = Areas_Run.Tests_Folder
         Do Until Directory.Exists(FilePath.Combine(root, "stubs"))
             root = FilePath.GetDirectoryName(root.TrimEnd("/"c))
@@ -261,7 +281,7 @@ Public Class Messages_Tests
         port = 20000 + New Random().Next(20000)
         Dim gateway As Process = Process.Start(New ProcessStartInfo("mono", FilePath.Combine(root, "stubs/SmsGateway/bin/Release/SmsGateway.exe") & " " & port & " " & folder) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
         gateway.StandardOutput.ReadLine()
-        For Each request In {"register|user=church&password=secret", "topup|user=church&amount=12.5"}
+        For Each request In {"register|user=church&password=secret", "topup|user=church&amount=" & credit}
             Using web As New Net.WebClient
                 web.Headers(Net.HttpRequestHeader.ContentType) = "application/x-www-form-urlencoded"
                 web.UploadString("http://127.0.0.1:" & port & "/" & request.Split("|"c)(0), request.Split("|"c)(1))
