@@ -20,7 +20,7 @@ Public Class Upgrade_Dialogue
             DATE1 = ViewSE("roll_date", A1)
             ' Only year, month and day are kept, so any time of day becomes midnight. A day
             ' missing from the new year, such as 29 February moved to 2019, becomes the month's last day.
-            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
+            NEWDATE = DATE1.AddYears(YEAR1 - DATE1.Year).Date
             EditSE("roll_date", A1, NEWDATE)
         Next
         SaveSE()
@@ -28,7 +28,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_finance_date")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("finance_date", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
+            NEWDATE = DATE1.AddYears(YEAR1 - DATE1.Year).Date
             EditSE("finance_date", A1, NEWDATE)
         Next
         SaveSE()
@@ -36,7 +36,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_weekly_date")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("weekly_date", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
+            NEWDATE = DATE1.AddYears(YEAR1 - DATE1.Year).Date
             EditSE("weekly_date", A1, NEWDATE)
         Next
         SaveSE()
@@ -44,7 +44,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_roster_date")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("date1", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
+            NEWDATE = DATE1.AddYears(YEAR1 - DATE1.Year).Date
             EditSE("date1", A1, NEWDATE)
         Next
         SaveSE()
@@ -52,7 +52,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_library_history")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("Loan_Date", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
+            NEWDATE = DATE1.AddYears(YEAR1 - DATE1.Year).Date
             EditSE("loan_date", A1, NEWDATE)
         Next
         SaveSE()
@@ -61,7 +61,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_library_history")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("Loan_Return", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
+            NEWDATE = DATE1.AddYears(YEAR1 - DATE1.Year).Date
             EditSE("Loan_Return", A1, NEWDATE)
         Next
         SaveSE()
@@ -69,7 +69,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_library_loan")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("Loan_Date", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
+            NEWDATE = DATE1.AddYears(YEAR1 - DATE1.Year).Date
             EditSE("Loan_Date", A1, NEWDATE)
         Next
         SaveSE()
@@ -77,7 +77,7 @@ Public Class Upgrade_Dialogue
         DB_Family_Edit_Single.OpenSE("tbl_Visitation")
         For A1 = 0 To MaxRowSE
             DATE1 = ViewSE("date1", A1)
-            NEWDATE = New Date(YEAR1, DATE1.Month, Math.Min(DATE1.Day, Date.DaysInMonth(YEAR1, DATE1.Month)))
+            NEWDATE = DATE1.AddYears(YEAR1 - DATE1.Year).Date
             EditSE("Date1", A1, NEWDATE)
         Next
         SaveSE()
