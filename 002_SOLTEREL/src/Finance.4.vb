@@ -95,11 +95,6 @@ Partial Public Class Finance
         End If
 
 
-        If Old_Record.SelectedIndex = -1 Then
-            MsgBox("Please Select a date to edit first", vbInformation, Pc)
-            Exit Sub
-        End If
-
         ' The dialog gets the current date text in PassA and leaves the chosen date in PassA. A
         ' pass1 of -1 after it closes means the rename is abandoned.
         PassA = Old_Record.SelectedItem.ToString

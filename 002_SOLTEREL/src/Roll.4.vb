@@ -415,11 +415,6 @@ Partial Public Class Roll
         old_cloud_date = ""
         CloudDate = ""
 
-        If Old_Record.SelectedIndex = -1 Then
-            MsgBox("Please Select a date to edit first", vbInformation, Pc)
-            Exit Sub
-        End If
-
         ' PassA carries the selected date into Common_Edit_Date and returns the chosen date. If
         ' pass1 is -1, the dialog was abandoned and nothing changes.
         PassA = Old_Record.SelectedItem.ToString()
