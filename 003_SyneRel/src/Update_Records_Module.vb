@@ -54,7 +54,6 @@ Module Update_Records_Module
         CopyUpdateFiles(Drop_Box_Upload_folder, Update_Queue_Temp_Folder, "*.CLT")
 
         Dim d1 As New System.IO.DirectoryInfo(Update_Queue_Temp_Folder & "\")
-        Dim d As Integer
         For Each fi As FileInfo In d1.GetFiles("*.CLT")
             Try
                 Unzip_Update_files(fi.FullName, Update_Queue_Folder)
@@ -67,9 +66,10 @@ Module Update_Records_Module
         RemoveFiles(Update_Queue_Temp_Folder, "*.CLT")
         ' Waits about five seconds while still handling window messages, so the form does not
         ' freeze.
-        d = timer() + 5
-        Do While d >= timer() And timer() >= d - 5
+        Dim sw As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
+        Do While sw.ElapsedMilliseconds < 5000
             System.Windows.Forms.Application.DoEvents()
+            System.Threading.Thread.Sleep(10)
         Loop
 
     End Sub
@@ -227,9 +227,10 @@ L1:
             If Current_opened_DB > 0 Then
                 Close_Database()
                 ' Waits about a second after closing the old database before opening the next one.
-                Dim d As Integer = timer() + 1
-                Do While d >= timer() And timer() >= d - 1
+                Dim sw As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
+                Do While sw.ElapsedMilliseconds < 1000
                     System.Windows.Forms.Application.DoEvents()
+                    System.Threading.Thread.Sleep(10)
                 Loop
             End If
 
@@ -252,7 +253,7 @@ L1:
         ' is kept. Both cases return False.
         DB_Family_Edit_Single.OpenSE("SELECT * FROM [tbl_surname] WHERE [surname_id]=" & Surname_Id & ";")
         If MaxRowSE > -1 Then
-            If Lock_Family_File(x) = 0 Then Return False
+            If Lock_Family_File(Surname_Id) = 0 Then Return False
         Else
             File.Delete(fl)
             Return False
