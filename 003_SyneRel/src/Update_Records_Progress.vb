@@ -51,7 +51,7 @@ Public Class Update_Records_Progress
             Times_Check = timer()
             Times_Check = Times_Check + 10
             'pause event whilst zipping up as can cause errors
-            While Not (Pause_Events_while_Zipping = 0 Or Times_Check < timer())
+            While Not (Pause_Events_while_Zipping = 0 Or Times_Check < timer() Or timer() < Times_Check - 11)
                 Application.DoEvents()
             End While
 
