@@ -13,6 +13,7 @@ Module Update_Watch
             reader.Dispose()
         Catch ex As Exception
             Error_Record(597, ex)
+            Exit Sub
         End Try
         Try
             ' Doubling single quotes keeps the address inside the SQL string literal.
