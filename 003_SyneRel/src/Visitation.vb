@@ -126,7 +126,7 @@ Module Visitation
                         Correct_Person_Id = Get_Correct_Person_id(Persons(J))
                         Try
                             Dr1 = Dtset_S_E.Tables("QRY_1").Select("person_id = " & Correct_Person_Id)
-                            If Not Dr1 Is Nothing Then
+                            If Dr1.Length > 0 Then
                                 ' Positions are numbered from 1 in the order the ids appear in the
                                 ' file.
                                 Tmp_POS += 1
@@ -163,7 +163,7 @@ Module Visitation
             OpenSE("SELECT * FROM Tbl_visitation_team_members WHERE team_id=" & Team_Ident)
             ' P is one more than the team's current member count, so an added member goes to the
             ' end of the order. It must be taken before the next OpenSE replaces the open rows.
-            P = MaxRowSE + 1
+            P = MaxRowSE + 2
             OpenSE("SELECT * FROM Tbl_visitation_team_members WHERE team_id=" & Team_Ident & " AND Person_id=" & Person_Id & ";")
             If Flag = 1 Then
                 ' A member is added only when the person is not already on the team, so repeated
@@ -225,6 +225,8 @@ Module Visitation
                     Notes = Notes & Text_File.ReadLine() & Carriage_R
                 End If
             End While
+            Text_File.Close()
+            Text_File.Dispose()
             ' Two characters including a carriage return count as no notes and are stored as
             ' empty.
             If Len(Notes) = 2 Then
@@ -377,6 +379,8 @@ Module Visitation
         Dim Text_File As New IO.StreamReader(Update_Unpack_Folder & File_Name)
         Dim Cloud_Id As Integer = CInt(Val(Text_File.ReadLine()))
         Dim Surname1 As String = Text_File.ReadLine()
+        Text_File.Close()
+        Text_File.Dispose()
         OpenSE("SELECT * FROM tbl_Visitation_history WHERE Cloud_ID=" & Cloud_Id & ";")
         ' Only the first matching history row is deleted. Errors here are not caught in this
         ' handler.
@@ -393,6 +397,8 @@ Module Visitation
         Dim Text_File As New IO.StreamReader(Update_Unpack_Folder & File_Name)
         Dim Cloud_Id As Integer = CInt(Val(Text_File.ReadLine()))
         Dim Surname1 As String = Text_File.ReadLine()
+        Text_File.Close()
+        Text_File.Dispose()
         OpenSE("SELECT * FROM tbl_visitation_request WHERE Cloud_ID=" & Cloud_Id & ";")
         ' Only the first matching request is deleted. Errors here are not caught in this handler.
         If MaxRowSE > -1 Then
@@ -406,8 +412,9 @@ Module Visitation
     Public Sub Check_Visitation_Request_Updated(User_Name As String, File_Name As String)
         Dim Notes As String = "", Requested_By As String = "", Surname_1 As String = ""
         Dim flag As Integer, Cloud_Id As Integer, New_Date As Date, Person_id As Integer, Team_Id As Integer, Email As Integer
+        Dim Read_Failed As Boolean
         Try
-            Dim Text_File As New IO.StreamReader(Update_Unpack_Folder & File_Name)
+            Using Text_File As New IO.StreamReader(Update_Unpack_Folder & File_Name)
             flag = 0
             While Text_File.Peek <> -1
                 ' The first pass reads cloud id, date, person id, team id, requested by, email and
@@ -433,10 +440,13 @@ Module Visitation
             End If
             Text_File.Close()
             Text_File.Dispose()
+            End Using
         Catch ex As Exception
             Error_Record(617, ex)
+            Read_Failed = True
         End Try
         Try
+            If Read_Failed Then Exit Try
             ' When no request has this cloud id, the edit of row 0 throws and only 618 is logged.
             OpenSE("SELECT * FROM Tbl_visitation_request WHERE Cloud_ID=" & Cloud_Id & ";")
             EditSE("Request_Date", 0, New_Date)
@@ -499,8 +509,9 @@ Module Visitation
         Dim Notes As String = "", Requested_By As String = "", Surname_1 As String = ""
         Dim flag As Integer, Cloud_Id As Integer, Person_id As Integer, Team_Id As Integer
         Dim Surname_Id As Integer, New_Date As Date, email As Integer
+        Dim Read_Failed As Boolean
         Try
-            Dim Text_File As New IO.StreamReader(Update_Unpack_Folder & File_Name)
+            Using Text_File As New IO.StreamReader(Update_Unpack_Folder & File_Name)
             flag = 0
             While Text_File.Peek <> -1
                 ' The first pass reads cloud id, surname id, date, person id, team id, requested
@@ -527,10 +538,13 @@ Module Visitation
             End If
             Text_File.Close()
             Text_File.Dispose()
+            End Using
         Catch ex As Exception
             Error_Record(621, ex)
+            Read_Failed = True
         End Try
         Try
+            If Read_Failed Then Exit Try
             OpenSE("Tbl_visitation_request")
             AddRowSE()
             RowDataSE("Request_Date", New_Date)
