@@ -6,10 +6,10 @@ Module Weekly_Setup
     ''' </summary>
     Public Sub Check_Weekly_Setup(User_Name As String, File_Name As String)
         Dim a As Integer
+        Dim Reader As IO.StreamReader = Nothing
         Try
             OpenSE("tbl_Weekly_project")
 
-            Dim Reader As IO.StreamReader
             Reader = New IO.StreamReader(Update_Unpack_Folder & File_Name)
             Do While Reader.Peek <> -1
                 ' Converting the one-character string gives a single-separator array for Split.
@@ -179,6 +179,7 @@ Module Weekly_Setup
             ' Any failure reaching here abandons the remaining lines of the file and skips the
             ' process record.
             Error_Record(632, ex)
+            If Reader IsNot Nothing Then Reader.Dispose()
         End Try
     End Sub
 
