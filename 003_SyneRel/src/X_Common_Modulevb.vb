@@ -84,7 +84,7 @@ Module X_Common_Modulevb
                If Backup_Data(x - 1, 0) = -1 Then
                   Try
                      Dim Source As String = Data_Folder & "Church" & CStr(x) & "\" & Family_DB
-                     Dim Destination As String = Backup_Folder & Temp_Date & Family_DB
+                     Dim Destination As String = Backup_Folder & Temp_Date & "Church" & CStr(x) & "_" & Family_DB
                      If System.IO.File.Exists(Source) Then
                         System.IO.File.Copy(Source, Destination, True)
                      End If
@@ -113,6 +113,7 @@ Module X_Common_Modulevb
             objWriter.WriteLine(Now)
             objWriter.Close()
             objWriter.Dispose()
+            System.IO.File.SetCreationTime(Backup_Folder & "Backup_Last_Time.dat", Now)
          End If
       Catch ex As Exception
          Error_Record(5, ex)
