@@ -339,8 +339,10 @@ Module booking_Setup
                             UpdateRowSE()
                             SaveSE()
                             match_id = New_id
+                            found = -1
                         End If
                     End If
+                    If found = 0 Then Continue While
 
                     ' The matched or new local id is linked to the other system's id, so later
                     ' setup updates can find it.
