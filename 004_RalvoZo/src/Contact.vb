@@ -152,6 +152,7 @@ Public Class Contact
                 pass2 = 0
                 Dim file2 As IO.StreamReader
                 file2 = New IO.StreamReader(path + "C_Contacts.dat")
+                Try
                 ' Each line becomes one row, and only fields 0 to 7 are read. A line with fewer
                 ' than eight fields raises an error that the Catch reports, and rows added before
                 ' it stay in the grid.
@@ -168,8 +169,10 @@ Public Class Contact
                     Contact_list.Rows.Item(r).Cells(6).Value = temp(6) 'mobile
                     Contact_list.Rows.Item(r).Cells(7).Value = temp(7) 'email
                 Loop
+                Finally
                 file2.Close()
                 file2.Dispose()
+                End Try
 
                 ' Hides the phone tick and phone text columns; their values are still saved on
                 ' close. This only runs when the file exists.
@@ -185,6 +188,7 @@ Public Class Contact
             change = 0 'NO CHANGES YET
 
         Catch ex As Exception
+            change = 0 'NO CHANGES YET
             Dim message As String = ""
             err("Contact load", ex, message, 0)
         End Try
