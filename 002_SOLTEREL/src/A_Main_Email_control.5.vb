@@ -296,7 +296,7 @@ Partial Public Class A_Main_Email_control
     Private Sub bnt_Attachment_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bnt_Attachment.Click
 
         Try
-            Dim OpenFileDialog1 As New System.Windows.Forms.OpenFileDialog()
+            Using OpenFileDialog1 As New System.Windows.Forms.OpenFileDialog()
 
             Try
                 'When choosing attachments, start in the last attachment folder if there is one
@@ -348,6 +348,7 @@ Partial Public Class A_Main_Email_control
 
 
             btn_Remove.Enabled = True
+            End Using
 
         Catch ex As Exception
             Dim Details As String = ""

@@ -1772,7 +1772,7 @@ Public Class B_Flexible_Email_Control
         Dim strings As String
 
         Try
-            Dim opendlg As New OpenFileDialog()
+            Using opendlg As New OpenFileDialog()
 
             Try
                 ' The dialog starts in the last folder used, or the local data folder if there is
@@ -1825,6 +1825,7 @@ Public Class B_Flexible_Email_Control
             Next
             Attachment_list.Items.Add(file_with_path)
             btn_Remove.Enabled = True
+            End Using
 
             Exit Sub
         Catch ex As Exception

@@ -1164,7 +1164,7 @@ Public Class C_Flexible_Email_Control
 
         Try
             Dim fname As String
-            Dim openFileDialog1 As OpenFileDialog = New OpenFileDialog()
+            Using openFileDialog1 As OpenFileDialog = New OpenFileDialog()
 
             Try
                 If Len(Email_Attachment_Path) > 0 Then
@@ -1208,6 +1208,7 @@ Public Class C_Flexible_Email_Control
             Attachment_list.Items.Add(fname)
 
             btn_Remove.Enabled = True
+            End Using
 
         Catch ex As Exception
 

@@ -7,13 +7,12 @@ Imports System.IO
 Public Class Email_Attachments
 
     Private Sub bnt_Attachment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnt_Attachment.Click
-        Dim ofd As OpenFileDialog
         Dim filename As String
         Dim Idx As Integer
         Dim ErrorReply As String
 
         Try
-            ofd = New OpenFileDialog
+            Using ofd As New OpenFileDialog
 
             ' Uses the remembered folder when one is set; otherwise, or if setting it throws, the
             ' local data folder.
@@ -59,6 +58,7 @@ Public Class Email_Attachments
             ' Remove stays enabled only while the list has items; removing the last one disables
             ' it again.
             btn_Remove.Enabled = True
+            End Using
         Catch ex As Exception
             ErrorReply = ""
             err("C Add Email Attachment", ex, ErrorReply, 0)

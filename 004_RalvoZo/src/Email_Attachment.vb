@@ -33,7 +33,7 @@ Public Class Email_Attachment
         Dim attachment_file As String
         Try
             'Open a dialog window to prompt the user to select a file to upload
-            Dim dialog As New OpenFileDialog()
+            Using dialog As New OpenFileDialog()
             dialog.InitialDirectory = local_Data_Saving_Folder
             dialog.Title = "Select File to add as attachment" 'Label the prompt about what to do
             If dialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
@@ -59,6 +59,7 @@ Public Class Email_Attachment
             Attachment_list.Items.Add(attachment_file)
             'Enable remove button
             btn_Remove.Enabled = True
+            End Using
         Catch ex As Exception
             'Report any errors
             Dim error_string As String = ""

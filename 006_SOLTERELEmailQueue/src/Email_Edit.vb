@@ -654,11 +654,10 @@ Public Class Email_Edit
 
     End Sub
     Private Sub bnt_Attachment_Click(sender As Object, e As EventArgs) Handles bnt_Attachment.Click
-        Dim fileChoose As OpenFileDialog
         Dim sEmailAttachment As String
 
         Try
-            fileChoose = New OpenFileDialog
+            Using fileChoose As New OpenFileDialog
             fileChoose.InitialDirectory = local_Data_Saving_Folder
             fileChoose.Title = "Select File to add as attachment"
 
@@ -677,6 +676,7 @@ Public Class Email_Edit
             Call ListBuild(Attachment_list, sEmailAttachment, 2)
 
             btn_Remove.Enabled = True
+            End Using
 
         Catch ex As Exception
             Call err("Email Edit Attachment", ex, "", 0)
