@@ -57,7 +57,7 @@ Public Class Email_History
                 FileGet(1, Sms_Logdate, R)
                 temp_rec_b = Sms_Logdate.Date_Done
                 ' Slots whose date reads back empty are not listed. Delete blanks a slot this way.
-                If Len(temp_rec_b) > 0 Then
+                If Len(Trim(Replace(temp_rec_b, Chr(0), ""))) > 0 Then
                     temp_rec_a = Convert_Short_Date_Time(temp_rec_b)
                     ' The slot number is stored with the item and also names that email's .eml
                     ' file.
@@ -75,7 +75,7 @@ Public Class Email_History
                 For R = 200 To I + 1 Step -1
                     FileGet(1, Sms_Logdate, R)
                     temp_rec_b = Sms_Logdate.Date_Done
-                    If Len(temp_rec_b) > 0 Then
+                    If Len(Trim(Replace(temp_rec_b, Chr(0), ""))) > 0 Then
                         temp_rec_a = Convert_Short_Date_Time(temp_rec_b)
                         ListBuild(Email_list, temp_rec_a, R)
                     End If
@@ -90,6 +90,7 @@ Public Class Email_History
             If Email_list.Items.Count > 0 Then Email_list.SelectedIndex = 0
 
         Catch ex As Exception
+            FileClose(1)
             err("SMS History Load sub", ex)
         End Try
     End Sub
@@ -177,7 +178,7 @@ Public Class Email_History
         If loaded = 0 Then
             loaded = -1
             If Email_list.Items.Count = 0 Then
-                MsgBox("Currently no records exist of Email messages being sent from this program", 12, pc)
+                MsgBox("Currently no records exist of Email messages being sent from this program", 64, pc)
             End If
         End If
     End Sub
