@@ -329,6 +329,7 @@ Public Class Email_Main_Menu
             Dim comma1() As String
             Dim Row_add As Integer
 
+            Try
             Contact_list.Rows.Clear()
             Do While myStream5.Peek <> -1
                 line = myStream5.ReadLine()
@@ -343,8 +344,10 @@ Public Class Email_Main_Menu
                     Contact_list.Rows(Row_add).Cells(3).Value = comma1(7)
                 End If
             Loop
+            Finally
             myStream5.Close()
             myStream5.Dispose()
+            End Try
         End If
     End Sub
 

@@ -97,6 +97,7 @@ Public Class SMS_Main_Menu
             Dim dummy_string As String
             Dim _line() As String
             Dim MyIndex As Integer
+            Try
             Contact_list.Rows.Clear()
             Do While objReader.Peek() <> -1
                 dummy_string = objReader.ReadLine()
@@ -123,8 +124,10 @@ Public Class SMS_Main_Menu
                     Contact_list.Rows(MyIndex).Cells(5).Value = _line(6)
                 End If
             Loop
+            Finally
             objReader.Close()
             objReader.Dispose()
+            End Try
             ' The tag count is rebuilt from the grid so flags loaded from the file are included in
             ' the totals.
             work_out_tag()
