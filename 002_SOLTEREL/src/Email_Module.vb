@@ -336,6 +336,7 @@ Module Email_Module
 	err:
 		On Error GoTo -1
 		On Error Resume Next
+		fil.Close()
 		'need to remove all the existing files in the directory and then reload the files as zero bytes files are stopping the reload of images for
 		'older emails previous to this version.  Working fine for emails previous now !!!!!!!!!!
 		Common_File.RemoveFiles(pth, "*.*")

@@ -185,11 +185,12 @@ Module Email_common
         load_mesg.LoadMessage(load_pth)
 
         load_mesg.Parser.WorkingFolder = pth
-        Dim myStream As New IO.StreamWriter(pth & "Retreive.html", False)
-        'loading the Html content of a MailMessage and saving its related files to the specified folder
+        Using myStream As New IO.StreamWriter(pth & "Retreive.html", False)
+            'loading the Html content of a MailMessage and saving its related files to the specified folder
 
-        myStream.Write(load_mesg.GetHtmlAndSaveRelatedFiles(pth, MailBee.Mime.VirtualMappingType.NonVirtual, MailBee.Mime.MessageFolderBehavior.CreateAlways))
-        myStream.Close()
+            myStream.Write(load_mesg.GetHtmlAndSaveRelatedFiles(pth, MailBee.Mime.VirtualMappingType.NonVirtual, MailBee.Mime.MessageFolderBehavior.CreateAlways))
+            myStream.Close()
+        End Using
 
         Dim smtp As New MailBee.SmtpMail.Smtp
 
