@@ -1412,7 +1412,7 @@ err_local_drive:
                 Application.DoEvents()
             Loop
             Dim Check_List_Folders_exist As Integer
-            Connect(3)
+            Check_List_Folders_exist = Connect(3)
             If Check_List_Folders_exist = -1 Then Exit Sub
             ChangeCurrentFolder(Update_folder_On_Net)
             Remove_Old_Local_File(Update_Path & Update_File_Info)
@@ -1488,7 +1488,7 @@ err_local_drive:
             Current_Version = find_Version()
             Dim new_version As Integer
             Dim Check_List_Folders_exist As Integer
-            Connect(3)
+            Check_List_Folders_exist = Connect(3)
             If Check_List_Folders_exist = -1 Then Exit Function
             ChangeCurrentFolder(Update_folder_On_Net)
             Remove_Old_Local_File(Update_Path & Update_File_Info)

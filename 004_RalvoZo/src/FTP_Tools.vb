@@ -41,7 +41,7 @@ Not_successful:
             m_client.Connect(host)
         End If
     End Sub
-    Public Sub Connect(provider As Integer)
+    Public Function Connect(provider As Integer) As Integer
         m_client.Timeout = 60
 
         'Connect to FTP Server
@@ -52,6 +52,7 @@ Not_successful:
                 Dim pass As String = "<download-password>"
                 m_client.Login(username, pass)
             Catch ex As Exception
+                Connect = -1
             End Try
         End If
 
@@ -63,9 +64,10 @@ Not_successful:
                 m_client.Login(username, pass)
 
             Catch ex As Exception
+                Connect = -1
             End Try
         End If
-    End Sub
+    End Function
     Public Sub Disconnect()
 
 
@@ -87,6 +89,7 @@ Not_successful:
 
         Exit Sub
 fail_:
+        MsgBox("Unable to change remote folder" & vbCr & vbCr & Information.Err.Description, MsgBoxStyle.Information, Startup_Shutdown.Pc)
     End Sub
 
     Public Sub ReceiveFile(fileName As String)
@@ -141,6 +144,7 @@ fail_:
         Try
             m_client.SendFile(afLocal.FullName, afLocal.Name, append)
         Catch ex As Exception
+            MsgBox("Unable to upload file" & vbCr & vbCr & ex.Message, MsgBoxStyle.Information, Startup_Shutdown.Pc)
             Exit Sub
         End Try
 
@@ -175,11 +179,11 @@ failed:
                 Exit Sub
             End Try
             While sl(i) <> Nothing
-                For x = Len(sl(i)) To 0 Step -1
+                For x = Len(sl(i)) To 1 Step -1
 
                     test = Mid(sl(i), x, 1)
                     charCode = Asc(Mid(sl(i), x, 1))
-                    If Mid(sl(i), x, 1) = " " Then
+                    If x = 1 OrElse Mid(sl(i), x, 1) = " " Then
                         list_box.Items.Add(Trim(Microsoft.VisualBasic.Right(sl(i), Len(sl(i)) - x + 1)))
                         i = i + 1
                         Exit For

@@ -636,7 +636,7 @@ DriveException:
                 Application.DoEvents()
             Loop
             Dim connect_OK As Integer
-            connect(3)
+            connect_OK = connect(3)
             If connect_OK = True Then Exit Sub
             ChangeCurrentFolder(Update_folder_On_Net)
             Remove_Old_Local_File(Update_Path & Update_File_Info)
