@@ -161,11 +161,7 @@ Public Class Import_load
                 If Sms_installed.GetItemChecked(x) = True Then
                     ss = ListItemD9(Sms_installed, x)
 
-                    If System.IO.File.Exists(lists_path & ss) Then
-                        System.IO.File.Delete(lists_path & ss)
-                    End If
-
-                    System.IO.File.Copy(upload_path & ss, lists_path & ss)
+                    System.IO.File.Copy(upload_path & ss, lists_path & ss, True)
 
                 End If
 
@@ -174,11 +170,7 @@ Public Class Import_load
                 If Email_installed.GetItemChecked(x) = True Then
                     ss = ListItemD9(Email_installed, x)
 
-                    If System.IO.File.Exists(lists_path & ss) Then
-                        System.IO.File.Delete(lists_path & ss)
-                    End If
-
-                    System.IO.File.Copy(upload_path & ss, lists_path & ss)
+                    System.IO.File.Copy(upload_path & ss, lists_path & ss, True)
 
                 End If
 
