@@ -493,7 +493,7 @@ Public Class Main_Menu
                 f_surname = Trim(Com_Send.E_Surname)
                 p_email = Trim(Com_Send.E_Data)
                 ' A name field whose first character is Chr(0) is shown as blank.
-                If Asc(f_name) = 0 Then f_name = ""
+                If Len(f_name) > 0 AndAlso Asc(f_name) = 0 Then f_name = ""
                 ' family_group = -1 marks a family entry, which is shown as "Surname Family".
                 If family_group = -1 Then
                     f_surname = f_surname & " Family"
@@ -506,10 +506,11 @@ Public Class Main_Menu
                 ' open the first row's checkbox for editing.
                 List_data.CurrentCell = List_data.Item(4, 0)
             End If
-            FileClose(1)
         Catch ex As Exception
             Dim outmessage As String = ""
             Call err("Communicator Main Menu Load Table", ex, outmessage, 0)
+        Finally
+            FileClose(1)
         End Try
     End Sub
     Private Sub Email_List_DoubleClick(sender As Object, e As EventArgs) Handles Email_List.DoubleClick
