@@ -17,7 +17,7 @@ Public Class Password
                 sw.Close()
                 sw.Dispose()
                 Password_active = -1
-                Password_entry = Text_in.Text
+                Password_entry = Trim(Text_in.Text)
             Else
                 Password_active = 0
             End If
