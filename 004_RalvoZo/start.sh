@@ -10,6 +10,9 @@ root="$(cd "$(dirname "$0")/.." && pwd)"
 layout_only=0; [ "${1:-}" = --layout ] && { layout_only=1; shift; }
 data="${1:-/tmp/ralvozo-data/}"; data="${data%/}/"
 mkdir -p "${data}Pastoral_Care_14_Data/Local_settings" "${data}Pastoral_Care_14_Data/Update"
+# The program makes its SMS_Saved folder and keeps saved SMS in Sms_Saved (one folder on Windows).
+mkdir -p "${data}Pastoral_Care_14_Data/Pastoral_Care_Communicator/SMS_Saved"
+ln -sfn SMS_Saved "${data}Pastoral_Care_14_Data/Pastoral_Care_Communicator/Sms_Saved"
 [ $layout_only = 0 ] || exit 0
 mkdir -p /tmp/ralvozo-gateway /tmp/ralvozo-run
 cd "$root/004_RalvoZo/src/bin/Release"

@@ -7,6 +7,9 @@ set -eu
 root="$(cd "$(dirname "$0")/.." && pwd)"
 data="${1:-/tmp/directory-data/}"; data="${data%/}/"
 mkdir -p "$data" /tmp/directory-gateway /tmp/directory-run
+# The program makes its SMS_Saved folder and keeps saved SMS in Sms_Saved (one folder on Windows).
+mkdir -p "${data}Pastoral_Care_14_Data/Pastoral_Care_Directory/SMS_Saved"
+ln -sfn SMS_Saved "${data}Pastoral_Care_14_Data/Pastoral_Care_Directory/Sms_Saved"
 cd "$root/005_SOLTERELDirectory/src/bin/Release"
 echo "$data" > local_data_drive.dat
 # The gateway stops when its standard input ends: keep it open while the program runs.

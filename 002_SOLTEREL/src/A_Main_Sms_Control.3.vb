@@ -360,8 +360,8 @@ Partial Public Class A_Main_Sms_Control
             SMS_String_Length = Len(SMS_String)
 
             ' 160 characters fit in one text; longer messages use 153 characters per part. For
-            ' example, 200 characters make 2 texts and 765 make 5. Above 765 no branch matches and
-            ' both labels keep their previous values.
+            ' example, 200 characters make 2 texts and 765 make 5. Above 765 the same 153 characters
+            ' per extra text continues.
             If SMS_String_Length = 0 Then
                 label_Txt.Text = 0
                 Label_Characters.Text = 0

@@ -569,8 +569,8 @@ Partial Public Class B_Flexible_Sms_Control
             End If
 
             ' Tiers: 0 chars gives 0; 1-160 gives 1; 161-306 gives 2; 307-459 gives 3; 460-612
-            ' gives 4; 613-765 gives 5. For example, 200 chars gives 2. Above 765 no branch
-            ' matches and both labels keep their old values.
+            ' gives 4; 613-765 gives 5. For example, 200 chars gives 2. Above 765 the same 153
+            ' characters per extra text continues.
             txt_length = Len(Sms_Message)
             If txt_length = 0 Then
                 label_Txt.Text = 0

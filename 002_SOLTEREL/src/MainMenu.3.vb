@@ -494,7 +494,7 @@ Partial Public Class MainMenu
             ' Length is taken after Trim, so leading and trailing spaces are not counted. For
             ' example, 160 characters give 1 message, 161 give 2, 306 give 2 and 307 give 3. Each
             ' band after the first holds 153 characters, so 765 (5 × 153) is the most that still
-            ' counts as 5. Above 765 no branch matches, and both labels keep their last values.
+            ' counts as 5. Above 765 the same 153 characters per extra text continues.
             GSM_Num = (Len(Sms_message))
             If GSM_Num = 0 Then
                 Me.label_Txt.Text = 0

@@ -242,8 +242,8 @@ Public Class SMS_Main_Menu
 
             file_path = Sms_Path & PassA & ".Src"
             Fs = New StreamReader(file_path)
-            ' Only the first line is read back. save_SMS writes the trimmed message as one block.
-            Sms_Text.Text = Fs.ReadLine
+            ' The whole file is read back. save_SMS writes the trimmed message as one block.
+            Sms_Text.Text = Fs.ReadToEnd
             Fs.Close()
             Fs.Dispose()
 
@@ -296,8 +296,7 @@ Public Class SMS_Main_Menu
         End Try
     End Sub
     Private Sub Sms_Text_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Sms_Text.KeyPress
-        ' Enter is dropped, so the message stays a single line that save and retrieve can
-        ' round-trip.
+        ' Enter is dropped, so a typed message stays a single line.
         If e.KeyChar = Chr(13) Then
             'disable enter key presses so that only one SMS is counted unless after clicking the Return() key which triggers a check of characters entered so far
             e.KeyChar = Chr(0)
@@ -376,8 +375,7 @@ Public Class SMS_Main_Menu
             ElseIf Available_Characters > 153 And Available_Characters < 307 Then
                 ' The bands give 1 text up to 160 characters, then 153 per extra text: 161-306 is
                 ' 2, 307-459 is 3, 460-612 is 4 and 613-765 is 5. For example, 200 characters
-                ' gives 2 texts. Above 765 no branch matches, so both labels keep their previous
-                ' values.
+                ' gives 2 texts. Above 765 the same 153 characters per extra text continues.
                 label_Txt.Text = 2
                 Label_Characters.Text = Available_Characters
 
@@ -389,6 +387,9 @@ Public Class SMS_Main_Menu
                 Label_Characters.Text = Available_Characters
             ElseIf Available_Characters > 612 And Available_Characters < 766 Then
                 label_Txt.Text = 5
+                Label_Characters.Text = Available_Characters
+            Else
+                label_Txt.Text = (Available_Characters - 1) \ 153 + 1
                 Label_Characters.Text = Available_Characters
             End If
 
