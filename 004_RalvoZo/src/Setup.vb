@@ -27,7 +27,7 @@ Public Class Setup
     ''' <summary>
     ''' CheckedChanged fires for the button losing the check as well as the one gaining it, which is
     ''' why the flag is set before the If. Australia fixes the country code at 61 and needs a
-    ''' landline area code. The mobile prefix keeps what it holds (the default is "04").
+    ''' landline area code. The mobile prefix is set to "04".
     ''' </summary>
     Private Sub Option1_CheckedChanged(sender As Object, e As EventArgs) Handles Option1.CheckedChanged
         SMS_Change = -1
@@ -42,6 +42,7 @@ Public Class Setup
             Label20.Enabled = True
             ' The integer is converted to the text "61".
             Area_code1.Text = 61
+            First_digits1.Text = "04"
             First_digits1.Enabled = False
             Label23.Enabled = False
             Label22.Enabled = False
