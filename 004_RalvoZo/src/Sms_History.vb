@@ -62,7 +62,7 @@ Public Class Sms_History
             For Fpos = X To 1 Step -1
 
                 FileGet(1, Sms_log, Fpos)
-                t1 = Sms_log.Date_Done
+                t1 = Trim(Replace(Sms_log.Date_Done, vbNullChar, ""))
                 ' A blank slot is a deleted record and is left out of the list.
                 If Len(t1) > 0 Then
                     Date_E = Convert_Short_Date_Time(t1)
@@ -81,7 +81,7 @@ Public Class Sms_History
             If temp = 0 Then
                 For Fpos = 200 To X + 1 Step -1
                     FileGet(1, Sms_log, Fpos)
-                    t1 = Sms_log.Date_Done
+                    t1 = Trim(Replace(Sms_log.Date_Done, vbNullChar, ""))
                     If Len(t1) > 0 Then
                         Date_E = Convert_Short_Date_Time(t1)
                         Call List_Controls.ListBuild(Sms_list, Date_E, Fpos)
@@ -95,6 +95,7 @@ Public Class Sms_History
 
             If Sms_list.Items.Count > 0 Then Sms_list.SelectedIndex = 0
         Catch ex As Exception
+            FileClose(1)
             Dim str As String = ""
             Call Error_Control.err("SMS History Load sub", ex, str, 0)
         End Try
@@ -170,7 +171,7 @@ Public Class Sms_History
         ' The flag makes the empty-history message appear only the first time the form is shown.
         If loaded = 0 Then
             loaded = -1
-            If Sms_list.Items.Count = 0 Then MsgBox("Currently no records exist of SMS messages being sent from Communicator", 12, Pc)
+            If Sms_list.Items.Count = 0 Then MsgBox("Currently no records exist of SMS messages being sent from Communicator", MsgBoxStyle.Information, Pc)
         End If
 
     End Sub
