@@ -63,6 +63,8 @@ Public Class Sms_Retrieve
                 SR.Dispose()
             End If
         Catch ex As Exception
+            Me.Preview.Text = ""
+            Error_Control.err("SMS Retrieve preview", ex)
         End Try
     End Sub
 
