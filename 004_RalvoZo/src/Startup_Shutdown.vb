@@ -592,7 +592,7 @@ Module Startup_Shutdown
             Exit Sub
         End If
         local_data_drive = path_file
-        path1_file = root_path & "local_data_drive.dat"
+        path1_file = Application.StartupPath & "\" & "local_data_drive.dat"
         If File.Exists(path1_file) Then
             Dim rfilex As New StreamReader(path1_file)
             local_data_drive = Trim(rfilex.ReadLine)
@@ -690,7 +690,7 @@ L1:
             Dim session_returnED As Integer
             ' get update file to determine downloaded update
 
-            Connect(3)
+            session_returnED = Connect(3)
             If session_returnED = -1 Then Exit Sub
             ChangeCurrentFolder(Update_folder_On_Net)
             Remove_Old_Local_File(Update_Path & Update_File_Info)

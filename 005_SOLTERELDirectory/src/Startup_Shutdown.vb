@@ -540,7 +540,7 @@ Module Startup_Shutdown
 
             local_data_drive = std_drive ' default
 
-            dustbin = root_path & "local_data_drive.dat"
+            dustbin = Application.StartupPath & "\" & "local_data_drive.dat"
             If File.Exists(dustbin) = True Then
 
                 reader = New StreamReader(dustbin)

@@ -19,7 +19,7 @@ Module Ui
 
     ''' <summary>
     ''' Starts the Directory from its entry (Directory_Start.Main runs the main menu, whose constructor runs
-    ''' Startup_Shutdown.main) on a window thread of its own. The working folder's local_data_drive.dat points the
+    ''' Startup_Shutdown.main) on a window thread of its own. local_data_drive.dat beside the program (the runner) points the
     ''' data at a temporary folder; Update.dat there turns off the update check over the net.
     ''' </summary>
     Private Sub EnsureThread()
@@ -28,7 +28,7 @@ Module Ui
         Dim folder = DataDrive & "Pastoral_Care_14_Data/Pastoral_Care_Directory/"
         Directory.CreateDirectory(folder)
         File.WriteAllLines(folder & "Update.dat", {"0", "14"})
-        File.WriteAllText("local_data_drive.dat", DataDrive)
+        File.WriteAllText(Path.Combine(Application.StartupPath, "local_data_drive.dat"), DataDrive)
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(Sub()
                                 ' An exception the window thread does not catch is kept, as a message that no test expects.

@@ -81,7 +81,7 @@ Public Module Program
         Directory.CreateDirectory(folder)
         ' The data folder as the start script lays it out (its settings and update folders).
         Process.Start("bash", Start_Script() & " --layout " & Data).WaitForExit()
-        File.WriteAllText("local_data_drive.dat", Data & "/")
+        File.WriteAllText(Path.Combine(Application.StartupPath, "local_data_drive.dat"), Data & "/") ' beside the program (the test runner)
         File.WriteAllLines(Path.Combine(Data, "Pastoral_Care_14_Data", "Local_settings", "Update_contact.dat"), {"Tester", "Test Church", "tester@example.org"})
         File.WriteAllLines(Path.Combine(folder, "Update.dat"), {"0", "14"})
         Smtp = New Smtp_Listener()
