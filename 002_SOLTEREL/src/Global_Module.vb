@@ -136,6 +136,7 @@ Module Global_Module
     End Function
 
     Public Sub Global_Test_Email()
+        Dim mailer As Smtp = Nothing
         Try
             If Len(Trim(Global_setup.smtp.Text)) = 0 Then
                 MsgBox("Please enter the SMTP server address before attempting to send a email. The SMTP address will be provided to you by your internet provider", MsgBoxStyle.Information, Pc)
@@ -182,7 +183,7 @@ Module Global_Module
             Dim success As Integer = Test
             CursorBusy()
             MailBee.Global.LicenseKey = Mailbee_license
-            Dim mailer As Smtp = New Smtp()
+            mailer = New Smtp()
             Dim LogFileName = Find_Email_Log_File("Global Setup")
             mailer.Log.Enabled = True
             mailer.Log.Filename = LogFileName
@@ -270,7 +271,7 @@ Module Global_Module
             mailer.Message.BodyPlainText = "This is a test email sent from Pastoral Care at " & Now()
             Dim smtp_error_message = ""
             ' Only these two exception types are turned into a message. Any other type goes to the
-            ' outer Catch, which skips Dispose and CursorFree.
+            ' outer Catch.
             Try
                 mailer.Send()
                 success = -1
@@ -337,6 +338,8 @@ Module Global_Module
 
 
         Catch ex As Exception
+            If mailer IsNot Nothing Then mailer.Dispose()
+            CursorFree()
             Dim area As String = ""
             err("Global Email Setup", ex, area, 0)
         End Try

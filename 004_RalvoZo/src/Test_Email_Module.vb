@@ -8,6 +8,7 @@ Module Test_Email_Module
         Dim pass As Integer
         Dim email_server As String
         Dim mailbee_Smtp_Server As MailBee.SmtpMail.SmtpServer
+        Dim mailbee_Smtp As MailBee.SmtpMail.Smtp = Nothing
         Dim smtp As String
         Dim username As String
         Dim password As String
@@ -70,7 +71,7 @@ Module Test_Email_Module
 
             ' The licence key is set before the Smtp object is constructed.
             MailBee.Global.LicenseKey = Mailbee_license
-            Dim mailbee_Smtp As New MailBee.SmtpMail.Smtp
+            mailbee_Smtp = New MailBee.SmtpMail.Smtp
 
             smtp = Trim(Setup.SMTP.Text)
             ' Credentials are passed only when authentication is ticked. Trimming means leading or
@@ -218,6 +219,8 @@ Module Test_Email_Module
                 Test_Email_Error.ShowDialog()
             End If
         Catch ex As Exception
+            If mailbee_Smtp IsNot Nothing Then mailbee_Smtp.Dispose()
+            Call CursorFree()
             x14 = ""
             Call err("Global Email Setup", ex, x14, 0)
         End Try

@@ -42,6 +42,7 @@ Module Email_Test
                 MsgBox("The test email was unable to be sent." & Carriage_R_D & error1, vbInformation, Pc)
             End If
         Catch ex As Exception
+            Call CursorFree()
             Call err("Email Queue Test Email", ex, "", 0)
         End Try
     End Sub
