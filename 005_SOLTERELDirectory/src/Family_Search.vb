@@ -130,6 +130,7 @@ Public Class Family_Search
             Exit Sub
         Catch ex As Exception
             Str = ""
+            FileClose(1)
 
             err("Family search load families", ex, Str, 0)
         End Try
