@@ -229,6 +229,8 @@ Public Class Family_View
         Catch ex As Exception
             ' No record text is passed with the error.
             genericrecord = ""
+            FileClose(1)
+            FileClose(2)
 
             Call Error_Control.err("Family View load family", ex, genericrecord, 0)
         End Try
@@ -272,7 +274,7 @@ Public Class Family_View
 
         ' The SMS screen takes the family through pass1. The window size is saved before this form
         ' is disposed.
-        pass1 = Family_File_index
+        pass1 = current_file_position
         Family_To_List(pass1, ".sms")
 
 
@@ -286,7 +288,7 @@ Public Class Family_View
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
 
-        pass1 = Family_File_index
+        pass1 = current_file_position
         Family_To_List(pass1, ".eml")
 
         Call Get_Window_Size(Me)
@@ -634,7 +636,7 @@ Public Class Family_View
 
     Private Sub Tool_Map_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tool_Map.Click
         ' The map screen reads the family through pass2.
-        pass2 = Family_File_index
+        pass2 = current_file_position
 
         Mapping_Control.ShowDialog()
 
