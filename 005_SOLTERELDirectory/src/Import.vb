@@ -128,9 +128,9 @@ Public Class Import
             f = 0
             If IO.File.Exists(upload_path & "Family_Details.dat") Then f = 1
             If IO.File.Exists(upload_path & "Personal_Details.dat") Then f += 1
-            ' Exactly one of the two detail files means an incomplete archive. Both must come
+            ' Anything other than both detail files means an incomplete archive. Both must come
             ' together.
-            If f = 1 Then
+            If f <> 2 Then
                 MsgBox("The data imported was an incomplete Directory import file, please obtain a new import file to load into the program", MsgBoxStyle.Information, Pc)
                 Close()
                 Exit Sub
@@ -179,6 +179,7 @@ Public Class Import
         Catch ex As Exception
 
             MsgBox("The program was unable to open the import file" & Carriage_R_D & "The following is the error message received" & Carriage_R_D & ex.Message, MsgBoxStyle.Information, Pc)
+            Close()
         End Try
 
     End Sub
