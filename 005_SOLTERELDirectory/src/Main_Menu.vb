@@ -182,6 +182,7 @@ Public Class Main_Menu
                 ToolStripButton_reports.Enabled = False
             End If
         Catch ex As Exception
+            FileClose(1)
             err("Directory load families", ex, "", 0)
         End Try
     End Sub
