@@ -94,12 +94,13 @@ Public Class Mapping_Control
         line = line & If(Display2.Checked, "&t=k", If(Display3.Checked, "&t=h", "&t=m")) & "&q="
         Dim parts As New List(Of String)
         For Each part As String In {street, street2, suburb, postcode, state, country}
-            If Len(part) > 0 Then parts.Add(part)
+            If Len(part) > 0 Then parts.Add(System.Net.WebUtility.UrlEncode(part))
         Next
         line = Replace(line & String.Join("+", parts), " ", "+")
         Try
             Process.Start(line)
         Catch ex As Exception
+            MsgBox("The map could not be opened in the web browser", MsgBoxStyle.Information, Pc)
         End Try
     End Sub
 

@@ -174,6 +174,7 @@ If Len(ChkD(Fm_Details.F_country)) > 0 Then country = ChkD(Fm_Details.F_country)
 
         Catch ex As Exception
 
+            FileClose(1)
             Dim em As String = ""
             err("mapping config shown", ex, em, 0)
 
@@ -257,27 +258,27 @@ If Len(ChkD(Fm_Details.F_country)) > 0 Then country = ChkD(Fm_Details.F_country)
             line = line & "&q="
 
             If Len(street) > 0 Then
-                address = address & "+" & street
+                address = address & "+" & System.Net.WebUtility.UrlEncode(street)
             End If
 
             If Len(street2) > 0 Then
-                address = address & "+" & street2
+                address = address & "+" & System.Net.WebUtility.UrlEncode(street2)
             End If
 
             If Len(suburb) > 0 Then
-                address = address & "+" & suburb
+                address = address & "+" & System.Net.WebUtility.UrlEncode(suburb)
             End If
 
             If Len(postcode) > 0 Then
-                address = address & "+" & postcode
+                address = address & "+" & System.Net.WebUtility.UrlEncode(postcode)
             End If
 
             If Len(state) > 0 Then
-                address = address & "+" & state
+                address = address & "+" & System.Net.WebUtility.UrlEncode(state)
             End If
 
             If Len(country) > 0 Then
-                address = address & "+" & country
+                address = address & "+" & System.Net.WebUtility.UrlEncode(country)
             End If
 
             ' Street is never empty here, so the joined address always begins with a "+".
@@ -291,13 +292,15 @@ If Len(ChkD(Fm_Details.F_country)) > 0 Then country = ChkD(Fm_Details.F_country)
             ' "q=1+Sample+Street+Sampleton+3999+Victoria+Australia".
             line = Replace(line, " ", "+")
 
-            ' A failure to open the browser is ignored and never reaches err.
+            ' A failure to open the browser restores the cursor and shows a message.
             Try
                 CursorBusy()
                 Process.Start(line)
                 CursorFree()
 
             Catch ex As Exception
+                CursorFree()
+                MsgBox("The map could not be opened in the web browser", MsgBoxStyle.Information, Pc)
             End Try
 
         Catch ex As Exception

@@ -144,7 +144,7 @@ Public Class Registry_Tests
             Dim output As String = run.Run(39, "map")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
-            Assert.DoesNotContain("MESSAGE", output.Substring(output.IndexOf("STARTED"))) ' no record is opened when Find closes after the map
+            Assert.DoesNotContain("MESSAGE", output.Substring(output.IndexOf("STARTED")).Replace("MESSAGE The map could not be opened in the web browser", "")) ' no record is opened when Find closes after the map (no browser here)
             Assert.Contains("MAP John Smith|1 Church St|Parramatta 2150|NSW|Australia", output)
         End Using
     End Sub
