@@ -274,7 +274,7 @@ Module Sms_Module
         ' gives "0.12", "6.5" gives "0.065", "12.5" gives "0.125". An empty value gives "0.",
         ' which Val reads as 0.
         If InStr(new_sms_cost, ".") > 0 Then
-            x1 = 1
+            x1 = Len(new_sms_cost) - InStr(new_sms_cost, ".")
             new_sms_cost = new_sms_cost.Replace(".", "")
         Else
             x1 = 0

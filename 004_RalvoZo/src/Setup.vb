@@ -243,7 +243,7 @@ Public Class Setup
                 Dim send_number As String
                 send_number = Trim(Sms_address1.Text)
                 ' Pasting can still bring in spaces, because Sms_address1_KeyPress blocks only
-                ' typed ones. The global set below keeps the trimmed text with any inner spaces.
+                ' typed ones.
                 send_number = send_number.Replace(" ", "")
                 writer_emailserver.WriteLine(Trim(sms_name1.Text))
                 writer_emailserver.WriteLine(Trim(sms_password1.Text))
@@ -264,7 +264,7 @@ Public Class Setup
                 Sms_Option = Str(a)
                 Sms_Name = (Trim(sms_name1.Text))
                 Sms_Password = Trim(sms_password1.Text)
-                Sms_Return_Mobile = Trim(Sms_address1.Text)
+                Sms_Return_Mobile = send_number
                 Sms_International_Area = Trim(Area_code1.Text)
                 Sms_Cost_fixed = Trim(Cost1.Text)
                 Sms_First_Digits = Trim(First_digits1.Text)
@@ -310,8 +310,8 @@ Public Class Setup
                 save_email_settings()
             End If
             ' Converts the cents in Cost1 into a dollar string. For example, "8" gives "0.08",
-            ' "10" gives "0.10", and "8.5" gives "0.085". For "8.5" the dot is removed and one is
-            ' taken off the length check. This runs on every close that reaches it, including
+            ' "10" gives "0.10", and "8.5" gives "0.085". For "8.5" the dot is removed and the digits after
+            ' it are taken off the length check. This runs on every close that reaches it, including
             ' Cancel. It uses the stored Sms_Cost_fixed, not the text box.
             Sms_Cost = Sms_Cost_fixed
             If Len(Trim(Sms_Cost)) > 0 Then
@@ -319,7 +319,7 @@ Public Class Setup
                 Cost_check = Sms_Cost
                 Dim add As Integer
                 If InStr(Cost_check, ".") > 0 Then
-                    add = 1
+                    add = Len(Cost_check) - InStr(Cost_check, ".")
                     Cost_check = Cost_check.Replace(".", "")
                 Else
                     add = 0

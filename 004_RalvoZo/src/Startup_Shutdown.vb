@@ -497,13 +497,13 @@ Module Startup_Shutdown
             Sms_Cost_fixed = rfilec.ReadLine
             Sms_Cost = Sms_Cost_fixed
             ' Turns the stored cost into a fraction of one unit. For example, "5" becomes "0.05"
-            ' and "12" becomes "0.12". A dot is removed from the digits and is not counted in the
-            ' length. Sms_Cost_fixed keeps the value exactly as read.
+            ' and "12" becomes "0.12". A dot is removed from the digits, and the digits after it are not
+            ' counted in the length. Sms_Cost_fixed keeps the value exactly as read.
             If Len(Trim(Sms_Cost)) > 0 Then
                 Dim m_text As String = Sms_Cost
                 Dim idecimal As Integer
                 If InStr(m_text, ".") > 0 Then
-                    idecimal = 1
+                    idecimal = Len(m_text) - InStr(m_text, ".")
                     m_text = m_text.Replace(".", "")
                 Else
                     idecimal = 0

@@ -275,7 +275,7 @@ Public Class Setup
                 Sms_Option = Str(Sms_Radio)
                 Sms_Name = Trim(sms_name1.Text)
                 Sms_Password = Trim(sms_password1.Text)
-                Sms_Return_Mobile = Trim(Sms_address1.Text)
+                Sms_Return_Mobile = a
                 Sms_International_Area = Trim(Area_code1.Text)
                 Sms_Cost_fixed = Trim(Cost1.Text)
                 Sms_First_Digits = Trim(First_digits1.Text)
@@ -334,7 +334,7 @@ Public Class Setup
                 Dim Test_Str As String = Sms_Cost
                 Dim FoundChar As Integer
                 If InStr(Test_Str, ".", CompareMethod.Binary) > 0 Then
-                    FoundChar = 1
+                    FoundChar = Len(Test_Str) - InStr(Test_Str, ".", CompareMethod.Binary)
                     Test_Str = Test_Str.Replace(".", "")
                 Else
                     FoundChar = 0

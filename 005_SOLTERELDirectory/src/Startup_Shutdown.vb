@@ -439,7 +439,7 @@ Module Startup_Shutdown
                 c = Sms_Cost
                 Dim n As Integer
                 If InStr(c, ".") > 0 Then
-                    n = 1
+                    n = Len(c) - InStr(c, ".")
                     c = c.Replace(".", "")
                 Else
                     n = 0
