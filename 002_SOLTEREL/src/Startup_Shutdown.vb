@@ -1809,7 +1809,7 @@ Module Startup_Shutdown
                 Return -1
             End If
             Windows_XP_Active = -1
-            If Environment.OSVersion.Version.Minor = 1 AndAlso Environment.OSVersion.Version.Build = 2600 Then
+            If Environment.OSVersion.Version.Minor = 1 AndAlso Environment.OSVersion.Version.Build = 2600 AndAlso Environment.OSVersion.Version.MajorRevision >= 3 Then
                 Return -1
             End If
             MsgBox("For Pastoral Care to run on a Windows XP computer you must have at least XP service pack 3 installed, currently it is not installed." & Carriage_R_D & "Service packs are provided by Microsoft as a free service which can be downloaded either from the Windows update program or directly from the Microsoft's web site." & Carriage_R & "Pastoral Care is now going to shut down.", MsgBoxStyle.Information, Pc)

@@ -922,7 +922,7 @@ Module Startup_Shutdown
             End If
             Windows_XP_Active = -1
             If Environment.OSVersion.Version.Minor = 1 Then
-                If Environment.OSVersion.Version.Build = 2600 Then
+                If Environment.OSVersion.Version.Build = 2600 AndAlso Environment.OSVersion.Version.MajorRevision >= 3 Then
                     Exit Sub
                 End If
             End If

@@ -266,7 +266,7 @@ Module Startup_Shutdown
     ''' <summary>
     ''' Copies contact, e-mail and SMS settings from the edition 12 and edition 13 data folders into
     ''' the current data folder. A file is only copied while the current one is missing, so an
-    ''' existing file is never overwritten. When both old folders hold a file, the edition 12 copy
+    ''' existing file is never overwritten. When both old folders hold a file, the edition 13 copy
     ''' wins because it is checked first. On Error Resume Next makes any failed copy pass silently.
     ''' </summary>
     Public Sub Upgrade_Data_From_Old_Version()
@@ -276,10 +276,10 @@ Module Startup_Shutdown
         For what_disk = 1 To 2
             path_old = ""
             If what_disk = 1 Then
-                path_old = local_data_drive & "Pastoral_Care_12_Data\" & local_PC_Data_Folder
+                path_old = local_data_drive & "Pastoral_Care_13_Data\" & local_PC_Data_Folder
             End If
             If what_disk = 2 Then
-                path_old = local_data_drive & "Pastoral_Care_13_Data\" & local_PC_Data_Folder
+                path_old = local_data_drive & "Pastoral_Care_12_Data\" & local_PC_Data_Folder
             End If
             If Not File.Exists(path & "C_Contacts.dat") Then
                 If File.Exists(path_old & "C_Contacts.dat") Then
@@ -380,7 +380,7 @@ Module Startup_Shutdown
                 Windows_XP_Active = -1
             Else
                 Windows_XP_Active = -1
-                If Not (Environment.OSVersion.Version.Minor = 1 And Environment.OSVersion.Version.Build = 2600) Then
+                If Not (Environment.OSVersion.Version.Minor = 1 And Environment.OSVersion.Version.Build = 2600 And Environment.OSVersion.Version.MajorRevision >= 3) Then
                     MsgBox("For Pastoral Care Personal SMS to run on a Windows XP computer you must have at least XP service pack 3 " & _
                            "installed, currently it is not installed." & Carriage_R_D & _
                            "Service packs are provided by Microsoft as a free service which can be downloaded either from the Windows update program or directly from the Microsoft's web site." & Carriage_R & _

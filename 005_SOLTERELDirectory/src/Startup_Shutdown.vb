@@ -240,8 +240,8 @@ Module Startup_Shutdown
 
             pathx = ""
 
-            If version_no = 1 Then pathx = local_data_drive & "Pastoral_Care_12_Data\" & local_PC_Data_Folder
-            If version_no = 2 Then pathx = local_data_drive & "Pastoral_Care_13_Data\" & local_PC_Data_Folder
+            If version_no = 1 Then pathx = local_data_drive & "Pastoral_Care_13_Data\" & local_PC_Data_Folder
+            If version_no = 2 Then pathx = local_data_drive & "Pastoral_Care_12_Data\" & local_PC_Data_Folder
 
             'import General Contacts
             If File.Exists(path & "C_Contacts.dat") = False Then
@@ -334,7 +334,7 @@ Module Startup_Shutdown
                 Server_Session_Active = True
             Else
                 Windows_XP_Active = True ' this is for XP
-                If Environment.OSVersion.Version.Minor = 1 AndAlso Environment.OSVersion.Version.Build = 2600 Then ' or if on Windows XP with sp3 installed
+                If Environment.OSVersion.Version.Minor = 1 AndAlso Environment.OSVersion.Version.Build = 2600 AndAlso Environment.OSVersion.Version.MajorRevision >= 3 Then ' or if on Windows XP with sp3 installed
                 Else
                     MsgBox("For Pastoral Care Directory to run on a Windows XP computer you must have at least XP service pack 3 installed, currently it is not installed." & Carriage_R_D &
                     "Service packs are provided by Microsoft as a free service which can be downloaded either from the Windows update program or directly from the Microsoft's web site." & Carriage_R &
