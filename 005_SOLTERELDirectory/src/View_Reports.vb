@@ -26,6 +26,7 @@ Public Class View_Reports
             Me.Viewer1.Toolbar.ToolStrip.Items.RemoveByKey("tsbRefresh")
 
         Catch ex As Exception
+            err("Report Viewer Loading", ex, "", 0)
 
         End Try
     End Sub
