@@ -324,6 +324,7 @@ Public Class Main_Menu
                 ' In unattended mode nothing tagged means nothing to do, so the process ends after
                 ' the message.
                 If Auto_Start_Send = 1 Then
+                    Call Clean_Active_File()
                     End
                 End If
                 Exit Sub
@@ -472,7 +473,7 @@ Public Class Main_Menu
     End Sub
 
     Private Sub ToolStripButton_Edit_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Edit.Click
-        Dim Help_Shown As Integer
+        Static Help_Shown As Integer
         Try
 
             If Email_List.CurrentRow.Index > -1 Then
@@ -514,16 +515,16 @@ Public Class Main_Menu
 
                         turned_off_hyper_link = 0 'false' here as need to save or not to determine switch to false
                         Email_Edit.ShowDialog()
+                        Call CursorFree()
 
-                        ' The edit dialog asked for the status to be reset: the row becomes
-                        ' 'Ready', its file goes back from the error folder to the send folder,
+                        ' The edit dialog asked for the status to be reset: its file goes back
+                        ' from the error folder to the send folder, then the row becomes 'Ready'
                         ' and its .Err file is removed.
                         If Reset_Email_Status = True Then
-                            Email_List.Item(1, Email_List.CurrentRow.Index).Value = "Ready"
-
                             If IO.File.Exists(Email_Error_Send_Path & Email_To_Edit) Then
                                 IO.File.Move(Email_Error_Send_Path & Email_To_Edit, Email_To_Send_Path & Email_To_Edit)
                             End If
+                            Email_List.Item(1, Email_List.CurrentRow.Index).Value = "Ready"
 
                             Dim Err_File As String
                             Err_File = Left1(Email_To_Edit, Len(Email_To_Edit) - 4) & ".Err"
@@ -540,9 +541,9 @@ Public Class Main_Menu
 
                     End If
 
+                Else
+                    MsgBox("Only able to edit emails with the status of 'Ready' and 'Error'", vbInformation + vbOKOnly, Pc)
                 End If
-            Else
-                MsgBox("Only able to edit emails with the status of 'Ready' and 'Error'", vbInformation + vbOKOnly, Pc)
             End If
 
         Catch ex As Exception
@@ -796,13 +797,14 @@ Public Class Main_Menu
         If Email_List.CurrentRow.Index > -1 Then
             If Email_List.Item(1, Email_List.CurrentRow.Index).Value = "Error" Then
                 Email_To_Edit = Email_List.Item(6, Email_List.CurrentRow.Index).Value
-                ' The row shows 'Ready' before its file is moved from the error folder to the send
-                ' folder and its .Err file is deleted.
-                Email_List.Item(1, Email_List.CurrentRow.Index).Value = "Ready"
+                ' The row shows 'Ready' once its file has left the error folder for the send
+                ' folder, and then its .Err file is deleted.
 
                 If IO.File.Exists(Email_Error_Send_Path & Email_To_Edit) Then
                     IO.File.Move(Email_Error_Send_Path & Email_To_Edit, Email_To_Send_Path & Email_To_Edit)
                 End If
+                If IO.File.Exists(Email_Error_Send_Path & Email_To_Edit) Then Exit Sub
+                Email_List.Item(1, Email_List.CurrentRow.Index).Value = "Ready"
 
                 Email_File = Left1(Email_To_Edit, Len(Email_To_Edit) - 4) & ".Err"
                 If IO.File.Exists(Email_Error_Send_Path & Email_File) Then
@@ -826,10 +828,11 @@ Public Class Main_Menu
             If Email_List.Item(1, i).Value = "Error" Then
 
                 Email_To_Edit = Email_List.Item(6, i).Value
-                Email_List.Item(1, i).Value = "Ready"
                 If IO.File.Exists(Email_Error_Send_Path & Email_To_Edit) Then
                     IO.File.Move(Email_Error_Send_Path & Email_To_Edit, Email_To_Send_Path & Email_To_Edit)
                 End If
+                If IO.File.Exists(Email_Error_Send_Path & Email_To_Edit) Then Continue For
+                Email_List.Item(1, i).Value = "Ready"
                 Email_File = Left1(Email_To_Edit, Len(Email_To_Edit) - 4) & ".Err"
                 If IO.File.Exists(Email_Error_Send_Path & Email_File) Then
                     IO.File.Delete(Email_Error_Send_Path & Email_File)
