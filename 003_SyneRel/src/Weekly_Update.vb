@@ -80,6 +80,7 @@ Module Weekly_Update
                             DB_Family_Edit_Single.SaveSE()
                         Catch ex As Exception
                             Call X_Common_Modulevb.Error_Record(634, ex)
+                            Throw
                         End Try
                     Next
                     For Counter As Integer = 0 To Group_Max
@@ -95,10 +96,12 @@ Module Weekly_Update
                             DB_Family_Edit_Single.SaveSE()
                         Catch ex As Exception
                             Call X_Common_Modulevb.Error_Record(635, ex)
+                            Throw
                         End Try
                     Next
                 Catch ex As Exception
                     Call X_Common_Modulevb.Error_Record(636, ex)
+                    Exit Sub
                 End Try
                 ' get new timestamp from the updated records so we can keep track
                 Call Cloud_Weekly_Save_New_TimeStamp(Generate_Weekly_Date_id)
