@@ -430,6 +430,25 @@ Public Class Host_Jobs_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Visitation_team_member_sent_from_002_is_added_after_the_last_member()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master/SOLTEREL_Family.Pas"), DB_name_path)
+            host.Database(DB_name_path, "INSERT INTO tbl_visitation_team_members (team_id, Person_id, position1) VALUES (3, 1, 1), (3, 2, 2)")
+            Open_Database()
+            Mac_address = "902B345ED7BD"
+            ' As 002's Visitation writes it: person 9 added (1) to team 3.
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "team.VTA", {"1", "3", "9", "0"})
+            Process_postion = 0
+            Visitation.Check_Visitation_Team("Ann", "team.VTA")
+            Close_Database()
+
+            Assert.Equal({"1 1", "2 2", "9 3"}, host.Query(DB_name_path, "SELECT Person_id, position1 FROM tbl_visitation_team_members ORDER BY Person_id").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)))
+        End Using
+    End Sub
+
     Private Shared Function Grid(window As Windows.Forms.Form, name As String) As Windows.Forms.DataGridView
         Return CType(window.Controls.Find(name, True)(0), Windows.Forms.DataGridView)
     End Function
