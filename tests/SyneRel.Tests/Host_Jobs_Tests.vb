@@ -449,6 +449,22 @@ Public Class Host_Jobs_Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Backup_of_two_churches_keeps_a_copy_of_each()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            File.WriteAllText(host.Data & "Church1/" & Family_DB, "church one")
+            File.WriteAllText(host.Data & "Church2/" & Family_DB, "church two")
+            Directory.CreateDirectory(host.Root & "Dropbox")
+            File.WriteAllLines(local_setting_path.Replace("\", "/") & "Cloud_Host.dat",
+                               {host.Root & "Dropbox/", "30", "-1,0,0", "-1,0,0"}.Concat(Enumerable.Repeat("0,0,0", 5)).Concat({"0", "0", "0", "0", "0", "secret", "0", "0", "0"}))
+            Load_In_Setups()
+            Backup_Data_Files()
+
+            Assert.Equal({"church one", "church two"}, Directory.GetFiles(Backup_Folder.Replace("\", "/"), "*" & Family_DB).OrderBy(Function(f) f).Select(Function(f) File.ReadAllText(f)))
+        End Using
+    End Sub
+
     Private Shared Function Grid(window As Windows.Forms.Form, name As String) As Windows.Forms.DataGridView
         Return CType(window.Controls.Find(name, True)(0), Windows.Forms.DataGridView)
     End Function
