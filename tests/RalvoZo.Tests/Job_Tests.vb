@@ -224,6 +224,22 @@ Public Class Job_Tests
     End Sub
 
     <Fact>
+    Public Sub Family_list_shows_its_family_row_and_its_people()
+        ' A family's list as the church office exports it: the family row's given name is blank, all spaces.
+        Dim family As New List_Record With {.family_group = -1, .E_type = "Family Mobile", .E_Name = " ", .E_Surname = "Finn", .E_Data = "0422333444"}
+        Dim person As New List_Record With {.E_type = "Personal Mobile", .E_Name = "Dee", .E_Surname = "Finn", .E_Data = "0422333555"}
+        FileOpen(1, CStr(G("lists_path")) & "Finn Family.sms", OpenMode.Random, OpenAccess.Write, , Len(family))
+        FilePut(1, family, 1)
+        FilePut(1, person, 2)
+        FileClose(1)
+        Run(Program.Main_Menu, "Load_lists")
+        Dim lists = Ctl(Of ListBox)(Program.Main_Menu, "Sms_List")
+        lists.SelectedIndex = lists.Items.Cast(Of Object).ToList().FindIndex(Function(o) o.ToString() = "Finn Family")
+        Dim rows = Ctl(Of DataGridView)(Program.Main_Menu, "List_data").Rows
+        Assert.Equal({"Finn Family", "", "Finn", "Dee"}, {rows(0).Cells(1).Value, rows(0).Cells(2).Value, rows(1).Cells(1).Value, rows(1).Cells(2).Value})
+    End Sub
+
+    <Fact>
     Public Sub Update_check_offers_the_version_on_the_records_server()
         Dim records = Path.Combine(Data, "records")
         Directory.CreateDirectory(Path.Combine(records, "SOLTEREL"))
