@@ -240,6 +240,31 @@ Public Class Job_Tests
     End Sub
 
     <Fact>
+    Public Sub Pasted_SMS_saved_and_retrieved_comes_back_whole_and_counted()
+        Dim menu = Open(Of SMS_Main_Menu)("ToolStripButton_Sms")
+        Pump_Until(Function() Ctl(Of Label)(menu, "connection_established").Visible)
+        Dim text = "Notice" & vbLf & String.Concat(Enumerable.Repeat("Choir practice moves to Thursday at 7. ", 20)).Trim()
+        Dim sms = Ctl(Of TXTextControl.TextControl)(menu, "Sms_Text")
+        sms.Text = text ' pasted: 786 characters over two lines
+        Boxes.Answers("Sms_Save") = Sub(f)
+                                        Ctl(Of TextBox)(f, "File_Name").Text = "Choir"
+                                        Ctl(Of Button)(f, "btn_group_edit").PerformClick()
+                                        If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
+                                    End Sub
+        Ctl(Of ToolStripMenuItem)(menu, "Tool_Save_As").PerformClick()
+        sms.Text = ""
+        Boxes.Answers("Sms_Retrieve") = Sub(f)
+                                            Dim drafts = Ctl(Of ListBox)(f, "Available_Records")
+                                            drafts.SelectedIndex = drafts.Items.Cast(Of Object).ToList().FindIndex(Function(o) o.ToString() = "Choir")
+                                            Ctl(Of Button)(f, "btn_Retrieve").PerformClick()
+                                            If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
+                                        End Sub
+        Ctl(Of ToolStripButton)(menu, "ToolStripButton1_retrieve").PerformClick()
+        Assert.Equal(text, sms.Text)
+        Assert.Equal("6", Ctl(Of Label)(menu, "label_Txt").Text)
+    End Sub
+
+    <Fact>
     Public Sub Update_check_offers_the_version_on_the_records_server()
         Dim records = Path.Combine(Data, "records")
         Directory.CreateDirectory(Path.Combine(records, "SOLTEREL"))
