@@ -464,8 +464,10 @@ label2:
 		Next
 		tx.Selection.Start = aLen
 		tx.Selection.Length = anum
-		tx.Selection.Underline = FontUnderlineStyle.NoUnderLine
-		tx.Selection.ForeColor = Color.Black
+		If anum = 0 Then
+			tx.Selection.Underline = FontUnderlineStyle.NoUnderLine
+			tx.Selection.ForeColor = Color.Black
+		End If
 	End Sub
 
 	Public Sub ShowLink(tx As TextControl, Link As TextField, Highlight As Boolean)

@@ -31,12 +31,14 @@ Module Email_common
             ShowLink(tx, Link, Highlight)
         Next
 
-        ' Restores the caller's selection and then sets it to plain black with no underline, so
-        ' the last link's styling does not carry over to it.
+        ' Restores the caller's selection and, when nothing is selected, sets the caret to plain
+        ' black with no underline, so the last link's styling does not carry over to typed text.
         tx.Selection.Start = PreviousStart
         tx.Selection.Length = PreviousLength
-        tx.Selection.Underline = TXTextControl.FontUnderlineStyle.None
-        tx.Selection.ForeColor = Color.Black
+        If PreviousLength = 0 Then
+            tx.Selection.Underline = TXTextControl.FontUnderlineStyle.None
+            tx.Selection.ForeColor = Color.Black
+        End If
     End Sub
 
     Public Sub ShowLink(ByVal tx As TXTextControl.TextControl, ByVal Link As TXTextControl.TextField, ByVal Highlight As Boolean)

@@ -528,7 +528,7 @@ Public Class Email_Edit
     ''' Rebuilds the whole message from the form and replaces the queue file. A subject that is
     ''' empty or only spaces stops the save before anything is written.
     ''' </summary>
-    Sub save_email(ByVal dfl As Integer)
+    Sub save_email(ByRef dfl As Integer)
         Dim SubFolder As String
         Dim str2 As String
         Dim strRelatedFiles As String
@@ -915,10 +915,12 @@ Public Class Email_Edit
         tx.Selection.Start = tmpSelStart
         tx.Selection.Length = tmpSelLength
 
-        ' Applied to the restored selection, so whatever the user had selected ends up black and
-        ' not underlined.
-        tx.Selection.Underline = TXTextControl.FontUnderlineStyle.None
-        tx.Selection.ForeColor = Color.Black
+        ' Applied only when nothing was selected, so text typed at the caret is black and not
+        ' underlined.
+        If tmpSelLength = 0 Then
+            tx.Selection.Underline = TXTextControl.FontUnderlineStyle.None
+            tx.Selection.ForeColor = Color.Black
+        End If
     End Sub
     Public Sub ShowLink(ByVal tx As TXTextControl.TextControl, ByVal Link As TXTextControl.TextField, ByVal Highlight As Boolean)
 
