@@ -124,7 +124,7 @@ Module CommonClass
     ''' this way.
     ''' </summary>
     Public Sub ListBuild(ByVal list_box As ListBox, ByVal dt As Object, Optional ByVal vl As Object = -1)
-        If vl = -1 Then
+        If IsNumeric(vl) AndAlso vl = -1 Then
             list_box.Items.Add(dt)
         Else
             list_box.Items.Add(New ItemData(dt, vl))

@@ -31,7 +31,7 @@ Module List_Controls
     End Function
 
     Public Sub ListBuild(ByVal list_box As ListBox, ByVal dt As Object, Optional ByVal vl As Object = -1)
-        If vl = -1 Then
+        If IsNumeric(vl) AndAlso vl = -1 Then
             list_box.Items.Add(dt)
         Else
             list_box.Items.Add(New Common_All.ItemData(CStr(dt), vl))

@@ -313,7 +313,7 @@ gotfile:
     ''' </summary>
     Public Sub ListBuild(ByVal list_box As ListBox, ByVal dt As Object, Optional vl As Object = -1)
 
-        If vl = -1 Then   ' only one field so just put it into the list box
+        If IsNumeric(vl) AndAlso vl = -1 Then   ' only one field so just put it into the list box
             list_box.Items.Add(dt)
         Else
             list_box.Items.Add(New ItemData(dt, vl))
