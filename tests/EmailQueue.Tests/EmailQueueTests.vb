@@ -141,6 +141,33 @@ Public Class EmailQueueTests
     End Sub
 
     <Fact>
+    Public Sub Closing_an_edited_email_without_a_subject_keeps_the_editor_open_until_it_is_saved()
+        Using q As New QueueFolder(25)
+            Dim file = q.AddEmail(q.SendFolder, "00001.Qml", "Roster", "Hello", "joe@example.org")
+            OnUiThread(Sub()
+                           Using d As New Dialogs
+                               Dim menu = StartMainMenu()
+                               d.OnShown("Email_Edit", Sub(f)
+                                                           Dim edit = CType(f, Email_Edit)
+                                                           edit.Subject.Text = ""
+                                                           edit.ToolStripButton_Cancel.PerformClick() ' Yes to saving, refused for the subject
+                                                           Assert.Contains(d.Messages, Function(m) m.Contains("Please enter the 'Subject'"))
+                                                           Assert.Equal(DialogResult.None, edit.DialogResult)
+                                                           edit.Subject.Text = "Roster changed"
+                                                           edit.ToolStripButton_Cancel.PerformClick()
+                                                       End Sub)
+                               menu.ToolStripButton_Edit.PerformClick()
+                               Assert.Equal({"Roster changed"}, Column(menu, 3))
+                               DefaultForm(Of Email_Edit)().Dispose() ' on this thread: its finalizer would dispose it when the display is gone
+                           End Using
+                       End Sub)
+            Dim saved As New MailBee.Mime.MailMessage
+            saved.LoadMessage(file)
+            Assert.Equal("Roster changed", saved.Subject)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Sends_the_tagged_queue_to_the_server()
         Using smtp As New SmtpListener, q As New QueueFolder(smtp.Port)
             q.AddEmail(q.SendFolder, "00001.Qml", "Roster", "See you on Sunday", "Joe Smith <joe@example.org>", "ann@example.org")
