@@ -168,6 +168,25 @@ Public Class EmailQueueTests
     End Sub
 
     <Fact>
+    Public Sub An_error_email_whose_move_fails_stays_an_error()
+        Using q As New QueueFolder(25)
+            q.AddEmail(q.SendFolder, "00001.Qml", "Queued since", "Hello", "joe@example.org")
+            q.AddEmail(q.ErrorFolder, "00001.Qml", "Failed one", "Hello", "ann@example.org")
+            File.WriteAllText(IO.Path.Combine(q.ErrorFolder, "00001.Err"), "failed")
+            OnUiThread(Sub()
+                           Using d As New Dialogs
+                               Dim menu = StartMainMenu()
+                               Grid(menu).CurrentCell = Grid(menu).Item(1, 1)
+                               menu.MakeHighlightedSmsAReadyStatusToolStripMenuItem.PerformClick()
+                               menu.ChangeAllErrorStatusMessagesToReadyStatusToolStripMenuItem.PerformClick()
+                               Assert.Equal({"Ready", "Error"}, Column(menu, 1))
+                           End Using
+                       End Sub)
+            Assert.True(File.Exists(IO.Path.Combine(q.ErrorFolder, "00001.Err")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Sends_the_tagged_queue_to_the_server()
         Using smtp As New SmtpListener, q As New QueueFolder(smtp.Port)
             q.AddEmail(q.SendFolder, "00001.Qml", "Roster", "See you on Sunday", "Joe Smith <joe@example.org>", "ann@example.org")
