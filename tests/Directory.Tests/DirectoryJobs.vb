@@ -82,6 +82,12 @@ Public Class DirectoryJobs
                    Ui.Pump()
                    Assert.Equal({"Unable to move this family file as no further records exist"}, Ui.Messages.Skip(mark))
                    Assert.Equal("Family View (Jones)", v.Text)
+                   ' The map is of the family shown, not the one first opened.
+                   File.WriteAllLines(Startup_Shutdown.path & "Mapping.dat", {"Australia", "VIC"})
+                   Dim address = ""
+                   Ui.WhenShown(Of Mapping_Control)(Sub(c) address = c.Current_address.Text)
+                   v.Tool_Map.PerformClick()
+                   Assert.StartsWith("Jones Peter" & vbCrLf & "2 Hill Rd", address)
                    v.Close()
                    Assert.True(m.Visible)
                End Sub)
