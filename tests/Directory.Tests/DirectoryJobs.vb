@@ -26,6 +26,24 @@ Public Class DirectoryJobs
     End Sub
 
     <Fact>
+    Public Sub Import_of_an_archive_without_the_detail_files_keeps_the_directory()
+        Ui.EnsureImported()
+        Dim folder = Path.Combine(Ui.DataDrive, "empty_export")
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(Path.Combine(folder, "SOLTEREL_DIRECTORY.DAT"), "Directory")
+        Dim zip = folder & ".zip"
+        If Not File.Exists(zip) Then IO.Compression.ZipFile.CreateFromDirectory(folder, zip)
+        Ui.Run(Sub()
+                   Assert.Equal(0, Ui.MainMenu().Test_Zip(zip))
+                   Dim mark = Ui.Messages.Count
+                   PassA = zip
+                   SOLTEREL_Directory.My.MyProject.Forms.Import.ShowDialog()
+                   Assert.StartsWith("The data imported was an incomplete Directory import file", Ui.Messages(mark))
+                   Assert.True(File.Exists(Data_path & "Family_Details.dat"))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Family_search_lists_and_picks_a_family_and_without_data_says_so()
         Ui.EnsureImported()
         Ui.Run(Sub()
