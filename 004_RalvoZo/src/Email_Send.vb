@@ -268,14 +268,14 @@ Public Class Email_Send
                                 message_Variable = Email_Message_Memory
                                 Message_Variable_Plain_Text = Email_Message_Plain_text_Memory
                                 email_send_count = email_send_count + 1
-                                email_progress_count = email_send_count - 1
+                                email_progress_count = email_send_count + 1
                                 ProgressBar1.Value = email_send_count
                                 Application.DoEvents()
                                 ' Pauses between individual sends but not after the last. Here
-                                ' progress+1 equals the send count, so with 5 recipients no pause
+                                ' the send count is compared with the total, so with 5 recipients no pause
                                 ' follows the fifth.
                                 If Email_Delay_D = -1 Then
-                                    If Email_Total_Count <> email_progress_count + 1 Then
+                                    If Email_Total_Count <> email_send_count Then
                                         Delay_Timer()
                                     End If
                                 End If
@@ -324,7 +324,7 @@ Public Class Email_Send
                 End If
             Next
             For i = 0 To CType(Owner, Email_Main_Menu).Group_List.RowCount - 1
-                If CType(Owner, Email_Main_Menu).Include_Lists.Checked = True Then
+                If CType(Owner, Email_Main_Menu).Include_Lists.Checked = True AndAlso Cancel_Email <> -1 Then
                     If CType(Owner, Email_Main_Menu).Group_List.Rows.Count > 0 Then
                         If CType(Owner, Email_Main_Menu).Group_List.Item(0, i).Value = True Then
                             ' Write Out Emails to everyone belonging to group
@@ -354,7 +354,7 @@ Public Class Email_Send
                                 message_Variable = Email_Message_Memory
                                 Message_Variable_Plain_Text = Email_Message_Plain_text_Memory
                                 email_send_count = email_send_count + 1
-                                email_progress_count = email_send_count
+                                email_progress_count = email_send_count + 1
                                 ProgressBar1.Value = email_send_count
                                 Application.DoEvents()
                             Else
@@ -381,8 +381,8 @@ Public Class Email_Send
                                 Application.DoEvents()
                             End If
                         End If
-                        If Email_Delay_D = -1 Then
-                            If Email_Total_Count <> email_progress_count + 1 Then
+                        If Email_Delay_D = -1 AndAlso CType(Owner, Email_Main_Menu).Group_List.Item(0, i).Value = True Then
+                            If Email_Total_Count <> email_send_count Then
                                 Delay_Timer()
                             End If
                         End If
@@ -396,7 +396,7 @@ Public Class Email_Send
             Next
 
             ' Dealing with Restricted Limits
-            If CType(Owner, Email_Main_Menu).Send_Method.SelectedIndex > 0 And Total_send_count > 0 Then
+            If CType(Owner, Email_Main_Menu).Send_Method.SelectedIndex > 0 And Total_send_count > 0 And Cancel_Email <> -1 Then
                 Send_Email_Now(mailer)
             End If
             ' History is written even after a cancel, listing every row reached.
@@ -441,7 +441,10 @@ Public Class Email_Send
             message_batch = message_batch & "-----------------------------------------------------------------------------------------------" & Carriage_R_D
             create_error_report(mailer, message_batch)
         Catch ex As Exception
-
+            message_batch = message_batch & "Error Message : " & Carriage_R
+            message_batch = message_batch & ex.Message & Carriage_R
+            message_batch = message_batch & "-----------------------------------------------------------------------------------------------" & Carriage_R_D
+            create_error_report(mailer, message_batch)
         End Try
 
     End Sub
