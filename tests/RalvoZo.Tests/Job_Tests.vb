@@ -60,6 +60,14 @@ Public Class Job_Tests
         Pump()
         Assert.Equal(1, Ctl(Of ListBox)(history, "Email_list").Items.Count)
         Assert.Contains("ann@example.org", Ctl(Of TXTextControl.TextControl)(history, "Email_Text").Text)
+        ' Deleted, the record is gone when the history opens again, which then says it has none.
+        Ctl(Of Button)(history, "Btn_Delete").PerformClick()
+        Ctl(Of Button)(history, "Btn_Close").PerformClick()
+        Dim reopened As New Email_History
+        reopened.Show()
+        Pump()
+        Assert.DoesNotContain(Boxes.Messages, Function(m) m.StartsWith("Error in"))
+        Assert.Contains("Currently no records exist of Email messages being sent from this program", Boxes.Messages)
     End Sub
 
     <Fact>
