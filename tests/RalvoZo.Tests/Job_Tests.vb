@@ -329,6 +329,19 @@ Public Class Job_Tests
     End Sub
 
     <Fact>
+    Public Sub Sms_setup_back_from_New_Zealand_to_Australia_saves_the_Australian_mobile_prefix()
+        Boxes.Answers("Setup") = Sub(f)
+                                     Ctl(Of RadioButton)(f, "Option2").PerformClick()
+                                     Ctl(Of RadioButton)(f, "Option1").PerformClick()
+                                     Ctl(Of Button)(f, "Btn_Close").PerformClick()
+                                     If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
+                                 End Sub
+        Ctl(Of ToolStripButton)(Program.Main_Menu, "ToolStripButton_Setup").PerformClick()
+        Dim setup = File.ReadAllLines(Data_File("Sms_Setup.dat"))
+        Assert.Equal({"1", "61", "04"}, {setup(0), setup(5), setup(7)})
+    End Sub
+
+    <Fact>
     Public Sub Setup_takes_clicks_again_after_the_SMS_account_page_is_closed()
         Dim enabled As Boolean = False
         Boxes.Answers("sms_Register") = Sub(f)
