@@ -93,6 +93,26 @@ Public Class Job_Tests
     End Sub
 
     <Fact>
+    Public Sub Sms_deleted_from_the_history_is_no_longer_listed()
+        Dim menu = Open(Of SMS_Main_Menu)("ToolStripButton_Sms")
+        Pump_Until(Function() Ctl(Of Label)(menu, "connection_established").Visible)
+        Ctl(Of CheckBox)(menu, "Include_Lists").Checked = False
+        Ctl(Of TXTextControl.TextControl)(menu, "Sms_Text").Text = "Roster changed"
+        Run(menu, "Create_Sms_Now")
+        Dim history As New Sms_History
+        history.Show()
+        Pump()
+        Dim listed = Ctl(Of ListBox)(history, "Sms_list").Items.Count
+        Ctl(Of Button)(history, "Btn_Delete").PerformClick()
+        Ctl(Of Button)(history, "Btn_Close").PerformClick()
+        history = New Sms_History
+        history.Show()
+        Pump()
+        Assert.Equal(listed - 1, Ctl(Of ListBox)(history, "Sms_list").Items.Count)
+        Assert.DoesNotContain(Boxes.Messages, Function(m) m.StartsWith("Error in"))
+    End Sub
+
+    <Fact>
     Public Sub Empty_recipient_or_message_is_refused()
         Dim sent_file = Path.Combine(Data, "gateway", "sent.txt")
         Dim emails = Smtp.Received.Count, smses = If(File.Exists(sent_file), File.ReadAllLines(sent_file).Length, 0)
