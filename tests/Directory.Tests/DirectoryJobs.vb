@@ -135,16 +135,7 @@ Public Class DirectoryJobs
                    Dim mark = Ui.Messages.Count
                    Ui.WhenShown(Of Mapping_Control)(Sub(c)
                                                         address = c.Current_address.Text
-                                                        ' No browser here: the message that says so opens within this check's tick, so a tick of its own answers it.
-                                                        Dim answer As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
-                                                        AddHandler answer.Tick, Sub()
-                                                                                    Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm")
-                                                                                    If box Is Nothing Then Return
-                                                                                    answer.Dispose()
-                                                                                    Ui.Messages.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
-                                                                                    box.Close()
-                                                                                End Sub
-                                                        c.Btn_Map.PerformClick()
+                                                        c.Btn_Map.PerformClick() ' no browser here: a message says so
                                                     End Sub)
                    m.btn_address_map.PerformClick()
                    Assert.StartsWith("Smith John && Mary" & vbCrLf & "1 Church St" & vbCrLf & "Sampleton 3999" & vbCrLf & "VIC" & vbCrLf & "Australia", address)

@@ -69,9 +69,13 @@ Module Ui
                 Dim expected = Dialogs.FirstOrDefault(Function(d) d.Key Is f.GetType())
                 If expected.Key IsNot Nothing AndAlso Not seen.Add(f) Then
                     Dialogs.Remove(expected)
-                    expected.Value.Invoke(f)
-                    CType(f.Controls.Find("Btn_Close", True)(0), Button).PerformClick() ' its own Close button, as a user leaves it
-                    If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
+                    ' Run after this tick: Mono fires no tick of a timer whose tick is still running, so a message that the check
+                    ' opens is answered only then.
+                    f.BeginInvoke(New MethodInvoker(Sub()
+                                                        expected.Value.Invoke(f)
+                                                        CType(f.Controls.Find("Btn_Close", True)(0), Button).PerformClick() ' its own Close button, as a user leaves it
+                                                        If Not f.IsDisposed Then f.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
+                                                    End Sub))
                 End If
             End If
         Next
