@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The editor's data, read in one go into numbered tables that Family_Row filters: Open_Family_Setups reads the
 ''' pick lists and Open_Family_File one family (a surname id) with its people. Family_Row reads the set opened
-''' last. Table numbers are the ones Editor_Form, Editor.9 and Editor.10 pass.
+''' last. Table numbers are the ones Editor_Form, Editor.Family_File_Load and Editor.Personal_And_Portrait_Load pass.
 ''' </summary>
 Module Open_Family_DB
 
