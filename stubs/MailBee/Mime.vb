@@ -160,6 +160,13 @@ Namespace MailBee.Mime
             Add(New Attachment With {.Filename = IO.Path.GetFileName(path), .Data = File.ReadAllBytes(path),
                                      .ContentType = MimeKit.MimeTypes.GetMimeType(path)})
         End Sub
+
+        ''' <summary>Removes the attachments with this file name (the name as attached, without its folder).</summary>
+        Public Overloads Sub Remove(fileName As String)
+            For i As Integer = Count - 1 To 0 Step -1
+                If String.Equals(Me(i).Filename, IO.Path.GetFileName(fileName), StringComparison.OrdinalIgnoreCase) Then RemoveAt(i)
+            Next
+        End Sub
     End Class
 
     Public Class MessageParserConfig

@@ -140,6 +140,24 @@ Namespace MailBee.SmtpMail
             End Set
         End Property
 
+        Public Property Subject As String
+            Get
+                Return Message.Subject
+            End Get
+            Set(value As String)
+                Message.Subject = value
+            End Set
+        End Property
+
+        Public Property BodyPlainText As String
+            Get
+                Return Message.BodyPlainText
+            End Get
+            Set(value As String)
+                Message.BodyPlainText = value
+            End Set
+        End Property
+
         Public Sub AddAttachment(path As String)
             Message.Attachments.Add(path)
         End Sub
@@ -149,6 +167,11 @@ Namespace MailBee.SmtpMail
             _aborted = True
             Dim c = _client
             If c IsNot Nothing Then c.Dispose()
+        End Sub
+
+        ''' <summary>Each send closes its own connection; Dispose stops one still going.</summary>
+        Public Sub Dispose()
+            Abort()
         End Sub
 
         Public Function Send() As Boolean
