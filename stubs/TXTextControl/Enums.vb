@@ -56,6 +56,15 @@ Namespace TXTextControl
         UseAlternativeText = 0
     End Enum
 
+    ' Other names of the image modes: each value stands for the mode of the same meaning in ImageSaveMode or ImageInsertionMode.
+    Public Enum SaveMode
+        AsReference = ImageSaveMode.SaveAsFileReference
+    End Enum
+
+    Public Enum InsertionMode
+        FrontOfText = ImageInsertionMode.Anchor
+    End Enum
+
     Public Enum FontUnderlineStyle
         None = 0
         [Single] = 1

@@ -36,7 +36,7 @@ Namespace TXTextControl.Proofing
     End Class
 
     ''' <summary>An editable word list, read from and saved to a text file of one word a line.</summary>
-    Partial Public Class UserDictionary
+    Public Class UserDictionary
         Inherits Dictionary
 
         Public Sub New()
@@ -62,6 +62,10 @@ Namespace TXTextControl.Proofing
         Public Sub Save(fileName As String)
             IO.File.WriteAllLines(fileName, Words)
         End Sub
+
+        Public Function ToArray() As String()
+            Return AllWords.ToArray()
+        End Function
     End Class
 
     Partial Public Class DictionaryCollection
