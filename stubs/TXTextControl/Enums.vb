@@ -76,6 +76,36 @@ Namespace TXTextControl
         DoubleUnderLine = 2
     End Enum
 
+    Public Enum ViewMode
+        Normal = 0
+        PageView = 1
+        Draft = 2
+        PrintLayout = 3
+        WebView = 4
+        NormalMultiPage = 5
+    End Enum
+
+    Public Enum EditMode
+        Edit = 0
+        ReadAndSelect = 1
+        [ReadOnly] = 2
+    End Enum
+
+    Public Enum MeasuringUnit
+        Twips = 0
+        Inch = 1
+        Centimeter = 2
+        Point = 3
+        Millimeter = 4
+    End Enum
+
+    ''' <summary>Border styles with the values of the Windows Forms ones, which the control takes.</summary>
+    Public Enum BorderStyle
+        None = 0
+        FixedSingle = 1
+        Fixed3D = 2
+    End Enum
+
     Public Class HypertextLinkEventArgs
         Inherits EventArgs
         Public ReadOnly Property HypertextLink As HypertextLink
@@ -90,6 +120,10 @@ Namespace TXTextControl
         Public Sub New(image As Image)
             Me.Image = image
         End Sub
+    End Class
+
+    Public Class TextFrameEventArgs
+        Inherits EventArgs
     End Class
 
     Public Delegate Sub HypertextLinkEventHandler(sender As Object, e As HypertextLinkEventArgs)

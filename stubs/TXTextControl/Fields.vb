@@ -124,7 +124,7 @@ Namespace TXTextControl
         End Sub
     End Class
 
-    Partial Public Class ImageCollection
+    Public Class ImageCollection
         Inherits System.Collections.ObjectModel.Collection(Of Image)
         Friend Owner As TextControl
 
@@ -142,6 +142,48 @@ Namespace TXTextControl
         Public Overloads Function Add(image As Image, textPosition As Integer) As Boolean
             Return Add(image, HorizontalAlignment.Left, textPosition, ImageInsertionMode.AsCharacter)
         End Function
+
+        Public Shadows Function GetEnumerator() As FrameBaseCollection.FrameBaseEnumerator
+            Return New FrameBaseCollection.FrameBaseEnumerator(Items)
+        End Function
+    End Class
+
+    Public Class FrameBaseCollection
+        ''' <summary>Steps through a control's images.</summary>
+        Public Class FrameBaseEnumerator
+            Implements IEnumerator(Of Image)
+
+            Private ReadOnly _items As IList(Of Image)
+            Private _pos As Integer = -1
+
+            Friend Sub New(items As IList(Of Image))
+                _items = items
+            End Sub
+
+            Public ReadOnly Property Current As Image Implements IEnumerator(Of Image).Current
+                Get
+                    Return If(_pos >= 0 AndAlso _pos < _items.Count, _items(_pos), Nothing)
+                End Get
+            End Property
+
+            Private ReadOnly Property CurrentObject As Object Implements IEnumerator.Current
+                Get
+                    Return Current
+                End Get
+            End Property
+
+            Public Function MoveNext() As Boolean Implements IEnumerator.MoveNext
+                _pos += 1
+                Return _pos < _items.Count
+            End Function
+
+            Public Sub Reset() Implements IEnumerator.Reset
+                _pos = -1
+            End Sub
+
+            Public Sub Dispose() Implements IDisposable.Dispose
+            End Sub
+        End Class
     End Class
 
 End Namespace

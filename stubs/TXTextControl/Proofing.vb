@@ -83,13 +83,26 @@ Namespace TXTextControl.Proofing
         Inherits System.Collections.ObjectModel.Collection(Of Suggestion)
     End Class
 
+    Public Class UserDictionaryWordAddedEventArgs
+        Inherits EventArgs
+
+        Public ReadOnly Property Word As String
+
+        Public Sub New(word As String)
+            Me.Word = word
+        End Sub
+    End Class
+
     ''' <summary>Checks words against its dictionaries and suggests the nearest dictionary words (edit distance up to 2).</summary>
-    Partial Public Class TXSpellChecker
+    Public Class TXSpellChecker
         Inherits System.ComponentModel.Component
 
         Public ReadOnly Property Dictionaries As New DictionaryCollection
         Public ReadOnly Property Suggestions As New SuggestionCollection
         Public Property MaxSuggestions As Integer = 10
+        Public Property Language As String = ""
+
+        Public Event UserDictionaryWordAdded(sender As Object, e As UserDictionaryWordAddedEventArgs)
 
         Public Sub New()
         End Sub
@@ -114,6 +127,12 @@ Namespace TXTextControl.Proofing
             For Each x In found
                 Suggestions.Add(New Suggestion(x.w))
             Next
+        End Sub
+
+        ''' <summary>Shows the checker's options: its dictionaries and the number of suggestions.</summary>
+        Public Sub OptionsDialog()
+            Dim names As String = String.Join(vbCrLf, Dictionaries.Select(Function(d) d.GetType().Name))
+            MessageBox.Show("Dictionaries:" & vbCrLf & If(names = "", "(none)", names) & vbCrLf & vbCrLf & "Suggestions shown: " & MaxSuggestions, "Spelling options")
         End Sub
 
         Private Shared Function Distance(a As String, b As String) As Integer

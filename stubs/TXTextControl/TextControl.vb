@@ -26,10 +26,16 @@ Namespace TXTextControl
         Public Event HypertextLinkClicked As HypertextLinkEventHandler
         Public Event ImageCreated As ImageEventHandler
         Public Event ImageMoved As ImageEventHandler
+        Public Event InputPositionChanged As EventHandler
+        Public Event ImageClicked As ImageEventHandler
+        Public Event ImageDeleted As ImageEventHandler
+        Public Event ImageSized As ImageEventHandler
+        Public Event TextFrameRightClicked(sender As Object, e As TextFrameEventArgs)
 
         Private _oldText As String = ""
         Private _loading As Boolean
         Private _buttonBar As ButtonBar
+        Private _editMode As EditMode = EditMode.Edit
 
         Public Sub New()
             Selection = New Selection(Me)
@@ -52,6 +58,53 @@ Namespace TXTextControl
                 If value IsNot Nothing Then value.TextControl = Me
             End Set
         End Property
+
+        Public Property AllowDrag As Boolean
+            Get
+                Return AllowDrop
+            End Get
+            Set(value As Boolean)
+                AllowDrop = value
+            End Set
+        End Property
+
+        ''' <summary>Read-only modes make the text box read-only.</summary>
+        Public Property EditMode As EditMode
+            Get
+                Return _editMode
+            End Get
+            Set(value As EditMode)
+                _editMode = value
+                [ReadOnly] = value <> EditMode.Edit
+            End Set
+        End Property
+
+        Public ReadOnly Property CanCopy As Boolean
+            Get
+                Return SelectionLength > 0
+            End Get
+        End Property
+
+        ''' <summary>True when the clipboard holds text or a picture that can be pasted.</summary>
+        Public Shadows ReadOnly Property CanPaste As Boolean
+            Get
+                Return Not [ReadOnly] AndAlso (Clipboard.ContainsText() OrElse Clipboard.ContainsImage())
+            End Get
+        End Property
+
+        Public Sub ResetContents()
+            Clear()
+        End Sub
+
+        ''' <summary>Asks for a text and selects its next occurrence after the input position, from the
+        ''' start again when there is none after it.</summary>
+        Public Overloads Sub Find()
+            Dim what As String = InputBox("Find what:", "Find", SelectedText)
+            If what = "" Then Return
+            Dim at As Integer = Find(what, Math.Min(TextLength, SelectionStart + SelectionLength), RichTextBoxFinds.None)
+            If at < 0 Then at = Find(what, 0, RichTextBoxFinds.None)
+            If at < 0 Then MessageBox.Show("""" & what & """ was not found.", "Find")
+        End Sub
 
         Friend Sub OnImageCreated(e As ImageEventArgs)
             RaiseEvent ImageCreated(Me, e)
@@ -97,6 +150,11 @@ Namespace TXTextControl
                 Dim link = HypertextLinks.GetItem()
                 If link IsNot Nothing Then RaiseEvent HypertextLinkClicked(Me, New HypertextLinkEventArgs(link))
             End If
+        End Sub
+
+        Protected Overrides Sub OnSelectionChanged(e As EventArgs)
+            MyBase.OnSelectionChanged(e)
+            RaiseEvent InputPositionChanged(Me, EventArgs.Empty)
         End Sub
 
         ''' <summary>Loads a document file.</summary>
@@ -271,7 +329,7 @@ Namespace TXTextControl
     End Class
 
     ''' <summary>The selected text of a TextControl, or the input position when nothing is selected.</summary>
-    Partial Public Class Selection
+    Public Class Selection
         Private ReadOnly _tx As TextControl
 
         Friend Sub New(tx As TextControl)
@@ -350,6 +408,30 @@ Namespace TXTextControl
             End Get
             Set(value As Boolean)
                 SetStyle(FontStyle.Italic, value)
+            End Set
+        End Property
+
+        ''' <summary>Font size of the selection in twips (twentieths of a point).</summary>
+        Public Property FontSize As Integer
+            Get
+                Dim f As Font = _tx.SelectionFont
+                Return If(f Is Nothing, 0, CInt(Math.Round(f.SizeInPoints * 20)))
+            End Get
+            Set(value As Integer)
+                If value <= 0 Then Return
+                Dim f As Font = If(_tx.SelectionFont, _tx.Font)
+                _tx.SelectionFont = New Font(f.FontFamily, value / 20.0F, f.Style, GraphicsUnit.Point)
+            End Set
+        End Property
+
+        Public Property FontName As String
+            Get
+                Dim f As Font = _tx.SelectionFont
+                Return If(f Is Nothing, "", f.FontFamily.Name)
+            End Get
+            Set(value As String)
+                Dim f As Font = If(_tx.SelectionFont, _tx.Font)
+                _tx.SelectionFont = New Font(value, f.SizeInPoints, f.Style, GraphicsUnit.Point)
             End Set
         End Property
 
