@@ -2,7 +2,7 @@
 Namespace TXTextControl
 
     ''' <summary>Bold, italic, underline, font and size buttons acting on the selection of its TextControl.</summary>
-    Partial Public Class ButtonBar
+    Public Class ButtonBar
         Inherits ToolStrip
 
         Private ReadOnly _font As New ToolStripComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 140}

@@ -2,7 +2,7 @@
 Namespace TXTextControl
 
     ''' <summary>A marked range of the text. Start is 1-based, as the control counts character positions.</summary>
-    Partial Public Class TextField
+    Public Class TextField
         Public Property Start As Integer
         Public Property Length As Integer
         Public Property ID As Integer
@@ -27,7 +27,7 @@ Namespace TXTextControl
         Private _text As String = ""
     End Class
 
-    Partial Public Class HypertextLink
+    Public Class HypertextLink
         Inherits TextField
         Public Property Target As String = ""
 
@@ -40,13 +40,13 @@ Namespace TXTextControl
         End Sub
     End Class
 
-    Partial Public Class DocumentLink
+    Public Class DocumentLink
         Inherits TextField
         Public Property Target As String = ""
     End Class
 
     ''' <summary>Links of a control. GetItem gives the link at the input position, or Nothing.</summary>
-    Partial Public Class TextFieldCollection(Of T As TextField)
+    Public Class TextFieldCollection(Of T As TextField)
         Inherits System.Collections.ObjectModel.Collection(Of T)
         Friend Owner As TextControl
 
@@ -105,7 +105,7 @@ Namespace TXTextControl
     End Class
 
     ''' <summary>An image in the text. The control holds it as one object character (U+FFFC) at its place.</summary>
-    Partial Public Class Image
+    Public Class Image
         Public Property FileName As String = ""
         Public Property InsertionMode As ImageInsertionMode = ImageInsertionMode.AsCharacter
         Public Property SaveMode As ImageSaveMode = ImageSaveMode.SaveToDocument

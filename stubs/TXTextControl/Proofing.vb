@@ -2,7 +2,7 @@
 Namespace TXTextControl.Proofing
 
     ''' <summary>A word list. Words are compared without regard to case.</summary>
-    Partial Public MustInherit Class Dictionary
+    Public MustInherit Class Dictionary
         Protected ReadOnly Words As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
         Public Property Name As String = ""
 
@@ -18,7 +18,7 @@ Namespace TXTextControl.Proofing
     End Class
 
     ''' <summary>A Hunspell/OpenOffice .dic file: a count line, then one word a line with "/flags" after it. Found as given, beside the program or in /usr/share/hunspell.</summary>
-    Partial Public Class OpenOfficeDictionary
+    Public Class OpenOfficeDictionary
         Inherits Dictionary
 
         Public Sub New(fileName As String)
@@ -68,7 +68,7 @@ Namespace TXTextControl.Proofing
         End Function
     End Class
 
-    Partial Public Class DictionaryCollection
+    Public Class DictionaryCollection
         Inherits System.Collections.ObjectModel.Collection(Of Dictionary)
     End Class
 
@@ -159,7 +159,7 @@ Namespace TXTextControl
     End Class
 
     ''' <summary>The misspelled words of a control, found through its SpellChecker while IsSpellCheckingEnabled.</summary>
-    Partial Public Class MisspelledWordCollection
+    Public Class MisspelledWordCollection
         Private ReadOnly _tx As TextControl
 
         Friend Sub New(tx As TextControl)

@@ -2,7 +2,7 @@
 Namespace TXTextControl
 
     ''' <summary>The tables of a control. A table is a range of the text: one line a row, cells split by tabs.</summary>
-    Partial Public Class TableCollection
+    Public Class TableCollection
         Inherits System.Collections.ObjectModel.Collection(Of Table)
         Private ReadOnly _tx As TextControl
         Public Property GridLines As Boolean = True
@@ -60,7 +60,7 @@ Namespace TXTextControl
         End Sub
     End Class
 
-    Partial Public Class Table
+    Public Class Table
         Private ReadOnly _tx As TextControl
         Public Property ID As Integer
         Friend StartIndex As Integer
@@ -162,7 +162,7 @@ Namespace TXTextControl
         End Function
     End Class
 
-    Partial Public Class TableRow
+    Public Class TableRow
         Friend Table As Table
         Public Property Row As Integer
 
@@ -173,7 +173,7 @@ Namespace TXTextControl
         End Sub
     End Class
 
-    Partial Public Class TableColumn
+    Public Class TableColumn
         Friend Table As Table
         Public Property Column As Integer
 
@@ -185,7 +185,7 @@ Namespace TXTextControl
         End Sub
     End Class
 
-    Partial Public Class TableCell
+    Public Class TableCell
         Friend Table As Table
         Public Property Row As Integer
         Public Property Column As Integer
@@ -208,7 +208,7 @@ Namespace TXTextControl
         End Sub
     End Class
 
-    Partial Public Class TableRowCollection
+    Public Class TableRowCollection
         Private ReadOnly _table As Table
         Friend Sub New(t As Table)
             _table = t
@@ -252,7 +252,7 @@ Namespace TXTextControl
         End Function
     End Class
 
-    Partial Public Class TableColumnCollection
+    Public Class TableColumnCollection
         Private ReadOnly _table As Table
         Friend Sub New(t As Table)
             _table = t
@@ -300,7 +300,7 @@ Namespace TXTextControl
         End Function
     End Class
 
-    Partial Public Class TableCellCollection
+    Public Class TableCellCollection
         Private ReadOnly _table As Table
         Friend Sub New(t As Table)
             _table = t
