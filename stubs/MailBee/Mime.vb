@@ -24,7 +24,7 @@ Namespace MailBee.Mime
         CreateOnly = 1
         CreateAlways = 2
         DoNotCreate = 3
-        ' The name 002 uses: the folder is made when missing.
+        ' Another name for CreateOnly: the folder is made when missing.
         AppendBasePriorityNotAbsolute = 1
     End Enum
 
@@ -33,7 +33,7 @@ Namespace MailBee.Mime
         None = 0
         Delete = 1
         ImportFromUris = 2
-        ' Also named by 002: files are imported once each and local paths are taken as given.
+        ' Also accepted: files are imported once each and local paths are taken as given.
         SkipExistingFiles = 4
         EnableHtmlUrls = 8
         DetectFromFileName = 16

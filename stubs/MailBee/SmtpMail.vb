@@ -12,7 +12,7 @@ Namespace MailBee.SmtpMail
         Failure = 2
         Delay = 4
         Always = 7
-        ' The name 002 uses for every condition.
+        ' Another name for every condition.
         All = 7
         Never = 8
     End Enum

@@ -1,4 +1,4 @@
-' Stand-in for the SMS gateway server that 004 RalvoZo posts to (send, credit balance, sign-up): a small HTTP server on
+' Stand-in for the SMS gateway server that RalvoZo posts to (send, credit balance, sign-up): a small HTTP server on
 ' 127.0.0.1. Accounts, their credit and every message taken are kept in files of a data folder:
 '   accounts.txt  user <TAB> password <TAB> credit          sent.txt  id <TAB> user <TAB> from <TAB> to <TAB> schedule <TAB> text
 ' A new account has no credit; only a call to /topup (made by a test, never by the program) adds some.

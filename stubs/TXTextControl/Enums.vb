@@ -1,15 +1,15 @@
 ' Stand-in for the TX Text Control word-processing control: its enumerations and event argument types.
 Namespace TXTextControl
 
-    ' RichTextFormat 8 and PlainText 16 are the values the programs pass as numbers: 005 loads with 8 the memo that
-    ' 002 saves as RichTextFormat, and 002 saves its plain-text copy of an email with 16.
+    ' RichTextFormat 8 and PlainText 16 are the values the programs pass as numbers: a memo saved as RichTextFormat
+    ' is loaded with 8, and the plain-text copy of an email is saved with 16.
     Public Enum StreamType
         InternalFormat = 1
         RichTextFormat = 8
         HTMLFormat = 4
         PlainText = 16
         InternalUnicodeFormat = 2
-        ' The name 002 uses for the control's own format.
+        ' Another name for the control's own format.
         DevelopmentFormat = 1
     End Enum
 
@@ -36,7 +36,7 @@ Namespace TXTextControl
         AsCharacter = 0
         Anchor = 1
         FixedOnPage = 2
-        ' The names 002 uses: in the text flow, or displacing the text around it.
+        ' Other names: in the text flow, or displacing the text around it.
         Inline = 0
         AsImage = 0
         AsParagraph = 1
@@ -47,7 +47,7 @@ Namespace TXTextControl
         SaveToDocument = 0
         SaveAsFileReference = 1
         SaveAsData = 2
-        ' The names 002 uses: each keeps the image in the document.
+        ' Other names: each keeps the image in the document.
         SaveWithDocument = 0
         EntireImage = 0
         Compressed = 0
@@ -69,7 +69,7 @@ Namespace TXTextControl
         None = 0
         [Single] = 1
         [Double] = 2
-        ' The names 002 uses, drawn as the nearest RichTextBox underline.
+        ' Other names, drawn as the nearest RichTextBox underline.
         NoUnderline = 0
         WordsOnly = 1
         DotDash = 1
