@@ -233,7 +233,7 @@ Namespace MailBee.Mime
             Dim x = m.Headers("X-Priority")
             If Not String.IsNullOrEmpty(x) AndAlso Char.IsDigit(x.Trim()(0)) Then
                 Dim v = CInt(Val(x.Trim().Substring(0, 1)))
-                If v >= 1 AndAlso v <= 5 Then Return CType(v, MailPriority)
+                If v >= MailPriority.Highest AndAlso v <= MailPriority.Lowest Then Return CType(v, MailPriority)
             End If
             Select Case LCase(If(m.Headers("Importance"), ""))
                 Case "high" : Return MailPriority.Highest

@@ -302,7 +302,7 @@ Namespace MailBee.SmtpMail
             If dsn = DsnNotifyCondition.Never Then
                 m.DeliveryNotificationOptions = Mail.DeliveryNotificationOptions.Never
             ElseIf dsn <> DsnNotifyCondition.NotSpecified Then
-                m.DeliveryNotificationOptions = CType(CInt(dsn) And 7, Mail.DeliveryNotificationOptions)
+                m.DeliveryNotificationOptions = CType(dsn And DsnNotifyCondition.Always, Mail.DeliveryNotificationOptions)
             End If
             Return m
         End Function
