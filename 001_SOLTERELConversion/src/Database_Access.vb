@@ -1,4 +1,4 @@
-Module Module1
+Module Database_Access
 
     Public Sub Reset_DataSets()
         Dtset_M_E.Reset()
