@@ -24,7 +24,7 @@ Namespace MailBee.Mime
         CreateOnly = 1
         CreateAlways = 2
         DoNotCreate = 3
-        ' The name 002 uses: the folder is made when missing.
+        ' Another name for CreateOnly: the folder is made when missing.
         AppendBasePriorityNotAbsolute = 1
     End Enum
 
@@ -33,7 +33,7 @@ Namespace MailBee.Mime
         None = 0
         Delete = 1
         ImportFromUris = 2
-        ' Also named by 002: files are imported once each and local paths are taken as given.
+        ' Also accepted: files are imported once each and local paths are taken as given.
         SkipExistingFiles = 4
         EnableHtmlUrls = 8
         DetectFromFileName = 16
@@ -160,6 +160,13 @@ Namespace MailBee.Mime
             Add(New Attachment With {.Filename = IO.Path.GetFileName(path), .Data = File.ReadAllBytes(path),
                                      .ContentType = MimeKit.MimeTypes.GetMimeType(path)})
         End Sub
+
+        ''' <summary>Removes the attachments with this file name (the name as attached, without its folder).</summary>
+        Public Overloads Sub Remove(fileName As String)
+            For i As Integer = Count - 1 To 0 Step -1
+                If String.Equals(Me(i).Filename, IO.Path.GetFileName(fileName), StringComparison.OrdinalIgnoreCase) Then RemoveAt(i)
+            Next
+        End Sub
     End Class
 
     Public Class MessageParserConfig
@@ -226,7 +233,7 @@ Namespace MailBee.Mime
             Dim x = m.Headers("X-Priority")
             If Not String.IsNullOrEmpty(x) AndAlso Char.IsDigit(x.Trim()(0)) Then
                 Dim v = CInt(Val(x.Trim().Substring(0, 1)))
-                If v >= 1 AndAlso v <= 5 Then Return CType(v, MailPriority)
+                If v >= MailPriority.Highest AndAlso v <= MailPriority.Lowest Then Return CType(v, MailPriority)
             End If
             Select Case LCase(If(m.Headers("Importance"), ""))
                 Case "high" : Return MailPriority.Highest

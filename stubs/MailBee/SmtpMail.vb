@@ -12,7 +12,7 @@ Namespace MailBee.SmtpMail
         Failure = 2
         Delay = 4
         Always = 7
-        ' The name 002 uses for every condition.
+        ' Another name for every condition.
         All = 7
         Never = 8
     End Enum
@@ -140,6 +140,24 @@ Namespace MailBee.SmtpMail
             End Set
         End Property
 
+        Public Property Subject As String
+            Get
+                Return Message.Subject
+            End Get
+            Set(value As String)
+                Message.Subject = value
+            End Set
+        End Property
+
+        Public Property BodyPlainText As String
+            Get
+                Return Message.BodyPlainText
+            End Get
+            Set(value As String)
+                Message.BodyPlainText = value
+            End Set
+        End Property
+
         Public Sub AddAttachment(path As String)
             Message.Attachments.Add(path)
         End Sub
@@ -149,6 +167,11 @@ Namespace MailBee.SmtpMail
             _aborted = True
             Dim c = _client
             If c IsNot Nothing Then c.Dispose()
+        End Sub
+
+        ''' <summary>Each send closes its own connection; Dispose stops one still going.</summary>
+        Public Sub Dispose()
+            Abort()
         End Sub
 
         Public Function Send() As Boolean
@@ -279,7 +302,7 @@ Namespace MailBee.SmtpMail
             If dsn = DsnNotifyCondition.Never Then
                 m.DeliveryNotificationOptions = Mail.DeliveryNotificationOptions.Never
             ElseIf dsn <> DsnNotifyCondition.NotSpecified Then
-                m.DeliveryNotificationOptions = CType(CInt(dsn) And 7, Mail.DeliveryNotificationOptions)
+                m.DeliveryNotificationOptions = CType(dsn And DsnNotifyCondition.Always, Mail.DeliveryNotificationOptions)
             End If
             Return m
         End Function

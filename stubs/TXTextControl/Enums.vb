@@ -1,15 +1,15 @@
 ' Stand-in for the TX Text Control word-processing control: its enumerations and event argument types.
 Namespace TXTextControl
 
-    ' RichTextFormat 8 and PlainText 16 are the values the programs pass as numbers: 005 loads with 8 the memo that
-    ' 002 saves as RichTextFormat, and 002 saves its plain-text copy of an email with 16.
+    ' RichTextFormat 8 and PlainText 16 are the values the programs pass as numbers: a memo saved as RichTextFormat
+    ' is loaded with 8, and the plain-text copy of an email is saved with 16.
     Public Enum StreamType
         InternalFormat = 1
         RichTextFormat = 8
         HTMLFormat = 4
         PlainText = 16
         InternalUnicodeFormat = 2
-        ' The name 002 uses for the control's own format.
+        ' Another name for the control's own format.
         DevelopmentFormat = 1
     End Enum
 
@@ -36,7 +36,7 @@ Namespace TXTextControl
         AsCharacter = 0
         Anchor = 1
         FixedOnPage = 2
-        ' The names 002 uses: in the text flow, or displacing the text around it.
+        ' Other names: in the text flow, or displacing the text around it.
         Inline = 0
         AsImage = 0
         AsParagraph = 1
@@ -47,7 +47,7 @@ Namespace TXTextControl
         SaveToDocument = 0
         SaveAsFileReference = 1
         SaveAsData = 2
-        ' The names 002 uses: each keeps the image in the document.
+        ' Other names: each keeps the image in the document.
         SaveWithDocument = 0
         EntireImage = 0
         Compressed = 0
@@ -56,15 +56,54 @@ Namespace TXTextControl
         UseAlternativeText = 0
     End Enum
 
+    ' Other names of the image modes: each value stands for the mode of the same meaning in ImageSaveMode or ImageInsertionMode.
+    Public Enum SaveMode
+        AsReference = ImageSaveMode.SaveAsFileReference
+    End Enum
+
+    Public Enum InsertionMode
+        FrontOfText = ImageInsertionMode.Anchor
+    End Enum
+
     Public Enum FontUnderlineStyle
         None = 0
         [Single] = 1
         [Double] = 2
-        ' The names 002 uses, drawn as the nearest RichTextBox underline.
+        ' Other names, drawn as the nearest RichTextBox underline.
         NoUnderline = 0
         WordsOnly = 1
         DotDash = 1
         DoubleUnderLine = 2
+    End Enum
+
+    Public Enum ViewMode
+        Normal = 0
+        PageView = 1
+        Draft = 2
+        PrintLayout = 3
+        WebView = 4
+        NormalMultiPage = 5
+    End Enum
+
+    Public Enum EditMode
+        Edit = 0
+        ReadAndSelect = 1
+        [ReadOnly] = 2
+    End Enum
+
+    Public Enum MeasuringUnit
+        Twips = 0
+        Inch = 1
+        Centimeter = 2
+        Point = 3
+        Millimeter = 4
+    End Enum
+
+    ''' <summary>Border styles with the values of the Windows Forms ones, which the control takes.</summary>
+    Public Enum BorderStyle
+        None = 0
+        FixedSingle = 1
+        Fixed3D = 2
     End Enum
 
     Public Class HypertextLinkEventArgs
@@ -81,6 +120,10 @@ Namespace TXTextControl
         Public Sub New(image As Image)
             Me.Image = image
         End Sub
+    End Class
+
+    Public Class TextFrameEventArgs
+        Inherits EventArgs
     End Class
 
     Public Delegate Sub HypertextLinkEventHandler(sender As Object, e As HypertextLinkEventArgs)

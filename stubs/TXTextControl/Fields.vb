@@ -2,7 +2,7 @@
 Namespace TXTextControl
 
     ''' <summary>A marked range of the text. Start is 1-based, as the control counts character positions.</summary>
-    Partial Public Class TextField
+    Public Class TextField
         Public Property Start As Integer
         Public Property Length As Integer
         Public Property ID As Integer
@@ -27,7 +27,7 @@ Namespace TXTextControl
         Private _text As String = ""
     End Class
 
-    Partial Public Class HypertextLink
+    Public Class HypertextLink
         Inherits TextField
         Public Property Target As String = ""
 
@@ -40,13 +40,13 @@ Namespace TXTextControl
         End Sub
     End Class
 
-    Partial Public Class DocumentLink
+    Public Class DocumentLink
         Inherits TextField
         Public Property Target As String = ""
     End Class
 
     ''' <summary>Links of a control. GetItem gives the link at the input position, or Nothing.</summary>
-    Partial Public Class TextFieldCollection(Of T As TextField)
+    Public Class TextFieldCollection(Of T As TextField)
         Inherits System.Collections.ObjectModel.Collection(Of T)
         Friend Owner As TextControl
 
@@ -105,7 +105,7 @@ Namespace TXTextControl
     End Class
 
     ''' <summary>An image in the text. The control holds it as one object character (U+FFFC) at its place.</summary>
-    Partial Public Class Image
+    Public Class Image
         Public Property FileName As String = ""
         Public Property InsertionMode As ImageInsertionMode = ImageInsertionMode.AsCharacter
         Public Property SaveMode As ImageSaveMode = ImageSaveMode.SaveToDocument
@@ -124,7 +124,7 @@ Namespace TXTextControl
         End Sub
     End Class
 
-    Partial Public Class ImageCollection
+    Public Class ImageCollection
         Inherits System.Collections.ObjectModel.Collection(Of Image)
         Friend Owner As TextControl
 
@@ -142,6 +142,48 @@ Namespace TXTextControl
         Public Overloads Function Add(image As Image, textPosition As Integer) As Boolean
             Return Add(image, HorizontalAlignment.Left, textPosition, ImageInsertionMode.AsCharacter)
         End Function
+
+        Public Shadows Function GetEnumerator() As FrameBaseCollection.FrameBaseEnumerator
+            Return New FrameBaseCollection.FrameBaseEnumerator(Items)
+        End Function
+    End Class
+
+    Public Class FrameBaseCollection
+        ''' <summary>Steps through a control's images.</summary>
+        Public Class FrameBaseEnumerator
+            Implements IEnumerator(Of Image)
+
+            Private ReadOnly _items As IList(Of Image)
+            Private _pos As Integer = -1
+
+            Friend Sub New(items As IList(Of Image))
+                _items = items
+            End Sub
+
+            Public ReadOnly Property Current As Image Implements IEnumerator(Of Image).Current
+                Get
+                    Return If(_pos >= 0 AndAlso _pos < _items.Count, _items(_pos), Nothing)
+                End Get
+            End Property
+
+            Private ReadOnly Property CurrentObject As Object Implements IEnumerator.Current
+                Get
+                    Return Current
+                End Get
+            End Property
+
+            Public Function MoveNext() As Boolean Implements IEnumerator.MoveNext
+                _pos += 1
+                Return _pos < _items.Count
+            End Function
+
+            Public Sub Reset() Implements IEnumerator.Reset
+                _pos = -1
+            End Sub
+
+            Public Sub Dispose() Implements IDisposable.Dispose
+            End Sub
+        End Class
     End Class
 
 End Namespace

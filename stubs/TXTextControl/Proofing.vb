@@ -2,7 +2,7 @@
 Namespace TXTextControl.Proofing
 
     ''' <summary>A word list. Words are compared without regard to case.</summary>
-    Partial Public MustInherit Class Dictionary
+    Public MustInherit Class Dictionary
         Protected ReadOnly Words As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
         Public Property Name As String = ""
 
@@ -18,7 +18,7 @@ Namespace TXTextControl.Proofing
     End Class
 
     ''' <summary>A Hunspell/OpenOffice .dic file: a count line, then one word a line with "/flags" after it. Found as given, beside the program or in /usr/share/hunspell.</summary>
-    Partial Public Class OpenOfficeDictionary
+    Public Class OpenOfficeDictionary
         Inherits Dictionary
 
         Public Sub New(fileName As String)
@@ -36,7 +36,7 @@ Namespace TXTextControl.Proofing
     End Class
 
     ''' <summary>An editable word list, read from and saved to a text file of one word a line.</summary>
-    Partial Public Class UserDictionary
+    Public Class UserDictionary
         Inherits Dictionary
 
         Public Sub New()
@@ -62,9 +62,13 @@ Namespace TXTextControl.Proofing
         Public Sub Save(fileName As String)
             IO.File.WriteAllLines(fileName, Words)
         End Sub
+
+        Public Function ToArray() As String()
+            Return AllWords.ToArray()
+        End Function
     End Class
 
-    Partial Public Class DictionaryCollection
+    Public Class DictionaryCollection
         Inherits System.Collections.ObjectModel.Collection(Of Dictionary)
     End Class
 
@@ -79,13 +83,26 @@ Namespace TXTextControl.Proofing
         Inherits System.Collections.ObjectModel.Collection(Of Suggestion)
     End Class
 
+    Public Class UserDictionaryWordAddedEventArgs
+        Inherits EventArgs
+
+        Public ReadOnly Property Word As String
+
+        Public Sub New(word As String)
+            Me.Word = word
+        End Sub
+    End Class
+
     ''' <summary>Checks words against its dictionaries and suggests the nearest dictionary words (edit distance up to 2).</summary>
-    Partial Public Class TXSpellChecker
+    Public Class TXSpellChecker
         Inherits System.ComponentModel.Component
 
         Public ReadOnly Property Dictionaries As New DictionaryCollection
         Public ReadOnly Property Suggestions As New SuggestionCollection
         Public Property MaxSuggestions As Integer = 10
+        Public Property Language As String = ""
+
+        Public Event UserDictionaryWordAdded(sender As Object, e As UserDictionaryWordAddedEventArgs)
 
         Public Sub New()
         End Sub
@@ -112,6 +129,12 @@ Namespace TXTextControl.Proofing
             Next
         End Sub
 
+        ''' <summary>Shows the checker's options: its dictionaries and the number of suggestions.</summary>
+        Public Sub OptionsDialog()
+            Dim names As String = String.Join(vbCrLf, Dictionaries.Select(Function(d) d.GetType().Name))
+            MessageBox.Show("Dictionaries:" & vbCrLf & If(names = "", "(none)", names) & vbCrLf & vbCrLf & "Suggestions shown: " & MaxSuggestions, "Spelling options")
+        End Sub
+
         Private Shared Function Distance(a As String, b As String) As Integer
             Dim d(a.Length, b.Length) As Integer
             For i = 0 To a.Length : d(i, 0) = i : Next
@@ -136,7 +159,7 @@ Namespace TXTextControl
     End Class
 
     ''' <summary>The misspelled words of a control, found through its SpellChecker while IsSpellCheckingEnabled.</summary>
-    Partial Public Class MisspelledWordCollection
+    Public Class MisspelledWordCollection
         Private ReadOnly _tx As TextControl
 
         Friend Sub New(tx As TextControl)
