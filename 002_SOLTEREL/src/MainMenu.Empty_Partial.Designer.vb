@@ -1,4 +1,0 @@
-Partial Class MainMenu
-    Inherits System.Windows.Forms.Form
-
-End Class

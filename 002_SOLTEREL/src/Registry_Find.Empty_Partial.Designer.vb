@@ -1,4 +1,0 @@
-Partial Class Registry_Find
-    Inherits System.Windows.Forms.Form
-
-End Class
