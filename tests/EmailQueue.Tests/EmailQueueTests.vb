@@ -1,4 +1,4 @@
-' Tests of 006 Email Queue through its own forms and modules: one a job of the issue, and the status rules.
+' Tests of 006 Email Queue through its own forms and modules: a user's jobs, and the status rules.
 Imports SOLTEREL_Email_Queue
 
 Public Class EmailQueueTests

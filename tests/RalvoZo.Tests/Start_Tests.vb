@@ -1,4 +1,4 @@
-' Issue 47: 004's start (004_RalvoZo/start.sh) runs the SMS gateway stand-in for its program, in a session of its own.
+' 004's start (004_RalvoZo/start.sh) runs the SMS gateway stand-in for its program, in a session of its own.
 Public Class Start_Tests
 
     ''' <summary>A process of the session whose command line fits the pattern (pgrep -f), or 0.</summary>

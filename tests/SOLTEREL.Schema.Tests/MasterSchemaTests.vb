@@ -1,4 +1,4 @@
-' Issue 4: both master files, as the build makes them from 002_SOLTEREL/src/Schema, opened through the Jet stand-in,
+' Both master files, as the build makes them from 002_SOLTEREL/src/Schema, opened through the Jet stand-in,
 ' answer a select of every table and saved query that the files' SQL names, with the columns that the files name with
 ' it (named_columns.txt: database, table or query, columns; worked out from the SQL strings and the fields the callers
 ' read). Prints what still fails.

@@ -2,7 +2,7 @@ Imports SOLTEREL
 Imports FilePath = System.IO.Path
 
 ''' <summary>
-''' Issues 17-21: a fresh installation (Install; the host answers Evaluation to the new installation), with families in the training database that
+''' A fresh installation (Install; the host answers Evaluation to the new installation), with families in the training database that
 ''' the start opens; Run starts 002 in Areas_Host, opens one main-menu area and works the job's steps there.
 ''' </summary>
 Public Class Areas_Run

@@ -1,4 +1,4 @@
-''' <summary>Issue 19: the Asset Manager (main-menu entry "Assets"), run in Areas_Host from 002's start (Evaluation, with its uses left).</summary>
+''' <summary>The Asset Manager (main-menu entry "Assets"), run in Areas_Host from 002's start (Evaluation, with its uses left).</summary>
 Public Class Asset_Tests
     <Fact>
     Public Sub Asset_Manager_opens_lists_the_assets_searched_for_and_adds_each_titled_asset()

@@ -1,4 +1,4 @@
-''' <summary>Issue 19: the Asset Manager's depreciation, who holds an asset, its reports (entry 49) and the Asset Setup (entry 53), in Areas_Host from 002's start.</summary>
+''' <summary>The Asset Manager's depreciation, who holds an asset, its reports (entry 49) and the Asset Setup (entry 53), in Areas_Host from 002's start.</summary>
 Public Class Asset_Tests2
     Private Shared Function With_Assets(ParamArray assets As String()) As Areas_Run
         Dim run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
@@ -80,7 +80,7 @@ Public Class Asset_Tests2
             Ran(run.Run(49, "assets", "", "Projector", "Lectern")) ' made in the Asset Manager
             Dim output = run.Run(49, "asset reports", "R1401||||PreTag_assets=True")
             Ran(output)
-            Dim page = output.Split({vbLf}, StringSplitOptions.None).Single(Function(l) l.StartsWith("PAGE ")) ' issue 111: the first row of the tag list, Lectern, was left out
+            Dim page = output.Split({vbLf}, StringSplitOptions.None).Single(Function(l) l.StartsWith("PAGE ")) ' Lectern, the tag list's first row, among them
             Assert.Contains("Lectern", page)
             Assert.Contains("Projector", page)
         End Using
@@ -93,7 +93,7 @@ Public Class Asset_Tests2
             Ran(run.Run(49, "assets", "", "Projector", "Lectern")) ' made in the Asset Manager
             Dim output = run.Run(49, "asset reports", "R1416")
             Ran(output)
-            Dim page = output.Split({vbLf}, StringSplitOptions.None).Single(Function(l) l.StartsWith("PAGE ")) ' issue 123: the first row of the label choice, Lectern, was left out
+            Dim page = output.Split({vbLf}, StringSplitOptions.None).Single(Function(l) l.StartsWith("PAGE ")) ' Lectern, the label choice's first row, among them
             Assert.Contains("Lectern", page)
             Assert.Contains("Projector", page)
         End Using
@@ -104,7 +104,7 @@ Public Class Asset_Tests2
         Using run As New Areas_Run({"Smith", "John"})
             Assert.DoesNotContain("ERROR", run.Run(33, "mailing label", "Asset Tags"))
             Ran(run.Run(49, "assets", "", "Projector", "Lectern"))
-            Dim output = run.Run(49, "asset reports", "R1416", "R1401||||PreTag_assets=True") ' issue 130: in one Asset Manager session the second report's list stayed empty
+            Dim output = run.Run(49, "asset reports", "R1416", "R1401||||PreTag_assets=True") ' both reports in one Asset Manager session
             Ran(output)
             Dim page = output.Split({vbLf}, StringSplitOptions.None).Last(Function(l) l.StartsWith("PAGE "))
             Assert.Contains("Lectern", page)
@@ -142,7 +142,7 @@ Public Class Asset_Tests2
             Ran(output)
             Dim pages = output.Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("PAGE ")).ToArray()
             Assert.Equal(3, pages.Length)
-            Assert.All(pages, Sub(page) Assert.Contains("$1,234,567.89", page)) ' before: $1,234,567.88, the value held as a Single
+            Assert.All(pages, Sub(page) Assert.Contains("$1,234,567.89", page))
         End Using
     End Sub
 
@@ -152,7 +152,7 @@ Public Class Asset_Tests2
             Dim soon = Today.AddDays(10).ToString("MM/dd/yyyy"), later = Today.AddDays(200).ToString("MM/dd/yyyy")
             Dim output = run.Run(49, "asset compliance", "Projector|" & soon, "Lectern|" & later)
             Ran(output)
-            Assert.Contains("DUE Lectern=" & later & "|Projector=" & soon, output) ' issue 52: the grid's Compliance was empty
+            Assert.Contains("DUE Lectern=" & later & "|Projector=" & soon, output) ' each asset's Compliance, as the grid shows it
             Assert.Contains("EDIT Lectern next compliance " & later, output)
             Assert.Contains("KEPT Lectern=" & later & "|Projector=" & soon, output) ' the Update wrote back the empty box
             Dim page = output.Split({vbLf}, StringSplitOptions.None).Single(Function(l) l.StartsWith("PAGE "))

@@ -1,4 +1,4 @@
-''' <summary>Issue 25: backup, restore, clearance, export, smartphone, date alerts and upload.</summary>
+''' <summary>Backup, restore, clearance, export, smartphone, date alerts and upload.</summary>
 Public Class Backup_Tests
 
     <Fact>
@@ -30,11 +30,9 @@ Public Class Backup_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 56 (1): a family's note written in the Editor's notebook, the history of an email the Email Manager made and
+    ''' A family's note written in the Editor's notebook, the history of an email the Email Manager made and
     ''' that email saved there as a template, backed up with Family Notes, History and Global Data ticked, are there again,
-    ''' the same, after Restore Data, the template deleted in between (before: the backup took neither note nor history, as
-    ''' Mono's file filters "*.Fll" and "*.Eml" matched the letter case, and Restore emptied their folders; Restore put back
-    ''' no template, its "*.erc" finding none of the .Erc files the Email Manager writes).
+    ''' the same, after Restore Data, the template deleted in between.
     ''' </summary>
     <Fact>
     Public Sub A_family_note_and_an_email_history_backed_up_are_back_after_Restore()

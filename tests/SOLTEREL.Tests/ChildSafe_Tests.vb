@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 17: a teacher's child-safe records (Classroom, entry 51 → Manage Teachers → Child Safe) and the Child Safe
+''' A teacher's child-safe records (Classroom, entry 51 → Manage Teachers → Child Safe) and the Child Safe
 ''' area's reports (entry 7), run in Areas_Host from 002's start on a training database holding Smith (John, Mary)
 ''' and Brown (Ann) and the compliance Youth Leaders (risks Low and High, the event Police Check Expires).
 ''' </summary>
@@ -50,7 +50,7 @@ Public Class ChildSafe_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 61 (4): on a church database (Main Menu > Load a New Church Database > Church 1, on which the program restarts),
+    ''' On a church database (Main Menu > Load a New Church Database > Church 1, on which the program restarts),
     ''' Child Safe before its setup says so, refuses without a password and returns to the main menu, which opens it again.
     ''' </summary>
     <Fact>
@@ -60,7 +60,7 @@ Public Class ChildSafe_Tests
             Dim output As String = run.Run(7, "menu back")
             Assert.Contains("STARTED Church 1", output)
             Assert.DoesNotContain("ERROR", output)
-            Assert.DoesNotContain("UNUSABLE", output) ' before: 'UNUSABLE menu_List0 hidden', the main menu hidden for good
+            Assert.DoesNotContain("UNUSABLE", output)
             Assert.Equal(2, Text.RegularExpressions.Regex.Matches(output, "MESSAGE Currently no Passwords have been configured").Count)
             Assert.Contains("MENU shown True", output)
         End Using
@@ -88,15 +88,15 @@ Public Class ChildSafe_Tests
             Assert.Contains("PAGE 1 Child Safe Analysis Report|Total People Found|Amount|%|Amount|%|(Risk) Low|1|50|(Risk) High|1|50|(Event) Police Check Expires|2|100|Notes Attached |0|0|", output) ' 904
             Assert.Contains("PAGE 1 Brown|Ann|Low|06/30/2027|Smith|John|High|03/01/2027|Page: 1", output) ' 901, with the risk and event columns chosen
             Assert.Contains("PAGE 1 Check List 1|Brown|Ann|Smith|John|Page: 1", output) ' 902: a standard report of those with Child Safe records (Mary has none)
-            Assert.Equal(2, Text.RegularExpressions.Regex.Matches(output, "PAGE 1 Brown\|Ann\|Smith\|John\|Page: 1").Count) ' 902 run again with its Names Report: the records both times (before: a blank page)
+            Assert.Equal(2, Text.RegularExpressions.Regex.Matches(output, "PAGE 1 Brown\|Ann\|Smith\|John\|Page: 1").Count) ' 902 run again with its Names Report: the records both times
             Assert.Contains("SETUP CLOSED", output) ' 902's setup dialog takes its Close after the report (its data dialog ended while it was still the active one)
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 110: as a new user makes them (the Okafors by Add a Family, the compliance Kids Ministry Clearance in Setup > Child
+    ''' As a new user makes them (the Okafors by Add a Family, the compliance Kids Ministry Clearance in Setup > Child
     ''' Safe), a document chosen in the file dialog for Adaeze in Child Safe Documents is copied into the Child Safe folder under
-    ''' its own file name and listed for her (before: the name was the whole path, and the copy refused).
+    ''' its own file name and listed for her.
     ''' </summary>
     <Fact>
     Public Sub A_document_added_to_a_person_is_listed_and_its_file_is_in_the_child_safe_folder()
@@ -108,7 +108,7 @@ Public Class ChildSafe_Tests
             output &= run.Run(7, "documents", "Okafor Adaeze", "Clearance letter", letter)
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("UNUSABLE", output)
-            Assert.Contains("DOCUMENTS Clearance letter", output) ' before: "The file name you have selected is too long" (the whole path), or the copy refused
+            Assert.Contains("DOCUMENTS Clearance letter", output)
             Assert.True(IO.File.Exists(run.Data & "Training/CarePlus/Clearance.pdf"))
             Assert.Equal("Clearance.pdf Clearance letter", String.Join(" ", run.Query("SELECT [file_name], [file_title] FROM [tbl_careplus_store_document]").Single()))
         End Using

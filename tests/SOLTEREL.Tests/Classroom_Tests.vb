@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 18: the Classroom Manager (main-menu entry 51) and its settings (Setup "Classroom Manager", 52), run in
+''' The Classroom Manager (main-menu entry 51) and its settings (Setup "Classroom Manager", 52), run in
 ''' Areas_Host from 002's start.
 ''' </summary>
 Public Class Classroom_Tests
@@ -18,7 +18,7 @@ Public Class Classroom_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.Contains("MESSAGE Please choose a student first before continuing to create a link", output)
-            Assert.DoesNotContain("UNUSABLE", output) ' issue 36: the students, classes and pickups reached on their steps' tabs
+            Assert.DoesNotContain("UNUSABLE", output) ' the students, classes and pickups reached on their steps' tabs
             Dim links = run.Query("SELECT p.[Name], c.[Class_G] FROM (([tbl_sign_link_class1] AS l INNER JOIN [tbl_sign_student_online] AS s ON l.[Student_ID] = s.[Student_Id]) INNER JOIN [tbl_people] AS p ON s.[person_id] = p.[Person_ID]) INNER JOIN [tbl_sign_class] AS c ON l.[Class_Id] = c.[Class_id] ORDER BY p.[Name]")
             Assert.Equal({"Mary Juniors", "Tom Seniors"}, links.Select(Function(r) r(0) & " " & r(1)))
             Dim pickups = run.Query("SELECT p.[Name], a.[Name] FROM (([tbl_sign_link_pickup1] AS l INNER JOIN [tbl_sign_student_online] AS s ON l.[Student_ID] = s.[Student_Id]) INNER JOIN [tbl_people] AS p ON s.[person_id] = p.[Person_ID]) INNER JOIN ([tbl_sign_parent_online] AS o INNER JOIN [tbl_people] AS a ON o.[Person_id] = a.[Person_ID]) ON l.[Adult_Id] = o.[Adult_ID] ORDER BY p.[Name]")
@@ -105,7 +105,7 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 49: Mary, with a medical alert, signed in and out from the Sign In / Out list loaded for a new date (the alerts are
+    ''' Mary, with a medical alert, signed in and out from the Sign In / Out list loaded for a new date (the alerts are
     ''' read as whole numbers), picked up by John with his PIN after a wrong one.
     ''' </summary>
     <Fact>
@@ -125,7 +125,7 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 49: Bulk Pickup Email lists each class's pickup people, and queues the mail to them.</summary>
+    ''' <summary>Bulk Pickup Email lists each class's pickup people, and queues the mail to them.</summary>
     <Fact>
     Public Sub Bulk_pickup_email_lists_the_linked_pickup_people_and_queues_their_mail()
         Using run As New Areas_Run()
@@ -141,7 +141,7 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 52 (4): on the Link window, a visiting student made with New Visitor (its window filled and Created), opened by a
+    ''' On the Link window, a visiting student made with New Visitor (its window filled and Created), opened by a
     ''' double-click on it in the list and deleted; a visiting pickup person made with that tab's New Visitor, opened by
     ''' Properties and deleted; the other properties buttons open their windows (the pickup's twice, the student's, the
     ''' class's twice); a linked student chosen shows her class ticked, and her pickup's window the student he picks up.
@@ -172,7 +172,7 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 61 (1): John and Ann, made teachers of Juniors by Create a Teacher, are listed by Manage > Teachers filtered to
+    ''' John and Ann, made teachers of Juniors by Create a Teacher, are listed by Manage > Teachers filtered to
     ''' Teachers in a Class, and by Class Teacher on Mary, a Juniors student.
     ''' </summary>
     <Fact>
@@ -188,8 +188,8 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 77 (1): Teacher Details for John and Ann, teachers of Juniors made by Create a Teacher, lists both, and the
-    ''' manager goes on (before, its run window, disposed while it closed, stopped the program).
+    ''' Teacher Details for John and Ann, teachers of Juniors made by Create a Teacher, lists both, and the
+    ''' manager goes on.
     ''' </summary>
     <Fact>
     Public Sub Teacher_details_lists_the_teachers_and_the_manager_goes_on()
@@ -204,8 +204,7 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 77 (2): Class Attendance Statistics after Mary is signed in and out counts that sign-in date (before, its
-    ''' query ended at Where).
+    ''' Class Attendance Statistics after Mary is signed in and out counts that sign-in date.
     ''' </summary>
     <Fact>
     Public Sub Class_attendance_statistics_count_the_sign_in_dates()
@@ -219,7 +218,7 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 77 (3): Class Details shows Mary's Medical Alert under Juniors and Tom's Custody Alert under Seniors.</summary>
+    ''' <summary>Class Details shows Mary's Medical Alert under Juniors and Tom's Custody Alert under Seniors.</summary>
     <Fact>
     Public Sub Class_details_show_each_students_alerts_the_medical_alert_included()
         Using run As New Areas_Run()
@@ -231,7 +230,7 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
-    ''' <summary>Class Portraits 1 for all classes shows Mary under Juniors and John, her teacher made by Create a Teacher (before, neither).</summary>
+    ''' <summary>Class Portraits 1 for all classes shows Mary under Juniors and John, her teacher made by Create a Teacher.</summary>
     <Fact>
     Public Sub Class_portraits_show_the_classes_students_and_teachers()
         Using run As New Areas_Run()
@@ -244,7 +243,7 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 82 (1): Teacher / Student lists Mary under John, her class Juniors' teacher made by Create a Teacher (before, no one).</summary>
+    ''' <summary>Teacher / Student lists Mary under John, her class Juniors' teacher made by Create a Teacher.</summary>
     <Fact>
     Public Sub Teacher_student_lists_the_students_of_each_teachers_class()
         Using run As New Areas_Run()
@@ -256,7 +255,7 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 82 (2): Student Attendance Status, after Mary is signed in and out, counts her sign-in over all dates (before, its query ended at Where).</summary>
+    ''' <summary>Student Attendance Status, after Mary is signed in and out, counts her sign-in over all dates.</summary>
     <Fact>
     Public Sub Student_attendance_status_counts_the_sign_ins()
         Using run As New Areas_Run()
@@ -269,8 +268,8 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 125: Mary signed in and out on 1/1/2020, then Mary and a visiting student (Lucy) today; Delete Data's Specific
-    ''' Date for today takes today's sign-in records with it (before, they stayed) and keeps 1/1/2020's.
+    ''' Mary signed in and out on 1/1/2020, then Mary and a visiting student (Lucy) today; Delete Data's Specific
+    ''' Date for today takes today's sign-in records with it and keeps 1/1/2020's.
     ''' </summary>
     <Fact>
     Public Sub Deleting_a_sign_in_date_deletes_its_sign_in_records_and_keeps_the_other_dates()
@@ -316,7 +315,7 @@ Public Class Classroom_Tests
         Next
     End Sub
 
-    ''' <summary>Issue 56 (3): Classroom Manager opened before its setup says so and returns to the main menu, which opens it again.</summary>
+    ''' <summary>Classroom Manager opened before its setup says so and returns to the main menu, which opens it again.</summary>
     <Fact>
     Public Sub Classroom_Manager_before_its_setup_returns_to_a_usable_main_menu()
         Using run As New Areas_Run()
@@ -329,7 +328,7 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 57 (2): on the Link window's Class List, Juniors chosen lists its teacher John (made by Create a Teacher) and its
+    ''' On the Link window's Class List, Juniors chosen lists its teacher John (made by Create a Teacher) and its
     ''' student Mary, whose properties open from their buttons; after a Create, Juniors chosen again opens Class Properties.
     ''' </summary>
     <Fact>
@@ -348,8 +347,8 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 57 (1): a visiting student made with the Link window's New Visitor and linked to Juniors, picked up by John, is
-    ''' listed by Sign In / Out with Mary and Tom (before, no one was listed while a visitor stood) and signed in and out with
+    ''' A visiting student made with the Link window's New Visitor and linked to Juniors, picked up by John, is
+    ''' listed by Sign In / Out with Mary and Tom and signed in and out with
     ''' Mary by John's PIN, in her class.
     ''' </summary>
     <Fact>
@@ -372,9 +371,9 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 57 (1): a visiting student (Lucy) linked to Seniors with a visiting pickup person (Bob), both made with the Link
-    ''' window's New Visitor: Pickup Details run for Seniors lists Bob with the pickup people (before, Lucy had no class there),
-    ''' and (issue 61 (5)) only Seniors' pickups: not John, who picks up Juniors' Mary.
+    ''' A visiting student (Lucy) linked to Seniors with a visiting pickup person (Bob), both made with the Link
+    ''' window's New Visitor: Pickup Details run for Seniors lists Bob with the pickup people,
+    ''' and only Seniors' pickups: not John, who picks up Juniors' Mary.
     ''' </summary>
     <Fact>
     Public Sub A_visiting_pickup_person_is_listed_in_the_pickup_report_of_his_visiting_students_class()
@@ -383,14 +382,13 @@ Public Class Classroom_Tests
             Dim output As String = run.Run(51, "link", "Green Lucy (v)|Seniors|White Bob (v)")
             output &= run.Run(51, "creport", "Pickups/Pickup Details", "Seniors")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Contains("PAGE 1 Pickup Report - 'Seniors'|Brown  Ann|White  Bob (v)|Page: 1", output) ' before: Smith John too
+            Assert.Contains("PAGE 1 Pickup Report - 'Seniors'|Brown  Ann|White  Bob (v)|Page: 1", output)
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 57: the Classroom Manager's Load for the Sunday School, with a visiting student (Lucy, made with the Link
-    ''' window's New Visitor) in Seniors, lists her with the students the Link window linked (before, only Lucy, then errors
-    ''' and the manager left disabled); Juniors' check list run for the department lists Mary (before, no one).
+    ''' The Classroom Manager's Load for the Sunday School, with a visiting student (Lucy, made with the Link
+    ''' window's New Visitor) in Seniors, lists her with the students the Link window linked; Juniors' check list run for the department lists Mary.
     ''' </summary>
     <Fact>
     Public Sub The_Classroom_Managers_Load_lists_a_departments_family_and_visiting_students()
@@ -407,7 +405,7 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 85: a name tag made in Global Settings > Name Tag (before, it threw); BarCode 8 (Name Tag) for Juniors then shows Mary.</summary>
+    ''' <summary>A name tag made in Global Settings > Name Tag; BarCode 8 (Name Tag) for Juniors then shows Mary.</summary>
     <Fact>
     Public Sub A_name_tag_made_in_Global_Settings_prints_a_classes_students_in_BarCode_8()
         Using run As New Areas_Run()
@@ -421,8 +419,8 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 116: Manage > Class Student Participation, with Mary in Juniors and Tom in Seniors made by hand, lists both with
-    ''' View All as it opens, and Tom with Seniors chosen (before: no one, its Shown left before loading them).
+    ''' Manage > Class Student Participation, with Mary in Juniors and Tom in Seniors made by hand, lists both with
+    ''' View All as it opens, and Tom with Seniors chosen.
     ''' </summary>
     <Fact>
     Public Sub Class_student_participation_lists_all_classes_students_and_those_of_a_class_chosen()
@@ -437,9 +435,8 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 124: Class Student Participation shows Mary's Medical alert (made by hand) as Medical and Tom's Custody alert as
-    ''' Custody; Family Violence ticked on Mary and Tom chosen saves Mary's alerts each in its own column (before: the two
-    ''' boxes swapped, and the save stored her Medical alert as Custody).
+    ''' Class Student Participation shows Mary's Medical alert (made by hand) as Medical and Tom's Custody alert as
+    ''' Custody; Family Violence ticked on Mary and Tom chosen saves Mary's alerts each in its own column.
     ''' </summary>
     <Fact>
     Public Sub Class_student_participation_shows_and_saves_each_students_medical_and_custody_alerts_in_their_own_boxes()
@@ -455,8 +452,8 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 126: Sign In/Out with its load options cancelled closes and leaves the Classroom Manager usable: Sign In/Out opens
-    ''' again (before, 'Cannot access a disposed object' from the window disposed in its own Shown).
+    ''' Sign In/Out with its load options cancelled closes and leaves the Classroom Manager usable: Sign In/Out opens
+    ''' again.
     ''' </summary>
     <Fact>
     Public Sub Cancelled_sign_in_load_options_leave_the_Classroom_Manager_usable()
@@ -470,8 +467,8 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 127: Move To Church DB for a visiting pickup person (Bob, made with the Link window's New Visitor) offers both
-    ''' families, the Smiths last with one adult (before, not them), and moves him into the Smiths.
+    ''' Move To Church DB for a visiting pickup person (Bob, made with the Link window's New Visitor) offers both
+    ''' families, the Smiths last with one adult, and moves him into the Smiths.
     ''' </summary>
     <Fact>
     Public Sub A_visiting_pickup_person_is_moved_into_the_last_family_offered()

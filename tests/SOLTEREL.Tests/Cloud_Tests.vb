@@ -3,8 +3,8 @@ Imports System.Globalization
 Imports System.Net.NetworkInformation
 
 ''' <summary>
-''' Issue 26: the toolbar's Sync Now in Cloud mode, worked in Areas_Host (Cloud_Steps). The church office's Cloud files
-''' are published by its Cloud Host program (003, issue 40): Publish runs its Update Cloud Files Now on the office's
+''' The toolbar's Sync Now in Cloud mode, worked in Areas_Host (Cloud_Steps). The church office's Cloud files
+''' are published by its Cloud Host program (003): Publish runs its Update Cloud Files Now on the office's
 ''' church database (002's schema), and the guest reads them back from the shared folder.
 ''' </summary>
 Public Class Cloud_Tests

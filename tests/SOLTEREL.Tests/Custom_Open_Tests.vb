@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 22: the Custom Report and Directory Designers open a report or directory saved before, worked in Areas_Host (Custom_Open_Steps).</summary>
+''' <summary>The Custom Report and Directory Designers open a report or directory saved before, worked in Areas_Host (Custom_Open_Steps).</summary>
 Public Class Custom_Open_Tests
 
     <Fact>
@@ -26,7 +26,7 @@ Public Class Custom_Open_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("MESSAGE The export file has been created", output)
             Assert.Contains("DELETED " & vbLf, output.Replace(vbCr, ""))
-            Assert.Contains("MESSAGE Import of 'Custom Report' files has been completed", output) ' issue 112: before, 'This is NOT a import file'
+            Assert.Contains("MESSAGE Import of 'Custom Report' files has been completed", output)
             Assert.Contains("LISTED Names" & vbLf, output.Replace(vbCr, ""))
             Assert.Contains("(Names) | 0|2|101 | enabled True", output)
             Assert.Contains("PAGE 1 Quenby|Osric|Thorsell|Leif", output.Substring(output.IndexOf("LOADED")))

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 22: the Dashboard's gauges and charts (on the chart stand-in), worked in Areas_Host (Dashboard_Steps) on 002
+''' The Dashboard's gauges and charts (on the chart stand-in), worked in Areas_Host (Dashboard_Steps) on 002
 ''' started as the installation leaves it.
 ''' </summary>
 Public Class Dashboard_Tests
@@ -102,7 +102,7 @@ Public Class Dashboard_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 101: two families given one family group in Add a Family (the group typed in Setup > Family File); the Dashboard's
+    ''' Two families given one family group in Add a Family (the group typed in Setup > Family File); the Dashboard's
     ''' people list of that Family Group names every member of both families once.
     ''' </summary>
     <Fact>
@@ -112,12 +112,12 @@ Public Class Dashboard_Tests
             Dim output As String = run.Run(0, "family group people", "Ashby|Tobias|Vera", "Brook|Wendell|Yusuf")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("UNUSABLE", output)
-            Assert.Contains("PEOPLE Ashby Tobias|Ashby Vera|Brook Wendell|Brook Yusuf (Total = 4)", output) ' before: Ashby Tobias|Ashby Vera|Brook Wendell|Brook Wendell
+            Assert.Contains("PEOPLE Ashby Tobias|Ashby Vera|Brook Wendell|Brook Yusuf (Total = 4)", output)
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 100: the people behind each risk rating on the Child Safe page, for a family made in Add a Family, the risks set
+    ''' The people behind each risk rating on the Child Safe page, for a family made in Add a Family, the risks set
     ''' up in Setup > Child Safe and given in Child Safe (each saved as another person is chosen), Oswin's then changed from
     ''' High to Low: each lists who has it now.
     ''' </summary>
@@ -127,7 +127,7 @@ Public Class Dashboard_Tests
             run.Run(1, "family members", "Fairweather|Oswin|Marguerite")
             run.Run(31, "setup", "compliance:Youth Leaders", "select:Youth Leaders", "risk:High", "risk:Low")
             Dim output As String = run.Run(7, "dashboard child safe", "Fairweather Marguerite|High", "Fairweather Oswin|High", "Fairweather Marguerite|High", "Fairweather Oswin|Low").Replace(vbCr, "")
-            Assert.DoesNotContain("ERROR", output) ' before: Column 'Preferred_Name_hidden' does not belong to table QRY_1.
+            Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("UNUSABLE", output)
             Assert.Contains("PEOPLE Child Safe Risk Rating - High Total = 1: Fairweather Marguerite" & vbLf, output) ' not Oswin, whose High was changed
             Assert.Contains("PEOPLE Child Safe Risk Rating - Low Total = 1: Fairweather Oswin" & vbLf, output)
@@ -135,7 +135,7 @@ Public Class Dashboard_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 103: two Baptisms saved in the Registry (the type typed in Registry Settings); from the Dashboard's Registry
+    ''' Two Baptisms saved in the Registry (the type typed in Registry Settings); from the Dashboard's Registry
     ''' page, Registry Records opens the second, and the Registry shows it.
     ''' </summary>
     <Fact>
@@ -144,10 +144,10 @@ Public Class Dashboard_Tests
             run.Run(42, "settings", "0|Baptism")
             Dim output As String = run.Run(39, "dashboard registry open", "Lowther|Ada|11/08/2026|Baptism", "Pryce|Bram|11/15/2026|Baptism")
             Assert.DoesNotContain("ERROR", output)
-            Assert.DoesNotContain("EXCEPTION", output) ' before: Cannot access a disposed object (the grid, after its DoubleClick closed the Dashboard)
+            Assert.DoesNotContain("EXCEPTION", output)
             Assert.DoesNotContain("UNUSABLE", output)
             Assert.Contains("RECORDS Lowther Ada|Pryce Bram", output)
-            Assert.Contains("REGISTRY tab 0 Pryce Bram", output) ' before: a blank record
+            Assert.Contains("REGISTRY tab 0 Pryce Bram", output)
         End Using
     End Sub
 End Class

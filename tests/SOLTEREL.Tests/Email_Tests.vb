@@ -1,4 +1,4 @@
-''' <summary>Issue 23 (and 11): the email windows, each worked from 002's start (Areas_Host).</summary>
+''' <summary>The email windows, each worked from 002's start (Areas_Host).</summary>
 Public Class Email_Tests
 
     ''' <summary>The Choir group (Mary, Bob) of the training database, each with a personal email address.</summary>
@@ -28,7 +28,7 @@ Public Class Email_Tests
     End Sub
 
     ''' <summary>
-    ''' The main window's groups panel hands the chosen group to the flexible email and SMS windows (issue 11: they open
+    ''' The main window's groups panel hands the chosen group to the flexible email and SMS windows (they open
     ''' without error), which load its people as they open: a line a person with the address or mobile found for each.
     ''' </summary>
     <Fact>
@@ -37,7 +37,7 @@ Public Class Email_Tests
             Dim output As String = run.Run(0, "group email")
             Assert.Contains("ROW True|Personal Email|Smith|Mary|mary@church.test", output)
             Assert.Contains("ROW True|Personal Email|Jones|Bob|bob@church.test", output)
-            Assert.Contains("GRID usable", output) ' issue 36: not covered by the tabs
+            Assert.Contains("GRID usable", output) ' not covered by the tabs
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             output = run.Run(0, "group sms")
@@ -62,14 +62,14 @@ Public Class Email_Tests
             Assert.Contains("QUEUED Bob Jones <bob@church.test>|Choir news|Dear Bob, see the roster.|roster.txt June roster", output)
             Assert.DoesNotContain("RTF BODY", output)
             Assert.DoesNotContain("ERROR", output)
-            ' Issue 36: the people ticked in the grid, the pages and their boxes worked as a user reaches them.
+            ' The people ticked in the grid, the pages and their boxes worked as a user reaches them.
             Assert.Contains("GRID usable", output)
             Assert.DoesNotContain("UNUSABLE", output)
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 36: the main window's Quick Email pane sends to the Choir email list (Mary, Bob): the pane's controls and its
+    ''' The main window's Quick Email pane sends to the Choir email list (Mary, Bob): the pane's controls and its
     ''' own toolbar reached as a user does, one email a person queued with [Given] merged.
     ''' </summary>
     <Fact>
@@ -89,12 +89,12 @@ Public Class Email_Tests
         End Using
     End Sub
 
-    ''' <summary>The two families of issue 67, as Family_Steps.Contacts adds them: a family email and mobile each, and the adult's own email.</summary>
+    ''' <summary>The two families as Family_Steps.Contacts adds them: a family email and mobile each, and the adult's own email.</summary>
     Friend Shared ReadOnly Families As String() = {"Quenby|Osric|Maren|quenby.family@example.net|0411 000 001|osric@example.net",
                                                    "Thorsell|Leif|Ingrid|thorsell.home@example.net|0422 000 002|leif@example.net"}
 
     ''' <summary>
-    ''' Issue 67: two families added by Add a Family and a Family Format list of them saved by the Email Manager's Save New
+    ''' Two families added by Add a Family and a Family Format list of them saved by the Email Manager's Save New
     ''' List: its Load List loads both families, and the main window's Quick Email sends one email a family, to its family email.
     ''' </summary>
     <Fact>
@@ -105,7 +105,7 @@ Public Class Email_Tests
             Dim output As String = run.Run(0, "email list", "Welcome Families")
             Assert.Contains("MESSAGE The New List 'Welcome Families' has been saved", output)
             Assert.Contains("LIST Email List Loaded: Welcome Families", output)
-            Assert.Contains("ROW True|Family Email|Quenby Family|quenby.family@example.net|", output) ' before: no rows
+            Assert.Contains("ROW True|Family Email|Quenby Family|quenby.family@example.net|", output)
             Assert.Contains("ROW True|Family Email|Thorsell Family|thorsell.home@example.net|", output)
             output = run.Run(0, "quick email", "Welcome Families", "Welcome", "Welcome to St Test.")
             Assert.Equal({"QUEUED Quenby Family <quenby.family@example.net>|Welcome|Welcome to St Test.|",
@@ -115,7 +115,7 @@ Public Class Email_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 113: the two families added by Add a Family and an Individual Format list of them saved by the Email Manager;
+    ''' The two families added by Add a Family and an Individual Format list of them saved by the Email Manager;
     ''' in Lists' Edit List, Maren Fixed to Osric's personal email: the list loaded and sent from the Email Manager reaches
     ''' the listener for Maren at Osric's address.
     ''' </summary>
@@ -129,12 +129,12 @@ Public Class Email_Tests
             Dim output As String = run.Run(0, "email list fixed", "Parish Emails", "Quenby Maren")
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("PHONES Family Email (quenby.family@example.net) / Osric (Personal Email osric@example.net)", output)
-            Assert.Contains("Maren Quenby <osric@example.net>|", Received(run, smtp)) ' before: at her own personal email, which she has none of
+            Assert.Contains("Maren Quenby <osric@example.net>|", Received(run, smtp))
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 56: a letter saved in the Custom Letter Writer, attached to an email in the Email Manager and in the groups
+    ''' A letter saved in the Custom Letter Writer, attached to an email in the Email Manager and in the groups
     ''' panel's email window, is found: the create goes on to its next check, the printer the letter is made on (here none,
     ''' with no print server).
     ''' </summary>
@@ -146,7 +146,7 @@ Public Class Email_Tests
             Assert.Contains("LETTERS Welcome", run.Run(23, "letter", "Dear ", "Welcome"))
             For Each job In {"letter email", "group email"}
                 Dim output As String = run.Run(0, job, "Welcome")
-                Assert.DoesNotContain("The custom letter chosen no longer exists", output) ' before: looked for as Welcome.csl
+                Assert.DoesNotContain("The custom letter chosen no longer exists", output)
                 Assert.Contains("MESSAGE Unable to create this email as the email requires a report to be attached to it that cant be created until a printer driver has been installed", output)
                 Assert.DoesNotContain("ERROR", output)
             Next
@@ -154,7 +154,7 @@ Public Class Email_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 60: the Email Manager's email to both families with the letter saved in the Custom Letter Writer and the
+    ''' The Email Manager's email to both families with the letter saved in the Custom Letter Writer and the
     ''' personal details report attached, created and sent (Dispatch, 006 sending it), reaches each family once with the
     ''' letter merged for it and its own report.
     ''' </summary>
@@ -172,7 +172,7 @@ Public Class Email_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 66: the Email Manager's email with the personal details attached, its Edit window ticked for Personal Email,
+    ''' The Email Manager's email with the personal details attached, its Edit window ticked for Personal Email,
     ''' Personal Mobile, Residential Address, Phone and Family Email, created and sent: the families' attachments carry those details.
     ''' </summary>
     <Fact>
@@ -184,12 +184,12 @@ Public Class Email_Tests
             Assert.Contains("DIALOG Pre_Flight_Manual_Report Email Personal Details Report", output)
             Assert.Equal({"Quenby Family <home@quenby.test>|Personal_Details.pdf Quenby Osric Maren Osric: osric@quenby.test, 0411 222 333 0295551234, home@quenby.test 17 Wattle Grove Page: 1",
                           "Thorsell Family <home@thorsell.test>|Personal_Details.pdf Thorsell Leif Ingrid Leif: leif@thorsell.test, 0422 333 444 0295559876, home@thorsell.test 9 Banksia Lane Page: 1"},
-                         Received(run, smtp)) ' before: the names only
+                         Received(run, smtp))
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 84: with the exchange reports on (Exchange_Church.dat) and two families added, the Email Manager's email with
+    ''' With the exchange reports on (Exchange_Church.dat) and two families added, the Email Manager's email with
     ''' Exchange Prayer ticked and a scripture and a topic in its Prayer Setup reaches each family with January 2021's
     ''' prayer calendar, addressed to it, both families dealt over the days.
     ''' </summary>
@@ -203,7 +203,7 @@ Public Class Email_Tests
             Dim output As String = run.Run(0, "letter email", "", "prayer dispatch")
             Assert.DoesNotContain("ERROR", output)
             Dim mails = Received(run, smtp)
-            Assert.Equal(2, mails.Length) ' before: the Prayer Setup refused ("yet to add Scripture"), then mails with nothing attached
+            Assert.Equal(2, mails.Length)
             For Each mail In mails
                 Dim family = mail.Split(" "c)(0)
                 Assert.Matches("^" & family & " Family <[^|]*\|Prayer_Calendar\.pdf January 2021 Prayer Calendar Dear " & family & " Family .* Rejoice in the Lord always 1 ", mail)
@@ -214,7 +214,7 @@ Public Class Email_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 94: the same email with Prayer Setup giving days 2 and 5 a prayer item: each family's calendar prints each
+    ''' The same email with Prayer Setup giving days 2 and 5 a prayer item: each family's calendar prints each
     ''' item once, on its own day (after that day's number and families, before the next day's number).
     ''' </summary>
     <Fact>
@@ -228,7 +228,7 @@ Public Class Email_Tests
             Dim mails = Received(run, smtp, "-layout")
             Assert.Equal(2, mails.Length)
             For Each mail In mails
-                Assert.Matches(" 2 [^0-9]*Pray for the elders 3 [^0-9]*4 [^0-9]*5 [^0-9]*Pray for the missionaries 6 ", mail) ' before: neither item
+                Assert.Matches(" 2 [^0-9]*Pray for the elders 3 [^0-9]*4 [^0-9]*5 [^0-9]*Pray for the missionaries 6 ", mail)
                 Assert.Equal(2, mail.Split({"Pray for the "}, StringSplitOptions.None).Length - 1) ' on no other day
             Next
         End Using

@@ -1,4 +1,4 @@
-''' <summary>Issue 25: Export (main-menu entry "Export"), run in Areas_Host from 002's start.</summary>
+''' <summary>Export (main-menu entry "Export"), run in Areas_Host from 002's start.</summary>
 Public Class Export_Tests
 
     <Fact>
@@ -19,7 +19,7 @@ Public Class Export_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 87: Mailing List Export's Filters > Advanced > Tagging lists a family group's people, and the export holds those tagged.</summary>
+    ''' <summary>Mailing List Export's Filters > Advanced > Tagging lists a family group's people, and the export holds those tagged.</summary>
     <Fact>
     Public Sub A_tagged_mailing_export_holds_the_tagged_people_of_a_family_group()
         Using run As New Areas_Run()
@@ -29,11 +29,11 @@ Public Class Export_Tests
             Assert.DoesNotContain("ERROR", output) ' "Column 'Preferred_Name_hidden' does not belong to table QRY_1"; the progress window disposed in its Shown
             Assert.Contains("TAGGING Ashford Peter|Ashford Sam|Brennan Lucy|Brennan Tom" & vbLf, output)
             Assert.Contains("MESSAGE The 'Mailing' export file has been created", output)
-            Assert.Equal({"Ashford,Sam,,,,,,,", "Brennan,Lucy,,,,,,,"}, IO.File.ReadAllLines(file).Skip(1)) ' before: everyone, tagged or not
+            Assert.Equal({"Ashford,Sam,,,,,,,", "Brennan,Lucy,,,,,,,"}, IO.File.ReadAllLines(file).Skip(1))
         End Using
     End Sub
 
-    ''' <summary>Issue 89: two families made in Add a Family; a Family Format Mailing List Export writes them, says so, and the program goes on (before: a disposed-object error, every window grey).</summary>
+    ''' <summary>Two families made in Add a Family; a Family Format Mailing List Export writes them, says so, and the program goes on.</summary>
     <Fact>
     Public Sub Mailing_List_Export_writes_the_families_and_the_program_goes_on()
         Using run As New Areas_Run()
@@ -48,7 +48,7 @@ Public Class Export_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 115: three families made in Add a Family (Tamsin, born 2014, and Piotr, born 1995, in a child's place; Ines alone):
+    ''' Three families made in Add a Family (Tamsin, born 2014, and Piotr, born 1995, in a child's place; Ines alone):
     ''' a Mailing List Export with Filters > More > Adult / Child on Child holds Tamsin alone, on Adult the others.
     ''' </summary>
     <Fact>
@@ -58,12 +58,12 @@ Public Class Export_Tests
             output &= run.Run(0, "age mailing", run.Root & "adult.txt", "Adult")
             Assert.DoesNotContain("ERROR", output)
             Dim names = Function(file As String) IO.File.ReadAllLines(run.Root & file).Skip(1).Select(Function(l) String.Join(",", l.Split(","c).Take(2)))
-            Assert.Equal({"Fairweather,Tamsin"}, names("child.txt")) ' before: all five
+            Assert.Equal({"Fairweather,Tamsin"}, names("child.txt"))
             Assert.Equal({"Fairweather,Oswin", "Kowalczyk,Bronislaw", "Kowalczyk,Piotr", "Ottaway,Ines"}, names("adult.txt"))
         End Using
     End Sub
 
-    ''' <summary>Issue 95: weekly figures saved on three Sundays; a Calendar Year export of 2025 holds its one row (before: this year's), a Financial Year export of 2025 the rows from 07/01/2025 to 06/30/2026 (before: none).</summary>
+    ''' <summary>Weekly figures saved on three Sundays; a Calendar Year export of 2025 holds its one row, a Financial Year export of 2025 the rows from 07/01/2025 to 06/30/2026.</summary>
     <Fact>
     Public Sub Weekly_Statistics_Export_holds_the_rows_of_the_chosen_calendar_or_financial_year()
         Using run As New Areas_Run()
@@ -79,7 +79,7 @@ Public Class Export_Tests
     End Sub
 End Class
 
-''' <summary>Issue 25: Directory export for 005 (Export, "Directory"), run in Areas_Host from 002's start.</summary>
+''' <summary>Directory export for 005 (Export, "Directory"), run in Areas_Host from 002's start.</summary>
 Public Class Directory_Export_Tests
     <Fact>
     Public Sub Directory_Export_zips_each_family_and_person_for_the_directory_program()
@@ -101,7 +101,7 @@ Public Class Directory_Export_Tests
     End Sub
 End Class
 
-''' <summary>Issue 25: Smartphone (main-menu entry "Smart Phone"), run in Areas_Host from 002's start.</summary>
+''' <summary>Smartphone (main-menu entry "Smart Phone"), run in Areas_Host from 002's start.</summary>
 Public Class Smartphone_Tests
 
     <Fact>
@@ -123,13 +123,13 @@ Public Class Smartphone_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 56: a template saved by Save As is listed by Retrieve, loads its settings, and is deleted there.</summary>
+    ''' <summary>A template saved by Save As is listed by Retrieve, loads its settings, and is deleted there.</summary>
     <Fact>
     Public Sub A_saved_template_is_listed_retrieved_and_deleted()
         Using run As New Areas_Run({"Smith", "John"})
             Dim output As String = run.Run(43, "smartphone template", "Members")
             Assert.Contains("MESSAGE Template Members has now been saved", output)
-            Assert.Contains("TEMPLATES Members" & vbLf, output) ' before: none listed
+            Assert.Contains("TEMPLATES Members" & vbLf, output)
             Assert.Contains("(Members) individual True", output) ' Individual Format, as saved
             Assert.Contains("LEFT " & vbLf, output)
             Assert.Empty(Directory.GetFiles(run.Data & "Smartphone/Template"))

@@ -2,7 +2,7 @@ Imports SOLTEREL
 Imports System.Reflection
 
 ''' <summary>
-''' Issue 12: families and people. Each job runs in Start_Host on 002 started from its own start
+''' Families and people. Each job runs in Start_Host on 002 started from its own start
 ''' (Start_Tests.Start_Program), through the main-menu entry a user chooses, and prints what it reads back.
 ''' </summary>
 Public Class Families_Tests
@@ -122,8 +122,8 @@ Public Class Families_Tests
         Using run As New Areas_Run()
             Dim output As String = run.Run(1, "family", "Green|Peter|Tim|27 Wattle Street|Parramatta|2150")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Contains("DETAILS Peter|Tim|27 Wattle Street|Parramatta 2150|", output) ' issue 48: " 2150", with no suburb
-            Assert.Equal("MAP Green Peter|27 Wattle Street|Parramatta 2150|NSW|Australia", Line(output, "MAP")) ' the family as listed, by its adult (its child Tim was joined as "Green Peter & Tim"); issue 52: "Parramatta", left by Add Suburb
+            Assert.Contains("DETAILS Peter|Tim|27 Wattle Street|Parramatta 2150|", output)
+            Assert.Equal("MAP Green Peter|27 Wattle Street|Parramatta 2150|NSW|Australia", Line(output, "MAP")) ' the family as listed, by its adult; "Parramatta", left by Add Suburb
             Assert.DoesNotContain("MESSAGE A suburb needs to be entered", output)
         End Using
     End Sub
@@ -134,7 +134,7 @@ Public Class Families_Tests
             run.Run(1, "family", "Green|Peter|Tim|27 Wattle Street|Parramatta|2150")
             run.Run(0, "classsetup", "Sunday School|Juniors|1234")
             Dim output As String = run.Run(51, "link", "Tim|Juniors|Peter")
-            Assert.DoesNotContain("ERROR", output) ' issue 45: "Conversion from type 'DBNull' to type 'Integer'" on open and after the link
+            Assert.DoesNotContain("ERROR", output)
             Assert.Contains("LINKED Green Tim", output)
         End Using
     End Sub
@@ -199,7 +199,7 @@ Public Class Families_Tests
     Public Sub Editing_the_first_of_two_adults_and_saving_keeps_both()
         Dim root As String = Nothing
         Dim output As String = Start_Tests.Start_Program(root, GetType(Families_Tests).FullName & " Edit_First_Adult")
-        Assert.Contains("PEOPLE Olaf:0400 111|Greta:", output) ' Greta was rebuilt away under Mono (issue 34)
+        Assert.Contains("PEOPLE Olaf:0400 111|Greta:", output) ' Greta kept too
         Assert.DoesNotContain("ERROR", output)
         Directory.Delete(root, True)
     End Sub

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 12: Family File settings (Setup, menu_List3 "Family File"): the pick lists saved in Family_Setup are the
+''' Family File settings (Setup, menu_List3 "Family File"): the pick lists saved in Family_Setup are the
 ''' ones the Editor then offers. Runs in Start_Host on 002 started from its own start (Start_Tests.Start_Program).
 ''' </summary>
 Public Class Family_File_Tests
@@ -11,13 +11,13 @@ Public Class Family_File_Tests
         Dim root As String = Nothing
         Dim output As String = Start_Tests.Start_Program(root, GetType(Family_File_Tests).FullName & " Family_File_Job", {"Smith", "John", "Mary"}, {"Brown", "Ann"})
         Assert.Contains("LISTS Member|Visitor / Choir|Youth", output) ' the empty entry typed between them is not added
-        Assert.Contains("SAVED Member:1|Visitor:2 / Choir|Youth / Dr:1|Mrs:2|Rev:3", output) ' the title list view lacked Position1; under Mono an edit removed the entry after it (issue 34)
+        Assert.Contains("SAVED Member:1|Visitor:2 / Choir|Youth / Dr:1|Mrs:2|Rev:3", output) ' each entry with its position, none lost to an edit
         Assert.Contains("OFFERED Member|Visitor / Choir|Youth", output)
         Assert.DoesNotContain("ERROR", output)
         Directory.Delete(root, True)
     End Sub
 
-    ''' <summary>Issue 97: a flexi field's predefined descriptions typed in Setup > Family File are saved in order, listed again when it is reopened, and offered in the Editor.</summary>
+    ''' <summary>A flexi field's predefined descriptions typed in Setup > Family File are saved in order, listed again when it is reopened, and offered in the Editor.</summary>
     <Fact>
     Public Sub Predefined_flexi_descriptions_are_saved_listed_again_and_offered_in_the_Editor()
         Using run As New Areas_Run()
@@ -29,7 +29,7 @@ Public Class Family_File_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 117: a relationship to two people of another family, saved in the family file, named again when the family is opened from the address book.</summary>
+    ''' <summary>A relationship to two people of another family, saved in the family file, named again when the family is opened from the address book.</summary>
     <Fact>
     Public Sub A_relationship_s_people_are_named_when_the_family_is_opened_again()
         Using run As New Areas_Run()
@@ -41,7 +41,7 @@ Public Class Family_File_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 114: the Relationship report (Create Reports) names the people of a relationship given in the family file.</summary>
+    ''' <summary>The Relationship report (Create Reports) names the people of a relationship given in the family file.</summary>
     <Fact>
     Public Sub The_Relationship_report_names_the_people_related()
         Using run As New Areas_Run()

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issues 25 and 26: the upload to support and the update check, against an FTP server on this machine (Debian's
+''' The upload to support and the update check, against an FTP server on this machine (Debian's
 ''' pyftpdlib, with the user and password that FTP_Tools.Connect sends), which Update_Server.dat beside the program names.
 ''' </summary>
 Public Class Ftp_Tests

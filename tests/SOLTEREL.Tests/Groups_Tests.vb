@@ -2,7 +2,7 @@ Imports SOLTEREL
 Imports System.Reflection
 
 ''' <summary>
-''' Issue 13: groups. Each job runs in Start_Host on 002 started from its own start (Start_Tests.Start_Program),
+''' Groups. Each job runs in Start_Host on 002 started from its own start (Start_Tests.Start_Program),
 ''' through the main-menu entry a user chooses, and prints what it reads back.
 ''' </summary>
 Public Class Groups_Tests
@@ -20,7 +20,7 @@ Public Class Groups_Tests
         Directory.Delete(root, True)
     End Sub
 
-    ''' <summary>Issue 137: People To Group Relationship's Report, the first report of a program run, prints the people.</summary>
+    ''' <summary>People To Group Relationship's Report, the first report of a program run, prints the people.</summary>
     <Fact>
     Public Sub People_To_Group_s_Report_prints_the_people_as_a_run_s_first_report()
         Using run As New Areas_Run()
@@ -37,7 +37,7 @@ Public Class Groups_Tests
         For Each setup In {"1, 'Choir'", "2, 'Youth'"}
             Families_Tests.Query("INSERT INTO [tbl_group_setup] ([Group_Id], [group1]) VALUES (" & setup & ")")
         Next
-        For Each member In {({1, 2, 1}), ({2, 2, 1}), ({1, 3, 2})} ' the Editor saves a person's group ids alone; the names are the setup's (issue 34)
+        For Each member In {({1, 2, 1}), ({2, 2, 1}), ({1, 3, 2})} ' the Editor saves a person's group ids alone; the names are the setup's
             Families_Tests.Query("INSERT INTO [tbl_group] ([Group_ID], [Person_ID], [surname_id]) VALUES (" & member(0) & ", " & member(1) & ", " & member(2) & ")")
         Next
         Families_Tests.Choose(menu, menu.menu_List1, "People To Group Relationship")
@@ -244,12 +244,12 @@ Public Class Groups_Tests
             run.Run(0, "legend setup", "Status|Member", "Ministry|Music", "Medical|Asthma", "Relationships|Sister", "Occupation|Teacher",
                     "Individual Dates|Baptism", "Flexi Fields|Shirt Size", "Family Groups|Northside", "Family Dates|Anniversary")
             Dim output As String = run.Run(1, "legend give", "Corbett|Clara|Colin|03/15/2020")
-            Assert.DoesNotContain("ERROR", output) ' issue 53: "Column 'Preferred_Name_hidden' does not belong to table QRY_1", "no such column: Decease"
-            Assert.Contains("SAVED individual_date 1:1" & vbLf, output) ' issue 53: a second row with no date id beside it ("1:|1:1")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("SAVED individual_date 1:1" & vbLf, output) ' one row, with its date id
             Assert.Contains("SAVED flexi 1:1" & vbLf, output)
             For Each legend In {"Status Member: Corbett Clara (Total = 1)", "Active Ministry Music: Corbett Clara (Total = 1)", "Medical Asthma: Corbett Clara (Total = 1)",
                                 "Relationship Sister: Corbett Clara (Total = 1)", "Occupation Teacher: Corbett Clara (Total = 1)", "Individual Dates Baptism: Corbett Clara (Total = 1)",
-                                "Flexi Fields Shirt Size: Corbett Clara (Total = 1)", "Family Group Northside: Corbett Clara (Total = 1)", "Family Dates Anniversary: Corbett Clara (Total = 1)"} ' the family by its adult (issue 86: its child Colin was named as partner)
+                                "Flexi Fields Shirt Size: Corbett Clara (Total = 1)", "Family Group Northside: Corbett Clara (Total = 1)", "Family Dates Anniversary: Corbett Clara (Total = 1)"} ' the family by its adult
                 Assert.Contains("LEGEND " & legend, output)
             Next
         End Using

@@ -2,7 +2,7 @@ Imports SOLTEREL
 Imports FilePath = System.IO.Path
 
 ''' <summary>
-''' Issue 11: the forms whose layouts were written open from their menu entries without an error, and
+''' The forms named below open from their menu entries without an error, and
 ''' their close control's joined handler closes them. One run of Layouts_Host (002's own start on a fresh
 ''' data folder, as in Start_Tests) opens them all; each form is one case.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 23: the Custom Letter Writer (main-menu entry 23), run in Areas_Host from 002's start.
+''' The Custom Letter Writer (main-menu entry 23), run in Areas_Host from 002's start.
 ''' </summary>
 Public Class Letter_Tests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 19: the Library Manager's reports (main-menu entry "Library Manager", its Reports list), run in Areas_Host from
+''' The Library Manager's reports (main-menu entry "Library Manager", its Reports list), run in Areas_Host from
 ''' 002's start on a library of two assets (one on loan and tagged for bar code printing): each report's pre-flight
 ''' filters ticked as a user ticks them, its pages read back.
 ''' </summary>
@@ -64,7 +64,7 @@ Public Class Library_Report_Tests
             Assert.Contains("PAGE 1 Barcode 1|Smith|John|1P|Smith|Mary|2P|", output) ' the codes the lending window scans
             Assert.Contains("PAGE 1 Barcode 3|Smith John|1P|Smith Mary|2P|", output)
             Assert.Contains("PAGE 1 Barcode 4|Smith|1P|John|Smith|2P|Mary|", output)
-            Assert.Contains("SORT LEFT OPEN False", output) ' before: True, shown and hidden for its Load, mapped by the window manager as an empty dead window
+            Assert.Contains("SORT LEFT OPEN False", output)
         End Using
     End Sub
 
@@ -89,7 +89,7 @@ Public Class Library_Report_Tests
             run.Execute("UPDATE [tbl_library_asset] SET [Date1]=? WHERE [Asset_id]=2", Today.AddDays(-30))
             Dim output As String = run.Run(8, "library reports", "R1001|O_added", "R1002|O_added", "R1013|O_added")
             No_Error(output)
-            Assert.Contains("PAGE 1 Library Catalogue - Church Library|Hymn Book|2|ID:|Bible Atlas|1|ID:|Page: 1", output) ' before: the sort named [date], which the assets have not, and no page came
+            Assert.Contains("PAGE 1 Library Catalogue - Church Library|Hymn Book|2|ID:|Bible Atlas|1|ID:|Page: 1", output)
             Assert.Contains("PAGE 1 Library Assets - Church Library|ID:|Status:|Title|Author|Hymn Book|2|Baker|On Loan|Bible Atlas|1|Adams|On Shelf|Page: 1", output)
             Assert.Contains("PAGE 1 Barcode Report 1 - Church Library|Hymn Book|2|ID:|2X|Bible Atlas|1|ID:|1X|Page: 1", output)
         End Using

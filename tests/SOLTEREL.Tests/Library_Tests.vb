@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 19: the Library Manager (main-menu entry "Library Manager"), run in Areas_Host from 002's start on a library
+''' The Library Manager (main-menu entry "Library Manager"), run in Areas_Host from 002's start on a library
 ''' with two assets: lent by bar code (Multiple Borrow) to a member's card, then returned by bar code.
 ''' </summary>
 Public Class Library_Tests
@@ -70,7 +70,7 @@ Public Class Library_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 114: two loans made in the Library Manager, of assets added in its catalogue (the first with a category), then Manage > Asset History.</summary>
+    ''' <summary>Two loans made in the Library Manager, of assets added in its catalogue (the first with a category), then Manage > Asset History.</summary>
     <Fact>
     Public Sub Asset_History_lists_each_loan_with_its_borrower_and_date()
         Using run As New Areas_Run({"Smith", "John", "Mary"})
@@ -109,7 +109,7 @@ Public Class Library_Tests
 End Class
 
 
-''' <summary>Issue 19: the Library Manager's catalogue (Add), run in Areas_Host from 002's start.</summary>
+''' <summary>The Library Manager's catalogue (Add), run in Areas_Host from 002's start.</summary>
 Public Class Library_Catalogue_Tests
     <Fact>
     Public Sub Add_puts_each_titled_asset_in_the_catalogue()

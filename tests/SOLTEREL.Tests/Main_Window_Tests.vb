@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issues 12 and 13: the main window's address book and groups panel. Runs in Start_Host on 002 started from its own start
+''' The main window's address book and groups panel. Runs in Start_Host on 002 started from its own start
 ''' (Start_Tests.Start_Program) and prints what each button hands on.
 ''' </summary>
 Public Class Main_Window_Tests

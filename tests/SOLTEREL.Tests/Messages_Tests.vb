@@ -1,6 +1,6 @@
 Imports FilePath = System.IO.Path
 
-''' <summary>Issue 23: the SMS Manager and the main window's message board, each worked from 002's start (Areas_Host).</summary>
+''' <summary>The SMS Manager and the main window's message board, each worked from 002's start (Areas_Host).</summary>
 Public Class Messages_Tests
 
     <Fact>
@@ -78,7 +78,7 @@ Public Class Messages_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 67: two families added by Add a Family, a Family Format list of them saved by the SMS Manager's Save New, and
+    ''' Two families added by Add a Family, a Family Format list of them saved by the SMS Manager's Save New, and
     ''' the main window's Quick SMS to it: the SMS queue program, which Send starts, sends one SMS a family to the gateway.
     ''' </summary>
     <Fact>
@@ -94,7 +94,7 @@ Public Class Messages_Tests
                 Try
                     output = run.Run(0, "sms list", "Welcome Families", "family")
                     Assert.Contains("MESSAGE The New List 'Welcome Families' has been saved", output)
-                    Assert.Contains("LIST SMS List Loaded: Welcome Families | 2 rows", output) ' before: 0 rows
+                    Assert.Contains("LIST SMS List Loaded: Welcome Families | 2 rows", output)
                     output = run.Run(0, "quick sms", "Welcome Families", "Welcome to St Test")
                     Assert.Contains("QUICK Members Total = 2", output)
                 Finally
@@ -108,7 +108,7 @@ Public Class Messages_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 88: two families added by Add a Family and a tracking number saved in Global Settings: SMS Manager's Tracking
+    ''' Two families added by Add a Family and a tracking number saved in Global Settings: SMS Manager's Tracking
     ''' lists it, ticked it counts in the Tracking total, and the SMS sent to the families also reaches it as a tracking copy.
     ''' </summary>
     <Fact>
@@ -130,17 +130,17 @@ Public Class Messages_Tests
                 End Try
             End Using
             Assert.DoesNotContain("ERROR", output)
-            Assert.True(output.Contains("TRACKING Peter 0411991101" & vbLf), output) ' before: none listed
+            Assert.True(output.Contains("TRACKING Peter 0411991101" & vbLf), output)
             Assert.Contains("COUNTED 1", output)
-            Assert.True(flexible.Contains("TRACKING Peter 0411991101" & vbLf) AndAlso flexible.Contains("COUNTED 1"), flexible) ' before: none listed, 0
-            Assert.True(registry.Contains("TRACKING Peter 0411991101" & vbLf) AndAlso registry.Contains("COUNTED 1"), registry) ' before: none listed, 0
+            Assert.True(flexible.Contains("TRACKING Peter 0411991101" & vbLf) AndAlso flexible.Contains("COUNTED 1"), flexible)
+            Assert.True(registry.Contains("TRACKING Peter 0411991101" & vbLf) AndAlso registry.Contains("COUNTED 1"), registry)
             Dim sent = IO.File.ReadAllLines(run.Root & "gateway/sent.txt").Select(Function(l) l.Split(ControlChars.Tab)(3) & " " & l.Split(ControlChars.Tab)(5))
             Assert.Equal({"0411000001 Choir at 7pm", "0411991101 (Tracking)Choir at 7pm", "0422000002 Choir at 7pm"}, sent.OrderBy(Function(l) l))
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 93: two families added by Add a Family, Sunday Service's Welcomers in the roster settings, both adults added to
+    ''' Two families added by Add a Family, Sunday Service's Welcomers in the roster settings, both adults added to
     ''' the duty, today's date built and both rostered on: SMS - Roster Reminder opens with no error, with the account's
     ''' Return ID and the event, and the reminder sent reaches both mobiles at the gateway.
     ''' </summary>
@@ -162,15 +162,15 @@ Public Class Messages_Tests
                     gateway.Kill()
                 End Try
             End Using
-            Assert.DoesNotContain("ERROR", output) ' before: Roster SMS Reminder Load: Specified argument was out of the range of valid values
-            Assert.Contains("REMINDER return 0400 000 000 credit $12.50 events Sunday Service", output) ' before: no Return ID, "yet to be configured", no events
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("REMINDER return 0400 000 000 credit $12.50 events Sunday Service", output)
             Dim sent = IO.File.ReadAllLines(run.Root & "gateway/sent.txt").Select(Function(l) l.Split(ControlChars.Tab)(3) & " " & l.Split(ControlChars.Tab)(5))
             Assert.Equal({"0411000001 Welcomers on Sunday", "0422000002 Welcomers on Sunday"}, sent.OrderBy(Function(l) l))
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 99: two families added by Add a Family (Osric with his own mobile), a list of their four people saved by the SMS
+    ''' Two families added by Add a Family (Osric with his own mobile), a list of their four people saved by the SMS
     ''' Manager: the main window's Quick SMS list window counts and names them; in Lists' Edit List one removed, and another
     ''' chosen with Fixed and the other family member's mobile, saved to the list and shown again.
     ''' </summary>
@@ -181,16 +181,16 @@ Public Class Messages_Tests
             Assert.Contains("MESSAGE The New List 'Vestry' has been saved", run.Run(0, "sms list", "Vestry"))
             Dim output As String = run.Run(0, "sms list edit", "Vestry")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Contains("MEMBERS Members Total = 4 | Quenby Osric|Quenby Maren|Thorsell Leif|Thorsell Ingrid", output) ' before: 0, none
-            Assert.True(output.Contains("EDIT Quenby Osric Automatic|Quenby Maren Automatic|Thorsell Leif Automatic|Thorsell Ingrid Automatic"), output) ' before: no rows
+            Assert.Contains("MEMBERS Members Total = 4 | Quenby Osric|Quenby Maren|Thorsell Leif|Thorsell Ingrid", output)
+            Assert.True(output.Contains("EDIT Quenby Osric Automatic|Quenby Maren Automatic|Thorsell Leif Automatic|Thorsell Ingrid Automatic"), output)
             Assert.Contains("PHONES Family Mobile (0411 000 001) / Osric (Personal Mobile 0411 000 011)", output)
             Assert.Contains("EDIT Quenby Osric Automatic|Quenby Maren Personal Phone (Osric Personal Mobile)|Thorsell Ingrid Automatic", output)
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 92: the SMS account typed in Global Settings; the Registry's SMS window lists the commitment typed with its
-    ''' mobile, shows the gateway's credit, and the text sent from it reaches that mobile (issue 120: with [Given] and
+    ''' The SMS account typed in Global Settings; the Registry's SMS window lists the commitment typed with its
+    ''' mobile, shows the gateway's credit, and the text sent from it reaches that mobile (with [Given] and
     ''' [Surname] merged the right way round); Make Booking's SMS window lists the contact typed.
     ''' </summary>
     <Fact>
@@ -212,14 +212,14 @@ Public Class Messages_Tests
                 End Try
             End Using
             Assert.False(registry.Contains("ERROR") OrElse registry.Contains("UNUSABLE"), registry)
-            Assert.True(registry.Contains("LISTED Lowther Ada 0412000501 tagged 1 credit $12.50"), registry) ' before: none, 0, $0.00
-            Assert.Equal({"0412000501 Welcome Ada Lowther"}, IO.File.ReadAllLines(run.Root & "gateway/sent.txt").Select(Function(l) l.Split(ControlChars.Tab)(3) & " " & l.Split(ControlChars.Tab)(5))) ' before: Welcome Lowther Ada
+            Assert.True(registry.Contains("LISTED Lowther Ada 0412000501 tagged 1 credit $12.50"), registry)
+            Assert.Equal({"0412000501 Welcome Ada Lowther"}, IO.File.ReadAllLines(run.Root & "gateway/sent.txt").Select(Function(l) l.Split(ControlChars.Tab)(3) & " " & l.Split(ControlChars.Tab)(5)))
             Assert.True(booking.Contains("LISTED Pennant Petra 0412000401 tagged 1"), booking)
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 108: a funeral with its contact typed in the Registry: its SMS window lists the contact with the contact's
+    ''' A funeral with its contact typed in the Registry: its SMS window lists the contact with the contact's
     ''' mobile, and a text saved there (Compose SMS chosen in its list) is brought back by Retrieve.
     ''' </summary>
     <Fact>
@@ -227,8 +227,8 @@ Public Class Messages_Tests
         Using run As New Areas_Run()
             Dim output As String = run.Run(39, "registry funeral sms", "Marlow|Edith|Marlow|June|0412000601|Service on Friday")
             Assert.False(output.Contains("ERROR") OrElse output.Contains("UNUSABLE"), output)
-            Assert.True(output.Contains("LISTED Marlow June 0412000601 tagged 1"), output) ' before: Marlow Edith
-            Assert.Contains("RETRIEVED Service on Friday", output) ' before: the list empty, Retrieve never enabled
+            Assert.True(output.Contains("LISTED Marlow June 0412000601 tagged 1"), output)
+            Assert.Contains("RETRIEVED Service on Friday", output)
         End Using
     End Sub
 

@@ -2,7 +2,7 @@ Imports SOLTEREL
 Imports System.Drawing
 
 ''' <summary>
-''' Issue 12: Portrait Manager (menu_List1 "Portrait Manager"): a person's portrait added, changed and removed from
+''' Portrait Manager (menu_List1 "Portrait Manager"): a person's portrait added, changed and removed from
 ''' image files the test makes, through the picture editor's Open dialog. Runs in Start_Host on 002 started from its
 ''' own start (Start_Tests.Start_Program).
 ''' </summary>

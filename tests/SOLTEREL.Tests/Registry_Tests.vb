@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 20: the Registry (main-menu entry "Registry"), run in Areas_Host from 002's start: weddings entered on the
+''' The Registry (main-menu entry "Registry"), run in Areas_Host from 002's start: weddings entered on the
 ''' Marriage tab and saved, then found again with Previous.
 ''' </summary>
 Public Class Registry_Tests
@@ -18,7 +18,7 @@ Public Class Registry_Tests
             Dim rows = run.Query("SELECT [Groom_Surname], [Bride_Surname], [Witness1], [Witness2] FROM [Tbl_Registry_Marriage_Table] ORDER BY [Marriage_Record_id]")
             Assert.Equal({"Smith Brown Ann Witness Bob Witness", "Jones White Cat Witness Dan Witness"}, rows.Select(Function(r) String.Join(" ", r)))
             Assert.Contains("PREVIOUS Smith & Brown Ann Witness", output)
-            ' Issue 36: typed, saved and found through controls a user can reach (none covered, hidden or off the window).
+            ' Typed, saved and found through controls a user can reach (none covered, hidden or off the window).
             Assert.DoesNotContain("UNUSABLE", output)
             Assert.Contains("FIND Jones White", output)
             Assert.Contains("FOUND 1 Jones & White Cat Witness", output)
@@ -131,7 +131,7 @@ Public Class Registry_Tests
             Dim output As String = run.Run(39, "report", "R1201", "Godparent")
             Dim page = output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Single(Function(l) l.StartsWith("PAGE "))
             Assert.Contains("Aldous", page)
-            Assert.Contains("Brewer", page) ' before: only the first sponsor was matched
+            Assert.Contains("Brewer", page)
             Assert.DoesNotContain("Coulter", page)
         End Using
     End Sub

@@ -2,7 +2,7 @@ Imports System.Runtime.InteropServices
 Imports FilePath = System.IO.Path
 
 ''' <summary>
-''' Issue 46: the program's own restart under 002's README start (002_SOLTEREL/start.sh), on the display that the start
+''' The program's own restart under 002's README start (002_SOLTEREL/start.sh), on the display that the start
 ''' makes. The windows are worked with the mouse as a user works them: each button is found by its text among the
 ''' display's windows (xwininfo, from x11-utils) and clicked through the X test extension (libXtst, which x11-utils uses).
 ''' </summary>
@@ -21,7 +21,7 @@ Public Class Restart_Tests
                               screen.Click("Setup", 30, 20, 2) ' the list under the menu buttons: its first entry, Load a New Church Database
                               screen.Click("Load") ' Church 1
                               screen.Restarted(first)
-                              Assert.True(screen.Shows("Main Menu (Church 1)"), "the restarted 002 on the display") ' before: it died with 'Could not open display'
+                              Assert.True(screen.Shows("Main Menu (Church 1)"), "the restarted 002 on the display")
                           End Sub)
         Finally
             Directory.Delete(root, True)
@@ -49,7 +49,7 @@ Public Class Restart_Tests
                               screen.Click("Available Backup's", 277, 140) ' Restore, over the Restore window's own
                               screen.Answer("Yes", "OK") ' Success ... Pastoral Care is now going to restart
                               screen.Restarted(first)
-                              Assert.True(screen.Shows("Main Menu (Training Mode)"), "the restarted 002 on the restored training database") ' before: Main Menu (Church 1)
+                              Assert.True(screen.Shows("Main Menu (Training Mode)"), "the restarted 002 on the restored training database")
                           End Sub)
         Finally
             Directory.Delete(root, True)

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 15: the Roll, Financial Records and Weekly Statistics areas and their setup, worked from 002's start
+''' The Roll, Financial Records and Weekly Statistics areas and their setup, worked from 002's start
 ''' (Areas_Host) on a fresh installation whose training database holds Smith (John, Mary) and Brown (Ann).
 ''' </summary>
 Public Class Roll_Finance_Weekly_Tests
@@ -83,7 +83,7 @@ Public Class Roll_Finance_Weekly_Tests
             output = run.Run(0, "weekly notes", "")
             Assert.DoesNotContain("ERROR", output)
             Assert.Equal("SELECTED 12/13/2026", Line(output, "SELECTED"))
-            Assert.StartsWith("NOTES 12/13/2026", Line(output, "NOTES")) ' before: the notes of date id 0, listing no date
+            Assert.StartsWith("NOTES 12/13/2026", Line(output, "NOTES"))
         End Using
     End Sub
 
@@ -102,9 +102,8 @@ Public Class Roll_Finance_Weekly_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 73: a roll project made in the setup window, with no Display Order, then Ann marked at Morning and John at
-    ''' Evening in the Roll window: Last Attendance lists each one's last event and date (before, "No Record of any
-    ''' Attendance" for all, the events having no display position).
+    ''' A roll project made in the setup window, with no Display Order, then Ann marked at Morning and John at
+    ''' Evening in the Roll window: Last Attendance lists each one's last event and date.
     ''' </summary>
     <Fact>
     Public Sub Last_attendance_lists_each_persons_last_event_of_a_project_made_in_setup()

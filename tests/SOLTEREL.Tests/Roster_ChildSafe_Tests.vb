@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issues 16 and 17: Rosters (main-menu entry 6) and Child Safe (entry 7), run in Areas_Host from 002's start on a
+''' Rosters (main-menu entry 6) and Child Safe (entry 7), run in Areas_Host from 002's start on a
 ''' training database holding Smith (John, Mary) and Brown (Ann), with a roster event and a compliance set up.
 ''' </summary>
 Public Class Roster_ChildSafe_Tests
@@ -100,16 +100,16 @@ Public Class Roster_ChildSafe_Tests
         Using run = Roster_Run()
             run.Execute("INSERT INTO [tbl_roster_absence] ([Roster_people_id], [absent_from], [absent_to]) VALUES (12, ?, ?)", New Date(2027, 1, 1), New Date(2027, 1, 5))
             Dim output As String = run.Run(6, "clearance, auto build", "Enable Absence", "Find Alphabetically Z-A") ' Mary away for the first date; absence unticked in the options
-            Assert.DoesNotContain("UNUSABLE", output) ' before: the options came up disabled and took no click, or after Clearance did not open, and the host hung
+            Assert.DoesNotContain("UNUSABLE", output)
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("DONE", output)
             Dim rows = run.Query("SELECT [Date_id], [Roster_people_id] FROM [tbl_roster_build] ORDER BY [Date_id], [Roster_people_id]")
-            Assert.Equal({"1 11", "1 12", "2 12", "2 13"}, rows.Select(Function(r) String.Join(" ", r))) ' Mary on the first date all the same; on the second Ann, then of the two once on, Smith Mary before Smith John (before Z-A's mend: none, its query had no Roster_people_id)
+            Assert.Equal({"1 11", "1 12", "2 12", "2 13"}, rows.Select(Function(r) String.Join(" ", r))) ' Mary on the first date all the same; on the second Ann, then of the two once on, Smith Mary before Smith John
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 61 (2): as a new user makes them (the families by Add a Family, Sunday Service's Welcomers in the roster settings,
+    ''' As a new user makes them (the families by Add a Family, Sunday Service's Welcomers in the roster settings,
     ''' John, Mary and Ann added to the duty, today's date built, the team Leaders of John and Ann in Add Teams to Duties),
     ''' Auto Build filled using teams and found A-Z rosters the team's people on the date, and not Mary.
     ''' </summary>
@@ -129,7 +129,7 @@ Public Class Roster_ChildSafe_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 107: as a new user makes them (Add a Family, the roster settings, John and Ann added to Welcomers, today's date built),
+    ''' As a new user makes them (Add a Family, the roster settings, John and Ann added to Welcomers, today's date built),
     ''' John and Ann rostered on Welcomers by hand: the Dashboard's Roster for that date shows both, each on a line that its row holds.
     ''' </summary>
     <Fact>
@@ -141,12 +141,12 @@ Public Class Roster_ChildSafe_Tests
             output &= run.Run(6, "dashboard day", "Smith John", "Brown Ann")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("UNUSABLE", output)
-            Assert.Contains("DAY Welcomers;Smith John|;Brown Ann" & vbLf, output.Replace(vbCr, "")) ' before: DAY Welcomers;Smith John+Brown Ann cut (a row one line high)
+            Assert.Contains("DAY Welcomers;Smith John|;Brown Ann" & vbLf, output.Replace(vbCr, ""))
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 121: as a new user makes them, Ann added to Welcomers with Add '& Family' ticked and John without, both rostered on
+    ''' As a new user makes them, Ann added to Welcomers with Add '& Family' ticked and John without, both rostered on
     ''' today's date by hand: the Dashboard's Roster for that date shows "+ Family" after Ann alone.
     ''' </summary>
     <Fact>
@@ -157,7 +157,7 @@ Public Class Roster_ChildSafe_Tests
             output &= run.Run(6, "teams", "Smith John", "Brown Ann + Family", "Leaders")
             output &= run.Run(6, "dashboard day", "Smith John", "Brown Ann + Family")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Contains("DAY Welcomers;Smith John|;Brown Ann + Family" & vbLf, output.Replace(vbCr, "")) ' before: ;Brown Ann
+            Assert.Contains("DAY Welcomers;Smith John|;Brown Ann + Family" & vbLf, output.Replace(vbCr, ""))
         End Using
     End Sub
 
@@ -169,7 +169,7 @@ Public Class Roster_ChildSafe_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("MESSAGE The filter has been saved as 'Prospects'", output)
             Assert.Contains("RESET PROSPECT False MAPPING False", output)
-            Assert.Contains("MESSAGE Filter 'Prospects' has been loaded", output) ' before: ERROR Filters Retrieve: Conversion from string "True" to type 'Integer' is not valid
+            Assert.Contains("MESSAGE Filter 'Prospects' has been loaded", output)
             Assert.Contains("FILTER PROSPECT True MAPPING True 12 A1 B12", output)
         End Using
     End Sub
@@ -181,24 +181,24 @@ Public Class Roster_ChildSafe_Tests
             run.Execute("INSERT INTO [tbl_roster_master_duty] ([master_duty_id], [master_duty]) VALUES (1, 'Welcomers')") ' the duty's name, as the settings keep it
             run.Execute("UPDATE [tbl_roster_duty] SET [master_duty_id] = 1")
             Dim output As String = run.Run(6, "view")
-            Assert.DoesNotContain("UNUSABLE", output) ' before: the options came up disabled and took no click, and the host hung
+            Assert.DoesNotContain("UNUSABLE", output)
             Assert.Contains("VIEW John Smith", output) ' the view's fonts and sizes read from the options before they were opened
             Assert.Contains("TITLE BOLD True", output)
             Assert.Contains("DONE", output)
         End Using
     End Sub
 
-    ''' <summary>Issue 61 (3): Smith (John born in March, Mary) and Brown (Ann born in November, Tom) by Add a Family, their births on Personal Details.</summary>
+    ''' <summary>Smith (John born in March, Mary) and Brown (Ann born in November, Tom) by Add a Family, their births on Personal Details.</summary>
     <Fact>
     Public Sub Quick_date_prints_its_report_and_leaves_no_hidden_sort_window_behind()
         Using run As New Areas_Run()
             run.Run(1, "alert family", "Smith|John|Mary|03/14/1980")
             run.Run(1, "alert family", "Brown|Ann|Tom|11/02/1975")
             Dim output As String = run.Run(6, "quick date", "Family File Create Date", "Birth Date|By Month")
-            Assert.DoesNotContain("ERROR", output) ' before: OpenSV: SQLite error no such column: birthdate_month
+            Assert.DoesNotContain("ERROR", output)
             Assert.Matches("PAGE 1 .*Brown.*Smith", output)
-            Assert.Matches("PAGE 1 Smith\|John\|03/14/1980\|John\|\d+\|Brown\|Ann\|11/02/1975\|Ann\|\d+\|Page: 1", output) ' by month, with their ages; before: 'No people found for placing on the report'
-            Assert.Contains("SORT LEFT OPEN False", output) ' before: True, shown and hidden for its Load, mapped by the window manager as an empty dead window over Quick Date
+            Assert.Matches("PAGE 1 Smith\|John\|03/14/1980\|John\|\d+\|Brown\|Ann\|11/02/1975\|Ann\|\d+\|Page: 1", output) ' by month, with their ages
+            Assert.Contains("SORT LEFT OPEN False", output)
         End Using
     End Sub
 
@@ -219,7 +219,7 @@ Public Class Roster_ChildSafe_Tests
             Assert.Single(queued)
             Assert.Contains("To: John Smith <john@church.test>", queued(0))
             Assert.Contains("Subject: Your roster", queued(0))
-            Assert.Matches("HISTORY \d+/\d+/\d{4} [^|/]+ / PRINTED \r?\n", output) ' the sent roster, by its date and time (before: ERROR, string to Double)
+            Assert.Matches("HISTORY \d+/\d+/\d{4} [^|/]+ / PRINTED \r?\n", output) ' the sent roster, by its date and time
             Assert.Contains("HISTORY SHOWS 1 page(s)", output)
         End Using
     End Sub
@@ -238,7 +238,7 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 145: a duty unticked from an event in Roster Settings is gone once saved (before, its row stayed and loaded back ticked).</summary>
+    ''' <summary>A duty unticked from an event in Roster Settings is gone once saved.</summary>
     <Fact>
     Public Sub Roster_settings_unticking_a_duty_from_an_event_removes_it()
         Using run = Families()
@@ -292,13 +292,13 @@ Public Class Roster_ChildSafe_Tests
     Public Sub A_child_safe_user_renamed_keeps_the_password()
         Using run = Families()
             Dim output As String = run.Run(31, "setup", "user:Ann:pw1", "select user:Ann", "user:Anne:pw1")
-            Assert.DoesNotContain("MESSAGE This password has already been used", output) ' before: the user's own entry matched
+            Assert.DoesNotContain("MESSAGE This password has already been used", output)
             Assert.Equal("Anne", String.Join(" ", run.Query("SELECT [user_name] FROM [tbl_careplus_security] WHERE [user_password] = ?", "pw1").Single()))
         End Using
     End Sub
 
     ''' <summary>
-    ''' Issue 114: the team Leaders of John and Ann made in Add Teams to Duties, Mary (not in it) its leader; the Church Roster's
+    ''' The team Leaders of John and Ann made in Add Teams to Duties, Mary (not in it) its leader; the Church Roster's
     ''' Team Setup shows its Members and leader by name.
     ''' </summary>
     <Fact>
@@ -308,11 +308,11 @@ Public Class Roster_ChildSafe_Tests
             run.Run(30, "setup", "event:Sunday Service", "duty:Welcomers", "tick:Sunday Service|Welcomers|3")
             run.Run(6, "teams", "Smith John", "Brown Ann", "Leaders|Smith John|Brown Ann|outside Mary")
             Dim output As String = run.Run(6, "reports", "Church Roster", "members")
-            Assert.Contains("MEMBERS Leaders (Sunday Service)/Leader : Mary Smith/: John Smith|Ann Brown" & vbLf, output.Replace(vbCr, "")) ' before: "Column 'Preferred_Name_hidden' does not belong to table QRY_1", "MEMBERS : "
+            Assert.Contains("MEMBERS Leaders (Sunday Service)/Leader : Mary Smith/: John Smith|Ann Brown" & vbLf, output.Replace(vbCr, ""))
         End Using
     End Sub
 
-    ''' <summary>Issue 122: the families by Add a Family (or the family step and families given), Sunday Service's Welcomers in the roster settings, John and Ann added to it, and its team (name|members|outside NAME) made in Add Teams to Duties.</summary>
+    ''' <summary>The families by Add a Family (or the family step and families given), Sunday Service's Welcomers in the roster settings, John and Ann added to it, and its team (name|members|outside NAME) made in Add Teams to Duties.</summary>
     Private Shared Function Team_Run(team As String, ParamArray families As String()) As Areas_Run
         Dim run As New Areas_Run()
         run.Run(0, If(families.Length > 0, families, {"families", "Smith|John|Mary|smith@church.test", "Brown|Ann|Tom|brown@church.test"}))
@@ -325,7 +325,7 @@ Public Class Roster_ChildSafe_Tests
     Public Sub Teams_ordered_by_person_names_each_member_with_the_team()
         Using run = Team_Run("Leaders|Smith John|Brown Ann")
             Dim output As String = run.Run(6, "reports", "Teams Ordered by Person")
-            Assert.DoesNotContain("ERROR", output) ' before: OpenSV2 ... no such column: roster_project_id
+            Assert.DoesNotContain("ERROR", output)
             Assert.Contains("PAGE 1 Roster Team Report|Brown|Ann|Sunday Service \ Welcomers \ Leaders|Smith|John|Sunday Service \ Welcomers \ Leaders|Page: 1", output)
         End Using
     End Sub
@@ -334,17 +334,17 @@ Public Class Roster_ChildSafe_Tests
     Public Sub Teams_ordered_by_team_names_the_team_s_members_and_outside_leader()
         Using run = Team_Run("Leaders|Smith John|Brown Ann|outside Mary")
             Dim output As String = run.Run(6, "reports", "Teams Ordered by Team")
-            Assert.DoesNotContain("ERROR", output) ' before: OpenSV ... no such column: roster_project_id
+            Assert.DoesNotContain("ERROR", output)
             Assert.Matches("PAGE 1 Roster Team Report\|Sunday Service \\ Welcomers \\ Leaders  \(Leader : Mary.Smith\)\|John.Smith, Ann.Brown, \|Page: 1", output) ' a given name and surname joined by a non-breaking space
         End Using
     End Sub
 
-    ''' <summary>Issue 122 (5): a team with Mary its outside leader and no members: Team Setup's Members shows its name and leader.</summary>
+    ''' <summary>A team with Mary its outside leader and no members: Team Setup's Members shows its name and leader.</summary>
     <Fact>
     Public Sub Team_Setup_Members_of_a_team_without_members_names_its_outside_leader()
         Using run = Team_Run("Gamma|outside Mary")
             Dim output As String = run.Run(6, "reports", "Church Roster", "members")
-            Assert.DoesNotContain("ERROR", output) ' before: "There is no row at position 0.", then "MEMBERS : "
+            Assert.DoesNotContain("ERROR", output)
             Assert.Contains("MEMBERS Gamma (Sunday Service)/Leader : Mary Smith/: " & vbLf, output.Replace(vbCr, ""))
         End Using
     End Sub
@@ -362,14 +362,14 @@ Public Class Roster_ChildSafe_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("EXCEPTION", output)
             Assert.Contains("MESSAGE Please select a Duty before continuing", output)
-            Assert.Contains("CONTACT True Family Mobile+|Personal Mobile+|Family Phone-|Business Phone+ BESIDE True", output) ' the design's order, reset before its Load (before, with Contact_Order LONG: Personal Mobile+|Family Mobile+|Family Phone+|Business Phone+ BESIDE False; Contact_Order_Active YESNO: Family Mobile+|Personal Mobile-|Family Phone-|Business Phone-; Contact_Position LONG: BESIDE False; with the Show/Hide the host hung at this dialog's Close)
-            Assert.Contains("DATES 0 1", output) ' the design's start and finish dates, changed before its Load (before: DATES -1 -1, the dates kept as DATETIME matched no date of the lists)
-            Assert.Matches("PREFLIGHT Welcomers / \S+\|\S+\r?\n", output) ' the duty and the event's two dates offered, Team Setup closed by its own button (before: it came up disabled, as Roster Design, its Close did nothing, and the host hung)
+            Assert.Contains("CONTACT True Family Mobile+|Personal Mobile+|Family Phone-|Business Phone+ BESIDE True", output) ' the design's order, reset before its Load
+            Assert.Contains("DATES 0 1", output) ' the design's start and finish dates, changed before its Load
+            Assert.Matches("PREFLIGHT Welcomers / \S+\|\S+\r?\n", output) ' the duty and the event's two dates offered, Team Setup closed by its own button
             Assert.Matches("PAGE 1 \S+\r?\|Sunday Service\|\s*\|Welcomers: John Smith\r?\|Ann Brown\|\S+\r?\|Sunday Service\|\s*\|Welcomers: Mary Smith\|Page: 1\r?\n", output) ' a row a date, its people under the duty
         End Using
     End Sub
 
-    ''' <summary>Issue 145: Roster Setup's name format Surname, Given Name with the phone contacts on: John's name reads surname, given name, then his mobile beside it.</summary>
+    ''' <summary>Roster Setup's name format Surname, Given Name with the phone contacts on: John's name reads surname, given name, then his mobile beside it.</summary>
     <Fact>
     Public Sub The_church_roster_with_surname_first_names_puts_the_phone_after_the_given_name()
         Using run = Roster_Run()
@@ -379,29 +379,29 @@ Public Class Roster_ChildSafe_Tests
             run.Execute("UPDATE [tbl_roster_duty] SET [master_duty_id] = 1")
             Dim output As String = run.Run(6, "reports", "Church Roster", "surname first")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Matches("\|Welcomers: Smith.John.0400111222\|", output) ' before: Smith 0400111222 John
+            Assert.Matches("\|Welcomers: Smith.John.0400111222\|", output)
         End Using
     End Sub
 
-    ''' <summary>Issue 132: Roster Setup's message and Team Setup's teams, chosen there for after the grid, printed after the dates.</summary>
+    ''' <summary>Roster Setup's message and Team Setup's teams, chosen there for after the grid, printed after the dates.</summary>
     <Fact>
     Public Sub The_church_roster_prints_the_chosen_teams_and_the_message_after_the_dates()
         Using run = Team_Run("Leaders|Smith John|Brown Ann|outside Mary")
             Dim output As String = run.Run(6, "reports", "Church Roster", "members", "message:Please swap with a friend if you can't come")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Matches("PAGE 1 .*\|Sunday Service\|.*Ann.Brown.*\|Please swap with a friend if you can't come\|Page: 1", output) ' before: the dates alone
+            Assert.Matches("PAGE 1 .*\|Sunday Service\|.*Ann.Brown.*\|Please swap with a friend if you can't come\|Page: 1", output)
         End Using
     End Sub
 
-    ''' <summary>Issue 136: Team_Run's event and a second, Vesper Hour, with its team Night Crew (Mary its outside leader): both events ticked in turn, Team Setup and the Church Roster name each team with its own event.</summary>
+    ''' <summary>Team_Run's event and a second, Vesper Hour, with its team Night Crew (Mary its outside leader): both events ticked in turn, Team Setup and the Church Roster name each team with its own event.</summary>
     <Fact>
     Public Sub The_church_roster_names_the_second_event_s_team_with_its_own_event()
         Using run = Team_Run("Leaders|Smith John|Brown Ann")
             run.Run(30, "setup", "event:Vesper Hour", "duty:Lector", "tick:Vesper Hour|Lector|3")
             run.Run(6, "teams", "event:Vesper Hour", "Night Crew|outside Mary")
             Dim output As String = run.Run(6, "reports", "Church Roster", "members", "event name")
-            Assert.Contains("MEMBERS Night Crew (Vesper Hour)/", output) ' before: (Sunday Service), the first tick's entry
-            Assert.Matches("\|Sunday Service \\ Leaders\s.*\|Vesper Hour \\ Night Crew\s", output) ' before: Sunday Service \ Night Crew
+            Assert.Contains("MEMBERS Night Crew (Vesper Hour)/", output)
+            Assert.Matches("\|Sunday Service \\ Leaders\s.*\|Vesper Hour \\ Night Crew\s", output)
         End Using
     End Sub
 
@@ -423,12 +423,12 @@ Public Class Roster_ChildSafe_Tests
     Public Sub Duty_Ordered_by_Person_prints_each_person_on_a_duty_with_the_duty()
         Using run = Team_Run("Leaders")
             Dim output As String = run.Run(6, "reports", "Duty Ordered by Person")
-            Assert.DoesNotContain("ERROR", output) ' before: OpenSV2 ... no such column: roster_project_id
+            Assert.DoesNotContain("ERROR", output)
             Assert.Contains("PAGE 1 Roster Duty Participation Report|Brown|Ann|Sunday Service \ Welcomers|Smith|John|Sunday Service \ Welcomers|Page: 1", output) ' Mary, not on the duty, left out
         End Using
     End Sub
 
-    ''' <summary>Issue 131: Team_Run's roster, the families made with their contacts (John with a mobile and an email, Ann with no mobile).</summary>
+    ''' <summary>Team_Run's roster, the families made with their contacts (John with a mobile and an email, Ann with no mobile).</summary>
     Private Shared Function Contacts_Run() As Areas_Run
         Return Team_Run("Leaders|Smith John|Brown Ann", "family contacts", "Smith|John|Mary|smith@church.test|0400 000 100|john@church.test|0411 000 001", "Brown|Ann|Tom|brown@church.test||ann@church.test")
     End Function
@@ -437,7 +437,7 @@ Public Class Roster_ChildSafe_Tests
     Public Sub Duty_Ordered_by_Person_with_Contact_Details_prints_a_person_s_mobile_and_email()
         Using run = Contacts_Run()
             Dim output As String = run.Run(6, "reports", "Duty Ordered by Person with Contact Details")
-            Assert.Matches("\|Smith\|John\|Home Mobile: 0400 000 100\r?\|Personal Mobile: 0411 000 001\r?\|Family Email: smith@church.test\r?\|Personal Email: john@church.test\|Sunday Service \\ Welcomers\|", output) ' under his name, before his duty (before: the plain report's page, no contacts)
+            Assert.Matches("\|Smith\|John\|Home Mobile: 0400 000 100\r?\|Personal Mobile: 0411 000 001\r?\|Family Email: smith@church.test\r?\|Personal Email: john@church.test\|Sunday Service \\ Welcomers\|", output) ' under his name, before his duty
         End Using
     End Sub
 
@@ -445,7 +445,7 @@ Public Class Roster_ChildSafe_Tests
     Public Sub Teams_Ordered_by_Person_with_Contact_Details_prints_a_person_s_mobile_and_email()
         Using run = Contacts_Run()
             Dim output As String = run.Run(6, "reports", "Teams Ordered by Person with Contact Details")
-            Assert.Matches("\|Smith\|John\|Home Mobile: 0400 000 100\r?\|Personal Mobile: 0411 000 001\r?\|Family Email: smith@church.test\r?\|Personal Email: john@church.test\|Sunday Service \\ Welcomers \\ Leaders\|", output) ' under his name, before his duty (before: the plain report's page, no contacts)
+            Assert.Matches("\|Smith\|John\|Home Mobile: 0400 000 100\r?\|Personal Mobile: 0411 000 001\r?\|Family Email: smith@church.test\r?\|Personal Email: john@church.test\|Sunday Service \\ Welcomers \\ Leaders\|", output) ' under his name, before his duty
         End Using
     End Sub
 
@@ -453,20 +453,20 @@ Public Class Roster_ChildSafe_Tests
     Public Sub Duty_Ordered_by_Duty_prints_each_duty_with_its_people()
         Using run = Team_Run("Leaders")
             Dim output As String = run.Run(6, "reports", "Duty Ordered by Duty")
-            Assert.DoesNotContain("ERROR", output) ' before: Column 'roster_project' does not belong to table QRY_1
-            Assert.Matches("PAGE 1 Roster Duty Participation Report\|Sunday Service \\ Welcomers\|John.Smith, Ann.Brown, \|Page: 1", output) ' before: no names, read from the duty's own row
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Matches("PAGE 1 Roster Duty Participation Report\|Sunday Service \\ Welcomers\|John.Smith, Ann.Brown, \|Page: 1", output)
         End Using
     End Sub
 
-    ''' <summary>Issue 122c: John and Ann on Welcomers (Team_Run); Set Associations for John names Ann with her duty and event, and (122d) Associations Only names her, ticked, on the list she was ticked on.</summary>
+    ''' <summary>John and Ann on Welcomers (Team_Run); Set Associations for John names Ann with her duty and event, and Associations Only names her, ticked, on the list she was ticked on.</summary>
     <Fact>
     Public Sub Set_Associations_lists_the_other_people_with_their_duty_and_event()
         Using run = Team_Run("Leaders")
             Dim output As String = run.Run(6, "associations").Replace(vbCr, "")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Contains("EVENT Welcomers \ Brown Ann" & vbLf, output) ' before: EVENT  \ Brown Ann
+            Assert.Contains("EVENT Welcomers \ Brown Ann" & vbLf, output)
             Assert.Contains("ALL Sunday Service \ Welcomers \ Brown Ann" & vbLf, output)
-            Assert.Contains("ONLY Sunday Service \ Welcomers \ Brown Ann / NEVER " & vbLf, output) ' before: ONLY  \  \ Smith John / NEVER
+            Assert.Contains("ONLY Sunday Service \ Welcomers \ Brown Ann / NEVER " & vbLf, output)
             Assert.Contains("ONLY  / NEVER Sunday Service \ Welcomers \ Brown Ann" & vbLf, output)
         End Using
     End Sub

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 26: the setup entries of main-menu list 3, each worked in Areas_Host (Setup_Steps) on 002 started as the
+''' The setup entries of main-menu list 3, each worked in Areas_Host (Setup_Steps) on 002 started as the
 ''' installation leaves it, through the entry's number as the main menu runs it.
 ''' </summary>
 Public Class Settings_Tests
@@ -22,7 +22,7 @@ Public Class Settings_Tests
             ' The ticks as the email windows read them (Email_Module.Load_In_Server_Details), into whole numbers.
             Dim ticks = Job_Host_Run.Query(global_file, "SELECT [Server_Authentication], [Mail_Authentication], [Auto_Port_SSL], [Chunking], [Email_Delay], [Email_Restriction] FROM [Tbl_Email_Setup]")
             Assert.All(ticks(0), Sub(tick) CInt(tick).ToString())
-            ' Issue 36: typed through controls a user can reach on the pages the options list shows, and read back when opened again.
+            ' Typed through controls a user can reach on the pages the options list shows, and read back when opened again.
             Assert.DoesNotContain("UNUSABLE", output)
             Assert.Contains("NAMES St Peter|St Paul|Church 3", output)
             Assert.Contains("EMAIL 127.0.0.1|2525|office@church.test|Church Office", output)
@@ -75,7 +75,7 @@ Public Class Settings_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("FOLDER server", output)
             Assert.Contains("MESSAGE Please confirm that you wish to create a new Pastoral Care network folder", output)
-            Assert.Contains("MESSAGE Success - This edition of Pastoral Care now has its data files setup on your network.", output) ' before: ShowDialog never ended
+            Assert.Contains("MESSAGE Success - This edition of Pastoral Care now has its data files setup on your network.", output)
             Assert.Equal(shared_folder & "\PC_14", IO.File.ReadAllText(run.Data & "Local_settings/Network.dat")) ' what the restart reads
             Assert.True(IO.File.Exists(shared_folder & "/PC_14/Global/" & Global_DB))
             Assert.True(IO.File.Exists(shared_folder & "/PC_14/Church1/" & Family_DB))
@@ -83,7 +83,7 @@ Public Class Settings_Tests
             Areas_Run.Layout("002_SOLTEREL/start.sh", run.Root & "data/") ' as the start script lays out the data folder at the restart
             Dim tagging As String = run.Run(15)
             Assert.Contains("OPEN Startup_Background|Tagging", tagging)
-            Assert.DoesNotContain("ERROR", tagging) ' before: Could not find a part of the path '.../PC_14/Training/custom'
+            Assert.DoesNotContain("ERROR", tagging)
         End Using
     End Sub
 
@@ -101,7 +101,7 @@ Public Class Settings_Tests
             Assert.Single(locks())
             Dim output As String = run.Run(38, "unlock")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Contains("LOCKS Smith John  Family File", output) ' before: '   Family File', the lock's own empty name columns
+            Assert.Contains("LOCKS Smith John  Family File", output)
             Assert.Contains("MESSAGE Success - All chosen locks have been removed", output)
             Assert.Empty(locks())
         End Using

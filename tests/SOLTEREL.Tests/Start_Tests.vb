@@ -2,7 +2,7 @@ Imports SOLTEREL
 Imports FilePath = System.IO.Path
 
 ''' <summary>
-''' Issue 10: 002's own start on a fresh data folder, in a process of its own (Start_Host) beside
+''' 002's own start on a fresh data folder, in a process of its own (Start_Host) beside
 ''' local_data_drive.dat and master\ as the installation leaves them: the program copies its
 ''' databases from master\, asks for the edition (the host answers Evaluation, as a user does, so
 ''' the registration check stays in force) and opens MainMenu on the training database, which the

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 12: Tagging (menu_List1 "Tagging"): people loaded, tagged and processed into a group and an email list, then
+''' Tagging (menu_List1 "Tagging"): people loaded, tagged and processed into a group and an email list, then
 ''' untagged from the group; the email list tagged is the one the main window's groups panel then lists for email.
 ''' Runs in Start_Host on 002 started from its own start (Start_Tests.Start_Program).
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issues 22 and 26: sign-in under security, Help, the Dashboard, and issue 109: Toolbox > Navigate, worked in Areas_Host
+''' Sign-in under security, Help, the Dashboard, and Toolbox > Navigate, worked in Areas_Host
 ''' (Toolbar_Steps) on 002 started as the installation leaves it.
 ''' </summary>
 Public Class Toolbar_Tests

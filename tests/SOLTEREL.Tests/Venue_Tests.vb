@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 21: Venue Booking (main-menu entry 44) and its settings (Setup "Venue Booking", 47), run in Areas_Host from
+''' Venue Booking (main-menu entry 44) and its settings (Setup "Venue Booking", 47), run in Areas_Host from
 ''' 002's start. Two bookings stand in the database as saved ones; a third is made in the area; a report prints them.
 ''' </summary>
 Public Class Venue_Tests
@@ -30,7 +30,7 @@ Public Class Venue_Tests
             Assert.Contains("MESSAGE Success! New Booking Completed", output)
             Dim saved = run.Query("SELECT b.[Booking_ID], b.[Booking_Start], b.[Booking_Finish], d.[Event], r.[Room_Name] FROM ([tbl_venue_booking] AS b INNER JOIN [tbl_venue_booking_details] AS d ON b.[Booking_ID] = d.[Booking_ID]) INNER JOIN [qry_venue_booking_find_room_name] AS r ON b.[Booking_ID] = r.[Booking_ID] ORDER BY b.[Booking_ID]")
             Assert.Equal({"1 Wedding Hall A", "2 Choir Hall B", "3 Choir Hall B"}, saved.Select(Function(r) r(0) & " " & r(3) & " " & r(4)))
-            Assert.All(run.Query("SELECT [Time_Stamp] FROM [tbl_venue_booking] WHERE [Booking_ID] < 3"), Sub(r) Assert.True(IsDBNull(r(0)))) ' before: the new booking's save stamped every booking
+            Assert.All(run.Query("SELECT [Time_Stamp] FROM [tbl_venue_booking] WHERE [Booking_ID] < 3"), Sub(r) Assert.True(IsDBNull(r(0))))
             Assert.Equal({New Date(2027, 3, 10, 11, 0, 0), New Date(2027, 3, 10, 12, 0, 0)}, {CDate(saved(2)(1)), CDate(saved(2)(2))})
             Assert.Matches("CALENDAR 03/10/2027 \(Wed\) 10:00 AM 12:00 PM \d+ Hall A Wedding.*\|03/10/2027 \(Wed\) 11:00 AM 12:00 PM \d+ Hall B Choir.*\|03/17/2027 .* Hall B Choir", output)
             Dim listed = output.Split(CChar(vbLf)).First(Function(l) l.StartsWith("ALL ")).Split("|"c)
@@ -78,7 +78,7 @@ Public Class Venue_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 74: Hillside Centre set up, two bookings of today made with their contacts; Brief Report - Portrait and the
+    ''' Hillside Centre set up, two bookings of today made with their contacts; Brief Report - Portrait and the
     ''' calendar's Brief Report Portrait Style 1 show every column within the page; Brief Report - Landscape within its A4 page.
     ''' </summary>
     <Fact>
@@ -90,10 +90,10 @@ Public Class Venue_Tests
             run.Run(44, "book", "Chapel,Meeting Room|Prayer|Ann Office|" & day & " 13:00|2|book|Carter,Ruth,ruth@carter.test")
             For Each report In {"Brief Report - Portrait|Contact Person\|.*\|John Smith\|.*\|Ruth Carter\|", "Brief Report Portrait Style 1|Contact Person\|Type\|.*\|John Smith\|Fixed\|.*\|Ruth Carter\|Fixed\|", "Brief Report - Landscape|John Smith\|.*\|Ruth Carter\|"}
                 Dim output As String = run.Run(44, "vreport", report.Split("|"c)(0))
-                Assert.DoesNotContain("ERROR", output) ' before, Style 1: the "All Administrators" item read as an item
+                Assert.DoesNotContain("ERROR", output)
                 Assert.Matches("PAGE 1 .*" & report.Substring(report.IndexOf("|") + 1), output)
                 Dim edge = Text.RegularExpressions.Regex.Match(output, "EDGE 1 ([0-9.]+) of ([0-9.]+)")
-                Assert.InRange(CSng(edge.Groups(1).Value), 0!, CSng(edge.Groups(2).Value) - 0.6! / 2.54! + 0.001!) ' before: 11.46 of 8.5, the contacts off the page; the landscape one 11.46 of 11 (Letter, not A4)
+                Assert.InRange(CSng(edge.Groups(1).Value), 0!, CSng(edge.Groups(2).Value) - 0.6! / 2.54! + 0.001!)
             Next
         End Using
     End Sub
@@ -141,7 +141,7 @@ Public Class Venue_Tests
             Two_Bookings(run)
             Dim output As String = run.Run(44, "month", "2027-03", "blank")
             Assert.Contains("MONTH 2027-03 Data11: 1 Booking", output)
-            Assert.DoesNotContain("EXCEPTION", output) ' before: day 0 of March thrown from the double-click
+            Assert.DoesNotContain("EXCEPTION", output)
             Assert.DoesNotContain("DIALOG Venue_Month_Bookings", output)
         End Using
     End Sub
@@ -154,8 +154,8 @@ Public Class Venue_Tests
             run.Execute("UPDATE [tbl_venue_booking] SET [Booking_Start] = ?, [Booking1_Date_To] = ? WHERE [Booking_ID] = 2", New Date(2027, 2, 20, 18, 0, 0), New Date(2027, 4, 5))
             Dim output As String = run.Run(44, "book") & run.Run(44, "month", "2027-03")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Matches("CALENDAR 03/01/2027 \(Mon\) 06:00 PM 08:00 PM \d+ Hall B Choir", output) ' before: only the Wedding
-            Assert.Matches("MONTH 2027-03 Data2: 1 Booking +Start 06:00pm", output) ' 1 March; before: the Wedding on the 10th first
+            Assert.Matches("CALENDAR 03/01/2027 \(Mon\) 06:00 PM 08:00 PM \d+ Hall B Choir", output)
+            Assert.Matches("MONTH 2027-03 Data2: 1 Booking +Start 06:00pm", output) ' 1 March
         End Using
     End Sub
 
@@ -168,7 +168,7 @@ Public Class Venue_Tests
             Assert.DoesNotContain("ERROR", output)
             Assert.Contains("NEW Make New Booking", output)
             Assert.Equal(2, Text.RegularExpressions.Regex.Matches(output, "MESSAGE Success! New Booking Completed").Count)
-            Assert.DoesNotContain("Booking Updated", output) ' before: the second Book said "Success! Booking Updated."
+            Assert.DoesNotContain("Booking Updated", output)
             Assert.Equal(2, run.Query("SELECT * FROM [tbl_venue_booking]").Count)
         End Using
     End Sub

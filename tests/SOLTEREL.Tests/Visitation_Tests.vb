@@ -2,7 +2,7 @@ Imports SOLTEREL
 Imports FilePath = System.IO.Path
 
 ''' <summary>
-''' Issue 14: Visitation Management worked from 002's start (Visit_Roll_Roster_Host) on a fresh data
+''' Visitation Management worked from 002's start (Visit_Roll_Roster_Host) on a fresh data
 ''' folder whose training database holds two families and a visitation team (Elders: Ann Brown).
 ''' </summary>
 Public Class Visitation_Tests
@@ -89,8 +89,8 @@ Public Class Visitation_Tests
         Dim root As String = Nothing
         Dim output As String = Start_Tests.Start_Program(root, GetType(Visitation_Tests).FullName & " Search_Request", {"Abbott", "Adam", "Alice"}, {"Baker", "Bob", "Beth"})
         Assert.Contains("FOR Abbott A && A", output)
-        Assert.Contains("REQUESTS 1", output) ' Baker's id (2) before issue 34: the search took the list's second family
-        Assert.Contains("VISIT LIST True 1", output) ' before: the menu's request list, empty at the start, stayed greyed out
+        Assert.Contains("REQUESTS 1", output) ' Abbott's id, the family chosen
+        Assert.Contains("VISIT LIST True 1", output)
         Assert.DoesNotContain("ERROR", output)
         Directory.Delete(root, True)
     End Sub
@@ -140,17 +140,17 @@ Public Class Visitation_Tests
             Assert.Equal("Peter Green Visited, all well", String.Join("|", run.Query("SELECT [visitor], [Comments] FROM [tbl_visitation]").Select(Function(r) r(0) & " " & r(1))))
             Assert.Contains("FILE Green", output)
             Assert.DoesNotContain("ERROR", output)
-            Assert.Contains("CLOSED True menu True", output) ' issue 56 (2), before: the close's validation threw "Object reference not set to an instance of an object" in Post_Visit_Note_Validating and the file stayed open
+            Assert.Contains("CLOSED True menu True", output)
         End Using
     End Sub
 
-    ''' <summary>Issue 135: Thornbury added in the Editor with Isolde's business phone, Isolde on the Elders; "Teams with Personal Information" prints her business phone and the street apart from the suburb.</summary>
+    ''' <summary>Thornbury added in the Editor with Isolde's business phone, Isolde on the Elders; "Teams with Personal Information" prints her business phone and the street apart from the suburb.</summary>
     <Fact>
     Public Sub The_team_report_prints_a_members_business_phone()
         Using run As New Areas_Run()
             run.Run(1, "family", "Thornbury|Isolde|Gareth|21 Quoll Street|Wattle Grove|2173|0287770101")
             Dim output As String = run.Run(0, "visited", "Elders|Thornbury Isolde")
-            Assert.Contains("|Isolde Thornbury|21 Quoll Street Wattle Grove 2173|Business Phone:|0287770101|", output) ' before: "21 Quoll StreetWattle Grove 2173" and "Business Phone:|Wattle Grove"
+            Assert.Contains("|Isolde Thornbury|21 Quoll Street Wattle Grove 2173|Business Phone:|0287770101|", output)
         End Using
     End Sub
 

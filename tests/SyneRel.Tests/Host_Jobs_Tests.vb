@@ -1,7 +1,7 @@
 Imports SyneRel
 
 ''' <summary>
-''' The Cloud Host's jobs (issue 5), each run through the host's own code on a host folder made by
+''' The Cloud Host's jobs, each run through the host's own code on a host folder made by
 ''' the test, and read back from the files and databases it writes.
 ''' </summary>
 <Collection("host")>

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 53: date alerts made as a new user makes them: the dates named in Setup > Family File (Legend_Steps.Setup), families with a birth date,
+''' Date alerts made as a new user makes them: the dates named in Setup > Family File (Legend_Steps.Setup), families with a birth date,
 ''' an individual date and a family date through Add a Family in the Editor, the alerts set up in Date Alerts with every
 ''' condition the setup offers ticked; then the start's Current Alerts and the Dashboard's Alerts page.
 ''' </summary>
@@ -79,7 +79,7 @@ Module Alert_Steps
 
     Private assets As String() ' the input of the asset alerts step, until it is answered
 
-    ''' <summary>Issue 102: in the Asset Manager, Add (the input lines but the last: title|category|next compliance) and Alerts (the last: category|days).</summary>
+    ''' <summary>In the Asset Manager, Add (the input lines but the last: title|category|next compliance) and Alerts (the last: category|days).</summary>
     Public Sub Asset_Alerts(input As String())
         assets = input
         Dim form = Opened(Of A_Assets)()

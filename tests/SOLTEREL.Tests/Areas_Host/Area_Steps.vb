@@ -48,7 +48,7 @@ Module Area_Steps
             Case "finance analysis" : Roll_Steps.Finance_Analysis(job.Skip(2).ToArray())
             Case "finance report" : Roll_Steps.Finance_Report(job.Skip(2).ToArray())
             Case "dashboard finance" : Roll_Steps.Dashboard_Finance(job.Skip(2).ToArray())
-            Case "create" : Report_Steps.File_Answer = job.ElementAtOrDefault(3) : Array.ForEach(job(2).Split("|"c), AddressOf Report_Steps.Create) ' issue 71: one report after another
+            Case "create" : Report_Steps.File_Answer = job.ElementAtOrDefault(3) : Array.ForEach(job(2).Split("|"c), AddressOf Report_Steps.Create) ' one report after another
             Case "saved" : Report_Steps.View_Saved(job(2))
             Case "manual family" : Report_Steps.Manual_Family(job(2))
             Case "date tag" : Report_Steps.Date_Tag(job(2))

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 56 (1): a family's note written in the Editor's notebook, an email template saved in the Email Manager and deleted
+''' A family's note written in the Editor's notebook, an email template saved in the Email Manager and deleted
 ''' again, Backup Data (main-menu entry 24) to the hard drive with History ticked as well, and Restore Data (entry 25) of the
 ''' newest backup, each worked as a user does (Use_Steps).
 ''' </summary>

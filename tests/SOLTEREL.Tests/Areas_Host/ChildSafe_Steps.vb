@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 17's steps in the Child Safe area (main-menu entry 7), after Areas_Host has opened it.</summary>
+''' <summary>The steps in the Child Safe area (main-menu entry 7), after Areas_Host has opened it.</summary>
 Module ChildSafe_Steps
     Private application, referee, incident, schedule As String()
 
@@ -67,7 +67,7 @@ Module ChildSafe_Steps
     Private document As String()
 
     ''' <summary>
-    ''' Issue 110: Child Safe Documents. The compliance's people loaded (as Records), the person of input line 1 chosen and
+    ''' Child Safe Documents. The compliance's people loaded (as Records), the person of input line 1 chosen and
     ''' Documents pressed; in that window Add, the title (line 2) typed and Process pressed, the file (line 3) chosen in the
     ''' file dialog; the documents listed printed, then Close.
     ''' </summary>

@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 18: the steps of the classroom jobs (Classroom Manager setup, linking students to classes and pickups, signing in and out by PIN, teachers, the PIN and pickup id managers, reports).</summary>
+''' <summary>The steps of the classroom jobs (Classroom Manager setup, linking students to classes and pickups, signing in and out by PIN, teachers, the PIN and pickup id managers, reports).</summary>
 Module Class_Steps
     Public Input As String() = {}
 
@@ -39,9 +39,9 @@ Module Class_Steps
         Click_On(form.Btn_Create_Link)
         Click_On(form.Dont_Exit) ' the window stays open for the next link
         Choose(form.Department, 0)
-        For Each line In Input ' issue 36: each list reached on its step's tab, as a user reaches it (Use_Steps)
+        For Each line In Input ' each list reached on its step's tab, as a user reaches it (Use_Steps)
             Dim l = line.Split("|"c)
-            If l(0).EndsWith(" (v)") Then ' issue 57: a visiting student (surname given (v)), made with New Visitor, which chooses it
+            If l(0).EndsWith(" (v)") Then ' a visiting student (surname given (v)), made with New Visitor, which chooses it
                 visiting = l(0).Split(" "c)
                 Click_On(form.Student_Tab, form.TabPage5)
                 Click_On(form.btn_Student_Add)
@@ -81,7 +81,7 @@ Module Class_Steps
     Private visiting As String() ' the visitor a New Visitor window makes: surname, given name
 
     ''' <summary>
-    ''' Issue 52: the Link window's visitors. A visiting student made with New Visitor (input line 1: surname|given name),
+    ''' The Link window's visitors. A visiting student made with New Visitor (input line 1: surname|given name),
     ''' opened by a double-click on it in the list and deleted (Yes); a visiting pickup person (line 2) made with its New
     ''' Visitor, opened by Properties and deleted. Then each other properties button, a line of its list chosen first: All
     ''' Families' pickup John, the student Mary (her classes printed), her family's pickup John, the first class in Classes
@@ -176,8 +176,8 @@ Module Class_Steps
             Pump(3)
         Next
         Type_In(form.Family_email, family(3))
-        If family.Length > 4 Then Type_In(form.Residential_map, family(4)) ' issue 83: the address's map number
-        If family.Length > 5 Then Type_In(form.Residential_ref, family(5)) ' issue 96: its map reference
+        If family.Length > 4 Then Type_In(form.Residential_map, family(4)) ' the address's map number
+        If family.Length > 5 Then Type_In(form.Residential_ref, family(5)) ' its map reference
         Press(form.btn_prefill) ' its lowest pixels are cut off by the window's edge here; a user clicks the rest
     End Sub
 
@@ -216,7 +216,7 @@ Module Class_Steps
 
     Public Sign_Date As String ' the new date of "signin on" (yyyy-MM-dd), or Nothing: the picker's own, today
 
-    ''' <summary>Issue 125: Manage > Delete Data > Students Sign In / Out Records: the date of input line 1 chosen, Delete and Yes; then Close.</summary>
+    ''' <summary>Manage > Delete Data > Students Sign In / Out Records: the date of input line 1 chosen, Delete and Yes; then Close.</summary>
     Private Sub Delete_Date(form As Manage_Delete_Sign_In_Out_Records)
         Choose(form.Old_Record, Pick(form.Old_Record, Input(0)))
         Reply = "Yes"
@@ -282,7 +282,7 @@ Module Class_Steps
         Pump(3)
     End Sub
 
-    ''' <summary>Issue 57: the Classroom Manager's Load, its Load Students window answered with the department (input line 1) and all classes; prints the students listed.</summary>
+    ''' <summary>The Classroom Manager's Load, its Load Students window answered with the department (input line 1) and all classes; prints the students listed.</summary>
     Public Sub Load()
         department = Input(0)
         Dim form = Opened(Of Class_Room_Manager)()
@@ -292,7 +292,7 @@ Module Class_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 61 (1): the teachers of a class: Manage > Teachers, its filter answered Teachers in a Class and Load (the list
+    ''' The teachers of a class: Manage > Teachers, its filter answered Teachers in a Class and Load (the list
     ''' printed, then Close); then the manager's Load for the department (input line 1), the student of line 2 chosen and Class
     ''' Teacher pressed (its list printed, then Close).
     ''' </summary>
@@ -387,8 +387,8 @@ Module Class_Steps
     End Function
 
     ''' <summary>
-    ''' Issue 116: Manage > Class Student Participation: the students it lists as it opens (View All ticked) printed; View All
-    ''' unticked and the class of input line 1 chosen, the students printed again; then Close. Issue 124: before that, each
+    ''' Manage > Class Student Participation: the students it lists as it opens (View All ticked) printed; View All
+    ''' unticked and the class of input line 1 chosen, the students printed again; then Close. Before that, each
     ''' later line's student (student[|alert box to click]) chosen, its alerts printed, then the box clicked.
     ''' </summary>
     Private Sub Participation(form As Manage_Class_By_Class)
@@ -408,7 +408,7 @@ Module Class_Steps
 
     Private cancel_load As Boolean ' the Sign In / Out load options cancelled
 
-    ''' <summary>Issue 126: Sign In/Out pressed twice, its load options cancelled each time.</summary>
+    ''' <summary>Sign In/Out pressed twice, its load options cancelled each time.</summary>
     Public Sub Sign_In_Cancelled()
         cancel_load = True
         For i As Integer = 1 To 2
@@ -426,7 +426,7 @@ Module Class_Steps
         Next
     End Sub
 
-    ''' <summary>Issue 127: Manage > Pickups: the visiting pickup person of input line 1 chosen and Move To Church DB pressed; then Close.</summary>
+    ''' <summary>Manage > Pickups: the visiting pickup person of input line 1 chosen and Move To Church DB pressed; then Close.</summary>
     Private Sub Move_Pickup(form As Manage_Pickup)
         Choose(form.Pickup, Pick(form.Pickup, Input(0)))
         Press(form.btn_Move_To_DB) ' its lowest pixels are cut off by the window's edge here; a user clicks the rest
@@ -555,7 +555,7 @@ Module Class_Steps
         Return True
     End Function
 
-    ''' <summary>Issue 56 (3): the main menu once the area has returned to it: the area's entry (Classroom Manager, 51; Child Safe, 7) chosen in its menu list and opened again, as a user does.</summary>
+    ''' <summary>The main menu once the area has returned to it: the area's entry (Classroom Manager, 51; Child Safe, 7) chosen in its menu list and opened again, as a user does.</summary>
     Public Sub Menu_Back(entry As Integer)
         Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
         Dim list = {menu.menu_List0, menu.menu_List1, menu.menu_List2, menu.menu_List3}.First(Function(l) l.Items.Cast(Of Common_ListItem.ItemData).Any(Function(i) i.Value1 = entry))
@@ -567,7 +567,7 @@ Module Class_Steps
     Public Lists As Boolean ' the Link window's Class List step (with the visitors step's answers to the windows it opens)
 
     ''' <summary>
-    ''' Issue 57 (2): the Link window's Class List: the class (input line 1) chosen, its teachers and students printed, the
+    ''' The Link window's Class List: the class (input line 1) chosen, its teachers and students printed, the
     ''' last of each opened by its properties button; then the student (line 2) chosen in All Families and Create pressed
     ''' (her class and pickup come ticked), and the class chosen again, whose Class Properties opens its window.
     ''' </summary>

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 26: Cloud mode. The start's Cloud option is answered Cloud (Cloud_Load then unpacks the church office's files and
+''' Cloud mode. The start's Cloud option is answered Cloud (Cloud_Load then unpacks the church office's files and
 ''' closes itself). Entry 2's family search finds job line 3 and opens that family (Open pressed first with none chosen).
 ''' Job "sync": line 4 is the member added to the family, line 5 a folder of files that the office publishes meanwhile
 ''' (copied into the Cloud folder as Dropbox brings them), each line after the answer to the prompt of one press of the

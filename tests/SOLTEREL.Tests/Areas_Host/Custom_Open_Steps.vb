@@ -1,9 +1,9 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 22: the Custom Report (and Directory) Designer's Open: a report or directory saved before (job line 3) chosen in
+''' The Custom Report (and Directory) Designer's Open: a report or directory saved before (job line 3) chosen in
 ''' its Open window (Retrieve pressed once with none chosen), its objects printed as they reload, then previewed on the
-''' first two families. The directory's startup dialog is cancelled first. Issue 112 ("custom export"): before that, in the
+''' first two families. The directory's startup dialog is cancelled first. Before that, in the
 ''' Open window, the report is exported with Export (ticked in Custom Export, saved as job line 4), deleted (Yes), and
 ''' imported from that zip with Import.
 ''' </summary>
@@ -58,7 +58,7 @@ Module Custom_Open_Steps
         Return False ' the viewer's pages are printed by Registry_Steps
     End Function
 
-    ''' <summary>Issue 112: the Open window's Export (Custom Export answered above, the zip saved by Export_Steps), the report deleted, then Import from the zip.</summary>
+    ''' <summary>The Open window's Export (Custom Export answered above, the zip saved by Export_Steps), the report deleted, then Import from the zip.</summary>
     Private Sub Export_Delete_Import(open As Custom_load, name As String, zip As String)
         Export_Steps.save_as = zip
         Class_Steps.Press(open.btn_export)

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 22: the Custom Report Designer (entry 22) and Custom Directory Designer (entry 17). The report's startup dialog
+''' The Custom Report Designer (entry 22) and Custom Directory Designer (entry 17). The report's startup dialog
 ''' is closed (a new report) and its objects dialog answered with two data fields and the page header (and the grouped or finance
 ''' field that job line 4 names); the directory's
 ''' startup creates one with the surname and adults' names. Each is saved under job line 3 and previewed on the first
@@ -21,7 +21,7 @@ Module Custom_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 56: Financial Records' reports. The first family's adult given the P.I.N. of input line 3 on Personal Details
+    ''' Financial Records' reports. The first family's adult given the P.I.N. of input line 3 on Personal Details
     ''' (his file opened from the address book), then his giving entered as Roll_Steps.Finance enters it (the finance
     ''' project of input line 1 made first, the date of line 2): prints the reports listed under Custom Receipts, then
     ''' opens its Full Display (double-clicked), whose list Answer prints. Then the custom receipt listed last is run for

@@ -2,7 +2,7 @@ Imports SOLTEREL
 Imports System.Windows.Forms.DataVisualization.Charting
 
 ''' <summary>
-''' Issue 22: the Dashboard's gauges (shown at its start when Dashboard.dat asks) and its church, groups and weekly charts,
+''' The Dashboard's gauges (shown at its start when Dashboard.dat asks) and its church, groups and weekly charts,
 ''' opened with their pages' Chart buttons; each prints what its chart's series holds, then the chart's type (or, weekly,
 ''' its figures) changed once as a user picks it.
 ''' </summary>
@@ -51,7 +51,7 @@ Module Dashboard_Steps
         Pump(5)
     End Sub
 
-    ''' <summary>Issue 142: the weekly page as Weekly_Chart opens it, its first finance category double-clicked for its records.</summary>
+    ''' <summary>The weekly page as Weekly_Chart opens it, its first finance category double-clicked for its records.</summary>
     Public Sub Weekly_Records(input As String())
         Dim cats = CType(Weekly_Page(input).Controls.Find("Finance_Cat", True)(0), DataGridView)
         cats.CurrentCell = cats.Rows(0).Cells(0)
@@ -211,7 +211,7 @@ Module Dashboard_Steps
     End Function
 
     ''' <summary>
-    ''' Issue 101: each family (surname|names, the second a child) added by Add a Family and given the first family group;
+    ''' Each family (surname|names, the second a child) added by Add a Family and given the first family group;
     ''' then Explore > Dashboard, its Groups page, the Family Group analysis, and its first group double-clicked.
     ''' </summary>
     Public Sub Family_Group_People(families As String())
@@ -250,7 +250,7 @@ Module Dashboard_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 100: in Child Safe (entry 7) the people loaded (the load dialog answered as ChildSafe_Steps answers it); for each
+    ''' In Child Safe (entry 7) the people loaded (the load dialog answered as ChildSafe_Steps answers it); for each
     ''' input line "person|risk" the person's line clicked and the risk chosen; Close (which saves). Then the Dashboard, its
     ''' Child Safe page, and each risk rating's line double-clicked for the people behind it.
     ''' </summary>
@@ -277,7 +277,7 @@ Module Dashboard_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 103: in the Registry (entry 39) each input line's commitment (surname|given|date|type) typed on its tab and saved
+    ''' In the Registry (entry 39) each input line's commitment (surname|given|date|type) typed on its tab and saved
     ''' with New, then Close. The Dashboard, its Registry page, and the commitment type's line double-clicked; in Registry
     ''' Records (answered below) the last record opened. The Registry then open prints its tab and the name it shows.
     ''' </summary>

@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 23's email jobs (the flexible email window of the main window's groups panel), worked after 002's start.</summary>
+''' <summary>The email jobs (the flexible email window of the main window's groups panel), worked after 002's start.</summary>
 Module Email_Steps
     Private attachment As String
 
@@ -37,11 +37,11 @@ Module Email_Steps
     End Sub
 
     Private list_name As String
-    ''' <summary>Issue 113: the list member whose address Email List Edit fixes (Fixed_List).</summary>
+    ''' <summary>The list member whose address Email List Edit fixes (Fixed_List).</summary>
     Private fixing As String
 
     ''' <summary>
-    ''' Issue 67: the Email Manager (entry 11) in Family Format (issue 98: or Individual Format), everyone loaded, then Lists:
+    ''' The Email Manager (entry 11) in Family Format (or Individual Format), everyone loaded, then Lists:
     ''' Save New List under the name given, then Load List of it (Email_Lists, answered below); prints the window's title and the rows loaded.
     ''' </summary>
     Public Sub Manager_List(name As String, Optional individual As Boolean = False)
@@ -61,7 +61,7 @@ Module Email_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 113: in the Email Manager's Lists the saved list chosen, Edit List (the member Fixed to the other family member's
+    ''' In the Email Manager's Lists the saved list chosen, Edit List (the member Fixed to the other family member's
     ''' first address by Messages_Steps.Edit), then Load List; an email to the list created and sent as Manager_Letter does.
     ''' </summary>
     Public Sub Fixed_List(name As String, member As String)
@@ -73,8 +73,8 @@ Module Email_Steps
     Public Letter As String
 
     ''' <summary>
-    ''' Issue 56: the Email Manager (entry 11): everyone with an address loaded, then an email with the saved custom letter
-    ''' <paramref name="name"/> attached (Attach_Letter) created (Create only). Issue 60: with <paramref name="options"/>
+    ''' The Email Manager (entry 11): everyone with an address loaded, then an email with the saved custom letter
+    ''' <paramref name="name"/> attached (Attach_Letter) created (Create only). With <paramref name="options"/>
     ''' "details", Attach a Personal Details Report ticked too; with "dispatch", created and sent (Dispatch): 006, which
     ''' 002 starts, sends the queue, and is ended at its closing message once the queue is empty. With "list", the list
     ''' loaded by Lists (Fixed_List) in place of everyone.
@@ -87,12 +87,12 @@ Module Email_Steps
         Pump(3)
         Attach_Letter(form.Item_list, form.Subject, form.custom_Letter, form.Email_Letter, name)
         If options.Contains("details") Then Click_On(form.Personal_details)
-        If options.Contains("prayer") Then ' issue 84: Exchange Prayer ticked on the Compose page, its Prayer Setup filled (Answer)
+        If options.Contains("prayer") Then ' Exchange Prayer ticked on the Compose page, its Prayer Setup filled (Answer)
             Choose(form.Item_list, 1)
             Click_On(form.Exchange_Prayer)
             Click_On(form.Button_Prayer_Setup)
         End If
-        If Report_Steps.Ticks IsNot Nothing Then Click_On(form.btn_details_edit) ' issue 66: its Edit, the settings window ticked (Report_Steps)
+        If Report_Steps.Ticks IsNot Nothing Then Click_On(form.btn_details_edit) ' its Edit, the settings window ticked (Report_Steps)
         Click_On(form.ToolStripDropDownButton1, If(options.Contains("dispatch"), form.Create_and_Send, form.Create_only))
         Pump(3)
         If Not options.Contains("dispatch") Then Return
@@ -125,7 +125,7 @@ Module Email_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 36: the main window's Quick Email pane: the email list (job line 3) chosen, the subject (line 4) and the text
+    ''' The main window's Quick Email pane: the email list (job line 3) chosen, the subject (line 4) and the text
     ''' (line 5) typed, [Given] put in by the pane's own Given button where the user clicks (before the first comma), then
     ''' Send Email; prints each queued email. Only controls a user can reach are worked (Use_Steps).
     ''' </summary>
@@ -179,17 +179,17 @@ Module Email_Steps
             Return
         End If
         Dim grid = CType(window.Controls.Find(If(TypeOf window Is B_Flexible_Email_Control, "Email_List", "Sms_List"), True).FirstOrDefault(), DataGridView)
-        Say("GRID " & If(Unusable(grid), "usable")) ' issue 36: the people a user ticks can be reached
+        Say("GRID " & If(Unusable(grid), "usable")) ' the people a user ticks can be reached
         For Each row As DataGridViewRow In grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow)
             Say("ROW " & String.Join("|", row.Cells.Cast(Of DataGridViewCell).Take(5).Select(Function(c) c.Value)))
         Next
-        If Letter IsNot Nothing AndAlso TypeOf window Is B_Flexible_Email_Control Then ' issue 56: an email to the group with the letter
+        If Letter IsNot Nothing AndAlso TypeOf window Is B_Flexible_Email_Control Then ' an email to the group with the letter
             Dim mail = CType(window, B_Flexible_Email_Control)
             Attach_Letter(mail.Item_list, mail.Subject, mail.custom_Letter, mail.Email_Letter, Letter)
             Click_On(mail.ToolStripDropDownButton1, mail.Create_only)
             Pump(3)
         End If
-        If TypeOf window Is B_Flexible_Sms_Control Then ' issue 88: Tracking (answered by Messages_Steps) and its total
+        If TypeOf window Is B_Flexible_Sms_Control Then ' Tracking (answered by Messages_Steps) and its total
             Click_On(CType(window, B_Flexible_Sms_Control).ToolStripButton1_tracking) : Pump(3)
             Say("COUNTED " & CType(window, B_Flexible_Sms_Control).label_Tracking_txt.Text)
         End If
@@ -201,7 +201,7 @@ Module Email_Steps
         Return New Diagnostics.StackTrace().GetFrames().Any(Function(f) f.GetMethod().DeclaringType Is window.GetType() AndAlso f.GetMethod().Name.EndsWith(ending))
     End Function
 
-    ''' <summary>What Prayer Setup is given (Answer): a scripture and a topic, or issue 94's lines ("prayer email").</summary>
+    ''' <summary>What Prayer Setup is given (Answer): a scripture and a topic, or the lines ("prayer email").</summary>
     Public Prayer_Lines As String() = {"S/Rejoice in the Lord always", "1/Pray for the youth camp"}
 
     Public Function Answer(window As Form) As Boolean
@@ -220,7 +220,7 @@ Module Email_Steps
                                                  End Sub))
             Return True
         End If
-        If TypeOf window Is Email_Lists Then ' Save New List under the name (issue 113: or Edit List of it), then the list chosen and Load List
+        If TypeOf window Is Email_Lists Then ' Save New List under the name (or Edit List of it), then the list chosen and Load List
             Dim lists = CType(window, Email_Lists)
             window.BeginInvoke(New MethodInvoker(Sub()
                                                      If fixing Is Nothing Then

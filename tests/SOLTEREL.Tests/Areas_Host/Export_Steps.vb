@@ -21,7 +21,7 @@ Module Export_Steps
         Pump(5)
     End Sub
 
-    ''' <summary>Issue 89: a Family Format Mailing List Export saved where the job says; then a second window (Smartphone) opened from the main menu.</summary>
+    ''' <summary>A Family Format Mailing List Export saved where the job says; then a second window (Smartphone) opened from the main menu.</summary>
     Public Sub Mailing(path As String)
         save_as = path
         Dim form = Opened(Of Export)()
@@ -33,7 +33,7 @@ Module Export_Steps
         Say("THEN " & (Opened(Of SmartPhone_Main_Menu)()?.Visible = True))
     End Sub
 
-    ''' <summary>Issue 95: a Weekly Statistics Export, the giving items ticked and the year chosen: Calendar Year saved to one path, then Financial Year to the other.</summary>
+    ''' <summary>A Weekly Statistics Export, the giving items ticked and the year chosen: Calendar Year saved to one path, then Financial Year to the other.</summary>
     Public Sub Weekly(year As String, calendar As String, financial As String)
         Dim form = Opened(Of Export)()
         Pick(form, 5)
@@ -70,7 +70,7 @@ Module Export_Steps
     Private template As String, deleting As Boolean, tagging As Boolean, age As String
 
     ''' <summary>
-    ''' Issue 87: each family (surname|names, the second a child) added by Add a Family, the first two given the first family
+    ''' Each family (surname|names, the second a child) added by Add a Family, the first two given the first family
     ''' group; then Export's Mailing List Export, its Filters (answered below), and Process, saved to the path.
     ''' </summary>
     Public Sub Tagged_Mailing(path As String, families As String())
@@ -87,7 +87,7 @@ Module Export_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 115: each family (surname|adult|child|the child's birth date) added by Add a Family, the child's birth date typed
+    ''' Each family (surname|adult|child|the child's birth date) added by Add a Family, the child's birth date typed
     ''' on Personal Details; then a Mailing List Export whose Filters' More has Adult / Child ticked with the kind chosen (below).
     ''' </summary>
     Public Sub Age_Mailing(path As String, kind As String, families As String())
@@ -119,7 +119,7 @@ Module Export_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 56: a Smartphone template: Individual Format chosen and saved by Save > Save As under the name; Family Format
+    ''' A Smartphone template: Individual Format chosen and saved by Save > Save As under the name; Family Format
     ''' chosen again, and Retrieve loads the template (Answer); Retrieve again deletes it. Worked as a user does (Use_Steps).
     ''' </summary>
     Public Sub Smartphone_Template(name As String)
@@ -148,7 +148,7 @@ Module Export_Steps
     Public Function Answer(window As Form) As Boolean
         ' The export and publish windows work in their Shown and close themselves.
         If TypeOf window Is Export_Family_Progress OrElse TypeOf window Is Export_Mailing_Progress OrElse TypeOf window Is Export_Directory_Progress OrElse TypeOf window Is Export_Weekly_Progress OrElse TypeOf window Is Load_Families_SmartPhone OrElse TypeOf window Is Publish_To_Google Then Return True
-        If (tagging OrElse age IsNot Nothing) AndAlso TypeOf window Is Format_Filters Then ' Advanced, Tagging (issue 115: More), then Close
+        If (tagging OrElse age IsNot Nothing) AndAlso TypeOf window Is Format_Filters Then ' Advanced, Tagging (More), then Close
             Dim filters = CType(window, Format_Filters)
             When_Active(window, Sub()
                                     Click_On(filters.Advance_Mode) : Click_On(If(tagging, filters.Button1, filters.Button6)) : Click_On(filters.ToolStripButton_Close)

@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issues 45 and 48: Add a Family worked in the Editor as a new user does, then the family in the main menu's address book.</summary>
+''' <summary>Add a Family worked in the Editor as a new user does, then the family in the main menu's address book.</summary>
 Module Family_Steps
     Private suburb As String()
     Private visit As String()
@@ -8,7 +8,7 @@ Module Family_Steps
 
     ''' <summary>
     ''' The input line (surname|adult|child|street|suburb|postcode[|adult's business phone]): the pre fill closed by its own button, the surname and the
-    ''' names typed (the second one a child), the business phone typed on the adult's Personal Details (issue 135), the street typed on the Address page and its suburb added with "…" and chosen,
+    ''' names typed (the second one a child), the business phone typed on the adult's Personal Details, the street typed on the Address page and its suburb added with "…" and chosen,
     ''' Save and Close; then the family chosen in the address book, its details printed and its Map opened.
     ''' </summary>
     Public Sub Add(line As String)
@@ -28,7 +28,7 @@ Module Family_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 67: each input line (surname|adult|child|family email|family mobile|adult's email) a family added by Add a
+    ''' Each input line (surname|adult|child|family email|family mobile|adult's email) a family added by Add a
     ''' Family: the names typed, the adult chosen and their email typed on the Personal Details page, the family email and
     ''' mobile on the Address page, Save and Close.
     ''' </summary>
@@ -40,7 +40,7 @@ Module Family_Steps
             Choose(editor.Adult_list, 0)
             Legend_Steps.Area(editor, "Personal Details")
             Type_In(editor.Personal_Email, f(5))
-            If f.Length > 6 Then Type_In(editor.Mobile_Phone, f(6)) ' issue 99: the adult's own mobile
+            If f.Length > 6 Then Type_In(editor.Mobile_Phone, f(6)) ' the adult's own mobile
             Legend_Steps.Area(editor, "Address")
             Type_In(editor.Family_email, f(3)) : Type_In(editor.Family_Mobile, f(4))
             editor.Tool_Save.PerformClick() : Pump(5) ' as in Add: the line under the toolbar touches its buttons
@@ -48,7 +48,7 @@ Module Family_Steps
         Next
     End Sub
 
-    ''' <summary>Issue 86: the input line (surname|adult|adult|child...) a family added by Add a Family, its second name as an adult (Yes), Save and Close.</summary>
+    ''' <summary>The input line (surname|adult|adult|child...) a family added by Add a Family, its second name as an adult (Yes), Save and Close.</summary>
     Public Sub Members(line As String)
         Reply = "Yes"
         Dim f = line.Split("|"c)
@@ -59,7 +59,7 @@ Module Family_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 117: Add a Family (surname|name|relationship|person...): the name typed, the relationship given in its Data
+    ''' Add a Family (surname|name|relationship|person...): the name typed, the relationship given in its Data
     ''' Areas, and with it chosen, Add / Delete Relationship's people added (below); Save and Close. Then the family opened
     ''' again from the address book, its person's relationship chosen, and the people related printed.
     ''' </summary>
@@ -99,10 +99,10 @@ Module Family_Steps
     End Function
 
     ''' <summary>
-    ''' Issue 56 (2), the input line (team|visitor|family): the team typed in Setup > Visitation (answered below); in
+    ''' The input line (team|visitor|family): the team typed in Setup > Visitation (answered below); in
     ''' Visitation Management, maximised, the visitor added to the team on Team Management, the families loaded on Visitation
     ''' Requests, a request for the family to the visitor, and the visit completed with a note (below); then the family's
-    ''' file opened from the address book and closed by its Close straight away. Issue 135: with no family (team|visitor),
+    ''' file opened from the address book and closed by its Close straight away. With no family (team|visitor),
     ''' Reports' "Teams with Personal Information" run instead, every team ticked (below), its pages printed (Report_Steps).
     ''' </summary>
     Public Sub Visited(line As String)
@@ -175,7 +175,7 @@ Module Family_Steps
             window.BeginInvoke(New MethodInvoker(Sub() Class_Steps.Press(CType(window, Visitation_Load_Setup).Btn_ok))) ' its Continue, on the part the dialog's edge leaves
         ElseIf TypeOf window Is Pastoral_Visitation_complete2 Then
             Dim complete = CType(window, Pastoral_Visitation_complete2)
-            When_Active(window, Sub() ' once shown and active, as a user types (before, under load its note could be typed before the window had filled it)
+            When_Active(window, Sub() ' once shown and active, as a user types
                                     Type_In(complete.Post_Visit_Note, "Visited, all well")
                                     Click_On(complete.btn_Complete) : Pump(3)
                                     Click_On(complete.btn_Cancel)

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issues 25 and 26: the jobs that reach the support server by FTP (Update_Server.dat beside the program points it at the
+''' The jobs that reach the support server by FTP (Update_Server.dat beside the program points it at the
 ''' test's server). Upload (main-menu entry 46): each input line typed as the name support gave, then a new backup is sent.
 ''' Update: the toolbar's Check for Updates, with any newer edition offered left for later.
 ''' </summary>

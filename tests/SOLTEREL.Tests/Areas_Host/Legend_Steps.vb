@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 53 (3, 4): entries made in Setup > Family File, given to a family in the Editor, then each legend of the main menu's Groups tab.</summary>
+''' <summary>Entries made in Setup > Family File, given to a family in the Editor, then each legend of the main menu's Groups tab.</summary>
 Module Legend_Steps
     Private entries As String(), leader As String()
 
@@ -12,7 +12,7 @@ Module Legend_Steps
 
     Public Function Answer(window As Form) As Boolean
         Dim details = TryCast(window, Group_Details)
-        If details IsNot Nothing AndAlso leader IsNot Nothing Then ' issue 75: the leader and his phone typed; Close saves them
+        If details IsNot Nothing AndAlso leader IsNot Nothing Then ' the leader and his phone typed; Close saves them
             Dim f = leader
             leader = Nothing
             details.BeginInvoke(New MethodInvoker(Sub()
@@ -31,11 +31,11 @@ Module Legend_Steps
                     {"Flexi Fields", setup.flexi_in}, {"Family Groups", setup.fm_group_in}, {"Family Dates", setup.fm_date_in}, {"Individual Groups", setup.Group_in}}
                 For Each line In lines
                     Dim f = line.Split("|"c)
-                    If f(0) = "Group Details" Then ' issue 75 (Group Details|group|leader|phone): the group chosen, its Group Details button
+                    If f(0) = "Group Details" Then ' the group chosen, its Group Details button
                         leader = f : Choose(setup.Item_list, setup.Item_list.FindStringExact("Individual Groups"))
                         Choose(setup.Groups, setup.Groups.FindStringExact(f(1))) : Click_On(setup.Btn_Group_Details) : Continue For
                     End If
-                    If f(0) = "Predefined" Then ' issue 97 (Predefined|flexi field|description): the flexi field chosen, the description typed with Enter (Yes: a new field saved first); with none, the descriptions listed
+                    If f(0) = "Predefined" Then ' the flexi field chosen, the description typed with Enter (Yes: a new field saved first); with none, the descriptions listed
                         Choose(setup.Item_list, setup.Item_list.FindStringExact("Flexi Fields")) : Choose(setup.Flexi, setup.Flexi.FindStringExact(f(1)))
                         If f.Length = 2 Then Say("PREDEFINED " & String.Join("|", setup.Flexi_Description.Items.Cast(Of Object))) : Continue For
                         Reply = "Yes" : Type_In(setup.flexi_description_in, f(2)) : Venue_Steps.Key(setup.flexi_description_in, Keys.Enter) : Reply = "No" : Continue For
@@ -84,7 +84,7 @@ Module Legend_Steps
         Next
     End Sub
 
-    ''' <summary>Issue 97: Add a Family (surname|name|flexi field): the name typed, the flexi field given in its Data Areas and its value cell clicked; prints the Predefined Fields offered.</summary>
+    ''' <summary>Add a Family (surname|name|flexi field): the name typed, the flexi field given in its Data Areas and its value cell clicked; prints the Predefined Fields offered.</summary>
     Public Sub Offered(line As String)
         Dim f = line.Split("|"c)
         Dim editor = Family_Steps.Names_Typed(f(0), f(1))

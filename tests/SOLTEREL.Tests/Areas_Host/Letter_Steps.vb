@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 23: the Custom Letter Writer (main-menu entry 23): a letter typed with a merge field, saved under a name, a new
+''' The Custom Letter Writer (main-menu entry 23): a letter typed with a merge field, saved under a name, a new
 ''' letter begun, the saved one reopened, then merged for two of three families, tagged in its Preview.
 ''' </summary>
 Module Letter_Steps

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 19: the Library Manager's reports, run from its Reports list as a user runs them: a report chosen in the tree,
+''' The Library Manager's reports, run from its Reports list as a user runs them: a report chosen in the tree,
 ''' Process, its pre-flight window's filters ticked and Process there; the viewer's pages are read by Registry_Steps.
 ''' </summary>
 Module Library_Report_Steps

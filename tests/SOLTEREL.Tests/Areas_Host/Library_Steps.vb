@@ -97,7 +97,7 @@ Module Library_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 114: Load, the catalogue's titles with their categories printed; then each input line (person|title): the person
+    ''' Load, the catalogue's titles with their categories printed; then each input line (person|title): the person
     ''' chosen, the asset's line clicked and Loan pressed; then Manage > Asset History.
     ''' </summary>
     Public Sub Loans_History(loans As String())

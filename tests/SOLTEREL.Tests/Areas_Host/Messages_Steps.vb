@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 23's jobs (the SMS Manager, the message board), worked after 002's start.</summary>
+''' <summary>The jobs (the SMS Manager, the message board), worked after 002's start.</summary>
 Module Messages_Steps
 
     ''' <summary>A main-menu entry double-clicked in the menu list that holds it, as a user opens it.</summary>
@@ -77,7 +77,7 @@ Module Messages_Steps
     Private list_name As String
     Private Sms_Message As String
 
-    ''' <summary>SMS Manager's Lists: everyone loaded one a line (one a family with <paramref name="family"/>, issue 67) and tagged, then Lists (Save New under the name given, then Load List of it); prints the window's title and rows.</summary>
+    ''' <summary>SMS Manager's Lists: everyone loaded one a line (one a family with <paramref name="family"/>) and tagged, then Lists (Save New under the name given, then Load List of it); prints the window's title and rows.</summary>
     Public Sub Sms_List(name As String, family As Boolean)
         list_name = name
         Menu_Entry(10)
@@ -93,7 +93,7 @@ Module Messages_Steps
 
     Private editing, edited As Boolean
 
-    ''' <summary>Issue 99: the main window's Quick SMS list double-clicked (its members window answered below), then SMS Manager's Lists, the list chosen, Edit List twice (below).</summary>
+    ''' <summary>The main window's Quick SMS list double-clicked (its members window answered below), then SMS Manager's Lists, the list chosen, Edit List twice (below).</summary>
     Public Sub Edit_List(name As String)
         list_name = name : editing = True
         Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
@@ -107,7 +107,7 @@ Module Messages_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 99 (issue 113: and the Email Lists' edit window): the list's rows printed; the first time the person ticked to
+    ''' The list's rows printed; the first time the person ticked to
     ''' remove (where one is named), the one chosen: its phones (or addresses) printed, Fixed and the other family member's
     ''' first one, then Close (Yes); the second time Close.
     ''' </summary>
@@ -133,7 +133,7 @@ Module Messages_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 67: the main window's Quick SMS: on its SMS tab the list chosen and the text typed, Send SMS; in the Quick SMS
+    ''' The main window's Quick SMS: on its SMS tab the list chosen and the text typed, Send SMS; in the Quick SMS
     ''' window it opens, once its people are loaded, Send, which starts the SMS queue program; waits for it to end.
     ''' </summary>
     Public Sub Quick(list As String, text As String)
@@ -154,7 +154,7 @@ Module Messages_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 88: SMS Manager: the families loaded one a line, Tracking (answered below) and the Tracking total printed; the
+    ''' SMS Manager: the families loaded one a line, Tracking (answered below) and the Tracking total printed; the
     ''' text typed with a return ID and sent by Send to SMS Queue then Dispatch them (its cost question answered Yes).
     ''' </summary>
     Public Sub Tracking_Sms(text As String)
@@ -173,7 +173,7 @@ Module Messages_Steps
         Queue_Sent()
     End Sub
 
-    ''' <summary>Issue 88: the Registry's commitment person (surname|given|mobile) typed, then SMS (its window answered below; issue 92: with a fourth part, that text sent from it).</summary>
+    ''' <summary>The Registry's commitment person (surname|given|mobile) typed, then SMS (its window answered below; with a fourth part, that text sent from it).</summary>
     Public Sub Registry_Sms(c As String())
         Sms_Message = c.Skip(3).FirstOrDefault()
         Dim form = Opened(Of Registry_Church)()
@@ -184,7 +184,7 @@ Module Messages_Steps
 
     Private Sms_Saved As String
 
-    ''' <summary>Issue 108: a funeral (deceased surname|given, contact surname|given|mobile) typed on its tab, then SMS (its window answered below: the sixth part saved and retrieved).</summary>
+    ''' <summary>A funeral (deceased surname|given, contact surname|given|mobile) typed on its tab, then SMS (its window answered below: the sixth part saved and retrieved).</summary>
     Public Sub Registry_Funeral_Sms(c As String())
         Sms_Saved = c(5)
         Dim form = Opened(Of Registry_Church)()
@@ -196,14 +196,14 @@ Module Messages_Steps
 
     Private reminder_text As String
 
-    ''' <summary>Issue 93: Rosters' SMS/Email > SMS - Roster Reminder (answered below), the input line its text.</summary>
+    ''' <summary>Rosters' SMS/Email > SMS - Roster Reminder (answered below), the input line its text.</summary>
     Public Sub Roster_Reminder(text As String)
         reminder_text = text
         Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem_Send_SMS)
     End Sub
 
     ''' <summary>
-    ''' Issue 93: SMS - Roster Reminder, once active: its Return ID, credit and events printed; the first event, its duties
+    ''' SMS - Roster Reminder, once active: its Return ID, credit and events printed; the first event, its duties
     ''' and first date ticked and chosen, the people listed printed, the text typed, Send to the Internet (its cost question
     ''' answered Yes), the SMS queue program waited for, then Close.
     ''' </summary>
@@ -245,11 +245,11 @@ Module Messages_Steps
                                                  End Sub))
             Return True
         End If
-        If TypeOf window Is C_Flexible_Sms_Control Then ' its people printed; Tracking (answered above), its total printed, or issue 92's text sent; then Close
+        If TypeOf window Is C_Flexible_Sms_Control Then ' its people printed; Tracking (answered above), its total printed, or the text sent; then Close
             Dim sms = CType(window, C_Flexible_Sms_Control)
             window.BeginInvoke(New MethodInvoker(Sub()
                                                      Say("LISTED " & String.Join("|", CType(sms.Controls.Find("Sms_List", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value & " " & r.Cells(3).Value)) & " tagged " & sms.Tag_Amount.Text & " credit " & sms.Label_Available_Credit.Text)
-                                                     If Sms_Saved IsNot Nothing Then ' issue 108: Compose SMS chosen in the list, the text typed, Save (named below), the text cleared, Retrieve (chosen below)
+                                                     If Sms_Saved IsNot Nothing Then ' Compose SMS chosen in the list, the text typed, Save (named below), the text cleared, Retrieve (chosen below)
                                                          Choose(sms.Item_list, sms.Item_list.FindStringExact("Compose SMS"))
                                                          Type_In(sms.Sms_Text, Sms_Saved)
                                                          Click_On(sms.ToolStripButton1_save, sms.Tool_Save_Record)
@@ -276,8 +276,8 @@ Module Messages_Steps
                                                  End Sub))
             Return True
         End If
-        If TypeOf window Is Sms_Save Then window.BeginInvoke(New MethodInvoker(Sub() Registry_Steps.Type_Enter(CType(window, Sms_Save).File_Name, "Funeral"))) : Return True ' issue 108: named, then Enter
-        If TypeOf window Is Sms_Retrieve Then ' issue 108: the saved text chosen, then Retrieve
+        If TypeOf window Is Sms_Save Then window.BeginInvoke(New MethodInvoker(Sub() Registry_Steps.Type_Enter(CType(window, Sms_Save).File_Name, "Funeral"))) : Return True ' named, then Enter
+        If TypeOf window Is Sms_Retrieve Then ' the saved text chosen, then Retrieve
             Dim saved = CType(window, Sms_Retrieve)
             window.BeginInvoke(New MethodInvoker(Sub()
                                                      Choose(saved.Available_Records, saved.Available_Records.FindStringExact("Funeral"))

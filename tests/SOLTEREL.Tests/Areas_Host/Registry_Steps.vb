@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 20: the Registry's commitment and funeral records (Find, Next/Previous, the family link), and the
+''' The Registry's commitment and funeral records (Find, Next/Previous, the family link), and the
 ''' Registry settings dialog (main-menu entry 42), worked as a user works them.
 ''' </summary>
 Module Registry_Steps
@@ -174,7 +174,7 @@ Module Registry_Steps
                                  For Each page In viewer.Viewer1.Document.Pages
                                      n += 1
                                      Say("PAGE " & n & " " & page.GetText().Replace(vbLf, "|"))
-                                     Say("EDGE " & n & " " & page.Items.Select(Function(i) i.Left + i.Width).DefaultIfEmpty().Max() & " of " & page.Width) ' issue 74: the right edge of what it prints
+                                     Say("EDGE " & n & " " & page.Items.Select(Function(i) i.Left + i.Width).DefaultIfEmpty().Max() & " of " & page.Width) ' the right edge of what it prints
                                  Next
                                  viewer.Close()
                              End Sub

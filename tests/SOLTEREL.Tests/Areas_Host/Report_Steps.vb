@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 22: reports. Create Reports (entry 9) runs a report chosen in its tree; the viewer's pages are read back
+''' Reports. Create Reports (entry 9) runs a report chosen in its tree; the viewer's pages are read back
 ''' when the Report_Viewer dialog has run it.
 ''' </summary>
 Module Report_Steps
@@ -21,13 +21,13 @@ Module Report_Steps
                                                         Next
                                                     End Sub
         walk(window.Report_tree.Nodes)
-        window.Report_tree.SelectedNode = all.First(Function(n) n.Text = report OrElse n.Name = report) ' issue 76: by its name where two share a text
+        window.Report_tree.SelectedNode = all.First(Function(n) n.Text = report OrElse n.Name = report) ' by its name where two share a text
         Say("SELECTED " & window.Report_tree.SelectedNode.Name & " process " & window.Btn_Process.Enabled)
         window.Btn_Process.PerformClick()
         Pump(5)
     End Sub
 
-    ''' <summary>Issue 137: People To Group Relationship (entry 14): Load, the person (job line 3) chosen, then its Report.</summary>
+    ''' <summary>People To Group Relationship (entry 14): Load, the person (job line 3) chosen, then its Report.</summary>
     Public Sub People_Report(person As String)
         Dim window = Opened(Of People_To_Group)()
         Click_On(window.ToolStripButton_Load) : Pump(5)
@@ -35,13 +35,13 @@ Module Report_Steps
         Click_On(window.Tool_Report) : Pump(5)
     End Sub
 
-    ''' <summary>Issue 66: the boxes and list lines (their texts) that the Manual Report Settings window is ticked for, when it shows.</summary>
+    ''' <summary>The boxes and list lines (their texts) that the Manual Report Settings window is ticked for, when it shows.</summary>
     Public Ticks As String()
 
     ''' <summary>
-    ''' Issue 66, the input line (surname|adult|child|adult's email|adult's mobile|street|phone|family email|individual date|its
+    ''' The input line (surname|adult|child|adult's email|adult's mobile|street|phone|family email|individual date|its
     ''' date|other contact|its phone[|individual group]): the names typed, the adult chosen, his email and mobile typed on Personal
-    ''' Details and his individual date added (issue 75: and his individual group), the street typed on the Address page, the
+    ''' Details and his individual date added (and his individual group), the street typed on the Address page, the
     ''' family's phone and email typed, the other contact added (New) and typed; Save and Close.
     ''' </summary>
     Public Sub Manual_Family(line As String)
@@ -66,7 +66,7 @@ Module Report_Steps
         editor.Tool_Close.PerformClick() : Pump(10)
     End Sub
 
-    ''' <summary>Issue 98: the family (job line 3) opened from the address book, its first adult's first individual date tagged by a click on its Tag box; Save and Close.</summary>
+    ''' <summary>The family (job line 3) opened from the address book, its first adult's first individual date tagged by a click on its Tag box; Save and Close.</summary>
     Public Sub Date_Tag(surname As String)
         Dim menu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
         Choose(menu.Address_Book, menu.Address_Book.FindString(surname))
@@ -86,7 +86,7 @@ Module Report_Steps
     End Sub
 
     ''' <summary>
-    ''' Issue 70, the input line (surname|adult|child|street|postal street|file memo|occupation|medical|birth date): the names
+    ''' The input line (surname|adult|child|street|postal street|file memo|occupation|medical|birth date): the names
     ''' typed, the memo typed on the File Memo tab beside them, the adult chosen and given the birth date, occupation and medical
     ''' entry (named in Setup > Family File) when the line has them, the streets typed on the Address page; Save and Close.
     ''' </summary>
@@ -108,7 +108,7 @@ Module Report_Steps
 
     ''' <summary>Report_Viewer: once its report has run, prints the page count and each page's printed texts (saves its preview for a custom receipt), then closes it.</summary>
     Public Function Answer(window As Form) As Boolean
-        If TypeOf window Is Pre_flight_All_Information AndAlso Ticks IsNot Nothing Then ' issue 70: the boxes named clicked, then its Continue
+        If TypeOf window Is Pre_flight_All_Information AndAlso Ticks IsNot Nothing Then ' the boxes named clicked, then its Continue
             Dim options = CType(window, Pre_flight_All_Information)
             window.BeginInvoke(New MethodInvoker(Sub()
                                                      For Each box In options.Controls.OfType(Of CheckBox).Where(Function(b) Ticks.Contains(b.Text))
@@ -118,32 +118,32 @@ Module Report_Steps
                                                  End Sub))
             Return True
         End If
-        If TypeOf window Is Pre_Flight_Manual_Report AndAlso Ticks IsNot Nothing Then ' issue 66: the ticks clicked, then its Continue (OK)
+        If TypeOf window Is Pre_Flight_Manual_Report AndAlso Ticks IsNot Nothing Then ' the ticks clicked, then its Continue (OK)
             Dim settings = CType(window, Pre_Flight_Manual_Report)
             window.BeginInvoke(New MethodInvoker(Sub()
-                                                     If Ticks.Contains("Clear") Then Class_Steps.Press(settings.btn_clear) ' issue 71: Clear first, on the part the window's edge leaves
+                                                     If Ticks.Contains("Clear") Then Class_Steps.Press(settings.btn_clear) ' Clear first, on the part the window's edge leaves
                                                      For Each box In settings.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).OfType(Of CheckBox)
                                                          If Ticks.Contains(box.Text.Replace("&&", "&")) Then Click_On(box)
                                                      Next
                                                      For Each list In {settings.in_date, settings.flexi, settings.fm_date}
                                                          Tick(list, Function(item) Ticks.Contains(item))
                                                      Next
-                                                     Pump(3) : Say("DATE FILTER " & settings.Btn_filter.Enabled) ' issue 71
+                                                     Pump(3) : Say("DATE FILTER " & settings.Btn_filter.Enabled)
                                                      Class_Steps.Press(settings.Btn_ok) ' on the part the window's edge leaves
                                                  End Sub))
             Return True
         End If
-        If TypeOf window Is Pre_Flight_Birthday_Report OrElse TypeOf window Is Pre_Flight_Directory OrElse TypeOf window Is Pre_Flight_Relationship Then ' issue 71 (and 114, Relationship Options): their Continue
+        If TypeOf window Is Pre_Flight_Birthday_Report OrElse TypeOf window Is Pre_Flight_Directory OrElse TypeOf window Is Pre_Flight_Relationship Then ' their Continue
             window.BeginInvoke(New MethodInvoker(AddressOf CType(window.Controls.Find("Btn_ok", True)(0), Button).PerformClick))
             Return True
         End If
         Dim job = CType(GetType(Areas_Host).GetField("job", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), String())
         If Not {"create", "saved", "print", "custom receipts", "manual", "all information", "visited", "people report"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the other areas' jobs read their own viewers
         If TypeOf window Is Build_Master_Table_Progress Then Return True ' it closes itself when the list is built
-        If TypeOf window Is Pre_Flight_Analysis_BirthDate Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_BirthDate).Btn_ok) : Return True ' issue 76: Report Options, Continue
-        If TypeOf window Is Pre_Flight_Analysis_Map_Density Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_Map_Density).Btn_ok) : Return True ' issue 83: Mapping Analysis Options, Continue
-        If TypeOf window Is Pre_Flight_Order Then Class_Steps.Press(CType(window, Pre_Flight_Order).Btn_ok) : Return True ' issue 98: a group analysis's Report Options, Continue
-        If TypeOf window Is Pre_flight_Analysis_Map_Denisity_Distance Then ' issue 96: Map 7, Ref B3, Continue
+        If TypeOf window Is Pre_Flight_Analysis_BirthDate Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_BirthDate).Btn_ok) : Return True ' Report Options, Continue
+        If TypeOf window Is Pre_Flight_Analysis_Map_Density Then Class_Steps.Press(CType(window, Pre_Flight_Analysis_Map_Density).Btn_ok) : Return True ' Mapping Analysis Options, Continue
+        If TypeOf window Is Pre_Flight_Order Then Class_Steps.Press(CType(window, Pre_Flight_Order).Btn_ok) : Return True ' a group analysis's Report Options, Continue
+        If TypeOf window Is Pre_flight_Analysis_Map_Denisity_Distance Then ' Map 7, Ref B3, Continue
             Dim options = CType(window, Pre_flight_Analysis_Map_Denisity_Distance)
             Type_In(options.Find_distance_Map, "7") : Type_In(options.Find_distance_Ref, "B3") : Class_Steps.Press(options.Btn_ok) : Return True
         End If

@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 15: the steps of the roll, finance and weekly statistics jobs and their setup.</summary>
+''' <summary>The steps of the roll, finance and weekly statistics jobs and their setup.</summary>
 Module Roll_Steps
 
     ''' <summary>

@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 16's steps in the Rosters area (main-menu entry 6), after Areas_Host has opened it.</summary>
+''' <summary>The steps in the Rosters area (main-menu entry 6), after Areas_Host has opened it.</summary>
 Module Roster_Steps
 
     ''' <summary>
@@ -159,14 +159,14 @@ Module Roster_Steps
     Private team As String() ' the teams step's input
 
     ''' <summary>
-    ''' Issue 61 (2): a duty's people and its team as a user makes them, in the loaded event's first duty (with a first line "event:NAME", that event chosen before Load): Participants > Add
+    ''' A duty's people and its team as a user makes them, in the loaded event's first duty (with a first line "event:NAME", that event chosen before Load): Participants > Add
     ''' People to Duties Method 1, All People shown and each input line's person added ("+ Family" after a name ticks Add '& Family'); Roster > Build Dates, today built as a
     ''' single date; Participants > Add Teams to Duties, the last line's team (name|people[|outside NAME]) typed with Enter, chosen and its
     ''' people added (its members printed), and an outside person made its leader. Each window closed by its own button.
     ''' </summary>
     Public Sub Teams(lines As String())
         Dim form = Opened(Of Rosters)()
-        If lines(0).StartsWith("event:") Then Choose(form.Project, form.Project.FindStringExact(lines(0).Substring(6))) : lines = lines.Skip(1).ToArray() ' issue 136: another event chosen before Load
+        If lines(0).StartsWith("event:") Then Choose(form.Project, form.Project.FindStringExact(lines(0).Substring(6))) : lines = lines.Skip(1).ToArray() ' another event chosen before Load
         team = lines
         Press(form.ToolStripButton_Load)
         Press(form.ToolStripMenuItem_Add_Participants)
@@ -174,7 +174,7 @@ Module Roster_Steps
         Press(form.ToolStripMenuItem_Add_Teams)
     End Sub
 
-    ''' <summary>Issue 122c: the roster loaded, Participants > Set Associations (its first duty's first person chosen as it opens).</summary>
+    ''' <summary>The roster loaded, Participants > Set Associations (its first duty's first person chosen as it opens).</summary>
     Public Sub Associations()
         Press(Opened(Of Rosters)().ToolStripButton_Load)
         Press(Opened(Of Rosters)().ToolStripMenuItem_Set_Associations)
@@ -182,7 +182,7 @@ Module Roster_Steps
 
     ''' <summary>
     ''' Set Associations, once active: Current Event, then All Events clicked, the Associate Where Possible list printed each time;
-    ''' then (issue 122d) for Associate Where Possible, then Never Associate: All Events clicked, its tab chosen and its first person ticked, Associations
+    ''' then for Associate Where Possible, then Never Associate: All Events clicked, its tab chosen and its first person ticked, Associations
     ''' Only clicked and the ticked people of both lists printed, and the tick taken off there; then Close.
     ''' </summary>
     Private Sub Association(window As Roster_Association)
@@ -237,13 +237,13 @@ Module Roster_Steps
             Click_On(window.btn_add_people)
         Next
         Say("TEAM " & window.members_label.Text & ": " & String.Join("|", window.teams_attached.Items.Cast(Of Object)))
-        Dim outside = members.FirstOrDefault(Function(p) p.StartsWith("outside ")) ' issue 114: Leader, Outside Person (the name searched and picked), Save
+        Dim outside = members.FirstOrDefault(Function(p) p.StartsWith("outside ")) ' Leader, Outside Person (the name searched and picked), Save
         If outside IsNot Nothing Then Registry_Steps.Link_To(outside.Substring(8)) : Press(window.ToolStripButton_Leader)
         Press(window.ToolStripButton_Close)
     End Sub
 
     Private Sub Reminder(dialog As Email_Reminder)
-        Tick(dialog.Project, Function(name) name.StartsWith("Sunday Service")) ' issue 47: where a user reaches them (Use_Steps)
+        Tick(dialog.Project, Function(name) name.StartsWith("Sunday Service")) ' where a user reaches them (Use_Steps)
         Tick(dialog.Duty, Function(name) name.EndsWith("Welcomers"))
         Choose(dialog.start, 0)
         Pump(2)
@@ -404,7 +404,7 @@ Module Roster_Steps
     Private Sub Team_Members(window As Pre_Flight_Roster_Team_Setup)
         If options IsNot Nothing AndAlso options.Contains("members") Then
             Press(window.Display_team_members) ' by its box: Panel2's top edge covers only the bottom of its text
-            If options.Contains("event name") Then Press(window.team_event) ' issue 136: Include Roster Event name
+            If options.Contains("event name") Then Press(window.team_event) ' Include Roster Event name
             Tick(window.team_output, Function(team) True)
             For i = 0 To window.team_output.Items.Count - 1
                 Choose(window.team_output, i)
@@ -414,7 +414,7 @@ Module Roster_Steps
         Press(window.Btn_Close)
     End Sub
 
-    ''' <summary>Issue 132: Roster Setup, once active: the report's "message:TEXT" input line's text typed with Include Message ticked, and Right chosen; issue 145: "surname first" chooses the name format Surname, Given Name; then Close.</summary>
+    ''' <summary>Roster Setup, once active: the report's "message:TEXT" input line's text typed with Include Message ticked, and Right chosen; "surname first" chooses the name format Surname, Given Name; then Close.</summary>
     Private Sub Roster_Message(window As Pre_Flight_Roster_Setup)
         If options.Contains("surname first") Then Choose(window.Name_Format, 2)
         If options.Any(Function(o) o.StartsWith("message:")) Then
@@ -473,7 +473,7 @@ Module Roster_Steps
             Next
             church.start.SelectedIndex = 0
             church.Finish.SelectedIndex = church.Finish.Items.Count - 1
-            If options.Any(Function(o) o.StartsWith("message:") OrElse o = "surname first") Then Press(church.btn_Roster_Setup) ' issues 132 and 145
+            If options.Any(Function(o) o.StartsWith("message:") OrElse o = "surname first") Then Press(church.btn_Roster_Setup)
             Press(church.Btn_Team_Setup) ' closed by its own button; as Process, the row of buttons ends below the scaled window's client area
             For contact_step = 1 To 3 ' its phone contact order changed, the design saved; the order and dates changed, the design loaded; the order printed
                 Dim phones = Global.SOLTEREL.My.MyProject.Forms.Pre_Flight_Roster_Contact_Setup
@@ -580,7 +580,7 @@ Module Roster_Steps
         Return board
     End Function
 
-    ''' <summary>Issue 107: the Dashboard's Roster page after the roster is built by hand (Dashboard_Date), its date double-clicked for the Roster for that date.</summary>
+    ''' <summary>The Dashboard's Roster page after the roster is built by hand (Dashboard_Date), its date double-clicked for the Roster for that date.</summary>
     Public Sub Dashboard_Day(people As String())
         Dim board = Dashboard_Date(people)
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(board.Select_date, {EventArgs.Empty})

@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 17's steps beyond the Child Safe area's records: a teacher's child-safe records (Classroom, entry 51) and the area's reports (entry 7).</summary>
+''' <summary>The steps beyond the Child Safe area's records: a teacher's child-safe records (Classroom, entry 51) and the area's reports (entry 7).</summary>
 Module Safe_Steps
     Private teacher_lines As String()
     Private reading As Boolean

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 26: the setup dialogs of main-menu list 3 (global settings, security, vision, licence, network, cloud). These
+''' The setup dialogs of main-menu list 3 (global settings, security, vision, licence, network, cloud). These
 ''' open modally, so their steps run when the dialog shows (Area_Steps.Answer), on job.txt's lines after the job's name.
 ''' </summary>
 Module Setup_Steps
@@ -131,7 +131,7 @@ Module Setup_Steps
         Click_On(window.Btn_Close)
     End Sub
 
-    ''' <summary>Issue 85: on the Name Tag page (issue 123: or Mailing Labels), job line 3 typed as a new tag and Return pressed; the tag chosen again, its height and width typed, then Close, which saves.</summary>
+    ''' <summary>On the Name Tag page (or Mailing Labels), job line 3 typed as a new tag and Return pressed; the tag chosen again, its height and width typed, then Close, which saves.</summary>
     Private Sub Name_Tag(window As Global_setup, Optional page_title As String = "Name Tag")
         Pump(3)
         Choose(window.Item_list, Page(window, page_title))
@@ -144,7 +144,7 @@ Module Setup_Steps
         Click_On(window.Btn_Close)
     End Sub
 
-    ''' <summary>Issue 88: on the SMS Tracking page, New, then job line 3 (surname|given|mobile) typed into the new row's cells; Close saves it.</summary>
+    ''' <summary>On the SMS Tracking page, New, then job line 3 (surname|given|mobile) typed into the new row's cells; Close saves it.</summary>
     Private Sub Sms_Tracking(window As Global_setup)
         Choose(window.Item_list, Page(window, "SMS Tracking"))
         Click_On(window.Btn_New_Sms_tracking) ' its row added, its first cell being edited
@@ -156,7 +156,7 @@ Module Setup_Steps
         Click_On(window.Btn_Close)
     End Sub
 
-    ''' <summary>Issue 92: SMS Configuration, Australia ticked and job line 3 typed (user|password|return number|cents a text|landline area|low credit), Close.</summary>
+    ''' <summary>SMS Configuration, Australia ticked and job line 3 typed (user|password|return number|cents a text|landline area|low credit), Close.</summary>
     Private Sub Sms_Account(window As Global_setup)
         Choose(window.Item_list, Page(window, "SMS Configuration"))
         Click_On(window.Option1)
@@ -167,7 +167,7 @@ Module Setup_Steps
         Click_On(window.Btn_Close)
     End Sub
 
-    ''' <summary>Issue 96: on the Mapping page, when no job line 3 is given, the grid typed (2 km, K, 12); Position Legend; Close, which saves.</summary>
+    ''' <summary>On the Mapping page, when no job line 3 is given, the grid typed (2 km, K, 12); Position Legend; Close, which saves.</summary>
     Private Sub Legend(window As Global_setup)
         Choose(window.Item_list, Page(window, "Mapping"))
         If Job.Length = 2 Then Type_In(window.map_km, "2") : Type_In(window.map_top, "K") : Type_In(window.map_side, "12")
@@ -196,7 +196,7 @@ Module Setup_Steps
         Return window.Item_list.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToList().IndexOf(title)
     End Function
 
-    ''' <summary>Issue 61 (4): Load a New Church Database double-clicked in the main menu's database list (the program then restarts on the church chosen).</summary>
+    ''' <summary>Load a New Church Database double-clicked in the main menu's database list (the program then restarts on the church chosen).</summary>
     Public Sub Load_Church()
         Dim list = Global.SOLTEREL.My.MyProject.Forms.MainMenu.DB_Listbox
         Choose(list, list.FindStringExact("Load a New Church Database"))

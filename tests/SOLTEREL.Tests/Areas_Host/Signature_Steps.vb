@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 23's Email Signature Designer (main-menu entry 48), worked after 002's start.</summary>
+''' <summary>The Email Signature Designer (main-menu entry 48), worked after 002's start.</summary>
 Module Signature_Steps
     Private name As String
 

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issues 22 and 26: sign-in under security, the main menu's Help, Dashboard and printing a report; issue 109: Toolbox >
+''' Sign-in under security, the main menu's Help, Dashboard and printing a report; Toolbox >
 ''' Navigate. The job's name is job.txt's second line, its input the lines after it.
 ''' </summary>
 Module Toolbar_Steps
@@ -13,7 +13,7 @@ Module Toolbar_Steps
 
     ''' <summary>The start's password window: each input line typed as a password and entered, until one is taken.</summary>
     Public Function Answer(window As Form) As Boolean
-        If TypeOf window Is Navigate Then ' issue 109: the button that the next input line names
+        If TypeOf window Is Navigate Then ' the button that the next input line names
             Dim choice = window.Controls.Find(Job(2 + navigated), True).First()
             navigated += 1
             window.BeginInvoke(New MethodInvoker(Sub() Click_On(choice)))
@@ -35,7 +35,7 @@ Module Toolbar_Steps
 
     Private navigated As Integer
 
-    ''' <summary>Issue 109: the Registry's Toolbox > Navigate, then that of the Rosters it opens; after each, the windows open (hidden ones marked).</summary>
+    ''' <summary>The Registry's Toolbox > Navigate, then that of the Rosters it opens; after each, the windows open (hidden ones marked).</summary>
     Public Sub Navigate_From_Registry()
         Dim windows = Sub() Say("WINDOWS " & String.Join("|", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & If(f.Visible, "", " hidden"))))
         Dim registry = Opened(Of Registry_Church)()

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 36: controls worked only as a user can reach them. Each use first checks that the control is shown, enabled,
+''' Controls worked only as a user can reach them. Each use first checks that the control is shown, enabled,
 ''' inside its window's client area and every container's, and not covered by a control in front of it; if not, it prints
 ''' UNUSABLE with the control's name and why (and is not used).
 ''' </summary>

@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 21: the steps of the venue jobs (Venue Setup, then the Venue Booking area and its Make Booking window).</summary>
+''' <summary>The steps of the venue jobs (Venue Setup, then the Venue Booking area and its Make Booking window).</summary>
 Module Venue_Steps
     Public Input As String() = {}
 
@@ -56,7 +56,7 @@ Module Venue_Steps
     ''' </summary>
     Public Sub Booking(form As Make_Booking)
         For Each line In Input
-            If line.StartsWith("sms|") Then ' issue 92: the contact (surname,given,mobile) typed, then SMS
+            If line.StartsWith("sms|") Then ' the contact (surname,given,mobile) typed, then SMS
                 Dim contact = line.Split("|"c)(1).Split(","c)
                 Type_In(form.Contact_Surname, contact(0)) : Type_In(form.Contact_Given, contact(1)) : Type_In(form.Contact_Mobile, contact(2))
                 Click_On(form.btn_address_sms)
@@ -162,7 +162,7 @@ Module Venue_Steps
             window.BeginInvoke(New MethodInvoker(Sub() Exclude(CType(window, Make_Booking_Exclusion))))
         ElseIf TypeOf window Is Venue_Month_Display Then ' once its Shown has built the current month
             Class_Steps.Later(window, Sub() Month(CType(window, Venue_Month_Display)))
-        ElseIf TypeOf window Is Calendar_Venue_Pre_Flight Then ' issue 74: today's bookings, as it opens
+        ElseIf TypeOf window Is Calendar_Venue_Pre_Flight Then ' today's bookings, as it opens
             Class_Steps.Later(window, Sub() Class_Steps.Press(CType(window, Calendar_Venue_Pre_Flight).btn_Process))
         ElseIf TypeOf window Is All_Venue_Pre_Flight Then
             Class_Steps.Later(window, Sub() Options(CType(window, All_Venue_Pre_Flight)))

@@ -1,7 +1,7 @@
 Imports SOLTEREL
 
 ''' <summary>
-''' Issue 11: starts 002 as Start_Host does (Evaluation, then Enter Pastoral Care), then opens each form
+''' Starts 002 as Start_Host does (Evaluation, then Enter Pastoral Care), then opens each form
 ''' whose layout was written from its menu entry (the main menu's; for a form that an area's entry opens,
 ''' what that entry's handler does, as the areas Rosters, Export and Class_Room_Manager do not open here yet) and uses its close control, whose handler was joined. Prints OPENED and CLOSED (True
 ''' when the close control's handler closed the form) for each, and ERROR for an error the program reports.

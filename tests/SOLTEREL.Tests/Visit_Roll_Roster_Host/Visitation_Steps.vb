@@ -1,6 +1,6 @@
 Imports SOLTEREL
 
-''' <summary>Issue 14: the visitation teams, targets and reports, and the Visitation settings, worked as a user works them.</summary>
+''' <summary>The visitation teams, targets and reports, and the Visitation settings, worked as a user works them.</summary>
 Module Visitation_Steps
 
     ''' <summary>
