@@ -19,12 +19,12 @@ Public Class Dashboard_Roster_Day
         Try
             Display_Field_A.Text = "Roster for " & PassB
             Dim date_id As Integer = 0
-            OpenSV("SELECT * FROM [qry_roster_date_load] WHERE [roster_project_id]=" & CInt(pass3) & ";")
+            OpenSV("SELECT * FROM [qry_roster_date_load] WHERE [roster_project_id]=" & pass3 & ";")
             For x As Integer = 0 To MaxRowSV
                 If Date_Short_Time(ViewSV("Date1", x)) = PassB Then date_id = ViewSV("date_id", x)
             Next
             Dim duties As New List(Of KeyValuePair(Of Integer, String))
-            OpenSV("SELECT * FROM [qry_roster_duty_load] WHERE [roster_project_id]=" & CInt(pass3) & ";")
+            OpenSV("SELECT * FROM [qry_roster_duty_load] WHERE [roster_project_id]=" & pass3 & ";")
             For x As Integer = 0 To MaxRowSV
                 duties.Add(New KeyValuePair(Of Integer, String)(ViewSV("duty_id", x), Roster_Module.Duty_Fix(ViewSV("duty", x))))
             Next

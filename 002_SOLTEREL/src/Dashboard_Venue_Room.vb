@@ -25,7 +25,7 @@ Public Class Dashboard_Venue_Room
                 Booking_Grid.Columns.Add(CType(c.Clone(), DataGridViewColumn))
             Next
         End If
-        OpenSV("SELECT * FROM [Tbl_Venue_Booking_Room] WHERE [Room_ID] = " & CInt(room) & ";")
+        OpenSV("SELECT * FROM [Tbl_Venue_Booking_Room] WHERE [Room_ID] = " & room & ";")
         For Each r As DataGridViewRow In source.Rows
             For i As Integer = 0 To MaxRowSV
                 If Val(r.Cells(15).Value & "") = ViewSV("Booking_ID", i) Then

@@ -20,7 +20,7 @@ Public Class Finance_Date_Record_Report
         Dim last As Date = Date.ParseExact(Report_Upper_Date, "MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)
         Report_Name.Text = "Notes attached to records - " & PassB & " (" & Date_Short_Time(first) & " - " & Date_Short_Time(last) & ")"
         Dim command As New OleDb.OleDbCommand("SELECT * FROM [tbl_finance_memo] WHERE [Finance_project_id]=? AND [finance_date]>=? AND [finance_date]<=? ORDER BY [finance_date];", adoconnection)
-        command.Parameters.AddWithValue("@project", CInt(pass2))
+        command.Parameters.AddWithValue("@project", pass2)
         command.Parameters.AddWithValue("@from", first)
         command.Parameters.AddWithValue("@to", last.AddDays(1).AddSeconds(-1))
         notes.Clear()

@@ -26,7 +26,7 @@ Public Class Make_Booking_Add_Group
             If value = "" Then Exit Sub
             Dim area As String = Choose(pass4, "Room", "Event", "Administrator")
             Dim id As Integer
-            OpenSE("SELECT * FROM [Tbl_Venue_" & area & "_Setup] WHERE [Venue_Project_Id]=" & CInt(pass6) & ";")
+            OpenSE("SELECT * FROM [Tbl_Venue_" & area & "_Setup] WHERE [Venue_Project_Id]=" & pass6 & ";")
             For row As Integer = 0 To MaxRowSE
                 If UCase(ViewSE(area & "_Name", row)) = UCase(value) Then
                     pass2 = ViewSE(area & "_Id", row) : pass1 = 0 : Close() : Exit Sub

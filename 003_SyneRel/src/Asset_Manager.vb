@@ -116,12 +116,12 @@ Module Asset_Manager
                 ' as a new row when there is none.
                 DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Asset_Stock] WHERE [stock_Date_id]=" & New_Stock_Date_id & " AND [Asset_ID]=" & Asset_id & ";")
                 If MaxRowSE > -1 Then
-                    DB_Family_Edit_Single.EditSE("stock_record", 0, CInt(Stock_Record))
+                    DB_Family_Edit_Single.EditSE("stock_record", 0, Stock_Record)
                 Else
                     DB_Family_Edit_Single.AddRowSE()
                     DB_Family_Edit_Single.RowDataSE("stock_Date_id", New_Stock_Date_id)
-                    DB_Family_Edit_Single.RowDataSE("Asset_id", CInt(Asset_id))
-                    DB_Family_Edit_Single.RowDataSE("stock_record", CInt(Stock_Record))
+                    DB_Family_Edit_Single.RowDataSE("Asset_id", Asset_id)
+                    DB_Family_Edit_Single.RowDataSE("stock_record", Stock_Record)
                     DB_Family_Edit_Single.UpdateRowSE()
                 End If
                 Try
