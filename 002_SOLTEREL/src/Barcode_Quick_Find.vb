@@ -33,7 +33,7 @@ Public Class Barcode_Quick_Find
     End Sub
 
     Private Sub Bar_Entry_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Bar_Entry.KeyPress
-        If Asc(e.KeyChar) = 13 Then btn_Find.PerformClick()
+        If Asc(e.KeyChar) = Keys.Enter Then btn_Find.PerformClick()
     End Sub
 
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click

@@ -30,7 +30,7 @@ Public Class Library_Manage_BarCode_Loan
     End Sub
 
     Private Sub bar_entry_KeyPress(sender As Object, e As KeyPressEventArgs) Handles bar_entry.KeyPress
-        If Asc(e.KeyChar) <> 13 Then
+        If Asc(e.KeyChar) <> Keys.Enter Then
             If Char.IsDigit(e.KeyChar) Or "XP$".Contains(Char.ToUpper(e.KeyChar)) Then Bar_Code.Text &= Char.ToUpper(e.KeyChar)
             Exit Sub
         End If

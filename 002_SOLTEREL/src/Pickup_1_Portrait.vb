@@ -13,7 +13,7 @@ Public Class Pickup_1_Portrait
         Portrait.Image = Nothing
         ' Mode 1 photos are under the person id, the others under "SnP_" and the adult id, as
         ' Pickup_Portrait_2 finds them.
-        If CInt(Master_Table.Rows(pos).Item("Mode")) = 1 Then
+        If CInt(Master_Table.Rows(pos).Item("Mode")) = Enums.State.Pickup Then
             Path = Portrait_Path & Master_Table.Rows(pos).Item("Person_Id") & ".jpg"
         Else
             Path = Portrait_Path & "SnP_" & Master_Table.Rows(pos).Item("adult_Id") & ".jpg"

@@ -16,7 +16,7 @@ Partial Public Class Pickup_Portrait_1
         Setup_Report(Me, 0, 0, Title, Logo, Header_line, thin_line, thick_line, Footer_vision, Detail1, ReportHeader1, PageFooter1, Report_Name, Alpha_Label, 0)
         Setup_Report_Data_Tables()
 
-        If Sign_Class_Filter_Type = 0 Then Report_Name.Text = "Pickup Portrait Report" & " - '" & Sign_Class_Name & "'"
+        If Sign_Class_Filter_Type = Class_Student_Filter.Class_Filter Then Report_Name.Text = "Pickup Portrait Report" & " - '" & Sign_Class_Name & "'"
         Current_Port_Position = 0
     End Sub
     Private Sub PC_Report_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData

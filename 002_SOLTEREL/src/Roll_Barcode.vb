@@ -71,7 +71,7 @@ Public Class Roll_Barcode
     End Sub
 
     Private Sub bar_entry_KeyPress(sender As Object, e As KeyPressEventArgs) Handles bar_entry.KeyPress
-        If Asc(e.KeyChar) <> 13 Then
+        If Asc(e.KeyChar) <> Keys.Enter Then
             If Char.IsDigit(e.KeyChar) Or "P$".Contains(Char.ToUpper(e.KeyChar)) Then Bar_Code.Text &= Char.ToUpper(e.KeyChar)
             Exit Sub
         End If

@@ -28,7 +28,7 @@ Public Class Students_Portrait_3
         Call Setup_Report(Me, 0, 0, Title, Logo, Header_line, thin_line, thick_line, Footer_vision, Detail1, ReportHeader1, PageFooter1, Report_Name, Alpha_Label, 0)
         Call Setup_Report_Data_Tables()
 
-        If Sign_Class_Filter_Type = 0 Then
+        If Sign_Class_Filter_Type = Class_Student_Filter.Class_Filter Then
             Report_Name.Text = "Student Portrait Report - '" & Sign_Class_Name & "'"
         End If
 

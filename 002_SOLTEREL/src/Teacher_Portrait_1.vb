@@ -28,7 +28,7 @@ Public Class Teacher_Portrait_1
 
         Setup_Report_Data_Tables()
 
-        If Sign_Class_Filter_Type = 0 Then
+        If Sign_Class_Filter_Type = Class_Student_Filter.Class_Filter Then
             Report_Name.Text = "Teacher Portrait Report - '" & Sign_Class_Name & "'"
         End If
 

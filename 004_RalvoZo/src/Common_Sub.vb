@@ -59,7 +59,7 @@ Module Common_Sub
     ''' Lets only digits and backspace through a key press.
     ''' </summary>
     Public Sub SMS_Numbers_Only(ByRef e As KeyPressEventArgs)
-        If Asc(e.KeyChar) = 8 Then Exit Sub
+        If Asc(e.KeyChar) = Keys.Back Then Exit Sub
         If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then e.Handled = True
     End Sub
 

@@ -64,7 +64,7 @@ Public Class Email_Send_Error
     End Sub
 
     Private Sub Email_Send_Error_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Error_message.Load(Email_Error_message, CType(4, TXTextControl.StringStreamType))
+        Error_message.Load(Email_Error_message, TXTextControl.StringStreamType.HTMLFormat)
     End Sub
 
     Private Sub Email_Send_Error_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed

@@ -178,7 +178,7 @@ Public Class Email_History
         If loaded = 0 Then
             loaded = -1
             If Email_list.Items.Count = 0 Then
-                MsgBox("Currently no records exist of Email messages being sent from this program", 64, pc)
+                MsgBox("Currently no records exist of Email messages being sent from this program", MsgBoxStyle.Information, pc)
             End If
         End If
     End Sub
