@@ -31,9 +31,6 @@ Module Sms_Common
         Return out_string
     End Function
 
-    ''' <summary>
-    ''' Posts a form to the gateway and returns its reply as text.
-    ''' </summary>
     ''' <summary>Posts one message (schedule empty: now) and returns the gateway's reply, "OK: ..." when it was taken.</summary>
     Public Function Send_Sms_Text(user As String, password As String, from As String, number As String, schedule As String, message As String) As String
         user = Replace(user, "%", "%25")
@@ -47,6 +44,9 @@ Module Sms_Common
         Return Sms_Post("http-api.php?action=sendsms&", Parameters & "&text=" & message)
     End Function
 
+    ''' <summary>
+    ''' Posts a form to the gateway and returns its reply as text.
+    ''' </summary>
     Public Function Sms_Post(ByVal page As String, ByVal Parameters As String) As String
         Dim Data As Byte() = New UTF8Encoding().GetBytes(Parameters)
         Dim Request As HttpWebRequest = CType(WebRequest.Create(Sms_Gateway_Address() & page), HttpWebRequest)

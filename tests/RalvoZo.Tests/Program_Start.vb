@@ -60,10 +60,6 @@ Public Module Program
     Public Gateway As SmsGateway.Gateway
     Public Main_Menu As RalvoZo.Main_Menu
 
-    ''' <summary>
-    ''' Once per run: a data folder with the program's setup files (email through the listener, SMS through the gateway
-    ''' stand-in with a registered account holding 5.00 credit), then the main menu made as the program makes it.
-    ''' </summary>
     ''' <summary>004's start script, found above the test's folder.</summary>
     Public Function Start_Script() As String
         Dim project As String = AppDomain.CurrentDomain.BaseDirectory
@@ -73,6 +69,10 @@ Public Module Program
         Return Path.Combine(project, "004_RalvoZo/start.sh")
     End Function
 
+    ''' <summary>
+    ''' Once per run: a data folder with the program's setup files (email through the listener, SMS through the gateway
+    ''' stand-in with a registered account holding 5.00 credit), then the main menu made as the program makes it.
+    ''' </summary>
     Public Sub Start()
         If Main_Menu IsNot Nothing Then Exit Sub
         AddHandler Application.ThreadException, Sub(s, e) Window_Errors.Add(e.Exception.Message)

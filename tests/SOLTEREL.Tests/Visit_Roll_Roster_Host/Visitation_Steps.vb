@@ -3,10 +3,6 @@ Imports SOLTEREL
 ''' <summary>The visitation teams, targets and reports, and the Visitation settings, worked as a user works them.</summary>
 Module Visitation_Steps
 
-    ''' <summary>
-    ''' Visitation Management: on Team Management, Add before anyone is chosen (the code says so), then Ann and John added to
-    ''' the first team (Ann a second time: the code refuses); targets set for both families; the report "Teams with Personal Information" run and its pages printed.
-    ''' </summary>
     ''' <summary>The start's own windows, where a loaded machine shows them after the host's start wait: closed as at the start.</summary>
     Private Sub Late_Start_Windows()
         For Each name In {"Getting_Help", "Getting_started"}
@@ -14,6 +10,10 @@ Module Visitation_Steps
         Next
     End Sub
 
+    ''' <summary>
+    ''' Visitation Management: on Team Management, Add before anyone is chosen (the code says so), then Ann and John added to
+    ''' the first team (Ann a second time: the code refuses); targets set for both families; the report "Teams with Personal Information" run and its pages printed.
+    ''' </summary>
     Sub Teams(menu As MainMenu)
         Late_Start_Windows()
         Dim pv As Pastoral_Visitation = CType(Open_Area(menu.menu_List0, "Visitation Management"), Pastoral_Visitation)
