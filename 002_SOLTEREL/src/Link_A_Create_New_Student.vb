@@ -40,14 +40,14 @@ Public Class Link_A_Create_New_Student
             Exit Sub
         End If
         Dim person_id As Integer = ListItemD(People, -1)
-        Dim u1 As Integer
+        Dim student_id As Integer
         OpenSE("SELECT * FROM [tbl_Sign_Student_Online] Where [person_id]=" & person_id & ";")
         If MaxRowSE > -1 Then
             MsgBox(ListDesc(People, -1) & " is already a student", MsgBoxStyle.Information, Pc)
-        ElseIf get_unique_id(u1, 88) = -1 Then
+        ElseIf get_unique_id(student_id, 88) = -1 Then
             AddRowSE()
             RowDataSE("person_id", person_id)
-            RowDataSE("Student_id", u1)
+            RowDataSE("Student_id", student_id)
             UpdateRowSE()
             SaveSE()
             CRM_Student_Class_Change = -1

@@ -88,13 +88,13 @@ Public Class Email_Hyperlinks
         Text = "Hyperlink"
         ClientSize = New Size(380, 110)
         StartPosition = FormStartPosition.CenterParent
-        Dim l1 As New Label With {.Text = "Text", .AutoSize = True, .Location = New Point(12, 15)}
-        Dim l2 As New Label With {.Text = "Address", .AutoSize = True, .Location = New Point(12, 45)}
+        Dim text_label As New Label With {.Text = "Text", .AutoSize = True, .Location = New Point(12, 15)}
+        Dim address_label As New Label With {.Text = "Address", .AutoSize = True, .Location = New Point(12, 45)}
         Link_Text.SetBounds(80, 12, 288, 20)
         Link_Target.SetBounds(80, 42, 288, 20)
         btn_OK.SetBounds(212, 74, 75, 26)
         btn_Cancel.SetBounds(293, 74, 75, 26)
-        Controls.AddRange(New Control() {l1, l2, Link_Text, Link_Target, btn_OK, btn_Cancel})
+        Controls.AddRange(New Control() {text_label, address_label, Link_Text, Link_Target, btn_OK, btn_Cancel})
         CancelButton = btn_Cancel
     End Sub
 
@@ -136,13 +136,13 @@ Public Class frmInsertTable
         Text = "Insert Table"
         ClientSize = New Size(240, 110)
         StartPosition = FormStartPosition.CenterParent
-        Dim l1 As New Label With {.Text = "Rows", .AutoSize = True, .Location = New Point(12, 15)}
-        Dim l2 As New Label With {.Text = "Columns", .AutoSize = True, .Location = New Point(12, 45)}
+        Dim rows_label As New Label With {.Text = "Rows", .AutoSize = True, .Location = New Point(12, 15)}
+        Dim columns_label As New Label With {.Text = "Columns", .AutoSize = True, .Location = New Point(12, 45)}
         Table_Rows.SetBounds(90, 12, 60, 20)
         Table_Columns.SetBounds(90, 42, 60, 20)
         btn_OK.SetBounds(72, 74, 75, 26)
         btn_Cancel.SetBounds(153, 74, 75, 26)
-        Controls.AddRange(New Control() {l1, l2, Table_Rows, Table_Columns, btn_OK, btn_Cancel})
+        Controls.AddRange(New Control() {rows_label, columns_label, Table_Rows, Table_Columns, btn_OK, btn_Cancel})
         CancelButton = btn_Cancel
     End Sub
 
