@@ -34,8 +34,12 @@ Module Manage_Attendance
 
             id = Val(New_Data(1))
             del_Online_Record = True_False(New_Data(2))
-            Date_In = Go_Fix_Date(New_Data(3))
-            Dim date_id As Integer = Get_Class_Date_ID(Date_In)
+            Dim date_id As Integer
+            ' Only a specific-date delete sends a date; a range or whole-table delete sends none.
+            If Len(New_Data(3)) > 0 Then
+                Date_In = Go_Fix_Date(New_Data(3))
+                date_id = Get_Class_Date_ID(Date_In)
+            End If
             del_DSign_In = True_False(New_Data(4))
             del_DSign_Out = True_False(New_Data(5))
             del_Sign_In = True_False(New_Data(6))
@@ -82,15 +86,17 @@ Module Manage_Attendance
                     End If
                 End If
                 If del_Sign_In = True Then
-                    DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Sign_Date] Where" & del_Sign_Out & ";")
-                    If MaxRowSE > -1 Then
-                        DB_Family_Edit_Single.DeleteAllRowsSE()
-                        Try
-                            DB_Family_Edit_Single.SaveSE()
-                        Catch ex As Exception
-                            Error_Record(1137, ex)
-                        End Try
-                    End If
+                    ' The range text holds its two dates between # marks, in the MM/dd/yyyy form of a
+                    ' date literal; they go to the delete as parameters.
+                    Dim range() As String = Split(del_Sign_Out, "#")
+                    Dim range_delete As New OleDb.OleDbCommand("DELETE FROM [Tbl_Sign_Date] Where [Sign_Date] >= ? AND [Sign_Date] <= ?;", Adoconnection)
+                    range_delete.Parameters.AddWithValue("?", Date.Parse(range(1), System.Globalization.CultureInfo.InvariantCulture))
+                    range_delete.Parameters.AddWithValue("?", Date.Parse(range(3), System.Globalization.CultureInfo.InvariantCulture))
+                    Try
+                        range_delete.ExecuteNonQuery()
+                    Catch ex As Exception
+                        Error_Record(1137, ex)
+                    End Try
                 End If
 
             End If

@@ -375,6 +375,25 @@ Public Class Host_Jobs_Tests
     End Sub
 
     <Fact>
+    Public Sub Class_file_deleting_sign_in_dates_by_range_deletes_the_dates_in_the_range_alone()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master/SOLTEREL_Family.Pas"), DB_name_path)
+            host.Database(DB_name_path, "INSERT INTO tbl_sign_date (Sign_date_Id, Sign_Date) VALUES (1, '2016-04-24 00:00:00'), (2, '2016-05-08 00:00:00'), (3, '2016-05-31 00:00:00'), (4, '2016-06-05 00:00:00')")
+            Open_Database()
+            Mac_address = "902B345ED7BD"
+            ' As 002's Delete Sign In / Out Records writes it: by date, the range 05/01/2016 to 05/31/2016, no specific date.
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "class.CRP",
+                               {String.Join(ChrW(9786), "38", "1", "False", "", "True", "False", "True", " (Sign_Date >=#05/01/2016# AND Sign_Date <= #05/31/2016#) ", "False")})
+            A_Properties_Central_Control.Class_Room_People_Properties("Ann", "class.CRP")
+            Close_Database()
+
+            Assert.Equal({"1", "4"}, host.Query(DB_name_path, "SELECT Sign_date_Id FROM tbl_sign_date ORDER BY Sign_date_Id").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Class_file_edits_of_a_visiting_student_sent_out_of_order_keep_the_newest()
         Using host As New Host_Folder()
             host.Set_Paths()
