@@ -426,7 +426,7 @@ Module MainMenu_Launch_Return
 
                 Case 32 ''Portrait
 
-                    If Secure_Test(82) > 0 Then
+                    If Secure_Test(81) > 0 Then
                         fl = -1
                         Exit Sub
                     End If

@@ -123,7 +123,7 @@ Module MainMenu_Security_Setup
         Security_setup.Level2.Items.Add(New Common_ListItem.ItemData("SMS Manager", 45))
         Security_setup.Level2.Items.Add(New Common_ListItem.ItemData("Email Manager", 30))
         Security_setup.Level2.Items.Add(New Common_ListItem.ItemData("Tagging", 9))
-        Security_setup.Level2.Items.Add(New Common_ListItem.ItemData("Portrait Manager", 82))
+        Security_setup.Level2.Items.Add(New Common_ListItem.ItemData("Portrait Manager", 81))
         Security_setup.Level2.Items.Add(New Common_ListItem.ItemData("School Year Manager", 34))
         Security_setup.Level2.Items.Add(New Common_ListItem.ItemData("Group History Manager", 35))
         Security_setup.Level2.Items.Add(New Common_ListItem.ItemData("People to Group", 8))

@@ -144,6 +144,9 @@ Public Class Settings_Tests
             Assert.Equal("Pastor Ann", CStr(users(1)(0)))
             Assert.Equal("True,True,False", flags(users(1))) ' Security Setup and Add a Family
             Assert.NotEqual("pw0", CStr(users(1)(4))) ' the password is not kept as typed
+            ' Pastor Ann was given Portrait Manager (area 81), not Classroom Manager Delete (area 82).
+            Dim second = run.Query("SELECT [area81], [area82] FROM [tbl_security2] ORDER BY [Dummy_Key]")(0) ' rows in list order
+            Assert.Equal("-1,0", String.Join(",", second.Select(Function(v) CInt(v))))
         End Using
     End Sub
     <Fact>

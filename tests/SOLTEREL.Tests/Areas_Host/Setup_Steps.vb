@@ -289,7 +289,7 @@ Module Setup_Steps
     End Sub
     ''' <summary>
     ''' Security: turns security on and adds the users that job lines 3 on name (each typed, then Enter), each with a
-    ''' password and the first permission of the first list; Close is refused while nobody may open Security Setup,
+    ''' password and the first permission of the first list (the first user also Portrait Manager of the second); Close is refused while nobody may open Security Setup,
     ''' then the first user is given it and Close saves.
     ''' </summary>
     Private Sub Security(window As Security_setup)
@@ -305,6 +305,12 @@ Module Setup_Steps
             window.Level1.SelectedIndex = -1
             window.Level1.SetItemChecked(i, True)
             window.Level1.SelectedIndex = i
+            If i = 0 Then ' and the first user Portrait Manager of the second list
+                Dim portrait As Integer = window.Level2.FindStringExact("Portrait Manager")
+                window.Level2.SelectedIndex = -1
+                window.Level2.SetItemChecked(portrait, True)
+                window.Level2.SelectedIndex = portrait
+            End If
         Next
         Say("USERS " & String.Join("|", window.User.Items.Cast(Of Object)))
         window.btn_Close.PerformClick()
