@@ -57,9 +57,9 @@ Public Class Network_locks
 
     ''' <summary>
     ''' Rebuilds the whole list from the lock tables. The last number on each entry is a kind code:
-    ''' 1 to 9 are one entry per locked record, and 10 and up are one entry per area, added when its
-    ''' table has any row at all. btn_unlock_Click branches on the same codes, so a new lock type
-    ''' needs a matching branch there.
+    ''' 1 to 9 and 18 (venues) are one entry per locked record, and 10 to 17 are one entry per area,
+    ''' added when its table has any row at all. btn_unlock_Click branches on the same codes, so a
+    ''' new lock type needs a matching branch there.
     ''' </summary>
     Sub load_locks()
         Dim list_item_v As String
@@ -165,7 +165,7 @@ Public Class Network_locks
         For x = 0 To MaxRowSV
             list_item_v = ViewSV("Venue_Project_Name", x) & " Venue"
             value_v = ViewSV("Venue_Project_Id", x)
-            Locks.Items.Add(New ItemData5(list_item_v, value_v, 3))
+            Locks.Items.Add(New ItemData5(list_item_v, value_v, 18))
         Next
         OpenSV("tbl_Asset_locked_area")
         If MaxRowSV > -1 Then
@@ -316,6 +316,17 @@ Public Class Network_locks
                     OpenSE("tbl_Asset_locked_area")
                     DeleteAllRowsSE()
                     SaveSE()
+                End If
+                If CType(Locks.Items(n), ItemData5).Value2 = 18 Then
+                    locked_v = CType(Locks.Items(n), ItemData5).Value1
+                    OpenSE("tbl_venue_locked")
+                    For x = 0 To MaxRowSE
+                        If locked_v = ViewSE("Venue_Project_Id", x) Then
+                            DeleteRowSE(x)
+                            SaveSE()
+                            Exit For
+                        End If
+                    Next
                 End If
             End If
         Next

@@ -108,6 +108,22 @@ Public Class Settings_Tests
     End Sub
 
     <Fact>
+    Public Sub A_venue_left_locked_in_network_mode_is_unlocked_in_Network_Locked_Files()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim shared_folder As String = run.Root & "server"
+            Directory.CreateDirectory(shared_folder)
+            Assert.Contains("MESSAGE Success - This edition of Pastoral Care now has its data files setup on your network.", run.Run(37, "network folder", shared_folder))
+            Dim family As String = shared_folder & "/PC_14/Training/" & Family_DB
+            Job_Host_Run.Execute(family, "INSERT INTO [tbl_venue_locked] ([Venue_Project_Id], [Venue_Project_Name]) VALUES (2, 'Hall')")
+            Dim output As String = run.Run(38, "unlock")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("LOCKS Hall Venue", output)
+            Assert.Contains("MESSAGE Success - All chosen locks have been removed", output)
+            Assert.Empty(Job_Host_Run.Query(family, "SELECT [Venue_Project_Id] FROM [tbl_venue_locked]"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Network_Locked_Files_outside_network_mode_says_so_and_closes()
         Using run As New Areas_Run({"Smith", "John"})
             Dim output As String = run.Run(38, "locks")
