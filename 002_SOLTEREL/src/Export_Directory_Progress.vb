@@ -483,7 +483,7 @@ Public Class Export_Directory_Progress
             occupation = ""
 
 
-            For inc_persn_id As Integer = 0 To 100
+            For inc_persn_id As Integer = 0 To UBound(Person_id)
                 '............. each person
 
                 Dim location As Object
@@ -493,8 +493,8 @@ Public Class Export_Directory_Progress
                 ppid = Person_id(inc_persn_id)
 
 
-                ' The loop stops at the first id that is not above 0. Ids are filled from index 0
-                ' with no gaps, so this marks the end of the family.
+                ' The loop stops at the first id that is not above 0, or after the last of the 51 slots.
+                ' Ids are filled from index 0 with no gaps, so this marks the end of the family.
                 If ppid > 0 Then
                     location = Dtset_S_E2.Tables("QRY_1").Select("person_id=" + CStr(ppid))
                     Dim Position As Integer

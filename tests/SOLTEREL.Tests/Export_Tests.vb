@@ -99,6 +99,22 @@ Public Class Directory_Export_Tests
             Assert.True(archive.Contains("Family_Details.dat") AndAlso archive.Contains("Personal_Details.dat"))
         End Using
     End Sub
+
+    ''' <summary>A family of 51 members, the most a family's record holds, is exported with the family after it.</summary>
+    <Fact>
+    Public Sub Directory_Export_writes_a_family_of_51_members_and_the_families_after_it()
+        Dim members = Enumerable.Range(1, 51).Select(Function(n) "Member" & n)
+        Using run As New Areas_Run({"Abbott"}.Concat(members).ToArray(), {"Brown", "Ann"})
+            For Each family In {"1 Abbott", "2 Brown"}
+                run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (?, ?)", CInt(family.Split(" "c)(0)), family.Split(" "c)(1))
+            Next
+            Dim output As String = run.Run(21, "directory", run.Root & "directory.zip")
+            Assert.DoesNotContain("ERROR", output) ' the 52nd slot of a 51-slot family read: "Index was outside the bounds of the array"
+            Assert.Contains("MESSAGE The 'Directory' export file has been created", output)
+            Dim people As String = IO.File.ReadAllText(run.Data & "Directory_Setup/Compile/Personal_Details.dat")
+            Assert.True(people.Contains("Member51") AndAlso people.Contains("Ann"), people)
+        End Using
+    End Sub
 End Class
 
 ''' <summary>Smartphone (main-menu entry "Smart Phone"), run in Areas_Host from 002's start.</summary>
