@@ -77,8 +77,10 @@ Public Class Pastoral_Visitation_Edit
       Next
 
       For extra As Integer = 0 To Team_member.Rows.Count - 1
-        ' Cells(2) is the hidden ID column holding person_id.
+        ' Cells(2) is the hidden ID column holding person_id. The saved member becomes the current row,
+        ' which Update reads.
         If person_id = Team_member.Rows(extra).Cells(2).Value Then
+          Team_member.CurrentCell = Team_member.Rows(extra).Cells(1)
           Team_member.Rows(extra).Selected = True
         End If
       Next

@@ -38,6 +38,25 @@ Public Class Visitation_Tests
         Directory.Delete(FilePath.GetFullPath(data & "../../"), True) ' the test's own folder (solterel-<guid>) only
     End Sub
 
+    ''' <summary>A request for the Smiths given to Mary, the Elders' second member, is edited and Updated as it opens: it stays Mary's.</summary>
+    <Fact>
+    Public Sub An_edited_request_updated_as_it_opens_stays_with_its_member()
+        Dim data As String = Lay_Out()
+        Dim file As String = data & "Training/" & Family_DB
+        Run_Sql(file, "INSERT INTO [tbl_visitation_setup] ([Team_Id], [Team], [Team_position]) VALUES (1, 'Elders', 1)",
+                "INSERT INTO [tbl_visitation_team_members] ([Person_id], [team_id], [position1]) VALUES (3, 1, 1)",
+                "INSERT INTO [tbl_visitation_team_members] ([Person_id], [team_id], [position1]) VALUES (2, 1, 2)",
+                "INSERT INTO [tbl_visitation_request] ([Person_id], [surname_id], [team_id], [Pre_notes], [Request_Date], [Requested_by]) VALUES (2, 1, 1, 'Call first', #12/20/2026#, 'Ann Office')")
+        Dim output As String = Work_Job(data, "edit")
+        Assert.DoesNotContain("ERROR", output)
+        Assert.Contains("EDIT Smith Mary" & vbLf, output.Replace(vbCr, ""))
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
+            con.Open()
+            Assert.Equal(2, CInt(New OleDb.OleDbCommand("SELECT [Person_id] FROM [tbl_visitation_request]", con).ExecuteScalar())) ' was 3, Ann, the grid's first row
+        End Using
+        Directory.Delete(FilePath.GetFullPath(data & "../../"), True) ' the test's own folder (solterel-<guid>) only
+    End Sub
+
     <Fact>
     Public Sub Team_members_and_family_targets_are_set_and_the_team_report_prints_them()
         Dim data As String = Lay_Out()

@@ -34,6 +34,7 @@ Module Visit_Roll_Roster_Host
             End If
             Select Case args(0)
                 Case "visit" : Visit(menu)
+                Case "edit" : Edit(menu)
                 Case "teams" : Visitation_Steps.Teams(menu)
                 Case "settings" : Visitation_Steps.Settings(menu)
             End Select
@@ -72,6 +73,28 @@ Module Visit_Roll_Roster_Host
         people.CurrentCell = people.Rows(0).Cells(0)
         Press(pv.btn_Complete)
         Console.WriteLine("VISITS " & String.Join("|", people.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & ";" & r.Cells(2).Value & ";" & r.Cells(3).Value)))
+    End Sub
+
+    ''' <summary>Visitation Management: the Smith family's current requests viewed, the first edited and Updated as it opens.</summary>
+    Private Sub Edit(menu As MainMenu)
+        Dim pv As Pastoral_Visitation = CType(Open_Area(menu.menu_List0, "Visitation Management"), Pastoral_Visitation)
+        Answers("Visitation_Load_Setup") = Sub(f) CType(f, Visitation_Load_Setup).Btn_ok.PerformClick()
+        Answers("Pastoral_Visitation_Current") = Sub(f)
+                                                     Press(CType(f, Pastoral_Visitation_Current).Button1)
+                                                     f.Close()
+                                                 End Sub
+        Answers("Pastoral_Visitation_Edit") = Sub(f)
+                                                  Dim e = CType(f, Pastoral_Visitation_Edit)
+                                                  Console.WriteLine("EDIT " & Grid(e, "Team_member").CurrentRow.Cells(1).Value)
+                                                  Press(e.btn_Request)
+                                                  e.Close()
+                                              End Sub
+        Dim people As DataGridView = Grid(pv, "Visit_people")
+        pv.Item_list.SelectedIndex = 0
+        pv.ToolStripButton_Load.PerformClick()
+        people.CurrentCell = people.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value).StartsWith("Smith")).Cells(0)
+        Press(pv.Btn_View)
+        Wait(1000)
     End Sub
 
     ''' <summary>A click on a button, as PerformClick gives it where the window is in view.</summary>
