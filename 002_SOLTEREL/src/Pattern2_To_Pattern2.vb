@@ -198,19 +198,9 @@ Module Pattern2_To_Pattern2
                     StartDate2_O = StartDate2_O.AddMinutes(DBPeriodMins)
 
                     ' The new occurrence uses the outer date with the form's start time, with
-                    ' seconds zeroed.
+                    ' seconds zeroed. Both occurrences stand on their own dates, so a booking that
+                    ' runs overnight reaches into the next day through its length.
                     FinishDate = New DateTime(Pattern2_Date_Start.Year, Pattern2_Date_Start.Month, Pattern2_Date_Start.Day, Form_Start.Hour, Form_Start.Minute, 0)
-
-                    ' When either booking runs overnight, the new occurrence moves back a day if
-                    ' the stored date is later, and forward a day otherwise, including when the
-                    ' dates are equal.
-                    If CND1 = True Or CND2 = True Then
-                        If StartDate.Date > Pattern2_Date_Start.Date Then
-                            FinishDate = FinishDate.AddDays(-1)
-                        Else
-                            FinishDate = FinishDate.AddDays(1)
-                        End If
-                    End If
 
                     Dim FinishDate2 As DateTime = FinishDate
                     ' Only the hour and minute of Booking_Period are used. For example, 02:30 adds
@@ -219,8 +209,8 @@ Module Pattern2_To_Pattern2
                     FinishDate2 = FinishDate2.AddMinutes(Booking_Period.Value.Minute)
 
                     If OverlappingPeriods((StartDate1_O), StartDate2_O, FinishDate, FinishDate2) = True Then
-                        ' Exclusions are tested against the new occurrence's date after any day
-                        ' shift, not against the stored date.
+                        ' Exclusions are tested against the new occurrence's date, not against the
+                        ' stored date.
                         If Check_Pattern_Window_Exclusion(FinishDate, Exclusion_Dates) = False Then
                             If Check_Pattern_DB_Exclusion(FinishDate, id, Bk_Venue_id, first_time_exclusion) = False Then
                                 Return True

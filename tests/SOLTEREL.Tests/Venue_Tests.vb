@@ -66,6 +66,19 @@ Public Class Venue_Tests
         End Using
     End Sub
 
+    ''' <summary>A weekly Wednesday booking from 22:00 to midnight stands; a weekly Wednesday booking at 23:00 for an hour clashes with it.</summary>
+    <Fact>
+    Public Sub A_weekly_booking_clashes_with_a_weekly_booking_running_to_midnight_on_the_same_day()
+        Using run As New Areas_Run({"Smith", "John"})
+            Two_Bookings(run)
+            run.Execute("UPDATE [tbl_venue_booking] SET [Booking_Start] = ?, [Booking_Finish] = ?, [Booking_Type] = 3, [Pattern2_Week] = 0, [Pattern2_Day] = 3, [Pattern2_Date_Start] = ?, [Pattern2_Date_Finish] = ? WHERE [Booking_ID] = 1",
+                        New Date(2027, 3, 3, 22, 0, 0), New Date(2027, 3, 4), New Date(2027, 3, 3), New Date(2027, 3, 31))
+            Dim output As String = run.Run(44, "book", "Hall A|Choir|Ann Office|2027-03-03 23:00|1|check|weekly|2027-03-31").Replace(vbCr, "")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("CONFLICTS 1: Wedding in Hall A", output) ' was "No Conflicts Exist": the new booking was moved to the Thursday
+        End Using
+    End Sub
+
     <Fact>
     Public Sub A_venue_report_prints_the_bookings_of_the_rooms_chosen()
         Using run As New Areas_Run({"Smith", "John"})

@@ -52,7 +52,8 @@ Module Venue_Steps
     ''' <summary>
     ''' Make Booking: each input line (rooms split by commas|event|administrator|yyyy-MM-dd HH:mm|hours|check or book, then
     ''' the contact's surname,given,email, or for a pattern 1 booking: its weeks of the month (digits)|last date|an exclusion
-    ''' period from~to or nothing) entered, then Check Conflict or Book pressed; a line "new" presses New; then Close.
+    ''' period from~to or nothing, or for a weekly pattern 2 booking: weekly|last date) entered, then Check Conflict or Book
+    ''' pressed; a line "new" presses New; then Close.
     ''' </summary>
     Public Sub Booking(form As Make_Booking)
         For Each line In Input
@@ -81,7 +82,11 @@ Module Venue_Steps
                 Dim contact = b(6).Split(","c)
                 Type_In(form.Contact_Surname, contact(0)) : Type_In(form.Contact_Given, contact(1)) : Type_In(form.Contact_Email, contact(2))
             End If
-            If b.Length > 7 Then
+            If b.Length = 8 AndAlso b(6) = "weekly" Then
+                form.Pattern_Book2.Checked = True
+                form.Pattern2_Week.SelectedIndex = 0 : form.Pattern2_Day.SelectedIndex = start.DayOfWeek
+                form.Pattern2_Start.Value = start.Date : form.Pattern2_Finish.Value = Date.ParseExact(b(7), "yyyy-MM-dd", Nothing)
+            ElseIf b.Length > 7 Then
                 form.Pattern_Book1.Checked = True
                 form.Pattern_Available_Day.SelectedIndex = start.DayOfWeek
                 For Each box In {form.Bk1, form.Bk2, form.Bk3, form.Bk4, form.Bk5}
