@@ -309,7 +309,7 @@ Module Customs_Main_Report
         Dim Project As FileStream = Nothing
 
         Try
-            Dim binary As BinaryFormatter = New BinaryFormatter
+            Dim binary As BinaryFormatter = New BinaryFormatter With {.Binder = New Custom_Structure_Binder}
             Project = New FileStream(File_To_Load, FileMode.Open, FileAccess.Read)
             Dim Custom_Report1 As Custom_Report.Custom_Structure.Page_Setup
             Dim Main_Report_Objects() As Custom_Report.Custom_Structure.Main_Report_Objects

@@ -13,7 +13,7 @@ Module Directory_Save_Load
             If Not File.Exists(fl) Then Exit Sub
             Dim bf As IO.FileStream = Nothing
             Try
-                Dim binary_file As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                Dim binary_file As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter With {.Binder = New Custom_Structure_Binder}
                 bf = New IO.FileStream(fl, IO.FileMode.Open)
 
                 bf.Position = 0

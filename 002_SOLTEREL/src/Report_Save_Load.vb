@@ -4,7 +4,7 @@ Module Report_Save_Load
         Dim ErrString As String
         Try
             Try
-                Dim Formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                Dim Formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter With {.Binder = New Custom_Structure_Binder}
                 Using streamRead As New System.IO.FileStream(fl, System.IO.FileMode.Open)
                 streamRead.Position = 0
                 custom = Formatter.Deserialize(streamRead)

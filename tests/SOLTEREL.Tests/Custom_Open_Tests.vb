@@ -34,6 +34,18 @@ Public Class Custom_Open_Tests
     End Sub
 
     <Fact>
+    Public Sub Custom_Report_Designer_refuses_a_report_file_that_holds_another_type()
+        Using run As New Areas_Run({"Smith", "John"})
+            Using file As New FileStream(run.Data & "Training/Custom/Other.CsR", FileMode.Create) ' a Hashtable where the page setup belongs
+                Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(file, New Collections.Hashtable From {{"Page_setting", 1}})
+            End Using
+            Dim output As String = run.Run(22, "custom open", "Other")
+            Assert.Contains("MESSAGE Pastoral Care was unable to load the 'Custom Directory' file because it is corrupt.", output)
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Custom_Directory_Designer_opens_a_saved_directory_and_runs_it()
         Using run As New Areas_Run({"Smith", "John", "Mary"}, {"Brown", "Ann"})
             run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
