@@ -41,12 +41,12 @@ Module Common_DataGrid
         '****************************************************************
         If row = -1 Then
             If Data_Grid.CurrentCell IsNot Nothing AndAlso Data_Grid.CurrentCell.RowIndex > -1 AndAlso Data_Grid.CurrentCell.ColumnIndex > -1 Then
-                GridDesc = Data_Grid.Rows(Data_Grid.CurrentCell.RowIndex).Cells(Data_Grid.CurrentCell.ColumnIndex).Value
+                GridDesc = Data_Grid.Rows(Data_Grid.CurrentCell.RowIndex).Cells(Data_Grid.CurrentCell.ColumnIndex).Value?.ToString
             Else
                 GridDesc = Nothing
             End If
         Else
-            GridDesc = Data_Grid.Rows(row).Cells(column).Value
+            GridDesc = Data_Grid.Rows(row).Cells(column).Value?.ToString
         End If
     End Function
     Function GridItemD(ByVal Data_Grid As DataGridView, Optional ByVal row As Integer = -1, Optional ByVal column As Integer = -1) As Object
