@@ -40,7 +40,7 @@ Module DB_Access
                 End If
                 dataAdapterV = New OleDb.OleDbDataAdapter(sql, adoconnection)
                 dataAdapterV.Fill(MyDataSetV, Tbl_id(RowCount))
-                MaxRowMV(p) = MyDataSetV.Tables(Tbl_id(RowCount)).Rows.Count - 1
+                MaxRowMV(RowCount) = MyDataSetV.Tables(Tbl_id(RowCount)).Rows.Count - 1
                 dataAdapterV.Dispose()
             End If
         Next RowCount
