@@ -756,8 +756,9 @@ Public Class Email_Roster_Create
                 End If
             Next
         End If
-        ' When no living person matches, no PDF is exported and this recipient's attachment list
-        ' is left as it was.
+        ' The previous recipient's personal roster is removed first, so when no living person
+        ' matches, no PDF is exported and none is attached.
+        mailer.Message.Attachments.Remove("Personal_Roster.pdf")
         If Master_Table.Rows.Count > 0 Then
 
 
@@ -782,9 +783,6 @@ Public Class Email_Roster_Create
             If File.Exists(Path1) Then File.Delete(Path1)
             pdf.Export(rpti.Document, Path1)
 
-            ' Removing by name before adding keeps one copy of each PDF when the same mailer is
-            ' reused for the next recipient.
-            mailer.Message.Attachments.Remove("Personal_Roster.pdf")
             If File.Exists(Path1) Then mailer.AddAttachment(Path1)
 
             If Roster_Email_Add_church_roster = -1 Then

@@ -224,6 +224,25 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>Mary, deceased, is rostered after John: her email carries no personal roster, nor John's.</summary>
+    <Fact>
+    Public Sub A_roster_email_to_a_deceased_member_after_another_carries_no_personal_roster_of_the_other()
+        Using run = Roster_Run()
+            run.Execute("INSERT INTO [tbl_roster_build] ([Roster_people_id], [Date_id]) VALUES (11, 1), (12, 1)")
+            run.Execute("UPDATE [tbl_people] SET [Decease] = -1 WHERE [Person_ID] = 2")
+            run.Execute("INSERT INTO [tbl_roster_master_duty] ([master_duty_id], [master_duty]) VALUES (1, 'Welcomers')")
+            run.Execute("UPDATE [tbl_roster_duty] SET [master_duty_id] = 1")
+            Email_Setup(run)
+            Dim output As String = run.Run(6, "email roster", "Your roster", "Dear all, your roster is attached.")
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("SEND Smith John john@church.test|Smith Mary mary@church.test", output)
+            Dim queued = Directory.GetFiles(run.Data & "Local_settings/Email_Queue/Email_To_Send", "*.Qml").Select(Function(f) IO.File.ReadAllText(f)).ToList()
+            Assert.Equal(2, queued.Count)
+            Assert.Contains("Personal_Roster.pdf", queued.Single(Function(q) q.Contains("<john@church.test>")))
+            Assert.DoesNotContain("Personal_Roster.pdf", queued.Single(Function(q) q.Contains("<mary@church.test>")))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Roster_settings_save_two_events_with_their_duties_an_empty_name_refused()
         Using run = Families()
