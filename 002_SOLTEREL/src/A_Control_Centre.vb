@@ -204,7 +204,7 @@ Module A_Control_Centre
         Cloud_Name(pos) = "Weekly Records Setup"
         Cloud_Delete_id(pos) = pos
         pos = pos + 1
-        Cloud_Suffex(pos) = "*.CFN"
+        Cloud_Suffex(pos) = "*.CWU"
         Cloud_Name(pos) = "Weekly Record"
         Cloud_Delete_id(pos) = pos
         pos = pos + 1
