@@ -1464,7 +1464,7 @@ Public Class B_Flexible_Email_Control
     End Sub
     Private Sub save_email()
         Dim strings As String
-        Dim gg2 As Integer
+        Dim gg2 As Integer = Cloud_Emails_Active
 
         Try
 

@@ -793,7 +793,7 @@ Public Class C_Flexible_Email_Control
     ''' </summary>
     Private Sub save_email()
         Try
-            Dim cloud_server_setting As Integer
+            Dim cloud_server_setting As Integer = Cloud_Emails_Active
 
             Cloud_Email_Template_Change_Update()
 
