@@ -60,6 +60,26 @@ Public Class Cloud_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' In Cloud mode, with Email Templates enabled at the office: a financial date note waiting to be sent is listed once,
+    ''' as itself; an email saved as a template offers to update the office.
+    ''' </summary>
+    <Fact>
+    Public Sub Cloud_mode_lists_a_waiting_date_note_once_and_offers_a_saved_email_template_to_the_office()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Execute("UPDATE [tbl_personal_details] SET [Personal_Email] = 'john@church.test' WHERE [Person_ID] = 1")
+            Dim cloud As String = Office_And_Guest(run)
+            IO.File.WriteAllLines(cloud & "Last_Update.dat", {"Emails"}) ' as the office's Cloud Host writes it with Email Templates enabled
+            Directory.CreateDirectory(run.Data & "Cloud/letter") ' the Cloud copies' letter and email template folders, which the layout leaves out
+            Directory.CreateDirectory(run.Data & "Cloud/Email")
+            Dim output As String = run.Run(2, "cloud files", "john", "Choir")
+            Assert.Contains("CLOUD -1 Cloud Mode - St Test | Smith|John|", output)
+            Assert.Contains("WAITING Financial Date Notes" & vbLf, output)
+            Assert.Contains("MESSAGE Currently you are in Cloud mode and this Email Template has been saved locally", output)
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
+
     ''' <summary>The office's database (its families and the person ids it has given) published, and this computer its Cloud guest.</summary>
     Private Shared Function Office_And_Guest(run As Areas_Run) As String
         run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")

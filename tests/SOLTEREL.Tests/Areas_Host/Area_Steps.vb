@@ -109,6 +109,7 @@ Module Area_Steps
             Case "custom receipts" : Custom_Steps.Receipts(job.Skip(2).ToArray())
             Case "sync" : Cloud_Steps.Sync()
             Case "synced" : Cloud_Steps.Synced()
+            Case "cloud files" : Cloud_Steps.Files()
             Case "charts" : Dashboard_Steps.Charts()
             Case "group charts" : Dashboard_Steps.Group_Charts()
             Case "weekly chart" : Dashboard_Steps.Weekly_Chart(job.Skip(2).ToArray())

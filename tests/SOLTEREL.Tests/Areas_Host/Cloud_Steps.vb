@@ -16,7 +16,7 @@ Module Cloud_Steps
     Private presses As Integer
 
     Public Function Answer(window As Form) As Boolean
-        If Job.ElementAtOrDefault(1) <> "sync" AndAlso Job.ElementAtOrDefault(1) <> "synced" Then Return False
+        If Job.ElementAtOrDefault(1) <> "sync" AndAlso Job.ElementAtOrDefault(1) <> "synced" AndAlso Job.ElementAtOrDefault(1) <> "cloud files" Then Return False
         If TypeOf window Is Cloud_Load OrElse TypeOf window Is Cloud_Upload_Sync Then Return True ' they close themselves when done
         If TypeOf window Is Cloud_Option Then
             window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Cloud_Option).btn_Cloud.PerformClick))
@@ -30,6 +30,14 @@ Module Cloud_Steps
                                                      search.Find.Text = Job(2)
                                                      search.btn_search.PerformClick()
                                                      search.btn_address_open.PerformClick()
+                                                 End Sub))
+            Return True
+        End If
+        If TypeOf window Is Cloud_Sync_Info Then ' the items waiting to be sent printed, then Close
+            Dim grid = CType(window.Controls.Find("Sync_data", True)(0), DataGridView)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Say("WAITING " & String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value)))
+                                                     Click_On(CType(window, Cloud_Sync_Info).Btn_Close)
                                                  End Sub))
             Return True
         End If
@@ -68,6 +76,22 @@ Module Cloud_Steps
             Global.SOLTEREL.My.MyProject.Forms.MainMenu.Cloud_Syn_Now.PerformClick()
             Pump(5)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Job "cloud files": the family closed, a financial date note waiting to be sent (named as Finance names its date notes),
+    ''' the toolbar's list of items waiting opened (Answer); then the address book's first family emailed and that
+    ''' email saved as a template under job line 4 (Email_Steps).
+    ''' </summary>
+    Public Sub Files()
+        Synced()
+        Opened(Of Editor)().Tool_Close.PerformClick()
+        Pump(5)
+        IO.File.WriteAllText(Cloud_File_Finance_Edit_Notes("20270103"), "")
+        Click_On(Global.SOLTEREL.My.MyProject.Forms.MainMenu.Cloud_DB)
+        Pump(3)
+        Email_Steps.Template = Job(3)
+        Email_Steps.Address_Email()
     End Sub
 
     ''' <summary>Prints the mode, the church loaded and the family open in the Editor (surname|adults|children).</summary>

@@ -166,6 +166,16 @@ Module Email_Steps
         Click_On(menu.btn_address_sms)
     End Sub
 
+    ''' <summary>The main window's Address Book: its first family, Email (the window it opens answered by Flexible).</summary>
+    Public Sub Address_Email()
+        Dim menu As MainMenu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
+        Choose(menu.Address_Book, 0)
+        Click_On(menu.btn_address_email)
+    End Sub
+
+    ''' <summary>The name the flexible email window saves its email under as a template (Save > Save Record) before it closes, if any.</summary>
+    Public Template As String
+
     ''' <summary>The flexible windows load their people as they open: prints the rows loaded, then closes the window.</summary>
     Private Sub Flexible(window As Form)
         ' Its loading dialogs and its Shown (which loads and asks) end first, as a user waits for them.
@@ -189,6 +199,14 @@ Module Email_Steps
             Click_On(mail.ToolStripDropDownButton1, mail.Create_only)
             Pump(3)
         End If
+        If Template IsNot Nothing AndAlso TypeOf window Is B_Flexible_Email_Control Then
+            Dim mail = CType(window, B_Flexible_Email_Control)
+            Choose(mail.Item_list, 1)
+            Type_In(mail.Email_Text, "Dear [Given], welcome.")
+            Type_In(mail.Subject, "Welcome")
+            Click_On(mail.ToolStripButton_Save, mail.Tool_Save_Record)
+            Pump(3)
+        End If
         If TypeOf window Is B_Flexible_Sms_Control Then ' Tracking (answered by Messages_Steps) and its total
             Click_On(CType(window, B_Flexible_Sms_Control).ToolStripButton1_tracking) : Pump(3)
             Say("COUNTED " & CType(window, B_Flexible_Sms_Control).label_Tracking_txt.Text)
@@ -210,6 +228,14 @@ Module Email_Steps
             window.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = attachment
             Dim open = window.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open")
             window.BeginInvoke(New MethodInvoker(Sub() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(open, {EventArgs.Empty})))
+            Return True
+        End If
+        If TypeOf window Is Email_Save AndAlso Template IsNot Nothing Then ' the template's name typed, then Save
+            Dim save = CType(window, Email_Save)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Type_In(save.File_Name, Template)
+                                                     Click_Top(save.btn_group_edit)
+                                                 End Sub))
             Return True
         End If
         If TypeOf window Is Exchange_Prayer_Setup Then ' Prayer_Lines, a line each (Enter ends a line with vbLf under Mono), then Close
