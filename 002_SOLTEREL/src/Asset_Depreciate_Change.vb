@@ -67,8 +67,10 @@ Public Class Asset_Depreciate_Change
             pass1 = 0
             Me.Close()
         Catch ex As Exception
-            ' An empty acquisition age makes CInt throw, which ends up here and closes the dialog.
+            ' An empty acquisition age makes CInt throw, which ends up here and closes the dialog
+            ' as cancelled.
             Call err("Asset Depreciate", ex, "", 0)
+            pass1 = 1
             Me.Close() : Exit Sub
         End Try
     End Sub

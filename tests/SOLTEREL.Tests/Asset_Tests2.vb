@@ -43,6 +43,16 @@ Public Class Asset_Tests2
     End Sub
 
     <Fact>
+    Public Sub Depreciation_with_the_acquisition_age_left_empty_changes_no_asset()
+        Using run = With_Assets("1|Chairs|99||2025-06-01")
+            Dim output = run.Run(49, "depreciate", "tag", "10|1||D")
+            Assert.Contains("ERROR Asset Depreciate", output)
+            Assert.DoesNotContain("MESSAGE All Depreciation changes are now completed", output)
+            Assert.Equal({"1 99"}, Values(run))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Find_People_gives_a_new_asset_its_holder_and_lists_the_assets_that_the_person_chosen_holds()
         Using run = With_Assets("1|Projector|200|John Smith|", "2|Lectern|50|Ann Brown|", "3|Hymn Book|10||")
             Dim output = run.Run(49, "holders", "+Hymnals|Brown Ann", "Smith John", "@Ann Brown", "Smith Mary")
