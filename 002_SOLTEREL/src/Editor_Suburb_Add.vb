@@ -46,8 +46,7 @@ Public Class Editor_Suburb_Add
             temp2 = Trim(Me.postcode_in.Text)
 
             Call DB_Family_Edit_Single.OpenSE("tbl_suburb_setup")
-            ' If no ID is issued, nothing is saved and pass2 is left as it was, but the dialog
-            ' still closes with pass1 = 0.
+            ' If no ID is issued, nothing is saved and the dialog closes as cancelled (pass1 = 1).
             If get_unique_id(unique_holder, 12) = True Then  ' updates unique number table with a new unique ID
                 Call DB_Family_Edit_Single.AddRowSE()
                 Call DB_Family_Edit_Single.RowDataSE("suburb", temp1)
@@ -63,6 +62,10 @@ Public Class Editor_Suburb_Add
                     ' a ☺ typed in either box would shift the fields.
                     Call Cloud_Suburb_Occupation.Create_Cloud_Suburb_New_Item(temp1 & "☺" & temp2 & "☺" & unique_holder)
                 End If
+            Else
+                pass1 = 1
+                Me.Close()
+                Exit Sub
             End If
             PassA = temp1
             PassB = temp2
