@@ -282,7 +282,11 @@ Public Class Move_Student_To_Church_DB
 
             Else 'Means Transfer to New Family ID
                 If MsgBox("Please Confirm you wish to move " & Given & " " & Surname & " to a new family file", vbQuestion + vbOKCancel, Pc) = vbCancel Then Exit Sub
+                ' With no unique surname id Create_New_File writes nothing and leaves surname_id
+                ' at 0, and the transfer stops here.
+                surname_id = 0
                 Call Create_New_File()
+                If surname_id = 0 Then Exit Sub
                 ' Set only when a new family file is created.
                 address_book_refresh = -1
 
@@ -290,9 +294,14 @@ Public Class Move_Student_To_Church_DB
             ' The order matters. Add_To_Family_File sets New_person_id, which the student row and
             ' the portrait use. Create_New_Student_File sets New_Student_id, which the class, sign
             ' and pickup copies use. An exception in any step skips every later step, including
-            ' the delete, and the form stays open.
+            ' the delete, and the form stays open. So does a step that gets no unique id: it writes
+            ' nothing and leaves its id at 0.
+            New_person_id = 0
             Call Add_To_Family_File()
+            If New_person_id = 0 Then Exit Sub
+            New_Student_id = 0
             Call Create_New_Student_File()
+            If New_Student_id = 0 Then Exit Sub
             Call Update_Class_List()
             Call Update_Sign_In_Out_Records()
             Call Update_Portrait()
@@ -517,8 +526,8 @@ Public Class Move_Student_To_Church_DB
         End If
 
 
-        ' If no unique id is obtained, nothing is written and New_person_id keeps its previous
-        ' value for the later steps.
+        ' If no unique id is obtained, nothing is written and New_person_id stays 0, which
+        ' stops the transfer.
         If True = get_unique_id(New_person_id, 2) Then
             Call OpenSE("Tbl_People")
             Call OpenSE3("Tbl_people_Mirror")
@@ -585,8 +594,8 @@ Public Class Move_Student_To_Church_DB
     Sub Create_New_Student_File()
         ' Upate student ID link
         Call OpenSE("tbl_Sign_Student_Online")
-        ' New_Student_id is set only when a unique id is obtained. The class, sign and pickup
-        ' copies all use it.
+        ' New_Student_id is set only when a unique id is obtained; otherwise it stays 0 and the
+        ' transfer stops. The class, sign and pickup copies all use it.
         If True = get_unique_id(New_Student_id, 88) Then
 
             Call AddRowSE()
