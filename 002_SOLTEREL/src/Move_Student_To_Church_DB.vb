@@ -275,7 +275,7 @@ Public Class Move_Student_To_Church_DB
                 family_transfer_to = ListDesc(Available_members, -1)
 
                 ' A result of -1 stops the transfer before anything is written.
-                If confirm_family_exists(new_member_found) = -1 Then Exit Sub
+                If confirm_family_exists(surname_id) = -1 Then Exit Sub
 
                 If MsgBox("Please Confirm you wish to move " & Given & " " & Surname & " to the " & family_transfer_to & " family file", vbQuestion + vbOKCancel, Pc) = vbCancel Then Exit Sub
 

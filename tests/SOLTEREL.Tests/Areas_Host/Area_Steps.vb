@@ -78,6 +78,7 @@ Module Area_Steps
             Case "bulk email" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().EmailPickupsToolStripMenuItem.PerformClick()
             Case "signin cancel" : Class_Steps.Sign_In_Cancelled()
             Case "move pickup" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ManageParentsPortraitsToolStripMenuItem.PerformClick()
+            Case "move student" : Class_Steps.Input = job.Skip(2).ToArray() : Opened(Of Class_Room_Manager)().ManageClassRoomPortraitsToolStripMenuItem.PerformClick()
             Case "board" : Board(job)
             Case "sms" : Sms(job)
             Case "group email" : Email_Steps.Letter = job.ElementAtOrDefault(2) : Email_Steps.Group("btn_group_email_Click")

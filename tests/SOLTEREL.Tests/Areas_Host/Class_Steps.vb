@@ -446,6 +446,25 @@ Module Class_Steps
         If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel
     End Sub
 
+    ''' <summary>Manage > Students: the visiting student of input line 1 chosen and Move To Church DB pressed; then Close.</summary>
+    Private Sub Move_Student(form As Manage_Student)
+        Choose(form.Student, Pick(form.Student, Input(0)))
+        Press(form.btn_Move_To_DB)
+        If Not form.IsDisposed Then Press(form.Btn_Close)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after its Close
+    End Sub
+
+    ''' <summary>The student move's window: the family of input line 2 chosen and Move To Church DB pressed (its confirmation OK).</summary>
+    Private Sub Move_Student_Into(form As Move_Student_To_Church_DB)
+        Choose(form.Available_members, Pick(form.Available_members, Input(1)))
+        Reply = "OK"
+        Click_On(form.btn_Move_To_DB)
+        Reply = "No"
+        If form.IsDisposed Then Return
+        Press(form.Btn_Close)
+        If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel
+    End Sub
+
     Private ReadOnly seen As New List(Of Form) ' the dialogs in the order they opened
 
     ''' <summary>Runs a step once <paramref name="window"/> is the top dialog (those opened after it, as by its Shown, are gone).</summary>
@@ -517,6 +536,13 @@ Module Class_Steps
             Later(window, Sub() Move_Pickup(pickups), Function() pickups.Pickup.Items.Count > 0)
         ElseIf TypeOf window Is Move_Pickup_To_Church_DB Then
             Later(window, Sub() Move_Into(CType(window, Move_Pickup_To_Church_DB)))
+        ElseIf TypeOf window Is Manage_Student_Filters Then
+            Later(window, Sub() Press(CType(window, Manage_Student_Filters).Btn_Load))
+        ElseIf TypeOf window Is Manage_Student Then
+            Dim students = CType(window, Manage_Student)
+            Later(window, Sub() Move_Student(students), Function() students.Student.Items.Count > 0)
+        ElseIf TypeOf window Is Move_Student_To_Church_DB Then
+            Later(window, Sub() Move_Student_Into(CType(window, Move_Student_To_Church_DB)))
         ElseIf TypeOf window Is A_Sign_In Then
             Dim list = CType(window, A_Sign_In)
             Later(window, Sub() Signing(list), Function() list.Students.Rows.Count > 0)
