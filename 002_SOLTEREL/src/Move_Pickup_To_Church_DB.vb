@@ -229,7 +229,7 @@ Public Class Move_Pickup_To_Church_DB
                 surname_id = CInt(ListItemD(Available_members, -1))
                 family_transfer_to = ListDesc(Available_members, -1)
                 ' A True result stops the transfer before anything is written.
-                If confirm_family_exists(family_check_id) = True Then Exit Sub
+                If confirm_family_exists(surname_id) = True Then Exit Sub
                 If MsgBox("Please Confirm you wish to move " + Given + " " + Surname + " to the " + family_transfer_to + " family file", vbQuestion + vbOKCancel, Pc) =
                     vbCancel Then Exit Sub
             Else

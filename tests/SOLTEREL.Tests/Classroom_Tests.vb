@@ -482,20 +482,21 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
-    ''' <summary>In network mode, Move To Church DB for a visiting student (Lucy, made with the Link window's New Visitor) moves her into the Smiths.</summary>
+    ''' <summary>In network mode, Move To Church DB for a visiting student (Lucy) and a visiting pickup person (Bob), made with the Link window's New Visitor, moves each into the Smiths.</summary>
     <Fact>
-    Public Sub In_network_mode_a_visiting_student_is_moved_into_the_family_chosen()
+    Public Sub In_network_mode_a_visiting_student_and_pickup_person_are_moved_into_the_family_chosen()
         Using run As New Areas_Run()
             Made_By_Hand(run)
-            Dim output As String = run.Run(51, "link", "Green Lucy (v)|Seniors|John")
+            Dim output As String = run.Run(51, "link", "Green Lucy (v)|Seniors|White Bob (v)")
             Dim shared_folder As String = run.Root & "server"
             Directory.CreateDirectory(shared_folder)
             output &= run.Run(37, "network folder", shared_folder)
             output &= run.Run(51, "move student", "Lucy", "Smith")
+            output &= run.Run(51, "move pickup", "Bob", "Smith")
             Assert.DoesNotContain("ERROR", output)
             Assert.DoesNotContain("MESSAGE Unable to access this family file", output)
-            Assert.Contains("MESSAGE Transfer of Lucy Green to the church main database has now been completed", output)
-            Assert.Equal("Smith", Job_Host_Run.Query(shared_folder & "/PC_14/Training/" & Global.SOLTEREL.Startup_Shutdown.Family_DB, "SELECT s.[Surname] FROM [tbl_people] AS p INNER JOIN [tbl_surname] AS s ON p.[Surname_ID] = s.[Surname_ID] WHERE p.[Name] = 'Lucy'").Single()(0))
+            Dim moved = Job_Host_Run.Query(shared_folder & "/PC_14/Training/" & Global.SOLTEREL.Startup_Shutdown.Family_DB, "SELECT p.[Name], s.[Surname] FROM [tbl_people] AS p INNER JOIN [tbl_surname] AS s ON p.[Surname_ID] = s.[Surname_ID] WHERE p.[Name] IN ('Lucy', 'Bob') ORDER BY p.[Name]")
+            Assert.Equal("Bob Smith|Lucy Smith", String.Join("|", moved.Select(Function(r) r(0) & " " & r(1)))) ' in the network's database
         End Using
     End Sub
 End Class
