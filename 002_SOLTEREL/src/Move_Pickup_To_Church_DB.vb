@@ -234,16 +234,25 @@ Public Class Move_Pickup_To_Church_DB
                     vbCancel Then Exit Sub
             Else
                 If MsgBox("Please Confirm you wish to move " + Given + " " + Surname + " to a new family file", vbQuestion + vbOKCancel, Pc) = vbCancel Then Exit Sub
+                ' With no unique surname id Create_New_File writes nothing and leaves surname_id
+                ' at 0, and the transfer stops here.
+                surname_id = 0
                 Create_New_File()
+                If surname_id = 0 Then Exit Sub
                 ' Set only when a new family file is created.
                 address_book_refresh = True
             End If
             ' Order matters: Add_To_Family_File sets New_person_id, which Create_New_Pickup_File
             ' and Update_Portrait use, and Create_New_Pickup_File sets New_Pickup_id, which
             ' Update_Pickup_Link writes. An exception escaping any step jumps to err and skips the
-            ' later steps, including the delete.
+            ' later steps, including the delete. So does a step that gets no unique id: it writes
+            ' nothing and leaves its id at 0.
+            New_person_id = 0
             Add_To_Family_File()
+            If New_person_id = 0 Then Exit Sub
+            New_Pickup_id = 0
             Create_New_Pickup_File()
+            If New_Pickup_id = 0 Then Exit Sub
             Update_Portrait()
             Update_Pickup_Link()
             ' Runs last so that the offline visitor row and its links are only removed after the
