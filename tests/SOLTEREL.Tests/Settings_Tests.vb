@@ -124,6 +124,25 @@ Public Class Settings_Tests
     End Sub
 
     <Fact>
+    Public Sub A_roll_left_loaded_in_network_mode_is_listed_by_name_in_Network_Locked_Files_and_unlocked()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith')")
+            Dim shared_folder As String = run.Root & "server"
+            Directory.CreateDirectory(shared_folder)
+            Assert.Contains("MESSAGE Success - This edition of Pastoral Care now has its data files setup on your network.", run.Run(37, "network folder", shared_folder))
+            Dim open As String = run.Run(0, "roll open", "0|Sunday|Morning", "2026-12-13") ' the roll's own lock, taken as the date loads
+            Assert.DoesNotContain("ERROR", open)
+            Dim locks = Function() Job_Host_Run.Query(shared_folder & "/PC_14/Training/" & Family_DB, "SELECT [roll_locked] FROM [tbl_roll_locked]")
+            Assert.Single(locks())
+            Dim output As String = run.Run(38, "unlock")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("LOCKS Sunday Roll Project", output)
+            Assert.Contains("MESSAGE Success - All chosen locks have been removed", output)
+            Assert.Empty(locks())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Network_Locked_Files_outside_network_mode_says_so_and_closes()
         Using run As New Areas_Run({"Smith", "John"})
             Dim output As String = run.Run(38, "locks")

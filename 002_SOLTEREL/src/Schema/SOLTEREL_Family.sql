@@ -5005,9 +5005,9 @@ CREATE VIEW [qry_load_master_duty] AS
 
 CREATE VIEW [qry_locked_careplus] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[compliance] AS [compliance],
-        t0.[compliance_id] AS [compliance_id]
-    FROM [tbl_careplus_locked] AS t0;
+        t1.[compliance] AS [compliance],
+        t0.[CarePlus_locked] AS [compliance_id]
+    FROM ([tbl_careplus_locked] AS t0 LEFT JOIN [tbl_careplus_compliance] AS t1 ON t0.[CarePlus_locked] = t1.[compliance_id]);
 
 CREATE VIEW [qry_locked_family_files] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5023,27 +5023,27 @@ CREATE VIEW [qry_locked_family_personal_id_find] AS
 
 CREATE VIEW [qry_locked_finance] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[finance_project] AS [finance_project],
-        t0.[finance_project_id] AS [finance_project_id]
-    FROM [tbl_finance_locked] AS t0;
+        t1.[finance_project] AS [finance_project],
+        t0.[finance_locked] AS [finance_project_id]
+    FROM ([tbl_finance_locked] AS t0 LEFT JOIN [tbl_finance_project] AS t1 ON t0.[finance_locked] = t1.[finance_project_id]);
 
 CREATE VIEW [qry_locked_library] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[library_id] AS [library_id],
-        t0.[library_name] AS [library_name]
-    FROM [tbl_library_locked] AS t0;
+        t0.[library_locked] AS [library_id],
+        t1.[library_name] AS [library_name]
+    FROM ([tbl_library_locked] AS t0 LEFT JOIN [tbl_library_name] AS t1 ON t0.[library_locked] = t1.[library_ID]);
 
 CREATE VIEW [qry_locked_roll] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[roll_project] AS [roll_project],
-        t0.[roll_project_id] AS [roll_project_id]
-    FROM [tbl_roll_locked] AS t0;
+        t1.[Roll_project] AS [roll_project],
+        t0.[roll_locked] AS [roll_project_id]
+    FROM ([tbl_roll_locked] AS t0 LEFT JOIN [tbl_roll_project] AS t1 ON t0.[roll_locked] = t1.[Roll_project_id]);
 
 CREATE VIEW [qry_locked_roster] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[roster_project] AS [roster_project],
-        t0.[roster_project_id] AS [roster_project_id]
-    FROM [tbl_roster_locked] AS t0;
+        t1.[Roster_Project] AS [roster_project],
+        t0.[Roster_locked] AS [roster_project_id]
+    FROM ([tbl_roster_locked] AS t0 LEFT JOIN [tbl_roster_project] AS t1 ON t0.[Roster_locked] = t1.[roster_project_id]);
 
 CREATE VIEW [qry_locked_venue] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
@@ -5053,9 +5053,9 @@ CREATE VIEW [qry_locked_venue] AS
 
 CREATE VIEW [qry_locked_weekly] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],
-        t0.[weekly_project] AS [weekly_project],
-        t0.[weekly_project_id] AS [weekly_project_id]
-    FROM [tbl_weekly_locked] AS t0;
+        t1.[Weekly_project] AS [weekly_project],
+        t0.[weekly_locked] AS [weekly_project_id]
+    FROM ([tbl_weekly_locked] AS t0 LEFT JOIN [tbl_weekly_project] AS t1 ON t0.[weekly_locked] = t1.[Weekly_project_id]);
 
 CREATE VIEW [qry_map_distance_denisity] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

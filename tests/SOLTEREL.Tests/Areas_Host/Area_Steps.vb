@@ -43,6 +43,7 @@ Module Area_Steps
             Case "weekly notes" : Roll_Steps.Weekly_Notes(job.Skip(2).ToArray())
             Case "roll setup" : Roll_Steps.Setup_Job(job.Skip(2).ToArray())
             Case "roll again" : Roll_Steps.Roll_Again(job.Skip(2).ToArray())
+            Case "roll open" : Roll_Steps.Roll_Open(job.Skip(2).ToArray())
             Case "finance again" : Roll_Steps.Finance_Again(job.Skip(2).ToArray())
             Case "roll report" : Roll_Steps.Roll_Report(job.Skip(2).ToArray())
             Case "finance analysis" : Roll_Steps.Finance_Analysis(job.Skip(2).ToArray())

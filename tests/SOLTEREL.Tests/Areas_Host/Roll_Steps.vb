@@ -210,6 +210,19 @@ Module Roll_Steps
     End Sub
 
     ''' <summary>
+    ''' Roll: a new date (input line 1, yyyy-mm-dd) loaded for the project made; the run then ends with it loaded, as a
+    ''' program ended during a roll leaves it (in network mode, locked).
+    ''' </summary>
+    Public Sub Roll_Open(input As String())
+        input = Made(3, input)
+        Dim form = Opened(Of SOLTEREL.Roll)()
+        form.Add_Record.Checked = True
+        form.add_date.Value = Date.Parse(input(0))
+        form.ToolStripButton_Load.PerformClick()
+        Pump(10)
+    End Sub
+
+    ''' <summary>
     ''' Roll, a date saved before (input line 1): reopened with View / Alter; the first person present has each checked
     ''' attendance unticked (back to absent); saved (Yes); then the same date tried again as a new date.
     ''' </summary>
