@@ -53,7 +53,7 @@ Public Class B_Flexible_Email_Control
     Dim mem_email_mode As Integer
     Dim Original_caption As String
     ''' <summary>
-    ''' Set to -1 when mode 3 finds no addresses and the form has disposed itself.
+    ''' Set to -1 when mode 3 finds no addresses and the form closes itself.
     ''' </summary>
     Dim exit_program As Integer
 
@@ -275,7 +275,7 @@ Public Class B_Flexible_Email_Control
             If Email_Mode = 3 Then
                 Call load_in_family_email()
                 ' Returning here skips filling the priority and method combos, because the form
-                ' has already been disposed.
+                ' closes.
                 If exit_program = -1 Then Exit Sub
             End If
             If Email_Mode = 6 Then
@@ -808,7 +808,7 @@ Public Class B_Flexible_Email_Control
             Else
                 MsgBox("No emails available from the family file", vbInformation, Pc)
                 exit_program = -1
-                MyBase.Close()
+                BeginInvoke(New MethodInvoker(AddressOf Close)) ' once its dialog runs: Mono fails a dialog closed in its own Load
             End If
 
         Catch ex As Exception
@@ -1949,9 +1949,9 @@ Public Class B_Flexible_Email_Control
 
     Private Sub Main_Menu_Group_Email_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Call B_Flexible_Email_Control_Resize(sender, Dummy)
-        ' Runs once per form. Modes 1, 2, 5 and 7 to 12 load addresses straight away. The cursor
-        ' is freed on every Shown.
-        If loaded_record = 0 Then
+        ' Runs once per form, not on one that closes itself. Modes 1, 2, 5 and 7 to 12 load addresses
+        ' straight away. The cursor is freed on every Shown.
+        If loaded_record = 0 And exit_program = 0 Then
             loaded_record = -1
             If Email_Mode = 1 Or Email_Mode = 2 Or Email_Mode = 5 Or Email_Mode = 7 Or Email_Mode = 8 Or Email_Mode = 9 Or Email_Mode = 10 Or Email_Mode = 11 Or Email_Mode = 12 Then
                 ToolStripButton_Load_Click(sender, Dummy)

@@ -115,6 +115,25 @@ Public Class Email_Tests
     End Sub
 
     ''' <summary>
+    ''' Issue 153: a family added by Add a Family with no email address, emailed twice from the main window's Address Book
+    ''' with the sender set up: 'No emails available' each time, no error, and the main menu usable (before: the window
+    ''' closed in its own Load, then 'Cannot access a disposed object').
+    ''' </summary>
+    <Fact>
+    Public Sub A_family_without_email_is_told_so_and_the_main_menu_goes_on()
+        Using run As New Areas_Run()
+            Email_Setup(run)
+            Assert.DoesNotContain("ERROR", run.Run(1, "family members", "Nomail|Peter"))
+            Dim output As String = run.Run(0, "address email")
+            Assert.Equal(2, output.Split(ChrW(10)).Count(Function(l) l.StartsWith("MESSAGE No emails available from the family file")))
+            Assert.DoesNotContain("Unable to create any emails", output)
+            Assert.DoesNotContain("ERROR", output)
+            Assert.DoesNotContain("EXCEPTION", output)
+            Assert.Contains("MENU usable", output)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The two families added by Add a Family and an Individual Format list of them saved by the Email Manager;
     ''' in Lists' Edit List, Maren Fixed to Osric's personal email: the list loaded and sent from the Email Manager reaches
     ''' the listener for Maren at Osric's address.

@@ -146,6 +146,7 @@ Module Area_Steps
             Case "quick sms" : Messages_Steps.Quick(job(2), job(3))
             Case "sms tracking" : Messages_Steps.Tracking_Sms(job(3))
             Case "address sms" : Email_Steps.Address_Sms()
+            Case "address email" : Email_Steps.Address_Email_Twice()
             Case "registry sms" : Messages_Steps.Registry_Sms(job(2).Split("|"c))
             Case "registry funeral sms" : Messages_Steps.Registry_Funeral_Sms(job(2).Split("|"c))
             Case "sms reminder" : Messages_Steps.Roster_Reminder(job(2))

@@ -173,6 +173,13 @@ Module Email_Steps
         Click_On(menu.btn_address_email)
     End Sub
 
+    ''' <summary>Issue 153: the Address Book's first family emailed twice, as a user tries again; then whether the main menu takes clicks.</summary>
+    Public Sub Address_Email_Twice()
+        Address_Email() : Pump(10)
+        Address_Email() : Pump(10)
+        Say("MENU " & If(Unusable(Global.SOLTEREL.My.MyProject.Forms.MainMenu.Address_Book), "usable"))
+    End Sub
+
     ''' <summary>The name the flexible email window saves its email under as a template (Save > Save Record) before it closes, if any.</summary>
     Public Template As String
 
