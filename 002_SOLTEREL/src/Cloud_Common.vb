@@ -78,20 +78,23 @@ Module Cloud_Common
     End Sub
 
 
-    ''' <summary>A date as the cloud files hold it (the format of 003's Convert_Cloud_Date).</summary>
+    ''' <summary>A date as the cloud records hold it, "Y#M#D#H#Mi#S": 003 reads its first three, five or six
+    ''' parts (Go_Fix_Date, Go_Fix_Date_Time, Go_Fix_Date_Time2).</summary>
     Public Function Convert_Date_For_Cloud(ByVal dt1 As Date) As String
-        Return dt1.ToString("dd/MM/yyyy HH:mm:ss")
+        Return dt1.Year & "#" & dt1.Month & "#" & dt1.Day & "#" & dt1.Hour & "#" & dt1.Minute & "#" & dt1.Second
     End Function
 
-    ''' <summary>The time stamp of a record other than the database's own, in the cloud format.</summary>
+    ''' <summary>The time stamp of a record other than the database's own, "Y,M,D,H,Mi,S" as 003's
+    ''' Get_Guest_Time_Stamp reads it (its records are split on ChrW(9786), or hold it on a line of its own).</summary>
     Public Function Get_Cloud_Other_Date_Stamp(ByVal dt1 As Date) As String
-        Return Convert_Date_For_Cloud(dt1)
+        Return dt1.Year & "," & dt1.Month & "," & dt1.Day & "," & dt1.Hour & "," & dt1.Minute & "," & dt1.Second
     End Function
 
-    ''' <summary>A stored time stamp in the cloud format; an empty one stays empty (as 003's).</summary>
+    ''' <summary>A stored time stamp as 003's Get_Cloud_Date_Stamp gives it, which 003 compares as text with the
+    ''' stamp of a comma-separated family or person change; an empty one stays empty.</summary>
     Public Function Get_Cloud_Date_Stamp(ByVal dt1 As String) As String
         If Len(dt1) = 0 Then Return ""
-        Return Convert_Date_For_Cloud(CDate(dt1))
+        Return CDate(dt1).ToString("dd/MM/yyyy HH:mm:ss")
     End Function
 
     ''' <summary>A value ready for a comma-separated cloud record: its commas as "$@#", which 003's

@@ -80,6 +80,43 @@ Public Class Cloud_Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The guest's class-room changes, written by its own cloud writers as its forms write them, taken in by the office's Cloud
+    ''' Host (003): a sign-in date moved and one deleted (Sign In / Out Load: records 36 and 35), a pickup person's notes (record 9, stamped).
+    ''' </summary>
+    <Fact>
+    Public Sub Guests_class_date_changes_and_stamped_pickup_notes_are_taken_in_by_the_office()
+        Using run As New Areas_Run()
+            Dim office As String = run.Root & "office_host/"
+            SyneRel.Startup_Config.Set_Startup_Values()
+            Areas_Run.Layout("002_SOLTEREL/start.sh", office)
+            IO.File.WriteAllText(office & "local_data_drive.dat", office)
+            SyneRel.Startup_Shutdown.DB_path = office
+            SyneRel.Startup_Shutdown.find_local_drive()
+            SyneRel.Startup_Shutdown.set_path1()
+            SyneRel.Startup_Shutdown.DB_name_path = office & "Pastoral_Care_14_Data/Global/" & Family_DB
+            IO.File.Copy(run.App & "master/" & Family_DB, SyneRel.Startup_Shutdown.DB_name_path)
+            Job_Host_Run.Execute(SyneRel.Startup_Shutdown.DB_name_path, "INSERT INTO [tbl_sign_date] ([Sign_date_Id], [Sign_Date]) VALUES (1, '2016-05-08 00:00:00'), (2, '2016-05-31 00:00:00')")
+            Job_Host_Run.Execute(SyneRel.Startup_Shutdown.DB_name_path, "INSERT INTO [tbl_Sign_Parent_Online] ([adult_id], [Notes], [Time_Stamp]) VALUES (4, '', '2016-05-01 09:00:00')")
+            ' The guest's session file, in the folder the office unpacks it to.
+            Cloud_Active = -1
+            Drop_Box_Guest_Session_Folder = SyneRel.Startup_Shutdown.Update_Unpack_Folder.Replace("\", "/")
+            Cloud_church_pos = 1 : Cloud_File_Id = 1 : Cloud_User_ID = "GUEST"
+            Create_Cloud_People_Record("36☺" & Convert_Date_For_Cloud(New Date(2016, 5, 8)) & "☺" & Convert_Date_For_Cloud(New Date(2016, 5, 15))) ' Sign_In_Out_Load_Settings: Change Date
+            Create_Cloud_People_Record("35☺" & Convert_Date_For_Cloud(New Date(2016, 5, 31)) & "☺" & "") ' Sign_In_Out_Load_Settings: Delete Date
+            Create_Cloud_People_Record("9" & "☺" & 4 & "☺" & Prepare_Comments_For_Cloud("Gate 2, after 3") & "☺" & "" & "☺" & Cloud_Class_Date_TimeStamp(2)) ' Main_Menu_Pickup: Save notes
+            SyneRel.DB_Central_Control_Family.Open_Database()
+            SyneRel.Startup_Shutdown.Mac_address = "902B345ED7BD"
+            SyneRel.A_Properties_Central_Control.Class_Room_People_Properties("Guest", IO.Path.GetFileName(Cloud_File_Class_People()))
+            SyneRel.DB_Central_Control_Family.Close_Database()
+
+            Dim dates = Job_Host_Run.Query(SyneRel.Startup_Shutdown.DB_name_path, "SELECT [Sign_date_Id], [Sign_Date] FROM [tbl_sign_date]")
+            Assert.Equal({"1 2016-05-15"}, dates.Select(Function(r) r(0) & " " & CDate(r(1)).ToString("yyyy-MM-dd")))
+            Dim notes = Job_Host_Run.Query(SyneRel.Startup_Shutdown.DB_name_path, "SELECT [Notes] FROM [tbl_Sign_Parent_Online]")
+            Assert.Equal({"Gate 2, after 3"}, notes.Select(Function(r) CStr(r(0))))
+        End Using
+    End Sub
+
     ''' <summary>The office's database (its families and the person ids it has given) published, and this computer its Cloud guest.</summary>
     Private Shared Function Office_And_Guest(run As Areas_Run) As String
         run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")
