@@ -109,7 +109,11 @@ Public Class Restart_Tests
             Next
             Dim own As String = Environment.GetEnvironmentVariable("XAUTHORITY") ' the test run's display's, which the hosts started later need
             Environment.SetEnvironmentVariable("XAUTHORITY", authority)
-            display = XOpenDisplay(name)
+            For wait As Integer = 1 To 100 ' Xvfb is listed before it takes connections (seen under load)
+                display = XOpenDisplay(name)
+                If display <> IntPtr.Zero Then Exit For
+                Threading.Thread.Sleep(200)
+            Next
             Environment.SetEnvironmentVariable("XAUTHORITY", own)
             Assert.NotEqual(IntPtr.Zero, display)
         End Sub
