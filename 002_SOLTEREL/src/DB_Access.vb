@@ -7,7 +7,7 @@ Module DB_Access
     Public Sub Report_DB(ByVal Tbl() As String, ByVal Tbl_id() As String)
         Dim Y, xx, RowCount As Integer
         Dim sql As String
-        Dim p, f As Integer
+        Dim f As Integer
         Dim MyDataSetV As DataSet
         Dim dbmessage As String
         ' Checks that the Wifi Network is available then it opens the Family Database

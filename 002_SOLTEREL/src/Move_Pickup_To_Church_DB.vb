@@ -218,7 +218,6 @@ Public Class Move_Pickup_To_Church_DB
     ''' visitor.
     ''' </summary>
     Sub Transfer_Pickup()
-        Dim family_check_id As Integer
         Try
             If Available_members.SelectedIndex = -1 Then
                 MsgBox("Please choose which family you would like to transfer " + Given + " " + Surname + " first", vbOKOnly + vbInformation, Pc)

@@ -259,7 +259,6 @@ Public Class Move_Student_To_Church_DB
         Call Transfer_Student()
     End Sub
     Sub Transfer_Student()
-        Dim new_member_found As Integer
         Try
 
             ' A selection is required in both modes, even when the list is disabled for a new
