@@ -115,9 +115,8 @@ Public Class Email_Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 153: a family added by Add a Family with no email address, emailed twice from the main window's Address Book
-    ''' with the sender set up: 'No emails available' each time, no error, and the main menu usable (before: the window
-    ''' closed in its own Load, then 'Cannot access a disposed object').
+    ''' A family added by Add a Family with no email address, emailed twice from the main window's Address Book with the
+    ''' sender set up: 'No emails available' each time, no error, and the main menu usable.
     ''' </summary>
     <Fact>
     Public Sub A_family_without_email_is_told_so_and_the_main_menu_goes_on()

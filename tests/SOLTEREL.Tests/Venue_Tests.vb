@@ -75,7 +75,7 @@ Public Class Venue_Tests
                         New Date(2027, 3, 3, 22, 0, 0), New Date(2027, 3, 4), New Date(2027, 3, 3), New Date(2027, 3, 31))
             Dim output As String = run.Run(44, "book", "Hall A|Choir|Ann Office|2027-03-03 23:00|1|check|weekly|2027-03-31").Replace(vbCr, "")
             Assert.DoesNotContain("ERROR", output)
-            Assert.Contains("CONFLICTS 1: Wedding in Hall A", output) ' was "No Conflicts Exist": the new booking was moved to the Thursday
+            Assert.Contains("CONFLICTS 1: Wedding in Hall A", output)
         End Using
     End Sub
 

@@ -52,7 +52,7 @@ Public Class Visitation_Tests
         Assert.Contains("EDIT Smith Mary" & vbLf, output.Replace(vbCr, ""))
         Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file)
             con.Open()
-            Assert.Equal(2, CInt(New OleDb.OleDbCommand("SELECT [Person_id] FROM [tbl_visitation_request]", con).ExecuteScalar())) ' was 3, Ann, the grid's first row
+            Assert.Equal(2, CInt(New OleDb.OleDbCommand("SELECT [Person_id] FROM [tbl_visitation_request]", con).ExecuteScalar())) ' Mary's, not Ann's (3), the grid's first row
         End Using
         Directory.Delete(FilePath.GetFullPath(data & "../../"), True) ' the test's own folder (solterel-<guid>) only
     End Sub

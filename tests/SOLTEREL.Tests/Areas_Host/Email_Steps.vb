@@ -173,7 +173,7 @@ Module Email_Steps
         Click_On(menu.btn_address_email)
     End Sub
 
-    ''' <summary>Issue 153: the Address Book's first family emailed twice, as a user tries again; then whether the main menu takes clicks.</summary>
+    ''' <summary>The Address Book's first family emailed twice, as a user tries again; then whether the main menu takes clicks.</summary>
     Public Sub Address_Email_Twice()
         Address_Email() : Pump(10)
         Address_Email() : Pump(10)
