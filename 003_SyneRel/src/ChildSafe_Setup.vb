@@ -546,7 +546,7 @@ Module ChildSafe_Setup
                             RowDataSE("Incident_id", Setup_type)
                             RowDataSE("compliance_id", Compliance_type)
                             UpdateRowSE()
-                            Update_Comment_Setup_two_id(Setup_type, Val(New_Data(2)))
+                            Update_Incident_Field_Setup_two_id(Setup_type, Val(New_Data(2)))
                             SaveSE()
                         End If
                     Catch ex As Exception

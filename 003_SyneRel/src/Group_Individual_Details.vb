@@ -39,7 +39,7 @@ Module Group_Individual_Details
                         Change_Update_Ministry(CInt(Val(New_Data(4))))
                     ElseIf data1 = 5 Then
                         person_id = Get_Correct_Person_id(CInt(Val(New_Data(2))))
-                        Group_Id = Get_Ministry_Setup_id(CInt(Val(New_Data(3))))
+                        Group_Id = Get_Medical_Setup_id(CInt(Val(New_Data(3))))
                         Change_Update_Medical()
                     ElseIf data1 = 6 Then
                         ' For change type 3, fields 2 and 3 hold a relationship key and a

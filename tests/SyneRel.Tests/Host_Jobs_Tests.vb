@@ -321,6 +321,43 @@ Public Class Host_Jobs_Tests
     End Sub
 
     <Fact>
+    Public Sub Child_Safe_incident_added_then_renamed_in_a_setup_file_is_renamed_here()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master/SOLTEREL_Family.Pas"), DB_name_path)
+            Open_Database()
+            Mac_address = "902B345ED7BD"
+            ' Incident 75 added to compliance 1 as "Fall", then renamed "Trip".
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "setup.CPS",
+                               {String.Join(ChrW(9786), "24", "1", "75", "Fall", "1"), String.Join(ChrW(9786), "22", "1", "75", "Trip", "1")})
+            ChildSafe_Setup.Check_CarePlus_Application_Setup("Ann", "setup.CPS")
+            Close_Database()
+
+            Assert.Equal({"Trip"}, host.Query(DB_name_path, "SELECT Incident FROM tbl_careplus_incident").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Medical_note_sent_for_a_medical_item_added_in_a_setup_file_is_stored_under_the_id_made_here()
+        Using host As New Host_Folder()
+            host.Set_Paths()
+            DB_name_path = host.Data & "Global/SOLTEREL_Family.Pas"
+            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "master/SOLTEREL_Family.Pas"), DB_name_path)
+            Open_Database()
+            Mac_address = "902B345ED7BD"
+            ' Medical item 76 "Asthma" added, then a note on it for person 5.
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "setup.FMS", {String.Join(ChrW(9786), "3", "10", "76", "Asthma", "1", "60")})
+            File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "groups.GRP", {String.Join(ChrW(9786), "5", "2", "5", "76", "Inhaler")})
+            Family_File_Setup_Values.Check_Family_File_Setup("Ann", "setup.FMS")
+            Group_Individual_Details.Check_Group_Change_Details("Ann", "groups.GRP")
+            Close_Database()
+
+            Assert.Equal({"Asthma Inhaler"}, host.Query(DB_name_path, "SELECT tbl_medical_setup.Medical, Medical_Notes FROM tbl_medical_setup INNER JOIN tbl_medical ON tbl_medical_setup.Medical_Id = tbl_medical.Medical_ID").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Asset_stock_count_sent_again_for_the_same_day_replaces_the_first()
         Using host As New Host_Folder()
             host.Set_Paths()
