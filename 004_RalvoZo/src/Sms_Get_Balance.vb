@@ -67,7 +67,10 @@ Public Class Sms_Get_Balance
                 Close()
             End If
         Catch ex As Exception
+            CursorFree()
             Error_Control.err("SMS get balance", ex, "", 0)
+            pass1 = -1
+            Close()
         End Try
     End Sub
     Private Sub Sms_Get_Balance_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
