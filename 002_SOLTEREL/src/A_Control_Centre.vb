@@ -465,7 +465,7 @@ Module A_Control_Centre
         Cloud_Name(pos) = "Asset Images Updated"
         Cloud_Delete_id(pos) = pos
         pos = pos + 1
-        ' Index 77 matches the ".ALF" files that Create_Cloud_Asset_Alerts appends to.
+        ' Index 77 matches the ".ALF" files that Create_Cloud_Asset_Alerts writes.
         Cloud_Suffex(pos) = "*.ALF"
         Cloud_Name(pos) = "Asset Alerts"
         Cloud_Delete_id(pos) = pos

@@ -59,10 +59,9 @@ Public Class Asset_Alerts_Configure
                 Catch ex As Exception
                     Throw
                 End Try
+                ' An empty grid is sent too, as an empty line, so the cloud drops the removed alerts.
                 If Cloud_Active = -1 Then
-                    If Len(Cloud_Data) > 0 Then
-                        Cloud_Asset.Create_Cloud_Asset_Alerts(Cloud_Data)
-                    End If
+                    Cloud_Asset.Create_Cloud_Asset_Alerts(Cloud_Data)
                 End If
             End If
             Me.Dispose()

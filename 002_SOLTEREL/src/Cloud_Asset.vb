@@ -96,7 +96,8 @@ Module Cloud_Asset
     End Function
 
     ''' <summary>
-    ''' Same pattern as above, for the ".ALF" file.
+    ''' Same pattern as above, for the ".ALF" file, except that the file is rewritten: Cloud_Data is
+    ''' the whole alert list, which replaces every alert in the cloud.
     ''' </summary>
     Public Sub Create_Cloud_Asset_Alerts(Cloud_Data As String)
         Try
@@ -104,7 +105,7 @@ Module Cloud_Asset
             Dim writeback As System.IO.StreamWriter
             filepath = Cloud_File_Asset_Alerts()
             ' create new StreamWriter instance and specify file to write to
-            writeback = New System.IO.StreamWriter(filepath, True)
+            writeback = New System.IO.StreamWriter(filepath, False)
             writeback.WriteLine(Cloud_Data)    ' write statement
             writeback.Close()               ' close StreamWriter
             writeback.Dispose()             ' release resources used by StreamWriter

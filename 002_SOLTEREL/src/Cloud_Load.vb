@@ -107,7 +107,8 @@ Public Sub Get_Extra_allowed()
         Cloud_Emails_Active = 0
         Cloud_SMS_Active = 0
         Cloud_Audio_Active = 0
-        Do While oRead.Peek <> -1
+        ' Without Last_Update.dat oRead is Nothing and no area is on.
+        Do While oRead IsNot Nothing AndAlso oRead.Peek <> -1
             T1 = oRead.ReadLine()
             ' Only the first character of a line is read as the church position, so it is matched
             ' as a single digit.

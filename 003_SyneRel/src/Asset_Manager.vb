@@ -187,6 +187,8 @@ Module Asset_Manager
             Using SR As New IO.StreamReader(Update_Unpack_Folder & File_Name)
             Do While SR.Peek <> -1
                 New_Data = SR.ReadLine.Split("☺"c)
+                ' An empty line is a guest's emptied alert list: it adds no row.
+                If UBound(New_Data) < 1 Then Continue Do
                 ' Each line is "category☺days". Val turns non-numeric text into 0 instead of
                 ' throwing, and CInt then rounds, so "3.7" becomes 4.
                 Category_id = Get_Asset_Category_Setup_id(CInt(Val(New_Data(0))))

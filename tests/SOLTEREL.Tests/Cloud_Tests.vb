@@ -117,6 +117,43 @@ Public Class Cloud_Tests
         End Using
     End Sub
 
+    ''' <summary>An office whose Cloud Host publishes no list of its areas (Last_Update.dat): Cloud mode opens, with none of them.</summary>
+    <Fact>
+    Public Sub Cloud_mode_opens_when_the_office_publishes_no_list_of_its_areas()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim cloud As String = Office_And_Guest(run)
+            IO.File.Delete(cloud & "Last_Update.dat")
+            Dim output As String = run.Run(2, "synced", "john")
+            Assert.Contains("CLOUD -1 Cloud Mode - St Test | Smith|John|", output)
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Asset Compliance Alerts: Audio's alert made before Cloud mode (Audio and Furniture named in Asset Setup) and published by
+    ''' the office; in Cloud mode Furniture's alert added, then every alert removed; the office's Cloud Host takes in the session's alerts.
+    ''' </summary>
+    <Fact>
+    Public Sub Every_asset_alert_removed_in_Cloud_mode_is_removed_at_the_office()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Run(53, "setup", "0|Audio", "0|Furniture")
+            run.Run(49, "asset alerts setup", "Audio|30")
+            Office_And_Guest(run)
+            Dim output As String = run.Run(49, "cloud asset alerts", "Furniture|10")
+            Assert.Contains("ALF " & vbLf, output) ' the alerts left: none
+            Assert.DoesNotContain("ERROR", output)
+            Dim office As String = run.Root & "office_host/Pastoral_Care_14_Data/Church1/" & Family_DB
+            Assert.Single(Job_Host_Run.Query(office, "SELECT [Category_id] FROM [Tbl_Alerts_Asset]"))
+            Dim sent As String = Directory.GetFiles(run.Data & "Local_settings/Cloud_Guest/Sessions", "*.ALF").Single()
+            IO.File.Copy(sent, SyneRel.Startup_Shutdown.Update_Unpack_Folder.Replace("\", "/") & IO.Path.GetFileName(sent))
+            SyneRel.Startup_Shutdown.DB_name_path = office
+            SyneRel.DB_Central_Control_Family.Open_Database()
+            SyneRel.Asset_Manager.Update_Asset_Alerts("Guest", IO.Path.GetFileName(sent))
+            SyneRel.DB_Central_Control_Family.Close_Database()
+            Assert.Empty(Job_Host_Run.Query(office, "SELECT [Category_id] FROM [Tbl_Alerts_Asset]"))
+        End Using
+    End Sub
+
     ''' <summary>The office's database (its families and the person ids it has given) published, and this computer its Cloud guest.</summary>
     Private Shared Function Office_And_Guest(run As Areas_Run) As String
         run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname]) VALUES (1, 'Smith'), (2, 'Brown')")

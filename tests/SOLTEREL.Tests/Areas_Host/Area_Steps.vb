@@ -112,6 +112,7 @@ Module Area_Steps
             Case "sync" : Cloud_Steps.Sync()
             Case "synced" : Cloud_Steps.Synced()
             Case "cloud files" : Cloud_Steps.Files()
+            Case "cloud asset alerts" : Cloud_Steps.Asset_Alerts()
             Case "charts" : Dashboard_Steps.Charts()
             Case "group charts" : Dashboard_Steps.Group_Charts()
             Case "weekly chart" : Dashboard_Steps.Weekly_Chart(job.Skip(2).ToArray())

@@ -16,7 +16,7 @@ Module Cloud_Steps
     Private presses As Integer
 
     Public Function Answer(window As Form) As Boolean
-        If Job.ElementAtOrDefault(1) <> "sync" AndAlso Job.ElementAtOrDefault(1) <> "synced" AndAlso Job.ElementAtOrDefault(1) <> "cloud files" Then Return False
+        If Job.ElementAtOrDefault(1) <> "sync" AndAlso Job.ElementAtOrDefault(1) <> "synced" AndAlso Job.ElementAtOrDefault(1) <> "cloud files" AndAlso Job.ElementAtOrDefault(1) <> "cloud asset alerts" Then Return False
         If TypeOf window Is Cloud_Load OrElse TypeOf window Is Cloud_Upload_Sync Then Return True ' they close themselves when done
         If TypeOf window Is Cloud_Option Then
             window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Cloud_Option).btn_Cloud.PerformClick))
@@ -38,6 +38,20 @@ Module Cloud_Steps
             window.BeginInvoke(New MethodInvoker(Sub()
                                                      Say("WAITING " & String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value)))
                                                      Click_On(CType(window, Cloud_Sync_Info).Btn_Close)
+                                                 End Sub))
+            Return True
+        End If
+        If removing AndAlso TypeOf window Is Asset_Alerts_Configure Then ' each alert clicked, Remove, Yes to its prompt; Close
+            Dim alerts = CType(window, Asset_Alerts_Configure)
+            removing = False
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Reply = "Yes"
+                                                     Do While alerts.Active_Alerts.Rows.Count > 0
+                                                         alerts.Active_Alerts.CurrentCell = alerts.Active_Alerts.Rows(0).Cells(0)
+                                                         Click_On(alerts.Active_Alerts)
+                                                         Click_On(alerts.btn_remove)
+                                                     Loop
+                                                     Click_On(alerts.btn_close)
                                                  End Sub))
             Return True
         End If
@@ -92,6 +106,20 @@ Module Cloud_Steps
         Pump(3)
         Email_Steps.Template = Job(3)
         Email_Steps.Address_Email()
+    End Sub
+
+    Private removing As Boolean
+
+    ''' <summary>
+    ''' Job "cloud asset alerts": in the Asset Manager, the alert of line 3 (category|days) added (Alert_Steps.Asset_Alerts); then
+    ''' Alerts opened again and every alert removed (Answer); the session's asset alerts file printed.
+    ''' </summary>
+    Public Sub Asset_Alerts()
+        Alert_Steps.Asset_Alerts({Job(2)})
+        removing = True
+        Opened(Of A_Assets)().ToolStripButton_Alerts.PerformClick()
+        Pump(5)
+        Say("ALF " & String.Join("|", IO.File.ReadAllLines(Cloud_Asset.Cloud_File_Asset_Alerts())).Replace(ChrW(9786), ":"))
     End Sub
 
     ''' <summary>Prints the mode, the church loaded and the family open in the Editor (surname|adults|children).</summary>
