@@ -54,12 +54,10 @@ Public Class Relationship_Add_Delete
 
             'Write out Cloud File
             If Cloud_Active = -1 Then
-                ' An empty list writes no line. With key 12 and people 5 and 9 the line is
-                ' "6☺3☺12☺5#9".
-                If Len(Connected_people) > 0 Then
-                    Cloud_Data = "6☺3☺" & Relationship_key & "☺" & Connected_people
-                    Cloud_Writer.WriteLine(Cloud_Data)
-                End If
+                ' With key 12 and people 5 and 9 the line is "6☺3☺12☺5#9". An empty list
+                ' gives "6☺3☺12☺", so the cloud drops the removed links too.
+                Cloud_Data = "6☺3☺" & Relationship_key & "☺" & Connected_people
+                Cloud_Writer.WriteLine(Cloud_Data)
 
                 'Close off the cloud file
                 Try
@@ -230,7 +228,8 @@ Public Class Relationship_Add_Delete
     End Sub
 
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
-        Dispose()
+        ' Close, not Dispose: FormClosing saves the changes.
+        Close()
     End Sub
 
     Private Sub Available_Members_DoubleClick(sender As Object, e As EventArgs) Handles Available_Members.DoubleClick

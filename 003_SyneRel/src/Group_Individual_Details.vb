@@ -312,7 +312,9 @@ Module Group_Individual_Details
                 Scrip_id = Get_Relationship_Match_id(CInt(Val(New_Data(2))))
                 OpenSE("SELECT * FROM [Tbl_Relationship_People] WHERE [Relationship_Key_ID]=" & Scrip_id & ";")
                 DeleteAllRowsSE()
-                Rel_id = New_Data(3).Split("#")
+                ' An empty list (the guest removed every linked person) adds no row, and the
+                ' delete is saved on its own.
+                If New_Data(3) > "" Then Rel_id = New_Data(3).Split("#") Else SaveSE()
                 For I As Integer = 0 To UBound(Rel_id)
                     Person_id1 = Get_Correct_Person_id(CInt(Val(Rel_id(I))))
                     AddRowSE()
