@@ -572,8 +572,8 @@ check_progress:
                 End If
                 ' Stall check: the count is sampled at the start of each timer window. If
                 ' Portrait_Error_Check_Count has not changed when the window ends, the engine is
-                ' treated as stuck, the message is shown and waiting stops. Any change starts a
-                ' new window.
+                ' treated as stuck, the message is shown and waiting stops. A change seen when the
+                ' window ends starts a new window.
                 If Portrait_Error_Check_Active = -1 Then
                     If time_check2 = 0 Then
                         time_check2 = timer()
@@ -591,7 +591,6 @@ check_progress:
                                    "If all else fails a function exists within the 'Pastoral Care Doctor' program for rebuilding portrait files into this editions format as previous editions often made the images larger than what is required. The Pastoral Care Dr program is found by pressing the windows Start button and choosing the Pastoral Care program group.", MsgBoxStyle.Information, Pc)
                             Exit While
                         End If
-                    Else
                         time_check2 = timer()
                         time_check2 += 1
                         error_count_now_check = Portrait_Error_Check_Count
