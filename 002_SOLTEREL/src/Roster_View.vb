@@ -1788,13 +1788,13 @@ bottom_make:
                                 Next
                             End If
 
-                            grid_memory_people(run_col, run_row) = ""
+                            grid_memory_people(set_col, run_row) = ""
 
                             OpenSV2("SELECT * FROM [qry_roster_display_people] WHERE [roster_project_id]=" & pass4 & " AND [duty_id]= " & pass3 & " AND [Date_id]= " & pass2 & ";")
 
                             For run_team = 0 To MaxRowSV2
                                 found_person_id = ViewSV2("person_id", run_team)
-                                grid_memory_people(run_col, run_row) = grid_memory_people(run_col, run_row) & "B" & Trim(Str(found_person_id)) & "B"
+                                grid_memory_people(set_col, run_row) = grid_memory_people(set_col, run_row) & "B" & Trim(Str(found_person_id)) & "B"
                                 add_people_to_roster(run_team, run_row, set_col)
 
                             Next
