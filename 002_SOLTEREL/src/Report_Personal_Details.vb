@@ -93,11 +93,11 @@ Module Report_Personal_Details
     End Sub
 
     ''' <summary>A person's portrait file, title, given name, email and mobile, with the family name and
-    ''' residential street, suburb and postcode, and (where asked) the business phone, shown as Detail_Lines shows it.</summary>
+    ''' residential street, suburb and postcode, and (where asked) the business phone and email, shown as Detail_Lines shows it.</summary>
     Public Sub Retrieve_Personal_Details(ByVal p_id As Integer, ByVal p_position As Integer, ByRef Person_image As String, ByRef P_Title As String, ByRef P_firstname As String,
                                          ByRef Email_personal As String, ByRef Person_Mobile As String, ByRef Family_Name As String,
-                                         ByRef E_Street As String, ByRef E_Suburb As String, ByRef E_Postcode As String, Optional ByRef Business_Phone As String = "")
-        Person_image = "" : P_Title = "" : P_firstname = "" : Email_personal = "" : Person_Mobile = "" : Family_Name = "" : E_Street = "" : E_Suburb = "" : E_Postcode = "" : Business_Phone = ""
+                                         ByRef E_Street As String, ByRef E_Suburb As String, ByRef E_Postcode As String, Optional ByRef Business_Phone As String = "", Optional ByRef Business_Email As String = "")
+        Person_image = "" : P_Title = "" : P_firstname = "" : Email_personal = "" : Person_Mobile = "" : Family_Name = "" : E_Street = "" : E_Suburb = "" : E_Postcode = "" : Business_Phone = "" : Business_Email = ""
         If Len(Portrait_Path) > 0 AndAlso IO.File.Exists(Portrait_Path & p_id & ".jpg") Then Person_image = Portrait_Path & p_id & ".jpg"
         Dim people() As DataRow = Person_Rows("B", p_id)
         If people.Length > 0 Then P_firstname = Field(people(0), "name")
@@ -109,6 +109,7 @@ Module Report_Personal_Details
             If Shown(r, "mobile_hidden", 4, Hidden_personal_phone) Then Person_Mobile = Field(r, "Mobile_phone")
             Family_Name = Field(r, "Surname")
             If Shown(r, "Bussiness_phone_hidden", 6, Hidden_bussiness_phone) Then Business_Phone = Field(r, "business_phone")
+            If Shown(r, "bussiness_email_hidden", 7, Hidden_Bussiness_email) Then Business_Email = Field(r, "business_email")
         End If
         Dim s2, st, co, mp, rf As String
         Report_Address.Retrieve_Address(0, E_Street, s2, E_Suburb, E_Postcode, st, co, mp, rf)

@@ -53,6 +53,7 @@ Partial Public Class Team_Members_With_Personal_Sub2
         Dim Phone As String = ""
         Dim Family As String = ""
         Dim Business As String = ""
+        Dim Business_Email As String = ""
         Dim SecondName As String = ""
 
         Dim Building_Descr As String = ""
@@ -129,7 +130,7 @@ Partial Public Class Team_Members_With_Personal_Sub2
 
         Call Report_Personal_Details.Retrieve_Personal_Details(Report_person_id(pos), Report_Given_Position(pos), First_name, Middle_Name,
                                                         d_name, Email, Mobile, Phone,
-                                                        Family, SecondName, SecondName, Business)
+                                                        Family, SecondName, SecondName, Business, Business_Email)
 
 
         r_Name.Text = Report_Given_Name(pos)
@@ -198,8 +199,8 @@ Partial Public Class Team_Members_With_Personal_Sub2
         End If
 
 
-        If Len(Email) > 0 Then
-            B_Email.Text = Email
+        If Len(Business_Email) > 0 Then
+            B_Email.Text = Business_Email
             Business_Email_label.Text = "Business Email:"
         Else
             B_Email.Text = ""

@@ -173,6 +173,16 @@ Public Class Visitation_Tests
         End Using
     End Sub
 
+    ''' <summary>Isolde's personal and business emails typed in the Editor; the team report prints each under its own label.</summary>
+    <Fact>
+    Public Sub The_team_report_prints_a_members_business_email_apart_from_her_personal_one()
+        Using run As New Areas_Run()
+            run.Run(1, "family", "Thornbury|Isolde|Gareth|21 Quoll Street|Wattle Grove|2173|0287770101|isolde@home.test|isolde@work.test")
+            Dim output As String = run.Run(0, "visited", "Elders|Thornbury Isolde")
+            Assert.Contains("|isolde@home.test|Personal Email:|Business Email:|isolde@work.test|", output)
+        End Using
+    End Sub
+
     ''' <summary>A fresh installation (Areas_Run.Install), its training database holding Smith (John, Mary) and Brown (Ann); returns the data folder.</summary>
     Friend Shared Function Lay_Out() As String
         Dim root As String = FilePath.Combine(FilePath.GetTempPath(), "solterel-" & Guid.NewGuid().ToString("N")) & "/"

@@ -7,8 +7,8 @@ Module Family_Steps
     Private related As String()
 
     ''' <summary>
-    ''' The input line (surname|adult|child|street|suburb|postcode[|adult's business phone]): the pre fill closed by its own button, the surname and the
-    ''' names typed (the second one a child), the business phone typed on the adult's Personal Details, the street typed on the Address page and its suburb added with "…" and chosen,
+    ''' The input line (surname|adult|child|street|suburb|postcode[|adult's business phone[|personal email|business email]]): the pre fill closed by its own button, the surname and the
+    ''' names typed (the second one a child), the business phone and emails typed on the adult's Personal Details, the street typed on the Address page and its suburb added with "…" and chosen,
     ''' Save and Close; then the family chosen in the address book, its details printed and its Map opened.
     ''' </summary>
     Public Sub Add(line As String)
@@ -16,6 +16,7 @@ Module Family_Steps
         suburb = {f(4), f(5)}
         Dim editor = Names_Typed(f(0), f(1), f(2))
         If f.Length > 6 Then Choose(editor.Adult_list, 0) : Legend_Steps.Area(editor, "Personal Details") : Type_In(editor.Business_phone, f(6))
+        If f.Length > 8 Then Type_In(editor.Personal_Email, f(7)) : Type_In(editor.Business_Email, f(8))
         Legend_Steps.Area(editor, "Address")
         Type_In(editor.Residential_street, f(3))
         Click_On(editor.Residential_suburb_add)
