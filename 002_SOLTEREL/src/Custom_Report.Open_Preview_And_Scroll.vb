@@ -6,7 +6,7 @@ Partial Public Class Custom_Report
     Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Any exception here is passed to err, and the form still closes, because e.Cancel is only set
-    ''' on the Cancel answer.
+    ''' on the Cancel answer or a cancelled save.
     ''' </summary>
     Private Sub Custom_Report_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
@@ -23,7 +23,12 @@ Partial Public Class Custom_Report
                 End If
                 ' 6 is the Yes result. No skips saving, and closing goes on without the changes.
                 If ans4 = 6 Then
+                    save_canceled = 0
                     Custom_Save_Record_Click(sender, Dummy)
+                    If save_canceled = -1 Then
+                        e.Cancel = True
+                        Exit Sub
+                    End If
                 End If
             End If
 
@@ -215,14 +220,16 @@ Partial Public Class Custom_Report
                 Dim ans1 As Integer
 
 
-                ' Same Yes/No/Cancel set as on closing (2 Or 1 = 3). Here 6 (Yes) saves, but a
-                ' cancelled save does not stop the new report.
+                ' Same Yes/No/Cancel set as on closing (2 Or 1 = 3). Here 6 (Yes) saves, and a
+                ' cancelled save stops the new report.
                 ans1 = MsgBox("The current 'Custom Report' has not had its alterations saved." & Carriage_R_D & "Do you wish to save them before loading in a new 'Custom Report'?", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question Or MsgBoxStyle.OkCancel, Pc)
                 If ans1 = MsgBoxResult.Cancel Then
                     Exit Sub
                 End If
                 If ans1 = 6 Then
+                    save_canceled = 0
                     Custom_Save_Record_Click(sender, Dummy)
+                    If save_canceled = -1 Then Exit Sub
                 End If
             End If
 

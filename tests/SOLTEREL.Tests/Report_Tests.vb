@@ -316,6 +316,16 @@ Public Class Report_Tests
         End Using
     End Sub
 
+    ''' <summary>New on a designed report not yet saved, Yes to saving it and its save window cancelled: the design stays.</summary>
+    <Fact>
+    Public Sub Custom_Report_Designer_keeps_the_design_when_its_save_is_cancelled_on_New()
+        Using run = Families({"Smith", "John"})
+            Dim output As String = run.Run(22, "custom new")
+            Assert.Contains("MESSAGE The current 'Custom Report' has not had its alterations saved.", output)
+            Assert.Contains("AFTER NEW 0|2|101" & vbLf, output)
+        End Using
+    End Sub
+
     ''' <summary>A family of two adults and a child, made in Add a Family, is listed once by its adults in the custom report's preview, and run once.</summary>
     <Fact>
     Public Sub Custom_report_preview_lists_a_family_with_a_child_once()

@@ -108,6 +108,7 @@ Module Area_Steps
             Case "signature" : Signature_Steps.Design(job)
             Case "letter" : Letter_Steps.Write(job.Skip(2).ToArray())
             Case "custom report", "custom directory" : Custom_Steps.Design(job(2))
+            Case "custom new" : Custom_Steps.New_Unsaved()
             Case "custom receipts" : Custom_Steps.Receipts(job.Skip(2).ToArray())
             Case "sync" : Cloud_Steps.Sync()
             Case "synced" : Cloud_Steps.Synced()

@@ -20,6 +20,14 @@ Module Custom_Steps
         Pump(5)
     End Sub
 
+    ''' <summary>New pressed on the designed report before it is saved: Yes to saving it, its save window cancelled (Answer); prints the objects still on it.</summary>
+    Public Sub New_Unsaved()
+        Pump(5)
+        Reply = "Yes" : Opened(Of SOLTEREL.Custom_Report)().ToolStripButton_New.PerformClick() : Reply = "No"
+        Pump(5)
+        Say("AFTER NEW " & String.Join("|", Enumerable.Range(0, Objects.Length).Where(Function(i) Objects(i).status = -1)))
+    End Sub
+
     ''' <summary>
     ''' Financial Records' reports. The first family's adult given the P.I.N. of input line 3 on Personal Details
     ''' (his file opened from the address book), then his giving entered as Roll_Steps.Finance enters it (the finance
@@ -77,7 +85,7 @@ Module Custom_Steps
                                 End Sub)
             Return True
         End If
-        If Not {"custom report", "custom directory"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the objects dialog shows as the area opens
+        If Not {"custom report", "custom directory", "custom new"}.Contains(job.ElementAtOrDefault(1)) Then Return False ' the objects dialog shows as the area opens
         If TypeOf window Is Report_Objects Then
             Dim objects = CType(window, Report_Objects)
             window.BeginInvoke(New MethodInvoker(Sub()
@@ -99,6 +107,7 @@ Module Custom_Steps
             window.BeginInvoke(New MethodInvoker(AddressOf start.btn_Create.PerformClick))
             Return True
         End If
+        If TypeOf window Is Custom_save AndAlso job(1) = "custom new" Then window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Custom_save).btn_Cancel.PerformClick)) : Return True
         If TypeOf window Is Custom_save Then
             CType(window, Custom_save).File_name.Text = job(2)
             window.BeginInvoke(New MethodInvoker(AddressOf CType(window, Custom_save).btn_save.PerformClick))
