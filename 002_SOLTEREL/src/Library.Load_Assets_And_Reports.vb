@@ -272,9 +272,9 @@ Partial Public Class Library
             If Find_Surname_Text = -1 Or Find_Loan_Date_Text = -1 Or Find_Due_Date_Text = -1 Then
 
                 If Len(Loan_Date_Find_Text_1) > 0 Then
-                    DB_Family_View_Single2.OpenSV2("SELECT * FROM [qry_library_asset_loan_find] Where " & Loan_Date_Find_Text_1 & ";")
+                    DB_Family_View_Single5.OpenSV5("SELECT * FROM [qry_library_asset_loan_find] Where " & Loan_Date_Find_Text_1 & ";")
                 Else
-                    DB_Family_View_Single2.OpenSV2("SELECT * FROM [qry_library_asset_loan_find] ;")
+                    DB_Family_View_Single5.OpenSV5("SELECT * FROM [qry_library_asset_loan_find] ;")
                 End If
 
             End If
@@ -336,7 +336,7 @@ Partial Public Class Library
             If Find_Surname_Text = -1 Or Find_Loan_Date_Text Then
 
                 Asset_id = DB_Family_View_Single.ViewSV("asset_id", i)
-                Loan_rows = LRow2("asset_id=" & Asset_id)
+                Loan_rows = LRow5("asset_id=" & Asset_id)
 
                 If Loan_rows.length = 0 OrElse (Find_Surname_Text = -1 AndAlso InStr(UCase(Vrow(Loan_rows(0)("surname"))), Surname_Find_Text_1) = 0) Then
                     Continue For
@@ -346,7 +346,7 @@ Partial Public Class Library
 
 
             If (Find_Due_Date_Text = -1 AndAlso Loan_chk > -1) Then
-                Loan_rows = LRow2("asset_id=" & DB_Family_View_Single.ViewSV("asset_id", i))
+                Loan_rows = LRow5("asset_id=" & DB_Family_View_Single.ViewSV("asset_id", i))
                 If Loan_rows.length = 0 Then
                     Continue For
                 End If

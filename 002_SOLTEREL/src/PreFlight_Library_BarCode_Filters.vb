@@ -259,10 +259,14 @@ Public Class PreFlight_Library_BarCode_Filters
         ans = MsgBox("Please confirm that you wish to remove all assets " & "tagged for " & Chr(39) & "Barcode Print" & Chr(39), MsgBoxStyle.Question + MsgBoxStyle.YesNo, Pc)
         If ans = vbNo Then Exit Sub
 
-        ' Only this library's rows with [Bar_Code_print]=1 are selected.
+        ' Only this library's rows with [Bar_Code_print]=1 are selected. Their tag is cleared; the assets stay.
         Call DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Library_asset] WHERE [library_id]=" & library_id & " AND [Bar_Code_print]=1;")
 
-        If Microsoft.VisualBasic.Information.Err().Number = 0 Then Call DB_Family_Edit_Single.DeleteAllRowsSE()
+        If Microsoft.VisualBasic.Information.Err().Number = 0 Then
+            For row As Integer = 0 To Startup_Shutdown.MaxRowSE
+                Call DB_Family_Edit_Single.EditSE("Bar_Code_print", row, 0)
+            Next
+        End If
         If Microsoft.VisualBasic.Information.Err().Number = 0 Then Call DB_Family_Edit_Single.SaveSE()
         If Microsoft.VisualBasic.Information.Err().Number <> 0 Then
             MsgBox("The tags could not be removed: " & Microsoft.VisualBasic.Information.Err().Description, MsgBoxStyle.Exclamation, Pc)

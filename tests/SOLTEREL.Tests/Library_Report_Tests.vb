@@ -168,6 +168,18 @@ Public Class Library_Report_Tests
     End Sub
 
     <Fact>
+    Public Sub Reset_in_either_bar_code_window_clears_the_tags_and_keeps_the_assets()
+        For Each report In {"R1013", "R1016"} ' the catalogue's pre-flight window, then the filters'
+            Using run = Library()
+                Dim output As String = run.Run(8, "library reports", report & "|btn_Reset_tag|O_ID")
+                No_Error(output)
+                Assert.Contains("MESSAGE All tags have now been removed", output)
+                Assert.Equal({"1 0", "2 0"}, run.Query("SELECT [Asset_id], [Bar_Code_print] FROM [tbl_library_asset] ORDER BY [Asset_id]").Select(Function(r) String.Join(" ", r)))
+            End Using
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Individual_report_from_the_tree_lists_each_borrowers_loans_and_history()
         Using run = Library()
             run.Execute("INSERT INTO [tbl_library_loan] ([asset_id], [person_id], [Loan_Date], [loan_days]) VALUES (2, 2, ?, 7)", Today.AddDays(-3))

@@ -106,6 +106,24 @@ Public Class Library_Tests
             Assert.Contains("FILTERED Bible Atlas|Hymn Book / Maps|Hymns", output)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub The_loan_date_filter_loads_only_the_assets_lent_in_its_range()
+        Using run As New Areas_Run({"Smith", "John"})
+            run.Execute("INSERT INTO [tbl_surname] ([Surname_ID], [Surname], [Primary_Name]) VALUES (1, 'Smith', 'John')")
+            run.Execute("INSERT INTO [tbl_library_name] ([library_ID], [library_name], [borrow_amount], [Position1]) VALUES (1, 'Church Library', 5, 1)")
+            run.Execute("INSERT INTO [tbl_library_resource] ([library_id], [resource_id], [resource], [borrowing_period]) VALUES (1, 1, 'Books', 14)")
+            For Each asset In {"1 20 Bible Atlas", "2 1 Hymn Book"} ' id, lent that many days ago, title
+                Dim part = asset.Split({" "c}, 3)
+                run.Execute("INSERT INTO [tbl_library_asset] ([Asset_id], [Library_id], [resource_id], [Title], [loan_days], [Status]) VALUES (?, 1, 1, ?, '30', 2)", CInt(part(0)), part(2))
+                run.Execute("INSERT INTO [tbl_library_loan] ([asset_id], [person_id], [Loan_Date], [loan_days]) VALUES (?, 1, ?, 30)", CInt(part(0)), Today.AddDays(-CInt(part(1))))
+            Next
+            Dim output As String = run.Run(8, "loan date filter", "5")
+            Assert.False(output.Contains("ERROR") OrElse output.Contains("EXCEPTION"), output)
+            Assert.Contains("ALL Bible Atlas|Hymn Book", output)
+            Assert.True(output.Contains("FILTERED Hymn Book /"), output) ' lent within the last five days
+        End Using
+    End Sub
 End Class
 
 

@@ -4791,8 +4791,9 @@ CREATE VIEW [qry_library_asset_load_catagory] AS
     ORDER BY t0.[Asset_id];
 
 CREATE VIEW [qry_library_asset_loan_find] AS
-    SELECT t0.*
-    FROM [tbl_library_loan] AS t0;
+    SELECT t0.*,
+        t2.[Surname] AS [Surname]
+    FROM (([tbl_library_loan] AS t0 LEFT JOIN [tbl_people] AS t1 ON t0.[person_id] = t1.[Person_ID]) LEFT JOIN [tbl_surname] AS t2 ON t1.[Surname_ID] = t2.[Surname_ID]);
 
 CREATE VIEW [qry_library_assets_on_hold] AS
     SELECT t0.[Dummy_Key] AS [Dummy_Key],

@@ -138,6 +138,7 @@ Module Area_Steps
             Case "dashboard roster" : Roster_Steps.Dashboard_Person(job.Skip(2).ToArray())
             Case "dashboard day" : Roster_Steps.Dashboard_Day(job.Skip(2).ToArray())
             Case "category filter" : Library_Steps.Category_Filter(job.Skip(2).ToArray())
+            Case "loan date filter" : Library_Steps.Loan_Date_Filter(CInt(job(2)))
             Case "directory open" : Custom_Open_Steps.Open()
             Case "family" : Family_Steps.Add(job(2))
             Case "family contacts" : Family_Steps.Contacts(job.Skip(2).ToArray())

@@ -47,6 +47,9 @@ Module Library_Report_Steps
         For Each button In all.OfType(Of RadioButton)().Where(Function(b) ticks.Contains(b.Name))
             button.Checked = True
         Next
+        If ticks.Contains("btn_Reset_tag") Then ' Reset, its question answered Yes
+            Reply = "Yes" : Registry_Steps.Press(all.First(Function(c) c.Name = "btn_Reset_tag")) : Reply = "No"
+        End If
         Registry_Steps.Press(all.First(Function(c) c.Name = "btn_Process"))
         If window.Visible AndAlso TypeOf window Is PreFight_Library_Person Then Registry_Steps.Press(all.First(Function(c) c.Name = "btn_Cancel")) ' refused: cancelled
     End Sub

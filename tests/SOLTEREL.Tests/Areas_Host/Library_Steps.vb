@@ -137,10 +137,23 @@ Module Library_Steps
         shown("FILTERED")
     End Sub
 
+    Private loaned_days As Integer = -1
+
+    ''' <summary>Category_Filter with no category ticked and the Loaned date filter ticked, from the input's days before today to today.</summary>
+    Public Sub Loan_Date_Filter(days As Integer)
+        loaned_days = days
+        Category_Filter({})
+    End Sub
+
     Private Sub Filter(window As Library_Asset_Filters)
         For i As Integer = 0 To window.Category.Items.Count - 1
             window.Category.SetItemChecked(i, categories.Contains(window.Category.Items(i).ToString()))
         Next
+        If loaned_days >= 0 Then
+            window.Loaned_Date.Checked = True
+            window.Loaned_lower.Value = Today.AddDays(-loaned_days)
+            window.Loaned_To.Value = Today
+        End If
         window.Btn_Close.PerformClick()
     End Sub
 
