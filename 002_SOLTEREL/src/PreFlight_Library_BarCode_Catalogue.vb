@@ -318,9 +318,9 @@ Public Class PreFlight_Library_BarCode_Catalogue
         If ans = 7 Then
             Exit Sub
         End If
-        ' Only this library's rows with [Bar_Code_print]=1 are opened. Their tag is cleared; the
-        ' assets stay.
-        OpenSE("SELECT * FROM [Tbl_Library_asset] WHERE [library_id]=" & library_id & " AND [Bar_Code_print]=1;")
+        ' Only this library's tagged rows (Add saves the tag as -1, Edit as 1) are opened. Their tag
+        ' is cleared; the assets stay.
+        OpenSE("SELECT * FROM [Tbl_Library_asset] WHERE [library_id]=" & library_id & " AND [Bar_Code_print]<>0;")
         For row As Integer = 0 To MaxRowSE
             EditSE("Bar_Code_print", row, 0)
         Next

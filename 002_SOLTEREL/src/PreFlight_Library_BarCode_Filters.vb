@@ -259,8 +259,8 @@ Public Class PreFlight_Library_BarCode_Filters
         ans = MsgBox("Please confirm that you wish to remove all assets " & "tagged for " & Chr(39) & "Barcode Print" & Chr(39), MsgBoxStyle.Question + MsgBoxStyle.YesNo, Pc)
         If ans = vbNo Then Exit Sub
 
-        ' Only this library's rows with [Bar_Code_print]=1 are selected. Their tag is cleared; the assets stay.
-        Call DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Library_asset] WHERE [library_id]=" & library_id & " AND [Bar_Code_print]=1;")
+        ' Only this library's tagged rows (Add saves the tag as -1, Edit as 1) are selected. Their tag is cleared; the assets stay.
+        Call DB_Family_Edit_Single.OpenSE("SELECT * FROM [Tbl_Library_asset] WHERE [library_id]=" & library_id & " AND [Bar_Code_print]<>0;")
 
         If Microsoft.VisualBasic.Information.Err().Number = 0 Then
             For row As Integer = 0 To Startup_Shutdown.MaxRowSE

@@ -171,6 +171,7 @@ Public Class Library_Report_Tests
     Public Sub Reset_in_either_bar_code_window_clears_the_tags_and_keeps_the_assets()
         For Each report In {"R1013", "R1016"} ' the catalogue's pre-flight window, then the filters'
             Using run = Library()
+                run.Execute("UPDATE [tbl_library_asset] SET [Bar_Code_print] = -1 WHERE [Asset_id] = 1") ' tagged as Add saves it
                 Dim output As String = run.Run(8, "library reports", report & "|btn_Reset_tag|O_ID")
                 No_Error(output)
                 Assert.Contains("MESSAGE All tags have now been removed", output)
