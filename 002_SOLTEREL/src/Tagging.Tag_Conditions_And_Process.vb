@@ -403,7 +403,7 @@ Partial Public Class Tagging
             PassD = Team_member_Surname
             pass4 = team_Member_ID
             PassE = ""
-            Dim Surname_ID As Integer
+            Dim Surname_ID As Integer = ViewSE("surname_id", MaxRowSE)
             pass3 = Surname_ID
             OpenSV("SELECT * FROM [tbl_visitation] WHERE [Surname_ID]=" & Surname_ID & ";")
             If MaxRowSV > -1 Then

@@ -68,4 +68,42 @@ Public Class Tagging_Tests
         Families_Tests.Pump(300)
         Console.WriteLine("PANEL Newsletter: " & String.Join("|", menu.Group_people.Items.Cast(Of Object).Select(Function(p) p.ToString()).OrderBy(Function(p) p)))
     End Sub
+
+    <Fact>
+    Public Sub A_visitation_request_emailed_from_Tagging_offers_the_familys_earlier_visits()
+        Dim root As String = Nothing
+        Dim output As String = Start_Tests.Start_Program(root, GetType(Tagging_Tests).FullName & " Visit_Request_Job", {"Smith", "John", "Mary"}, {"Brown", "Ann"})
+        Assert.Contains("VISITS 1", output)
+        Assert.Contains("MESSAGE The visitation request has been made. Sending an email to Ann Brown about the visit has been canceled", output) ' the visits window's Cancel
+        Assert.DoesNotContain("ERROR", output)
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>The job: the Smith family tagged with a completed visit by the Elders' Ann, then with a request to her, emailed.</summary>
+    Public Shared Sub Visit_Request_Job(menu As MainMenu)
+        Families_Tests.Query("INSERT INTO [tbl_visitation_setup] ([Team_Id], [Team], [Team_position]) VALUES (1, 'Elders', 1)")
+        Families_Tests.Query("INSERT INTO [tbl_visitation_team_members] ([Person_id], [team_id], [position1]) VALUES (3, 1, 1)")
+        Families_Tests.Query("INSERT INTO [tbl_email_memory] ([person_id], [personal_email]) VALUES (3, 'ann@example.net')")
+        Families_Tests.Choose(menu, menu.menu_List1, "Tagging")
+        Dim window As Tagging = Application.OpenForms.OfType(Of Tagging)().First()
+        window.load_families.Checked = True
+        window.ToolStripButton_Load.PerformClick()
+        Families_Tests.Pump(1000)
+        window.Item_list_Fam.SelectedIndex = window.Item_list_Fam.FindStringExact("Visitation")
+        window.Visit_Team.SelectedIndex = window.Visit_Team.FindStringExact("Elders")
+        window.Team_member.CurrentCell = window.Team_member.Rows(0).Cells(1)
+        For i = 0 To window.people.Items.Count - 1
+            window.people.SetItemChecked(i, window.people.Items(i).ToString().StartsWith("Smith"))
+        Next
+        window.Opt_visit_complete.Checked = True
+        window.ToolStripButton1_process.PerformClick()
+        Families_Tests.Pump(500)
+        Console.WriteLine("VISITS " & String.Join(",", Families_Tests.Query("SELECT [Surname_ID] FROM [tbl_visitation]").Select(Function(r) r(0))))
+        window.opt_Visit_request.Checked = True
+        window.Send_email.Checked = True
+        window.ToolStripButton1_process.PerformClick()
+        Families_Tests.Pump(500)
+        window.Close()
+        Families_Tests.Pump(500)
+    End Sub
 End Class
