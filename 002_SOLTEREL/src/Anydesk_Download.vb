@@ -19,6 +19,7 @@ Public Class Anydesk_Download
         Progressbar.Style = ProgressBarStyle.Blocks
         Application.DoEvents()
         ReceiveFile(Anydesk_Installer_File)
+        If FTP_Failed Then flush_file(local_setting_path + "AnyDesk.exe")
         Disconnect()
 
         speed.Text = ""

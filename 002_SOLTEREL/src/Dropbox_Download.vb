@@ -23,6 +23,7 @@ Public Class Dropbox_Download
         Application.DoEvents()
 
         ReceiveFile(Dropbox_Installer_File)
+        If FTP_Failed Then flush_file(local_setting_path & "Dropbox_Installer.exe")
         Disconnect()
         speed.Text = ""
         done_s.Text = ""

@@ -86,4 +86,22 @@ Public Class Ftp_Tests
             Assert.DoesNotContain("OFFERED", down)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Dropbox_download_that_the_server_cannot_give_says_the_installer_is_not_found()
+        Using run As New Areas_Run({"Smith", "John"})
+            Dim served As String = run.Root & "ftp/"
+            Directory.CreateDirectory(served & "DropBox") ' without the installer
+            Dim server = Serve(run, served, "download@vendor-files.example", "DOWNLOAD_PASSWORD_PLACEHOLDER")
+            Dim output As String
+            Try
+                output = run.Run(28, "dropbox")
+            Finally
+                server.Kill()
+                server.WaitForExit()
+            End Try
+            Assert.Contains("MESSAGE Unable to find the Dropbox installation program", output)
+            Assert.DoesNotContain("ERROR", output)
+        End Using
+    End Sub
 End Class
