@@ -272,7 +272,7 @@ Public Class Web_Tutor
         Report_tree.Nodes(I_TEMP).Nodes.Add("91", "Step 10 - People to Group", 14, 15)
         Report_tree.Nodes(I_TEMP).Nodes.Add("92", "Step 11 - Group to Group", 14, 15)
         Report_tree.Nodes(I_TEMP).Nodes.Add("93", "Step 12 - View Saved Reports", 14, 15)
-        Report_tree.Nodes(I_TEMP).Nodes.Add("94", "Step 13 - Portrait Manager", 14, 15)
+        Report_tree.Nodes(I_TEMP).Nodes.Add("113", "Step 13 - Portrait Manager", 14, 15)
         '*******************
         ' Add Root Node
         '*******************

@@ -149,6 +149,9 @@ Module Web_Tutor_Module
                         Dim Anchor As String = "#Anchor" & Index
                         URLAccess = "http://tutorhelp.example/tutors-pc13-the-explore-tab/" & Anchor
                     End If
+                Case 113  '113, the Explore tab's Step 13
+                    Dim Anchor As String = "#Anchor13"
+                    URLAccess = "http://tutorhelp.example/tutors-pc13-the-explore-tab/" & Anchor
                 Case 94 To 105  '94-105
                     Offset = 93
                     Index = Tutor_to_Run - Offset
@@ -190,7 +193,7 @@ Module Web_Tutor_Module
                         URLAccess = "http://tutorhelp.example/tutors-solterel-asset-manager/" & Anchor
                     End If
 
-                ' Numbers that fall in no block, such as 50, 51, 113 to 199 or 211 to 219, leave
+                ' Numbers that fall in no block, such as 50, 51, 114 to 199 or 211 to 219, leave
                 ' URLAccess empty. Process.Start below then throws and the catch shows the
                 ' message.
                 Case Else
