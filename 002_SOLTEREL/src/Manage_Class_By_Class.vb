@@ -436,8 +436,8 @@ Get_Out:
 
             F = Class_Notes_Test(Comments.Text)
 
-            If student_memory_mode = 1 Then 'Online Student
-                If Details_change <> 0 Then
+            If Details_change <> 0 Then
+                If student_memory_mode = 1 Then 'Online Student
                     Call OpenSE("SELECT * FROM [Tbl_Sign_Student_Online] Where [student_id]=" & student_memory_id & ";")
                     If MaxRowSE > -1 Then
                         Call EditSE("Custody_Alert", 0, Custody_Alert.Checked)
@@ -470,11 +470,9 @@ Get_Out:
                 End If
                 If Cloud_Active = -1 Then
                     If student_memory_mode = 1 Then
-                        If student_memory_mode = 1 Then
-                            A = "3"
-                        Else
-                            A = "4"
-                        End If
+                        A = "3"
+                    Else
+                        A = "4"
                     End If
                     ' The fields after the record type, in order, are the student id, the custody,
                     ' protection, violence and medical flags, the notes prepared for cloud, and

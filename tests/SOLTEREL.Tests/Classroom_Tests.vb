@@ -452,6 +452,22 @@ Public Class Classroom_Tests
     End Sub
 
     ''' <summary>
+    ''' Class Student Participation saves a visiting student's alerts: Family Violence ticked on Lucy (made with the
+    ''' Link window's New Visitor) and Tom chosen leaves her with that alert alone.
+    ''' </summary>
+    <Fact>
+    Public Sub Class_student_participation_saves_a_visiting_students_alerts()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "link", "Green Lucy (v)|Juniors|John")
+            output &= run.Run(51, "participation", "Seniors", "Lucy|Violence", "Tom")
+            Assert.DoesNotContain("ERROR", output)
+            Dim lucy = run.Query("SELECT [Medical], [Custody_Alert], [Family_Violence] FROM [tbl_sign_student_offline]").Single()
+            Assert.Equal("0 0 1", String.Join(" ", lucy.Select(Function(v) CInt(v))))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Sign In/Out with its load options cancelled closes and leaves the Classroom Manager usable: Sign In/Out opens
     ''' again.
     ''' </summary>
