@@ -488,7 +488,7 @@ Public Class Email_Edit
 
     Private Sub TextBackgroundColourToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TextBackgroundColourToolStripMenuItem.Click
 
-        Call Set_TextControl_Colour(Email_Text, 0)
+        Call Set_TextControl_Colour(Email_Text, 1)
         Email_Text.Focus()
 
     End Sub

@@ -168,6 +168,38 @@ Public Class EmailQueueTests
     End Sub
 
     <Fact>
+    Public Sub Text_background_colour_colours_behind_the_selected_text_and_not_the_text()
+        Using q As New QueueFolder(25)
+            q.AddEmail(q.SendFolder, "00001.Qml", "Roster", "Please come", "joe@example.org")
+            OnUiThread(Sub()
+                           Using d As New Dialogs
+                               Dim menu = StartMainMenu()
+                               d.OnShown("DialogForm", Sub(f) ' Mono's colour dialog: the yellow base colour clicked, then OK
+                                                           Dim all As New List(Of Control) From {f}
+                                                           For i = 0 To Integer.MaxValue
+                                                               If i = all.Count Then Exit For
+                                                               all.AddRange(all(i).Controls.Cast(Of Control))
+                                                           Next
+                                                           Dim yellow = all.First(Function(c) c.GetType().Name = "SmallColorControl" AndAlso CType(c.GetType().GetProperty("InternalColor").GetValue(c), Drawing.Color).ToArgb() = Drawing.Color.Yellow.ToArgb())
+                                                           GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(yellow, {EventArgs.Empty})
+                                                           all.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                                                       End Sub)
+                               d.OnShown("Email_Edit", Sub(f)
+                                                           Dim edit = CType(f, Email_Edit)
+                                                           edit.Email_Text.Select(0, 6)
+                                                           edit.TextBackgroundColourToolStripMenuItem.PerformClick()
+                                                           Assert.Equal(Drawing.Color.Yellow.ToArgb(), edit.Email_Text.Selection.TextBackColor.ToArgb())
+                                                           Assert.Equal(Drawing.Color.Black.ToArgb(), edit.Email_Text.Selection.ForeColor.ToArgb())
+                                                           edit.ToolStripButton_Cancel.PerformClick()
+                                                       End Sub)
+                               menu.ToolStripButton_Edit.PerformClick()
+                               DefaultForm(Of Email_Edit)().Dispose() ' on this thread: its finalizer would dispose it when the display is gone
+                           End Using
+                       End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub An_error_email_whose_move_fails_stays_an_error()
         Using q As New QueueFolder(25)
             q.AddEmail(q.SendFolder, "00001.Qml", "Queued since", "Hello", "joe@example.org")
