@@ -21,7 +21,7 @@ Public Class Sms_Get_Balance
 
         Try
             CursorBusy()
-            Dim lngTimer As Integer
+            Dim lngTimer As Double
             lngTimer = timer()
             lngTimer += 0.5
             Application.DoEvents()
