@@ -110,9 +110,10 @@ Module C_Control_Edition_Update_
             UpdateRowSE()
             SaveSE()
 
-            ' The only exit is a match: the loop keeps pumping messages and re-reading row 0 until
-            ' the saved value is seen.
-            Do Until Read_Id = Random_Code
+            ' The loop keeps pumping messages and re-reading row 0 until the saved value is seen, or
+            ' for about ten seconds at most; the second clock test ends it if the clock passes midnight.
+            timer1 = timer() + 10
+            Do Until Read_Id = Random_Code Or timer1 < timer() Or timer() < timer1 - 10
                 Application.DoEvents()
                 OpenSE("Tbl_Cloud_Test")
                 If MaxRowSE > -1 Then Read_Id = ViewSE("Cloud_id", 0)
