@@ -756,7 +756,7 @@ Module I_Complex_Filtering
                                     End If
                                 Else
                                     If res.length > 0 Then
-                                        If CStr(DataRow_Retrieve_Data.Srow(res, "flexi_field")).ToUpper <> tbl.ToUpper Then
+                                        If CStr(DataRow_Retrieve_Data.Srow(res, "flexi_field")).ToUpper = tbl.ToUpper Then
                                             If CInt(DataRow_Retrieve_Data.Srow(res, "flexi_tagged")) = -1 Then
                                                 Return 0
                                             End If
@@ -778,7 +778,7 @@ Module I_Complex_Filtering
                                     End If
                                 Else
                                     If res.length > 0 Then
-                                        If CStr(DataRow_Retrieve_Data.Srow(res, "flexi_field")).ToUpper <> tbl.ToUpper Then
+                                        If CStr(DataRow_Retrieve_Data.Srow(res, "flexi_field")).ToUpper = tbl.ToUpper Then
                                             If CInt(DataRow_Retrieve_Data.Srow(res, "flexi_tagged")) = 0 Then
                                                 Return 0
                                             End If
