@@ -309,14 +309,13 @@ Public Class Pastoral_Visitation_Edit
             Visitation_Email_setup.ShowDialog()
             If pass1 = -1 Then
               MsgBox("The visitation request has been made. Sending an email to " & visited_surname & " about the visit has been canceled", vbInformation, Pc)
-              Exit Sub
             End If
           End If
 
           ' B_Flexible_Email_Control sets this to -1 when the email was sent. Only then is the
-          ' request's email count raised by one.
+          ' request's email count raised by one. A cancelled setup skips the email alone.
           Visitation_Email_Sent = 0
-          B_Flexible_Email_Control.ShowDialog()
+          If pass1 <> -1 Then B_Flexible_Email_Control.ShowDialog()
           If Visitation_Email_Sent = -1 Then
             OpenSE("SELECT * FROM tbl_Visitation_request WHERE dummy_key=" & dummy_surname_id & ";")
 

@@ -173,6 +173,19 @@ Public Class Visitation_Tests
         End Using
     End Sub
 
+    ''' <summary>Isolde visits her family, is asked again, and that request is edited with its email asked for and the email cancelled: the update stands, and closing asks nothing more.</summary>
+    <Fact>
+    Public Sub An_edited_request_whose_email_is_cancelled_is_still_updated()
+        Using run As New Areas_Run()
+            run.Run(1, "family", "Thornbury|Isolde|Gareth|21 Quoll Street|Wattle Grove|2173")
+            run.Execute("INSERT INTO [tbl_email_memory] ([person_id], [personal_email]) SELECT [Person_ID], 'isolde@home.test' FROM [tbl_people] WHERE [Name] = 'Isolde'") ' where the visitation's email search looks; nothing in the program writes it
+            Dim output As String = run.Run(0, "visited", "Elders|Thornbury Isolde|Thornbury|edit")
+            Assert.Contains("about the visit has been canceled", output)
+            Assert.Contains("has been updated to visit", output)
+            Assert.DoesNotContain("An alteration has been made", output)
+        End Using
+    End Sub
+
     ''' <summary>Isolde's personal and business emails typed in the Editor; the team report prints each under its own label.</summary>
     <Fact>
     Public Sub The_team_report_prints_a_members_business_email_apart_from_her_personal_one()

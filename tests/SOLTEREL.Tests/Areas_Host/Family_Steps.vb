@@ -125,6 +125,7 @@ Module Family_Steps
         Click_Row(CType(manager.Controls.Find("Team_member", True)(0), DataGridView), 0)
         Click_On(manager.btn_Request) : Pump(3)
         Click_On(manager.btn_Complete) : Pump(3)
+        If visit.Length > 3 Then Click_On(manager.btn_Request) : Pump(3) : Click_On(manager.Btn_View) : Pump(10) ' requested again, and that request edited (Visit_Answer)
         manager.ToolStripButton_Close.PerformClick() : Pump(10)
         Dim menu = Global.SOLTEREL.My.MyProject.Forms.MainMenu
         Choose(menu.Address_Book, menu.Address_Book.FindString(visit(2)))
@@ -181,6 +182,21 @@ Module Family_Steps
                                     Click_On(complete.btn_Complete) : Pump(3)
                                     Click_On(complete.btn_Cancel)
                                 End Sub)
+        ElseIf TypeOf window Is Pastoral_Visitation_Current Then
+            Dim current = CType(window, Pastoral_Visitation_Current)
+            window.BeginInvoke(New MethodInvoker(Sub()
+                                                     Click_On(current.Button1) ' Edit Request, held until the edit closes
+                                                     Click_On(current.btn_close)
+                                                 End Sub))
+        ElseIf TypeOf window Is Pastoral_Visitation_Edit Then
+            Dim edit = CType(window, Pastoral_Visitation_Edit)
+            When_Active(window, Sub() ' email ticked, the note typed, Update Request (its email setup cancelled), Close
+                                    Click_On(edit.Send_email) : Type_In(edit.Pre_Visit_Note, "Call first")
+                                    Click_On(edit.btn_Request) : Pump(3)
+                                    Click_On(edit.Btn_Close)
+                                End Sub)
+        ElseIf TypeOf window Is Visitation_Email_setup Then
+            window.BeginInvoke(New MethodInvoker(Sub() Class_Steps.Press(CType(window, Visitation_Email_setup).Button2))) ' its Cancel, on the part the dialog's edge leaves
         Else
             Return False
         End If
