@@ -99,6 +99,9 @@ Public Class Cloud_Logs_Request_Log
             Close()
         Catch ex As Exception
             Cloud_message_Active = 0
+            ' The request file could not be written (or the wait failed): the caller stops.
+            pass1 = -1
+            err("Cloud log request", ex, "", 0)
             Close()
         End Try
     End Sub
