@@ -501,7 +501,7 @@ Partial Public Class Custom_Report
             Dim ans As MsgBoxResult
 
             ' Only Yes/No here, so navigation cannot be cancelled from this prompt. The change
-            ' flag is cleared whichever answer is given.
+            ' flag is cleared whichever answer is given, and set again if the save is cancelled.
             ans = (MsgBox("The current 'Custom Report' has not had its alterations saved." & Carriage_R_D & "Do you wish to save them before 'Navigating' to a new area?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, Pc))
             Custom_Change = 0
             If ans = vbYes Then
