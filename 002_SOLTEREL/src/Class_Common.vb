@@ -181,8 +181,7 @@ Module Class_Common
 
     End Function
 
-    Public Function Cloud_Class_Manager_TimeStamp() As String
-        Dim cnt As Integer
+    Public Function Cloud_Class_Manager_TimeStamp(ByVal cnt As Integer) As String
         Try
             OpenSE("SELECT * FROM [tbl_roll_date] WHERE [roll_date_id] = " & cnt & ";")
 
