@@ -43,6 +43,7 @@ Public Class Manage_Class_By_Class
     End Sub
 
     Private Sub Manage_Class_By_Class_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If change = -1 Then Save_Data()
         Me.Dispose()
     End Sub
 
@@ -319,9 +320,9 @@ Get_Out:
         Current_loaded_index = -1
         Call Return_Student_Student_Position(Student, Class_Attach)
         If Student.SelectedIndex = -1 Then
-            Custody_Alert.Checked = True
-            Protection.Checked = True
-            Violence.Checked = True
+            Custody_Alert.Checked = False
+            Protection.Checked = False
+            Violence.Checked = False
             Comments.Text = ""
         End If
     End Sub

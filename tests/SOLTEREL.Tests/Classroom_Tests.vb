@@ -467,6 +467,31 @@ Public Class Classroom_Tests
         End Using
     End Sub
 
+    ''' <summary>Class Student Participation closed by its title bar saves first: Family Violence ticked on Mary is kept.</summary>
+    <Fact>
+    Public Sub Class_student_participation_closed_by_its_title_bar_saves_the_alert_ticked()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Assert.DoesNotContain("ERROR", run.Run(51, "participation", "title bar", "Mary|Violence"))
+            Assert.Equal(1, CInt(run.Query("SELECT s.[Family_Violence] FROM [tbl_sign_student_online] AS s INNER JOIN [tbl_people] AS p ON s.[person_id] = p.[Person_ID] WHERE p.[Name] = 'Mary'").Single()(0)))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Class Student Participation, a visiting student (Lucy, made with the Link window's New Visitor) deleted in her
+    ''' Properties: the list reloaded without her leaves no student chosen and the alerts panel clear.
+    ''' </summary>
+    <Fact>
+    Public Sub Class_student_participation_clears_the_alerts_once_the_student_is_deleted_in_her_properties()
+        Using run As New Areas_Run()
+            Made_By_Hand(run)
+            Dim output As String = run.Run(51, "link", "Green Lucy (v)|Juniors|John")
+            output &= run.Run(51, "participation", "Seniors", "Lucy|Btn_Student_Properties|Btn_Delete_Student")
+            Assert.DoesNotContain("ERROR", output)
+            Assert.Contains("PANEL -1 Custody False Protection False Violence False", output)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Sign In/Out with its load options cancelled closes and leaves the Classroom Manager usable: Sign In/Out opens
     ''' again.

@@ -130,7 +130,9 @@ Module Class_Steps
         If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel ' Mono's modal loop goes on after this Close
     End Sub
 
-    ''' <summary>A visitor's window (student or pickup person): a new one's names typed and Create pressed; its heading printed; then Close.</summary>
+    Private in_properties As String ' the button a Participation line presses in the properties window it opens
+
+    ''' <summary>A visitor's window (student or pickup person): a new one's names typed and Create pressed; the Participation line's button pressed (Yes); its heading printed; then Close.</summary>
     Private Sub Visitor(form As Form)
         Dim find = Function(name As String) form.Controls.Find(name, True)(0)
         If find("btn_Create").Enabled Then
@@ -139,6 +141,7 @@ Module Class_Steps
             Click_On(find("btn_Create"))
             Pump(2)
         End If
+        If in_properties IsNot Nothing Then Reply = "Yes" : Click_On(find(in_properties)) : Reply = "No"
         Say("VISITOR " & find("Details_Label").Text)
         Press(CType(find("Btn_Close"), Button)) ' its lowest pixels are cut off by the window's edge here; a user clicks the rest
         If Not form.IsDisposed Then form.DialogResult = DialogResult.Cancel
@@ -389,7 +392,9 @@ Module Class_Steps
     ''' <summary>
     ''' Manage > Class Student Participation: the students it lists as it opens (View All ticked) printed; View All
     ''' unticked and the class of input line 1 chosen, the students printed again; then Close. Before that, each
-    ''' later line's student (student[|alert box to click]) chosen, its alerts printed, then the box clicked.
+    ''' later line's student (student[|alert box or button to click[|button then pressed (Yes) in the properties window
+    ''' it opens, the panel printed after]]) chosen, its alerts printed, then the box clicked. Input line 1 "title bar":
+    ''' closed by its title bar after the lines.
     ''' </summary>
     Private Sub Participation(form As Manage_Class_By_Class)
         Say("PARTICIPATION " & form.All_Class.Checked & " " & String.Join("|", form.Student.Items.Cast(Of Object)))
@@ -397,8 +402,12 @@ Module Class_Steps
             Dim l = line.Split("|"c)
             Choose(form.Student, Pick(form.Student, l(0)))
             Say("ALERTS " & form.Student.Text & " Medical " & form.medical.Checked & " Custody " & form.Custody_Alert.Checked)
+            in_properties = If(l.Length > 2, l(2), Nothing)
             If l.Length > 1 Then Click_On(form.Controls.Find(l(1), True)(0))
+            If l.Length > 2 Then Say("PANEL " & form.Student.SelectedIndex & " Custody " & form.Custody_Alert.Checked & " Protection " & form.Protection.Checked & " Violence " & form.Violence.Checked)
+            in_properties = Nothing
         Next
+        If Input(0) = "title bar" Then form.Close() : Return
         Click_On(form.All_Class)
         Choose(form.Class_Active, form.Class_Active.FindStringExact(Input(0)))
         Say("PARTICIPATION " & form.Class_Active.Text & " " & String.Join("|", form.Student.Items.Cast(Of Object)))
