@@ -610,6 +610,7 @@ Public Class Move_Student_To_Church_DB
             Try
                 Call SaveSE()
             Catch e As Exception
+                Throw
             End Try
         End If
 
@@ -622,8 +623,8 @@ Public Class Move_Student_To_Church_DB
 
         Call OpenSE2("tbl_Sign_Link_Class1")
 
-        ' One link is copied per class, and each row is saved on its own so a failed save does not
-        ' stop the rest. The offline links are left in place.
+        ' One link is copied per class, and each row is saved on its own. A failed save stops the
+        ' transfer before the visitor is deleted. The offline links are left in place.
         For class_count = 0 To MaxRowSE
             class_id = ViewSE("Class_Id", class_count)
 
@@ -636,6 +637,7 @@ Public Class Move_Student_To_Church_DB
             Try
                 Call SaveSE2()
             Catch e As Exception
+                Throw
             End Try
 
 
@@ -685,6 +687,7 @@ Public Class Move_Student_To_Church_DB
             Try
                 Call SaveSE2()
             Catch e As Exception
+                Throw
             End Try
 
 
@@ -740,6 +743,7 @@ Public Class Move_Student_To_Church_DB
             Try
                 Call SaveSE2()
             Catch e As Exception
+                Throw
             End Try
 
         Next X
@@ -759,6 +763,7 @@ Public Class Move_Student_To_Church_DB
             Try
                 Call SaveSE2()
             Catch e As Exception
+                Throw
             End Try
 
         Next X
