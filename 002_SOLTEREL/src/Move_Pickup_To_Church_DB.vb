@@ -490,6 +490,7 @@ Public Class Move_Pickup_To_Church_DB
             Try
                 SaveSE()
             Catch ex As Exception
+                Throw
             End Try
         End If
     End Sub
@@ -526,6 +527,7 @@ Public Class Move_Pickup_To_Church_DB
             Try
                 SaveSE2()
             Catch ex As Exception
+                Throw
             End Try
 
         Next
@@ -540,6 +542,7 @@ Public Class Move_Pickup_To_Church_DB
             Try
                 SaveSE2()
             Catch ex As Exception
+                Throw
             End Try
 
         Next
