@@ -687,7 +687,6 @@ Public Class Move_Student_To_Church_DB
             Try
                 Call SaveSE2()
             Catch e As Exception
-                Throw
             End Try
 
 
