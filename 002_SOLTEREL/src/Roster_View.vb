@@ -1347,6 +1347,7 @@ bottom_make:
             ' pass1 = -1 means the picker was cancelled. Otherwise pass2 now carries the chosen
             ' person id.
             If pass1 = -1 Then
+                Roster_Cover.Visible = False
                 build_label.Visible = False
                 Bar.Visible = False
                 Exit Sub
@@ -1754,6 +1755,10 @@ bottom_make:
 
                         For run_team = 0 To MaxRowSV2
                             found_person_id = ViewSV2("person_id", run_team)
+                            ' As add_data places them: in individual mode only the chosen person, and with
+                            ' filters on only people in Master_Table.
+                            If individual_record = -1 AndAlso found_person_id <> person_view_id Then Continue For
+                            If Roster_Filter_active = -1 AndAlso Master_Table.Select("[Person_id] = " & found_person_id).Length = 0 Then Continue For
                             grid_memory_people(run_col, run_row) = grid_memory_people(run_col, run_row) & "B" & Trim(Str(found_person_id)) & "B"
                             add_people_to_roster(run_team, run_row, run_col)
 
@@ -1794,6 +1799,8 @@ bottom_make:
 
                             For run_team = 0 To MaxRowSV2
                                 found_person_id = ViewSV2("person_id", run_team)
+                                If individual_record = -1 AndAlso found_person_id <> person_view_id Then Continue For
+                                If Roster_Filter_active = -1 AndAlso Master_Table.Select("[Person_id] = " & found_person_id).Length = 0 Then Continue For
                                 grid_memory_people(set_col, run_row) = grid_memory_people(set_col, run_row) & "B" & Trim(Str(found_person_id)) & "B"
                                 add_people_to_roster(run_team, run_row, set_col)
 

@@ -188,6 +188,20 @@ Public Class Roster_ChildSafe_Tests
         End Using
     End Sub
 
+    ''' <summary>John rostered on the first date by the roster build; Roster > View / Edit loaded for one person (Individual).</summary>
+    <Fact>
+    Public Sub The_roster_view_for_one_person_uncovers_the_grid_when_the_picker_is_cancelled_and_keeps_to_that_person_after_a_cell_edit()
+        Using run = Roster_Run()
+            run.Execute("INSERT INTO [tbl_roster_master_duty] ([master_duty_id], [master_duty]) VALUES (1, 'Welcomers')") ' the duty's name, as the settings keep it
+            run.Execute("UPDATE [tbl_roster_duty] SET [master_duty_id] = 1")
+            run.Run(6, "roster", "Smith John")
+            Dim output As String = run.Run(6, "view individual")
+            Assert.Contains("COVERED False", output)
+            Assert.Contains("CELL John Smith" & vbLf, output.Replace(vbCr, ""))
+            Assert.Equal(2, run.Query("SELECT [Roster_people_id] FROM [tbl_roster_build] WHERE [Date_id] = 1").Count)
+        End Using
+    End Sub
+
     ''' <summary>Smith (John born in March, Mary) and Brown (Ann born in November, Tom) by Add a Family, their births on Personal Details.</summary>
     <Fact>
     Public Sub Quick_date_prints_its_report_and_leaves_no_hidden_sort_window_behind()

@@ -133,7 +133,7 @@ Module Area_Steps
                 If job(1).StartsWith("clearance") Then Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem3_Clear_Roster_Duties) ' closed by its own button
                 Roster_Steps.Build_Options = job.Skip(2).ToArray() : Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem_Auto_Build)
             Case "email roster" : Roster_Steps.Email_Roster(job.Skip(2).ToArray())
-            Case "view" : Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem_View)
+            Case "view", "view individual" : Roster_Steps.Individual = job(1) = "view individual" : Roster_Steps.Press(Opened(Of Rosters)().ToolStripMenuItem_View)
             Case "quick date" : Roster_Steps.Quick_Date_Report(job.Skip(2).ToArray())
             Case "involvement" : Roster_Steps.Involvement(job.Skip(2).ToArray())
             Case "statistics" : Roster_Steps.Statistics(job.Skip(2).ToArray())

@@ -59,6 +59,7 @@ Module Roster_Steps
         Pump(2)
         Choose(view.start_date, view.start_date.Items.Count - 1)
         Choose(view.to_date, 0)
+        If Individual Then Individual_View(view) : Return
         Click_On(view.ToolStripDropDownButton_Load, view.ToolStripMenuItem_Load_All)
         Dim grid = CType(view.Controls.Find("roster_Grid", True)(0), DataGridView)
         Say("VIEW " & String.Join("|", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value).Replace(ChrW(160), " "))))
@@ -66,6 +67,45 @@ Module Roster_Steps
         Click_On(view.ToolStripDropDownButton_Load, view.ToolStripMenuItem_Load_All)
         Say("TITLE BOLD " & grid.Columns(0).HeaderCell.Style.Font.Bold)
         Click_On(view.ToolStripButton_Close)
+    End Sub
+
+    ''' <summary>"view individual": the view loaded as Individual (Individual_View) in place of every person.</summary>
+    Public Individual As Boolean
+
+    ''' <summary>
+    ''' Load > Individual, the person picker cancelled (whether the grid is still covered printed); then again, Smith John
+    ''' chosen and OK; his cell double-clicked where it shows, Brown Ann added to it in the edit dialog (Cell_Edit) and the
+    ''' cell printed as rebuilt; then Close.
+    ''' </summary>
+    Private Sub Individual_View(view As Roster_View)
+        Click_On(view.ToolStripDropDownButton_Load, view.EditDutiesToolStripMenuItem_Load_indiviudal)
+        Say("COVERED " & view.Roster_Cover.Visible)
+        Click_On(view.ToolStripDropDownButton_Load, view.EditDutiesToolStripMenuItem_Load_indiviudal)
+        Dim grid = CType(view.Controls.Find("roster_Grid", True)(0), DataGridView)
+        Dim cell = grid.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) CStr(c.Value).Contains("John"))
+        Dim box = grid.GetCellDisplayRectangle(cell.ColumnIndex, 0, False)
+        Cursor.Position = grid.PointToScreen(New Drawing.Point(box.X + box.Width \ 2, box.Y + box.Height \ 2))
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {EventArgs.Empty})
+        Pump(3)
+        Say("CELL " & CStr(cell.Value).Replace(vbCr, "").Replace(vbLf, "+").Replace(ChrW(160), " "))
+        Click_On(view.ToolStripButton_Close)
+    End Sub
+
+    ''' <summary>The person picker: Cancel the first time, then Smith John chosen and OK.</summary>
+    Private Sub Pick_Person(window As Roster_View_Person)
+        picked += 1
+        If picked = 1 Then Press(window.btn_Cancel) : Return ' as OK, it ends below the scaled window's client area
+        Choose(window.out_individual, Find(window.out_individual, "Smith John"))
+        Press(window.btn_close)
+    End Sub
+
+    Private picked As Integer
+
+    ''' <summary>A cell's edit dialog: Brown Ann chosen and Add, then Close.</summary>
+    Private Sub Cell_Edit(window As Roster_View_Edit)
+        Choose(window.available_people, Find(window.available_people, "Brown Ann"))
+        Click_On(window.btn_add)
+        Click_On(window.btn_Close)
     End Sub
 
     ''' <summary>The roster view's options, once active: Bold Column & Row Titles ticked, then Close.</summary>
@@ -278,6 +318,8 @@ Module Roster_Steps
         If TypeOf window Is Roster_Add_Teams Then When_Active(window, Sub() Team_Setup(CType(window, Roster_Add_Teams))) : Return True
         If TypeOf window Is Roster_Auto_Build_Options Then When_Active(window, Sub() Set_Options(CType(window, Roster_Auto_Build_Options))) : Return True
         If TypeOf window Is Roster_View_Options Then When_Active(window, Sub() View_Options(CType(window, Roster_View_Options))) : Return True
+        If TypeOf window Is Roster_View_Person Then When_Active(window, Sub() Pick_Person(CType(window, Roster_View_Person))) : Return True
+        If TypeOf window Is Roster_View_Edit Then When_Active(window, Sub() Cell_Edit(CType(window, Roster_View_Edit))) : Return True
         If TypeOf window Is Roster_View Then window.BeginInvoke(New MethodInvoker(Sub() View(CType(window, Roster_View)))) : Return True
         If TypeOf window Is Quick_Date Then window.BeginInvoke(New MethodInvoker(Sub() Quick_Report(CType(window, Quick_Date)))) : Return True
         If TypeOf window Is Pre_Flight_Birthday_Report Then When_Active(window, Sub() Press(CType(window, Pre_Flight_Birthday_Report).Btn_ok)) : Return True ' Quick Date's birth dates: Continue, which ends below the scaled window's client area
