@@ -93,7 +93,7 @@ Public Class Roster_Add_Teams
 
     ''' <summary>
     ''' Queues one cloud line per change. Fields are separated by "☺", and the first field is the
-    ''' record code used by this form: 28 new team, 29 team order, 30 frequency, 31 max amount, 32
+    ''' record code used by this form: 28 new or renamed team, 29 team order, 30 frequency, 31 max amount, 32
     ''' team deleted, 33 person added, 34 person removed. The writer exists only when Cloud_Active
     ''' is -1, so every caller checks that first. A write failure shows the cloud error message and
     ''' the local save is not undone.
@@ -604,6 +604,9 @@ Public Class Roster_Add_Teams
                         OpenSE("SELECT * FROM [tbl_roster_team] WHERE [team_id] = " & ListItemD(team_list) & ";")
                         EditSE("team", 0, Trim(Team_name.Text))
                         SaveSE()
+                        If Cloud_Active = -1 Then
+                            Create_Cloud_Teams_Records("28☺" & ListItemD(team_list) & "☺" & ComboItemD(teams_duties) & "☺" & Trim(Team_name.Text))
+                        End If
                         Dim hold As Integer = team_list.SelectedIndex
                         ' The item is removed and re-added so the ListBox shows the new name. The
                         ' Insert at hold followed by RemoveAt of the last item drops the appended
