@@ -1343,9 +1343,10 @@ bottom_make:
             ' find_in_project_id returns the event filter and sets pass2 to the number of checked
             ' events, which the person picker reads.
             PassA = find_in_project_id()
+            pass1 = -1
             Roster_View_Person.ShowDialog()
-            ' pass1 = -1 means the picker was cancelled. Otherwise pass2 now carries the chosen
-            ' person id.
+            ' pass1 = -1 means the picker was cancelled or closed by its title bar, as only OK sets
+            ' it to 0. Otherwise pass2 now carries the chosen person id.
             If pass1 = -1 Then
                 Roster_Cover.Visible = False
                 build_label.Visible = False

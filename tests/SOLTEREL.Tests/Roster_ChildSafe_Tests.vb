@@ -196,7 +196,8 @@ Public Class Roster_ChildSafe_Tests
             run.Execute("UPDATE [tbl_roster_duty] SET [master_duty_id] = 1")
             run.Run(6, "roster", "Smith John")
             Dim output As String = run.Run(6, "view individual")
-            Assert.Contains("COVERED False", output)
+            Assert.Contains("CLOSED COVERED False ROWS 0", output)
+            Assert.Contains("CANCELLED COVERED False ROWS 0", output)
             Assert.Contains("CELL John Smith" & vbLf, output.Replace(vbCr, ""))
             Assert.Equal(2, run.Query("SELECT [Roster_people_id] FROM [tbl_roster_build] WHERE [Date_id] = 1").Count)
         End Using

@@ -73,15 +73,17 @@ Module Roster_Steps
     Public Individual As Boolean
 
     ''' <summary>
-    ''' Load > Individual, the person picker cancelled (whether the grid is still covered printed); then again, Smith John
+    ''' Load > Individual, the person picker closed by its title bar, then cancelled (each time whether the grid is still covered and its rows printed); then again, Smith John
     ''' chosen and OK; his cell double-clicked where it shows, Brown Ann added to it in the edit dialog (Cell_Edit) and the
     ''' cell printed as rebuilt; then Close.
     ''' </summary>
     Private Sub Individual_View(view As Roster_View)
-        Click_On(view.ToolStripDropDownButton_Load, view.EditDutiesToolStripMenuItem_Load_indiviudal)
-        Say("COVERED " & view.Roster_Cover.Visible)
-        Click_On(view.ToolStripDropDownButton_Load, view.EditDutiesToolStripMenuItem_Load_indiviudal)
         Dim grid = CType(view.Controls.Find("roster_Grid", True)(0), DataGridView)
+        For Each way In {"CLOSED", "CANCELLED"}
+            Click_On(view.ToolStripDropDownButton_Load, view.EditDutiesToolStripMenuItem_Load_indiviudal)
+            Say(way & " COVERED " & view.Roster_Cover.Visible & " ROWS " & grid.RowCount)
+        Next
+        Click_On(view.ToolStripDropDownButton_Load, view.EditDutiesToolStripMenuItem_Load_indiviudal)
         Dim cell = grid.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) CStr(c.Value).Contains("John"))
         Dim box = grid.GetCellDisplayRectangle(cell.ColumnIndex, 0, False)
         Cursor.Position = grid.PointToScreen(New Drawing.Point(box.X + box.Width \ 2, box.Y + box.Height \ 2))
@@ -91,10 +93,11 @@ Module Roster_Steps
         Click_On(view.ToolStripButton_Close)
     End Sub
 
-    ''' <summary>The person picker: Cancel the first time, then Smith John chosen and OK.</summary>
+    ''' <summary>The person picker: its title bar's close the first time, Cancel the second, then Smith John chosen and OK.</summary>
     Private Sub Pick_Person(window As Roster_View_Person)
         picked += 1
-        If picked = 1 Then Press(window.btn_Cancel) : Return ' as OK, it ends below the scaled window's client area
+        If picked = 1 Then window.Close() : Return ' its title bar's close button
+        If picked = 2 Then Press(window.btn_Cancel) : Return ' as OK, it ends below the scaled window's client area
         Choose(window.out_individual, Find(window.out_individual, "Smith John"))
         Press(window.btn_close)
     End Sub
