@@ -153,10 +153,13 @@ Module Roster_Duty_Teams_Setup
             Dim team As Integer = Get_Correct_Roster_Team_id(CInt(Val(New_Data(1))))
             Select Case Roster_Function
                 Case 28
-                    ' new team: its id there, duty id, name
+                    ' new team: its id there, duty id, name; a team already here was renamed there
                     Dim New_id As Integer
                     OpenSE("tbl_roster_team")
-                    If get_unique_id(New_id, 27) = -1 Then
+                    If Row_Of("team_id", team) > -1 Then
+                        EditSE("team", Row_Of("team_id", team), New_Data(3))
+                        SaveSE()
+                    ElseIf get_unique_id(New_id, 27) = -1 Then
                         AddRowSE()
                         RowDataSE("team_id", New_id)
                         RowDataSE("duty_id", Get_Correct_Roster_Duty_id(CInt(Val(New_Data(2)))))
