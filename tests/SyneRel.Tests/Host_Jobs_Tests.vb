@@ -286,9 +286,10 @@ Public Class Host_Jobs_Tests
             Open_Database()
             Mac_address = "902B345ED7BD"
             ' As 002 writes them: the auto build puts team 4 on date 6; the roster removes person 1 from date 5 (person 2
-            ' still there) and the comment of date 5; the clearance empties July.
+            ' still there) and the comment of date 5; the clearance empties July; Add Teams renames team 4.
             File.WriteAllLines(Update_Unpack_Folder.Replace("\", "/") & "build.RSU",
                                {String.Join(ChrW(9786), "19", "4", "3", "6"),
+                                String.Join(ChrW(9786), "28", "4", "7", "Audio"),
                                 String.Join(ChrW(9786), "15", "1", "7", "2#", "", "3", "5"),
                                 String.Join(ChrW(9786), "14", "0", "7", "", "Bring radios", "3", "5"),
                                 String.Join(ChrW(9786), "18", "7", " AND ([date1] >=#07/01/2016# AND [date1] <= #07/31/2016#) ")})
@@ -298,6 +299,7 @@ Public Class Host_Jobs_Tests
 
             Assert.Equal({"5 2 0", "6 1 4", "6 2 4", "6 3 4"},
                          host.Query(DB_name_path, "SELECT Date_id, Roster_people_id, team_memory1 FROM tbl_roster_build ORDER BY Date_id, Roster_people_id").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1) & " " & r(2)))
+            Assert.Equal({"Audio"}, host.Query(DB_name_path, "SELECT team FROM tbl_roster_team").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
             Assert.Equal({"Lock up", "Set up"}, host.Query(DB_name_path, "SELECT comment FROM tbl_roster_comment ORDER BY date_id").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
             Assert.Equal("Roster Records Updated - Updated by Ann", Process_Records(0))
         End Using
