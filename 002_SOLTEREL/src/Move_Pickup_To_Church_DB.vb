@@ -321,7 +321,7 @@ Public Class Move_Pickup_To_Church_DB
         Try
             SaveSE()
         Catch ex As Exception
-
+            Throw
         End Try
 
 

@@ -376,10 +376,11 @@ Public Class Move_Student_To_Church_DB
         Call RowDataSE("audio_note", "")
         Call UpdateRowSE()
 
-        ' Save errors are ignored here, so the suburb steps still run.
+        ' A failed save is thrown on to Transfer_Student, which reports it and stops the move.
         Try
             Call SaveSE()
         Catch e As Exception
+            Throw
         End Try
 
 
