@@ -156,8 +156,9 @@ Module Roster_Duty_Teams_Setup
                     ' new team: its id there, duty id, name; a team already here was renamed there
                     Dim New_id As Integer
                     OpenSE("tbl_roster_team")
-                    If Row_Of("team_id", team) > -1 Then
-                        EditSE("team", Row_Of("team_id", team), New_Data(3))
+                    Dim r As Integer = Row_Of("team_id", team)
+                    If r > -1 Then
+                        EditSE("team", r, New_Data(3))
                         SaveSE()
                     ElseIf get_unique_id(New_id, 27) = -1 Then
                         AddRowSE()
